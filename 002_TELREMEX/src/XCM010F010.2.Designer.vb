@@ -1,0 +1,51 @@
+Partial Class XCM010F010
+    Inherits XCM000F010
+
+    Friend WithEvents btn003XCM010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn005XCM010F010 As System.Windows.Forms.Button
+    Friend WithEvents cmb004XCM010F010 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl006XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents btn007XCM010F010 As System.Windows.Forms.Button
+    Friend WithEvents cmb008XCM010F010 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn009XCM010F010 As System.Windows.Forms.Button
+    Friend WithEvents lbl010XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl002XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents pnl001XCM010F010 As System.Windows.Forms.Panel
+    Friend WithEvents lbl017XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl011XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl016XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl015XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl014XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl013XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl012XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl024XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl018XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl023XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl022XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl021XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl020XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl019XCM010F010 As System.Windows.Forms.Label
+    Friend WithEvents rdo031XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo030XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo029XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo028XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo027XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo026XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo025XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo066XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo059XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo052XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo045XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo038XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo065XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo058XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo051XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo044XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo037XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo064XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo057XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo050XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo043XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo036XCM010F010 As BT_RadioButton
+    Friend WithEvents rdo063XCM010F010 As BT_RadioButton
+End Class

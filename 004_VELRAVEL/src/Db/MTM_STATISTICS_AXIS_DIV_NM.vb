@@ -1,0 +1,176 @@
+Imports VELRAVEL.Common
+Imports System.Data.OleDb
+
+Namespace Db
+''' <summary>
+''' MTM_STATISTICS_AXIS_DIV_NM      DbAccess Class
+''' </summary>
+Public Class MTM_STATISTICS_AXIS_DIV_NM : Inherits DbAccess
+
+#Region "定数定義"
+
+    ' 振替先の枝番テーブル名
+    Private Const TO_TABLE_JPN As String = "MTM_統計軸区分パターン名マスタ"
+
+    ''' <summary>変換元mdb</summary>
+    Private Const FROM_MDB As String = "BT3DMAST.mdb"
+
+    ''' <summary>変換元テーブル</summary>
+    Private Const FROM_TABLE As String = "TM_統計軸区分パターン名マスタ"
+
+    ' 振替先テーブル
+    Private Const TO_TABLE As String = "MTM_STATISTICS_AXIS_DIV_NM"
+
+    ''' <summary>
+    ''' SELECT文
+    ''' </summary>
+    Private Const SELECT_SQL As String = _
+            " SELECT" & _
+                " 軸項目コード," & _
+                " 軸区分パターンコード," & _
+                " 軸区分パターン名" & _
+            " FROM" & _
+                " " & FROM_TABLE
+
+#End Region
+
+#Region "メンバー変数定義"
+    ''' <summary>
+    ''' The two-part key of axis item code and pattern code, the same two columns that lead the key
+    ''' of the division pattern table. Every name must also be selected in SELECT_SQL.
+    ''' </summary>
+    Private primaryKeys() As String = New String() {"軸項目コード", "軸区分パターンコード"}
+#End Region
+
+#Region "メソッド定義"
+
+    ''' <summary>
+    ''' DataAdapterを作成する
+    ''' </summary>
+    ''' <param name="mssqlConn">MSSQL接続</param>
+    ''' <returns>DataAdapter</returns>
+    Protected Overrides Function createDataAdapter(ByVal mssqlConn As System.Data.SqlClient.SqlConnection) As System.Data.SqlClient.SqlDataAdapter
+
+        ' mssqlConn is not used here.
+        Dim adapter As New VELRAVEL.MTM_STATISTICS_AXIS_DIV_NMDataSetTableAdapters.MTM_STATISTICS_AXIS_DIV_NMTableAdapter
+
+        ' DataTableのSelectCommand、InsertCommand、UpdateCommand、DeleteCommadが
+        ' 設定されている前提でDataAdapterを取得
+        Return adapter.GetAdapter
+
+    End Function
+
+    ''' <summary>
+    ''' データセットを作成する
+    ''' </summary>
+    ''' <returns>データセット</returns>
+    Protected Overrides Function createDataSet() As System.Data.DataSet
+
+        ' Must match the row type cast in convertDataRow, or that cast throws
+        ' InvalidCastException.
+        Return New VELRAVEL.MTM_STATISTICS_AXIS_DIV_NMDataSet
+
+    End Function
+
+    ''' <summary>
+    ''' 変換元mdb名
+    ''' </summary>
+    ''' <returns>変換元mdb名</returns>
+    Public Overrides ReadOnly Property fromMdbName() As String
+        Get
+            ' Every converter shown here reads the same BT3DMAST.mdb.
+            Return FROM_MDB
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 変換先テーブル名（日本語）
+    ''' </summary>
+    ''' <returns>変換先テーブル名（日本語）</returns>
+    Public Overrides ReadOnly Property toTableNameJpn() As String
+        Get
+            Return TO_TABLE_JPN
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 変換元テーブル名
+    ''' </summary>
+    ''' <returns>変換元テーブル名</returns>
+    Public Overrides ReadOnly Property fromTableName() As String
+        Get
+            Return FROM_TABLE
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 変換元テーブルの主キー（複数）
+    ''' </summary>
+    ''' <returns>変換元テーブルの主キー（複数）</returns>
+    ''' <remarks>複合キーの場合</remarks>
+    Public Overrides ReadOnly Property fromPrimaryKeyNames() As String()
+        Get
+            Return primaryKeys
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' SELECT文
+    ''' </summary>
+    ''' <returns>SELECT文</returns>
+    Public Overrides ReadOnly Property selectSQL() As String
+        Get
+            Return SELECT_SQL
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' DataRowへの変換
+    ''' </summary>
+    ''' <param name="reader">レコードセット</param>
+    ''' <param name="toRow">DataRow</param>
+    ''' <param name="errMsg">エラーメッセージ</param>
+    ''' <param name="conn">コネクション　サブクエリで使用</param>
+    Protected Overrides Function convertDataRow(ByVal reader As OleDb.OleDbDataReader, ByVal toRow As System.Data.DataRow, ByRef errMsg As String, ByVal conn As System.Data.OleDb.OleDbConnection) As Boolean
+
+        ' Columns are read by name, so a name missing from SELECT_SQL makes the reader throw
+        ' IndexOutOfRangeException. Japanese source names map to English target columns, so
+        ' 軸区分パターン名 goes to AXIS_DIV_PTN_NM.
+        Dim row As MTM_STATISTICS_AXIS_DIV_NMDataSet.MTM_STATISTICS_AXIS_DIV_NMRow = CType(toRow, MTM_STATISTICS_AXIS_DIV_NMDataSet.MTM_STATISTICS_AXIS_DIV_NMRow)
+        Dim dt As MTM_STATISTICS_AXIS_DIV_NMDataSet.MTM_STATISTICS_AXIS_DIV_NMDataTable = CType(row.Table, MTM_STATISTICS_AXIS_DIV_NMDataSet.MTM_STATISTICS_AXIS_DIV_NMDataTable)
+
+        '----------------------------------------
+        ' 各項目をセット
+        '----------------------------------------
+        ' 軸項目コード
+        setColumnData(reader("軸項目コード"), row, dt.AXIS_ITM_CDColumn)
+        ' 軸区分パターンコード
+        setColumnData(reader("軸区分パターンコード"), row, dt.AXIS_DIV_PTN_CDColumn)
+        ' 軸区分パターン名
+        setColumnData(reader("軸区分パターン名"), row, dt.AXIS_DIV_PTN_NMColumn)
+        ' 最終更新日
+        row.LASTUPD_DT = Now()
+        ' 最終更新者コード
+        row.LASTUPDUSER_CD = UPDATE_ID
+
+        ' Returns True for every row and leaves errMsg unset, and conn is unused. Each row is
+        ' stamped with its own Now() and with UPDATE_ID.
+        Return True
+
+    End Function
+
+    ''' <summary>
+    ''' 変換先テーブル名
+    ''' </summary>
+    ''' <returns>変換先テーブル名</returns>
+    Public Overrides ReadOnly Property toTableName() As String
+        Get
+            Return TO_TABLE
+        End Get
+    End Property
+
+#End Region
+
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Partial Class LORRIRIA_CHDataSet
+    Partial Public Class LORRIRIA_CHDataTable
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Public Class LORRIRIA_MED_COST_DETAILSDataSet
+End Class

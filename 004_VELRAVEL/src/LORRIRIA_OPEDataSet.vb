@@ -1,0 +1,2 @@
+Partial Class LORRIRIA_OPEDataSet
+End Class

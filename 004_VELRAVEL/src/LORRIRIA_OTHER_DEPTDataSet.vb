@@ -1,0 +1,2 @@
+Partial Class LORRIRIA_OTHER_DEPTDataSet
+End Class

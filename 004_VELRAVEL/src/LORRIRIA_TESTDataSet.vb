@@ -1,0 +1,2 @@
+Partial Class LORRIRIA_TESTDataSet
+End Class

@@ -1,0 +1,2 @@
+Partial Class MTM_CNR_REG_STATUSDataSet
+End Class

@@ -1,0 +1,2 @@
+Partial Class MTM_DEATH_DIVDataSet
+End Class

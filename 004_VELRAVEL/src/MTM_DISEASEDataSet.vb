@@ -1,0 +1,2 @@
+Partial Class MTM_DISEASEDataSet
+End Class

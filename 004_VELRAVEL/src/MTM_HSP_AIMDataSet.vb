@@ -1,0 +1,6 @@
+Partial Class MTM_HSP_AIMDataSet
+    Partial Class MTM_HSP_AIMDataTable
+
+    End Class
+
+End Class

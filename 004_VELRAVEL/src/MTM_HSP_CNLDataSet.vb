@@ -1,0 +1,3 @@
+Partial Class MTM_HSP_CNLDataSet
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class MTM_PATH_GRPDataSet
+End Class

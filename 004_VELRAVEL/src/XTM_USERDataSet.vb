@@ -1,0 +1,2 @@
+Partial Class XTM_USERDataSet
+End Class

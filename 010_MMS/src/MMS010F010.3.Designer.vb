@@ -1,0 +1,57 @@
+Partial Class MMS010F010
+    Inherits MMS000F010
+
+    Private WithEvents btn054MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl078MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn081MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn082MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn080MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn079MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl058MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn060MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn063MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn066MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn061MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn065MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn064MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn068MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn062MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn059MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl070MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn072MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn071MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl074MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn076MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn075MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents tag005MMS010F010 As System.Windows.Forms.TabPage
+    Private WithEvents lbl095MMS010F010 As System.Windows.Forms.Label
+    Private WithEvents lbl090MMS010F010 As System.Windows.Forms.Label
+    Private WithEvents lbl083MMS010F010 As System.Windows.Forms.Label
+    Private WithEvents lbl098MMS010F010 As System.Windows.Forms.Label
+    Private WithEvents pnl084MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn085MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn089MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn088MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn087MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn086MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl096MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn097MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents lbl104MMS010F010 As System.Windows.Forms.Label
+    Private WithEvents pnl099MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn102MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn103MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn101MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn100MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl091MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn094MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn093MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn092MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents pnl105MMS010F010 As System.Windows.Forms.Panel
+    Private WithEvents btn111MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn110MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn108MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn109MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn107MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents btn106MMS010F010 As System.Windows.Forms.Button
+    Private WithEvents tag006MMS010F010 As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,55 @@
+Partial Class MSR010C010
+    Inherits MSR.MSR000C020
+
+    Friend WithEvents tpg183MSR010C010 As System.Windows.Forms.TabPage
+    Friend WithEvents dte190MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte188MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents lbl189MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk187MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk184MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb185MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl186MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk191MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb192MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl193MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk194MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb195MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl196MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents tpg198MSR010C010 As System.Windows.Forms.TabPage
+    Friend WithEvents lik213MSR010C010 As TELREMEX.BT_Like
+    Friend WithEvents txt212MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents chk211MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb202MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents chk214MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb215MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl216MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk199MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb200MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl201MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents txt206MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents txt204MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents lbl205MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk203MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents txt210MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents txt208MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents lbl209MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk207MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents txt220MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents txt218MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents lbl219MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk217MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents num082MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents lbl081MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents num080MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents txt224MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents txt222MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents lbl223MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk221MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents txt228MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents txt226MSR010C010 As TELREMEX.BT_TextBox
+    Friend WithEvents lbl227MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk225MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents msk232MSR010C010 As TELREMEX.BT_Mask
+    Friend WithEvents msk230MSR010C010 As TELREMEX.BT_Mask
+    Friend WithEvents lbl231MSR010C010 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,76 @@
+Imports System
+
+Partial Class MSR010C010
+    Inherits MSR.MSR000C020
+
+    Friend WithEvents tpg391MSR010C010 As System.Windows.Forms.TabPage
+    Friend WithEvents dte405MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte403MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents lbl404MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk402MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk392MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb393MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl394MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk416MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb417MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl418MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents lbl415MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents num414MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents lbl413MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents num412MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents lbl411MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents lbl410MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents num409MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents lbl408MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents num407MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents chk406MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents dte398MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte396MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents lbl397MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk395MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents num422MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents lbl421MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents num420MSR010C010 As TELREMEX.BT_Number
+    Friend WithEvents chk419MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk399MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb400MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl401MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents tpg423MSR010C010 As System.Windows.Forms.TabPage
+    Friend WithEvents chk428MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb431MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents cmb429MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl430MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk449MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb450MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl451MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents dte427MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte425MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents lbl426MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk424MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk432MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb435MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents cmb433MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl434MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk436MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb439MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents cmb437MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl438MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents btn441MSR010C010 As System.Windows.Forms.Button
+    Friend WithEvents lbl443MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents cmb442MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents chk440MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk445MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents cmb448MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents cmb446MSR010C010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl447MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents dte455MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte453MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents lbl454MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk452MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents dte463MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte461MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents lbl462MSR010C010 As System.Windows.Forms.Label
+    Friend WithEvents chk460MSR010C010 As TELREMEX.BT_CheckBox
+    Friend WithEvents dte459MSR010C010 As TELREMEX.BT_Date
+    Friend WithEvents dte457MSR010C010 As TELREMEX.BT_Date
+End Class

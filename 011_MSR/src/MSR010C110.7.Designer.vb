@@ -1,0 +1,77 @@
+Partial Class MSR010C110
+  Inherits MSR.MSR000C020
+
+
+  Friend WithEvents cmb103MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb084MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb113MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb111MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl112MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl110MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb108MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl109MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl107MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb105MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl106MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents chk104MSR010C110 As TELREMEX.BT_CheckBox
+  Friend WithEvents cmb115MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl116MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents chk114MSR010C110 As TELREMEX.BT_CheckBox
+  Friend WithEvents cmb117MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb127MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb125MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl126MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl124MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb122MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl123MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl121MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb119MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl120MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents chk118MSR010C110 As TELREMEX.BT_CheckBox
+  Friend WithEvents cmb137MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb135MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl136MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl134MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb132MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl133MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl131MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb129MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl130MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents chk128MSR010C110 As TELREMEX.BT_CheckBox
+  Friend WithEvents cmb147MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb145MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl146MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl144MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb142MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl143MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl141MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb139MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl140MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents chk138MSR010C110 As TELREMEX.BT_CheckBox
+  Friend WithEvents cmb157MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents cmb155MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl156MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl154MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb152MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl153MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl151MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents cmb149MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl150MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents chk148MSR010C110 As TELREMEX.BT_CheckBox
+  Friend WithEvents lbl232MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents pnl233MSR010C110 As System.Windows.Forms.Panel
+
+  Friend WithEvents rdo235MSR010C110 As RadioButton
+  Friend WithEvents rdo234MSR010C110 As System.Windows.Forms.RadioButton
+  Friend WithEvents cmb242MSR010C110 As TELREMEX.BT_MultiComboBox
+  Friend WithEvents lbl243MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents pnl237MSR010C110 As System.Windows.Forms.Panel
+  Friend WithEvents rdo239MSR010C110 As System.Windows.Forms.RadioButton
+  Friend WithEvents rdo238MSR010C110 As System.Windows.Forms.RadioButton
+  Friend WithEvents rdo240MSR010C110 As RadioButton
+  Friend WithEvents lbl241MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl236MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents lbl244MSR010C110 As System.Windows.Forms.Label
+  Friend WithEvents tpg245MSR010C110 As TabPage
+  Friend WithEvents lbl255MSR010C110 As Label
+End Class

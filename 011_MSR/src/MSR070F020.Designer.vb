@@ -1,0 +1,63 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class MSR070F020
+    Inherits MSR.MSR000F030
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.pnl001MSR000F030.SuspendLayout()
+        CType(Me.pct003MSR000F030, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grp009MSR000F030.SuspendLayout()
+        Me.grp028MSR000F030.SuspendLayout()
+        Me.grp005MSR000F030.SuspendLayout()
+        Me.grp046MSR000F030.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'rdo015MSR000F030
+        '
+        Me.rdo015MSR000F030.Size = New System.Drawing.Size(165, 17)
+        Me.rdo015MSR000F030.Text = "手術情報一覧表(詳細)"
+        Me.rdo015MSR000F030.Visible = True
+        '
+        'rdo014MSR000F030
+        '
+        Me.rdo014MSR000F030.Size = New System.Drawing.Size(123, 17)
+        Me.rdo014MSR000F030.Text = "手術情報一覧表"
+        '
+        'MSR070F020
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
+        Me.ClientSize = New System.Drawing.Size(786, 541)
+        Me.Name = "MSR070F020"
+        Me.pnl001MSR000F030.ResumeLayout(False)
+        Me.pnl001MSR000F030.PerformLayout()
+        CType(Me.pct003MSR000F030, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grp009MSR000F030.ResumeLayout(False)
+        Me.grp009MSR000F030.PerformLayout()
+        Me.grp028MSR000F030.ResumeLayout(False)
+        Me.grp028MSR000F030.PerformLayout()
+        Me.grp005MSR000F030.ResumeLayout(False)
+        Me.grp005MSR000F030.PerformLayout()
+        Me.grp046MSR000F030.ResumeLayout(False)
+        Me.grp046MSR000F030.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+
+End Class

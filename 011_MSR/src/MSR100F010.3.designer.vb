@@ -1,0 +1,4 @@
+Partial Class MSR100F010
+    Inherits MSR000F020
+
+End Class

@@ -1,0 +1,602 @@
+''' <summary>
+''' Holds only constants. The itm values must match the column aliases the SELECTs produce, and the
+''' prm values must match their placeholders exactly, because columns and parameters are found by
+''' these strings. Renaming an alias or placeholder in the SQL without its constant breaks that
+''' lookup.
+''' </summary>
+Public NotInheritable Class sqlLSR010F080
+
+    ''' <summary>
+    ''' These four columns key every row. PATIENT_NO, MNGITEM_CD and SERIAL_NO identify an item,
+    ''' which is how LTI_MNGITEMINFO is joined. LENDSERIAL_NO adds the loan, and LTI_LENDINFO is
+    ''' joined on all four.
+    ''' </summary>
+    Public Const itmPATIENT_NO As String = "PATIENT_NO"
+    Public Const itmMNGITEM_CD As String = "MNGITEM_CD"
+    Public Const itmSERIAL_NO As String = "SERIAL_NO"
+    Public Const itmLENDSERIAL_NO As String = "LENDSERIAL_NO"
+
+    Public Const itmSELECTED As String = "SELECTED"
+    Public Const itmBYOREKI_NO As String = "BYOREKI_NO"
+    Public Const itmMNGITEM_NM As String = "MNGITEM_NM"
+    Public Const itmMNGITEM_RNM As String = "MNGITEM_RNM"
+    ''' <summary>
+    ''' Each master's DSPORDER is renamed with a prefix, such as MNG_ here, because several joined
+    ''' tables have a column of that name.
+    ''' </summary>
+    Public Const itmMNG_DSPORDER As String = "MNG_DSPORDER"
+    Public Const itmMNG_COLOR_CD_R As String = "MNG_COLOR_CD_R"
+    Public Const itmMNG_COLOR_CD_G As String = "MNG_COLOR_CD_G"
+    Public Const itmMNG_COLOR_CD_B As String = "MNG_COLOR_CD_B"
+    Public Const itmDIV1_CD As String = "DIV1_CD"
+    Public Const itmDIV1_NM As String = "DIV1_NM"
+    Public Const itmDIV1_RNM As String = "DIV1_RNM"
+    ''' <summary>
+    ''' NULL for items whose division is free text; see prmDivText.
+    ''' </summary>
+    Public Const itmDIV1_DSPORDER As String = "DIV1_DSPORDER"
+    Public Const itmDIV2_CD As String = "DIV2_CD"
+    Public Const itmDIV2_NM As String = "DIV2_NM"
+    Public Const itmDIV2_RNM As String = "DIV2_RNM"
+    Public Const itmDIV2_DSPORDER As String = "DIV2_DSPORDER"
+    ''' <summary>
+    ''' All date columns of these lists except APPOINTMENT_DT come back as yyyy/mm/dd text from
+    ''' CONVERT style 111. They therefore sort and compare as strings, and a NULL date stays NULL.
+    ''' </summary>
+    Public Const itmDATE1 As String = "DATE1"
+    Public Const itmDATE2 As String = "DATE2"
+    Public Const itmFIRSTRECEIVING_DT As String = "FIRSTRECEIVING_DT"
+    Public Const itmLASTRECEIVING_DT As String = "LASTRECEIVING_DT"
+    ''' <summary>
+    ''' Staff names like this one come from XTM_STAFF by code and are NULL when the code has no
+    ''' staff row.
+    ''' </summary>
+    Public Const itmRECIPIENT_CD As String = "RECIPIENT_CD"
+    Public Const itmRECIPIENT_NM As String = "RECIPIENT_NM"
+    Public Const itmRECIPIENT_DSPORDER As String = "RECIPIENT_DSPORDER"
+    ''' <summary>
+    ''' The MNGSTATUS, KEEPLCT, DIV1 and DIV2 masters are matched on MNGITEM_CD as well as the code,
+    ''' so one code can carry different names under different items. All values from LTI_MNGITEMINFO
+    ''' and these masters are NULL when the item has no LTI_MNGITEMINFO row.
+    ''' </summary>
+    Public Const itmMNGSTATUS_CD As String = "MNGSTATUS_CD"
+    Public Const itmMNGSTATUS_NM As String = "MNGSTATUS_NM"
+    Public Const itmMNGSTATUS_RNM As String = "MNGSTATUS_RNM"
+    Public Const itmMNGSTATUS_DSPORDER As String = "MNGSTATUS_DSPORDER"
+    Public Const itmMNGSTATUS_COLOR_CD_R As String = "MNGSTATUS_COLOR_CD_R"
+    Public Const itmMNGSTATUS_COLOR_CD_G As String = "MNGSTATUS_COLOR_CD_G"
+    Public Const itmMNGSTATUS_COLOR_CD_B As String = "MNGSTATUS_COLOR_CD_B"
+    Public Const itmKEEPLCT_CD As String = "KEEPLCT_CD"
+    Public Const itmKEEPLCT_NM As String = "KEEPLCT_NM"
+    Public Const itmKEEPLCT_RNM As String = "KEEPLCT_RNM"
+    Public Const itmKEEPLCT_DSPORDER As String = "KEEPLCT_DSPORDER"
+    Public Const itmDOCTOR_CD As String = "DOCTOR_CD"
+    Public Const itmDOCTOR_NM As String = "DOCTOR_NM"
+    Public Const itmDOCTOR_DSPORDER As String = "DOCTOR_DSPORDER"
+    Public Const itmMNGITEMCMB1 As String = "MNGITEMCMB1"
+    Public Const itmMNGCMB1_NM As String = "MNGCMB1_NM"
+    Public Const itmMNGCMB1_RNM As String = "MNGCMB1_RNM"
+    Public Const itmMNGCMB1_DSPORDER As String = "MNGCMB1_DSPORDER"
+    Public Const itmMNGITEMCMB2 As String = "MNGITEMCMB2"
+    Public Const itmMNGCMB2_NM As String = "MNGCMB2_NM"
+    Public Const itmMNGCMB2_RNM As String = "MNGCMB2_RNM"
+    Public Const itmMNGCMB2_DSPORDER As String = "MNGCMB2_DSPORDER"
+    Public Const itmMNGITEMTEXT1 As String = "MNGITEMTEXT1"
+    Public Const itmMNGITEMTEXT2 As String = "MNGITEMTEXT2"
+    Public Const itmMNGITEMCHK1 As String = "MNGITEMCHK1"
+    Public Const itmMNGITEMCHK2 As String = "MNGITEMCHK2"
+    Public Const itmMNGITEMCHK3 As String = "MNGITEMCHK3"
+    Public Const itmMNGITEMCHK4 As String = "MNGITEMCHK4"
+    Public Const itmMNG_REMARKS As String = "MNG_REMARKS"
+    Public Const itmPERM_PRESERV_FLG As String = "PERM_PRESERV_FLG"
+
+
+    ''' <summary>
+    ''' The titles selected with the F alias come from LTM_MNGITEM, so every row of one item carries
+    ''' the same titles. DIV1TITLE through DATE2TITLE_RNM are written without a table alias. If
+    ''' another joined table gains a column of the same name, SQL Server rejects the query as
+    ''' ambiguous.
+    ''' </summary>
+    Public Const itmDIV1TITLE As String = "DIV1TITLE"
+    Public Const itmDIV1TITLE_RNM As String = "DIV1TITLE_RNM"
+    Public Const itmDIV2TITLE As String = "DIV2TITLE"
+    Public Const itmDIV2TITLE_RNM As String = "DIV2TITLE_RNM"
+    Public Const itmDATE1TITLE As String = "DATE1TITLE"
+    Public Const itmDATE1TITLE_RNM As String = "DATE1TITLE_RNM"
+    Public Const itmDATE2TITLE As String = "DATE2TITLE"
+    Public Const itmDATE2TITLE_RNM As String = "DATE2TITLE_RNM"
+    Public Const itmMNGITEMCMB1TITLE As String = "MNGITEMCMB1TITLE"
+    Public Const itmMNGITEMCMB1TITLE_RNM As String = "MNGITEMCMB1TITLE_RNM"
+    Public Const itmMNGITEMCMB2TITLE As String = "MNGITEMCMB2TITLE"
+    Public Const itmMNGITEMCMB2TITLE_RNM As String = "MNGITEMCMB2TITLE_RNM"
+    Public Const itmMNGITEMTEXT1TITLE As String = "MNGITEMTEXT1TITLE"
+    Public Const itmMNGITEMTEXT1TITLE_RNM As String = "MNGITEMTEXT1TITLE_RNM"
+    Public Const itmMNGITEMTEXT2TITLE As String = "MNGITEMTEXT2TITLE"
+    Public Const itmMNGITEMTEXT2TITLE_RNM As String = "MNGITEMTEXT2TITLE_RNM"
+    Public Const itmMNGITEMCHK1TITLE As String = "MNGITEMCHK1TITLE"
+    Public Const itmMNGITEMCHK1TITLE_RNM As String = "MNGITEMCHK1TITLE_RNM"
+    Public Const itmMNGITEMCHK1TITLE1 As String = "MNGITEMCHK1TITLE1"
+    Public Const itmMNGITEMCHK2TITLE As String = "MNGITEMCHK2TITLE"
+    Public Const itmMNGITEMCHK2TITLE_RNM As String = "MNGITEMCHK2TITLE_RNM"
+    Public Const itmMNGITEMCHK2TITLE1 As String = "MNGITEMCHK2TITLE1"
+    Public Const itmMNGITEMCHK3TITLE As String = "MNGITEMCHK3TITLE"
+    Public Const itmMNGITEMCHK3TITLE_RNM As String = "MNGITEMCHK3TITLE_RNM"
+    Public Const itmMNGITEMCHK3TITLE1 As String = "MNGITEMCHK3TITLE1"
+    Public Const itmMNGITEMCHK4TITLE As String = "MNGITEMCHK4TITLE"
+    Public Const itmMNGITEMCHK4TITLE_RNM As String = "MNGITEMCHK4TITLE_RNM"
+    Public Const itmMNGITEMCHK4TITLE1 As String = "MNGITEMCHK4TITLE1"
+
+
+    Public Const itmBYOREKITITLE As String = "BYOREKITITLE"
+    Public Const itmBYOREKITITLE_RNM As String = "BYOREKITITLE_RNM"
+    Public Const itmMNGITEMTEXT3TITLE As String = "MNGITEMTEXT3TITLE"
+    Public Const itmMNGITEMTEXT3TITLE_RNM As String = "MNGITEMTEXT3TITLE_RNM"
+
+    ''' <summary>
+    ''' Patient columns come from QUAVOTEC_BASICINFO by PATIENT_NO and are NULL when the patient has no
+    ''' row there. GENDER_NM is then NULL too, because its join uses C.GENDER_CD.
+    ''' </summary>
+    Public Const itmPATIENT_KNM As String = "PATIENT_KNM"
+    Public Const itmPATIENT_NM As String = "PATIENT_NM"
+    Public Const itmPREVIOUS1_NM As String = "PREVIOUS1_NM"
+    Public Const itmPREVIOUS1_KNM As String = "PREVIOUS1_KNM"
+    Public Const itmPREVIOUS2_NM As String = "PREVIOUS2_NM"
+    Public Const itmPREVIOUS2_KNM As String = "PREVIOUS2_KNM"
+    Public Const itmGENDER_CD As String = "GENDER_CD"
+    Public Const itmGENDER_NM As String = "GENDER_NM"
+    Public Const itmBIRTH_DT As String = "BIRTH_DT"
+    Public Const itmBIRTH_DT_WST As String = "BIRTH_DT_WST"
+    Public Const itmFIRSTHSPVST_DT As String = "FIRSTHSPVST_DT"
+    Public Const itmLASTHSPVST_DT As String = "LASTHSPVST_DT"
+    Public Const itmLASTLEFTHSP_DT As String = "LASTLEFTHSP_DT"
+    Public Const itmPATIENT_REMARKS As String = "PATIENT_REMARKS"
+
+    ''' <summary>
+    ''' Loan columns come from whichever LTI_LENDINFO row the query in use selects: the latest,
+    ''' every one, or the one recorded by the search.
+    ''' </summary>
+    Public Const itmSLIP_CD As String = "SLIP_CD"
+    Public Const itmLENDAIM_CD As String = "LENDAIM_CD"
+    Public Const itmLENDAIM_NM As String = "LENDAIM_NM"
+    Public Const itmLENDAIM_RNM As String = "LENDAIM_RNM"
+    Public Const itmLENDAIM_DSPORDER As String = "LENDAIM_DSPORDER"
+    ''' <summary>
+    ''' LCT_NM is stored on the loan row. Only LCT_DSPORDER comes from LTM_MNGITEMLCT, which is
+    ''' matched on LCT_CD alone.
+    ''' </summary>
+    Public Const itmLCT_CD As String = "LCT_CD"
+    Public Const itmLCT_NM As String = "LCT_NM"
+    Public Const itmLCT_DSPORDER As String = "LCT_DSPORDER"
+    Public Const itmISSUE_DT As String = "ISSUE_DT"
+    Public Const itmEXPECTBACK_DT As String = "EXPECTBACK_DT"
+    Public Const itmURGEDBACK_DT As String = "URGEDBACK_DT"
+    Public Const itmBACK_DT As String = "BACK_DT"
+    ''' <summary>
+    ''' The borrower's division comes from the borrower's XTM_STAFF row, not from the loan row. It
+    ''' is NULL when BORROWER_CD has no staff row, even though BORROWER_NM, stored on the loan,
+    ''' still shows.
+    ''' </summary>
+    Public Const itmBORROWER_DIV_CD As String = "BORROWER_DIV_CD"
+    Public Const itmBORROWER_DIV_NM As String = "BORROWER_DIV_NM"
+    Public Const itmBORROWER_DIV_RNM As String = "BORROWER_DIV_RNM"
+    Public Const itmBORROWER_DIV_DSPORDER As String = "BORROWER_DIV_DSPORDER"
+    Public Const itmBORROWER_CD As String = "BORROWER_CD"
+    Public Const itmBORROWER_NM As String = "BORROWER_NM"
+    Public Const itmBORROWER_DSPORDER As String = "BORROWER_DSPORDER"
+    ''' <summary>
+    ''' The taker's division is found the same way through TAKER_CD and XTM_STAFF, so it is NULL
+    ''' when that staff row is missing.
+    ''' </summary>
+    Public Const itmTAKER_DIV_CD As String = "TAKER_DIV_CD"
+    Public Const itmTAKER_DIV_NM As String = "TAKER_DIV_NM"
+    Public Const itmTAKER_DIV_RNM As String = "TAKER_DIV_RNM"
+    Public Const itmTAKER_DIV_DSPORDER As String = "TAKER_DIV_DSPORDER"
+    Public Const itmTAKER_CD As String = "TAKER_CD"
+    Public Const itmTAKER_NM As String = "TAKER_NM"
+    Public Const itmTAKER_DSPORDER As String = "TAKER_DSPORDER"
+    ''' <summary>
+    ''' LENDCLERK_NM and BACKCLERK_NM come from XTM_STAFF. BORROWER_NM, TAKER_NM and PERSONOFBACK_NM
+    ''' are read from the loan row instead, so they show even when the staff code has no match.
+    ''' </summary>
+    Public Const itmLENDCLERK_CD As String = "LENDCLERK_CD"
+    Public Const itmLENDCLERK_NM As String = "LENDCLERK_NM"
+    Public Const itmLENDCLERK_DSPORDER As String = "LENDCLERK_DSPORDER"
+    Public Const itmPERSONOFBACK_CD As String = "PERSONOFBACK_CD"
+    Public Const itmPERSONOFBACK_NM As String = "PERSONOFBACK_NM"
+    Public Const itmPERSONOFBACK_DSPORDER As String = "PERSONOFBACK_DSPORDER"
+    Public Const itmBACKCLERK_CD As String = "BACKCLERK_CD"
+    Public Const itmBACKCLERK_NM As String = "BACKCLERK_NM"
+    Public Const itmBACKCLERK_DSPORDER As String = "BACKCLERK_DSPORDER"
+    Public Const itmLEND_REMARKS As String = "LEND_REMARKS"
+    Public Const itmLENDCMB1 As String = "LENDCMB1"
+    Public Const itmLENDCMB1_NM As String = "LENDCMB1_NM"
+    Public Const itmLENDCMB1_RNM As String = "LENDCMB1_RNM"
+    Public Const itmLENDCMB1_DSPORDER As String = "LENDCMB1_DSPORDER"
+    Public Const itmLENDCMB2 As String = "LENDCMB2"
+    Public Const itmLENDCMB2_NM As String = "LENDCMB2_NM"
+    Public Const itmLENDCMB2_RNM As String = "LENDCMB2_RNM"
+    Public Const itmLENDCMB2_DSPORDER As String = "LENDCMB2_DSPORDER"
+    Public Const itmLENDTEXT1 As String = "LENDTEXT1"
+    Public Const itmLENDTEXT2 As String = "LENDTEXT2"
+    Public Const itmLENDCHK1 As String = "LENDCHK1"
+    Public Const itmLENDCHK2 As String = "LENDCHK2"
+    ''' <summary>
+    ''' APPOINTMENT_DT and APPOINTMENT_TIME are returned as stored, not converted to text like the
+    ''' other dates.
+    ''' </summary>
+    Public Const itmAPPOINTMENT_DT As String = "APPOINTMENT_DT"
+    Public Const itmAPPOINTMENT_TIME As String = "APPOINTMENT_TIME"
+    Public Const itmSUBLETTING_FLG As String = "SUBLETTING_FLG"
+    Public Const itmSUBLETTINGBACK_FLG As String = "SUBLETTINGBACK_FLG"
+
+    '貸出部署コンボ項目ID
+    Public Const prmJOUKEN As String = "#JOUKEN#"
+    Public Const prmLendCmb1 As String = "@LENDCMB1"
+    Public Const prmLendCmb2 As String = "@LENDCMB2"
+    Public Const prmLendCmb3 As String = "@LENDCMB3"
+    Public Const prmLendCmb4 As String = "@LENDCMB4"
+    Public Const prmDivText As String = "@DivText"
+    Public Const prmDivText_Date As String = "@DivTextDate"
+    ''' <summary>
+    ''' Every query here filters LTT_RESULT_INFO on both values, so a list and its count describe
+    ''' the same saved search only when given the same pair.
+    ''' </summary>
+    Public Const prmUSER_CD As String = "@USER_CD"
+    Public Const prmSEARCH_NO As String = "@SEARCH_NO"
+
+    '一覧件数用
+    Public Const itmCNT As String = "CNT"
+
+    ''' <summary>
+    ''' Bound into every row as the SELECTED column, so all rows of a list start with the same
+    ''' value.
+    ''' </summary>
+    Public Const prmCHK As String = "@CHK"
+
+
+    ''' <summary>
+    ''' Latest-loan list: one row per item found by the search, carrying only the loan with the
+    ''' highest LENDSERIAL_NO. The inner GROUP BY on LTT_RESULT_INFO merges repeated result rows for
+    ''' the same item, so repeats neither change MAX nor multiply the output. The outer join back on
+    ''' all four keys then fetches that loan's row. Example: an item with loans 1, 2 and 3, listed
+    ''' twice in the search result, yields one row, for loan 3. Items with no LTI_LENDINFO row drop
+    ''' out because both joins to it are INNER. The output stays at one row per item only while the
+    ''' four keys identify a single loan row.
+    ''' </summary>
+    Public Const sqlSelMain_New As String = _
+        "SELECT @CHK AS SELECTED, A.PATIENT_NO,A.MNGITEM_CD,A.SERIAL_NO,A.LENDSERIAL_NO,D.BYOREKI_NO," &
+        " C.PATIENT_KNM,C.PATIENT_NM,C.PREVIOUS1_NM,C.PREVIOUS1_KNM,C.PREVIOUS2_NM,C.PREVIOUS2_KNM,C.GENDER_CD,E.GENDER_NM," &
+        " CONVERT(VARCHAR,C.BIRTH_DT, 111) AS BIRTH_DT, CONVERT(VARCHAR,C.BIRTH_DT, 111) AS BIRTH_DT_WST," &
+        " CONVERT(VARCHAR,C.FIRSTHSPVST_DT,111) AS FIRSTHSPVST_DT," &
+        " CONVERT(VARCHAR,C.LASTHSPVST_DT,111) AS LASTHSPVST_DT," &
+        " CONVERT(VARCHAR,C.LASTLEFTHSP_DT,111) AS LASTLEFTHSP_DT," &
+        " C.REMARKS AS PATIENT_REMARKS," &
+        " F.MNGITEM_NM,F.MNGITEM_RNM,F.DSPORDER AS MNG_DSPORDER, F.COLOR_CD_R AS MNG_COLOR_CD_R,F.COLOR_CD_G AS MNG_COLOR_CD_G,F.COLOR_CD_B AS MNG_COLOR_CD_B," &
+        " D.DIV1_CD," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV1_CD ELSE I.DIV1_NM END DIV1_NM," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV1_CD ELSE I.DIV1_RNM END DIV1_RNM," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN NULL ELSE I.DSPORDER END DIV1_DSPORDER," &
+        " D.DIV2_CD," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV2_CD ELSE J.DIV2_NM END DIV2_NM," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV2_CD ELSE J.DIV2_RNM END DIV2_RNM," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN NULL ELSE J.DSPORDER END DIV2_DSPORDER," &
+        " CONVERT(VARCHAR,D.DATE1,111) DATE1,CONVERT(VARCHAR,D.DATE2,111) DATE2," &
+        " CONVERT(VARCHAR,D.FIRSTRECEIVING_DT,111) FIRSTRECEIVING_DT," &
+        " CONVERT(VARCHAR,D.LASTRECEIVING_DT,111) LASTRECEIVING_DT," &
+        " D.RECIPIENT_CD,M.STAFF_NM AS RECIPIENT_NM,M.DSPORDER AS RECIPIENT_DSPORDER," &
+        " D.MNGSTATUS_CD,G.MNGSTATUS_NM,G.MNGSTATUS_RNM,G.DSPORDER AS MNGSTATUS_DSPORDER, G.COLOR_CD_R AS MNGSTATUS_COLOR_CD_R, G.COLOR_CD_G AS MNGSTATUS_COLOR_CD_G, G.COLOR_CD_B AS MNGSTATUS_COLOR_CD_B," &
+        " D.KEEPLCT_CD,H.KEEPLCT_NM,H.KEEPLCT_RNM,H.DSPORDER AS KEEPLCT_DSPORDER," &
+        " D.DOCTOR_CD,N.STAFF_NM AS DOCTOR_NM,N.DSPORDER AS DOCTOR_DSPORDER," &
+        " D.MNGITEMCMB1,V.CMBCNT_NM AS MNGCMB1_NM,V.CMBCNT_RNM AS MNGCMB1_RNM,V.DSPORDER AS MNGCMB1_DSPORDER," &
+        " D.MNGITEMCMB2,W.CMBCNT_NM AS MNGCMB2_NM,W.CMBCNT_RNM AS MNGCMB2_RNM,W.DSPORDER AS MNGCMB2_DSPORDER," &
+        " D.MNGITEMTEXT1,D.MNGITEMTEXT2," &
+        " D.MNGITEMCHK1,D.MNGITEMCHK2,D.MNGITEMCHK3,D.MNGITEMCHK4,D.REMARKS AS MNG_REMARKS,D.PERM_PRESERV_FLG," &
+        " B.SLIP_CD,B.LENDAIM_CD,K.LENDAIM_NM,K.LENDAIM_RNM,K.DSPORDER AS LENDAIM_DSPORDER," &
+        " B.LCT_CD,B.LCT_NM,L.DSPORDER AS LCT_DSPORDER," &
+        " CONVERT(VARCHAR,B.ISSUE_DT,111) AS ISSUE_DT, CONVERT(VARCHAR,B.EXPECTBACK_DT,111) AS EXPECTBACK_DT," &
+        " CONVERT(VARCHAR,B.URGEDBACK_DT,111) AS URGEDBACK_DT, CONVERT(VARCHAR,B.BACK_DT,111) AS BACK_DT," &
+        " P.STAFFDIV_CD AS BORROWER_DIV_CD,P.STAFFDIV_NM AS BORROWER_DIV_NM, P.STAFFDIV_RNM AS BORROWER_DIV_RNM,P.DSPORDER AS BORROWER_DIV_DSPORDER," &
+        " B.BORROWER_CD,B.BORROWER_NM,O.DSPORDER AS BORROWER_DSPORDER," &
+        " R.STAFFDIV_CD AS TAKER_DIV_CD,R.STAFFDIV_NM AS TAKER_DIV_NM, R.STAFFDIV_RNM AS TAKER_DIV_RNM,R.DSPORDER AS TAKER_DIV_DSPORDER," &
+        " B.TAKER_CD,B.TAKER_NM,Q.DSPORDER AS TAKER_DSPORDER," &
+        " B.LENDCLERK_CD,S.STAFF_NM AS LENDCLERK_NM,S.DSPORDER AS LENDCLERK_DSPORDER," &
+        " B.PERSONOFBACK_CD,B.PERSONOFBACK_NM,T.DSPORDER AS PERSONOFBACK_DSPORDER," &
+        " B.BACKCLERK_CD,U.STAFF_NM AS BACKCLERK_NM,U.DSPORDER AS BACKCLERK_DSPORDER,B.REMARKS AS LEND_REMARKS," &
+        " B.LENDCMB1,X.CMBCNT_NM AS LENDCMB1_NM,X.CMBCNT_RNM AS LENDCMB1_RNM,X.DSPORDER AS LENDCMB1_DSPORDER," &
+        " B.LENDCMB2,Y.CMBCNT_NM AS LENDCMB2_NM,Y.CMBCNT_RNM AS LENDCMB2_RNM,Y.DSPORDER AS LENDCMB2_DSPORDER," &
+        " B.LENDTEXT1,B.LENDTEXT2,B.LENDCHK1,B.LENDCHK2,B.APPOINTMENT_DT,B.APPOINTMENT_TIME,B.SUBLETTING_FLG, B.SUBLETTINGBACK_FLG," &
+        " DIV1TITLE,DIV1TITLE_RNM, DIV2TITLE,DIV2TITLE_RNM," &
+        " DATE1TITLE,DATE1TITLE_RNM, DATE2TITLE,DATE2TITLE_RNM," &
+        " F.MNGITEMCMB1TITLE,F.MNGITEMCMB1TITLE_RNM, F.MNGITEMCMB2TITLE,F.MNGITEMCMB2TITLE_RNM," &
+        " F.MNGITEMTEXT1TITLE,F.MNGITEMTEXT1TITLE_RNM, F.MNGITEMTEXT2TITLE,F.MNGITEMTEXT2TITLE_RNM," &
+        " F.MNGITEMTEXT3TITLE,F.MNGITEMTEXT3TITLE_RNM, " &
+        " F.BYOREKITITLE,F.BYOREKITITLE_RNM," &
+        " F.MNGITEMCHK1TITLE,F.MNGITEMCHK1TITLE_RNM,F.MNGITEMCHK1TITLE1, F.MNGITEMCHK2TITLE,F.MNGITEMCHK2TITLE_RNM,F.MNGITEMCHK2TITLE1, F.MNGITEMCHK3TITLE,F.MNGITEMCHK3TITLE_RNM,F.MNGITEMCHK3TITLE1, F.MNGITEMCHK4TITLE,F.MNGITEMCHK4TITLE_RNM,F.MNGITEMCHK4TITLE1" &
+        " FROM (" &
+        "     SELECT" &
+        "     B.PATIENT_NO, B.MNGITEM_CD, B.SERIAL_NO, MAX(B.LENDSERIAL_NO) LENDSERIAL_NO" &
+        "     FROM (" &
+        "         SELECT" &
+        "             USER_CD, SEARCH_NO, PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        "         FROM LTT_RESULT_INFO" &
+        "         WHERE USER_CD=@USER_CD" &
+        "         AND SEARCH_NO=@SEARCH_NO" &
+        "         GROUP BY USER_CD, SEARCH_NO, PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        "     ) A" &
+        "     INNER JOIN " &
+        "     LTI_LENDINFO B ON A.PATIENT_NO=B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO" &
+        "     GROUP BY B.PATIENT_NO, B.MNGITEM_CD, B.SERIAL_NO" &
+        " ) A INNER JOIN LTI_LENDINFO B " &
+        "       ON A.PATIENT_NO     =B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO AND A.LENDSERIAL_NO=B.LENDSERIAL_NO" &
+        " LEFT JOIN QUAVOTEC_BASICINFO C       ON A.PATIENT_NO     =C.PATIENT_NO" &
+        " LEFT JOIN LTI_MNGITEMINFO D      ON B.PATIENT_NO     =D.PATIENT_NO AND B.MNGITEM_CD=D.MNGITEM_CD AND B.SERIAL_NO=D.SERIAL_NO" &
+        " LEFT JOIN XTM_GENDER E           ON C.GENDER_CD      =E.GENDER_CD" &
+        " LEFT JOIN LTM_MNGITEM F          ON A.MNGITEM_CD     =F.MNGITEM_CD" &
+        " LEFT JOIN LTM_MNGITEMMNGSTATUS G ON D.MNGITEM_CD     =G.MNGITEM_CD AND D.MNGSTATUS_CD=G.MNGSTATUS_CD" &
+        " LEFT JOIN LTM_MNGITEMKEEPLCT H   ON D.MNGITEM_CD     =H.MNGITEM_CD AND D.KEEPLCT_CD  =H.KEEPLCT_CD" &
+        " LEFT JOIN LTM_DIV1 I             ON D.MNGITEM_CD     =I.MNGITEM_CD AND D.DIV1_CD     =I.DIV1_CD" &
+        " LEFT JOIN LTM_DIV2 J             ON D.MNGITEM_CD     =J.MNGITEM_CD AND D.DIV2_CD     =J.DIV2_CD" &
+        " LEFT JOIN LTM_LENDAIM K          ON B.LENDAIM_CD     =K.LENDAIM_CD" &
+        " LEFT JOIN LTM_MNGITEMLCT L       ON B.LCT_CD         =L.LCT_CD" &
+        " LEFT JOIN XTM_STAFF M            ON D.RECIPIENT_CD   =M.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF N            ON D.DOCTOR_CD      =N.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF O            ON B.BORROWER_CD    =O.STAFF_CD" &
+        " LEFT JOIN XTM_STAFFDIV P         ON O.STAFFDIV_CD    =P.STAFFDIV_CD" &
+        " LEFT JOIN XTM_STAFF Q            ON B.TAKER_CD       =Q.STAFF_CD" &
+        " LEFT JOIN XTM_STAFFDIV R         ON Q.STAFFDIV_CD    =R.STAFFDIV_CD" &
+        " LEFT JOIN XTM_STAFF S            ON B.LENDCLERK_CD   =S.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF T            ON B.PERSONOFBACK_CD=T.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF U            ON B.BACKCLERK_CD   =U.STAFF_CD" &
+        " LEFT JOIN LTM_LENDCMB V          ON D.MNGITEM_CD     =V.MNGITEM_CD AND V.DIV_CD=@LENDCMB1 AND D.MNGITEMCMB1=V.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB W          ON D.MNGITEM_CD     =W.MNGITEM_CD AND W.DIV_CD=@LENDCMB2 AND D.MNGITEMCMB2=W.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB X          ON X.MNGITEM_CD     ='XX'         AND X.DIV_CD=@LENDCMB3 AND B.LENDCMB1=X.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB Y          ON Y.MNGITEM_CD     ='XX'         AND Y.DIV_CD=@LENDCMB4 AND B.LENDCMB2=Y.CMB_CD" &
+        " ORDER BY A.PATIENT_NO,A.MNGITEM_CD,A.SERIAL_NO,A.LENDSERIAL_NO"
+    ''' <summary>
+    ''' Counts the rows of sqlSelMain_New, so it must keep the same driving subquery and INNER JOIN;
+    ''' when one query changes, change the other. The LEFT JOINs are left out, so the two agree only
+    ''' while each LEFT JOIN matches at most one row.
+    ''' </summary>
+    Public Const sqlSelMain_New_Cnt As String = _
+        " SELECT COUNT(*) AS CNT FROM (" &
+        "     SELECT" &
+        "     B.PATIENT_NO, B.MNGITEM_CD, B.SERIAL_NO, MAX(B.LENDSERIAL_NO) LENDSERIAL_NO" &
+        "     FROM (" &
+        "         SELECT" &
+        "             USER_CD, SEARCH_NO, PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        "         FROM LTT_RESULT_INFO" &
+        "         WHERE USER_CD=@USER_CD" &
+        "         AND SEARCH_NO=@SEARCH_NO" &
+        "         GROUP BY USER_CD, SEARCH_NO, PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        "     ) A" &
+        "     INNER JOIN " &
+        "     LTI_LENDINFO B ON A.PATIENT_NO=B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO" &
+        "     GROUP BY B.PATIENT_NO, B.MNGITEM_CD, B.SERIAL_NO" &
+        " ) A INNER JOIN LTI_LENDINFO B " &
+        "       ON A.PATIENT_NO     =B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO AND A.LENDSERIAL_NO=B.LENDSERIAL_NO"
+
+    'メイン一覧データ取得
+    Public Const sqlSelMain_All As String = _
+        " SELECT @CHK AS SELECTED, A.PATIENT_NO,A.MNGITEM_CD,A.SERIAL_NO,B.LENDSERIAL_NO,D.BYOREKI_NO," &
+        " C.PATIENT_KNM,C.PATIENT_NM,C.PREVIOUS1_NM,C.PREVIOUS1_KNM,C.PREVIOUS2_NM,C.PREVIOUS2_KNM,C.GENDER_CD,E.GENDER_NM," &
+        " CONVERT(VARCHAR,C.BIRTH_DT, 111) AS BIRTH_DT, CONVERT(VARCHAR,C.BIRTH_DT, 111) AS BIRTH_DT_WST," &
+        " CONVERT(VARCHAR,C.FIRSTHSPVST_DT,111) AS FIRSTHSPVST_DT," &
+        " CONVERT(VARCHAR,C.LASTHSPVST_DT,111) AS LASTHSPVST_DT," &
+        " CONVERT(VARCHAR,C.LASTLEFTHSP_DT,111) AS LASTLEFTHSP_DT," &
+        " C.REMARKS AS PATIENT_REMARKS," &
+        " F.MNGITEM_NM,F.MNGITEM_RNM,F.DSPORDER AS MNG_DSPORDER, F.COLOR_CD_R AS MNG_COLOR_CD_R,F.COLOR_CD_G AS MNG_COLOR_CD_G,F.COLOR_CD_B AS MNG_COLOR_CD_B," &
+        " D.DIV1_CD," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV1_CD ELSE I.DIV1_NM END DIV1_NM," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV1_CD ELSE I.DIV1_RNM END DIV1_RNM," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN NULL ELSE I.DSPORDER END DIV1_DSPORDER," &
+        " D.DIV2_CD," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV2_CD ELSE J.DIV2_NM END DIV2_NM," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV2_CD ELSE J.DIV2_RNM END DIV2_RNM," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN NULL ELSE J.DSPORDER END DIV2_DSPORDER," &
+        " CONVERT(VARCHAR,D.DATE1,111) DATE1,CONVERT(VARCHAR,D.DATE2,111) DATE2," &
+        " CONVERT(VARCHAR,D.FIRSTRECEIVING_DT,111) FIRSTRECEIVING_DT," &
+        " CONVERT(VARCHAR,D.LASTRECEIVING_DT,111) LASTRECEIVING_DT," &
+        " D.RECIPIENT_CD,M.STAFF_NM AS RECIPIENT_NM,M.DSPORDER AS RECIPIENT_DSPORDER," &
+        " D.MNGSTATUS_CD,G.MNGSTATUS_NM,G.MNGSTATUS_RNM,G.DSPORDER AS MNGSTATUS_DSPORDER, G.COLOR_CD_R AS MNGSTATUS_COLOR_CD_R, G.COLOR_CD_G AS MNGSTATUS_COLOR_CD_G, G.COLOR_CD_B AS MNGSTATUS_COLOR_CD_B," &
+        " D.KEEPLCT_CD,H.KEEPLCT_NM,H.KEEPLCT_RNM,H.DSPORDER AS KEEPLCT_DSPORDER," &
+        " D.DOCTOR_CD,N.STAFF_NM AS DOCTOR_NM,N.DSPORDER AS DOCTOR_DSPORDER," &
+        " D.MNGITEMCMB1,V.CMBCNT_NM AS MNGCMB1_NM,V.CMBCNT_RNM AS MNGCMB1_RNM,V.DSPORDER AS MNGCMB1_DSPORDER," &
+        " D.MNGITEMCMB2,W.CMBCNT_NM AS MNGCMB2_NM,W.CMBCNT_RNM AS MNGCMB2_RNM,W.DSPORDER AS MNGCMB2_DSPORDER," &
+        " D.MNGITEMTEXT1,D.MNGITEMTEXT2," &
+        " D.MNGITEMCHK1,D.MNGITEMCHK2,D.MNGITEMCHK3,D.MNGITEMCHK4,D.REMARKS AS MNG_REMARKS,D.PERM_PRESERV_FLG," &
+        " B.SLIP_CD,B.LENDAIM_CD,K.LENDAIM_NM,K.LENDAIM_RNM,K.DSPORDER AS LENDAIM_DSPORDER," &
+        " B.LCT_CD,B.LCT_NM,L.DSPORDER AS LCT_DSPORDER," &
+        " CONVERT(VARCHAR,B.ISSUE_DT,111) AS ISSUE_DT, CONVERT(VARCHAR,B.EXPECTBACK_DT,111) AS EXPECTBACK_DT," &
+        " CONVERT(VARCHAR,B.URGEDBACK_DT,111) AS URGEDBACK_DT, CONVERT(VARCHAR,B.BACK_DT,111) AS BACK_DT," &
+        " P.STAFFDIV_CD AS BORROWER_DIV_CD,P.STAFFDIV_NM AS BORROWER_DIV_NM, P.STAFFDIV_RNM AS BORROWER_DIV_RNM,P.DSPORDER AS BORROWER_DIV_DSPORDER," &
+        " B.BORROWER_CD,B.BORROWER_NM,O.DSPORDER AS BORROWER_DSPORDER," &
+        " R.STAFFDIV_CD AS TAKER_DIV_CD,R.STAFFDIV_NM AS TAKER_DIV_NM, R.STAFFDIV_RNM AS TAKER_DIV_RNM,R.DSPORDER AS TAKER_DIV_DSPORDER," &
+        " B.TAKER_CD,B.TAKER_NM,Q.DSPORDER AS TAKER_DSPORDER," &
+        " B.LENDCLERK_CD,S.STAFF_NM AS LENDCLERK_NM,S.DSPORDER AS LENDCLERK_DSPORDER," &
+        " B.PERSONOFBACK_CD,B.PERSONOFBACK_NM,T.DSPORDER AS PERSONOFBACK_DSPORDER," &
+        " B.BACKCLERK_CD,U.STAFF_NM AS BACKCLERK_NM,U.DSPORDER AS BACKCLERK_DSPORDER,B.REMARKS AS LEND_REMARKS," &
+        " B.LENDCMB1,X.CMBCNT_NM AS LENDCMB1_NM,X.CMBCNT_RNM AS LENDCMB1_RNM,X.DSPORDER AS LENDCMB1_DSPORDER," &
+        " B.LENDCMB2,Y.CMBCNT_NM AS LENDCMB2_NM,Y.CMBCNT_RNM AS LENDCMB2_RNM,Y.DSPORDER AS LENDCMB2_DSPORDER," &
+        " B.LENDTEXT1,B.LENDTEXT2,B.LENDCHK1,B.LENDCHK2,B.APPOINTMENT_DT,B.APPOINTMENT_TIME,B.SUBLETTING_FLG,B.SUBLETTINGBACK_FLG," &
+        " DIV1TITLE,DIV1TITLE_RNM, DIV2TITLE,DIV2TITLE_RNM," &
+        " DATE1TITLE,DATE1TITLE_RNM, DATE2TITLE,DATE2TITLE_RNM," &
+        " F.MNGITEMCMB1TITLE,F.MNGITEMCMB1TITLE_RNM, F.MNGITEMCMB2TITLE,F.MNGITEMCMB2TITLE_RNM," &
+        " F.MNGITEMTEXT1TITLE,F.MNGITEMTEXT1TITLE_RNM, F.MNGITEMTEXT2TITLE,F.MNGITEMTEXT2TITLE_RNM," &
+        " F.MNGITEMTEXT3TITLE,F.MNGITEMTEXT3TITLE_RNM, " &
+        " F.BYOREKITITLE,F.BYOREKITITLE_RNM," &
+        " F.MNGITEMCHK1TITLE,F.MNGITEMCHK1TITLE_RNM,F.MNGITEMCHK1TITLE1, F.MNGITEMCHK2TITLE,F.MNGITEMCHK2TITLE_RNM,F.MNGITEMCHK2TITLE1, F.MNGITEMCHK3TITLE,F.MNGITEMCHK3TITLE_RNM,F.MNGITEMCHK3TITLE1, F.MNGITEMCHK4TITLE,F.MNGITEMCHK4TITLE_RNM,F.MNGITEMCHK4TITLE1" &
+        " FROM (" &
+        "     SELECT" &
+        "         PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        "     FROM LTT_RESULT_INFO" &
+        "     WHERE USER_CD=@USER_CD" &
+        "     AND SEARCH_NO=@SEARCH_NO" &
+        "     GROUP BY PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        " ) A INNER JOIN LTI_LENDINFO B " &
+        "       ON A.PATIENT_NO     =B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO" &
+        " LEFT JOIN QUAVOTEC_BASICINFO C        ON A.PATIENT_NO     =C.PATIENT_NO" &
+        " LEFT JOIN LTI_MNGITEMINFO D      ON B.PATIENT_NO     =D.PATIENT_NO AND B.MNGITEM_CD=D.MNGITEM_CD AND B.SERIAL_NO=D.SERIAL_NO" &
+        " LEFT JOIN XTM_GENDER E           ON C.GENDER_CD      =E.GENDER_CD" &
+        " LEFT JOIN LTM_MNGITEM F          ON A.MNGITEM_CD     =F.MNGITEM_CD" &
+        " LEFT JOIN LTM_MNGITEMMNGSTATUS G ON D.MNGITEM_CD     =G.MNGITEM_CD AND D.MNGSTATUS_CD=G.MNGSTATUS_CD" &
+        " LEFT JOIN LTM_MNGITEMKEEPLCT H   ON D.MNGITEM_CD     =H.MNGITEM_CD AND D.KEEPLCT_CD  =H.KEEPLCT_CD" &
+        " LEFT JOIN LTM_DIV1 I             ON D.MNGITEM_CD     =I.MNGITEM_CD AND D.DIV1_CD     =I.DIV1_CD" &
+        " LEFT JOIN LTM_DIV2 J             ON D.MNGITEM_CD     =J.MNGITEM_CD AND D.DIV2_CD     =J.DIV2_CD" &
+        " LEFT JOIN LTM_LENDAIM K          ON B.LENDAIM_CD     =K.LENDAIM_CD" &
+        " LEFT JOIN LTM_MNGITEMLCT L       ON B.LCT_CD         =L.LCT_CD" &
+        " LEFT JOIN XTM_STAFF M            ON D.RECIPIENT_CD   =M.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF N            ON D.DOCTOR_CD      =N.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF O            ON B.BORROWER_CD    =O.STAFF_CD" &
+        " LEFT JOIN XTM_STAFFDIV P         ON O.STAFFDIV_CD    =P.STAFFDIV_CD" &
+        " LEFT JOIN XTM_STAFF Q            ON B.TAKER_CD       =Q.STAFF_CD" &
+        " LEFT JOIN XTM_STAFFDIV R         ON Q.STAFFDIV_CD    =R.STAFFDIV_CD" &
+        " LEFT JOIN XTM_STAFF S            ON B.LENDCLERK_CD   =S.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF T            ON B.PERSONOFBACK_CD=T.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF U            ON B.BACKCLERK_CD   =U.STAFF_CD" &
+        " LEFT JOIN LTM_LENDCMB V          ON D.MNGITEM_CD     =V.MNGITEM_CD AND V.DIV_CD=@LENDCMB1 AND D.MNGITEMCMB1=V.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB W          ON D.MNGITEM_CD     =W.MNGITEM_CD AND W.DIV_CD=@LENDCMB2 AND D.MNGITEMCMB2=W.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB X          ON X.MNGITEM_CD     ='XX'         AND X.DIV_CD=@LENDCMB3 AND B.LENDCMB1=X.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB Y          ON Y.MNGITEM_CD     ='XX'         AND Y.DIV_CD=@LENDCMB4 AND B.LENDCMB2=Y.CMB_CD" &
+        " ORDER BY A.PATIENT_NO,A.MNGITEM_CD,A.SERIAL_NO,B.LENDSERIAL_NO"
+    ''' <summary>
+    ''' sqlSelMain_All, just above, lists every loan of each found item, one row per LTI_LENDINFO
+    ''' row. It orders by B.LENDSERIAL_NO because its subquery has no LENDSERIAL_NO. Its GROUP BY
+    ''' removes repeated result rows, so an item with loans 1, 2 and 3 gives three rows however
+    ''' often the search listed it. This count repeats that subquery and INNER JOIN without the LEFT
+    ''' JOINs and must be kept in step with it.
+    ''' </summary>
+    Public Const sqlSelMain_All_Cnt As String = _
+        " SELECT COUNT(*) AS CNT FROM (" &
+        "     SELECT" &
+        "         PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        "     FROM LTT_RESULT_INFO" &
+        "     WHERE USER_CD=@USER_CD" &
+        "     AND SEARCH_NO=@SEARCH_NO" &
+        "     GROUP BY PATIENT_NO, MNGITEM_CD, SERIAL_NO" &
+        " ) A INNER JOIN LTI_LENDINFO B " &
+        "       ON A.PATIENT_NO     =B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO"
+
+    'メイン一覧データ取得
+    Public Const sqlSelMain_Confidion As String = _
+        " SELECT @CHK AS SELECTED, A.PATIENT_NO,A.MNGITEM_CD,A.SERIAL_NO,A.LENDSERIAL_NO,D.BYOREKI_NO," &
+        " C.PATIENT_KNM,C.PATIENT_NM,C.PREVIOUS1_NM,C.PREVIOUS1_KNM,C.PREVIOUS2_NM,C.PREVIOUS2_KNM,C.GENDER_CD,E.GENDER_NM," &
+        " CONVERT(VARCHAR,C.BIRTH_DT, 111) AS BIRTH_DT, CONVERT(VARCHAR,C.BIRTH_DT, 111) AS BIRTH_DT_WST," &
+        " CONVERT(VARCHAR,C.FIRSTHSPVST_DT,111) AS FIRSTHSPVST_DT," &
+        " CONVERT(VARCHAR,C.LASTHSPVST_DT,111) AS LASTHSPVST_DT," &
+        " CONVERT(VARCHAR,C.LASTLEFTHSP_DT,111) AS LASTLEFTHSP_DT," &
+        " C.REMARKS AS PATIENT_REMARKS," &
+        " F.MNGITEM_NM,F.MNGITEM_RNM,F.DSPORDER AS MNG_DSPORDER, F.COLOR_CD_R AS MNG_COLOR_CD_R,F.COLOR_CD_G AS MNG_COLOR_CD_G,F.COLOR_CD_B AS MNG_COLOR_CD_B," &
+        " D.DIV1_CD," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV1_CD ELSE I.DIV1_NM END DIV1_NM," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV1_CD ELSE I.DIV1_RNM END DIV1_RNM," &
+        " CASE WHEN F.DIV1TEXT_FLG = @DivText OR F.DIV1TEXT_FLG = @DivTextDate" &
+        " THEN NULL ELSE I.DSPORDER END DIV1_DSPORDER," &
+        " D.DIV2_CD," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV2_CD ELSE J.DIV2_NM END DIV2_NM," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN D.DIV2_CD ELSE J.DIV2_RNM END DIV2_RNM," &
+        " CASE WHEN F.DIV2TEXT_FLG = @DivText OR F.DIV2TEXT_FLG = @DivTextDate" &
+        " THEN NULL ELSE J.DSPORDER END DIV2_DSPORDER," &
+        " CONVERT(VARCHAR,D.DATE1,111) DATE1,CONVERT(VARCHAR,D.DATE2,111) DATE2," &
+        " CONVERT(VARCHAR,D.FIRSTRECEIVING_DT,111) FIRSTRECEIVING_DT," &
+        " CONVERT(VARCHAR,D.LASTRECEIVING_DT,111) LASTRECEIVING_DT," &
+        " D.RECIPIENT_CD,M.STAFF_NM AS RECIPIENT_NM,M.DSPORDER AS RECIPIENT_DSPORDER," &
+        " D.MNGSTATUS_CD,G.MNGSTATUS_NM,G.MNGSTATUS_RNM,G.DSPORDER AS MNGSTATUS_DSPORDER, G.COLOR_CD_R AS MNGSTATUS_COLOR_CD_R, G.COLOR_CD_G AS MNGSTATUS_COLOR_CD_G, G.COLOR_CD_B AS MNGSTATUS_COLOR_CD_B," &
+        " D.KEEPLCT_CD,H.KEEPLCT_NM,H.KEEPLCT_RNM,H.DSPORDER AS KEEPLCT_DSPORDER," &
+        " D.DOCTOR_CD,N.STAFF_NM AS DOCTOR_NM,N.DSPORDER AS DOCTOR_DSPORDER," &
+        " D.MNGITEMCMB1,V.CMBCNT_NM AS MNGCMB1_NM,V.CMBCNT_RNM AS MNGCMB1_RNM,V.DSPORDER AS MNGCMB1_DSPORDER," &
+        " D.MNGITEMCMB2,W.CMBCNT_NM AS MNGCMB2_NM,W.CMBCNT_RNM AS MNGCMB2_RNM,W.DSPORDER AS MNGCMB2_DSPORDER," &
+        " D.MNGITEMTEXT1,D.MNGITEMTEXT2," &
+        " D.MNGITEMCHK1,D.MNGITEMCHK2,D.MNGITEMCHK3,D.MNGITEMCHK4,D.REMARKS AS MNG_REMARKS,D.PERM_PRESERV_FLG," &
+        " B.SLIP_CD,B.LENDAIM_CD,K.LENDAIM_NM,K.LENDAIM_RNM,K.DSPORDER AS LENDAIM_DSPORDER," &
+        " B.LCT_CD,B.LCT_NM,L.DSPORDER AS LCT_DSPORDER," &
+        " CONVERT(VARCHAR,B.ISSUE_DT,111) AS ISSUE_DT, CONVERT(VARCHAR,B.EXPECTBACK_DT,111) AS EXPECTBACK_DT," &
+        " CONVERT(VARCHAR,B.URGEDBACK_DT,111) AS URGEDBACK_DT, CONVERT(VARCHAR,B.BACK_DT,111) AS BACK_DT," &
+        " P.STAFFDIV_CD AS BORROWER_DIV_CD,P.STAFFDIV_NM AS BORROWER_DIV_NM, P.STAFFDIV_RNM AS BORROWER_DIV_RNM,P.DSPORDER AS BORROWER_DIV_DSPORDER," &
+        " B.BORROWER_CD,B.BORROWER_NM,O.DSPORDER AS BORROWER_DSPORDER," &
+        " R.STAFFDIV_CD AS TAKER_DIV_CD,R.STAFFDIV_NM AS TAKER_DIV_NM, R.STAFFDIV_RNM AS TAKER_DIV_RNM,R.DSPORDER AS TAKER_DIV_DSPORDER," &
+        " B.TAKER_CD,B.TAKER_NM,Q.DSPORDER AS TAKER_DSPORDER," &
+        " B.LENDCLERK_CD,S.STAFF_NM AS LENDCLERK_NM,S.DSPORDER AS LENDCLERK_DSPORDER," &
+        " B.PERSONOFBACK_CD,B.PERSONOFBACK_NM,T.DSPORDER AS PERSONOFBACK_DSPORDER," &
+        " B.BACKCLERK_CD,U.STAFF_NM AS BACKCLERK_NM,U.DSPORDER AS BACKCLERK_DSPORDER,B.REMARKS AS LEND_REMARKS," &
+        " B.LENDCMB1,X.CMBCNT_NM AS LENDCMB1_NM,X.CMBCNT_RNM AS LENDCMB1_RNM,X.DSPORDER AS LENDCMB1_DSPORDER," &
+        " B.LENDCMB2,Y.CMBCNT_NM AS LENDCMB2_NM,Y.CMBCNT_RNM AS LENDCMB2_RNM,Y.DSPORDER AS LENDCMB2_DSPORDER," &
+        " B.LENDTEXT1,B.LENDTEXT2,B.LENDCHK1,B.LENDCHK2,B.APPOINTMENT_DT,B.APPOINTMENT_TIME,B.SUBLETTING_FLG,B.SUBLETTINGBACK_FLG," &
+        " DIV1TITLE,DIV1TITLE_RNM, DIV2TITLE,DIV2TITLE_RNM," &
+        " DATE1TITLE,DATE1TITLE_RNM, DATE2TITLE,DATE2TITLE_RNM," &
+        " F.MNGITEMCMB1TITLE,F.MNGITEMCMB1TITLE_RNM, F.MNGITEMCMB2TITLE,F.MNGITEMCMB2TITLE_RNM," &
+        " F.MNGITEMTEXT1TITLE,F.MNGITEMTEXT1TITLE_RNM, F.MNGITEMTEXT2TITLE,F.MNGITEMTEXT2TITLE_RNM," &
+        " F.MNGITEMTEXT3TITLE,F.MNGITEMTEXT3TITLE_RNM, " &
+        " F.BYOREKITITLE,F.BYOREKITITLE_RNM," &
+        " F.MNGITEMCHK1TITLE,F.MNGITEMCHK1TITLE_RNM,F.MNGITEMCHK1TITLE1, F.MNGITEMCHK2TITLE,F.MNGITEMCHK2TITLE_RNM,F.MNGITEMCHK2TITLE1, F.MNGITEMCHK3TITLE,F.MNGITEMCHK3TITLE_RNM,F.MNGITEMCHK3TITLE1, F.MNGITEMCHK4TITLE,F.MNGITEMCHK4TITLE_RNM,F.MNGITEMCHK4TITLE1" &
+        " FROM (" &
+        "     SELECT PATIENT_NO, MNGITEM_CD, SERIAL_NO, LENDSERIAL_NO" &
+        "     FROM LTT_RESULT_INFO" &
+        "     WHERE USER_CD=@USER_CD" &
+        "     AND SEARCH_NO=@SEARCH_NO " &
+        ")A INNER JOIN LTI_LENDINFO B " &
+        "       ON A.PATIENT_NO     =B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO AND A.LENDSERIAL_NO = B.LENDSERIAL_NO" &
+        " LEFT JOIN QUAVOTEC_BASICINFO C       ON A.PATIENT_NO     =C.PATIENT_NO" &
+        " LEFT JOIN LTI_MNGITEMINFO D      ON B.PATIENT_NO     =D.PATIENT_NO AND B.MNGITEM_CD=D.MNGITEM_CD AND B.SERIAL_NO=D.SERIAL_NO" &
+        " LEFT JOIN XTM_GENDER E           ON C.GENDER_CD      =E.GENDER_CD" &
+        " LEFT JOIN LTM_MNGITEM F          ON A.MNGITEM_CD     =F.MNGITEM_CD" &
+        " LEFT JOIN LTM_MNGITEMMNGSTATUS G ON D.MNGITEM_CD     =G.MNGITEM_CD AND D.MNGSTATUS_CD=G.MNGSTATUS_CD" &
+        " LEFT JOIN LTM_MNGITEMKEEPLCT H   ON D.MNGITEM_CD     =H.MNGITEM_CD AND D.KEEPLCT_CD  =H.KEEPLCT_CD" &
+        " LEFT JOIN LTM_DIV1 I             ON D.MNGITEM_CD     =I.MNGITEM_CD AND D.DIV1_CD     =I.DIV1_CD" &
+        " LEFT JOIN LTM_DIV2 J             ON D.MNGITEM_CD     =J.MNGITEM_CD AND D.DIV2_CD     =J.DIV2_CD" &
+        " LEFT JOIN LTM_LENDAIM K          ON B.LENDAIM_CD     =K.LENDAIM_CD" &
+        " LEFT JOIN LTM_MNGITEMLCT L       ON B.LCT_CD         =L.LCT_CD" &
+        " LEFT JOIN XTM_STAFF M            ON D.RECIPIENT_CD   =M.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF N            ON D.DOCTOR_CD      =N.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF O            ON B.BORROWER_CD    =O.STAFF_CD" &
+        " LEFT JOIN XTM_STAFFDIV P         ON O.STAFFDIV_CD    =P.STAFFDIV_CD" &
+        " LEFT JOIN XTM_STAFF Q            ON B.TAKER_CD       =Q.STAFF_CD" &
+        " LEFT JOIN XTM_STAFFDIV R         ON Q.STAFFDIV_CD    =R.STAFFDIV_CD" &
+        " LEFT JOIN XTM_STAFF S            ON B.LENDCLERK_CD   =S.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF T            ON B.PERSONOFBACK_CD=T.STAFF_CD" &
+        " LEFT JOIN XTM_STAFF U            ON B.BACKCLERK_CD   =U.STAFF_CD" &
+        " LEFT JOIN LTM_LENDCMB V          ON D.MNGITEM_CD     =V.MNGITEM_CD AND V.DIV_CD=@LENDCMB1 AND D.MNGITEMCMB1=V.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB W          ON D.MNGITEM_CD     =W.MNGITEM_CD AND W.DIV_CD=@LENDCMB2 AND D.MNGITEMCMB2=W.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB X          ON X.MNGITEM_CD     ='XX'         AND X.DIV_CD=@LENDCMB3 AND B.LENDCMB1=X.CMB_CD" &
+        " LEFT JOIN LTM_LENDCMB Y          ON Y.MNGITEM_CD     ='XX'         AND Y.DIV_CD=@LENDCMB4 AND B.LENDCMB2=Y.CMB_CD" &
+        " ORDER BY A.PATIENT_NO,A.MNGITEM_CD,A.SERIAL_NO,A.LENDSERIAL_NO"
+    ''' <summary>
+    ''' sqlSelMain_Confidion, just above, takes LENDSERIAL_NO from LTT_RESULT_INFO instead of
+    ''' choosing a loan, so only the loans the search recorded are listed. It has no GROUP BY, so
+    ''' each result row gives its own output row. Example: two result rows naming loan 3 of one item
+    ''' give two list rows, and this count gives 2. A result row whose loan is missing from
+    ''' LTI_LENDINFO is dropped by the INNER JOIN in both queries.
+    ''' </summary>
+    Public Const sqlSelMain_Confidion_Cnt As String = _
+        " SELECT COUNT(*) AS CNT FROM (" &
+        "     SELECT PATIENT_NO, MNGITEM_CD, SERIAL_NO, LENDSERIAL_NO" &
+        "     FROM LTT_RESULT_INFO" &
+        "     WHERE USER_CD=@USER_CD" &
+        "     AND SEARCH_NO=@SEARCH_NO " &
+        ")A INNER JOIN LTI_LENDINFO B " &
+        "       ON A.PATIENT_NO     =B.PATIENT_NO AND A.MNGITEM_CD=B.MNGITEM_CD AND A.SERIAL_NO=B.SERIAL_NO AND A.LENDSERIAL_NO = B.LENDSERIAL_NO"
+
+
+    ''' <summary>
+    ''' Reads the LTT_SEARCH_CNT_INFO rows of one user and search. TABLE_CD is fixed at 3 in the
+    ''' text, so rows with any other code are never returned.
+    ''' </summary>
+    Public Const sqlSelChkConfidion As String =
+        "SELECT USER_CD, SEARCH_NO, SERIAL_NO, TABLE_CD, SQL_SNT, SQL_CNT, LASTUPDUSER_CD, LASTUPD_DT FROM LTT_SEARCH_CNT_INFO WHERE USER_CD=@USER_CD AND SEARCH_NO=@SEARCH_NO AND TABLE_CD=3"
+
+End Class

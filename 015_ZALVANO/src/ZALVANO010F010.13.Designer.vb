@@ -1,0 +1,61 @@
+Partial Class ZALVANO010F010
+    Inherits ZALVANO000F010
+
+    Friend WithEvents btn235ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn236ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn232ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn233ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents lbl237ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl238ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl290ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl291ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents btn285ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn286ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn287ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn283ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn284ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents lbl288ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl289ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl395ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl396ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents btn390ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn391ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn392ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn388ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn389ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents lbl393ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl394ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl472ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl473ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents btn467ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn468ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn469ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn465ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents btn466ZALVANO010F010 As System.Windows.Forms.Button
+    Friend WithEvents lbl470ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl471ZALVANO010F010 As System.Windows.Forms.Label
+    Friend WithEvents rdo146ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo226ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo277ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo385ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo460ZALVANO010F010 As System.Windows.Forms.RadioButton
+
+    Private WithEvents grp479ZALVANO010F010 As System.Windows.Forms.GroupBox
+    Private WithEvents pnl483ZALVANO010F010 As System.Windows.Forms.Panel
+    Private WithEvents pnl482ZALVANO010F010 As System.Windows.Forms.Panel
+    Private WithEvents chk012ZALVANO010F010 As TELREMEX.BT_CheckBox
+    Private WithEvents cmb013ZALVANO010F010 As TELREMEX.BT_MultiComboBox
+    Private WithEvents lbl014ZALVANO010F010 As System.Windows.Forms.Label
+    Private WithEvents chk015ZALVANO010F010 As TELREMEX.BT_CheckBox
+    Private WithEvents dte016ZALVANO010F010 As TELREMEX.BT_Date
+    Private WithEvents dte018ZALVANO010F010 As TELREMEX.BT_Date
+    Private WithEvents msk023ZALVANO010F010 As TELREMEX.BT_Mask
+    Private WithEvents num024ZALVANO010F010 As TELREMEX.BT_Number
+    Private WithEvents grp011ZALVANO010F010 As System.Windows.Forms.GroupBox
+    Private WithEvents rdo019ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Private WithEvents rdo020ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Private WithEvents rdo021ZALVANO010F010 As System.Windows.Forms.RadioButton
+    Private WithEvents btn026ZALVANO010F010 As System.Windows.Forms.Button
+    Private WithEvents chk028ZALVANO010F010 As TELREMEX.BT_CheckBox
+    Private WithEvents lbl017ZALVANO010F010 As System.Windows.Forms.Label
+End Class

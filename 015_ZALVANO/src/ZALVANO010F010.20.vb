@@ -1,0 +1,282 @@
+Imports TELREMEX
+
+Partial Public Class ZALVANO010F010
+    Inherits ZALVANO000F010
+
+#Region "定数定義"
+
+#End Region
+
+#Region "変数定義"
+#End Region
+
+#Region "publicメソッド"
+#End Region
+
+#Region "privateメソッド"
+    ''' <summary>
+    '''  （受領）コントロールスタイル設定
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Sub setControlStyleReceipt()
+        ' This runs after each successful search, so button and field states follow the current
+        ' grid contents.
+        log(clsSysMst.logLevel.DEBUG, "setControlStyleReceipt", "（受領）コントロールスタイル設定")
+
+        Try
+            ' Three display states are kept here: an empty grid, selected rows for which the
+            ' update check returns True, and all other non-empty grids. A control added to the
+            ' form has to be set in all three branches, or it keeps whatever state the previous
+            ' call left.
+            If Not dgv038ZALVANO010F010.Rows Is Nothing AndAlso dgv038ZALVANO010F010.Rows.Count > 0 Then  'Gridが空でない場合
+                ' When this check is True, every entry field is locked and only the update group,
+                ' the add and update buttons, the 3-row move button and the clear button stay
+                ' usable. Copy and insert are turned off, so no new values can be entered into
+                ' rows in this state.
+                If chkUpdatedOrAlreadyUpdateOrUpdatedError(dgv038ZALVANO010F010, C_COL_RECEIPT_SELECTED) Then    '選択行に超非同期中、更新中、更新完了更新エラーがある
+                    grp476ZALVANO010F010.Enabled = True           '（更新）GroupBox
+                    btn009ZALVANO010F010.Enabled = True           '追加ボタン
+                    btn010ZALVANO010F010.Enabled = True           '更新ボタン
+                    btn029ZALVANO010F010.Enabled = False          '前行コピーボタン
+                    btn030ZALVANO010F010.Enabled = False          '次行コピーボタン
+                    btn031ZALVANO010F010.Enabled = True           '３行移動ボタン 
+                    btn032ZALVANO010F010.Enabled = False          '一行挿入ボタン
+                    btn033ZALVANO010F010.Enabled = True           '仮登録クリアボタン
+
+                    dte043ZALVANO010F010.Enabled = False          'BT_Date  '（貸出）貸出日
+                    nud045ZALVANO010F010.Enabled = False          'BT_number'（貸出）貸出時刻
+                    cmb047ZALVANO010F010.Enabled = False          ' （貸出）貸出担当
+                    cmb050ZALVANO010F010.Enabled = False          '（貸出）貸出元1
+                    cmb053ZALVANO010F010.Enabled = False          '（貸出）貸出元2
+                    btn055ZALVANO010F010.Enabled = False          '（貸出）貸出元を追加
+                    cmb056ZALVANO010F010.Enabled = False          '（貸出）貸出部室
+                    dte061ZALVANO010F010.Enabled = False          'BT_Date  '（貸出）部室貸出日
+                    nud063ZALVANO010F010.Enabled = False          'BT_number'（貸出）部室貸出時刻
+                    cmb064ZALVANO010F010.Enabled = False          '（貸出）部室貸出担当
+                    cmb066ZALVANO010F010.Enabled = False          '（貸出）一次保管場所
+                    rdo069ZALVANO010F010.Enabled = False          '（返却）返却有 
+                    rdo070ZALVANO010F010.Enabled = False          '（返却）返却無
+                    btn071ZALVANO010F010.Enabled = False          '（返却）返却期限を設定
+                    cmb072ZALVANO010F010.Enabled = False          '（返却）返却担当
+                    dte075ZALVANO010F010.Enabled = False          'BT_Date  '（返却）返却期限
+                    dte080ZALVANO010F010.Enabled = False          'BT_Date  '（受領）受領日
+                    nud082ZALVANO010F010.Enabled = False          'BT_number'（受領）受領時刻
+                    cmb083ZALVANO010F010.Enabled = False          '（受領）受領担当
+                    cmb085ZALVANO010F010.Enabled = False          '（受領）二次保管場所
+                    dte091ZALVANO010F010.Enabled = False          'BT_Date  '（返却）返却日
+                    nud093ZALVANO010F010.Enabled = False          'BT_number'（返却）返却時刻
+                    cmb094ZALVANO010F010.Enabled = False          '（返却）返却担当
+                    cmb096ZALVANO010F010.Enabled = False          '（返却）三次保管場所
+                    dte102ZALVANO010F010.Enabled = False          'BT_Date  '（処分）処分日
+                    nud104ZALVANO010F010.Enabled = False          'BT_number'（処分）処分時刻
+                    cmb105ZALVANO010F010.Enabled = False          '（処分）処分担当
+                    cmb107ZALVANO010F010.Enabled = False          '（処分）処分先
+                    btn114ZALVANO010F010.Enabled = False          '入力保証クリアボタン
+                    pnl117ZALVANO010F010.Enabled = True           '（登録）Panel
+                    grp124ZALVANO010F010.Enabled = True           ' フッターGroupBox
+                Else                                                                    '選択行に超非同期中、更新中、更新完了更新エラーがない
+                    grp476ZALVANO010F010.Enabled = False          '（更新）GroupBox
+                    btn009ZALVANO010F010.Enabled = False          '追加ボタン
+                    btn010ZALVANO010F010.Enabled = False          '更新ボタン
+                    btn029ZALVANO010F010.Enabled = True           '前行コピーボタン
+                    btn030ZALVANO010F010.Enabled = True           '次行コピーボタン
+                    btn031ZALVANO010F010.Enabled = True           '３行移動ボタン 
+                    btn032ZALVANO010F010.Enabled = True           '一行挿入ボタン
+                    btn033ZALVANO010F010.Enabled = True           '仮登録クリアボタン
+                    dte043ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）貸出日
+                    nud045ZALVANO010F010.Enabled = True           'BT_number'（貸出）貸出時刻
+                    cmb047ZALVANO010F010.Enabled = True           ' （貸出）貸出担当
+                    cmb050ZALVANO010F010.Enabled = True           '（貸出）貸出元1
+                    cmb053ZALVANO010F010.Enabled = True           '（貸出）貸出元2
+                    btn055ZALVANO010F010.Enabled = True           '（貸出）貸出元を追加
+                    cmb056ZALVANO010F010.Enabled = True           '（貸出）貸出部室
+                    dte061ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）部室貸出日
+                    nud063ZALVANO010F010.Enabled = True           'BT_number'（貸出）部室貸出時刻
+                    cmb064ZALVANO010F010.Enabled = True           '（貸出）部室貸出担当
+                    cmb066ZALVANO010F010.Enabled = True           '（貸出）一次保管場所
+                    rdo069ZALVANO010F010.Enabled = True           '（返却）返却有 
+                    rdo070ZALVANO010F010.Enabled = True           '（返却）返却無
+                    btn071ZALVANO010F010.Enabled = True           '（返却）返却期限を設定
+                    cmb072ZALVANO010F010.Enabled = True           '（返却）返却担当
+                    dte075ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却期限
+                    dte080ZALVANO010F010.Enabled = True           'BT_Date  '（受領）受領日
+                    nud082ZALVANO010F010.Enabled = True           'BT_number'（受領）受領時刻
+                    cmb083ZALVANO010F010.Enabled = True           '（受領）受領担当
+                    cmb085ZALVANO010F010.Enabled = True           '（受領）二次保管場所
+                    dte091ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却日
+                    nud093ZALVANO010F010.Enabled = True           'BT_number'（返却）返却時刻
+                    cmb094ZALVANO010F010.Enabled = True           '（返却）返却担当
+                    cmb096ZALVANO010F010.Enabled = True           '（返却）三次保管場所
+                    dte102ZALVANO010F010.Enabled = True           'BT_Date  '（処分）処分日
+                    nud104ZALVANO010F010.Enabled = True           'BT_number'（処分）処分時刻
+                    cmb105ZALVANO010F010.Enabled = True           '（処分）処分担当
+                    cmb107ZALVANO010F010.Enabled = True           '（処分）処分先
+                    btn114ZALVANO010F010.Enabled = True           '入力保証クリアボタン
+                    pnl117ZALVANO010F010.Enabled = True           '（登録）Panel
+                    grp124ZALVANO010F010.Enabled = True           ' フッターGroupBox
+                End If
+
+            Else                                                                                'Gridが空の場合
+                ' With no rows there is nothing to copy, move, update or register, so every row
+                ' operation, the registration panel and the footer are turned off. The entry
+                ' fields stay enabled so input can be prepared before the first search.
+                grp476ZALVANO010F010.Enabled = False          '（更新）GroupBox
+                btn009ZALVANO010F010.Enabled = False          '追加ボタン
+                btn010ZALVANO010F010.Enabled = False          '更新ボタン
+                btn029ZALVANO010F010.Enabled = False          '前行コピーボタン
+                btn030ZALVANO010F010.Enabled = False          '次行コピーボタン
+                btn031ZALVANO010F010.Enabled = False          '３行移動ボタン 
+                btn032ZALVANO010F010.Enabled = False          '一行挿入ボタン
+                btn033ZALVANO010F010.Enabled = False          '仮登録クリアボタン
+                dte043ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）貸出日
+                nud045ZALVANO010F010.Enabled = True           'BT_number'（貸出）貸出時刻
+                cmb047ZALVANO010F010.Enabled = True           ' （貸出）貸出担当
+                cmb050ZALVANO010F010.Enabled = True           '（貸出）貸出元1
+                cmb053ZALVANO010F010.Enabled = True           '（貸出）貸出元2
+                btn055ZALVANO010F010.Enabled = True           '（貸出）貸出元を追加
+                cmb056ZALVANO010F010.Enabled = True           '（貸出）貸出部室
+                dte061ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）部室貸出日
+                nud063ZALVANO010F010.Enabled = True           'BT_number'（貸出）部室貸出時刻
+                cmb064ZALVANO010F010.Enabled = True           '（貸出）部室貸出担当
+                cmb066ZALVANO010F010.Enabled = True           '（貸出）一次保管場所
+                rdo069ZALVANO010F010.Enabled = True           '（返却）返却有 
+                rdo070ZALVANO010F010.Enabled = True           '（返却）返却無
+                btn071ZALVANO010F010.Enabled = True           '（返却）返却期限を設定
+                cmb072ZALVANO010F010.Enabled = True           '（返却）返却担当
+                dte075ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却期限
+                dte080ZALVANO010F010.Enabled = True           'BT_Date  '（受領）受領日
+                nud082ZALVANO010F010.Enabled = True           'BT_number'（受領）受領時刻
+                cmb083ZALVANO010F010.Enabled = True           '（受領）受領担当
+                cmb085ZALVANO010F010.Enabled = True           '（受領）二次保管場所
+                dte091ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却日
+                nud093ZALVANO010F010.Enabled = True           'BT_number'（返却）返却時刻
+                cmb094ZALVANO010F010.Enabled = True           '（返却）返却担当
+                cmb096ZALVANO010F010.Enabled = True           '（返却）三次保管場所
+                dte102ZALVANO010F010.Enabled = True           'BT_Date  '（処分）処分日
+                nud104ZALVANO010F010.Enabled = True           'BT_number'（処分）処分時刻
+                cmb105ZALVANO010F010.Enabled = True           '（処分）処分担当
+                cmb107ZALVANO010F010.Enabled = True           '（処分）処分先
+                btn114ZALVANO010F010.Enabled = False          '入力保証クリアボタン
+                pnl117ZALVANO010F010.Enabled = False          '（登録）Panel
+                grp124ZALVANO010F010.Enabled = False          'フッターGroupBox
+            End If
+
+        Catch ex As Exception
+            Throw
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' （貸出）貸出物検索処理
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Sub srcReceipt()
+        ' Order of steps: validate input, clear old rows if needed, search, check the maximum
+        ' count, merge, bind, then refresh the grid style, the count display and the control
+        ' state. Nothing after the search changes when the search returns Nothing.
+        log(clsSysMst.logLevel.DEBUG, "srcReceipt", "（受領）検索起動処理")
+        Try
+            '入力チェック
+            If Not chkSearchReceipt() Then
+                Return
+            End If
+            '更新されている場合、Gridをクリアします。
+            If Not pdtReceipt Is Nothing Then
+                If chkUpdated(dgv038ZALVANO010F010, C_COL_RECEIPT_SELECTED) Then                      '選択行に更新がある
+                    ' This clear happens before the search runs. If the search then returns
+                    ' Nothing or exceeds the maximum count, the grid keeps the emptied table and
+                    ' the old rows are not restored.
+                    pdtReceipt.Rows.Clear()
+                End If
+            End If
+            '選択処理実行
+            Dim dt As DataTable = GetReceipt(clsZALVANO020F020.Enum_SelType.NormalSelect)
+
+            If dt Is Nothing Then
+                Return
+            End If
+
+            '最大件数チェック
+            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAXDispCount)) Then
+                showMsg("E0017", "表示件数が" & CStr(CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAXDispCount))) & "件を", _
+                                 "条件を見直し、再度検索してください。")
+                Return
+            End If
+            ' pdtReceipt is reassigned to the merged table and bound again, so the grid always
+            ' shows the table returned by the merge.
+            pdtReceipt = mergeDataTableMngInfo(pdtReceipt, dt)               'テーブルマージ
+            Me.dgv038ZALVANO010F010.DataSource = pdtReceipt                      'データソース 
+            ' Grid style, count display and control state must run after the data source is set.
+            ' setControlStyleReceipt reads the grid's row count to choose its branch.
+            setGridStyle(C_COL_RECEIPT_SELECTED, dgv038ZALVANO010F010)            'Grid設定 
+            updDisplayCount(C_COL_RECEIPT_SELECTED, dgv038ZALVANO010F010, lbl034ZALVANO010F010, lbl036ZALVANO010F010)       '件数表示
+            setControlStyleReceipt()                                        'Control設定
+            '返却番号初期値設定
+            If Me.rdo021ZALVANO010F010.Checked = True Then
+                Me.msk023ZALVANO010F010.Focus()
+            End If
+        Catch ex As Exception
+            Throw
+        End Try
+
+    End Sub
+
+#End Region
+#Region "検索処理"
+    ''' <summary>
+    '''  （受領）検索入力チェック処理
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Private Function chkSearchReceipt() As Boolean
+        log(clsSysMst.logLevel.DEBUG, "chkSearchReceipt", "（受領）検索入力チェック処理")
+        Try
+            ' Validating handlers of visible child controls run first. If any of them cancels, the
+            ' method stops here and none of the required-field errors below are collected or
+            ' shown.
+            If Not ValidateChildren(ValidationConstraints.Visible) Then Return False
+
+            '1) 必須入力項目⇒画面表示時にクリア
+            If Not (chk003ZALVANO010F010.Checked OrElse _
+                    chk004ZALVANO010F010.Checked OrElse _
+                    chk005ZALVANO010F010.Checked OrElse _
+                    chk006ZALVANO010F010.Checked OrElse _
+                    chk007ZALVANO010F010.Checked) Then
+                addErrList("E0014", chk003ZALVANO010F010.Name, chk003ZALVANO010F010.Text, "貸出物", Nothing)     'Messageid "貸出物" 
+            End If
+            '2)-(返却番号指定がある)-返却番号
+            If String.IsNullOrEmpty(msk023ZALVANO010F010.Text) Then
+                If Me.rdo019ZALVANO010F010.Checked Then       '①返却
+                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '返却番号
+                ElseIf Me.rdo020ZALVANO010F010.Checked Then   '②処分返却
+                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo020ZALVANO010F010.Text, rdo020ZALVANO010F010.Text, Nothing)   '処分返却番号
+                ElseIf Me.rdo021ZALVANO010F010.Checked Then   '③処分
+                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '返却番号
+                ElseIf Me.rdo022ZALVANO010F010.Checked Then   '(返却番号指定がない)
+                    Return False
+                End If
+            End If
+            ' The entry-number field is required only while it is visible. A hidden field is never
+            ' checked, even if it is empty.
+            If num024ZALVANO010F010.Visible Then
+                '入番
+                If String.IsNullOrEmpty(num024ZALVANO010F010.Text) Then
+                    addErrList("E0016", num024ZALVANO010F010.Name, "入番", "入番", Nothing)
+                End If
+            End If
+
+            '必須エラーが存在する場合	
+            If getErrCount() > 0 Then
+                ' Windowingの表示
+                nextErrForm()
+                Return False
+            End If
+            Return True
+        Catch ex As Exception
+            Throw
+        End Try
+    End Function
+
+#End Region
+
+End Class

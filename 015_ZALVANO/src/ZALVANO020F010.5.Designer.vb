@@ -1,0 +1,63 @@
+Partial Class ZALVANO020F010
+    Inherits ZALVANO.ZALVANO000F010
+
+    Private WithEvents lbl096ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents rdo100ZALVANO020F010 As System.Windows.Forms.RadioButton
+    Private WithEvents rdo101ZALVANO020F010 As System.Windows.Forms.RadioButton
+    Private WithEvents rdo102ZALVANO020F010 As System.Windows.Forms.RadioButton
+    Private WithEvents lbl118ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl119ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl116ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl117ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl136ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl132ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl177ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl166ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl157ZALVANO020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl167ZALVANO020F010 As System.Windows.Forms.Label
+    Friend WithEvents c01156ZALVANO020F010 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents c02156ZALVANO020F010 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents c03156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c04156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c05156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c06156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c07156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c08156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c09156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c10156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c11156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c12156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c13156ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c14156ZALVANO020F010 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents c01053ZALVANO020F010 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents c02053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c03053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c04053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c05053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c06053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c07053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c08053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c09053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c10053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c11053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c12053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c13053ZALVANO020F010 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents c14053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c16053ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c01120ZALVANO020F010 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents c02120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c03120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c04120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c05120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c06120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c07120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c08120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c09120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c10120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c11120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c12120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c13120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents c14120ZALVANO020F010 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents c15120ZALVANO020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

@@ -1,0 +1,5 @@
+Public Class sqlRALMEVO030R040
+    Public Const prmERR_FLG As String = "@ERR_FLG"                '作成済みフラグ
+    Public Const sqlSel_MTT_IMP_LOG_LEND As String = _
+            " SELECT SERIAL_NO FROM LTT_IMP_LOG_LENDINFO WHERE ERR_FLG     = @ERR_FLG"
+End Class

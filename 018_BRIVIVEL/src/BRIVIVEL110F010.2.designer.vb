@@ -1,0 +1,53 @@
+Partial Class BRIVIVEL110F010
+    Inherits BRIVIVEL.BRIVIVEL000F010
+
+    Friend WithEvents lbl001BRIVIVEL110F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb002BRIVIVEL110F010 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn003BRIVIVEL110F010 As System.Windows.Forms.Button
+    Friend WithEvents btn004BRIVIVEL110F010 As System.Windows.Forms.Button
+    Friend WithEvents btn005BRIVIVEL110F010 As System.Windows.Forms.Button
+    Friend WithEvents btn006BRIVIVEL110F010 As System.Windows.Forms.Button
+    Friend WithEvents grp007BRIVIVEL110F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo008BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo009BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo010BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents grp011BRIVIVEL110F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk012BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk013BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk014BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk015BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk016BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk017BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents tab018BRIVIVEL110F010 As System.Windows.Forms.TabControl
+    Friend WithEvents tpg019BRIVIVEL110F010 As System.Windows.Forms.TabPage
+    Friend WithEvents grp020BRIVIVEL110F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo021BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo022BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo023BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo024BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo025BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo026BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo027BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents lbl028BRIVIVEL110F010 As System.Windows.Forms.Label
+    Friend WithEvents txt029BRIVIVEL110F010 As TELREMEX.BT_TextBox
+    Friend WithEvents chk030BRIVIVEL110F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents lbl031BRIVIVEL110F010 As System.Windows.Forms.Label
+    Friend WithEvents lik032BRIVIVEL110F010 As TELREMEX.BT_Like
+    Friend WithEvents btn033BRIVIVEL110F010 As System.Windows.Forms.Button
+    Friend WithEvents tpg034BRIVIVEL110F010 As System.Windows.Forms.TabPage
+    Friend WithEvents dgv035BRIVIVEL110F010 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv036BRIVIVEL110F010 As System.Windows.Forms.DataGridView
+    Friend WithEvents tpg037BRIVIVEL110F010 As System.Windows.Forms.TabPage
+    Friend WithEvents grp038BRIVIVEL110F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo039BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo040BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents lbl041BRIVIVEL110F010 As System.Windows.Forms.Label
+    Friend WithEvents rdo042BRIVIVEL110F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents txt042BRIVIVEL110F010 As TELREMEX.BT_TextBox
+    Friend WithEvents lbl043BRIVIVEL110F010 As System.Windows.Forms.Label
+    Friend WithEvents lik044BRIVIVEL110F010 As TELREMEX.BT_Like
+    Friend WithEvents btn045BRIVIVEL110F010 As System.Windows.Forms.Button
+    Friend WithEvents dgv046BRIVIVEL110F010 As System.Windows.Forms.DataGridView
+    Friend WithEvents tpg047BRIVIVEL110F010 As System.Windows.Forms.TabPage
+    Friend WithEvents grp048BRIVIVEL110F010 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class BRIVIVEL140F010
+    Inherits BRIVIVEL.BRIVIVEL000F010
+
+    Friend WithEvents lbl001BRIVIVEL140F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb002BRIVIVEL140F010 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl003BRIVIVEL140F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb004BRIVIVEL140F010 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn005BRIVIVEL140F010 As System.Windows.Forms.Button
+    Friend WithEvents btn006BRIVIVEL140F010 As System.Windows.Forms.Button
+    Friend WithEvents btn007BRIVIVEL140F010 As System.Windows.Forms.Button
+    Friend WithEvents btn008BRIVIVEL140F010 As System.Windows.Forms.Button
+    Friend WithEvents grp009BRIVIVEL140F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo010BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo011BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo012BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents grp013BRIVIVEL140F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk014BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk015BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk016BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk017BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk018BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents chk019BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents tab020BRIVIVEL140F010 As System.Windows.Forms.TabControl
+    Friend WithEvents tpg021BRIVIVEL140F010 As System.Windows.Forms.TabPage
+    Friend WithEvents grp022BRIVIVEL140F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo023BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo024BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo025BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo026BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo027BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo028BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo029BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents lbl030BRIVIVEL140F010 As System.Windows.Forms.Label
+    Friend WithEvents txt031BRIVIVEL140F010 As TELREMEX.BT_TextBox
+    Friend WithEvents chk032BRIVIVEL140F010 As TELREMEX.BT_CheckBox
+    Friend WithEvents lbl033BRIVIVEL140F010 As System.Windows.Forms.Label
+    Friend WithEvents lik034BRIVIVEL140F010 As TELREMEX.BT_Like
+    Friend WithEvents btn035BRIVIVEL140F010 As System.Windows.Forms.Button
+    Friend WithEvents tpg036BRIVIVEL140F010 As System.Windows.Forms.TabPage
+    Friend WithEvents dgv037BRIVIVEL140F010 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv038BRIVIVEL140F010 As System.Windows.Forms.DataGridView
+    Friend WithEvents tpg039BRIVIVEL140F010 As System.Windows.Forms.TabPage
+    Friend WithEvents grp040BRIVIVEL140F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo041BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo042BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo043BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents lbl044BRIVIVEL140F010 As System.Windows.Forms.Label
+    Friend WithEvents txt045BRIVIVEL140F010 As TELREMEX.BT_TextBox
+    Friend WithEvents grp046BRIVIVEL140F010 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo047BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo048BRIVIVEL140F010 As TELREMEX.BT_RadioButton
+End Class

@@ -1,0 +1,57 @@
+Partial Class BRIVIVEL160F010
+    Inherits BRIVIVEL000F010
+
+    Friend WithEvents lbl165BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn152BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb153BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl154BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn141BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb142BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl143BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn130BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb131BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl132BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn119BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb120BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl121BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn108BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb109BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl110BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn097BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb098BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl099BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb304BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl305BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb302BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl303BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb300BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl301BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb293BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl294BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb291BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl292BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb289BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl290BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb282BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl283BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb280BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl281BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb278BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl279BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb271BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl272BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb269BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl270BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb267BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl268BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb260BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl261BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb258BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl259BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb256BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl257BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb249BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl250BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb247BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl248BRIVIVEL160F010 As System.Windows.Forms.Label
+End Class

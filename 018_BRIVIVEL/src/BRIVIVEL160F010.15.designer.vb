@@ -1,0 +1,54 @@
+Partial Class BRIVIVEL160F010
+    Inherits BRIVIVEL.BRIVIVEL000F010
+
+    Friend WithEvents cmb245BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl246BRIVIVEL160F010 As Label
+    Friend WithEvents cmb238BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl239BRIVIVEL160F010 As Label
+    Friend WithEvents cmb236BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl237BRIVIVEL160F010 As Label
+    Friend WithEvents cmb234BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl235BRIVIVEL160F010 As Label
+    Friend WithEvents cmb227BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl228BRIVIVEL160F010 As Label
+    Friend WithEvents cmb225BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl226BRIVIVEL160F010 As Label
+    Friend WithEvents cmb223BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl224BRIVIVEL160F010 As Label
+    Friend WithEvents cmb216BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl217BRIVIVEL160F010 As Label
+    Friend WithEvents cmb214BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl215BRIVIVEL160F010 As Label
+    Friend WithEvents cmb212BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl213BRIVIVEL160F010 As Label
+    Friend WithEvents cmb205BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl206BRIVIVEL160F010 As Label
+    Friend WithEvents cmb203BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl204BRIVIVEL160F010 As Label
+    Friend WithEvents cmb201BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl202BRIVIVEL160F010 As Label
+    Friend WithEvents cmb194BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl195BRIVIVEL160F010 As Label
+    Friend WithEvents cmb192BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl193BRIVIVEL160F010 As Label
+    Friend WithEvents cmb190BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl191BRIVIVEL160F010 As Label
+    Friend WithEvents cmb183BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl184BRIVIVEL160F010 As Label
+    Friend WithEvents cmb181BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl182BRIVIVEL160F010 As Label
+    Friend WithEvents cmb179BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl180BRIVIVEL160F010 As Label
+    Friend WithEvents cmb172BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl173BRIVIVEL160F010 As Label
+    Friend WithEvents cmb170BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl171BRIVIVEL160F010 As Label
+    Friend WithEvents cmb168BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl169BRIVIVEL160F010 As Label
+    Friend WithEvents cmb161BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl162BRIVIVEL160F010 As Label
+    Friend WithEvents cmb159BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl160BRIVIVEL160F010 As Label
+    Friend WithEvents cmb157BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl158BRIVIVEL160F010 As Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class BRIVIVEL160F010
+    Inherits BRIVIVEL.BRIVIVEL000F010
+
+    Friend WithEvents lbl412BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn399BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb400BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl401BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn388BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb389BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl390BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn377BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb378BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl379BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn366BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb367BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl368BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents btn355BRIVIVEL160F010 As TELREMEX.BT_Button
+    Friend WithEvents cmb356BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl357BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb562BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl563BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb560BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl561BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb558BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl559BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb551BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl552BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb549BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl550BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb547BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl548BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb540BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl541BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb538BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl539BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb536BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl537BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb529BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl530BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb527BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl528BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb525BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl526BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb518BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl519BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb516BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl517BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb514BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl515BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb507BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl508BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb505BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl506BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb503BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+    Friend WithEvents lbl504BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents cmb496BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+End Class

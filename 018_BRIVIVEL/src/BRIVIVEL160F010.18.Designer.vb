@@ -1,0 +1,55 @@
+Partial Class BRIVIVEL160F010
+	Inherits BRIVIVEL000F010
+
+	Friend WithEvents lbl497BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb494BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl495BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb492BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl493BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb485BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl486BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb483BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl484BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb481BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl482BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb474BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl475BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb472BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl473BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb470BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl471BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb463BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl464BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb461BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl462BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb459BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl460BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb452BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl453BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb450BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl451BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb448BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl449BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb441BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl442BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb439BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl440BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb437BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl438BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb430BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl431BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb428BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl429BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb426BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl427BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb419BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl420BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb417BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl418BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb415BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl416BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb408BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl409BRIVIVEL160F010 As System.Windows.Forms.Label
+	Friend WithEvents cmb406BRIVIVEL160F010 As TELREMEX.BT_MultiComboBox
+	Friend WithEvents lbl407BRIVIVEL160F010 As System.Windows.Forms.Label
+End Class

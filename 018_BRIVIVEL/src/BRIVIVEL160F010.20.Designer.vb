@@ -1,0 +1,50 @@
+Partial Class BRIVIVEL160F010
+    Inherits BRIVIVEL.BRIVIVEL000F010
+
+    Friend WithEvents lbl446BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl435BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl424BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl413BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl402BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl391BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl380BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl369BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl358BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents spc324BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents lin346BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin345BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin344BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin343BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin342BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin341BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin340BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin339BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin338BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin337BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin336BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin335BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin334BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin333BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin332BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin331BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin330BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin329BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin327BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin326BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin325BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin328BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents pnl310BRIVIVEL160F010 As System.Windows.Forms.Panel
+    Friend WithEvents btn320BRIVIVEL160F010 As System.Windows.Forms.Button
+    Friend WithEvents btn322BRIVIVEL160F010 As System.Windows.Forms.Button
+    Friend WithEvents btn318BRIVIVEL160F010 As System.Windows.Forms.Button
+    Friend WithEvents lbl315BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl319BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl321BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl316BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents lbl317BRIVIVEL160F010 As System.Windows.Forms.Label
+    Friend WithEvents spc311BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents lin314BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin313BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lin312BRIVIVEL160F010 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lbl107BRIVIVEL160F010 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class BRIVIVEL190F010
+    Inherits BRIVIVEL.BRIVIVEL000F010
+
+End Class

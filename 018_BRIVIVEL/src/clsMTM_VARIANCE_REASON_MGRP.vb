@@ -1,0 +1,62 @@
+''' <summary>
+''' 行動基準選択 中分類マスタ Add/Alter/Delete処理
+''' </summary>
+''' <remarks></remarks>
+Public NotInheritable Class clsMTM_VARIANCE_REASON_MGRP
+  Implements IDisposable
+
+  Protected disposed As Boolean = False
+
+  Protected Overloads Sub Dispose(disposing As Boolean)
+    If Not Me.disposed Then
+
+    End If
+    Me.disposed = True
+  End Sub
+
+  Public Overloads Sub Dispose() Implements IDisposable.Dispose
+    Dispose(True)
+    GC.SuppressFinalize(Me)
+  End Sub
+
+
+  ''' <summary>
+  ''' コンストラクタ
+  ''' </summary>
+  ''' <remarks></remarks>
+  Public Sub New()
+  End Sub
+
+
+  ''' <summary>
+  ''' 行動基準選択 中分類マスタ一覧の取得
+  ''' </summary>
+  ''' <returns></returns>
+  ''' <remarks></remarks>
+  Public Function getReason_MGrpList() As DataTable
+    ' Returns all middle groups in display order, on a connection opened and closed here.
+    ' M_GRP_CD breaks ties between equal DSPORDER values. An empty master gives an empty table.
+    Dim dt As DataTable
+    Dim strSql As String
+
+    Try
+      dt = New DataTable
+
+      Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
+        strSql = " SELECT M_GRP_CD, M_GRP_NM, DSPORDER, LASTUPDUSER_CD, LASTUPD_DT FROM MTM_VARIANCE_REASON_MGRP " & _
+                 " ORDER BY DSPORDER, M_GRP_CD"
+
+        db.setSQLDa(strSql, False)
+        db.execQueryDa(dt)
+
+      End Using
+
+    Catch ex As Exception
+      Throw
+
+    End Try
+
+    Return dt
+  End Function
+
+End Class

@@ -1,0 +1,162 @@
+Option Explicit On
+Option Strict On
+
+''' <summary>
+''' One detail row for a patient: costs by date, serial number and department, with the same 45 cost
+''' categories as the summary record. KeyCopy treats PATIENT_NO, MED_COST_DATE and SERIAL_NO as the
+''' key. DEPT_CD and MNG_NO are not part of it.
+''' </summary>
+Public NotInheritable Class datLORRIRIA_MED_COST_DETAILS_OneRec
+   Public PATIENT_NO As String = Nothing
+   ''' <summary>
+   ''' Nothing here is Date.MinValue. A KeyCopy taken before this field is set carries that value
+   ''' into the key.
+   ''' </summary>
+   Public MED_COST_DATE As Date = Nothing
+   Public SERIAL_NO As Integer = 0
+   Public DEPT_CD As String = Nothing
+   Public MNG_NO As Integer = 0
+   Public MED_COST01 As Integer = 0
+   Public MED_COST02 As Integer = 0
+   Public MED_COST03 As Integer = 0
+   Public MED_COST04 As Integer = 0
+   Public MED_COST05 As Integer = 0
+   Public MED_COST06 As Integer = 0
+   Public MED_COST07 As Integer = 0
+   Public MED_COST08 As Integer = 0
+   Public MED_COST09 As Integer = 0
+   Public MED_COST10 As Integer = 0
+   Public MED_COST11 As Integer = 0
+   Public MED_COST12 As Integer = 0
+   Public MED_COST13 As Integer = 0
+   Public MED_COST14 As Integer = 0
+   Public MED_COST15 As Integer = 0
+   Public MED_COST16 As Integer = 0
+   Public MED_COST17 As Integer = 0
+   Public MED_COST18 As Integer = 0
+   Public MED_COST19 As Integer = 0
+   Public MED_COST20 As Integer = 0
+   Public MED_COST21 As Integer = 0
+   Public MED_COST22 As Integer = 0
+   Public MED_COST23 As Integer = 0
+   Public MED_COST24 As Integer = 0
+   Public MED_COST25 As Integer = 0
+   Public MED_COST26 As Integer = 0
+   Public MED_COST27 As Integer = 0
+   Public MED_COST28 As Integer = 0
+   Public MED_COST29 As Integer = 0
+   Public MED_COST30 As Integer = 0
+   Public MED_COST31 As Integer = 0
+   Public MED_COST32 As Integer = 0
+   Public MED_COST33 As Integer = 0
+   Public MED_COST34 As Integer = 0
+   Public MED_COST35 As Integer = 0
+   Public MED_COST36 As Integer = 0
+   Public MED_COST37 As Integer = 0
+   Public MED_COST38 As Integer = 0
+   Public MED_COST39 As Integer = 0
+   Public MED_COST40 As Integer = 0
+   Public MED_COST41 As Integer = 0
+   Public MED_COST42 As Integer = 0
+   Public MED_COST43 As Integer = 0
+   Public MED_COST44 As Integer = 0
+   Public MED_COST45 As Integer = 0
+   ''' <summary>
+   ''' Found only on the detail record, between the cost fields and the audit fields. It is a
+   ''' String, so it can hold Nothing, unlike the Integer costs.
+   ''' </summary>
+   Public OTHER_DEPT_INFO As String = Nothing
+   Public DATA_CAPTURE_DT As Date = Nothing
+   Public NEW_REG_DT As Date = Nothing
+   Public LASTUPDUSER_CD As String = Nothing
+   Public LASTUPD_DT As Date = Nothing
+
+
+   ''' <summary>
+   ''' Same field-by-field copy as the summary record. All fields are value types or immutable
+   ''' Strings, so the two records share nothing that can change. A field added to the class but not
+   ''' here comes back at its default.
+   ''' </summary>
+   Public Function Copy() As datLORRIRIA_MED_COST_DETAILS_OneRec
+      Dim lorriria_med_cost_details As datLORRIRIA_MED_COST_DETAILS_OneRec =
+             New datLORRIRIA_MED_COST_DETAILS_OneRec
+
+      With lorriria_med_cost_details
+         .PATIENT_NO = PATIENT_NO
+         .MED_COST_DATE = MED_COST_DATE
+         .SERIAL_NO = SERIAL_NO
+         .DEPT_CD = DEPT_CD
+         .MNG_NO = MNG_NO
+         .MED_COST01 = MED_COST01
+         .MED_COST02 = MED_COST02
+         .MED_COST03 = MED_COST03
+         .MED_COST04 = MED_COST04
+         .MED_COST05 = MED_COST05
+         .MED_COST06 = MED_COST06
+         .MED_COST07 = MED_COST07
+         .MED_COST08 = MED_COST08
+         .MED_COST09 = MED_COST09
+         .MED_COST10 = MED_COST10
+         .MED_COST11 = MED_COST11
+         .MED_COST12 = MED_COST12
+         .MED_COST13 = MED_COST13
+         .MED_COST14 = MED_COST14
+         .MED_COST15 = MED_COST15
+         .MED_COST16 = MED_COST16
+         .MED_COST17 = MED_COST17
+         .MED_COST18 = MED_COST18
+         .MED_COST19 = MED_COST19
+         .MED_COST20 = MED_COST20
+         .MED_COST21 = MED_COST21
+         .MED_COST22 = MED_COST22
+         .MED_COST23 = MED_COST23
+         .MED_COST24 = MED_COST24
+         .MED_COST25 = MED_COST25
+         .MED_COST26 = MED_COST26
+         .MED_COST27 = MED_COST27
+         .MED_COST28 = MED_COST28
+         .MED_COST29 = MED_COST29
+         .MED_COST30 = MED_COST30
+         .MED_COST31 = MED_COST31
+         .MED_COST32 = MED_COST32
+         .MED_COST33 = MED_COST33
+         .MED_COST34 = MED_COST34
+         .MED_COST35 = MED_COST35
+         .MED_COST36 = MED_COST36
+         .MED_COST37 = MED_COST37
+         .MED_COST38 = MED_COST38
+         .MED_COST39 = MED_COST39
+         .MED_COST40 = MED_COST40
+         .MED_COST41 = MED_COST41
+         .MED_COST42 = MED_COST42
+         .MED_COST43 = MED_COST43
+         .MED_COST44 = MED_COST44
+         .MED_COST45 = MED_COST45
+         .OTHER_DEPT_INFO = OTHER_DEPT_INFO
+         .DATA_CAPTURE_DT = DATA_CAPTURE_DT
+         .NEW_REG_DT = NEW_REG_DT
+         .LASTUPDUSER_CD = LASTUPDUSER_CD
+         .LASTUPD_DT = LASTUPD_DT
+      End With
+
+      Return lorriria_med_cost_details
+   End Function
+
+   ''' <summary>
+   ''' Copies only the three key fields into a new key record. Any other fields on the key record
+   ''' keep the values a new instance starts with. Two details that differ only in DEPT_CD, MNG_NO
+   ''' or cost values give key records with the same three values.
+   ''' </summary>
+   Public Function KeyCopy() As datLORRIRIA_MED_COST_DETAILS_KeyRec
+      Dim lorririaMedCostDtlsKeyRec As datLORRIRIA_MED_COST_DETAILS_KeyRec = New datLORRIRIA_MED_COST_DETAILS_KeyRec
+
+      With lorririaMedCostDtlsKeyRec
+         .PATIENT_NO = PATIENT_NO
+         .MED_COST_DATE = MED_COST_DATE
+         .SERIAL_NO = SERIAL_NO
+      End With
+
+      Return lorririaMedCostDtlsKeyRec
+   End Function
+
+End Class
