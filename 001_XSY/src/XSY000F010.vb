@@ -50,7 +50,7 @@ Public Class XSY000F010
     ''' 画面終了処理
     ''' </summary>
     Public Overridable Sub EndProc()
-        Call log(clsSysMst.logLevel.SYSTEM, "EndProc", "画面終了処理 START")
+        Call log(clsSysMst.logLevel.NRM, "EndProc", "画面終了処理 START")
         Try
             ' Disabling validation first lets Close proceed even if a focused control holds
             ' invalid input.

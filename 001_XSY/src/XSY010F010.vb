@@ -1,8 +1,8 @@
 Imports TELREMEX
 Imports BRIVIVEL
-Imports XCM.clsCom
-Imports XCM.clsSysMst
-Imports XCM.clsConst
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' This screen lists the status records of functions started on other hosts and deletes the
@@ -31,7 +31,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Private Sub XSY010F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Call log(logLevel.info, "XSY010F010_Load", "起動状況管理画面＿初期設定 Start")
+        Call log(logLevel.NRM, "XSY010F010_Load", "起動状況管理画面＿初期設定 Start")
 
         Try
 
@@ -67,7 +67,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Private Sub XSY010F010_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
 
-        Call log(logLevel.info, "XSY010F010_Load", "起動状況管理画面＿初期設定 Start")
+        Call log(logLevel.NRM, "XSY010F010_Load", "起動状況管理画面＿初期設定 Start")
 
         Try
             '起動状況管理テーブルにレコードがあるか判断
@@ -101,7 +101,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Private Sub XSY010F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Call log(logLevel.info, "XMS020F010_FormClosing", "職員マスタ画面＿閉じる Start")
+        Call log(logLevel.NRM, "XMS020F010_FormClosing", "職員マスタ画面＿閉じる Start")
 
         Try
 
@@ -133,7 +133,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Private Sub btn004XSY000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004XSY000F010.Click
 
-        Call log(logLevel.info, "btn004XSY000F010_Click", "終了ボタンクリック Start")
+        Call log(logLevel.NRM, "btn004XSY000F010_Click", "終了ボタンクリック Start")
 
         Try
 
@@ -155,7 +155,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Private Sub btn001XSY010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001XSY010F010.Click
 
-        Call log(logLevel.info, "btn001XSY010F010_Click", "削除ボタンクリック Start")
+        Call log(logLevel.NRM, "btn001XSY010F010_Click", "削除ボタンクリック Start")
 
         Try
 
@@ -177,7 +177,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Private Sub dgv003XSY010F010_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv003XSY010F010.ColumnHeaderMouseClick
 
-        Call log(logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, "ヘッダークリック（SORT）　START")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "ヘッダークリック（SORT）　START")
 
         Try
             ' The cursor is reset in the inner Finally, so every exit path, including Exit Sub,
@@ -228,7 +228,7 @@ Public Class XSY010F010
     '************************************************************************************************
     Private Sub setGridSortCriteria()
 
-        Call log(logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "独自ソート条件作成 Start")
+        Call log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "独自ソート条件作成 Start")
 
         Dim cliCriteria As System.Collections.ArrayList
 
@@ -280,7 +280,7 @@ Public Class XSY010F010
     '************************************************************************************************
     Private Function DelProc() As Boolean
 
-        Call log(logLevel.debug, "DelProc", "削除処理 Start")
+        Call log(logLevel.DBG, "DelProc", "削除処理 Start")
 
         Try
             '削除ボタンが※使用可能（削除）で、確認メッセージで「はい」が選択された場合
@@ -318,7 +318,7 @@ Public Class XSY010F010
     '**********************************************************************************************
     Private Function getQUAVOTEC_STARTSTATUS() As DataTable
 
-        Call log(logLevel.debug, "getQUAVOTEC_STARTSTATUS", "検索処理 Start")
+        Call log(logLevel.DBG, "getQUAVOTEC_STARTSTATUS", "検索処理 Start")
 
         ' The table is created before the query so that execQueryDa fills this instance. If the
         ' query returns no rows, the caller receives an empty table rather than Nothing.
@@ -363,7 +363,7 @@ Public Class XSY010F010
     '************************************************************************************************
     Private Sub delQUAVOTEC_STARTSTATUS()
 
-        Call log(logLevel.debug, "delQUAVOTEC_STARTSTATUS", "起動状況管理データ削除 Start")
+        Call log(logLevel.DBG, "delQUAVOTEC_STARTSTATUS", "起動状況管理データ削除 Start")
 
         Dim intRet As Integer 'クエリー戻り値
 
@@ -438,7 +438,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Public Overrides Function F5KeyProc() As Boolean
 
-        Call log(logLevel.info, "F5KeyProc", "Ｆ５キー押下 Start")
+        Call log(logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
             Call DelProc()
@@ -458,7 +458,7 @@ Public Class XSY010F010
     '*****************************************************************************************
     Public Overrides Function F12KeyProc() As Boolean
 
-        Call log(logLevel.info, "F12KeyProc", "Ｆ１２キー押下 Start")
+        Call log(logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             Call EndProc()

@@ -138,7 +138,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub XSY020F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップ＿画面ロード Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップ＿画面ロード Start")
 
         Try
             '二重起動の制御
@@ -224,7 +224,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub XSY020F010_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Shown
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップ＿画面表示 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップ＿画面表示 Start")
 
         Try
             '読込
@@ -252,7 +252,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub XSY020F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップ＿閉じる Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップ＿閉じる Start")
 
         Try
             '二重起動チェックが正常の終了した場合以外は、二重起動防止を解除
@@ -287,7 +287,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub btn004XSY000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004XSY000F010.Click
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "終了ボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "終了ボタン＿クリック Start")
 
         Try
             '終了
@@ -308,7 +308,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub btn004XSY020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn029XSY020F010.Click
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "フォルダ選択ボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "フォルダ選択ボタン＿クリック Start")
 
         Try
             cliCom.setFolderDialog(txt028XSY020F010)
@@ -328,7 +328,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub btn001XSY020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002XSY020F010.Click
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "実行ボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "実行ボタン＿クリック Start")
 
         Try
             '実行処理
@@ -349,7 +349,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub btn012XSY020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001XSY020F010.Click
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップ設定ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップ設定ボタンクリック Start")
 
         Dim cliXSY020F020 As XSY020F020
 
@@ -376,7 +376,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub ExecProc()
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "実行処理 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "実行処理 Start")
 
         Try
 
@@ -388,12 +388,12 @@ Public Class XSY020F010
             '違うコンピュータで作業場所を指定し同じコンピュータで実行する場合もありえることから、再チェックする
             '前回バックアップの一時フォルダが残っている場合、削除する
             If My.Computer.FileSystem.DirectoryExists(getBackupTempFolderPath) Then
-                log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, getMsg("Q0001", "前回の一時フォルダが残っています。削除しても", Nothing))
+                log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, getMsg("Q0001", "前回の一時フォルダが残っています。削除しても", Nothing))
                 ' Answering No cancels the run before anything has been changed.
                 If confMsg("Q0001", "前回の一時フォルダが残っています。削除しても", Nothing) = MsgBoxResult.No Then
                     Exit Sub
                 End If
-                log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "前回の一時フォルダ削除")
+                log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "前回の一時フォルダ削除")
                 My.Computer.FileSystem.DeleteDirectory(getBackupTempFolderPath, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
             End If
 
@@ -402,7 +402,7 @@ Public Class XSY020F010
             'メッセージを表示 START
             '-------------------------------------------------------------------------------------------------------
             If confMsg("Q0005", "バックアップを開始", Nothing) = MsgBoxResult.No Then
-                log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップを開始しますか？⇒キャンセル")
+                log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップを開始しますか？⇒キャンセル")
                 Exit Sub
             End If
             '-------------------------------------------------------------------------------------------------------
@@ -525,7 +525,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Public Sub execBackupThread()
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップスレッド Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップスレッド Start")
 
         Dim strTempPath As String = Nothing                 'テンポラリー
         Dim strZipPath As String = Nothing                  'ZIPファイルの保存場所
@@ -686,7 +686,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub endBackupInvoker()
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップスレッド終了Invoke処理 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップスレッド終了Invoke処理 Start")
 
 
         Try
@@ -715,7 +715,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub errBackupInvoker(ByVal msg As String)
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップスレッドエラーInvoke処理 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップスレッドエラーInvoke処理 Start")
 
 
         Try
@@ -954,7 +954,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setServer()
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "サーバ接続 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "サーバ接続 Start")
 
         Try
             'インスタンス生成
@@ -1014,7 +1014,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Function backupDb(ByVal pPath As String) As Boolean
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "ＤＢバックアップ Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "ＤＢバックアップ Start")
 
         Dim inPath As String
         Dim tmpPath As String
@@ -1056,10 +1056,10 @@ Public Class XSY020F010
             AddHandler wBackup.PercentComplete, AddressOf setSqlBackUpState
             AddHandler wBackup.Complete, AddressOf setSqlBackUpState
 
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップ開始")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップ開始")
             'バックアップ実行（サーバへバックアップ）
             wBackup.SqlBackup(wServer)
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "バックアップ終了→一時フォルダへコピー開始")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "バックアップ終了→一時フォルダへコピー開始")
             'パーセント進行状況イベントハンドルの解除
             RemoveHandler wBackup.PercentComplete, AddressOf setSqlBackUpState
 
@@ -1083,7 +1083,7 @@ Public Class XSY020F010
                 ' endBackupInvoker, so the user sees one message only.
                 Return False
             End If
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "一時フォルダへコピー終了")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "一時フォルダへコピー終了")
 
             Return True
 
@@ -1120,7 +1120,7 @@ Public Class XSY020F010
     ''' <param name="pPath">バックアップフォルダ名</param>
     ''' <remarks></remarks>
     Private Function backupBtgDb(ByVal pPath As String) As Boolean
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録ＤＢバックアップ Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録ＤＢバックアップ Start")
 
         Dim inPath As String
         Dim tmpPath As String
@@ -1153,10 +1153,10 @@ Public Class XSY020F010
             AddHandler wBackup.PercentComplete, AddressOf setSqlBackUpStateBtg
             AddHandler wBackup.Complete, AddressOf setSqlBackUpStateBtg
 
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ開始")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ開始")
             'バックアップ実行（サーバへバックアップ）
             wBackup.SqlBackup(wServer)
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ終了→一時フォルダへコピー開始")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ終了→一時フォルダへコピー開始")
             'パーセント進行状況イベントハンドルの解除
             RemoveHandler wBackup.PercentComplete, AddressOf setSqlBackUpStateBtg
 
@@ -1173,7 +1173,7 @@ Public Class XSY020F010
             Else
                 'エラー処理ファイルがない
             End If
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録一時フォルダへコピー終了")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録一時フォルダへコピー終了")
 
             Return True
 
@@ -1208,7 +1208,7 @@ Public Class XSY020F010
     ''' <param name="pPath">バックアップフォルダ名</param>
     ''' <remarks></remarks>
     Private Function backupBg2Db(ByVal pPath As String) As Boolean
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録Ｖ２ＤＢバックアップ Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録Ｖ２ＤＢバックアップ Start")
 
         Dim inPath As String
         Dim tmpPath As String
@@ -1240,10 +1240,10 @@ Public Class XSY020F010
             AddHandler wBackup.PercentComplete, AddressOf setSqlBackUpStateBtg
             AddHandler wBackup.Complete, AddressOf setSqlBackUpStateBtg
 
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ開始")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ開始")
             'バックアップ実行（サーバへバックアップ）
             wBackup.SqlBackup(wServer)
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ終了→一時フォルダへコピー開始")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録バックアップ終了→一時フォルダへコピー開始")
             'パーセント進行状況イベントハンドルの解除
             RemoveHandler wBackup.PercentComplete, AddressOf setSqlBackUpStateBtg
 
@@ -1258,7 +1258,7 @@ Public Class XSY020F010
                 '移動
                 My.Computer.FileSystem.MoveFile(inPath, outPath, True)
             End If
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "がん登録一時フォルダへコピー終了")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録一時フォルダへコピー終了")
 
             Return True
 
@@ -1272,7 +1272,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub backupLog(ByVal pPath As String)
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "ログバックアップ Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "ログバックアップ Start")
 
         Dim zip As ArrayList = Nothing
 
@@ -1304,14 +1304,14 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub shrinkDb()
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "DB圧縮 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "DB圧縮 Start")
         Try
 
             '圧縮進行状況表示
             Me.Invoke(New dspProgressDelegate(AddressOf dspProgressInvoker), Enum_Status.E4_DataBaseZip)
 
             '本体DB
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "本体DB")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "本体DB")
             ' Target free space 0 percent means the files are shrunk as far as possible.
             wServer.Databases(clsSysMst.ctlConfigData.IC).Shrink(0, Smo.ShrinkMethod.Default)
 
@@ -1319,7 +1319,7 @@ Public Class XSY020F010
             '起動状況DB追加(20120315 v4.21)
             '-------------------------------------------------------------------------------------------------------
             'StartStatusDB
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "起動状況DB")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "起動状況DB")
             ' The start-status database is shrunk here but is not backed up.
             wServer.Databases(clsConst.CST_DB_STARTSTATUS_NM).Shrink(0, Smo.ShrinkMethod.Default)
 
@@ -1347,7 +1347,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub shrinkBtgDb()
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "（がん登録）DB圧縮 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "（がん登録）DB圧縮 Start")
 
         Dim cliconfig As TELREMEX.datConfig = Nothing
 
@@ -1355,7 +1355,7 @@ Public Class XSY020F010
             '圧縮進行状況表示
             Me.Invoke(New dspProgressDelegate(AddressOf dspProgressInvoker), Enum_Status.E12_BTGDataBaseZip)
 
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "（がん登録）本体DB")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "（がん登録）本体DB")
             wServer.Databases("BTGDB").Shrink(0, Smo.ShrinkMethod.Default)
 
             '最適化進行状況表示
@@ -1385,7 +1385,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub shrinkBg2Db()
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "（がん登録Ｖ２）DB圧縮 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "（がん登録Ｖ２）DB圧縮 Start")
 
         Dim cliconfig As TELREMEX.datConfig = Nothing
 
@@ -1393,7 +1393,7 @@ Public Class XSY020F010
             '圧縮進行状況表示
             Me.Invoke(New dspProgressDelegate(AddressOf dspProgressInvoker), Enum_Status.E12_BTGDataBaseZip)
 
-            log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "（がん登録Ｖ２）本体DB")
+            log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "（がん登録Ｖ２）本体DB")
             wServer.Databases("BG2DB").Shrink(0, Smo.ShrinkMethod.Default)
 
             '最適化進行状況表示
@@ -1425,7 +1425,7 @@ Public Class XSY020F010
     ''' <remarks></remarks>
     Private Sub backupTemplate(ByVal pPath As String)
 
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "テンプレートバックアップ Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "テンプレートバックアップ Start")
 
         Try
 
@@ -1458,7 +1458,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub backupConfig(ByVal pPath As String)
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "Configファイルバックアップ Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "Configファイルバックアップ Start")
 
         Try
             Dim inPath As String
@@ -1495,7 +1495,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub backupToTarget(ByVal pPath As String)
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "tempフォルダに取ったバックアップをバックアップ先へ移動 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "tempフォルダに取ったバックアップをバックアップ先へ移動 Start")
 
         Dim strZipPathServer As String = Nothing               'ZIPファイルの保存場所（サーバ用 
 
@@ -1542,7 +1542,7 @@ Public Class XSY020F010
                     '************************************************
                     'サイズが巨大になって、ZIPできない時は、この処理を行う
                     '************************************************
-                    log(clsSysMst.logLevel.WAR, MethodBase.GetCurrentMethod.Name, "ZIPエラー（ZIP容量が制限を超えた為ZIP圧縮できません） Start")
+                    log(clsSysMst.logLevel.ERR, MethodBase.GetCurrentMethod.Name, "ZIPエラー（ZIP容量が制限を超えた為ZIP圧縮できません） Start")
                     '-------------------------------------------------------------------------------------------------------
                     'エラーの場合移動
                     '-------------------------------------------------------------------------------------------------------
@@ -1709,7 +1709,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下 Start")
         Try
             '実行処理
             ExecProc()
@@ -1724,7 +1724,7 @@ Public Class XSY020F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             EndProc()

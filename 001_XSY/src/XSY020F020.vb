@@ -39,7 +39,7 @@ Public Class XSY020F020
     '-- フォームイベント ---------------------------------------------------------------------------
     ''' <summary>画面ロード時の処理を行う</summary>
     Private Sub XSY020F020_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.INF, "XSY020F020_Load", "バックアップ設定＿画面ロード Start")
+        log(clsSysMst.logLevel.NRM, "XSY020F020_Load", "バックアップ設定＿画面ロード Start")
 
         Try
             '呼び元となるフォームを取得する
@@ -62,7 +62,7 @@ Public Class XSY020F020
     End Sub
     ''' <summary>画面表示時の処理を行う</summary>
     Private Sub XSY020F020_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.INF, "XSY020F020_Shown", "バックアップ設定＿画面表示 Start")
+        log(clsSysMst.logLevel.NRM, "XSY020F020_Shown", "バックアップ設定＿画面表示 Start")
 
         ' A stored generation outside the up-down's 1–10 range makes the assignment in
         ' dspConfigData throw; ErrorProc handles it here, and the folder fields after it stay
@@ -82,7 +82,7 @@ Public Class XSY020F020
     End Sub
     ''' <summary>閉じる直前の処理を行う</summary>
     Private Sub XSY020F020_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.INF, "XSY020F020_FormClosing", "バックアップ設定＿閉じる Start")
+        log(clsSysMst.logLevel.NRM, "XSY020F020_FormClosing", "バックアップ設定＿閉じる Start")
 
         Try
             setCloseFlg()
@@ -115,7 +115,7 @@ Public Class XSY020F020
     '-- ボタンイベント ---------------------------------------------------------------------------
     ''' <summary>閉じるボタン押下時の処理を行う</summary>
     Private Sub btn004XSY000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004XSY000F010.Click
-        log(clsSysMst.logLevel.INF, "btn004XSY000F010_Click", "閉じるボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, "btn004XSY000F010_Click", "閉じるボタン＿クリック Start")
 
         Try
             EndProc()
@@ -126,7 +126,7 @@ Public Class XSY020F020
     End Sub
     ''' <summary>更新ボタン押下時の処理を行う</summary>
     Private Sub btn001XSY020F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001XSY020F020.Click
-        log(clsSysMst.logLevel.INF, "btn001XSY020F020_Click", "更新ボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, "btn001XSY020F020_Click", "更新ボタン＿クリック Start")
 
         Try
             UpdProc()
@@ -137,7 +137,7 @@ Public Class XSY020F020
     End Sub
     ''' <summary>バックアップ先フォルダ選択ボタン押下時の処理を行う</summary>
     Private Sub btn006XSY020F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006XSY020F020.Click
-        log(clsSysMst.logLevel.INF, "btn006XSY020F020_Click", "バックアップ先フォルダ選択ボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, "btn006XSY020F020_Click", "バックアップ先フォルダ選択ボタン＿クリック Start")
 
         Try
             cliCom.setFolderDialog(txt005XSY020F020)
@@ -148,7 +148,7 @@ Public Class XSY020F020
     End Sub
     ''' <summary>クライアント側からアクセス可能なＤＢバックアップ先フォルダ選択ボタン押下時の処理を行う</summary>
     Private Sub btn012XSY020F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn012XSY020F020.Click
-        log(clsSysMst.logLevel.INF, "btn012XSY020F020_Click", "クライアント側から見たＤＢバックアップ先フォルダ選択ボタン＿クリック Start")
+        log(clsSysMst.logLevel.NRM, "btn012XSY020F020_Click", "クライアント側から見たＤＢバックアップ先フォルダ選択ボタン＿クリック Start")
 
         Try
             cliCom.setFolderDialog(txt011XSY020F020)
@@ -278,7 +278,7 @@ Public Class XSY020F020
     '-- キーイベント -------------------------------------------------------------------------------
     ''' <summary>更新処理⇒実行可否にてつかう関数</summary>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INF, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             UpdProc()
@@ -293,7 +293,7 @@ Public Class XSY020F020
     ''' <summary>終了処理⇒実行可否にてつかう関数</summary>
     ''' <remarks>仮想関数をオーバーライドする</remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INF, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             MyBase.F12KeyProc()

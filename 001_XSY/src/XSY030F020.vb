@@ -69,7 +69,7 @@ Public Class XSY030F020
     End Sub
 
     Private Sub XSY030F020_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面ロード START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面ロード START")
 
         Dim clsBmp As clsBmp = Nothing
         Dim kvp As DictionaryEntry = Nothing
@@ -195,7 +195,7 @@ Public Class XSY030F020
     End Sub
 
     Private Sub XSY030F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクロージング START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクロージング START")
 
         Try
             ' The owner is handed this form's name so that it can reactivate itself after the form
@@ -230,7 +230,7 @@ Public Class XSY030F020
     Private Sub btn004XSY000F010_Click(ByVal sender As System.Object, _
                                        ByVal e As System.EventArgs) Handles btn004XSY000F010.Click
 
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了ボタン START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了ボタン START")
 
         Try
 
@@ -250,7 +250,7 @@ Public Class XSY030F020
     ''' <remarks></remarks>
     Private Sub btn005XSY030F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005XSY030F020.Click
 
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "コピーボタン START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "コピーボタン START")
 
         Try
 
@@ -276,7 +276,7 @@ Public Class XSY030F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn001XSY030F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001XSY030F020.Click
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除ボタンクリック START")
 
         Try
             DellProc()
@@ -292,7 +292,7 @@ Public Class XSY030F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn002XSY030F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002XSY030F020.Click
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "登録ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "登録ボタンクリック START")
 
         Try
             UpdProc()
@@ -312,7 +312,7 @@ Public Class XSY030F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv046XSY030F020_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv046XSY030F020.CellDoubleClick
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "一覧ダブルクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "一覧ダブルクリック START")
 
         Try
 
@@ -337,7 +337,7 @@ Public Class XSY030F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub cmb004XSY030F020_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb004XSY030F020.GotFocus
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "コンピュータ入力フォーカス取得 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "コンピュータ入力フォーカス取得 START")
 
         Try
 
@@ -357,7 +357,7 @@ Public Class XSY030F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub cmb004XSY030F020_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb004XSY030F020.TextChanged
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "コンピュータ入力のテキストが変わったら START")
 
         Try
@@ -384,7 +384,7 @@ Public Class XSY030F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub cmb004XSY030F020_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb004XSY030F020.Validated
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "コンピュータ名入力確定 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "コンピュータ名入力確定 START")
 
         Try
 
@@ -414,7 +414,7 @@ Public Class XSY030F020
     ''' <remarks></remarks>
     Private Sub dgv046XSY030F020_ColumnHeaderMouseClick(ByVal sender As Object, _
                                                         ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv046XSY030F020.ColumnHeaderMouseClick
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "グリッドソート Start")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "グリッドソート Start")
 
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
 
@@ -450,7 +450,7 @@ Public Class XSY030F020
     ''' <remarks></remarks>
     Private Sub setGridSortCriteria()
 
-        log(clsSysMst.logLevel.TRACE_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "独自ソート条件作成 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "独自ソート条件作成 Start")
 
         Try
 
@@ -493,7 +493,7 @@ Public Class XSY030F020
                              ByVal BkColor As Color, _
                              ByVal FoColor As Color, _
                              ByVal errflg As Boolean)
-        log(clsSysMst.logLevel.TRACE_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルカラー設定 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルカラー設定 START")
 
         Try
             Dim noneFoColor As Color
@@ -515,7 +515,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setScreen(ByVal sortFlg As Boolean)
-        log(clsSysMst.logLevel.TRACE_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面初期化 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面初期化 START")
 
         Dim FoColor As Color
         Dim cliComboCom As clsComboCom = Nothing
@@ -694,7 +694,7 @@ Public Class XSY030F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
 
         Dim blnProdFlg As Boolean = False
         Dim strPrdNms As String = String.Empty
@@ -798,7 +798,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub DellProc()
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除処理 START")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除処理 START")
 
         Dim dtSelect() As DataRow = Nothing
 
@@ -861,7 +861,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub ExecDell(ByVal db As clsDB, ByVal tran As Boolean)
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除処理（DB処理） START")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除処理（DB処理） START")
 
         Try
 
@@ -906,7 +906,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
 
         Dim strHost As String = cmb004XSY030F020.Text
         Dim kvp As DictionaryEntry
@@ -996,7 +996,7 @@ Public Class XSY030F020
     ''' <remarks></remarks>
     Private Sub setGridSelRow(ByVal host As String)
 
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "指定されたホスト名が一覧上あれば選択する START")
 
         Try
@@ -1021,7 +1021,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setGridEnterScreen()
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択したホストの内容を画面に反映する START")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択したホストの内容を画面に反映する START")
 
         Dim dr As DataRow = Nothing
 
@@ -1056,7 +1056,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setHostInputScreen()
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "ホスト名コンボを入力して画面に反映する START")
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, "ホスト名コンボを入力して画面に反映する START")
 
         Dim dr() As DataRow = Nothing
 
@@ -1096,7 +1096,7 @@ Public Class XSY030F020
     ''' <param name="dtRow"></param>
     ''' <remarks></remarks>
     Private Sub setDtRowToCheck(ByVal dtRow As DataRow)
-        log(clsSysMst.logLevel.DEBUG_LOG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG + 1, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "一覧の行データより、チェックボックスを設定する START")
         Try
             Dim dr As DataRow = dtRow
@@ -1157,7 +1157,7 @@ Public Class XSY030F020
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "F12キークリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "F12キークリック START")
 
         Try
             ' The function keys share their procedures with the buttons. Unlike the button
@@ -1176,7 +1176,7 @@ Public Class XSY030F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "F7キークリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "F7キークリック START")
 
         Try
             UpdProc()
@@ -1194,7 +1194,7 @@ Public Class XSY030F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "F5キークリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "F5キークリック START")
 
         Try
             DellProc()
@@ -1212,7 +1212,7 @@ Public Class XSY030F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG_LOG, System.Reflection.MethodBase.GetCurrentMethod.Name, "ENTERキークリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "ENTERキークリック START")
         Try
 
             '-----------------------------------------------------------------

@@ -13,7 +13,7 @@ Public Class XSY040F010
 
 #Region "コントロールイベント"
     Private Sub XSY040F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームロード START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームロード START")
         Try
             cliXTM_USER = New BRIVIVEL.clsXTM_USER
 
@@ -33,7 +33,7 @@ Public Class XSY040F010
     End Sub
 
     Private Sub XSY040F010_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォーム表示 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォーム表示 START")
         Try
             setInitForm() '初期処理
         Catch ex As Exception
@@ -44,7 +44,7 @@ Public Class XSY040F010
 
     'フォームクロージングイベント
     Private Sub XSY040F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクロージング START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクロージング START")
         Try
             '強制終了ではない場合、フォーム起動時に挿入した起動対象フォームを削除
             If Not pbExclusive Then delStartStatus()
@@ -58,7 +58,7 @@ Public Class XSY040F010
 
     '終了ボタン押下
     Private Sub btn004XSY000F010_Click(sender As Object, e As System.EventArgs) Handles btn004XSY000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了ﾎﾞﾀﾝ START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了ﾎﾞﾀﾝ START")
         Try
             MyBase.EndProc()
         Catch ex As Exception
@@ -68,7 +68,7 @@ Public Class XSY040F010
 
     'パスワード変更ボタン押下
     Private Sub btn001XSY040F010_Click(sender As Object, e As System.EventArgs) Handles btn001XSY040F010.Click
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "更新ﾎﾞﾀﾝ START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "更新ﾎﾞﾀﾝ START")
         Try
             ExecUpdProc()
         Catch ex As Exception
@@ -84,7 +84,7 @@ Public Class XSY040F010
     ''' 画面（初期表示）
     ''' </summary>
     Private Sub setInitForm()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面初期化 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面初期化 START")
 
         Dim prmXTM_USER_PASS As BRIVIVEL.datXTM_USER_PASS = Nothing
         Try
@@ -131,7 +131,7 @@ Public Class XSY040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub ExecUpdProc()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "パスワード更新処理 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "パスワード更新処理 START")
 
         Dim chk_list As ArrayList = Nothing
         Try
@@ -198,7 +198,7 @@ Public Class XSY040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
 
         Dim prmXTM_USER_PASS As BRIVIVEL.datXTM_USER_PASS = Nothing
         Try
@@ -262,7 +262,7 @@ Public Class XSY040F010
 #Region "ファンクションキー"
     'F7キー
     Public Overrides Function F7KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "F7キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "F7キークリック START")
         Try
             ExecUpdProc()
             Return MyBase.F7KeyProc
@@ -273,7 +273,7 @@ Public Class XSY040F010
 
     'F12キー
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "F12キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "F12キークリック START")
         Try
             MyBase.EndProc()
             Return MyBase.F12KeyProc

@@ -72,7 +72,7 @@ Public NotInheritable Class XSY050R010
     ''' printing fails. Exceptions are rethrown to the caller.
     ''' </summary>
     Public Function exePrint(ByVal da() As DataGridView, ByVal pValuePrint As Boolean, ByVal pTab As TabControl) As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         System.Reflection.MethodBase.GetCurrentMethod().Name, _
@@ -211,7 +211,7 @@ Public NotInheritable Class XSY050R010
     ''' </remarks>
     Private Function setGrid() As DataTable
 
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         System.Reflection.MethodBase.GetCurrentMethod().Name, _
@@ -295,7 +295,7 @@ Public NotInheritable Class XSY050R010
     '''   ヘッダー情報取得
     ''' </remarks>
     Private Function getHedderData() As datHeader
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         System.Reflection.MethodBase.GetCurrentMethod().Name, _

@@ -247,7 +247,7 @@ Public Class BT_Date
 
         Try
             Dim tFrmBase As frmBase
-            Dim tTELREMEX010F010 As TELREMEX010F010
+            Dim tXCM010F010 As XCM010F010
 
             '━━━日付未入力の場合
             mst001BT_Date.Focus()
@@ -255,12 +255,12 @@ Public Class BT_Date
             tFrmBase = TopLevelControl
             ' An empty field opens the calendar without a starting date.
             If _dt = Nothing Then
-                tTELREMEX010F010 = New TELREMEX010F010(Me)
+                tXCM010F010 = New XCM010F010(Me)
             Else
-                tTELREMEX010F010 = New TELREMEX010F010(_dt, Me)
+                tXCM010F010 = New XCM010F010(_dt, Me)
             End If
 
-            tFrmBase.nextForm(tTELREMEX010F010)
+            tFrmBase.nextForm(tXCM010F010)
             ' The form is disabled while the calendar is open. Nothing in this class enables it
             ' again.
             TopLevelControl.Enabled = False

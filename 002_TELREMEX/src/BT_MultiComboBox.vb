@@ -1,4 +1,4 @@
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports XCM.clsCA
 Imports System.ComponentModel
 

@@ -324,7 +324,7 @@ Public Class BT_Number
     ''' <summary>キー押下処理</summary>
     Private Sub OnChar(ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
-        ' The top-level control must be an XCM.frmBase, or DirectCast throws. The same holds in
+        ' The top-level control must be an TELREMEX.frmBase, or DirectCast throws. The same holds in
         ' every handler below.
         If Me.DesignMode = False AndAlso Me.TopLevelControl IsNot Nothing Then
             DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _

@@ -1,5 +1,5 @@
 Imports System.Reflection
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Partial Public Class XCM010F010
     Inherits TELREMEX.XCM000F010

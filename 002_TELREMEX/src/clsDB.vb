@@ -254,6 +254,31 @@ Public Class clsDB
             Throw
         End Try
     End Sub
+    '   パラメータ設定(SqlDbType・DbType指定)
+    Public Sub setParam(ByVal str As String, ByVal sqlType As SqlDbType)
+        If (con Is Nothing OrElse sqlCmd Is Nothing) Then
+            Throw New Exception(NOTCONNECT)
+        End If
+        sqlCmd.Parameters.Add(str, sqlType)
+    End Sub
+    Public Sub setParam(ByVal str As String, ByVal type As DbType)
+        If (con Is Nothing OrElse sqlCmd Is Nothing) Then
+            Throw New Exception(NOTCONNECT)
+        End If
+        sqlCmd.Parameters.Add(New SqlClient.SqlParameter(str, Nothing) With {.DbType = type})
+    End Sub
+    Public Sub setParamDa(ByVal str As String, ByVal sqlType As SqlDbType)
+        If (con Is Nothing OrElse sqlDa Is Nothing) Then
+            Throw New Exception(NOTCONNECT)
+        End If
+        sqlDa.SelectCommand.Parameters.Add(str, sqlType)
+    End Sub
+    Public Sub setParamDa(ByVal str As String, ByVal type As DbType)
+        If (con Is Nothing OrElse sqlDa Is Nothing) Then
+            Throw New Exception(NOTCONNECT)
+        End If
+        sqlDa.SelectCommand.Parameters.Add(New SqlClient.SqlParameter(str, Nothing) With {.DbType = type})
+    End Sub
     '   SqlDataAdapterのパラメータ設定
     Public Sub setParamDa(ByVal str As String, ByVal dbTypeNo As Integer)
         Try

@@ -1,4 +1,4 @@
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 
 Public Class clsEnv

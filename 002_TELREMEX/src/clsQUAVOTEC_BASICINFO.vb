@@ -58,7 +58,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     "FROM QUAVOTEC_BASICINFO  " & _
                     "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", strPATIENT_NO)
 
                 Dim lngCnt As Integer = db.execQuery(GetType(datQUAVOTEC_BASICINFO), recset, True)
@@ -114,7 +114,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     "FROM QUAVOTEC_BASICINFO  " & _
                     "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", strPATIENT_NO)
 
                 Dim lngCnt As Integer = db.execQuery(GetType(datQUAVOTEC_BASICINFO), recset, True)
@@ -207,7 +207,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     ' The statement, parameter and execution here all go through the Da members
                     ' (setSQLDa, setParamDa, setValDa, execQueryDa). The non-Da setSQL family is
                     ' used by the record-returning methods instead.
-                    db.setParamDa("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@PATIENT_NO", strPATIENT_NO)
 
                     ' The DataTable created above is passed in to be filled.
@@ -334,7 +334,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                         "ON A.CONTACT_RELATION = M.RELATION_CD " & _
                         "WHERE A.PATIENT_NO = @PATIENT_NO", False)
 
-                    db.setParamDa("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@PATIENT_NO", strPATIENT_NO)
 
                     db.execQueryDa(getPatientPlusOneRecDa)
@@ -417,7 +417,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     "FROM QUAVOTEC_BASICINFO " & _
                     "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-                .setParamDa("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@PATIENT_NO", strPATIENT_NO)
 
                 .execQueryDa(getPatientOneRecDa)
@@ -535,7 +535,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     "ON A.CONTACT_RELATION = M.RELATION_CD " & _
                     "WHERE A.PATIENT_NO = @PATIENT_NO", False)
 
-                .setParamDa("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@PATIENT_NO", strPATIENT_NO)
 
                 .execQueryDa(getPatientPlusOneRecDa)
@@ -621,7 +621,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     "FROM QUAVOTEC_BASICINFO " & _
                     "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", pNo)
 
                 lngCnt = db.execQuery(GetType(datQUAVOTEC_BASICINFO_OneRec), recset, True)
@@ -758,7 +758,7 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     "ON A.CONTACT_RELATION = M.RELATION_CD " & _
                     "WHERE A.PATIENT_NO = @PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", pNo)
 
                 lngCnt = db.execQuery(GetType(datQUAVOTEC_BASICINFO_PLUS_OneRec), recset, True)
@@ -811,9 +811,9 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                 '基本情報を削除
                 .setSQL( _
                     "DELETE FROM QUAVOTEC_BASICINFO " & _
-                    "WHERE " & sqlQUAVOTEC_BASICINFO.PATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO, False)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO, sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 ' The row count from execNonQuery is not checked. A patient number with no base
                 ' row still runs every delete that follows.
                 .execNonQuery(False)
@@ -821,219 +821,219 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                 '患者管理情報を削除(LORRIRIA_DEATH)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_DEATH " & _
-                    "WHERE " & sqlLORRIRIA_DEATH.PATIENT_NO & "=@" & sqlLORRIRIA_DEATH.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_DEATH.PATIENT_NO, sqlLORRIRIA_DEATH.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_DEATH.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者管理情報を削除(LORRIRIA_HSP)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_HSP " & _
-                    "WHERE " & sqlLORRIRIA_HSP.PATIENT_NO & "=@" & sqlLORRIRIA_HSP.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_HSP.PATIENT_NO, sqlLORRIRIA_HSP.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_HSP.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者管理情報を削除(LORRIRIA_DPC)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_DPC " & _
-                    "WHERE " & sqlLORRIRIA_DPC.PATIENT_NO & "=@" & sqlLORRIRIA_DPC.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_DPC.PATIENT_NO, sqlLORRIRIA_DPC.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_DPC.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者管理情報を削除(LTI_MNGITEMINFO)
                 .setSQL( _
                     "DELETE FROM LTI_MNGITEMINFO " & _
-                    "WHERE " & sqlLTI_MNGITEMINFO.PATIENT_NO & "=@" & sqlLTI_MNGITEMINFO.PATIENT_NO, False)
-                .setParam("@" & sqlLTI_MNGITEMINFO.PATIENT_NO, sqlLTI_MNGITEMINFO.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLTI_MNGITEMINFO.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者管理情報を削除(LORRIRIA_CH)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_CH " & _
-                    "WHERE " & sqlLORRIRIA_CH.PATIENT_NO & "=@" & sqlLORRIRIA_CH.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_CH.PATIENT_NO, sqlLORRIRIA_CH.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_CH.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者管理情報を削除(LORRIRIA_MED_COST)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_MED_COST " & _
-                    "WHERE " & sqlLORRIRIA_MED_COST.PATIENT_NO & "=@" & sqlLORRIRIA_MED_COST.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_MED_COST.PATIENT_NO, sqlLORRIRIA_MED_COST.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_MED_COST.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '他科受診情報を削除(LORRIRIA_OTHER_DEPT)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_OTHER_DEPT " & _
-                    "WHERE " & sqlLORRIRIA_OTHER_DEPT.PATIENT_NO & "=@" & sqlLORRIRIA_OTHER_DEPT.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_OTHER_DEPT.PATIENT_NO, sqlLORRIRIA_OTHER_DEPT.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_OTHER_DEPT.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '出生情報を削除(LORRIRIA_CB)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_CB " & _
-                    "WHERE " & sqlLORRIRIA_CB.PATIENT_NO & "=@" & sqlLORRIRIA_CB.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_CB.PATIENT_NO, sqlLORRIRIA_CB.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_CB.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者支援体制情報１を削除(LORRIRIA_ASST1)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_ASST1 " & _
-                    "WHERE " & sqlLORRIRIA_ASST1.PATIENT_NO & "=@" & sqlLORRIRIA_ASST1.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_ASST1.PATIENT_NO, sqlLORRIRIA_ASST1.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_ASST1.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者支援体制情報２を削除(LORRIRIA_ASST2)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_ASST2 " & _
-                    "WHERE " & sqlLORRIRIA_ASST2.PATIENT_NO & "=@" & sqlLORRIRIA_ASST2.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_ASST2.PATIENT_NO, sqlLORRIRIA_ASST2.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_ASST2.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '検体・検査情報を削除(LORRIRIA_INSPECT)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_INSPECT " & _
-                    "WHERE " & sqlLORRIRIA_INSPECT.PATIENT_NO & "=@" & sqlLORRIRIA_INSPECT.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_INSPECT.PATIENT_NO, sqlLORRIRIA_INSPECT.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_INSPECT.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '貸出物品情報を削除(LORRIRIA_LENDITM)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_LENDITM " & _
-                    "WHERE " & sqlLORRIRIA_LENDITM.PATIENT_NO & "=@" & sqlLORRIRIA_LENDITM.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_LENDITM.PATIENT_NO, sqlLORRIRIA_LENDITM.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_LENDITM.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '倉庫管理(物品貸出あり)を削除(LTI_LENDINFO)
                 .setSQL( _
                     "DELETE FROM LTI_LENDINFO " & _
-                    "WHERE " & sqlLTI_LENDINFO.PATIENT_NO & "=@" & sqlLTI_LENDINFO.PATIENT_NO, False)
-                .setParam("@" & sqlLTI_LENDINFO.PATIENT_NO, sqlLTI_LENDINFO.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLTI_LENDINFO.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '担当医情報を削除(LORRIRIA_DOCTOR)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_DOCTOR " & _
-                    "WHERE " & sqlLORRIRIA_DOCTOR.PATIENT_NO & "=@" & sqlLORRIRIA_DOCTOR.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_DOCTOR.PATIENT_NO, sqlLORRIRIA_DOCTOR.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_DOCTOR.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '病棟情報を削除(LORRIRIA_Ward)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_WARD " & _
-                    "WHERE " & sqlLORRIRIA_WARD.PATIENT_NO & "=@" & sqlLORRIRIA_WARD.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_WARD.PATIENT_NO, sqlLORRIRIA_WARD.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_WARD.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '手術情報を削除(LORRIRIA_OPE)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_OPE " & _
-                    "WHERE " & sqlLORRIRIA_OPE.PATIENT_NO & "=@" & sqlLORRIRIA_OPE.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_OPE.PATIENT_NO, sqlLORRIRIA_OPE.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_OPE.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '病名情報を削除(LORRIRIA_Disease)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_DISEASE " & _
-                    "WHERE " & sqlLORRIRIA_DISEASE.PATIENT_NO & "=@" & sqlLORRIRIA_DISEASE.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_DISEASE.PATIENT_NO, sqlLORRIRIA_DISEASE.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_DISEASE.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '病理情報を削除(LORRIRIA_Path)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_PATH " & _
-                    "WHERE " & sqlLORRIRIA_PATH.PATIENT_NO & "=@" & sqlLORRIRIA_PATH.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_PATH.PATIENT_NO, sqlLORRIRIA_PATH.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_PATH.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '緊急情報を削除(LORRIRIA_EMERGENCY)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_EMERGENCY " & _
-                    "WHERE " & sqlLORRIRIA_EMERGENCY.PATIENT_NO & "=@" & sqlLORRIRIA_EMERGENCY.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_EMERGENCY.PATIENT_NO, sqlLORRIRIA_EMERGENCY.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_EMERGENCY.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '検査中止情報を削除(LORRIRIA_TEST)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_TEST " & _
-                    "WHERE " & sqlLORRIRIA_TEST.PATIENT_NO & "=@" & sqlLORRIRIA_TEST.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_TEST.PATIENT_NO, sqlLORRIRIA_TEST.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_TEST.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '患者支援体制情報３を削除(LORRIRIA_CARE)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_CARE " & _
-                    "WHERE " & sqlLORRIRIA_CARE.PATIENT_NO & "=@" & sqlLORRIRIA_CARE.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_CARE.PATIENT_NO, sqlLORRIRIA_CARE.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_CARE.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '同時双子情報（子供）を削除(LORRIRIA_CB_CHILD)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_CB_CHILD " & _
-                    "WHERE " & sqlLORRIRIA_CB_CHILD.PATIENT_NO & "=@" & sqlLORRIRIA_CB_CHILD.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_CB_CHILD.PATIENT_NO, sqlLORRIRIA_CB_CHILD.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_CB_CHILD.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '同時双子情報（自身）を削除(LORRIRIA_CB_SB)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_CB_SB " & _
-                    "WHERE " & sqlLORRIRIA_CB_SB.PATIENT_NO & "=@" & sqlLORRIRIA_CB_SB.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_CB_SB.PATIENT_NO, sqlLORRIRIA_CB_SB.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_CB_SB.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '高額医療明細を削除(LORRIRIA_MED_COST_DETAILS)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_MED_COST_DETAILS " & _
-                    "WHERE " & sqlLORRIRIA_MED_COST_DETAILS.PATIENT_NO & "=@" & sqlLORRIRIA_MED_COST_DETAILS.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_MED_COST_DETAILS.PATIENT_NO, sqlLORRIRIA_MED_COST_DETAILS.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_MED_COST_DETAILS.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '物品貸出情報を削除(LORRIRIA_LEND)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_LEND " & _
-                    "WHERE " & sqlLORRIRIA_LEND.PATIENT_NO & "=@" & sqlLORRIRIA_LEND.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_LEND.PATIENT_NO, sqlLORRIRIA_LEND.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_LEND.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '手術共同実施担当科情報を削除(LORRIRIA_OPE_DOCTOR)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_OPE_DOCTOR " & _
-                    "WHERE " & sqlLORRIRIA_OPE_DOCTOR.PATIENT_NO & "=@" & sqlLORRIRIA_OPE_DOCTOR.PATIENT_NO, False)
-                .setParam("@" & sqlLORRIRIA_OPE_DOCTOR.PATIENT_NO, sqlLORRIRIA_OPE_DOCTOR.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_OPE_DOCTOR.PATIENT_NO, patientno)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
                 '診療科コンサルテーション情報を削除(XTM_SUBJECT_CONSULTATION)
                 .setSQL( _
                     "DELETE FROM XTM_SUBJECT_CONSULTATION " & _
-                    "WHERE " & sqlXTM_SUBJECT_CONSULTATION.PATIENT_NO & "=@" & sqlXTM_SUBJECT_CONSULTATION.PATIENT_NO, False)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
                 ' This table is cleared by PATIENT_NO like the others, so it belongs in this list
                 ' despite its different prefix.
-                .setParam("@" & sqlXTM_SUBJECT_CONSULTATION.PATIENT_NO, sqlXTM_SUBJECT_CONSULTATION.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlXTM_SUBJECT_CONSULTATION.PATIENT_NO, patientno)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
             End With
@@ -1064,12 +1064,12 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                 '患者管理情報を削除(LORRIRIA_DEATH)
                 .setSQL( _
                     "DELETE FROM LORRIRIA_DEATH " & _
-                    "WHERE " & sqlLORRIRIA_DEATH.PATIENT_NO & "=@" & sqlLORRIRIA_DEATH.PATIENT_NO, False)
+                    "WHERE " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & "=@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, False)
                 ' Only LORRIRIA_DEATH is cleared here. The base record and every other related table
                 ' stay in place. The same delete also appears in ExecDellPatientNo, so a change to
                 ' how LORRIRIA_DEATH is matched has to be made in both.
-                .setParam("@" & sqlLORRIRIA_DEATH.PATIENT_NO, sqlLORRIRIA_DEATH.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlLORRIRIA_DEATH.PATIENT_NO, patientno)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, patientno)
                 .execNonQuery(False)
 
             End With
@@ -1126,91 +1126,91 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                         ' must go in at the same position in the other.
                         .setSQL( _
                             "INSERT INTO " & sqlQUAVOTEC_BASICINFO.TblNm & " ( " & _
-                                sqlQUAVOTEC_BASICINFO.PATIENT_NO & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PATIENT_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PATIENT_KNM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.GENDER_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.BIRTH_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.BLOODTYPE_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.RH_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.BLOOD_TRAN_CHK & _
-                                ", " & sqlQUAVOTEC_BASICINFO.RELATION_PATIENT_NO & _
-                                ", " & sqlQUAVOTEC_BASICINFO.SMOKING_CHK & _
-                                ", " & sqlQUAVOTEC_BASICINFO.SMOKING_START_AGE & _
-                                ", " & sqlQUAVOTEC_BASICINFO.SMOKING_END_AGE & _
-                                ", " & sqlQUAVOTEC_BASICINFO.SMOKING_COUNT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.SMOKING_AGE & _
-                                ", " & sqlQUAVOTEC_BASICINFO.DRINKING_CHK & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREGNANCY_CHK & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREGNANCY_COUNT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CB_CHK & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CB_COUNT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.MENARCHE_AGE & _
-                                ", " & sqlQUAVOTEC_BASICINFO.MENOPAUSE_AGE & _
-                                ", " & sqlQUAVOTEC_BASICINFO.REMARKS & _
-                                ", " & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTDEPT_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.NATIONALITY_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CONTACT_PATIENT_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CONTACT_RELATION & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CONTACT_ZIP_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CONTACT_TELNUMBER & _
-                                ", " & sqlQUAVOTEC_BASICINFO.CONTACT_ADDRESS & _
-                                ", " & sqlQUAVOTEC_BASICINFO.NEW_REG_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.DATA_CAPTURE_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTUPD_DT & _
+                                sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPATIENT_KNM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_KNM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_KNM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmGENDER_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmBLOODTYPE_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmRH_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmBLOOD_TRAN_CHK & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmRELATION_PATIENT_NO & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmSMOKING_CHK & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmSMOKING_START_AGE & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmSMOKING_END_AGE & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmSMOKING_COUNT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmSMOKING_AGE & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmDRINKING_CHK & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_CHK & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_COUNT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCB_CHK & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCB_COUNT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmMENARCHE_AGE & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmMENOPAUSE_AGE & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmREMARKS & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTDEPT_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmNATIONALITY_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCONTACT_PATIENT_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCONTACT_RELATION & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCONTACT_ZIP_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCONTACT_TELNUMBER & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmCONTACT_ADDRESS & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmDATA_CAPTURE_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT & _
                             ") VALUES (" & _
-                                "@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PATIENT_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PATIENT_KNM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.GENDER_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.BIRTH_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.BLOODTYPE_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.RH_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.BLOOD_TRAN_CHK & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.RELATION_PATIENT_NO & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.SMOKING_CHK & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.SMOKING_START_AGE & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.SMOKING_END_AGE & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.SMOKING_COUNT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.SMOKING_AGE & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.DRINKING_CHK & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_CHK & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_COUNT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CB_CHK & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CB_COUNT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.MENARCHE_AGE & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.MENOPAUSE_AGE & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.REMARKS & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTDEPT_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.NATIONALITY_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CONTACT_PATIENT_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CONTACT_RELATION & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CONTACT_ZIP_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CONTACT_TELNUMBER & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.CONTACT_ADDRESS & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.NEW_REG_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.DATA_CAPTURE_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTUPD_DT & _
+                                "@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_KNM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_KNM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_KNM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmGENDER_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmBLOODTYPE_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmRH_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmBLOOD_TRAN_CHK & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmRELATION_PATIENT_NO & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_CHK & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_START_AGE & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_END_AGE & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_COUNT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_AGE & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmDRINKING_CHK & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_CHK & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_COUNT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCB_CHK & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCB_COUNT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmMENARCHE_AGE & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmMENOPAUSE_AGE & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmREMARKS & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTDEPT_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmNATIONALITY_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_PATIENT_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_RELATION & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_ZIP_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_TELNUMBER & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_ADDRESS & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmDATA_CAPTURE_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT & _
                             ")", False)
 
                     ' prdMNG writes seventeen columns: the patient number, the current and
@@ -1218,44 +1218,44 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                     ' last department, registration date and the last-update pair. No other column
                     ' is named in this statement, so each gets whatever the table gives an
                     ' unlisted column.
-                    Case sqlQUAVOTEC_BASICINFO.Enum_PrdMode.prdMNG
+                    Case sqlQUAVOTEC_BASICINFO.Enum_PrdMode.prdL
                         .setSQL( _
                             "INSERT INTO " & sqlQUAVOTEC_BASICINFO.TblNm & " ( " & _
-                                sqlQUAVOTEC_BASICINFO.PATIENT_NO & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PATIENT_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PATIENT_KNM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM & _
-                                ", " & sqlQUAVOTEC_BASICINFO.GENDER_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.BIRTH_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.REMARKS & _
-                                ", " & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT & _
-                                "," & sqlQUAVOTEC_BASICINFO.LASTDEPT_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.NEW_REG_DT & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD & _
-                                ", " & sqlQUAVOTEC_BASICINFO.LASTUPD_DT & _
+                                sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPATIENT_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPATIENT_KNM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_KNM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_NM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_KNM & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmGENDER_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmREMARKS & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT & _
+                                "," & sqlQUAVOTEC_BASICINFO.itmLASTDEPT_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD & _
+                                ", " & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT & _
                             ") VALUES (" & _
-                                "@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PATIENT_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PATIENT_KNM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.GENDER_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.BIRTH_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.REMARKS & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTDEPT_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.NEW_REG_DT & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD & _
-                                ",@" & sqlQUAVOTEC_BASICINFO.LASTUPD_DT & _
+                                "@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_KNM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_KNM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_NM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_KNM & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmGENDER_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmREMARKS & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTDEPT_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD & _
+                                ",@" & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT & _
                             ")", False)
                     ' Any mode other than prdM or prdMNG returns 0 without running a statement. A
                     ' result of 0 can therefore mean an unhandled mode, a missing record, or a
@@ -1266,30 +1266,30 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                 ' The patient number, the names, gender, birth date, remarks, the visit and
                 ' discharge dates, LASTDEPT_CD, NEW_REG_DT and the last-update pair are in both
                 ' INSERT texts, so they are bound whatever the mode.
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO, sqlQUAVOTEC_BASICINFO.PATIENT_NO_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PATIENT_NO, pBasicInfoRec.PATIENT_NO)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PATIENT_NM, sqlQUAVOTEC_BASICINFO.PATIENT_NM_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PATIENT_NM, pBasicInfoRec.PATIENT_NM)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PATIENT_KNM, sqlQUAVOTEC_BASICINFO.PATIENT_KNM_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PATIENT_KNM, pBasicInfoRec.PATIENT_KNM)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM, sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_NM, pBasicInfoRec.PREVIOUS1_NM)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM, sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS1_KNM, pBasicInfoRec.PREVIOUS1_KNM)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM, sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_NM, pBasicInfoRec.PREVIOUS2_NM)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM, sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.PREVIOUS2_KNM, pBasicInfoRec.PREVIOUS2_KNM)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.GENDER_CD, sqlQUAVOTEC_BASICINFO.GENDER_CD_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.GENDER_CD, pBasicInfoRec.GENDER_CD)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.BIRTH_DT, sqlQUAVOTEC_BASICINFO.BIRTH_DT_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NO, pBasicInfoRec.PATIENT_NO)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NM, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_NM, pBasicInfoRec.PATIENT_NM)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_KNM, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPATIENT_KNM, pBasicInfoRec.PATIENT_KNM)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_NM, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_NM, pBasicInfoRec.PREVIOUS1_NM)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_KNM, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS1_KNM, pBasicInfoRec.PREVIOUS1_KNM)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_NM, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_NM, pBasicInfoRec.PREVIOUS2_NM)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_KNM, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREVIOUS2_KNM, pBasicInfoRec.PREVIOUS2_KNM)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmGENDER_CD, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmGENDER_CD, pBasicInfoRec.GENDER_CD)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT, clsDB.Enum_dbType.dbDateTime)
                 ' A birth date of DateTime.MinValue is treated like a missing one, so a
                 ' default-initialised date never reaches the database as a real value. Both cases
                 ' take the one-argument setVal.
                 If pBasicInfoRec.BIRTH_DT.HasValue AndAlso Not pBasicInfoRec.BIRTH_DT.Value.Equals(DateTime.MinValue) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.BIRTH_DT, pBasicInfoRec.BIRTH_DT.Value, False)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT, pBasicInfoRec.BIRTH_DT.Value, False)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.BIRTH_DT)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmBIRTH_DT)
                 End If
                 ' Parameters from BLOODTYPE_CD through MENOPAUSE_AGE are bound only in prdM mode,
                 ' because only the prdM INSERT lists those columns. If a column is added to or
@@ -1297,157 +1297,157 @@ Public NotInheritable Class clsQUAVOTEC_BASICINFO
                 ' or out of a prdM-only block as well. Otherwise the statement and its parameters
                 ' no longer agree.
                 If (prdmode = sqlQUAVOTEC_BASICINFO.Enum_PrdMode.prdM) Then
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.BLOODTYPE_CD, sqlQUAVOTEC_BASICINFO.BLOODTYPE_CD_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.BLOODTYPE_CD, pBasicInfoRec.BLOODTYPE_CD)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.RH_CD, sqlQUAVOTEC_BASICINFO.RH_CD_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.RH_CD, pBasicInfoRec.RH_CD)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.BLOOD_TRAN_CHK, sqlQUAVOTEC_BASICINFO.BLOOD_TRAN_CHK_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.BLOOD_TRAN_CHK, pBasicInfoRec.BLOOD_TRAN_CHK)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.RELATION_PATIENT_NO, sqlQUAVOTEC_BASICINFO.RELATION_PATIENT_NO_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.RELATION_PATIENT_NO, pBasicInfoRec.RELATION_PATIENT_NO)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.SMOKING_CHK, sqlQUAVOTEC_BASICINFO.SMOKING_CHK_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_CHK, pBasicInfoRec.SMOKING_CHK)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.SMOKING_START_AGE, sqlQUAVOTEC_BASICINFO.SMOKING_START_AGE_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmBLOODTYPE_CD, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmBLOODTYPE_CD, pBasicInfoRec.BLOODTYPE_CD)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmRH_CD, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmRH_CD, pBasicInfoRec.RH_CD)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmBLOOD_TRAN_CHK, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmBLOOD_TRAN_CHK, pBasicInfoRec.BLOOD_TRAN_CHK)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmRELATION_PATIENT_NO, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmRELATION_PATIENT_NO, pBasicInfoRec.RELATION_PATIENT_NO)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_CHK, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_CHK, pBasicInfoRec.SMOKING_CHK)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_START_AGE, clsDB.Enum_dbType.dbInt)
                     ' Counts and ages are checked only for HasValue, so a zero is written as 0 and
                     ' only a missing value takes the one-argument setVal. Dates differ because
                     ' they also treat DateTime.MinValue as missing.
                     If pBasicInfoRec.SMOKING_START_AGE.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_START_AGE, pBasicInfoRec.SMOKING_START_AGE.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_START_AGE, pBasicInfoRec.SMOKING_START_AGE.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_START_AGE)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_START_AGE)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.SMOKING_END_AGE, sqlQUAVOTEC_BASICINFO.SMOKING_END_AGE_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_END_AGE, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.SMOKING_END_AGE.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_END_AGE, pBasicInfoRec.SMOKING_END_AGE.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_END_AGE, pBasicInfoRec.SMOKING_END_AGE.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_END_AGE)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_END_AGE)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.SMOKING_COUNT, sqlQUAVOTEC_BASICINFO.SMOKING_COUNT_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_COUNT, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.SMOKING_COUNT.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_COUNT, pBasicInfoRec.SMOKING_COUNT.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_COUNT, pBasicInfoRec.SMOKING_COUNT.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_COUNT)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_COUNT)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.SMOKING_AGE, sqlQUAVOTEC_BASICINFO.SMOKING_AGE_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_AGE, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.SMOKING_AGE.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_AGE, pBasicInfoRec.SMOKING_AGE.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_AGE, pBasicInfoRec.SMOKING_AGE.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.SMOKING_AGE)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmSMOKING_AGE)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.DRINKING_CHK, sqlQUAVOTEC_BASICINFO.DRINKING_CHK_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.DRINKING_CHK, pBasicInfoRec.DRINKING_CHK)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_CHK, sqlQUAVOTEC_BASICINFO.PREGNANCY_CHK_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_CHK, pBasicInfoRec.PREGNANCY_CHK)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_COUNT, sqlQUAVOTEC_BASICINFO.PREGNANCY_COUNT_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmDRINKING_CHK, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmDRINKING_CHK, pBasicInfoRec.DRINKING_CHK)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_CHK, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_CHK, pBasicInfoRec.PREGNANCY_CHK)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_COUNT, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.PREGNANCY_COUNT.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_COUNT, pBasicInfoRec.PREGNANCY_COUNT.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_COUNT, pBasicInfoRec.PREGNANCY_COUNT.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.PREGNANCY_COUNT)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmPREGNANCY_COUNT)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CB_CHK, sqlQUAVOTEC_BASICINFO.CB_CHK_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.CB_CHK, pBasicInfoRec.CB_CHK)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CB_COUNT, sqlQUAVOTEC_BASICINFO.CB_COUNT_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCB_CHK, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCB_CHK, pBasicInfoRec.CB_CHK)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCB_COUNT, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.CB_COUNT.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.CB_COUNT, pBasicInfoRec.CB_COUNT.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCB_COUNT, pBasicInfoRec.CB_COUNT.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.CB_COUNT)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCB_COUNT)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.MENARCHE_AGE, sqlQUAVOTEC_BASICINFO.MENARCHE_AGE_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmMENARCHE_AGE, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.MENARCHE_AGE.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.MENARCHE_AGE, pBasicInfoRec.MENARCHE_AGE.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmMENARCHE_AGE, pBasicInfoRec.MENARCHE_AGE.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.MENARCHE_AGE)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmMENARCHE_AGE)
                     End If
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.MENOPAUSE_AGE, sqlQUAVOTEC_BASICINFO.MENOPAUSE_AGE_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmMENOPAUSE_AGE, clsDB.Enum_dbType.dbInt)
                     If pBasicInfoRec.MENOPAUSE_AGE.HasValue Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.MENOPAUSE_AGE, pBasicInfoRec.MENOPAUSE_AGE.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmMENOPAUSE_AGE, pBasicInfoRec.MENOPAUSE_AGE.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.MENOPAUSE_AGE)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmMENOPAUSE_AGE)
                     End If
                 End If
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.REMARKS, sqlQUAVOTEC_BASICINFO.REMARKS_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.REMARKS, pBasicInfoRec.REMARKS)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT, sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmREMARKS, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmREMARKS, pBasicInfoRec.REMARKS)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT, clsDB.Enum_dbType.dbDateTime)
                 ' The visit and discharge dates follow the birth-date rule: no value or
                 ' DateTime.MinValue goes through the one-argument setVal.
                 If pBasicInfoRec.FIRSTHSPVST_DT.HasValue AndAlso Not pBasicInfoRec.FIRSTHSPVST_DT.Value.Equals(DateTime.MinValue) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT, pBasicInfoRec.FIRSTHSPVST_DT.Value, False)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT, pBasicInfoRec.FIRSTHSPVST_DT.Value, False)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.FIRSTHSPVST_DT)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmFIRSTHSPVST_DT)
                 End If
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT, sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT, clsDB.Enum_dbType.dbDateTime)
                 If pBasicInfoRec.LASTHSPVST_DT.HasValue AndAlso Not pBasicInfoRec.LASTHSPVST_DT.Value.Equals(DateTime.MinValue) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT, pBasicInfoRec.LASTHSPVST_DT.Value, False)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT, pBasicInfoRec.LASTHSPVST_DT.Value, False)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTHSPVST_DT)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTHSPVST_DT)
                 End If
                 ' Code and text fields have no missing-value branch here. They are passed exactly
                 ' as the record holds them.
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.LASTDEPT_CD, sqlQUAVOTEC_BASICINFO.LASTDEPT_CD_SQLDbType)
-                .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTDEPT_CD, pBasicInfoRec.LASTDEPT_CD)
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT, sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmLASTDEPT_CD, clsDB.Enum_dbType.dbNVarChar)
+                .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTDEPT_CD, pBasicInfoRec.LASTDEPT_CD)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT, clsDB.Enum_dbType.dbDateTime)
                 If pBasicInfoRec.LASTLEFTHSP_DT.HasValue AndAlso Not pBasicInfoRec.LASTLEFTHSP_DT.Value.Equals(DateTime.MinValue) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT, pBasicInfoRec.LASTLEFTHSP_DT.Value, False)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT, pBasicInfoRec.LASTLEFTHSP_DT.Value, False)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTLEFTHSP_DT)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTLEFTHSP_DT)
                 End If
                 ' NATIONALITY_CD, the domicile fields and the contact fields appear only in the
                 ' prdM column list, so their parameters are bound only in that mode. prdMNG leaves
                 ' these columns out of the INSERT entirely.
                 If (prdmode = sqlQUAVOTEC_BASICINFO.Enum_PrdMode.prdM) Then
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.NATIONALITY_CD, sqlQUAVOTEC_BASICINFO.NATIONALITY_CD_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.NATIONALITY_CD, pBasicInfoRec.NATIONALITY_CD)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS_CD, sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS_CD_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS_CD, pBasicInfoRec.DOMICILE_ADDRESS_CD)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS, sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.DOMICILE_ADDRESS, pBasicInfoRec.DOMICILE_ADDRESS)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CONTACT_PATIENT_NM, sqlQUAVOTEC_BASICINFO.CONTACT_PATIENT_NM_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.CONTACT_PATIENT_NM, pBasicInfoRec.CONTACT_PATIENT_NM)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CONTACT_RELATION, sqlQUAVOTEC_BASICINFO.CONTACT_RELATION_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.CONTACT_RELATION, pBasicInfoRec.CONTACT_RELATION)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CONTACT_ZIP_CD, sqlQUAVOTEC_BASICINFO.CONTACT_ZIP_CD_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.CONTACT_ZIP_CD, pBasicInfoRec.CONTACT_ZIP_CD)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CONTACT_TELNUMBER, sqlQUAVOTEC_BASICINFO.CONTACT_TELNUMBER_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.CONTACT_TELNUMBER, pBasicInfoRec.CONTACT_TELNUMBER)
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.CONTACT_ADDRESS, sqlQUAVOTEC_BASICINFO.CONTACT_ADDRESS_SQLDbType)
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.CONTACT_ADDRESS, pBasicInfoRec.CONTACT_ADDRESS)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmNATIONALITY_CD, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmNATIONALITY_CD, pBasicInfoRec.NATIONALITY_CD)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS_CD, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS_CD, pBasicInfoRec.DOMICILE_ADDRESS_CD)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmDOMICILE_ADDRESS, pBasicInfoRec.DOMICILE_ADDRESS)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_PATIENT_NM, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_PATIENT_NM, pBasicInfoRec.CONTACT_PATIENT_NM)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_RELATION, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_RELATION, pBasicInfoRec.CONTACT_RELATION)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_ZIP_CD, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_ZIP_CD, pBasicInfoRec.CONTACT_ZIP_CD)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_TELNUMBER, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_TELNUMBER, pBasicInfoRec.CONTACT_TELNUMBER)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_ADDRESS, clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmCONTACT_ADDRESS, pBasicInfoRec.CONTACT_ADDRESS)
                 End If
                 ' NEW_REG_DT is bound in both modes, with the same MinValue rule as the other
                 ' dates.
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.NEW_REG_DT, sqlQUAVOTEC_BASICINFO.NEW_REG_DT_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT, clsDB.Enum_dbType.dbDateTime)
                 If pBasicInfoRec.NEW_REG_DT.HasValue AndAlso Not pBasicInfoRec.NEW_REG_DT.Value.Equals(DateTime.MinValue) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.NEW_REG_DT, pBasicInfoRec.NEW_REG_DT.Value, False)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT, pBasicInfoRec.NEW_REG_DT.Value, False)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.NEW_REG_DT)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmNEW_REG_DT)
                 End If
                 ' DATA_CAPTURE_DT is a prdM-only column. NEW_REG_DT, just above it, is written in
                 ' both modes.
                 If (prdmode = sqlQUAVOTEC_BASICINFO.Enum_PrdMode.prdM) Then
-                    .setParam("@" & sqlQUAVOTEC_BASICINFO.DATA_CAPTURE_DT, sqlQUAVOTEC_BASICINFO.DATA_CAPTURE_DT_SQLDbType)
+                    .setParam("@" & sqlQUAVOTEC_BASICINFO.itmDATA_CAPTURE_DT, clsDB.Enum_dbType.dbDateTime)
                     If pBasicInfoRec.DATA_CAPTURE_DT.HasValue AndAlso Not pBasicInfoRec.DATA_CAPTURE_DT.Value.Equals(DateTime.MinValue) Then
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.DATA_CAPTURE_DT, pBasicInfoRec.DATA_CAPTURE_DT.Value, False)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmDATA_CAPTURE_DT, pBasicInfoRec.DATA_CAPTURE_DT.Value, False)
                     Else
-                        .setVal("@" & sqlQUAVOTEC_BASICINFO.DATA_CAPTURE_DT)
+                        .setVal("@" & sqlQUAVOTEC_BASICINFO.itmDATA_CAPTURE_DT)
                     End If
                 End If
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD, sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD, clsDB.Enum_dbType.dbNVarChar)
                 ' When bLastUpdate is True, the record's LASTUPDUSER_CD is ignored and the login
                 ' id is written instead. When it is False, the record's value is kept, unless it
                 ' is Nothing or empty, in which case the login id is used as well.
                 If Not bLastUpdate AndAlso Not String.IsNullOrEmpty(pBasicInfoRec.LASTUPDUSER_CD) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD, pBasicInfoRec.LASTUPDUSER_CD)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD, pBasicInfoRec.LASTUPDUSER_CD)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTUPDUSER_CD, clsSysMst.getLoginId)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTUPDUSER_CD, clsSysMst.getLoginId)
                 End If
-                .setParam("@" & sqlQUAVOTEC_BASICINFO.LASTUPD_DT, sqlQUAVOTEC_BASICINFO.LASTUPD_DT_SQLDbType)
+                .setParam("@" & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT, clsDB.Enum_dbType.dbDateTime)
                 ' The time stamp follows the same rule. bLastUpdate True, no value, or
                 ' DateTime.MinValue all give Now, the local clock at the moment the parameters are
                 ' bound. This setVal call passes no third argument, unlike the other date
                 ' bindings.
                 If Not bLastUpdate AndAlso pBasicInfoRec.LASTUPD_DT.HasValue AndAlso Not pBasicInfoRec.LASTUPD_DT.Value.Equals(DateTime.MinValue) Then
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTUPD_DT, pBasicInfoRec.LASTUPD_DT.Value)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT, pBasicInfoRec.LASTUPD_DT.Value)
                 Else
-                    .setVal("@" & sqlQUAVOTEC_BASICINFO.LASTUPD_DT, Now)
+                    .setVal("@" & sqlQUAVOTEC_BASICINFO.itmLASTUPD_DT, Now)
                 End If
 
                 ' The statement and parameters bound above are executed once, and the result goes

@@ -456,9 +456,9 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 db.setSQL("SELECT OBJECT_NM, SERIAL_NO, LASTVALUE FROM QUAVOTEC_LASTVALUE WHERE USER_CD=@USER_CD AND FNC_CD=@FNC_CD AND PREFNC_CD = @PREFNC_CD" _
                         & " ORDER BY OBJECT_NM, SERIAL_NO", False)
 
-                db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
-                db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
+                db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
                 Dim result As Long = db.execQuery(GetType(datQUAVOTEC_LASTVALUE), arData, True)
 
                 If result > 0 Then
@@ -554,13 +554,13 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 db.setSQL(("SELECT OBJECT_NM, SERIAL_NO, LASTVALUE FROM QUAVOTEC_LASTVALUE WHERE USER_CD=@USER_CD AND FNC_CD=@FNC_CD AND PREFNC_CD = @PREFNC_CD#JOUKEN#" _
                         & " ORDER BY OBJECT_NM, SERIAL_NO").Replace("#JOUKEN#", sqlWhere), False)
 
-                db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
-                db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
+                db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
                 ' Parameter numbers follow the order names were added to objNames, so they match
                 ' the IN list built above.
                 For j As Integer = 0 To objNames.Count - 1
-                    db.setParam("@OBJECT_NM" & (j + 1).ToString, clsDB.Enum_DataType.NVarChar) : db.setVal("@OBJECT_NM" & (j + 1).ToString, objNames(j))
+                    db.setParam("@OBJECT_NM" & (j + 1).ToString, clsDB.Enum_dbType.dbNVarChar) : db.setVal("@OBJECT_NM" & (j + 1).ToString, objNames(j))
                 Next
                 Dim result As Long = db.execQuery(GetType(datQUAVOTEC_LASTVALUE), arData, True)
 
@@ -624,17 +624,17 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 db.setSQL("SELECT OBJECT_NM, SERIAL_NO, LASTVALUE FROM QUAVOTEC_LASTVALUE WHERE USER_CD=@USER_CD AND FNC_CD=@FNC_CD AND PREFNC_CD = @PREFNC_CD" _
                         & " AND OBJECT_NM IN(@JKN1,@JKN2,@JKN3,@JKN4,@JKN5,@JKN6,@JKN7,@JKN8) ORDER BY OBJECT_NM, SERIAL_NO", False)
 
-                db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", clsConst.CST_BRIVIVEL110F010_ID)
-                db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
-                db.setParam("@JKN1", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN1", clsConst.CST_MNGSIGN_F)
-                db.setParam("@JKN2", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN2", clsConst.CST_MNGSIGN_U)
-                db.setParam("@JKN3", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN3", clsConst.CST_MNGSIGN_A)
-                db.setParam("@JKN4", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN4", clsConst.CST_DSP_GRP1_FLG)
-                db.setParam("@JKN5", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN5", clsConst.CST_DSP_GRP2_FLG)
-                db.setParam("@JKN6", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN6", clsConst.CST_DSP_GRP3_FLG)
-                db.setParam("@JKN7", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN7", clsConst.CST_DSP_GRP4_FLG)
-                db.setParam("@JKN8", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN8", clsConst.CST_DSP_GRP5_FLG)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", clsConst.CST_BRIVIVEL110F010_ID)
+                db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                db.setParam("@JKN1", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN1", clsConst.CST_MNGSIGN_F)
+                db.setParam("@JKN2", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN2", clsConst.CST_MNGSIGN_U)
+                db.setParam("@JKN3", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN3", clsConst.CST_MNGSIGN_A)
+                db.setParam("@JKN4", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN4", clsConst.CST_DSP_GRP1_FLG)
+                db.setParam("@JKN5", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN5", clsConst.CST_DSP_GRP2_FLG)
+                db.setParam("@JKN6", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN6", clsConst.CST_DSP_GRP3_FLG)
+                db.setParam("@JKN7", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN7", clsConst.CST_DSP_GRP4_FLG)
+                db.setParam("@JKN8", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN8", clsConst.CST_DSP_GRP5_FLG)
                 Dim result As Long = db.execQuery(GetType(datQUAVOTEC_LASTVALUE), arData, True)
                 If result > 0 Then
                     ' The clone is taken before Finally clears arData, so the caller's list keeps
@@ -670,17 +670,17 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 db.setSQL("SELECT OBJECT_NM, SERIAL_NO, LASTVALUE FROM QUAVOTEC_LASTVALUE WHERE USER_CD=@USER_CD AND FNC_CD=@FNC_CD AND PREFNC_CD = @PREFNC_CD" _
                         & " AND OBJECT_NM IN(@JKN1,@JKN2,@JKN3,@JKN4,@JKN5,@JKN6,@JKN7,@JKN8) ORDER BY OBJECT_NM, SERIAL_NO", False)
 
-                db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", clsConst.CST_BRIVIVEL140F010_ID)
-                db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
-                db.setParam("@JKN1", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN1", clsConst.CST_MNGSIGN_F)
-                db.setParam("@JKN2", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN2", clsConst.CST_MNGSIGN_U)
-                db.setParam("@JKN3", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN3", clsConst.CST_MNGSIGN_A)
-                db.setParam("@JKN4", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN4", clsConst.CST_DSP_GRP1_FLG)
-                db.setParam("@JKN5", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN5", clsConst.CST_DSP_GRP2_FLG)
-                db.setParam("@JKN6", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN6", clsConst.CST_DSP_GRP3_FLG)
-                db.setParam("@JKN7", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN7", clsConst.CST_DSP_GRP4_FLG)
-                db.setParam("@JKN8", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN8", clsConst.CST_DSP_GRP5_FLG)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", clsConst.CST_BRIVIVEL140F010_ID)
+                db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                db.setParam("@JKN1", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN1", clsConst.CST_MNGSIGN_F)
+                db.setParam("@JKN2", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN2", clsConst.CST_MNGSIGN_U)
+                db.setParam("@JKN3", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN3", clsConst.CST_MNGSIGN_A)
+                db.setParam("@JKN4", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN4", clsConst.CST_DSP_GRP1_FLG)
+                db.setParam("@JKN5", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN5", clsConst.CST_DSP_GRP2_FLG)
+                db.setParam("@JKN6", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN6", clsConst.CST_DSP_GRP3_FLG)
+                db.setParam("@JKN7", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN7", clsConst.CST_DSP_GRP4_FLG)
+                db.setParam("@JKN8", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN8", clsConst.CST_DSP_GRP5_FLG)
                 Dim result As Long = db.execQuery(GetType(datQUAVOTEC_LASTVALUE), arData, True)
                 If result > 0 Then
                     Return CType(arData.Clone, ArrayList)
@@ -715,25 +715,25 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 db.setSQL("SELECT OBJECT_NM, SERIAL_NO, LASTVALUE FROM QUAVOTEC_LASTVALUE WHERE USER_CD=@USER_CD AND FNC_CD=@FNC_CD AND PREFNC_CD = @PREFNC_CD" _
                         & " AND OBJECT_NM IN(@JKN1,@JKN2,@JKN3,@JKN4,@JKN5,@JKN6,@JKN7,@JKN8,@JKN9,@JKN10,@JKN11,@JKN12,@JKN13,@JKN14,@JKN15,@JKN16) ORDER BY OBJECT_NM, SERIAL_NO", False)
 
-                db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", clsConst.CST_BRIVIVEL190F010_ID)
-                db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
-                db.setParam("@JKN1", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN1", clsConst.CST_MDFR1_BTN)
-                db.setParam("@JKN2", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN2", clsConst.CST_MDFR2_BTN)
-                db.setParam("@JKN3", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN3", clsConst.CST_MDFR3_BTN)
-                db.setParam("@JKN4", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN4", clsConst.CST_MDFR4_BTN)
-                db.setParam("@JKN5", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN5", clsConst.CST_MDFR5_BTN)
-                db.setParam("@JKN6", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN6", clsConst.CST_MDFR6_BTN)
-                db.setParam("@JKN7", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN7", clsConst.CST_MDFR7_BTN)
-                db.setParam("@JKN8", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN8", clsConst.CST_MDFR8_BTN)
-                db.setParam("@JKN9", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN9", clsConst.CST_MDFR1_CONPOSIDIV)
-                db.setParam("@JKN10", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN10", clsConst.CST_MDFR2_CONPOSIDIV)
-                db.setParam("@JKN11", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN11", clsConst.CST_MDFR3_CONPOSIDIV)
-                db.setParam("@JKN12", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN12", clsConst.CST_MDFR4_CONPOSIDIV)
-                db.setParam("@JKN13", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN13", clsConst.CST_MDFR5_CONPOSIDIV)
-                db.setParam("@JKN14", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN14", clsConst.CST_MDFR6_CONPOSIDIV)
-                db.setParam("@JKN15", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN15", clsConst.CST_MDFR7_CONPOSIDIV)
-                db.setParam("@JKN16", clsDB.Enum_DataType.NVarChar) : db.setVal("@JKN16", clsConst.CST_MDFR8_CONPOSIDIV)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", clsConst.CST_BRIVIVEL190F010_ID)
+                db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                db.setParam("@JKN1", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN1", clsConst.CST_MDFR1_BTN)
+                db.setParam("@JKN2", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN2", clsConst.CST_MDFR2_BTN)
+                db.setParam("@JKN3", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN3", clsConst.CST_MDFR3_BTN)
+                db.setParam("@JKN4", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN4", clsConst.CST_MDFR4_BTN)
+                db.setParam("@JKN5", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN5", clsConst.CST_MDFR5_BTN)
+                db.setParam("@JKN6", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN6", clsConst.CST_MDFR6_BTN)
+                db.setParam("@JKN7", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN7", clsConst.CST_MDFR7_BTN)
+                db.setParam("@JKN8", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN8", clsConst.CST_MDFR8_BTN)
+                db.setParam("@JKN9", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN9", clsConst.CST_MDFR1_CONPOSIDIV)
+                db.setParam("@JKN10", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN10", clsConst.CST_MDFR2_CONPOSIDIV)
+                db.setParam("@JKN11", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN11", clsConst.CST_MDFR3_CONPOSIDIV)
+                db.setParam("@JKN12", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN12", clsConst.CST_MDFR4_CONPOSIDIV)
+                db.setParam("@JKN13", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN13", clsConst.CST_MDFR5_CONPOSIDIV)
+                db.setParam("@JKN14", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN14", clsConst.CST_MDFR6_CONPOSIDIV)
+                db.setParam("@JKN15", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN15", clsConst.CST_MDFR7_CONPOSIDIV)
+                db.setParam("@JKN16", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@JKN16", clsConst.CST_MDFR8_CONPOSIDIV)
                 Dim result As Long = db.execQuery(GetType(datQUAVOTEC_LASTVALUE), arData, True)
                 If result > 0 Then
                     Return CType(arData.Clone, ArrayList)
@@ -848,9 +848,9 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 '該当機能・ユーザの設定を削除
                 db.setSQL("DELETE FROM QUAVOTEC_LASTVALUE WHERE USER_CD = @USER_CD AND FNC_CD = @FNC_CD AND PREFNC_CD = @PREFNC_CD", False)
 
-                db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
-                db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
+                db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
                 result1 = db.execNonQuery(False)
 
                 For i As Integer = 0 To (arData.Count - 1)
@@ -867,14 +867,14 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                     End If
                     db.setSQL("INSERT INTO QUAVOTEC_LASTVALUE ( USER_CD, FNC_CD, PREFNC_CD, OBJECT_NM, SERIAL_NO, LASTVALUE, LASTUPDUSER_CD, LASTUPD_DT ) VALUES (@USER_CD,@FNC_CD,@PREFNC_CD,@OBJECT_NM,@SERIAL_NO,@LASTVALUE,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
 
-                    db.setParam("@USER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
-                    db.setParam("@FNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
-                    db.setParam("@PREFNC_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
-                    db.setParam("@OBJECT_NM", clsDB.Enum_DataType.NVarChar) : db.setVal("@OBJECT_NM", strOBJ)
-                    db.setParam("@SERIAL_NO", clsDB.Enum_DataType.Int) : db.setVal("@SERIAL_NO", rowNo)
-                    db.setParam("@LASTVALUE", clsDB.Enum_DataType.NVarChar) : db.setVal("@LASTVALUE", ctlValue.Value.ToString, IIf(ctlValue.Value.ToString() Is Nothing, True, False))
-                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DataType.NVarChar) : db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                    db.setParam("@LASTUPD_DT", clsDB.Enum_DataType.DateTime) : db.setVal("@LASTUPD_DT", System.DateTime.Now)
+                    db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@USER_CD", clsSysMst.getLoginId)
+                    db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@FNC_CD", strOBJ_NM)
+                    db.setParam("@PREFNC_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@PREFNC_CD", strPREOBJ_NM)
+                    db.setParam("@OBJECT_NM", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@OBJECT_NM", strOBJ)
+                    db.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt) : db.setVal("@SERIAL_NO", rowNo)
+                    db.setParam("@LASTVALUE", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@LASTVALUE", ctlValue.Value.ToString, IIf(ctlValue.Value.ToString() Is Nothing, True, False))
+                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar) : db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
+                    db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime) : db.setVal("@LASTUPD_DT", System.DateTime.Now)
 
                     Try
                         result1 = db.execNonQuery(False)

@@ -35,8 +35,8 @@ Public Class clsQUAVOTEC_STARTSTATUS
                db.setSQL("DELETE FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM=@HOST_NM AND FNC_CD=@FNC_CD", False)
 
 			'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
 
 			'-----------------------------------------------
 			'   各パラメータに値を設定
@@ -80,9 +80,9 @@ Public Class clsQUAVOTEC_STARTSTATUS
                db.setSQL("DELETE FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM=@HOST_NM AND FNC_CD=@FNC_CD AND PATIENT_NO=@PATIENT_NO", False)
 
 			'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
 			'-----------------------------------------------
 			'   各パラメータに値を設定
@@ -129,14 +129,14 @@ Public Class clsQUAVOTEC_STARTSTATUS
                )
 
 			'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@START_DT", clsDB.Enum_DbType.DateTime)
-			db.setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@FNC_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@PRD_NO", clsDB.Enum_DbType.Int)
-			db.setParam("@PRD_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-               db.setParam("@USER_CD", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
+			db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@FNC_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@PRD_NO", clsDB.Enum_dbType.dbInt)
+			db.setParam("@PRD_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+               db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
 
 			'-----------------------------------------------
 			'   各パラメータに値を設定
@@ -189,7 +189,7 @@ Public Class clsQUAVOTEC_STARTSTATUS
                db.setSQL("SELECT HOST_NM,START_DT,FNC_CD,FNC_NM,PRD_NO,PRD_NM,PATIENT_NO,USER_CD FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM<>@HOST_NM AND FNC_CD<>'BT4Menu'", False)
 
 			'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
 
 			'-----------------------------------------------
 			'   各パラメータに値を設定
@@ -244,8 +244,8 @@ Public Class clsQUAVOTEC_STARTSTATUS
                              " WHERE HOST_NM=@HOST_NM AND FNC_CD=@FNC_CD", False)
 
 				'パラメーターの設定
-				.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-                   .setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
+				.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+                   .setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
 
 				'-----------------------------------------------
 				'   各パラメータに値を設定
@@ -289,9 +289,9 @@ Public Class clsQUAVOTEC_STARTSTATUS
                          " WHERE HOST_NM=@HOST_NM AND FNC_CD=@FNC_CD", False)
 
 			'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-               db.setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
-               db.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+               db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
+               db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
 
 			'-----------------------------------------------

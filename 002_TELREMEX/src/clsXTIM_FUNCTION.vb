@@ -37,14 +37,14 @@ Public Class clsXTIM_FUNCTION
                )
 
 			'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@START_DT", clsDB.Enum_DbType.DateTime)
-			db.setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@FNC_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@PRD_NO", clsDB.Enum_DbType.Int)
-			db.setParam("@PRD_NM", clsDB.Enum_DbType.NVarChar)
-			db.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-               db.setParam("@USER_CD", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
+			db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@FNC_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@PRD_NO", clsDB.Enum_dbType.dbInt)
+			db.setParam("@PRD_NM", clsDB.Enum_dbType.dbNVarChar)
+			db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+               db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
 
 			'-----------------------------------------------
 			'   各パラメータに値を設定
@@ -97,7 +97,7 @@ Public Class clsXTIM_FUNCTION
                db.setSQL("SELECT HOST_NM,START_DT,FNC_CD,FNC_NM,PRD_NO,PRD_NM,PATIENT_NO,USER_CD FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM<>@HOST_NM AND FNC_CD<>'BT4Menu'", False)
 
                'パラメーターの設定
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
 
                '-----------------------------------------------
                '   各パラメータに値を設定
@@ -147,8 +147,8 @@ Public Class clsXTIM_FUNCTION
                              " WHERE HOST_NM=@HOST_NM AND FNC_CD=@FNC_CD", False)
 
                    'パラメーターの設定
-                   .setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-                   .setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
+                   .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+                   .setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
 
                    '-----------------------------------------------
                    '   各パラメータに値を設定
@@ -194,9 +194,9 @@ Public Class clsXTIM_FUNCTION
                '-----------------------------------------------
                '   パラメーター作成
                '-----------------------------------------------
-               db.setParam("@HOST_NM", clsDB.Enum_DbType.NVarChar)
-               db.setParam("@FNC_CD", clsDB.Enum_DbType.NVarChar)
-               db.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
+               db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+               db.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
+               db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
 
                '-----------------------------------------------

@@ -1,5 +1,5 @@
 Imports System.Xml.Serialization
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 
 Public Class datEnv

@@ -690,6 +690,13 @@ Public Class frmBase
 
     End Function
 
+    '   確認メッセージ呼び出し（MsgBoxStyle指定：はい・いいえに既定ボタン等を重ねる）
+    Public Function confMsg(ByVal errNo As String, _
+                            ByVal style As MsgBoxStyle, _
+                            ByVal ParamArray prm() As String) As MsgBoxResult
+        Return MsgBox(ctlMsg.getMessage(Me.Name, errNo, prm), MsgBoxStyle.YesNo Or style, Me.Text)
+    End Function
+
     '*******************************************************************************
     '*  機能   : confMsg
     '*  処理内容　: 確認メッセージ呼び出し（戻り値付き）
@@ -2208,7 +2215,7 @@ Public Class frmBase
                                     ' modal dialog blocks until the user answers. It then returns
                                     ' False without registering this screen.
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2241,7 +2248,7 @@ Public Class frmBase
                                                     ' together.
                                                     If item.FNC_CD = "RALMEVO010F010" Or item.FNC_CD = "RALMEVO030F010" Or Me.Name = "RALMEVO010F010" Or Me.Name = "RALMEVO030F010" Then
                                                         If db.statTran Then
-                                                            db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                                            db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                                         End If
                                                         Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2262,7 +2269,7 @@ Public Class frmBase
                                 If Array.IndexOf(CST_MAST_CD, item.FNC_CD) > -1 Then
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2277,7 +2284,7 @@ Public Class frmBase
                                 Array.IndexOf(CST_SYSONLY_CD, Me.Name) > -1 Then
 
                                 If db.statTran Then
-                                    db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                 End If
                                 Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2289,7 +2296,7 @@ Public Class frmBase
                                 ' screens on different terminals do not block each other.
                                 If item.HOST_NM = clsConst.CST_HOST_NM AndAlso Array.IndexOf(CST_TOKE_CD, item.FNC_CD) > -1 Then
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2305,7 +2312,7 @@ Public Class frmBase
                                 If item.HOST_NM = clsConst.CST_HOST_NM AndAlso item.FNC_CD = Me.Name Then
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Call Me.showMsg("E0012", CST_START, Nothing)
                                     Return False
@@ -2337,13 +2344,13 @@ Public Class frmBase
                     Call c.insStartStatus(db, d)
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.COMMIT)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit)
                     End If
 
                 Catch ex As Exception
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     Throw
 
@@ -2430,7 +2437,7 @@ Public Class frmBase
                                 If item.FNC_CD = key Then
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2453,7 +2460,7 @@ Public Class frmBase
                                                 If dtFunction.Rows.Count > 0 And dtFunctionLst.Rows.Count > 0 Then
                                                     If rowFunction("PRD_NO_TRUE").ToString = rowFunctionLst("PRD_NO_TRUE").ToString Then
                                                         If db.statTran Then
-                                                            db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                                            db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                                         End If
                                                         Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2468,7 +2475,7 @@ Public Class frmBase
 
                             ' 他の画面が起動している場合はエラー
                             If db.statTran Then
-                                db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack)
                             End If
                             ' Reaching this line means the status list held at least one row. So
                             ' this overload refuses every start unless the list is empty, and the
@@ -2496,13 +2503,13 @@ Public Class frmBase
                     Call c.insStartStatus(db, d)
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.COMMIT)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit)
                     End If
 
                 Catch ex As Exception
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     Throw
 
@@ -2586,7 +2593,7 @@ Public Class frmBase
                                 If item.FNC_CD = key Then
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2609,7 +2616,7 @@ Public Class frmBase
                                                     If rowFunction("PRD_NO_TRUE").ToString = rowFunctionLst("PRD_NO_TRUE").ToString Then
                                                         If item.FNC_CD = "RALMEVO010F010" Or item.FNC_CD = "RALMEVO030F010" Or Me.Name = "RALMEVO010F010" Or Me.Name = "RALMEVO030F010" Then
                                                             If db.statTran Then
-                                                                db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                                                db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                                             End If
                                                             Me.showMsg("E0018", item.FNC_NM, item.HOST_NM)
 
@@ -2629,7 +2636,7 @@ Public Class frmBase
                             If item.HOST_NM = clsConst.CST_HOST_NM AndAlso item.FNC_CD = Me.Name Then
 
                                 If db.statTran Then
-                                    db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                 End If
                                 Call Me.showMsg("E0012", CST_START, Nothing)
                                 Return False
@@ -2642,7 +2649,7 @@ Public Class frmBase
                                 ' Reached when an open row on any host already holds this patient
                                 ' number.
                                 If db.statTran Then
-                                    db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                 End If
                                 Me.showMsg("E0019", item.HOST_NM, pPno)
 
@@ -2671,13 +2678,13 @@ Public Class frmBase
                     Call c.insStartStatus(db, d)
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.COMMIT)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit)
                     End If
 
                 Catch ex As Exception
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     Throw
 
@@ -2958,7 +2965,7 @@ Public Class frmBase
                                 If item.PATIENT_NO = pPatientNo Then
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     'エラーメッセージ
                                     Me.showMsg("E0019", item.HOST_NM, pPatientNo)
@@ -2976,13 +2983,13 @@ Public Class frmBase
                     Call c.updStartStatus(db, Name, pPatientNo)
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.COMMIT)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit)
                     End If
 
                 Catch ex As Exception
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     Throw
 
@@ -3040,13 +3047,13 @@ Public Class frmBase
                     Call c.delStartStatus(db, clsConst.CST_HOST_NM, Me.Name)
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.COMMIT)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit)
                     End If
 
                 Catch ex As Exception
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     Throw
 
@@ -3100,13 +3107,13 @@ Public Class frmBase
                     Call c.delStartStatus(db, clsConst.CST_HOST_NM, Me.Name, pPatientNo)
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.COMMIT)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit)
                     End If
 
                 Catch ex As Exception
 
                     If db.statTran Then
-                        db.ctlTran(clsDB.ctlTranMode.ROLLBACK)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     Throw
 

@@ -20,6 +20,7 @@ Public NotInheritable Class sqlQUAVOTEC_BASICINFO
 #Region "･･･定数･･･"
 
     '== DB Column Name ==
+    Public Const TblNm As String = "QUAVOTEC_BASICINFO"
     Public Const itmPATIENT_NO As String = "PATIENT_NO"
     ''' <summary>
     ''' These names are declared in the same order as the columns of sqlBasicInfo_OneRec and both

@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 
 ''' <summary>
 ''' Shared base for exporting a grid query to an Excel workbook built from a template. Subclasses
@@ -93,7 +93,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
     '**
     Public Overridable Function exeExcel() As Boolean
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeExcel" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeExcel" _
                          , "診療情報管理", CST_LOG_CLASS, "出力・プレビュー処理 START")
 
         Dim com As BRIVIVEL.clsCom = Nothing
@@ -252,7 +252,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
     ''' </summary>
     Protected Overridable Function chkSheetName(ExcelSheet As ArrayList, ChkSheet As String()) As Boolean
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "chkSheetName" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "chkSheetName" _
                 , "診療情報管理", CST_LOG_CLASS, "シート存在確認 START")
 
         Try
@@ -276,7 +276,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
     ''' </summary>
     Protected Overridable Function getData() As DataTable
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getData" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getData" _
                     , "診療情報管理", CST_LOG_CLASS, "データ取得 START")
 
         Dim dt As DataTable = Nothing
@@ -427,7 +427,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
     ''' </param>
     Protected Overridable Sub setWork(ByVal db As clsDB, ByRef pDgv As DataGridView _
                              , Optional ByVal type As clsMakeWork.ENUM_SEARCH_WORK_KEY = clsMakeWork.ENUM_SEARCH_WORK_KEY.AUTO)
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setWork" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setWork" _
                 , "診療情報管理", CST_LOG_CLASS, "ワークの作成 START")
         Try
             Using work As New clsMakeWork
@@ -465,7 +465,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                                            , ByRef xlRange As BRIVIVEL.clsExcelRange _
                                            , ByRef dt As DataTable)
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setParamSheet" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setParamSheet" _
                               , "診療情報管理", CST_LOG_CLASS, "パラメータシート設定 START")
 
         Dim strStyle As String
@@ -510,7 +510,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                                         , ByRef posHome As BRIVIVEL.clsExcel.PosInfo _
                                         , ByRef dt As DataTable)
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setSheet" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setSheet" _
                       , "診療情報管理", CST_LOG_CLASS, "シートにデータ設定 START")
 
         Try
@@ -572,7 +572,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 
         ' Groups consecutive columns with the same type into one setFormat call. For String,
         ' String, DateTime this gives "@" for columns 1–2 and "yyyy/MM/dd" for column 3.
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setSheetFormat" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setSheetFormat" _
                      , "診療情報管理", CST_LOG_CLASS, "データシート書式設定 START")
 
         Dim intCol As Integer
@@ -648,7 +648,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                                         , ByVal cnt As Integer _
                                         , ByVal format As String)
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "SetFormat" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "SetFormat" _
                         , "診療情報管理", CST_LOG_CLASS, "書式設定 START")
 
         Try
@@ -679,7 +679,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                                              , Optional ByVal StratCol As Integer = 0 _
                                              , Optional ByVal CntCol As Integer = -1) As Object(,)
 
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "cnvDt2Ary" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "cnvDt2Ary" _
                 , "診療情報管理", CST_LOG_CLASS, "データテーブル変換 START")
 
         Dim aryWork(,) As Object
@@ -757,7 +757,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 #Region " ヘッダー用文字列取得 "
     Protected Overridable Function getHeaderAry(Optional ByVal StratCol As Integer = 0 _
                                                     , Optional ByVal CntCol As Integer = -1) As String(,)
-        logEx(logLevel.DEBUG_LEVEL, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getHeaderAry" _
+        logEx(logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getHeaderAry" _
                         , "診療情報管理", CST_LOG_CLASS, "データ部タイトル取得 START")
 
         Dim aryHead() As String

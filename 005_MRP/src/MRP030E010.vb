@@ -35,7 +35,7 @@ Public Class MRP030E010
 		' to QUAVOTEC_BASICINFO drops any work row that has no basic record. Every other table is
 		' LEFT JOINed, so missing death, admission, address or lending data leaves those cells
 		' empty and the patient is still output.
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
 		' Admission (h) and address (bc) are matched on the NEW_HSP_NO and NEW_CH_NO of the
 		' work row, so only that one admission is exported, not the whole history. Lending (l)
@@ -405,7 +405,7 @@ Public Class MRP030E010
 		' Titles are matched to the SELECT columns by position, not by name. Adding, removing
 		' or reordering a column in getSelectSql needs the same change here, or every title
 		' after that point shifts.
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
 
 		Try
 			' {0} is a format placeholder standing where h.BYOREKI_NO is selected, between the

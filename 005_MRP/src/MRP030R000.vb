@@ -99,7 +99,7 @@ Public Class MRP030R000
 		' the connection, then print. Clearing first keeps rows from an earlier run under the
 		' same host out of this report. Returns False when no print setting exists for this
 		' form and class name, or when printing fails.
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理 START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理 START")
 
 		'諸変数定義
 		Dim clsXTM_Mst As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS = Nothing
@@ -162,7 +162,7 @@ Public Class MRP030R000
 	''' </summary>
 	''' <returns>String : ワーク削除SQL文</returns>
 	Protected Overridable Function getDelSql() As String
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
 
 		Try
 			If Me.pMakeWork Then
@@ -180,7 +180,7 @@ Public Class MRP030R000
 	''' </summary>
 	''' <returns>BRIVIVEL.datHeader : ヘッダーデータクラス</returns>
 	Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集 START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集 START")
 
 		Dim datHeader As BRIVIVEL.datHeader
 		Try
@@ -205,7 +205,7 @@ Public Class MRP030R000
 	Protected Overridable Function setWorkData(ByVal db As TELREMEX.clsDB) As Boolean
 		'諸変数定義
 		Dim i As Integer
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成 START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成 START")
 
 		Dim dr As DataRow = Nothing		'データ行
 		Dim rowdgv As DataGridViewRow	'対象行
@@ -264,7 +264,7 @@ Public Class MRP030R000
 	''' <param name="db">DBインスタンス</param>
 	''' <param name="type">SQL操作区分</param>
 	Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)
-		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定 START")
+		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定 START")
 
 		Try
 			With db
@@ -285,8 +285,8 @@ Public Class MRP030R000
 								"@LASTUPD_DT" + _
 								")", False)
 						'パラメータ設定
-						.setParam("@DSPORDER", clsDB.ParamType.Integer)
-						.setParam("@PATIENT_NO", clsDB.ParamType.Nvarchar)
+						.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+						.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 					Case ENUM_SQLTYPE.UPD
 						'ワークテーブル更新処理
 						.setSQL("" + _
@@ -309,13 +309,13 @@ Public Class MRP030R000
 				End Select
 
 				'パラメータ設定
-				.setParam("@HOST_NM", clsDB.ParamType.Nvarchar)
+				.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
 				' Every work statement is scoped by this host name, which keeps one machine's
 				' work rows apart from another's.
 				.setVal("@HOST_NM", clsConst.CST_HOST_NM)
-				.setParam("@LASTUPDUSER_CD", clsDB.ParamType.Nvarchar)
+				.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
 				.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
-				.setParam("@LASTUPD_DT", clsDB.ParamType.datetime)
+				.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 				.setVal("@LASTUPD_DT", Date.Now)
 			End With
 		Catch ex As Exception

@@ -76,7 +76,7 @@ Public Class MRP030R030
 
 #Region "Method"
     Private Sub setSql2(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE2, ByVal DeathLctCd As String)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                     "setSql2", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定 START")
 
         Try
@@ -272,7 +272,7 @@ Public Class MRP030R030
     ''' such row. The caller passes the result on unchanged.
     ''' </summary>
     Private Function getDeathLctCd(ByVal db As clsDB) As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                     "getDeathLctCd", "診療情報管理", CST_LOG_CLASS, "院内死亡場所コード取得 START")
         Try
             Using dtm As New DataTable
@@ -306,7 +306,7 @@ Public Class MRP030R030
         '親処理チェック
         If Not MyBase.setWorkData(db) Then Return False
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
              "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成 START")
         ' When pMakeWork2 is False, MTW_SEARCH_DISEASE is left as it was, including rows from an
         ' earlier run on this host.

@@ -16,7 +16,7 @@ Public Class MRP040E010
     '------------------------------------------------------------------------------------------
     ' 機能:コンストラクタ
     ' 返値:なし
-    ' 引数: ByVal pForm As XCM.frmBase              [IN ]親フォーム
+    ' 引数: ByVal pForm As TELREMEX.frmBase              [IN ]親フォーム
     ' 　　　ByVal pDgv As System.Windows.Forms.DataGridView  [IN ]データグリッドビュー
     ' 　　　ByVal pTempFile As String               [IN ]テンプレート名
     ' 　　　ByVal pPutName As String                [IN ]出力ファイル名
@@ -37,7 +37,7 @@ Public Class MRP040E010
     ' 備考:
     '------------------------------------------------------------------------------------------
     Protected Overrides Function getSelectSql() As String
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         ' LendParam is set on every call, before the SQL is returned. The @LENDUNIT_,
         ' @LENDITEM_, @CHK_, @FLG_ and @HOST_NM parameters used in the query are not added by
@@ -393,12 +393,12 @@ Public Class MRP040E010
     '------------------------------------------------------------------------------------------
     ' 機能:SQLパラメータの追加
     ' 返値:なし
-    ' 引数: ByVal db As XCM.clsDB                   [IN ]DBクラス
+    ' 引数: ByVal db As TELREMEX.clsDB                   [IN ]DBクラス
     ' 機能説明: Excel出力用SQLのパラメータを追加する
     ' 備考:
     '------------------------------------------------------------------------------------------
     Protected Overrides Sub addParam(ByVal db As TELREMEX.clsDB)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
 
         Try
 
@@ -429,7 +429,7 @@ Public Class MRP040E010
     ' 備考:
     '------------------------------------------------------------------------------------------
     Protected Overrides Function getHeader() As String
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
 
         ' This starts as Nothing, and &= treats Nothing as an empty string, so the first
         ' append needs no special case.

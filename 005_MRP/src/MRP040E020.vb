@@ -1,6 +1,6 @@
 Imports TELREMEX
 Imports XCM.clsCast
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsSQLConst
 Imports XCM.clsMedproConst
 Imports XCM.clsMedproUtility
@@ -72,7 +72,7 @@ Public Class MRP040E020
     ''' <param name="type">検索対象ワークTBLに渡すKEY</param>
     ''' <remarks>デフォルト:データグリッドのカーソル位置</remarks>
     Protected Overrides Sub setWork(ByVal db As TELREMEX.clsDB, ByRef pDgv As System.Windows.Forms.DataGridView, Optional ByVal type As clsMakeWork.ENUM_SEARCH_WORK_KEY = clsMakeWork.ENUM_SEARCH_WORK_KEY.AUTO)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWork", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "ワークの作成 START" _
@@ -94,7 +94,7 @@ Public Class MRP040E020
     End Sub
 
     Protected Overrides Function getSelectSql() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "Excel出力用SQLを取得 START" _
@@ -660,7 +660,7 @@ Public Class MRP040E020
     ''' <returns>編集後データ</returns>
     ''' <remarks>編集後データ<value>String</value></remarks>
     Protected Overrides Function getHeader() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                 Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", _
                 "診療情報管理", CST_LOG_CLASS, _
                 "データ部タイトル START" _
@@ -759,7 +759,7 @@ Public Class MRP040E020
                                      ByRef xlOSheet As BRIVIVEL.clsExcelSheet, _
                                      ByRef posHome As BRIVIVEL.clsExcel.PosInfo, _
                                      ByRef dt As DataTable)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
             Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSheet", _
             "診療情報管理", CST_LOG_CLASS, _
             "シートにデータ設定 START" _

@@ -136,7 +136,7 @@ Public Class MRP040R000
     Public Overridable Function exeReport() As Boolean
         ' Returns False when no settings row exists or AcPrint fails. Any exception is passed
         ' on to the caller.
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "印刷・プレビュー処理")
@@ -208,7 +208,7 @@ Public Class MRP040R000
     Protected Overridable Function getDelSql() As String()
         ' Returns the statements that clear this host's work rows, or an empty array when no
         ' work table is built.
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "ワーク削除SQL取得 START")
@@ -234,7 +234,7 @@ Public Class MRP040R000
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function getHeaderData() As datHeader
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "ヘッダ情報編集")
@@ -270,7 +270,7 @@ Public Class MRP040R000
         ' Fills the work table either from the selected grid rows or from LORRIRIA_HSP for one
         ' patient. It then copies in the patient, admission and loan details. Returns False
         ' when no work row for this host was updated.
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "ワークデータ作成")
@@ -337,7 +337,7 @@ Public Class MRP040R000
     Protected Overridable Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
         ' Sets the SQL text and parameters for the given statement type. The host, user and
         ' timestamp parameters are added last, for every type except DEL.
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "SQL文/パラメータ設定")
@@ -365,10 +365,10 @@ Public Class MRP040R000
                                 ",@LASTUPDUSER_CD" & _
                                 ",@LASTUPD_DT" & _
                                 ")", False)
-                        .setParam("@DSPORDER", clsDB.Enum_DbType.Int)                        '' No
-                        .setParam("@PATIENT_NO", clsDB.Enum_DbType.VarChar)                ''患者番号
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Int)                 ''入院履歴番号（最大）
-                        .setParam("@HSP_DAYS", clsDB.Enum_DbType.Int)                       ''入院日数
+                        .setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)                        '' No
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)                ''患者番号
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)                 ''入院履歴番号（最大）
+                        .setParam("@HSP_DAYS", clsDB.Enum_dbType.dbInt)                       ''入院日数
 
                     Case ENUM_SQLTYPE.INS_KEY
                         ' With pHspNo 0, all admissions of the patient are copied. DSPORDER
@@ -424,17 +424,17 @@ Public Class MRP040R000
                                     " PATIENT_NO = @PATIENT_NO " & _
                                     " AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
                             ' Only this branch uses @HSP_HISTORY_NO.
-                            .setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Int)                 ''入院履歴番号（最大）
+                            .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)                 ''入院履歴番号（最大）
                             .setVal("@HSP_HISTORY_NO", pHspNo, False)                                   ''入院履歴No
                         End If
-                        .setParam("@PATIENT_NO", clsDB.Enum_DbType.VarChar)                ''患者番号
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)                ''患者番号
                         .setVal("@PATIENT_NO", pPatientNo, False)                               ''患者番号
                         ' HSP_DAYS keeps the stored value once it is nonzero or a discharge
                         ' date exists. An admission dated today gets INIT_HSP_DAY. Otherwise
                         ' the day difference plus @NISUU_PLUS is used.
-                        .setParam("@SYSDATE", clsDB.Enum_DbType.DateTime)                       ''システム日付
-                        .setParam("@NISUU_INIT", clsDB.Enum_DbType.Int)
-                        .setParam("@NISUU_PLUS", clsDB.Enum_DbType.Int)
+                        .setParam("@SYSDATE", clsDB.Enum_dbType.dbDateTime)                       ''システム日付
+                        .setParam("@NISUU_INIT", clsDB.Enum_dbType.dbInt)
+                        .setParam("@NISUU_PLUS", clsDB.Enum_dbType.dbInt)
                         ' Only the date is passed, so the time of day does not enter the
                         ' equality test with HSP_DT.
                         .setVal("@SYSDATE", Now.ToString("yyyy/MM/dd"))             ''システム日付
@@ -520,24 +520,24 @@ Public Class MRP040R000
                                 "                              AND cm.HSP_HISTORY_NO = lc.HSP_HISTORY_NO " & _
                                 "                              AND cm.CH_NO          = lc.CH_NO" & _
                                 " WHERE w.HOST_NM=@HOST_NM", False)
-                        .setParam("@ENV_AGE", clsDB.Enum_DbType.VarChar)                    ''年齢反映設定環境変数
+                        .setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)                    ''年齢反映設定環境変数
                         ' '1' takes the ages at admission; any other value takes the ages at
                         ' discharge.
                         .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.AGE), False)
-                        .setParam("@LENDUNIT_M", clsDB.Enum_DbType.VarChar)              ''貸出単位
+                        .setParam("@LENDUNIT_M", clsDB.Enum_dbType.dbNVarChar)              ''貸出単位
                         ' The loan unit decides which LORRIRIA_LENDITM row supplies
                         ' RECORD_MNGSTATUS_CD. Any other unit leaves it NULL.
                         .setVal("@LENDUNIT_M", clsMRPCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.RecordMngStatus))
-                        .setParam("@LENDUNIT_VALB", clsDB.Enum_DbType.VarChar)              ''単位値
-                        .setParam("@LENDUNIT_VALH", clsDB.Enum_DbType.VarChar)              ''単位値
-                        .setParam("@LENDUNIT_VALC", clsDB.Enum_DbType.VarChar)              ''単位値
+                        .setParam("@LENDUNIT_VALB", clsDB.Enum_dbType.dbNVarChar)              ''単位値
+                        .setParam("@LENDUNIT_VALH", clsDB.Enum_dbType.dbNVarChar)              ''単位値
+                        .setParam("@LENDUNIT_VALC", clsDB.Enum_dbType.dbNVarChar)              ''単位値
                         ' 2 is the patient-level row (history 0, chart 0). 1 is the
                         ' admission-level row (chart 0). 0 is the row of the chart flagged as
                         ' main department.
                         .setVal("@LENDUNIT_VALB", 2, False)
                         .setVal("@LENDUNIT_VALH", 1, False)
                         .setVal("@LENDUNIT_VALC", 0, False)
-                        .setParam("@FLG_ON", clsDB.Enum_DbType.Int)                     ''ONフラグ
+                        .setParam("@FLG_ON", clsDB.Enum_dbType.dbInt)                     ''ONフラグ
                         ' The main-department chart is the LORRIRIA_CH row whose MAIN_DPM_FLG
                         ' equals -1.
                         .setVal("@FLG_ON", -1, False)
@@ -547,11 +547,11 @@ Public Class MRP040R000
                         Exit Sub
                 End Select
                 ' The same parameters are added to every statement built above.
-                .setParam("@HOST_NM", clsDB.Enum_DbType.VarChar)                            ''ホスト名
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)                            ''ホスト名
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.Enum_DbType.VarChar)                      ''最終更新ユーザーコード
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)                      ''最終更新ユーザーコード
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", clsDB.Enum_DbType.DateTime)                         ''最終更新日時
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)                         ''最終更新日時
                 .setVal("@LASTUPD_DT", DateTime.Now)
 
             End With

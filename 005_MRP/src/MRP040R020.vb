@@ -90,7 +90,7 @@ Public Class MRP040R020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overrides Function getHeaderData() As datHeader
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", _
                         "診療情報管理", CST_LOG_CLASS, _
                         "ヘッダ情報編集")

@@ -92,7 +92,7 @@ Public Class MRP040R110
     ''' </summary>
     ''' <returns>SQL文一覧</returns>
     Protected Overrides Function getDelSql() As String()
-        clsSysMst.logEx(clsSysMst.logLevel.ログレベル_2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
         Try
             ' Every delete is limited to HOST_NM, so one workstation clearing its work rows leaves
             ' other workstations' rows in the shared tables untouched.
@@ -125,7 +125,7 @@ Public Class MRP040R110
     ''' inserted first drive every later step.
     ''' </summary>
     Protected Overrides Function setWorkData(ByVal db As TELREMEX.clsDB) As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.ログレベル_2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
         Dim dr As DataRow
         Try
             ' When pMakeWork is False, getDelSql also returns no statements, so the existing work
@@ -222,7 +222,7 @@ Public Class MRP040R110
     ''' configured master item to write that item's label and value into its cell.
     ''' </summary>
     Private Function setAsstData(ByVal db As TELREMEX.clsDB) As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.ログレベル_2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setAsstData", "診療情報管理", CST_LOG_CLASS, "補足データ作成")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setAsstData", "診療情報管理", CST_LOG_CLASS, "補足データ作成")
 
         Dim alDpcMst As ArrayList = Nothing
         Dim count As Integer = 0
@@ -631,7 +631,7 @@ Public Class MRP040R110
     ''' parameters. The common parameters at the end are added only by cases that fall through.
     ''' </summary>
     Protected Overrides Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
-        clsSysMst.logEx(clsSysMst.logLevel.ログレベル_2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
         Try
             With db
                 ' The dispatch is on the numeric value after the cast. That is why the base

@@ -140,7 +140,7 @@ Public Class MRP050E010
     ''' </summary>
     Private Function getAllSqlData() As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.TraceLv2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "getAllSqlData", "診療情報管理", CST_LOG_CLASS, "各情報データを取得 START")
 
         Dim sqlTable As String = Nothing
@@ -1335,7 +1335,7 @@ Public Class MRP050E010
                          , ByRef posHome As clsExcel.PosInfo, datKey As datMRP050E010_Key)
         ' Writes one stay's rows into every template sheet. The key level depends on the sheet:
         ' basic and death by patient, admissions by admission, and everything else by stay.
-        clsSysMst.logEx(clsSysMst.logLevel.TraceLv2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "setSheetAll", "診療情報管理", CST_LOG_CLASS, "各シートにデータ設定 START")
 
         Try
@@ -1438,7 +1438,7 @@ Public Class MRP050E010
         ' that contains a comma becomes two headers and shifts every later header one column
         ' right. This runs once per sheet for every exported stay, so the master lookups repeat on
         ' each pass.
-        clsSysMst.logEx(clsSysMst.logLevel.TraceLv2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "getHeaderAry", "診療情報管理", CST_LOG_CLASS, "データ部タイトル取得 START")
 
         Dim sColH As String = Nothing
@@ -1720,7 +1720,7 @@ Public Class MRP050E010
         ' Builds this host's work rows. A grid produces them from its rows using the given key
         ' type. Without a grid, they come from the single patient, admission and stay passed to
         ' the second constructor.
-        clsSysMst.logEx(clsSysMst.logLevel.TraceLv2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "setWork", "診療情報管理", CST_LOG_CLASS, "ワークの作成 START")
 
         Try
@@ -1749,7 +1749,7 @@ Public Class MRP050E010
         ' Loads all data once and then exports one pass per stay row in dtData(CH). Each pass uses
         ' fresh template sheets. Returns False when there is no print setting, a template sheet is
         ' absent, or there are no rows.
-        clsSysMst.logEx(clsSysMst.logLevel.TraceLv2, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "exeExcel", "診療情報管理", CST_LOG_CLASS, "出力・プレビュー処理 START")
 
         Dim cls As clsCom

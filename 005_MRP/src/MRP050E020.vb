@@ -42,7 +42,7 @@ Public Class MRP050E020
     Protected Overrides Function getSelectSql() As String
 
         '開始ログ出力
-        Call clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName().Name, Me.GetType.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName().Name, Me.GetType.Name _
                            , "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         ' Rows come only from MTW_SEARCH_WORK entries whose HOST_NM equals @HOST_NM, in OUT_ORDER
@@ -559,7 +559,7 @@ Public Class MRP050E020
     Protected Overrides Sub addParam(ByVal db As clsDB)
 
         'ログ出力
-        Call clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName().Name, Me.GetType.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName().Name, Me.GetType.Name _
                            , "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
 
         ' Only the three fixed-code parameters of the department-change and disease lookups are
@@ -597,7 +597,7 @@ Public Class MRP050E020
     Protected Overrides Function getHeader() As String
 
         'ログ開始
-        Call clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName().Name, Me.GetType.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName().Name, Me.GetType.Name _
                             , "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
 
         ' Starts as Nothing, which concatenates as an empty string. Each found name is added with

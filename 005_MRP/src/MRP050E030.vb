@@ -1,7 +1,7 @@
 Option Explicit On
 
-Imports XCM.clsConst
-Imports XCM.datEnv
+Imports TELREMEX.clsConst
+Imports TELREMEX.datEnv
 Imports BRIVIVEL
 Imports BRIVIVEL.clsExcel
 Imports BRIVIVEL.clsExcelSheets
@@ -92,7 +92,7 @@ Public Class MRP050E030
     Protected Overrides Function getSelectSql() As String
 
         '診療情報管理日誌出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         ' Stays Nothing unless the upstream system kind is POACS or CSV. In that case {4} is empty
         ' and no medical-cost table is joined.
@@ -1054,7 +1054,7 @@ Public Class MRP050E030
     Protected Overrides Sub addParam(ByVal db As TELREMEX.clsDB)
 
         '診療情報管理日誌出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "addParam", "診療情報管理", CST_LOG_CLASS, "データ取得時の追加パラメータ設定 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "addParam", "診療情報管理", CST_LOG_CLASS, "データ取得時の追加パラメータ設定 START")
 
         Try
             With db
@@ -1085,7 +1085,7 @@ Public Class MRP050E030
     Protected Overrides Function getHeader() As String
 
         '診療情報管理日誌出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
 
         Try
             ' Header is passed as the format argument array, so {0} to {3} take the four title
@@ -1354,7 +1354,7 @@ Public Class MRP050E030
                                      ByRef posHome As PosInfo, ByRef dt As DataTable)
 
         '診療情報管理日誌出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSheet", "診療情報管理", CST_LOG_CLASS, "シートにデータ設定 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSheet", "診療情報管理", CST_LOG_CLASS, "シートにデータ設定 START")
 
         Try
 

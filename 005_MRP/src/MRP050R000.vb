@@ -119,7 +119,7 @@ Public Class MRP050R000
 	Public Overridable Function exeReport() As Boolean
 		' Order matters. Old header and work rows are removed, then the header is written, the
 		' work rows are built, and only then is the report printed.
-		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LogLevel_2, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
 		Dim ACXTM_PRINTSETTING_ACCESS As clsXTM_PRINTSETTING_ACCESS
 		Dim ACCom As clsCom
@@ -189,7 +189,7 @@ Public Class MRP050R000
 	''' </summary>
 	''' <remarks></remarks>
 	Protected Overridable Function getDelSql() As String()
-		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LogLevel_2, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
 
 		Try
 			' The work table is shared by workstations, so only this host's rows are removed.
@@ -209,7 +209,7 @@ Public Class MRP050R000
 	''' </summary>
 	''' <remarks></remarks>
 	Protected Overridable Function getHeaderData() As datHeader
-		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LogLevel_2, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
 		Try
 			Dim sHeader As New datHeader
@@ -239,7 +239,7 @@ Public Class MRP050R000
 	''' </summary>
 	''' <remarks></remarks>
 	Protected Overridable Function setWorkData(db As clsDB) As Boolean
-		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LogLevel_2, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
 		Dim dtrow As DataRow = Nothing
 		Try
@@ -318,7 +318,7 @@ Public Class MRP050R000
 	''' </summary>
 	''' <remarks></remarks>
 	Protected Overridable Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
-		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LogLevel_2, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+		Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
 
 		Try
 			With db
@@ -347,11 +347,11 @@ Public Class MRP050R000
 									",@LASTUPD_DT" & _
 									")" _
 									, False)
-							.setParam("@DSPORDER", clsDB.DbType.dbtNumber)
-							.setParam("@PATIENT_NO", clsDB.DbType.dbtString)
-							.setParam("@HSP_HISTORY_NO", clsDB.DbType.dbtString)
-							.setParam("@CH_NO", clsDB.DbType.dbtString)
-							.setParam("@HSP_DAYS", clsDB.DbType.dbtString)
+							.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+							.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+							.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNVarChar)
+							.setParam("@CH_NO", clsDB.Enum_dbType.dbNVarChar)
+							.setParam("@HSP_DAYS", clsDB.Enum_dbType.dbNVarChar)
 						Else
 							' Key combinations: no keys gives all stays of the patient, pHspNo
 							' alone gives one hospitalization, and both keys give one stay.
@@ -409,7 +409,7 @@ Public Class MRP050R000
 										"WHERE PATIENT_NO = @PATIENT_NO " & _
 										" AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
 										, False)
-								.setParam("@HSP_HISTORY_NO", clsDB.DbType.dbtNumber)
+								.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 								.setVal("@HSP_HISTORY_NO", Me.pHspNo, False)
 							ElseIf pHspNo > 0 AndAlso pChNo > 0 Then
 								.setSQL("INSERT INTO MTW_SEARCH_CH ( " & _
@@ -437,17 +437,17 @@ Public Class MRP050R000
 										" AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
 										" AND CH_NO          = @CH_NO" _
 										, False)
-								.setParam("@HSP_HISTORY_NO", clsDB.DbType.dbtNumber)
-								.setParam("@CH_NO", clsDB.DbType.dbtNumber)
+								.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+								.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 								.setVal("@HSP_HISTORY_NO", Me.pHspNo, False)
 								.setVal("@CH_NO", Me.pChNo, False)
 							End If
 
-							.setParam("@PATIENT_NO", clsDB.DbType.dbtString)
+							.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 							.setVal("@PATIENT_NO", Me.pPatientNo, False)
-							.setParam("@SYSDATE", clsDB.DbType.dbtDateTime)
-							.setParam("@NISUU_INIT", clsDB.DbType.dbtNumber)
-							.setParam("@NISUU_PLUS", clsDB.DbType.dbtNumber)
+							.setParam("@SYSDATE", clsDB.Enum_dbType.dbDateTime)
+							.setParam("@NISUU_INIT", clsDB.Enum_dbType.dbInt)
+							.setParam("@NISUU_PLUS", clsDB.Enum_dbType.dbInt)
 							' The time of day is dropped, so the equality test and DATEDIFF
 							' work on the calendar day.
 							.setVal("@SYSDATE", Now().ToString("yyyy/MM/dd"))
@@ -504,7 +504,7 @@ Public Class MRP050R000
 								"WHERE w.HOST_NM=@HOST_NM", False)
 						' An ENV_AGE of '1' shows the ages at the start of the stay. Any other
 						' value shows the ages at the end.
-						.setParam("@ENV_AGE", clsDB.DbType.dbtString)
+						.setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)
 						.setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_HISTORY_AGE_MD))
 					' Patient-level lending records are stored with HSP_HISTORY_NO and CH_NO
 					' of 0. INNER JOIN leaves rows with no lending record unchanged.
@@ -597,7 +597,7 @@ Public Class MRP050R000
 								"  AND w.HOST_NM        =@HOST_NM" _
 								, False)
 						' FIXED_CD is declared as a string and set to 1.
-						.setParam("@FIXED_CD", clsDB.DbType.dbtString)
+						.setParam("@FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
 						.setVal("@FIXED_CD", 1)
 					' The destination department comes from a later stay in the same
 					' hospitalization whose start code has FIXED_CD 1. Only the row numbered 1
@@ -628,7 +628,7 @@ Public Class MRP050R000
 								" WHERE OUT_W.CNT = 1" & _
 								"   AND W.HOST_NM        =@HOST_NM" _
 								, False)
-						.setParam("@FIXED_CD", clsDB.DbType.dbtString)
+						.setParam("@FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
 						.setVal("@FIXED_CD", 1)
 					' An unlisted type returns before the shared parameters are set.
 					Case Else
@@ -636,11 +636,11 @@ Public Class MRP050R000
 				End Select
 				' Every statement filters or stamps by host, user and time, so these
 				' parameters are set after each branch.
-				.setParam("@HOST_NM", clsDB.DbType.dbtString)
+				.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
 				.setVal("@HOST_NM", clsConst.CST_HOST_NM)
-				.setParam("@LASTUPDUSER_CD", clsDB.DbType.dbtString)
+				.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
 				.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-				.setParam("@LASTUPD_DT", clsDB.DbType.dbtDateTime)
+				.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 				.setVal("@LASTUPD_DT", System.DateTime.Now)
 			End With
 		Catch ex As Exception

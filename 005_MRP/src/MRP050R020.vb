@@ -78,7 +78,7 @@ Public Class MRP050R020
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Function getHeaderData() As datHeader
-        Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LogLevel_2, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        Call clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         ' The header is the base header plus STR5. The enum becomes its number as a string, so
         ' DEPT_CD gives "21".

@@ -1,9 +1,9 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsLibrary
 Imports XCM.clsMessage
-Imports XCM.clsSysMst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsDB
 
 Partial Public Class MRP050R110
     Inherits MRP050R000
@@ -14,7 +14,7 @@ Partial Public Class MRP050R110
     ''' <returns>取得データ</returns>
     ''' <remarks></remarks>
     Private Function getDetailData(ByVal db As TELREMEX.clsDB, ByRef type As MRP050R110.ENUM_DPC_DETAIL_SQL) As DataTable
-        TELREMEX.clsSysMst.logEx(logLevel.Info, _
+        TELREMEX.clsSysMst.logEx(logLevel.NRM, _
                             Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, _
                             "getDetailData", _
@@ -245,7 +245,7 @@ Partial Public Class MRP050R110
                         ' with the shared parameters below. It is declared NVARCHAR and given the
                         ' number 3. Changing this value changes which discharge outcome rows this
                         ' section returns.
-                        .setParamDa("@FIXED_CD", DBDataType.NVARCHAR)
+                        .setParamDa("@FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@FIXED_CD", 3)
                     ' COUNT(*) with no GROUP BY always returns exactly one row, even when nothing
                     ' matches, so EXISTS on it alone would always be true. The HAVING COUNT(*) > 1
@@ -814,12 +814,12 @@ Partial Public Class MRP050R110
                 ' The shared parameters are bound after the Select Case, so every branch receives
                 ' them. Sections whose SQL names no CHK or FLG parameter still get them bound.
                 ' CST_HOST_NM decides which workstation's heading rows are read.
-                .setParamDa("@HOST_NM", DBDataType.NVARCHAR)
+                .setParamDa("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@HOST_NM", CST_HOST_NM)
 
                 '0か１
-                .setParamDa("@CHK_CD_ON", DBDataType.NUMBER)
-                .setParamDa("@CHK_CD_OFF", DBDataType.NUMBER)
+                .setParamDa("@CHK_CD_ON", clsDB.Enum_dbType.dbInt)
+                .setParamDa("@CHK_CD_OFF", clsDB.Enum_dbType.dbInt)
 
                 ' CHK columns are compared against 1 for on and 0 for off. A CHK value of -1
                 ' matches neither branch and comes back NULL.
@@ -827,8 +827,8 @@ Partial Public Class MRP050R110
                 .setValDa("@CHK_CD_OFF", 0, False)
 
                 '0か１が変換されている
-                .setParamDa("@CHK_NM_ON", DBDataType.NVARCHAR)
-                .setParamDa("@CHK_NM_OFF", DBDataType.NVARCHAR)
+                .setParamDa("@CHK_NM_ON", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@CHK_NM_OFF", clsDB.Enum_dbType.dbNVarChar)
                 ' The label table is disposed in Finally only after both labels have been read
                 ' from it. It is disposed even when getDtItem throws, and the exception still
                 ' propagates.
@@ -842,18 +842,18 @@ Partial Public Class MRP050R110
                 End Try
 
                 '-1か1か0
-                .setParamDa("@FLG_CD_ON", DBDataType.NUMBER)
+                .setParamDa("@FLG_CD_ON", clsDB.Enum_dbType.dbInt)
                 ' FLG columns are compared against -1 for on and 0 for off, unlike the 1 and 0
                 ' used for CHK columns. A FLG column holding 1 matches neither branch and comes
                 ' back NULL.
                 .setValDa("@FLG_CD_ON", -1, False)
-                .setParamDa("@FLG_CD_OFF", DBDataType.NUMBER)
+                .setParamDa("@FLG_CD_OFF", clsDB.Enum_dbType.dbInt)
                 .setValDa("@FLG_CD_OFF", 0, False)
-                .setParamDa("@FLG_NM_ON", DBDataType.NVARCHAR)
+                .setParamDa("@FLG_NM_ON", clsDB.Enum_dbType.dbNVarChar)
                 ' The ON label for FLG columns comes from the CHECKED entry of getCheckBox(). The
                 ' CHK labels come from getExist().
                 .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(getCheckBox(), Enum_CheckBox_Flg.CHECKED))
-                .setParamDa("@FLG_NM_OFF", DBDataType.NVARCHAR)
+                .setParamDa("@FLG_NM_OFF", clsDB.Enum_dbType.dbNVarChar)
                 ' The OFF label for flags is a single full-width space, not an empty string. An
                 ' off flag therefore prints as a blank-looking value, while an unmatched code, a
                 ' NULL flag, or an ON-only CASE returns NULL.

@@ -13,7 +13,7 @@ Partial Public Class MRP050R110
     Private Sub setDetail_Basic(ByVal db As clsDB)
         ' Only the start of this section is logged. An exception is rethrown from the Catch below
         ' without any matching end entry.
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Basic", "診療情報管理", CST_LOG_CLASS, "明細データ編集（基本情報）START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Basic", "診療情報管理", CST_LOG_CLASS, "明細データ編集（基本情報）START")
 
         ' *****************************************************************************************
         ' 注意：使用しない項目については改行で処理
@@ -214,7 +214,7 @@ Partial Public Class MRP050R110
     ''' [IN]データベース
     ''' </param>
     Private Sub setDetail_Ch(ByVal db As clsDB)
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Ch", "診療情報管理", CST_LOG_CLASS, "明細データ編集（科歴情報）START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Ch", "診療情報管理", CST_LOG_CLASS, "明細データ編集（科歴情報）START")
 
         ' *****************************************************************************************
         ' 注意：使用しない項目については改行で処理
@@ -475,7 +475,7 @@ Partial Public Class MRP050R110
     ''' [IN]データベース
     ''' </param>
     Private Sub setDetail_Death(ByVal db As clsDB)
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Death", "診療情報管理", CST_LOG_CLASS, "明細データ編集（死亡情報）START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Death", "診療情報管理", CST_LOG_CLASS, "明細データ編集（死亡情報）START")
 
         ' *****************************************************************************************
         ' 注意：使用しない項目については改行で処理

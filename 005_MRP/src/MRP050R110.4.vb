@@ -19,7 +19,7 @@ Partial Public Class MRP050R110
 
         ' Builds the ward section: a title line per stay, then the wards three to a line.
         ' setDetailData also runs once after the loop, even when the query returns no rows.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Inf, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Ward", "診療情報管理", CST_LOG_CLASS, "明細データ編集（病棟情報）START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Ward", "診療情報管理", CST_LOG_CLASS, "明細データ編集（病棟情報）START")
 
         Dim strMsg As String                            'メッセージ.
         Dim intMsgLine As Integer                      'メッセージの行数.
@@ -113,7 +113,7 @@ Partial Public Class MRP050R110
 
         ' Builds the doctor section with the same break and three-per-line rules as the ward
         ' section.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Inf, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Doctor", "診療情報管理", CST_LOG_CLASS, "明細データ編集（医師情報）START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Doctor", "診療情報管理", CST_LOG_CLASS, "明細データ編集（医師情報）START")
 
         Dim strMsg As String                            'メッセージ.
         Dim intMsgLine As Integer                      'メッセージの行数.
@@ -199,7 +199,7 @@ Partial Public Class MRP050R110
         ' Each path row gives five lines: code and name, period with ordering doctor, variance day
         ' and content, reasons, and comment. There is no per-line counter. The break does not pass
         ' strMsg to addDetail because every row already ends with the comment line's addDetail.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Inf, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Path", "診療情報管理", CST_LOG_CLASS, "明細データ編集（パス情報）START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Path", "診療情報管理", CST_LOG_CLASS, "明細データ編集（パス情報）START")
 
         Dim strMsg As String                            'メッセージ.
         Dim datOneMRP050R110 As datMRP050R110 = Nothing 'DPC出力用データクラス.
@@ -306,7 +306,7 @@ Partial Public Class MRP050R110
 
         ' Each detail row is one stay and there is no break check. The record is initialised,
         ' titled and saved once per row, and with no rows setDetailData never runs.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Inf, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_OtherDept", "診療情報管理", CST_LOG_CLASS, "明細データ編集（対診科情報）START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_OtherDept", "診療情報管理", CST_LOG_CLASS, "明細データ編集（対診科情報）START")
 
         Dim strMsg As String                            'メッセージ.
         Dim intMsgLine As Integer                      'メッセージの行数.
@@ -386,7 +386,7 @@ Partial Public Class MRP050R110
 
         ' Like the department section, each detail row is one stay and gets its own record. With
         ' no rows nothing is saved.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Inf, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_MedCost", "診療情報管理", CST_LOG_CLASS, "明細データ編集（医療費情報）START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_MedCost", "診療情報管理", CST_LOG_CLASS, "明細データ編集（医療費情報）START")
 
         Dim strMsg As String                            'メッセージ.
         Dim intMsgLine As Integer                      'メッセージの行数.
@@ -469,7 +469,7 @@ Partial Public Class MRP050R110
         ' specimen number; optional six-digit form; optional cancer registry. ICD10_CD is printed
         ' when present, and ICD9_CD only when it is empty. The break does not flush strMsg because
         ' each row always reaches the specimen-number addDetail.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Inf, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Disease", "診療情報管理", CST_LOG_CLASS, "明細データ編集（病名情報）START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "setDetail_Disease", "診療情報管理", CST_LOG_CLASS, "明細データ編集（病名情報）START")
 
         Dim strMsg As String                            'メッセージ.
         Dim datOneMRP050R110 As datMRP050R110 = Nothing 'DPC出力用データクラス.

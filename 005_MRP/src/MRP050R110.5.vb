@@ -1,9 +1,9 @@
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
-Imports XCM.datEnv
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.datEnv
 
 Partial Public Class MRP050R110
     Inherits MRP050R000
@@ -22,7 +22,7 @@ Partial Public Class MRP050R110
 
         ' Builds one detail per admission from the surgery rows, with the operating staff listed
         ' under each operation.
-        Call clsSysMst.logEx(logLevel.ログレベル_詳細, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Ope", "診療情報管理", CST_LOG_CLASS, "明細データ編集（手術情報）START")
+        Call clsSysMst.logEx(logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Ope", "診療情報管理", CST_LOG_CLASS, "明細データ編集（手術情報）START")
 
         Dim strDetailLine As String
         Dim detailWk As datMRP050R110 = Nothing
@@ -255,7 +255,7 @@ Partial Public Class MRP050R110
 
         ' Groups treatment rows per admission the same way as the surgery rows, without a staff
         ' table.
-        Call clsSysMst.logEx(logLevel.ログレベル_詳細, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Care", "診療情報管理", CST_LOG_CLASS, "明細データ編集（治療処置情報）START")
+        Call clsSysMst.logEx(logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Care", "診療情報管理", CST_LOG_CLASS, "明細データ編集（治療処置情報）START")
 
         Dim strDetailLine As String
         Dim detailWk As datMRP050R110 = Nothing
@@ -325,7 +325,7 @@ Partial Public Class MRP050R110
 
         ' Groups examination rows per admission the same way as the surgery rows, without a staff
         ' table.
-        Call clsSysMst.logEx(logLevel.ログレベル_詳細, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Test", "診療情報管理", CST_LOG_CLASS, "明細データ編集（検査情報）START")
+        Call clsSysMst.logEx(logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_Test", "診療情報管理", CST_LOG_CLASS, "明細データ編集（検査情報）START")
 
         Dim strDetailLine As String
         Dim detailWk As datMRP050R110 = Nothing
@@ -394,7 +394,7 @@ Partial Public Class MRP050R110
     Private Sub setDetail_Cb(ByVal db As TELREMEX.clsDB)
 
         ' Builds one detail for each childbirth row.
-        Call clsSysMst.logEx(logLevel.ログレベル_詳細, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_CB", "診療情報管理", CST_LOG_CLASS, "明細データ編集（分娩情報）START")
+        Call clsSysMst.logEx(logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setDetail_CB", "診療情報管理", CST_LOG_CLASS, "明細データ編集（分娩情報）START")
 
         Dim strDetailLine As String
         Dim detailWk As datMRP050R110 = Nothing

@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 
 Partial Public Class MRP050R110
     Inherits MRP050R000
@@ -9,7 +9,7 @@ Partial Public Class MRP050R110
     ''' <param name="db">DBオブジェクト</param>
     Private Sub setDetail_Cb_Child(ByVal db As clsDB)
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_CB_Child", "診療情報管理", CST_LOG_CLASS, "明細データ編集（分娩子情報）START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_CB_Child", "診療情報管理", CST_LOG_CLASS, "明細データ編集（分娩子情報）START")
 
 
         Dim row As datMRP050R110 = Nothing
@@ -163,7 +163,7 @@ Partial Public Class MRP050R110
     ''' <param name="db">DBオブジェクト</param>
     Private Sub setDetail_Emergency(ByVal db As clsDB)
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Emergency", "診療情報管理", CST_LOG_CLASS, "明細データ編集（救命救急情報）START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Emergency", "診療情報管理", CST_LOG_CLASS, "明細データ編集（救命救急情報）START")
 
 
         Dim row As datMRP050R110 = Nothing
@@ -273,7 +273,7 @@ Partial Public Class MRP050R110
     ''' <param name="db">DBオブジェクト</param>
     Private Sub setDetail_Asst1(ByVal db As clsDB)
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Asst1", "診療情報管理", CST_LOG_CLASS, "明細データ編集（補足項目１情報）START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Asst1", "診療情報管理", CST_LOG_CLASS, "明細データ編集（補足項目１情報）START")
 
 
         Dim row As datMRP050R110 = Nothing
@@ -352,7 +352,7 @@ Partial Public Class MRP050R110
     ''' <param name="db">DBオブジェクト</param>
     Private Sub setDetail_Asst2(ByVal db As clsDB)
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Asst2", "診療情報管理", CST_LOG_CLASS, "明細データ編集（補足項目２情報）START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Asst2", "診療情報管理", CST_LOG_CLASS, "明細データ編集（補足項目２情報）START")
 
 
         Dim row As datMRP050R110 = Nothing
@@ -454,7 +454,7 @@ Partial Public Class MRP050R110
     ''' <param name="db">DBオブジェクト</param>
     Private Sub setDetail_Inspect(ByVal db As clsDB)
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Inspect", "診療情報管理", CST_LOG_CLASS, "明細データ編集（監査情報）START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setDetail_Inspect", "診療情報管理", CST_LOG_CLASS, "明細データ編集（監査情報）START")
 
 
         Dim row As datMRP050R110 = Nothing
@@ -561,7 +561,7 @@ Partial Public Class MRP050R110
     ''' <param name="ZipCd">郵便番号</param>
     Private Function cnvZipCd(ByVal ZipCd As String) As String
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "cnvZipCd", "診療情報管理", CST_LOG_CLASS, "郵便番号変換 START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "cnvZipCd", "診療情報管理", CST_LOG_CLASS, "郵便番号変換 START")
 
         Try
 
@@ -594,7 +594,7 @@ Partial Public Class MRP050R110
     ''' <summary>　明細データ編集文字列取得</summary>
     Private Function getStrData(ByVal pFormat As String, ByVal pData As String, Optional ByVal pForeSize As ENUM_SPACE_SIZE = ENUM_SPACE_SIZE.WIDE, Optional ByVal pDefSize As Integer = 0) As String
 
-        logEx(logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getStrData", "診療情報管理", CST_LOG_CLASS, "明細文字編集 START")
+        logEx(logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getStrData", "診療情報管理", CST_LOG_CLASS, "明細文字編集 START")
 
         Dim strRet As String = Nothing
 

@@ -86,7 +86,7 @@ Partial Public Class MRP050R110 : Inherits MRP050R000
         Const PROCESS_NAME As String = "InitDetail"
 
         '開始ログ出力
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "明細更新データ初期化 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "明細更新データ初期化 START")
 
         Try
 
@@ -140,7 +140,7 @@ Partial Public Class MRP050R110 : Inherits MRP050R000
         Const PROCESS_NAME As String = "addDetail"
 
         '開始ログ出力
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "明細データ追加 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "明細データ追加 START")
 
         Try
 
@@ -258,7 +258,7 @@ Partial Public Class MRP050R110 : Inherits MRP050R000
         Const PROCESS_NAME As String = "getBiteStr"
 
         '開始ログ出力
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "明細文字列データ編集　START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "明細文字列データ編集　START")
 
         '戻り値初期化
         Dim RetString As String = Nothing

@@ -29,7 +29,7 @@ Public Class MRP060E010 : Inherits MRP000E010
         Const PROCESS_NAME As String = "getSelectSql"
 
         '開始ログ出力
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         Try
             Dim sql As String = _
@@ -193,7 +193,7 @@ Public Class MRP060E010 : Inherits MRP000E010
         Const PROCESS_NAME As String = "getHeader"
 
         '開始ログ出力
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, PROCESS_NAME, "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
 
         Try
             ' Titles map one to one, in order, to the SELECT list in getSelectSql. Adding,

@@ -51,7 +51,7 @@ Public Class MRP060R000
     End Sub
 
     Public Overridable Function exeReport() As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.WRITE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
         Dim xtp_printsetting_access As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
         Dim com As BRIVIVEL.clsCom
         Dim xtp_printsetting_access_datOneRec_Field_dat As BRIVIVEL.datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -91,7 +91,7 @@ Public Class MRP060R000
 
 
     Protected Overridable Function getDelSql() As String
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.WRITE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
         Try
             ' Returns Nothing when pMakeWork is False, matching setWorkData, which then writes no
             ' work rows.
@@ -105,7 +105,7 @@ Public Class MRP060R000
     End Function
 
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.WRITE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         Dim header As BRIVIVEL.datHeader
         Try
@@ -125,7 +125,7 @@ Public Class MRP060R000
     End Function
 
     Protected Overridable Function setWorkData(ByVal db As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.WRITE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
         Dim hspquryrow As DataRow
         Try
             ' With pMakeWork False, the work table is left as it is and the call still counts as a
@@ -188,7 +188,7 @@ Public Class MRP060R000
     End Enum
 
     Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.WRITE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
         Try
             With db
                 Select Case type

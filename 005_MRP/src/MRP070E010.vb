@@ -34,7 +34,7 @@ Public Class MRP070E010
    Protected Overrides Function getSelectSql() As String
 
       ' Logs at TRACE level on entry only; no matching end entry is written.
-      clsSysMst.logEx(clsSysMst.logLevel.TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+      clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
       ' Building the string cannot fail in practice, so the Catch only passes on whatever is
       ' raised.
@@ -436,7 +436,7 @@ Public Class MRP070E010
    Protected Overrides Function getHeader() As String
 
       ' Same entry-only TRACE log as getSelectSql.
-      clsSysMst.logEx(clsSysMst.logLevel.TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+      clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
 
       ' As in getSelectSql, the Try only passes errors on.
       Try

@@ -72,7 +72,7 @@ Public Class MRP070R000
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
         '##################################################
 
         Try
@@ -142,7 +142,7 @@ Public Class MRP070R000
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
         '##################################################
 
         Try
@@ -169,7 +169,7 @@ Public Class MRP070R000
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
         '##################################################
 
         Try
@@ -203,7 +203,7 @@ Public Class MRP070R000
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
         '##################################################
 
         Dim lodDataGridViewRow As DataGridViewRow
@@ -279,7 +279,7 @@ Public Class MRP070R000
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
         '##################################################
 
         Try
@@ -311,11 +311,11 @@ Public Class MRP070R000
                               & ")", False)
                         ' Only the per-row values are declared here; setWorkData sets them for
                         ' each inserted row.
-                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_DBTYPE.Int32)
-                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_DBTYPE.String)
-                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_DBTYPE.Int32)
-                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_DBTYPE.String)
-                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_DBTYPE.Int32)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' Fills every work row of this host in one statement. The LEFT JOINs keep
                     ' a work row whose patient, stay or surgery record is missing, and its
@@ -383,7 +383,7 @@ Public Class MRP070R000
                             & "WHERE w.HOST_NM=@HOST_NM", False)
                         ' ENV_AGE "1" picks the ages at the start of the department stay. Any
                         ' other value, empty included, picks the ages at its end.
-                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_DBTYPE.String)
+                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_AGE))
 
                     ' DEL and any other kind return here, before the shared host and
@@ -393,13 +393,13 @@ Public Class MRP070R000
 
                 End Select
 
-                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_DBTYPE.String)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_DBTYPE.String)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
                 ' Date.Now is read once per setSql call, so all rows inserted in one run carry
                 ' the same LASTUPD_DT.
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_DBTYPE.DateTime)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Date.Now)
 
             End With

@@ -29,7 +29,7 @@ Public Class MRP080E010
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
         '##################################################
 
         Try
@@ -201,7 +201,7 @@ Public Class MRP080E010
         '--------------------------------------------------
         '処理開始ログ出力
         '--------------------------------------------------
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_1, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, METHOD_NM, "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
         '##################################################
 
         Try

@@ -83,7 +83,7 @@ Public Class MRP080R010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overridable Function exeReport() As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         'パラメータ設定（印刷区分）
         Dim xaps As clsXTM_PRINTSETTING_ACCESS = Nothing
@@ -149,7 +149,7 @@ Public Class MRP080R010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function getDelSql() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
         Try
             ' With pMakeWork False, no work-table delete is supplied, and setWorkData also
             ' writes nothing.
@@ -171,7 +171,7 @@ Public Class MRP080R010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function getHeaderData() As datHeader
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         Try
             Dim head As New datHeader
@@ -200,7 +200,7 @@ Public Class MRP080R010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function setWorkData(ByVal db As clsDB) As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
         Dim dr As DataRow = Nothing
 
@@ -262,7 +262,7 @@ Public Class MRP080R010
     ''' <param name="db"></param>
     ''' <remarks></remarks>
     Protected Overridable Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
 
         Try
             With db

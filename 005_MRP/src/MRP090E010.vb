@@ -39,7 +39,7 @@ Public Class MRP090E010
         ' Only work rows with a matching LORRIRIA_TEST record are output, because that join is
         ' INNER. Every other join is LEFT, so a missing master or history row leaves blank
         ' cells instead of removing the line.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
         ' LORRIRIA_CH is joined twice. Alias c uses the work row's own HSP_HISTORY_NO and CH_NO.
         ' Alias bc uses NEW_HSP_NO and NEW_CH_NO and supplies the latest address columns.
         ' LORRIRIA_DEATH is joined on PATIENT_NO alone, so more than one death row for a patient
@@ -198,7 +198,7 @@ Public Class MRP090E010
         ' The titles are positional and must match the SELECT list one for one. Both lists
         ' have 81 columns. Adding, removing or moving a column in one list without the other
         ' shifts every title after it.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
         Try
             ' {0} appears twice, at the positions of h.BYOREKI_NO and c.BYOREKI_NO, so both
             ' columns get the same replacement text. The department, ward and doctor titles

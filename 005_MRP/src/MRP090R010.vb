@@ -97,7 +97,7 @@ Public Class MRP090R010
     ''' </summary>
     ''' <returns>bool</returns>
     Public Overridable Function exeReport() As Boolean
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", _
             "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
         Dim acSettingAccess As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
         Dim acSetting As BRIVIVEL.datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -149,7 +149,7 @@ Public Class MRP090R010
     ''' </summary>
     ''' <returns>sqlText</returns>
     Protected Overridable Function getDelSql() As String
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", _
            "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
 
         Try
@@ -169,7 +169,7 @@ Public Class MRP090R010
     ''' </summary>
     ''' <returns>ヘッダ情報</returns>
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", _
                                  "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
         Try
             Dim acReport As New BRIVIVEL.datHeader
@@ -193,7 +193,7 @@ Public Class MRP090R010
     ''' </summary>
     ''' <returns>bool</returns>
     Protected Overridable Function setWorkData(ByVal db As TELREMEX.clsDB) As Boolean
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", _
             "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
         Dim drwView As DataRow = Nothing
@@ -258,7 +258,7 @@ Public Class MRP090R010
     ''' SQL文/パラメータ設定
     ''' </summary>
     Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", _
             "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
         Try
             With db

@@ -46,7 +46,7 @@ Public Class MRP100E010
     ''' [改修]2014.11.10 項目をずらしていたものを実際のTBLの登録順に合わせた
     ''' </remarks>
     Protected Overrides Function getSelectSql() As String
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", _
             "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
         Try
             ' Reset on every call because the loop appends with &=; without this a second call
@@ -205,7 +205,7 @@ Public Class MRP100E010
     ''' </summary>
     ''' <returns>データ部タイトル</returns>
     Protected Overrides Function getHeader() As String
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", _
             "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
         Try
 

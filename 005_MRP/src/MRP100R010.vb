@@ -105,7 +105,7 @@ Public Class MRP100R010
         ' The steps run in a fixed order: clear header and work rows, load this page's items into
         ' dtITM, write the header, fill the work table, then print. getHeaderData and setSql both
         ' read dtITM, so the item query has to come first.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         Dim dao As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
         Dim datSetting As BRIVIVEL.datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -179,7 +179,7 @@ Public Class MRP100R010
 
         ' Inserts one work row per checked grid row, then fills the patient and item columns in a
         ' single UPDATE. Returns False when that UPDATE changes no row.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
         Dim row As DataRow
         Try
             ' With pMakeWork False nothing is written here, and getDelSql returns Nothing, so the
@@ -233,7 +233,7 @@ Public Class MRP100R010
     ''' <remarks></remarks>
     Private Function getHeaderData() As BRIVIVEL.datHeader
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
         Dim intRoop As Integer
         Dim hdr As BRIVIVEL.datHeader
         ' There are 44 slots, one per header field STR4 to STR47. Slots past the page's last item
@@ -333,7 +333,7 @@ Public Class MRP100R010
 
         ' INS prepares the work-table insert. UPD builds the update from dtITM, so dtITM must be
         ' loaded before UPD is requested. Host name, user and timestamp are bound for both types.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
         Dim strSelectItemAs As String = Nothing
         Try
             With db
@@ -463,7 +463,7 @@ Public Class MRP100R010
     ''' <remarks></remarks>
     Private Function getDelSql() As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
         Try
             ' The delete is returned only when the work table is going to be refilled.
             If pMakeWork Then

@@ -38,7 +38,7 @@ Public Class MRP110E010
     ''' <remarks></remarks>
     Protected Overrides Function getSelectSql() As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
         Dim str As String = Nothing
         Dim strJOIN As String = Nothing
         Try
@@ -178,7 +178,7 @@ Public Class MRP110E010
     ''' <remarks></remarks>
     Protected Overrides Function getHeader() As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
         Try
 
             ' {{0}} becomes a literal {0} in the result, and those two markers sit where

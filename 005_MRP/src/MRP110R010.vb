@@ -1,9 +1,9 @@
 Imports System.Windows.Forms
 Imports TELREMEX
 Imports BRIVIVEL
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsComFnc
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports BRIVIVEL.clsReportFunc
 Imports BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
 Imports BRIVIVEL.clsOutReportDataFunc
@@ -117,7 +117,7 @@ Public Class MRP110R010
         '　引数：なし
         '　戻値：True  - 印刷処理実行成功、False - 印刷処理実行失敗
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-        logEx(clsSysMst.logLevel.logDEBUG, _
+        logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, _
               Me.GetType.Name, _
               "exeReport", _
@@ -192,7 +192,7 @@ Public Class MRP110R010
         '　引数：db 　　-  (INP)I/Fクラス
         '　戻値：True　 -　ワークデータ設定成功、False - ワークデータ設定失敗
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-        logEx(clsSysMst.logLevel.logDEBUG, _
+        logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, _
               Me.GetType.Name, _
               "setWorkData", _
@@ -264,7 +264,7 @@ Public Class MRP110R010
         '　引数：なし
         '　戻値　：datHeader            -   ヘッダデータクラス
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-        logEx(clsSysMst.logLevel.logDEBUG, _
+        logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, _
               Me.GetType.Name, _
               "getHeaderData", _
@@ -342,7 +342,7 @@ Public Class MRP110R010
         '　　　：type   -  (INP)更新(Ins:追加　Upd:更新)
         '　戻値　：なし
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-        logEx(clsSysMst.logLevel.logDEBUG, _
+        logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, _
               Me.GetType.Name, _
               "setSql", _
@@ -513,7 +513,7 @@ Public Class MRP110R010
         '　引数：なし
         '　戻値　：String               -   取得したSQL文
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-        logEx(clsSysMst.logLevel.logDEBUG, _
+        logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, _
               Me.GetType.Name, _
               "getDelSql", _

@@ -30,7 +30,7 @@ Public Class MRP120E010
     Protected Overrides Function getSelectSql() As String
         ' Only the start is logged; a failure surfaces through the rethrow below rather than
         ' through a log line here.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         ' Each SQL column maps by position to a header column in getHeader, so adding, removing or
         ' reordering a column here needs the same change there.
@@ -291,7 +291,7 @@ Public Class MRP120E010
 
         ' Builds the header row, filling the category and check item names from the master tables
         ' so they match the CNT_NM and CHK columns in the query.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
 
         ' Starting as Nothing works because VB string concatenation treats Nothing as an empty
         ' string.

@@ -102,7 +102,7 @@ Public Class MRP120R010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overridable Function exeReport() As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_LV02,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name,
                         Me.GetType.Name,
                         "exeReport",
@@ -180,7 +180,7 @@ Public Class MRP120R010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Function getDelSql() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_LV02,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name,
                         Me.GetType.Name,
                         "getDelSql",
@@ -212,7 +212,7 @@ Public Class MRP120R010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function getHeaderData() As datHeader
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_LV02,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name,
                         Me.GetType.Name,
                         "getHeaderData",
@@ -282,7 +282,7 @@ Public Class MRP120R010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function setWorkData(ByVal db As clsDB) As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_LV02,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name,
                         Me.GetType.Name,
                         "setWorkData",
@@ -366,7 +366,7 @@ Public Class MRP120R010
     ''' <remarks></remarks>
     Protected Overridable Sub setSql(ByVal db As clsDB,
                                      ByRef type As ENUM_SQLTYPE)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_LV02,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name,
                         Me.GetType.Name,
                         "setSql",
@@ -405,10 +405,10 @@ Public Class MRP120R010
 
                         ' HOST_NM, LASTUPDUSER_CD and LASTUPD_DT are added after the Select,
                         ' because both INS and UPD need them.
-                        .setParam("@DSPORDER", clsDB.DBDataType.DB_INT)
-                        .setParam("@PATIENT_NO", clsDB.DBDataType.DB_CHAR)
-                        .setParam("@HSP_HISTORY_NO", clsDB.DBDataType.DB_INT)
-                        .setParam("@CH_NO", clsDB.DBDataType.DB_CHAR)
+                        .setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbNVarChar)
 
                         'ワーク更新
                     Case ENUM_SQLTYPE.UPD
@@ -465,7 +465,7 @@ Public Class MRP120R010
                           & "                AND w.HSP_HISTORY_NO = i.HSP_HISTORY_NO" _
                           & "                AND w.CH_NO          = i.CH_NO" _
                           & " WHERE w.HOST_NM=@HOST_NM")
-                        .setParam("@ENV_AGE", clsDB.DBDataType.DB_CHAR)
+                        .setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)
                         ' An environment value of '1' makes PATIENT_AGE and its month and day
                         ' parts come from the START_ columns. Any other value, including
                         ' empty, uses the END_ columns.
@@ -476,11 +476,11 @@ Public Class MRP120R010
                         Exit Sub
 
                 End Select
-                .setParam("@HOST_NM", clsDB.DBDataType.DB_CHAR)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.DBDataType.DB_CHAR)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", clsDB.DBDataType.DB_DATETIME)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' Now is read once per setSql call. All inserted rows share one timestamp, and
                 ' the UPD step stamps its own later time.
                 .setVal("@LASTUPD_DT", System.DateTime.Now)

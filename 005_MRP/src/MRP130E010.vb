@@ -19,7 +19,7 @@ Public Class MRP130E010
     '************************************************************************************************
     '* メソッド名     コンストラクタ
     '* 
-    '* 構文           Public Sub New(ByVal pForm As XCM.frmBase, _
+    '* 構文           Public Sub New(ByVal pForm As TELREMEX.frmBase, _
     '*                               ByVal pDgv As System.Windows.Forms.DataGridView, _
     '*                               ByVal pTempFile As String, _
     '*                               ByVal pPutName As String, _
@@ -65,7 +65,7 @@ Public Class MRP130E010
     '************************************************************************************************
     Protected Overrides Function getSelectSql() As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.Info, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         Try
 
@@ -367,7 +367,7 @@ Public Class MRP130E010
     '************************************************************************************************
     Protected Overrides Function getHeader() As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.Info, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
         ' These start as Nothing. VB's & operator treats Nothing as an empty string, and every
         ' loop appends on each pass, so none is still Nothing when the header is formatted.
         Dim rowDivs As String = Nothing

@@ -1,7 +1,7 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 
 ''' <summary>
 ''' 分娩児情報一覧Report
@@ -113,7 +113,7 @@ Public Class MRP130R000
         ' rethrown to the caller.
         Const FUNCTION_NAME As String = "exeReport"
 
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
               "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         Dim clsXTM_PRINTSETTING_ACCESS As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
@@ -185,7 +185,7 @@ Public Class MRP130R000
         ' are kept.
         Const FUNCTION_NAME As String = "getDelSql"
 
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
               "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
 
         Try
@@ -212,7 +212,7 @@ Public Class MRP130R000
         ' labels for the delivery division and check items.
         Const FUNCTION_NAME As String = "getHeaderData"
 
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
               "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         Try
@@ -310,7 +310,7 @@ Public Class MRP130R000
         ' from the master tables.
         Const FUNCTION_NAME As String = "setWorkData"
 
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
               "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
         Dim drv As DataRow
@@ -398,7 +398,7 @@ Public Class MRP130R000
         ' row inserted with one preparation shares the same timestamp.
         Const FUNCTION_NAME As String = "setSql"
 
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
               "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
 
         Try

@@ -1,7 +1,7 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 
 
 ''' <summary>

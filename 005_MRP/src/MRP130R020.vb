@@ -1,7 +1,7 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 
 
 Public Class MRP130R020
@@ -87,7 +87,7 @@ Public Class MRP130R020
 
         ' Prepares one statement for the disease or operation work tables. All of them are scoped
         ' to this host's rows.
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql2", _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql2", _
               "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定 START")
 
         Try
@@ -204,7 +204,7 @@ Public Class MRP130R020
             Return False
         End If
 
-        logEx(clsSysMst.logLevel.TraceALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", _
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", _
       "診療情報管理", CST_LOG_CLASS, "ワークデータ作成 START")
 
         Try

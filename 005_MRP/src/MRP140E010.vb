@@ -45,7 +45,7 @@ Public Class MRP140E010
     ''' <remarks></remarks>
     Protected Overrides Function getSelectSql() As String
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, _
                             "getSelectSql", _
@@ -82,7 +82,7 @@ Public Class MRP140E010
     ''' <remarks></remarks>
     Protected Overrides Function getHeader() As String
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, _
                             "getHeader", _

@@ -98,7 +98,7 @@ Public Class MRP140R010
     ''' <returns>処理結果</returns>
     ''' <remarks></remarks>
     Public Overridable Function exeReport() As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         Dim pTBL As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
         Dim pCom As BRIVIVEL.clsCom
@@ -158,7 +158,7 @@ Public Class MRP140R010
     ''' </summary>
     Protected Overridable Function getDelSql() As String
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, Me.GetType.Assembly.GetName.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, _
                           Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
         Try
             ' When no work is to be made, this returns Nothing and setWorkData returns early. The
@@ -185,7 +185,7 @@ Public Class MRP140R010
     ''' <remarks></remarks>
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, _
                             "getHeaderData", _
@@ -209,14 +209,14 @@ Public Class MRP140R010
     End Function
 #End Region
 
-#Region "Protected Overridable Function setWorkData(db As XCM.clsDB) As Boolean"
+#Region "Protected Overridable Function setWorkData(db As TELREMEX.clsDB) As Boolean"
     ''' <summary>
     ''' ワークデータ作成
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Function setWorkData(db As TELREMEX.clsDB) As Boolean
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, _
                             "setWorkData", _
@@ -283,7 +283,7 @@ Public Class MRP140R010
     End Function
 #End Region
 
-#Region "Protected Overridable Sub setSql(ByVal db As XCM.clsDB, ByRef type As ENUM_SQLTYPE)"
+#Region "Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)"
     ''' <summary>
     ''' SQLオブジェクトにSQL文/パラメータを設定
     ''' </summary>
@@ -292,7 +292,7 @@ Public Class MRP140R010
     ''' <remarks></remarks>
     Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, _
                             "setSql", _
@@ -330,11 +330,11 @@ Public Class MRP140R010
                         ' grid row in setWorkData. @HSP_HISTORY_NO and @SERIAL_NO are Int, so the
                         ' grid text must convert to an integer. @SERIAL_NO fills
                         ' EMERGENCY_SERIAL_NO.
-                        .setParam("@DSPORDER", TELREMEX.clsDB.SqlDbType.Int)
-                        .setParam("@PATIENT_NO", TELREMEX.clsDB.SqlDbType.NVarChar)
-                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.SqlDbType.Int)
-                        .setParam("@CH_NO", TELREMEX.clsDB.SqlDbType.NVarChar)
-                        .setParam("@SERIAL_NO", TELREMEX.clsDB.SqlDbType.Int)
+                        .setParam("@DSPORDER", SqlDbType.Int)
+                        .setParam("@PATIENT_NO", SqlDbType.NVarChar)
+                        .setParam("@HSP_HISTORY_NO", SqlDbType.Int)
+                        .setParam("@CH_NO", SqlDbType.NVarChar)
+                        .setParam("@SERIAL_NO", SqlDbType.Int)
 
                     Case ENUM_SQLTYPE.UPD
                         '-------------------------------------------------------------
@@ -390,7 +390,7 @@ Public Class MRP140R010
                             & "                AND w.EMERGENCY_SERIAL_NO = i.EMERGENCY_SERIAL_NO" _
                             & " WHERE w.HOST_NM=@HOST_NM", False)
 
-                        .setParam("@ENV_AGE", TELREMEX.clsDB.SqlDbType.NVarChar)
+                        .setParam("@ENV_AGE", SqlDbType.NVarChar)
                         ' With @ENV_AGE = "1" the PATIENT_* ages come from the department-stay
                         ' start (START_AGE…); any other value takes the end ages (END_AGE…).
                         .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.MT_AGE_BASE))
@@ -406,15 +406,15 @@ Public Class MRP140R010
                 '下記共通項目は登録区分に関係なくSQL文が毎回発生するため、ここで全設定。
                 '-----------------------------------------------------------------------------------
                 'ホスト名
-                .setParam("@HOST_NM", TELREMEX.clsDB.SqlDbType.NVarChar)
+                .setParam("@HOST_NM", SqlDbType.NVarChar)
                 ' Rows are keyed by this workstation's host name. The delete, insert and update
                 ' all filter on the same value, so workstations never touch each other's rows.
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
                 '更新者
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.SqlDbType.NVarChar)
+                .setParam("@LASTUPDUSER_CD", SqlDbType.NVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
                 '更新日付
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.SqlDbType.DateTime)
+                .setParam("@LASTUPD_DT", SqlDbType.DateTime)
                 ' The time is read once per setSql call, so all rows inserted in one run share one
                 ' LASTUPD_DT; the UPDATE call stamps a later time.
                 .setVal("@LASTUPD_DT", Date.Now)

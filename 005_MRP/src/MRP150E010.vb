@@ -39,7 +39,7 @@ Public Class MRP150E010
     ''' <remarks></remarks>
     Protected Overrides Function getSelectSql() As String
         ' Debug-level trace only; the SQL text itself is not logged.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
 
         Try
             ' The column order here must match getHeader one for one. Several names repeat
@@ -196,7 +196,7 @@ Public Class MRP150E010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overrides Function getHeader() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル返却 START")
 
         Try
             ' Comma-separated titles, one per SELECT column and in the same order. A title

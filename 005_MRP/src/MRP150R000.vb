@@ -70,7 +70,7 @@ Public Class MRP150R000
     ''' Returns False when no print setting exists, or when AcPrint returns False.
     ''' </summary>
     Public Overridable Function exeReport() As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         Dim objXTM_PRINTSETTING_ACCESS As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
         Dim objCom As BRIVIVEL.clsCom
@@ -136,7 +136,7 @@ Public Class MRP150R000
     ''' Returns Nothing when pMakeWork is False.
     ''' </summary>
     Protected Overridable Function getDelSql() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
 
         Try
             If pMakeWork Then
@@ -153,7 +153,7 @@ Public Class MRP150R000
 
 #Region "ヘッダ情報編集"
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         Try
             Dim datHeader As New BRIVIVEL.datHeader
@@ -177,7 +177,7 @@ Public Class MRP150R000
     ''' over this host's work rows.
     ''' </summary>
     Protected Overridable Function setWorkData(ByVal db As TELREMEX.clsDB) As Boolean
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
         Dim dr As DataRow = Nothing
 
@@ -240,7 +240,7 @@ Public Class MRP150R000
     ''' the per-row values.
     ''' </summary>
     Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
 
         Try
             With db
@@ -263,13 +263,13 @@ Public Class MRP150R000
                               & ",@SERIAL_NO" _
                               & ",@LASTUPDUSER_CD" _
                               & ",@LASTUPD_DT)", False)
-                        .setParam("@DSPORDER", clsDB.DBDataType.DB_NUMERIC)
-                        .setParam("@PATIENT_NO", clsDB.DBDataType.DB_TEXT)
-                        .setParam("@HSP_HISTORY_NO", clsDB.DBDataType.DB_NUMERIC)
-                        .setParam("@CH_NO", clsDB.DBDataType.DB_TEXT)
+                        .setParam("@DSPORDER", clsDB.Enum_dbType.dbNumeric)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbNVarChar)
                         ' @SERIAL_NO is written to PATH_SERIAL_NO, the key the UPDATE joins
                         ' LORRIRIA_PATH on.
-                        .setParam("@SERIAL_NO", clsDB.DBDataType.DB_NUMERIC)
+                        .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
                     Case ENUM_SQLTYPE.UPD
                         ' All joins are LEFT, so a work row without a source record gets NULLs in
                         ' those columns and is still counted as updated.
@@ -327,18 +327,18 @@ Public Class MRP150R000
                                 & "      LEFT JOIN MTM_PATH	AS p					ON i.PATH_CD		= p.PATH_CD" _
                                 & "      LEFT JOIN XTM_STAFF AS x					ON i.DOCTOR_CD		= x.STAFF_CD" _
                                 & " WHERE w.HOST_NM=@HOST_NM", False)
-                        .setParam("@ENV_AGE", clsDB.DBDataType.DB_TEXT)
+                        .setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)
                         ' Read on every call, so a changed setting applies to the next print.
                         .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SETTING50))
                     Case Else
                         Exit Sub
                 End Select
-                .setParam("@HOST_NM", clsDB.DBDataType.DB_TEXT)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 ' The host name keeps each machine's work rows apart in the shared tables.
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.DBDataType.DB_TEXT)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", clsDB.DBDataType.DB_TIMESTAMP)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' Local clock time of this machine.
                 .setVal("@LASTUPD_DT", DateTime.Now)
             End With

@@ -65,7 +65,7 @@ Public Class MRP160E010        '診療情報管理_管理物情報一覧(患者�
     ''' <returns>データ取得SQL</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getSelectSql() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "getSelectSql", _
                         "診療情報管理", CST_LOG_CLASS, _
@@ -317,7 +317,7 @@ Public Class MRP160E010        '診療情報管理_管理物情報一覧(患者�
     ''' <param name="db">SQL実行用クラス</param>
     ''' <remarks></remarks>
     Protected Overrides Sub addParam(ByVal db As clsDB)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "addParam", _
                         "診療情報管理", CST_LOG_CLASS, _
@@ -342,7 +342,7 @@ Public Class MRP160E010        '診療情報管理_管理物情報一覧(患者�
     ''' <returns>データ部タイトル</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getHeader() As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         "getHeader", _
                         "診療情報管理", CST_LOG_CLASS, _

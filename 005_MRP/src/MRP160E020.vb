@@ -1,4 +1,4 @@
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 
 ''' <summary>
 ''' Builds the per-admission Excel export. There is one row per search result of this host, ordered
@@ -73,7 +73,7 @@ Public Class MRP160E020
         ' BACK_DT NULL, so the return date column is always empty. A second open lending of the
         ' same item for an admission repeats the whole row. So does a second LORRIRIA_CH row with the
         ' main flag set. AUTOPSY_CHK values other than the on/off codes come out as NULL.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_LEVEL, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
         ' The item table is inner-joined on the admission-level row (CH_NO 0). An admission in the
         ' search work table with no such LORRIRIA_LENDITM row produces no output line. ib is the
         ' patient-level row (HSP_HISTORY_NO and CH_NO both 0). ic is the row for the department
@@ -361,7 +361,7 @@ Public Class MRP160E020
     Protected Overrides Sub addParam(ByVal db As TELREMEX.clsDB)
         ' Called to add parameters beyond those of the base class. Here that is only the lending
         ' item code.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_LEVEL, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
         Try
             With db
                 .setParamDa("@LENDITEM_CD", ConstDbType.dbtString)
@@ -384,7 +384,7 @@ Public Class MRP160E020
     Protected Overrides Function getHeader() As String
         ' The header is returned as one comma-separated string. A name that itself contains a
         ' comma would shift every later column.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_LEVEL, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
         Try
             ' The names must stay in the same order and count as the SELECT list. Several result
             ' columns share a name (STAFF_NM, MNGSTATUS_NM, KEEPLCT_NM, STAFFDIV_NM), so they can

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsConst
 Imports BRIVIVEL.clsConst.DB
 
@@ -65,7 +65,7 @@ Public Class MRP160E030
     '===========================================================
     Protected Overrides Function getSelectSql() As String
         ' Only a START entry is logged. No entry marks the end or a failure.
-        logEx(logLevel.NORMAL, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getSelectSql", "診療情報管理", CST_LOG_CLASS, "Excel出力用SQLを取得 START")
         Try
 
             ' Set on every call, before the SQL text is returned. addParam here binds only
@@ -339,7 +339,7 @@ Public Class MRP160E030
     ' 　 備考： 
     '===========================================================
     Protected Overrides Sub addParam(db As TELREMEX.clsDB)
-        logEx(logLevel.NORMAL, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
         Try
             With db
                 ' Registers the item code that the loan join in getSelectSql compares with
@@ -361,7 +361,7 @@ Public Class MRP160E030
     ' 　 備考： 
     '===========================================================
     Protected Overrides Function getHeader() As String
-        logEx(logLevel.NORMAL, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeader", "診療情報管理", CST_LOG_CLASS, "データ部タイトル START")
         Try
             ' The two {0} slots sit where the query returns h.BYOREKI_NO and c.BYOREKI_NO. The
             ' text is returned with the slots unfilled. Names such as 診療科 and 病棟 appear twice

@@ -76,7 +76,7 @@ Public Class MRP160R000
     ''' are rethrown after the transaction is ended.
     ''' </summary>
     Public Overridable Function exeReport() As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_3_TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         Dim acXTM_PRINTSETTING_ACCESS As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
         Dim datXTM_PRINTSETTING_ACCESS_OneRec As BRIVIVEL.datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -158,7 +158,7 @@ Public Class MRP160R000
     ''' Returns Nothing when pMakeWork is False, matching setWorkData skipping the rebuild.
     ''' </summary>
     Protected Overridable Function getDelSql() As String
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_3_TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得 START")
 
         Try
             If pMakeWork Then
@@ -176,7 +176,7 @@ Public Class MRP160R000
     ''' list for pLendUnit.
     ''' </summary>
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_3_TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         Try
 
@@ -246,7 +246,7 @@ Public Class MRP160R000
     ''' matched no row, for example when nothing was selected or no LORRIRIA_LENDITM row matched.
     ''' </summary>
     Protected Overridable Function setWorkData(ByVal db As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_3_TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
         Dim dRow As DataRow     'DataRowObject
         Try
@@ -305,7 +305,7 @@ Public Class MRP160R000
     ''' <param name="db">操作対象のDBオブジェクト(ENUM_SQLTYPE:INS_LIST,UPDの両方)</param>
     ''' <param name="type">操作タイプ(ENUM_SQLTYPE)</param>
     Protected Overridable Sub setSql(ByVal db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LEVEL_3_TRACE, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
         Try
             With db
                 ' DEL and any other value leave through Exit Sub before the shared HOST_NM, user

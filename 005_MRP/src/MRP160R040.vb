@@ -62,7 +62,7 @@ Public Class MRP160R040
     ''' <param name="db">clsDBインスタンス</param>
     ''' <param name="type">SQLタイプ</param>
     Private Sub setSql2(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE2)
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         "setSql2", _
@@ -176,7 +176,7 @@ Public Class MRP160R040
         If Not MyBase.setWorkData(db) Then
             Return False
         End If
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                  Me.GetType().Assembly.GetName().Name, _
                  Me.GetType().Name, _
                  "setWorkData", _

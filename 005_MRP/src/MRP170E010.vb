@@ -48,7 +48,7 @@ Public Class MRP170E010
     ''' <summary>SQL取得</summary>
     ''' <returns>Excel出力用SQL文</returns>
     Protected Overrides Function getSelectSql() As String
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         "getSelectSql", _
@@ -298,7 +298,7 @@ Public Class MRP170E010
     ''' <summary>追加</summary>
     ''' <param name="db">clsDBインスタンス</param>
     Protected Overrides Sub addParam(ByVal db As clsDB)
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         "addParam", _
@@ -322,7 +322,7 @@ Public Class MRP170E010
     ''' <summary>データ部タイトル </summary>
     ''' <returns>見出し文字列（カンマ区切り）</returns>
     Protected Overrides Function getHeader() As String
-        clsSysMst.logEx(clsSysMst.logLevel.Debug, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType().Assembly.GetName().Name, _
                         Me.GetType().Name, _
                         "getHeader", _

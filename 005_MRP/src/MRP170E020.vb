@@ -76,7 +76,7 @@ Public Class MRP170E020
         ' as the labels in getHeader. Several output columns share a name (STAFF_NM, MNGSTATUS_NM
         ' and others), so only position tells them apart.
         clsSysMst.logEx( _
-            clsSysMst.logLevel.DEBUG _
+            clsSysMst.logLevel.DBG _
             , MyBase.GetType.Assembly.GetName.Name _
             , MyBase.GetType.Name _
             , "getSelectSql" _
@@ -395,7 +395,7 @@ Public Class MRP170E020
         ' Only @LENDITEM_CD is added here. Every other parameter named in getSelectSql has to come
         ' from outside this class.
         clsSysMst.logEx( _
-            clsSysMst.logLevel.DEBUG _
+            clsSysMst.logLevel.DBG _
             , MyBase.GetType.Assembly.GetName.Name _
             , MyBase.GetType.Name _
             , "addParam" _
@@ -434,7 +434,7 @@ Public Class MRP170E020
         ' MyBase.GetType still returns the runtime type of this object, so the log records this
         ' class, not MRP000E010.
         clsSysMst.logEx( _
- clsSysMst.logLevel.DEBUG _
+ clsSysMst.logLevel.DBG _
  , MyBase.GetType.Assembly.GetName.Name _
  , MyBase.GetType.Name _
  , "getHeader" _

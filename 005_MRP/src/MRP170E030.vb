@@ -80,7 +80,7 @@ Public Class MRP170E030
     Protected Overrides Function getSelectSql() As String
 
         ' Logs entry at INFO level on every call. No matching end entry is written.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM _
                    , Me.GetType.Assembly.GetName.Name _
                    , Me.GetType.Name _
                    , "getSelectSql" _
@@ -458,7 +458,7 @@ Public Class MRP170E030
     Protected Overrides Sub addParam(ByVal db As TELREMEX.clsDB)
 
         ' Same entry logging as getSelectSql, under the name addParam.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM _
                    , Me.GetType.Assembly.GetName.Name _
                    , Me.GetType.Name _
                    , "addParam" _
@@ -490,7 +490,7 @@ Public Class MRP170E030
     Protected Overrides Function getHeader() As String
 
         ' Same entry logging, under the name getHeader.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM _
                    , Me.GetType.Assembly.GetName.Name _
                    , Me.GetType.Name _
                    , "getHeader" _

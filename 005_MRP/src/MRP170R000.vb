@@ -102,7 +102,7 @@ Public Class MRP170R000
     ''' </returns>
     ''' <remarks></remarks>
     Public Overridable Function exeReport() As Boolean
-        Call clsSysMst.logEx(clsSysMst.logLevel.CALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         Dim dao As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim ComDao As clsCom = Nothing
@@ -167,7 +167,7 @@ Public Class MRP170R000
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Function getDelSql() As String
-        Call clsSysMst.logEx(clsSysMst.logLevel.CALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得" & " START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getDelSql", "診療情報管理", CST_LOG_CLASS, "ワーク削除SQL取得" & " START")
 
         Try
             ' The delete is supplied only when setWorkData will refill the table. Both check the
@@ -188,7 +188,7 @@ Public Class MRP170R000
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Function getHeaderData() As datHeader
-        Call clsSysMst.logEx(clsSysMst.logLevel.CALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", "診療情報管理", CST_LOG_CLASS, "ヘッダ情報編集")
 
         Dim ret As datHeader
         Try
@@ -227,7 +227,7 @@ Public Class MRP170R000
     ''' 
     ''' </remarks>
     Protected Overridable Function setWorkData(ByVal db As clsDB) As Boolean
-        Call clsSysMst.logEx(clsSysMst.logLevel.CALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", "診療情報管理", CST_LOG_CLASS, "ワークデータ作成")
 
         Dim dr As DataRow
         Try
@@ -291,7 +291,7 @@ Public Class MRP170R000
     ''' <param name="db"></param>
     ''' <remarks></remarks>
     Protected Overridable Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
-        Call clsSysMst.logEx(clsSysMst.logLevel.CALL, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", "診療情報管理", CST_LOG_CLASS, "SQL文/パラメータ設定")
 
         Dim Sql As String
         Try

@@ -33,7 +33,7 @@ Public Class MRP180E010
     ''' -----------------------------------------------------------------------
     Protected Overrides Function getSelectSql() As String
 
-        TELREMEX.clsSysMst.logEx(xcm.clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(xcm.clsSysMst.logLevel.DBG _
                         , Me.GetType().Assembly.GetName().Name _
                         , Me.GetType().Name _
                         , "getSelectSql" _
@@ -404,7 +404,7 @@ Public Class MRP180E010
         Dim dt As DataTable
         Dim list() As String
         Dim item As String
-        TELREMEX.clsSysMst.logEx(xcm.clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(xcm.clsSysMst.logLevel.DBG _
                         , Me.GetType().Assembly.GetName().Name _
                         , Me.GetType().Name _
                         , "getHeader" _

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 
 ''' <summary>
 ''' 監査情報一覧表用基底Class(印刷処理)
@@ -87,7 +87,7 @@ Public Class MRP180R000
     Public Overridable Function exeReport() As Boolean
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "exeReport" _
@@ -158,7 +158,7 @@ Public Class MRP180R000
     Protected Overridable Function getDelSql() As String
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "getDelSql" _
@@ -191,7 +191,7 @@ Public Class MRP180R000
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "getHeaderData" _
@@ -234,7 +234,7 @@ Public Class MRP180R000
     Protected Overridable Function setWorkData(ByVal db As clsDB) As Boolean
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "setWorkData" _
@@ -306,7 +306,7 @@ Public Class MRP180R000
     Protected Overridable Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "setSql" _
@@ -502,7 +502,7 @@ Public Class MRP180R020
     Private Sub setSql2(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE2, Optional ByVal pstrInsBind As String = Nothing)
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "setSql2" _
@@ -581,7 +581,7 @@ Public Class MRP180R020
 
         '### <MTH_CLASS_DECLARATION_END> ######################################
         '### <MTH_TRCLOG_START> ################################################
-        clsSysMst.logEx(clsSysMst.logLevel.Detail _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , "setWorkData" _

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 
 Public Class clsMRPCOMMON
@@ -71,7 +71,7 @@ Public Class clsMRPCOMMON
     ''' an empty string when no row matches. The table needs at least two columns.
     ''' </summary>
     Public Shared Function getDtItem(ByVal dt As DataTable, ByVal key As Object) As String
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, CST_LOG_GID, CST_LOG_FID, "getDtItem", CST_LOG_PRODUCT, CST_LOG_CLASS, "データテーブルよりキー値に一致するデータを取得 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, CST_LOG_GID, CST_LOG_FID, "getDtItem", CST_LOG_PRODUCT, CST_LOG_CLASS, "データテーブルよりキー値に一致するデータを取得 START")
 
         Dim selectRows() As DataRow
 
@@ -109,7 +109,7 @@ Public Class clsMRPCOMMON
     ''' <param name="db"></param>
     ''' <remarks></remarks>
     Public Shared Sub DelWork(ByVal db As clsDB, ByVal key As ENUM_SQL_DEL_WORK, Optional ByVal AutoTran As Boolean = True)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, CST_LOG_GID, CST_LOG_FID, "DelWork", CST_LOG_PRODUCT, CST_LOG_CLASS, "指定された帳票群のワークを削除 START")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, CST_LOG_GID, CST_LOG_FID, "DelWork", CST_LOG_PRODUCT, CST_LOG_CLASS, "指定された帳票群のワークを削除 START")
 
         Dim sql() As String      '実行SQL
         Dim val As String        '実行文結果代入

@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports System.Windows.Forms
 Imports TELREMEX
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 
 #Region "ワーク作成クラス"
 ''' <summary>
@@ -155,7 +155,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
         ' This overload replaces this workstation's rows with a single row holding the given keys,
         ' SERIAL_NO 0 and OUT_ORDER 1, then fills the latest admission. It opens no transaction of
         ' its own and does not change its ByRef arguments.
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              Reflection.MethodInfo.GetCurrentMethod.Name, _
                              CST_LOG_PRODUCT, CST_LOG_CLASS, _
@@ -167,7 +167,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                 ' Rows are scoped by HOST_NM, so each workstation replaces only its own earlier
                 ' selection.
                 .setSQL("DELETE FROM MTW_SEARCH_WORK WHERE HOST_NM = @HOST_NM", False)
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
                 .execNonQuery()
@@ -175,23 +175,23 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                 .setSQL("INSERT INTO MTW_SEARCH_WORK" & _
                         "(HOST_NM,PATIENT_NO,HSP_HISTORY_NO,CH_NO,SERIAL_NO,OUT_ORDER,LASTUPDUSER_CD,LASTUPD_DT)" & _
                         " VALUES (@HOST_NM,@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@SERIAL_NO,@OUT_ORDER,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@PATIENT_NO", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", PatientNo, False)
-                .setParam("@HSP_HISTORY_NO", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", HspNo, False)
-                .setParam("@CH_NO", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", ChNo, False)
-                .setParam("@SERIAL_NO", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@SERIAL_NO", 0, False)
-                .setParam("@OUT_ORDER", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@OUT_ORDER", clsDB.Enum_dbType.dbInt)
                 .setVal("@OUT_ORDER", 1)
                 '---------------------------------------
-                .setParam("@LASTUPDUSER_CD", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
 
-                .setParam("@LASTUPD_DT", clsDB.enmDBparamKbn.DATETIME_TYPE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 .execNonQuery()
@@ -218,11 +218,11 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                         " WHERE w.HOST_NM = @HOST_NM", False)
                 ' The latest-admission update is limited to this workstation both in the ranking
                 ' subquery and in the outer WHERE.
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", clsDB.enmDBparamKbn.DATETIME_TYPE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 .execNonQuery()
 
@@ -245,7 +245,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                   Optional ByVal type As ENUM_SEARCH_WORK_KEY = ENUM_SEARCH_WORK_KEY.AUTO _
                                  ) As Boolean
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              Reflection.MethodInfo.GetCurrentMethod.Name, _
                              CST_LOG_PRODUCT, CST_LOG_CLASS, _
@@ -259,10 +259,10 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
             With db
                 ' The delete, the inserts and the latest-admission update commit together. An
                 ' empty selection commits an empty work set for this host and returns True.
-                .ctlTran(clsDB.enmTranKbn.BEGIN, False)
+                .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                 .setSQL("DELETE FROM MTW_SEARCH_WORK WHERE HOST_NM = @HOST_NM", False)
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
                 .execNonQuery(False)
@@ -270,24 +270,24 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                 .setSQL("INSERT INTO MTW_SEARCH_WORK" & _
                         "(HOST_NM,PATIENT_NO,HSP_HISTORY_NO,CH_NO,SERIAL_NO,OUT_ORDER,LASTUPDUSER_CD,LASTUPD_DT)" & _
                         " VALUES (@HOST_NM,@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@SERIAL_NO,@OUT_ORDER,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@PATIENT_NO", clsDB.enmDBparamKbn.STRING_TYPE)
-                .setParam("@HSP_HISTORY_NO", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 ' Key levels below the chosen one stay 0. The per-row Select sets only the columns
                 ' of that level, and type is fixed before the loop, so a value from one row never
                 ' carries into the next.
                 .setVal("@HSP_HISTORY_NO", 0, False)
-                .setParam("@CH_NO", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", 0, False)
-                .setParam("@SERIAL_NO", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@SERIAL_NO", 0, False)
-                .setParam("@OUT_ORDER", clsDB.enmDBparamKbn.INT_TYPE)
+                .setParam("@OUT_ORDER", clsDB.Enum_dbType.dbInt)
                 '---------------------------------------
-                .setParam("@LASTUPDUSER_CD", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
 
-                .setParam("@LASTUPD_DT", clsDB.enmDBparamKbn.DATETIME_TYPE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 ' AUTO takes the deepest key column found in the grid's DataTable. SERIAL_NO is
@@ -389,15 +389,15 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                         "   ON w.PATIENT_NO     = a.PATIENT_NO " & _
                         "  AND 1                = a.ROWNUM" & _
                         " WHERE w.HOST_NM = @HOST_NM", False)
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", clsDB.enmDBparamKbn.DATETIME_TYPE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 .execNonQuery(False)
 
-                .ctlTran(clsDB.enmTranKbn.COMMIT, False)
+                .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                 Return True
 
@@ -409,13 +409,13 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
             ' Errors 2627 raised by the per-row insert never reach here, because the inner handler
             ' absorbs them.
             If db.statTran Then
-                db.ctlTran(clsDB.enmTranKbn.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
         Catch ex As Exception
             ' Any other error also rolls back, but it is rethrown.
             If db.statTran Then
-                db.ctlTran(clsDB.enmTranKbn.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
             Throw
 
@@ -438,7 +438,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
 
         ' This must run after setSearchWork. It rebuilds this host's MTW_SEARCH_DPC and replaces
         ' the header array, the hash and the code list from any earlier call.
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              Reflection.MethodInfo.GetCurrentMethod.Name, _
                              CST_LOG_PRODUCT, CST_LOG_CLASS, _
@@ -878,7 +878,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
     ''' </summary>
     ''' <returns>DPCヘッダー配列（ObjectType）</returns>
     Public Function getDpcHeader() As String()
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              Reflection.MethodInfo.GetCurrentMethod.Name, _
                              CST_LOG_PRODUCT, CST_LOG_CLASS, _
@@ -902,7 +902,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
     ''' <param name="key">キー</param>
     ''' <returns>DPCヘッダー（ObjectType）</returns>
     Public Function getDpcHeader(ByVal key As String) As String
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              Reflection.MethodInfo.GetCurrentMethod.Name, _
                              CST_LOG_PRODUCT, CST_LOG_CLASS, _
@@ -928,7 +928,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
     ''' </summary>
     ''' <param name="key">キー</param>
     Public Function chkDpcAsstCode(ByVal key As String) As Boolean
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              Reflection.MethodInfo.GetCurrentMethod.Name, _
                              CST_LOG_PRODUCT, CST_LOG_CLASS, _
@@ -956,7 +956,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
     ''' <param name="type">DPCワーク用SQL区分</param>
     Private Sub setDpcSql(ByVal db As clsDB, ByRef type As ENUM_DPC_SQL)
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              "setSql", CST_LOG_PRODUCT, CST_LOG_CLASS, _
                              "SQL文/パラメータ設定")
@@ -1054,10 +1054,10 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                 " WHERE p.HOST_NM = @HOST_NM", False)
 
                         ' @FLG_ON is compared with MAIN_DPM_FLG and with each disease flag.
-                        .setParam("@FLG_ON", clsDB.enmDBparamKbn.INT_TYPE)
+                        .setParam("@FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", CInt(clsConst.Enum_CheckBox_Flg.CheckOn))
 
-                        .setParam("@FIXED_CD", clsDB.enmDBparamKbn.STRING_TYPE)
+                        .setParam("@FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
                         ' FIXED_CD is bound as a string parameter and compared with
                         ' MTM_DISEASE_DIV.FIXED_CD.
                         .setVal("@FIXED_CD", 1)
@@ -1130,7 +1130,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                 "  AND 4					= s4.ROW_NO" & _
                                 " WHERE p.HOST_NM = @HOST_NM", False)
 
-                        .setParam("@FLG_ON", clsDB.enmDBparamKbn.INT_TYPE)
+                        .setParam("@FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", CInt(clsConst.Enum_CheckBox_Flg.CheckOn))
 
                     '診断明細Ｆ(残り４行）
@@ -1199,7 +1199,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                 "  AND 4					= s4.ROW_NO" & _
                                 " WHERE p.HOST_NM = @HOST_NM", False)
 
-                        .setParam("@FLG_ON", clsDB.enmDBparamKbn.INT_TYPE)
+                        .setParam("@FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", CInt(clsConst.Enum_CheckBox_Flg.CheckOn))
 
                     '手術明細（抽出優先度は環境設定による）
@@ -1345,7 +1345,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                         ' @OPE_DIV can be bound to it straight away.
                                         db.setSQL(OpeSqlSelect, False)
 
-                                        db.setParam("@OPE_DIV", clsDB.enmDBparamKbn.STRING_TYPE)
+                                        db.setParam("@OPE_DIV", clsDB.Enum_dbType.dbNVarChar)
                                         db.setVal("@OPE_DIV", ope_div, False)
 
                                         ' Clearing the text keeps the check below from setting the
@@ -1386,12 +1386,12 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                         Exit Sub
 
                     Case ENUM_DPC_SQL.UPD_ASST1
-                        .setParam("@FLG_ON", clsDB.enmDBparamKbn.INT_TYPE)
+                        .setParam("@FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", CInt(clsConst.Enum_CheckBox_Flg.CheckOn))
 
                         Dim dtCheckBox As DataTable = clsConst.getCheckBox
                         Try
-                            .setParam("@FLG_NM_ON", clsDB.enmDBparamKbn.STRING_TYPE)
+                            .setParam("@FLG_NM_ON", clsDB.Enum_dbType.dbNVarChar)
                             ' @FLG_NM_ON is the checkbox label for CheckOn. It is stored as both
                             ' the name and the short name of a flag item.
                             .setVal("@FLG_NM_ON", clsMRPCOMMON.getDtItem(dtCheckBox, clsConst.Enum_CheckBox_Flg.CheckOn))
@@ -1403,7 +1403,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                         End Try
 
                     Case ENUM_DPC_SQL.UPD_ASST2
-                        .setParam("@FLG_ON", clsDB.enmDBparamKbn.INT_TYPE)
+                        .setParam("@FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", CInt(clsConst.Enum_CheckBox_Flg.CheckOn))
 
                     Case Else
@@ -1413,10 +1413,10 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
 
                 ' Every statement except SEL_DPC uses @HOST_NM and @LASTUPD_DT, so they are bound
                 ' here after the per-type parameters.
-                .setParam("@HOST_NM", clsDB.enmDBparamKbn.STRING_TYPE)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
-                .setParam("@LASTUPD_DT", clsDB.enmDBparamKbn.DATETIME_TYPE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now())
             End With
 

@@ -2,9 +2,9 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Data.SqlClient
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 Imports XCM.clsMessage
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports BRIVIVEL.clsUpdate
 Imports BRIVIVEL.clsIns
 Imports BRIVIVEL.clsView

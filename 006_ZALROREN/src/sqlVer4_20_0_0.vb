@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Holds the statements that take the database to 4.20.0.0. They are built once in the shared

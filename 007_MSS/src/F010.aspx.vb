@@ -11,7 +11,7 @@ Partial Public Class MSS010F010
     ''' stay adds nothing. Returns the count that execNonQuery reports.
     ''' </summary>
     Private Function sqlIns_DeathPatientCnt(pDb As clsDB, basicDt As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "死亡患者ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "死亡患者ワークテーブル登録 Start")
 
 
         Dim callCnt As Integer
@@ -39,13 +39,13 @@ Partial Public Class MSS010F010
                       " WHERE     LORRIRIA_DEATH.DEATH_DT              = @BASIC_DT1" & _
                       " AND MTM_OUT_HSP_OUTCOME.FIXED_CD    = @FIXED_CD", False)
 
-            pDb.setParam("@BASIC_DT1", clsDB.ParamType.DateTime)
-            pDb.setParam("@FIXED_CD", clsDB.ParamType.Int)
+            pDb.setParam("@BASIC_DT1", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@FIXED_CD", clsDB.Enum_dbType.dbInt)
 
 
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             ' The equality is exact, so a stored death date carrying a time of day only matches a
             ' basicDt with that same time.
@@ -80,7 +80,7 @@ Partial Public Class MSS010F010
     ''' applies, so the row count grows with the whole current inpatient list.
     ''' </summary>
     Private Function sqlIns_HspOutHspPatient(pDb As clsDB) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入院中患者ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入院中患者ワークテーブル登録 Start")
 
 
         Dim callCnt As Integer
@@ -101,9 +101,9 @@ Partial Public Class MSS010F010
                "@LASTUPD_DT" & _
                " FROM LORRIRIA_HSP WHERE OUT_HSP_DT  IS NULL", False)
 
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@USER_CD", _userID)
             pDb.setVal("@SEARCH_NO", 14)
@@ -123,7 +123,7 @@ Partial Public Class MSS010F010
     ''' match the date shown in lbl014MSS010F010.
     ''' </summary>
     Private Function sqlIns_BirthPatient(pDb As clsDB) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "誕生日入院患者ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "誕生日入院患者ワークテーブル登録 Start")
 
 
         Dim callCnt As Integer
@@ -156,10 +156,10 @@ Partial Public Class MSS010F010
                       " WHERE     OUT_HSP_DT  IS NULL" & _
                       " AND SUBSTRING(CONVERT(NVARCHAR,BIRTH_DT,112),5,4)    = SUBSTRING(CONVERT(NVARCHAR,@BASIC_DT2,112),5,4)", False)
 
-            pDb.setParam("@BASIC_DT2", clsDB.ParamType.DateTime)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT2", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT2", dtBasicDt2)
             pDb.setVal("@USER_CD", _userID)
@@ -180,7 +180,7 @@ Partial Public Class MSS010F010
     ''' date. This is the only method here that fills SERIAL_NO, copied from LENDSERIAL_NO.
     ''' </summary>
     Private Function sqlIns_NotBackRecord(pDb As clsDB) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "貸出中診療録ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "貸出中診療録ワークテーブル登録 Start")
 
 
         Dim callCnt As Integer
@@ -207,10 +207,10 @@ Partial Public Class MSS010F010
                       " FROM LORRIRIA_LEND WHERE     LENDITEM_CD = @LENDITEM_CD" & _
                       " AND BACK_DT     IS NULL", False)
 
-            pDb.setParam("@LENDITEM_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             ' CStr turns the enum member into its numeric text, which is what the NVarChar
             ' parameter is compared against.
@@ -234,7 +234,7 @@ Partial Public Class MSS010F010
     ''' three listed returns 0 and inserts nothing.
     ''' </summary>
     Private Function sqlIns_MinouRecordCnt(pDb As clsDB, basicDtFrom As DateTime, basicDtTo As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "未納診療録ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "未納診療録ワークテーブル登録 Start")
 
 
         ' Starting empty means that a missing MTM_LENDITEM row lands in Case Else and returns 0.
@@ -244,7 +244,7 @@ Partial Public Class MSS010F010
         Try
 
             pDb.setSQLDa(" SELECT UNIT_CD FROM MTM_LENDITEM WHERE LENDITEM_CD = @LENDITEM_CD", False)
-            pDb.setParamDa("@LENDITEM_CD", clsDB.ParamType.NVarChar)
+            pDb.setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@LENDITEM_CD", CStr(clsDat.Enum_LENDITEM_CD.CH_NO))
             dt = New DataTable()
             Try
@@ -397,11 +397,11 @@ Partial Public Class MSS010F010
             ' point uses the same names. Branches that return early never reach execNonQuery.
             ' BETWEEN includes both ends. If the columns hold times, a time later than basicDtTo
             ' on the last day falls outside the range.
-            pDb.setParam("@BASIC_DT3_FROM", clsDB.ParamType.DateTime)
-            pDb.setParam("@BASIC_DT3_TO", clsDB.ParamType.DateTime)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT3_FROM", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@BASIC_DT3_TO", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
@@ -425,7 +425,7 @@ Partial Public Class MSS010F010
     ''' other setting returns 0 with nothing inserted.
     ''' </summary>
     Private Function sqlIns_NotMakeSummaryCnt(pDb As clsDB, basicDtFrom As DateTime, basicDtTo As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "未作成サマリワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "未作成サマリワークテーブル登録 Start")
 
         Dim callCnt As Integer
         Try
@@ -523,7 +523,7 @@ Partial Public Class MSS010F010
 
                     ' The parameter is declared only in this branch because the other two queries
                     ' do not contain @MAIN_DPM_FLG.
-                    pDb.setParam("@MAIN_DPM_FLG", clsDB.ParamType.Int)
+                    pDb.setParam("@MAIN_DPM_FLG", clsDB.Enum_dbType.dbInt)
                     pDb.setVal("@MAIN_DPM_FLG", -1, False)
 
                 Case Else
@@ -532,11 +532,11 @@ Partial Public Class MSS010F010
 
             End Select
 
-            pDb.setParam("@BASIC_DT3_FROM", clsDB.ParamType.DateTime)
-            pDb.setParam("@BASIC_DT3_TO", clsDB.ParamType.DateTime)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT3_FROM", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@BASIC_DT3_TO", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
@@ -558,7 +558,7 @@ Partial Public Class MSS010F010
     ''' registration status is neither REG_CMP nor SKIP.
     ''' </summary>
     Private Function sqlIns_NotRegChCnt(pDb As clsDB, basicDtFrom As DateTime, basicDtTo As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "登録未完成科歴ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "登録未完成科歴ワークテーブル登録 Start")
 
         Dim callCnt As Integer
         Try
@@ -588,13 +588,13 @@ Partial Public Class MSS010F010
                        " AND FIXED_CD1   <> @FIXED_CD1_2 )" & _
                        " OR  FIXED_CD1   IS NULL )", False)
 
-            pDb.setParam("@BASIC_DT3_FROM", clsDB.ParamType.DateTime)
-            pDb.setParam("@BASIC_DT3_TO", clsDB.ParamType.DateTime)
-            pDb.setParam("@FIXED_CD1", clsDB.ParamType.NVarChar)
-            pDb.setParam("@FIXED_CD1_2", clsDB.ParamType.NVarChar)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT3_FROM", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@BASIC_DT3_TO", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@FIXED_CD1_2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
@@ -619,7 +619,7 @@ Partial Public Class MSS010F010
     ''' with SKIP status are kept here.
     ''' </summary>
     Private Function sqlIns_NotDiseaseChCnt(pDb As clsDB, basicDtFrom As DateTime, basicDtTo As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "病名未登録科歴ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "病名未登録科歴ワークテーブル登録 Start")
 
         Dim callCnt As Integer
         Try
@@ -648,12 +648,12 @@ Partial Public Class MSS010F010
                       vbTab & vbTab & "OR  DISEASE_COUNT" & vbTab & "IS NULL ) AND (     FIXED_CD1" & vbTab & vbTab & "<> @FIXED_CD1" & _
                       " OR  FIXED_CD1" & vbTab & vbTab & "IS NULL )", False)
 
-            pDb.setParam("@BASIC_DT3_FROM", clsDB.ParamType.DateTime)
-            pDb.setParam("@BASIC_DT3_TO", clsDB.ParamType.DateTime)
-            pDb.setParam("@FIXED_CD1", clsDB.ParamType.NVarChar)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT3_FROM", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@BASIC_DT3_TO", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
@@ -676,7 +676,7 @@ Partial Public Class MSS010F010
     ''' basicDt exactly and whose status FIXED_CD1 is SKIP.
     ''' </summary>
     Private Function sqlIns_RegFinishedChCnt(pDb As clsDB, basicDt As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "登録完了科歴ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "登録完了科歴ワークテーブル登録 Start")
 
         Dim callCnt As Integer
         Try
@@ -704,11 +704,11 @@ Partial Public Class MSS010F010
                       " WHERE     REG_FINISHED_DT = @BASIC_DT4" & _
                       " AND FIXED_CD1       = @FIXED_CD1", False)
 
-            pDb.setParam("@BASIC_DT4", clsDB.ParamType.DateTime)
-            pDb.setParam("@FIXED_CD1", clsDB.ParamType.NVarChar)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT4", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT4", basicDt)
             pDb.setVal("@FIXED_CD1", CStr(clsDat.Enum_MTM_REG_STATUS_FIXED_CD1.SKIP))
@@ -731,7 +731,7 @@ Partial Public Class MSS010F010
     ''' any other unit returns 0.
     ''' </summary>
     Private Function sqlIns_RecordReceiptCnt(pDb As clsDB, basicDt As DateTime) As Integer
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodInfo.GetCurrentMethod().Name, "診療録受領ワークテーブル登録 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "診療録受領ワークテーブル登録 Start")
 
         Dim unitCd As String = String.Empty
         Dim dt As DataTable
@@ -739,7 +739,7 @@ Partial Public Class MSS010F010
         Try
 
             pDb.setSQLDa(" SELECT UNIT_CD FROM MTM_LENDITEM WHERE LENDITEM_CD = @LENDITEM_CD", False)
-            pDb.setParamDa("@LENDITEM_CD", clsDB.ParamType.NVarChar)
+            pDb.setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@LENDITEM_CD", CStr(clsDat.Enum_LENDITEM_CD.CH_NO))
             dt = New DataTable()
             Try
@@ -834,10 +834,10 @@ Partial Public Class MSS010F010
 
             ' The parameters are declared after the Select because all three queries share them.
             ' Case Else returns before this point.
-            pDb.setParam("@BASIC_DT4", clsDB.ParamType.DateTime)
-            pDb.setParam("@USER_CD", clsDB.ParamType.NVarChar)
-            pDb.setParam("@SEARCH_NO", clsDB.ParamType.Int)
-            pDb.setParam("@LASTUPD_DT", clsDB.ParamType.DateTime)
+            pDb.setParam("@BASIC_DT4", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT4", basicDt)
             pDb.setVal("@USER_CD", _userID)

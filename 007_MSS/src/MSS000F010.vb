@@ -54,7 +54,7 @@ Public Class MSS000F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn004MSS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004MSS000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了ボタンクリックイベント start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了ボタンクリックイベント start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -75,7 +75,7 @@ Public Class MSS000F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub EndProc()
-        log(TELREMEX.clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
 
         Try
 
@@ -98,7 +98,7 @@ Public Class MSS000F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
         Try
 
             Me.Cursor = Cursors.WaitCursor

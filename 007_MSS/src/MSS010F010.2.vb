@@ -27,7 +27,7 @@ Partial Public Class MSS010F010
 
         ' Reflection supplies this method's own name, so the log entries carry "MSS010F010_Load".
         Dim strMethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, strMethodName, "フォームを開くイベント Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, strMethodName, "フォームを開くイベント Start")
 
         Try
             '=============================================================

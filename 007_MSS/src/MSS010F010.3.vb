@@ -11,7 +11,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub MSS010F010_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
         Dim dtmNow As DateTime
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -65,7 +65,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub MSS010F010_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームを閉じるイベント Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームを閉じるイベント Start")
         Try
             '状態保存設定がTrueの場合、入力値を前回値として保持する
             If cancelFlg = False And pbExclusive = False Then
@@ -100,7 +100,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub btn005MSS000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn005MSS000F010.Click
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "最新化ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "最新化ボタンクリック Start")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -122,7 +122,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub btn002MSS010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn002MSS010F010.Click
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "先月退院上位３疾病ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "先月退院上位３疾病ボタンクリック START")
         Dim cliF3 As MSS010F030 = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -145,7 +145,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub btn001MSS010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn001MSS010F010.Click
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "先月退院上位３手術ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "先月退院上位３手術ボタンクリック START")
         Dim cliF3 As MSS010F030 = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -183,7 +183,7 @@ Partial Public Class MSS010F010
                               , btn020MSS010F010.Click _
                               , btn016MSS010F010.Click _
                               , btn018MSS010F010.Click
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "件数ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "件数ボタンクリック Start")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -265,7 +265,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub dte005MSS010F010_Leave(sender As System.Object, e As System.EventArgs) Handles dte005MSS010F010.Leave
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "基準日１Leave Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "基準日１Leave Start")
         Try
             If Me.ValidateChildren() = False Then
                 Exit Sub
@@ -282,7 +282,7 @@ Partial Public Class MSS010F010
     End Sub
 
     Private Sub dte025MSS010F010_Leave(sender As System.Object, e As System.EventArgs) Handles dte025MSS010F010.Leave
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "基準日３To Leave Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "基準日３To Leave Start")
         Try
             If Me.ValidateChildren() = False Then
                 Exit Sub
@@ -297,7 +297,7 @@ Partial Public Class MSS010F010
     End Sub
 
     Private Sub dte036MSS010F010_Leave(sender As System.Object, e As System.EventArgs) Handles dte036MSS010F010.Leave
-        log(clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod.Name, "基準日４Leave Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "基準日４Leave Start")
         Try
             If Me.ValidateChildren() = False Then
                 Exit Sub
@@ -320,7 +320,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Function chkInput() As Boolean
-        log(clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック Start")
         Try
             If ValidateChildren() = False Then
                 Return False
@@ -351,7 +351,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub clearCnt()
-        log(clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面初期化 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面初期化 Start")
         Try
             ' Every button is reset, including unchecked ones, so an unchecked item shows "0" and
             ' is disabled after a refresh.
@@ -370,7 +370,7 @@ Partial Public Class MSS010F010
     ''' 最新化処理
     ''' </summary>
     Private Sub ExecProc(Optional msgFlg As Boolean = False)
-        log(clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod.Name, "最新化処理 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "最新化処理 Start")
         Try
             '入力チェック
             If chkInput() = False Then
@@ -408,7 +408,7 @@ Partial Public Class MSS010F010
     ''' </summary>
     ''' <param name="btn">件数ボタン</param>
     Private Sub setButtonCondition(btn As TELREMEX.BT_Button)
-        log(clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod.Name, "ボタンテキストにより設定変更 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "ボタンテキストにより設定変更 Start")
         Try
             '起動者権限が、更新権限を持っていない場合、処理を抜ける
             If cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.Update) = False Then
@@ -438,7 +438,7 @@ Partial Public Class MSS010F010
     ''' <returns>件数</returns>
     ''' <remarks></remarks>
     Private Function getCnt(pDb As TELREMEX.clsDB, btn As TELREMEX.BT_Button, action As Enum_Action) As Integer
-        log(clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod.Name, "照会件数取得 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "照会件数取得 Start")
         Dim strFromToDate() As String   '期間From～To入力項目を分割した値
         Dim dtmFrom As DateTime         '期間From
         Dim dtmTo As DateTime           '期間To
@@ -654,7 +654,7 @@ Partial Public Class MSS010F010
     ''' <remarks>
     ''' </remarks>
     Private Function getHspPatientCnt(pDb As TELREMEX.clsDB, basicDt As DateTime) As Integer
-        log(clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod.Name, "入院患者数取得 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "入院患者数取得 Start")
         Try
             ' COUNT always returns exactly one row, so Rows(0) below exists even when no patient
             ' matches. COUNT(PATIENT_NO) skips rows whose PATIENT_NO is null.

@@ -13,7 +13,7 @@ Partial Public Class MSS010F010
                                         ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "退院患者数取得 Start")
 
@@ -65,7 +65,7 @@ Partial Public Class MSS010F010
                                         ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "死亡患者数取得 Start")
 
@@ -121,7 +121,7 @@ Partial Public Class MSS010F010
     Private Function getHspOutHspPatientCnt(ByVal pDb As TELREMEX.clsDB) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "入院中患者数取得 Start")
 
@@ -162,7 +162,7 @@ Partial Public Class MSS010F010
     Private Function getBirthPatientCnt(ByVal pDb As TELREMEX.clsDB) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "誕生日入院患者数取得 Start")
 
@@ -220,7 +220,7 @@ Partial Public Class MSS010F010
     Private Function getNotBackRecordCnt(ByVal pDb As TELREMEX.clsDB) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "貸出中診療録数取得 Start")
 
@@ -272,7 +272,7 @@ Partial Public Class MSS010F010
                                       ByVal basicDtTo As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "未納診療録数取得 Start")
 
@@ -428,7 +428,7 @@ Partial Public Class MSS010F010
                                         ByVal basicDtTo As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "未作成サマリ数取得 Start")
 
@@ -548,7 +548,7 @@ Partial Public Class MSS010F010
                                     ByVal basicDtTo As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "登録未完成科歴数取得 Start")
 
@@ -612,7 +612,7 @@ Partial Public Class MSS010F010
                                         ByVal basicDtTo As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "病名未登録科歴数取得 Start")
 
@@ -677,7 +677,7 @@ Partial Public Class MSS010F010
                                          ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "登録完了科歴数取得 Start")
 
@@ -734,7 +734,7 @@ Partial Public Class MSS010F010
                                          ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "診療録受領数取得 Start")
 
@@ -843,7 +843,7 @@ Partial Public Class MSS010F010
                                         ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "サマリ作成数数取得 Start")
 
@@ -897,7 +897,7 @@ Partial Public Class MSS010F010
                                       ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "診療録貸出数取得 Start")
 
@@ -952,7 +952,7 @@ Partial Public Class MSS010F010
                                      ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "診療録返却数取得 Start")
 
@@ -1010,7 +1010,7 @@ Partial Public Class MSS010F010
                                        ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "入院患者ワークテーブル登録 Start")
 
@@ -1084,7 +1084,7 @@ Partial Public Class MSS010F010
                                        ByVal basicDt As Date) As Integer
 
         ' 処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.Debug, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name, _
                            "退院患者ワークテーブル登録 Start")
 

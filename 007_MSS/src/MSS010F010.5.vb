@@ -55,7 +55,7 @@ Partial Public Class MSS010F010
     ''' サマリ作成数ワークテーブル登録
     ''' </summary>
     Private Function sqlIns_MakeSummaryCnt(ByVal pDb As TELREMEX.clsDB, ByVal basicDt As Date) As Integer
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "サマリ作成数ワークテーブル登録 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "サマリ作成数ワークテーブル登録 Start")
         Try
 
             'SQL作成
@@ -109,7 +109,7 @@ Partial Public Class MSS010F010
     ''' 診療録貸出ワークテーブル登録
     ''' </summary>
     Private Function sqlIns_RecordLendCnt(ByVal pDb As TELREMEX.clsDB, ByVal basicDt As Date) As Integer
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "診療録貸出ワークテーブル登録 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "診療録貸出ワークテーブル登録 Start")
         Try
 
             'SQL作成
@@ -161,7 +161,7 @@ Partial Public Class MSS010F010
     ''' 診療録返却ワークテーブル登録
     ''' </summary>
     Private Function sqlIns_RecordBackCnt(ByVal pDb As TELREMEX.clsDB, ByVal basicDt As Date) As Integer
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "診療録返却ワークテーブル登録 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "診療録返却ワークテーブル登録 Start")
         Try
 
             'SQL作成
@@ -211,7 +211,7 @@ Partial Public Class MSS010F010
     ''' 検索処理結果ワークテーブル削除
     ''' </summary>
     Private Sub sqlDel_MTT_SEARCH_RESULT(ByVal pDb As TELREMEX.clsDB, ByVal pSearchNo As Integer)
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "検索処理結果ワークテーブル削除 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "検索処理結果ワークテーブル削除 Start")
         Try
             'SQL作成
             pDb.setSQL(" DELETE MTT_SEARCH_RESULT " & _
@@ -240,13 +240,13 @@ Partial Public Class MSS010F010
     ''' 画面開設中止処理
     ''' </summary>
     Private Sub CancelProc()
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面開設中止 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面開設中止 Start")
         Try
             '中止フラグ設定
             cancelFlg = True
             '他画面
             If Me.Owner Is Nothing = False Then
-                ' This throws InvalidCastException if the owner is not an XCM.frmBase. The Finally
+                ' This throws InvalidCastException if the owner is not an TELREMEX.frmBase. The Finally
                 ' block still runs EndProc.
                 CType(Me.Owner, TELREMEX.frmBase).setCancelFlg(True)
             End If
@@ -264,7 +264,7 @@ Partial Public Class MSS010F010
     ''' </summary>
     ''' <param name="save">保存フラグ False:取得 True:保存</param>
     Private Sub setLastValueCtl(ByVal save As Boolean)
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "前回設定値保存・取得(特殊) Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "前回設定値保存・取得(特殊) Start")
         Dim wList As ArrayList = Nothing
         Dim wHashTable As Collections.Hashtable = Nothing
 
@@ -360,7 +360,7 @@ Partial Public Class MSS010F010
                             'チェックの項目の処理
                             wController = Me.Controls.Find(wDic.Key.ToString, True)
                             ' A checkbox is restored only if a control of that name is found
-                            ' anywhere under the form, is an XCM.BT_CheckBox, and its stored value
+                            ' anywhere under the form, is an TELREMEX.BT_CheckBox, and its stored value
                             ' reads as a Boolean. Otherwise the box keeps its current state.
                             If wController.Length > 0 AndAlso TypeOf (wController(0)) Is TELREMEX.BT_CheckBox Then
                                 getCheck = Boolean.TryParse(wDic.Value.ToString, check)
@@ -393,7 +393,7 @@ Partial Public Class MSS010F010
     ''' Ｆ７キー押下処理
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Debug, System.Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下処理 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下処理 START")
 
         Try
             ' The wait cursor is reset in Finally, so it is cleared even if ExecProc throws.

@@ -54,8 +54,8 @@ Partial Public Class MSS010F010
     Friend WithEvents chk017MSS010F010 As TELREMEX.BT_CheckBox
     Friend WithEvents chk019MSS010F010 As TELREMEX.BT_CheckBox
     ''' <summary>
-    ''' These two are plain Windows Forms buttons, unlike the XCM.BT_Button fields, so code typed
-    ''' for XCM.BT_Button cannot take them.
+    ''' These two are plain Windows Forms buttons, unlike the TELREMEX.BT_Button fields, so code typed
+    ''' for TELREMEX.BT_Button cannot take them.
     ''' </summary>
     Friend WithEvents btn001MSS010F010 As System.Windows.Forms.Button
     Friend WithEvents btn002MSS010F010 As System.Windows.Forms.Button

@@ -65,7 +65,7 @@ Public Class MSS010F030
     ''' <param name="e">イベント</param>
     Private Sub MSS010F030_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "フォームを開くイベント Start")
+        log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "フォームを開くイベント Start")
 
         Try
             '処理モードによりタイトル設定
@@ -109,7 +109,7 @@ Public Class MSS010F030
     ''' <param name="e">イベント</param>
     Private Sub MSS010F030_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
+        log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
 
         ' dt stays Nothing if the mode matches neither case, and setTop3 then leaves the initial
         ' values.
@@ -183,7 +183,7 @@ Public Class MSS010F030
     ''' <param name="e">イベントオブジェクト</param>
     Private Sub MSS010F030_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "フォーム終了 START")
+        log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "フォーム終了 START")
 
         Dim parent As frmBase = Nothing
 
@@ -217,7 +217,7 @@ Public Class MSS010F030
     ''' </summary>
     Private Function getDiseaseTOP3() As DataTable
 
-        log(clsSysMst.logLevel.PROC, MethodBase.GetCurrentMethod.Name, "上位３疾病取得 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "上位３疾病取得 Start")
 
         Try
 
@@ -294,7 +294,7 @@ Public Class MSS010F030
     ''' </summary>
     Private Function getOpeTOP3() As DataTable
 
-        log(clsSysMst.logLevel.PROC, MethodBase.GetCurrentMethod.Name, "上位３手術取得 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "上位３手術取得 Start")
 
         Try
 
@@ -365,7 +365,7 @@ Public Class MSS010F030
     ''' <param name="dt">設定するデータを持っているデータテーブル</param>
     Private Sub setTop3(ByVal dt As DataTable)
 
-        log(clsSysMst.logLevel.PROC, MethodBase.GetCurrentMethod.Name, "画面に上位３設定 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "画面に上位３設定 Start")
 
         Try
 
@@ -413,7 +413,7 @@ Public Class MSS010F030
     ''' </summary>
     Private Sub CancelProc()
 
-        log(clsSysMst.logLevel.PROC, MethodBase.GetCurrentMethod.Name, "画面開設中止 Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "画面開設中止 Start")
 
         Try
 

@@ -97,7 +97,7 @@ Public MustInherit Class XIG000C010
     ''' <remarks></remarks>
     Private Function getXMLurl() As datODBCConfig
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM _
                          , Me.GetType.Assembly.GetName.Name _
                          , Me.GetType.Name _
                          , Reflection.MethodBase.GetCurrentMethod().Name _

@@ -56,7 +56,7 @@ Public Class XIG010C010
                               ByRef datBasicInfo As TELREMEX.datQUAVOTEC_BASICINFO_InsRec) As Boolean
 
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM _
                         , Me.GetType.Assembly.GetName.Name _
                         , Me.GetType.Name _
                         , Reflection.MethodBase.GetCurrentMethod().Name _
@@ -130,7 +130,7 @@ Public Class XIG010C010
         Catch ex As Exception
             '　エラーメッセージ出力
             clsSysMst.showMsgEx("E0013", New String() {"(DWH-GX連携)基本情報取得_レプリカ", ex.ToString})
-            clsSysMst.logEx(clsSysMst.logLevel.FATAL _
+            clsSysMst.logEx(clsSysMst.logLevel.ERR _
                              , Me.GetType.Assembly.GetName.Name _
                              , Me.GetType.Name _
                              , Reflection.MethodBase.GetCurrentMethod().Name _

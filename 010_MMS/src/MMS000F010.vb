@@ -1,9 +1,9 @@
 Imports System.ComponentModel
 Imports XCM.clsCtl
-Imports XCM.clsLog
-Imports XCM.clsCom
-Imports XCM.clsSysMst
-Imports XCM.clsDB
+Imports TELREMEX.clsLog
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsDB
 
 Public Class MMS000F010
     Inherits TELREMEX.frmBase

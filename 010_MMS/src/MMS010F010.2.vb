@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL
 
 Partial Public Class MMS010F010
@@ -49,7 +49,7 @@ Partial Public Class MMS010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub MMS010F010_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        log(logLevel.DEBUG, "MMS010F010_Load", "画面ロード START")
+        log(logLevel.DBG, "MMS010F010_Load", "画面ロード START")
 
         Dim cwcATER As clsCom = Nothing
         Dim cwcEnv As TELREMEX.clsEnv = Nothing
@@ -136,7 +136,7 @@ Partial Public Class MMS010F010
     ''' <remarks></remarks>
     Private Sub MMS010F010_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(logLevel.DEBUG, "MMS010F010_FormClosing", "フォームクローズ")
+        log(logLevel.DBG, "MMS010F010_FormClosing", "フォームクローズ")
 
         Try
             If flgStatus = True Then
@@ -188,7 +188,7 @@ Partial Public Class MMS010F010
     btn137MMS010F010.Click
 
         ' sender is Object, so .text is resolved at run time and needs late binding.
-        log(logLevel.DEBUG, "btnAccess_Click", "『" & sender.text & "』 .NET→ACCESS起動イベント")
+        log(logLevel.DBG, "btnAccess_Click", "『" & sender.text & "』 .NET→ACCESS起動イベント")
 
         Try
             '画面非活性
@@ -215,7 +215,7 @@ Partial Public Class MMS010F010
     ''' <remarks></remarks>
     Private Sub btnNet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn011MMS010F010.Click, btn012MMS010F010.Click, btn043MMS010F010.Click, btn124MMS010F010.Click
 
-        log(logLevel.DEBUG, "btnNet_Click", "『" & sender.text & "』.NET→.NET起動イベント")
+        log(logLevel.DBG, "btnNet_Click", "『" & sender.text & "』.NET→.NET起動イベント")
 
         '-----------------------
         'PC
@@ -259,7 +259,7 @@ Partial Public Class MMS010F010
     ''' <remarks></remarks>
     Public Sub execAccessFormThread(pSender As Object)
 
-        log(logLevel.DEBUG, "execAccessFormThread", "スレッド処理(フォームオープン)")
+        log(logLevel.DBG, "execAccessFormThread", "スレッド処理(フォームオープン)")
         Dim cls As BRIVIVEL.clsAccessForm = Nothing
 
         Try
@@ -291,7 +291,7 @@ Partial Public Class MMS010F010
     ''' <remarks></remarks>
     Private Sub endAccessFormInvoker()
 
-        log(logLevel.DEBUG, "endAccessFormInvoker", "AccessFormスレッド終了Invoke処理 Start")
+        log(logLevel.DBG, "endAccessFormInvoker", "AccessFormスレッド終了Invoke処理 Start")
 
         Try
             Call setControlEnable(True)
@@ -309,7 +309,7 @@ Partial Public Class MMS010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub tab001MMS010F010_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles tab001MMS010F010.SelectedIndexChanged
-        log(logLevel.DEBUG, "tab001MMS010F010_SelectedIndexChanged", "タブ変更時、先頭ボタンを選択")
+        log(logLevel.DBG, "tab001MMS010F010_SelectedIndexChanged", "タブ変更時、先頭ボタンを選択")
         Try
 
             ' Pages removed at load never match, and their buttons get no focus. When no tab is

@@ -9,7 +9,7 @@ Partial Public Class MMS010F010
 	''' key, so two entries for one button, or two buttons sharing a Name, stop the build.
 	''' </summary>
 	Private Sub setHashAccessForm()
-		log(TELREMEX.clsSysMst.logLevel.Detail, "setHashAccessForm", "ハッシュテーブルの設定(ACCESS)")
+		log(TELREMEX.clsSysMst.logLevel.DBG, "setHashAccessForm", "ハッシュテーブルの設定(ACCESS)")
 		Try
 			' A new table on every call, so running this setup twice replaces the earlier entries
 			' instead of failing on duplicates.
@@ -109,7 +109,7 @@ Partial Public Class MMS010F010
 	''' the same duplicate-key rule as the legacy table.
 	''' </summary>
 	Private Sub setHashNetForm()
-		log(TELREMEX.clsSysMst.logLevel.Detail, "setHashNetForm", "ハッシュテーブルの設定(.net)")
+		log(TELREMEX.clsSysMst.logLevel.DBG, "setHashNetForm", "ハッシュテーブルの設定(.net)")
 		Try
 			HashNetForm = New Hashtable
 			' GetType only records the form's Type; no form is created while the table is built.
@@ -131,7 +131,7 @@ Partial Public Class MMS010F010
 	''' </summary>
 	Private Sub setControlEnable(ByVal pEnable As Boolean)
 
-		log(TELREMEX.clsSysMst.logLevel.Detail, "setControlEnable", "ボタン使用可否設定")
+		log(TELREMEX.clsSysMst.logLevel.DBG, "setControlEnable", "ボタン使用可否設定")
 		Try
 			tab001MMS010F010.Enabled = pEnable		'メニュータブ
 			' btn007MMS000F010 comes from MMS000F010. F12KeyProc treats its Enabled state as
@@ -148,7 +148,7 @@ Partial Public Class MMS010F010
 	''' the index goes 0, 1, 2, then back to 0.
 	''' </summary>
 	Public Overrides Function F10KeyProc() As Boolean
-		log(TELREMEX.clsSysMst.logLevel.Normal, "F10KeyProc", "Ｆ１０キー押下処理")
+		log(TELREMEX.clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下処理")
 
 		Try
 			'自身が最前面の場合
@@ -180,7 +180,7 @@ Partial Public Class MMS010F010
     ''' key press is swallowed.
     ''' </summary>
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Normal, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
 

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst.logLevel
+Imports TELREMEX.clsSysMst.logLevel
 
 ''' <summary>
 ''' 検索条件入力部品基底クラス
@@ -173,7 +173,7 @@ Public Class MSR000C010
 
         '画面にログ出力
         If Not Me.TopLevelControl Is Nothing Then
-            DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "MSR000C010_Disposed", "コントロール廃棄　START")
+            DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "MSR000C010_Disposed", "コントロール廃棄　START")
         End If
 
         Try
@@ -219,7 +219,7 @@ Public Class MSR000C010
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal KeyData As System.Windows.Forms.Keys) As Boolean
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "ProcessCmdKey", "コマンドキー処理 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "ProcessCmdKey", "コマンドキー処理 START")
 
         Try
             ' F10 and Alt combinations arrive as WM_SYSKEYDOWN, not WM_KEYDOWN, so both are needed
@@ -370,7 +370,7 @@ Public Class MSR000C010
     Protected Sub setControl(ByVal ctl As Control, Optional ByVal type As ENUM_SET_CONTROL = ENUM_SET_CONTROL.ENUM_CLEAR)
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "setControl", "コントロールの設定（再帰） START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "setControl", "コントロールの設定（再帰） START")
 
         Try
 
@@ -474,7 +474,7 @@ Public Class MSR000C010
     Protected Function chkChecked(ByVal ctl As Control) As Boolean
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "chkChecked", "コントロール内の検索条件有無チェック（再帰） START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "chkChecked", "コントロール内の検索条件有無チェック（再帰） START")
 
         chkChecked = False
 
@@ -512,7 +512,7 @@ Public Class MSR000C010
     Protected Function findControl(ByVal ctlName As String) As Control
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "findControl", "コントロール名よりコントロールを取得 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "findControl", "コントロール名よりコントロールを取得 START")
 
         Dim ctl() As Control
 
@@ -545,7 +545,7 @@ Public Class MSR000C010
     Private Function StaffFormProc() As Boolean
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "StaffFormProc", "職員検索処理（F1） START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "StaffFormProc", "職員検索処理（F1） START")
 
         Try
 
@@ -576,7 +576,7 @@ Public Class MSR000C010
     Protected Sub setLeaveText(ByVal ctlText As Control, ByVal type As ENUM_LEAVE_TEXT, Optional ByVal ChkText As String = Nothing)
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "setLeaveText", "ロストフォーカス時に値設定 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "setLeaveText", "ロストフォーカス時に値設定 START")
 
         Try
 
@@ -612,7 +612,7 @@ Public Class MSR000C010
     Protected Sub setSearchList()
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "setSearchList", "検索条件コントロールクリア処理 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "setSearchList", "検索条件コントロールクリア処理 START")
 
         Try
 
@@ -650,7 +650,7 @@ Public Class MSR000C010
     Protected Function ExecuteFunction(ByVal cliInp As clsMSRSearchInp, ByRef cliRet As clsMSRSearchOut) As clsMSRSearchOut
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "ExecuteFunction", "検索条件情報取得処理をメソッド名で実行 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "ExecuteFunction", "検索条件情報取得処理をメソッド名で実行 START")
 
         Try
 
@@ -682,7 +682,7 @@ Public Class MSR000C010
 
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "getParentTabPage", "タブページコンテナを検索 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getParentTabPage", "タブページコンテナを検索 START")
 
         Try
 
@@ -1044,7 +1044,7 @@ Public Class MSR000C010
                                     ' This parameter is added with Where Nothing, so it never
                                     ' becomes a condition itself. It only binds the item code
                                     ' named in fieldname.
-                                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(tbl, Nothing, fieldname, TELREMEX.clsDB.Enum_dbType.INTEGER, LendItm))
+                                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(tbl, Nothing, fieldname, TELREMEX.clsDB.Enum_dbType.dbInt, LendItm))
                                     ' The filter is written against LORRIRIA_LEND inside the derived
                                     ' table, so every template below must read FROM LORRIRIA_LEND for
                                     ' the name to resolve.
@@ -1201,7 +1201,7 @@ Public Class MSR000C010
     Public Overridable Function chkInput(ByVal SearchNo As Integer) As Boolean
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "ChkInput", "検索条件設定有無チェック START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "ChkInput", "検索条件設定有無チェック START")
 
         Try
             ' Only a checked BT_CheckBox anywhere on the control counts as a search condition.
@@ -1225,7 +1225,7 @@ Public Class MSR000C010
     Public Overridable Sub Clear(Optional ByVal Focus As Boolean = True)
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "Clear", "検索条件をすべてクリア START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "Clear", "検索条件をすべてクリア START")
 
         Try
 
@@ -1250,7 +1250,7 @@ Public Class MSR000C010
     Public Overridable Function getSearchInfo(ByVal type As ENUM_SEARCH_TYPE) As clsMSRSearchOut
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "getSearchInfo", "検索処理 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo", "検索処理 START")
 
         Dim cliRet As clsMSRSearchOut   'クラス化後。。
 
@@ -1300,7 +1300,7 @@ Public Class MSR000C010
     Public Overridable Function setCondition(ByVal SearhNo As Integer) As Boolean
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "setCondition", "検索条件値を画面に設定 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "setCondition", "検索条件値を画面に設定 START")
 
 
         Try
@@ -1440,7 +1440,7 @@ Public Class MSR000C010
     Protected Overridable Function StaffFormProc(ByVal ctl As TELREMEX.BT_MultiComboBox) As Boolean
 
         '画面にログ出力
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_INFO, "StaffFormProc", "職員検索処理 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "StaffFormProc", "職員検索処理 START")
 
         Try
             If ctl.StaffCombo Then

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsComFnc
 
 Public Class MSR000C020
@@ -82,8 +82,8 @@ Public Class MSR000C020
         'デザインモードでは処理を行わない
         If Me.DesignMode = True Then Exit Sub
 
-        ' The top-level control must be an XCM.frmBase, or the cast throws.
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "MSR000C020_Load", "コントロールロード START")
+        ' The top-level control must be an TELREMEX.frmBase, or the cast throws.
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "MSR000C020_Load", "コントロールロード START")
 
         Try
 
@@ -135,7 +135,7 @@ Public Class MSR000C020
         'Const INFO As Integer = 2 :画面、サービス等の重要処理の開始・終了
         'Const WARN As Integer = 3 :警告
         'Const ERR As Integer = 4 :エラー
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "tab001MSR000C010_DrawItem", "タブ描画 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "tab001MSR000C010_DrawItem", "タブ描画 START")
 
         Dim gra As Graphics = Nothing
         Dim tpg As TabPage = Nothing
@@ -237,7 +237,7 @@ Public Class MSR000C020
     ''' <param name="ctl"></param>
     ''' <remarks></remarks>
     Protected Overridable Overloads Sub setTitle(ByVal ctl As TabPage)
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "setTitle", "タブページタイトル設定１ START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "setTitle", "タブページタイトル設定１ START")
         Try
             ' Titles are only marked for the ALL_TAB type; the other types leave them as they are.
             If Me.TabType <> ENUM_TAB_TYPE.ALL_TAB Then Exit Sub
@@ -255,7 +255,7 @@ Public Class MSR000C020
     ''' <param name="chk"></param>
     ''' <remarks></remarks>
     Protected Overridable Overloads Sub setTitle(ByVal ctl As Object, ByVal chk As Boolean)
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "setTitle", "タブページタイトル設定２ START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "setTitle", "タブページタイトル設定２ START")
         Dim tag1 As TabPage
         Try
             If Me.TabType <> ENUM_TAB_TYPE.ALL_TAB Then Exit Sub
@@ -280,7 +280,7 @@ Public Class MSR000C020
     ''' <param name="chk"></param>
     ''' <remarks></remarks>
     Protected Overridable Overloads Sub setTitle(ByVal ctl As TabPage, ByVal chk As Boolean)
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "setTitle", "タブページタイトル設定３ START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "setTitle", "タブページタイトル設定３ START")
         Dim idx As Integer
         Try
             idx = Me.tab001MSR000C020.TabPages.IndexOf(ctl)
@@ -316,7 +316,7 @@ Public Class MSR000C020
     ''' <remarks></remarks>
     Public Overrides Function setCondition(ByVal searhNo As Integer) As Boolean
 
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.DEBUG, "setCondition", "復元処理 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.DBG, "setCondition", "復元処理 START")
         Try
 
             ' The saved conditions are restored first, so the marks follow the check states just
@@ -358,7 +358,7 @@ Public Class MSR000C020
         'Const INFO As Integer = 2 :画面、サービス等の重要処理の開始・終了
         'Const WARN As Integer = 3 :警告
         'Const ERR As Integer = 4 :エラー
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "CheckBox_CheckedChanged", "検索条件変更時 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "CheckBox_CheckedChanged", "検索条件変更時 START")
 
         Try
             Call Me.setTitle(sender, DirectCast(sender, CheckBox).Checked)
@@ -378,7 +378,7 @@ Public Class MSR000C020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F10KeyProc() As Boolean
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.DEBUG, "F10KeyProc", "Ｆ１０キー押下処理 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.DBG, "F10KeyProc", "Ｆ１０キー押下処理 START")
         Try
 
             ' If validation fails, the same tab stays selected, and the key still counts as

@@ -81,7 +81,7 @@ Partial Public Class MSR000C030
 
         ' This log call sits outside the Try, so the control must be hosted on a form derived from
         ' frmBase or Load throws before any list is filled.
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.START, "MSR000C030_Load", "コントロールロード START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "MSR000C030_Load", "コントロールロード START")
 
         Try
             'デフォルト検索対象の設定
@@ -213,7 +213,7 @@ Partial Public Class MSR000C030
     ''' combo.
     ''' </summary>
     Private Sub btnStaff_Click(sender As Object, e As EventArgs) Handles btn032MSR000C030.Click, btn095MSR000C030.Click, btn140MSR000C030.Click
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.START, "btnStaff_Click", "職員ボタンクリック START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "btnStaff_Click", "職員ボタンクリック START")
         Try
             '該当クリックイベント別処理へジャンプ
             Select Case sender.name

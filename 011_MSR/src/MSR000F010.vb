@@ -3,7 +3,7 @@ Option Strict On
 Imports TELREMEX
 Imports BRIVIVEL
 Imports XCM.clsUIC.clsDATA
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 
 ''' <summary>
 ''' Base screen with a title header, a run button (F7) and a close button (F12); derived screens
@@ -85,7 +85,7 @@ Public Class MSR000F010
     ''' <summary>閉じるボタン押下（F12）、ステータスを0:表示中に変更し、前画面に戻る</summary>
     ''' <remarks></remarks>
     Private Sub btn004MSR000F010_Click(sender As Object, e As EventArgs) Handles btn004MSR000F010.Click
-        log(clsSysMst.logLevel.INFO, "btn004MSR000F010_Click", "閉じるボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn004MSR000F010_Click", "閉じるボタンクリックイベント START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -102,7 +102,7 @@ Public Class MSR000F010
     ''' <summary>実行処理（F7）</summary>
     ''' <remarks></remarks>
     Private Sub btn005MSR000F010_Click(sender As Object, e As EventArgs) Handles btn005MSR000F010.Click
-        log(clsSysMst.logLevel.INFO, "btn004MSR000F010_Click", "実行ボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn004MSR000F010_Click", "実行ボタンクリックイベント START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -126,7 +126,7 @@ Public Class MSR000F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Sub CancelProc()
-        log(clsSysMst.logLevel.START, "CancelProc", "画面開設中止 START")
+        log(clsSysMst.logLevel.NRM, "CancelProc", "画面開設中止 START")
         Try
 
             ' Without an owner no cancel flag is set, but the form still closes.
@@ -148,7 +148,7 @@ Public Class MSR000F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Sub FormClosingProc(Optional repaint As Boolean = False)
-        log(clsSysMst.logLevel.START, "FormClosingProc", "呼出元画面へ遷移 START")
+        log(clsSysMst.logLevel.NRM, "FormClosingProc", "呼出元画面へ遷移 START")
         Try
             '呼出し元に呼出し終了通知
             Call setCloseFlg()
@@ -178,7 +178,7 @@ Public Class MSR000F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub EndProc()
-        log(clsSysMst.logLevel.START, "EndProc", "フォームを閉じる START")
+        log(clsSysMst.logLevel.NRM, "EndProc", "フォームを閉じる START")
         Try
             Me.Close()
         Catch ex As Exception
@@ -191,7 +191,7 @@ Public Class MSR000F010
     ''' <param name="de">子画面から返却された設定情報</param>
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ret As Enum_FormReturn, de As DictionaryEntry)
-        log(clsSysMst.logLevel.START, "rcvData", "子画面処理後の処理 START")
+        log(clsSysMst.logLevel.NRM, "rcvData", "子画面処理後の処理 START")
 
         Try
             'ユーザー戻り値がある場合処理を行う
@@ -219,7 +219,7 @@ Public Class MSR000F010
     ''' <summary>Ｆ７キーが押下された時の処理</summary>
     ''' <remarks>実行処理へ</remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下処理 START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -246,7 +246,7 @@ Public Class MSR000F010
     ''' <summary>Ｆ１２キーが押下された時の処理</summary>
     ''' <remarks>閉じる処理へ</remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 START")
         Try
             ' Turning off auto-validation keeps a control holding invalid input from cancelling
             ' the close.

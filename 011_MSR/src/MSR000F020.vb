@@ -1,6 +1,6 @@
 Imports System.Reflection
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports BRIVIVEL
 
 ''' <summary>
@@ -119,7 +119,7 @@ Public Class MSR000F020
         If Me.DesignMode Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
-        log(clsSysMst.logLevel.DEBUG, "MSR000F020_Load", "フォームロード START")
+        log(clsSysMst.logLevel.DBG, "MSR000F020_Load", "フォームロード START")
 
         Try
             '起動ステータス取得
@@ -295,7 +295,7 @@ Public Class MSR000F020
 
     Private Sub MSR000F020_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         If Me.DesignMode Then Exit Sub
-        log(clsSysMst.logLevel.DEBUG, "MSR000F020_Shown", "フォーム表示 START")
+        log(clsSysMst.logLevel.DBG, "MSR000F020_Shown", "フォーム表示 START")
         Me.Cursor = Cursors.WaitCursor
 
         Dim dt As DataTable = Nothing
@@ -346,7 +346,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn004MSR000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn004MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn004MSR000F010_Click", "検索へボタンクリックイベント START")
+        log(clsSysMst.logLevel.DBG, "btn004MSR000F010_Click", "検索へボタンクリックイベント START")
         Try
             ' ret_F12 is the return-to-search path. EndProc closes the owner only when it is
             ' MSR020F010.
@@ -358,7 +358,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn005MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn005MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn005MSR000F020_Click", "閉じるボタンクリックイベント START")
+        log(clsSysMst.logLevel.DBG, "btn005MSR000F020_Click", "閉じるボタンクリックイベント START")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -378,7 +378,7 @@ Public Class MSR000F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub MSR000F020_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "MSR000F020_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.DBG, "MSR000F020_FormClosing", "フォームクローズ START")
 
         Try
             Try
@@ -437,7 +437,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub rdobtn_click(sender As Object, e As System.EventArgs) Handles rdo018MSR000F020.Click, rdo019MSR000F020.Click
-        log(clsSysMst.logLevel.TRACE, "rdobtn_CheckedChanged", "ラジオボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "rdobtn_CheckedChanged", "ラジオボタンクリック START")
         Try
             ' ラジオボタンのTabStop解除
             DirectCast(sender, RadioButton).TabStop = False
@@ -448,7 +448,7 @@ Public Class MSR000F020
     End Sub
 
     Protected Overridable Sub btn008MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn008MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn008MSR000F020_Click", "統計ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn008MSR000F020_Click", "統計ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ' Only a button whose caption is "統計へ" opens statistics.
@@ -461,7 +461,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn009MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn009MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn009MSR000F020_Click", "全選択ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn009MSR000F020_Click", "全選択ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             setGridCheck(Enum_Chk.ON, False)
@@ -473,7 +473,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn010MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn010MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn010MSR000F020_Click", "全解除ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn010MSR000F020_Click", "全解除ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             setGridCheck(Enum_Chk.OFF, False)
@@ -485,7 +485,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn011MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn011MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn011MSR000F020_Click", "反転ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn011MSR000F020_Click", "反転ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ' With pRev True, the OFF value is ignored and every row is inverted.
@@ -498,7 +498,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn012MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn012MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn012MSR000F020_Click", "並べ替えボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn012MSR000F020_Click", "並べ替えボタンクリック START")
         Try
             frmBRIVIVEL020F010 = Nothing
             ' The sort result comes back through rcvData under the key BRIVIVEL020F010.
@@ -511,7 +511,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn013MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn013MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn013MSR000F020_Click", "選択外クリアボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn013MSR000F020_Click", "選択外クリアボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim dt As DataTable = DirectCast(Me.dgvList.DataSource, DataTable)
@@ -554,7 +554,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub btn014MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn014MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn014MSR000F020_Click", "表示項目ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn014MSR000F020_Click", "表示項目ボタンクリック START")
         Try
             frmBRIVIVEL040F010 = Nothing
             ' The dialog closes back into rcvData under the key BRIVIVEL040F010.
@@ -573,7 +573,7 @@ Public Class MSR000F020
     ''' <param name="e">オブジェクトが渡すイベント</param>
     ''' <remarks></remarks>
     Protected Overridable Sub dgv_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        log(clsSysMst.logLevel.DEBUG, "dgv_ColumnHeaderMouseClick", "グリットヘッダクリック START")
+        log(clsSysMst.logLevel.DBG, "dgv_ColumnHeaderMouseClick", "グリットヘッダクリック START")
 
         Dim ar As ArrayList = Nothing
         Dim Sort As BRIVIVEL.clsGridSort = Nothing
@@ -642,7 +642,7 @@ Public Class MSR000F020
     ''' <remarks></remarks>
     Protected Overridable Sub dgv_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
 
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "チェックボックス編集/患者番号ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "チェックボックス編集/患者番号ボタンクリック START")
         Try
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
             Dim dataGridView1 As DataGridView = DirectCast(sender, DataGridView)
@@ -674,7 +674,7 @@ Public Class MSR000F020
     ''' <param name="e">オブジェクトが渡すイベント</param>
     ''' <remarks></remarks>
     Protected Overridable Sub dgv_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "グリットダブルクリック START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "グリットダブルクリック START")
 
         Try
 
@@ -696,7 +696,7 @@ Public Class MSR000F020
     End Sub
 
     Private Sub dgv_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
-        log(clsSysMst.logLevel.TRACE, MethodInfo.GetCurrentMethod.Name, "グリットマウスアップ START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "グリットマウスアップ START")
 
         Try
 
@@ -730,7 +730,7 @@ Public Class MSR000F020
     ''' </summary>
     ''' <remarks></remarks>
     Protected Sub CancelProc()
-        log(clsSysMst.logLevel.TRACE, "CancelProc", "画面開設中止 START")
+        log(clsSysMst.logLevel.DBG, "CancelProc", "画面開設中止 START")
 
         Try
             ' MDIに画面設定中止を伝える
@@ -754,7 +754,7 @@ Public Class MSR000F020
     ''' <param name="pRev">反転フラグ</param>
     ''' <remarks></remarks>
     Private Sub setGridCheck(Optional ByVal pCheck As Enum_Chk = Enum_Chk.OFF, Optional ByVal pRev As Boolean = False)
-        log(clsSysMst.logLevel.TRACE, "setGridCheck", "選択状態セット START")
+        log(clsSysMst.logLevel.DBG, "setGridCheck", "選択状態セット START")
 
         Try
             Dim dt As DataTable = DirectCast(Me.dgvList.DataSource, DataTable)
@@ -799,7 +799,7 @@ Public Class MSR000F020
     ''' </summary>
     ''' <remarks></remarks>
     Protected Sub setSelectCnt()
-        log(clsSysMst.logLevel.TRACE, "setSelectCnt", "件数表示 START")
+        log(clsSysMst.logLevel.DBG, "setSelectCnt", "件数表示 START")
 
         Try
 
@@ -831,7 +831,7 @@ Public Class MSR000F020
     ''' <returns>判定結果</returns>
     ''' <remarks></remarks>
     Protected Function chkGridCnt(ByVal pCheck As ENUM_CHKSELECT) As Boolean
-        log(clsSysMst.logLevel.TRACE, "chkGridCnt", "件数取得判定 START")
+        log(clsSysMst.logLevel.DBG, "chkGridCnt", "件数取得判定 START")
 
         Dim chkselcnt As Integer
         Try
@@ -876,26 +876,26 @@ Public Class MSR000F020
     ''' <param name="chk">選択情報挿入要否(True:必要/False:不要)</param>
     ''' <remarks></remarks>
     Protected Sub setSearchDbParam(ByRef db As TELREMEX.clsDB, Optional ByVal chk As Boolean = False)
-        log(clsSysMst.logLevel.TRACE, "setSearchDbParam", "検索用DBパラメータセット START")
+        log(clsSysMst.logLevel.DBG, "setSearchDbParam", "検索用DBパラメータセット START")
 
         Dim dtExist As DataTable
         Try
             With db
-                .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_DB_TYPE.mstring)
+                .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@USER_CD", _userID)
-                .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setValDa("@SEARCH_NO", pSearchNo)
 
                 ' The selection and flag parameters are added only when chk is True.
                 If chk Then
-                    .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                    .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@SELECTED", Enum_Chk.ON, False)
-                    .setParamDa("@CHK_CD_ON", TELREMEX.clsDB.Enum_DB_TYPE.mint)
-                    .setParamDa("@CHK_CD_OFF", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                    .setParamDa("@CHK_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    .setParamDa("@CHK_CD_OFF", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@CHK_CD_ON", Enum_Chk.ON, False)
                     .setValDa("@CHK_CD_OFF", Enum_Chk.OFF, False)
-                    .setParamDa("@CHK_NM_ON", TELREMEX.clsDB.Enum_DB_TYPE.mstring)
-                    .setParamDa("@CHK_NM_OFF", TELREMEX.clsDB.Enum_DB_TYPE.mstring)
+                    .setParamDa("@CHK_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@CHK_NM_OFF", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     dtExist = clsConst.getExist
                     Try
                         .setValDa("@CHK_NM_ON", clsMSRCOMMON.getDtItem(dtExist, Enum_Chk.ON))
@@ -904,9 +904,9 @@ Public Class MSR000F020
                         dtExist.Dispose()
                         dtExist = Nothing
                     End Try
-                    .setParamDa("@FLG_CD_ON", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                    .setParamDa("@FLG_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@FLG_CD_ON", Enum_CheckBox_Flg.KAKU, False)
-                    .setParamDa("@FLG_NM_ON", TELREMEX.clsDB.Enum_DB_TYPE.mstring)
+                    .setParamDa("@FLG_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@FLG_NM_ON", clsMSRCOMMON.getDtItem(clsConst.getCheckBox, Enum_CheckBox_Flg.KAKU))
                 End If
 
@@ -927,7 +927,7 @@ Public Class MSR000F020
     ''' <param name="del">名称なしの場合に非表示・削除するか</param>
     ''' <remarks></remarks>
     Protected Sub setListHeader(ByVal colname As String, Optional ByVal text As String = Nothing, Optional ByVal tiptext As String = Nothing, Optional ByRef del As Boolean = False)
-        log(clsSysMst.logLevel.TRACE, "setListHeader " + colname, "一覧タイトル・ツールチップの設定 START")
+        log(clsSysMst.logLevel.DBG, "setListHeader " + colname, "一覧タイトル・ツールチップの設定 START")
 
         Try
 
@@ -1008,7 +1008,7 @@ Public Class MSR000F020
     ''' <param name="col"></param>
     ''' <remarks></remarks>
     Protected Sub setMst2ListHeader(ByRef col As Hashtable, ByVal sql As String)
-        log(clsSysMst.logLevel.TRACE, "setMst2ListHeader", "一覧タイトル・ツールチップの設定（DBより） START")
+        log(clsSysMst.logLevel.DBG, "setMst2ListHeader", "一覧タイトル・ツールチップの設定（DBより） START")
 
         Try
             Using dt As DataTable = getDatatable(sql)
@@ -1039,7 +1039,7 @@ Public Class MSR000F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Function getDatatable(sql As String) As DataTable
-        log(clsSysMst.logLevel.TRACE, "getDatatable", "データ取得(パラメータなし) START")
+        log(clsSysMst.logLevel.DBG, "getDatatable", "データ取得(パラメータなし) START")
 
         Try
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
@@ -1064,7 +1064,7 @@ Public Class MSR000F020
     ''' <returns>Integer最大番号 0は無し</returns>
     ''' <remarks></remarks>
     Private Function getKeyValue(key1 As String, Optional key2 As Integer = -1) As Integer
-        log(clsSysMst.logLevel.TRACE, "getKeyValue", "最新入退院歴番号／科歴番号の取得 START")
+        log(clsSysMst.logLevel.DBG, "getKeyValue", "最新入退院歴番号／科歴番号の取得 START")
 
         Try
             Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
@@ -1085,10 +1085,10 @@ Public Class MSR000F020
                                     " FROM LORRIRIA_HSP" & _
                                     " WHERE PATIENT_NO = @PATIENT_NO", False)
                         End If
-                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_DB_TYPE.mstring)
+                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@PATIENT_NO", key1)
                         If key2 >= 0 Then
-                            .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                            .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                             .setValDa("@HSP_HISTORY_NO", key2)
                         End If
                         .execQueryDa(dt)
@@ -1138,7 +1138,7 @@ Public Class MSR000F020
                                     , Optional ByVal OldTableName As String = Nothing _
                                     , Optional ByVal NewTableName As String = Nothing _
                                     , Optional ByVal bWhere As Boolean = False) As String
-        log(clsSysMst.logLevel.TRACE, "getSchWhere", "検索処理結果条件よりＳＱＬ文取得 START")
+        log(clsSysMst.logLevel.DBG, "getSchWhere", "検索処理結果条件よりＳＱＬ文取得 START")
 
         Dim dtr As DataRow
         Dim rtn As String = Nothing
@@ -1152,12 +1152,12 @@ Public Class MSR000F020
                                 "   AND TABLE_CD = @TABLE_CD" & _
                                 "   AND SQL_SNT IS NOT NULL" & _
                                 " ORDER BY SERIAL_NO ", False)
-                    .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_DB_TYPE.mstring)
+                    .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@USER_CD", _userID)
 
-                    .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                    .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@SEARCH_NO", pSearchNo)
-                    .setParamDa("@TABLE_CD", TELREMEX.clsDB.Enum_DB_TYPE.mint)
+                    .setParamDa("@TABLE_CD", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@TABLE_CD", CInt(TblCd))
                     .execQueryDa(dt)
                     If dt.Rows.Count > 0 Then
@@ -1201,7 +1201,7 @@ Public Class MSR000F020
 
     Private Sub setUnVisibleColumns(ByVal dgv As System.Windows.Forms.DataGridView)
 
-        log(clsSysMst.logLevel.TRACE, "setUnVisibleColumns", "非表示列設定処理")
+        log(clsSysMst.logLevel.DBG, "setUnVisibleColumns", "非表示列設定処理")
 
         Dim ClmCount As Integer = 0
         Try
@@ -1231,7 +1231,7 @@ Public Class MSR000F020
 #Region "オーバーライドプロパティ/関数"
     ''' <summary>フォームを閉じる。</summary>
     Protected Overridable Sub EndProc(ByVal Ret As Enum_FormReturn)
-        log(clsSysMst.logLevel.TRACE, "EndProc", "フォームを閉じる START")
+        log(clsSysMst.logLevel.DBG, "EndProc", "フォームを閉じる START")
 
         Try
             Select Case Ret
@@ -1301,7 +1301,7 @@ Public Class MSR000F020
     ''' <remarks></remarks>
     Protected Overridable Sub TokeiProc()
 
-        log(clsSysMst.logLevel.TRACE, "TokeiProc", "統計画面遷移処理 START")
+        log(clsSysMst.logLevel.DBG, "TokeiProc", "統計画面遷移処理 START")
 
         Try
 
@@ -1400,7 +1400,7 @@ Public Class MSR000F020
     End Sub
 
     Protected Overridable Sub setTokeiMstSql(db As TELREMEX.clsDB, ByRef type As ENUM_SQLTYPE, Optional sql As String = Nothing)
-        log(clsSysMst.logLevel.TRACE, "setTokeiMstSql", "SQL文/パラメータ設定 START")
+        log(clsSysMst.logLevel.DBG, "setTokeiMstSql", "SQL文/パラメータ設定 START")
 
         Try
             With db
@@ -1426,10 +1426,10 @@ Public Class MSR000F020
                             ",@LASTUPDUSER_CD" & _
                             ",@LASTUPD_DT)", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_DB_TYPE.mstring)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_DB_TYPE.mint)
-                        .setParam("@CH_NO", clsDB.Enum_DB_TYPE.mint)
-                        .setParam("@SERIAL_NO", clsDB.Enum_DB_TYPE.mint)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
                     Case ENUM_SQLTYPE.SEARCH_INFO	'検索結果(INFO)
                         .setSQL("INSERT INTO MTT_SEARCH_INFO " & _
@@ -1501,16 +1501,16 @@ Public Class MSR000F020
                 End Select
 
                 'パラーメータ設定
-                .setParam("@USER_CD", clsDB.Enum_DB_TYPE.mstring)
+                .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@USER_CD", _userID)
-                .setParam("@SEARCH_NO", clsDB.Enum_DB_TYPE.mint)
+                .setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@SEARCH_NO", pSearchNo)
-                .setParam("@SEARCH_NO_T", clsDB.Enum_DB_TYPE.mint)
+                .setParam("@SEARCH_NO_T", clsDB.Enum_dbType.dbInt)
                 ' @SEARCH_NO_T is always 0.
                 .setVal("@SEARCH_NO_T", 0, False)
-                .setParam("@LASTUPDUSER_CD", clsDB.Enum_DB_TYPE.mstring)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", _userID)
-                .setParam("@LASTUPD_DT", clsDB.Enum_DB_TYPE.mdate)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", DateTime.Now)
             End With
         Catch ex As Exception
@@ -1524,7 +1524,7 @@ Public Class MSR000F020
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
 
-        log(clsSysMst.logLevel.TRACE, "rcvData", "画面遷移から戻ってきたときの処理 START")
+        log(clsSysMst.logLevel.DBG, "rcvData", "画面遷移から戻ってきたときの処理 START")
 
         ' ここで連携遷移先フォームのDictionaryEntryを受け取り、フォーム再表示時などの処理を行ってください。
         Me.Cursor = Cursors.WaitCursor
@@ -1578,7 +1578,7 @@ Public Class MSR000F020
 
     ''' <summary>F12キー押下時の動作（SHIFT+F12で戻る）。</summary>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F12KeyProc", "Ｆ１２キー押下処理 START")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下処理 START")
         Me.Cursor = Cursors.WaitCursor
         Try
             ' F12 closes this form, matching the "閉じる(F12)" button.
@@ -1593,7 +1593,7 @@ Public Class MSR000F020
 
     ''' <summary>ShiftF12キー押下時の動作。</summary>
     Public Overrides Function ShiftF12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "ShiftF12KeyProc", "ShiftＦ１２キー押下処理 START")
+        log(clsSysMst.logLevel.DBG, "ShiftF12KeyProc", "ShiftＦ１２キー押下処理 START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ' 検索へボタン非表示の場合、対象処理は無し
@@ -1622,7 +1622,7 @@ Public Class MSR000F020
     ''' <param name="cliGridSort"></param>
     ''' <remarks></remarks>
     Protected Overridable Sub setGridSortCriteria(ByRef cliGridSort As BRIVIVEL.clsGridSort)
-        log(clsSysMst.logLevel.TRACE, MethodInfo.GetCurrentMethod.Name, "独自ソート条件作成 START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "独自ソート条件作成 START")
 
         Dim ar As ArrayList = Nothing
 
@@ -1664,7 +1664,7 @@ Public Class MSR000F020
     ''' <param name="dgvList"></param>
     ''' <remarks></remarks>
     Protected Overridable Sub setBirthDayFormat(ByRef datList As DataTable, ByRef dgvList As DataGridView)
-        log(clsSysMst.logLevel.TRACE, "setBirthDayFormat", "生年月日の再設定 START")
+        log(clsSysMst.logLevel.DBG, "setBirthDayFormat", "生年月日の再設定 START")
 
         Dim cliCal As BRIVIVEL.clsCalender = Nothing
         Dim jCal As Globalization.JapaneseCalendar = Nothing
@@ -1735,7 +1735,7 @@ Public Class MSR000F020
     ''' <remarks></remarks>
     Protected Overridable Sub nextNyutain(rowidx As Integer)
 
-        log(clsSysMst.logLevel.TRACE, "nextNyutain", "入退院画面への遷移 START")
+        log(clsSysMst.logLevel.DBG, "nextNyutain", "入退院画面への遷移 START")
 
         Dim frmMEN010F010 As MEN.MEN010F010
         Dim frmMEN140F010 As MEN.MEN140F010

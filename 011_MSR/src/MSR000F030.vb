@@ -56,7 +56,7 @@ Public Class MSR000F030
     Private Sub MSR000F030_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Nothing runs in the designer, because loading needs the database and an owner form.
         If DesignMode Then Exit Sub
-        log(clsSysMst.logLevel.I, "MSR000F030_Load", "フォームロード START")
+        log(clsSysMst.logLevel.NRM, "MSR000F030_Load", "フォームロード START")
 
         Try
             'ボタン
@@ -113,7 +113,7 @@ Public Class MSR000F030
     End Sub
 
     Private Sub btn008MSR000F030_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn008MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn008MSR000F030_Click", "閉じるボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn008MSR000F030_Click", "閉じるボタンクリックイベント START")
         Me.Cursor = Cursors.WaitCursor
         Try
             EndProc()
@@ -126,7 +126,7 @@ Public Class MSR000F030
     End Sub
 
     Private Sub MSR000F030_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.I, "MSR000F030_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.NRM, "MSR000F030_FormClosing", "フォームクローズ START")
         Try
             ' The cancel flag is set by CancelProc when Load fails. In that case work data is not
             ' deleted and no half-loaded values are saved as the last settings.
@@ -192,7 +192,7 @@ Public Class MSR000F030
     ''' <remarks></remarks>
     Private Sub rdobtn_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
                         rdo007MSR000F030.Click, rdo006MSR000F030.Click
-        log(clsSysMst.logLevel.N, "rdobtn_click", "ラジオボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "rdobtn_click", "ラジオボタンクリック START")
         'ラジオボタンのクリックによるフォーカス取得制御
         'クリックによるフォーカス取得は可能だが、クリック後親コントロールにフォーカスを奪われるため
         'クリック後から親コントロールにフォーカスを取得出来ない
@@ -213,7 +213,7 @@ Public Class MSR000F030
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn013MSR000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn013MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn013MSR000F030_Click", "印刷登録ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn013MSR000F030_Click", "印刷登録ボタンクリック START")
 
         Dim SerialNo As Integer = 0
         Dim PrintTitle As String = Nothing
@@ -252,7 +252,7 @@ Public Class MSR000F030
     ''' <remarks></remarks>
     Private Sub btn034MSR000F030_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
                                 btn034MSR000F030.Click, btn042MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn034MSR000F030_Click", "ファイルダイアログクリック START")
+        log(clsSysMst.logLevel.NRM, "btn034MSR000F030_Click", "ファイルダイアログクリック START")
 
         Dim sc As BRIVIVEL.clsCom
         Dim targetCtl As TELREMEX.BT_TextBox
@@ -292,7 +292,7 @@ Public Class MSR000F030
     ''' <remarks></remarks>
     Private Sub btn035MSR000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
                                 btn035MSR000F030.Click, btn043MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn035MSR000F030_Click", "書式作成ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn035MSR000F030_Click", "書式作成ボタンクリック START")
 
         Dim Excel As String = Nothing
 
@@ -327,7 +327,7 @@ Public Class MSR000F030
     ''' <remarks></remarks>
     Private Sub btn036MSR000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
                             btn036MSR000F030.Click, btn044MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn036MSR000F030_Click", "初期値ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn036MSR000F030_Click", "初期値ボタンクリック START")
 
         Try
             Select Case sender.name
@@ -352,7 +352,7 @@ Public Class MSR000F030
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn037MSR000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn037MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn037MSR000F030_Click", "EXCEL実行ボタンクリック１ START")
+        log(clsSysMst.logLevel.NRM, "btn037MSR000F030_Click", "EXCEL実行ボタンクリック１ START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -380,7 +380,7 @@ Public Class MSR000F030
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn045MSR000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn045MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn045MSR000F030_Click", "EXCEL実行ボタンクリック２ START")
+        log(clsSysMst.logLevel.NRM, "btn045MSR000F030_Click", "EXCEL実行ボタンクリック２ START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -407,7 +407,7 @@ Public Class MSR000F030
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn050MSR000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn050MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn050MSR000F030_Click", "ＣＳＶ登録ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn050MSR000F030_Click", "ＣＳＶ登録ボタンクリック START")
 
         Try
             frmMSR200F010 = Nothing
@@ -429,7 +429,7 @@ Public Class MSR000F030
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn051MSR000F030_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn051MSR000F030.Click
-        log(clsSysMst.logLevel.I, "btn051MSR000F030_Click", "CSV実行ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn051MSR000F030_Click", "CSV実行ボタンクリック START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -456,7 +456,7 @@ Public Class MSR000F030
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub cmb049MSR000F030_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb049MSR000F030.Leave
-        log(clsSysMst.logLevel.I, "cmb049MSR000F030_Leave", "パターン名コンボ_Leave START")
+        log(clsSysMst.logLevel.NRM, "cmb049MSR000F030_Leave", "パターン名コンボ_Leave START")
 
         Try
             'CSV実行ボタン制御
@@ -476,7 +476,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub EndProc()
-        log(clsSysMst.logLevel.N, "EndProc", "フォームを閉じる START")
+        log(clsSysMst.logLevel.NRM, "EndProc", "フォームを閉じる START")
         Try
             ' With validation off, a focused control that fails validation cannot stop the form
             ' from closing.
@@ -493,7 +493,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Protected Sub CancelProc()
-        log(clsSysMst.logLevel.N, "CancelProc", "画面開設中止 START")
+        log(clsSysMst.logLevel.NRM, "CancelProc", "画面開設中止 START")
         Try
             ' EndProc runs in the Finally, so the form still closes if setting the owner's flag
             ' fails.
@@ -512,7 +512,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setInitExcel(Optional idx As Integer = -1)
-        log(clsSysMst.logLevel.N, "setInitExcel", "EXCEL初期値設定 START")
+        log(clsSysMst.logLevel.NRM, "setInitExcel", "EXCEL初期値設定 START")
         Dim csts As BRIVIVEL.clsXTM_PRINTSETTING_EXCEL = Nothing
         Dim ExcelOneRec As BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
         Dim sheet_nm As String = Nothing
@@ -580,7 +580,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setCmbPrint()
-        log(clsSysMst.logLevel.N, "setCmbPrint", "帳票タイトルコンボ設定 START")
+        log(clsSysMst.logLevel.NRM, "setCmbPrint", "帳票タイトルコンボ設定 START")
         Dim csts As BRIVIVEL.clsXTM_LEDGERSHEET_TITLE = Nothing
 
         Try
@@ -604,7 +604,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setCmbCsv()
-        log(clsSysMst.logLevel.N, "setCmbCsv", "ＣＳＶ出力パターンコンボ設定 START")
+        log(clsSysMst.logLevel.NRM, "setCmbCsv", "ＣＳＶ出力パターンコンボ設定 START")
         Dim cdb As TELREMEX.clsDB
         Dim dt As DataTable
 
@@ -644,7 +644,7 @@ Public Class MSR000F030
     End Sub
 
     Private Sub setBtn051Style()
-        log(clsSysMst.logLevel.N, "chgBtnEnabled", "実行ボタン入力可不可制御 START")
+        log(clsSysMst.logLevel.NRM, "chgBtnEnabled", "実行ボタン入力可不可制御 START")
 
         Try
             'CSV出力パターン設定時以外は利用を不可とする
@@ -670,7 +670,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Function chkInput(ByVal target As ENUM_CHK_TARGET) As Boolean
-        log(clsSysMst.logLevel.N, "chkInput", "入力チェック処理 START")
+        log(clsSysMst.logLevel.NRM, "chkInput", "入力チェック処理 START")
 
         Try
             Select Case target
@@ -709,7 +709,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub chkEmpty(ByVal TextBox As TELREMEX.BT_TextBox, ByVal lbl As String)
-        log(clsSysMst.logLevel.N, "chkEmpty", "必須入力チェック(text) START")
+        log(clsSysMst.logLevel.NRM, "chkEmpty", "必須入力チェック(text) START")
 
         Try
             With TextBox
@@ -749,7 +749,7 @@ Public Class MSR000F030
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub delWork()
-        log(clsSysMst.logLevel.N, "delWork", "ワークデータの削除 START")
+        log(clsSysMst.logLevel.NRM, "delWork", "ワークデータの削除 START")
 
         Try
             Using cdb As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
@@ -802,7 +802,7 @@ Public Class MSR000F030
     ''' <param name="deftext">取得する帳票タイトル情報</param>
     ''' <remarks>存在しない・取得できなかった場合は、初期設定をセットする</remarks>
     Protected Overridable Function getPrnTitle(ByVal deftext As String) As String
-        log(clsSysMst.logLevel.N, "getPrnTitle", "帳票タイトルの取得 START")
+        log(clsSysMst.logLevel.NRM, "getPrnTitle", "帳票タイトルの取得 START")
 
         Try
             Dim title As String = cmb012MSR000F030.Text
@@ -827,7 +827,7 @@ Public Class MSR000F030
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.I, "F12KeyProc", "Ｆ１２キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 START")
 
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -855,7 +855,7 @@ Public Class MSR000F030
     ''' <param name="de">値を受け取る場合に使用</param>
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        log(clsSysMst.logLevel.N, "rcvData", "遷移から戻ってくる処理 START")
+        log(clsSysMst.logLevel.NRM, "rcvData", "遷移から戻ってくる処理 START")
         Me.Cursor = Cursors.WaitCursor
 
         Try

@@ -25,7 +25,7 @@ Partial Public Class MSR000F040
     Private Sub MSR000F040_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         'デザインモード時は以降を処理しない
         If Me.DesignMode Then Exit Sub
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "MSR000F040_Load", "フォームロード時 START")
+        Call log(clsSysMst.logLevel.NRM, "MSR000F040_Load", "フォームロード時 START")
 
         Try
 
@@ -51,7 +51,7 @@ Partial Public Class MSR000F040
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub MSR000F040_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "MSR000F040_FormClosing", "フォームクローズ START")
+        Call log(clsSysMst.logLevel.NRM, "MSR000F040_FormClosing", "フォームクローズ START")
         Try
 
             Call FormClosingProc(False)
@@ -71,7 +71,7 @@ Partial Public Class MSR000F040
     ''' <param name="e">イベント時パラメータ</param>
     ''' <remarks>項目クリック時に画面データをクリアする</remarks>
     Private Sub rdo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo004MSR000F040.CheckedChanged, rdo003MSR000F040.CheckedChanged
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "rdo_Click", "ラジオボタンクリック時（管理番号・ＩＣＤ１０） START")
+        Call log(clsSysMst.logLevel.NRM, "rdo_Click", "ラジオボタンクリック時（管理番号・ＩＣＤ１０） START")
 
         Try
             ' CheckedChanged fires for the button being unchecked and for the one being checked,
@@ -90,7 +90,7 @@ Partial Public Class MSR000F040
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txt007MSR000F040_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles msk007MSR000F040.Leave
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "txt007MSR000F040_Leave", "管理番号Leave時 START")
+        Call log(clsSysMst.logLevel.NRM, "txt007MSR000F040_Leave", "管理番号Leave時 START")
         Dim _dt As DataTable
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -112,8 +112,8 @@ Partial Public Class MSR000F040
                                   " FROM MTM_OPE_NM" & _
                                   " WHERE MNG_DIV  = @DISEASE_MNG_DIV" & _
                                   "   AND MNG_NO   = @DISEASE_MNG_NO")
-                        .setParamDa("@DISEASE_MNG_DIV", clsDB.Enum_dbType.VarChar)
-                        .setParamDa("@DISEASE_MNG_NO", clsDB.Enum_dbType.Int)
+                        .setParamDa("@DISEASE_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@DISEASE_MNG_NO", clsDB.Enum_dbType.dbInt)
 
                         ' MngDiv is "F" until a record is picked in the search form. After that,
                         ' typed numbers are looked up in the picked record's division.
@@ -151,7 +151,7 @@ Partial Public Class MSR000F040
     End Sub
 
     Private Sub txt009MSR000F040_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt009MSR000F040.Leave
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "txt009MSR000F040_Leave", "ICD9CMLeave時 START")
+        Call log(clsSysMst.logLevel.NRM, "txt009MSR000F040_Leave", "ICD9CMLeave時 START")
         Try
             Me.Cursor = Cursors.WaitCursor
             Call setMstData()
@@ -163,7 +163,7 @@ Partial Public Class MSR000F040
     End Sub
 
     Private Sub btn008MSR000F040_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn008MSR000F040.Click
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "btn008MSR000F040_Click", "ICD9CMボタン押下時 START")
+        Call log(clsSysMst.logLevel.NRM, "btn008MSR000F040_Click", "ICD9CMボタン押下時 START")
         Try
             Me.Cursor = Cursors.WaitCursor
             Call setMstData()
@@ -175,7 +175,7 @@ Partial Public Class MSR000F040
     End Sub
 
     Private Sub btn006MSR000F040_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F040.Click
-        Call log(clsSysMst.logLevel.LV_PROCESSING, "btn006MSR000F040_Click", "管理番号ボタン押下時 START")
+        Call log(clsSysMst.logLevel.NRM, "btn006MSR000F040_Click", "管理番号ボタン押下時 START")
         Try
             Me.Cursor = Cursors.WaitCursor
             Call showOpe()
@@ -194,7 +194,7 @@ Partial Public Class MSR000F040
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub txtClear()
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "txtClear", "画面データクリア処理 START")
+        Call log(clsSysMst.logLevel.NRM, "txtClear", "画面データクリア処理 START")
 
         Try
             msk007MSR000F040.Text = Nothing
@@ -221,7 +221,7 @@ Partial Public Class MSR000F040
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub showOpe()
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "showOpe", "手術検索画面遷移 START")
+        Call log(clsSysMst.logLevel.NRM, "showOpe", "手術検索画面遷移 START")
         Dim _frm As BRIVIVEL.BRIVIVEL140F010
         _frm = Nothing
         Try
@@ -243,7 +243,7 @@ Partial Public Class MSR000F040
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setMstData()
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "setMstData", "マスタデータセット(ICD9CMコードより) START")
+        Call log(clsSysMst.logLevel.NRM, "setMstData", "マスタデータセット(ICD9CMコードより) START")
         Dim _tmpICDL As String = Nothing
         Dim _tmpICDM As String = Nothing
         Dim _dt As DataTable = Nothing
@@ -260,7 +260,7 @@ Partial Public Class MSR000F040
                     "       L_GRP_CD " & _
                     " FROM MTM_OPE_MGRP" & _
                     " WHERE M_GRP_CD =@ICD9CM_CD",
-                    "@ICD9CM_CD", clsDB.Enum_dbType.VarChar, _tmpICDM)
+                    "@ICD9CM_CD", clsDB.Enum_dbType.dbNVarChar, _tmpICDM)
             If _dt IsNot Nothing AndAlso _dt.Rows.Count > 0 Then
                 Me.lbl017MSR000F040.Text = _dt.Rows(0)("L_GRP_CD").ToString
                 Me.lbl020MSR000F040.Text = _tmpICDM
@@ -305,7 +305,7 @@ Partial Public Class MSR000F040
                              ByVal pParam As String, _
                              ByVal pType As clsDB.Enum_dbType, _
                              ByVal pSetData As String) As DataTable
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "getData", "データ取得 START")
+        Call log(clsSysMst.logLevel.NRM, "getData", "データ取得 START")
         Try
             'データ取得
             Using _dt As New DataTable
@@ -333,7 +333,7 @@ Partial Public Class MSR000F040
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub getMstData()
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "getMstData", "マスタデータ項目取得 START")
+        Call log(clsSysMst.logLevel.NRM, "getMstData", "マスタデータ項目取得 START")
 
         ' _strSql, _strPram, _ctlData and _ctlRet are parallel by index: code label i feeds
         ' parameter i of query i, and the name goes into result label i. Adding or reordering a
@@ -365,7 +365,7 @@ Partial Public Class MSR000F040
                 ' An empty code skips the query and clears the matching name, so stale names never
                 ' outlive their code.
                 If Not String.IsNullOrEmpty(_ctlData(i).Text) Then
-                    _dt = getData(_strSql(i), _strPram(i), clsDB.Enum_dbType.VarChar, _ctlData(i).Text)
+                    _dt = getData(_strSql(i), _strPram(i), clsDB.Enum_dbType.dbNVarChar, _ctlData(i).Text)
                     If _dt IsNot Nothing AndAlso _dt.Rows.Count > 0 Then
                         ' Each query selects a single column, so column 0 is the name.
                         _ctlRet(i).Text = _dt.Rows(0)(0).ToString
@@ -392,16 +392,16 @@ Partial Public Class MSR000F040
     ''' <param name="db">  ＤＢオブジェクト </param>
     ''' <remarks></remarks>
     Protected Sub setParamater(ByVal db As clsDB)
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "setParamater", "共通パラメータセット START")
+        Call log(clsSysMst.logLevel.NRM, "setParamater", "共通パラメータセット START")
         Try
             With db
-                .setParam("@HOST_NM", clsDB.Enum_dbType.VarChar)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 ' These values serve statements that use @HOST_NM, @LASTUPDUSER_CD and
                 ' @LASTUPD_DT. The time is taken when this is called, not when the statement runs.
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.VarChar)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.SysDateTime)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Date.Now)
             End With
         Catch ex As Exception
@@ -416,7 +416,7 @@ Partial Public Class MSR000F040
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overridable Function ChkData() As Boolean
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "ChkData", "入力チェック START")
+        Call log(clsSysMst.logLevel.NRM, "ChkData", "入力チェック START")
         Try
             ' Management-number mode needs both the number and an ICD-9-CM code. ICD-9-CM mode
             ' needs only the code.
@@ -462,7 +462,7 @@ Partial Public Class MSR000F040
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub RunProc()
-        Call log(clsSysMst.logLevel.LV_FUNCTION, CST_RUNPROC_NAME, "実行処理 START")
+        Call log(clsSysMst.logLevel.NRM, CST_RUNPROC_NAME, "実行処理 START")
         Dim _objs As ArrayList = Nothing
         Try
             If Not ChkData() Then
@@ -512,7 +512,7 @@ Partial Public Class MSR000F040
     ''' <param name="de">受取Dictionary</param>
     ''' <remarks></remarks>
     Public Overloads Overrides Sub rcvData(ByVal ret As frmBase.Enum_FormReturn, ByVal de As DictionaryEntry)
-        Call log(clsSysMst.logLevel.LV_FUNCTION, "rcvData", "子画面処理後の処理 START")
+        Call log(clsSysMst.logLevel.NRM, "rcvData", "子画面処理後の処理 START")
 
         Try
             Select Case de.Key.ToString

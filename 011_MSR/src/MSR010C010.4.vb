@@ -13,7 +13,7 @@ Partial Public Class MSR010C010
         ' call runs only when a top-level control exists. The cast assumes that form derives from
         ' frmBase.
         If Not Me.TopLevelControl Is Nothing Then
-            CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG, "MSR010C010_Disposed", "コントロール廃棄　START")
+            CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "MSR010C010_Disposed", "コントロール廃棄　START")
         End If
         Try
         Catch ex As Exception
@@ -39,7 +39,7 @@ Partial Public Class MSR010C010
 #End If
 
         ' This log call sits outside the Try, so a failed cast here is not routed to ErrorProc.
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.INFO, "MSR010C010_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "MSR010C010_Load", "コントロールロード START")
 
         Try
 
@@ -497,7 +497,7 @@ Partial Public Class MSR010C010
                                                                                             btn468MSR010C010.Click, _
                                                                                             btn523MSR010C010.Click, _
                                                                                             btn492MSR010C010.Click
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.INFO, "btnStaff_Click", "職員ボタンクリック START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "btnStaff_Click", "職員ボタンクリック START")
 
         Try
             ' sender.name is resolved late-bound, and the branch is chosen by control name. If a
@@ -535,7 +535,7 @@ Partial Public Class MSR010C010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt204MSR010C010.Leave, txt258MSR010C010.Leave, txt295MSR010C010.Leave, txt307MSR010C010.Leave, txt327MSR010C010.Leave
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.INFO, "txt_Leave", "テキストリーブ処理 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "txt_Leave", "テキストリーブ処理 START")
 
         Try
             ' Each code field writes its lookup result into the text box numbered two above it,
@@ -568,7 +568,7 @@ Partial Public Class MSR010C010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub chkDeath_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk187MSR010C010.CheckedChanged, chk191MSR010C010.CheckedChanged, chk194MSR010C010.CheckedChanged
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.INFO, "chkDeath_CheckedChanged", "死亡タブチェック処理 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "chkDeath_CheckedChanged", "死亡タブチェック処理 START")
 
         Try
             ' While EventCancel is set, ticking a death box does not cascade to discharge.
@@ -592,7 +592,7 @@ Partial Public Class MSR010C010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Sub Clear(Optional ByVal Focus As Boolean = True)
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG, "Clear", "検索条件をすべてクリア START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "Clear", "検索条件をすべてクリア START")
         Try
             ' The Focus argument is not passed on, so the base clear always runs with its own
             ' default.

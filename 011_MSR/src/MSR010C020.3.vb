@@ -9,8 +9,8 @@ Partial Public Class MSR010C020
         ' Once the panel is off its form, TopLevelControl is Nothing and the log entry is skipped.
         If Not (Me.TopLevelControl Is Nothing) Then
             ' CType throws InvalidCastException unless the hosting top-level control derives from
-            ' XCM.frmBase.
-            CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG, "MSR010C020_Disposed", "コントロール廃棄　START")
+            ' TELREMEX.frmBase.
+            CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "MSR010C020_Disposed", "コントロール廃棄　START")
         End If
         ' Clearing the references in Finally releases them even if a step in the Try fails, while
         ' Throw still passes the exception to the caller.

@@ -8,7 +8,7 @@ Partial Public Class MSR010C020
     ''' </summary>
     ''' <param name="ctlName">実行コントロール名</param>
     Private Sub MedAgencyFromProc(ctlName As String)
-        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.Detail, "MedAgencyFromProc", "医療機関検索処理 START")
+        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "MedAgencyFromProc", "医療機関検索処理 START")
 
         Try
             fBRIVIVEL100F010 = Nothing
@@ -28,7 +28,7 @@ Partial Public Class MSR010C020
     ''' 検索条件をすべてクリア
     ''' </summary>
     Public Overrides Sub Clear(Optional Focus As Boolean = True)
-        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.Detail, "Clear", "検索条件をすべてクリア START")
+        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "Clear", "検索条件をすべてクリア START")
         Try
             ' The label shows the name that goes with the patient number; it is cleared here along
             ' with the other criteria.
@@ -74,7 +74,7 @@ Partial Public Class MSR010C020
     ''' value:返り値
     ''' </param>
     Public Overrides Sub rcvData(ret As frmBase.Enum_FormReturn, de As System.Collections.DictionaryEntry)
-        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.Detail, "rcvData", "画面遷移から戻ってきたときの処理 START")
+        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "rcvData", "画面遷移から戻ってきたときの処理 START")
 
         Try
             ' The key is the name of the field that opened the lookup, so it picks which field

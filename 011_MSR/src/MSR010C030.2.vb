@@ -9,7 +9,7 @@ Imports MSR.clsMSRCOMMON.Enum_Tbl_CD
 Imports MSR.clsMSRCOMMON.Enum_TaiyoKbn
 Imports MSR.clsMSRCOMMON.Enum_Mode
 Imports MSR.clsMSRCOMMON.Enum_Size
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsLibGlobal
 Imports XCM.clsslApli _
         , TELREMEX.clsFunctionLibrary _
@@ -63,9 +63,9 @@ Partial Public Class MSR010C030
 
         ' TopLevelControl is Nothing when the control is disposed while not placed on a form, so
         ' logging is skipped then. The CType cast throws InvalidCastException if the top-level
-        ' control is not an XCM.frmBase.
+        ' control is not an TELREMEX.frmBase.
         If Me.TopLevelControl IsNot Nothing Then
-            CType(Me.TopLevelControl, TELREMEX.frmBase).log(logLevel.Trace, _
+            CType(Me.TopLevelControl, TELREMEX.frmBase).log(logLevel.DBG, _
                          "MSR010C030_Disposed" _
                        , "コントロール廃棄　START")
         End If

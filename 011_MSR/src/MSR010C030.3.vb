@@ -25,7 +25,7 @@ Partial Public Class MSR010C030
 
         ' The control must sit on a frmBase. Otherwise this cast throws before the Try, so
         ' ErrorProc never sees it.
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV_Ctl, "MSR010C030_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "MSR010C030_Load", "コントロールロード START")
 
         Try
             ' A disease search registers groups 002 and 003, an operation search 004 and 005, and
@@ -240,7 +240,7 @@ Partial Public Class MSR010C030
     ''' スタッフマスタ検索押下処理
     ''' </summary>
     Private Sub btnStaff_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn238MSR010C030.Click
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV_Ctl, "btnStaff_Click", "職員ボタンクリック START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "btnStaff_Click", "職員ボタンクリック START")
 
         Try
             Dim senderName As Object = sender.name
@@ -263,7 +263,7 @@ Partial Public Class MSR010C030
     Private Sub txt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     txt049MSR010C030.Leave, txt172MSR010C030.Leave, _
     txt243MSR010C030.Leave
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV_Ctl, "txt_Leave", "テキストリーブ処理 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "txt_Leave", "テキストリーブ処理 START")
         Try
             Dim senderName As Object = sender.name
             ' Each code box passes its text, its code kind and its paired box to setLeaveText. 049
@@ -296,7 +296,7 @@ Partial Public Class MSR010C030
             chk009MSR010C030.CheckedChanged, chk025MSR010C030.CheckedChanged, _
             chk032MSR010C030.CheckedChanged, chk028MSR010C030.CheckedChanged, _
             chk039MSR010C030.CheckedChanged
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV_Ctl, "chkDeath_CheckedChanged", "死亡タブチェック処理 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "chkDeath_CheckedChanged", "死亡タブチェック処理 START")
         Try
             ' The linkage to chk002 is skipped while EventCancel is set.
             If EventCancel Then
@@ -322,7 +322,7 @@ Partial Public Class MSR010C030
     ''' 詳細検索情報の取得
     ''' </summary>
     Public Overridable Function getDetailSearchInfo() As clsMSRSearchOut
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV_Func, "getDetailSearchInfo", "詳細検索処理 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "getDetailSearchInfo", "詳細検索処理 START")
 
         Dim ResultSearch As clsMSRSearchOut = Nothing
 
@@ -510,7 +510,7 @@ Partial Public Class MSR010C030
     ''' 検索条件初期化処理
     ''' </summary>
     Public Overrides Sub Clear(Optional ByVal Focus As Boolean = True)
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV_Func, "Clear", "検索条件をすべてクリア START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "Clear", "検索条件をすべてクリア START")
 
         Try
             ' The base clear runs first, and the death location default is put back afterwards so

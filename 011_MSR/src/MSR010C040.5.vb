@@ -16,7 +16,7 @@ Partial Public Class MSR010C040
 
         ' This cast sits outside the Try, so a host that is not a frmBase throws here before
         ' ErrorProc can handle it.
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.LogLevel_1, "MSR010C040_Load", "コントロールロード START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "MSR010C040_Load", "コントロールロード START")
         'コントロールロードイベント処理
         Try
 
@@ -273,7 +273,7 @@ Partial Public Class MSR010C040
 #Region "イベント1"
     '職員選択ボタン
     Private Sub btnStaff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn330MSR010C040.Click
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.LogLevel_1, "btnStaff_Click", "職員ボタンクリック START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "btnStaff_Click", "職員ボタンクリック START")
         Try
             ' This is a late-bound access to Name. It compiles because only Option Explicit is on,
             ' not Option Strict.
@@ -289,7 +289,7 @@ Partial Public Class MSR010C040
         End Try
     End Sub
     Private Sub txt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt007MSR010C040.Leave, txt069MSR010C040.Leave
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.LogLevel_1, "txt_Leave", "テキストリーブ処理 START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "txt_Leave", "テキストリーブ処理 START")
         Try
 
             ' The sender is matched by its control Name. Any other sender does nothing.
@@ -315,7 +315,7 @@ Partial Public Class MSR010C040
     Private Function getManageMark() As DataTable
         ' This builds a fixed two-row list with columns CD and NM, F and U, without touching the
         ' database. The columns are untyped, so they hold strings.
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.LogLevel_2, "getManageMark", "管理記号テーブルの作成 START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "getManageMark", "管理記号テーブルの作成 START")
         Dim dt As DataTable
         Dim dr As DataRow
         Try
@@ -344,7 +344,7 @@ Partial Public Class MSR010C040
         End Try
     End Function
     Private Sub setCustomCmb(ByVal row As DataRow, ByVal dt As DataTable, ByVal chkCtl As BT_CheckBox, ByVal cmbCtl As BT_MultiComboBox, ByVal lblCtl As Label)
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.LogLevel_2, "setCustomCmb", "可変項目の設定 START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "setCustomCmb", "可変項目の設定 START")
         Dim sdt As DataTable = Nothing
         Try
             ' If the list has an ITEM_CD column, each custom item gets only the rows whose ITEM_CD
@@ -410,7 +410,7 @@ Partial Public Class MSR010C040
     ''' earlier in Load, so those bindings must run before it.
     ''' </summary>
     Private Sub setCustomCmb(ByVal row As DataRow, ByVal chkCtl As BT_CheckBox, ByVal cmbCtl As BT_MultiComboBox)
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.LogLevel_2, "setCustomCmb", "可変項目の設定 START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "setCustomCmb", "可変項目の設定 START")
         Try
             With chkCtl
                 .Text = row("ITEM_NM").ToString

@@ -16,7 +16,7 @@ Partial Public Class MSR010C050
         If Me.DesignMode Then Exit Sub
         ' This line sits outside the Try, so the panel must be hosted on a frmBase form or Load
         ' throws before any error handling runs.
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV2, "MSR010C050_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "MSR010C050_Load", "コントロールロード START")
         Try
             '検索条件設定
             Call setSearchList(Me.CONTROLS_001)    '検索一覧
@@ -78,7 +78,7 @@ Partial Public Class MSR010C050
     ''' 初期フォーカス設定
     ''' </summary>
     Protected Overrides Sub setFocus()
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LV3, "setFocus", "フォーカス設定 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "setFocus", "フォーカス設定 START")
         Try
             'フォーカス設定
             tab001MSR000C020.SelectedTab = tpg001MSR010C050

@@ -25,11 +25,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb003MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb005MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -41,11 +41,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb007MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb009MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -57,11 +57,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb011MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb013MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -73,11 +73,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb015MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb017MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -89,11 +89,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb019MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb021MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -105,11 +105,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb023MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb025MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -121,11 +121,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb027MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb029MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -137,11 +137,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb031MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb033MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -153,11 +153,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb035MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb037MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -169,11 +169,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb039MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cITEM, _
-                                                                            clsDB.Enum_dbType.STRING _
+                                                                            clsDB.Enum_dbType.dbNVarChar _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("cmb041MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, _
-                                                                            clsDB.Enum_dbType.NUMBER _
+                                                                            clsDB.Enum_dbType.dbInt _
                                                                             ) _
                                         } _
                                     ), _
@@ -185,11 +185,11 @@ Public Class MSR010C060
                                     New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("dte043MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cFROM, _
-                                                                            clsDB.Enum_dbType.DATE _
+                                                                            clsDB.Enum_dbType.dbDateTime _
                                                                             ), _
                                         New clsMSRSearchInp.clsLinkControls("dte045MSR010C060", _
                                                                             clsMSRSearch.ENUM_SQL_CTYPE.cTO, _
-                                                                            clsDB.Enum_dbType.DATE _
+                                                                            clsDB.Enum_dbType.dbDateTime _
                                                                             ) _
                                         } _
                                     ) _
@@ -211,7 +211,7 @@ Public Class MSR010C060
         End If
 
         '//処理開始
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "MSR010C060_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "MSR010C060_Load", "コントロールロード START")
 
         ' Any failure from here on is handed to the top-level form's ErrorProc. Nothing is
         ' rethrown to the caller of Load.
@@ -300,7 +300,7 @@ Public Class MSR010C060
     ''' <remarks></remarks>
     Protected Overrides Sub setFocus()
         ' This is logged at TRACE, while the load itself logs at DEBUG.
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.TRACE, "setFocus", "フォーカス設定 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "setFocus", "フォーカス設定 START")
 
         ' The tab page is selected before the checkbox. A control on a tab page that is not shown
         ' is not visible and cannot take focus.

@@ -27,7 +27,7 @@ Partial Public Class MSR010C070
         Dim ComboDt As DataTable
 
         ' The panel must be hosted in an frmBase. Otherwise this cast throws before the Try.
-        Call CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LEVEL1, "MSR010C070_Load", "コントロールロード START")
+        Call CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "MSR010C070_Load", "コントロールロード START")
 
         Try
             'コントロール設定（検索欄）
@@ -136,7 +136,7 @@ Partial Public Class MSR010C070
 #Region "コンボ選択"
     Private Sub cmb_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb173MSR010C070.SelectionChangeCommitted, cmb170MSR010C070.SelectionChangeCommitted, cmb167MSR010C070.SelectionChangeCommitted, cmb164MSR010C070.SelectionChangeCommitted, cmb161MSR010C070.SelectionChangeCommitted, cmb158MSR010C070.SelectionChangeCommitted, cmb155MSR010C070.SelectionChangeCommitted, cmb152MSR010C070.SelectionChangeCommitted, cmb149MSR010C070.SelectionChangeCommitted, cmb146MSR010C070.SelectionChangeCommitted
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LEVEL2, "cmb_SelectionChangeCommitted", "コンボ項目選択処理 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "cmb_SelectionChangeCommitted", "コンボ項目選択処理 START")
 
         Try
             Dim combo As BT_MultiComboBox = CType(sender, BT_MultiComboBox)
@@ -228,7 +228,7 @@ Partial Public Class MSR010C070
 #Region "フォーカス制御"
     'フォーカス設定
     Protected Overrides Sub setFocus()
-        Call CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.LEVEL2, "setFocus", "フォーカス設定 START")
+        Call CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "setFocus", "フォーカス設定 START")
 
         Try
 

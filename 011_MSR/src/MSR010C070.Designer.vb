@@ -23,9 +23,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl1(2)
 
-            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb003MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("txt004MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("lik005MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb003MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("txt004MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("lik005MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl1)
 
@@ -35,9 +35,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl2(2)
 
-            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb007MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("txt008MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("lik009MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb007MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("txt008MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("lik009MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl2)
 
@@ -47,9 +47,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl3(2)
 
-            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb011MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("txt012MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("lik013MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb011MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("txt012MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("lik013MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl3)
 
@@ -59,9 +59,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl4(2)
 
-            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb015MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("txt016MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("lik017MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb015MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("txt016MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("lik017MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl4)
 
@@ -71,9 +71,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl5(2)
 
-            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb019MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("txt020MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("lik021MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb019MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("txt020MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("lik021MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl5)
 
@@ -83,9 +83,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl6(2)
 
-            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb023MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("txt024MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("lik025MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb023MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("txt024MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("lik025MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl6)
 
@@ -95,9 +95,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl7(2)
 
-            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb027MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("txt028MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("lik029MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb027MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("txt028MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("lik029MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl7)
 
@@ -107,9 +107,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl8(2)
 
-            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb031MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("txt032MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("lik033MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb031MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("txt032MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("lik033MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl8)
 
@@ -119,9 +119,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl9(2)
 
-            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb035MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("txt036MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("lik037MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb035MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("txt036MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("lik037MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl9)
 
@@ -131,9 +131,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl10(2)
 
-            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb039MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("txt040MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("lik041MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb039MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("txt040MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("lik041MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl10)
         End With
@@ -149,9 +149,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl1(2)
 
-            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb044MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("num045MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("num047MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb044MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("num045MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("num047MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl1)
 
@@ -161,9 +161,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl2(2)
 
-            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb049MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("num050MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("num052MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb049MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("num050MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("num052MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl2)
 
@@ -173,9 +173,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl3(2)
 
-            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb054MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("num055MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("num057MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb054MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("num055MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("num057MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl3)
 
@@ -185,9 +185,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl4(2)
 
-            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb059MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("num060MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("num062MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb059MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("num060MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("num062MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl4)
 
@@ -197,9 +197,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl5(2)
 
-            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb064MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("num065MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("num067MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb064MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("num065MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("num067MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl5)
 
@@ -209,9 +209,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl6(2)
 
-            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb069MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("num070MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("num072MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb069MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("num070MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("num072MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl6)
 
@@ -221,9 +221,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl7(2)
 
-            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb074MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("num075MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("num077MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb074MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("num075MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("num077MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl7)
 
@@ -233,9 +233,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl8(2)
 
-            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb079MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("num080MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("num082MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb079MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("num080MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("num082MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl8)
 
@@ -245,9 +245,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl9(2)
 
-            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb084MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("num085MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("num087MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb084MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("num085MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("num087MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl9)
 
@@ -257,9 +257,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl10(2)
 
-            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb089MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("num090MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DC)
-            iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("num092MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DC)
+            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb089MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("num090MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("num092MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl10)
 
@@ -276,9 +276,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl1(2)
 
-            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb095MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("dte096MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("dte098MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb095MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("dte096MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("dte098MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl1)
 
@@ -288,9 +288,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl2(2)
 
-            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb100MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("dte101MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("dte103MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb100MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("dte101MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("dte103MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl2)
 
@@ -300,9 +300,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl3(2)
 
-            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb105MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("dte106MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("dte108MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb105MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("dte106MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("dte108MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl3)
 
@@ -312,9 +312,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl4(2)
 
-            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb110MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("dte111MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("dte113MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb110MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("dte111MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("dte113MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl4)
 
@@ -324,9 +324,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl5(2)
 
-            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb115MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("dte116MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("dte118MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb115MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("dte116MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("dte118MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl5)
 
@@ -336,9 +336,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl6(2)
 
-            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb120MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("dte121MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("dte123MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb120MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("dte121MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("dte123MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl6)
 
@@ -348,9 +348,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl7(2)
 
-            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb125MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("dte126MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("dte128MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb125MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("dte126MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("dte128MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl7)
 
@@ -360,9 +360,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl8(2)
 
-            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb130MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("dte131MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("dte133MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb130MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("dte131MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("dte133MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl8)
 
@@ -373,9 +373,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl9(2)
 
-            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb135MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("dte136MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("dte138MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb135MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("dte136MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("dte138MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl9)
 
@@ -385,9 +385,9 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl10(2)
 
-            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb140MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("dte141MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("dte143MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb140MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("dte141MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("dte143MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl10)
 
@@ -404,8 +404,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl1(1)
 
-            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb146MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("cmb147MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb146MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("cmb147MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl1)
 
@@ -415,8 +415,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl2(1)
 
-            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb149MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("cmb150MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb149MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("cmb150MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl2)
 
@@ -426,8 +426,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl3(1)
 
-            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb152MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("cmb153MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb152MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("cmb153MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl3)
 
@@ -437,8 +437,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl4(1)
 
-            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb155MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("cmb156MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb155MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("cmb156MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl4)
 
@@ -448,8 +448,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl5(1)
 
-            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb158MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("cmb159MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb158MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("cmb159MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl5)
 
@@ -459,8 +459,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl6(1)
 
-            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb161MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("cmb162MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb161MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("cmb162MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl6)
 
@@ -470,8 +470,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl7(1)
 
-            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb164MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("cmb165MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb164MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("cmb165MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl7)
 
@@ -481,8 +481,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl8(1)
 
-            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb167MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("cmb168MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb167MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("cmb168MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl8)
 
@@ -492,8 +492,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl9(1)
 
-            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb170MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("cmb171MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb170MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("cmb171MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl9)
 
@@ -503,8 +503,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl10(1)
 
-            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb173MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.VC)
-            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("cmb174MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.VC)
+            iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb173MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("cmb174MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl10)
 
@@ -514,8 +514,8 @@ Partial Public Class MSR010C070
 
             ReDim iLinkControl7(1)
 
-            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("dte176MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.DT)
-            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("dte178MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.DT)
+            iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("dte176MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("dte178MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             iSearchIP(ix) = New clsMSRSearchInp(iJoinCD10, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.LASTUPD_DT", "Search_Range", iLinkControl7)
         End With

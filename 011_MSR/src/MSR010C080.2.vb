@@ -8,12 +8,12 @@ Imports MST.clsCom
 Imports System.Windows.Forms.ComboBox
 Imports MTB
 Imports XSM.clsCom
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports BRIVIVEL.clsComboCom
 Imports MSR.MSR000C010
 Imports BRIVIVEL.clsOrcCom
 Imports BRIVIVEL.clsQueryCom
-Imports XCM.clsConfig
+Imports TELREMEX.clsConfig
 
 Partial Public Class MSR010C080
     Inherits MSR000C030
@@ -30,7 +30,7 @@ Partial Public Class MSR010C080
 
         ' The panel must sit inside an frmBase. This cast is outside the Try, so any other host
         ' makes Load throw before ErrorProc can handle it.
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.INFO, "MSR010C080_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "MSR010C080_Load", "コントロールロード START")
         Try
             ''検索項目の設定
             'CONTROLS_001
@@ -189,7 +189,7 @@ Partial Public Class MSR010C080
 
     '''<summary>職員ボタンをクリック時の処理</summary>
     Private Sub btnStaff_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn023MSR010C080.Click, btn055MSR010C080.Click, btn065MSR010C080.Click, btn076MSR010C080.Click, btn080MSR010C080.Click, btn108MSR010C080.Click, btn169MSR010C080.Click, btn165MSR010C080.Click, btn154MSR010C080.Click, btn144MSR010C080.Click, btn195MSR010C080.Click, btn209MSR010C080.Click, btn223MSR010C080.Click, btn251MSR010C080.Click, btn237MSR010C080.Click, btn265MSR010C080.Click
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.INFO, "btnStaff_Click", "職員ボタンクリック START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "btnStaff_Click", "職員ボタンクリック START")
 
         Try
 
@@ -281,7 +281,7 @@ Partial Public Class MSR010C080
 
     ''' <summary>フォーカス設定</summary>
     Protected Overrides Sub setFocus()
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "setFocus", "フォーカス設定 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "setFocus", "フォーカス設定 START")
 
         Try
 

@@ -1,11 +1,11 @@
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 Imports XCM.clsException
 Imports XCM.clsLanguage
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.f_Img2PDF_CLR
-Imports XCM.frmBase
+Imports TELREMEX.frmBase
 Imports BRIVIVEL
 Imports BRIVIVEL.clsComboCom
 
@@ -26,7 +26,7 @@ Partial Public Class MSR010C090
 
     ' This cast sits outside the Try, so a panel not hosted in a frmBase fails here with an
     ' InvalidCastException that ErrorProc never sees.
-    CType(Me.TopLevelControl, frmBase).log(logLevel.DEBUG, "MSR010C090_Load", "コントロールロード START")
+    CType(Me.TopLevelControl, frmBase).log(logLevel.DBG, "MSR010C090_Load", "コントロールロード START")
     Try
       ' コントロールの設定
       Call setSearchList(CONTROLS_001)
@@ -163,7 +163,7 @@ Partial Public Class MSR010C090
             btn209MSR010C090.Click, btn219MSR010C090.Click, _
             btn230MSR010C090.Click, btn234MSR010C090.Click
 
-    CType(Me.TopLevelControl, frmBase).log(logLevel.DEBUG, "btnStaff_Click", "職員ボタンクリック START")
+    CType(Me.TopLevelControl, frmBase).log(logLevel.DBG, "btnStaff_Click", "職員ボタンクリック START")
     Try
 
       ' The sender is read late-bound by Name, and each button opens the picker for the staff list
@@ -197,7 +197,7 @@ Partial Public Class MSR010C090
   ''' </summary>
   ''' <remarks></remarks>
   Protected Overrides Sub setFocus()
-    CType(Me.TopLevelControl, frmBase).log(logLevel.TRACE, "setFocus", "フォーカス設定 START")
+    CType(Me.TopLevelControl, frmBase).log(logLevel.DBG, "setFocus", "フォーカス設定 START")
     Try
       With tab001MSR000C020
         ' The first case whose tab is still in the tab control wins, so the order of the cases

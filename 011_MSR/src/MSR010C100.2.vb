@@ -9,7 +9,7 @@ Partial Public Class MSR010C100
         ' TopLevelControl is checked here because the panel may already be detached from its form
         ' when it is disposed. The other handlers cast it without a check.
         If Not Me.TopLevelControl Is Nothing Then _
-            CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "MSR010C100_Disposed", "コントロール廃棄　START")
+            CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "MSR010C100_Disposed", "コントロール廃棄　START")
 
         Try
 
@@ -35,7 +35,7 @@ Partial Public Class MSR010C100
     ''' <remarks></remarks>
     Private Sub MSR010C100_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.INFO, "MSR010C100_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "MSR010C100_Load", "コントロールロード START")
 
         Dim c As Control
         Dim nm As String
@@ -84,7 +84,7 @@ Partial Public Class MSR010C100
     ''' <remarks></remarks>
     Private Sub lst001MSR010C100_SelectedIndexChanged(sender As Object, e As EventArgs)
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.INFO, "lst001MSR010C100_SelectedIndexChanged", "リスト選択 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "lst001MSR010C100_SelectedIndexChanged", "リスト選択 START")
 
         Dim dr As DataRow
 
@@ -132,7 +132,7 @@ Partial Public Class MSR010C100
     ''' <remarks></remarks>
     Private Sub btnStaff_Click(sender As Object, e As EventArgs)
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.INFO, _
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, _
                                                 "btnStaff_Click", "職員ボタンクリック START")
 
         Dim idx As Integer
@@ -164,7 +164,7 @@ Partial Public Class MSR010C100
     ''' <remarks></remarks>
     Private Function getMstData(type As ENUM_SQL, ParamArray val() As Object) As DataTable
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "getMstData", "マスタデータの設定 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "getMstData", "マスタデータの設定 START")
 
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)

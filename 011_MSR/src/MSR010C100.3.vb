@@ -36,9 +36,9 @@ Partial Public Class MSR010C100
     ' コントロールの設定
     ' =========================================================================================================================
     Private Sub setConditionControl(ByVal dt As DataTable)
-        ' The panel must be hosted on an XCM.frmBase, or this cast fails before any setup.
+        ' The panel must be hosted on an TELREMEX.frmBase, or this cast fails before any setup.
         CType(Me.TopLevelControl, TELREMEX.frmBase). _
-            log(TELREMEX.clsSysMst.logLevel.TRC, "setConditionControl", "コントロールの設定 START")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "setConditionControl", "コントロールの設定 START")
 
         Dim CTL As Control
         Dim chk As TELREMEX.BT_CheckBox
@@ -407,17 +407,17 @@ Partial Public Class MSR010C100
         Try
             Select Case param.ToLower
                 Case "text"
-                    Return TELREMEX.clsDB.Enum_dbType.DB_TEXT
+                    Return TELREMEX.clsDB.Enum_dbType.dbNVarChar
                 Case "date"
-                    Return TELREMEX.clsDB.Enum_dbType.DB_DATE
+                    Return TELREMEX.clsDB.Enum_dbType.dbDateTime
                 Case "integer"
-                    Return TELREMEX.clsDB.Enum_dbType.DB_INTEGER
+                    Return TELREMEX.clsDB.Enum_dbType.dbInt
                 Case "double"
-                    Return TELREMEX.clsDB.Enum_dbType.DB_DOUBLE
+                    Return TELREMEX.clsDB.Enum_dbType.dbFloat
                 Case "long"
-                    Return TELREMEX.clsDB.Enum_dbType.DB_DOUBLE
+                    Return TELREMEX.clsDB.Enum_dbType.dbFloat
                 Case Else
-                    Return TELREMEX.clsDB.Enum_dbType.DB_DOUBLE
+                    Return TELREMEX.clsDB.Enum_dbType.dbFloat
             End Select
         Catch
             Throw
@@ -484,7 +484,7 @@ Partial Public Class MSR010C100
     ' =========================================================================================================================
     Public Overrides Sub Clear(Optional ByVal Focus As Boolean = True)
         CType(Me.TopLevelControl, TELREMEX.frmBase). _
-            log(TELREMEX.clsSysMst.logLevel.TRC, "Clear", "検索条件をすべてクリア START")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "Clear", "検索条件をすべてクリア START")
 
         Dim CTL As Control
 
@@ -524,7 +524,7 @@ Partial Public Class MSR010C100
     ' =========================================================================================================================
     Public Overrides Function getSearchInfo(ByVal type As MSR.MSR000C010.ENUM_SEARCH_TYPE) As MSR.clsMSRSearchOut
         CType(Me.TopLevelControl, TELREMEX.frmBase). _
-            log(TELREMEX.clsSysMst.logLevel.TRC, "getSearchInfo", "検索処理 START")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo", "検索処理 START")
 
         Dim objMSRSearch As clsMSRSearch = Nothing
         Dim MSRSearchOut As clsMSRSearchOut = Nothing

@@ -16,7 +16,7 @@ Partial Public Class MSR010C110
         TAB_1_2 = New clsMSRSearchInp() {
             New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, "LORRIRIA_WARD.WARD_CD", "Search_Normal_Null_All",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb010MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb010MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
         }
         ' Like TAB_1_2, this entry passes Nothing as its first argument, so no checkbox gates it.
@@ -24,7 +24,7 @@ Partial Public Class MSR010C110
         TAB_1_3 = New clsMSRSearchInp() {
             New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, "LORRIRIA_CH.DEPT_CD", "Search_Normal_Null_All",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb024MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb024MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
         }
 
@@ -34,22 +34,22 @@ Partial Public Class MSR010C110
         TAB_4_1 = New clsMSRSearchInp() {
             New clsMSRSearchInp(NameOf(chk055MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Range2",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num056MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num058MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num061MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num063MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO2, TELREMEX.clsDB.Enum_dbType.cNumeric)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num056MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num058MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num061MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num063MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO2, TELREMEX.clsDB.Enum_dbType.dbNumeric)
                                 }),
             New clsMSRSearchInp(NameOf(chk065MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Range2",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num066MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num068MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num071MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num073MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO2, TELREMEX.clsDB.Enum_dbType.cNumeric)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num066MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num068MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num071MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num073MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO2, TELREMEX.clsDB.Enum_dbType.dbNumeric)
                                 }),
             New clsMSRSearchInp(NameOf(chk075MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb076MSR010C110) & "," & NameOf(cmb079MSR010C110) & "," & NameOf(cmb082MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb084MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb076MSR010C110) & "," & NameOf(cmb079MSR010C110) & "," & NameOf(cmb082MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb084MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
         }
 
@@ -60,30 +60,30 @@ Partial Public Class MSR010C110
         TAB_4_2 = New clsMSRSearchInp() {
             New clsMSRSearchInp(NameOf(chk085MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cDISEASE_DIS, CST_CND_DISEASE_DIV, "LORRIRIA_DISEASE.DISEASE_DIV", "Search_Normal_NotNull",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb086MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb086MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk085MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cDISEASE_DIS, CST_CND_ICD10, "LORRIRIA_DISEASE.ICD10_CD", "Search_Range_Not_Null",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt088MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt090MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt088MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt090MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk085MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cDISEASE_SUB, CST_CND_DISEASE_DIV, "LORRIRIA_DISEASE.DISEASE_DIV", "Search_Normal_NotNull",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb092MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb092MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk085MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cDISEASE_SUB, CST_CND_ICD10, "LORRIRIA_DISEASE.ICD10_CD", "Search_Range_Not_Null",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt094MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt096MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt094MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt096MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk085MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cDISEASE_FOUR, CST_CND_DISEASE_DIV, "LORRIRIA_DISEASE.DISEASE_DIV", "Search_Normal_NotNull",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb098MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb098MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk085MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cDISEASE_FOUR, CST_CND_ICD10, "LORRIRIA_DISEASE.ICD10_CD", "Search_Range_Not_Null",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt100MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt102MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt100MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(txt102MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
             }
 
@@ -93,34 +93,34 @@ Partial Public Class MSR010C110
         TAB_4_3 = New clsMSRSearchInp() {
             New clsMSRSearchInp(NameOf(chk104MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cWARD_MST, Nothing, "LORRIRIA_WARD.WARD_CD", "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb105MSR010C110) & "," & NameOf(cmb108MSR010C110) & "," & NameOf(cmb111MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb113MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb105MSR010C110) & "," & NameOf(cmb108MSR010C110) & "," & NameOf(cmb111MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb113MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk114MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cWARD_MST, Nothing, "WARD_GRP_CD", "Search_Normal",
                                 "LORRIRIA_WARD.WARD_CD IN (SELECT WARD_CD FROM MTM_WARD WHERE {0})",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb115MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb117MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb115MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb117MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk118MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cCH_MST, Nothing, "LORRIRIA_CH.DEPT_CD", "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb119MSR010C110) & "," & NameOf(cmb122MSR010C110) & "," & NameOf(cmb125MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb127MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb119MSR010C110) & "," & NameOf(cmb122MSR010C110) & "," & NameOf(cmb125MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb127MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk128MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cCH_MST, Nothing, "LORRIRIA_CH.INSURANCE_CD1/SEPARATOR/LORRIRIA_CH.INSURANCE_CD2/SEPARATOR/LORRIRIA_CH.INSURANCE_CD3", "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb129MSR010C110) & "," & NameOf(cmb132MSR010C110) & "," & NameOf(cmb135MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb137MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb129MSR010C110) & "," & NameOf(cmb132MSR010C110) & "," & NameOf(cmb135MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb137MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk138MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cLENDITM_MST, Nothing, "LORRIRIA_LENDITM.RECORD_MNGSTATUS_CD", "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb139MSR010C110) & "," & NameOf(cmb142MSR010C110) & "," & NameOf(cmb145MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb147MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb139MSR010C110) & "," & NameOf(cmb142MSR010C110) & "," & NameOf(cmb145MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb147MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 }),
             New clsMSRSearchInp(NameOf(chk148MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cLENDITM_MST, Nothing, "LORRIRIA_LENDITM.SUMMARY_MNGSTATUS_CD", "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb149MSR010C110) & "," & NameOf(cmb152MSR010C110) & "," & NameOf(cmb155MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.cText),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb157MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.cText)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb149MSR010C110) & "," & NameOf(cmb152MSR010C110) & "," & NameOf(cmb155MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(cmb157MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
             }
 
@@ -129,8 +129,8 @@ Partial Public Class MSR010C110
         TAB_6 = New clsMSRSearchInp() {
             New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Range",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num256MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cNumeric),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(num258MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cNumeric)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num256MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(num258MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
                                 })
         }
 
@@ -139,8 +139,8 @@ Partial Public Class MSR010C110
         TAB_7_2 = New clsMSRSearchInp() {
             New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, "最終退院日", "LORRIRIA_HSP.OUT_HSP_DT", "Search_Range",
                                 New clsMSRSearchInp.clsLinkControls() {
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(dte271MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.cDate),
-                                    New clsMSRSearchInp.clsLinkControls(NameOf(dte273MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.cDate)
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(dte271MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime),
+                                    New clsMSRSearchInp.clsLinkControls(NameOf(dte273MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
                                 })
         }
 

@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports MRP.clsLog
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsLang
-Imports XCM.clsDB
-Imports XCM.clsSysMst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
 Imports XCM.InputCheck
 Partial Public Class MSR010C110
     Inherits MSR000C020
@@ -19,7 +19,7 @@ Partial Public Class MSR010C110
         If Not Me.TopLevelControl Is Nothing Then
             ' TopLevelControl can be Nothing while the control is being disposed, so the log call
             ' is guarded here.
-            CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.info, _
+            CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, _
                                                        "MSR010C110_Disposed", "コントロール廃棄　START")
         End If
         Try
@@ -41,7 +41,7 @@ Partial Public Class MSR010C110
         'デザインモード判定
         If Me.DesignMode Then Return
 
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.debug, _
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _
                                                    "MSR010C110_Load", _
                                                    "コントロールロード START")
         Try
@@ -173,7 +173,7 @@ Partial Public Class MSR010C110
         If CType(sender, TELREMEX.BT_RadioButton).Checked = False Then
             Return
         End If
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.debug, _
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _
                                                    MethodBase.GetCurrentMethod.Name, _
                                                    "１タブ　ラジオボタン選択 START")
         Try
@@ -202,7 +202,7 @@ Partial Public Class MSR010C110
         If CType(sender, RadioButton).Checked = False Then
             Return
         End If
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.debug, _
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _
                                                    MethodBase.GetCurrentMethod.Name, _
                                                    "３タブ　ラジオボタン選択 START")
         Try
@@ -256,7 +256,7 @@ Partial Public Class MSR010C110
 
     Private Sub btn230MSR010C110_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn230MSR010C110.Click
         '開始ログ
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.debug, _
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _
                                                    MethodBase.GetCurrentMethod.Name, _
                                                    "ファイルダイアログクリック START")
         Dim clsCom As BRIVIVEL.clsCom
@@ -284,7 +284,7 @@ Partial Public Class MSR010C110
         If CType(sender, RadioButton).Checked = False Then
             Return
         End If
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.debug, _
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _
                                                    MethodBase.GetCurrentMethod.Name, _
                                                    "５タブ１　ラジオボタン選択 START")
 
@@ -312,7 +312,7 @@ Partial Public Class MSR010C110
         If CType(sender, RadioButton).Checked = False Then
             Return
         End If
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.debug, _
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, _
                                                    MethodBase.GetCurrentMethod.Name, _
                                                    "５タブ２　ラジオボタン選択 START")
         Try

@@ -23,7 +23,7 @@ Partial Public Class MSR010C110
         ' CheckedChanged fires both for the button that loses its check and the one that gains it,
         ' so only the newly checked button goes on; the caption is then set once per selection.
         If Not DirectCast(sender, RadioButton).Checked Then Exit Sub
-        DirectCast(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.TRACE, Reflection.MethodBase.GetCurrentMethod.Name, "６タブ　ラジオボタン選択 START")
+        DirectCast(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "６タブ　ラジオボタン選択 START")
         Try
             ' Comparing True with each Checked value is the same as testing Checked directly, so
             ' only the selected option's branch runs.
@@ -76,7 +76,7 @@ Partial Public Class MSR010C110
     ''' <remarks></remarks>
     Private Function _chkInput_4() As Boolean
         Const CST_METHOD_NAME As String = "_chkInput_4"
-        DirectCast(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.TRACE, CST_METHOD_NAME, "入力チェック START")
+        DirectCast(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, CST_METHOD_NAME, "入力チェック START")
 
         'ユーザーコントロールEnumerator取得
         Try
@@ -129,7 +129,7 @@ Partial Public Class MSR010C110
             '(1) 基準日
 
             '基準日はＷＨＥＲＥ句へ設定
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@STANDARD_DATE", clsDB.Enum_dbType.DATE, clsSearch.getValue(dte007MSR010C110)))
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@STANDARD_DATE", clsDB.Enum_dbType.dbDateTime, clsSearch.getValue(dte007MSR010C110)))
             cliRet.AddCondition(New clsMSRSearchOut.clsCondition(, , , lbl003MSR010C110.Text, clsSearch.getCndText(dte007MSR010C110, False, Nothing), Nothing))
 
             'ラジオボタンの制御のため変数化
@@ -363,9 +363,9 @@ Partial Public Class MSR010C110
                 Next
 
                 'ワーク結合用フラグ
-                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@FLG_OFF", clsDB.Enum_dbType.shortType, CStr(0)))
+                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@FLG_OFF", clsDB.Enum_dbType.dbInt, CStr(0)))
                 ' Flags are compared as shorts: on is -1 and off is 0.
-                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@FLG_ON", clsDB.Enum_dbType.shortType, CStr(-1)))
+                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@FLG_ON", clsDB.Enum_dbType.dbInt, CStr(-1)))
 
                 ' Both work-table queries filter by @HOST_NM, so the work table is requested
                 ' whenever either box is checked. This test does not look at Enabled.
@@ -384,7 +384,7 @@ Partial Public Class MSR010C110
                     ' Without this reset the fragments would be appended a second time by the loop
                     ' below and would appear twice in each query.
                     sqlWhere = Nothing
-                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@HOST_NM", clsDB.Enum_dbType.varchar, clsConst.CST_HOST_NM))
+                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@HOST_NM", clsDB.Enum_dbType.dbNVarChar, clsConst.CST_HOST_NM))
                 End If
                 '■■入院経過　ラジオボタン条件
             ElseIf CST_IDX = rdo023MSR010C110.Checked Then
@@ -460,7 +460,7 @@ Partial Public Class MSR010C110
                                 ' Used only by the transfer query and added only when that box is
                                 ' checked.
                                 cliRet.AddDBParam(
-                                    New clsMSRSearchOut.clsDbParam(, , "@OUT_FIXED_CD", clsDB.Enum_dbType.varchar, CStr(1))
+                                    New clsMSRSearchOut.clsDbParam(, , "@OUT_FIXED_CD", clsDB.Enum_dbType.dbNVarChar, CStr(1))
                                     )
 
 #End Region
@@ -501,7 +501,7 @@ Partial Public Class MSR010C110
                                 ' Used only by the admission-by-transfer query and added only when
                                 ' that box is checked.
                                 cliRet.AddDBParam(
-                                      New clsMSRSearchOut.clsDbParam(, , "@IN_FIXED_CD", clsDB.Enum_dbType.varchar, CStr(1))
+                                      New clsMSRSearchOut.clsDbParam(, , "@IN_FIXED_CD", clsDB.Enum_dbType.dbNVarChar, CStr(1))
                                       )
 #End Region
                         End Select
@@ -509,7 +509,7 @@ Partial Public Class MSR010C110
                     End If
                 Next
                 ' None of these queries use @FLG_OFF, so only @FLG_ON is added.
-                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@FLG_ON", clsDB.Enum_dbType.shortType, CStr(-1)))
+                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, , "@FLG_ON", clsDB.Enum_dbType.dbInt, CStr(-1)))
 
             End If
 

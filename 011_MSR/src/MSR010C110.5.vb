@@ -1,6 +1,6 @@
 Imports XCM.clsUtility
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 Imports BRIVIVEL.clsCom
 Imports MSR.clsMSRCOMMON
 Imports MSR.clsMSRCOMMON.clsUtility
@@ -24,7 +24,7 @@ Partial Public Class MSR010C110
     ''' <param name="cliRet"></param>
     ''' <remarks></remarks>
     Private Sub getSearchInfo_2(ByRef cliRet As clsMSRSearchOut)
-        ' DirectCast throws if this control is not hosted in an XCM.frmBase.
+        ' DirectCast throws if this control is not hosted in an TELREMEX.frmBase.
         DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(2, "getSearchInfo_2", "タブ２検索処理 START")
 
         Dim ArrayDayForm As String()

@@ -9,9 +9,9 @@ Partial Public Class MSR010C110
     ''' <param name="cliRet">検索クラス</param>
     ''' <remarks></remarks>
     Private Sub getSearchInfo_4(ByRef cliRet As clsMSRSearchOut)
-        ' This control must sit on an XCM.frmBase form; CType throws an InvalidCastException
+        ' This control must sit on an TELREMEX.frmBase form; CType throws an InvalidCastException
         ' otherwise. The same holds for the other tab handlers.
-        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_MID, "getSearchInfo_4", "タブ４検索処理 START")
+        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo_4", "タブ４検索処理 START")
         Dim strItemName As String = Nothing                         '項目名（SQL用）
         Try
             '画面項目に入力が存在するか判定
@@ -84,7 +84,7 @@ Partial Public Class MSR010C110
                                 '項目名（SQL用）
                                 strItemName &= "," & "@" & ctlChk.Name
                                 'パラメータセット
-                                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@" & ctlChk.Name, TELREMEX.clsDB.Enum_dbType.VARCHAR, ctlChk.Text))
+                                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@" & ctlChk.Name, TELREMEX.clsDB.Enum_dbType.dbNVarChar, ctlChk.Text))
                                 strFilter &= Space(1) & ctlChk.Text
                                 intFilterNm += 1
                                 ' Shown conditions are grouped four patient numbers per line. For
@@ -110,7 +110,7 @@ Partial Public Class MSR010C110
                         '項目名（SQL用）
                         strItemName &= ",@PATIENTNO" & CStr(lngIdx)
                         'パラメータセット
-                        cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@PATIENTNO" & CStr(lngIdx), TELREMEX.clsDB.Enum_dbType.VARCHAR, PatientNo.Item(CInt(lngIdx))))
+                        cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@PATIENTNO" & CStr(lngIdx), TELREMEX.clsDB.Enum_dbType.dbNVarChar, PatientNo.Item(CInt(lngIdx))))
                     Next
                     ' For file input, the condition shows the file name text rather than the
                     ' individual numbers.
@@ -153,7 +153,7 @@ Partial Public Class MSR010C110
     ''' <param name="cliRet">検索クラス</param>
     ''' <remarks></remarks>
     Private Sub getSearchInfo_5(ByRef cliRet As clsMSRSearchOut)
-        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_MID, "getSearchInfo_5", "タブ５検索処理 START")
+        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo_5", "タブ５検索処理 START")
         Dim strText() As String = Nothing
         Dim clsMSRTmpTerm As clsMSRSearch = Nothing                 '汎用クラス（日付関連）
         Dim strWardJoin As String = Nothing
@@ -286,9 +286,9 @@ Partial Public Class MSR010C110
                 Case Else
                     Exit Sub
             End Select
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@WARD_CD", TELREMEX.clsDB.Enum_dbType.VARCHAR, cmb242MSR010C110.Text))
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@WARD_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, cmb242MSR010C110.Text))
             ' -1 is the integer value of True in Visual Basic.
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@FLG_ON", TELREMEX.clsDB.Enum_dbType.BIT, CStr(-1)))
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt, CStr(-1)))
             cliRet.AddCondition(New clsMSRSearchOut.clsCondition(, Nothing, strText(0), strText(1), clsMSRTmpTerm.getCndText(cmb242MSR010C110, False, Nothing), Nothing))
             cliRet.Info = New clsMSRSearchOut.clsInfo(enmTblCd, ctlText & System.Environment.NewLine & lbl232MSR010C110.Text)
             ' strWardJoin is either a WHERE clause or an INNER JOIN on LORRIRIA_HSP or LORRIRIA_CH columns.
@@ -326,7 +326,7 @@ Partial Public Class MSR010C110
     ''' <param name="cliRet">検索クラス</param>
     ''' <remarks></remarks>
     Private Sub getSearchInfo_6(ByRef cliRet As clsMSRSearchOut)
-        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_MID, "getSearchInfo_6", "タブ６検索処理 START")
+        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo_6", "タブ６検索処理 START")
         Dim strText() As String = Nothing
         Dim strDate() As String = Nothing
 
@@ -470,7 +470,7 @@ Partial Public Class MSR010C110
     ''' <param name="cliRet">検索クラス</param>
     ''' <remarks></remarks>
     Private Sub getSearchInfo_7(ByRef cliRet As clsMSRSearchOut)
-        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DEBUG_MID, "getSearchInfo_7", "タブ７検索処理 START")
+        CType(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo_7", "タブ７検索処理 START")
         Dim strJoinQuery As String = Nothing                       'JOINクエリ
         Dim dtmBaseDate As Date
         Try
@@ -480,10 +480,10 @@ Partial Public Class MSR010C110
                     ' moved back by the entered number of years. For example, with 3 years, it is
                     ' the same calendar day three years earlier.
                     dtmBaseDate = dte264MSR010C110.DateValue
-                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@STANDARD_DATE", TELREMEX.clsDB.Enum_dbType.DATE, CStr(dtmBaseDate.Date)))
+                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@STANDARD_DATE", TELREMEX.clsDB.Enum_dbType.dbDateTime, CStr(dtmBaseDate.Date)))
                     ' CInt rounds half to even, so 2.5 years becomes 2.
                     dtmBaseDate = dtmBaseDate.AddYears(CInt(num266MSR010C110.DblValue * -1))
-                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@STANDARD_DATE_PLUS", TELREMEX.clsDB.Enum_dbType.DATE, CStr(dtmBaseDate.Date)))
+                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(, Nothing, "@STANDARD_DATE_PLUS", TELREMEX.clsDB.Enum_dbType.dbDateTime, CStr(dtmBaseDate.Date)))
                     ' For each patient, h1 picks the highest-numbered admission discharged on or
                     ' before the base date, and h2 requires that discharge to be no later than the
                     ' shifted date. h5 further requires that the patient's highest-numbered

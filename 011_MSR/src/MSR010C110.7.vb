@@ -19,7 +19,7 @@ Partial Public Class MSR010C110
         ' Only the tab that is selected is checked. Each missing input is added to the form's
         ' error list instead of stopping at the first one, so one run reports every problem on
         ' that tab.
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "ChkInput", "検索条件設定有無チェック START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "ChkInput", "検索条件設定有無チェック START")
         Dim frm As frmBase = Nothing
 
         Try
@@ -358,7 +358,7 @@ Partial Public Class MSR010C110
     Public Overrides Function getSearchInfo(ByVal type As ENUM_SEARCH_TYPE) As clsMSRSearchOut
         ' Builds the search criteria from the selected tab only. It is expected to run after
         ' chkInput has returned True for the same tab.
-        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "getSearchInfo", "検索処理 START")
+        CType(TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "getSearchInfo", "検索処理 START")
         Dim ret As clsMSRSearchOut
         Try
             ret = New clsMSRSearchOut

@@ -21,26 +21,26 @@ Partial Public Class MSR010C110
     Friend WithEvents lbl246MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents lbl257MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents lbl259MSR010C110 As System.Windows.Forms.Label
-    Friend WithEvents num258MSR010C110 As XCM.BT_Number
-    Friend WithEvents num256MSR010C110 As XCM.BT_Number
+    Friend WithEvents num258MSR010C110 As TELREMEX.BT_Number
+    Friend WithEvents num256MSR010C110 As TELREMEX.BT_Number
     Friend WithEvents tpg260MSR010C110 As System.Windows.Forms.TabPage
     Friend WithEvents lbl261MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents pnl262MSR010C110 As System.Windows.Forms.Panel
     ''' <summary>
-    ''' These two are XCM.BT_RadioButton, so within this tab page the radio type differs from the
+    ''' These two are TELREMEX.BT_RadioButton, so within this tab page the radio type differs from the
     ''' buttons declared a few lines above.
     ''' </summary>
-    Friend WithEvents rdo269MSR010C110 As XCM.BT_RadioButton
-    Friend WithEvents rdo263MSR010C110 As XCM.BT_RadioButton
-    Friend WithEvents dte264MSR010C110 As XCM.BT_Date
+    Friend WithEvents rdo269MSR010C110 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo263MSR010C110 As TELREMEX.BT_RadioButton
+    Friend WithEvents dte264MSR010C110 As TELREMEX.BT_Date
     Friend WithEvents lbl265MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents lbl267MSR010C110 As System.Windows.Forms.Label
-    Friend WithEvents num266MSR010C110 As XCM.BT_Number
+    Friend WithEvents num266MSR010C110 As TELREMEX.BT_Number
     Friend WithEvents lbl268MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents lbl274MSR010C110 As System.Windows.Forms.Label
-    Friend WithEvents dte273MSR010C110 As XCM.BT_Date
+    Friend WithEvents dte273MSR010C110 As TELREMEX.BT_Date
     Friend WithEvents lbl272MSR010C110 As System.Windows.Forms.Label
-    Friend WithEvents dte271MSR010C110 As XCM.BT_Date
+    Friend WithEvents dte271MSR010C110 As TELREMEX.BT_Date
     Friend WithEvents lbl270MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents lbl275MSR010C110 As System.Windows.Forms.Label
     Friend WithEvents lbl252MSR010C110 As System.Windows.Forms.Label
@@ -48,9 +48,9 @@ Partial Public Class MSR010C110
     ''' rdo008, rdo009 and rdo023 sit after the rest, out of numeric order. Their place in this list
     ''' does not tie them to the controls declared just above.
     ''' </summary>
-    Friend WithEvents rdo008MSR010C110 As XCM.BT_RadioButton
-    Friend WithEvents rdo009MSR010C110 As XCM.BT_RadioButton
-    Friend WithEvents rdo023MSR010C110 As XCM.BT_RadioButton
+    Friend WithEvents rdo008MSR010C110 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo009MSR010C110 As TELREMEX.BT_RadioButton
+    Friend WithEvents rdo023MSR010C110 As TELREMEX.BT_RadioButton
 
 #Region "定数"
 

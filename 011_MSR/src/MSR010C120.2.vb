@@ -14,7 +14,7 @@ Partial Public Class MSR010C120
 
     Private Sub MSR010C120_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "MSR010C120_Load", "コントロールロード START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "MSR010C120_Load", "コントロールロード START")
 
         Try
 
@@ -101,7 +101,7 @@ Partial Public Class MSR010C120
         ' TopLevelControl can already be Nothing while the control is being disposed, so logging
         ' is skipped in that case.
         If Not Me.TopLevelControl Is Nothing Then
-            CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "MSR010C120_Disposed", "コントロール廃棄 START")
+            CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "MSR010C120_Disposed", "コントロール廃棄 START")
         End If
 
         Try
@@ -129,7 +129,7 @@ Partial Public Class MSR010C120
         If DirectCast(sender, RadioButton).Checked = False Then
             Exit Sub
         End If
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "rdo005MSR010C120_CheckedChanged", "１タブ　ラジオボタン選択 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "rdo005MSR010C120_CheckedChanged", "１タブ　ラジオボタン選択 START")
 
         Try
 
@@ -154,7 +154,7 @@ Partial Public Class MSR010C120
         If DirectCast(sender, RadioButton).Checked = False Then
             Exit Sub
         End If
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "rdo005MSR010C120_CheckedChanged", "１タブ　ラジオボタン選択 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "rdo005MSR010C120_CheckedChanged", "１タブ　ラジオボタン選択 START")
 
         Dim bln1Tab As Boolean = True
         Dim bitmapNum As ENUM_BITMAP_IDX
@@ -220,7 +220,7 @@ Partial Public Class MSR010C120
         If DirectCast(sender, RadioButton).Checked = False Then
             Exit Sub
         End If
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "rdo005MSR010C120_CheckedChanged", "２／３タブ　ラジオボタン選択 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "rdo005MSR010C120_CheckedChanged", "２／３タブ　ラジオボタン選択 START")
 
         Try
 
@@ -255,7 +255,7 @@ Partial Public Class MSR010C120
         If DirectCast(sender, RadioButton).Checked = False Then
             Exit Sub
         End If
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "rdo071MSR010C120_CheckedChanged", "４タブ　ラジオボタン選択 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "rdo071MSR010C120_CheckedChanged", "４タブ　ラジオボタン選択 START")
 
         Try
 
@@ -275,7 +275,7 @@ Partial Public Class MSR010C120
         ByVal chkRdo As RadioButton, _
         ByVal SearchNo As Integer)
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.TRACE, "_chkInput", "検索条件設定有無チェック START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "_chkInput", "検索条件設定有無チェック START")
 
         Try
 
@@ -311,7 +311,7 @@ Partial Public Class MSR010C120
 
     Private Function getSearchNo(ByVal ctlName As String) As Integer
 
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.TRACE, "getSearchNo", "検索番号取得 START")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "getSearchNo", "検索番号取得 START")
 
         Try
             ' Characters 3 to 5 of the name (after the three-letter prefix) are read as a number,

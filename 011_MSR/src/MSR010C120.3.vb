@@ -31,7 +31,7 @@ Partial Public Class MSR010C120
     ''' <remarks></remarks>
     Private Sub getSearchInfo_4(ByRef cliRet As clsMSRSearchOut)
 
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "getSearchInfo_4", "タブ４検索処理 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "getSearchInfo_4", "タブ４検索処理 START")
 
         Dim strCond As String() = {Nothing, Nothing, Nothing, Nothing}
         Dim inStr As String() = {Nothing, Nothing, Nothing}
@@ -61,7 +61,7 @@ Partial Public Class MSR010C120
             End If
             ' Every admission rule below reads MTT_SEARCH_RESULT through @SEARCH_NO_1, so this
             ' parameter is added whatever rule is chosen.
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@SEARCH_NO_1", clsDB.Enum_dbType.INT, condVal))
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@SEARCH_NO_1", clsDB.Enum_dbType.dbInt, condVal))
 
             '-----------------------------------------
             '②入院の定義
@@ -217,15 +217,15 @@ Partial Public Class MSR010C120
                                          "GROUP BY r1.PATIENT_NO,r1.HSP_HISTORY_NO)", String.Format(inStr(2), inStr(1)))
                 ' Flag columns are compared with -1 as their on value. These two parameters are
                 ' added only in this branch, because only the disease-matching SQL refers to them.
-                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@FLG_ON", clsDB.Enum_dbType.INT, -1))
+                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@FLG_ON", clsDB.Enum_dbType.dbInt, -1))
                 ' This value is matched against MTM_DISEASE_DIV.FIXED_CD, both in the
                 ' dictionary-class filter (rdo085) and in the link rule (rdo090).
-                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@MAIN_DISEASE", clsDB.Enum_dbType.INT, 1))
+                cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@MAIN_DISEASE", clsDB.Enum_dbType.dbInt, 1))
             End If
             ' DblValue is sent under an INT parameter type. chkInput only checks that the text is
             ' not empty. The comparison is <=, so an admission exactly on discharge day plus the
             ' day count still matches.
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@DATE_ADD", clsDB.Enum_dbType.INT, num076MSR010C120.DblValue))
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.QUAVOTEC_FUNCTION, Nothing, "@DATE_ADD", clsDB.Enum_dbType.dbInt, num076MSR010C120.DblValue))
 
             ' When no earlier-search radio is checked, slot 0 is Nothing and concatenates as an
             ' empty string.
@@ -288,7 +288,7 @@ Partial Public Class MSR010C120
     ''' <remarks></remarks>
     Public Overrides Function chkInput(ByVal SearchNo As Integer) As Boolean
 
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "ChkInput", "検索条件設定有無チェック START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "ChkInput", "検索条件設定有無チェック START")
         Try
 
             ' Only the controls on the selected tab are checked.
@@ -382,7 +382,7 @@ Partial Public Class MSR010C120
     ''' <remarks></remarks>
     Public Overrides Function getSearchInfo(ByVal type As MSR000C010.ENUM_SEARCH_TYPE) As clsMSRSearchOut
 
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.INFO, "getSearchInfo", "検索処理 START")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.NRM, "getSearchInfo", "検索処理 START")
 
         Dim cliRet As clsMSRSearchOut = Nothing
         Try

@@ -16,7 +16,7 @@ Partial Public Class MSR010C120
 
         '** ログ出力 **
         CType(MyBase.TopLevelControl, TELREMEX.frmBase).log(
-              TELREMEX.clsSysMst.logLevel.INFO_LEVEL,
+              TELREMEX.clsSysMst.logLevel.NRM,
               "getSearchInfo_1",
               "タブ１検索処理 START")
 
@@ -319,7 +319,7 @@ Partial Public Class MSR010C120
 
         '** ログ出力 **
         CType(MyBase.TopLevelControl, TELREMEX.frmBase).log(
-              TELREMEX.clsSysMst.logLevel.INFO_LEVEL,
+              TELREMEX.clsSysMst.logLevel.NRM,
               "getSearchInfo_2",
               "タブ２検索処理 START")
 
@@ -450,7 +450,7 @@ Partial Public Class MSR010C120
 
         '** ログ出力 **
         CType(MyBase.TopLevelControl, TELREMEX.frmBase).log(
-              TELREMEX.clsSysMst.logLevel.INFO_LEVEL,
+              TELREMEX.clsSysMst.logLevel.NRM,
               "getSearchInfo_3",
               "タブ３検索処理 START")
 

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst.logLevel
+Imports TELREMEX.clsSysMst.logLevel
 
 Partial Public Class MSR010F010
     Inherits MSR000F010

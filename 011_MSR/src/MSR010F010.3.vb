@@ -15,7 +15,7 @@ Partial Public Class MSR010F010
     Private Sub btnAndSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         btn071MSR010F010.Click, btn074MSR010F010.Click, btn077MSR010F010.Click, _
         btn080MSR010F010.Click, btn083MSR010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btnAndSearch_Click", "ＡＮＤ検索ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btnAndSearch_Click", "ＡＮＤ検索ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -45,7 +45,7 @@ Partial Public Class MSR010F010
     Private Sub btnOrSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         btn072MSR010F010.Click, btn075MSR010F010.Click, btn078MSR010F010.Click, _
         btn081MSR010F010.Click, btn084MSR010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btnOrSearch_Click", "ＯＲ検索ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btnOrSearch_Click", "ＯＲ検索ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -71,7 +71,7 @@ Partial Public Class MSR010F010
     ''' <param name="sqlType">実行する処理種別</param>
     ''' <param name="values">引数※Variant型のため、不明</param>
     Private Sub setSql(ByRef db As clsDB, ByVal sqlType As ENUM_SQL, ByVal ParamArray values() As Object)
-        log(clsSysMst.logLevel.INFO, "setSql", "ＳＱＬ設定 START")
+        log(clsSysMst.logLevel.NRM, "setSql", "ＳＱＬ設定 START")
 
         Try
 
@@ -87,7 +87,7 @@ Partial Public Class MSR010F010
                                   " WHERE USER_CD = @USER_CD " & _
                                   "  AND SEARCH_NO BETWEEN @SEARCH_NO_FROM AND @SEARCH_NO_TO", False)
                         'パラメータ設定
-                        .setParamDa("@USER_CD", clsDB.ParamType.VARCHAR)
+                        .setParamDa("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@USER_CD", _userID)
                         .setParamDa("@SEARCH_NO_FROM")
                         .setValDa("@SEARCH_NO_FROM", values(0))
@@ -123,7 +123,7 @@ Partial Public Class MSR010F010
                                 "ORDER BY IDX", False)
 
                         'パラメータ設定
-                        .setParam("@USER_CD", clsDB.ParamType.VARCHAR)
+                        .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@USER_CD", _userID)
                         .setParam("@SEARCH_NO")
                         .setVal("@SEARCH_NO", values(0))
@@ -148,8 +148,8 @@ Partial Public Class MSR010F010
                                 .setParam("@SERIAL_NO")
                                 ' These parameters are only declared here. This method sets no
                                 ' value for @SERIAL_NO, @CTRL_CD or @CTRL_VAL.
-                                .setParam("@CTRL_CD", clsDB.ParamType.VARCHAR)
-                                .setParam("@CTRL_VAL", clsDB.ParamType.VARCHAR)
+                                .setParam("@CTRL_CD", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@CTRL_VAL", clsDB.Enum_dbType.dbNVarChar)
 
                             Case ENUM_SQL.INS_SEARCH_CND
                                 'SQL(検索条件テーブル登録)作成
@@ -161,12 +161,12 @@ Partial Public Class MSR010F010
                                         "@LASTUPD_DT)", False)
                                 'パラメータ設定
                                 .setParam("@SERIAL_NO")
-                                .setParam("@TABLE_CD", clsDB.ParamType.VARCHAR)
-                                .setParam("@SQL_SNT", clsDB.ParamType.VARCHAR)
-                                .setParam("@TAB_NM", clsDB.ParamType.VARCHAR)
-                                .setParam("@ITEM_NM", clsDB.ParamType.VARCHAR)
-                                .setParam("@SQL_NM", clsDB.ParamType.VARCHAR)
-                                .setParam("@SQL_PLUS_NM", clsDB.ParamType.VARCHAR)
+                                .setParam("@TABLE_CD", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@SQL_SNT", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@TAB_NM", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@ITEM_NM", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@SQL_NM", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@SQL_PLUS_NM", clsDB.Enum_dbType.dbNVarChar)
 
                             Case ENUM_SQL.INS_SEARCH_INFO
                                 'SQL(検索情報テーブル登録)作成
@@ -178,26 +178,26 @@ Partial Public Class MSR010F010
                                         "@HSP_NUM,@CH_NUM,@MAIN_TABLE_CD,@CND_NM,@CTRL_CD,@USER_CD," & _
                                         "@LASTUPD_DT)", False)
                                 'パラメータ設定
-                                .setParam("@START_DT", clsDB.ParamType.DATETIME)
-                                .setParam("@END_DT", clsDB.ParamType.DATETIME)
+                                .setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
+                                .setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
                                 .setParam("@PATIENT_NUM")
                                 ' @HSP_NUM is bound to the HSP_HISTORY_NUM column.
                                 .setParam("@HSP_NUM")
                                 .setParam("@CH_NUM")
                                 .setParam("@MAIN_TABLE_CD")
-                                .setParam("@CND_NM", clsDB.ParamType.VARCHAR)
-                                .setParam("@CTRL_CD", clsDB.ParamType.VARCHAR)
+                                .setParam("@CND_NM", clsDB.Enum_dbType.dbNVarChar)
+                                .setParam("@CTRL_CD", clsDB.Enum_dbType.dbNVarChar)
 
                         End Select
 
                         'パラメータ共通設定
-                        .setParam("@USER_CD", clsDB.ParamType.VARCHAR)
+                        .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@USER_CD", _userID)
 
                         .setParam("@SEARCH_NO")
                         .setVal("@SEARCH_NO", values(0), False)
 
-                        .setParam("@LASTUPD_DT", clsDB.ParamType.DATETIME)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                         ' LASTUPD_DT takes the local clock when the SQL is set up, not when it is
                         ' executed.
                         .setVal("@LASTUPD_DT", Date.Now)
@@ -218,7 +218,7 @@ Partial Public Class MSR010F010
     ''' <param name="fIdx">開始インデックス№</param>
     ''' <param name="tIdx">終了インデックス№</param>
     Private Sub setDispResult(ByVal fIdx As Integer, Optional ByVal tIdx As Integer = 0)
-        log(clsSysMst.logLevel.INFO, "setDispResult", "検索結果情報取得 START")
+        log(clsSysMst.logLevel.NRM, "setDispResult", "検索結果情報取得 START")
 
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -282,7 +282,7 @@ Partial Public Class MSR010F010
     ''' 検索結果情報設定処理
     ''' </summary>
     Private Sub setControlText(ByVal colname As String, ByVal idx As Integer, ByVal value As Object)
-        log(clsSysMst.logLevel.INFO, "setControlText", "検索結果情報設定 START")
+        log(clsSysMst.logLevel.NRM, "setControlText", "検索結果情報設定 START")
 
         Dim dispStr As String = Nothing
 
@@ -439,7 +439,7 @@ Partial Public Class MSR010F010
     ''' </summary>
     ''' <param name="name">クリックされたボタンのname属性</param>
     Public Function setSearchControl(ByVal name As String) As Boolean
-        log(clsSysMst.logLevel.INFO, "setSearchControl", "検索条件画面切り替え START")
+        log(clsSysMst.logLevel.NRM, "setSearchControl", "検索条件画面切り替え START")
 
         Dim ctlBtn As Button = Nothing
         Dim ctlMSR000C010 As MSR000C010

@@ -37,7 +37,7 @@ Partial Public Class MSR010F010
     '******************************************************************************
     Private Function chkSearchControl(ByVal CtlName As String) As Boolean
 
-        log(clsSysMst.logLevel.Level5, "chkSearchControl", "検索条件画面切り替えチェック START")
+        log(clsSysMst.logLevel.DBG, "chkSearchControl", "検索条件画面切り替えチェック START")
 
         Try
 
@@ -71,7 +71,7 @@ Partial Public Class MSR010F010
     '******************************************************************************
     Private Function getSearchNo(ByVal name As String) As Integer
 
-        log(clsSysMst.logLevel.Level5, "getSearchNo", "検索番号をコントロール名より取得 START")
+        log(clsSysMst.logLevel.DBG, "getSearchNo", "検索番号をコントロール名より取得 START")
 
         Try
 
@@ -104,7 +104,7 @@ Partial Public Class MSR010F010
     '******************************************************************************
     Public Function chkExist(ByVal searchNo As Integer, Optional ByVal chkCnt As Boolean = True, Optional msg As Boolean = True) As Boolean
 
-        log(clsSysMst.logLevel.Level5, "chkExist", "検索結果の存在確認 START")
+        log(clsSysMst.logLevel.DBG, "chkExist", "検索結果の存在確認 START")
 
         ' 対象件数テキストボックス文字列確認変数
         Dim NumText As String = String.Empty
@@ -169,7 +169,7 @@ Partial Public Class MSR010F010
     '******************************************************************************
     Private Sub clnSeachData(ByRef SearchNo As Integer)
 
-        log(clsSysMst.logLevel.Level5, "clnSeachData", "検索結果情報クリア START")
+        log(clsSysMst.logLevel.DBG, "clnSeachData", "検索結果情報クリア START")
 
         Try
 
@@ -179,19 +179,19 @@ Partial Public Class MSR010F010
 
                 Try
 
-                    db.ctlTran(clsDB.ENUM_TRAN.BEGIN)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin)
 
                     '検索結果情報削除
                     clnSeachData(db, SearchNo)
 
-                    db.ctlTran(clsDB.ENUM_TRAN.COMMIT)
+                    db.ctlTran(clsDB.Enum_TranMode.Commit)
 
                 Finally
 
                     ' statTran is still true only when COMMIT was not reached, so an exception on
                     ' any delete rolls back all four.
                     If db.statTran() = True Then
-                        db.ctlTran(clsDB.ENUM_TRAN.RollBack)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
 
                 End Try
@@ -215,7 +215,7 @@ Partial Public Class MSR010F010
                            , ByRef SearchNo As Integer _
                            , Optional ByVal type As MSR000C010.ENUM_SEARCH_TYPE = MSR000C010.ENUM_SEARCH_TYPE.NORMAL_SEARCH)
 
-        log(clsSysMst.logLevel.Level5, "clnSeachData", "検索結果情報クリア START")
+        log(clsSysMst.logLevel.DBG, "clnSeachData", "検索結果情報クリア START")
 
         Try
 
@@ -285,7 +285,7 @@ Partial Public Class MSR010F010
     '******************************************************************************
     Private Sub cpySearchData(ByRef searchNo As Integer)
 
-        log(clsSysMst.logLevel.Level5, "cpySearchData", "検索結果情報コピー START")
+        log(clsSysMst.logLevel.DBG, "cpySearchData", "検索結果情報コピー START")
 
         Try
 
@@ -293,7 +293,7 @@ Partial Public Class MSR010F010
 
                 Try
 
-                    db.ctlTran(clsDB.ENUM_TRAN.BEGIN)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin)
 
                     '検索結果情報削除
                     clnSeachData(db, 0)
@@ -388,12 +388,12 @@ Partial Public Class MSR010F010
 
                     Next sql
 
-                    db.ctlTran(clsDB.ENUM_TRAN.COMMIT)
+                    db.ctlTran(clsDB.Enum_TranMode.Commit)
 
                 Finally
 
                     If db.statTran() = True Then
-                        db.ctlTran(clsDB.ENUM_TRAN.RollBack)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
 
                 End Try
@@ -413,7 +413,7 @@ Partial Public Class MSR010F010
     '******************************************************************************
     Private Function getSearchCtlName(ByVal searchNo As Integer) As String
 
-        log(clsSysMst.logLevel.Level5, "setDispResult", "検索結果情報取得 START")
+        log(clsSysMst.logLevel.DBG, "setDispResult", "検索結果情報取得 START")
 
         Try
 
@@ -452,7 +452,7 @@ Partial Public Class MSR010F010
     Private Sub SearchProc(ByVal type As MSR000C010.ENUM_SEARCH_TYPE _
                          , ByVal SearchNo As Integer)
 
-        log(clsSysMst.logLevel.Level5, "SearchProc", "検索処理実行 START")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "検索処理実行 START")
 
         Dim local As clsMSRSearchOut
 
@@ -486,7 +486,7 @@ Partial Public Class MSR010F010
 
                 Try
 
-                    db.ctlTran(clsDB.ENUM_TRAN.BEGIN)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin)
 
                     '検索結果情報削除
                     clnSeachData(db, SearchNo, type)
@@ -538,7 +538,7 @@ Partial Public Class MSR010F010
                         ' Rolling back here also undoes the slot clear done earlier in this
                         ' transaction, so a refused search leaves the slot's previous saved search
                         ' intact.
-                        db.ctlTran(clsDB.ENUM_TRAN.Rollback)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                         showMsg("W0003", "対象件数を検索画面にて", Nothing)
                         Return
 
@@ -580,7 +580,7 @@ Partial Public Class MSR010F010
 
                             For Each dbCnt As sqlMSR010F010.datResultCnt In dbCntList
                                 If dbCnt.CNT > maxCnt = True Then
-                                    db.ctlTran(clsDB.ENUM_TRAN.Rollback)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                     showMsg("W0003", "対象件数を検索画面にて", Nothing)
                                     Return
                                 End If
@@ -615,7 +615,7 @@ Partial Public Class MSR010F010
 
                     ' Display refresh and focus happen only after a successful commit. Every early
                     ' Return skips them.
-                    db.ctlTran(clsDB.ENUM_TRAN.COMMIT)
+                    db.ctlTran(clsDB.Enum_TranMode.Commit)
 
                     '検索条件(オフライン)の一覧表示
                     setDispResult(SearchNo, 0)
@@ -637,7 +637,7 @@ Partial Public Class MSR010F010
                 Finally
 
                     If db.statTran() = True Then
-                        db.ctlTran(clsDB.ENUM_TRAN.RollBack)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
 
                 End Try
@@ -659,7 +659,7 @@ Partial Public Class MSR010F010
                              , ByVal SearchNo As Integer _
                              , ByVal list As List(Of clsMSRSearchOut.clsControl))
 
-        log(clsSysMst.logLevel.Level5, "setDataContorl", "検索処理結果コントロール登録 START")
+        log(clsSysMst.logLevel.DBG, "setDataContorl", "検索処理結果コントロール登録 START")
 
         Dim Serial = 0
 
@@ -699,7 +699,7 @@ Partial Public Class MSR010F010
                                , ByVal SearchNo As Integer _
                                , ByVal list As List(Of clsMSRSearchOut.clsCondition))
 
-        log(clsSysMst.logLevel.Level5, "setDataContorl", "検索処理結果コントロール登録 START")
+        log(clsSysMst.logLevel.DBG, "setDataContorl", "検索処理結果コントロール登録 START")
         Dim Serial = 0
 
         Try

@@ -3,8 +3,8 @@ Option Infer On
 Imports BRIVIVEL
 Imports TELREMEX
 Imports System.Collections
-Imports XCM.clsDB
-Imports XCM.clsDB.Enum_DbType
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsDB.Enum_DbType
 
 Partial Public Class MSR010F010
 	Inherits MSR000F010
@@ -51,7 +51,7 @@ Partial Public Class MSR010F010
 	Private Sub setWork_MSR010C0110_WARD(ByRef db As clsDB, _
 																			ByVal where As String, _
 																			ByVal ParamList As List(Of MSR.clsMSRSearchOut.clsDbParam))
-		log(clsSysMst.logLevel.Trace, "setWork_MSR010C0110_WARD", "検索処理結果特殊病棟情報作成 START")
+		log(clsSysMst.logLevel.DBG, "setWork_MSR010C0110_WARD", "検索処理結果特殊病棟情報作成 START")
 
 		'特殊病棟情報
 		Dim lstWard As ArrayList = Nothing
@@ -98,7 +98,7 @@ Partial Public Class MSR010F010
 
 			'「MTW_SEARCH_SPECIAL_WARD」を全件削除
 			db.setSQL("DELETE FROM MTW_SEARCH_SPECIAL_WARD WHERE HOST_NM = @HOST_NM", False)
-			db.setParam("@HOST_NM", Enum_DbType.VARCHAR)
+			db.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
 			db.setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
 			db.execNonQuery(False)
 
@@ -471,7 +471,7 @@ Partial Public Class MSR010F010
 	''' <param name="de">IDictionaryEnumerator</param>
 	Public Overrides Sub rcvData(ByVal ret As TELREMEX.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
 
-		log(clsSysMst.logLevel.Trace, "rcvData", "子画面処理後の処理 START")
+		log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理 START")
 
 		Dim searchConditionName As String
 

@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 
 Public Class MSR010F020
     Inherits MSR000F010
@@ -46,7 +46,7 @@ Public Class MSR010F020
 
     Private Sub MSR010F020_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
-        log(clsSysMst.logLevel.DEBUG, "MSR010F020_Load", "フォームロード START")
+        log(clsSysMst.logLevel.DBG, "MSR010F020_Load", "フォームロード START")
 
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -106,7 +106,7 @@ Public Class MSR010F020
 
     Private Sub MSR010F020_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, "MSR010F020_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.DBG, "MSR010F020_FormClosing", "フォームクローズ START")
 
         Try
             Try
@@ -175,7 +175,7 @@ Public Class MSR010F020
 
     Private Sub btnPrt_Click(sender As System.Object, e As System.EventArgs) Handles btn008MSR010F020.Click, btn007MSR010F020.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(clsSysMst.logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -275,7 +275,7 @@ Public Class MSR010F020
 
     Private Sub btn013MSR010F020_Click(sender As System.Object, e As System.EventArgs) Handles btn013MSR010F020.Click
 
-        Call log(clsSysMst.logLevel.DEBUG, "btn013MSR010F020_Click", "復元ボタンクリック START")
+        Call log(clsSysMst.logLevel.DBG, "btn013MSR010F020_Click", "復元ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -299,7 +299,7 @@ Public Class MSR010F020
 
     Private Sub dgv025MSR010F020_CellFormatting(sender As System.Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgv025MSR010F020.CellFormatting
 
-        Call log(clsSysMst.logLevel.TRACE, "dgv025MSR010F020_CellFormatting", "一覧セル書式設定 START")
+        Call log(clsSysMst.logLevel.DBG, "dgv025MSR010F020_CellFormatting", "一覧セル書式設定 START")
 
         Try
             ' タブ－項目－条件　上罫線なし
@@ -324,7 +324,7 @@ Public Class MSR010F020
 
     Private Sub dgv025MSR010F020_CellPainting(sender As Object, e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles dgv025MSR010F020.CellPainting
 
-        Call log(clsSysMst.logLevel.TRACE, "dgv025MSR010F020_CellPainting", "一覧セル描画 START")
+        Call log(clsSysMst.logLevel.DBG, "dgv025MSR010F020_CellPainting", "一覧セル描画 START")
 
         Try
 
@@ -352,7 +352,7 @@ Public Class MSR010F020
 
     Private Function setDispResult(ByVal SearchNo As Integer) As Boolean
 
-        Call log(clsSysMst.logLevel.TRACE, "setDispResult", "検索結果情報表示 START")
+        Call log(clsSysMst.logLevel.DBG, "setDispResult", "検索結果情報表示 START")
 
         Try
 
@@ -441,7 +441,7 @@ Public Class MSR010F020
 
     Private Sub UpdProc()
 
-        Call log(clsSysMst.logLevel.TRACE, "UpdProc", "更新処理 START")
+        Call log(clsSysMst.logLevel.DBG, "UpdProc", "更新処理 START")
 
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -466,7 +466,7 @@ Public Class MSR010F020
 
     Private Sub setSql(ByRef db As clsDB, ByVal type As ENUM_SQL, ParamArray val() As Object)
 
-        Call log(clsSysMst.logLevel.TRACE, "setSql", "ＳＱＬ設定 START")
+        Call log(clsSysMst.logLevel.DBG, "setSql", "ＳＱＬ設定 START")
 
         Try
 

@@ -75,7 +75,7 @@ Public Class MSR010R010
     ''' </summary>
     Public Function exeReport() As Boolean
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Info, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", CST_LOG_PRODUCT, CST_LOG_CLASS, "印刷・プレビュー処理 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", CST_LOG_PRODUCT, CST_LOG_CLASS, "印刷・プレビュー処理 START")
 
         Dim ClsXtmAccess As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim Com As clsCom = Nothing
@@ -155,7 +155,7 @@ Public Class MSR010R010
 
 
         '***** ヘッダ情報を設定する *****
-        Call clsSysMst.logEx(clsSysMst.logLevel.Info, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ヘッダ情報編集 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getHeaderData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ヘッダ情報編集 START")
         Dim ClsHeader As datHeader
 
 
@@ -188,7 +188,7 @@ Public Class MSR010R010
 
         Dim intCnt As Integer
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Info, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ作成 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ作成 START")
 
         Dim strSearchNo As String
 
@@ -227,7 +227,7 @@ Public Class MSR010R010
 
     Protected Overridable Sub setSql(ByVal db As clsDB, ByRef type As ENUM_SQLTYPE)
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Info, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL文/パラメータ設定 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSql", CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL文/パラメータ設定 START")
 
         Try
             With db

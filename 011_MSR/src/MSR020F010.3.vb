@@ -1,5 +1,5 @@
 Imports XCM.clsMSTCOMMON
-Imports XCM.BT_MultiComboBox
+Imports TELREMEX.BT_MultiComboBox
 
 Partial Public Class MSR020F010
     Inherits MSR000F010
@@ -18,7 +18,7 @@ Partial Public Class MSR020F010
     ''' フォームロード
     ''' </summary>
     Private Sub MSR020F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(TELREMEX.clsSysMst.logLevel.INFO, "MSR020F010_Load", "フォームロード START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "MSR020F010_Load", "フォームロード START")
 
         Try
 
@@ -291,7 +291,7 @@ Partial Public Class MSR020F010
     ''' </summary>
     Private Sub MSR020F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "MSR001F010_FormClosing", "フォームクローズ START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "MSR001F010_FormClosing", "フォームクローズ START")
 
         '検索条件保持処理
         Try
@@ -356,7 +356,7 @@ Partial Public Class MSR020F010
                                                                                         btn063MSR020F010.Click,
                                                                                         btn064MSR020F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btnShowList_Click", "各一覧遷移ボタン START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btnShowList_Click", "各一覧遷移ボタン START")
 
         Dim frmNextMSR As MSR000F020 = Nothing
         Try

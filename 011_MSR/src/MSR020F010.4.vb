@@ -1,6 +1,6 @@
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsLangMst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports MRP.clsComFnc
 Imports MST.MST000F010
 
@@ -28,7 +28,7 @@ Partial Public Class MSR020F010
                                                                                               , btn086MSR020F010.Click _
                                                                                               , btn087MSR020F010.Click _
                                                                                               , btn088MSR020F010.Click
-        Call log(logLevel.Info, "btnZALVANO_Click", "受領貸出遷移ボタン START")
+        Call log(logLevel.NRM, "btnZALVANO_Click", "受領貸出遷移ボタン START")
         Dim exeMode As Integer
         Dim form010 As ZALVANO.ZALVANO010F010
         Dim form020 As ZALVANO.ZALVANO020F010
@@ -131,7 +131,7 @@ Partial Public Class MSR020F010
 #Region "ＳＱＬ設定"
     '/* 機能    : ＳＱＬ設定
     Private Overloads Sub setSql(ByRef db As TELREMEX.clsDB, ByVal type As ENUM_SQL, ByVal ParamArray val() As Object)
-        Call log(logLevel.Trace, "setSql", "ＳＱＬ設定 START")
+        Call log(logLevel.DBG, "setSql", "ＳＱＬ設定 START")
         Try
             With db
                 Select Case type
@@ -188,7 +188,7 @@ Partial Public Class MSR020F010
     '/* 機能    : 貸出物マスタによる画面設定
     Private Sub setLendItem(ByVal ctl As TELREMEX.BT_CheckBox, ByVal row As DataRow)
         ' Fills one checkbox from one MTM_LENDITEM row. The box ends up visible and ticked.
-        Call log(logLevel.Trace, "setLendItem", "貸出物マスタによる画面設定 START")
+        Call log(logLevel.DBG, "setLendItem", "貸出物マスタによる画面設定 START")
         Try
             With ctl
                 ' A UNIT_CD that matches none of Dept, Hosp or Patient leaves ForeColor as it was.

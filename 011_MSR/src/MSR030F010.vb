@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst.logLevel
+Imports TELREMEX.clsSysMst.logLevel
 
 Public Class MSR030F010
     Inherits MSR000F020

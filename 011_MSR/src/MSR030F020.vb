@@ -1,5 +1,5 @@
 Imports MRP
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsXImage
 Imports MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK
 
@@ -41,7 +41,7 @@ Public Class MSR030F020
 
     Private Sub MSR030F020_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         'ログ出力
-        log(logLevel.Start, "MSR030F020_FormClosing", "フォームクローズ START")
+        log(logLevel.NRM, "MSR030F020_FormClosing", "フォームクローズ START")
 
         Try
 
@@ -60,7 +60,7 @@ Public Class MSR030F020
     ''' <remarks></remarks>
     Private Overloads Sub btnPrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
         'ログ出力
-        log(logLevel.Start, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             '処理中カーソル表示
@@ -120,7 +120,7 @@ Public Class MSR030F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function exeExcel(id As String, sheet As String, template As String, Optional path As String = Nothing) As Boolean
-        Me.log(logLevel.Info, "exeExcel", "EXCEL出力 START")
+        Me.log(logLevel.NRM, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

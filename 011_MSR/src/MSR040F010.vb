@@ -1,6 +1,6 @@
 Imports TELREMEX
 Imports XCM.clsColCtl
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 Imports XCM.clsCtl
 Imports BRIVIVEL
 
@@ -80,7 +80,7 @@ Public Class MSR040F010
         '部品の利用可不可制御
         Me.Cursor = Cursors.WaitCursor
 
-        Call log(clsSysMst.logLevel.NORMAl, "MSR040F010_Load", "フォームロード START")
+        Call log(clsSysMst.logLevel.NRM, "MSR040F010_Load", "フォームロード START")
 
         Try
 
@@ -126,7 +126,7 @@ Public Class MSR040F010
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
 
-        Call log(clsSysMst.logLevel.NORMAl, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        Call log(clsSysMst.logLevel.NRM, "btn006MSR000F020_Click", "出力ボタンクリック START")
 
         '部品の利用可不可制御
         Me.Cursor = Cursors.WaitCursor
@@ -175,7 +175,7 @@ Public Class MSR040F010
     Private Sub btn007MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007MSR000F020.Click
 
         ' Logged at NORMAl level like the other button handlers.
-        Call log(clsSysMst.logLevel.NORMAl, "btn006MSR000F020_Click", "更新ボタンクリック START")
+        Call log(clsSysMst.logLevel.NRM, "btn006MSR000F020_Click", "更新ボタンクリック START")
 
         '部品の利用可不可制御
         Me.Cursor = Cursors.WaitCursor
@@ -219,7 +219,7 @@ Public Class MSR040F010
     Protected Overrides Sub btn008MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' This handler has no Handles clause; it runs as the override of the base-class handler.
-        Call log(clsSysMst.logLevel.NORMAl, "btn008MSR000F020_Click", "ＤＰＣボタンクリック START")
+        Call log(clsSysMst.logLevel.NRM, "btn008MSR000F020_Click", "ＤＰＣボタンクリック START")
 
         '部品の利用可不可制御
         Me.Cursor = Cursors.WaitCursor

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports MRP.clsMRPCOMMON
 
 Public Class MSR040F020
@@ -40,7 +40,7 @@ Public Class MSR040F020
 
         '****************************************************************
         'フォームクローズ
-        log(logLevel.debug, "MSR030F020_FormClosing", "フォームクローズ START")
+        log(logLevel.DBG, "MSR030F020_FormClosing", "フォームクローズ START")
         '****************************************************************
         Try
         Finally
@@ -63,7 +63,7 @@ Public Class MSR040F020
 
         '****************************************************************
         '印刷ボタンクリック
-        log(logLevel.debug, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
         '****************************************************************
         Try
             'マウスカーソル変更
@@ -202,7 +202,7 @@ Public Class MSR040F020
                                         ) As Boolean
         '****************************************************************
         '
-        log(logLevel.trace, "exeExcel", "EXCEL出力 START")
+        log(logLevel.DBG, "exeExcel", "EXCEL出力 START")
         '****************************************************************
         Try
             Select Case True

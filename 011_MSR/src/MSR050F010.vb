@@ -48,7 +48,7 @@ Public Class MSR050F010
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
 
         'INSERT START 2012/09/26 ゲイ自動出力画面対応
-        log(clsSysMst.logLevel.TRACE, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006MSR000F020_Click", "出力ボタンクリック START")
         'INSERT END 2012/09/26
 
         Dim frmWork As MSR050F020
@@ -102,7 +102,7 @@ Public Class MSR050F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setListHeader()
-        log(clsSysMst.logLevel.TRACE, "setListHeader", "一覧ヘッダ項目の変更 START") 'INSERT 2013/01/29
+        log(clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START") 'INSERT 2013/01/29
 
         ' These start as Nothing so the Finally can test them when the constructor throws.
         Dim da As BRIVIVEL.clsMTM_LENDITEM = Nothing
@@ -175,7 +175,7 @@ Public Class MSR050F010
     ''' <returns>データ件数</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
-        log(clsSysMst.logLevel.TRACE, "getDataCnt", "一覧データ件数取得 START") 'INSERT 2012/07/21
+        log(clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START") 'INSERT 2012/07/21
 
         Dim dt As DataTable = Nothing
         Dim da As TELREMEX.clsDB = Nothing
@@ -239,7 +239,7 @@ Public Class MSR050F010
     ''' <returns>一覧データ</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getGridData() As DataTable
-        log(clsSysMst.logLevel.TRACE, "getGridData", "一覧データ取得 START") 'INSERT 2012/07/21
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START") 'INSERT 2012/07/21
 
         '課題No26対応 2012/08/10 メソッド設計書№2 ADD Start
         Dim da As BRIVIVEL.clsMTM_LENDITEM = Nothing

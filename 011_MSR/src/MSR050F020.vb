@@ -53,7 +53,7 @@ Partial Public Class MSR050F020
     ''' </remarks>
     Private Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(clsSysMst.logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         ' Stays 0 unless the patient-unit box is ticked for the plain detailed report.
         Dim breakEnum As MRP050R020.ENUM_REPORT_BREAK = 0
@@ -190,7 +190,7 @@ Partial Public Class MSR050F020
     ''' </remarks>
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "exeExcel", "EXCEL出力 START")
+        log(clsSysMst.logLevel.DBG, "exeExcel", "EXCEL出力 START")
 
         Try
             ' id must be one of the ExcelID values set in the constructor. Any other id returns

@@ -2,7 +2,7 @@ Imports TELREMEX
 Imports BRIVIVEL
 Imports XCM.clsCommon
 Imports XCM.clsMessage
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Public Class MSR050F030
 
@@ -30,7 +30,7 @@ Public Class MSR050F030
 
   Private Sub MSR050F030_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
     Const CST_PROCNAME As String = "MSR050F030_Load"
-    log(logLevel.normal, CST_PROCNAME, "フォームロード START")
+    log(logLevel.NRM, CST_PROCNAME, "フォームロード START")
     Try
       ' The caption takes the record-number name from the environment settings, so it matches the
       ' configured term.
@@ -43,7 +43,7 @@ Public Class MSR050F030
 
   Private Sub MSR050F030_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
     Const CST_PROCNAME As String = "MSR050F030_Shown"
-    log(logLevel.normal, CST_PROCNAME, "フォームを開くとき START")
+    log(logLevel.NRM, CST_PROCNAME, "フォームを開くとき START")
     Try
       chk001MSR050F030.Select()
 
@@ -54,7 +54,7 @@ Public Class MSR050F030
 
   Private Sub MSR050F030_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     Const CST_PROCNAME As String = "MSR050F030_FormClosing"
-    log(logLevel.normal, CST_PROCNAME, "フォームクローズ START")
+    log(logLevel.NRM, CST_PROCNAME, "フォームクローズ START")
     Try
       FormClosingProc(False)
     Catch ex As Exception
@@ -64,7 +64,7 @@ Public Class MSR050F030
 
   Private Sub setCombo()
     Const CST_PROCNAME As String = "setCombo"
-    log(logLevel.debug, CST_PROCNAME, "コンボ設定 START")
+    log(logLevel.DBG, CST_PROCNAME, "コンボ設定 START")
 
     Dim cmpCode As BRIVIVEL.clsComboCom = Nothing
     Dim dt As DataTable = Nothing
@@ -147,7 +147,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function ChkData() As Boolean
     Const CST_PROCNAME As String = "ChkData"
-    log(logLevel.debug, CST_PROCNAME, "入力チェック START")
+    log(logLevel.DBG, CST_PROCNAME, "入力チェック START")
 
     Try
       '更新対象未選択チェック
@@ -217,7 +217,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updRegStatusData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updRegStatusData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（登録状況） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（登録状況） START")
 
     Try
       With db
@@ -260,7 +260,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updRegFinishedDTData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updRegFinishedDTData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（登録完了日） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（登録完了日） START")
 
     Try
       With db
@@ -343,7 +343,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updExcStData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updExcStData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（統計対象外） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（統計対象外） START")
 
     Try
       With db
@@ -387,7 +387,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updByorekiData(ByVal db As clsDB, ByVal BPoint As Integer, ByVal Bcount As Integer) As Boolean
     Const CST_PROCNAME As String = "updByorekiData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（病歴番号再設定) START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（病歴番号再設定) START")
 
     Try
       With db
@@ -456,7 +456,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function UpdDoctorData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updDoctorData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（医師追加） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（医師追加） START")
 
     Try
       With db
@@ -583,7 +583,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updHspIntData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updHspIntData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（紹介元医療機関） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（紹介元医療機関） START")
 
     Try
       With db
@@ -631,7 +631,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updHspRefData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updHspRefData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（紹介先医療機関） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（紹介先医療機関） START")
 
     Try
       With db
@@ -678,7 +678,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function updReadmissionData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "updReadmissionData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（再入院） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（再入院） START")
 
     Try
       With db
@@ -804,7 +804,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function UpdSameDiseaseData(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "UpdSameDiseaseData"
-    log(logLevel.debug, CST_PROCNAME, "テーブルデータ更新（同一疾病自院再入院） START")
+    log(logLevel.DBG, CST_PROCNAME, "テーブルデータ更新（同一疾病自院再入院） START")
     Dim updSQL As String = Nothing
 
     Try
@@ -912,7 +912,7 @@ Public Class MSR050F030
   Private Sub setParamater(ByVal db As clsDB)
     ' Called after every setSQL so that each statement has the host, user and timestamp bound.
     Const CST_PROCNAME As String = "setParamater"
-    log(logLevel.debug, CST_PROCNAME, "共通パラメータセット START")
+    log(logLevel.DBG, CST_PROCNAME, "共通パラメータセット START")
 
     Try
       With db
@@ -939,7 +939,7 @@ Public Class MSR050F030
   ''' <remarks></remarks>
   Private Function UpdProc(ByVal db As clsDB) As Boolean
     Const CST_PROCNAME As String = "UpdProc"
-    log(logLevel.debug, CST_PROCNAME, "データ更新処理 START")
+    log(logLevel.DBG, CST_PROCNAME, "データ更新処理 START")
 
     ' One flag per checkbox, upper bound 8 for nine items. The index order fixes the order in
     ' which the updates run, so a new item needs both a larger bound and a new Case.
@@ -1057,7 +1057,7 @@ Public Class MSR050F030
   ''' </summary>
   ''' <remarks></remarks>
   Protected Overrides Sub RunProc()
-    log(logLevel.debug, CST_RUNPROC_NAME, "実行処理 START")
+    log(logLevel.DBG, CST_RUNPROC_NAME, "実行処理 START")
 
     Dim selIdxList As ArrayList = Nothing
 

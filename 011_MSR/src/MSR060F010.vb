@@ -282,7 +282,7 @@ Partial Public Class MSR060F010
     ''' </remarks>
     Protected Overloads Sub setDbParam(ByRef db As clsDB, ByVal type As MSR000F020.ENUM_SEARCHTYPE)
 
-        log(clsSysMst.logLevel.DEBUG, "setDbParam", "検索用ＤＢパラメータセット START")
+        log(clsSysMst.logLevel.DBG, "setDbParam", "検索用ＤＢパラメータセット START")
 
         Try
 
@@ -315,7 +315,7 @@ Partial Public Class MSR060F010
     ''' 選択チェックボックス更新時に、データテーブルへ反映する。
     ''' </remarks>
     Private Sub matchData()
-        log(clsSysMst.logLevel.DEBUG, "matchData", "データテーブルマッチング START")
+        log(clsSysMst.logLevel.DBG, "matchData", "データテーブルマッチング START")
 
         Dim cmn As New BRIVIVEL.clsCom
         Dim row As DataRow
@@ -397,7 +397,7 @@ Partial Public Class MSR060F010
 
     Protected Overrides Sub setListHeader()
 
-        log(clsSysMst.logLevel.DEBUG, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
 
@@ -455,7 +455,7 @@ Partial Public Class MSR060F010
     ''' </summary>
     Protected Overrides Function getDataCnt() As Integer
 
-        log(clsSysMst.logLevel.DEBUG, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
 
         Try
 
@@ -523,7 +523,7 @@ Partial Public Class MSR060F010
     ''' <remarks></remarks>
     Protected Overrides Function getGridData() As System.Data.DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
 
         Try
 
@@ -590,7 +590,7 @@ Partial Public Class MSR060F010
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal ret As frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
 
-        log(clsSysMst.logLevel.DEBUG, "rcvData", "子画面処理後の処理 START")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理 START")
 
         Try
 

@@ -42,7 +42,7 @@ Public Class MSR060F020
     '''******************************************************************************
     Private Sub btnPrt_Click(sender As System.Object, e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
         '処理開始ログ出力
-        log(logLevel.INFO, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ' Both buttons share this handler. Only btn027MSR000F030 gives True, and any other
@@ -89,7 +89,7 @@ Public Class MSR060F020
     ''' <remarks></remarks>
     '''******************************************************************************
     Public Overrides Function exeExcel(id As String, sheet As String, template As String, Optional path As String = Nothing) As Boolean
-        log(logLevel.DEBUG, "exeExcel", "EXCEL出力 START")
+        log(logLevel.DBG, "exeExcel", "EXCEL出力 START")
         Try
             Select Case True
                 ' Only ExcelID(0) is handled here. Any other id falls through and returns False.

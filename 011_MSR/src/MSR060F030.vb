@@ -79,7 +79,7 @@ Partial Public Class MSR060F030
     Private Sub MSR060F030_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles MyBase.Load
 
-        log(clsSysMst.logLevel.Middle, "MSR060F030_Load", "フォームロード START")
+        log(clsSysMst.logLevel.NRM, "MSR060F030_Load", "フォームロード START")
 
         ' The defaults that follow end with 管理番号 mode and "上書きしない" selected. rdo003 and rdo002
         ' share grp004, so only the last assignment stays checked, and each change raises
@@ -119,7 +119,7 @@ Partial Public Class MSR060F030
     Private Sub MSR060F030_Shown(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles MyBase.Shown
 
-        log(clsSysMst.logLevel.Middle, "MSR060F030_Shown", "フォームを開くとき START")
+        log(clsSysMst.logLevel.NRM, "MSR060F030_Shown", "フォームを開くとき START")
 
         Try
 
@@ -140,7 +140,7 @@ Partial Public Class MSR060F030
     Private Sub MSR060F030_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
         Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.Middle, "MSR060F030_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.NRM, "MSR060F030_FormClosing", "フォームクローズ START")
 
         Try
 
@@ -162,7 +162,7 @@ Partial Public Class MSR060F030
     Private Sub chk001MSR060F030_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles chk001MSR060F030.CheckedChanged
 
-        log(clsSysMst.logLevel.Middle, "chk001MSR060F030_CheckedChanged", "病名チェック変更時 START")
+        log(clsSysMst.logLevel.NRM, "chk001MSR060F030_CheckedChanged", "病名チェック変更時 START")
 
         Try
             Dim chk = DirectCast(sender, BT_CheckBox)
@@ -211,7 +211,7 @@ Partial Public Class MSR060F030
     Private Sub rdo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles rdo003MSR060F030.CheckedChanged, rdo002MSR060F030.CheckedChanged
 
-        log(clsSysMst.logLevel.Middle, "rdo_CheckedChanged", "ラジオボタン変更時（管理番号・ＩＣＤ１０） START")
+        log(clsSysMst.logLevel.NRM, "rdo_CheckedChanged", "ラジオボタン変更時（管理番号・ＩＣＤ１０） START")
 
         Try
             ' ラジオボタン押下時にデータをクリア
@@ -232,7 +232,7 @@ Partial Public Class MSR060F030
     Private Sub txt006MSR060F030_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles msk006MSR060F030.Leave
 
-        log(clsSysMst.logLevel.Middle, "txt006MSR060F030_Leave", "管理番号Leave時  START")
+        log(clsSysMst.logLevel.NRM, "txt006MSR060F030_Leave", "管理番号Leave時  START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -260,8 +260,8 @@ Partial Public Class MSR060F030
 
                         ' The mask allows only eight digits, so the text can be bound as an int
                         ' parameter.
-                        .setParamDa("@DISEASE_MNG_DIV", clsDB.Enum_dbType.varchar)
-                        .setParamDa("@DISEASE_MNG_NO", clsDB.Enum_dbType.int)
+                        .setParamDa("@DISEASE_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@DISEASE_MNG_NO", clsDB.Enum_dbType.dbInt)
 
                         .setValDa("@DISEASE_MNG_DIV", MngDiv)
                         .setValDa("@DISEASE_MNG_NO", msk006MSR060F030.Text)
@@ -343,7 +343,7 @@ Partial Public Class MSR060F030
     Private Sub txt008MSR060F030_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles txt008MSR060F030.Leave
 
-        log(clsSysMst.logLevel.Middle, "txt008MSR060F030_Leave", "ICD10Leave時  START")
+        log(clsSysMst.logLevel.NRM, "txt008MSR060F030_Leave", "ICD10Leave時  START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -369,7 +369,7 @@ Partial Public Class MSR060F030
     Private Sub btn007MSR060F030_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles btn007MSR060F030.Click
 
-        log(clsSysMst.logLevel.Middle, "btn007MSR060F030_Click", "ICD10ボタン押下時 START")
+        log(clsSysMst.logLevel.NRM, "btn007MSR060F030_Click", "ICD10ボタン押下時 START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -393,7 +393,7 @@ Partial Public Class MSR060F030
     Private Sub btn005MSR060F030_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles btn005MSR060F030.Click
 
-        log(clsSysMst.logLevel.Middle, "btn005MSR060F030_Click", "管理番号ボタン押下時  START")
+        log(clsSysMst.logLevel.NRM, "btn005MSR060F030_Click", "管理番号ボタン押下時  START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -425,7 +425,7 @@ Partial Public Class MSR060F030
 
         ' クリア
         ' ログ
-        log(clsSysMst.logLevel.Fine, "txtClear", "画面データクリア処理  START")
+        log(clsSysMst.logLevel.DBG, "txtClear", "画面データクリア処理  START")
 
         ' MngDiv is not reset here, so it keeps the value from the last search-screen pick. Code
         ' labels and their name labels are cleared as pairs.
@@ -466,7 +466,7 @@ Partial Public Class MSR060F030
     Private Sub setCombo()
 
         ' ログ
-        log(clsSysMst.logLevel.Fine, "setCombo", "コンボ設定  START")
+        log(clsSysMst.logLevel.DBG, "setCombo", "コンボ設定  START")
 
         ' Both combo lists are loaded through one connection. Any failure is rethrown to the Load
         ' handler, which reports it through ErrorProc.
@@ -511,7 +511,7 @@ Partial Public Class MSR060F030
     Private Sub showDisease()
 
         ' ログ
-        log(clsSysMst.logLevel.Fine, "showDisease", "病名検索画面遷移  START")
+        log(clsSysMst.logLevel.DBG, "showDisease", "病名検索画面遷移  START")
 
         Dim frm As BRIVIVEL.BRIVIVEL110F010 = Nothing
 
@@ -544,7 +544,7 @@ Partial Public Class MSR060F030
     Private Function ChkData() As Boolean
 
         ' ログ
-        log(clsSysMst.logLevel.Fine, "ChkData", "入力チェック START")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック START")
 
         Try
 
@@ -633,7 +633,7 @@ Partial Public Class MSR060F030
     ''' <remarks></remarks>
     Private Function updByomeiData(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.Fine, "updByomeiData", "テーブルデータ更新（病名） START")
+        log(clsSysMst.logLevel.DBG, "updByomeiData", "テーブルデータ更新（病名） START")
 
         Try
             With db
@@ -751,19 +751,19 @@ Partial Public Class MSR060F030
 
                 ' All parameters are declared and given values whichever SQL text was chosen
                 ' above, including those that text does not use.
-                .setParam("@ICD10_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@L_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@M_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@S_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@GRP300_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@A_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@B_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@C_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@DEATH_GRP_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@HSP_DISEASE_CD", clsDB.Enum_dbType.varchar)
-                .setParam("@DISEASE", clsDB.Enum_dbType.varchar)
-                .setParam("@DISEASE_MNG_DIV", clsDB.Enum_dbType.varchar)
-                .setParam("@DISEASE_MNG_NO", clsDB.Enum_dbType.varchar)
+                .setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@S_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@GRP300_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@A_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@B_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@C_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DEATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_DISEASE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DISEASE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DISEASE_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DISEASE_MNG_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 .setVal("@ICD10_CD", txt008MSR060F030.Text)
                 .setVal("@L_GRP_CD", lbl016MSR060F030.Text)
@@ -802,7 +802,7 @@ Partial Public Class MSR060F030
     ''' <remarks></remarks>
     Private Function updCNRData(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.Fine, "updCNRData", "テーブルデータ更新（がん登録状況） START")
+        log(clsSysMst.logLevel.DBG, "updCNRData", "テーブルデータ更新（がん登録状況） START")
 
         Try
             With db
@@ -826,7 +826,7 @@ Partial Public Class MSR060F030
                 ' The status code must be written to LORRIRIA_DISEASE before the two count statements
                 ' below, because their subqueries read the CNR_REG_STATUS_CD written here. All of
                 ' them run in the same transaction.
-                .setParam("@CNR_REG_STATUS_CD", clsDB.Enum_dbType.varchar)
+                .setParam("@CNR_REG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
 
                 .setVal("@CNR_REG_STATUS_CD", cmb042MSR060F030.Text)
 
@@ -853,8 +853,8 @@ Partial Public Class MSR060F030
 
                 ' Both counters on LORRIRIA_CH are first reset to CST_CNR_REG_COUNT (0). The next two
                 ' statements then overwrite them with counts.
-                .setParam("@CNR_REG_EXPECTED_COUNT", clsDB.Enum_dbType.int)
-                .setParam("@CNR_REG_COUNT", clsDB.Enum_dbType.int)
+                .setParam("@CNR_REG_EXPECTED_COUNT", clsDB.Enum_dbType.dbInt)
+                .setParam("@CNR_REG_COUNT", clsDB.Enum_dbType.dbInt)
 
                 .setVal("@CNR_REG_EXPECTED_COUNT", CST_CNR_REG_COUNT)
                 .setVal("@CNR_REG_COUNT", CST_CNR_REG_COUNT)
@@ -888,7 +888,7 @@ Partial Public Class MSR060F030
                 ' NonFixed in MTM_CNR_REG_STATUS. The subquery is limited to the disease row named
                 ' by the work row's SERIAL_NO. A status code with no row in MTM_CNR_REG_STATUS is
                 ' counted in neither total.
-                .setParam("@FIX_CD", clsDB.Enum_dbType.int)
+                .setParam("@FIX_CD", clsDB.Enum_dbType.dbInt)
 
                 .setVal("@FIX_CD", CInt(clsConst.enum_FIX_CD.NonFixed))
 
@@ -919,7 +919,7 @@ Partial Public Class MSR060F030
 
                 ' CNR_REG_COUNT counts the rows whose status maps to FIXED_CD = Fixed, using the
                 ' same correlation as the previous statement.
-                .setParam("@FIX_CD", clsDB.Enum_dbType.int)
+                .setParam("@FIX_CD", clsDB.Enum_dbType.dbInt)
 
                 .setVal("@FIX_CD", CInt(clsConst.enum_FIX_CD.Fixed))
 
@@ -943,7 +943,7 @@ Partial Public Class MSR060F030
     ''' <remarks></remarks>
     Private Function updCNR_REG_DTData(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.Fine, "updCNR_REG_DTData", "テーブルデータ更新（がん登録抽出日） START")
+        log(clsSysMst.logLevel.DBG, "updCNR_REG_DTData", "テーブルデータ更新（がん登録抽出日） START")
 
         Try
             With db
@@ -962,7 +962,7 @@ Partial Public Class MSR060F030
                 ' 共通パラメータセット
                 Call setParamater(db)
 
-                .setParam("@CNR_REG_EXTRACT_DT", clsDB.Enum_dbType.datetime)
+                .setParam("@CNR_REG_EXTRACT_DT", clsDB.Enum_dbType.dbDateTime)
 
                 .setVal("@CNR_REG_EXTRACT_DT", dte045MSR060F030.Text)
 
@@ -986,7 +986,7 @@ Partial Public Class MSR060F030
     ''' <remarks></remarks>
     Private Function updDISEASE_OUTCOME_CD(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.Fine, "updDISEASE_OUTCOME_CD", "テーブルデータ更新（病名転帰コード） START")
+        log(clsSysMst.logLevel.DBG, "updDISEASE_OUTCOME_CD", "テーブルデータ更新（病名転帰コード） START")
 
         Try
             With db
@@ -1005,7 +1005,7 @@ Partial Public Class MSR060F030
                 ' 共通パラメータセット
                 Call setParamater(db)
 
-                .setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_dbType.varchar)
+                .setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
 
                 .setVal("@DISEASE_OUTCOME_CD", cmb048MSR060F030.Text)
 
@@ -1028,7 +1028,7 @@ Partial Public Class MSR060F030
     ''' <remarks></remarks>
     Private Sub setParamater(ByVal db As clsDB)
 
-        log(clsSysMst.logLevel.Fine, "setParamater", "共通パラメータセット START")
+        log(clsSysMst.logLevel.DBG, "setParamater", "共通パラメータセット START")
 
         Try
 
@@ -1036,13 +1036,13 @@ Partial Public Class MSR060F030
 
                 ' HOST_NM limits every update to the work rows stored under this terminal's host
                 ' name.
-                .setParam("@HOST_NM", clsDB.Enum_dbType.varchar)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
-                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.varchar)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.datetime)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Date.Now)
 
             End With
@@ -1065,7 +1065,7 @@ Partial Public Class MSR060F030
     ''' </history>
     Private Function UpdProc(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.Fine, "UpdProc", "データ更新処理 START")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "データ更新処理 START")
 
         ' The item order here fixes the processing order: disease, cancer-registration status,
         ' extraction date, then outcome.
@@ -1092,7 +1092,7 @@ Partial Public Class MSR060F030
                         ' Each ticked item runs in its own transaction and is committed before the
                         ' next one starts. A failure in a later item therefore leaves the earlier
                         ' items committed.
-                        db.ctlTran(clsDB.Enu_Tran.StartTran, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                         ' Each case number is the index into the chk array. Reordering that array
                         ' without changing these cases would run the wrong update for a ticked
@@ -1126,11 +1126,11 @@ Partial Public Class MSR060F030
                         ' on with the remaining ticked items.
                         If UpdProc = False Then
 
-                            db.ctlTran(clsDB.Enu_Tran.Rollback, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
 
                         Else
 
-                            db.ctlTran(clsDB.Enu_Tran.Commit, False)
+                            db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         End If
 
@@ -1148,7 +1148,7 @@ Partial Public Class MSR060F030
                 ' exception is rethrown to the caller.
                 If db.statTran() Then
 
-                    db.ctlTran(clsDB.Enu_Tran.Rollback, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
 
                 End If
 
@@ -1171,7 +1171,7 @@ Partial Public Class MSR060F030
                 ' mid-item.
                 If db.statTran() Then
 
-                    db.ctlTran(clsDB.Enu_Tran.Rollback, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
 
                 End If
 
@@ -1196,7 +1196,7 @@ Partial Public Class MSR060F030
     ''' <remarks></remarks>
     Private Sub setMstData()
 
-        log(clsSysMst.logLevel.Fine, "setMstData", "マスタデータセット(ICD10コードより) START")
+        log(clsSysMst.logLevel.DBG, "setMstData", "マスタデータセット(ICD10コードより) START")
 
         ' 宣言
         Dim pICD10_CD As String = Nothing
@@ -1243,7 +1243,7 @@ Partial Public Class MSR060F030
             '小分類マスタよりデータ取得（ICD10_CD）
             dt = getData(" SELECT       L_GRP_CD      ,M_GRP_CD " _
                                      & " FROM MTM_DISEASE_S_GRP WHERE S_GRP_CD  = @ICD10_CD",
-                                     "@ICD10_CD", clsDB.Enum_dbType.varchar, pICD10_CD)
+                                     "@ICD10_CD", clsDB.Enum_dbType.dbNVarChar, pICD10_CD)
 
             ' The 3-character key counts as valid only if it exists in MTM_DISEASE_S_GRP.
             ' Otherwise it is set to Nothing, which skips the 300-class lookup below.
@@ -1276,7 +1276,7 @@ Partial Public Class MSR060F030
                 '３００分類マスタからのデータ取得
                 dt = getData(" SELECT       GRP300_CD      ,C_GRP_CD      ,DEATH_GRP_CD " _
                            & " FROM MTM_DISEASE_CNV_C_GRP WHERE ICD10_CD = @ICD10_CD",
-                           "@ICD10_CD", clsDB.Enum_dbType.varchar, pICD10_CD)
+                           "@ICD10_CD", clsDB.Enum_dbType.dbNVarChar, pICD10_CD)
 
                 If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
 
@@ -1301,7 +1301,7 @@ Partial Public Class MSR060F030
                 ' ｃ分類マスタからのデータ取得（4桁）
                 dt = getData(" SELECT       C_GRP_CD " _
                            & " FROM MTM_DISEASE_CNV_C_GRP4 WHERE ICD10_CD = @ICD10_CD",
-                           "@ICD10_CD", clsDB.Enum_dbType.varchar, pICDS_CD)
+                           "@ICD10_CD", clsDB.Enum_dbType.dbNVarChar, pICDS_CD)
 
                 If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
 
@@ -1313,7 +1313,7 @@ Partial Public Class MSR060F030
                 ' 死因分類マスタからのデータ取得（4桁）
                 dt = getData(" SELECT       DEATH_GRP_CD " _
                            & " FROM MTM_DEATH_GRP_4CNV WHERE ICD10_CD = @ICD10_CD",
-                           "@ICD10_CD", clsDB.Enum_dbType.varchar, pICDS_CD)
+                           "@ICD10_CD", clsDB.Enum_dbType.dbNVarChar, pICDS_CD)
 
                 If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
 
@@ -1331,7 +1331,7 @@ Partial Public Class MSR060F030
                 'ａｂｃ分類マスタからのデータ取得
                 dt = getData(" SELECT       A_GRP_CD      ,B_GRP_CD " _
                            & " FROM MTM_DISEASE_CNVT_ABC_DIV WHERE C_GRP_CD   = @C_GRP_CD",
-                           "@C_GRP_CD", clsDB.Enum_dbType.varchar, wC)
+                           "@C_GRP_CD", clsDB.Enum_dbType.dbNVarChar, wC)
 
                 ' The c label is filled only together with a and b. A c code with no
                 ' MTM_DISEASE_CNVT_ABC_DIV row is not shown.
@@ -1383,7 +1383,7 @@ Partial Public Class MSR060F030
         '------------------------------------------------
         ' ログ
         '------------------------------------------------
-        log(clsSysMst.logLevel.Fine, "getData", "データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getData", "データ取得 START")
 
         Dim dt As New DataTable
 
@@ -1436,7 +1436,7 @@ Partial Public Class MSR060F030
         'マスタデータ項目取得
         '-----------------------------------------------
 
-        log(clsSysMst.logLevel.Fine, "getMstData", "マスタデータ項目取得 START")
+        log(clsSysMst.logLevel.DBG, "getMstData", "マスタデータ項目取得 START")
 
 
         Dim dt As New DataTable
@@ -1473,7 +1473,7 @@ Partial Public Class MSR060F030
                 ' An empty code, or a code not found in its master, clears the paired name label
                 ' instead of leaving an old name.
                 If Not String.IsNullOrEmpty(pIcd10(n).Text) Then
-                    dt = getData(pSqlMst(n), pSqlMstParam(n), clsDB.Enum_dbType.varchar, pIcd10(n).Text)
+                    dt = getData(pSqlMst(n), pSqlMstParam(n), clsDB.Enum_dbType.dbNVarChar, pIcd10(n).Text)
                     If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
 
                         pGrp(n).Text = dt.Rows(0)(0).ToString()
@@ -1515,7 +1515,7 @@ Partial Public Class MSR060F030
     Protected Overrides Sub RunProc()
 
         ' ログ
-        log(clsSysMst.logLevel.Fine, CST_RUNPROC_NAME, "実行処理 START")
+        log(clsSysMst.logLevel.DBG, CST_RUNPROC_NAME, "実行処理 START")
 
         ' 宣言
         Dim arr As ArrayList = Nothing
@@ -1589,7 +1589,7 @@ Partial Public Class MSR060F030
     ''' </history>
     Public Overrides Sub rcvData(ByVal ret As frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
 
-        log(clsSysMst.logLevel.Fine, "rcvData", "子画面処理後の処理 START")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理 START")
 
         Try
             ' 検索語画面へ戻り

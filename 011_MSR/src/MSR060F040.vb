@@ -31,7 +31,7 @@ Public Class MSR060F040
     ''' 履歴:2011/07/08 作成
     ''' </remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.INF, "F5KeyProc", "F5キークリック START")
+        log(clsSysMst.logLevel.NRM, "F5KeyProc", "F5キークリック START")
 
         Try
             'カーソル砂時計へ変更
@@ -79,7 +79,7 @@ Public Class MSR060F040
     ''' 作成:2011/08/05
     ''' </remarks>
     Private Sub MSR060F040_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.INF, "MSR060F040_Load", "フォームロード START")
+        log(clsSysMst.logLevel.NRM, "MSR060F040_Load", "フォームロード START")
         Try
             ' Any other mode keeps the designer default of "ＡＮＤ".
             Select Case SchFlg
@@ -107,7 +107,7 @@ Public Class MSR060F040
     ''' 作成:2011/08/19
     ''' </remarks>
     Private Sub MSR060F040_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.INF, "MSR060F040_FormClosing", "フォーム終了時 START")
+        log(clsSysMst.logLevel.NRM, "MSR060F040_FormClosing", "フォーム終了時 START")
 
         Try
             ' The form name goes in the key so the owner can tell which child form is returning.
@@ -131,7 +131,7 @@ Public Class MSR060F040
     ''' 作成:2011/09/13
     ''' </remarks>
     Private Sub btn001MSR060F040_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001MSR060F040.Click
-        log(clsSysMst.logLevel.INF, "btn001MSR060F040_Click", "実行ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn001MSR060F040_Click", "実行ボタンクリック START")
         Try
             'カーソル砂時計へ変更
             Me.Cursor = Cursors.WaitCursor

@@ -92,7 +92,7 @@ Public Class MSR070F010
         '------------
         '   LOG出力
         '------------
-        log(clsSysMst.logLevel.INFO, "MSR070F010_FormClosing", "フォームクロージング START")
+        log(clsSysMst.logLevel.NRM, "MSR070F010_FormClosing", "フォームクロージング START")
         Try
 
         Catch ex As Exception
@@ -115,7 +115,7 @@ Public Class MSR070F010
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
         Dim frmOutput As MSR070F020
-        log(clsSysMst.logLevel.INFO, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn006MSR000F020_Click", "出力ボタンクリック START")
         Try
             ' The Finally block restores the default cursor even when the check or the next screen
             ' throws.
@@ -148,7 +148,7 @@ Public Class MSR070F010
     ''' <remarks></remarks>
     Private Sub btn007MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007MSR000F020.Click
         Dim frmOutput As MSR070F030
-        log(clsSysMst.logLevel.INFO, "btn007MSR000F020_Click", "更新ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn007MSR000F020_Click", "更新ボタンクリック START")
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
@@ -179,7 +179,7 @@ Public Class MSR070F010
     ''' <remarks></remarks>
     Private Sub btn015MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn015MSR000F020.Click
         Dim frmOutput As MSR070F040
-        log(clsSysMst.logLevel.INFO, "btn015MSR000F020_Click", "ＡＮＤボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn015MSR000F020_Click", "ＡＮＤボタンクリック START")
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
@@ -212,7 +212,7 @@ Public Class MSR070F010
     ''' <remarks></remarks>
     Private Sub btn016MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn016MSR000F020.Click
         Dim frmOutput As MSR070F040
-        log(clsSysMst.logLevel.INFO, "btn016MSR000F020_Click", "ＯＲボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn016MSR000F020_Click", "ＯＲボタンクリック START")
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
@@ -246,7 +246,7 @@ Public Class MSR070F010
     Protected Sub setDbParam(ByRef db As TELREMEX.clsDB, ByVal type As ENUM_SEARCHTYPE)
         ' Only MAIN registers @FIXED_CD, with size 5 and value 1; every other type leaves the
         ' parameters untouched. In this class it is called only when pSearchType is MAIN.
-        log(clsSysMst.logLevel.DEBUG, "setDbParam", "検索用ＤＢパラメータセット START")
+        log(clsSysMst.logLevel.DBG, "setDbParam", "検索用ＤＢパラメータセット START")
         Try
             'オリジナルパラメータセット----------------------------------------------------------------
             With db
@@ -285,7 +285,7 @@ Public Class MSR070F010
         Dim row As DataGridViewRow = Nothing
         Dim keyStr As String = Nothing
 
-        log(clsSysMst.logLevel.DEBUG, "matchData", "データテーブルマッチング START")
+        log(clsSysMst.logLevel.DBG, "matchData", "データテーブルマッチング START")
 
         Try
             cls = New BRIVIVEL.clsCom
@@ -349,7 +349,7 @@ Public Class MSR070F010
     Protected Overrides Sub setListHeader()
         ' Only the header of c20001MSR070F010, the BYOREKI_NO column, is changed. Its text comes
         ' from the FORM1_FIELD environment setting.
-        log(clsSysMst.logLevel.DEBUG, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
         Try
             '------------------------------------------------------------------------------------------
             '   一覧設定を表示する場合
@@ -407,7 +407,7 @@ Public Class MSR070F010
         '------------
         '   LOG出力
         '------------
-        log(clsSysMst.logLevel.DEBUG, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
         ' Counts the surgery rows for the current search. This method also sets SqlPlus and
         ' SqlPlus2, which getGridData reuses without rebuilding. It must therefore run before
         ' getGridData with the same pSearchType.
@@ -551,7 +551,7 @@ Public Class MSR070F010
         '------------
         '   LOG出力
         '------------
-        log(clsSysMst.logLevel.DEBUG, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
         ' Loads the grid rows. It reads SqlPlus and SqlPlus2 as getDataCnt left them and never
         ' sets them itself.
         Dim sql As String = Nothing
@@ -1188,7 +1188,7 @@ Public Class MSR070F010
         '------------
         '   LOG出力
         '------------
-        log(clsSysMst.logLevel.DEBUG, "rcvData", "子画面処理後の処理 START")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理 START")
 
         Try
             keyStr = de.Key.ToString

@@ -36,7 +36,7 @@ Partial Public Class MSR070F020
     ''' 印刷ボタンクリックイベント処理
     ''' </summary>
     Private Sub btnPrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn027MSR000F030.Click, btn026MSR000F030.Click
-        log(clsSysMst.logLevel.INFO, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -81,7 +81,7 @@ Partial Public Class MSR070F020
     ''' <param name="template">テンプレート</param>
     Public Overrides Function exeExcel(id As String, sheet As String, template As String, Optional path As String = Nothing) As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "exeExcel", "EXCEL出力 START")
+        log(clsSysMst.logLevel.DBG, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

@@ -4,9 +4,9 @@ Imports TELREMEX
 Imports BRIVIVEL
 Imports BRIVIVEL.clsComboCom
 Imports BRIVIVEL.clsStaff
-Imports XCM.clsConst
-Imports XCM.clsSysMst
-Imports XCM.datEnv
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.datEnv
 
 Public Class MSR070F030
     Inherits MSR000F040
@@ -44,7 +44,7 @@ Public Class MSR070F030
     Private Sub MSR070F030_Load(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) _
                                 Handles MyBase.Load
-        log(clsSysMst.logLevel.DEBUG, _
+        log(clsSysMst.logLevel.DBG, _
             "MSR060F030_Load", "フォームロード START")
 
         Try
@@ -71,7 +71,7 @@ Public Class MSR070F030
     Private Sub chk001MSR070F030_CheckedChanged(ByVal sender As System.Object, _
                                                 ByVal e As System.EventArgs) _
                                                 Handles chk001MSR070F030.CheckedChanged
-        log(clsSysMst.logLevel.DEBUG, _
+        log(clsSysMst.logLevel.DBG, _
             "chk001MSR070F030_CheckedChanged", "病名チェック変更時 START")
         Try
             ' The inherited search groups can be used only while the surgery box is ticked.
@@ -109,7 +109,7 @@ Public Class MSR070F030
     Private Sub btn018MSR070F030_Click(ByVal sender As System.Object, _
                                        ByVal e As System.EventArgs) _
                                        Handles btn018MSR070F030.Click
-        log(clsSysMst.logLevel.DEBUG, _
+        log(clsSysMst.logLevel.DBG, _
             "btn018MSR070F030_Click", "医師ボタン押下時 START")
         Try
             ''職員検索画面表示呼び出し
@@ -129,7 +129,7 @@ Public Class MSR070F030
     '''<histry>
     '''</histry>
     Private Sub setCombo()
-        log(clsSysMst.logLevel.DEBUGPLUS, "setCombo", "コンボ設定 START")
+        log(clsSysMst.logLevel.DBG, "setCombo", "コンボ設定 START")
 
         Dim cmbComCls As clsComboCom = Nothing
         Try
@@ -167,7 +167,7 @@ Public Class MSR070F030
     ''' </histry>
     Private Function updOpeData(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.DEBUGPLUS, "updOpeData", "テーブルデータ更新（手術） START")
+        log(clsSysMst.logLevel.DBG, "updOpeData", "テーブルデータ更新（手術） START")
 
         ''詳細作成条件
         Dim strCol As String = Nothing
@@ -255,7 +255,7 @@ Public Class MSR070F030
     '''<histry>
     '''</histry>
     Private Function updOpePreDTData(ByVal db As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUGPLUS, "updOpePreDTData", "テーブルデータ更新（術前日数） START")
+        log(clsSysMst.logLevel.DBG, "updOpePreDTData", "テーブルデータ更新（術前日数） START")
 
         ''環境情報
         ''術前日数一括更新時の計算方法
@@ -364,7 +364,7 @@ Public Class MSR070F030
     '''<histry>
     '''</histry>
     Private Function updOpeAFTDTData(ByVal db As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUGPLUS, "updOpeAFTDTData", "テーブルデータ更新（術後日数） START")
+        log(clsSysMst.logLevel.DBG, "updOpeAFTDTData", "テーブルデータ更新（術後日数） START")
 
 
         ''環境情報
@@ -465,7 +465,7 @@ Public Class MSR070F030
     ''' </histry>
     Private Function insOpeDocData(ByVal db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.DEBUGPLUS, "insOpeDocData", "テーブルデータ更新（手術医師追加） START")
+        log(clsSysMst.logLevel.DBG, "insOpeDocData", "テーブルデータ更新（手術医師追加） START")
 
         Try
             With db
@@ -524,7 +524,7 @@ Public Class MSR070F030
     ''' <returns>True - 正常,False - エラーあり</returns>
     ''' <remarks></remarks>
     Protected Overrides Function ChkData() As Boolean
-        log(clsSysMst.logLevel.DEBUGPLUS, "ChkData", "入力チェック START")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック START")
         Try
 
             ''未入力チェック(「検索対象」チェック)
@@ -597,7 +597,7 @@ Public Class MSR070F030
     ''' <history>
     ''' </history>
     Protected Overrides Function UpdProc(ByVal db As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUGPLUS, "UpdProc", "データ更新処理 START")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "データ更新処理 START")
 
         Dim chkTarget() As BT_CheckBox = Nothing
         Dim blnRes As Boolean
@@ -627,7 +627,7 @@ Public Class MSR070F030
                                 New String() {chkTarget(i).Text, Nothing})
 
                     ''トランザクションオープン
-                    db.ctlTran(clsDB.Enum_DBTransaction.eDB_OPEN, False)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     ' The index picks the update, so it must match the order of chkTarget: 0
                     ' surgery, 1 pre-op days, 2 post-op days, 3 add doctor. Reordering the array
@@ -651,9 +651,9 @@ Public Class MSR070F030
 
                     ''正常終了時
                     If blnRes Then
-                        db.ctlTran(clsDB.Enum_DBTransaction.eDB_COMMIT, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Else
-                        db.ctlTran(clsDB.Enum_DBTransaction.eDB_ROLLBACK, False)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
 
                 Next
@@ -662,7 +662,7 @@ Public Class MSR070F030
             Catch ex As SqlException
                 ''DB切断後ロールバック
                 If db.statTran Then
-                    db.ctlTran(clsDB.Enum_DBTransaction.eDB_ROLLBACK, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End If
                 ErrorProc(ex, False)
                 showMsg("E0013", New String() {strExecName, ex.Message})
@@ -675,7 +675,7 @@ Public Class MSR070F030
                 ' This rolls back a transaction still left open after any other exception, which
                 ' is rethrown above, so a half-run step is never committed.
                 If db.statTran Then
-                    db.ctlTran(clsDB.Enum_DBTransaction.eDB_ROLLBACK, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End If
             End Try
 
@@ -695,7 +695,7 @@ Public Class MSR070F030
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function StaffFormProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "StaffFormProc", "職員検索処理 START")
+        log(clsSysMst.logLevel.DBG, "StaffFormProc", "職員検索処理 START")
 
         Try
             Dim BtnText As BT_MultiComboBox = cmb019MSR070F030

@@ -1,7 +1,7 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports MSR.clsMSRCOMMON
-Imports XCM.frmBase
-Imports XCM.clsDB
+Imports TELREMEX.frmBase
+Imports TELREMEX.clsDB
 Imports MSR.MSR000C010
 
 Public Class MSR070F040
@@ -40,7 +40,7 @@ Public Class MSR070F040
     '------------------------------------------------------------------------------------------------------------------
     Private Sub MSR070F040_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
-        log(clsSysMst.logLevel.DEBUG, "MSR070F040_Load", "フォームロード START")
+        log(clsSysMst.logLevel.DBG, "MSR070F040_Load", "フォームロード START")
 
         Try
             ' Any other mode leaves the designer text "ＡＮＤ" on the label.
@@ -66,7 +66,7 @@ Public Class MSR070F040
     '備考：
     '------------------------------------------------------------------------------------------------------------------
     Private Sub MSR070F040_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "MSR070F040_FormClosing", "フォーム終了時 START")
+        log(clsSysMst.logLevel.DBG, "MSR070F040_FormClosing", "フォーム終了時 START")
 
         Try
             'クローズ時にdicに設定(Key=自身の画面ID,Value=frmBase.Enum_FormReturn)
@@ -93,7 +93,7 @@ Public Class MSR070F040
     '------------------------------------------------------------------------------------------------------------------
     Private Sub btn001MSR070F040_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001MSR070F040.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btn001MSR070F040_Click", "実行ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn001MSR070F040_Click", "実行ボタンクリック START")
 
         '20110907 検索条件の動的化対応
         Dim oBean As clsMSRSearchOut
@@ -123,7 +123,7 @@ Public Class MSR070F040
     '------------------------------------------------------------------------------------------------------------------
     Private Sub getSearchData()
 
-        log(clsSysMst.logLevel.INFO, "getSearchData", "検索結果データ取得 START")
+        log(clsSysMst.logLevel.NRM, "getSearchData", "検索結果データ取得 START")
 
         Try
             '入力チェック
@@ -186,7 +186,7 @@ Public Class MSR070F040
     '------------------------------------------------------------------------------------------------------------------
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F5KeyProc", "F5キークリック START")
+        log(clsSysMst.logLevel.DBG, "F5KeyProc", "F5キークリック START")
 
         Try
             Me.Cursor = Cursors.WaitCursor

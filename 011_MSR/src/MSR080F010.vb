@@ -111,7 +111,7 @@ Public Class MSR080F010
 
 #Region "一覧ヘッダ項目変更"
     Protected Overrides Sub setListHeader()
-        log(TELREMEX.clsSysMst.logLevel.INF, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
             ' The header of the column bound to BYOREKI_NO is taken from the PATIENT_NO
@@ -152,7 +152,7 @@ Public Class MSR080F010
 
 #Region "一覧で表示するデータの件数を取得する"
     Protected Overrides Function getDataCnt() As Integer
-        log(TELREMEX.clsSysMst.logLevel.INF, "getDataCnt", "一覧データ件数取得 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "getDataCnt", "一覧データ件数取得 START")
 
         Try
             Using dt As New DataTable
@@ -199,7 +199,7 @@ Public Class MSR080F010
 
 #Region "一覧に表示するデータを取得する"
     Protected Overrides Function getGridData() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.INF, "getGridData", "一覧データ取得 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "getGridData", "一覧データ取得 START")
 
         Try
             Using dt As New DataTable

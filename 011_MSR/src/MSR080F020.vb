@@ -48,7 +48,7 @@ Partial Public Class MSR080F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
-        Me.log(clsSysMst.logLevel.EVT_START, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        Me.log(clsSysMst.logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -95,7 +95,7 @@ Partial Public Class MSR080F020
     ''' <remarks>呼び元：Base00010.exeExcel</remarks>
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
 
-        Me.log(clsSysMst.logLevel.MTD_START, "exeExcel", "EXCEL出力 START")
+        Me.log(clsSysMst.logLevel.NRM, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

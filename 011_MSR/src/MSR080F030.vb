@@ -31,7 +31,7 @@ Public Class MSR080F030
     ''' <remarks>[呼出元] UpdProc </remarks>
     Private Function updData(ByVal db As clsDB) As Boolean
 
-        Me.log(clsSysMst.logLevel.MTD_START, "updData", "テーブルデータ更新 START")
+        Me.log(clsSysMst.logLevel.NRM, "updData", "テーブルデータ更新 START")
 
         ' Each optional fragment starts with a comma because it is spliced in after DIGS3_GRP_CD.
         ' If no option is checked this stays Nothing, and Replace then removes the placeholder, so
@@ -117,7 +117,7 @@ Public Class MSR080F030
     ''' <remarks>[呼出元] BtnEntryClick</remarks>
     Protected Overrides Function UpdProc(ByVal db As clsDB) As Boolean
 
-        Me.log(clsSysMst.logLevel.MTD_START, "UpdProc", "データ更新処理 START")
+        Me.log(clsSysMst.logLevel.NRM, "UpdProc", "データ更新処理 START")
 
         Dim msg As String = Nothing
 
@@ -127,12 +127,12 @@ Public Class MSR080F030
             msg = Me.lbl001MSR000F040.Text & "情報を処理中、更新"
 
             Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.Information, Me.lbl001MSR000F040.Text, Nothing)
-            db.ctlTran(clsDB.ctrlTranKbn.BEGIN, False)
+            db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
             If Me.updData(db) Then
-                db.ctlTran(clsDB.ctrlTranKbn.COMMIT, False)
+                db.ctlTran(clsDB.Enum_TranMode.Commit, False)
             Else
-                db.ctlTran(clsDB.ctrlTranKbn.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
             Return True
@@ -141,7 +141,7 @@ Public Class MSR080F030
             ' A database error rolls back, is logged and shown, and returns False instead of
             ' propagating.
             If db.statTran Then
-                db.ctlTran(clsDB.ctrlTranKbn.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
             'ログファイルへエラー出力
@@ -162,7 +162,7 @@ Public Class MSR080F030
             Me.clearMsgBar()
 
             If db.statTran Then
-                db.ctlTran(clsDB.ctrlTranKbn.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
         End Try

@@ -31,7 +31,7 @@ Partial Public Class MSR090F010
     End Sub
 
     Private Sub MSR090F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.INFO, "MSR090F010_FormClosing", "フォームクロージング START")
+        log(clsSysMst.logLevel.NRM, "MSR090F010_FormClosing", "フォームクロージング START")
         Try
             '' 処理なし
         Catch ex As Exception
@@ -55,7 +55,7 @@ Partial Public Class MSR090F010
     ''' <remarks>
     ''' </remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
-        log(clsSysMst.logLevel.INFO, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn006MSR000F020_Click", "出力ボタンクリック START")
         Dim nextFrom As MSR090F020
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -81,7 +81,7 @@ Partial Public Class MSR090F010
     ''' <param name="sender">ボタン</param>
     ''' <param name="e">イベント</param>
     Private Sub btn007MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007MSR000F020.Click
-        log(clsSysMst.logLevel.INFO, "btn007MSR000F020_Click", "更新ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn007MSR000F020_Click", "更新ボタンクリック START")
         Dim nextFrom As MSR090F030
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -112,7 +112,7 @@ Partial Public Class MSR090F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setListHeader()
-        log(clsSysMst.logLevel.TRACE, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
         Try
 
             ' The header of the 病歴番号 column comes from the login environment setting.
@@ -156,7 +156,7 @@ Partial Public Class MSR090F010
     ''' <returns>取得件数</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
-        log(clsSysMst.logLevel.TRACE, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
         Try
             Using dt As DataTable = New DataTable
                 Using db As clsDB = New clsDB(clsSysMst.ctlConfigData, False)
@@ -201,7 +201,7 @@ Partial Public Class MSR090F010
     ''' <returns>取得データ</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getGridData() As DataTable
-        log(clsSysMst.logLevel.TRACE, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
         Try
             Using dt As DataTable = New DataTable
                 Using db As clsDB = New clsDB(clsSysMst.ctlConfigData, False)

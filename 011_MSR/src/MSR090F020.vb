@@ -31,7 +31,7 @@ Partial Public Class MSR090F020
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Overloads Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
-        log(clsSysMst.logLevel.INFO, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ' Both buttons share this handler, and only the btn027 click sets isNext.
@@ -64,7 +64,7 @@ Partial Public Class MSR090F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
-        log(clsSysMst.logLevel.DEBUG, "exeExcel", "EXCEL出力 START")
+        log(clsSysMst.logLevel.DBG, "exeExcel", "EXCEL出力 START")
         Try
             Select Case True
                 Case id = ExcelID(0)

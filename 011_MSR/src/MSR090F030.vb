@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Partial Public Class MSR090F030
     Inherits MSR.MSR000F040
 
@@ -24,7 +24,7 @@ Partial Public Class MSR090F030
     ''' <returns>実行結果</returns>
     ''' <remarks></remarks>
     Private Function updData(ByVal db As TELREMEX.clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, "updData", "テーブルデータ更新 START")
+        log(clsSysMst.logLevel.DBG, "updData", "テーブルデータ更新 START")
         Dim sSQLSEL As String = Nothing				'更新対象項目補強
         Try
             ' Each optional column group begins with a comma so it can follow the fixed
@@ -102,7 +102,7 @@ Partial Public Class MSR090F030
     ''' <remarks>
     ''' </remarks>
     Protected Overrides Function UpdProc(ByVal db As TELREMEX.clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, "UpdProc", "データ更新処理 START")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "データ更新処理 START")
         Dim sProrcessName As String = Nothing
         Try
             ' Built before the update so the database error message can name the process.

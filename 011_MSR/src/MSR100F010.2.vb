@@ -15,7 +15,7 @@ Partial Public Class MSR100F010
         ' number that also has an LORRIRIA_ASST1 row. Rows come sorted by those three keys. The column
         ' aliases become the column names of the returned table, so renaming one changes what
         ' callers read.
-        log(clsSysMst.logLevel.TRACE, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
         Try
 
             Using ldt As New DataTable

@@ -32,7 +32,7 @@ Partial Public Class MSR100F010
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object,
                                        ByVal e As System.EventArgs)
-        log(logLevel.LOGLEVEL_INFO, "btn006MSR000F020_Click",
+        log(logLevel.NRM, "btn006MSR000F020_Click",
                            "出力ボタンクリック START")
         Dim objForm As MSR100F020
         Try
@@ -65,7 +65,7 @@ Partial Public Class MSR100F010
     ''' <remarks></remarks>
     Private Sub btn007MSR000F020_Click(ByVal sender As System.Object,
                                        ByVal e As System.EventArgs)
-        log(logLevel.LOGLEVEL_INFO, "btn007MSR000F020_Click",
+        log(logLevel.NRM, "btn007MSR000F020_Click",
                            "更新ボタンクリック START")
         Dim objForm As MSR100F030
         Try
@@ -100,7 +100,7 @@ Partial Public Class MSR100F010
     Protected Overloads Overrides Sub setListHeader()
         ' Sets the fixed headers from the environment setting first, then the 132 questionnaire
         ' item headers from the item master.
-        log(logLevel.LOGLEVEL_TRACE, "setListHeader",
+        log(logLevel.DBG, "setListHeader",
             "一覧ヘッダ項目の変更 START")
 
         Try
@@ -320,7 +320,7 @@ Partial Public Class MSR100F010
     Protected Overrides Function getDataCnt() As Integer
         ' Counts only this user's rows for this search number that also have a questionnaire
         ' record; the three-column join drops search results with no matching LORRIRIA_ASST1 row.
-        log(logLevel.LOGLEVEL_TRACE, "getDataCnt",
+        log(logLevel.DBG, "getDataCnt",
                    "一覧データ件数取得 START")
 
         Try

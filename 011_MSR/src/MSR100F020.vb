@@ -1,6 +1,6 @@
-Imports XCM.clsDB
-Imports XCM.clsSysMst
-Imports XCM.frmBase
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.frmBase
 Imports MSR.MSR000F030
 Imports MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK
 Imports MRP.MRP100R010
@@ -48,7 +48,7 @@ Public Class MSR100F020
         'この画面が既に破棄されている場合は終了
         If Me.IsDisposed Then Exit Sub
 
-        log(logLevel.INFO, "MSR100F020_Load", "フォームロード START")
+        log(logLevel.NRM, "MSR100F020_Load", "フォームロード START")
 
         Dim IntPage As Integer = 0
         Dim IntCnt As Integer = 0
@@ -93,7 +93,7 @@ Public Class MSR100F020
     Private Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
         Dim IsPrv As Boolean
 
-        log(logLevel.INFO, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -152,7 +152,7 @@ Public Class MSR100F020
     ''' 補足項目１項目マスタの件数取得
     ''' </summary>
     Private Function getItemCnt() As Integer
-        log(logLevel.DEBUG, "getItemCnt", "補足項目１項目マスタ件数取得 START")
+        log(logLevel.DBG, "getItemCnt", "補足項目１項目マスタ件数取得 START")
 
         Try
             Using DB = New TELREMEX.clsDB(ctlConfigData, False)
@@ -180,7 +180,7 @@ Public Class MSR100F020
     ''' </summary>
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
         exeExcel = False
-        log(logLevel.DEBUG, "exeExcel", "EXCEL出力 START")
+        log(logLevel.DBG, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

@@ -99,7 +99,7 @@ Partial Public Class MSR100F030
                                , ByVal e As System.EventArgs) _
                 Handles Me.Shown
 
-        log(clsSysMst.logLevel.INF, "MSR100F030_Shown", "フォームを開くとき START")
+        log(clsSysMst.logLevel.NRM, "MSR100F030_Shown", "フォームを開くとき START")
 
         Try
 

@@ -5,7 +5,7 @@ Partial Public Class MSR110F010
     ''' <summary>一覧ヘッダ項目の変更</summary>
     Protected Overrides Sub setListHeader()
 
-        log(clsSysMst.logLevel.info, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.NRM, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
             Me.setListHeader(Me.c20001MSR110F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ctrlCode), Nothing, False)
@@ -187,7 +187,7 @@ Partial Public Class MSR110F010
 
     ''' <summary>一覧データ件数の取得</summary>
     Protected Overrides Function getDataCnt() As Integer
-        Log(clsSysMst.logLevel.info, "getDataCnt", "一覧データ件数取得 START")
+        Log(clsSysMst.logLevel.NRM, "getDataCnt", "一覧データ件数取得 START")
 
         Try
             ' Both Using blocks dispose the table and the connection on every exit, including the

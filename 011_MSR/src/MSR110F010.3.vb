@@ -11,7 +11,7 @@ Partial Class MSR110F010
         '*  引数：なし
         '*  戻値：取得データ一覧
         '*------------------------------------------------------------------------------*
-        log(TELREMEX.clsSysMst.logLevel.Develop, "getGridData", "一覧データ取得 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
 
         ' Any failure while building or running the query leaves this method through the Catch
         ' below.

@@ -19,7 +19,7 @@ Partial Public Class MSR110F010
     End Sub
 
     Private Sub btn006MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn006MSR000F020.Click
-        log(clsSysMst.logLevel.Info, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn006MSR000F020_Click", "出力ボタンクリック START")
         ' This is declared outside Try so that the Finally block can reach it.
         Dim subform As MSR110F020
         Try

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports MRP
 Imports MRP.clsMRPCOMMON
 Imports MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK
@@ -64,7 +64,7 @@ Public Class MSR110F020
         If IsDisposed Then
             Exit Sub
         End If
-        log(logLevel.DEBUG_LV1, "MSR100F020_Load", "フォームロード START")
+        log(logLevel.DBG, "MSR100F020_Load", "フォームロード START")
 
         Dim labelcnt As Integer = 0
         Dim itemPage As Integer
@@ -110,7 +110,7 @@ Public Class MSR110F020
     ''' </summary>
     Private Sub btnPrt_Click(sender As Object, e As EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
 
-        log(logLevel.DEBUG_LV1, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Cursor = Cursors.WaitCursor
@@ -173,7 +173,7 @@ Public Class MSR110F020
     ''' </summary>
     Private Function getPrintPageCnt() As Integer
 
-        log(logLevel.DEBUG_LV2, "getPrintPageCnt", "各項目数よりページ数を取得 START")
+        log(logLevel.DBG, "getPrintPageCnt", "各項目数よりページ数を取得 START")
 
         Dim itemType As String          '項目タイプ
         Dim itemPage As Integer = 0     '項目数
@@ -295,7 +295,7 @@ Public Class MSR110F020
         , Optional ByVal path As String = Nothing _
     ) As Boolean
 
-        log(logLevel.DEBUG_LV2, "exeExcel", "EXCEL出力 START")
+        log(logLevel.DBG, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

@@ -22,7 +22,7 @@ Public Class MSR120F010
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
         '' 「debug.print」ファイルパス,関数名,処理名 の順番で引数に設定
-        log(clsSysMst.logLevel.DEBUG, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006MSR000F020_Click", "出力ボタンクリック START")
         Dim activeFrm As MSR120F020 = Nothing
 
         Try
@@ -57,7 +57,7 @@ Public Class MSR120F010
     ''' <remarks></remarks>
     Protected Overrides Sub setListHeader()
         '' 「debug.print」ファイルパス,関数名,処理名 の順番で引数に設定
-        log(clsSysMst.logLevel.INFO, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.NRM, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
             '病歴番号
@@ -149,7 +149,7 @@ Public Class MSR120F010
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
         '' 「debug.print」ファイルパス,関数名,処理名 の順番で引数に設定
-        log(clsSysMst.logLevel.INFO, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.NRM, "getDataCnt", "一覧データ件数取得 START")
 
         Try
             Using tbl As New DataTable
@@ -196,7 +196,7 @@ Public Class MSR120F010
     ''' <remarks></remarks>
     Protected Overrides Function getGridData() As DataTable
         '' 「debug.print」ファイルパス,関数名,処理名 の順番で引数に設定
-        log(clsSysMst.logLevel.INFO, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.NRM, "getGridData", "一覧データ取得 START")
 
         Try
             Using tbl As New DataTable

@@ -62,7 +62,7 @@ Public Class MSR120F020
     Private Sub btnPrt_Click(sender As Object, e As System.EventArgs) _
             Handles btn026MSR000F030.Click, btn027MSR000F030.Click
 
-        Call log(clsSysMst.logLevel.DEBUG, _
+        Call log(clsSysMst.logLevel.DBG, _
                  System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                  "印刷プレビューボタンクリックイベント START")
 
@@ -125,7 +125,7 @@ Public Class MSR120F020
     ''' <remarks></remarks>
     Public Overrides Function exeExcel(id As String, sheet As String, template As String, Optional path As String = Nothing) As Boolean
 
-        Call log(clsSysMst.logLevel.INFO, _
+        Call log(clsSysMst.logLevel.NRM, _
                  System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                  "EXCEL出力 START")
 

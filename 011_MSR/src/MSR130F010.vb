@@ -46,7 +46,7 @@ Public Class MSR130F010
     Private Sub MSR130F010_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing returns the search type to ALL and drops the stored fragment, so no condition
         ' carries over from this screen.
-        log(clsSysMst.logLevel.DEBUG, "MSR130F010_FormClosing", "フォームクロージング START")
+        log(clsSysMst.logLevel.DBG, "MSR130F010_FormClosing", "フォームクロージング START")
 
         Try
 
@@ -70,7 +70,7 @@ Public Class MSR130F010
     ''' プレビュー 処理開始
     ''' </remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006MSR000F020_Click", "出力ボタンクリック START")
 
         Dim MSR130L020 As MSR130F020
 
@@ -107,7 +107,7 @@ Public Class MSR130F010
     ''' <remarks></remarks>
     Protected Overrides Sub setListHeader()
 
-        log(clsSysMst.logLevel.FINE, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Dim dict As Hashtable
 
@@ -222,7 +222,7 @@ Public Class MSR130F010
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
 
-        log(clsSysMst.logLevel.FINE, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
 
         Try
             Using dt As New DataTable
@@ -282,7 +282,7 @@ Public Class MSR130F010
     Protected Overrides Function getGridData() As DataTable
 
         ' Dates are converted with style 111, yyyy/mm/dd, so the text sorts in date order.
-        log(clsSysMst.logLevel.FINE, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
 
         Try
             ' In the list query, yes/no flags map to @FLG_NM_ON only when they equal @FLG_CD_ON.

@@ -1,8 +1,8 @@
 Option Explicit On
 
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsCommon
-Imports XCM.frmBase
+Imports TELREMEX.frmBase
 Imports System.Windows.Forms
 
 Public Class MSR130F020
@@ -25,7 +25,7 @@ Public Class MSR130F020
     End Sub
 
     Private Sub MSR180F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(logLevel.DEBUG, "MSR180F020_FormClosing", "フォームクローズ START")
+        log(logLevel.DBG, "MSR180F020_FormClosing", "フォームクローズ START")
         Try
 
         Finally
@@ -34,7 +34,7 @@ Public Class MSR130F020
     End Sub
 
     Private Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
-        log(logLevel.DEBUG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -64,7 +64,7 @@ Public Class MSR130F020
     End Sub
 
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
-        log(logLevel.INFO, "exeExcel", "EXCEL出力 START")
+        log(logLevel.NRM, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

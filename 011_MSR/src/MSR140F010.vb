@@ -36,7 +36,7 @@ Public Class MSR140F010
     ''' <remarks></remarks>
     Private Sub MSR140F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, "MSR140F010_FormClosing", "フォームクロージング START")
+        log(clsSysMst.logLevel.DBG, "MSR140F010_FormClosing", "フォームクロージング START")
 
         Try
 
@@ -66,7 +66,7 @@ Public Class MSR140F010
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006MSR000F020_Click", "出力ボタンクリック START")
 
         Dim frm As MSR140F020 = Nothing
 
@@ -105,7 +105,7 @@ Public Class MSR140F010
     ''' <remarks>実装クラスにてオーバーライドしてヘッダの設定を行う。</remarks>
     Protected Overrides Sub setListHeader()
 
-        log(clsSysMst.logLevel.INFO, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.NRM, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
 
@@ -161,7 +161,7 @@ Public Class MSR140F010
     ''' <returns>一覧データの件数</returns>
     Protected Overrides Function getDataCnt() As Integer
 
-        log(clsSysMst.logLevel.INFO, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.NRM, "getDataCnt", "一覧データ件数取得 START")
 
         ' 目的：
         '   一覧データの件数を取得します。
@@ -245,7 +245,7 @@ Public Class MSR140F010
     ''' <returns>DataGridView用データテーブル</returns>
     Protected Overrides Function getGridData() As DataTable
 
-        log(clsSysMst.logLevel.INFO, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.NRM, "getGridData", "一覧データ取得 START")
 
         ' 目的：
         '   DataGridView用のデータを取得します。

@@ -2,8 +2,8 @@ Option Explicit On
 
 Imports System.Runtime.InteropServices
 Imports System.Drawing.Printing
-Imports XCM.clsSysMst
-Imports XCM.clsExcel
+Imports TELREMEX.clsSysMst
+Imports BRIVIVEL.clsExcel
 Imports System.IO
 Imports MRP.clsMRPCOMMON
 
@@ -49,7 +49,7 @@ Public Class MSR140F020
     Private Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
                                            Handles btn026MSR000F030.Click, btn027MSR000F030.Click
 
-        log(logLevel.LVL_INFO, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             'マウスポインタの設定
@@ -94,7 +94,7 @@ Public Class MSR140F020
     ''' <remarks></remarks>
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
 
-        log(logLevel.LVL_DEBUG, "exeExcel", "EXCEL出力 START")
+        log(logLevel.DBG, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

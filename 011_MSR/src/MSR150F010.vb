@@ -48,7 +48,7 @@ Public Class MSR150F010
     ''' <param name="e">イベント引数</param>
     ''' <remarks></remarks>
     Private Sub MSR150F010_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.TRACE, "MSR150F010_FormClosing", "フォームクロージング START")
+        log(clsSysMst.logLevel.DBG, "MSR150F010_FormClosing", "フォームクロージング START")
 
         Try
 
@@ -78,7 +78,7 @@ Public Class MSR150F010
     ''' <param name="e">イベント引数</param>
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(sender As System.Object, e As System.EventArgs) Handles btn006MSR000F020.Click
-        log(clsSysMst.logLevel.TRACE, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006MSR000F020_Click", "出力ボタンクリック START")
 
         Dim oForm As MSR150F020 = Nothing
 
@@ -114,7 +114,7 @@ Public Class MSR150F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setListHeader()
-        log(clsSysMst.logLevel.DEBUG, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
             ' The header of the c20001 column is taken from the MSR_KETUCHAKUKEN environment
@@ -162,7 +162,7 @@ Public Class MSR150F010
     ''' <returns>総件数</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
-        log(clsSysMst.logLevel.DEBUG, "getDataCnt", "一覧データ件数取得 START")
+        log(clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
 
         Dim dt As DataTable
 
@@ -225,7 +225,7 @@ Public Class MSR150F010
     ''' <remarks></remarks>
     Protected Overrides Function getGridData() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getGridData", "一覧データ取得 START")
+        log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
 
         Dim dt As DataTable
 

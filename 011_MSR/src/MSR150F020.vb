@@ -1,5 +1,5 @@
-Imports XCM.clsCom
-Imports XCM.clsExcel
+Imports BRIVIVEL.clsCom
+Imports BRIVIVEL.clsExcel
 
 Imports MRP
 Imports MRP.MRP150R020
@@ -35,7 +35,7 @@ Partial Public Class MSR150F020
     ''' <remarks></remarks>
     Private Sub btnPrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
 
-        Me.log(TELREMEX.clsSysMst.logLevel.INFO, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        Me.log(TELREMEX.clsSysMst.logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             'カーソルを砂時計に設定
@@ -85,7 +85,7 @@ Partial Public Class MSR150F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function exeExcel(id As String, sheet As String, template As String, Optional ByVal path As String = Nothing) As Boolean
-        Me.log(TELREMEX.clsSysMst.logLevel.DEBUG, "exeExcel", "EXCEL出力 START")
+        Me.log(TELREMEX.clsSysMst.logLevel.DBG, "exeExcel", "EXCEL出力 START")
 
         Try
             Select Case True

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsFormMsg
 Imports XCM.basFncEvent
 Imports XCM.basFncSub
@@ -77,7 +77,7 @@ Public Class MSR160F010
     Rem  出力：　　なし
     Rem ==========================================================================
     Private Sub MSR160F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(logLevel.TRCLog, "MSR160F010_FormClosing", "フォームクローズ START")
+        log(logLevel.DBG, "MSR160F010_FormClosing", "フォームクローズ START")
         '------------------------------------------------------------------------------
         Try
         Catch ex As Exception
@@ -97,7 +97,7 @@ Public Class MSR160F010
     Rem ==========================================================================
     Private Sub btn006MSR000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
         ' Opens the output screen MSR160F020 for this list.
-        log(logLevel.OPELog, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(logLevel.NRM, "btn006MSR000F020_Click", "出力ボタンクリック START")
         ' Declared outside the Try so that the Finally block can clear it.
         Dim objNextForm As MSR160F020
         '------------------------------------------------------------------------------
@@ -131,7 +131,7 @@ Public Class MSR160F010
     Private Sub btn007MSR000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn007MSR000F020.Click
         ' Opens the update screen MSR160F030. It follows the same guard, cursor handling and
         ' arguments as the output button.
-        log(logLevel.OPELog, "btn007MSR000F020_Click", "更新ボタンクリック START")
+        log(logLevel.NRM, "btn007MSR000F020_Click", "更新ボタンクリック START")
         Dim objNextForm As MSR160F030
         '------------------------------------------------------------------------------
         Try
@@ -156,7 +156,7 @@ Public Class MSR160F010
     Protected Overrides Sub setListHeader()
         ' Replaces the header text of the BYOREKI_NO column with the name held in the environment
         ' setting 病歴番号名称. The designer text "病歴番号" is only shown when this is not applied.
-        log(logLevel.TRCLog, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
         '------------------------------------------------------------------------------
         Try
             '一覧のヘッダの値を変更
@@ -214,7 +214,7 @@ Public Class MSR160F010
         ' sets LendUnitCd, which getGridData and both button handlers read. It counts items, not
         ' loans. Unlike getGridData it does not join LORRIRIA_LEND, so an item with two matching open
         ' loans counts once here but fills two grid rows.
-        log(logLevel.TRCLog, "getDataCnt", "一覧データ件数取得 START")
+        log(logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
         Dim strSQL As String
         '------------------------------------------------------------------------------
         Try
@@ -336,7 +336,7 @@ Public Class MSR160F010
         ' their level with NULL. That is what lets the one set of designer columns bind to any of
         ' them. A column alias renamed here no longer matches the DataPropertyName of its grid
         ' column.
-        log(logLevel.TRCLog, "getGridData", "一覧データ取得 START")
+        log(logLevel.DBG, "getGridData", "一覧データ取得 START")
         Dim strSQL As String
         Dim drLendItem As DataRow
         '------------------------------------------------------------------------------

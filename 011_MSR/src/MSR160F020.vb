@@ -39,7 +39,7 @@ Public Class MSR160F020
 
     Private Sub MSR160F020_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Call log(clsSysMst.logLevel.デバッグ, "MSR160F020_FormClosing",
+        Call log(clsSysMst.logLevel.DBG, "MSR160F020_FormClosing",
                  "フォームクローズ START")
 
         Try
@@ -52,7 +52,7 @@ Public Class MSR160F020
     Private Sub btnPrt_Click(ByVal sender As System.Object,
                        ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
 
-        Call log(clsSysMst.logLevel.デバッグ, "btnPrt_Click",
+        Call log(clsSysMst.logLevel.DBG, "btnPrt_Click",
                  "印刷プレビューボタンクリックイベント START")
 
         Try
@@ -128,7 +128,7 @@ Public Class MSR160F020
     '************************************************************************************************
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
 
-        Call log(clsSysMst.logLevel.トレース, "exeExcel",
+        Call log(clsSysMst.logLevel.DBG, "exeExcel",
                   "EXCEL出力 START")
 
         Try

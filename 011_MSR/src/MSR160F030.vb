@@ -1,8 +1,8 @@
 Imports TELREMEX
 Imports XCM.clsDDL
 Imports BRIVIVEL.clsComboCom.Enum_ComboType
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 
 Public Class MSR160F030
 
@@ -44,7 +44,7 @@ Public Class MSR160F030
     ''' <remarks></remarks>
     Private Sub MSR160F030_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(logLevel.INFO, "MSR160F030_Load", "フォームロード START")
+        log(logLevel.NRM, "MSR160F030_Load", "フォームロード START")
 
         Try
 
@@ -126,7 +126,7 @@ Public Class MSR160F030
     ''' <remarks></remarks>
     Private Sub MSR160F030_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(logLevel.INFO, "MSR160F030_FormClosing", "フォームクローズ START")
+        log(logLevel.NRM, "MSR160F030_FormClosing", "フォームクローズ START")
 
         Try
             FormClosingProc(False)
@@ -175,7 +175,7 @@ Public Class MSR160F030
             Exit Sub
         End If
 
-        log(logLevel.DEBUG, "chk005MSR160F030_CheckedChanged", "チェックボックス選択 START")
+        log(logLevel.DBG, "chk005MSR160F030_CheckedChanged", "チェックボックス選択 START")
 
         Try
 
@@ -247,7 +247,7 @@ Public Class MSR160F030
             Exit Sub
         End If
 
-        log(logLevel.DEBUG, "rdo007MSR160F030_CheckedChanged", "ラジオボタン選択 START")
+        log(logLevel.DBG, "rdo007MSR160F030_CheckedChanged", "ラジオボタン選択 START")
 
         Try
             Me.dte008MSR160F030.Enabled = Me.rdo007MSR160F030.Checked AndAlso Me.rdo007MSR160F030.Enabled
@@ -278,7 +278,7 @@ Public Class MSR160F030
                     .setSQLDa("SELECT LENDITEM_NM FROM MTM_LENDITEM WHERE LENDITEM_CD = @LENDITEM_CD", False)
 
                     '変数の設定
-                    .setParamDa("@LENDITEM_CD", clsDB.enumDBType.STRING)
+                    .setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
 
                     '変数値の設定
                     .setValDa("@LENDITEM_CD", CInt(LendItemCd))
@@ -316,7 +316,7 @@ Public Class MSR160F030
     ''' <returns>True:OK False:Err</returns>
     Private Function ChkData() As Boolean
 
-        Call log(logLevel.DEBUG, "ChkData", "入力チェック START")
+        Call log(logLevel.DBG, "ChkData", "入力チェック START")
 
         Try
             '必須チェック
@@ -367,7 +367,7 @@ Public Class MSR160F030
     ''' <returns>(True:成功/False:失敗)</returns>
     Private Function UpdProc(db As clsDB) As Boolean
 
-        Call log(logLevel.DEBUG, "UpdProc", "更新処理 START")
+        Call log(logLevel.DBG, "UpdProc", "更新処理 START")
 
         ' msgUpd collects the names of the chosen targets for the progress and error messages.
         Dim msgUpd As String = Nothing
@@ -497,21 +497,21 @@ Public Class MSR160F030
             With db
 
                 '接続処理の生成
-                .ctlTran(clsDB.enumEndTran.BEGIN, False)
+                .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                 'SQL文の設定
                 .setSQL(String.Format("UPDATE LORRIRIA_LENDITM SET LASTUPD_DT" & vbTab & vbTab & "=@LASTUPD_DT,LASTUPDUSER_CD" & vbTab & "=@LASTUPDUSER_CD{0} FROM MTW_SEARCH_WORK AS w INNER JOIN LORRIRIA_LENDITM    ON w.PATIENT_NO" & vbTab & vbTab & "= LORRIRIA_LENDITM.PATIENT_NO   AND w.HSP_HISTORY_NO" & vbTab & "= LORRIRIA_LENDITM.HSP_HISTORY_NO   AND w.CH_NO" & vbTab & vbTab & vbTab & "= LORRIRIA_LENDITM.CH_NO{1} WHERE w.HOST_NM" & vbTab & vbTab & vbTab & "= @HOST_NM", strUpd(0), strUpd(1)), False)
 
                 '変数及び変数値の設定
                 If chk002MSR160F030.Checked Then
-                    .setParam("@MNGSTATUS_CD", clsDB.enumDBType.STRING)                               '管理状況
+                    .setParam("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)                               '管理状況
                     .setVal("@MNGSTATUS_CD", cmb003MSR160F030.Text)                                   '管理状況
                 End If
 
                 ' @RECEIPT_DT is declared only for the chosen-date case, because only that branch
                 ' puts it into the SQL.
                 If chk005MSR160F030.Checked AndAlso rdo007MSR160F030.Checked Then
-                    .setParam("@RECEIPT_DT", clsDB.enumDBType.DATETIME)                               '受領日
+                    .setParam("@RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)                               '受領日
 
                     '未入力の場合
                     If String.IsNullOrEmpty(Me.dte008MSR160F030.Text) Then
@@ -523,23 +523,23 @@ Public Class MSR160F030
                 End If
 
                 If Me.chk011MSR160F030.Checked Then
-                    .setParam("@KEEPLCT_CD", clsDB.enumDBType.STRING)                                 '保管場所
+                    .setParam("@KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)                                 '保管場所
                     .setVal("@KEEPLCT_CD", cmb012MSR160F030.Text)                                     '保管場所
                 End If
 
-                .setParam("@HOST_NM", clsDB.enumDBType.STRING)
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                 ' The WHERE on HOST_NM limits the update to work rows written for this host by
                 ' setWorkData in RunProc.
                 .setVal("@HOST_NM", CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", clsDB.enumDBType.STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", getLoginId())
-                .setParam("@LASTUPD_DT", clsDB.enumDBType.DATETIME)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Date.Now)
 
                 'SQL文の実行
                 .execNonQuery(False)
 
-                .ctlTran(clsDB.enumEndTran.COMMIT, False)
+                .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
             End With
 
@@ -549,7 +549,7 @@ Public Class MSR160F030
             ' An SQL error is reported to the user and turned into False instead of being
             ' rethrown, after undoing the open transaction.
             If db.statTran Then
-                db.ctlTran(clsDB.enumEndTran.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
             Call ErrorProc(ex, False)
@@ -566,7 +566,7 @@ Public Class MSR160F030
             ' This catches a transaction still open after any other exception is rethrown; after a
             ' commit nothing is rolled back.
             If db.statTran Then
-                db.ctlTran(clsDB.enumEndTran.ROLLBACK, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
             msgUpd = Nothing
@@ -582,7 +582,7 @@ Public Class MSR160F030
     ''' <remarks></remarks>
     Protected Overrides Sub RunProc()
 
-        Call log(logLevel.DEBUG, CST_RUNPROC_NAME, "実行処理 START")
+        Call log(logLevel.DBG, CST_RUNPROC_NAME, "実行処理 START")
 
         '検索結果リスト用のArrayList
         Dim al As ArrayList = Nothing

@@ -1,4 +1,4 @@
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 ''' <summary>
 ''' Lists the loans of one managed item for the rows of a stored search, at patient, admission or
 ''' stay level depending on the item's unit. getDataCnt must run before getGridData, because it sets
@@ -59,7 +59,7 @@ Public Class MSR170F010
     ''' <remarks></remarks>
     Private Sub MSR170F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.START, "MSR170F010_FormClosing", "フォームクロージング START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "MSR170F010_FormClosing", "フォームクロージング START")
 
         ' The Try has no work. The Finally clears the filter and unit so a reused instance starts
         ' without them. It also drops the search type given to the constructor, so a reused
@@ -85,7 +85,7 @@ Public Class MSR170F010
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.START, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn006MSR000F020_Click", "出力ボタンクリック START")
 
         '画面遷移
         Dim frm As MSR170F020
@@ -121,7 +121,7 @@ Public Class MSR170F010
     ''' <remarks></remarks>
     Protected Overrides Sub setListHeader()
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.DETAIL, "setListHeader", "一覧ヘッダ項目の変更 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         ' Only the header of c14001 (BYOREKI_NO) is changed, with text from environment setting
         ' PROC_2.
@@ -173,7 +173,7 @@ Public Class MSR170F010
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.DETAIL, "getDataCnt", "一覧データ件数取得 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getDataCnt", "一覧データ件数取得 START")
 
         Dim sSql As String = Nothing
         Try
@@ -333,7 +333,7 @@ Public Class MSR170F010
     ''' <remarks></remarks>
     Protected Overrides Function getGridData() As DataTable
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.DETAIL, "getGridData", "一覧データ取得 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START")
 
         Dim sSql As String
         Try

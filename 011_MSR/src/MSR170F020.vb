@@ -1,8 +1,8 @@
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.frmBase
-Imports XCM.clsSysMst
+Imports TELREMEX.frmBase
+Imports TELREMEX.clsSysMst
 Imports XCM.clsComFnc
 Imports MRP
 
@@ -70,7 +70,7 @@ Public Class MSR170F020
     Private makeWork As Boolean = True
 
     Private Sub MSR170F020_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(logLevel.DEBUG, "MSR170F020_FormClosing", "フォームクローズ START")
+        log(logLevel.DBG, "MSR170F020_FormClosing", "フォームクローズ START")
         Try
         Finally
             ' The flag is cleared in Finally, so it is reset even if the close logic above it is
@@ -85,7 +85,7 @@ Public Class MSR170F020
     ''' <remarks></remarks>
     Private Sub btnPrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                             Handles btn027MSR000F030.Click, btn026MSR000F030.Click
-        Call log(clsSysMst.logLevel.DEBUG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        Call log(clsSysMst.logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
         Try
             ' The cursor is restored in Finally, so it returns to Default even after an error.
             Me.Cursor = Cursors.WaitCursor
@@ -193,7 +193,7 @@ Public Class MSR170F020
     End Sub
 
     Public Overrides Function exeExcel(id As String, sheet As String, template As String, Optional path As String = Nothing) As Boolean
-        log(clsSysMst.logLevel.INFO, "exeExcel", "EXCEL出力 START")
+        log(clsSysMst.logLevel.NRM, "exeExcel", "EXCEL出力 START")
         Try
             Dim blnRet As Boolean = True
             '-----------------------------------------------------------

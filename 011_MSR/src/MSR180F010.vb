@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.datDb
 Imports XCM.clsComFnc
 
@@ -32,7 +32,7 @@ Public Class MSR180F010
     ''' <param name="e">発生したイベント データを格納している EventArgs</param>
     ''' <remarks>画面の出力ボタンクリック処理</remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
-        log(logLevel.Info, System.Reflection.MethodInfo.GetCurrentMethod.Name, "出力ボタンクリック START")
+        log(logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod.Name, "出力ボタンクリック START")
 
         Dim frmNext As MSR180F020
         Try
@@ -67,7 +67,7 @@ Public Class MSR180F010
     ''' </summary>
     ''' <remarks>一覧ヘッダーデータを設定します</remarks>
     Protected Overrides Sub setListHeader()
-        log(logLevel.Debug, System.Reflection.MethodInfo.GetCurrentMethod.Name, "一覧ヘッダ項目の変更 START")
+        log(logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod.Name, "一覧ヘッダ項目の変更 START")
 
         Dim htbl As Hashtable
         Try
@@ -185,7 +185,7 @@ Public Class MSR180F010
     ''' <returns>件数</returns>
     ''' <remarks></remarks>
     Protected Overrides Function getDataCnt() As Integer
-        log(logLevel.Debug, System.Reflection.MethodInfo.GetCurrentMethod.Name, "一覧データ件数取得 START")
+        log(logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod.Name, "一覧データ件数取得 START")
 
         ' dt is created before the Try so the Finally can always test and dispose it.
         Dim dt As New DataTable
@@ -234,7 +234,7 @@ Public Class MSR180F010
     Protected Overrides Function getGridData() As DataTable
         ' The SELECT below is the grid's data source, so every alias a column binds to by
         ' DataPropertyName must stay spelled the same.
-        log(logLevel.Debug, System.Reflection.MethodInfo.GetCurrentMethod.Name, "一覧データ取得 START")
+        log(logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod.Name, "一覧データ取得 START")
 
         ' This table is the one returned to the caller. It is also passed to Dispose in the
         ' Finally below.

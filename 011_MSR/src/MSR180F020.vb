@@ -42,7 +42,7 @@ Public Class MSR180F020
     '*
     '******************************************************************************
     Private Sub MSR180F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "MSR180F020_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.DBG, "MSR180F020_FormClosing", "フォームクローズ START")
 
         Try
             'NOP
@@ -59,7 +59,7 @@ Public Class MSR180F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btnPrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
-        log(clsSysMst.logLevel.DEBUG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
+        log(clsSysMst.logLevel.DBG, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Cursor = Cursors.WaitCursor
@@ -133,7 +133,7 @@ Public Class MSR180F020
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function exeExcel(ByVal id As String, ByVal sheet As String, ByVal template As String, Optional ByVal path As String = Nothing) As Boolean
-        log(clsSysMst.logLevel.INFO, "exeExcel", "EXCEL出力 START")
+        log(clsSysMst.logLevel.NRM, "exeExcel", "EXCEL出力 START")
         Try
             Select Case True
 

@@ -24,7 +24,7 @@ Public Class MSR190F010
 
     Private Sub MSR190F010_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
-        Call log(clsSysMst.logLevel.Info2, "MSR190F010_Load", "フォームロード START")
+        Call log(clsSysMst.logLevel.NRM, "MSR190F010_Load", "フォームロード START")
 
         Try
 
@@ -47,7 +47,7 @@ Public Class MSR190F010
     End Sub
 
     Private Sub MSR190F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Call log(clsSysMst.logLevel.Info2, "MSR190F010_FormClosing", "フォームクローズ START")
+        Call log(clsSysMst.logLevel.NRM, "MSR190F010_FormClosing", "フォームクローズ START")
 
         Try
             If Not Me.Owner Is Nothing Then
@@ -91,7 +91,7 @@ Public Class MSR190F010
     Private Sub btn003MSR190F010_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles btn003MSR190F010.Click
 
-        Call log(clsSysMst.logLevel.Info2, "btn033MSR000F030_Click", "ファイルダイアログクリック START")
+        Call log(clsSysMst.logLevel.NRM, "btn033MSR000F030_Click", "ファイルダイアログクリック START")
 
         Dim cls As clsCom = Nothing
 
@@ -117,7 +117,7 @@ Public Class MSR190F010
 
     Private Sub btn004MSR190F010_Click(sender As System.Object, e As System.EventArgs) Handles btn004MSR190F010.Click
 
-        Call log(clsSysMst.logLevel.Info2, "btn004MSR190F010_Click", "初期値ボタンクリック START")
+        Call log(clsSysMst.logLevel.NRM, "btn004MSR190F010_Click", "初期値ボタンクリック START")
 
         Dim xtm As clsXTM_PRINTSETTING_EXCEL = Nothing
         Dim dat As datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
@@ -156,7 +156,7 @@ Public Class MSR190F010
     End Sub
     Private Sub btn010MSR190F010_Click(sender As System.Object, e As System.EventArgs) Handles btn010MSR190F010.Click
 
-        Call log(clsSysMst.logLevel.Info2, "btn010MSR190F010_Click", "作成ボタンクリック START")
+        Call log(clsSysMst.logLevel.NRM, "btn010MSR190F010_Click", "作成ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -185,7 +185,7 @@ Public Class MSR190F010
 
     Private Function getPrivatePath(ByVal ExcelId As String) As String
 
-        Call log(clsSysMst.logLevel.Info3, "getPrivatePath", "テンプレートフォルダ取得 START")
+        Call log(clsSysMst.logLevel.NRM, "getPrivatePath", "テンプレートフォルダ取得 START")
 
         Dim RetPath As String = Nothing
         Dim dirName As String = Nothing
@@ -268,7 +268,7 @@ Public Class MSR190F010
 
     Private Function chkInput() As Boolean
 
-        Call log(clsSysMst.logLevel.Info3, "chkInput", "入力チェック START")
+        Call log(clsSysMst.logLevel.NRM, "chkInput", "入力チェック START")
 
         Dim txt As BT_TextBox = Nothing
 

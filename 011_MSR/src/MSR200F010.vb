@@ -123,7 +123,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub MSR200F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームロード START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームロード START")
         Dim gs As BRIVIVEL.clsGridStyle = Nothing
         Try
             ' Box order matches the designer layout. num006 starts at y 115 and each next box is
@@ -179,7 +179,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub MSR200F010_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.DEBUG, "MSR200F010_Shown", "フォーム表示 START")
+        log(clsSysMst.logLevel.DBG, "MSR200F010_Shown", "フォーム表示 START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ' Lets the wait cursor and the form paint before a preset pattern is loaded.
@@ -209,7 +209,7 @@ Public Class MSR200F010
     '*****************************************************************************************
     Private Sub MSR200F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクローズ START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクローズ START")
         Try
             If Not MyBase.Owner Is Nothing Then
                 Dim frm As frmBase = CType(Me.Owner, frmBase)
@@ -247,7 +247,7 @@ Public Class MSR200F010
         'フォームがクローズ途中のときは、処理を行わない
         If Me.IsDisposed Then Exit Sub
 
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "パターン選択 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "パターン選択 START")
         Try
 
             Me.Cursor = Cursors.WaitCursor
@@ -274,7 +274,7 @@ Public Class MSR200F010
 
 
     Private Sub btn003MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn003MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "登録ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "登録ボタンクリック START")
         Dim PtnNo As Integer
         Dim PtnName As String
         Try
@@ -319,7 +319,7 @@ Public Class MSR200F010
         'リスト空なら処理しない
         If e.Index = -1 Then Exit Sub
 
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "情報一覧項目の描画 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "情報一覧項目の描画 START")
         Try
             e.DrawBackground()
 
@@ -346,7 +346,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub lst004MSR200F010_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lst004MSR200F010.SelectedIndexChanged
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "テーブル選択 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "テーブル選択 START")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -364,7 +364,7 @@ Public Class MSR200F010
 
 
     Private Sub btn030MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn030MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "初期値ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "初期値ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -385,7 +385,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub lst031MSR200F010_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst031MSR200F010.DoubleClick
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "候補項目一覧ダブルクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "候補項目一覧ダブルクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -409,7 +409,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub dgv036MSR200F010_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv036MSR200F010.DoubleClick
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択項目一覧ダブルクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択項目一覧ダブルクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -434,7 +434,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub btn032MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn032MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＞＞ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＞＞ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             addSelectList(True)
@@ -454,7 +454,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub btn033MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn033MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＞ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＞ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             addSelectList(False)
@@ -468,7 +468,7 @@ Public Class MSR200F010
 
 
     Private Sub btn034MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn034MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＜ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＜ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             delSelectList(False)
@@ -481,7 +481,7 @@ Public Class MSR200F010
     End Sub
 
     Private Sub btn035MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn035MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＜＜ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "＜＜ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             delSelectList(True)
@@ -500,7 +500,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub btn037MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn037MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "↑ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "↑ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             chgDispNo(True)
@@ -517,7 +517,7 @@ Public Class MSR200F010
     ''' <param name="sender">オブジェクト</param>
     ''' <param name="e">イベント</param>
     Private Sub btn038MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn038MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "↓ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "↓ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             chgDispNo(False)
@@ -529,7 +529,7 @@ Public Class MSR200F010
     End Sub
 
     Private Sub btn039MSR200F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn039MSR200F010.Click
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "クリアボタンクリック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "クリアボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             ClearDisp()
@@ -547,7 +547,7 @@ Public Class MSR200F010
     ''' <param name="db">DBクラス</param>
     ''' <param name="type">CSV出力パターンコンボ種類</param>
     Private Sub setSql(ByVal db As TELREMEX.clsDB, ByVal type As ENUM_SQL, ByVal ParamArray val() As String)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "SQL設定 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "SQL設定 START")
         Dim i As Integer
         Dim Param As String
         Try
@@ -865,7 +865,7 @@ Public Class MSR200F010
     ''' ＣＳＶ出力パターンコンボの設定
     ''' </summary>
     Private Sub setCmbCsv()
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "ＣＳＶ出力パターンコンボ設定 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "ＣＳＶ出力パターンコンボ設定 START")
         Try
             'DBアクセス用オブジェクト生成
             Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
@@ -894,7 +894,7 @@ Public Class MSR200F010
     ''' </summary>
     ''' <returns>処理結果</returns>
     Private Function getInitData() As Boolean
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "初期データの取得 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "初期データの取得 START")
         Dim dtTable As DataTable
         Dim dtField As DataTable
         Dim key As String
@@ -1096,7 +1096,7 @@ Public Class MSR200F010
         ' Loads a saved pattern: repeat counts and options first, then the grid is emptied and
         ' refilled with its fields. Stored fields with no candidate row, such as hidden ones, are
         ' skipped.
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "パターンデータの取得 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "パターンデータの取得 START")
         Dim optDr As DataRow
         Dim fieldDt As DataTable
         Dim optDt As DataTable
@@ -1167,7 +1167,7 @@ Public Class MSR200F010
     ''' </summary>
     ''' <param name="dt">パターンデータのテーブル</param>
     Private Sub setPtn2Disp(ByRef dt As DataTable, Optional ByVal OptChk As Boolean = True)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "パターンデータの画面反映 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "パターンデータの画面反映 START")
         Dim i As Integer = 0
         Dim drPtn As DataRow
         Dim cnt As String
@@ -1222,7 +1222,7 @@ Public Class MSR200F010
     ''' 選択対象(項目)一覧の設定
     ''' </summary>
     Private Sub setFieldList()
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択対象(項目)一覧の設定 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択対象(項目)一覧の設定 START")
         Dim ss As String = Nothing
         Try
             ' The table list is bound before the candidate view exists, and its index change
@@ -1259,7 +1259,7 @@ Public Class MSR200F010
     ''' </summary>
     ''' <param name="All">True:すべて False：選択のみ</param>
     Private Sub addSelectList(ByVal All As Boolean)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択項目一覧への追加 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択項目一覧への追加 START")
         Dim drFld As DataRow
         Dim NxtRow As Integer
         Dim CsvDt As DataView
@@ -1365,7 +1365,7 @@ Public Class MSR200F010
     ''' </summary>
     ''' <param name="All">True:すべて False：選択のみ</param>
     Private Sub delSelectList(ByVal All As Boolean)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択項目一覧からの削除 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "選択項目一覧からの削除 START")
         Dim selDr As DataRow
         Try
             lst031MSR200F010.BeginUpdate()
@@ -1463,7 +1463,7 @@ Public Class MSR200F010
         ' shifting CSV_NO against the nearest unselected neighbour; rows never cross into another
         ' table. For example, moving up, selected rows with CSV_NO 4 and 5 under a neighbour with
         ' 3 in the same table become 3 and 4, and the neighbour becomes 5.
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "表示順の変更 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "表示順の変更 START")
         Dim dr As DataRow = Nothing
         Dim LastDrRow As Integer = -1
         Dim OrderList As New List(Of DictionaryEntry)
@@ -1596,7 +1596,7 @@ Public Class MSR200F010
 
     Private Function chkInput() As Boolean
         '入力チェック
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
         ' 256 is the column limit. The processing unit lowers it by 1 for LSP, 2 for HSP and 3 for
         ' PHR or PHD; other units keep 256.
         Dim CheckCnt As Integer = 256
@@ -1756,7 +1756,7 @@ Public Class MSR200F010
     Public Function UpdProc(ByVal mode As ENUM_UPD_MODE, ByRef PtnNo As Integer, ByVal PtnName As String) As Boolean
         ' PtnNo is ByRef. INS assigns a new number; UPD and DEL use the one given. Returns True
         ' after commit and False only when UPD finds no row; other failures throw.
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
         Dim drTarget As DataRow
         Dim SqlIdx As ENUM_SQL
         Dim OptFlg As Integer
@@ -1765,7 +1765,7 @@ Public Class MSR200F010
             Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
                 Try
                     'トランザクション開始
-                    db.ctlTran(clsDB.Enum_TRANSACTION_KIND.BEGIN, False)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin, False)
                     Select Case mode
                         Case ENUM_UPD_MODE.INS, ENUM_UPD_MODE.UPD
                             Select Case mode
@@ -1775,7 +1775,7 @@ Public Class MSR200F010
                                     ' transaction begins at the BEGIN below. Another insert can
                                     ' take the same number before this one runs, and the retry
                                     ' loop further down handles that case.
-                                    db.ctlTran(clsDB.Enum_TRANSACTION_KIND.ROLLBACK, False)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
 
                                     Using dtMax As New DataTable
                                         '最大パターンコードの取得
@@ -1790,7 +1790,7 @@ Public Class MSR200F010
                                         End If
                                     End Using
 
-                                    db.ctlTran(clsDB.Enum_TRANSACTION_KIND.BEGIN, False)
+                                    db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                                     '繰返数及びオプションの登録
                                     setSql(db, ENUM_SQL.Ins_Ptn, PtnNo)
@@ -1895,7 +1895,7 @@ Public Class MSR200F010
                             Next
                     End Select
                     'トランザクション終了（コミット）
-                    db.ctlTran(clsDB.Enum_TRANSACTION_KIND.COMMIT, False)
+                    db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     ReturnFlg = TELREMEX.frmBase.Enum_FormReturn.Update
                     Return True
@@ -1905,7 +1905,7 @@ Public Class MSR200F010
                     ' Any path that leaves with the transaction still open rolls it back here.
                     ' That covers an exception and the Return False taken when the UPDATE does not
                     ' hit exactly one row.
-                    If db.statTran() Then db.ctlTran(clsDB.Enum_TRANSACTION_KIND.ROLLBACK, False)
+                    If db.statTran() Then db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End Try
             End Using
         Catch ex As Exception
@@ -1917,7 +1917,7 @@ Public Class MSR200F010
     ''' 画面クリア処理
     ''' </summary>
     Private Sub ClearDisp()
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面クリア処理 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面クリア処理 START")
         Try
             With cmb002MSR200F010
                 .SelectedIndex = -1
@@ -1940,7 +1940,7 @@ Public Class MSR200F010
     End Sub
 
     Private Function GetSortedIndex(ByVal dsrc As DataGridViewSelectedRowCollection) As Integer()
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "データグリッドビュー選択行コレクションのソート処理 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "データグリッドビュー選択行コレクションのソート処理 START")
         Dim idx As Integer
         Dim ary() As Integer
         Dim r As DataGridViewRow
@@ -1964,7 +1964,7 @@ Public Class MSR200F010
 
     Protected Overrides Sub RunProc()
         'CSV出力実行処理
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "実行処理 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "実行処理 START")
         Dim CsvOut As clsMSRCsvOut
         Dim drTarget As DataRow
         Dim lsp As ListBox
@@ -2015,7 +2015,7 @@ Public Class MSR200F010
     ''' <param name="ret">戻り値</param>
     ''' <param name="de">戻りパラメタ</param>
     Public Overrides Sub rcvData(ByVal ret As TELREMEX.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "遷移から戻ってくる処理 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "遷移から戻ってくる処理 START")
         Try
             Select Case de.Key
                 ' Matches the key returned by the pattern-name form.

@@ -63,7 +63,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Private Sub MSR200F020_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(clsSysMst.logLevel.information, Reflection.MethodBase.GetCurrentMethod.Name, "フォームロード START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "フォームロード START")
         Try
             ''更新時（パターン番号選択時）
             If pPtnNo > 0 Then
@@ -98,7 +98,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Private Sub MSR200F020_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.information, Reflection.MethodBase.GetCurrentMethod.Name, "フォームクローズ START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "フォームクローズ START")
 
         Try
             If Me.Owner IsNot Nothing Then
@@ -133,7 +133,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Private Sub btn001MSR200F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001MSR200F020.Click
 
-        log(clsSysMst.logLevel.information, Reflection.MethodBase.GetCurrentMethod.Name, "追加ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "追加ボタンクリック START")
 
         Try
 
@@ -158,7 +158,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Private Sub btn002MSR200F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002MSR200F020.Click
 
-        log(clsSysMst.logLevel.information, Reflection.MethodBase.GetCurrentMethod.Name, "削除ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "削除ボタンクリック START")
 
         Try
 
@@ -185,7 +185,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Private Function chkInput() As Boolean
 
-        log(clsSysMst.logLevel.trace, Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "入力チェック START")
 
         Try
             With Me.txt004MSR200F020
@@ -225,7 +225,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Private Sub UpdProc(ByVal mode As MSR200F010.ENUM_UPD_MODE)
 
-        log(clsSysMst.logLevel.trace, Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
 
         Try
             Select Case mode
@@ -303,7 +303,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Public Overrides Function F3KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.information, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ３キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ３キー押下処理 START")
         Try
 
             ' The function key bypasses the button, so the enabled state is checked here. Every
@@ -336,7 +336,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.information, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ５キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ５キー押下処理 START")
         Try
 
 
@@ -369,7 +369,7 @@ Public Class MSR200F020
     ' *************************************************************************************************
     Protected Overrides Sub RunProc()
 
-        log(clsSysMst.logLevel.trace, Reflection.MethodBase.GetCurrentMethod.Name, "実行処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "実行処理 START")
 
         Try
             ' The update button is disabled for a new pattern, so an update is never sent for one.

@@ -119,7 +119,7 @@ Public Class clsMSRSearch
     Public Function Ins_Cnd(ByVal ctl As MSR000C010,
                             ByVal cliInp As clsMSRSearchInp,
                             ByVal cliRet As clsMSRSearchOut) As clsMSRSearchOut
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_INS_CND, CST_LOG_PRODUCT, CST_LOG_CLASS, "条件登録 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_INS_CND, CST_LOG_PRODUCT, CST_LOG_CLASS, "条件登録 START")
         Dim cliLinkCtl As clsMSRSearchInp.clsLinkControls = Nothing
         Dim ctlItem As Control = Nothing
         Try
@@ -272,7 +272,7 @@ Public Class clsMSRSearch
                                     ByVal limit As ENUM_SEARCH_LIMIT) As clsMSRSearchOut
         ' Adds at most one condition. When the mode or the input rules it out, it returns without
         ' adding anything.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_NORMAL, CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_NORMAL, CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索 START")
         Dim cliLinkCtl As clsMSRSearchInp.clsLinkControls = Nothing
         Dim ctlItem As Control = Nothing
         Dim ctlChk As Control = Nothing
@@ -459,7 +459,7 @@ Public Class clsMSRSearch
                                              ByVal cliRet As clsMSRSearchOut) As clsMSRSearchOut
         ' Adds ItemName as a whole condition only when the value equals getDeathLctCd. No controls
         ' or display condition are recorded.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "_Search_Normal_DeathLct", CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索(死亡場所コード) START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "_Search_Normal_DeathLct", CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索(死亡場所コード) START")
         Dim cliLinkCtl As clsMSRSearchInp.clsLinkControls = Nothing
         Dim ctlItem As Control = Nothing
         Dim itemNmAdd As String = Nothing
@@ -531,7 +531,7 @@ Public Class clsMSRSearch
                                    ByVal cliRet As clsMSRSearchOut,
                                    ByVal limit As ENUM_SEARCH_LIMIT) As clsMSRSearchOut
         ' Builds BETWEEN, >=, or <= (< next day for dates), or IS NULL when both bounds are empty.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_RANGE, CST_LOG_PRODUCT, CST_LOG_CLASS, "範囲検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_RANGE, CST_LOG_PRODUCT, CST_LOG_CLASS, "範囲検索 START")
         Dim cliLinkCtl(1) As clsMSRSearchInp.clsLinkControls
         Dim ctlItem As Control = Nothing
         Dim ctlChk(1) As Control
@@ -566,7 +566,7 @@ Public Class clsMSRSearch
 
                     Try
                         Select Case cliLinkCtl(0).DbType
-                            Case TELREMEX.clsDB.Enum_dbType.DATE_TYPE
+                            Case TELREMEX.clsDB.Enum_dbType.dbDateTime
                                 sql = CST_WHERE_BETWEEN_DATE
                             Case Else
                                 sql = CST_WHERE_BETWEEN
@@ -577,7 +577,7 @@ Public Class clsMSRSearch
                         End If
                         Dim strVal() As String
                         Select Case cliLinkCtl(0).DbType
-                            Case TELREMEX.clsDB.Enum_dbType.BYTE_TYPE, TELREMEX.clsDB.Enum_dbType.INT_TYPE
+                            Case TELREMEX.clsDB.Enum_dbType.dbInt, TELREMEX.clsDB.Enum_dbType.dbInt
                                 strVal = {getValue(ctlChk(0)), getValue(ctlChk(1))}
                                 ' Integer and byte bounds are reordered so from ≤ to: 50 ～ 20 is
                                 ' searched as 20 to 50. CDbl throws on non-numeric text.
@@ -587,7 +587,7 @@ Public Class clsMSRSearch
                             Case Else
                                 ' Ordering of other types is left to getFromToValue.
                                 strVal = cmn.getFromToValue(getValue(ctlChk(0)), getValue(ctlChk(1)))
-                                If cliLinkCtl(0).DbType = TELREMEX.clsDB.Enum_dbType.DATE_TYPE AndAlso IsDate(strVal(1)) Then
+                                If cliLinkCtl(0).DbType = TELREMEX.clsDB.Enum_dbType.dbDateTime AndAlso IsDate(strVal(1)) Then
                                     ' Pairs with the < in CST_WHERE_BETWEEN_DATE. The Date result
                                     ' is stored back as text by implicit conversion.
                                     strVal(1) = DateAdd(DateInterval.Day, 1, CDate(strVal(1)))
@@ -623,7 +623,7 @@ Public Class clsMSRSearch
                 If Not chkCtlEmpty(ctlChk(1)) Then
                     With cliLinkCtl(1)
                         Select Case .DbType
-                            Case TELREMEX.clsDB.Enum_dbType.DATE_TYPE
+                            Case TELREMEX.clsDB.Enum_dbType.dbDateTime
                                 ' With only an upper date, < next day is used, which includes the
                                 ' whole end day, the same as the range form.
                                 sql = CST_WHERE_LESSSR
@@ -635,7 +635,7 @@ Public Class clsMSRSearch
                             sql = String.Format(cliInp.Sql, sql)
                         End If
                         cndTxt = getValue(ctlChk(1))
-                        If .DbType = TELREMEX.clsDB.Enum_dbType.DATE_TYPE AndAlso IsDate(cndTxt) Then
+                        If .DbType = TELREMEX.clsDB.Enum_dbType.dbDateTime AndAlso IsDate(cndTxt) Then
                             cndTxt = DateAdd(DateInterval.Day, 1, CDate(cndTxt))
                         End If
 
@@ -692,7 +692,7 @@ Public Class clsMSRSearch
     Public Function Search_Range2(ByVal ctl As MSR000C010,
                                   ByVal cliInp As clsMSRSearchInp,
                                   ByVal cliRet As clsMSRSearchOut) As clsMSRSearchOut
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_RANGE2, CST_LOG_PRODUCT, CST_LOG_CLASS, "範囲検索２ START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_RANGE2, CST_LOG_PRODUCT, CST_LOG_CLASS, "範囲検索２ START")
         Dim cliLinkCtl((4 - 1)) As clsMSRSearchInp.clsLinkControls
         Dim ctlChk((4 - 1)) As Control
         Dim sql As String = Nothing
@@ -881,7 +881,7 @@ Public Class clsMSRSearch
                                   ByVal cliRet As clsMSRSearchOut,
                                   ByVal limit As ENUM_SEARCH_LIMIT) As clsMSRSearchOut
         ' Like _Search_Normal, but the cLIKE control picks equality or one of three LIKE forms.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_LIKE, CST_LOG_PRODUCT, CST_LOG_CLASS, "LIKE検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_LIKE, CST_LOG_PRODUCT, CST_LOG_CLASS, "LIKE検索 START")
         Dim cliLinkCtl As clsMSRSearchInp.clsLinkControls = Nothing
         Dim ctlItem As Control = Nothing
         Dim ctlChk As Control = Nothing
@@ -1045,7 +1045,7 @@ Public Class clsMSRSearch
                                     ByVal cliRet As clsMSRSearchOut,
                                     ByVal limit As ENUM_SEARCH_LIMIT) As clsMSRSearchOut
         ' Exists and count share one path. The checkbox picks the positive or the negated form.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_EXISTS, CST_LOG_PRODUCT, CST_LOG_CLASS, "有無検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_EXISTS, CST_LOG_PRODUCT, CST_LOG_CLASS, "有無検索 START")
         Dim cliLinkCtl As clsMSRSearchInp.clsLinkControls = Nothing
         Dim ctlChk As Control = Nothing
         Dim sql As String = Nothing
@@ -1111,7 +1111,7 @@ Public Class clsMSRSearch
                                     ByVal dbType As TELREMEX.clsDB.Enum_dbType) As clsMSRSearchOut
 
         ' Builds a condition from explicit arguments instead of clsMSRSearchInp link controls.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "Search_Original", CST_LOG_PRODUCT, CST_LOG_CLASS, "独自検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "Search_Original", CST_LOG_PRODUCT, CST_LOG_CLASS, "独自検索 START")
         Dim ctlChk As Control = Nothing
         Dim pramVal As String = Nothing
         Dim sql As String = Nothing
@@ -1141,7 +1141,7 @@ Public Class clsMSRSearch
                         End Select
                     Case 1
                         ' A "<=" on a date becomes "< next day", so the whole end day is included.
-                        If dbType = TELREMEX.clsDB.Enum_dbType.DATE_TYPE AndAlso MethodName.Trim = "<=" AndAlso IsDate(pramVal) Then
+                        If dbType = TELREMEX.clsDB.Enum_dbType.dbDateTime AndAlso MethodName.Trim = "<=" AndAlso IsDate(pramVal) Then
                             pramVal = DateAdd(DateInterval.Day, 1, CDate(pramVal))
                             sql = CST_WHERE_LESSSR
                         Else
@@ -1191,7 +1191,7 @@ Public Class clsMSRSearch
     Public Function Search_Or(ByVal ctl As MSR000C010,
                               ByVal cliInp As clsMSRSearchInp,
                               ByVal cliRet As clsMSRSearchOut) As clsMSRSearchOut
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_OR, CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, CST_FNC_OR, CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索 START")
         Dim cliLinkCtl As clsMSRSearchInp.clsLinkControls = Nothing
         Dim ctlChk As Control = Nothing
         Dim ctlType As Control = Nothing
@@ -1287,7 +1287,7 @@ Public Class clsMSRSearch
         Dim ctlClass As Boolean
         Dim chk As Boolean
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSearchControl", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール値のみ登録 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "setSearchControl", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール値のみ登録 START")
         Try
             For Each ct As Control In target.Controls
                 ' Containers are recursed into first. The container itself is then still recorded
@@ -1331,7 +1331,7 @@ Public Class clsMSRSearch
         Dim ctlN_NUD As BT_NumericUpDown
         Dim ctlN_num As BT_Number
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getValue", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール値取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getValue", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール値取得 START")
         Try
             If ctlInput Is Nothing Then Return Nothing
 
@@ -1426,7 +1426,7 @@ Public Class clsMSRSearch
         Dim dt12 As DataTable = Nothing
         Dim ctlMsk As BT_Mask
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getCndText", CST_LOG_PRODUCT, CST_LOG_CLASS, "検索条件用テキスト取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getCndText", CST_LOG_PRODUCT, CST_LOG_CLASS, "検索条件用テキスト取得 START")
         Try
             If Not ctlInput Is Nothing Then
                 flg = True
@@ -1523,7 +1523,7 @@ Public Class clsMSRSearch
         Dim flg As Boolean
         Dim dateTyp As Date
         Dim comb As BT_MultiComboBox
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "chkCtlEmpty", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール未入力判定 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "chkCtlEmpty", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール未入力判定 START")
         Try
             ' A missing control counts as not empty. Callers then go on to read Nothing through
             ' getValue.
@@ -1548,7 +1548,7 @@ Public Class clsMSRSearch
     End Function
 
     Private Function findControl(ByVal ctl As Control, ByVal ctlName As String) As Control
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "findControl", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール名よりコントロールを取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "findControl", CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール名よりコントロールを取得 START")
         Try
             ' VB string comparison treats an empty name like Nothing.
             If ctlName = Nothing Then Return Nothing
@@ -1572,7 +1572,7 @@ Public Class clsMSRSearch
 
     Private Function getTabPageNm(ByVal ctl As Control) As String
         Dim tp As TabPage
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getTabPageNm", CST_LOG_PRODUCT, CST_LOG_CLASS, "タブページ名を取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getTabPageNm", CST_LOG_PRODUCT, CST_LOG_CLASS, "タブページ名を取得 START")
         Try
             tp = getParentTabPage(ctl)
             If tp Is Nothing Then Return Nothing
@@ -1596,7 +1596,7 @@ Public Class clsMSRSearch
     ''' Walks up the parents, starting with the control itself.
     ''' </summary>
     Private Function getParentTabPage(ByVal ctl As Control) As Control
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getParentTabPage", CST_LOG_PRODUCT, CST_LOG_CLASS, "タブページコンテナを検索 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getParentTabPage", CST_LOG_PRODUCT, CST_LOG_CLASS, "タブページコンテナを検索 START")
         Try
             If ctl Is Nothing Then Return Nothing
             If TypeOf ctl Is TabPage Then
@@ -1625,7 +1625,7 @@ Public Class clsMSRSearch
         ' branch then OR-joins, and the single-column branch lands in Case Else. Only an explicit
         ' Nothing argument selects the AND join.
         Dim Rtn As String = Nothing
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSqlWhere", CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL条件文生成 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSqlWhere", CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL条件文生成 START")
         Try
             Select Case True
                 ' Several columns joined by CST_SEPARATOR each get the same format. With parameter
@@ -1695,14 +1695,14 @@ Public Class clsMSRSearch
     ''' display. The DB parameter objects still carry the raw value.
     ''' </summary>
     Private Function getSqlSanitizing(ByVal DbType As TELREMEX.clsDB.Enum_dbType, ByVal value As String) As String
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSqlSanitizing", CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL文サニタイジング START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "getSqlSanitizing", CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL文サニタイジング START")
         Try
             Select Case DbType
-                Case TELREMEX.clsDB.Enum_dbType.DATE_TYPE
+                Case TELREMEX.clsDB.Enum_dbType.dbDateTime
                     ' Dates are always quoted, and a Nothing date becomes ''. Embedded single
                     ' quotes are doubled.
                     Return "'" & If(value, String.Empty).Replace("'", "''") & "'"
-                Case TELREMEX.clsDB.Enum_dbType.STRING_TYPE
+                Case TELREMEX.clsDB.Enum_dbType.dbNVarChar
                     ' String values are quoted with single quotes doubled, so O'Neil gives
                     ' 'O''Neil'. A Nothing value throws here.
                     Return "'" & value.Replace("'", "''") & "'"

@@ -1,4 +1,4 @@
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports MSR.clsMSRCOMMON
 
 ' ************************************************************************************************

@@ -1,5 +1,5 @@
 Imports XCM.clsCF
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports XCM.clsCF.clsMsgInfo
 Imports MSR.clsMSRCOMMON
 

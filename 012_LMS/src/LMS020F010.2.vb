@@ -22,7 +22,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub LMS020F010_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         If (Me.IsDisposed) Then Exit Sub
-        log(clsSysMst.logLevel.Debug, "LMS020F010_Load", "管理物マスタ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.DBG, "LMS020F010_Load", "管理物マスタ画面＿初期設定 Start")
 
         Try
             '前フォームの設定(自動設定を上書きしたい場合はここに記述)
@@ -125,7 +125,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub LMS020F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.Debug, "LMS020F010_FormClosing", "管理物マスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.DBG, "LMS020F010_FormClosing", "管理物マスタ画面＿閉じる Start")
 
         Try
             '戻る・終了ボタン時の印字処理
@@ -166,7 +166,7 @@ Partial Public Class LMS020F010
 
     Private Sub btn006LMS000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn006LMS000F010.Click
 
-        log(clsSysMst.logLevel.Debug, "btn006LMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn006LMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             UpdProc()
@@ -185,7 +185,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub btn007LMS000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn007LMS000F010.Click
 
-        log(clsSysMst.logLevel.Debug, "btn007LMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn007LMS000F010_Click", "削除ボタンクリック Start")
 
         Try
             DelProc()
@@ -204,7 +204,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub dgv090LMS020F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
 
-        log(clsSysMst.logLevel.Debug, "dgv090LMS020F010_CellDoubleClick", "管理物一覧データグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.DBG, "dgv090LMS020F010_CellDoubleClick", "管理物一覧データグリッドダブルクリック Start")
 
         Try
             ' ヘッダー以外の行の時のみ
@@ -233,7 +233,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub btn083LMS020F010_Click(sender As System.Object, e As System.EventArgs)
 
-        log(clsSysMst.logLevel.Debug, "btn083LMS020F010_Click", "色コードボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn083LMS020F010_Click", "色コードボタンクリック Start")
 
         Try
             Using dialog As New ColorDialog()
@@ -259,7 +259,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub btn121LMS020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn121LMS020F010.Click
 
-        log(clsSysMst.logLevel.Debug, "btn121LMS020F010_Click", "グループボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn121LMS020F010_Click", "グループボタンクリック Start")
 
         Try
             MngItemGrp_tmp = cmb122LMS020F010.Text
@@ -290,10 +290,10 @@ Partial Public Class LMS020F010
         ' of Debug.
         If cmb119LMS020F010.CanFocus Then
 
-            log(clsSysMst.logLevel.Debug, "cmb119LMS020F010_SelectedIndexChanged", "複写元コンボボックス変更")
+            log(clsSysMst.logLevel.DBG, "cmb119LMS020F010_SelectedIndexChanged", "複写元コンボボックス変更")
         Else
 
-            log(clsSysMst.logLevel.Trace, "cmb119LMS020F010_SelectedIndexChanged", "複写元コンボボックス変更")
+            log(clsSysMst.logLevel.DBG, "cmb119LMS020F010_SelectedIndexChanged", "複写元コンボボックス変更")
         End If
 
         Try
@@ -318,7 +318,7 @@ Partial Public Class LMS020F010
 
     Private Sub btn124LMS020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn124LMS020F010.Click
 
-        log(clsSysMst.logLevel.Debug, "btn124LMS020F010_Click", "詳細設定ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn124LMS020F010_Click", "詳細設定ボタンクリック Start")
 
         Try
 
@@ -352,7 +352,7 @@ Partial Public Class LMS020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txt107LMS020F010_Validated(sender As System.Object, e As System.EventArgs) Handles txt107LMS020F010.Validated
-        log(clsSysMst.logLevel.Debug, "txt107LMS020F010_Validated", "物番号名称入力 Start")
+        log(clsSysMst.logLevel.DBG, "txt107LMS020F010_Validated", "物番号名称入力 Start")
 
         Try
             setDetailBtnEnabled()
@@ -369,7 +369,7 @@ Partial Public Class LMS020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txt109LMS020F010_Validated(sender As System.Object, e As System.EventArgs) Handles txt109LMS020F010.Validated
-        log(clsSysMst.logLevel.Debug, "txt107LMS020F010_Validated", "物番号略名称入力 Start")
+        log(clsSysMst.logLevel.DBG, "txt107LMS020F010_Validated", "物番号略名称入力 Start")
 
         Try
             setDetailBtnEnabled()
@@ -386,7 +386,7 @@ Partial Public Class LMS020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txt004LMS020F010_GotFocus(sender As System.Object, e As System.EventArgs)
-        log(clsSysMst.logLevel.Debug, "txt004LMS020F010_GotFocus", "管理物コードフォーカス Start")
+        log(clsSysMst.logLevel.DBG, "txt004LMS020F010_GotFocus", "管理物コードフォーカス Start")
 
         Try
             ' This is the baseline the Validated handler compares against to decide whether the
@@ -405,7 +405,7 @@ Partial Public Class LMS020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txt004LMS020F010_Validated(sender As System.Object, e As System.EventArgs)
-        log(clsSysMst.logLevel.Debug, "txt004LMS020F010_Validated", "管理物コード入力 Start")
+        log(clsSysMst.logLevel.DBG, "txt004LMS020F010_Validated", "管理物コード入力 Start")
 
         Try
             ' The comparison ignores case, so a code that changes only in letter case keeps the
@@ -442,7 +442,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub txt006LMS020F010_TextChanged(sender As Object, e As EventArgs)
 
-        log(clsSysMst.logLevel.Debug, "txt004LMS020F010_TextChanged", "管理物名入力 Start")
+        log(clsSysMst.logLevel.DBG, "txt004LMS020F010_TextChanged", "管理物名入力 Start")
         Try
             If Not Me.txt006LMS020F010.Text Is Nothing Then
                 ' The name is mirrored onto the colour label so the chosen colour can be previewed
@@ -465,7 +465,7 @@ Partial Public Class LMS020F010
     ''' </remarks>
     Private Sub dgv101LMS020F010_Sorted(sender As System.Object, e As System.EventArgs)
 
-        log(clsSysMst.logLevel.Debug, "dgv101LMS020F010_Sorted", "データグリッドヘッダークリック時(ソート時)" _
+        log(clsSysMst.logLevel.DBG, "dgv101LMS020F010_Sorted", "データグリッドヘッダークリック時(ソート時)" _
             & " Start")
         Try
             ' Sorting reorders the rows, so the colouring is applied again.
@@ -486,7 +486,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.Trace, "UpdProc", "管理物追加・更新処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "管理物追加・更新処理 Start")
 
         Try
 
@@ -506,7 +506,7 @@ Partial Public Class LMS020F010
 
                         ' The item update and the optional copy run in one transaction, so a
                         ' failed copy also undoes the item change.
-                        dbSsn.ctlTran(clsDB.enumCtlTran.ctlTranBegin, False)
+                        dbSsn.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         UpdLTM_MNGITEM(dbSsn)
 
                         'LTM複写オプションの処理を行う
@@ -515,7 +515,7 @@ Partial Public Class LMS020F010
                         End If
 
                         'トランザクション終了
-                        dbSsn.ctlTran(clsDB.enumCtlTran.ctlTranCommit, False)
+                        dbSsn.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         If LtmCopyFlg = True Then
                             ' The copy message is shown only after the commit has succeeded.
@@ -527,7 +527,7 @@ Partial Public Class LMS020F010
                         ' exception is then rethrown, so the grid refresh and input clearing below
                         ' run only after a successful commit.
                         If dbSsn.statTran() Then
-                            dbSsn.ctlTran(clsDB.enumCtlTran.ctlTranRollBack, False)
+                            dbSsn.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try
@@ -561,7 +561,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
 
-        log(clsSysMst.logLevel.Trace, "ChkData", "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック Start")
 
         Dim Flg As Boolean = False
 
@@ -657,7 +657,7 @@ Partial Public Class LMS020F010
     ''' <remarks></remarks>
     Private Sub ChkTitleRNM(txtTitle As TextBox, txtTitleRnm As TextBox, groupTitle As GroupBox)
 
-        log(clsSysMst.logLevel.Trace, "ChkTitle", "入力チェック(タイトル・略称名) Start")
+        log(clsSysMst.logLevel.DBG, "ChkTitle", "入力チェック(タイトル・略称名) Start")
 
         Try
             ' タイトル/略称名マスタ情報の存在チェック
@@ -694,7 +694,7 @@ Partial Public Class LMS020F010
     Private Sub ChkTitleRNMChar(txtTitle As TextBox, txtTitleRnm As TextBox, _
                                 txtTitleChar As TextBox, groupTitle As GroupBox)
 
-        log(clsSysMst.logLevel.Trace, "ChkTitleRNMChar", "入力チェック(タイトル・略称名・１文字略称名) Start")
+        log(clsSysMst.logLevel.DBG, "ChkTitleRNMChar", "入力チェック(タイトル・略称名・１文字略称名) Start")
 
         Try
 

@@ -11,7 +11,7 @@ Partial Public Class LMS020F010
                          ByVal groupTitle As Windows.Forms.GroupBox)
 
         ' The tag logged is ChkTitle, not the method name.
-        log(clsSysMst.logLevel.デバック, "ChkTitle", "入力チェック（更新時） Start")
+        log(clsSysMst.logLevel.DBG, "ChkTitle", "入力チェック（更新時） Start")
 
 
         Try
@@ -46,7 +46,7 @@ Partial Public Class LMS020F010
     Private Sub UpdLTM_MNGITEM(ByVal db As TELREMEX.clsDB)
 
         ' The tag logged here differs from the method name, so search logs for UpdXLTM_MNGITEM.
-        log(clsSysMst.logLevel.デバック, "UpdXLTM_MNGITEM", "管理物マスタ更新 Start")
+        log(clsSysMst.logLevel.DBG, "UpdXLTM_MNGITEM", "管理物マスタ更新 Start")
 
 
         ' al is set to Nothing in Finally on every path, including the early exits and rethrows.
@@ -379,7 +379,7 @@ Partial Public Class LMS020F010
     '****************************************
     Private Function DelProc() As Boolean
 
-        log(clsSysMst.logLevel.デバック, "DelProc", "管理物削除処理 Start")
+        log(clsSysMst.logLevel.DBG, "DelProc", "管理物削除処理 Start")
 
         Try
             Dim nowCount As Integer
@@ -450,7 +450,7 @@ Partial Public Class LMS020F010
     '* [機能]管理物マスタ削除
     Private Sub DelLTM_MNGITEM()
 
-        log(clsSysMst.logLevel.デバック, "DelLTM_MNGITEM", "管理物マスタ削除 Start")
+        log(clsSysMst.logLevel.DBG, "DelLTM_MNGITEM", "管理物マスタ削除 Start")
 
 
         Try

@@ -1,5 +1,5 @@
-Imports XCM.clsSysMst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsDB
 Imports TELREMEX
 
 

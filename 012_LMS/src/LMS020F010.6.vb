@@ -15,7 +15,7 @@ Partial Public Class LMS020F010
         ' All source tables are read first on a separate connection that is closed again. Each
         ' target table is then cleared and refilled through the caller's db, so every write runs
         ' on that one object.
-        log(clsSysMst.logLevel.HIGH, "fncLTMCopy", "マスタ複写開始 Start")
+        log(clsSysMst.logLevel.ERR, "fncLTMCopy", "マスタ複写開始 Start")
 
         Dim sql As String
         Dim dtLTM_MNGITEMMNGSTATUS As DataTable = Nothing           '物品管理状況者マスタ
@@ -92,7 +92,7 @@ Partial Public Class LMS020F010
 
             ' 物品管理状況者マスタの更新
             db.setSQL("DELETE FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
             intcnt = db.execNonQuery(False)
 
@@ -126,19 +126,19 @@ Partial Public Class LMS020F010
                     & ",@LASTUPD_DT" _
                     & ")", False)
             ' Parameters are declared once per INSERT, and only their values change per row.
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@MNGSTATUS_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@MNGSTATUS_NM", clsDB.enmDbType.NVarChar)
-            db.setParam("@MNGSTATUS_RNM", clsDB.enmDbType.NVarChar)
-            db.setParam("@COLOR_CD_R", clsDB.enmDbType.Int)
-            db.setParam("@COLOR_CD_G", clsDB.enmDbType.Int)
-            db.setParam("@COLOR_CD_B", clsDB.enmDbType.Int)
-            db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-            db.setParam("@FIXED_CD1", clsDB.enmDbType.Int)
-            db.setParam("@FIXED_CD2", clsDB.enmDbType.Int)
-            db.setParam("@FIXED_CD3", clsDB.enmDbType.Int)
-            db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGSTATUS_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGSTATUS_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@COLOR_CD_R", clsDB.Enum_dbType.dbInt)
+            db.setParam("@COLOR_CD_G", clsDB.Enum_dbType.dbInt)
+            db.setParam("@COLOR_CD_B", clsDB.Enum_dbType.dbInt)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+            db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbInt)
+            db.setParam("@FIXED_CD2", clsDB.Enum_dbType.dbInt)
+            db.setParam("@FIXED_CD3", clsDB.Enum_dbType.dbInt)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             For Each workdr1 In dtLTM_MNGITEMMNGSTATUS.Rows
                 ' Each copied row is stamped with the target code from txt004 and the current
@@ -165,7 +165,7 @@ Partial Public Class LMS020F010
 
             ' 保管場所マスタ
             db.setSQL("DELETE FROM LTM_MNGITEMKEEPLCT WHERE MNGITEM_CD=@MNGITEM_CD", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
             intcnt = db.execNonQuery(False)
 
@@ -190,15 +190,15 @@ Partial Public Class LMS020F010
                     & ",@LASTUPDUSER_CD" _
                     & ",@LASTUPD_DT" _
                     & ")", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@KEEPLCT_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@KEEPLCT_NM", clsDB.enmDbType.NVarChar)
-            db.setParam("@KEEPLCT_RNM", clsDB.enmDbType.NVarChar)
-            db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-            db.setParam("@FIXED_CD1", clsDB.enmDbType.Int)
-            db.setParam("@FIXED_CD2", clsDB.enmDbType.Int)
-            db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@KEEPLCT_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@KEEPLCT_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+            db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbInt)
+            db.setParam("@FIXED_CD2", clsDB.Enum_dbType.dbInt)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             For Each workdr2 In dtLTM_MNGITEMKEEPLCT.Rows
                 db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -215,7 +215,7 @@ Partial Public Class LMS020F010
 
             '貸出用備品組み合わせマスタの更新　2014/02/04 ※コピーOK仕様追加
             db.setSQL("DELETE FROM LTM_LENDCMB WHERE MNGITEM_CD=@MNGITEM_CD", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
             intcnt = db.execNonQuery(False)
 
@@ -238,14 +238,14 @@ Partial Public Class LMS020F010
                     & ",@LASTUPDUSER_CD" _
                     & ",@LASTUPD_DT" _
                     & ")", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@CMB_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@CMBCNT_NM", clsDB.enmDbType.NVarChar)
-            db.setParam("@CMBCNT_RNM", clsDB.enmDbType.NVarChar)
-            db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-            db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CMB_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CMBCNT_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CMBCNT_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             For Each workdr3 In dtLTM_LENDCMB.Rows
                 db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -265,7 +265,7 @@ Partial Public Class LMS020F010
             If cmb102LMS020F010.Text = CStr(0) Then
                 '区分１マスタ
                 db.setSQL("DELETE FROM LTM_DIV1 WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                 intcnt = db.execNonQuery(False)
 
@@ -290,15 +290,15 @@ Partial Public Class LMS020F010
                         & ",@LASTUPDUSER_CD" _
                         & ",@LASTUPD_DT" _
                         & ")", False)
-                db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV1_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV1_NM", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV1_RNM", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV1_GRP_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-                db.setParam("@FIXED_CD1", clsDB.enmDbType.Int)
-                db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV1_NM", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV1_RNM", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV1_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbInt)
+                db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                 For Each workdr4 In dtLTM_DIV1.Rows
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -320,7 +320,7 @@ Partial Public Class LMS020F010
             If cmb102LMS020F010.Text = CStr(0) Then
                 ' 区分２マスタ
                 db.setSQL("DELETE FROM LTM_DIV2 WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                 intcnt = db.execNonQuery(False)
 
@@ -344,15 +344,15 @@ Partial Public Class LMS020F010
                         & ",@FIXED_CD1        " _
                         & ",@LASTUPDUSER_CD        " _
                         & ",@LASTUPD_DT)", False)
-                db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV2_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV2_NM", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV2_RNM", clsDB.enmDbType.NVarChar)
-                db.setParam("@DIV2_GRP_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-                db.setParam("@FIXED_CD1", clsDB.enmDbType.Int)
-                db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-                db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV2_NM", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV2_RNM", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DIV2_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbInt)
+                db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                 For Each workdr5 In dtLTM_DIV2.Rows
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -371,7 +371,7 @@ Partial Public Class LMS020F010
 
             '区分１グループマスタ
             db.setSQL("DELETE FROM LTM_DIV1_GRP WHERE MNGITEM_CD=@MNGITEM_CD", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
             intcnt = db.execNonQuery(False)
 
@@ -392,13 +392,13 @@ Partial Public Class LMS020F010
                     & ",@LASTUPDUSER_CD" _
                     & ",@LASTUPD_DT" _
                     & ")", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV1_GRP_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV1_GRP_NM", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV1_GRP_RNM", clsDB.enmDbType.NVarChar)
-            db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-            db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV1_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV1_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV1_GRP_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             For Each workdr6 In dtLTM_DIV1_GRP.Rows
                 db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -413,7 +413,7 @@ Partial Public Class LMS020F010
 
             ' 区分２グループマスタ
             db.setSQL("DELETE FROM LTM_DIV2_GRP WHERE MNGITEM_CD=@MNGITEM_CD", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
             intcnt = db.execNonQuery(False)
 
@@ -434,13 +434,13 @@ Partial Public Class LMS020F010
                     & ",@LASTUPDUSER_CD" _
                     & ",@LASTUPD_DT" _
                     & ")", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV2_GRP_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV2_GRP_NM", clsDB.enmDbType.NVarChar)
-            db.setParam("@DIV2_GRP_RNM", clsDB.enmDbType.NVarChar)
-            db.setParam("@DSPORDER", clsDB.enmDbType.Int)
-            db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV2_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV2_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV2_GRP_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             For Each workdr7 In dtLTM_DIV2_GRP.Rows
                 db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -455,7 +455,7 @@ Partial Public Class LMS020F010
 
             ' 貸出目的初期選択保管場所マスタ
             db.setSQL("DELETE FROM LTM_LENDAIM_KEEPLCT WHERE MNGITEM_CD=@MNGITEM_CD", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
             intcnt = db.execNonQuery(False)
 
@@ -472,11 +472,11 @@ Partial Public Class LMS020F010
                     & ",@LASTUPDUSER_CD" _
                     & ",@LASTUPD_DT" _
                     & ")", False)
-            db.setParam("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LENDAIM_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@KEEPLCT_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPDUSER_CD", clsDB.enmDbType.NVarChar)
-            db.setParam("@LASTUPD_DT", clsDB.enmDbType.DateTime)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             ' KEEPLCT_CD is copied unchanged, so it names the same keep place codes that were
             ' copied into LTM_MNGITEMKEEPLCT above.
@@ -516,12 +516,12 @@ Partial Public Class LMS020F010
     End Sub
 
     Private Function getLTM(ByVal db As TELREMEX.clsDB, ByVal Sql As String) As DataTable
-        log(clsSysMst.logLevel.HIGH, "getLTM", "関連マスタからのデータ取得")
+        log(clsSysMst.logLevel.ERR, "getLTM", "関連マスタからのデータ取得")
 
         Dim dt As New DataTable
         Try
             db.setSQLDa(Sql, False)
-            db.setParamDa("@MNGITEM_CD", clsDB.enmDbType.NVarChar)
+            db.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             ' The value comes from cmb119 on every call, never from txt004, so reads always target
             ' the source item.
             db.setValDa("@MNGITEM_CD", cmb119LMS020F010.Text)
@@ -546,7 +546,7 @@ Partial Public Class LMS020F010
         ' Turns a patient number position or digit count text into an Integer. "12" gives 12 and "
         ' 7 " gives 7, while Nothing, "", "1.5" or a value beyond Integer range such as
         ' "3000000000" gives 0.
-        log(clsSysMst.logLevel.HIGH, "chkPatientNo_NULL", "患者番号の詳細データ（位置、桁数）NULL対応 START")
+        log(clsSysMst.logLevel.ERR, "chkPatientNo_NULL", "患者番号の詳細データ（位置、桁数）NULL対応 START")
 
         Try
             Dim rVal As Integer = 0
@@ -569,7 +569,7 @@ Partial Public Class LMS020F010
     '備考    ：フォーカスイベント等で発生させて下さい
     '----------------------------------------------------------------------------------------
     Private Sub setDetailBtnEnabled()
-        log(clsSysMst.logLevel.HIGH, "setDetailBtnEnabled", "物番号詳細ボタン使用可・不可設定 START")
+        log(clsSysMst.logLevel.ERR, "setDetailBtnEnabled", "物番号詳細ボタン使用可・不可設定 START")
 
         Try
             '病歴入力タイトルと略名のいずれかが変化している場合
@@ -606,7 +606,7 @@ Partial Public Class LMS020F010
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.NORMAL, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
         Try
 
             MyBase.F7KeyProc()      'テストメッセージ用
@@ -628,7 +628,7 @@ Partial Public Class LMS020F010
     ''' </summary>
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.NORMAL, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
         Try
 
             MyBase.F5KeyProc()      'テストメッセージ用
@@ -646,7 +646,7 @@ Partial Public Class LMS020F010
 
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.NORMAL, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
         Try
 
             ' The grid is matched by control name. Enter on the grid with a current cell whose row
@@ -690,7 +690,7 @@ Partial Public Class LMS020F010
         ' instead of propagating, and the cursor is reset to default either way.
         Dim SelectForm As String
 
-        log(clsSysMst.logLevel.LOW, "rcvData", "子画面処理後の処理")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理")
 
         Try
             SelectForm = de.Key.ToString

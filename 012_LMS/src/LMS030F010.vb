@@ -48,7 +48,7 @@ Public Class LMS030F010
         '初期処理が完了していない時は処理しない
         If Me.IsDisposed Then Exit Sub
 
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "LMS030F010_Load", "管理物管理状況マスタ画面＿初期設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "LMS030F010_Load", "管理物管理状況マスタ画面＿初期設定 Start")
         Try
             pFrm = CType(Me.Owner, TELREMEX.frmBase)
 
@@ -106,10 +106,10 @@ Public Class LMS030F010
     End Sub
 
     Private Sub LMS030F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "LMS030F010_FormClosing", "管理物管理状況マスタ画面＿閉じる Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "LMS030F010_FormClosing", "管理物管理状況マスタ画面＿閉じる Start")
         Try
             Call setCloseFlg()
-            ' The owner must be an XCM.frmBase, or this call fails and the error goes to
+            ' The owner must be an TELREMEX.frmBase, or this call fails and the error goes to
             ' ErrorProc.
             pFrm.backForm(False)
 
@@ -131,7 +131,7 @@ Public Class LMS030F010
     ''' 保存ボタンクリック
     ''' </summary>
     Private Sub btn006LMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006LMS000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "btn006LMS000F010_Click", "保存ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn006LMS000F010_Click", "保存ボタンクリック Start")
         Try
             Call UpdProc()
 
@@ -144,7 +144,7 @@ Public Class LMS030F010
     ''' 削除ボタンクリック
     ''' </summary>
     Private Sub btn007LMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007LMS000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "btn007LMS000F010_Click", "削除ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn007LMS000F010_Click", "削除ボタンクリック Start")
         Try
             Call DelProc()
 
@@ -158,7 +158,7 @@ Public Class LMS030F010
     ''' 管理物管理状況一覧データグリッドダブルクリック
     ''' </summary>
     Private Sub dgv018LMS030F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv022LMS030F010.CellDoubleClick
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "dgv018LMS030F010_CellDoubleClick", "管理物管理状況一覧データグリッドダブルクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv018LMS030F010_CellDoubleClick", "管理物管理状況一覧データグリッドダブルクリック Start")
         Try
             ' Header cells report an index of -1 and do not load a row.
             If (e.RowIndex > -1 AndAlso e.ColumnIndex > -1) Then
@@ -185,7 +185,7 @@ Public Class LMS030F010
     ''' 管理物コードフォーカス
     ''' </summary>
     Private Sub cmb002LMS030F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002LMS030F010.GotFocus
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "cmb002LMS030F010_GotFocus", "管理物コードフォーカス Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "cmb002LMS030F010_GotFocus", "管理物コードフォーカス Start")
         Try
             MngItem_tmp = cmb002LMS030F010.Text
 
@@ -198,7 +198,7 @@ Public Class LMS030F010
     ''' 管理物コンボ選択
     ''' </summary>
     Private Sub cmb002LMS030F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb002LMS030F010.Validated
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "cmb002LMS030F010_Validated", "管理物コンボ選択 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "cmb002LMS030F010_Validated", "管理物コンボ選択 Start")
         Try
             ' An unchanged item code keeps the current inputs instead of clearing them.
             If MngItem_tmp = cmb002LMS030F010.Text Then
@@ -223,7 +223,7 @@ Public Class LMS030F010
     ''' 管理物管理状況コードフォーカス
     ''' </summary>
     Private Sub txt005LMS030F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt005LMS030F010.GotFocus
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "txt005LMS030F010_GotFocus", "管理物管理状況コードフォーカス Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "txt005LMS030F010_GotFocus", "管理物管理状況コードフォーカス Start")
         Try
             MngItemMngStatus_tmp = txt005LMS030F010.Text
 
@@ -236,7 +236,7 @@ Public Class LMS030F010
     ''' 管理物管理状況入力
     ''' </summary>
     Private Sub txt005LMS030F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt005LMS030F010.Validated
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "txt005LMS030F010_Validated", "管理物管理状況入力 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "txt005LMS030F010_Validated", "管理物管理状況入力 Start")
         Try
             ' The codes compare equal regardless of case, kana type and character width, so a code
             ' typed in full width counts as unchanged. Emptying the box also skips the refresh and
@@ -266,7 +266,7 @@ Public Class LMS030F010
     ''' 管理物管理状況略称名入力
     ''' </summary>
     Private Sub txt009LMS030F010_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt009LMS030F010.TextChanged
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "txt009LMS030F010_TextChanged", "管理物管理状況略称名入力 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "txt009LMS030F010_TextChanged", "管理物管理状況略称名入力 Start")
         Try
             ' Mirrors the abbreviation into the preview label as it is typed.
             If (CType(txt009LMS030F010.Text, String) IsNot Nothing) Then
@@ -284,7 +284,7 @@ Public Class LMS030F010
     ''' 色コードボタンクリック
     ''' </summary>
     Private Sub btn010LMS030F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn010LMS030F010.Click
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "btn010LMS030F010_Click", "色コードボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn010LMS030F010_Click", "色コードボタンクリック Start")
         Try
             ' The colour chosen in the dialog becomes the preview's text colour, which is what the
             ' save stores as COLOR_CD_R, COLOR_CD_G and COLOR_CD_B.
@@ -305,7 +305,7 @@ Public Class LMS030F010
     ''' データグリッドヘッダークリック時(ソート時)
     ''' </summary>
     Private Sub dgv022LMS030F010_Sorted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv022LMS030F010.Sorted
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "dgv022LMS030F010_Sorted", "データグリッドヘッダークリック時(ソート時) Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv022LMS030F010_Sorted", "データグリッドヘッダークリック時(ソート時) Start")
         Try
             ' The per-cell colours and the row filter are applied again after every sort.
             Call ColorSet()
@@ -320,7 +320,7 @@ Public Class LMS030F010
     ''' 管理状況-複写処理
     ''' </summary>
     Private Sub btn033LMS030F010_Click(sender As System.Object, e As System.EventArgs) Handles btn033LMS030F010.Click
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "btn033LMS030F010_Click", "管理状況-複写処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "btn033LMS030F010_Click", "管理状況-複写処理 Start")
         Try
 
             ' Copy needs both the lending item and the target managed item. Confirmation defaults
@@ -365,7 +365,7 @@ Public Class LMS030F010
     ''' 管理物コンボ検索ボタンクリック
     ''' </summary>
     Private Sub btn028LMS030F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn028LMS030F010.Click
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NomalLog, "btn028LMS030F010_Click", "管理物ボタンクリックイベント")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "btn028LMS030F010_Click", "管理物ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
             Call SearchMNGITEM_GRP()
@@ -381,7 +381,7 @@ Public Class LMS030F010
     ''' 管理物グループ検索
     ''' </summary>
     Private Sub SearchMNGITEM_GRP()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
         Try
             ' A new search form is created on every call. Its result comes back through rcvData
             ' under the key C_BRIVIVEL240F010_ID.
@@ -402,7 +402,7 @@ Public Class LMS030F010
     ''' 管理物管理状況追加・更新処理
     ''' </summary>
     Private Sub UpdProc()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "UpdProc", "管理物管理状況追加・更新処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "UpdProc", "管理物管理状況追加・更新処理 Start")
         Try
 
             '入力チェック
@@ -433,7 +433,7 @@ Public Class LMS030F010
     ''' 入力チェック
     ''' </summary>
     Private Function ChkData() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "ChkData", "入力チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "ChkData", "入力チェック Start")
 
         Dim cliMNGITEMMNGSTATUS As New BRIVIVEL.clsLTM_MNGITEMMNGSTATUS
         Dim data As DataTable = Nothing
@@ -517,7 +517,7 @@ Public Class LMS030F010
     ''' 管理物管理状況追加・更新処理
     ''' </summary>
     Private Sub UpdLTM_MNGITEMMNGSTATUS()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "UpdLTM_MNGITEMMNGSTATUS", "管理物管理状況マスタ更新 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "UpdLTM_MNGITEMMNGSTATUS", "管理物管理状況マスタ更新 Start")
 
         Dim data As New ArrayList
 
@@ -625,7 +625,7 @@ Public Class LMS030F010
         Catch ex As Exception
 
             If cliDB.statTran Then
-                cliDB.ctlTran(TELREMEX.clsDB.eTranCtl.RollBack)
+                cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
             End If
             Throw
 
@@ -647,7 +647,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <return>結果を戻す</return>
     Private Function DelProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "DelProc", "管理物管理状況削除処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "DelProc", "管理物管理状況削除処理 Start")
         Try
 
             ' Deletion needs exactly one row in the loaded grid data matching both the item and
@@ -697,7 +697,7 @@ Public Class LMS030F010
     ''' 管理物管理状況マスタ削除
     ''' </summary>
     Private Sub DelLTM_MNGITEMMNGSTATUS()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "DelLTM_MNGITEMMNGSTATUS", "管理物管理状況マスタ削除 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "DelLTM_MNGITEMMNGSTATUS", "管理物管理状況マスタ削除 Start")
 
         Dim intcnt As Integer
         Dim cliDB As TELREMEX.clsDB
@@ -706,7 +706,7 @@ Public Class LMS030F010
             cliDB = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
             ' The delete runs in its own transaction and is committed even when no row matched.
-            cliDB.ctlTran(TELREMEX.clsDB.eTranCtl.Start)
+            cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
             'データ削除
             cliDB.setSQL("DELETE FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD AND MNGSTATUS_CD=@MNGSTATUS_CD")
@@ -717,7 +717,7 @@ Public Class LMS030F010
             cliDB.setVal("@MNGSTATUS_CD", txt005LMS030F010.Text)
             intcnt = cliDB.execNonQuery(False)
 
-            cliDB.ctlTran(TELREMEX.clsDB.eTranCtl.Commit)
+            cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
 
             '削除件数チェック
             If intcnt <> 1 Then
@@ -726,7 +726,7 @@ Public Class LMS030F010
 
         Catch ex As Exception
             If cliDB.statTran Then
-                cliDB.ctlTran(TELREMEX.clsDB.eTranCtl.RollBack)
+                cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
             End If
             Throw
         Finally
@@ -744,7 +744,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SelLTM_MNGITEMMNGSTATUS()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "SelLTM_MNGITEMMNGSTATUS", "管理物管理状況マスタ表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "SelLTM_MNGITEMMNGSTATUS", "管理物管理状況マスタ表示 Start")
 
         Try
             '一覧が選択されていなければ終了
@@ -821,7 +821,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <param name="pValue"></param>
     Private Function chkNULL(ByVal pValue) As String
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "chkNULL", "DBNULL対応 START")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "chkNULL", "DBNULL対応 START")
         Try
             ' DBNull becomes an empty string, so the input boxes never receive DBNull.
             If Convert.DBNull.Equals(pValue) Then
@@ -840,7 +840,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <param name="pValue"></param>
     Private Function chkcolorCD_NULL(ByVal pValue) As Integer
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "chkcolorCD_NULL", "色コードNULL対応 START")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "chkcolorCD_NULL", "色コードNULL対応 START")
         Try
             ' DBNull gives 0. Any other value must be integer text, or Int32.Parse throws.
             If Convert.DBNull.Equals(pValue) Then
@@ -860,7 +860,7 @@ Public Class LMS030F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getAllMngItemMngStatus() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "getAllMngItemMngStatus", "管理物管理状況一覧 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "getAllMngItemMngStatus", "管理物管理状況一覧 Start")
         Dim dtbResult As DataTable = New DataTable
 
         Try
@@ -908,7 +908,7 @@ Public Class LMS030F010
     ''' 各入力項目クリア処理
     ''' </summary>
     Private Sub delInput()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "delInput", "各入力項目クリア処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "delInput", "各入力項目クリア処理 Start")
         Try
             ' The managed item and lending item combos are kept, so another status of the same
             ' item can be entered.
@@ -930,7 +930,7 @@ Public Class LMS030F010
     ''' 全入力項目クリア処理
     ''' </summary>
     Private Sub delInputAll()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "delInputAll", "全入力項目クリア処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "delInputAll", "全入力項目クリア処理 Start")
         Try
             cmb002LMS030F010.Text = Nothing
             txt005LMS030F010.Text = Nothing
@@ -955,7 +955,7 @@ Public Class LMS030F010
     ''' 各入力項目表示
     ''' </summary>
     Private Sub setColor()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "setColor", "各入力項目表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "setColor", "各入力項目表示 Start")
         Try
             If Not dgv022LMS030F010.DataSource Is Nothing Then
                 Dim data As DataTable = MngItem_ColerCode
@@ -983,7 +983,7 @@ Public Class LMS030F010
     ''' 各入力項目表示
     ''' </summary>
     Private Sub setInput()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "setInput", "各入力項目表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "setInput", "各入力項目表示 Start")
         Try
             If Not dgv022LMS030F010.DataSource Is Nothing Then
                 Dim data As DataTable = CType(dgv022LMS030F010.DataSource, DataTable)
@@ -1027,7 +1027,7 @@ Public Class LMS030F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getColorCode() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "getColorCode", "管理物カラーコード取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "getColorCode", "管理物カラーコード取得 Start")
         Dim dtbResult As DataTable = New DataTable
 
         Try
@@ -1057,7 +1057,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <return>結果を戻す</return>
     Private Function chkDataCount() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "chkDataCount", "データの有無チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "chkDataCount", "データの有無チェック Start")
         Try
             ' Without a data source the function reaches its end and returns the Boolean default,
             ' False.
@@ -1083,7 +1083,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <param name="pValueMngItem"></param>
     Private Sub setDgvRowVisible(ByVal pValueMngItem As String)
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "setDgvRowVisible", "一覧の行制御 START")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "setDgvRowVisible", "一覧の行制御 START")
 
         Try
             ' The current cell is cleared first because a DataGridView throws when the row holding
@@ -1129,7 +1129,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <returns></returns>
     Private Function getGridCount() As Integer
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "getGridCount", "グリッドの選択レコード取得 Start")
         Try
             Dim num As Integer = 0
             Dim pValueMngItemCd As String
@@ -1165,7 +1165,7 @@ Public Class LMS030F010
     ''' <param name="selectNo">行番号</param>
     ''' <param name="Prc">0は追加処理,1は削除処理</param>
     Private Sub selGridRecord(ByVal selectNo As Integer, ByVal Prc As Integer)
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "selGridRecord", "グリッドのレコード選択処理 Start")
         Try
             Dim num As Integer
 
@@ -1209,7 +1209,7 @@ Public Class LMS030F010
     ''' highlighted row still shows them.
     ''' </summary>
     Private Sub ColorSet()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "ColorSet", "データグリッドを色コードの選択色に設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "ColorSet", "データグリッドを色コードの選択色に設定 Start")
         Try
             Dim colCnt_sp As Integer
 
@@ -1231,7 +1231,7 @@ Public Class LMS030F010
     ''' MTM_貸出物管理状況マスタからLTM_管理物管理状況マスタへ複写
     ''' </summary>
     Private Sub copyLTM_LENDITEMMNGSTATUS()
-        log(TELREMEX.clsSysMst.logLevel.WarningLog, "copyLTM_LENDITEMMNGSTATUS", "MTM_貸出物管理状況マスタからLTM_管理物管理状況マスタへ複写 Start")
+        log(TELREMEX.clsSysMst.logLevel.ERR, "copyLTM_LENDITEMMNGSTATUS", "MTM_貸出物管理状況マスタからLTM_管理物管理状況マスタへ複写 Start")
 
         Dim intCnt As Integer
         Dim cliDB As TELREMEX.clsDB
@@ -1241,7 +1241,7 @@ Public Class LMS030F010
             With cliDB
 
                 '▼▼▼トランザクション開始
-                .ctlTran(TELREMEX.clsDB.eTranCtl.Start)
+                .ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
                 '▼▼▼
 
                 'LTM_MNGITEMMNGSTATUSから対象管理物コード分を削除
@@ -1291,13 +1291,13 @@ Public Class LMS030F010
                 intCnt = .execNonQuery(False)
 
                 '▼▼▼トランザクション終了
-                .ctlTran(TELREMEX.clsDB.eTranCtl.Commit)
+                .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
                 '▼▼▼
 
             End With
 
         Catch ex As Exception
-            If cliDB.statTran = True Then cliDB.ctlTran(TELREMEX.clsDB.eTranCtl.RollBack)
+            If cliDB.statTran = True Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
             Throw
         Finally
             If cliDB Is Nothing = False Then
@@ -1312,7 +1312,7 @@ Public Class LMS030F010
 #Region "キー押下処理"
 
     Public Overrides Function F1KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "F1KeyProc", "Ｆ１キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F1KeyProc", "Ｆ１キー押下処理 Start")
 
         Try
             'Ｆ１キー押下
@@ -1333,7 +1333,7 @@ Public Class LMS030F010
     End Function
 
     Public Overrides Function F7KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             'Ｆ７キー押下
@@ -1351,7 +1351,7 @@ Public Class LMS030F010
     End Function
 
     Public Overrides Function F5KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
             'Ｆ５キー押下
@@ -1369,7 +1369,7 @@ Public Class LMS030F010
     End Function
 
     Public Overrides Function EnterProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.NomalLog, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try
 
@@ -1407,7 +1407,7 @@ Public Class LMS030F010
     ''' </summary>
     ''' <param name="ret">戻り値の格納先ディクショナリ</param>
     Public Overrides Sub rcvData(ByVal ret As TELREMEX.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NomalLog, "rcvData", "子画面処理後の処理")
+        CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "rcvData", "子画面処理後の処理")
 
         Dim cliCom As BRIVIVEL.clsCom
 

@@ -2,7 +2,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports XCM.clsCATCH
 Imports XCM.clsDataGridView
-Imports XCM.clsReport
+Imports BRIVIVEL.clsReport
 Imports XCM.clsComboBox
 
 
@@ -45,7 +45,7 @@ Public Class LMS040F010
             Exit Sub
         End If
 
-        log(clsSysMst.logLevel.DEBUG, "LMS040F010_Load", "管理物保管場所マスタ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.DBG, "LMS040F010_Load", "管理物保管場所マスタ画面＿初期設定 Start")
 
         Try
 
@@ -126,7 +126,7 @@ Public Class LMS040F010
     ''' <param name="e">FormClosingEventArgs</param>
     ''' <remarks></remarks>
     Private Sub LMS040F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "LMS040F010_FormClosing", "管理物保管場所マスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.DBG, "LMS040F010_FormClosing", "管理物保管場所マスタ画面＿閉じる Start")
 
         Try
             'クローズ中フラグON
@@ -163,7 +163,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub btn006LMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006LMS000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn006LMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn006LMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             '管理物追加
@@ -179,7 +179,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub btn007LMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007LMS000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn007LMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn007LMS000F010_Click", "削除ボタンクリック Start")
 
         Try
             DelProc()
@@ -194,7 +194,7 @@ Public Class LMS040F010
     ''' <param name="e">DataGridViewCellEventArgs</param>
     ''' <remarks></remarks>
     Private Sub dgv015LMS040F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016LMS040F010.CellDoubleClick
-        log(clsSysMst.logLevel.DEBUG, "dgv015LMS040F010_CellContentClick", "管理物保管場所一覧データグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.DBG, "dgv015LMS040F010_CellContentClick", "管理物保管場所一覧データグリッドダブルクリック Start")
 
         Try
             ' Header clicks report index -1.
@@ -219,7 +219,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub cmb002LMS040F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002LMS040F010.GotFocus
-        log(clsSysMst.logLevel.DEBUG, "cmb002LMS040F010_GotFocus", "管理物コードフォーカス Start")
+        log(clsSysMst.logLevel.DBG, "cmb002LMS040F010_GotFocus", "管理物コードフォーカス Start")
 
         Try
             MngItem_tmp = cmb002LMS040F010.Text
@@ -234,7 +234,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub cmb002LMS040F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002LMS040F010.Validated
-        log(clsSysMst.logLevel.DEBUG, "cmb002LMS040F010_Validated", "管理物コンボ選択 Start")
+        log(clsSysMst.logLevel.DBG, "cmb002LMS040F010_Validated", "管理物コンボ選択 Start")
 
         Try
             ' Only a real change of item since focus clears the inputs and refilters. Tabbing
@@ -262,7 +262,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub btn027LMS040F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn027LMS040F010.Click
-        log(clsSysMst.logLevel.INFO, "btn027LMS040F010_Click", "保管場所-複写ボタン処理 Start")
+        log(clsSysMst.logLevel.NRM, "btn027LMS040F010_Click", "保管場所-複写ボタン処理 Start")
 
         Try
             With cmb002LMS040F010
@@ -315,7 +315,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub txt005LMS040F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt005LMS040F010.GotFocus
-        log(clsSysMst.logLevel.DEBUG, "txt005LMS040F010_GotFocus", "管理物保管場所コードフォーカス Start")
+        log(clsSysMst.logLevel.DBG, "txt005LMS040F010_GotFocus", "管理物保管場所コードフォーカス Start")
 
         Try
             MngItemKeepLct_tmp = txt005LMS040F010.Text
@@ -330,7 +330,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub txt005LMS040F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt005LMS040F010.Validated
-        log(clsSysMst.logLevel.DEBUG, "txt005LMS040F010_Validated", "管理物保管場所入力 Start")
+        log(clsSysMst.logLevel.DBG, "txt005LMS040F010_Validated", "管理物保管場所入力 Start")
 
         Try
             ' The comparison ignores case, kana type and width, so changing "ａ１" to "A1" counts as
@@ -359,7 +359,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub dgv016LMS040F010_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv016LMS040F010.Sorted
-        log(clsSysMst.logLevel.DEBUG, "dgv022LMS030F010_Sorted", "データグリッドヘッダークリック時(ソート時) Start")
+        log(clsSysMst.logLevel.DBG, "dgv022LMS030F010_Sorted", "データグリッドヘッダークリック時(ソート時) Start")
 
         Try
             '一覧の行制御
@@ -375,7 +375,7 @@ Public Class LMS040F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub btn001LMS040F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn001LMS040F010.Click
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DEBUG, "btn001LMS040F010_Click", "管理物ボタンクリックイベント")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "btn001LMS040F010_Click", "管理物ボタンクリックイベント")
         Try
             ' The cursor is reset in Finally even when the search fails.
             Me.Cursor = Cursors.WaitCursor
@@ -393,7 +393,7 @@ Public Class LMS040F010
     ''' <remarks></remarks>
     Private Sub SearchMNGITEM_GRP()
 
-        log(clsSysMst.logLevel.INFO, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
+        log(clsSysMst.logLevel.NRM, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
 
         Try
             '初期化
@@ -414,7 +414,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.INFO, "UpdProc", "管理物保管場所追加・更新処理 Start")
+        log(clsSysMst.logLevel.NRM, "UpdProc", "管理物保管場所追加・更新処理 Start")
 
         Try
             '入力チェック
@@ -446,7 +446,7 @@ Public Class LMS040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
-        log(clsSysMst.logLevel.INFO, "ChkData", "入力チェック Start")
+        log(clsSysMst.logLevel.NRM, "ChkData", "入力チェック Start")
 
         Dim result As Boolean = False
         ' This is the keep-location access class, not a connection.
@@ -537,7 +537,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdLTM_MNGITEMKEEPLCT()
-        log(clsSysMst.logLevel.INFO, "UpdLTM_MNGITEMKEEPLCT", "管理物保管場所マスタ更新 Start")
+        log(clsSysMst.logLevel.NRM, "UpdLTM_MNGITEMKEEPLCT", "管理物保管場所マスタ更新 Start")
 
         Dim RecCnt As Integer
 
@@ -628,7 +628,7 @@ Public Class LMS040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Private Function DelProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "DelProc", "管理物保管場所削除処理 Start")
+        log(clsSysMst.logLevel.NRM, "DelProc", "管理物保管場所削除処理 Start")
 
         Dim result As Boolean
         Dim RecCnt As Integer
@@ -646,7 +646,7 @@ Public Class LMS040F010
 
                     Using db As New clsDB(clsSysMst.ctlConfigData)
                         'トランザクション開始
-                        db.ctlTran(clsDB.enTranCtl.TRAN_START)
+                        db.ctlTran(clsDB.Enum_TranMode.Begin)
                         Try
                             '管理物保管場所マスタレコード削除処理
                             DelLTM_MNGITEMKEEPLCT(db)
@@ -655,10 +655,10 @@ Public Class LMS040F010
                             '貸出目的別保管場所マスタレコード削除処理
                             DelLTM_LENDAIM_KEEPLCT(db)
                             'コミット
-                            db.ctlTran(clsDB.enTranCtl.TRAN_COMMITT)
+                            db.ctlTran(clsDB.Enum_TranMode.Commit)
 
                         Catch ex As Exception
-                            db.ctlTran(clsDB.enTranCtl.TRAN_ROLLBACK)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack)
                             Throw
                         End Try
                     End Using
@@ -699,7 +699,7 @@ Public Class LMS040F010
     ''' <param name="db">clsDB</param>
     ''' <remarks></remarks>
     Private Sub DelLTM_MNGITEMKEEPLCT(ByVal db As clsDB)
-        log(clsSysMst.logLevel.INFO, "DelLTM_MNGITEMKEEPLCT", "管理物保管場所マスタ削除 Start")
+        log(clsSysMst.logLevel.NRM, "DelLTM_MNGITEMKEEPLCT", "管理物保管場所マスタ削除 Start")
         Try
             ' The key comes from the combo and code box, not from the grid row. chkDataCount has
             ' confirmed the pair exists in the grid table.
@@ -721,7 +721,7 @@ Public Class LMS040F010
     ''' <param name="db">db</param>
     ''' <remarks></remarks>
     Private Sub DelLTM_LENDAIM_KEEPLCT(ByVal db As clsDB)
-        log(clsSysMst.logLevel.INFO, "DelLTM_LENDAIM_KEEPLCT", "貸出目的別保管場所マスタ削除 Start")
+        log(clsSysMst.logLevel.NRM, "DelLTM_LENDAIM_KEEPLCT", "貸出目的別保管場所マスタ削除 Start")
 
         Try
             ' Uses the same key as the keep-location delete, so the matching lending-aim rows go
@@ -746,7 +746,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SelLTM_MNGITEMKEEPLCT()
-        log(clsSysMst.logLevel.INFO, "SelLTM_MNGITEMKEEPLCT", "管理物保管場所マスタ表示 Start")
+        log(clsSysMst.logLevel.NRM, "SelLTM_MNGITEMKEEPLCT", "管理物保管場所マスタ表示 Start")
         Try
             '一覧のレコードがない場合
             If (dgv016LMS040F010.CurrentCell Is Nothing OrElse dgv016LMS040F010.CurrentCell.ColumnIndex < 0) OrElse _
@@ -791,7 +791,7 @@ Public Class LMS040F010
     ''' <returns>String</returns>
     ''' <remarks></remarks>
     Private Function chkNULL(ByVal pValue As Object) As String
-        log(clsSysMst.logLevel.INFO, "chkNULL", "DBNULL対応 START")
+        log(clsSysMst.logLevel.NRM, "chkNULL", "DBNULL対応 START")
         Try
             ' SQL NULL arrives as DBNull and becomes an empty string.
             If Convert.DBNull.Equals(pValue) Then
@@ -809,7 +809,7 @@ Public Class LMS040F010
     ''' <returns>DataTable</returns>
     ''' <remarks></remarks>
     Private Function getAllMngItemKeepLct() As DataTable
-        log(clsSysMst.logLevel.INFO, "getAllMngItemKeepLct", "管理物保管場所一覧 Start")
+        log(clsSysMst.logLevel.NRM, "getAllMngItemKeepLct", "管理物保管場所一覧 Start")
 
         Dim dt As New DataTable
         Try
@@ -832,7 +832,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub delInput()
-        log(clsSysMst.logLevel.INFO, "delInput", "各入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.NRM, "delInput", "各入力項目クリア処理 Start")
         Try
             ' The item and copy-source combos keep their values, so the grid filter stays.
             txt005LMS040F010.Text = Nothing
@@ -851,7 +851,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub delInputAll()
-        log(clsSysMst.logLevel.INFO, "delInputAll", "全入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.NRM, "delInputAll", "全入力項目クリア処理 Start")
         Try
             ' Unlike delInput, this also clears the item and copy-source combos.
             cmb002LMS040F010.Text = Nothing
@@ -872,7 +872,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setInput()
-        log(clsSysMst.logLevel.INFO, "setInput", "各入力項目表示 Start")
+        log(clsSysMst.logLevel.NRM, "setInput", "各入力項目表示 Start")
 
         Dim drt() As DataRow    'DataRow
 
@@ -915,7 +915,7 @@ Public Class LMS040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Private Function chkDataCount() As Boolean
-        log(clsSysMst.logLevel.INFO, "chkDataCount", "データの有無チェック Start")
+        log(clsSysMst.logLevel.NRM, "chkDataCount", "データの有無チェック Start")
 
         Dim drt() As DataRow
         Dim dtwk As DataTable
@@ -957,7 +957,7 @@ Public Class LMS040F010
         Dim dgvr As DataGridViewRow
         Dim dr As DataRow       'datarow
 
-        log(clsSysMst.logLevel.INFO, "setDgvRowVisible", "一覧の行制御 START")
+        log(clsSysMst.logLevel.NRM, "setDgvRowVisible", "一覧の行制御 START")
 
         Try
             'カレント解除
@@ -1003,7 +1003,7 @@ Public Class LMS040F010
     ''' <returns>Integer</returns>
     ''' <remarks></remarks>
     Private Function getGridCount() As Integer
-        log(clsSysMst.logLevel.INFO, "getGridCount", "ググリッドの選択レコード取得 Start")
+        log(clsSysMst.logLevel.NRM, "getGridCount", "ググリッドの選択レコード取得 Start")
         Dim retCount As Integer 'INT変数定義
 
 
@@ -1043,7 +1043,7 @@ Public Class LMS040F010
     ''' <param name="Prc">Integer　(0:登録処理 1:削除処理)</param>
     ''' <remarks></remarks>
     Private Sub selGridRecord(Optional ByVal selectNo As Integer = 0, Optional ByVal Prc As Integer = 0)
-        log(clsSysMst.logLevel.INFO, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(clsSysMst.logLevel.NRM, "selGridRecord", "グリッドのレコード選択処理 Start")
         Try
             Select Case Prc
                 Case 0
@@ -1106,7 +1106,7 @@ Public Class LMS040F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Function copyLTM_LENDITEMKEEPLCT() As Boolean
-        log(clsSysMst.logLevel.INFO, "copyLTM_LENDITEMKEEPLCT", "MTM_貸出物保管場所マスタからLTM_管理物保管場所マスタへ複写 Start")
+        log(clsSysMst.logLevel.NRM, "copyLTM_LENDITEMKEEPLCT", "MTM_貸出物保管場所マスタからLTM_管理物保管場所マスタへ複写 Start")
 
         Dim RecCnt As Integer
         Try
@@ -1115,7 +1115,7 @@ Public Class LMS040F010
                     With db
 
                         'トランザクション開始
-                        .ctlTran(clsDB.enTranCtl.TRAN_START)
+                        .ctlTran(clsDB.Enum_TranMode.Begin)
 
                         '選択している管理物コードで登録されているレコードを削除する
                         .setSQL("DELETE FROM LTM_MNGITEMKEEPLCT WHERE MNGITEM_CD =@MNGITEM_CD")
@@ -1127,14 +1127,14 @@ Public Class LMS040F010
                             '既にデータが存在した場合
                             If confMsg("Q0005", MessageBoxDefaultButton.Button2, New String() {"既にデータが存在します。複写", Nothing}) = MsgBoxResult.No Then
                                 'メッセージボックスで「いいえ」選択時
-                                db.ctlTran(clsDB.enTranCtl.TRAN_ROLLBACK)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                 Return False
                             End If
                         Else
                             'データが存在しない場合
                             If confMsg("Q0005", MessageBoxDefaultButton.Button2, New String() {"複写", Nothing}) = MsgBoxResult.No Then
                                 'メッセージボックスで「いいえ」選択時
-                                db.ctlTran(clsDB.enTranCtl.TRAN_ROLLBACK)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack)
                                 Return False
                             End If
                         End If
@@ -1182,7 +1182,7 @@ Public Class LMS040F010
                         RecCnt = .execNonQuery()
 
                         'コミット
-                        .ctlTran(clsDB.enTranCtl.TRAN_COMMITT)
+                        .ctlTran(clsDB.Enum_TranMode.Commit)
                         ' Returns True even when the lending item has no keep locations. In that
                         ' case the commit leaves the managed item with none.
                         Return True
@@ -1190,7 +1190,7 @@ Public Class LMS040F010
                 Catch ex As Exception
                     ' Rolls back only while a transaction is still open, so a failure in starting
                     ' it does not lead to a rollback call.
-                    If db.statTran() Then db.ctlTran(clsDB.enTranCtl.TRAN_ROLLBACK)
+                    If db.statTran() Then db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     Throw
                 End Try
 
@@ -1207,7 +1207,7 @@ Public Class LMS040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Public Overrides Function F1KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F1KeyProc", "Ｆ１キー押下処理 Start")
+        log(clsSysMst.logLevel.DBG, "F1KeyProc", "Ｆ１キー押下処理 Start")
         Try
             '共通処理
             MyBase.F1KeyProc()
@@ -1229,7 +1229,7 @@ Public Class LMS040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             '共通処理
@@ -1250,7 +1250,7 @@ Public Class LMS040F010
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
             '共通処理
@@ -1270,7 +1270,7 @@ Public Class LMS040F010
     ''' <returns>Boolean</returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(clsSysMst.logLevel.DBG, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try
             ' Enter in the grid loads the current row into the inputs. Elsewhere the base handling
@@ -1297,7 +1297,7 @@ Public Class LMS040F010
     ''' <param name="de">DictionaryEntryクラス</param>
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal ret As TELREMEX.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.INFO, "rcvData", "子画面処理後の処理")
+        CType(Me.TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, "rcvData", "子画面処理後の処理")
 
         Dim cliCom As BRIVIVEL.clsCom = Nothing
 

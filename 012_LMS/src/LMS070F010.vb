@@ -51,7 +51,7 @@ Public Class LMS070F010
         If Me.IsDisposed Then
             Exit Sub
         End If
-        log(clsSysMst.logLevel.DEBUG, "LMS070F010_Load", "貸出コンボマスタ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.DBG, "LMS070F010_Load", "貸出コンボマスタ画面＿初期設定 Start")
         Try
             ' The owner must be a frmBase. FormClosing calls backForm on it.
             pFrm = DirectCast(Owner, frmBase)
@@ -126,7 +126,7 @@ Public Class LMS070F010
     End Sub
     Private Sub LMS070F010_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, "LMS070F010_FormClosing", "貸出コンボマスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.DBG, "LMS070F010_FormClosing", "貸出コンボマスタ画面＿閉じる Start")
         Try
 
             setCloseFlg()
@@ -171,7 +171,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub btn006LMS000F010_Click(sender As Object, e As EventArgs) Handles btn006LMS000F010.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btn006LMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn006LMS000F010_Click", "保存ボタンクリック Start")
         Try
             UpdProc()
 
@@ -185,7 +185,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub btn007LMS000F010_Click(sender As Object, e As EventArgs) Handles btn007LMS000F010.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btn007LMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn007LMS000F010_Click", "削除ボタンクリック Start")
         Try
 
             DelProc()
@@ -200,7 +200,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub dgv017LMS070F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv017LMS070F010.CellDoubleClick
 
-        log(clsSysMst.logLevel.DEBUG, "dgv017LMS070F010_CellDoubleClick", "貸出コンボデータグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.DBG, "dgv017LMS070F010_CellDoubleClick", "貸出コンボデータグリッドダブルクリック Start")
         Try
             ' A header double-click gives an index of -1.
             If e.RowIndex <= -1 OrElse e.ColumnIndex <= -1 Then
@@ -235,7 +235,7 @@ Public Class LMS070F010
 
     Private Sub rdo002LMS070F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo002LMS070F010.CheckedChanged
 
-        log(clsSysMst.logLevel.DEBUG, "rdo002LMS070F010_CheckedChanged", "管理物ラジオボタン選択 Start")
+        log(clsSysMst.logLevel.DBG, "rdo002LMS070F010_CheckedChanged", "管理物ラジオボタン選択 Start")
 
         Dim cmbSort As New DataTable
         Try
@@ -280,7 +280,7 @@ Public Class LMS070F010
 
     Private Sub rdo005LMS070F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo005LMS070F010.CheckedChanged
 
-        log(clsSysMst.logLevel.DEBUG, "rdo005LMS070F010_CheckedChanged", "貸出ラジオボタン選択 Start")
+        log(clsSysMst.logLevel.DBG, "rdo005LMS070F010_CheckedChanged", "貸出ラジオボタン選択 Start")
 
         Try
 
@@ -312,7 +312,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub cmb003LMS070F010_GotFocus(sender As Object, e As EventArgs) Handles cmb003LMS070F010.GotFocus
 
-        log(clsSysMst.logLevel.DEBUG, "cmb003LMS070F010_GotFocus", "管理物コードフォーカス Start")
+        log(clsSysMst.logLevel.DBG, "cmb003LMS070F010_GotFocus", "管理物コードフォーカス Start")
         Try
 
             MngItem_tmp = cmb003LMS070F010.Text                       '管理物コード
@@ -326,7 +326,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub cmb003LMS070F010_Validated(sender As Object, e As EventArgs) Handles cmb003LMS070F010.Validated
 
-        log(clsSysMst.logLevel.DEBUG, "cmb003LMS070F010_Validated", "管理物コンボ選択 Start")
+        log(clsSysMst.logLevel.DBG, "cmb003LMS070F010_Validated", "管理物コンボ選択 Start")
 
         Try
 
@@ -359,7 +359,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub cmb007LMS070F010_GotFocus(sender As Object, e As EventArgs) Handles cmb007LMS070F010.GotFocus
 
-        log(clsSysMst.logLevel.DEBUG, "cmb007LMS070F010_GotFocus", "区分コードフォーカス Start")
+        log(clsSysMst.logLevel.DBG, "cmb007LMS070F010_GotFocus", "区分コードフォーカス Start")
         Try
             Div_CD_tmp = cmb007LMS070F010.Text        '区分コード
 
@@ -372,7 +372,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub cmb007LMS070F010_Validated(sender As Object, e As EventArgs) Handles cmb007LMS070F010.Validated
 
-        log(clsSysMst.logLevel.DEBUG, "cmb007LMS070F010_Validated", "区分コードコンボ選択 Start")
+        log(clsSysMst.logLevel.DBG, "cmb007LMS070F010_Validated", "区分コードコンボ選択 Start")
         Try
 
             ' Leaving the division empty, or unchanged, keeps the current input and filter.
@@ -398,7 +398,7 @@ Public Class LMS070F010
     '   コンボコードフォーカス時
     '------------------------------------------------------------------------------------------------------
     Private Sub txt010LMS070F010_GotFocus(sender As Object, e As EventArgs) Handles txt010LMS070F010.GotFocus
-        log(clsSysMst.logLevel.DEBUG, "txt010LMS070F010_GotFocus", "コンボコードフォーカス Start")
+        log(clsSysMst.logLevel.DBG, "txt010LMS070F010_GotFocus", "コンボコードフォーカス Start")
 
         Try
             Cmb_CD_tmp = txt010LMS070F010.Text        'コンボコード
@@ -412,7 +412,7 @@ Public Class LMS070F010
     '-----------------------------------------------------------------------------------------------------
     Private Sub txt010LMS070F010_Validated(sender As Object, e As EventArgs) Handles txt010LMS070F010.Validated
 
-        log(clsSysMst.logLevel.DEBUG, "txt010LMS070F010_Validated", "コンボコード入力 Start")
+        log(clsSysMst.logLevel.DBG, "txt010LMS070F010_Validated", "コンボコード入力 Start")
 
         Try
 
@@ -460,7 +460,7 @@ Public Class LMS070F010
     '管理物グループ検索
     '-----------------------------------------------------------------------------------------------------
     Private Sub btn019LMS070F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn019LMS070F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn019LMS070F010_Click", "管理物グループ検索ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn019LMS070F010_Click", "管理物グループ検索ボタンクリック Start")
 
         Try
             SearchMNGITEM_GRP()
@@ -478,7 +478,7 @@ Public Class LMS070F010
 
     Private Sub btn024LMS070F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn024LMS070F010.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btn024LMS070F010_Click", "複写ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn024LMS070F010_Click", "複写ボタンクリック Start")
 
         Try
 
@@ -496,7 +496,7 @@ Public Class LMS070F010
     '   データ追加・更新
     '------------------------------------------------------------------------------------------------------
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.TRACE, "UpdProc", "貸出コンボ追加・更新処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "貸出コンボ追加・更新処理 Start")
 
         Try
 
@@ -536,7 +536,7 @@ Public Class LMS070F010
     '---------------------------------------------------
     Private Function ChkData() As Boolean
 
-        log(clsSysMst.logLevel.TRACE, "ChkData", "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック Start")
 
         Dim flgChkData As Boolean = False
 
@@ -596,7 +596,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub UpdLTM_LENDCMB()
 
-        log(clsSysMst.logLevel.TRACE, "UpdLTM_LENDCMB", "貸出コンボマスタ更新 Start")
+        log(clsSysMst.logLevel.DBG, "UpdLTM_LENDCMB", "貸出コンボマスタ更新 Start")
 
         Dim maxCnt As Integer
 
@@ -729,7 +729,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Function DelProc() As Boolean
 
-        log(clsSysMst.logLevel.TRACE, "DelProc", "貸出コンボ削除処理 Start")
+        log(clsSysMst.logLevel.DBG, "DelProc", "貸出コンボ削除処理 Start")
 
         Try
 
@@ -785,7 +785,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub DelLTM_LENDCMB()
 
-        log(clsSysMst.logLevel.TRACE, "DelLTM_LENDCMB", "貸出コンボマスタ削除 Start")
+        log(clsSysMst.logLevel.DBG, "DelLTM_LENDCMB", "貸出コンボマスタ削除 Start")
 
         Dim rtn As Integer
 
@@ -842,7 +842,7 @@ Public Class LMS070F010
     '指定した管理物グループの検索
     '------------------------------------------------------------------------------------------------------
     Private Sub SearchMNGITEM_GRP()
-        log(clsSysMst.logLevel.TRACE, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
+        log(clsSysMst.logLevel.DBG, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
 
         Try
             ' Item search is only offered in managed-item mode. In lending mode the item code is
@@ -869,7 +869,7 @@ Public Class LMS070F010
     '貸出コンボマスタ表示
     '------------------------------------------------------------------------------------------------------
     Private Sub SelLTM_LENDCMB()
-        log(clsSysMst.logLevel.TRACE, "SelLTM_LENDCMB", "貸出コンボマスタ表示 Start")
+        log(clsSysMst.logLevel.DBG, "SelLTM_LENDCMB", "貸出コンボマスタ表示 Start")
 
         Try
             '選択チェック
@@ -951,7 +951,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Function chkNULL(ByVal pValue As Object) As String
 
-        log(clsSysMst.logLevel.TRACE, "chkNULL", "DBNULL対応 START")
+        log(clsSysMst.logLevel.DBG, "chkNULL", "DBNULL対応 START")
 
         Try
             If Convert.IsDBNull(pValue) Then
@@ -970,7 +970,7 @@ Public Class LMS070F010
     '   区分１・区分２コンボカットオーバー（外部への切出不可）
     '------------------------------------------------------------------------------------------------------
     Private Sub SelDivCD_Mng()
-        log(clsSysMst.logLevel.TRACE, "SelDivCD_Mng", "区分コード表示処理(管理物) Start")
+        log(clsSysMst.logLevel.DBG, "SelDivCD_Mng", "区分コード表示処理(管理物) Start")
 
         Dim cmbSourceRows() As DataRow
         Dim cmbSourceRow As DataRow
@@ -1017,7 +1017,7 @@ Public Class LMS070F010
     '   区分１・区分２コンボカットオーバー（外部への切出不可）
     '------------------------------------------------------------------------------------------------------
     Private Sub SelDivCD_Lend()
-        log(clsSysMst.logLevel.TRACE, "SelDivCD_Lend", "区分コード表示処理(貸出) Start")
+        log(clsSysMst.logLevel.DBG, "SelDivCD_Lend", "区分コード表示処理(貸出) Start")
 
         Dim cmbSourceRows() As DataRow
         Dim cmbSourceRow As DataRow
@@ -1061,7 +1061,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Function getAllLendCmb() As DataTable
 
-        log(clsSysMst.logLevel.TRACE, "getAllLendCmb", "貸出コンボ一覧 Start")
+        log(clsSysMst.logLevel.DBG, "getAllLendCmb", "貸出コンボ一覧 Start")
 
         Dim dt As New DataTable
 
@@ -1094,7 +1094,7 @@ Public Class LMS070F010
     '管理物コード用データ格納
     '-----------------------------------------------------------------------------------------------------
     Private Function getMngCmb() As DataTable
-        log(clsSysMst.logLevel.TRACE, "getMngCmb", "管理物コードコンボ表示用データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMngCmb", "管理物コードコンボ表示用データ取得 Start")
 
         Dim dt As New DataTable
 
@@ -1122,7 +1122,7 @@ Public Class LMS070F010
     '------------------------------------------------------------------------------------------------------
     Private Sub delInput()
 
-        log(clsSysMst.logLevel.TRACE, "delInput", "主キー以外の入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.DBG, "delInput", "主キー以外の入力項目クリア処理 Start")
 
         Try
 
@@ -1142,7 +1142,7 @@ Public Class LMS070F010
     '----------------------------------------------------------------------------------------------------
     Private Sub delInput_cmb()
 
-        log(clsSysMst.logLevel.TRACE, "delInput", "主キー以外の入力項目クリア処理(管理物コード入力時) Start")
+        log(clsSysMst.logLevel.DBG, "delInput", "主キー以外の入力項目クリア処理(管理物コード入力時) Start")
 
         Try
 
@@ -1163,7 +1163,7 @@ Public Class LMS070F010
     '   各入力項目すべてクリア
     '----------------------------------------------------------------------------------------------------
     Private Sub delInputAll()
-        log(clsSysMst.logLevel.TRACE, "delInputAll", "全入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.DBG, "delInputAll", "全入力項目クリア処理 Start")
 
         Try
 
@@ -1192,7 +1192,7 @@ Public Class LMS070F010
     '   ラジオボタンに対応した各入力項目クリア
     '----------------------------------------------------------------------------------------------------
     Private Sub delInput_rdoSel()
-        log(clsSysMst.logLevel.TRACE, "delInput_rdoSel", "各入力項目クリア処理(ラジオボタン選択時) Start")
+        log(clsSysMst.logLevel.DBG, "delInput_rdoSel", "各入力項目クリア処理(ラジオボタン選択時) Start")
 
         Try
 
@@ -1229,7 +1229,7 @@ Public Class LMS070F010
     '   主キーをもとにグリッドのデータから対象レコード呼出
     '---------------------------------------------------------------
     Private Sub setInput()
-        log(clsSysMst.logLevel.TRACE, "setInput", "各入力項目表示 Start")
+        log(clsSysMst.logLevel.DBG, "setInput", "各入力項目表示 Start")
 
         Dim selDataRows() As DataRow        'データグリッドのビューをもとにする表示時選択データ用
         Try
@@ -1271,7 +1271,7 @@ Public Class LMS070F010
     '-------------------------------------------------------------------------------------------------------
     Private Function getCmbMngCon() As DataTable
 
-        log(clsSysMst.logLevel.TRACE, "getCmbCon", "区分コードデータ取得(管理物) Start")
+        log(clsSysMst.logLevel.DBG, "getCmbCon", "区分コードデータ取得(管理物) Start")
 
         Dim dt As New DataTable
 
@@ -1302,7 +1302,7 @@ Public Class LMS070F010
     '-------------------------------------------------------------------------------------------------------
     Private Function getCmbLendCon() As DataTable
 
-        log(clsSysMst.logLevel.TRACE, "getCmbLendCon", "区分コードデータ取得(貸出) Start")
+        log(clsSysMst.logLevel.DBG, "getCmbLendCon", "区分コードデータ取得(貸出) Start")
 
         Dim dt As New DataTable
 
@@ -1333,7 +1333,7 @@ Public Class LMS070F010
     '   データグリッド表示時にデータカウント確認
     '-------------------------------------------------------------------------------------------------------
     Private Function chkDataCount() As Boolean
-        log(clsSysMst.logLevel.TRACE, "chkDataCount", "データの有無チェック Start")
+        log(clsSysMst.logLevel.DBG, "chkDataCount", "データの有無チェック Start")
 
         Dim selDataRows() As DataRow        'データグリッドのビューをもとにする表示時選択データ用
         Try
@@ -1367,7 +1367,7 @@ Public Class LMS070F010
     '-----------------------------------------------------------------------------------------------------
     Private Sub setDgvRowVisible(ByVal pValueMngItem As String, ByVal pValueDiv As String)
 
-        log(clsSysMst.logLevel.TRACE, "setDgvRowVisible", "一覧の行制御 START")
+        log(clsSysMst.logLevel.DBG, "setDgvRowVisible", "一覧の行制御 START")
         Dim flgFlg = True
 
         Try
@@ -1446,7 +1446,7 @@ Public Class LMS070F010
     '---------------------------------------------
     Private Function getGridCount() As Integer
 
-        log(clsSysMst.logLevel.TRACE, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(clsSysMst.logLevel.DBG, "getGridCount", "グリッドの選択レコード取得 Start")
 
         Dim delBefRowCount As Integer = 0
         Dim rtnValueMng As String         '表示データの管理物コード
@@ -1493,7 +1493,7 @@ Public Class LMS070F010
     '--------------------------------------------------------------------------------
 
     Private Sub selGridRecord(ByVal selectNo As Integer, ByVal Prc As Integer)
-        log(clsSysMst.logLevel.TRACE, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(clsSysMst.logLevel.DBG, "selGridRecord", "グリッドのレコード選択処理 Start")
 
         Try
             Select Case Prc
@@ -1552,7 +1552,7 @@ Public Class LMS070F010
     Private Sub CopyFromMTM()
 
 
-        log(clsSysMst.logLevel.TRACE, "CopyFromMTM", "診療情報管理マスタデータからの複写処理 Start")
+        log(clsSysMst.logLevel.DBG, "CopyFromMTM", "診療情報管理マスタデータからの複写処理 Start")
 
         Try
             If ChkDataByLTMCopy() Then
@@ -1599,7 +1599,7 @@ Public Class LMS070F010
     '------------------------------------------------------
     Private Function ChkDataByLTMCopy() As Boolean
 
-        log(clsSysMst.logLevel.TRACE, "ChkDataByLTMCopy", "複写前の入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkDataByLTMCopy", "複写前の入力チェック Start")
 
         Dim flgChkData As Boolean = False
 
@@ -1640,7 +1640,7 @@ Public Class LMS070F010
     '---------------------------------------------------------------------------------------------
     Private Function fncLTMCopy(db As clsDB) As Boolean
 
-        log(clsSysMst.logLevel.TRACE, "fncLTMCopy", "診療科マスタからの複写開始 Start")
+        log(clsSysMst.logLevel.DBG, "fncLTMCopy", "診療科マスタからの複写開始 Start")
 
         Dim dt As DataTable = Nothing
         Dim cntUp As Integer                    '更新数
@@ -1760,7 +1760,7 @@ Public Class LMS070F010
     '関連マスタからデータ取得
     '-----------------------------------------------------------------------------------------------------
     Private Function getMTM(db As clsDB, Sql As String) As DataTable
-        log(clsSysMst.logLevel.TRACE, "getLTM", "関連マスタからのデータ取得")
+        log(clsSysMst.logLevel.DBG, "getLTM", "関連マスタからのデータ取得")
 
         Dim dt As New DataTable
 
@@ -1778,7 +1778,7 @@ Public Class LMS070F010
     '----------------------------------------------------------------------------
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
 
@@ -1799,7 +1799,7 @@ Public Class LMS070F010
     '----------------------------------------------------------------------------------------------
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
 
@@ -1820,7 +1820,7 @@ Public Class LMS070F010
     '----------------------------------------------
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(clsSysMst.logLevel.DBG, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try
 
@@ -1848,7 +1848,7 @@ Public Class LMS070F010
     End Function
 
     Public Overrides Sub rcvData(ByVal ret As frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        log(clsSysMst.logLevel.TRACE, "rcvData", "子画面処理後の処理")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理")
 
         Try
             Dim keyname As String = de.Key.ToString
@@ -1900,7 +1900,7 @@ Public Class LMS070F010
     '---------------------------------------------
     Public Overrides Function F1KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F1KeyProc", "Ｆ１キー押下処理 Start")
+        log(clsSysMst.logLevel.DBG, "F1KeyProc", "Ｆ１キー押下処理 Start")
 
         Try
             MyBase.F1KeyProc()

@@ -72,7 +72,7 @@ Public Class LMS080F010
         End If
 
         '初期イベント
-        log(clsSysMst.logLevel.Info, "LMS080F010_Load", "区分コンボ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.NRM, "LMS080F010_Load", "区分コンボ画面＿初期設定 Start")
         ' Any failure during setup is reported, and the screen is closed through CancelProc.
         Try
             '親フォームの設定
@@ -164,7 +164,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Sub LMS080F010_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         'クローズ処理
-        Call log(clsSysMst.logLevel.Info, "LMS080F010_FormClosing", "区分コンボ画面＿閉じる Start")
+        Call log(clsSysMst.logLevel.NRM, "LMS080F010_FormClosing", "区分コンボ画面＿閉じる Start")
         Try
             ' backForm(False) returns control to the owner form. Whatever happens, the Finally
             ' below releases the tables and references this screen holds.
@@ -221,7 +221,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Sub btn006LMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn006LMS000F010.Click
 
-        log(clsSysMst.logLevel.Info, "btn006LMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn006LMS000F010_Click", "保存ボタンクリック Start")
         Try
             UpdProc()
 
@@ -237,7 +237,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Sub btn007LMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn007LMS000F010.Click
 
-        log(clsSysMst.logLevel.Info, "btn007LMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn007LMS000F010_Click", "削除ボタンクリック Start")
         Try
             DelProc()
         Catch ex As Exception
@@ -252,7 +252,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn001LMS080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001LMS080F010.Click
-        log(clsSysMst.logLevel.Info, "btn001LMS080F010_Click", "管理物グループ検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn001LMS080F010_Click", "管理物グループ検索ボタンクリック Start")
         Try
             SearchMNGITEM_GRP()
         Catch ex As Exception
@@ -266,7 +266,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn027LMS080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn027LMS080F010.Click
-        log(clsSysMst.logLevel.Info, "btn027LMS080F010_Click", "区分グループ保守ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn027LMS080F010_Click", "区分グループ保守ボタンクリック Start")
         Try
             ' Division "1" opens LMS080F020 and "2" opens LMS080F030. With no division nothing
             ' opens. Their return is handled in rcvData, which reloads the group list.
@@ -294,7 +294,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn026LMS080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn026LMS080F010.Click
-        log(clsSysMst.logLevel.Info, "btn026LMS080F010_Click", "複写ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn026LMS080F010_Click", "複写ボタンクリック Start")
         Try
             CopyFromMTM()
         Catch ex As Exception
@@ -308,7 +308,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub dgv023LMS080F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016LMS080F010.CellDoubleClick
-        log(clsSysMst.logLevel.Info, "dgv023LMS080F010_CellDoubleClick", "区分データグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv023LMS080F010_CellDoubleClick", "区分データグリッドダブルクリック Start")
         Try
             ' Clicks on column headers give a row index of -1 and are ignored.
             If e.RowIndex <= -1 OrElse e.ColumnIndex <= -1 Then
@@ -333,7 +333,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb002LMS080F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002LMS080F010.GotFocus
-        log(clsSysMst.logLevel.Info, "cmb002LMS080F010_GotFocus", "管理物コードフォーカス Start")
+        log(clsSysMst.logLevel.NRM, "cmb002LMS080F010_GotFocus", "管理物コードフォーカス Start")
 
         Try
             MngItem_tmp = cmb002LMS080F010.Text
@@ -348,7 +348,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb002LMS080F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002LMS080F010.Validated
-        log(clsSysMst.logLevel.Info, "cmb002LMS080F010_Validated", "管理物コンボ選択 Start")
+        log(clsSysMst.logLevel.NRM, "cmb002LMS080F010_Validated", "管理物コンボ選択 Start")
 
         Try
             ' When the item is unchanged nothing is reloaded, so inputs made for it survive.
@@ -379,7 +379,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb019LMS080F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb019LMS080F010.GotFocus
-        log(clsSysMst.logLevel.Info, "cmb019LMS080F010_GotFocus", "区分フォーカス Start")
+        log(clsSysMst.logLevel.NRM, "cmb019LMS080F010_GotFocus", "区分フォーカス Start")
 
         Try
             Div_CD_tmp = cmb019LMS080F010.Text
@@ -394,7 +394,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb019LMS080F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb019LMS080F010.Validated
-        log(clsSysMst.logLevel.Info, "cmb019LMS080F010_Validated", "区分コンボ選択 Start")
+        log(clsSysMst.logLevel.NRM, "cmb019LMS080F010_Validated", "区分コンボ選択 Start")
 
         Try
             If Div_CD_tmp = cmb019LMS080F010.Text Then
@@ -422,7 +422,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub txt005LMS080F010_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt005LMS080F010.GotFocus
-        log(clsSysMst.logLevel.Info, "txt005LMS080F010_GotFocus", "区分コードフォーカス Start")
+        log(clsSysMst.logLevel.NRM, "txt005LMS080F010_GotFocus", "区分コードフォーカス Start")
 
         Try
             Div1_CD_tmp = txt005LMS080F010.Text
@@ -437,7 +437,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub txt005LMS080F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt005LMS080F010.Validated
-        log(clsSysMst.logLevel.Info, "txt005LMS080F010_Validated", "区分コード入力 Start")
+        log(clsSysMst.logLevel.NRM, "txt005LMS080F010_Validated", "区分コード入力 Start")
 
         Try
             ' The comparison ignores case, kana type and width, so retyping "ab1" as full-width
@@ -493,7 +493,7 @@ Public Class LMS080F010
         ' The steps run in this order: check, write, reload the whole grid from the database,
         ' filter it, select the saved row, clear the inputs, and return focus to the code for the
         ' next entry. Exceptions are rethrown to the button or F7 handler.
-        log(clsSysMst.logLevel.Debug, "UpdProc", "区分追加・更新処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "区分追加・更新処理 Start")
 
         Try
             ' A failed check has already shown the error list, and nothing is written.
@@ -532,7 +532,7 @@ Public Class LMS080F010
     Private Function ChkData() As Boolean
         ' Errors are collected in one list and shown together by nextErrForm. True is returned
         ' only when the list is empty; otherwise ret, still False, is returned.
-        log(clsSysMst.logLevel.Debug, "ChkData", "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック Start")
 
         Dim ret As Boolean = False
 
@@ -627,7 +627,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdLTM_DIV1()
-        log(clsSysMst.logLevel.Debug, "UpdLTM_DIV1", "区分マスタ更新 Start")
+        log(clsSysMst.logLevel.DBG, "UpdLTM_DIV1", "区分マスタ更新 Start")
 
         Dim rtn As Integer
         Dim paramList As New ArrayList
@@ -647,8 +647,8 @@ Public Class LMS080F010
                           "MNGITEM_CD,DIV1_CD,DIV1_NM,DIV1_RNM,DIV1_GRP_CD,DSPORDER,FIXED_CD1" & _
                           " FROM LTM_DIV1 WITH(UPDLOCK,ROWLOCK,NOWAIT) " & _
                           " WHERE MNGITEM_CD=@MNGITEM_CD AND DIV1_CD=@DIV1_CD", False)
-                            db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV1_CD", clsDB.Enum_DBType.VarChar)
+                            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
                             db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                             db.setVal("@DIV1_CD", txt005LMS080F010.Text)
                             ' rtn is the number of rows found for the key. 0 inserts, 1 updates,
@@ -694,15 +694,15 @@ Public Class LMS080F010
                             ' The parameters are declared again because setSQL replaced the
                             ' statement. The insert and the update share this one parameter set,
                             ' so both statements must use exactly these names.
-                            db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV1_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV1_NM", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV1_RNM", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV1_GRP_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DSPORDER", clsDB.Enum_DBType.Int)
-                            db.setParam("@FIXED_CD1", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@LASTUPD_DT", clsDB.Enum_DBType.DateTime)
+                            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV1_NM", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV1_RNM", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV1_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                            db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                             db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                             db.setVal("@DIV1_CD", txt005LMS080F010.Text)
                             db.setVal("@DIV1_NM", txt007LMS080F010.Text)
@@ -734,8 +734,8 @@ Public Class LMS080F010
                         "    FROM LTM_DIV2  WITH(UPDLOCK,ROWLOCK,NOWAIT)" & _
                         "    WHERE MNGITEM_CD=@MNGITEM_CD" & _
                         "     AND DIV2_CD=@DIV2_CD", False)
-                            db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV2_CD", clsDB.Enum_DBType.VarChar)
+                            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
                             db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                             db.setVal("@DIV2_CD", txt005LMS080F010.Text)
                             rtn = db.execQuery(GetType(datLMS080F010_2_Rec), paramList, True)
@@ -776,15 +776,15 @@ Public Class LMS080F010
 
                                     Exit Sub
                             End Select
-                            db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV2_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV2_NM", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV2_RNM", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV2_GRP_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DSPORDER", clsDB.Enum_DBType.Int)
-                            db.setParam("@FIXED_CD1", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@LASTUPD_DT", clsDB.Enum_DBType.DateTime)
+                            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV2_NM", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV2_RNM", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV2_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                            db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                             db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                             db.setVal("@DIV2_CD", txt005LMS080F010.Text)
                             db.setVal("@DIV2_NM", txt007LMS080F010.Text)
@@ -809,7 +809,7 @@ Public Class LMS080F010
                     End If
                 Catch ex As Exception
                     ' Rollback runs only when clsDB reports an open transaction.
-                    If (db.statTran) Then db.ctlTran(clsDB.Enum_Tran.Rollback, False)
+                    If (db.statTran) Then db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 End Try
             End Using
@@ -827,7 +827,7 @@ Public Class LMS080F010
     Private Function DelProc() As Boolean
         ' Only a code that exists in the loaded grid table is deleted. The confirmation defaults
         ' to No (Button2).
-        log(clsSysMst.logLevel.Debug, "DelProc", "区分削除処理 Start")
+        log(clsSysMst.logLevel.DBG, "DelProc", "区分削除処理 Start")
 
         Try
             If chkDataCount() = True Then
@@ -870,14 +870,14 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub DelLTM_DIV1()
-        log(clsSysMst.logLevel.Debug, "DelLTM_DIV1", "区分マスタ削除 Start")
+        log(clsSysMst.logLevel.DBG, "DelLTM_DIV1", "区分マスタ削除 Start")
 
         Dim rtn As Integer
 
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 Try
-                    db.ctlTran(clsDB.Enum_Tran.Begin, False)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     ' This is called only after chkDataCount matched a grid row, whose KBN is '1'
                     ' or '2'. The division is therefore one of the two cases below.
@@ -885,8 +885,8 @@ Public Class LMS080F010
                         Case "1"
                             'SQL生成
                             db.setSQL("DELETE FROM LTM_DIV1 WHERE MNGITEM_CD=@MNGITEM_CD AND DIV1_CD=@DIV1_CD", False)
-                            db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV1_CD", clsDB.Enum_DBType.VarChar)
+                            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
 
                             db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                             db.setVal("@DIV1_CD", txt005LMS080F010.Text)
@@ -894,8 +894,8 @@ Public Class LMS080F010
                         Case "2"
                             'SQL生成
                             db.setSQL("DELETE FROM       LTM_DIV2 WHERE MNGITEM_CD=@MNGITEM_CD   AND DIV2_CD=@DIV2_CD", False)
-                            db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                            db.setParam("@DIV2_CD", clsDB.Enum_DBType.VarChar)
+                            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            db.setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
 
                             db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                             db.setVal("@DIV2_CD", txt005LMS080F010.Text)
@@ -906,7 +906,7 @@ Public Class LMS080F010
 
                     ' The commit comes before the count check, so a delete that found no row
                     ' commits an unchanged table.
-                    db.ctlTran(clsDB.Enum_Tran.Commit, False)
+                    db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     '排他エラー
                     If rtn <> 1 Then
@@ -914,7 +914,7 @@ Public Class LMS080F010
                     End If
 
                 Catch ex As Exception
-                    If (db.statTran) Then db.ctlTran(clsDB.Enum_Tran.Rollback, False)
+                    If (db.statTran) Then db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 End Try
             End Using
@@ -929,7 +929,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Sub SelLTM_DIV1()
 
-        log(clsSysMst.logLevel.Debug, "SelLTM_DIV1", "区分マスタ表示 Start")
+        log(clsSysMst.logLevel.DBG, "SelLTM_DIV1", "区分マスタ表示 Start")
         Try
 
             ' Only a current cell with a negative row index stops here. Every other state goes on
@@ -998,7 +998,7 @@ Public Class LMS080F010
 
         ' Database nulls arrive as DBNull and become "". Any other value is turned into text with
         ' ToString, so pValue must not be Nothing.
-        log(clsSysMst.logLevel.Debug, "chkNULL", "DBNULL対応 START")
+        log(clsSysMst.logLevel.DBG, "chkNULL", "DBNULL対応 START")
 
         Try
 
@@ -1021,7 +1021,7 @@ Public Class LMS080F010
         ' The division list for the current item is built from cmbMngData. It ends with no
         ' division selected; callers that need one set it afterwards, as SelLTM_DIV1 does through
         ' the KBN column.
-        log(clsSysMst.logLevel.Debug, "SelDivCD_Mng", "区分コード表示処理 Start")
+        log(clsSysMst.logLevel.DBG, "SelDivCD_Mng", "区分コード表示処理 Start")
 
         Dim dr() As DataRow
 
@@ -1075,7 +1075,7 @@ Public Class LMS080F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getAllDiv1() As DataTable
-        log(clsSysMst.logLevel.Debug, "getAllDiv1", "区分一覧 Start")
+        log(clsSysMst.logLevel.DBG, "getAllDiv1", "区分一覧 Start")
         Dim dt As New DataTable
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -1106,13 +1106,13 @@ Public Class LMS080F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getMngCmb() As DataTable
-        log(clsSysMst.logLevel.Debug, "getMngCmb", "管理物コードコンボ表示用データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMngCmb", "管理物コードコンボ表示用データ取得 Start")
         Dim dt As New DataTable
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 db.setSQLDa(" SELECT MNGITEM_CD      , MNGITEM_NM   FROM LTM_MNGITEM  WHERE ( (DIV1TITLE IS NOT NULL) AND (DIV1TEXT_FLG = @DIV1TEXT_FLG) )     OR ( (DIV2TITLE IS NOT NULL) AND (DIV2TEXT_FLG = @DIV2TEXT_FLG) )", False)
-                db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_DBType.VarChar)
-                db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_DBType.VarChar)
+                db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
 
                 db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
                 db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
@@ -1132,7 +1132,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Sub delInputMng()
 
-        log(clsSysMst.logLevel.Debug, "delInputMng", "各入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.DBG, "delInputMng", "各入力項目クリア処理 Start")
         Try
             cmb019LMS080F010.Text = Nothing
             txt005LMS080F010.Text = Nothing
@@ -1151,7 +1151,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub delInput()
-        log(clsSysMst.logLevel.Debug, "delInput", "各入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.DBG, "delInput", "各入力項目クリア処理 Start")
         Try
 
             txt005LMS080F010.Text = Nothing
@@ -1171,7 +1171,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub delInputAll()
-        log(clsSysMst.logLevel.Debug, "delInputAll", "全入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.DBG, "delInputAll", "全入力項目クリア処理 Start")
         Try
             cmb002LMS080F010.Text = Nothing
             txt005LMS080F010.Text = Nothing
@@ -1191,7 +1191,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setInput()
-        log(clsSysMst.logLevel.Debug, "setInput", "各入力項目表示 Start")
+        log(clsSysMst.logLevel.DBG, "setInput", "各入力項目表示 Start")
 
         Dim dr() As DataRow
 
@@ -1228,15 +1228,15 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Function getCmbMngCon() As DataTable
         Dim dt As New DataTable
-        log(clsSysMst.logLevel.Debug, "getCmbCon", "区分コードデータ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getCmbCon", "区分コードデータ取得 Start")
 
         Try
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 db.setSQLDa("   SELECT '1' AS DIV_CD       , MNGITEM_CD       , DIV1TITLE AS TITLE   FROM " & _
                                           " LTM_MNGITEM  WHERE  DIV1TITLE IS NOT NULL    AND  DIV1TEXT_FLG = @DIV1TEXT_FLG  UNION SELECT '2' AS DIV_CD       , MNGITEM_CD       , DIV2TITLE   FROM " & _
                                           " LTM_MNGITEM  WHERE  DIV2TITLE IS NOT NULL    AND  DIV2TEXT_FLG = @DIV2TEXT_FLG", False)
-                db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_DBType.VarChar)
-                db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_DBType.VarChar)
+                db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
 
                 db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
                 db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
@@ -1259,7 +1259,7 @@ Public Class LMS080F010
     Private Function chkDataCount() As Boolean
         ' True only when exactly one row of the grid table matches item, code and KBN. With no
         ' data source the function reaches End Function and returns False, the Boolean default.
-        log(clsSysMst.logLevel.Debug, "chkDataCount", "データの有無チェック Start")
+        log(clsSysMst.logLevel.DBG, "chkDataCount", "データの有無チェック Start")
 
         Dim dr() As DataRow
 
@@ -1290,7 +1290,7 @@ Public Class LMS080F010
     ''' <param name="pValueKBN">区分の値</param>
     ''' <remarks></remarks>
     Private Sub setDgvRowVisible(ByVal pValueMngItem As String, ByVal pValueKBN As String)
-        log(clsSysMst.logLevel.Debug, "setDgvRowVisible", "一覧の行制御 START")
+        log(clsSysMst.logLevel.DBG, "setDgvRowVisible", "一覧の行制御 START")
 
         Try
             Dim rows As DataGridViewRow
@@ -1340,7 +1340,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Function getGridCount() As Integer
-        log(clsSysMst.logLevel.Debug, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(clsSysMst.logLevel.DBG, "getGridCount", "グリッドの選択レコード取得 Start")
 
         Dim selectNo As Integer
 
@@ -1381,7 +1381,7 @@ Public Class LMS080F010
         ' With Prc 1 the passed index is a position remembered before a delete: 0 leaves the
         ' selection, RowCount selects the last row, a smaller index selects that row, and a larger
         ' one does nothing.
-        log(clsSysMst.logLevel.Debug, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(clsSysMst.logLevel.DBG, "selGridRecord", "グリッドのレコード選択処理 Start")
 
         Try
             Select Case Prc
@@ -1427,7 +1427,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SearchMNGITEM_GRP()
-        log(clsSysMst.logLevel.Debug, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
+        log(clsSysMst.logLevel.DBG, "SearchMNGITEM_GRP", "管理物グループ検索 Start")
 
         Try
 
@@ -1450,7 +1450,7 @@ Public Class LMS080F010
     Private Sub setCmbDivGrp()
         ' Groups are read for the current item from the group table of the current division. With
         ' no division the combo is left as it is.
-        log(clsSysMst.logLevel.Debug, "setCmbDivGrp", "区分グループコードのコンボボックス設定 Start")
+        log(clsSysMst.logLevel.DBG, "setCmbDivGrp", "区分グループコードのコンボボックス設定 Start")
 
         Try
             If Not dt_cmbDivGrp Is Nothing Then dt_cmbDivGrp.Dispose()
@@ -1461,7 +1461,7 @@ Public Class LMS080F010
                     Case "1"
                         dt_cmbDivGrp = New DataTable()
                         db.setSQLDa("SELECT  DIV1_GRP_CD, DIV1_GRP_NM FROM LTM_DIV1_GRP WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                        db.setParamDa("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+                        db.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                         db.setValDa("@MNGITEM_CD", cmb002LMS080F010.Text)
                         db.execQueryDa(dt_cmbDivGrp)
 
@@ -1480,7 +1480,7 @@ Public Class LMS080F010
                         ' Division 2 columns are aliased to the division 1 names, so the same
                         ' DisplayMember, DisplayMemberEx and ValueMember serve both.
                         db.setSQLDa("SELECT  DIV2_GRP_CD AS DIV1_GRP_CD, DIV2_GRP_NM AS DIV1_GRP_NM FROM LTM_DIV2_GRP WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                        db.setParamDa("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+                        db.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                         db.setValDa("@MNGITEM_CD", cmb002LMS080F010.Text)
                         db.execQueryDa(dt_cmbDivGrp)
 
@@ -1511,7 +1511,7 @@ Public Class LMS080F010
         ' master and department group master. After the input check and confirmation, the deletes
         ' and inserts run in one transaction. Any failure rolls back, so the item keeps its old
         ' codes.
-        log(clsSysMst.logLevel.Debug, "CopyFromMTM", "診療情報管理マスタデータからの複写処理 Start")
+        log(clsSysMst.logLevel.DBG, "CopyFromMTM", "診療情報管理マスタデータからの複写処理 Start")
         '複写の前に入力チェック
         Dim blnDO_MTMCOPY As Boolean
         Dim blnCheck_MTMCOPY As Boolean
@@ -1533,9 +1533,9 @@ Public Class LMS080F010
                 Try
                     If blnDO_MTMCOPY = True Then
                         ' Begin, copy and commit share this one connection.
-                        db.ctlTran(clsDB.Enum_Tran.Begin, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         fncLTMCopy(db)
-                        db.ctlTran(clsDB.Enum_Tran.Commit, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit, False)
                         '一覧再表示
                         dgv016LMS080F010.DataSource = getAllDiv1()
 
@@ -1554,7 +1554,7 @@ Public Class LMS080F010
                     End If
 
                 Catch ex As Exception
-                    If (db.statTran) Then db.ctlTran(clsDB.Enum_Tran.Rollback, False)
+                    If (db.statTran) Then db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 End Try
             End Using
@@ -1569,7 +1569,7 @@ Public Class LMS080F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function ChkDataByLTMCopy() As Boolean
-        log(clsSysMst.logLevel.Debug, "ChkDataByLTMCopy", "複写前の入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkDataByLTMCopy", "複写前の入力チェック Start")
 
         Dim ret As Boolean = False
 
@@ -1611,7 +1611,7 @@ Public Class LMS080F010
         ' The item's existing codes and groups in the target division are counted. Either way the
         ' user must confirm, with No as the default, and the wording warns when data already
         ' exists because the copy deletes it.
-        log(clsSysMst.logLevel.Debug, "chkLTMCopy", "診療科マスタからの複写チェック Start")
+        log(clsSysMst.logLevel.DBG, "chkLTMCopy", "診療科マスタからの複写チェック Start")
 
         Dim ret As Boolean = False
         Dim dtLTM_DIV As DataTable = Nothing
@@ -1689,7 +1689,7 @@ Public Class LMS080F010
     ''' <param name="db"></param>
     ''' <remarks></remarks>
     Private Sub fncLTMCopy(ByVal db As clsDB)
-        log(clsSysMst.logLevel.Debug, "fncLTMCopy", "診療科マスタからの複写開始 Start")
+        log(clsSysMst.logLevel.DBG, "fncLTMCopy", "診療科マスタからの複写開始 Start")
 
         Dim dtMTM_DEPT As DataTable = Nothing
         Dim dtMTM_DEPT_GRP As DataTable = Nothing
@@ -1726,7 +1726,7 @@ Public Class LMS080F010
                 Case "1"
                     '区分マスタ・区分マスタグループマスタは管理物コードでデータを一括削除
                     db.setSQL("DELETE FROM LTM_DIV1 WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                     Dim j_stt As Integer = db.execNonQuery(False)
 
@@ -1752,15 +1752,15 @@ Public Class LMS080F010
                           "@LASTUPDUSER_CD," & _
                           "@LASTUPD_DT" & _
                           ")", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_NM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_RNM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_GRP_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DSPORDER", clsDB.Enum_DBType.Int)
-                    db.setParam("@FIXED_CD1", clsDB.Enum_DBType.Int)
-                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@LASTUPD_DT", clsDB.Enum_DBType.DateTime)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_NM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_RNM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     Dim dr As DataRow
                     For Each dr In dtMTM_DEPT.Rows
@@ -1780,7 +1780,7 @@ Public Class LMS080F010
 
                     '区分マスタグループに登録
                     db.setSQL("DELETE FROM LTM_DIV1_GRP WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                     j_stt = db.execNonQuery(False)
 
@@ -1801,13 +1801,13 @@ Public Class LMS080F010
                               "@LASTUPDUSER_CD," & _
                               "@LASTUPD_DT" & _
                               ")", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_GRP_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_GRP_NM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV1_GRP_RNM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DSPORDER", clsDB.Enum_DBType.Int)
-                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@LASTUPD_DT", clsDB.Enum_DBType.DateTime)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV1_GRP_RNM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     Dim drGrp As DataRow
                     For Each drGrp In dtMTM_DEPT_GRP.Rows
@@ -1824,7 +1824,7 @@ Public Class LMS080F010
                 Case "2"
                     '区分マスタ・区分マスタグループマスタは管理物コードでデータを一括削除
                     db.setSQL("DELETE FROM LTM_DIV2 WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                     Dim j_stt As Integer = db.execNonQuery(False)
 
@@ -1849,15 +1849,15 @@ Public Class LMS080F010
                           "        ,@FIXED_CD1" & _
                           "        ,@LASTUPDUSER_CD" & _
                           "        ,@LASTUPD_DT)", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_NM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_RNM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_GRP_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DSPORDER", clsDB.Enum_DBType.Int)
-                    db.setParam("@FIXED_CD1", clsDB.Enum_DBType.Int)
-                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@LASTUPD_DT", clsDB.Enum_DBType.DateTime)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_NM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_RNM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     Dim drDiv As DataRow
                     For Each drDiv In dtMTM_DEPT.Rows
@@ -1875,7 +1875,7 @@ Public Class LMS080F010
 
                     '区分マスタグループに登録
                     db.setSQL("DELETE FROM LTM_DIV2_GRP WHERE MNGITEM_CD=@MNGITEM_CD", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", cmb002LMS080F010.Text)
                     j_stt = db.execNonQuery(False)
 
@@ -1896,13 +1896,13 @@ Public Class LMS080F010
                               "@LASTUPDUSER_CD," & _
                               "@LASTUPD_DT" & _
                               ")", False)
-                    db.setParam("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_GRP_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_GRP_NM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DIV2_GRP_RNM", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@DSPORDER", clsDB.Enum_DBType.Int)
-                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_DBType.VarChar)
-                    db.setParam("@LASTUPD_DT", clsDB.Enum_DBType.DateTime)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV2_GRP_RNM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     Dim drGrp As DataRow
                     For Each drGrp In dtMTM_DEPT_GRP.Rows
@@ -1940,7 +1940,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Function getMTM(ByVal db As clsDB, ByVal Sql As String) As DataTable
 
-        log(clsSysMst.logLevel.Debug, "getLTM", "関連マスタからのデータ取得")
+        log(clsSysMst.logLevel.DBG, "getLTM", "関連マスタからのデータ取得")
 
         Dim dt As New DataTable
 
@@ -1966,14 +1966,14 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Private Function getLTM_DIV(ByVal db As clsDB, ByVal Sql As String) As DataTable
         ' The SQL passed in must use @MNGITEM_CD, which is bound here to the item combo.
-        log(clsSysMst.logLevel.Debug, "getLTM_DIV", "複写先区分マスタのデータ取得")
+        log(clsSysMst.logLevel.DBG, "getLTM_DIV", "複写先区分マスタのデータ取得")
 
         Dim dt As New DataTable
 
         Try
 
             db.setSQLDa(Sql, False)
-            db.setParamDa("@MNGITEM_CD", clsDB.Enum_DBType.VarChar)
+            db.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@MNGITEM_CD", cmb002LMS080F010.Text)
             db.execQueryDa(dt)
         Catch ex As Exception
@@ -1993,7 +1993,7 @@ Public Class LMS080F010
     Public Overrides Sub rcvData(ByVal ret As frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
         Dim tmp As String
 
-        log(clsSysMst.logLevel.Debug, "rcvData", "子画面処理後の処理")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理")
 
         Try
             Select Case de.Key.ToString
@@ -2044,7 +2044,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Public Overrides Function F1KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.Info, "F1KeyProc", "Ｆ１キー押下処理 Start")
+        log(clsSysMst.logLevel.NRM, "F1KeyProc", "Ｆ１キー押下処理 Start")
 
         Try
 
@@ -2073,7 +2073,7 @@ Public Class LMS080F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.Info, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             ' F7 saves, the same as the save button, and errors are rethrown to the caller.
@@ -2097,7 +2097,7 @@ Public Class LMS080F010
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.Info, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
             ' F5 deletes, the same as the delete button.
@@ -2112,7 +2112,7 @@ Public Class LMS080F010
     End Function
 
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.Info, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try
             ' Enter on the grid loads the current row into the inputs, like a double-click.

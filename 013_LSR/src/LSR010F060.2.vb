@@ -22,7 +22,7 @@ Partial Public Class LSR010F060
     '　戻値：なし
     '-----------------------------------------------------------------------
     Private Sub LSR010F060_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.DEBUG, "LSR010F060_Load", "画面ロード START")
+        log(clsSysMst.logLevel.DBG, "LSR010F060_Load", "画面ロード START")
 
         ' This is declared outside the Try so that the Finally can release it on both the success
         ' path and the error path.
@@ -36,7 +36,7 @@ Partial Public Class LSR010F060
             cliGridSort = New BRIVIVEL.clsGridSort
             cliCom = New BRIVIVEL.clsCom()
 
-            ' The owner must be an XCM.frmBase, because DirectCast throws on any other type.
+            ' The owner must be an TELREMEX.frmBase, because DirectCast throws on any other type.
             ' Failures raised before this line leave mFrm as Nothing.
             mFrm = DirectCast(Me.Owner, TELREMEX.frmBase)
 
@@ -117,7 +117,7 @@ Partial Public Class LSR010F060
     '　戻値：なし
     '-----------------------------------------------------------------------
     Private Sub LSR010F060_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.DEBUG, "LSR010F060_Shown", "画面表示 START")
+        log(clsSysMst.logLevel.DBG, "LSR010F060_Shown", "画面表示 START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -152,7 +152,7 @@ Partial Public Class LSR010F060
     '　戻値：なし
     '-----------------------------------------------------------------------
     Private Sub LSR010F060_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "LSR010F060_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.DBG, "LSR010F060_FormClosing", "フォームクローズ START")
 
         Dim toResult As DictionaryEntry
         toResult = New DictionaryEntry
@@ -280,7 +280,7 @@ Partial Public Class LSR010F060
     '　戻値：なし
     '-----------------------------------------------------------------------
     Private Sub btn004LSR000F020_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn004LSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn004LSR000F020_Click", "全選択ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn004LSR000F020_Click", "全選択ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -303,7 +303,7 @@ Partial Public Class LSR010F060
     '　戻値：なし
     '-----------------------------------------------------------------------
     Private Sub btn005LSR000F020_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn005LSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn005LSR000F020_Click", "全選択ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn005LSR000F020_Click", "全選択ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -326,7 +326,7 @@ Partial Public Class LSR010F060
     '　戻値：なし
     '-----------------------------------------------------------------------
     Private Sub btn006LSR000F020_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn006LSR000F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn006LSR000F020_Click", "ソートボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006LSR000F020_Click", "ソートボタンクリック START")
 
         Try
             ' The cursor is set inside the Try, and the Finally always restores it, even when the

@@ -27,7 +27,7 @@ Partial Public Class LSR010F060
 
     ''' <summary>表示項目ボタンをクリックした時の処理を定義します</summary>
     Private Sub btn007LSR000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn007LSR000F020.Click
-        log(TELREMEX.clsSysMst.logLevel.INF, "btn007LSR000F020_Click", "表示項目ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn007LSR000F020_Click", "表示項目ボタンクリック START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -45,7 +45,7 @@ Partial Public Class LSR010F060
 
     ''' <summary>検索へボタンをクリックした時の処理を定義します</summary>
     Private Sub btn016LSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn016LSR000F020.Click
-        log(TELREMEX.clsSysMst.logLevel.INF, "btn016LSR000F020_Click", "検索へボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn016LSR000F020_Click", "検索へボタンクリック START")
         Try
             ' CHG tells the caller to return to the search screen, while the close button passes
             ' END_VAL.
@@ -58,7 +58,7 @@ Partial Public Class LSR010F060
 
     ''' <summary>[閉じる]ボタンクリック時のイベントを定義します</summary>
     Private Sub btn015LSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn015LSR000F020.Click
-        log(TELREMEX.clsSysMst.logLevel.INF, "btn015LSR000F020_Click", "閉じるボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn015LSR000F020_Click", "閉じるボタンクリック START")
         Try
             EndProc(TELREMEX.frmBase.Enum_FormReturn.END_VAL)
 
@@ -71,7 +71,7 @@ Partial Public Class LSR010F060
     ''' 出力ボタンをクリックした時の処理を定義します
     ''' </summary>
     Private Sub btn014LSR000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn014LSR000F020.Click
-        log(TELREMEX.clsSysMst.logLevel.INF, "btn014LSR000F020_Click", "出力ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn014LSR000F020_Click", "出力ボタンクリック START")
         Try
             ' When chkListCheck returns False, message E0005 is shown and the output screen is not
             ' opened.
@@ -106,7 +106,7 @@ Partial Public Class LSR010F060
             Exit Sub
         End If
 
-        log(TELREMEX.clsSysMst.logLevel.INF, "dgv001LSR010F060_CellContentClick", "貸出一覧クリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_CellContentClick", "貸出一覧クリック START")
 
         ' Header cells report index -1, so header clicks are ignored here.
         If e.RowIndex <= -1 OrElse e.ColumnIndex <= -1 Then
@@ -138,7 +138,7 @@ Partial Public Class LSR010F060
     ''' </summary>
     ''' <param name="e">セルコンテンツクリックイベントオブジェクト</param>
     Private Sub dgv001LSR010F060_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv001LSR010F060.CellContentClick
-        log(TELREMEX.clsSysMst.logLevel.INF, "dgv001LSR010F060_CellContentClick", "チェックボックス編集 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_CellContentClick", "チェックボックス編集 START")
 
         Try
             If dgv001LSR010F060.Columns(e.ColumnIndex).Name = CST_CLM_SELECTED Then
@@ -162,7 +162,7 @@ Partial Public Class LSR010F060
             Exit Sub
         End If
 
-        log(TELREMEX.clsSysMst.logLevel.INF, "dgv001LSR010F060_CellDoubleClick", "グリッドダブルクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_CellDoubleClick", "グリッドダブルクリック START")
 
         If e.RowIndex <= -1 OrElse e.ColumnIndex <= -1 Then
             Exit Sub
@@ -189,7 +189,7 @@ Partial Public Class LSR010F060
     ''' </summary>
     ''' <remarks>概 要| グリッドのヘッダークリックイベント、カーソルが砂時計に変わります</remarks>
     Private Sub dgv001LSR010F060_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgv001LSR010F060.ColumnHeaderMouseClick
-        log(TELREMEX.clsSysMst.logLevel.INF, "dgv001LSR010F060_ColumnHeaderMouseClick", "ヘッダークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_ColumnHeaderMouseClick", "ヘッダークリック START")
 
         ' This is set before the Try, and the Finally resets it even on the early Exit Sub for a
         ' header or checkbox column.
@@ -245,7 +245,7 @@ Partial Public Class LSR010F060
         ' The log uses INF when the grid can take focus and DBG otherwise, so changes made while
         ' the grid cannot take focus log at debug level.
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.INF, "dgv001LSR010F060_CurrentCellChanged", "カレントセルが変更されるタイミング START")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_CurrentCellChanged", "カレントセルが変更されるタイミング START")
         Else
             log(TELREMEX.clsSysMst.logLevel.DBG, "dgv001LSR010F060_CurrentCellChanged", "カレントセルが変更されるタイミング START")
         End If

@@ -44,7 +44,7 @@ Partial Public Class LSR010F060
     ''' part of the field the column holds: code, name, short name or display order.
     ''' </summary>
     Private Sub setGridHedder(ByVal pRow As DataRow)
-        log(clsSysMst.logLevel.Debug_Info, "setGridHedder", "グリッドタイトルのセット START")
+        log(clsSysMst.logLevel.DBG, "setGridHedder", "グリッドタイトルのセット START")
 
         Try
             With pRow
@@ -375,7 +375,7 @@ Partial Public Class LSR010F060
 
 
     Private Sub setGridTitle(ByVal pClm As String, ByVal pHedderText As String, ByVal pHedderHuka As String, ByVal pToolText As String, ByVal pToolHuka As String)
-        log(clsSysMst.logLevel.Debug_Info, "setGridTitle", "ヘッダータイトル明細セット START")
+        log(clsSysMst.logLevel.DBG, "setGridTitle", "ヘッダータイトル明細セット START")
 
         Try
             ' pClm must name a column that exists in dgv001LSR010F060. The header and the tooltip
@@ -392,7 +392,7 @@ Partial Public Class LSR010F060
     End Sub
 
     Private Function setStrHedder(ByVal pMoto As String, ByVal pHuka As String) As String
-        log(clsSysMst.logLevel.Debug_Info, "setStrHedder", "タイトル文字セット START")
+        log(clsSysMst.logLevel.DBG, "setStrHedder", "タイトル文字セット START")
 
         Try
             ' When the base text is empty the result is an empty string, so a header never shows
@@ -410,7 +410,7 @@ Partial Public Class LSR010F060
     End Function
 
     Private Function chkListCheck() As Boolean
-        log(clsSysMst.logLevel.Debug_Info, "chkListCheck", "一覧にチェックがあるか確認 START")
+        log(clsSysMst.logLevel.DBG, "chkListCheck", "一覧にチェックがあるか確認 START")
 
         Dim Dtr() As DataRow
 
@@ -441,7 +441,7 @@ Partial Public Class LSR010F060
 
 
     Private Sub setHedderLabel()
-        log(clsSysMst.logLevel.Debug_Info, "setHedderLabel", "ヘッダーラベル設定 START")
+        log(clsSysMst.logLevel.DBG, "setHedderLabel", "ヘッダーラベル設定 START")
 
         Dim objBindMng As BindingManagerBase
         Dim objDrRow As DataRow
@@ -541,7 +541,7 @@ Partial Public Class LSR010F060
 
 
     Private Sub setGridCheck(ByVal pCheck As clsConst.Enum_CheckBox_Flg)
-        log(clsSysMst.logLevel.Debug_Info, "setGridCheck", "選択状態セット START")
+        log(clsSysMst.logLevel.DBG, "setGridCheck", "選択状態セット START")
         'ベースのデータセットのチェックフラグの値を変える。
 
         Dim i As Integer
@@ -570,7 +570,7 @@ Partial Public Class LSR010F060
 
 
     Private Sub setGridColor()
-        log(clsSysMst.logLevel.Debug_Info, "setGridColor", "グリッドのカラー設定 START")
+        log(clsSysMst.logLevel.DBG, "setGridColor", "グリッドのカラー設定 START")
 
         Dim objDtr As DataRow
         Dim i As Integer

@@ -1,18 +1,18 @@
-Imports XCM.clsSysMst.logLevel
+Imports TELREMEX.clsSysMst.logLevel
 Imports XCM.cst_SydErr
-Imports XCM.clsConst
-Imports XCM.clsConst.Enum_SubLTTING
-Imports XCM.clsConst.Enum_UseSubLetting
-Imports XCM.datEnv
-Imports XCM.clsConst.Enum_LendLCT_Flg
-Imports XCM.clsConst.Enum_CompState
-Imports XCM.clsConst.Enum_Lending
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsConst.Enum_SubLTTING
+Imports TELREMEX.clsConst.Enum_UseSubLetting
+Imports TELREMEX.datEnv
+Imports TELREMEX.clsConst.Enum_LendLCT_Flg
+Imports TELREMEX.clsConst.Enum_CompState
+Imports TELREMEX.clsConst.Enum_Lending
 Imports XLM.clsConst.Enum_LendingSub
-Imports XCM.clsConst.Enum_GengoKbn
-Imports XCM.clsConst.Enum_GridDiv
-Imports XCM.clsConst.Enum_SaveType
-Imports XCM.clsConst.Enum_MngClm
-Imports XCM.clsConst.Enum_LendINF
+Imports TELREMEX.clsConst.Enum_GengoKbn
+Imports TELREMEX.clsConst.Enum_GridDiv
+Imports TELREMEX.clsConst.Enum_SaveType
+Imports TELREMEX.clsConst.Enum_MngClm
+Imports TELREMEX.clsConst.Enum_LendINF
 Imports XLM.clsConst.Enum_RelationSelecter
 
 Partial Public Class LSR010F060

@@ -42,7 +42,7 @@ Partial Public Class LSR010F060
                               ByVal pSerial As Integer, _
                               ByVal pMngStatus As BRIVIVEL.datLTM_MNGITEMMNGSTATUS_Kbn)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "setMngitemUpd", "管理物更新 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setMngitemUpd", "管理物更新 START")
 
         Dim cltDataTable As DataTable = Nothing
         Dim cltDataRow As DataRow
@@ -177,7 +177,7 @@ Partial Public Class LSR010F060
 
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F12KeyProc", "F12キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "F12キークリック START")
 
         Try
 
@@ -201,7 +201,7 @@ Partial Public Class LSR010F060
 
     Public Overrides Function EnterProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "EnterProc", "ENTERキークリック")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "EnterProc", "ENTERキークリック")
 
         Try
 
@@ -237,7 +237,7 @@ Partial Public Class LSR010F060
 
     Public Overrides Function ShiftF12KeyProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "ShiftF12keyProc", "ShiftF12キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ShiftF12keyProc", "ShiftF12キークリック START")
 
         Try
 

@@ -1,9 +1,9 @@
 Option Explicit On
 
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsComFnc
 Imports XCM.datDBArg
-Imports XCM.datEnv
+Imports TELREMEX.datEnv
 Imports XCM.frmMessage
 
 Partial Public Class LSR010F060
@@ -24,7 +24,7 @@ Partial Public Class LSR010F060
     ''' Returns True on success, and any failure is rethrown.
     ''' </summary>
     Private Function GridSet() As Boolean
-        log(logLevel.DEBUG1, "GridSet", "一覧セット START")
+        log(logLevel.DBG, "GridSet", "一覧セット START")
 
         ' Layout is resumed in the Finally block, so the form is not left suspended when loading
         ' fails.
@@ -223,7 +223,7 @@ Partial Public Class LSR010F060
     End Function
 
     Private Sub setKensu()
-        log(logLevel.DEBUG1, "setKensu", "件数セット START")
+        log(logLevel.DBG, "setKensu", "件数セット START")
         Try
             ' A "#,###" format turns zero into an empty string, so the zero case writes "0"
             ' itself. For example, 1234 rows show as "1,234".
@@ -243,7 +243,7 @@ Partial Public Class LSR010F060
     ''' configured limit.
     ''' </summary>
     Private Function chkKensu() As Boolean
-        log(logLevel.DEBUG1, "chkKensu", "表示件数チェック START")
+        log(logLevel.DBG, "chkKensu", "表示件数チェック START")
         Dim tblKensu As DataTable = Nothing
         Try
             tblKensu = New DataTable
@@ -293,7 +293,7 @@ Partial Public Class LSR010F060
     End Function
 
     Private Sub setSqlparam(ByVal db As TELREMEX.clsDB, ByVal pType As Enum_SqlParam)
-        log(logLevel.DEBUG1, "setSqlparam", "SQLパラメータセット START")
+        log(logLevel.DBG, "setSqlparam", "SQLパラメータセット START")
 
         Try
 
@@ -340,7 +340,7 @@ Partial Public Class LSR010F060
     ''' once because the grid is bound to this table.
     ''' </summary>
     Private Sub setRecordDel(ByVal pPatientNo As String, Optional ByVal pMngitem As String = Nothing, Optional ByVal pSerial As Integer = 0, Optional ByVal pLednSerial As Integer = 0)
-        log(logLevel.DEBUG1, "setRecordDel", "一覧を削除 START")
+        log(logLevel.DBG, "setRecordDel", "一覧を削除 START")
 
         Try
             ' Rows already marked Deleted are skipped, because reading a field of a Deleted row
@@ -370,7 +370,7 @@ Partial Public Class LSR010F060
     ''' Writes the formatted date into pFrom, or Nothing when there is no usable date.
     ''' </summary>
     Private Sub setDateObject(ByRef pFrom As Object, ByVal pSetValue As Object, ByVal pFormat As String)
-        log(logLevel.DEBUG1, "setDateObject", "日付を設定 START")
+        log(logLevel.DBG, "setDateObject", "日付を設定 START")
         Dim ocls001Cly As BRIVIVEL.clsCalender = Nothing
         Dim oclsjpcalendar As Globalization.JapaneseCalendar = Nothing
         Try
@@ -414,7 +414,7 @@ Partial Public Class LSR010F060
     ''' that key out of the filter.
     ''' </summary>
     Private Function chkFindRecord(ByVal pPatientNo As String, Optional ByVal pMngitemCd As String = Nothing, Optional ByVal pSerialNo As String = Nothing, Optional ByVal pLendSerialNo As String = Nothing) As Boolean
-        log(logLevel.DEBUG1, "chkFindRecord", "件数チェック START")
+        log(logLevel.DBG, "chkFindRecord", "件数チェック START")
         Try
             Dim sWhere As String = Nothing
             ' The patient number and item code are passed through getDtItmValue before being

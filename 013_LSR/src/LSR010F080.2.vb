@@ -71,7 +71,7 @@ Partial Public Class LSR010F080
     ''' <param name="e">システムが渡す論理值</param>
     ''' <remarks></remarks>
     Private Sub LSR010F080_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.eStartInfo, "LSR010F080_Load", "画面ロード START")
+        log(clsSysMst.logLevel.NRM, "LSR010F080_Load", "画面ロード START")
         Dim sty As BRIVIVEL.clsGridStyle = Nothing
         Try
             ' These helpers are created on every load and are released in FormClosing. Anything
@@ -160,7 +160,7 @@ Partial Public Class LSR010F080
     ''' <param name="e">システムが渡す論理值</param>
     ''' <remarks></remarks>
     Private Sub LSR010F080_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.eStartInfo, "LSR010F080_Shown", "画面表示 START")
+        log(clsSysMst.logLevel.NRM, "LSR010F080_Shown", "画面表示 START")
         Dim cli As BRIVIVEL.clsLTM_LENDFREEITEM = Nothing
         ' The wait cursor is reset in Finally, so it is restored even when GridSet fails or an
         ' error is raised.
@@ -187,7 +187,7 @@ Partial Public Class LSR010F080
     ''' <param name="e">システムが渡す論理值</param>
     ''' <remarks></remarks>
     Private Sub LSR010F080_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.eStartInfo, "LSR010F080_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.NRM, "LSR010F080_FormClosing", "フォームクローズ START")
 
         '前画面へ戻すデータ
         Dim entb As New DictionaryEntry
@@ -297,7 +297,7 @@ Partial Public Class LSR010F080
     ''' <remarks></remarks>
     Private Sub btn006LSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006LSR000F020.Click      '並び替えボタンクリック時
 
-        log(clsSysMst.logLevel.eStartInfo, "btn006LSR000F020_Click", "ソートボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn006LSR000F020_Click", "ソートボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
             '↓↓2014/02/14 MOD BEGIN
@@ -325,7 +325,7 @@ Partial Public Class LSR010F080
     ''' <param name="e">システムが渡す値</param>
     ''' <remarks></remarks>
     Private Sub btn007LSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007LSR000F020.Click      '表示項目のボタンクリック時
-        log(clsSysMst.logLevel.eStartInfo, "btn007LSR000F020_Click", "表示項目ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn007LSR000F020_Click", "表示項目ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
 

@@ -30,7 +30,7 @@ Partial Public Class LSR010F080
 
     Private Sub btn004LSR000F020_Click(sender As Object, e As EventArgs) Handles btn004LSR000F020.Click
         'v1.1 (S)追加
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn004LSR000F020_Click", "全選択ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn004LSR000F020_Click", "全選択ボタンクリック START")
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -49,7 +49,7 @@ Partial Public Class LSR010F080
 
     Private Sub btn005LSR000F020_Click(sender As Object, e As EventArgs) Handles btn005LSR000F020.Click
         'v1.1 (S)追加
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn005LSR000F020_Click", "全選択ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn005LSR000F020_Click", "全選択ボタンクリック START")
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -73,7 +73,7 @@ Partial Public Class LSR010F080
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn016LSR000F020_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn016LSR000F020.Click
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn016LSR000F020_Click", "検索へボタンクリック START")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn016LSR000F020_Click", "検索へボタンクリック START")
 
 
         Try
@@ -92,7 +92,7 @@ Partial Public Class LSR010F080
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn015LSR000F020_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn015LSR000F020.Click
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn015LSR000F020_Click", "閉じるボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn015LSR000F020_Click", "閉じるボタンクリック START")
 
 
         Try
@@ -110,7 +110,7 @@ Partial Public Class LSR010F080
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn014LSR000F020_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn014LSR000F020.Click
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn014LSR000F020_Click", "出力ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn014LSR000F020_Click", "出力ボタンクリック START")
 
 
         Try
@@ -158,7 +158,7 @@ Partial Public Class LSR010F080
         If pLoadFlg Then
             Exit Sub
         End If
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "dgv001LSR010F080_CellContentClick", "貸出一覧クリック START")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F080_CellContentClick", "貸出一覧クリック START")
 
 
         ' An index of -1 means the header row or the row header column was clicked, not a data
@@ -204,7 +204,7 @@ Partial Public Class LSR010F080
     ''' <remarks></remarks>
     Private Sub dgv001LSR010F080_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgv001LSR010F080.CellContentClick
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv001LSR010F080_CellContentClick", "チェックボックス編集 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F080_CellContentClick", "チェックボックス編集 START")
 
 
         'チェックボックスのみ個別処理
@@ -235,7 +235,7 @@ Partial Public Class LSR010F080
         If pLoadFlg Then
             Exit Sub
         End If
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv001LSR010F080_CellDoubleClick", "グリッドダブルクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F080_CellDoubleClick", "グリッドダブルクリック START")
         If e.RowIndex > -1 AndAlso e.ColumnIndex > -1 Then
 
         Else
@@ -265,7 +265,7 @@ Partial Public Class LSR010F080
     ''' <remarks></remarks>
     Private Sub dgv001LSR010F080_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgv001LSR010F080.ColumnHeaderMouseClick
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv001LSR010F080_ColumnHeaderMouseClick", "ヘッダークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F080_ColumnHeaderMouseClick", "ヘッダークリック START")
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -325,9 +325,9 @@ Partial Public Class LSR010F080
         ' it cannot, for example during setup, are logged only at Trace level.
         If Not sender Is Nothing AndAlso TypeOf (sender) Is Control AndAlso (CType(sender, Control)).CanFocus Then
             'ClickプロパティよりCurrentCelChange優先
-            Call log(TELREMEX.clsSysMst.logLevel.Info, "dgv001LSR010F080_CurrentCellChanged", "カレントセルが変更されるタイミング START")
+            Call log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F080_CurrentCellChanged", "カレントセルが変更されるタイミング START")
         Else
-            Call log(TELREMEX.clsSysMst.logLevel.Trace, "dgv001LSR010F080_CurrentCellChanged", "カレントセルが変更されるタイミング START")
+            Call log(TELREMEX.clsSysMst.logLevel.DBG, "dgv001LSR010F080_CurrentCellChanged", "カレントセルが変更されるタイミング START")
         End If
 
         Dim drow As DataRow = Nothing
@@ -385,7 +385,7 @@ Partial Public Class LSR010F080
     ''' <remarks></remarks>
     Private Sub exeShownLNM010F060()
 
-        Call log(TELREMEX.clsSysMst.logLevel.Trace, "opnLNM010F060", "明細情報画面起動 START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "opnLNM010F060", "明細情報画面起動 START")
 
 
         Try
@@ -423,7 +423,7 @@ Partial Public Class LSR010F080
     ''' <remarks></remarks>
     Private Sub EndProc(ByVal pRetValue As TELREMEX.frmBase.Enum_FormReturn, _
                         ByVal UpdSelFlg As Boolean)
-        Call log(TELREMEX.clsSysMst.logLevel.Trace, "EndProc", "終了メソッド START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "EndProc", "終了メソッド START")
 
 
         Try
@@ -455,7 +455,7 @@ Partial Public Class LSR010F080
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setSelRowValueSave()
-        Call log(TELREMEX.clsSysMst.logLevel.Trace, "setSelRowValueSave", "行選択情報保持 START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "setSelRowValueSave", "行選択情報保持 START")
 
         Dim dataRw As DataRow = Nothing
 
@@ -494,7 +494,7 @@ Partial Public Class LSR010F080
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setSelRowValueLoad()
-        Call log(TELREMEX.clsSysMst.logLevel.Trace, "setSelRowValueLoad", "行選択情報復活 START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "setSelRowValueLoad", "行選択情報復活 START")
 
         Dim dataRw As DataRow = Nothing
 

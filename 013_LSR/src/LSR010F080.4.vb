@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Partial Public Class LSR010F080
     Inherits LSR.LSR000F020
@@ -48,7 +48,7 @@ Partial Public Class LSR010F080
     Private Sub setGridHedder(ByVal pRow As DataRow)
         ' Runs after the display flags and datLTM_FREEITEM are set, since both decide which
         ' headers change.
-        log(clsSysMst.logLevel.INF, "setGridHedder", "グリッドタイトルのセット START")
+        log(clsSysMst.logLevel.NRM, "setGridHedder", "グリッドタイトルのセット START")
         Try
             ' Each section runs only when its display flag is on. Hidden columns are left
             ' untouched, and the title columns of pRow are read only for visible groups. Reading a
@@ -337,7 +337,7 @@ Partial Public Class LSR010F080
     Private Sub setGridTitle(ByVal pClm As String, _
                              ByVal pHedderText As String, ByVal pHedderHuka As String, _
                              ByVal pToolText As String, ByVal pToolHuka As String)
-        log(clsSysMst.logLevel.INF, "setGridTitle", "ヘッダータイトル明細セット START")
+        log(clsSysMst.logLevel.NRM, "setGridTitle", "ヘッダータイトル明細セット START")
         Try
             ' The column is looked up by its Name, so each CST_CLM_ constant must match a column
             ' name in the grid.
@@ -359,7 +359,7 @@ Partial Public Class LSR010F080
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function setStrHedder(ByVal pMoto As String, ByVal pHuka As String) As String
-        log(clsSysMst.logLevel.INF, "setStrHedder", "タイトル文字セット START")
+        log(clsSysMst.logLevel.NRM, "setStrHedder", "タイトル文字セット START")
         Try
             ' An empty base drops the suffix as well. For example, ("区分１", "コード") gives "区分１コード",
             ' but ("", "コード") gives "". So a configured full title with an empty short title
@@ -382,7 +382,7 @@ Partial Public Class LSR010F080
     ''' <returns>True：選択されている行あり,False:選択されている行なし</returns>
     ''' <remarks></remarks>
     Private Function chkListCheck() As Boolean
-        log(clsSysMst.logLevel.INF, "chkListCheck", "一覧にチェックがあるか確認 START")
+        log(clsSysMst.logLevel.NRM, "chkListCheck", "一覧にチェックがあるか確認 START")
 
         Dim pDrSelect() As Data.DataRow
 
@@ -411,7 +411,7 @@ Partial Public Class LSR010F080
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setHedderLabel()
-        log(clsSysMst.logLevel.INF, "setHedderLabel", "ヘッダーラベル設定 START")
+        log(clsSysMst.logLevel.NRM, "setHedderLabel", "ヘッダーラベル設定 START")
 
         Dim pBindMng As BindingManagerBase = Nothing
         Dim pDrv As DataRowView = Nothing
@@ -495,7 +495,7 @@ Partial Public Class LSR010F080
     ''' <param name="pCheck">選択状態 ON(-1) or OFF(0)</param>
     ''' <remarks></remarks>
     Private Sub setGridCheck(ByVal pCheck As Enum_CheckBox_Flg)
-        log(clsSysMst.logLevel.INF, "setGridCheck", "選択状態セット START")
+        log(clsSysMst.logLevel.NRM, "setGridCheck", "選択状態セット START")
 
         Try
             For i As Integer = 0 To CType(dgv001LSR010F080.DataSource, DataTable).Rows.Count - 1
@@ -521,7 +521,7 @@ Partial Public Class LSR010F080
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setGridColor()
-        log(clsSysMst.logLevel.INF, "setGridColor", "グリッドのカラー設定 START")
+        log(clsSysMst.logLevel.NRM, "setGridColor", "グリッドのカラー設定 START")
 
         Dim pDrv As Data.DataRowView = Nothing          'データローソース
         Dim pDgvCellStyle As DataGridViewCellStyle = Nothing

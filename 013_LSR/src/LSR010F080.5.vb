@@ -1,6 +1,6 @@
 Imports XCM.clsUtility.clsStr
 Imports XCM.MessageBox
-Imports XCM.clsSysMst.ctlEnvData
+Imports TELREMEX.clsSysMst.ctlEnvData
 Imports BRIVIVEL.clsLTM_LENDFREEITEM
 Partial Public Class LSR010F080
     Inherits LSR000F020
@@ -22,7 +22,7 @@ Partial Public Class LSR010F080
         ' Columns.Remove(name) throws ArgumentException when the grid has no column of that name.
         ' This method can therefore run only once per grid, and every name below must exist in the
         ' designer.
-        Call log(TELREMEX.clsSysMst.logLevel.Debug, "setColumns", "表示列の制御 START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "setColumns", "表示列の制御 START")
 
         Dim objMngItem As BRIVIVEL.clsLTM_MNGITEM = Nothing
         Dim objLendFreeItem As BRIVIVEL.clsLTM_LENDFREEITEM = Nothing
@@ -380,7 +380,7 @@ Partial Public Class LSR010F080
     End Sub
 
     Private Sub setBirthDayFormat(ByVal datData As DataTable)
-        Call log(TELREMEX.clsSysMst.logLevel.Debug, "setBirthDayFormat", "生年月日の再設定 START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "setBirthDayFormat", "生年月日の再設定 START")
 
         Dim objCalender As BRIVIVEL.clsCalender = Nothing
         Dim objJCal As System.Globalization.JapaneseCalendar = Nothing
@@ -428,7 +428,7 @@ Partial Public Class LSR010F080
     ''' for an unknown name. setColumns never removes these columns.
     ''' </summary>
     Private Sub setMngStatusGridColor(ByVal pRow As DataGridViewRow, ByVal pColor As Drawing.Color)
-        Call log(TELREMEX.clsSysMst.logLevel.Debug, "setMngStatusGridColor", "管理状況の色設定 START")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "setMngStatusGridColor", "管理状況の色設定 START")
         Try
             With pRow
                 .Cells(CST_CLM_MNGSTATUS_CD).Style.ForeColor = pColor

@@ -14,7 +14,7 @@ Partial Public Class LSR010F080
         ' Returns True once the grid is loaded, and False only when pValueSearchMode matches
         ' none of the three modes. Any exception is rethrown to the caller rather than turned
         ' into False.
-        log(clsSysMst.logLevel.DEBUG_, "GridSet", "一覧セット START")
+        log(clsSysMst.logLevel.DBG, "GridSet", "一覧セット START")
 
         ' Layout stays suspended while the data source, row count, colours and current cell
         ' change. The matching ResumeLayout sits in Finally, so it also runs on the early

@@ -27,7 +27,7 @@ namespace LST {
         public override void rcvData(TELREMEX.frmBase.Enum_FormReturn ret, System.Collections.DictionaryEntry de)
         {
 
-            this.log(TELREMEX.clsSysMst.logLevel.TRACE, "rcvData", "子画面処理後の処理");
+            this.log(TELREMEX.clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理");
             //戻り値は XCM.frmBase.Enum_FormReturn
             BRIVIVEL.clsCom cliCom = new BRIVIVEL.clsCom();
 
@@ -75,7 +75,7 @@ namespace LST {
 
 		public override bool F1KeyProc()
 		{
-			this.log(TELREMEX.clsSysMst.logLevel.DEBUG, "F1KeyProc", "Ｆ１キー押下処理 Start");
+			this.log(TELREMEX.clsSysMst.logLevel.DBG, "F1KeyProc", "Ｆ１キー押下処理 Start");
 
 			try {
 

@@ -93,7 +93,7 @@ namespace LST
         public bool ExePutExcel(LST.clsLST010F010.PrmShtData pParmSheetData, List<LST.clsLST010F010.clsTate> cTate, string pFileNm, string pSheetNm)
         {
 
-            this.pFrm.log(clsSysMst.logLevel.TRACE, "ExePutExcel", "帳票Excel出力処理 Start");
+            this.pFrm.log(clsSysMst.logLevel.DBG, "ExePutExcel", "帳票Excel出力処理 Start");
 
             bool bolRet = false;
             int intCount = 0;

@@ -208,7 +208,7 @@ Public NotInheritable Class ZALVANO010E010
     ''' </summary>
     Public Function exePrint(ByVal pPrintFlg As Boolean, ByVal bDisplayName As Boolean) As Boolean
 
-        pFrm.log(clsSysMst.logLevel.LV2, "exePrint", "印刷・プレビュー処理（受領・更新一覧） Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exePrint", "印刷・プレビュー処理（受領・更新一覧） Start")
 
         ' This is the start column and row handed to exePutExcel.
         Dim sSttCol As Integer = 1
@@ -316,7 +316,7 @@ Public NotInheritable Class ZALVANO010E010
     ''' </summary>
     Public Sub SetPrmShtInfo(ByVal pFrm As ZALVANO010F010, ByVal dat As datReceiptHeader)
 
-        pFrm.log(clsSysMst.logLevel.LV2, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetPrmShtInfo", "パラメータシート情報設定 Start")
 
         Try
 

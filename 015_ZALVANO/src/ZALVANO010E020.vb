@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec
 Imports ZALVANO.clsZALVANO010F010.ExcelDataColInfo
 Imports ZALVANO.clsZALVANO010F010.ExcelPrmInfo
@@ -196,7 +196,7 @@ Public Class ZALVANO010E020
     ''' otherwise. pFrm must not be Nothing, because it is used for logging first.
     ''' </summary>
     Public Function exePrint(ByVal pPrintFlg As Boolean, ByVal bDisplayName As Boolean, ByVal pExcelId As String, ByVal pNonPutFlg As Boolean, ByVal pExedMode As ZALVANO010F010.Enum_ExecStatusLend) As Boolean
-        pFrm.log(clsSysMst.logLevel.DEBUG, "exePrint", "印刷・プレビュー処理（貸出・貸出更新一覧） Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exePrint", "印刷・プレビュー処理（貸出・貸出更新一覧） Start")
 
         Dim cltPrintSettingExcel As datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
         Dim sErrItems As ArrayList = Nothing
@@ -293,7 +293,7 @@ Public Class ZALVANO010E020
     ''' </summary>
     Public Sub SetPrmShtInfo(ByVal pFrm As ZALVANO010F010, _
                              ByVal dat As datLendHeader)
-        pFrm.log(clsSysMst.logLevel.DEBUG, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetPrmShtInfo", "パラメータシート情報設定 Start")
         Try
             With Me
                 ' The array is rebuilt on every call, so values from an earlier print never carry

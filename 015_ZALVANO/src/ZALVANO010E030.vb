@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 Imports System.Runtime.ConstrainedExecution
 
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsComFunc
 Imports System.Collections
 
@@ -198,7 +198,7 @@ Public Class ZALVANO010E030
         ' pPrintFlg True prints and False previews. bDisplayName is passed through to the
         ' detail-data query. Returns False when the master data or the Excel setting cannot be
         ' loaded.
-        pFrm.log(clsSysMst.logLevel.デバッグ, "exePrint", "印刷・プレビュー処理（返却一覧） Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exePrint", "印刷・プレビュー処理（返却一覧） Start")
 
         'エクセルデータ情報
         Dim dRtn_PrintSetting_Excel As BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
@@ -317,7 +317,7 @@ Public Class ZALVANO010E030
 
         ' Fixes where each header value goes on the parameter sheet. All values are written as
         ' text ("@"). The record count is converted with CStr, so 12 rows become "12" in H1.
-        pFrm.log(clsSysMst.logLevel.デバッグ, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetPrmShtInfo", "パラメータシート情報設定 Start")
 
         Try
 

@@ -12,7 +12,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv292ZALVANO010F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv292ZALVANO010F010.ColumnHeaderMouseClick
-        log(clsSysMst.logLevel.INFO, "dgv292ZALVANO010F010_ColumnHeaderMouseClick", "（更新）明細ヘッダクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv292ZALVANO010F010_ColumnHeaderMouseClick", "（更新）明細ヘッダクリックイベント")
         ' Only Programmatic columns are sorted here, because Automatic columns are sorted by the
         ' grid itself and NotSortable ones are ignored. Sorting reorders rows, so the per-row
         ' styles are reapplied afterwards.
@@ -44,7 +44,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn309ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn309ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn309ZALVANO010F010_Click", "（更新）受領者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn309ZALVANO010F010_Click", "（更新）受領者ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -66,7 +66,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn325ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn325ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn325ZALVANO010F010_Click", "（更新）作成者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn325ZALVANO010F010_Click", "（更新）作成者ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -86,7 +86,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn368ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn368ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn368ZALVANO010F010_Click", "（更新）更新ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn368ZALVANO010F010_Click", "（更新）更新ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -107,7 +107,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn374ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn374ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn374ZALVANO010F010_Click", "（更新）頭書き画面起動イベント")
+        log(clsSysMst.logLevel.NRM, "btn374ZALVANO010F010_Click", "（更新）頭書き画面起動イベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -127,7 +127,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn375ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn375ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn375ZALVANO010F010_Click", "（更新）返却一覧プレビューイベント")
+        log(clsSysMst.logLevel.NRM, "btn375ZALVANO010F010_Click", "（更新）返却一覧プレビューイベント")
         Try
             '選択されている行がない場合終了
             If chkPrintData(dgv292ZALVANO010F010, C_COL_UPDATE_SELECTED, False) = False Then Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn376ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn376ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn376ZALVANO010F010_Click", "（更新）返却一覧印刷イベント")
+        log(clsSysMst.logLevel.NRM, "btn376ZALVANO010F010_Click", "（更新）返却一覧印刷イベント")
         Try
             '選択されている行がない場合終了
             If chkPrintData(dgv292ZALVANO010F010, C_COL_UPDATE_SELECTED, False) = False Then Exit Sub
@@ -195,7 +195,7 @@ Partial Public Class ZALVANO010F010
         ' CanFocus is false while the button is hidden or disabled, so changes made by code then
         ' are not logged. The mask is reset either way.
         If rdo383ZALVANO010F010.CanFocus = True Then
-            log(clsSysMst.logLevel.INFO, "rdo383ZALVANO010F010_CheckedChanged", "（貸出更新）患者番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo383ZALVANO010F010_CheckedChanged", "（貸出更新）患者番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -216,7 +216,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub rdo384ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo384ZALVANO010F010.CheckedChanged
         If rdo384ZALVANO010F010.CanFocus = True Then
-            log(clsSysMst.logLevel.INFO, "rdo384ZALVANO010F010_CheckedChanged", "（貸出更新）伝票番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo384ZALVANO010F010_CheckedChanged", "（貸出更新）伝票番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -234,7 +234,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub rdo385ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo385ZALVANO010F010.CheckedChanged
         If rdo385ZALVANO010F010.CanFocus = True Then
-            log(clsSysMst.logLevel.INFO, "rdo385ZALVANO010F010_CheckedChanged", "（貸出更新）バーコードチェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo385ZALVANO010F010_CheckedChanged", "（貸出更新）バーコードチェックボックス状態変更イベント")
         End If
 
         Try
@@ -251,7 +251,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn388ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn388ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn388ZALVANO010F010_Click", "（貸出更新）全選択ボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn388ZALVANO010F010_Click", "（貸出更新）全選択ボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -284,7 +284,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn389ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn389ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn389ZALVANO010F010_Click", "（貸出更新）全解除ボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn389ZALVANO010F010_Click", "（貸出更新）全解除ボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -314,7 +314,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn390ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn390ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn390ZALVANO010F010_Click", "（貸出更新）並べ替えボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn390ZALVANO010F010_Click", "（貸出更新）並べ替えボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -336,7 +336,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn391ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn391ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn391ZALVANO010F010_Click", "（貸出更新）選択外クリアボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn391ZALVANO010F010_Click", "（貸出更新）選択外クリアボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -373,7 +373,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn392ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn392ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn392ZALVANO010F010_Click", "（貸出更新）全クリアボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn392ZALVANO010F010_Click", "（貸出更新）全クリアボタンクリック")
         Try
             ' Before any table has been loaded, this button does nothing.
             If pdtLendUpdate IsNot Nothing Then
@@ -416,7 +416,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv397ZALVANO010F010_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv397ZALVANO010F010.CellClick
-        log(clsSysMst.logLevel.INFO, "dgv397ZALVANO010F010_CellClick", "（貸出更新）明細セルクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv397ZALVANO010F010_CellClick", "（貸出更新）明細セルクリックイベント")
         Try
             'ヘッダクリックまたはレコードが0件の場合は終了
             If e.RowIndex <= -1 Then Exit Sub
@@ -483,7 +483,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv397ZALVANO010F010_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv397ZALVANO010F010.CellContentClick
-        log(clsSysMst.logLevel.INFO, "dgv397ZALVANO010F010_CellContentClick", "（貸出更新）明細セルコンテンツクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv397ZALVANO010F010_CellContentClick", "（貸出更新）明細セルコンテンツクリックイベント")
         Try
             'ヘッダクリックまたはレコードが0件の場合は終了
             If e.RowIndex <= -1 Then Exit Sub
@@ -510,7 +510,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv397ZALVANO010F010_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv397ZALVANO010F010.CellContentDoubleClick
-        log(clsSysMst.logLevel.INFO, "dgv397ZALVANO010F010_CellContentDoubleClick", "（貸出更新）明細セルコンテンツダブルクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv397ZALVANO010F010_CellContentDoubleClick", "（貸出更新）明細セルコンテンツダブルクリックイベント")
         Try
             'ヘッダクリックまたはレコードが0件の場合は終了
             If e.RowIndex <= -1 Then Exit Sub
@@ -537,7 +537,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv397ZALVANO010F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv397ZALVANO010F010.ColumnHeaderMouseClick
-        log(clsSysMst.logLevel.INFO, "dgv397ZALVANO010F010_ColumnHeaderMouseClick", "（貸出更新）明細ヘッダクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv397ZALVANO010F010_ColumnHeaderMouseClick", "（貸出更新）明細ヘッダクリックイベント")
         Try
             'レコードが0件の場合は終了
             If CType(sender, DataGridView).Rows.Count <= 0 Then Exit Sub
@@ -566,7 +566,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub cmb399ZALVANO010F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb399ZALVANO010F010.Validated
-        log(clsSysMst.logLevel.INFO, "cmb399ZALVANO010F010_Validated", "（貸出更新）貸出目的検証後イベント")
+        log(clsSysMst.logLevel.NRM, "cmb399ZALVANO010F010_Validated", "（貸出更新）貸出目的検証後イベント")
         Try
             ' The comparison is on the displayed text, so reselecting the same purpose does not
             ' recompute the expected return date.
@@ -590,7 +590,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dte402ZALVANO010F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dte402ZALVANO010F010.Validated
-        log(clsSysMst.logLevel.INFO, "dte402ZALVANO010F010_Validated", "（貸出更新）貸出日検証後イベント")
+        log(clsSysMst.logLevel.NRM, "dte402ZALVANO010F010_Validated", "（貸出更新）貸出日検証後イベント")
         Try
             ' This is the same check as for the lending purpose, keyed on the issue date text.
             If pstrLENDUPDATE_ISSUE_DT <> dte402ZALVANO010F010.Text Then
@@ -611,7 +611,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn403ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn403ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn403ZALVANO010F010_Click", "（貸出更新）借用者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn403ZALVANO010F010_Click", "（貸出更新）借用者ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -630,7 +630,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn414ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn414ZALVANO010F010.Click
-        log(clsSysMst.logLevel.INFO, "btn414ZALVANO010F010_Click", "（貸出更新）帯出者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn414ZALVANO010F010_Click", "（貸出更新）帯出者ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -652,9 +652,9 @@ Partial Public Class ZALVANO010F010
     Private Sub cmb404ZALVANO010F010_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb404ZALVANO010F010.SelectedIndexChanged
         ' Changes made while the combo cannot take focus are logged at DEBUG instead of INFO.
         If cmb404ZALVANO010F010.CanFocus = True Then
-            log(clsSysMst.logLevel.INFO, "cmb404ZALVANO010F010_SelectedIndexChanged", "（貸出更新）借用者コード変更イベント")
+            log(clsSysMst.logLevel.NRM, "cmb404ZALVANO010F010_SelectedIndexChanged", "（貸出更新）借用者コード変更イベント")
         Else
-            log(clsSysMst.logLevel.DEBUG, "cmb404ZALVANO010F010_SelectedIndexChanged", "（貸出更新）借用者コード変更イベント")
+            log(clsSysMst.logLevel.DBG, "cmb404ZALVANO010F010_SelectedIndexChanged", "（貸出更新）借用者コード変更イベント")
         End If
 
         Try
@@ -690,7 +690,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub cmb407ZALVANO010F010_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb407ZALVANO010F010.Enter
-        log(clsSysMst.logLevel.INFO, "cmb407ZALVANO010F010_Enter", "（貸出更新）借用者部門コードENTER時イベント")
+        log(clsSysMst.logLevel.NRM, "cmb407ZALVANO010F010_Enter", "（貸出更新）借用者部門コードENTER時イベント")
         Try
             ' Keeps the division code as it stood when focus arrived, before the user edits it.
             pstrBorrowerDiv_CD_LendUpdate = cmb407ZALVANO010F010.Text

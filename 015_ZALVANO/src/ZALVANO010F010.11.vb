@@ -13,7 +13,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub cmb407ZALVANO010F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb407ZALVANO010F010.Validated
 
-        log(clsSysMst.logLevel.eTrace, "cmb407ZALVANO010F010_Validated", "（貸出更新）借用者部門コード検証後イベント")
+        log(clsSysMst.logLevel.DBG, "cmb407ZALVANO010F010_Validated", "（貸出更新）借用者部門コード検証後イベント")
 
         Try
 
@@ -50,9 +50,9 @@ Partial Public Class ZALVANO010F010
         ' Changes while the combo cannot take focus are logged at debug level only; user changes
         ' are logged at trace level.
         If cmb415ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.eTrace, "cmb415ZALVANO010F010_SelectedIndexChanged", "（貸出更新）帯出者コード変更イベント")
+            log(clsSysMst.logLevel.DBG, "cmb415ZALVANO010F010_SelectedIndexChanged", "（貸出更新）帯出者コード変更イベント")
         Else
-            log(clsSysMst.logLevel.eDebug, "cmb415ZALVANO010F010_SelectedIndexChanged", "（貸出更新）帯出者コード変更イベント")
+            log(clsSysMst.logLevel.DBG, "cmb415ZALVANO010F010_SelectedIndexChanged", "（貸出更新）帯出者コード変更イベント")
         End If
 
 
@@ -92,7 +92,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub cmb418ZALVANO010F010_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb418ZALVANO010F010.Enter
 
-        log(clsSysMst.logLevel.eTrace, "cmb418ZALVANO010F010_Enter", "（貸出更新）帯出者部門コードENTER時イベント")
+        log(clsSysMst.logLevel.DBG, "cmb418ZALVANO010F010_Enter", "（貸出更新）帯出者部門コードENTER時イベント")
 
         Try
             ' The department code is remembered on entry so Validated can tell whether the user
@@ -107,7 +107,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub cmb418ZALVANO010F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb418ZALVANO010F010.Validated
 
-        log(clsSysMst.logLevel.eTrace, "cmb418ZALVANO010F010_Validated", "（貸出更新）帯出者部門コード検証後イベント")
+        log(clsSysMst.logLevel.DBG, "cmb418ZALVANO010F010_Validated", "（貸出更新）帯出者部門コード検証後イベント")
 
         Try
 
@@ -137,7 +137,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn422ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn422ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn422ZALVANO010F010_Click", "（貸出更新）貸出取扱者ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn422ZALVANO010F010_Click", "（貸出更新）貸出取扱者ボタンクリックイベント")
 
         Try
 
@@ -157,7 +157,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn425ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn425ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn425ZALVANO010F010_Click", "（貸出更新）貸出情報クリア(M)ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn425ZALVANO010F010_Click", "（貸出更新）貸出情報クリア(M)ボタンクリックイベント")
 
         Try
             Call clearLendUpdate()
@@ -170,7 +170,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn426ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn426ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn426ZALVANO010F010_Click", "（貸出更新）貸出更新ボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn426ZALVANO010F010_Click", "（貸出更新）貸出更新ボタンクリック")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -187,7 +187,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn430ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn430ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn430ZALVANO010F010_Click", "（貸出更新）貸出伝票プレビューイベント")
+        log(clsSysMst.logLevel.DBG, "btn430ZALVANO010F010_Click", "（貸出更新）貸出伝票プレビューイベント")
 
         Try
 
@@ -238,7 +238,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn431ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn431ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn431ZALVANO010F010_Click", "（貸出更新）貸出伝票印刷イベント")
+        log(clsSysMst.logLevel.DBG, "btn431ZALVANO010F010_Click", "（貸出更新）貸出伝票印刷イベント")
 
         Try
             ' The same check as the preview, so print and preview accept the same rows.
@@ -281,7 +281,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn437ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn437ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn437ZALVANO010F010_Click", "（貸出更新）頭書き画面起動イベント")
+        log(clsSysMst.logLevel.DBG, "btn437ZALVANO010F010_Click", "（貸出更新）頭書き画面起動イベント")
 
         Try
 
@@ -298,7 +298,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn438ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn438ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn438ZALVANO010F010_Click", "（貸出更新）貸出更新一覧プレビューイベント")
+        log(clsSysMst.logLevel.DBG, "btn438ZALVANO010F010_Click", "（貸出更新）貸出更新一覧プレビューイベント")
 
         Try
 
@@ -339,7 +339,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn439ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn439ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn439ZALVANO010F010_Click", "（貸出更新）貸出更新一覧印刷イベント")
+        log(clsSysMst.logLevel.DBG, "btn439ZALVANO010F010_Click", "（貸出更新）貸出更新一覧印刷イベント")
 
         Try
 
@@ -377,7 +377,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn443ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn443ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn443ZALVANO010F010_Click", "（貸出更新）両方印刷イベント")
+        log(clsSysMst.logLevel.DBG, "btn443ZALVANO010F010_Click", "（貸出更新）両方印刷イベント")
 
         Try
 
@@ -449,7 +449,7 @@ Partial Public Class ZALVANO010F010
         ' Only changes the user can make are logged; all four radios reset the input mask in the
         ' same way.
         If rdo457ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.eTrace, "rdo457ZALVANO010F010_CheckedChanged", "（監査）患者番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo457ZALVANO010F010_CheckedChanged", "（監査）患者番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -465,7 +465,7 @@ Partial Public Class ZALVANO010F010
     Private Sub rdo458ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo458ZALVANO010F010.CheckedChanged
 
         If rdo458ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.eTrace, "rdo458ZALVANO010F010_CheckedChanged", "（監査）病歴番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo458ZALVANO010F010_CheckedChanged", "（監査）病歴番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -481,7 +481,7 @@ Partial Public Class ZALVANO010F010
     Private Sub rdo459ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo459ZALVANO010F010.CheckedChanged
 
         If rdo459ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.eTrace, "rdo459ZALVANO010F010_CheckedChanged", "（監査）患者番号＋入番チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo459ZALVANO010F010_CheckedChanged", "（監査）患者番号＋入番チェックボックス状態変更イベント")
         End If
 
         Try
@@ -497,7 +497,7 @@ Partial Public Class ZALVANO010F010
     Private Sub rdo460ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo460ZALVANO010F010.CheckedChanged
 
         If rdo460ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.eTrace, "rdo460ZALVANO010F010_CheckedChanged", "（監査）バーコードチェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo460ZALVANO010F010_CheckedChanged", "（監査）バーコードチェックボックス状態変更イベント")
         End If
 
         Try
@@ -512,7 +512,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn463ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn463ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn463ZALVANO010F010_Click", "（監査）条件検索ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn463ZALVANO010F010_Click", "（監査）条件検索ボタンクリックイベント")
 
         Try
 
@@ -535,7 +535,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn465ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn465ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn465ZALVANO010F010_Click", "（監査）全選択ボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn465ZALVANO010F010_Click", "（監査）全選択ボタンクリック")
 
         Try
 
@@ -565,7 +565,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn466ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn466ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn466ZALVANO010F010_Click", "（監査）全解除ボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn466ZALVANO010F010_Click", "（監査）全解除ボタンクリック")
 
         Try
 
@@ -593,7 +593,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn467ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn467ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn467ZALVANO010F010_Click", "（監査）並べ替えボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn467ZALVANO010F010_Click", "（監査）並べ替えボタンクリック")
 
         Try
 
@@ -612,7 +612,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn468ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn468ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn468ZALVANO010F010_Click", "（監査）選択外クリアボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn468ZALVANO010F010_Click", "（監査）選択外クリアボタンクリック")
 
         Try
 
@@ -645,7 +645,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub btn469ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn469ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.eTrace, "btn469ZALVANO010F010_Click", "（監査）全クリアボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn469ZALVANO010F010_Click", "（監査）全クリアボタンクリック")
 
         Try
 

@@ -24,7 +24,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub dgv474ZALVANO010F010_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv474ZALVANO010F010.CellClick
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv474ZALVANO010F010_CellClick", "（監査）明細セルクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv474ZALVANO010F010_CellClick", "（監査）明細セルクリックイベント")
 
         Try
             '行が見えないセルだった場合処理を抜ける
@@ -112,7 +112,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub dgv474ZALVANO010F010_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv474ZALVANO010F010.CellContentClick
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv474ZALVANO010F010_CellContentClick", "（監査）明細セルコンテンツクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv474ZALVANO010F010_CellContentClick", "（監査）明細セルコンテンツクリックイベント")
 
         Try
 
@@ -153,7 +153,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub dgv474ZALVANO010F010_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv474ZALVANO010F010.CellContentDoubleClick
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv474ZALVANO010F010_CellContentDoubleClick", "（監査）明細セルコンテンツダブルクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv474ZALVANO010F010_CellContentDoubleClick", "（監査）明細セルコンテンツダブルクリックイベント")
 
         Try
 
@@ -197,7 +197,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub dgv474ZALVANO010F010_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv474ZALVANO010F010.ColumnHeaderMouseClick
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv474ZALVANO010F010_ColumnHeaderMouseClick", "（監査）明細ヘッダクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv474ZALVANO010F010_ColumnHeaderMouseClick", "（監査）明細ヘッダクリックイベント")
 
         Try
 
@@ -241,7 +241,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub btn475ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn475ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn475ZALVANO010F010_Click", "（監査）監査ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn475ZALVANO010F010_Click", "（監査）監査ボタンクリックイベント")
 
         Try
             Cursor = System.Windows.Forms.Cursors.WaitCursor

@@ -1,4 +1,4 @@
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Partial Public Class ZALVANO010F010
     Inherits ZALVANO000F010
@@ -8,7 +8,7 @@ Partial Public Class ZALVANO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setControl()
-        log(TELREMEX.clsSysMst.logLevel.LOW, "setControl", "コントロール設定処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setControl", "コントロール設定処理")
         Dim grids() As Control
         Dim row As Integer
 
@@ -439,7 +439,7 @@ Partial Public Class ZALVANO010F010
         ' Returns True when no record in parLendItem has a non-empty LENDITEM_NM. This includes
         ' the case where parLendItem has no records. Every record is counted, not only items 1 to
         ' 5.
-        log(TELREMEX.clsSysMst.logLevel.LOW, "chkLendItemAllEmpty", "貸出物有無チェック処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "chkLendItemAllEmpty", "貸出物有無チェック処理")
 
         Dim int_EvalCount As Integer
 

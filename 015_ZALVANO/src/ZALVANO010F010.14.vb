@@ -17,7 +17,7 @@ Partial Public Class ZALVANO010F010
         ' Runs at Flow log level. Each item section gets defaults only when its label or panel is
         ' visible, so hidden sections keep their current values. The combos filled here get their
         ' DataSource in setComboItems.
-        log(clsSysMst.logLevel.Flow, "setInitValue", "初期値設定処理")
+        log(clsSysMst.logLevel.DBG, "setInitValue", "初期値設定処理")
         Try
             ' パラメータ：貸出品マスタデータテーブル
             pdtMTM_LendItem_MngStatus = cliMTM_LendItem_MngStatus.getAll
@@ -145,7 +145,7 @@ Partial Public Class ZALVANO010F010
     Private Sub setComboItems()
         ' Builds every combo list from one database connection. The Using block disposes that
         ' connection on exit, including when a query throws.
-        log(clsSysMst.logLevel.Flow, "setComboItems", "コンボボックス設定処理")
+        log(clsSysMst.logLevel.DBG, "setComboItems", "コンボボックス設定処理")
         Try
             Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
                 Dim drowLendItem As datMTM_LENDITEM

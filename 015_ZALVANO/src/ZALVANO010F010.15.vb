@@ -18,7 +18,7 @@ Partial Public Class ZALVANO010F010
     ''' </summary>
     Private Sub updDisplayCount(ByVal strColumnName As String, ByVal dgv As DataGridView _
                               , ByVal lblCount As Label, ByVal lblTotalCount As Label)
-        log(clsSysMst.logLevel.REF, "updDisplayCount", "選択済件数と全体件数を更新")
+        log(clsSysMst.logLevel.DBG, "updDisplayCount", "選択済件数と全体件数を更新")
         Try
 
             ' New Integer(4) gives five slots, indexes 0 to 4, one per item category label.
@@ -125,7 +125,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="strChkColumnName">チェック列名</param>
     ''' <returns>選択済かつ更新済が存在：True 存在しない：False</returns>
     Private Function chkUpdated(ByVal dgv As DataGridView, ByVal strChkColumnName As String) As Boolean
-        log(clsSysMst.logLevel.REF, "chkUpdated", "更新済・選択チェックボックス行の有無チェック")
+        log(clsSysMst.logLevel.DBG, "chkUpdated", "更新済・選択チェックボックス行の有無チェック")
 
         Try
             If dgv.Rows Is Nothing Then
@@ -156,7 +156,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="strChkColumnName">チェック列名</param>
     ''' <returns>選択済かつ更新済(もしくは他職員による変更済)が存在：True 存在しない：False</returns>
     Private Function chkUpdatedOrAlreadyUpdate(ByVal dgv As DataGridView, ByVal strChkColumnName As String) As Boolean
-        log(clsSysMst.logLevel.REF, "chkUpdatedOrAlreadyUpdate", "更新済・選択チェックボックス行の有無チェック（更新済エラー行を含む）")
+        log(clsSysMst.logLevel.DBG, "chkUpdatedOrAlreadyUpdate", "更新済・選択チェックボックス行の有無チェック（更新済エラー行を含む）")
 
         Try
             If dgv.Rows Is Nothing Then
@@ -189,7 +189,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="strChkColumnName">チェック列名</param>
     ''' <returns>選択済かつ未更新以外が存在：True 存在しない：False</returns>
     Private Function chkUpdatedOrAlreadyUpdateOrUpdatedError(ByVal dgv As DataGridView, ByVal strChkColumnName As String) As Boolean
-        log(clsSysMst.logLevel.REF, "chkUpdatedOrAlreadyUpdateOrUpdatedError", "未更新以外・選択チェックボックス行の有無チェック（更新済エラー行、更新エラー行を含む）")
+        log(clsSysMst.logLevel.DBG, "chkUpdatedOrAlreadyUpdateOrUpdatedError", "未更新以外・選択チェックボックス行の有無チェック（更新済エラー行、更新エラー行を含む）")
 
         Try
             If dgv.Rows Is Nothing Then
@@ -224,7 +224,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="dgv">チェック対象のグリッド</param>
     ''' <returns>未更新以外が存在：False 存在しない：True</returns>
     Private Function chkUnUpdate(ByVal dgv As DataGridView) As Boolean
-        log(clsSysMst.logLevel.REF, "chkUnUpdate", "未更新以外の有無チェック")
+        log(clsSysMst.logLevel.DBG, "chkUnUpdate", "未更新以外の有無チェック")
 
         Try
             If dgv.Rows Is Nothing Then
@@ -253,7 +253,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="strSelectedCName">列名</param>
     ''' <param name="dgv">書式更新するグリッド</param>
     Private Sub setGridStyle(ByVal strSelectedCName As String, ByVal dgv As DataGridView)
-        log(clsSysMst.logLevel.REF, "setGridStyle", "グリッドの書式設定")
+        log(clsSysMst.logLevel.DBG, "setGridStyle", "グリッドの書式設定")
         Try
             Dim iRowIdxCre As Integer = 0
             Dim iRowIdxInput As Integer = 0

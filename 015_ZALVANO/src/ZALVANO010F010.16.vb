@@ -35,7 +35,7 @@ Partial Public Class ZALVANO010F010
     ''' </summary>
     Private Sub createCellStyles()
 
-        log(clsSysMst.logLevel.DEBUGLOG, "createCellStyles", "セルスタイル作成")
+        log(clsSysMst.logLevel.DBG, "createCellStyles", "セルスタイル作成")
         Try
             'エントリ範囲色のスタイルを作成
             csSelected(0) = New DataGridViewCellStyle
@@ -148,7 +148,7 @@ Partial Public Class ZALVANO010F010
     ''' 管理項目コードからデータグリッドビューのスタイルインデックスを返す
     ''' </summary>
     Private Function getRowIndex(ByVal strMngItem_Cd As String) As Integer
-        log(clsSysMst.logLevel.DEBUGLOG, "getRowIndex", "データグリッドビュー行スタイルインデックス取得")
+        log(clsSysMst.logLevel.DBG, "getRowIndex", "データグリッドビュー行スタイルインデックス取得")
         Try
             Dim intIdx As Integer
             ' Linear search in which the first match wins if a code appears twice. It returns -1
@@ -169,7 +169,7 @@ Partial Public Class ZALVANO010F010
     ''' 未選択行を削除する
     ''' </summary>
     Private Function delUnSelectRow(ByVal dt As DataTable) As DataTable
-        log(clsSysMst.logLevel.DEBUGLOG, "delUnSelectRow", "未選択データテーブル行削除")
+        log(clsSysMst.logLevel.DBG, "delUnSelectRow", "未選択データテーブル行削除")
         Dim dtReturnTable As DataTable = Nothing
         Try
             If Not dt Is Nothing Then
@@ -234,7 +234,7 @@ Partial Public Class ZALVANO010F010
     End Function
 
     Private Sub DefaultSort(ByVal _dgv As BT_DataGridView)
-        log(clsSysMst.logLevel.DEBUGLOG, "DefaultSort", "デフォルトソート START")
+        log(clsSysMst.logLevel.DBG, "DefaultSort", "デフォルトソート START")
 
         Dim cliGridSortInit As clsGridSort
         Dim tmpGridSortCriteria As ArrayList = Nothing
@@ -276,7 +276,7 @@ Partial Public Class ZALVANO010F010
     '
     '==============================================================================
     Private Sub setGridSortCriteria()
-        log(clsSysMst.logLevel.DEBUGLOG, "setGridSortCriteria", "ソート配列設定処理")
+        log(clsSysMst.logLevel.DBG, "setGridSortCriteria", "ソート配列設定処理")
         Dim ar As ArrayList
 
         Try
@@ -436,7 +436,7 @@ Partial Public Class ZALVANO010F010
     '
     '==============================================================================
     Private Function setGridSortCriteriaCommon(ByVal ar As ArrayList) As ArrayList
-        log(clsSysMst.logLevel.DEBUGLOG, "setGridSortCriteriaCommon", "ソート配列設定処理")
+        log(clsSysMst.logLevel.DBG, "setGridSortCriteriaCommon", "ソート配列設定処理")
         Try
 
             '共通ソート条件の配列作成
@@ -465,7 +465,7 @@ Partial Public Class ZALVANO010F010
     '
     '==============================================================================
     Private Function getStaffInfo() As DataTable
-        log(clsSysMst.logLevel.DEBUGLOG, "getStaffInfo", "職員情報取得処理")
+        log(clsSysMst.logLevel.DBG, "getStaffInfo", "職員情報取得処理")
         Try
             getStaffInfo = New DataTable
 
@@ -510,7 +510,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="eLendItem_Cd">貸出物コード</param>
     ''' <returns>入退院情報、科歴情報を単位判定より取得するSQL</returns>
     Private Function getSQLHspCh(ByVal eLendItem_Cd As TELREMEX.clsConst.Enum_Lenditem) As String
-        log(clsSysMst.logLevel.DEBUGLOG, "getSQLHspCh", "入退院情報、科歴情報を単位判定より取得")
+        log(clsSysMst.logLevel.DBG, "getSQLHspCh", "入退院情報、科歴情報を単位判定より取得")
         Try
             getSQLHspCh = String.Empty
             Dim datLendItem As datMTM_LENDITEM
@@ -611,7 +611,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="eLendItem_Cd">貸出物コード</param>
     ''' <returns>入退院情報、科歴情報を単位判定より取得するSQL</returns>
     Private Function getSQLHspChFromSearch(ByVal eLendItem_Cd As TELREMEX.clsConst.Enum_Lenditem) As String
-        log(clsSysMst.logLevel.DEBUGLOG, "getSQLHspChFromSearch", "入退院情報、科歴情報を単位判定より取得（検索より）")
+        log(clsSysMst.logLevel.DBG, "getSQLHspChFromSearch", "入退院情報、科歴情報を単位判定より取得（検索より）")
         Try
             getSQLHspChFromSearch = String.Empty
             Dim datLendItem As datMTM_LENDITEM
@@ -720,7 +720,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="dt">対象データテーブル</param>
     ''' <returns>新規データテーブル</returns>
     Private Function GetNewRecord(ByVal dt As DataTable) As DataTable
-        log(clsSysMst.logLevel.DEBUGLOG, "GetNewRecord", "患者番号、貸出物コード単位に最新データ以外を削除する処理")
+        log(clsSysMst.logLevel.DBG, "GetNewRecord", "患者番号、貸出物コード単位に最新データ以外を削除する処理")
         Try
             ' The walk below depends on this ascending order. Within each patient and lend item,
             ' the row with the highest admission number and then the highest history number comes

@@ -28,7 +28,7 @@ Partial Public Class ZALVANO010F010
     Private Function mergeDataTableMngInfo(dtTo As DataTable,
                                            dtFrom As DataTable) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "mergeDataTableMngInfo", "検索データテーブルを重複分を除きマージ")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "mergeDataTableMngInfo", "検索データテーブルを重複分を除きマージ")
 
         Dim dtRet As DataTable = Nothing
 
@@ -157,7 +157,7 @@ Partial Public Class ZALVANO010F010
 
     Private Function setPrimaryKeyLendItm(dt As DataTable) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "setPrimaryKeyLendItm", "貸出物情報PrimaryKey作成")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setPrimaryKeyLendItm", "貸出物情報PrimaryKey作成")
 
         'PrimaryKey作成
         Dim dcBase(3) As DataColumn
@@ -183,7 +183,7 @@ Partial Public Class ZALVANO010F010
 
     Private Function setPrimaryKeyCh(dt As DataTable) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "setPrimaryKeyCh", "科歴情報PrimaryKey作成")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setPrimaryKeyCh", "科歴情報PrimaryKey作成")
 
         'PrimaryKey作成
         Dim dcBase(2) As DataColumn
@@ -220,7 +220,7 @@ Partial Public Class ZALVANO010F010
     Private Function chkDBlDataTable(row As DataRow,
                                      ByRef strTabName As String) As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "chkDBlDataTable", "データテーブル重複チェック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "chkDBlDataTable", "データテーブル重複チェック")
 
         Try
 
@@ -372,7 +372,7 @@ Partial Public Class ZALVANO010F010
                                         iCh_No As Integer,
                                         strLendItem_Cd As String) As String
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "getWhereSearchData", "検索データテーブルWhere文作成")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getWhereSearchData", "検索データテーブルWhere文作成")
 
         getWhereSearchData = String.Empty
 
@@ -409,7 +409,7 @@ Partial Public Class ZALVANO010F010
     '**********************************************************************
     Private Function updPatientTani(dt As DataTable) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "updPatientTani", "患者単位のデータを１件にする。")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "updPatientTani", "患者単位のデータを１件にする。")
 
         Try
 
@@ -475,7 +475,7 @@ Partial Public Class ZALVANO010F010
     '**********************************************************************
     Private Function updMainDpm(dt As DataTable) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "updMainDpm", "主科フラグが１（主科）以外を削除")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "updMainDpm", "主科フラグが１（主科）以外を削除")
 
         Try
 
@@ -521,7 +521,7 @@ Partial Public Class ZALVANO010F010
     Private Function chkSelected(dgv As DataGridView,
                                  strChkColumnName As String) As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "chkSelected", "未更新・選択チェックボックス行の有無チェック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "chkSelected", "未更新・選択チェックボックス行の有無チェック")
 
         Try
 
@@ -559,7 +559,7 @@ Partial Public Class ZALVANO010F010
     '**********************************************************************
     Private Sub updGrdData_ReceiptUpdate(dat As BRIVIVEL.datLENDITM)
 
-        log(TELREMEX.clsSysMst.logLevel.PROC_TRC, "updGrdData_ReceiptUpdate", "管理状況画面から受領、更新時のグリッド更新処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "updGrdData_ReceiptUpdate", "管理状況画面から受領、更新時のグリッド更新処理")
 
         Try
 

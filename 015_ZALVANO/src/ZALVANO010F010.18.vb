@@ -1,7 +1,7 @@
 Option Explicit On
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
 Imports XCM.clsUtil
 
 
@@ -30,7 +30,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="dat">管理状況データ</param>
     ''' <remarks></remarks>
     Private Sub updGrdData_Back(ByVal dat As BRIVIVEL.datLENDITM)
-        log(clsSysMst.logLevel.DEBUG, "updGrdData_Back", "管理状況画面から返却時のグリッド更新処理")
+        log(clsSysMst.logLevel.DBG, "updGrdData_Back", "管理状況画面から返却時のグリッド更新処理")
 
         Try
             For Each strGrd As String In C_GRID_NAME
@@ -141,7 +141,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="dat">管理状況データ</param>
     ''' <remarks></remarks>
     Private Sub updGrdData_LendUpdate(ByVal dat As BRIVIVEL.datLENDITM)
-        log(clsSysMst.logLevel.DEBUG, "updGrdData_LendUpdate", "管理状況画面から貸出更新時のグリッド更新処理")
+        log(clsSysMst.logLevel.DBG, "updGrdData_LendUpdate", "管理状況画面から貸出更新時のグリッド更新処理")
 
         Try
             For Each strGrd As String In C_GRID_NAME
@@ -206,7 +206,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="dat">管理状況データ</param>
     ''' <remarks></remarks>
     Private Sub updGrdData_CancelBack(ByVal dat As BRIVIVEL.datLENDITM)
-        log(clsSysMst.logLevel.DEBUG, "updGrdData_CancelBack", "管理状況画面から返却取消時のグリッド更新処理")
+        log(clsSysMst.logLevel.DBG, "updGrdData_CancelBack", "管理状況画面から返却取消時のグリッド更新処理")
 
         Try
             For Each strGrd As String In C_GRID_NAME
@@ -300,7 +300,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="datInspect">監査データ</param>
     ''' <remarks></remarks>
     Private Sub updGrdData_Inspect(ByVal datInspect As List(Of BRIVIVEL.clsOUT_Inspect))
-        log(clsSysMst.logLevel.DEBUG, "updGrdData_Inspect", "監査からのグリッド更新処理")
+        log(clsSysMst.logLevel.DBG, "updGrdData_Inspect", "監査からのグリッド更新処理")
 
         Try
             For Each strGrd As String In C_GRID_NAME
@@ -476,7 +476,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks>カルテ量判定が異なる場合チェックNG</remarks>
     Private Function chkKonzai(ByVal iLendItem_Cd_Tbl() As Integer) As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "chkKonzai", "貸出物の管理単位混在チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkKonzai", "貸出物の管理単位混在チェック処理")
 
         Try
             ' With no lend item list loaded, the check returns True without looking at the table.
@@ -535,7 +535,7 @@ Partial Public Class ZALVANO010F010
     ''' <param name="dte">貸出日</param>
     ''' <remarks></remarks>
     Private Sub setExpectBack_Dt(ByVal dt As DataTable, ByVal cmb As TELREMEX.BT_MultiComboBox, ByVal dte As TELREMEX.BT_Date, ByVal dteExpectBack_Dt As TELREMEX.BT_Date)
-        log(clsSysMst.logLevel.DEBUG, "setExpectBack_Dt", "返却予定日設定処理")
+        log(clsSysMst.logLevel.DBG, "setExpectBack_Dt", "返却予定日設定処理")
 
         Try
             Dim intIndex As Integer = cliCom.getIndexFromDataTable(dt, "LENDAIM_CD", cmb.Text)

@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
 
 Partial Public Class ZALVANO010F010
     Inherits ZALVANO000F010

@@ -21,7 +21,7 @@ Partial Public Class ZALVANO010F010
     Private Sub setControlStyleReceipt()
         ' This runs after each successful search, so button and field states follow the current
         ' grid contents.
-        log(clsSysMst.logLevel.DEBUG, "setControlStyleReceipt", "（受領）コントロールスタイル設定")
+        log(clsSysMst.logLevel.DBG, "setControlStyleReceipt", "（受領）コントロールスタイル設定")
 
         Try
             ' Three display states are kept here: an empty grid, selected rows for which the
@@ -174,7 +174,7 @@ Partial Public Class ZALVANO010F010
         ' Order of steps: validate input, clear old rows if needed, search, check the maximum
         ' count, merge, bind, then refresh the grid style, the count display and the control
         ' state. Nothing after the search changes when the search returns Nothing.
-        log(clsSysMst.logLevel.DEBUG, "srcReceipt", "（受領）検索起動処理")
+        log(clsSysMst.logLevel.DBG, "srcReceipt", "（受領）検索起動処理")
         Try
             '入力チェック
             If Not chkSearchReceipt() Then
@@ -229,7 +229,7 @@ Partial Public Class ZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function chkSearchReceipt() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "chkSearchReceipt", "（受領）検索入力チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkSearchReceipt", "（受領）検索入力チェック処理")
         Try
             ' Validating handlers of visible child controls run first. If any of them cancels, the
             ' method stops here and none of the required-field errors below are collected or

@@ -1,13 +1,13 @@
 #Region "Imports"
 Imports TELREMEX
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 
-Imports XCM.clsSysMst
-Imports XCM.clsExcel
-Imports XCM.frmBase
+Imports TELREMEX.clsSysMst
+Imports BRIVIVEL.clsExcel
+Imports TELREMEX.frmBase
 
-Imports XCM.clsDB
-Imports XCM.clsConst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsConst
 
 Imports ZALVANO.clsZALVANO020F020
 Imports ZALVANO.ZALVANO020F020
@@ -39,7 +39,7 @@ Partial Public Class ZALVANO010F010
         Dim datBarcode As BRIVIVEL.datBARCODE
         Dim strSaveStore_Query As String
 
-        Log(clsSysMst.logLevel.Level2, "GetReceipt", "（受領）検索処理")
+        Log(clsSysMst.logLevel.DBG, "GetReceipt", "（受領）検索処理")
 
         Try
             ''チェックが全て未チェックだったら何も処理しない
@@ -211,7 +211,7 @@ Partial Public Class ZALVANO010F010
                             strQuery &= " AND LI.DEPT_CD IS NULL"
                         Else
                             strQuery &= " AND LI.DEPT_CD = @DEPT_CD"
-                            varReceipt_Paramlist.Add(New clsDBparam("@DEPT_CD", clsDB.Enum_dbType.String, cmb013ZALVANO010F010.Text))
+                            varReceipt_Paramlist.Add(New clsDBparam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar, cmb013ZALVANO010F010.Text))
                         End If
                     End If
 
@@ -224,12 +224,12 @@ Partial Public Class ZALVANO010F010
                                 strQuery &= " AND (END_DT IS NULL OR END_DT = '')"
                             Else
                                 strQuery &= " AND END_DT <= @DATE_TO"
-                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_TO", clsDB.Enum_dbType.Date, dte018ZALVANO010F010.Text))
+                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_TO", clsDB.Enum_dbType.dbDateTime, dte018ZALVANO010F010.Text))
                             End If
                         Else
                             If dte018ZALVANO010F010.DateValue.Equals(Date.MinValue) Then
                                 strQuery &= " AND END_DT >= @DATE_FROM"
-                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_FROM", clsDB.Enum_dbType.Date, dte016ZALVANO010F010.Text))
+                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_FROM", clsDB.Enum_dbType.dbDateTime, dte016ZALVANO010F010.Text))
                             Else
                                 ' Element 0 is bound as the lower bound and element 1 as the upper
                                 ' bound of BETWEEN.
@@ -237,8 +237,8 @@ Partial Public Class ZALVANO010F010
 
                                 ''//検索条件SQL作成
                                 strQuery &= " AND END_DT BETWEEN @DATE_FROM AND @DATE_TO"
-                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_FROM", clsDB.Enum_dbType.Date, varAryLendItem(0)))
-                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_TO", clsDB.Enum_dbType.Date, varAryLendItem(1)))
+                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_FROM", clsDB.Enum_dbType.dbDateTime, varAryLendItem(0)))
+                                varReceipt_Paramlist.Add(New clsDBparam("@DATE_TO", clsDB.Enum_dbType.dbDateTime, varAryLendItem(1)))
                             End If
                         End If
                     Else
@@ -257,18 +257,18 @@ Partial Public Class ZALVANO010F010
                         strQuery &= " AND LI.PATIENT_NO = @PATIENT_NO"
                         ' msk023 holds a patient ID, a history number or a barcode, depending on
                         ' which radio button is checked.
-                        varReceipt_Paramlist.Add(New clsDBparam("@PATIENT_NO", clsDB.Enum_dbType.String, msk023ZALVANO010F010.Text))
+                        varReceipt_Paramlist.Add(New clsDBparam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar, msk023ZALVANO010F010.Text))
                     ElseIf rdo020ZALVANO010F010.Checked Then
                         ''//病歴管理番号
                         strQuery &= " AND BYOREKI_NO = @BYOREKI_NO"
-                        varReceipt_Paramlist.Add(New clsDBparam("@BYOREKI_NO", clsDB.Enum_dbType.String, msk023ZALVANO010F010.Text))
+                        varReceipt_Paramlist.Add(New clsDBparam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar, msk023ZALVANO010F010.Text))
                     ElseIf rdo021ZALVANO010F010.Checked Then
                         ''//患者ID-入院履歴No
                         strQuery &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        varReceipt_Paramlist.Add(New clsDBparam("@PATIENT_NO", clsDB.Enum_dbType.String, msk023ZALVANO010F010.Text))
+                        varReceipt_Paramlist.Add(New clsDBparam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar, msk023ZALVANO010F010.Text))
                         strQuery &= " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
                         ' Bound as an integer, so the text in num024 must convert to a number.
-                        varReceipt_Paramlist.Add(New clsDBparam("@HSP_HISTORY_NO", clsDB.Enum_dbType.Integer, num024ZALVANO010F010.Text))
+                        varReceipt_Paramlist.Add(New clsDBparam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt, num024ZALVANO010F010.Text))
                     End If
                 Else
                     ' Saved before the barcode condition and before ORDER BY, so a failed barcode
@@ -277,7 +277,7 @@ Partial Public Class ZALVANO010F010
 
                     ''//バーコード
                     strQuery &= " AND LI.BARCODE = @BARCODE"
-                    varReceipt_Paramlist.Add(New clsDBparam("@BARCODE", clsDB.Enum_dbType.String, msk023ZALVANO010F010.Text))
+                    varReceipt_Paramlist.Add(New clsDBparam("@BARCODE", clsDB.Enum_dbType.dbNVarChar, msk023ZALVANO010F010.Text))
                 End If
             ElseIf eSearchMode = Enum_SelType.DetailSelect Then
                 strQuery &= cliZALVANO020F020.SetDetailSql(Me, frmZALVANO020F020, Enum_SrchExeMode.eReceipt, Enum_SelType.DetailSelect)
@@ -314,7 +314,7 @@ Partial Public Class ZALVANO010F010
                                     .setSQLDa(strQuery, False)
 
                                     ''//SELECTEDチェック
-                                    .setParamDa("@SELECTED", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@SELECTED", clsDB.Enum_dbType.dbInt)
                                     ' Sets the starting SELECTED state of every returned row: -1
                                     ' if chk028 is ticked, otherwise 0.
                                     .setValDa("@SELECTED", IIf(chk028ZALVANO010F010.Checked, CStr(-1), CStr(0)))
@@ -325,40 +325,40 @@ Partial Public Class ZALVANO010F010
                                     ' SEARCH_NO.
                                     Me.piSearch_Seq_Receipt = Me.piSearch_Seq_Receipt + 1
                                     ''/// 検索順序
-                                    .setParamDa("@SEARCH_SEQ", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@SEARCH_SEQ", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@SEARCH_SEQ", Me.piSearch_Seq_Receipt.ToString)
 
                                     ''//使用品目1(チェックがONなら-1、それ以外は0)
-                                    .setParamDa("@CHK_LENDITEM_CD1", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@CHK_LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD1", IIf(chk003ZALVANO010F010.Checked, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", 1)
 
                                     ''//使用品目2
-                                    .setParamDa("@CHK_LENDITEM_CD2", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@CHK_LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD2", IIf(chk004ZALVANO010F010.Checked, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", 2)
 
                                     ''//使用品目3
-                                    .setParamDa("@CHK_LENDITEM_CD3", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@CHK_LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD3", IIf(chk005ZALVANO010F010.Checked, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", 3)
 
                                     ''//使用品目4
-                                    .setParamDa("@CHK_LENDITEM_CD4", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@CHK_LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD4", IIf(chk006ZALVANO010F010.Checked, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", 4)
 
                                     ''//使用品目5
-                                    .setParamDa("@CHK_LENDITEM_CD5", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@CHK_LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD5", IIf(chk007ZALVANO010F010.Checked, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", 5)
 
-                                    .setParamDa("@CHECKBOX_ON", clsDB.Enum_dbType.Integer)
+                                    .setParamDa("@CHECKBOX_ON", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHECKBOX_ON", CStr(-1))
 
                                     ' Normal mode binds nothing here because its values come from
@@ -372,11 +372,11 @@ Partial Public Class ZALVANO010F010
                                     ElseIf eSearchMode = Enum_SelType.SearchSelect Then
 
                                         ''//ユーザーID
-                                        .setParamDa("@USER_CD", clsDB.Enum_dbType.String)
+                                        .setParamDa("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@USER_CD", _userID)
 
                                         ''//検索No.
-                                        .setParamDa("@SEARCH_NO", clsDB.Enum_dbType.Integer)
+                                        .setParamDa("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                                         .setValDa("@SEARCH_NO", piSearch_No)
                                     End If
 
@@ -428,11 +428,11 @@ Partial Public Class ZALVANO010F010
                                                     ' lend item and planned return date filters alone.
                                                     If datBarcode.Patient_No Is Nothing = False Then
                                                         strQuery &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                        varReceipt_Paramlist.Add(New clsDBparam("@PATIENT_NO", clsDB.Enum_dbType.String, datBarcode.Patient_No))
+                                                        varReceipt_Paramlist.Add(New clsDBparam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar, datBarcode.Patient_No))
                                                     End If
                                                     If datBarcode.Dept_Cd Is Nothing = False Then
                                                         strQuery &= " AND LI.DEPT_CD = @DEPT_CD"
-                                                        varReceipt_Paramlist.Add(New clsDBparam("@DEPT_CD", clsDB.Enum_dbType.String, datBarcode.Dept_Cd))
+                                                        varReceipt_Paramlist.Add(New clsDBparam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar, datBarcode.Dept_Cd))
                                                     End If
                                                     If datBarcode.Hsp_Dt Is Nothing = False Then
                                                         ' The barcode date is matched exactly to END_DT when
@@ -443,7 +443,7 @@ Partial Public Class ZALVANO010F010
                                                         Else
                                                             strQuery &= " AND START_DT = @DATE_FROM"
                                                         End If
-                                                        varReceipt_Paramlist.Add(New clsDBparam("@DATE_FROM", clsDB.Enum_dbType.Date, datBarcode.Hsp_Dt))
+                                                        varReceipt_Paramlist.Add(New clsDBparam("@DATE_FROM", clsDB.Enum_dbType.dbDateTime, datBarcode.Hsp_Dt))
 
                                                     End If
 
@@ -454,12 +454,12 @@ Partial Public Class ZALVANO010F010
 
                                                     If datBarcode.Byoreki_No Is Nothing = False Then
                                                         strQuery &= " AND BYOREKI_NO = @BYOREKI_NO"
-                                                        varReceipt_Paramlist.Add(New clsDBparam("@BYOREKI_NO", clsDB.Enum_dbType.String, datBarcode.Byoreki_No))
+                                                        varReceipt_Paramlist.Add(New clsDBparam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar, datBarcode.Byoreki_No))
                                                     End If
                                                     ' ORDER BY is added again because the saved query
                                                     ' was taken before it was appended.
                                                     strQuery &= " ORDER BY LI.PATIENT_NO, HSP_HISTORY_NO DESC, LI.LENDITEM_CD, CH_NO DESC"
-                                                    varReceipt_Paramlist.Add(New clsDBparam("@RSLIP_CD", clsDB.Enum_dbType.String, String.Empty))
+                                                    varReceipt_Paramlist.Add(New clsDBparam("@RSLIP_CD", clsDB.Enum_dbType.dbNVarChar, String.Empty))
                                                     ' Runs the rebuilt query as pass i = 1. If a
                                                     ' deadlock hits that pass, the retry starts at i = 0
                                                     ' with the rebuilt query, and the barcode step is

@@ -25,7 +25,7 @@ Partial Public Class ZALVANO010F010
         ' item is already received, is listed as an error and flagged, and the loop goes on. All
         ' database writes share one transaction. The return is True on commit and False after a
         ' rollback.
-        log(clsSysMst.logLevel.Level_2, "updReceipt", "（受領）受領更新処理")
+        log(clsSysMst.logLevel.DBG, "updReceipt", "（受領）受領更新処理")
 
         'バインディングセットの行のインデックスを取得するためのコレクション
         Dim MyIdxList As New ArrayList
@@ -384,7 +384,7 @@ Partial Public Class ZALVANO010F010
 
         ' flgSet(5) has six slots, 0 to 5. Slot 0 is always 0, and slots 1 to 5 stand for chk003
         ' to chk007 in that order. The result is the inverse of chkKonzai: True means no mixing.
-        log(clsSysMst.logLevel.Level_2, "getKonzaiReceipt", "（受領）管理単位混在チェック処理")
+        log(clsSysMst.logLevel.DBG, "getKonzaiReceipt", "（受領）管理単位混在チェック処理")
 
         Try
             '管理単位全てのフラグ値を格納する為の、1配列とする
@@ -433,7 +433,7 @@ Partial Public Class ZALVANO010F010
 
         ' The array is built the same way as in getKonzaiReceipt, slot n for the nth check box, so
         ' getMaxUnit sees the same layout both places use.
-        log(clsSysMst.logLevel.Level_2, "getUnitReceipt", "（受領）管理単位取得処理")
+        log(clsSysMst.logLevel.DBG, "getUnitReceipt", "（受領）管理単位取得処理")
 
         Try
             '管理単位全てのフラグ値を格納する為の、1配列とする
@@ -474,7 +474,7 @@ Partial Public Class ZALVANO010F010
     Private Sub setMaskMode_Lend()
         ' CanFocus is False while the control is hidden or disabled, so calls made during setup
         ' write no log line.
-        If rdo143ZALVANO010F010.CanFocus Then log(clsSysMst.logLevel.Level_2, "setMaskMode_Lend", "（貸出）マスクモード変更処理")
+        If rdo143ZALVANO010F010.CanFocus Then log(clsSysMst.logLevel.DBG, "setMaskMode_Lend", "（貸出）マスクモード変更処理")
         Try
             ' The first checked option decides the mask. Every branch clears both inputs first, so
             ' text typed under the old mask is never read under the new one. Focus and caret go to
@@ -558,7 +558,7 @@ Partial Public Class ZALVANO010F010
 
         ' There are three states: an empty list, a list with processed rows, and a list with no
         ' processed rows. eLendPrepare flips which of the two states enables btn133 and btn134.
-        log(clsSysMst.logLevel.Level_2, "setControlStyleLend", "（貸出）コントロールスタイル設定")
+        log(clsSysMst.logLevel.DBG, "setControlStyleLend", "（貸出）コントロールスタイル設定")
 
         Try
             If Not dgv162ZALVANO010F010.Rows Is Nothing AndAlso

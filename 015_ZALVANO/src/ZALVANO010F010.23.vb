@@ -12,7 +12,7 @@ Partial Public Class ZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getKonzaiLend() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Method, "getKonzaiLend", "（貸出）管理単位混在チェック処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "getKonzaiLend", "（貸出）管理単位混在チェック処理")
         Try
             ' Indexes 1 to 5 match the five category boxes; index 0 is never set and stays 0.
             Dim arrCheck(5) As Integer
@@ -44,7 +44,7 @@ Partial Public Class ZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getUnitLend() As TELREMEX.clsConst.Enum_LendUnit
-        log(TELREMEX.clsSysMst.logLevel.Method, "getUnitLend", "（貸出）管理単位取得処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "getUnitLend", "（貸出）管理単位取得処理")
         Try
             ' Same layout as in getKonzaiLend: index 0 unused, indexes 1 to 5 for the five boxes.
             Dim arrCheck(5) As Integer
@@ -70,7 +70,7 @@ Partial Public Class ZALVANO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub srcLendInfo()
-        log(TELREMEX.clsSysMst.logLevel.Method, "srcLendInfo", "（貸出）検索起動処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "srcLendInfo", "（貸出）検索起動処理")
         Try
 
             '検索条件チェック
@@ -205,7 +205,7 @@ Partial Public Class ZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function chkSearchLend() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Method, "chkSearchLend", "（貸出）検索入力チェック処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chkSearchLend", "（貸出）検索入力チェック処理")
         Try
             '検索必須項目すべての必須チェック
             If Me.ValidateChildren(ValidationConstraints.Visible) = False Then

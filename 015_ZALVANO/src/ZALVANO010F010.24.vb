@@ -21,7 +21,7 @@ Partial Public Class ZALVANO010F010
         ' Builds and runs the lendable-item search for the given mode. It returns Nothing when the
         ' input check fails, the barcode is invalid or no row matches. Otherwise it returns the
         ' result table, passed through GetNewRecord when chk149ZALVANO010F010 is ticked.
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "GetLend", "（貸出）検索処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "GetLend", "（貸出）検索処理")
 
         Try
 
@@ -225,7 +225,7 @@ Partial Public Class ZALVANO010F010
                             strSql &= " AND LI.DEPT_CD IS NULL"
                         Else
                             strSql &= " AND LI.DEPT_CD = @DEPT_CD"
-                            aryPrms.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.vbCHAR, cmb137ZALVANO010F010.Text))
+                            aryPrms.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, cmb137ZALVANO010F010.Text))
                         End If
                     End If
 
@@ -240,17 +240,17 @@ Partial Public Class ZALVANO010F010
                                 strSql &= " AND (END_DT IS NULL OR END_DT = '')"
                             Else
                                 strSql &= " AND END_DT <= @DATE_TO"
-                                aryPrms.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.vbDATE, dte142ZALVANO010F010.Text))
+                                aryPrms.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime, dte142ZALVANO010F010.Text))
                             End If
                         Else '― 5-1-2-B．入院日のFROM以降指定時 ―
                             If dte142ZALVANO010F010.DateValue.Equals(Nothing) Then
                                 strSql &= " AND END_DT >= @DATE_FROM"
-                                aryPrms.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.vbDATE, dte140ZALVANO010F010.Text))
+                                aryPrms.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, dte140ZALVANO010F010.Text))
                             Else
                                 strSql &= " AND END_DT BETWEEN @DATE_FROM AND @DATE_TO"
                                 aryDate = cliCom.getFromToValue(dte140ZALVANO010F010.Text, dte142ZALVANO010F010.Text)
-                                aryPrms.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.vbDATE, aryDate(0)))
-                                aryPrms.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.vbDATE, aryDate(1)))
+                                aryPrms.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, aryDate(0)))
+                                aryPrms.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime, aryDate(1)))
                             End If
                         End If
                     End If
@@ -264,14 +264,14 @@ Partial Public Class ZALVANO010F010
                         '（指定された場合）
                         '――――――――――――――――――――――――――――
                         strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        aryPrms.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.vbCHAR, msk147ZALVANO010F010.Text))
+                        aryPrms.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk147ZALVANO010F010.Text))
                     ElseIf rdo144ZALVANO010F010.Checked Then
                         '――――――――――――――――――――――――――――
                         ' 病歴番号
                         '（指定された場合）
                         '――――――――――――――――――――――――――――
                         strSql &= " AND BYOREKI_NO = @BYOREKI_NO"
-                        aryPrms.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.vbCHAR, msk147ZALVANO010F010.Text))
+                        aryPrms.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk147ZALVANO010F010.Text))
 
                     ElseIf rdo145ZALVANO010F010.Checked Then
                         '――――――――――――――――――――――――――――
@@ -279,11 +279,11 @@ Partial Public Class ZALVANO010F010
                         '（指定された場合）
                         '――――――――――――――――――――――――――――
                         strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        aryPrms.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.vbCHAR, msk147ZALVANO010F010.Text))
+                        aryPrms.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk147ZALVANO010F010.Text))
                         strSql &= " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
                         ' This search binds the patient number together with num148 as an integer,
                         ' narrowing to that patient's HSP_HISTORY_NO.
-                        aryPrms.Add(New clsDBparam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.vbINT, num148ZALVANO010F010.Text))
+                        aryPrms.Add(New clsDBparam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt, num148ZALVANO010F010.Text))
                     End If
                 Else
                     If rdo490ZALVANO010F010.Checked Then
@@ -299,7 +299,7 @@ Partial Public Class ZALVANO010F010
                         ' BY, which is why the fallback appends its own.
                         strSql_BarCodeNo = strSql
                         strSql &= " AND LI.BARCODE = @BARCODE"
-                        aryPrms.Add(New clsDBparam("@BARCODE", TELREMEX.clsDB.Enum_dbType.vbCHAR, msk147ZALVANO010F010.Text))
+                        aryPrms.Add(New clsDBparam("@BARCODE", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk147ZALVANO010F010.Text))
                     End If
                 End If
             ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect Then
@@ -313,7 +313,7 @@ Partial Public Class ZALVANO010F010
             ' subquery requires it to be non-empty. In every other mode LP therefore matches no
             ' row, and the PRE_ columns come back NULL, or '' for PRE_ISSUE_DT and
             ' PRE_EXPECTBACK_DT.
-            aryPrms.Add(New clsDBparam("@RSLIP_CD", TELREMEX.clsDB.Enum_dbType.vbCHAR, strSlipCd))
+            aryPrms.Add(New clsDBparam("@RSLIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, strSlipCd))
 
             'ORDER BY句を生成
             strSql &= " ORDER BY LI.PATIENT_NO, HSP_HISTORY_NO DESC, LI.LENDITEM_CD, CH_NO DESC"
@@ -343,7 +343,7 @@ Partial Public Class ZALVANO010F010
                                     ' The SQL and all parameters are set again on each pass
                                     ' because the fallback replaces both.
                                     .setSQLDa(strSql, False)
-                                    .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     ' Checkbox flags are bound as -1 for checked and 0 for
                                     ' unchecked, and @CHECKBOX_ON is -1, so the WHERE clause keeps
                                     ' item codes 1 to 5 whose box is ticked. Example: ticking
@@ -355,34 +355,34 @@ Partial Public Class ZALVANO010F010
                                     ' and the second barcode pass, so each run stamps its rows
                                     ' with a new SEARCH_NO value.
                                     piSearch_Seq_Lend = piSearch_Seq_Lend + 1
-                                    .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@SEARCH_SEQ", piSearch_Seq_Lend.ToString)        '検索に合致した時、登録する
 
-                                    .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD1", IIf(chk128ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", 1)
-                                    .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD2", IIf(chk129ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", 2)
-                                    .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD3", IIf(chk130ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", 3)
-                                    .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD4", IIf(chk131ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", 4)
-                                    .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD5", IIf(chk132ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", 5)
 
-                                    .setParamDa("@FIXED_CD2", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@FIXED_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@FIXED_CD2", 1)
 
-                                    .setParamDa("@CHECKBOX_ON", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                    .setParamDa("@CHECKBOX_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHECKBOX_ON", -1)
 
                                     If eSearchMode = clsZALVANO020F020.Enum_SelType.NormalSelect Then
@@ -395,11 +395,11 @@ Partial Public Class ZALVANO010F010
 
                                     ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.SearchSelect Then
 
-                                        .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.vbCHAR)
+                                        .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@USER_CD", _userID)
 
                                         '検索中データ検索条件
-                                        .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.vbINT)
+                                        .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                                         .setValDa("@SEARCH_NO", piSearch_No)
 
                                     End If
@@ -437,11 +437,11 @@ Partial Public Class ZALVANO010F010
                                                     ' the saved query with no further condition.
                                                     If Not BarcodeDate.Patient_No Is Nothing Then
                                                         strSql = strSql & " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                        aryPrms.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.vbCHAR, BarcodeDate.Patient_No))
+                                                        aryPrms.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, BarcodeDate.Patient_No))
                                                     End If
                                                     If Not BarcodeDate.Dept_Cd Is Nothing Then
                                                         strSql = strSql & " AND LI.DEPT_CD = @DEPT_CD"
-                                                        aryPrms.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.vbCHAR, BarcodeDate.Dept_Cd))
+                                                        aryPrms.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, BarcodeDate.Dept_Cd))
                                                     End If
 
                                                     If Not BarcodeDate.Hsp_Dt Is Nothing Then
@@ -454,18 +454,18 @@ Partial Public Class ZALVANO010F010
                                                         Else
                                                             strSql = strSql & " AND START_DT = @DATE_FROM"
                                                         End If
-                                                        aryPrms.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.vbDATE, BarcodeDate.Hsp_Dt))
+                                                        aryPrms.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, BarcodeDate.Hsp_Dt))
                                                     End If
                                                     If Not BarcodeDate.Byoreki_No Is Nothing Then
                                                         strSql = strSql & " AND BYOREKI_NO = @BYOREKI_NO"
-                                                        aryPrms.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.vbCHAR, BarcodeDate.Byoreki_No))
+                                                        aryPrms.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, BarcodeDate.Byoreki_No))
                                                     End If
 
                                                     'ORDER BY句を生成
                                                     strSql &= " ORDER BY LI.PATIENT_NO, HSP_HISTORY_NO DESC, LI.LENDITEM_CD, CH_NO DESC"
 
                                                     'RSLIP_CD
-                                                    aryPrms.Add(New clsDBparam("@RSLIP_CD", TELREMEX.clsDB.Enum_dbType.vbCHAR, String.Empty))
+                                                    aryPrms.Add(New clsDBparam("@RSLIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, String.Empty))
                                                     Continue For
                                                 Else
                                                     ' The decoded fields also matched no item.
@@ -552,7 +552,7 @@ Partial Public Class ZALVANO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setBorrower_Cd_Lend()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "setBorrower_Cd_Lend", "（貸出）借用者コード絞り込み処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setBorrower_Cd_Lend", "（貸出）借用者コード絞り込み処理")
 
         Try
             If pdtStaff Is Nothing OrElse pdtStaff.Rows.Count <= -1 Then Exit Sub
@@ -583,7 +583,7 @@ Partial Public Class ZALVANO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setTaker_Cd_Lend()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "setTaker_Cd_Lend", "（貸出）帯出者コード絞り込み処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setTaker_Cd_Lend", "（貸出）帯出者コード絞り込み処理")
 
         Try
             If pdtStaff Is Nothing OrElse pdtStaff.Rows.Count <= -1 Then Exit Sub

@@ -27,7 +27,7 @@ Partial Public Class ZALVANO010F010
     '------------------------------------------------------------
     Private Sub selLendBarcodeCheck()
 
-        Me.log(clsSysMst.logLevel.mtdProcIn, "selLendBarcodeCheck", "（貸出）該当行選択")
+        Me.log(clsSysMst.logLevel.NRM, "selLendBarcodeCheck", "（貸出）該当行選択")
 
         Dim lstBarcode As datBARCODE = Nothing
         Dim dtList As DataTable
@@ -137,7 +137,7 @@ Partial Public Class ZALVANO010F010
     '登録情報クリア処理
     Private Sub clearLendItem()
 
-        Me.log(clsSysMst.logLevel.mtdProcIn, "clearLendItem", "貸出登録情報クリア処理")
+        Me.log(clsSysMst.logLevel.NRM, "clearLendItem", "貸出登録情報クリア処理")
 
         Try
             Me.cmb172ZALVANO010F010.Text = (Nothing)
@@ -186,7 +186,7 @@ Partial Public Class ZALVANO010F010
     '----------------------------------------
     Private Sub exeLend()
 
-        Me.log(clsSysMst.logLevel.mtdProcIn, "exeLend", "（貸出）貸出処理起動処理")
+        Me.log(clsSysMst.logLevel.NRM, "exeLend", "（貸出）貸出処理起動処理")
 
         Dim dr As DataRow
 
@@ -279,7 +279,7 @@ Partial Public Class ZALVANO010F010
     '----------------------------------------
     Private Sub exeLendPrepare()
 
-        Me.log(clsSysMst.logLevel.mtdProcIn, "exeLendPrepare", "（貸出）貸出準備処理起動処理")
+        Me.log(clsSysMst.logLevel.NRM, "exeLendPrepare", "（貸出）貸出準備処理起動処理")
 
         Try
             '----------------
@@ -330,7 +330,7 @@ Partial Public Class ZALVANO010F010
     '--------------------------------------------------------------------------------
     Private Function chkUpdateLend() As Boolean
 
-        Me.log(clsSysMst.logLevel.mtdProcIn, "chkUpdateLend", "（貸出）入力チェック処理")
+        Me.log(clsSysMst.logLevel.NRM, "chkUpdateLend", "（貸出）入力チェック処理")
 
         Try
 
@@ -413,7 +413,7 @@ Partial Public Class ZALVANO010F010
     '--------------------------------------------------------------------------------
     Private Function chkUpdateLendPrepare() As Boolean
 
-        Me.log(clsSysMst.logLevel.mtdProcIn, Reflection.MethodBase.GetCurrentMethod.Name, "（貸出）貸出準備入力チェック処理")
+        Me.log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "（貸出）貸出準備入力チェック処理")
 
         Try
 

@@ -3,8 +3,8 @@ Option Explicit On
 
 Imports System.Data.SqlClient
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsUtility
 Imports BRIVIVEL
 
@@ -20,7 +20,7 @@ Partial Public Class ZALVANO010F010
         ' Registers a lending for each selected grid row in one transaction. Rows that fail a
         ' check are listed as errors and skipped, while a failed insert or update aborts the whole
         ' run.
-        log(logLevel.Debug, "addLend", "（貸出）登録処理")
+        log(logLevel.DBG, "addLend", "（貸出）登録処理")
 
         Dim iCnt As Integer
         Dim dtLORRIRIA_LEND As BRIVIVEL.datLORRIRIA_LEND
@@ -44,7 +44,7 @@ Partial Public Class ZALVANO010F010
                 '***************************************************************************
                 'トランザクション開始
                 '***************************************************************************
-                db.ctlTran(clsDB.TranCtl.Begin, False)
+                db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                 '採番マスタの更新チェック
                 updControl = New BRIVIVEL.clsQUAVOTEC_UPDMNG
@@ -64,7 +64,7 @@ Partial Public Class ZALVANO010F010
                 If pstrSlip_Cd = "DXXXX-XXXX" Then
                     ' ロールバック
                     If db.statTran = True Then
-                        db.ctlTran(clsDB.TranCtl.Rollback, False)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     ' メッセージ表示
                     Call showMsg("E0003", {C_MSG_SLIP_CD_MAXOVER1, C_MSG_SLIP_CD_MAXOVER2, C_MSG_SLIP_CD_MAXOVER3})
@@ -215,7 +215,7 @@ Partial Public Class ZALVANO010F010
                             If iCnt = 0 Then
                                 ''ロールバック
                                 If db.statTran = True Then
-                                    db.ctlTran(clsDB.TranCtl.Rollback, False)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 End If
                                 Return False
                             End If
@@ -236,7 +236,7 @@ Partial Public Class ZALVANO010F010
                             If iCnt = 0 Then
                                 ''ロールバック
                                 If db.statTran = True Then
-                                    db.ctlTran(clsDB.TranCtl.Rollback, False)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 End If
                                 Return False
                             End If
@@ -265,7 +265,7 @@ Partial Public Class ZALVANO010F010
                 '***************************************************************************
                 'トランザクション終了
                 '***************************************************************************
-                db.ctlTran(clsDB.TranCtl.Commit, False)
+                db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                 ' The error list is shown only after the commit, so it never holds back the rows
                 ' that were saved.
@@ -283,7 +283,7 @@ Partial Public Class ZALVANO010F010
 
                 'ロールバック
                 If db.statTran = True Then
-                    db.ctlTran(clsDB.TranCtl.Rollback, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End If
                 ' Grid cells changed for rows before the failure are put back, so the grid does
                 ' not show lendings that were rolled back.
@@ -302,7 +302,7 @@ Partial Public Class ZALVANO010F010
 
                 'ロールバック
                 If db.statTran = True Then
-                    db.ctlTran(clsDB.TranCtl.Rollback, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End If
                 dtbl.RejectChanges()
 
@@ -342,7 +342,7 @@ Partial Public Class ZALVANO010F010
     Private Function addLendPrepare() As Boolean
         ' Registers lending preparations for the selected rows in one transaction. Unlike addLend,
         ' it makes no receipt, status or open-lending checks.
-        log(logLevel.Debug, "addLendPrepare", "（貸出）準備情報登録処理")
+        log(logLevel.DBG, "addLendPrepare", "（貸出）準備情報登録処理")
 
         Dim iCnt As Integer
         Dim dtLORRIRIA_LEND As BRIVIVEL.datLORRIRIA_LEND
@@ -365,7 +365,7 @@ Partial Public Class ZALVANO010F010
                 '***************************************************************************
                 'トランザクション開始
                 '***************************************************************************
-                db.ctlTran(clsDB.TranCtl.Begin, False)
+                db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                 '受領書番号の採番
                 pstrSlip_Cd = cliLorriria_Lend.getRSlip_Cd(db)
@@ -375,7 +375,7 @@ Partial Public Class ZALVANO010F010
                 If pstrSlip_Cd = "RXXXX-XXXX" Then
                     ' ロールバック
                     If db.statTran = True Then
-                        db.ctlTran(clsDB.TranCtl.Rollback, False)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     ' メッセージ表示
                     Call showMsg("E0003", {C_MSG_RSLIP_CD_MAXOVER1, C_MSG_RSLIP_CD_MAXOVER2, C_MSG_SLIP_CD_MAXOVER3})
@@ -434,7 +434,7 @@ Partial Public Class ZALVANO010F010
                         If iCnt = 0 Then
                             ''ロールバック
                             If db.statTran = True Then
-                                db.ctlTran(clsDB.TranCtl.Rollback, False)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Return False
                         Else
@@ -454,7 +454,7 @@ Partial Public Class ZALVANO010F010
                 '***************************************************************************
                 'トランザクション終了
                 '***************************************************************************
-                db.ctlTran(clsDB.TranCtl.Commit, False)
+                db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                 ' The grid baseline is accepted only after the commit. The catch blocks reject the
                 ' changes instead.
@@ -465,7 +465,7 @@ Partial Public Class ZALVANO010F010
 
                 'ロールバック
                 If db.statTran = True Then
-                    db.ctlTran(clsDB.TranCtl.Rollback, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End If
                 dtbl.RejectChanges()
 
@@ -480,7 +480,7 @@ Partial Public Class ZALVANO010F010
 
                 'ロールバック
                 If db.statTran = True Then
-                    db.ctlTran(clsDB.TranCtl.Rollback, False)
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 End If
                 dtbl.RejectChanges()
                 'エラー処理
@@ -516,7 +516,7 @@ Partial Public Class ZALVANO010F010
         ' Logging only happens when the first radio button can take focus, so calls made while the
         ' form cannot take focus are not logged.
         If rdo223ZALVANO010F010.CanFocus Then
-            log(logLevel.Debug, "setMaskMode_Back", "（返却）マスクモード変更処理")
+            log(logLevel.DBG, "setMaskMode_Back", "（返却）マスクモード変更処理")
         End If
 
         Try

@@ -20,7 +20,7 @@ Partial Public Class ZALVANO010F010
     ''' （返却）管理単位混在チェック処理
     ''' </summary>
     Private Function getKonzaiBack() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "getKonzaiBack", "（返却）管理単位混在チェック処理")
+        log(clsSysMst.logLevel.DBG, "getKonzaiBack", "（返却）管理単位混在チェック処理")
         Try
 
             'フォームのチェックボックスをLISTに入れる
@@ -65,7 +65,7 @@ Partial Public Class ZALVANO010F010
     ''' （返却）管理単位取得処理
     ''' </summary>
     Private Function getUnitBack() As clsConst.Enum_LendUnit
-        log(clsSysMst.logLevel.DEBUG, "getUnitBack", "（返却）管理単位取得処理")
+        log(clsSysMst.logLevel.DBG, "getUnitBack", "（返却）管理単位取得処理")
         Try
 
             'フォームのチェックボックスをLISTに入れる
@@ -102,7 +102,7 @@ Partial Public Class ZALVANO010F010
     ''' （返却）コントロールスタイル設定
     ''' </summary> 
     Private Sub setControlStyleBack()
-        log(clsSysMst.logLevel.DEBUG, "setControlStyleBack", "（返却）コントロールスタイル設定")
+        log(clsSysMst.logLevel.DBG, "setControlStyleBack", "（返却）コントロールスタイル設定")
         Try
 
             'データグリッドにデータが存在するか
@@ -185,7 +185,7 @@ Partial Public Class ZALVANO010F010
     ''' （返却）検索起動処理
     ''' </summary> 
     Private Sub srcBackInfo()
-        log(clsSysMst.logLevel.DEBUG, "srcBackInfo", "（返却）検索起動処理")
+        log(clsSysMst.logLevel.DBG, "srcBackInfo", "（返却）検索起動処理")
         Try
 
             '検索チェック
@@ -260,7 +260,7 @@ Partial Public Class ZALVANO010F010
     ''' （返却）検索チェック処理
     ''' </summary> 
     Private Function chkSearchBack() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "chkSearchBack", "（返却）検索チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkSearchBack", "（返却）検索チェック処理")
         Try
 
             'バリデーションチェック

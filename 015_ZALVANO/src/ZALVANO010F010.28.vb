@@ -1,7 +1,7 @@
 Imports TELREMEX
 Imports BRIVIVEL
 Imports BRIVIVEL.clsBarcode
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 
 Partial Public Class ZALVANO010F010
     Inherits ZALVANO.ZALVANO000F010
@@ -22,7 +22,7 @@ Partial Public Class ZALVANO010F010
     ''' <returns>返却一覧</returns>
     Public Function GetBack(ByVal eSearchMode As clsZALVANO020F020.Enum_SelType) As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "GetBack", "（返却）検索処理")
+        log(clsSysMst.logLevel.DBG, "GetBack", "（返却）検索処理")
 
         Try
 
@@ -510,7 +510,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks>選択された件数分、処理を繰り返す</remarks>
     Private Sub exeBack()
 
-        log(clsSysMst.logLevel.DEBUG, "exeBack", "（返却）返却処理")
+        log(clsSysMst.logLevel.DBG, "exeBack", "（返却）返却処理")
 
         Try
 
@@ -561,7 +561,7 @@ Partial Public Class ZALVANO010F010
     ''' return date is entered.
     ''' </summary>
     Private Function chkUpdateBack() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "chkUpdateBack", "（返却）入力チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkUpdateBack", "（返却）入力チェック処理")
 
         Try
             '画面の全入力チェック処理の実行

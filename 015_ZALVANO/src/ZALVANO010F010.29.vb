@@ -13,7 +13,7 @@ Partial Public Class ZALVANO010F010
         ' is "-1" in VB. Each row is checked and written inside a single transaction opened at 27.
         ' A row that fails a check is flagged and skipped, and the rest still run. The function
         ' returns False when a write affects no row or an exception occurs, and True otherwise.
-        log(clsSysMst.logLevel.INFO, "updBack", "（返却）更新処理")
+        log(clsSysMst.logLevel.NRM, "updBack", "（返却）更新処理")
 
         Dim iRet As Integer = 0
         Dim al As New ArrayList
@@ -209,7 +209,7 @@ Partial Public Class ZALVANO010F010
     ''' require num279.
     ''' </summary>
     Private Sub setMaskMode_Update()
-        If rdo274ZALVANO010F010.CanFocus Then log(clsSysMst.logLevel.INFO, "setMaskMode_Update", "（更新）マスクモード変更処理")
+        If rdo274ZALVANO010F010.CanFocus Then log(clsSysMst.logLevel.NRM, "setMaskMode_Update", "（更新）マスクモード変更処理")
 
         Try
             If rdo274ZALVANO010F010.Checked Then
@@ -249,7 +249,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Function getKonzaiUpdate() As Boolean
-        log(clsSysMst.logLevel.INFO, "getKonzaiUpdate", "（更新）管理単位混在チェック処理")
+        log(clsSysMst.logLevel.NRM, "getKonzaiUpdate", "（更新）管理単位混在チェック処理")
 
         Try
             ' The size 5 gives indexes 0 to 5, so every Enum_LendUnit value used here must lie in
@@ -291,7 +291,7 @@ Partial Public Class ZALVANO010F010
     End Function
 
     Private Function getUnitUpdate() As clsConst.Enum_LendUnit
-        log(clsSysMst.logLevel.INFO, "getUnitUpdate", "（更新）管理単位取得処理")
+        log(clsSysMst.logLevel.NRM, "getUnitUpdate", "（更新）管理単位取得処理")
 
         Try
             ' Built the same way as in getKonzaiUpdate. Keep the two in sync when a unit is added.
@@ -326,7 +326,7 @@ Partial Public Class ZALVANO010F010
     End Function
 
     Private Sub setControlStyleUpdate()
-        log(clsSysMst.logLevel.INFO, "setControlStyleUpdate", "（更新）コントロールスタイル設定")
+        log(clsSysMst.logLevel.NRM, "setControlStyleUpdate", "（更新）コントロールスタイル設定")
 
         Try
             ' There are three states. With rows and chkUpdatedOrAlreadyUpdateOrUpdatedError true,
@@ -454,7 +454,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub srcUpdateInfo()
-        log(clsSysMst.logLevel.INFO, "srcUpdateInfo", "（更新）検索起動処理")
+        log(clsSysMst.logLevel.NRM, "srcUpdateInfo", "（更新）検索起動処理")
 
         Try
             ' Stops before the grid or pdtUpdate is touched when input checks fail.
@@ -506,7 +506,7 @@ Partial Public Class ZALVANO010F010
     Private Function chkSearchUpdate() As Boolean
         ' Collects every input error first and shows them together at 493. Returns True only when
         ' none were found.
-        log(clsSysMst.logLevel.INFO, "chkSearchUpdate", "（更新）検索入力チェック処理")
+        log(clsSysMst.logLevel.NRM, "chkSearchUpdate", "（更新）検索入力チェック処理")
 
         Try
             '全てのコントロールの入力チェック

@@ -20,7 +20,7 @@ Partial Public Class ZALVANO010F010
     Public Overloads Function GetUpdate(ByVal eSearchMode As clsZALVANO020F020.Enum_SelType, Optional bSpecialSelect As Boolean = False) As DataTable
         ' Returns Nothing when nothing is found or the input is invalid, so callers must check for
         ' Nothing as well as for rows.
-        Call log(TELREMEX.clsSysMst.logLevel.D, "GetUpdate", "（更新）検索処理")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "GetUpdate", "（更新）検索処理")
 
 #Region "変数定義"
         Dim strSql As String = Nothing
@@ -168,7 +168,7 @@ Partial Public Class ZALVANO010F010
                             strSql &= " AND LI.DEPT_CD IS NULL"
                         Else
                             strSql &= " AND LI.DEPT_CD = @DEPT_CD"
-                            liDBParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, cmb268ZALVANO010F010.Text))
+                            liDBParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, cmb268ZALVANO010F010.Text))
                         End If
                     End If
 #End Region
@@ -183,18 +183,18 @@ Partial Public Class ZALVANO010F010
                                 strSql &= " AND (END_DT IS NULL OR END_DT = '')"
                             Else
                                 strSql &= " AND END_DT <= @DATE_TO"
-                                liDBParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.DBDt_DateF, dte273ZALVANO010F010.Text))
+                                liDBParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime, dte273ZALVANO010F010.Text))
                             End If
                         Else
 
                             If dte273ZALVANO010F010.DateValue.Equals(Date.MinValue) = True Then
                                 strSql &= " AND END_DT >= @DATE_FROM"
-                                liDBParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.DBDt_DateF, dte271ZALVANO010F010.Text))
+                                liDBParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, dte271ZALVANO010F010.Text))
                             Else
                                 strSql &= " AND END_DT BETWEEN @DATE_FROM AND @DATE_TO"
                                 Dim strCurentStaff As String() = cliCom.getFromToValue(dte271ZALVANO010F010.Text, dte273ZALVANO010F010.Text)
-                                liDBParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.DBDt_DateF, strCurentStaff(0)))
-                                liDBParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.DBDt_DateF, strCurentStaff(1)))
+                                liDBParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, strCurentStaff(0)))
+                                liDBParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime, strCurentStaff(1)))
                             End If
                         End If
                     Else
@@ -213,15 +213,15 @@ Partial Public Class ZALVANO010F010
                     ' added.
                     If rdo274ZALVANO010F010.Checked = True Then
                         strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        liDBParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, msk278ZALVANO010F010.Text))
+                        liDBParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk278ZALVANO010F010.Text))
                     ElseIf rdo275ZALVANO010F010.Checked = True Then
                         strSql &= " AND BYOREKI_NO = @BYOREKI_NO"
-                        liDBParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, msk278ZALVANO010F010.Text))
+                        liDBParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk278ZALVANO010F010.Text))
                     ElseIf rdo276ZALVANO010F010.Checked = True Then
                         strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        liDBParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, msk278ZALVANO010F010.Text))
+                        liDBParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk278ZALVANO010F010.Text))
                         strSql &= " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
-                        liDBParam.Add(New clsDBparam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.DBDt_Number, num279ZALVANO010F010.Text))
+                        liDBParam.Add(New clsDBparam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt, num279ZALVANO010F010.Text))
                     End If
 #End Region
 #End Region
@@ -232,7 +232,7 @@ Partial Public Class ZALVANO010F010
                     ' the barcode's parsed parts.
                     strSql_Sub = strSql
                     strSql &= " AND LI.BARCODE = @BARCODE"
-                    liDBParam.Add(New clsDBparam("@BARCODE", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, msk278ZALVANO010F010.Text))
+                    liDBParam.Add(New clsDBparam("@BARCODE", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk278ZALVANO010F010.Text))
 #End Region
                 End If
             ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect AndAlso bSpecialSelect = False Then
@@ -259,7 +259,7 @@ Partial Public Class ZALVANO010F010
                                 For i = intSeqStart To intSeqEnd
                                     'パラメータ設定
                                     .setSQLDa(strSql)
-                                    .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     ' The chk282 setting decides whether every returned row starts
                                     ' out selected (-1) or unselected (0).
                                     .setValDa("@SELECTED", IIf(chk282ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
@@ -268,31 +268,31 @@ Partial Public Class ZALVANO010F010
                                     ' fallback pass and deadlock retries, and kept across calls.
                                     ' Each result set therefore carries a distinct SEARCH_NO.
                                     piSearch_Seq_Update += 1
-                                    .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@SEARCH_SEQ", piSearch_Seq_Update.ToString)
 
                                     ' The SQL compares each flag with -1, which means checked. An
                                     ' unchecked item gets 0, so its OR branch never matches. If
                                     ' all five are unchecked, no rows come back.
-                                    .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD1", IIf(chk261ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", CStr(clsCom.Enum_LendItem.eLendItem1_ChartShelves))
-                                    .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD2", IIf(chk262ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", CStr(clsCom.Enum_LendItem.eLendItem2_DocumentData))
-                                    .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD3", IIf(chk263ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", CStr(clsCom.Enum_LendItem.eLendItem3_MRF))
-                                    .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD4", IIf(chk264ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", CStr(clsCom.Enum_LendItem.eLendItem4_Result))
-                                    .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD5", IIf(chk265ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
-                                    .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                    .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", CStr(clsCom.Enum_LendItem.eLendItem5_Summary))
 
                                     ' NormalSelect needs no extra parameters here because its
@@ -302,9 +302,9 @@ Partial Public Class ZALVANO010F010
                                     ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect Then
                                         cliZALVANO020F020.SetDetailParameters(Me, frmZALVANO020F020, db, ZALVANO020F020.Enum_SrchExeMode.eUpdate, clsZALVANO020F020.Enum_SelType.DetailSelect)
                                     ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.SearchSelect Then
-                                        .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo)
+                                        .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@USER_CD", _userID)
-                                        .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.DBDt_Number)
+                                        .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                                         .setValDa("@SEARCH_NO", piSearch_No)
                                     End If
 
@@ -357,11 +357,11 @@ Partial Public Class ZALVANO010F010
                                                     ' subject only to the END_DT rule below.
                                                     If Not lobjclsBarcodeRet.Patient_No Is Nothing Then
                                                         strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                        liDBParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, lobjclsBarcodeRet.Patient_No))
+                                                        liDBParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, lobjclsBarcodeRet.Patient_No))
                                                     End If
                                                     If Not lobjclsBarcodeRet.Dept_Cd Is Nothing Then
                                                         strSql &= " AND LI.DEPT_CD = @DEPT_CD"
-                                                        liDBParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, lobjclsBarcodeRet.Dept_Cd))
+                                                        liDBParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, lobjclsBarcodeRet.Dept_Cd))
                                                     End If
                                                     If Not lobjclsBarcodeRet.Hsp_Dt Is Nothing Then
                                                         ' The barcode date is matched against END_DT or
@@ -372,7 +372,7 @@ Partial Public Class ZALVANO010F010
                                                         Else
                                                             strSql &= " AND START_DT = @DATE_FROM"
                                                         End If
-                                                        liDBParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.DBDt_DateF, lobjclsBarcodeRet.Hsp_Dt))
+                                                        liDBParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, lobjclsBarcodeRet.Hsp_Dt))
                                                     End If
                                                     If chk281ZALVANO010F010.Checked = False Then
                                                         '歴確定ついてないことを条件とする
@@ -380,11 +380,11 @@ Partial Public Class ZALVANO010F010
                                                     End If
                                                     If Not lobjclsBarcodeRet.Byoreki_No Is Nothing Then
                                                         strSql &= " AND BYOREKI_NO = @BYOREKI_NO"
-                                                        liDBParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, lobjclsBarcodeRet.Byoreki_No))
+                                                        liDBParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, lobjclsBarcodeRet.Byoreki_No))
                                                     End If
 #End Region
                                                     strSql &= " ORDER BY LI.PATIENT_NO, HSP_HISTORY_NO DESC, LI.LENDITEM_CD, CH_NO DESC"
-                                                    liDBParam.Add(New clsDBparam("@RSLIP_CD", TELREMEX.clsDB.Enum_dbType.DBDt_PatientNo, String.Empty))
+                                                    liDBParam.Add(New clsDBparam("@RSLIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, String.Empty))
                                                     ' Skips the empty-result return so the next pass
                                                     ' runs the rebuilt SQL. The SQL is set again at the
                                                     ' top of each pass.
@@ -443,7 +443,7 @@ Partial Public Class ZALVANO010F010
     ''' <summary>（更新）更新処理起動</summary>
     ''' <remarks></remarks>
     Private Sub exeUpdate()
-        Call log(TELREMEX.clsSysMst.logLevel.D, "exeUpdate", "（更新）更新起動処理")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "exeUpdate", "（更新）更新起動処理")
         Try
 
             ' The order is validation, then confirmation, then the update. A refusal or failure at
@@ -479,7 +479,7 @@ Partial Public Class ZALVANO010F010
     ''' <summary>（更新）更新用入力チェック処理</summary>
     ''' <remarks></remarks>
     Private Function chkUpdateUpdate() As Boolean
-        Call log(TELREMEX.clsSysMst.logLevel.D, "chkUpdateUpdate", "（更新）更新チェック処理")
+        Call log(TELREMEX.clsSysMst.logLevel.DBG, "chkUpdateUpdate", "（更新）更新チェック処理")
         Try
             'Validate処理呼出
             If Not ValidateChildren(Windows.Forms.ValidationConstraints.Visible) Then Return False

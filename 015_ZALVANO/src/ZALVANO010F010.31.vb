@@ -11,7 +11,7 @@ Partial Public Class ZALVANO010F010
     Private Function updUpdate() As Boolean
 
         ' ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INF, "updUpdate", "（更新）受領更新処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "updUpdate", "（更新）受領更新処理")
 
         Dim alstUpdCd As System.Collections.ArrayList = Nothing
         Dim datLendItm As BRIVIVEL.datLORRIRIA_LENDITM = Nothing
@@ -317,7 +317,7 @@ Partial Public Class ZALVANO010F010
         ' A log line is written only when rdo383 can take focus. Calls made while the form is
         ' hidden or disabled write no log line.
         If rdo383ZALVANO010F010.CanFocus = True Then
-            log(TELREMEX.clsSysMst.logLevel.INF, "setMaskMode_LendUpdate", "（貸出更新）マスクモード変更処理")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "setMaskMode_LendUpdate", "（貸出更新）マスクモード変更処理")
         End If
 
         Try
@@ -358,7 +358,7 @@ Partial Public Class ZALVANO010F010
     ''' rows, not on earlier calls. A control added to one branch needs a value in all three.
     ''' </summary>
     Private Sub setControlStyleLendUpdate()
-        log(TELREMEX.clsSysMst.logLevel.INF, "setControlStyleLendUpdate", "（貸出更新）コントロールスタイル設定")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setControlStyleLendUpdate", "（貸出更新）コントロールスタイル設定")
 
         Try
             If dgv397ZALVANO010F010.Rows IsNot Nothing AndAlso dgv397ZALVANO010F010.Rows.Count > 0 Then
@@ -462,7 +462,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub setBorrower_Cd_LendUpdate()
         ' ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INF, "setBorrower_Cd_LendUpdate", "（貸出更新）借用者コード絞り込み処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setBorrower_Cd_LendUpdate", "（貸出更新）借用者コード絞り込み処理")
 
         Try
 
@@ -508,7 +508,7 @@ Partial Public Class ZALVANO010F010
     ''' </remarks>
     Private Sub setTaker_Cd_LendUpdate()
         ' ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INF, "setTaker_Cd_LendUpdate", "（貸出更新）帯出者コード絞り込み処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setTaker_Cd_LendUpdate", "（貸出更新）帯出者コード絞り込み処理")
 
         Try
 
@@ -551,7 +551,7 @@ Partial Public Class ZALVANO010F010
     Private Sub srcLendUpdateInfo()
 
         ' ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INF, "srcLendUpdateInfo", "（貸出更新）検索起動処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "srcLendUpdateInfo", "（貸出更新）検索起動処理")
 
         Try
 

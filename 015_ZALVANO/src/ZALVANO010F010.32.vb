@@ -4,12 +4,12 @@ Option Explicit On
 Imports System.Data.SqlClient
 Imports System.Math
 Imports ZALVANO.clsZALVANO020F020
-Imports XCM.clsCom
-Imports XCM.clsConst
-Imports XCM.clsConst.EnumValueType
-Imports XCM.clsDB
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsConst.EnumValueType
+Imports TELREMEX.clsDB
 Imports XCM.clsReportManager
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsStrUtil
 Imports BRIVIVEL.clsCom
 Imports BRIVIVEL.clsLORRIRIA_LEND
@@ -23,7 +23,7 @@ Partial Public Class ZALVANO010F010
     ''' validation fails or any error was collected.
     ''' </summary>
     Private Function chkSearchLendUpdate() As Boolean
-        Call log(logLevel.DEBUG, "chkSearchLendUpdate", "（貸出更新）検索入力チェック処理")
+        Call log(logLevel.DBG, "chkSearchLendUpdate", "（貸出更新）検索入力チェック処理")
         Try
 
             If Not Me.ValidateChildren(ValidationConstraints.Visible) Then
@@ -72,7 +72,7 @@ Partial Public Class ZALVANO010F010
     ''' success it clears the entry field.
     ''' </summary>
     Function GetLendUpdate(ByVal eSearchMode As Enum_SelType) As DataTable
-        Call log(logLevel.DEBUG, "GetLendUpdate", "（貸出更新）検索処理")
+        Call log(logLevel.DBG, "GetLendUpdate", "（貸出更新）検索処理")
 
         Dim strBeforeBarCodeSql As String = Nothing
 
@@ -391,7 +391,7 @@ Partial Public Class ZALVANO010F010
     ''' success message appears only when no row was flagged as an error.
     ''' </summary>
     Private Sub exeLendUpdate()
-        Call log(logLevel.DEBUG, "exeLendUpdate", "（貸出更新）貸出更新処理起動処理")
+        Call log(logLevel.DBG, "exeLendUpdate", "（貸出更新）貸出更新処理起動処理")
         Try
             If Not chkUpdateLendUpdate() Then Exit Sub
 
@@ -424,7 +424,7 @@ Partial Public Class ZALVANO010F010
 
 #Region "入力チェック（貸出更新）"
     Private Function chkUpdateLendUpdate() As Boolean
-        Call log(logLevel.DEBUG, "chkUpdateLendUpdate", "（貸出更新）入力チェック処理")
+        Call log(logLevel.DBG, "chkUpdateLendUpdate", "（貸出更新）入力チェック処理")
         Try
 
             If Not Me.ValidateChildren(ValidationConstraints.Visible) Then
@@ -483,7 +483,7 @@ Partial Public Class ZALVANO010F010
     ''' after a rollback; per-row problems are reported after the commit.
     ''' </summary>
     Private Function updLendUpdate() As Boolean
-        Call log(logLevel.DEBUG, "updLendUpdate", "（貸出更新）更新処理")
+        Call log(logLevel.DBG, "updLendUpdate", "（貸出更新）更新処理")
         Dim intUpdateCount As Integer = 0
         Dim objLORRIRIA_LendItm As datLORRIRIA_LENDITM
         Dim alLendItmSerialNo As New ArrayList
@@ -501,7 +501,7 @@ Partial Public Class ZALVANO010F010
 
                 Try
                     With Db
-                        .ctlTran(clsDB.Enum_ctlTran.OP_BEGIN)
+                        .ctlTran(clsDB.Enum_TranMode.Begin)
 
                         For Each DataRow In dt.Rows
                             ' "-1" is how a checked SELECTED value reads as text (VB True).
@@ -611,7 +611,7 @@ Partial Public Class ZALVANO010F010
                                 ' back, including rows already updated earlier in this loop.
                                 If intUpdateCount = 0 Then
                                     If .statTran = True Then
-                                        Call .ctlTran(clsDB.Enum_ctlTran.OP_ROLLBACK)
+                                        Call .ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
                                     Return False
                                 End If
@@ -623,7 +623,7 @@ Partial Public Class ZALVANO010F010
 
                         ' The commit happens even if some rows were flagged as errors. Only the
                         ' rows that passed the checks were written.
-                        .ctlTran(clsDB.Enum_ctlTran.OP_COMMIT)
+                        .ctlTran(clsDB.Enum_TranMode.Commit)
 
                         If getZALVANO_ErrCount() > 0 Then
                             'バックアップしたデータを登録
@@ -639,7 +639,7 @@ Partial Public Class ZALVANO010F010
                     ' Roll back only while a transaction is open. If the exception came before
                     ' OP_BEGIN or after the commit, there is nothing to roll back.
                     If Db.statTran = True Then
-                        Call Db.ctlTran(clsDB.Enum_ctlTran.OP_ROLLBACK)
+                        Call Db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     ' Puts the grid's UPDATED flags back so that rows in the rolled-back
                     ' transaction do not show as updated.
@@ -651,7 +651,7 @@ Partial Public Class ZALVANO010F010
 
                 Catch ex As Exception
                     If Db.statTran = True Then
-                        Call Db.ctlTran(clsDB.Enum_ctlTran.OP_ROLLBACK)
+                        Call Db.ctlTran(clsDB.Enum_TranMode.RollBack)
                     End If
                     dt.RejectChanges()
                     Call ErrorProc(ex, True)
@@ -682,7 +682,7 @@ Partial Public Class ZALVANO010F010
     ''' empty, clerk set to the current user.
     ''' </summary>
     Private Sub clearLendUpdate()
-        Call log(logLevel.DEBUG, "clearLendUpdate", "貸出更新クリア処理")
+        Call log(logLevel.DBG, "clearLendUpdate", "貸出更新クリア処理")
         Try
             ' The divisions are blanked before setBorrower_Cd_LendUpdate and
             ' setTaker_Cd_LendUpdate run, so those calls see an empty division.

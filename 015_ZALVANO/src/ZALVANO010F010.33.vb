@@ -14,7 +14,7 @@ Partial Public Class ZALVANO010F010
 
         ' The mode change is logged only when the radio button can take focus.
         If rdo457ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.info, "setMaskMode_Inspect", "（監査）マスクモード変更処理")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "setMaskMode_Inspect", "（監査）マスクモード変更処理")
         End If
 
         Try
@@ -95,7 +95,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub setControlStyleInspect()
 
-        log(TELREMEX.clsSysMst.logLevel.info, "setControlStyleInspect", "（監査）コントロールスタイル設定")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setControlStyleInspect", "（監査）コントロールスタイル設定")
 
         Try
 
@@ -140,7 +140,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub srcInspectInfo()
 
-        log(TELREMEX.clsSysMst.logLevel.info, "srcInspectInfo", "（監査）検索起動処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "srcInspectInfo", "（監査）検索起動処理")
 
         Try
 
@@ -205,7 +205,7 @@ Partial Public Class ZALVANO010F010
     ''' <returns>True=OK, False=NG</returns>
     ''' <remarks></remarks>
     Private Function chkSearchInspect() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.info, "chkSearchInspect", "（監査）検索入力チェック処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chkSearchInspect", "（監査）検索入力チェック処理")
         Try
             'デフォルト処理
             If Not ValidateChildren(ValidationConstraints.Visible) Then
@@ -259,7 +259,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Public Function GetInspect(ByVal eSearchMode As clsZALVANO020F020.Enum_SelType) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.info, "GetInspect", "（監査）検索処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "GetInspect", "（監査）検索処理")
 
         Dim strSQL As String
         Dim dtRtnDt As DataTable
@@ -457,7 +457,7 @@ Partial Public Class ZALVANO010F010
                             strSQL &= " AND SRH_CH.DEPT_CD IS NULL"
                         Else
                             strSQL &= " AND SRH_CH.DEPT_CD = @DEPT_CD"
-                            listParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.cVarChar, cmb451ZALVANO010F010.Text))
+                            listParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, cmb451ZALVANO010F010.Text))
                         End If
                     End If
 
@@ -475,7 +475,7 @@ Partial Public Class ZALVANO010F010
                             Else
                                 ' Only the end date is given, so the range is open at the start.
                                 strSQL &= " AND END_DT <= @DATE_TO"
-                                listParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.cDate, dte456ZALVANO010F010.Text))
+                                listParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime, dte456ZALVANO010F010.Text))
                             End If
 
                         Else
@@ -484,14 +484,14 @@ Partial Public Class ZALVANO010F010
                             If dte456ZALVANO010F010.DateValue.Equals(Date.MinValue) Then
                                 ' Only the start date is given, so the range is open at the end.
                                 strSQL &= " AND END_DT >= @DATE_FROM"     '期間開始から求め
-                                listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.cDate, dte454ZALVANO010F010.Text))
+                                listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, dte454ZALVANO010F010.Text))
                             Else
                                 strSQL &= " AND END_DT BETWEEN @DATE_FROM AND @DATE_TO"
                                 ' When both dates are given, the from/to pair is passed through
                                 ' cliCom.getFromToValue before binding.
                                 Dim valueArray As String() = cliCom.getFromToValue(dte454ZALVANO010F010.Text, dte456ZALVANO010F010.Text)
-                                listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.cDate, valueArray(0)))
-                                listParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.cDate, valueArray(1)))
+                                listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, valueArray(0)))
+                                listParam.Add(New clsDBparam("@DATE_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime, valueArray(1)))
                             End If
                         End If
 
@@ -500,21 +500,21 @@ Partial Public Class ZALVANO010F010
                     '患者選択状況/患者ID選択時
                     If rdo457ZALVANO010F010.Checked Then
                         strSQL &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.cVarChar, msk461ZALVANO010F010.Text))
+                        listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk461ZALVANO010F010.Text))
 
                         '病歴番号で抽出
                     ElseIf rdo458ZALVANO010F010.Checked Then
                         strSQL &= " AND SRH_CH.BYOREKI_NO = @BYOREKI_NO"
-                        listParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.cVarChar, msk461ZALVANO010F010.Text))
+                        listParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk461ZALVANO010F010.Text))
 
                         '入院番号で抽出
                     ElseIf rdo459ZALVANO010F010.Checked Then
                         strSQL &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                        listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.cVarChar, msk461ZALVANO010F010.Text))
+                        listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk461ZALVANO010F010.Text))
                         strSQL &= " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
                         ' The admission number is bound as an integer from the text of
                         ' num462ZALVANO010F010. It is required only while that field is visible.
-                        listParam.Add(New clsDBparam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.cInteger, num462ZALVANO010F010.Text))
+                        listParam.Add(New clsDBparam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt, num462ZALVANO010F010.Text))
                     End If
 
                 Else
@@ -523,7 +523,7 @@ Partial Public Class ZALVANO010F010
                     ' The barcode matches either the record-level barcode or the summary barcode
                     ' of the chart row.
                     strSQL &= " AND (LIR.RECORD_BARCODE = @BARCODE OR LI.SUMMARY_BARCODE = @BARCODE)"
-                    listParam.Add(New clsDBparam("@BARCODE", TELREMEX.clsDB.Enum_dbType.cVarChar, msk461ZALVANO010F010.Text))
+                    listParam.Add(New clsDBparam("@BARCODE", TELREMEX.clsDB.Enum_dbType.dbNVarChar, msk461ZALVANO010F010.Text))
                 End If
 
             ElseIf (eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect) Then
@@ -568,7 +568,7 @@ Partial Public Class ZALVANO010F010
                                 .setSQLDa(strSQL, False)
 
                                 '選択ステータスをパラメタにセットする
-                                .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.cInteger)
+                                .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 ' -1 is the Boolean True value, so the selection column of each
                                 ' returned row starts in the state of chk464ZALVANO010F010.
                                 .setValDa("@SELECTED", IIf(chk464ZALVANO010F010.Checked, "-1", "0"))
@@ -578,16 +578,16 @@ Partial Public Class ZALVANO010F010
                                 ' is stamped into SEARCH_NO on every row of that result.
                                 piSearch_Seq_Inspect += 1
                                 '検索シーケンスをパラメタにセットする
-                                .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.cInteger)
+                                .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@SEARCH_SEQ", piSearch_Seq_Inspect.ToString())
                                 'レンタル品コードをパラメタにセットする（1：病歴レンタル）
-                                .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.cInteger)
+                                .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD1", CStr(TELREMEX.clsConst.Enum_Lenditem.BYOREKI))
                                 'レンタル品コードをパラメタにセットする（2：診療録レンタル） 
-                                .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.cInteger)
+                                .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD2", CStr(TELREMEX.clsConst.Enum_Lenditem.CH))
 
-                                .setParamDa("@FINISHING_FLG", TELREMEX.clsDB.Enum_dbType.cInteger)
+                                .setParamDa("@FINISHING_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 ' FINISH shows ○ only when FINISHING_FLG equals -1, the True
                                 ' value.
                                 .setValDa("@FINISHING_FLG", "-1")
@@ -631,11 +631,11 @@ Partial Public Class ZALVANO010F010
 
                                                 If sysIDObj.Patient_No IsNot Nothing Then
                                                     strSQL &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                    listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.cVarChar, sysIDObj.Patient_No))
+                                                    listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, sysIDObj.Patient_No))
                                                 End If
                                                 If sysIDObj.Dept_Cd IsNot Nothing Then
                                                     strSQL &= " AND SRH_CH.DEPT_CD = @DEPT_CD"
-                                                    listParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.cVarChar, sysIDObj.Dept_Cd))
+                                                    listParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, sysIDObj.Dept_Cd))
                                                 End If
 
                                                 If sysIDObj.Hsp_Dt IsNot Nothing Then
@@ -647,12 +647,12 @@ Partial Public Class ZALVANO010F010
                                                     Else
                                                         strSQL &= " AND START_DT = @DATE_FROM"
                                                     End If
-                                                    listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.cDate, sysIDObj.Hsp_Dt))
+                                                    listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, sysIDObj.Hsp_Dt))
 
                                                 End If
                                                 If sysIDObj.Byoreki_No IsNot Nothing Then
                                                     strSQL &= " AND SRH_CH.BYOREKI_NO = @BYOREKI_NO"
-                                                    listParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.cVarChar, sysIDObj.Byoreki_No))
+                                                    listParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, sysIDObj.Byoreki_No))
                                                 End If
 
                                                 'order条件設定

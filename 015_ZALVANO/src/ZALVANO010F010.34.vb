@@ -2,11 +2,11 @@ Option Explicit On
 Option Infer Off
 
 Imports XCM.clsXCMCommon
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 Imports XCM.clsReportCom
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsDgControl
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsMTM_LENDITEM
 Imports BRIVIVEL.clsLORRIRIA_LENDITM
 Imports BRIVIVEL.clsLORRIRIA_NOTLENDBARIANCE
@@ -47,7 +47,7 @@ Partial Public Class ZALVANO010F010
     ' 検索処理
     '-----------------------------------------------------------------------------------------
     Public Overloads Function GetInspectFromReceipt(ByVal datIns As List(Of clsInspect)) As DataTable
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "GetInspectFromReceipt", "（監査）受領より検索処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "GetInspectFromReceipt", "（監査）受領より検索処理")
 
         Dim datRtn As DataTable = Nothing
 
@@ -285,7 +285,7 @@ Partial Public Class ZALVANO010F010
 
                             '取得データをＤＢコンとロールにセットする =======================================================================================================
                             '未選択状態をセット
-                            clsCurDb.setParamDa("@SELECTED", Enum_DB_TYPE.DBNumeric)
+                            clsCurDb.setParamDa("@SELECTED", clsDB.Enum_dbType.dbNumeric)
                             ' Every returned row starts with SELECTED set from chk464 at search
                             ' time. exeInspect later reads this column to decide which rows to
                             ' send to the audit screen.
@@ -297,20 +297,20 @@ Partial Public Class ZALVANO010F010
                             ' and the next call continues at 3.
                             piSearch_Seq_Inspect += 1
                             '検索順を設定
-                            clsCurDb.setParamDa("@SEARCH_SEQ", Enum_DB_TYPE.DBNumeric)
+                            clsCurDb.setParamDa("@SEARCH_SEQ", clsDB.Enum_dbType.dbNumeric)
                             clsCurDb.setValDa("@SEARCH_SEQ", piSearch_Seq_Inspect.ToString)
 
                             '記録の管理状態を設定
-                            clsCurDb.setParamDa("@LENDITEM_CD1", Enum_DB_TYPE.DBNumeric)
+                            clsCurDb.setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbNumeric)
                             ' Record status names are looked up under the RECORD lend item code,
                             ' and summary status names under the SUMMARY code, whatever item is
                             ' being searched.
                             clsCurDb.setValDa("@LENDITEM_CD1", CStr(Enum_Lenditem.RECORD))
                             '要約の管理状態を設定
-                            clsCurDb.setParamDa("@LENDITEM_CD2", Enum_DB_TYPE.DBNumeric)
+                            clsCurDb.setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNumeric)
                             clsCurDb.setValDa("@LENDITEM_CD2", CStr(Enum_Lenditem.SUMMARY))
 
-                            clsCurDb.setParamDa("@FINISHING_FLG", Enum_DB_TYPE.DBNumeric)
+                            clsCurDb.setParamDa("@FINISHING_FLG", clsDB.Enum_dbType.dbNumeric)
                             ' FINISH is ○ only when FINISHING_FLG equals Boolean_True. A missing
                             ' LORRIRIA_INSPECT row gives NULL, which shows ×. AUDIT is ○ whenever
                             ' INSPECT1_DT has a value.
@@ -320,19 +320,19 @@ Partial Public Class ZALVANO010F010
                             ' same UNIT_CD when the WHERE clause was built.
                             Select Case datLendItem.UNIT_CD
                                 Case CStr(Enum_Unit.Chart)
-                                    clsCurDb.setParamDa("@PATIENT_NO", Enum_DB_TYPE.DBVarChar)
+                                    clsCurDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                     clsCurDb.setValDa("@PATIENT_NO", clsCurInspect.strPatient_No)
                                 Case CStr(Enum_Unit.Hospitalize)
-                                    clsCurDb.setParamDa("@PATIENT_NO", Enum_DB_TYPE.DBVarChar)
+                                    clsCurDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                     clsCurDb.setValDa("@PATIENT_NO", clsCurInspect.strPatient_No)
-                                    clsCurDb.setParamDa("@HSP_HISTORY_NO", Enum_DB_TYPE.DBNumeric)
+                                    clsCurDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
                                     clsCurDb.setValDa("@HSP_HISTORY_NO", CStr(clsCurInspect.iHsp_History_No))
                                 Case CStr(Enum_Unit.Course)
-                                    clsCurDb.setParamDa("@PATIENT_NO", Enum_DB_TYPE.DBVarChar)
+                                    clsCurDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                     clsCurDb.setValDa("@PATIENT_NO", clsCurInspect.strPatient_No)
-                                    clsCurDb.setParamDa("@HSP_HISTORY_NO", Enum_DB_TYPE.DBNumeric)
+                                    clsCurDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
                                     clsCurDb.setValDa("@HSP_HISTORY_NO", CStr(clsCurInspect.iHsp_History_No))
-                                    clsCurDb.setParamDa("@CH_NO", Enum_DB_TYPE.DBNumeric)
+                                    clsCurDb.setParamDa("@CH_NO", clsDB.Enum_dbType.dbNumeric)
                                     clsCurDb.setValDa("@CH_NO", CStr(clsCurInspect.iCh_No))
                                 Case Else
                             End Select
@@ -398,7 +398,7 @@ Partial Public Class ZALVANO010F010
     ' ＥＸＥモード処理
     '-----------------------------------------------------------------------------------------
     Private Sub exeInspect()    'パラメータ設定
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "exeInspect", "（監査）監査処理起動処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "exeInspect", "（監査）監査処理起動処理")
 
         Dim datList As List(Of BRIVIVEL.clsIN_Inspect) = Nothing
         Try
@@ -461,7 +461,7 @@ Partial Public Class ZALVANO010F010
     ' Enterキー押下処理
     '-----------------------------------------------------------------------------------------
     Public Overloads Overrides Function EnterProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "EnterProc", "Enterキー押下処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "EnterProc", "Enterキー押下処理")
 
         Try
             '処理中カーソルへ変更
@@ -554,7 +554,7 @@ Partial Public Class ZALVANO010F010
     ' Ｆ７キー押下処理
     '-----------------------------------------------------------------------------------------
     Public Overloads Overrides Function F7KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下処理")
 
         Try
             '処理中カーソルへ変更
@@ -602,7 +602,7 @@ Partial Public Class ZALVANO010F010
     ' Ｆ１０キー押下処理
     '-----------------------------------------------------------------------------------------
     Public Overloads Overrides Function F10KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F10KeyProc", "Ｆ１０キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下処理 Start")
 
         Try
             '次のタブページを表示する
@@ -622,7 +622,7 @@ Partial Public Class ZALVANO010F010
     ' Ｆ１２キー押下処理
     '-----------------------------------------------------------------------------------------
     Public Overloads Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 Start")
 
         Try
             '処理中カーソルへ変更

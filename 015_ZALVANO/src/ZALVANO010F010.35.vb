@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.frmBase
+Imports TELREMEX.frmBase
 
 Imports BRIVIVEL
 
@@ -17,7 +17,7 @@ Partial Public Class ZALVANO010F010
         ' --------------------------------------------------
         ' ログ出力 
         ' --------------------------------------------------
-        log(clsSysMst.logLevel.DEBUG, "rcvData", "子画面処理後の処理")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理")
 
         Try
             ' --------------------------------------------------

@@ -1,10 +1,10 @@
 Option Explicit On
 Option Strict On
 
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsCom
-Imports XCM.clsConst
-Imports XCM.clsBmp
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsBmp
 Imports BRIVIVEL.clsComboCom
 Imports BRIVIVEL.clsGridStyle
 Imports BRIVIVEL.clsMTM_LENDITEM
@@ -26,7 +26,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub ZALVANO010F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(logLevel.Msg1, "ZALVANO010F010_Load", "画面が開くイベント")
+        log(logLevel.NRM, "ZALVANO010F010_Load", "画面が開くイベント")
 
         Try
             '--- クラスのインスタンス化 ---
@@ -248,7 +248,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub ZALVANO010F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        log(logLevel.Msg1, "ZALVANO010F010_Shown", "画面が開いたイベント")
+        log(logLevel.NRM, "ZALVANO010F010_Shown", "画面が開いたイベント")
 
         Try
 
@@ -461,7 +461,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub ZALVANO010F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(logLevel.Msg1, "ZALVANO010F010_FormClosing", "画面が閉じるイベント")
+        log(logLevel.NRM, "ZALVANO010F010_FormClosing", "画面が閉じるイベント")
 
         Try
 
@@ -669,7 +669,7 @@ Partial Public Class ZALVANO010F010
     Private Sub btn005ZALVANO000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005ZALVANO000F010.Click
 
 
-        log(logLevel.Msg1, "btn005ZALVANO000F010_Click", "終了ボタンクリック")
+        log(logLevel.NRM, "btn005ZALVANO000F010_Click", "終了ボタンクリック")
 
         Try
             ' The wait cursor covers EndProc, and Finally restores it even when EndProc throws.

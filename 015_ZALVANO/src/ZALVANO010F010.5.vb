@@ -1,9 +1,9 @@
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsFileStg
 Imports XCM.clsGlobal
-Imports XCM.clsReport
+Imports BRIVIVEL.clsReport
 Imports XCM.clsSQL
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Imports BRIVIVEL.BRIVIVEL020F010
 Imports BRIVIVEL.BRIVIVEL080F010
@@ -23,9 +23,9 @@ Partial Public Class ZALVANO010F010
     Private Sub tab001ZALVANO010F010_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) _
         Handles tab001ZALVANO010F010.SelectedIndexChanged
         If tab001ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.DebugLog, "tab001ZALVANO010F010_SelectedIndexChanged", "タブページ選択後イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "tab001ZALVANO010F010_SelectedIndexChanged", "タブページ選択後イベント")
         Else
-            log(TELREMEX.clsSysMst.logLevel.ExLog, "tab001ZALVANO010F010_SelectedIndexChanged", "タブページ選択後イベント")
+            log(TELREMEX.clsSysMst.logLevel.ERR, "tab001ZALVANO010F010_SelectedIndexChanged", "タブページ選択後イベント")
         End If
         Try
             If tab001ZALVANO010F010.SelectedTab.Equals(tpg002ZALVANO010F010) Then '受領
@@ -66,7 +66,7 @@ Partial Public Class ZALVANO010F010
 #Region "一覧"
 
     Private Sub btn008ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn008ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn008ZALVANO010F010_Click", "（受領）バーコード印刷ボタン処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn008ZALVANO010F010_Click", "（受領）バーコード印刷ボタン処理")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -112,7 +112,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn009ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn009ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn009ZALVANO010F010_Click", "（受領）監査へボタンクリック処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn009ZALVANO010F010_Click", "（受領）監査へボタンクリック処理")
 
         Dim iList As List(Of clsInspect)
         Try
@@ -185,7 +185,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn010ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn010ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn010ZALVANO010F010_Click", "（受領）貸出へボタンクリック処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn010ZALVANO010F010_Click", "（受領）貸出へボタンクリック処理")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -271,7 +271,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub rdo019ZALVANO010F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo019ZALVANO010F010.CheckedChanged
         If rdo019ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.DebugLog, "rdo019ZALVANO010F010_CheckedChanged", "（受領）患者番号チェックボックス状態変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo019ZALVANO010F010_CheckedChanged", "（受領）患者番号チェックボックス状態変更イベント")
         End If
         Try
             Call setMaskMode_Receipt()
@@ -282,7 +282,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub rdo020ZALVANO010F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo020ZALVANO010F010.CheckedChanged
         If rdo020ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.DebugLog, "rdo020ZALVANO010F010_CheckedChanged", "（受領）病歴番号チェックボックス状態変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo020ZALVANO010F010_CheckedChanged", "（受領）病歴番号チェックボックス状態変更イベント")
         End If
         Try
             Call setMaskMode_Receipt()
@@ -293,7 +293,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub rdo021ZALVANO010F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo021ZALVANO010F010.CheckedChanged
         If rdo021ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.DebugLog, "rdo021ZALVANO010F010_CheckedChanged", "（受領）患者番号＋入番チェックボックス状態変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo021ZALVANO010F010_CheckedChanged", "（受領）患者番号＋入番チェックボックス状態変更イベント")
         End If
         Try
             Call setMaskMode_Receipt()
@@ -304,7 +304,7 @@ Partial Public Class ZALVANO010F010
 
     Private Sub rdo022ZALVANO010F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo022ZALVANO010F010.CheckedChanged
         If rdo022ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.DebugLog, "rdo022ZALVANO010F010_CheckedChanged", "（受領）バーコードチェックボックス状態変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo022ZALVANO010F010_CheckedChanged", "（受領）バーコードチェックボックス状態変更イベント")
         End If
         Try
             Call setMaskMode_Receipt()
@@ -314,7 +314,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn026ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn026ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn026ZALVANO010F010_Click", "（受領）条件検索ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn026ZALVANO010F010_Click", "（受領）条件検索ボタンクリックイベント")
         Try
             ' At least one lend item box must be checked. Otherwise E0014 is shown and no search
             ' screen opens.
@@ -341,7 +341,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn029ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn029ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn029ZALVANO010F010_Click", "（受領）全選択ボタンクリック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn029ZALVANO010F010_Click", "（受領）全選択ボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -363,7 +363,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn030ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn030ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn030ZALVANO010F010_Click", "（受領）全解除ボタンクリック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn030ZALVANO010F010_Click", "（受領）全解除ボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -385,7 +385,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn031ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn031ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn031ZALVANO010F010_Click", "（受領）並べ替えボタンクリック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn031ZALVANO010F010_Click", "（受領）並べ替えボタンクリック")
         Try
             Me.Cursor = Cursors.WaitCursor
             Call nextForm(New BRIVIVEL.BRIVIVEL020F010(dgv038ZALVANO010F010, cliGridSort))
@@ -397,7 +397,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn032ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn032ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn032ZALVANO010F010_Click", "（受領）選択外クリアボタンクリック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn032ZALVANO010F010_Click", "（受領）選択外クリアボタンクリック")
         Me.Cursor = Cursors.WaitCursor
         Try
             If Not pdtReceipt Is Nothing Then
@@ -425,7 +425,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub btn033ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn033ZALVANO010F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "btn033ZALVANO010F010_Click", "（受領）全クリアボタンクリック")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn033ZALVANO010F010_Click", "（受領）全クリアボタンクリック")
         Try
             If Not pdtReceipt Is Nothing Then
                 pdtReceipt.Rows.Clear()
@@ -453,7 +453,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub dgv038ZALVANO010F010_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv038ZALVANO010F010.CellClick
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "dgv038ZALVANO010F010_CellClick", "（受領）明細セルクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv038ZALVANO010F010_CellClick", "（受領）明細セルクリックイベント")
         Try
             ' A click on the header row gives RowIndex -1 and is ignored.
             If e.RowIndex <= -1 Then Return
@@ -498,7 +498,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     Private Sub dgv038ZALVANO010F010_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv038ZALVANO010F010.CellContentClick
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, "dgv038ZALVANO010F010_CellContentClick", "（受領）明細セルコンテンツクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv038ZALVANO010F010_CellContentClick", "（受領）明細セルコンテンツクリックイベント")
         Try
             If e.RowIndex <= -1 Then Return
 

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Partial Public Class ZALVANO010F010
     Inherits ZALVANO000F010
@@ -20,7 +20,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub dgv038ZALVANO010F010_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv038ZALVANO010F010.CellContentDoubleClick
-        log(clsSysMst.logLevel.DEBUG, "dgv038ZALVANO010F010_CellContentDoubleClick", "（受領）明細セルコンテンツダブルクリックイベント")
+        log(clsSysMst.logLevel.DBG, "dgv038ZALVANO010F010_CellContentDoubleClick", "（受領）明細セルコンテンツダブルクリックイベント")
 
         Try
             If e.RowIndex <= -1 Then Exit Sub                                       'ヘッダー行クリックは処理をしない
@@ -48,7 +48,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub dgv038ZALVANO010F010_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv038ZALVANO010F010.ColumnHeaderMouseClick
-        log(clsSysMst.logLevel.DEBUG, "dgv038ZALVANO010F010_ColumnHeaderMouseClick", "（受領）明細ヘッダクリックイベント")
+        log(clsSysMst.logLevel.DBG, "dgv038ZALVANO010F010_ColumnHeaderMouseClick", "（受領）明細ヘッダクリックイベント")
 
         Try
 
@@ -82,7 +82,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn055ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn055ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn055ZALVANO010F010_Click", "（受領）受領者ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn055ZALVANO010F010_Click", "（受領）受領者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -105,7 +105,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn071ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn071ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn071ZALVANO010F010_Click", "（受領）作成者ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn071ZALVANO010F010_Click", "（受領）作成者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -126,7 +126,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn114ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn114ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn114ZALVANO010F010_Click", "（受領）受領ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn114ZALVANO010F010_Click", "（受領）受領ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -147,7 +147,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn120ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn120ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn120ZALVANO010F010_Click", "（受領）頭書きボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn120ZALVANO010F010_Click", "（受領）頭書きボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -170,7 +170,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn121ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn121ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn121ZALVANO010F010_Click", "（受領）プレビューボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn121ZALVANO010F010_Click", "（受領）プレビューボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -213,7 +213,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn122ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn122ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn122ZALVANO010F010_Click", "（受領）印刷ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn122ZALVANO010F010_Click", "（受領）印刷ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -252,7 +252,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn133ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn133ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn133ZALVANO010F010_Click", "（貸出）返却へボタンクリック処理")
+        log(clsSysMst.logLevel.DBG, "btn133ZALVANO010F010_Click", "（貸出）返却へボタンクリック処理")
 
         Try
             '貸出明細表示後、選択行を操作している場合、又は選択済み行がある場合
@@ -333,7 +333,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn134ZALVANO010F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn134ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn134ZALVANO010F010_Click", "（貸出）貸出更新へボタンクリック処理")
+        log(clsSysMst.logLevel.DBG, "btn134ZALVANO010F010_Click", "（貸出）貸出更新へボタンクリック処理")
 
         Try
             '貸出明細表示後、選択行を操作している場合、又は選択済み行がある場合
@@ -405,7 +405,7 @@ Partial Public Class ZALVANO010F010
         ' changes made while the form is hidden or the control is disabled. The mask mode is
         ' updated either way.
         If rdo143ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo143ZALVANO010F010_CheckedChanged", "（貸出）患者番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo143ZALVANO010F010_CheckedChanged", "（貸出）患者番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -422,7 +422,7 @@ Partial Public Class ZALVANO010F010
     '================================================================================
     Private Sub rdo144ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo144ZALVANO010F010.CheckedChanged
         If rdo143ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo144ZALVANO010F010_CheckedChanged", "（貸出）病歴番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo144ZALVANO010F010_CheckedChanged", "（貸出）病歴番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -439,7 +439,7 @@ Partial Public Class ZALVANO010F010
     '================================================================================
     Private Sub rdo145ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo145ZALVANO010F010.CheckedChanged
         If rdo143ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo145ZALVANO010F010_CheckedChanged", "（貸出）患者番号＋入番チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo145ZALVANO010F010_CheckedChanged", "（貸出）患者番号＋入番チェックボックス状態変更イベント")
         End If
 
         Try
@@ -459,7 +459,7 @@ Partial Public Class ZALVANO010F010
         ' Only the log line depends on CanFocus. setMaskMode_Lend runs on every change, including
         ' when the option is cleared as another is checked.
         If rdo490ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo490ZALVANO010F010_CheckedChanged", "（貸出）患者番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo490ZALVANO010F010_CheckedChanged", "（貸出）患者番号チェックボックス状態変更イベント")
         End If
 
         Try
@@ -477,7 +477,7 @@ Partial Public Class ZALVANO010F010
     '================================================================================
     Private Sub rdo146ZALVANO010F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo146ZALVANO010F010.CheckedChanged
         If rdo143ZALVANO010F010.CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo146ZALVANO010F010_CheckedChanged", "（貸出）バーコードチェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.DBG, "rdo146ZALVANO010F010_CheckedChanged", "（貸出）バーコードチェックボックス状態変更イベント")
         End If
 
         Try
@@ -494,7 +494,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn150ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn150ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn150ZALVANO010F010_Click", "（貸出）条件検索ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn150ZALVANO010F010_Click", "（貸出）条件検索ボタンクリックイベント")
 
         Try
             '単位チェック
@@ -534,7 +534,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn153ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn153ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn153ZALVANO010F010_Click", "（貸出）全選択ボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn153ZALVANO010F010_Click", "（貸出）全選択ボタンクリック")
 
         Try
 
@@ -567,7 +567,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn154ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn154ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn154ZALVANO010F010_Click", "（貸出）全解除ボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn154ZALVANO010F010_Click", "（貸出）全解除ボタンクリック")
 
         Try
 
@@ -605,7 +605,7 @@ Partial Public Class ZALVANO010F010
     '　1.並べ替え画面へ遷移
     '================================================================================
     Private Sub btn155ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn155ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn155ZALVANO010F010_Click", "（貸出）並べ替えボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn155ZALVANO010F010_Click", "（貸出）並べ替えボタンクリック")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -629,7 +629,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn156ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn156ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn156ZALVANO010F010_Click", "（貸出）選択外クリアボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn156ZALVANO010F010_Click", "（貸出）選択外クリアボタンクリック")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -666,7 +666,7 @@ Partial Public Class ZALVANO010F010
     '　戻値：無し
     '================================================================================
     Private Sub btn157ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn157ZALVANO010F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn157ZALVANO010F010_Click", "（貸出）全クリアボタンクリック")
+        log(clsSysMst.logLevel.DBG, "btn157ZALVANO010F010_Click", "（貸出）全クリアボタンクリック")
 
         Try
             If Not pdtLend Is Nothing Then

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsComFnc
 
 Partial Public Class ZALVANO010F010
@@ -27,7 +27,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub dgv162ZALVANO010F010_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv162ZALVANO010F010.CellClick
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "dgv162ZALVANO010F010_CellClick", "（貸出）明細セルクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv162ZALVANO010F010_CellClick", "（貸出）明細セルクリックイベント")
 
         Try
             ' Clicks on the column header arrive with a row index of -1 and must not reach the row
@@ -94,7 +94,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub dgv162ZALVANO010F010_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv162ZALVANO010F010.CellContentClick
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "dgv162ZALVANO010F010_CellContentClick", "（貸出）明細セルコンテンツクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv162ZALVANO010F010_CellContentClick", "（貸出）明細セルコンテンツクリックイベント")
 
         Try
             If e.RowIndex <= -1 Then
@@ -132,7 +132,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub dgv162ZALVANO010F010_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv162ZALVANO010F010.CellContentDoubleClick
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "dgv162ZALVANO010F010_CellContentDoubleClick", "（貸出）明細セルコンテンツダブルクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv162ZALVANO010F010_CellContentDoubleClick", "（貸出）明細セルコンテンツダブルクリックイベント")
 
         Try
             If e.RowIndex <= -1 Then
@@ -168,7 +168,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub dgv162ZALVANO010F010_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv162ZALVANO010F010.ColumnHeaderMouseClick
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "dgv162ZALVANO010F010_ColumnHeaderMouseClick", "（貸出）明細ヘッダクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv162ZALVANO010F010_ColumnHeaderMouseClick", "（貸出）明細ヘッダクリックイベント")
 
         Try
             '明細行なしの場合は抜ける
@@ -209,7 +209,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub cmb164ZALVANO010F010_Validated(sender As System.Object, e As System.EventArgs) Handles cmb164ZALVANO010F010.Validated
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb164ZALVANO010F010_Validated", "（貸出）貸出目的検証後イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "cmb164ZALVANO010F010_Validated", "（貸出）貸出目的検証後イベント")
 
         Try
             ' Validated fires on every focus leave. The return date is recalculated only when the
@@ -240,7 +240,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub dte167ZALVANO010F010_Validated(sender As System.Object, e As System.EventArgs) Handles dte167ZALVANO010F010.Validated
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "dte167ZALVANO010F010_Validated", "（貸出）貸出日検証後イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dte167ZALVANO010F010_Validated", "（貸出）貸出日検証後イベント")
 
         Try
             ' Same rule as the purpose handler: an unchanged date skips the recalculation, and
@@ -267,7 +267,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub cmb172ZALVANO010F010_Enter(sender As System.Object, e As System.EventArgs) Handles cmb172ZALVANO010F010.Enter
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb172ZALVANO010F010_Enter", "（貸出）借用者部門コードENTER時イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "cmb172ZALVANO010F010_Enter", "（貸出）借用者部門コードENTER時イベント")
 
         Try
             ' Saves the department code on entry so that Validated can tell whether the user
@@ -292,9 +292,9 @@ Partial Public Class ZALVANO010F010
         ' The event also fires while the combo cannot take focus. That case is logged at INFO, and
         ' user-reachable changes at FLOW.
         If cmb169ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb169ZALVANO010F010_SelectedIndexChanged", "（貸出）借用者コード変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "cmb169ZALVANO010F010_SelectedIndexChanged", "（貸出）借用者コード変更イベント")
         Else
-            log(TELREMEX.clsSysMst.logLevel.INFO, "cmb169ZALVANO010F010_SelectedIndexChanged", "（貸出）借用者コード変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "cmb169ZALVANO010F010_SelectedIndexChanged", "（貸出）借用者コード変更イベント")
         End If
 
         Dim idx As Integer
@@ -336,7 +336,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn168ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn168ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn168ZALVANO010F010_Click", "（貸出）借用者ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn168ZALVANO010F010_Click", "（貸出）借用者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -362,7 +362,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub cmb184ZALVANO010F010_Enter(sender As System.Object, e As System.EventArgs) Handles cmb184ZALVANO010F010.Enter
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb184ZALVANO010F010_Enter", "（貸出）帯出者部門コードENTER時イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "cmb184ZALVANO010F010_Enter", "（貸出）帯出者部門コードENTER時イベント")
 
         Try
             pstrTakerDiv_CD_Lend = cmb184ZALVANO010F010.Text
@@ -382,7 +382,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub cmb172ZALVANO010F010_Validated(sender As System.Object, e As System.EventArgs) Handles cmb172ZALVANO010F010.Validated
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb172ZALVANO010F010_Validated", "（貸出）借用者部門コード検証後イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "cmb172ZALVANO010F010_Validated", "（貸出）借用者部門コード検証後イベント")
 
         Try
 
@@ -421,9 +421,9 @@ Partial Public Class ZALVANO010F010
     Private Sub cmb181ZALVANO010F010_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmb181ZALVANO010F010.SelectedIndexChanged
 
         If cmb181ZALVANO010F010.CanFocus Then
-            log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb181ZALVANO010F010_SelectedIndexChanged", "（貸出）帯出者コード変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "cmb181ZALVANO010F010_SelectedIndexChanged", "（貸出）帯出者コード変更イベント")
         Else
-            log(TELREMEX.clsSysMst.logLevel.INFO, "cmb181ZALVANO010F010_SelectedIndexChanged", "（貸出）帯出者コード変更イベント")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "cmb181ZALVANO010F010_SelectedIndexChanged", "（貸出）帯出者コード変更イベント")
         End If
 
         Dim idx As Integer
@@ -461,7 +461,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub cmb184ZALVANO010F010_Validated(sender As System.Object, e As System.EventArgs) Handles cmb184ZALVANO010F010.Validated
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "cmb184ZALVANO010F010_Validated", "（貸出）帯出者部門コード検証後イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "cmb184ZALVANO010F010_Validated", "（貸出）帯出者部門コード検証後イベント")
 
         Try
 
@@ -496,7 +496,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn180ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn180ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn180ZALVANO010F010_Click", "（貸出）帯出者ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn180ZALVANO010F010_Click", "（貸出）帯出者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -522,7 +522,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn174ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn174ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn174ZALVANO010F010_Click", "（貸出）貸出中一覧起動処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn174ZALVANO010F010_Click", "（貸出）貸出中一覧起動処理")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -548,7 +548,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn188ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn188ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn188ZALVANO010F010_Click", "（貸出）貸出取扱者ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn188ZALVANO010F010_Click", "（貸出）貸出取扱者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -573,7 +573,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn191ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn191ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn191ZALVANO010F010_Click", "（貸出）貸出情報クリア(M)ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn191ZALVANO010F010_Click", "（貸出）貸出情報クリア(M)ボタンクリックイベント")
 
         Try
             clearLendItem()
@@ -593,7 +593,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn192ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn192ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn192ZALVANO010F010_Click", "（貸出）貸出ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn192ZALVANO010F010_Click", "（貸出）貸出ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -617,7 +617,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn492ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn492ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn492ZALVANO010F010_Click", "（貸出）貸出準備ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn492ZALVANO010F010_Click", "（貸出）貸出準備ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -641,7 +641,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn196ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn196ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn196ZALVANO010F010_Click", "（貸出）貸出伝票プレビューボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn196ZALVANO010F010_Click", "（貸出）貸出伝票プレビューボタンクリックイベント")
 
         Try
 
@@ -690,7 +690,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn197ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn197ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn197ZALVANO010F010_Click", "（貸出）貸出伝票印刷ボタンクリックイベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn197ZALVANO010F010_Click", "（貸出）貸出伝票印刷ボタンクリックイベント")
 
         Try
 
@@ -735,7 +735,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn203ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn203ZALVANO010F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.FLOW, "btn203ZALVANO010F010_Click", "（貸出）頭書き画面起動イベント")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn203ZALVANO010F010_Click", "（貸出）頭書き画面起動イベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor

@@ -45,7 +45,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn204ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn204ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn204ZALVANO010F010_Click", "（貸出）貸出一覧プレビューボタンクリックイベント")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn204ZALVANO010F010_Click", "（貸出）貸出一覧プレビューボタンクリックイベント")
 
         Try
 
@@ -97,7 +97,7 @@ Partial Public Class ZALVANO010F010
     '貸出一覧印刷ボタン
     Private Sub btn205ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn205ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn205ZALVANO010F010_Click", "（貸出）貸出一覧印刷ボタンクリックイベント")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn205ZALVANO010F010_Click", "（貸出）貸出一覧印刷ボタンクリックイベント")
 
         Try
 
@@ -147,7 +147,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn209ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn209ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn209ZALVANO010F010_Click", "（貸出）両方印刷ボタンクリックイベント")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn209ZALVANO010F010_Click", "（貸出）両方印刷ボタンクリックイベント")
 
         Try
 
@@ -243,7 +243,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn220ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn220ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn220ZALVANO010F010_Click", "（返却）貸出へボタンクリック処理")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn220ZALVANO010F010_Click", "（返却）貸出へボタンクリック処理")
 
         Try
 
@@ -340,7 +340,7 @@ Partial Public Class ZALVANO010F010
     'サマリ受領へボタン
     Private Sub btn221ZALVANO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn221ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn221ZALVANO010F010_Click", "（返却）サマリ受領へボタンクリック処理")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn221ZALVANO010F010_Click", "（返却）サマリ受領へボタンクリック処理")
 
         Dim lstData As List(Of clsSummaryOnly)
 
@@ -482,7 +482,7 @@ Partial Public Class ZALVANO010F010
         ' take focus.
         If rdo223ZALVANO010F010.CanFocus Then
 
-            Call log(TELREMEX.clsSysMst.logLevel.Info, "rdo223ZALVANO010F010_CheckedChanged", "（返却）患者番号チェックボックス状態変更イベント")
+            Call log(TELREMEX.clsSysMst.logLevel.NRM, "rdo223ZALVANO010F010_CheckedChanged", "（返却）患者番号チェックボックス状態変更イベント")
 
         End If
 
@@ -509,7 +509,7 @@ Partial Public Class ZALVANO010F010
 
         If rdo224ZALVANO010F010.CanFocus Then
 
-            Call log(TELREMEX.clsSysMst.logLevel.Info, "rdo224ZALVANO010F010_CheckedChanged", "（返却）病歴番号チェックボックス状態変更イベント")
+            Call log(TELREMEX.clsSysMst.logLevel.NRM, "rdo224ZALVANO010F010_CheckedChanged", "（返却）病歴番号チェックボックス状態変更イベント")
 
         End If
 
@@ -536,7 +536,7 @@ Partial Public Class ZALVANO010F010
 
         If rdo225ZALVANO010F010.CanFocus Then
 
-            Call log(TELREMEX.clsSysMst.logLevel.Info, "rdo225ZALVANO010F010_CheckedChanged", "（返却）伝票番号チェックボックス状態変更イベント")
+            Call log(TELREMEX.clsSysMst.logLevel.NRM, "rdo225ZALVANO010F010_CheckedChanged", "（返却）伝票番号チェックボックス状態変更イベント")
 
         End If
 
@@ -563,7 +563,7 @@ Partial Public Class ZALVANO010F010
 
         If rdo226ZALVANO010F010.CanFocus Then
 
-            Call log(TELREMEX.clsSysMst.logLevel.Info, "rdo226ZALVANO010F010_CheckedChanged", "（返却）バーコードチェックボックス状態変更イベント")
+            Call log(TELREMEX.clsSysMst.logLevel.NRM, "rdo226ZALVANO010F010_CheckedChanged", "（返却）バーコードチェックボックス状態変更イベント")
 
         End If
 
@@ -590,7 +590,7 @@ Partial Public Class ZALVANO010F010
 
         If rdo227ZALVANO010F010.CanFocus Then
 
-            Call log(TELREMEX.clsSysMst.logLevel.Info, "rdo227ZALVANO010F010_CheckedChanged", "（返却）患者番号＋入番チェックボックス状態変更イベント")
+            Call log(TELREMEX.clsSysMst.logLevel.NRM, "rdo227ZALVANO010F010_CheckedChanged", "（返却）患者番号＋入番チェックボックス状態変更イベント")
 
         End If
 
@@ -615,7 +615,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn230ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn230ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn230ZALVANO010F010_Click", "（返却）条件検索ボタンクリックイベント")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn230ZALVANO010F010_Click", "（返却）条件検索ボタンクリックイベント")
 
         Try
 
@@ -660,7 +660,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn232ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn232ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn232ZALVANO010F010_Click", "（返却）全選択ボタンクリック")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn232ZALVANO010F010_Click", "（返却）全選択ボタンクリック")
 
         Try
 
@@ -705,7 +705,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn233ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn233ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn233ZALVANO010F010_Click", "（返却）全解除ボタンクリック")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn233ZALVANO010F010_Click", "（返却）全解除ボタンクリック")
 
         Try
 
@@ -749,7 +749,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn234ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn234ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn234ZALVANO010F010_Click", "（返却）並べ替えボタンクリック")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn234ZALVANO010F010_Click", "（返却）並べ替えボタンクリック")
 
         Try
 
@@ -779,7 +779,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn235ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn235ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn235ZALVANO010F010_Click", "（返却）選択外クリアボタンクリック")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn235ZALVANO010F010_Click", "（返却）選択外クリアボタンクリック")
 
         Try
 
@@ -828,7 +828,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     Private Sub btn236ZALVANO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn236ZALVANO010F010.Click
 
-        Call log(TELREMEX.clsSysMst.logLevel.Info, "btn236ZALVANO010F010_Click", "（返却）全クリアボタンクリック")
+        Call log(TELREMEX.clsSysMst.logLevel.NRM, "btn236ZALVANO010F010_Click", "（返却）全クリアボタンクリック")
 
         Try
 

@@ -12,7 +12,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブの明細がクリックされた時の処理(A)
     Private Sub dgv241ZALVANO010F010_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv241ZALVANO010F010.CellClick
 
-        log(clsSysMst.logLevel.Resources, "dgv241ZALVANO010F010_CellClick", "（返却）明細セルクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv241ZALVANO010F010_CellClick", "（返却）明細セルクリックイベント")
 
         ' The cursor reset sits in Finally, so it runs on the early Exit Sub and on errors as well
         ' as on normal completion.
@@ -99,7 +99,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブの明細がコンテンツセル内でクリックされた時の処理
     Private Sub dgv241ZALVANO010F010_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv241ZALVANO010F010.CellContentClick
 
-        log(clsSysMst.logLevel.Resources, "dgv241ZALVANO010F010_CellContentClick", "（返却）明細セルコンテンツクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv241ZALVANO010F010_CellContentClick", "（返却）明細セルコンテンツクリックイベント")
 
         Try
             ' 行が選択されていない時は戻る
@@ -135,7 +135,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブの明細のコンテンツセルがダブルクリックされた時の処理
     Private Sub dgv241ZALVANO010F010_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv241ZALVANO010F010.CellContentDoubleClick
 
-        log(clsSysMst.logLevel.Resources, "dgv241ZALVANO010F010_CellContentDoubleClick", "（返却）明細セルコンテンツダブルクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv241ZALVANO010F010_CellContentDoubleClick", "（返却）明細セルコンテンツダブルクリックイベント")
 
         Try
             ' 行が選択されていない時は戻る
@@ -168,7 +168,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブの明細がヘッダクリックされた時の処理
     Private Sub dgv241ZALVANO010F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv241ZALVANO010F010.ColumnHeaderMouseClick
 
-        log(clsSysMst.logLevel.Resources, "dgv241ZALVANO010F010_ColumnHeaderMouseClick", "（返却）明細ヘッダクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv241ZALVANO010F010_ColumnHeaderMouseClick", "（返却）明細ヘッダクリックイベント")
 
         ' The handler does nothing on an empty grid or on a column whose SortMode is not
         ' Programmatic. setGridStyle runs after the sort so the background colors follow the rows
@@ -209,7 +209,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブの返却取扱者ボタンが押下された時の処理
     Private Sub btn244ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn244ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn244ZALVANO010F010_Click", "（返却）返却取扱者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn244ZALVANO010F010_Click", "（返却）返却取扱者ボタンクリックイベント")
 
         Try
             ' カーソルを砂時計にする
@@ -240,7 +240,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブの返却ボタンが押下された時の処理(A)
     Private Sub btn247ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn247ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn247ZALVANO010F010_Click", "（返却）返却起動処理")
+        log(clsSysMst.logLevel.NRM, "btn247ZALVANO010F010_Click", "（返却）返却起動処理")
 
         Try
             ' カーソルを砂時計にする
@@ -265,7 +265,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブで頭書きボタンが押下された時の処理
     Private Sub btn253ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn253ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn253ZALVANO010F010_Click", "（返却）頭書き画面起動イベント")
+        log(clsSysMst.logLevel.NRM, "btn253ZALVANO010F010_Click", "（返却）頭書き画面起動イベント")
 
         Try
             ' カーソルを砂時計にする
@@ -293,7 +293,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブでプレビューボタンが押下された時の処理
     Private Sub btn254ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn254ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn254ZALVANO010F010_Click", "（返却）返却一覧プレビューイベント")
+        log(clsSysMst.logLevel.NRM, "btn254ZALVANO010F010_Click", "（返却）返却一覧プレビューイベント")
 
         Try
 
@@ -339,7 +339,7 @@ Partial Public Class ZALVANO010F010
     ' 「返却」タブで印刷ボタンが押下された時の処理
     Private Sub btn255ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn255ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn255ZALVANO010F010_Click", "（返却）返却一覧印刷イベント")
+        log(clsSysMst.logLevel.NRM, "btn255ZALVANO010F010_Click", "（返却）返却一覧印刷イベント")
 
         Try
             ' カーソルを砂時計にする
@@ -393,7 +393,7 @@ Partial Public Class ZALVANO010F010
 
             ' Logging is skipped when the radio cannot take focus, so changes made while it is
             ' hidden or disabled leave no log line.
-            log(clsSysMst.logLevel.Resources, "rdo274ZALVANO010F010_CheckedChanged", "（更新）患者番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo274ZALVANO010F010_CheckedChanged", "（更新）患者番号チェックボックス状態変更イベント")
 
         End If
 
@@ -417,7 +417,7 @@ Partial Public Class ZALVANO010F010
         ' フォーカス可能な時のみログを出力する
         If rdo275ZALVANO010F010.CanFocus = True Then
 
-            log(clsSysMst.logLevel.Resources, "rdo275ZALVANO010F010_CheckedChanged", "（更新）病歴番号チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo275ZALVANO010F010_CheckedChanged", "（更新）病歴番号チェックボックス状態変更イベント")
 
         End If
 
@@ -439,7 +439,7 @@ Partial Public Class ZALVANO010F010
         ' フォーカス可能な時のみログを出力する
         If rdo276ZALVANO010F010.CanFocus = True Then
 
-            log(clsSysMst.logLevel.Resources, "rdo276ZALVANO010F010_CheckedChanged", "（更新）患者番号＋入番チェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo276ZALVANO010F010_CheckedChanged", "（更新）患者番号＋入番チェックボックス状態変更イベント")
 
         End If
 
@@ -461,7 +461,7 @@ Partial Public Class ZALVANO010F010
         ' フォーカス可能な時のみログを出力する
         If rdo277ZALVANO010F010.CanFocus = True Then
 
-            log(clsSysMst.logLevel.Resources, "rdo277ZALVANO010F010_CheckedChanged", "（更新）バーコードチェックボックス状態変更イベント")
+            log(clsSysMst.logLevel.NRM, "rdo277ZALVANO010F010_CheckedChanged", "（更新）バーコードチェックボックス状態変更イベント")
 
         End If
 
@@ -484,7 +484,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブの条件検索ボタンが押下された時の処理
     Private Sub btn280ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn280ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn280ZALVANO010F010_Click", "（更新）条件検索ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn280ZALVANO010F010_Click", "（更新）条件検索ボタンクリックイベント")
 
         Try
 
@@ -530,7 +530,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブで全選択ボタンが押下された時の処理
     Private Sub btn283ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn283ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn283ZALVANO010F010_Click", "（更新）全選択ボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn283ZALVANO010F010_Click", "（更新）全選択ボタンクリック")
 
         Try
             ' カーソルを砂時計にする
@@ -572,7 +572,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブで全解除ボタンが押下された時の処理
     Private Sub btn284ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn284ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn284ZALVANO010F010_Click", "（更新）全解除ボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn284ZALVANO010F010_Click", "（更新）全解除ボタンクリック")
 
         Try
             ' カーソルを砂時計にする
@@ -612,7 +612,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブの並べ変えボタンが押下された時の処理
     Private Sub btn285ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn285ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn285ZALVANO010F010_Click", "（更新）並べ替えボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn285ZALVANO010F010_Click", "（更新）並べ替えボタンクリック")
 
         Try
             ' カーソルを砂時計にする
@@ -637,7 +637,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブの選択外クリアボタンが押下された時の処理
     Private Sub btn286ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn286ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn286ZALVANO010F010_Click", "（更新）選択外クリアボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn286ZALVANO010F010_Click", "（更新）選択外クリアボタンクリック")
 
         Try
             ' カーソルを砂時計にする
@@ -683,7 +683,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブの全クリアボタンが押下された時の処理
     Private Sub btn287ZALVANO010F010_Click(sender As Object, e As System.EventArgs) Handles btn287ZALVANO010F010.Click
 
-        log(clsSysMst.logLevel.Resources, "btn287ZALVANO010F010_Click", "（更新）全クリアボタンクリック")
+        log(clsSysMst.logLevel.NRM, "btn287ZALVANO010F010_Click", "（更新）全クリアボタンクリック")
 
         Try
             ' 全ての行を削除する
@@ -727,7 +727,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブの明細でセルがクリックされた時の処理
     Private Sub dgv292ZALVANO010F010_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv292ZALVANO010F010.CellClick
 
-        log(clsSysMst.logLevel.Resources, "dgv292ZALVANO010F010_CellClick", "（更新）明細セルクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv292ZALVANO010F010_CellClick", "（更新）明細セルクリックイベント")
 
         ' The Finally below restores the cursor even when the handler leaves early for a header
         ' row.
@@ -813,7 +813,7 @@ Partial Public Class ZALVANO010F010
     ' 「更新」タブのセル内がクリックされた時の処理
     Private Sub dgv292ZALVANO010F010_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv292ZALVANO010F010.CellContentClick
 
-        log(clsSysMst.logLevel.Resources, "dgv292ZALVANO010F010_CellContentClick", "（更新）明細セルコンテンツクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv292ZALVANO010F010_CellContentClick", "（更新）明細セルコンテンツクリックイベント")
 
         Try
             ' 行が選択されていない時は戻る
@@ -847,7 +847,7 @@ Partial Public Class ZALVANO010F010
     '
     Private Sub dgv292ZALVANO010F010_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv292ZALVANO010F010.CellContentDoubleClick
 
-        log(clsSysMst.logLevel.Resources, "dgv292ZALVANO010F010_CellContentDoubleClick", "（更新）明細セルコンテンツダブルクリックイベント")
+        log(clsSysMst.logLevel.NRM, "dgv292ZALVANO010F010_CellContentDoubleClick", "（更新）明細セルコンテンツダブルクリックイベント")
 
         Try
             ' 行が選択されていない時は戻る

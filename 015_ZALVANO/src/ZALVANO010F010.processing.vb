@@ -35,7 +35,7 @@ Partial Public Class ZALVANO010F010
     Public Function GetReceiptSummaryOnly(ByVal dat As List(Of clsSummaryOnly)) As DataTable
 
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "GetReceiptSummaryOnly", "（受領）サマリのみの検索処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "GetReceiptSummaryOnly", "（受領）サマリのみの検索処理")
 
         Dim ret As DataTable = Nothing
         Dim cnp As DataTable = Nothing
@@ -395,7 +395,7 @@ Partial Public Class ZALVANO010F010
     Private Sub exeReceipt()
 
         '処理開始ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "exeReceipt", "（受領）受領処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "exeReceipt", "（受領）受領処理")
 
         ' The order matters: validate, confirm, update, and only then restyle and recount the
         ' grid. A failure or a No at any step leaves the grid unchanged.
@@ -448,7 +448,7 @@ Partial Public Class ZALVANO010F010
     Private Function chkUpdateReceipt() As Boolean
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "chkUpdateReceipt", "（受領）更新チェック処理")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chkUpdateReceipt", "（受領）更新チェック処理")
 
         ' If ValidateChildren fails, this returns at once without adding list errors. If an
         ' exception occurs, ErrorProc handles it and the function ends without a Return, so it

@@ -48,7 +48,7 @@ Public Class ZALVANO010F100
     ''' </summary>
     Private Sub btn007ZALVANO000F010_Click(sender As Object, e As EventArgs) Handles btn005ZALVANO000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btn007ZALVANO000F010_Click", "終了ボタン START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn007ZALVANO000F010_Click", "終了ボタン START")
 
         Try
 
@@ -72,7 +72,7 @@ Public Class ZALVANO010F100
     ''' <summary>フォームクローズ時処理</summary>
     Private Sub ZALVANO010F100_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "ZALVANO010F100_FormClosing", "終了ボタン START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ZALVANO010F100_FormClosing", "終了ボタン START")
 
         Try
 
@@ -119,7 +119,7 @@ Public Class ZALVANO010F100
     ''' </summary>
     Private Sub ZALVANO010F100_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "ZALVANO010F100_Load", "終了ボタン START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ZALVANO010F100_Load", "終了ボタン START")
 
         Try
 
@@ -166,7 +166,7 @@ Public Class ZALVANO010F100
     ''' </summary>
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F12KeyProc", "F12キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "F12キークリック START")
 
         Try
 

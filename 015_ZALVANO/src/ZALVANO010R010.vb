@@ -21,73 +21,73 @@ Public Class ZALVANO010R010
 
     'パラメータインスタンス
     Private strParm() As clsZALVANO010F010.RptPrmInfo = _
-    {New clsZALVANO010F010.RptPrmInfo("@HOST_NM", Nothing, clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@PRT_ID", Nothing, clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@SORT_ORDER", Nothing, clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@CH_NO", "CH_NO", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@DEPT_NM", "DEPT_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@WARD_CD", "WARD_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@WARD_NM", "WARD_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_DT", "START_DT", clsDB.Enum_dbType.dbType_DateTime),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_DT", "END_DT", clsDB.Enum_dbType.dbType_DateTime),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_CD", "HSP_CNL_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_NM", "HSP_CNL_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_RNM", "HSP_CNL_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_CD", "OUT_HSP_CNL_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_NM", "OUT_HSP_CNL_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_RNM", "OUT_HSP_CNL_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_CD", "OUT_HSP_OUTCOME_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_NM", "OUT_HSP_OUTCOME_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_RNM", "OUT_HSP_OUTCOME_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", clsDB.Enum_dbType.dbType_DateTime),
-     New clsZALVANO010F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", clsDB.Enum_dbType.dbType_DateTime),
-     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_NM", "MNGSTATUS_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS1_RNM", "MNGSTATUS1_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_CD", "KEEPLCT_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_NM", "KEEPLCT_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_RNM", "KEEPLCT_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@CNT", "CNT", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@SELECTED", "SELECTED", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@ERR_FLG", "UPDATED", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@DSPORDER", "SEARCH_NO", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@RECEIPT_DT", "RECEIPT_DT", clsDB.Enum_dbType.dbType_DateTime),
-     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_CD", "ARG_STATUS_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_NM", "ARG_STATUS_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_RNM", "ARG_STATUS_RNM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@RECIPIENT_CD", "RECIPIENT_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@RECIPIENT_NM", "RECIPIENT_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@MAKER_CD", "MAKER_CD", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@MAKER_NM", "MAKER_NM", clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_DSPORDER", "ARG_STATUS_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@RECIPIENT_DSPORDER", "RECIPIENT_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@MAKER_DSPORDER", "MAKER_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@WARD_DSPORDER", "WARD_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@DOCTOR_DSPORDER", "DOCTOR_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_DSPORDER", "KEEPLCT_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_DSPORDER", "HSP_CNL_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_DSPORDER", "OUT_HSP_CNL_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_DSPORDER", "OUT_HSP_OUTCOME_DSPORDER", clsDB.Enum_dbType.dbType_int),
-     New clsZALVANO010F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, clsDB.Enum_dbType.dbType_varchar),
-     New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, clsDB.Enum_dbType.dbType_DateTime)
+    {New clsZALVANO010F010.RptPrmInfo("@HOST_NM", Nothing, clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@PRT_ID", Nothing, clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@SORT_ORDER", Nothing, clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@CH_NO", "CH_NO", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@DEPT_NM", "DEPT_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@WARD_CD", "WARD_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@WARD_NM", "WARD_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_DT", "START_DT", clsDB.Enum_dbType.dbDateTime),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_DT", "END_DT", clsDB.Enum_dbType.dbDateTime),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_CD", "HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_NM", "HSP_CNL_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_RNM", "HSP_CNL_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_CD", "OUT_HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_NM", "OUT_HSP_CNL_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_RNM", "OUT_HSP_CNL_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_CD", "OUT_HSP_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_NM", "OUT_HSP_OUTCOME_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_RNM", "OUT_HSP_OUTCOME_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", clsDB.Enum_dbType.dbDateTime),
+     New clsZALVANO010F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", clsDB.Enum_dbType.dbDateTime),
+     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_NM", "MNGSTATUS_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS1_RNM", "MNGSTATUS1_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_CD", "KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_NM", "KEEPLCT_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_RNM", "KEEPLCT_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@CNT", "CNT", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@SELECTED", "SELECTED", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@ERR_FLG", "UPDATED", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@DSPORDER", "SEARCH_NO", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@RECEIPT_DT", "RECEIPT_DT", clsDB.Enum_dbType.dbDateTime),
+     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_CD", "ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_NM", "ARG_STATUS_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_RNM", "ARG_STATUS_RNM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@RECIPIENT_CD", "RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@RECIPIENT_NM", "RECIPIENT_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@MAKER_CD", "MAKER_CD", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@MAKER_NM", "MAKER_NM", clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@ARG_STATUS_DSPORDER", "ARG_STATUS_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@RECIPIENT_DSPORDER", "RECIPIENT_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@MAKER_DSPORDER", "MAKER_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@WARD_DSPORDER", "WARD_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@DOCTOR_DSPORDER", "DOCTOR_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_DSPORDER", "KEEPLCT_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_DSPORDER", "HSP_CNL_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_DSPORDER", "OUT_HSP_CNL_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_DSPORDER", "OUT_HSP_OUTCOME_DSPORDER", clsDB.Enum_dbType.dbInt),
+     New clsZALVANO010F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, clsDB.Enum_dbType.dbNVarChar),
+     New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, clsDB.Enum_dbType.dbDateTime)
     }
 
     '#### 2012/04/26 ADD BEGIN Redmine2321
@@ -129,7 +129,7 @@ Public Class ZALVANO010R010
 
         ' Returns False when master data fails to load, when no print setting is found, or when
         ' printing fails. Other errors are rethrown after the Finally block has run.
-        pFrm.log(clsSysMst.logLevel.Debug, "exeReport", "印刷・プレビュー処理（受領・更新一覧） Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exeReport", "印刷・プレビュー処理（受領・更新一覧） Start")
 
         Dim strForm As String = Nothing                     '呼び出し元フォーム名
         Dim cAxs_Prt As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS = Nothing    'アクセスクラスインスタンス
@@ -189,7 +189,7 @@ Public Class ZALVANO010R010
                             Dim i As Integer = 0
                             ' All detail inserts share one transaction, so a failure on any row
                             ' leaves none of them committed.
-                            .ctlTran(clsDB.Enum_Tran_Mode.TranStart, False)
+                            .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             '印刷データをワークテーブルへ挿入
                             For Each dr As DataRow In pDt.Rows
@@ -202,12 +202,12 @@ Public Class ZALVANO010R010
                                 .execNonQuery(False)
                             Next
 
-                            .ctlTran(clsDB.Enum_Tran_Mode.TranCommit, False)
+                            .ctlTran(clsDB.Enum_TranMode.Commit, False)
                         Catch ex As Exception
                             ' Rolls back only when a transaction is open, such as when the failure
                             ' happened after TranStart.
                             If db.statTran Then
-                                db.ctlTran(clsDB.Enum_Tran_Mode.TranRollBack, False)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             ' A bare Throw keeps the original stack trace for the caller.
                             Throw
@@ -249,7 +249,7 @@ Public Class ZALVANO010R010
     ''' <summary>
     ''' パラメータセット
     ''' </summary>
-    ''' <param name="db" type="XCM.clsDB">
+    ''' <param name="db" type="TELREMEX.clsDB">
     '''     <para>XCMデータベースアクセスクラス</para>
     ''' </param>
     ''' <param name="pRow" type="System.Data.DataRow">
@@ -264,7 +264,7 @@ Public Class ZALVANO010R010
     Private Sub setParm(ByVal db As TELREMEX.clsDB, ByVal pRow As System.Data.DataRow, ByVal iSeq As Integer, ByVal pRptParm() As clsZALVANO010F010.RptPrmInfo)
 
         ' Called once per data row and binds every entry of pRptParm before the row is inserted.
-        pFrm.log(clsSysMst.logLevel.Debug, "setParm", "MDB登録パラメータセット Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "setParm", "MDB登録パラメータセット Start")
 
         Dim strEmp As String = Nothing
 
@@ -282,7 +282,7 @@ Public Class ZALVANO010R010
                         ' empty branch instead of reaching CInt. Non-numeric text makes CInt throw
                         ' InvalidCastException, and values beyond Int32 throw OverflowException.
                         ' Either exception aborts the whole transaction.
-                        If pel.DbType = clsDB.Enum_dbType.dbType_int Then
+                        If pel.DbType = clsDB.Enum_dbType.dbInt Then
                             '数値のみ対応
                             'データが空の場合
                             If String.IsNullOrEmpty(pRow(pel.ColNm_From).ToString) Then
@@ -343,7 +343,7 @@ Public Class ZALVANO010R010
     Private Function setHeader(ByVal dat As datReceiptHeader) As BRIVIVEL.datHeader
 
         ' Builds the shared report header from the receipt header data and the premises comments.
-        pFrm.log(clsSysMst.logLevel.Debug, "setHeader", "共通ヘッダークラスに値を設定")
+        pFrm.log(clsSysMst.logLevel.DBG, "setHeader", "共通ヘッダークラスに値を設定")
 
         Dim cAxs_Site As BRIVIVEL.clsXTM_PREMISES = Nothing
         Dim datSite As BRIVIVEL.datPremises_OneRec = Nothing

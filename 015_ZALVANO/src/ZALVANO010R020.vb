@@ -53,99 +53,99 @@ Public Class ZALVANO010R020
         pFrm = pForm
 
         '印刷パラメータ定義
-        strParm(0) = New clsZALVANO010F010.RptPrmInfo("@HOST_NM", Nothing, TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(1) = New clsZALVANO010F010.RptPrmInfo("@PRT_ID", Nothing, TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(2) = New clsZALVANO010F010.RptPrmInfo("@SORT_ORDER", Nothing, TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
+        strParm(0) = New clsZALVANO010F010.RptPrmInfo("@HOST_NM", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(1) = New clsZALVANO010F010.RptPrmInfo("@PRT_ID", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(2) = New clsZALVANO010F010.RptPrmInfo("@SORT_ORDER", Nothing, TELREMEX.clsDB.Enum_dbType.dbInt)
 
-        strParm(3) = New clsZALVANO010F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(4) = New clsZALVANO010F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(5) = New clsZALVANO010F010.RptPrmInfo("@CH_NO", "CH_NO", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(6) = New clsZALVANO010F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(7) = New clsZALVANO010F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(8) = New clsZALVANO010F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(9) = New clsZALVANO010F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(10) = New clsZALVANO010F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(11) = New clsZALVANO010F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(12) = New clsZALVANO010F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(13) = New clsZALVANO010F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(14) = New clsZALVANO010F010.RptPrmInfo("@DEPT_NM", "DEPT_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(15) = New clsZALVANO010F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(16) = New clsZALVANO010F010.RptPrmInfo("@WARD_CD", "WARD_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(17) = New clsZALVANO010F010.RptPrmInfo("@WARD_NM", "WARD_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(18) = New clsZALVANO010F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(19) = New clsZALVANO010F010.RptPrmInfo("@HSP_DT", "START_DT", TELREMEX.clsDB.Enum_dbType.DB_DATE)
-        strParm(20) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_DT", "END_DT", TELREMEX.clsDB.Enum_dbType.DB_DATE)
-        strParm(21) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_CD", "HSP_CNL_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(22) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_NM", "HSP_CNL_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(23) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_RNM", "HSP_CNL_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(24) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_CD", "OUT_HSP_CNL_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(25) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_NM", "OUT_HSP_CNL_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(26) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_RNM", "OUT_HSP_CNL_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(27) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_CD", "OUT_HSP_OUTCOME_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(28) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_NM", "OUT_HSP_OUTCOME_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(29) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_RNM", "OUT_HSP_OUTCOME_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(30) = New clsZALVANO010F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(31) = New clsZALVANO010F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(32) = New clsZALVANO010F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(3) = New clsZALVANO010F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(4) = New clsZALVANO010F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(5) = New clsZALVANO010F010.RptPrmInfo("@CH_NO", "CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(6) = New clsZALVANO010F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(7) = New clsZALVANO010F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(8) = New clsZALVANO010F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(9) = New clsZALVANO010F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(10) = New clsZALVANO010F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(11) = New clsZALVANO010F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(12) = New clsZALVANO010F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(13) = New clsZALVANO010F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(14) = New clsZALVANO010F010.RptPrmInfo("@DEPT_NM", "DEPT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(15) = New clsZALVANO010F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(16) = New clsZALVANO010F010.RptPrmInfo("@WARD_CD", "WARD_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(17) = New clsZALVANO010F010.RptPrmInfo("@WARD_NM", "WARD_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(18) = New clsZALVANO010F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(19) = New clsZALVANO010F010.RptPrmInfo("@HSP_DT", "START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+        strParm(20) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_DT", "END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+        strParm(21) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_CD", "HSP_CNL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(22) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_NM", "HSP_CNL_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(23) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_RNM", "HSP_CNL_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(24) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_CD", "OUT_HSP_CNL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(25) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_NM", "OUT_HSP_CNL_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(26) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_RNM", "OUT_HSP_CNL_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(27) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_CD", "OUT_HSP_OUTCOME_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(28) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_NM", "OUT_HSP_OUTCOME_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(29) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_RNM", "OUT_HSP_OUTCOME_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(30) = New clsZALVANO010F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(31) = New clsZALVANO010F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(32) = New clsZALVANO010F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         ' Unlike most entries, several map to a source column with a different name. For example
         ' @HSP_DT reads START_DT and @OUT_HSP_DT reads END_DT. Take the column name from the
         ' second argument, not the parameter name.
-        strParm(33) = New clsZALVANO010F010.RptPrmInfo("@ERR_FLG", "UPDATED", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)      'DBのカラム名がUPDATED
-        strParm(34) = New clsZALVANO010F010.RptPrmInfo("@DSPORDER", "SEARCH_NO", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)    'DBのカラム名がSEARCH_NO
-        strParm(35) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(36) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_NM", "MNGSTATUS_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(37) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS1_RNM", "MNGSTATUS1_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(38) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_CD", "KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(39) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_NM", "KEEPLCT_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(40) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_RNM", "KEEPLCT_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(41) = New clsZALVANO010F010.RptPrmInfo("@CNT", "CNT", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(42) = New clsZALVANO010F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", TELREMEX.clsDB.Enum_dbType.DB_DATE)
-        strParm(43) = New clsZALVANO010F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", TELREMEX.clsDB.Enum_dbType.DB_DATE)
-        strParm(44) = New clsZALVANO010F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(33) = New clsZALVANO010F010.RptPrmInfo("@ERR_FLG", "UPDATED", TELREMEX.clsDB.Enum_dbType.dbInt)      'DBのカラム名がUPDATED
+        strParm(34) = New clsZALVANO010F010.RptPrmInfo("@DSPORDER", "SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)    'DBのカラム名がSEARCH_NO
+        strParm(35) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(36) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_NM", "MNGSTATUS_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(37) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS1_RNM", "MNGSTATUS1_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(38) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_CD", "KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(39) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_NM", "KEEPLCT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(40) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_RNM", "KEEPLCT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(41) = New clsZALVANO010F010.RptPrmInfo("@CNT", "CNT", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(42) = New clsZALVANO010F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+        strParm(43) = New clsZALVANO010F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+        strParm(44) = New clsZALVANO010F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-        strParm(45) = New clsZALVANO010F010.RptPrmInfo("@SELECTED", "SELECTED", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(46) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(47) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_CD", "BORROWER_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(48) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(49) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(50) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_NM", "LENDAIM_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(51) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(52) = New clsZALVANO010F010.RptPrmInfo("@LCT_CD", "LCT_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(53) = New clsZALVANO010F010.RptPrmInfo("@LCT_NM", "LCT_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(54) = New clsZALVANO010F010.RptPrmInfo("@LCT_RNM", "LCT_RNM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(45) = New clsZALVANO010F010.RptPrmInfo("@SELECTED", "SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(46) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(47) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_CD", "BORROWER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(48) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(49) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(50) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_NM", "LENDAIM_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(51) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(52) = New clsZALVANO010F010.RptPrmInfo("@LCT_CD", "LCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(53) = New clsZALVANO010F010.RptPrmInfo("@LCT_NM", "LCT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(54) = New clsZALVANO010F010.RptPrmInfo("@LCT_RNM", "LCT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-        strParm(55) = New clsZALVANO010F010.RptPrmInfo("@REMARKS", "REMARKS", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(56) = New clsZALVANO010F010.RptPrmInfo("@TAKER_DIV", "TAKER_DIV", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(57) = New clsZALVANO010F010.RptPrmInfo("@TAKER_CD", "TAKER_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(58) = New clsZALVANO010F010.RptPrmInfo("@TAKER_NM", "TAKER_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(59) = New clsZALVANO010F010.RptPrmInfo("@LENDCLERK_CD", "LENDCLERK_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(60) = New clsZALVANO010F010.RptPrmInfo("@LENDCLERK_NM", "LENDCLERK_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(55) = New clsZALVANO010F010.RptPrmInfo("@REMARKS", "REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(56) = New clsZALVANO010F010.RptPrmInfo("@TAKER_DIV", "TAKER_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(57) = New clsZALVANO010F010.RptPrmInfo("@TAKER_CD", "TAKER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(58) = New clsZALVANO010F010.RptPrmInfo("@TAKER_NM", "TAKER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(59) = New clsZALVANO010F010.RptPrmInfo("@LENDCLERK_CD", "LENDCLERK_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(60) = New clsZALVANO010F010.RptPrmInfo("@LENDCLERK_NM", "LENDCLERK_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-        strParm(61) = New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_NM", "BORROWERDIV_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(61) = New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_NM", "BORROWERDIV_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         ' The parameter is @TAKER_DIV_NM but the source column is TAKERDIV_NM, without the second
         ' underscore.
-        strParm(62) = New clsZALVANO010F010.RptPrmInfo("@TAKER_DIV_NM", "TAKERDIV_NM", TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(63) = New clsZALVANO010F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(62) = New clsZALVANO010F010.RptPrmInfo("@TAKER_DIV_NM", "TAKERDIV_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(63) = New clsZALVANO010F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-        strParm(64) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(65) = New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(66) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_DSPORDER", "BORROWER_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(67) = New clsZALVANO010F010.RptPrmInfo("@LCT_DSPORDER", "LCT_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(68) = New clsZALVANO010F010.RptPrmInfo("@LENDCLERK_DSPORDER", "LENDCLERK_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(69) = New clsZALVANO010F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(70) = New clsZALVANO010F010.RptPrmInfo("@WARD_DSPORDER", "WARD_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(71) = New clsZALVANO010F010.RptPrmInfo("@DOCTOR_DSPORDER", "DOCTOR_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(72) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_DSPORDER", "HSP_CNL_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(73) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_DSPORDER", "OUT_HSP_CNL_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(74) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_DSPORDER", "OUT_HSP_OUTCOME_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(75) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(76) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_DSPORDER", "KEEPLCT_DSPORDER", TELREMEX.clsDB.Enum_dbType.DB_INTEGER)
-        strParm(77) = New clsZALVANO010F010.RptPrmInfo("@NOTLENDBARIANCE", "NOTLENDBARIANCE", TELREMEX.clsDB.Enum_dbType.DB_STRING)
+        strParm(64) = New clsZALVANO010F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(65) = New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(66) = New clsZALVANO010F010.RptPrmInfo("@BORROWER_DSPORDER", "BORROWER_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(67) = New clsZALVANO010F010.RptPrmInfo("@LCT_DSPORDER", "LCT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(68) = New clsZALVANO010F010.RptPrmInfo("@LENDCLERK_DSPORDER", "LENDCLERK_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(69) = New clsZALVANO010F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(70) = New clsZALVANO010F010.RptPrmInfo("@WARD_DSPORDER", "WARD_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(71) = New clsZALVANO010F010.RptPrmInfo("@DOCTOR_DSPORDER", "DOCTOR_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(72) = New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_DSPORDER", "HSP_CNL_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(73) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_DSPORDER", "OUT_HSP_CNL_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(74) = New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_DSPORDER", "OUT_HSP_OUTCOME_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(75) = New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(76) = New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_DSPORDER", "KEEPLCT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+        strParm(77) = New clsZALVANO010F010.RptPrmInfo("@NOTLENDBARIANCE", "NOTLENDBARIANCE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
         ' An entry with no source column gets a value only through the Select Case in setParm. If
         ' a new entry like this has no Case, its parameter is never declared.
-        strParm(78) = New clsZALVANO010F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, TELREMEX.clsDB.Enum_dbType.DB_STRING)
-        strParm(79) = New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, TELREMEX.clsDB.Enum_dbType.DB_DATE)
+        strParm(78) = New clsZALVANO010F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        strParm(79) = New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
     End Sub
 
@@ -158,7 +158,7 @@ Public Class ZALVANO010R020
     ''' <returns>成功の場合true 失敗の場合false</returns>
     ''' <remarks></remarks>
     Public Function exeReport(ByVal pValuePrint As Boolean, ByVal bDisplayName As Boolean, ByVal pRptId As String, ByVal pNonPutFlg As Boolean, ByVal pExedMode As ZALVANO010F010.Enum_ExecStatusLend) As Boolean
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DEBUG_LEVEL, "exeReport", "印刷・プレビュー処理（貸出・貸出更新一覧） Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "exeReport", "印刷・プレビュー処理（貸出・貸出更新一覧） Start")
 
         Dim strRptPath As String = Nothing                '帳票パス
         Dim brivivel_txp As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS = Nothing  '印刷設定クラス
@@ -276,7 +276,7 @@ Public Class ZALVANO010R020
     ''' <param name="pRptParm"></param>
     ''' <remarks></remarks>
     Private Sub setParm(ByVal db As TELREMEX.clsDB, ByVal pRow As DataRow, ByVal iSeq As Integer, ByVal pRptParm As clsZALVANO010F010.RptPrmInfo())
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DEBUG_LEVEL, "setParm", "MDB登録パラメータセット Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "setParm", "MDB登録パラメータセット Start")
 
         Dim strNull As String = Nothing
 
@@ -296,7 +296,7 @@ Public Class ZALVANO010R020
                     End If
                     If String.IsNullOrEmpty(cInfo.ColNm_From) = False Then          'カラム対象の場合
                         .setParam(cInfo.PrmNm_To, cInfo.DbType)                     'カラム名を要求
-                        If cInfo.DbType = clsDB.Enum_dbType.DB_INTEGER Then     ' 整数型の場合
+                        If cInfo.DbType = clsDB.Enum_dbType.dbInt Then     ' 整数型の場合
                             ' A database null becomes an empty string through ToString, and it is
                             ' sent here as a null integer.
                             If String.IsNullOrEmpty(pRow.Item(cInfo.ColNm_From).ToString()) = True Then     ' フィールドの内容がnullの場合
@@ -356,7 +356,7 @@ Public Class ZALVANO010R020
     ''' <returns>共通ヘッダークラス</returns>
     ''' <remarks></remarks>
     Private Function setHeader(ByVal dat As datLendHeader) As BRIVIVEL.datHeader
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DEBUG_LEVEL, "setHeader", "共通ヘッダークラスに値を設定")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "setHeader", "共通ヘッダークラスに値を設定")
 
         Dim brivivel_txp As BRIVIVEL.clsXTM_PREMISES      '事業所値取得用
         Dim prm As BRIVIVEL.datPremises_OneRec = Nothing '取得事業所情報

@@ -8,71 +8,71 @@ Public Class ZALVANO010R030
     Private pFrm As ZALVANO010F010 = Nothing
     'コマンドパラメータ情報
     Private strParm() As clsZALVANO010F010.RptPrmInfo = {
-        New clsZALVANO010F010.RptPrmInfo("@HOST_NM", Nothing, clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@PRT_ID", Nothing, clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@SORT_ORDER", Nothing, clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@CH_NO", "CH_NO", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@DEPT_NM", "DEPT_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@WARD_CD", "WARD_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@WARD_NM", "WARD_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_DT", "START_DT", clsDB.Enum_dbType.DbDate),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_DT", "END_DT", clsDB.Enum_dbType.DbDate),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_CD", "HSP_CNL_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_NM", "HSP_CNL_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_RNM", "HSP_CNL_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_CD", "OUT_HSP_CNL_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_NM", "OUT_HSP_CNL_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_RNM", "OUT_HSP_CNL_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_CD", "OUT_HSP_OUTCOME_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_NM", "OUT_HSP_OUTCOME_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_RNM", "OUT_HSP_OUTCOME_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", clsDB.Enum_dbType.DbDate),
-        New clsZALVANO010F010.RptPrmInfo("@ERR_FLG", "UPDATED", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@DSPORDER", "SEARCH_NO", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", clsDB.Enum_dbType.DbDate),
-        New clsZALVANO010F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@SELECTED", "SELECTED", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@BACK_DT", "BACK_DT", clsDB.Enum_dbType.DbDate),
-        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_NM", "MNGSTATUS_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS1_RNM", "MNGSTATUS1_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_CD", "KEEPLCT_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_NM", "KEEPLCT_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_RNM", "KEEPLCT_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@CNT", "CNT", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@WARD_DSPORDER", "WARD_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@DOCTOR_DSPORDER", "DOCTOR_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_DSPORDER", "HSP_CNL_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_DSPORDER", "OUT_HSP_CNL_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_DSPORDER", "OUT_HSP_OUTCOME_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_DSPORDER", "KEEPLCT_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_RNM", "BORROWERDIV_RNM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", clsDB.Enum_dbType.DbInt),
-        New clsZALVANO010F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, clsDB.Enum_dbType.DbString),
-        New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, clsDB.Enum_dbType.DbDate)
+        New clsZALVANO010F010.RptPrmInfo("@HOST_NM", Nothing, clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@PRT_ID", Nothing, clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@SORT_ORDER", Nothing, clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@CH_NO", "CH_NO", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@DEPT_NM", "DEPT_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@WARD_CD", "WARD_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@WARD_NM", "WARD_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_DT", "START_DT", clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_DT", "END_DT", clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_CD", "HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_NM", "HSP_CNL_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_RNM", "HSP_CNL_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_CD", "OUT_HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_NM", "OUT_HSP_CNL_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_RNM", "OUT_HSP_CNL_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_CD", "OUT_HSP_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_NM", "OUT_HSP_OUTCOME_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_RNM", "OUT_HSP_OUTCOME_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO010F010.RptPrmInfo("@ERR_FLG", "UPDATED", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@DSPORDER", "SEARCH_NO", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO010F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@SELECTED", "SELECTED", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@BACK_DT", "BACK_DT", clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_NM", "MNGSTATUS_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS1_RNM", "MNGSTATUS1_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_CD", "KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_NM", "KEEPLCT_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_RNM", "KEEPLCT_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@CNT", "CNT", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@WARD_DSPORDER", "WARD_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@DOCTOR_DSPORDER", "DOCTOR_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@HSP_CNL_DSPORDER", "HSP_CNL_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_CNL_DSPORDER", "OUT_HSP_CNL_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@OUT_HSP_OUTCOME_DSPORDER", "OUT_HSP_OUTCOME_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@KEEPLCT_DSPORDER", "KEEPLCT_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_RNM", "BORROWERDIV_RNM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", clsDB.Enum_dbType.dbInt),
+        New clsZALVANO010F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, clsDB.Enum_dbType.dbDateTime)
     }
     '**********************************************************************
     ' 機能：リソースの解放処理
@@ -139,7 +139,7 @@ Public Class ZALVANO010R030
         '-----------------------------------------------
         ' プロセス開始
         '-----------------------------------------------
-        pFrm.log(clsSysMst.logLevel.INFO, "exeReport", "印刷・プレビュー処理（返却一覧） Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "exeReport", "印刷・プレビュー処理（返却一覧） Start")
 
         Dim pReportPath As String = Nothing '印刷するレポートのパス
         Dim xtm As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS = Nothing 'アクセスクラス
@@ -211,7 +211,7 @@ Public Class ZALVANO010R030
                         Dim iSeq As Integer = 0
                         ' The transaction covers only the list rows, because the work table delete
                         ' and the header insert above have already run outside it.
-                        .ctlTran(clsDB.E_TRAN.begin, False)
+                        .ctlTran(clsDB.Enum_TranMode.Begin, False)
                         Try
 
                             For Each drData As DataRow In dtGet.Rows
@@ -365,13 +365,13 @@ Public Class ZALVANO010R030
 
                             ' Rows are committed only after every row is inserted, so one failed
                             ' insert rolls back the whole list rather than leaving part of it.
-                            .ctlTran(clsDB.E_TRAN.end, False)
+                            .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         Catch ex As Exception
                             ' Rollback runs only while statTran still reports an open transaction,
                             ' and the original exception is then rethrown unchanged.
                             If db.statTran = True Then
-                                .ctlTran(clsDB.E_TRAN.rollback, False)
+                                .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Throw
                         End Try
@@ -428,7 +428,7 @@ Public Class ZALVANO010R030
         '-----------------------------------------------
         ' プロセス開始
         '-----------------------------------------------
-        pFrm.log(clsSysMst.logLevel.INFO, "setParm", "MDB登録パラメータセット Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "setParm", "MDB登録パラメータセット Start")
 
         Dim stBlank As String = Nothing
         Dim strSQL As String = "INSERT INTO MTW_BACK_LIST" &
@@ -583,7 +583,7 @@ Public Class ZALVANO010R030
                         ' ArgumentException, so every ColNm_From in strParm must exist in the data
                         ' returned by GetPrintDataReturn.
                         .setParam(rr.PrmNm_To, CType(rr.DbType, Integer))
-                        If rr.DbType = clsDB.Enum_dbType.DbInt Then
+                        If rr.DbType = clsDB.Enum_dbType.dbInt Then
                             ' A DBNull cell gives an empty string from ToString, so null and empty
                             ' integer cells both take this branch.
                             If String.IsNullOrEmpty(pRow(rr.ColNm_From).ToString) = True Then
@@ -658,7 +658,7 @@ Public Class ZALVANO010R030
         '-----------------------------------------------
         ' プロセス開始
         '-----------------------------------------------
-        pFrm.log(clsSysMst.logLevel.INFO, "setHeader", "共通ヘッダークラスに値を設定")
+        pFrm.log(clsSysMst.logLevel.NRM, "setHeader", "共通ヘッダークラスに値を設定")
 
         '施設マスタアクセスクラス
         Dim xtmP As BRIVIVEL.clsXTM_PREMISES = Nothing

@@ -277,7 +277,7 @@ Public NotInheritable Class ZALVANO020E010
 
         ' This runs before the Try, so a Nothing form fails here before anything has been
         ' created that needs cleanup.
-        pFrm.log(clsSysMst.logLevel.INFO, "exePrint", "印刷・プレビュー処理（返納督促一覧） Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "exePrint", "印刷・プレビュー処理（返納督促一覧） Start")
 
         Try
             'Excelファイル操作関数クラス生成
@@ -377,7 +377,7 @@ Public NotInheritable Class ZALVANO020E010
     Public Sub SetPrmShtInfo(ByVal pFrm As ZALVANO020F010)
         ' Reads Me.strCndInfo throughout, so it must run after exePrint has assigned the
         ' conditions for this print. Called on its own first, it has no conditions to read.
-        pFrm.log(clsSysMst.logLevel.INFO, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "SetPrmShtInfo", "パラメータシート情報設定 Start")
 
         Try
             ' Replaces the instance created in exePrint. The rest of exePrint uses this one.

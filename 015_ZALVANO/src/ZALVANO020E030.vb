@@ -50,7 +50,7 @@ Public NotInheritable Class ZALVANO020E030
     ''' </summary>
     Public Function exePutCount() As Boolean
         'ログ(ログ用引数２)
-        pFrm.log(TELREMEX.clsSysMst.logLevel.LOW, "exePutCount", _
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "exePutCount", _
                  "集計表出力 Start")
 
         Try

@@ -106,7 +106,7 @@ Public NotInheritable Class ZALVANO020E070
     Public Function exePrint(ByVal pPrintFlg As Boolean) As Boolean
 
         'ログ開始
-        pFrm.log(clsSysMst.logLevel.LOW, "exePrint", "印刷・プレビュー処理（医師別件数集計） Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exePrint", "印刷・プレビュー処理（医師別件数集計） Start")
 
         Dim prmReturn As datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
         Dim lstRet As ArrayList = Nothing
@@ -195,7 +195,7 @@ Public NotInheritable Class ZALVANO020E070
     Public Sub SetPrmShtInfo(ByVal pFrm As ZALVANO020F010)
 
         'ログ
-        pFrm.log(clsSysMst.logLevel.LOW, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetPrmShtInfo", "パラメータシート情報設定 Start")
 
         Try
 

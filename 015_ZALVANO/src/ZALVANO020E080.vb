@@ -154,7 +154,7 @@ Public NotInheritable Class ZALVANO020E080
     Public Function exePrint(ByVal pPrintFlg As Boolean) As Boolean
 
         'ログ開始
-        pFrm.log(clsSysMst.logLevel.LOW, "exePrint", "印刷・プレビュー処理（返却督促一覧） Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exePrint", "印刷・プレビュー処理（返却督促一覧） Start")
 
         Dim prmReturn As datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
         Dim lstRet As ArrayList = Nothing
@@ -243,7 +243,7 @@ Public NotInheritable Class ZALVANO020E080
     Public Sub SetPrmShtInfo(ByVal pFrm As ZALVANO020F010)
 
         'ログ
-        pFrm.log(clsSysMst.logLevel.LOW, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetPrmShtInfo", "パラメータシート情報設定 Start")
 
         Try
 

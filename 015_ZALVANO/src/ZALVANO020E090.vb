@@ -2,7 +2,7 @@ Imports XT = BRIVIVEL.ExcelTable
 Imports XR = BRIVIVEL.ExcelRange
 Imports XCL = BRIVIVEL.clsExcelFunc
 Imports XC = XCM.clsCommon
-Imports XS = XCM.clsSysMst
+Imports XS = TELREMEX.clsSysMst
 Imports XCL_XRL = BRIVIVEL.clsExcelFunc.XRL_DATA_MODIFY
 Imports XCL_MODE = BRIVIVEL.clsExcelFunc.MODIFY_MODE
 Imports XRET = BRIVIVEL.clsExcelFunc.ModifyXrlsValueResult
@@ -109,7 +109,7 @@ Public NotInheritable Class ZALVANO020E090
     '   備考      : なし
     '==========================================================================================
     Public Function exePrint(ByVal pPrintFlg As Boolean) As Boolean
-        pFrm.log(XS.logLevel.Heavy, "exePrint", "印刷・プレビュー処理（返却督促準備一覧） Start")
+        pFrm.log(XS.logLevel.ERR, "exePrint", "印刷・プレビュー処理（返却督促準備一覧） Start")
         Dim objExcelSetting As BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
         Dim objMain As ArrayList = Nothing  '[0]:Data (DataTable), [1]:strCndInfo (ConditionInfo_Prepare) 
         Dim dt As DataTable = Nothing
@@ -176,7 +176,7 @@ Public NotInheritable Class ZALVANO020E090
     Public Sub SetPrmShtInfo(pFrm As ZALVANO020F010)
         ' Reads strCndInfo, which is set only by exePrint; calling this on its own before that
         ' fails.
-        pFrm.log(XS.logLevel.Heavy, "SetPrmShtInfo", "パラメータシート情報設定 Start")
+        pFrm.log(XS.logLevel.ERR, "SetPrmShtInfo", "パラメータシート情報設定 Start")
         Try
             '   Excelヘッダ設定情報
             cliZALVANO020F010 = New clsZALVANO020F010

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports BRIVIVEL
 
 Partial Public Class ZALVANO020F010
@@ -11,7 +11,7 @@ Partial Public Class ZALVANO020F010
     ' Function:コントロール設定
     '---------------------------------------------------------------------------
     Private Sub SetControlReturn(ByVal eLendItem As Enum_Lenditem)
-        log(clsSysMst.logLevel.TRACE_POINT, "SetControlReturn", "（返納督促）コントロール設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetControlReturn", "（返納督促）コントロール設定 Start")
 
         Dim pMng_Info As datMTM_LENDITEM = Nothing
         Dim eTitleDsp As Enum_LblTitle_LimitDay_DspMode
@@ -266,7 +266,7 @@ Partial Public Class ZALVANO020F010
     Private Sub ClearDataReturn()
         ' The new empty table is bound before the print controls and the count are refreshed. As a
         ' result, SetControlGridBtnReturn sees zero rows and disables the list buttons.
-        log(clsSysMst.logLevel.TRACE_POINT, "ClearDataReturn", "（返納督促）一覧のクリア Start")
+        log(clsSysMst.logLevel.DBG, "ClearDataReturn", "（返納督促）一覧のクリア Start")
 
         Try
             'テーブルを初期化
@@ -294,7 +294,7 @@ Partial Public Class ZALVANO020F010
     ' Function：コントロール設定（一覧用）
     '---------------------------------------------------------------------------
     Private Sub SetControlGridBtnReturn()
-        log(clsSysMst.logLevel.TRACE_POINT, "SetControlGridBtnReturn", "（返納督促）一覧操作ボタン関連コントロール設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetControlGridBtnReturn", "（返納督促）一覧操作ボタン関連コントロール設定 Start")
 
 
         Try
@@ -335,7 +335,7 @@ Partial Public Class ZALVANO020F010
     ' Function:コントロール設定（印刷関連）
     '---------------------------------------------------------------------------
     Private Sub SetControlPrintReturn()
-        log(clsSysMst.logLevel.TRACE_POINT, "SetControlPrintReturn", "（返納督促）印刷関連コントロール設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetControlPrintReturn", "（返納督促）印刷関連コントロール設定 Start")
 
         ' Excel mode is used when rdo067 is checked, and report mode otherwise.
         Dim ePrtCtlDsp As Enum_PrtCtlDspMode
@@ -370,7 +370,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub SetControlTallySheetReturn()
-        log(clsSysMst.logLevel.TRACE_POINT, "SetControlTallySheetReturn", "（返納督促）集計票出力コントロール設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetControlTallySheetReturn", "（返納督促）集計票出力コントロール設定 Start")
         Try
 
             ' Both panels first copy pnl065's state, and the radio checks below can only disable
@@ -407,7 +407,7 @@ Partial Public Class ZALVANO020F010
     ' Function:チェック処理（検索条件）
     '---------------------------------------------------------------------------
     Private Function ChkConditionReturn() As Boolean
-        log(clsSysMst.logLevel.TRACE_POINT, "ChkConditionReturn", "（返納督促）検索条件のチェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkConditionReturn", "（返納督促）検索条件のチェック Start")
 
         ' Errors from the required-days check and the date range check are collected first and
         ' then shown together. The date range check uses chk016's caption, so its messages say end
@@ -443,7 +443,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "監査医師チェック"
     Private Function ChkInspectDoctor() As Boolean
-        log(clsSysMst.logLevel.TRACE_POINT, "ChkInspectDoctor", "（返納督促）監査医師チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkInspectDoctor", "（返納督促）監査医師チェック Start")
 
         Try
             ' Only an empty combo text is rejected. The shown message uses rdo041's caption as the
@@ -468,7 +468,7 @@ Partial Public Class ZALVANO020F010
     ' Function：督促物の区分ｺｰﾄﾞ取得
     '-----------------------------------------------------------------------
     Public Function GetDemandItemCd() As String
-        log(clsSysMst.logLevel.TRACE_POINT, "GetDemandItemCd", "（返納督促）督促物の区分取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetDemandItemCd", "（返納督促）督促物の区分取得 Start")
 
         Dim sDemandItemCd As String = Nothing
         Try
@@ -528,7 +528,7 @@ Partial Public Class ZALVANO020F010
     ' Function:管理物コード検索（検索条件）
     '---------------------------------------------------------------------------
     Private Function GetLendItemCdFromSearch() As Enum_Lenditem
-        log(clsSysMst.logLevel.TRACE_POINT, "GetLendItemCdFromSearch", "（返納督促）検索画面からの遷移時における管理物コード取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetLendItemCdFromSearch", "（返納督促）検索画面からの遷移時における管理物コード取得 Start")
 
         Try
             ' The flags are tested from 5 down to 2, so if more than one is set the highest number
@@ -562,7 +562,7 @@ Partial Public Class ZALVANO020F010
     ' Function:管理物コード検索
     '---------------------------------------------------------------------------
     Private Function GetLendItemCd() As Enum_Lenditem
-        log(clsSysMst.logLevel.TRACE_POINT, "GetLendItemCd", "（返納督促）督促物からの管理物コード取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetLendItemCd", "（返納督促）督促物からの管理物コード取得 Start")
 
         Dim sDemandItemCd As String = Nothing
         Try
@@ -608,7 +608,7 @@ Partial Public Class ZALVANO020F010
     ' Function:一覧データ取得
     '---------------------------------------------------------------------------
     Private Function GetDataReturn() As Boolean
-        log(clsSysMst.logLevel.TRACE_POINT, "GetDataReturn", "（返納督促）返納督促検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "GetDataReturn", "（返納督促）返納督促検索処理 Start")
 
         Dim retVal As Boolean = False
 
@@ -725,7 +725,7 @@ Partial Public Class ZALVANO020F010
     ' Function:一覧データ取得（検索画面からの遷移）
     '---------------------------------------------------------------------------
     Private Function GetDataReturnFromSearch() As Boolean
-        log(clsSysMst.logLevel.TRACE_POINT, "GetDataReturnFromSearch", "（返納督促）検索画面からの返納督促検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "GetDataReturnFromSearch", "（返納督促）検索画面からの返納督促検索処理 Start")
         Dim retVal As Boolean = False
 
 
@@ -810,7 +810,7 @@ Partial Public Class ZALVANO020F010
     ''' CreateSqlGetDataReturn can rely on them being present.
     ''' </summary>
     Private Sub SetSqlParmCommonReturn(ByRef db As clsDB)
-        log(clsSysMst.logLevel.TRACE_POINT, "SetSqlParmCommonReturn", "（返納督促）共通の検索パラメータ設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetSqlParmCommonReturn", "（返納督促）共通の検索パラメータ設定 Start")
 
         Try
             'パラメータ設定(共通)

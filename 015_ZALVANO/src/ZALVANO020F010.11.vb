@@ -23,7 +23,7 @@ Partial Public Class ZALVANO020F010
         ' and the not-yet-received filter. MHC attaches stay and change rows and works out the
         ' search date, department and ward. MHC_GRP removes duplicates, MHC_M picks stay or change
         ' values per UNIT_CD, and the outermost level adds the names.
-        log(clsSysMst.logLevel.DEBUG, "CreateSqlGetDataReturn", "（返納督促）返納督促検索用SQL生成 Start")
+        log(clsSysMst.logLevel.DBG, "CreateSqlGetDataReturn", "（返納督促）返納督促検索用SQL生成 Start")
 
         Try
             ' htParm is ByRef and is replaced here, so anything the caller put in it beforehand is

@@ -1,10 +1,10 @@
 Option Explicit On
 Option Strict On
 
-Imports XCM.clsConst
-Imports XCM.clsDB
-Imports XCM.clsSysMst
-Imports XCM.clsMSG
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsMSG
 Imports XCM.clsStr
 Imports XCM.clsFile
 Imports XCM.clsDataGridView
@@ -13,7 +13,7 @@ Imports BRIVIVEL.clsGridSort
 Imports BCP.clsCtl
 Imports XCM.clsCnv
 Imports XCM.ClsShtDrw
-Imports XCM.clsStaff
+Imports BRIVIVEL.clsStaff
 
 
 Partial Public Class ZALVANO020F010
@@ -24,7 +24,7 @@ Partial Public Class ZALVANO020F010
     ''' </summary>
     ''' <returns>Order文字列</returns>
     Private Function GetSqlOrderReturn() As String
-        log(logLevel.eInfo, "GetSqlOrderReturn", "（返納督促）検索時のSQLソート文言取得 Start")
+        log(logLevel.NRM, "GetSqlOrderReturn", "（返納督促）検索時のSQLソート文言取得 Start")
         Try
             Dim eReturnOrder As Enum_ReturnOrder = GetReturnOrder()
             Return GetSqlOrderReturn(eReturnOrder)
@@ -39,7 +39,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>Order文字列</returns>
     ''' <remarks></remarks>
     Public Function GetSqlOrderReturn(ByVal pSortMode As Enum_ReturnOrder) As String
-        log(logLevel.eInfo, "GetSqlOrderReturn", "（返納督促）検索時のSQLソート文言取得 Start")
+        log(logLevel.NRM, "GetSqlOrderReturn", "（返納督促）検索時のSQLソート文言取得 Start")
         Dim sRtn As String = String.Empty
         Try
             'ソート処理NOに基づくソート条件取得
@@ -56,7 +56,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>督促先</returns>
     ''' <remarks></remarks>
     Public Function GetReturnOrder() As Enum_ReturnOrder
-        log(logLevel.eInfo, "GetReturnOrder", "（返納督促）督促先の取得 Start")
+        log(logLevel.NRM, "GetReturnOrder", "（返納督促）督促先の取得 Start")
         Dim eRtn As Enum_ReturnOrder = CType(0, Enum_ReturnOrder)
         Dim nIndex As Integer
         Try
@@ -99,7 +99,7 @@ Partial Public Class ZALVANO020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SetReSortReturn()
-        log(logLevel.eInfo, "SetReSortReturn", "（返納督促）督促先選択に伴うソート Start")
+        log(logLevel.NRM, "SetReSortReturn", "（返納督促）督促先選択に伴うソート Start")
         Try
             Dim eReturnOrder As Enum_ReturnOrder = GetReturnOrder()
             Select Case eReturnOrder
@@ -148,7 +148,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="peReturnOrder">督促先ラジオボタン</param>
     ''' <remarks></remarks>
     Private Sub UpdSummaryReturn(ByVal peReturnOrder As Enum_ReturnOrder)
-        log(logLevel.eInfo, "UpdSummaryReturn", "（返納督促）サマリ作成者の更新 Start")
+        log(logLevel.NRM, "UpdSummaryReturn", "（返納督促）サマリ作成者の更新 Start")
         Try
             Dim strSummaryMakerCDSave As String = String.Empty
             Dim strSummaryMakerCD As String = "SUMMARY_MAKER_CD"
@@ -246,7 +246,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>Order文字列</returns>
     ''' <remarks></remarks>
     Private Function GetSortOrderReturn(ByVal strSort As String) As String
-        log(logLevel.eInfo, "GetSortOrderReturn", "（返納督促）ソート文字列付加 Start")
+        log(logLevel.NRM, "GetSortOrderReturn", "（返納督促）ソート文字列付加 Start")
         Try
             Dim sbRtn As New System.Text.StringBuilder(0)
             Dim alRtn As New ArrayList(0)
@@ -330,7 +330,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sDataPropertyNm">DataPropertyName（ソート機能のキー）</param>
     ''' <remarks></remarks>
     Private Sub SetGridSortCriteriaReturn(ByVal sDataPropertyNm As String)
-        log(logLevel.eInfo, "SetGridSortCriteriaReturn", "（返納督促）ソート配列設定処理 Start")
+        log(logLevel.NRM, "SetGridSortCriteriaReturn", "（返納督促）ソート配列設定処理 Start")
         Dim alOrder As ArrayList
         Try
             'ソート条件対象の項目数分処理
@@ -376,7 +376,7 @@ Partial Public Class ZALVANO020F010
     ''' </summary>
     ''' <returns>チェック結果（出力可:true 出力不可:false）</returns>
     Private Function ChkPrintReturn() As Boolean
-        log(logLevel.eInfo, "ChkPrintReturn", "（返納督促）出力時チェック Start")
+        log(logLevel.NRM, "ChkPrintReturn", "（返納督促）出力時チェック Start")
         Try
             '督促先指定時に対象未選択なら警告
             If rdo041ZALVANO020F010.Checked AndAlso String.IsNullOrEmpty(cmb042ZALVANO020F010.Text) Then
@@ -414,7 +414,7 @@ Partial Public Class ZALVANO020F010
     ''' サマリデータは再表示ボタンを押して再表示した時に削除されます
     ''' </summary>
     Private Sub DelSummaryDataFromReturn()
-        log(logLevel.eInfo, "DelSummaryDataFromReturn", "（返納督促）サマリデータの削除 Start")
+        log(logLevel.NRM, "DelSummaryDataFromReturn", "（返納督促）サマリデータの削除 Start")
         Try
             ' Rows are only removed when pReturnBaseDay_Summary equals 3. The value must be
             ' numeric text, or CDbl throws.
@@ -443,7 +443,7 @@ Partial Public Class ZALVANO020F010
     ''' （返却督促）条件検索　入退院歴、科歴表示制御
     ''' </summary>
     Private Function GetDspHspChForDetail() As Enum_LendUnit
-        log(logLevel.eInfo, "GetDspHspChForDetail", "（返却督促）条件検索　入退院歴、科歴表示制御 Start")
+        log(logLevel.NRM, "GetDspHspChForDetail", "（返却督促）条件検索　入退院歴、科歴表示制御 Start")
         Dim lstItem As ArrayList = Nothing
         Dim lstItemSet As ArrayList = Nothing
         Dim blnShow As Boolean = False
@@ -497,7 +497,7 @@ Partial Public Class ZALVANO020F010
     ''' （返却督促）コントロール設定を行います
     ''' </summary>
     Private Sub SetControlBack()
-        log(logLevel.eInfo, "SetControlBack", "（返却督促）コントロール設定 Start")
+        log(logLevel.NRM, "SetControlBack", "（返却督促）コントロール設定 Start")
         Try
             ' The list is cleared before the condition check, so reopening always starts with an
             ' empty grid.
@@ -524,7 +524,7 @@ Partial Public Class ZALVANO020F010
     ''' （返却督促）一覧をクリアを行う
     ''' </summary>
     Private Sub ClearDataBack()
-        log(logLevel.eInfo, "ClearDataBack", "（返却督促）一覧のクリア Start")
+        log(logLevel.NRM, "ClearDataBack", "（返却督促）一覧のクリア Start")
         Try
 
             '一覧をクリア
@@ -542,7 +542,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="pbUpdated">更新済なら True</param>
     ''' <remarks></remarks>
     Private Sub SetControlGridBtnBack(ByVal pbUpdated As Boolean)
-        log(logLevel.eInfo, "SetControlGridBtnBack", "（返却督促）一覧操作ボタン関連コントロール設定 Start")
+        log(logLevel.NRM, "SetControlGridBtnBack", "（返却督促）一覧操作ボタン関連コントロール設定 Start")
         Try
             ' Every button is disabled first, so an empty grid leaves them all disabled.
             btn111ZALVANO020F010.Enabled = False
@@ -568,7 +568,7 @@ Partial Public Class ZALVANO020F010
     ''' （返却督促）印刷関連コントロール設定を行います
     ''' </summary>
     Private Sub SetControlPrintBack()
-        log(logLevel.eInfo, "SetControlPrintBack", "（返却督促）印刷関連コントロール設定 Start")
+        log(logLevel.NRM, "SetControlPrintBack", "（返却督促）印刷関連コントロール設定 Start")
         Try
             Dim bPrintEnabled As Boolean = True
             Dim dgvBack As DataGridView = dgv120ZALVANO020F010
@@ -602,7 +602,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>検索の可否（可:true 否:false）</returns>
     Private Function ChkConditionBack() As Boolean
 
-        log(logLevel.eInfo, "ChkConditionBack", "（返却督促）検索条件のチェック Start")
+        log(logLevel.NRM, "ChkConditionBack", "（返却督促）検索条件のチェック Start")
         Dim blnRtn As Boolean = False
 
         Try

@@ -32,7 +32,7 @@ Partial Public Class ZALVANO020F010
     '返却督促または返却督促(不在理由)取得処理
     Public Function GetBackOrder() As Enum_BackOrder
 
-        log(clsSysMst.logLevel.DEBUG_LVL, "GetBackOrder", "（返却督促）督促先の取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetBackOrder", "（返却督促）督促先の取得 Start")
 
         ' Every branch below assigns a value, so this initial value is never returned.
         Dim retEnum_BackOrder As Enum_BackOrder = Nothing
@@ -63,7 +63,7 @@ Partial Public Class ZALVANO020F010
     '返却督促検索ボタン押下時処理
     Private Function GetDataBack() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG_LVL, "GetDataBack", "（返却督促）返却督促検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "GetDataBack", "（返却督促）返却督促検索処理 Start")
 
         Dim ret As Boolean = False
 
@@ -183,7 +183,7 @@ Partial Public Class ZALVANO020F010
 
     '返却督促検索ボタン押下時処理(検索画面から起動)
     Private Function GetDataBackFromSearch() As Boolean
-        log(clsSysMst.logLevel.DEBUG_LVL, "GetDataBackFromSearch", "（返却督促）検索画面からの返却督促検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "GetDataBackFromSearch", "（返却督促）検索画面からの返却督促検索処理 Start")
         Dim ret As Boolean = False
 
         Dim htSearchInfo As Hashtable = Nothing
@@ -280,7 +280,7 @@ Partial Public Class ZALVANO020F010
 
     '返却督促検索ボタン押下時処理(検索番号)
     Private Sub GetDataBackFromNumber()
-        log(clsSysMst.logLevel.DEBUG_LVL, "GetDataBack", "（返却督促）返却督促検索処理（番号） Start")
+        log(clsSysMst.logLevel.DBG, "GetDataBack", "（返却督促）返却督促検索処理（番号） Start")
 
         Dim ret As Boolean = False
 
@@ -425,7 +425,7 @@ Partial Public Class ZALVANO020F010
 
     '返却督促検索処理(条件検索から起動)
     Public Function GetDataBackFromDetail() As DataTable
-        log(clsSysMst.logLevel.DEBUG_LVL, "GetDataBackFromDetail", "（返却督促）条件検索からの返却督促検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "GetDataBackFromDetail", "（返却督促）条件検索からの返却督促検索処理 Start")
 
         Dim retDT As DataTable
 
@@ -494,7 +494,7 @@ Partial Public Class ZALVANO020F010
 
     '貸出、返却共通パラメータ設定処理(返却)
     Private Sub SetSqlParmCommonBack(ByRef db As clsDB)
-        log(clsSysMst.logLevel.DEBUG_LVL, "SetSqlParmCommonBack", "（返却督促）共通の検索パラメータ設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetSqlParmCommonBack", "（返却督促）共通の検索パラメータ設定 Start")
 
         Try
             '現在日付
@@ -524,7 +524,7 @@ Partial Public Class ZALVANO020F010
 
     '貸出物名称チェック(貸出、返却両方)
     Private Function GetLendItemChkValue(ByRef pChk As BT_CheckBox) As String
-        log(clsSysMst.logLevel.DEBUG_LVL, "GetLendItemChkValue", "（返却督促）貸出物の選択情報取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetLendItemChkValue", "（返却督促）貸出物の選択情報取得 Start")
 
         Dim ret As String = Nothing
 

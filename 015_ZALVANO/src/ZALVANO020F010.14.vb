@@ -16,7 +16,7 @@ Partial Public Class ZALVANO020F010
     ''' -------------------------------------------------------------------------------
     Private Function CreateSqlGetDataBack(ByRef htParm As Hashtable, ByVal eSearchMode As Enum_SearchModeBack) As String
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "CreateSqlGetDataBack", "（返却督促）返却督促検索用SQL生成 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "CreateSqlGetDataBack", "（返却督促）返却督促検索用SQL生成 Start")
 
         Try
             ' An initial capacity of 0 is only a starting size: the builder grows as the text is

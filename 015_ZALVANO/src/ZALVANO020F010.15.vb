@@ -20,7 +20,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Sub DelSummaryData()
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "DelSummaryData", "（返却督促）サマリデータの削除 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "DelSummaryData", "（返却督促）サマリデータの削除 Start")
         Try
             'サマリ設定が３(貸出物マスタの管理対象日数)以外は処理対象外
             If pReturnBaseDay_Summary <> 3 Then
@@ -59,7 +59,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Function GetSqlOrderBack() As String
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "GetSqlOrderBack", "（返却督促）検索時のSQLソート文言取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "GetSqlOrderBack", "（返却督促）検索時のSQLソート文言取得 Start")
 
         Try
             Dim pSortMode As Enum_BackOrder = Me.GetBackOrder()
@@ -79,7 +79,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Public Function GetSqlOrderBack(ByVal pSortMode As Enum_BackOrder) As String
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "GetSqlOrderBack", "（返却督促）検索時のSQLソート文言取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "GetSqlOrderBack", "（返却督促）検索時のSQLソート文言取得 Start")
 
         Dim sOrder As String = String.Empty
 
@@ -104,7 +104,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Function SetReSortBack() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "SetReSortBack", "（返却督促）督促先選択に伴うソート Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "SetReSortBack", "（返却督促）督促先選択に伴うソート Start")
 
         Try
 
@@ -144,7 +144,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks>呼び出し元であらかじめqueryをチェックのこと</remarks>
     Private Function GetSortOrderBack(ByVal strSort As String) As String
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "GetSortOrderBack", "（返却督促）ソート文字列付加 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "GetSortOrderBack", "（返却督促）ソート文字列付加 Start")
 
         Dim sbOrder As New System.Text.StringBuilder(0)
         Dim al As New ArrayList(0)
@@ -231,7 +231,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sDataPropertyNm">絞込み対象のカラムのプロパティ DataPropertyName</param>
     Private Sub SetGridSortCriteriaBack(ByVal sDataPropertyNm As String)
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "SetGridSortCriteriaBack", "（返却督促）ソート配列設定処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "SetGridSortCriteriaBack", "（返却督促）ソート配列設定処理 Start")
 
         Dim al As New ArrayList(0)
         Dim st As BRIVIVEL.clsGridSort.Enum_SortType 'ソート種別（昇順／降順）
@@ -292,7 +292,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function ChkUpdateBack() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Start, "ChkUpdateBack", "（返却督促）更新時チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ChkUpdateBack", "（返却督促）更新時チェック Start")
 
         Try
             'Validationオブジェクトの実行
@@ -333,7 +333,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Sub ExecUrgedBack()
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "ExecUrgedBack", "（返却督促）返却督促処理実行 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ExecUrgedBack", "（返却督促）返却督促処理実行 Start")
 
         Try
 
@@ -375,7 +375,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Function UpdUrgedBack() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "UpdUrgedBack", "（返却督促）返却督促関連情報更新 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "UpdUrgedBack", "（返却督促）返却督促関連情報更新 Start")
 
         Dim iRtnCd As Integer = 0
         Dim updflg As Boolean = False           '更新フラグ
@@ -396,7 +396,7 @@ Partial Public Class ZALVANO020F010
                     pdtBack = CType(Me.dgv120ZALVANO020F010.DataSource, DataTable)
 
                     Try
-                        .ctlTran(TELREMEX.clsDB.TransactionCtl.START, False)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                         ' Only rows ticked for update whose UPDFLG is still "0" are processed.
                         ' Rows marked "1" (done) or "9" (rejected) are skipped, so running the
@@ -491,7 +491,7 @@ Partial Public Class ZALVANO020F010
                         ' The commit runs even when some rows were rejected, because per-row
                         ' failures are only listed through addZALVANO_ErrList. Only an exception rolls
                         ' back the whole batch.
-                        .ctlTran(TELREMEX.clsDB.TransactionCtl.COMMIT, False)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                         'データセット
                         pdtBack.AcceptChanges()
@@ -507,7 +507,7 @@ Partial Public Class ZALVANO020F010
                     Catch ex As SqlException
                         'ロールバック処理
                         If .statTran Then
-                            .ctlTran(TELREMEX.clsDB.TransactionCtl.RLLBACK, False)
+                            .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
 
                         'データリセット
@@ -519,7 +519,7 @@ Partial Public Class ZALVANO020F010
                     Catch ex As Exception
                         'ロールバック処理
                         If .statTran Then
-                            .ctlTran(TELREMEX.clsDB.TransactionCtl.RLLBACK, False)
+                            .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
 
                         'データリセット
@@ -554,7 +554,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Function GetUpdStatusCd() As Hashtable
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "ExecUrgedBack", "（返却督促）更新後管理状況取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ExecUrgedBack", "（返却督促）更新後管理状況取得 Start")
 
         Dim htResult As Hashtable
         Dim dtStatusCds As DataTable
@@ -609,7 +609,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Sub ClearDataPrepare()
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "ClearDataPrepare", "（返却督促準備）一覧のクリア Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ClearDataPrepare", "（返却督促準備）一覧のクリア Start")
 
         Try
             ' An empty table, not Nothing, is bound so the count labels and button states reflect
@@ -632,7 +632,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetControlGridBtnPrepare(ByVal pbUpdated As Boolean)
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "SetControlGridBtnPrepare", "（返却督促準備）一覧操作ボタン関連コントロール設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "SetControlGridBtnPrepare", "（返却督促準備）一覧操作ボタン関連コントロール設定 Start")
 
         Try
 
@@ -672,7 +672,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetControlPrintPrepare()
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "SetControlPrintPrepare", "（返却督促準備）印刷関連コントロール設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "SetControlPrintPrepare", "（返却督促準備）印刷関連コントロール設定 Start")
 
         Try
 

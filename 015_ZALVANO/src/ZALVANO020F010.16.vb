@@ -24,7 +24,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>True:結果あり、False:結果なし</returns>
     Private Function GetDataPrepare() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "GetDataPrepare", "（返却督促準備）返却督促準備検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "GetDataPrepare", "（返却督促準備）返却督促準備検索処理 Start")
 
         Dim rtn As Boolean = False
 
@@ -481,7 +481,7 @@ Partial Public Class ZALVANO020F010
     ''' </summary>
     Private Sub SetGridSortCriteriaPrepare(sDataPropertyNm As String)
 
-        log(clsSysMst.logLevel.DEBUG, "SetGridSortCriteriaPrepare", "（返却督促準備）ソート配列設定処理 Start")
+        log(clsSysMst.logLevel.DBG, "SetGridSortCriteriaPrepare", "（返却督促準備）ソート配列設定処理 Start")
 
         Dim listHTSortKeyItem As ArrayList
         Try
@@ -541,7 +541,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>文字列（ソートキー項目）</returns>
     Private Function GetSortOrderPrepare(strSort As String) As String
 
-        log(clsSysMst.logLevel.DEBUG, "GetSortOrderPrepare", "（返却督促準備）ソート文字列付加 Start")
+        log(clsSysMst.logLevel.DBG, "GetSortOrderPrepare", "（返却督促準備）ソート文字列付加 Start")
 
         Dim strOrder As New StringBuilder(0)
         Dim alColmOrder As ArrayList = New ArrayList(0)
@@ -608,7 +608,7 @@ Partial Public Class ZALVANO020F010
     ''' <returns>チェック結果</returns>
     Private Function ChkUpdatePrepare() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "ChkUpdatePrepare", "（返却督促準備）更新時チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkUpdatePrepare", "（返却督促準備）更新時チェック Start")
 
         Try
 
@@ -663,7 +663,7 @@ Partial Public Class ZALVANO020F010
     ''' </summary>
     Private Sub ExecPrepare()
 
-        log(clsSysMst.logLevel.DEBUG, "ExecPrepare", "（返却督促準備）返却督促準備処理実行 Start")
+        log(clsSysMst.logLevel.DBG, "ExecPrepare", "（返却督促準備）返却督促準備処理実行 Start")
 
         Try
             '更新時チェック

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Partial Public Class ZALVANO020F010
     Inherits ZALVANO000F010
@@ -166,7 +166,7 @@ Partial Public Class ZALVANO020F010
     ''' <remarks>返却督促準備です。</remarks>
     Private Function UpdPrepare() As Boolean
 
-        log(clsSysMst.logLevel.Detail, "UpdPrepare", "（返却督促準備）返却督促準備更新 Start")
+        log(clsSysMst.logLevel.DBG, "UpdPrepare", "（返却督促準備）返却督促準備更新 Start")
 
         Dim udtRtnMLT_LEND As BRIVIVEL.datLORRIRIA_LEND	'更新データ
         Dim intUpdCount As Integer = 0		 'Updateカウント
@@ -306,7 +306,7 @@ Partial Public Class ZALVANO020F010
                         ' There is one commit for the whole loop. Rows marked "9" were skipped
                         ' without touching the database, so the rows that passed are committed
                         ' even when other rows failed.
-                        .ctlTran(clsDB.Enum_ctlTranMode.Commit, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         ''エラーが存在する場合はエラー一覧へ画面を推移させる
                         pdtPrepare.AcceptChanges()
@@ -323,12 +323,12 @@ Partial Public Class ZALVANO020F010
                         ret = True
 
                     Catch ex As SqlClient.SqlException
-                        If .statTran Then .ctlTran(clsDB.Enum_ctlTranMode.Rollback, False)
+                        If .statTran Then .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         pdtPrepare.RejectChanges()
                         Call ErrorProc(ex, True)
                         backZALVANO_Err()
                     Catch ex As Exception
-                        If .statTran Then .ctlTran(clsDB.Enum_ctlTranMode.Rollback, False)
+                        If .statTran Then .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         pdtPrepare.RejectChanges()
                         backZALVANO_Err()
                         Throw
@@ -350,7 +350,7 @@ Partial Public Class ZALVANO020F010
 #Region "返却予定日の取得(GetExpectBackDt)"
 
     Private Function GetExpectBackDt(ByVal LastLeftHspDt As String, ByVal IssueDt As String) As String
-        log(clsSysMst.logLevel.Detail, "GetExpectBackDt", "（返却督促準備）返却予定日の取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetExpectBackDt", "（返却督促準備）返却予定日の取得 Start")
         Dim rtn As String = String.Empty
         Try
             Select Case True
@@ -389,7 +389,7 @@ Partial Public Class ZALVANO020F010
     ''' Ｆ７キー押下処理を行う
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.Normal, "F7KeyProc", "Ｆ７キー押下処理 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下処理 Start")
         Try
             ' The return-list tab has no F7 action. A disabled button also blocks the key.
             Select Case tab001ZALVANO020F010.SelectedTab.Name
@@ -416,7 +416,7 @@ Partial Public Class ZALVANO020F010
     ''' Ｆ１０キー押下処理を行う
     ''' </summary>
     Public Overrides Function F10KeyProc() As Boolean
-        log(clsSysMst.logLevel.Normal, "F10KeyProc", "Ｆ１０キー押下処理 Start")
+        log(clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下処理 Start")
         Try
             With tab001ZALVANO020F010
                 ' Moving past the last tab wraps around to the first.
@@ -440,7 +440,7 @@ Partial Public Class ZALVANO020F010
     ''' Ｆ１２キー押下処理を行う
     ''' </summary>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.Normal, "F12KeyProc", "Ｆ１２キー押下処理 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 Start")
         Try
             EndProc()
             Return True
@@ -452,7 +452,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "Enterキー押下時処理"
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.Detail, "EnterProc", "Enterキー押下処理 Start")
+        log(clsSysMst.logLevel.DBG, "EnterProc", "Enterキー押下処理 Start")
         Try
             If Me.ActiveControl.Equals(msk103ZALVANO020F010) Then
                 ' If validation fails, the number search is not run and the base Enter handling is
@@ -476,7 +476,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="ret">子画面の戻り状態</param>
     ''' <param name="de">子画面から返されたデータ</param>
     Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
-        log(clsSysMst.logLevel.Detail, "rcvData", "子画面処理後の処理")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理")
         Try
             Select Case de.Key '戻り先フォームで分岐
                 Case CST_ZALVANO020F020

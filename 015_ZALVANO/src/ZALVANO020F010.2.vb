@@ -2,11 +2,11 @@ Imports XCM.clsNativeConst
 Imports XCM.clsDataUtility
 Imports XCM.clsCmbItem
 Imports XCM.clsComFnc
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsInputCheck
 Imports XCM.clsUpDownControl
 Imports XCM.clsPrintDocument
-Imports XCM.clsReport
+Imports BRIVIVEL.clsReport
 Imports BCP.clsDataGridViewEx
 Imports BCM
 Imports BRIVIVEL

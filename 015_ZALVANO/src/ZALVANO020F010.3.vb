@@ -1,4 +1,4 @@
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Partial Public Class ZALVANO020F010
     Inherits ZALVANO000F010
@@ -75,7 +75,7 @@ Partial Public Class ZALVANO020F010
                                                                           "c12156ZALVANO020F010"}}
 
     ''' <summary>
-    ''' The reversed back colour comes from CST_PATIENT_COLOR in XCM.clsConst, so changing that
+    ''' The reversed back colour comes from CST_PATIENT_COLOR in TELREMEX.clsConst, so changing that
     ''' constant also changes this highlight.
     ''' </summary>
     Protected ReadOnly C_REVERSE_BACKCOLOR As Color = CST_PATIENT_COLOR  '色反転 

@@ -4,7 +4,7 @@ Partial Public Class ZALVANO020F010
     Inherits ZALVANO000F010
 
     Private Sub ZALVANO020F010_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.seqLOG, "ZALVANO020F010_Load", "画面ロード Start")
+        log(clsSysMst.logLevel.DBG, "ZALVANO020F010_Load", "画面ロード Start")
         Try
             '******************************
             ' オーナーフォーム設定
@@ -283,7 +283,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub ZALVANO020F010_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.seqLOG, "ZALVANO020F010_Shown", "フォームが開いた時 Start")
+        log(clsSysMst.logLevel.DBG, "ZALVANO020F010_Shown", "フォームが開いた時 Start")
         Try
             '★画面起動ステータス保存
             LoadLastValue(LastValueCtl, Nothing)
@@ -352,7 +352,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub ZALVANO020F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.seqLOG, "ZALVANO020F010_FormClosing", "フォームを閉じる時 Start")
+        log(clsSysMst.logLevel.DBG, "ZALVANO020F010_FormClosing", "フォームを閉じる時 Start")
         Try
             ' The inner Finally returns to the owner form even if cleanup throws. The outer
             ' Finally then releases every reference even if that return throws.
@@ -450,7 +450,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub btn005ZALVANO000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn005ZALVANO000F010.Click
-        log(clsSysMst.logLevel.seqLOG, "btn005ZALVANO000F010_Click", "終了ボタンクリック時 Start")
+        log(clsSysMst.logLevel.DBG, "btn005ZALVANO000F010_Click", "終了ボタンクリック時 Start")
         Try
 
             EndProc()
@@ -461,7 +461,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub tab001ZALVANO020F010_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles tab001ZALVANO020F010.SelectedIndexChanged
-        log(clsSysMst.logLevel.seqLOG, "tab001ZALVANO020F010_SelectedIndexChanged", "タブページ切り替え時 Start")
+        log(clsSysMst.logLevel.DBG, "tab001ZALVANO020F010_SelectedIndexChanged", "タブページ切り替え時 Start")
         Try
 
             chgTabPage()
@@ -477,9 +477,9 @@ Partial Public Class ZALVANO020F010
         ' Focus separates a change made by the user, logged at seqLOG, from one made in code,
         ' logged at DEBUGLOG.
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo006ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（診療録） Start")
+            log(clsSysMst.logLevel.DBG, "rdo006ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（診療録） Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo006ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（診療録） Start")
+            log(clsSysMst.logLevel.DBG, "rdo006ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（診療録） Start")
         End If
 
         Try
@@ -498,9 +498,9 @@ Partial Public Class ZALVANO020F010
         Dim rdo As RadioButton = DirectCast(sender, RadioButton)
 
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo007ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ受領日） Start")
+            log(clsSysMst.logLevel.DBG, "rdo007ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ受領日） Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo007ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ受領日） Start")
+            log(clsSysMst.logLevel.DBG, "rdo007ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ受領日） Start")
         End If
 
         Try
@@ -517,9 +517,9 @@ Partial Public Class ZALVANO020F010
         Dim rdo As RadioButton = DirectCast(sender, RadioButton)
 
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo008ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ承認日） Start")
+            log(clsSysMst.logLevel.DBG, "rdo008ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ承認日） Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo008ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ承認日） Start")
+            log(clsSysMst.logLevel.DBG, "rdo008ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（サマリ承認日） Start")
         End If
 
         Try
@@ -536,9 +536,9 @@ Partial Public Class ZALVANO020F010
         Dim rdo As RadioButton = DirectCast(sender, RadioButton)
 
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo009ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他３） Start")
+            log(clsSysMst.logLevel.DBG, "rdo009ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他３） Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo009ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他３） Start")
+            log(clsSysMst.logLevel.DBG, "rdo009ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他３） Start")
         End If
 
         Try
@@ -554,9 +554,9 @@ Partial Public Class ZALVANO020F010
     Private Sub rdo010ZALVANO020F010_CheckedChanged(sender As Object, e As EventArgs) Handles rdo010ZALVANO020F010.CheckedChanged
         Dim rdo As RadioButton = DirectCast(sender, RadioButton)
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo010ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他４） Start")
+            log(clsSysMst.logLevel.DBG, "rdo010ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他４） Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo010ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他４） Start")
+            log(clsSysMst.logLevel.DBG, "rdo010ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他４） Start")
         End If
 
         Try
@@ -571,9 +571,9 @@ Partial Public Class ZALVANO020F010
     Private Sub rdo011ZALVANO020F010_CheckedChanged(sender As Object, e As EventArgs) Handles rdo011ZALVANO020F010.CheckedChanged
         Dim rdo As RadioButton = DirectCast(sender, RadioButton)
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo011ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他５） Start")
+            log(clsSysMst.logLevel.DBG, "rdo011ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他５） Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo011ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他５） Start")
+            log(clsSysMst.logLevel.DBG, "rdo011ZALVANO020F010_CheckedChanged", "（返納督促）管理物選択変更時（他５） Start")
         End If
 
         Try
@@ -586,7 +586,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub btn028ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn028ZALVANO020F010.Click
-        log(clsSysMst.logLevel.seqLOG, "btn028ZALVANO020F010_Click", "（返納督促）検索ボタンクリック時 Start")
+        log(clsSysMst.logLevel.DBG, "btn028ZALVANO020F010_Click", "（返納督促）検索ボタンクリック時 Start")
         Try
             ' Pending control validation runs first. The inspecting-doctor check applies only when
             ' rdo041 is selected.
@@ -639,9 +639,9 @@ Partial Public Class ZALVANO020F010
         Dim rdo As RadioButton = DirectCast(sender, RadioButton)
 
         If rdo.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "rdo031ZALVANO020F010_CheckedChanged", "（返納督促）督促先選択変更時 Start")
+            log(clsSysMst.logLevel.DBG, "rdo031ZALVANO020F010_CheckedChanged", "（返納督促）督促先選択変更時 Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "rdo031ZALVANO020F010_CheckedChanged", "（返納督促）督促先選択変更時 Start")
+            log(clsSysMst.logLevel.DBG, "rdo031ZALVANO020F010_CheckedChanged", "（返納督促）督促先選択変更時 Start")
         End If
         Cursor = Cursors.WaitCursor
         Try
@@ -665,9 +665,9 @@ Partial Public Class ZALVANO020F010
         Dim cmb As BT_MultiComboBox = DirectCast(sender, BT_MultiComboBox)
 
         If cmb.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "cmb042ZALVANO020F010_Validated", "（返納督促）監査医師コード変更時 Start")
+            log(clsSysMst.logLevel.DBG, "cmb042ZALVANO020F010_Validated", "（返納督促）監査医師コード変更時 Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "cmb042ZALVANO020F010_Validated", "（返納督促）監査医師コード変更時 Start")
+            log(clsSysMst.logLevel.DBG, "cmb042ZALVANO020F010_Validated", "（返納督促）監査医師コード変更時 Start")
         End If
 
         Me.Cursor = Cursors.WaitCursor
@@ -690,9 +690,9 @@ Partial Public Class ZALVANO020F010
         Dim cmb As BT_MultiComboBox = DirectCast(sender, BT_MultiComboBox)
 
         If cmb.Focused = True Then
-            log(clsSysMst.logLevel.seqLOG, "cmb042ZALVANO020F010_SelectedIndexChanged", "（返納督促）監査医師コード選択変更時 Start")
+            log(clsSysMst.logLevel.DBG, "cmb042ZALVANO020F010_SelectedIndexChanged", "（返納督促）監査医師コード選択変更時 Start")
         Else
-            log(clsSysMst.logLevel.DEBUGLOG, "cmb042ZALVANO020F010_SelectedIndexChanged", "（返納督促）監査医師コード選択変更時 Start")
+            log(clsSysMst.logLevel.DBG, "cmb042ZALVANO020F010_SelectedIndexChanged", "（返納督促）監査医師コード選択変更時 Start")
         End If
 
         Me.Cursor = Cursors.WaitCursor
@@ -712,7 +712,7 @@ Partial Public Class ZALVANO020F010
     End Sub
 
     Private Sub dgv053ZALVANO020F010_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv053ZALVANO020F010.CellClick
-        log(clsSysMst.logLevel.seqLOG, "dgv053ZALVANO020F010_CellClick", "（返納督促）一覧セルクリック時 Start")
+        log(clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_CellClick", "（返納督促）一覧セルクリック時 Start")
         Try
             ' A header click gives RowIndex -1, and there is no row to act on.
             If e.RowIndex <= -1 Then Return

@@ -22,7 +22,7 @@ Partial Public Class ZALVANO020F010
     ' History       : 2014/06/25　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
     Private Sub dgv053ZALVANO020F010_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "dgv053ZALVANO020F010_CellContentClick", "（返納督促）一覧セル内容クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_CellContentClick", "（返納督促）一覧セル内容クリック時 Start")
 
         Try
 
@@ -62,7 +62,7 @@ Partial Public Class ZALVANO020F010
         ' A fast second click on a checkbox arrives as this event rather than as another
         ' CellContentClick. The same commit, reformat and recount are repeated here so the grid
         ' and the counts follow every toggle.
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "dgv053ZALVANO020F010_CellContentDoubleClick", "（返納督促）一覧セルダブルクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_CellContentDoubleClick", "（返納督促）一覧セルダブルクリック時 Start")
 
         Try
 
@@ -97,7 +97,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub dgv053ZALVANO020F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "dgv053ZALVANO020F010_ColumnHeaderMouseClick", "（返納督促）カラムヘッダクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_ColumnHeaderMouseClick", "（返納督促）カラムヘッダクリック時 Start")
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Try
@@ -142,7 +142,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn044ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn044ZALVANO020F010_Click", "（返納督促）全選択クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn044ZALVANO020F010_Click", "（返納督促）全選択クリック時 Start")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Try
@@ -170,7 +170,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn045ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn045ZALVANO020F010_Click", "（返納督促）全解除クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn045ZALVANO020F010_Click", "（返納督促）全解除クリック時 Start")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Try
@@ -198,7 +198,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn046ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn046ZALVANO020F010_Click", "（返納督促）並べ替えクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn046ZALVANO020F010_Click", "（返納督促）並べ替えクリック時 Start")
 
         Try
 
@@ -250,7 +250,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn047ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn047ZALVANO020F010_Click", "（返納督促）選択外クリアクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn047ZALVANO020F010_Click", "（返納督促）選択外クリアクリック時 Start")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Try
@@ -294,7 +294,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn048ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn048ZALVANO020F010_Click", "（返納督促）全クリアクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn048ZALVANO020F010_Click", "（返納督促）全クリアクリック時 Start")
 
         Try
             pdtReturn = CType(dgv053ZALVANO020F010.DataSource, DataTable)
@@ -322,7 +322,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn057ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn057ZALVANO020F010_Click", "（返納督促）返納督促件数集計票クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn057ZALVANO020F010_Click", "（返納督促）返納督促件数集計票クリック時 Start")
 
         Try
 
@@ -366,7 +366,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn061ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn061ZALVANO020F010_Click", "（返納督促）返納督促件数医師別集計票プレビュークリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn061ZALVANO020F010_Click", "（返納督促）返納督促件数医師別集計票プレビュークリック時 Start")
 
         Try
 
@@ -398,7 +398,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn062ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn062ZALVANO020F010_Click", "（返納督促）返納督促件数医師別集計票印刷クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn062ZALVANO020F010_Click", "（返納督促）返納督促件数医師別集計票印刷クリック時 Start")
 
         Try
 
@@ -440,9 +440,9 @@ Partial Public Class ZALVANO020F010
         ' When the button has focus the change is logged at DEBUG; any other change is logged at
         ' INFO.
         If objChk.Focused Then
-            log(TELREMEX.clsSysMst.logLevel.DEBUG, "rdo066ZALVANO020F010_CheckedChanged", "（返納督促）一覧種別選択時 Start")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo066ZALVANO020F010_CheckedChanged", "（返納督促）一覧種別選択時 Start")
         Else
-            log(TELREMEX.clsSysMst.logLevel.INFO, "rdo066ZALVANO020F010_CheckedChanged", "（返納督促）一覧種別選択時 Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "rdo066ZALVANO020F010_CheckedChanged", "（返納督促）一覧種別選択時 Start")
         End If
 
         Try
@@ -468,7 +468,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn068ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn068ZALVANO020F010_Click", "（返納督促）一覧頭書きクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn068ZALVANO020F010_Click", "（返納督促）一覧頭書きクリック時 Start")
 
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -492,7 +492,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn069ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn069ZALVANO020F010_Click", "（返納督促）一覧プレビュークリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn069ZALVANO020F010_Click", "（返納督促）一覧プレビュークリック時 Start")
 
         Try
 
@@ -539,7 +539,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn070ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn070ZALVANO020F010_Click", "（返納督促）一覧印刷クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn070ZALVANO020F010_Click", "（返納督促）一覧印刷クリック時 Start")
 
         Try
 
@@ -587,7 +587,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn104ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "rdo011ZALVANO020F010_CheckedChanged", "（返却督促）条件検索クリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "rdo011ZALVANO020F010_CheckedChanged", "（返却督促）条件検索クリック時 Start")
 
         Try
             ' At least one of these five checkboxes must be ticked. If none is, a message is shown
@@ -627,7 +627,7 @@ Partial Public Class ZALVANO020F010
     '-----------------------------------------------------------------------------------------------
     Private Sub btn098ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn098ZALVANO020F010_Click", "（返却督促）検索ボタンクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn098ZALVANO020F010_Click", "（返却督促）検索ボタンクリック時 Start")
 
         Try
             ' When any child control fails validation, the search stops before anything is
@@ -687,9 +687,9 @@ Partial Public Class ZALVANO020F010
 
         ' When the button has focus the change is logged at DEBUG; otherwise it is logged at INFO.
         If objChk.Focused Then
-            log(TELREMEX.clsSysMst.logLevel.DEBUG, "rdo100ZALVANO020F010_CheckedChanged", "（返却督促）患者番号選択変更時 Start")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo100ZALVANO020F010_CheckedChanged", "（返却督促）患者番号選択変更時 Start")
         Else
-            log(TELREMEX.clsSysMst.logLevel.INFO, "rdo100ZALVANO020F010_CheckedChanged", "（返却督促）患者番号選択変更時 Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "rdo100ZALVANO020F010_CheckedChanged", "（返却督促）患者番号選択変更時 Start")
         End If
 
         Try
@@ -737,9 +737,9 @@ Partial Public Class ZALVANO020F010
         objChk = CType(sender, RadioButton)
 
         If objChk.Focused Then
-            log(TELREMEX.clsSysMst.logLevel.DEBUG, "rdo107ZALVANO020F010_CheckedChanged", "（返却督促）督促先選択変更時 Start")
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo107ZALVANO020F010_CheckedChanged", "（返却督促）督促先選択変更時 Start")
         Else
-            log(TELREMEX.clsSysMst.logLevel.INFO, "rdo107ZALVANO020F010_CheckedChanged", "（返却督促）督促先選択変更時 Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "rdo107ZALVANO020F010_CheckedChanged", "（返却督促）督促先選択変更時 Start")
         End If
 
         Me.Cursor = Cursors.WaitCursor

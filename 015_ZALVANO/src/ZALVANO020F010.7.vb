@@ -10,7 +10,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub dgv156ZALVANO020F010_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv156ZALVANO020F010.ColumnHeaderMouseClick
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "dgv156ZALVANO020F010_ColumnHeaderMouseClick", C_OPENING & "（返却督促準備）カラムヘッダクリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv156ZALVANO020F010_ColumnHeaderMouseClick", C_OPENING & "（返却督促準備）カラムヘッダクリック時" & C_STARTING)
         ' 処理中カーソル変更
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -58,7 +58,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn146ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn146ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn146ZALVANO020F010_Click", C_OPENING & "（返却督促準備）全選択クリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn146ZALVANO020F010_Click", C_OPENING & "（返却督促準備）全選択クリック時" & C_STARTING)
         ' 処理中カーソル変更
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -93,7 +93,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn148ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn148ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn148ZALVANO020F010_Click", C_OPENING & "（返却督促準備）全解除クリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn148ZALVANO020F010_Click", C_OPENING & "（返却督促準備）全解除クリック時" & C_STARTING)
         ' 処理中カーソル変更
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -127,7 +127,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn149ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn149ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn149ZALVANO020F010_Click", C_OPENING & "（返却督促準備）並べ替えクリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn149ZALVANO020F010_Click", C_OPENING & "（返却督促準備）並べ替えクリック時" & C_STARTING)
 
         Try
             ' 処理中カーソル変更
@@ -156,7 +156,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn150ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn150ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn150ZALVANO020F010_Click", C_OPENING & "（返却督促準備）選択外クリアクリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn150ZALVANO020F010_Click", C_OPENING & "（返却督促準備）選択外クリアクリック時" & C_STARTING)
         ' 処理中カーソル変更
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -208,7 +208,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="e"></param>
     Private Sub btn151ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn151ZALVANO020F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn151ZALVANO020F010_Click", C_OPENING & "（返却督促準備）全クリアクリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn151ZALVANO020F010_Click", C_OPENING & "（返却督促準備）全クリアクリック時" & C_STARTING)
         Try
             ' フォームのデータメンバにメモリロード
             pdtPrepare = CType(dgv156ZALVANO020F010.DataSource, DataTable)
@@ -237,7 +237,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn168ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn168ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn168ZALVANO020F010_Click", C_OPENING & "（返却督促準備）更新クリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn168ZALVANO020F010_Click", C_OPENING & "（返却督促準備）更新クリック時" & C_STARTING)
         Try
             ' 処理中カーソル変更
             Me.Cursor = Cursors.WaitCursor
@@ -270,9 +270,9 @@ Partial Public Class ZALVANO020F010
         ' A focused button means the user made the change, so it is logged at message level. A
         ' change made from code is logged at debug level only.
         If _rdo.Focused Then
-            log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "rdo172ZALVANO020F010_CheckedChanged", C_OPENING & "（返却督促準備）一覧種別選択時" & C_STARTING)
+            log(TELREMEX.clsSysMst.logLevel.NRM, "rdo172ZALVANO020F010_CheckedChanged", C_OPENING & "（返却督促準備）一覧種別選択時" & C_STARTING)
         Else
-            log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "rdo172ZALVANO020F010_CheckedChanged", C_OPENING & "（返却督促準備）一覧種別選択時" & C_STARTING)
+            log(TELREMEX.clsSysMst.logLevel.DBG, "rdo172ZALVANO020F010_CheckedChanged", C_OPENING & "（返却督促準備）一覧種別選択時" & C_STARTING)
         End If
 
         Try
@@ -296,7 +296,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn174ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn174ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn174ZALVANO020F010_Click", C_OPENING & "（返却督促準備）一覧頭書きクリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn174ZALVANO020F010_Click", C_OPENING & "（返却督促準備）一覧頭書きクリック時" & C_STARTING)
         Try
             ' 処理中カーソル変更
             Me.Cursor = Cursors.WaitCursor
@@ -320,7 +320,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn175ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn175ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn175ZALVANO020F010_Click", C_OPENING & "（返却督促準備）一覧プレビュークリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn175ZALVANO020F010_Click", C_OPENING & "（返却督促準備）一覧プレビュークリック時" & C_STARTING)
         ' 処理中カーソル変更
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -365,7 +365,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub btn176ZALVANO020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn176ZALVANO020F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Message_Lvl, "btn176ZALVANO020F010_Click", C_OPENING & "（返却督促準備）一覧印刷クリック時" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn176ZALVANO020F010_Click", C_OPENING & "（返却督促準備）一覧印刷クリック時" & C_STARTING)
         ' 処理中カーソル変更
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -414,7 +414,7 @@ Partial Public Class ZALVANO020F010
     ''' or no rows; the placeholders then stay and pbMixedMngItemUnitCd stays False.
     ''' </summary>
     Private Function SetLendItem() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "SetLendItem", C_OPENING & "管理物情報取得" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.DBG, "SetLendItem", C_OPENING & "管理物情報取得" & C_STARTING)
         Dim _Array As Collections.ArrayList = Nothing
         Dim _ret As Boolean = False
         Dim datMTM_LENDITEM As BRIVIVEL.datMTM_LENDITEM = Nothing
@@ -473,7 +473,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "貸出目的取得"
     Private Sub SetLendAim()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "SetLendAim", C_OPENING & "貸出目的取得" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.DBG, "SetLendAim", C_OPENING & "貸出目的取得" & C_STARTING)
         Dim _Array As Collections.ArrayList = Nothing
         Try
             Dim datMTM_LENDAIM As BRIVIVEL.datMTM_LENDAIM
@@ -498,7 +498,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "貸出場所取得"
     Private Sub SetLendLct()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "SetLendLct", C_OPENING & "貸出場所取得" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.DBG, "SetLendLct", C_OPENING & "貸出場所取得" & C_STARTING)
         Dim _Array As Collections.ArrayList = Nothing
         Try
             Dim datMTM_LENDITEM_LCT As BRIVIVEL.datMTM_LENDITEM_LCT
@@ -521,7 +521,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "職員所属取得"
     Private Sub SetStaffDiv()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "SetStaffDiv", C_OPENING & "職員所属取得" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.DBG, "SetStaffDiv", C_OPENING & "職員所属取得" & C_STARTING)
         Dim _Array As Collections.ArrayList = Nothing
         Try
             Dim datXTM_STAFFDIV As BRIVIVEL.datXTM_STAFF_DIV
@@ -550,7 +550,7 @@ Partial Public Class ZALVANO020F010
     ''' No rows gives an empty table, not Nothing.
     ''' </summary>
     Private Function GetStaffInfo() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "GetStaffInfo", C_OPENING & "職員情報取得処理" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.DBG, "GetStaffInfo", C_OPENING & "職員情報取得処理" & C_STARTING)
         Dim dtb As New DataTable
         Try
             'データの取得
@@ -585,7 +585,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "（共通）コントロール設定処理"
     Private Sub SetControlCommon()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_Lvl, "SetControlCommon", C_OPENING & "（共通）コントロール設定処理" & C_STARTING)
+        log(TELREMEX.clsSysMst.logLevel.DBG, "SetControlCommon", C_OPENING & "（共通）コントロール設定処理" & C_STARTING)
         Dim pLendItem As BRIVIVEL.datMTM_LENDITEM = Nothing
         Try
 

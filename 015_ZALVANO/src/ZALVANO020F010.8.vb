@@ -22,7 +22,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="lblAllCnt">データグリッドビューの全行数表示用ラベル</param>
     Private Sub SetCount(ByRef dtData As DataTable, ByRef lblSelCnt As Label, ByRef lblAllCnt As Label)
 
-        log(clsSysMst.logLevel.INF, "SetCount", "（共通）件数設定 Start")
+        log(clsSysMst.logLevel.NRM, "SetCount", "（共通）件数設定 Start")
 
         Try
             If dtData Is Nothing OrElse dtData.Rows.Count = 0 Then
@@ -49,7 +49,7 @@ Partial Public Class ZALVANO020F010
     ''' <param name="lblAllCnt">データグリッドビューの全行数表示用ラベル</param>
     Private Sub SetCountDgv(ByRef dgv As DataGridView, ByRef lblSelCnt As Label, ByRef lblAllCnt As Label)
 
-        log(clsSysMst.logLevel.INF, "SetCountDgv", "（共通）件数設定(DataGridView) Start")
+        log(clsSysMst.logLevel.NRM, "SetCountDgv", "（共通）件数設定(DataGridView) Start")
 
         Try
             ' Commits a pending checkbox edit so that the clicked cell's value is counted.
@@ -108,7 +108,7 @@ Partial Public Class ZALVANO020F010
                                 ByVal eDspMode As Enum_PrtCtlDspMode)
         Dim strClsName As String
 
-        log(clsSysMst.logLevel.INF, "SetControlPrint", "（共通）印刷関連コントロール設定 Start")
+        log(clsSysMst.logLevel.NRM, "SetControlPrint", "（共通）印刷関連コントロール設定 Start")
         Try
             Dim bEnabled As Boolean = False
 
@@ -184,7 +184,7 @@ Partial Public Class ZALVANO020F010
                                 ByVal strChkColNm As String,
                                 ByVal bUseUpdFlg As Boolean) As Boolean
 
-        log(clsSysMst.logLevel.INF, "ChkUpdated", "更新済・選択チェックボックス行の有無チェック Start")
+        log(clsSysMst.logLevel.NRM, "ChkUpdated", "更新済・選択チェックボックス行の有無チェック Start")
         Try
             ' Without the update flag, any checked row is enough. With it, the checked row must
             ' also have UPDFLG "1". The search stops at the first match.
@@ -229,7 +229,7 @@ Partial Public Class ZALVANO020F010
                                 ByVal strChkColNm As String,
                                 ByVal bUseUpdFlg As Boolean) As Boolean
 
-        log(clsSysMst.logLevel.INF, "ChkUpdatedOrUpdateError", "更新済・更新エラー・選択チェックボックス行の有無チェック Start")
+        log(clsSysMst.logLevel.NRM, "ChkUpdatedOrUpdateError", "更新済・更新エラー・選択チェックボックス行の有無チェック Start")
         Try
             If bUseUpdFlg = False Then
                 For Each dgvr As DataGridViewRow In dgv.Rows
@@ -268,7 +268,7 @@ Partial Public Class ZALVANO020F010
     Private Sub ChkFromToDate(ByVal pDateText As String,
                               ByRef pDteFrom As TELREMEX.BT_Date,
                               ByRef pDteTo As TELREMEX.BT_Date)
-        log(clsSysMst.logLevel.INF, "ChkFromToDate", "検索日付のチェック Start")
+        log(clsSysMst.logLevel.NRM, "ChkFromToDate", "検索日付のチェック Start")
         Try
             ' The check runs only when both dates are filled, and equal dates pass. An error is
             ' added to the error list against the From control; nothing is thrown.
@@ -294,7 +294,7 @@ Partial Public Class ZALVANO020F010
     ''' </remarks>
     Private Function DelUnSelectRow(ByRef dt As DataTable) As DataTable
 
-        log(clsSysMst.logLevel.INF, "DelUnSelectRow", "未選択データテーブル行削除")
+        log(clsSysMst.logLevel.NRM, "DelUnSelectRow", "未選択データテーブル行削除")
 
         Dim dtDelUnSlc As DataTable = Nothing    ' 未選択削除済テーブル
 
@@ -367,7 +367,7 @@ Partial Public Class ZALVANO020F010
     ''' </remarks>
     Private Sub SetAllRowEqualValue(ByRef pDgv As DataGridView, ByRef htColNm As Hashtable, ByVal pSetVal As String)
 
-        log(clsSysMst.logLevel.INF, "SetAllRowEqualValue", "全行同一値を設定 Start")
+        log(clsSysMst.logLevel.NRM, "SetAllRowEqualValue", "全行同一値を設定 Start")
 
         Try
             Dim strSelColNm As String = Nothing
@@ -409,7 +409,7 @@ Partial Public Class ZALVANO020F010
                              ByVal pTabPageNm As String, _
                              ByRef pbDelRow As Boolean)
 
-        log(clsSysMst.logLevel.INF, "UpdMngStatus", "管理状況更新(DataTable) Start")
+        log(clsSysMst.logLevel.NRM, "UpdMngStatus", "管理状況更新(DataTable) Start")
 
         Dim bClear As Boolean
         Dim htApp As Hashtable = Nothing
@@ -659,7 +659,7 @@ Partial Public Class ZALVANO020F010
     ''' </remarks>
     Private Sub DelRowAfterUpdStatus(ByRef pDtUpd As DataTable, ByVal pTabPageNm As String, ByVal pbDelRow As Boolean)
 
-        log(clsSysMst.logLevel.INF, "DelRowAfterUpdStatus", "管理状況更新後の削除(DataTable) Start")
+        log(clsSysMst.logLevel.NRM, "DelRowAfterUpdStatus", "管理状況更新後の削除(DataTable) Start")
         Try
 
             If pDtUpd Is Nothing OrElse pDtUpd.Rows.Count = 0 Then
@@ -752,7 +752,7 @@ Partial Public Class ZALVANO020F010
                                           ByVal pPatientNo As String,
                                           ByVal pHspHistoryNo As Integer,
                                           ByVal pChNo As Integer) As String
-        log(clsSysMst.logLevel.INF, "CreateSqlSelMngStatus", "管理状況更新用Select文生成 Start")
+        log(clsSysMst.logLevel.NRM, "CreateSqlSelMngStatus", "管理状況更新用Select文生成 Start")
         Dim sRtn As String = String.Empty
 
         Try

@@ -2,10 +2,10 @@ Option Explicit On
 
 Imports TELREMEX
 Imports XCM.clsCommon
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL
 Imports BRIVIVEL.clsDate
-Imports XCM.BT_Mask
+Imports TELREMEX.BT_Mask
 
 Partial Public Class ZALVANO020F010
     Inherits ZALVANO000F010
@@ -22,7 +22,7 @@ Partial Public Class ZALVANO020F010
 #Region "TabソートKEY取得"
 
     Private Function GetGridSortKeyItem(pItemNm As String) As SortKeyItem
-        log(clsSysMst.logLevel.debug, "GetGridSortKeyItem", "列ヘッダクリック時のソート用項目名取得 Start")
+        log(clsSysMst.logLevel.DBG, "GetGridSortKeyItem", "列ヘッダクリック時のソート用項目名取得 Start")
 
         Dim sRV As New SortKeyItem
 
@@ -66,7 +66,7 @@ Partial Public Class ZALVANO020F010
 
 #Region "セルスタイル作成"
     Private Sub CreateCellStyles()
-        log(clsSysMst.logLevel.debug, "CreateCellStyles", "セルスタイル作成 Start")
+        log(clsSysMst.logLevel.DBG, "CreateCellStyles", "セルスタイル作成 Start")
 
         Dim nRed As Integer = 0
         Dim nGreen As Integer = 0
@@ -192,7 +192,7 @@ Partial Public Class ZALVANO020F010
     ''' 列ヘッダー名称を取得
     ''' </summary>
     Private Sub SetGridColumnNm()
-        log(clsSysMst.logLevel.debug, "SetGridColumnNm", "データグリッド列名情報設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetGridColumnNm", "データグリッド列名情報設定 Start")
 
         Try
             htDgvColNmReturn = New Hashtable
@@ -246,7 +246,7 @@ Partial Public Class ZALVANO020F010
     ''' 行の書式設定
     ''' </summary>
     Private Sub SetFormatGridRow(ByRef dgv As BT_DataGridView, ByRef htColNm As Hashtable)
-        log(clsSysMst.logLevel.debug, "SetFormatGridRow", "グリッド行の書式設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetFormatGridRow", "グリッド行の書式設定 Start")
 
         Dim nIdx As Integer = 0
         Dim nFound As Integer = 0
@@ -354,7 +354,7 @@ Partial Public Class ZALVANO020F010
     ''' 頭書登録起動
     ''' </summary>
     Private Sub ExeShownBRIVIVEL050F010(eIdentificationNo As clsZALVANO020F010.Enum_IdentificationNo)
-        log(clsSysMst.logLevel.debug, "ExeShownBRIVIVEL050F010", "頭書登録起動 Start")
+        log(clsSysMst.logLevel.DBG, "ExeShownBRIVIVEL050F010", "頭書登録起動 Start")
 
 
         Dim fccBRIVIVEL050F010 As BRIVIVEL.BRIVIVEL050F010 = Nothing
@@ -380,7 +380,7 @@ Partial Public Class ZALVANO020F010
     ''' 権限の有無を設定
     ''' </summary>
     Private Sub SetAuthorityFlg()
-        log(clsSysMst.logLevel.debug, "SetAuthorityFlg", "権限の有無を設定 Start")
+        log(clsSysMst.logLevel.DBG, "SetAuthorityFlg", "権限の有無を設定 Start")
 
         Dim fccXTM_USER As BRIVIVEL.clsXTM_USER = Nothing
         Try
@@ -408,7 +408,7 @@ Partial Public Class ZALVANO020F010
     ''' </summary>
     Private Function ChkDspCount(ByRef dtData As DataTable, _
                                  Optional bChkNoData As Boolean = True) As Boolean
-        log(clsSysMst.logLevel.debug, "ChkDspCount", "表示件数のチェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkDspCount", "表示件数のチェック Start")
 
         Dim bRtn As Boolean = True
 
@@ -441,7 +441,7 @@ Partial Public Class ZALVANO020F010
 #Region "データテーブルをマージ"
     Private Function MergeDataTable(dtTo As DataTable, dtFrom As DataTable) As DataTable
 
-        log(clsSysMst.logLevel.debug, "MergeDataTable", "データテーブルを重複分を除きマージ Start")
+        log(clsSysMst.logLevel.DBG, "MergeDataTable", "データテーブルを重複分を除きマージ Start")
         Dim fccMerge As DataTable = Nothing
         Dim drAdd As DataRow
         Dim drExists As DataRow
@@ -503,7 +503,7 @@ Partial Public Class ZALVANO020F010
     End Function
 
     Private Function SetPrimaryKey(dt As DataTable) As DataTable
-        log(clsSysMst.logLevel.debug, "SetPrimaryKey", "PrimaryKey作成 Start")
+        log(clsSysMst.logLevel.DBG, "SetPrimaryKey", "PrimaryKey作成 Start")
 
         Dim fccKey() As DataColumn
 
@@ -537,7 +537,7 @@ Partial Public Class ZALVANO020F010
 #Region "データテーブルから重複する患者を１件出す"
     Private Function updPatientTani(dt As DataTable) As DataTable
 
-        log(clsSysMst.logLevel.debug, "updPatientTani", "患者単位のデータを１件にする。")
+        log(clsSysMst.logLevel.DBG, "updPatientTani", "患者単位のデータを１件にする。")
 
         Dim strKey As String
 
@@ -571,7 +571,7 @@ Partial Public Class ZALVANO020F010
     ''' タブページ(旧：タブインデックス)が変更された時の処理をする
     ''' </summary>
     Private Sub chgTabPage()
-        log(clsSysMst.logLevel.debug, "chgTabPage", "タブページインデックス変更時処理")
+        log(clsSysMst.logLevel.DBG, "chgTabPage", "タブページインデックス変更時処理")
 
         Try
             Select Case Me.tab001ZALVANO020F010.SelectedTab.Name

@@ -27,7 +27,7 @@ Partial Public Class ZALVANO020F020
     Private Sub ZALVANO020F020_Load(sender As Object, e As EventArgs) _
         Handles MyBase.Load
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(ZALVANO020F020_Load), "画面ロード Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(ZALVANO020F020_Load), "画面ロード Start")
 
         Try
             ' "タブページの切り替えがキャンセルされた時にリストで選択されていた値を復元するため
@@ -219,7 +219,7 @@ Partial Public Class ZALVANO020F020
             nud064ZALVANO020F020.Value = 1
         Catch ex As Exception
             ' On a load failure the owner's cancel flag is set before the form ends. The owner
-            ' must therefore be an XCM.frmBase, or the cast throws inside this handler.
+            ' must therefore be an TELREMEX.frmBase, or the cast throws inside this handler.
             ErrorProc(ex, True)
             CType(Me.Owner, TELREMEX.frmBase).setCancelFlg(True)
             EndProc()
@@ -236,7 +236,7 @@ Partial Public Class ZALVANO020F020
     Private Sub ZALVANO020F020_Shown(sender As Object, e As EventArgs) _
         Handles MyBase.Shown
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "LST010F010_Shown", "フォームが開いた時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "LST010F010_Shown", "フォームが開いた時 Start")
 
         Try
             '20220513 UPD START
@@ -261,7 +261,7 @@ Partial Public Class ZALVANO020F020
     Private Sub ZALVANO020F020_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) _
         Handles MyBase.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(ZALVANO020F020_FormClosing), "フォームを閉じる時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(ZALVANO020F020_FormClosing), "フォームを閉じる時 Start")
 
         Dim deDtSelect As DictionaryEntry = Nothing
 
@@ -321,7 +321,7 @@ Partial Public Class ZALVANO020F020
     Private Sub btn005ZALVANO000F010_Click(sender As Object, e As EventArgs) _
         Handles btn005ZALVANO000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(Me.btn005ZALVANO000F010_Click), "閉じるボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(Me.btn005ZALVANO000F010_Click), "閉じるボタンクリック Start")
 
         Try
             ' The close button goes through CloseForm, so the owner receives Cancel as the return
@@ -339,7 +339,7 @@ Partial Public Class ZALVANO020F020
     ''' <remarks>検索処理を呼び出す</remarks>
     Private Sub btn004ZALVANO000F010_Click(sender As Object, e As EventArgs) _
         Handles btn004ZALVANO000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(Me.btn004ZALVANO000F010_Click), "検索ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(Me.btn004ZALVANO000F010_Click), "検索ボタンクリック Start")
         ' The wait cursor is reset in Finally, so it is not left on when the search throws.
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -361,7 +361,7 @@ Partial Public Class ZALVANO020F020
     Private Sub tab006ZALVANO020F020_SelectedIndexChanged(sender As Object, e As EventArgs) _
             Handles tab006ZALVANO020F020.SelectedIndexChanged
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(Me.tab006ZALVANO020F020_SelectedIndexChanged), "タブページ切り替え時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(Me.tab006ZALVANO020F020_SelectedIndexChanged), "タブページ切り替え時 Start")
 
         Try
             'Contrl.focusへの変更 2010/04/14 改修対応
@@ -407,7 +407,7 @@ Partial Public Class ZALVANO020F020
     Private Sub btn038ZALVANO020F020_Click(sender As Object, e As EventArgs) _
         Handles btn038ZALVANO020F020.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(Me.btn038ZALVANO020F020_Click), "（入退院情報）代表医師ボタンクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(Me.btn038ZALVANO020F020_Click), "（入退院情報）代表医師ボタンクリック時 Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -432,7 +432,7 @@ Partial Public Class ZALVANO020F020
     Private Sub btn055ZALVANO020F020_Click(sender As Object, e As EventArgs) _
         Handles btn055ZALVANO020F020.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(btn055ZALVANO020F020_Click), "（科歴情報）代表医師ボタンクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(btn055ZALVANO020F020_Click), "（科歴情報）代表医師ボタンクリック時 Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -454,7 +454,7 @@ Partial Public Class ZALVANO020F020
     Private Sub btn093ZALVANO020F020_Click(sender As Object, e As EventArgs) _
         Handles btn093ZALVANO020F020.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, NameOf(btn093ZALVANO020F020_Click), "（貸出情報）借用者ボタンクリック時 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, NameOf(btn093ZALVANO020F020_Click), "（貸出情報）借用者ボタンクリック時 Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -473,7 +473,7 @@ Partial Public Class ZALVANO020F020
 #Region "フォームを閉じるボタンクリック時処理 "
 
     Private Sub CloseForm()
-        log(TELREMEX.clsSysMst.logLevel.INFO, NameOf(Me.CloseForm), "フォームを閉じる Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, NameOf(Me.CloseForm), "フォームを閉じる Start")
 
         Try
 
@@ -501,7 +501,7 @@ Partial Public Class ZALVANO020F020
     ''' <remarks></remarks>
     Private Function ChkInputData() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.INFO, NameOf(Me.ChkInputData), "入力チェック処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, NameOf(Me.ChkInputData), "入力チェック処理 Start")
 
         Try
 

@@ -24,7 +24,7 @@ Partial Public Class ZALVANO020F020
 #Region "フォーカスを設定"
     Private Sub SetFocus()
         '開始ログ
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "SetFocus", "次のコントロールにフォーカスを設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "SetFocus", "次のコントロールにフォーカスを設定 Start")
         Dim ctlCount As Integer
         Try
             ' Walks the selected tab's controls from the last index down and stops at the first
@@ -59,7 +59,7 @@ Partial Public Class ZALVANO020F020
 #Region "データ取得処理"
     Private Sub GetData()
         '開始ログ
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "GetData", "検索処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "GetData", "検索処理 Start")
         Dim iMaxRow As Integer
         Try
             '入力チェック
@@ -129,7 +129,7 @@ Partial Public Class ZALVANO020F020
 #Region "F10キー押下処理"
     Public Overrides Function F10KeyProc() As Boolean
         '開始ログ
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F10KeyProc", "Ｆ１０キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下処理 Start")
         Try
             With Me.tab006ZALVANO020F020
                 ' Wraps round, so with three tabs the index goes 0, 1, 2, 0.
@@ -152,7 +152,7 @@ Partial Public Class ZALVANO020F020
     ''' </summary>
     Public Overrides Function F11KeyProc() As Boolean
         '開始ログ
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F11KeyProc", "Ｆ１１キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下処理 Start")
         Try
             Me.Cursor = Cursors.WaitCursor
             GetData()
@@ -169,7 +169,7 @@ Partial Public Class ZALVANO020F020
 #Region "F12キー押下処理"
     Public Overrides Function F12KeyProc() As Boolean
         '開始ログ
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 Start")
         Try
             '閉じるボタン押下処理
             CloseForm()

@@ -3,15 +3,15 @@ Option Explicit On
 
 Imports BRIVIVEL
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsFnc
 Imports XCM.clsConvert
 Imports XCM.clsDBCom
 Imports XCM.clsAppSetup
-Imports XCM.clsExcel
+Imports BRIVIVEL.clsExcel
 Imports XCM.driDataGridView
 Imports XCM.dstDataGridView
-Imports XCM.frmBase
+Imports TELREMEX.frmBase
 Imports XCM.pblFnc
 Imports XCM.pblFrm
 Imports XCM.pblMsgDisp

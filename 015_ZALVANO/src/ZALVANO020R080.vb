@@ -18,76 +18,76 @@ Public Class ZALVANO020R080
     ''' <summary>
     ''' tmp書き込みパラメータ情報
     ''' </summary>
-    Private strParm As clsZALVANO020F010.RptPrmInfo() = {New clsZALVANO020F010.RptPrmInfo("@HOST_NM", Nothing, TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@PRT_ID", Nothing, TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@SORTKEY1", "SORTKEY1", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP1_CD", "GROUP1_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP2_DSPORDER", "GROUP2_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP2_CD", "GROUP2_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP3_DSPORDER", "GROUP3_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP3_CD", "GROUP3_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DESTINATION1", "DESTINATION1", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DESTINATION2", "DESTINATION2", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@CH_NO", "CH_NO", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BIRTH_DT", "BIRTH_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_START_CNL_RNM", "HSP_START_CNL_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@START_DT", "START_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@END_DT", "END_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_CNL_RNM", "OUT_HSP_END_CNL_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_OUTCOME_RNM", "OUT_HSP_END_OUTCOME_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LCT_RNM", "LCT_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@URGEDBACK_DT", "URGEDBACK_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BACK_DT", "BACK_DT", TELREMEX.clsDB.Enum_dbType.vDATE), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_RNM", "BORROWERDIV_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_DIV_RNM", "TAKER_DIV_RNM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_NM", "TAKER_NM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDCLERK_NM", "LENDCLERK_NM", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@REMARKS", "REMARKS", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_CD", "BORROWER_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@ERR_FLG", "ERR_FLG", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_GRP", "BORROWERDIV_GRP", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LCT_CD", "LCT_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@PASSEDDAYS", "PASSEDDAYS", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_NM_DIV", "BORROWER_NM_DIV", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_DSPORDER", "BORROWER_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LCT_DSPORDER", "LCT_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@TARGET_ORDER", "TARGET_ORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", TELREMEX.clsDB.Enum_dbType.vNUMERIC), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@WARD_CD", "WARD_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_START_CNL_CD", "HSP_START_CNL_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_CNL_CD", "OUT_HSP_END_CNL_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_OUTCOME_CD", "OUT_HSP_END_OUTCOME_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_DIV", "TAKER_DIV", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_CD", "TAKER_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LENDCLERK_CD", "LENDCLERK_CD", TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, TELREMEX.clsDB.Enum_dbType.vTEXT), _
-                                                  New clsZALVANO020F010.RptPrmInfo("@LASTUPD_DT", Nothing, TELREMEX.clsDB.Enum_dbType.vDATE)}
+    Private strParm As clsZALVANO020F010.RptPrmInfo() = {New clsZALVANO020F010.RptPrmInfo("@HOST_NM", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@PRT_ID", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@SORTKEY1", "SORTKEY1", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP1_CD", "GROUP1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP2_DSPORDER", "GROUP2_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP2_CD", "GROUP2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP3_DSPORDER", "GROUP3_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GROUP3_CD", "GROUP3_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DESTINATION1", "DESTINATION1", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DESTINATION2", "DESTINATION2", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@CH_NO", "CH_NO", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@PATIENT_KNM", "PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GENDER_NM", "GENDER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BIRTH_DT", "BIRTH_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@WARD_RNM", "WARD_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DOCTOR_NM", "DOCTOR_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_START_CNL_RNM", "HSP_START_CNL_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@START_DT", "START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@END_DT", "END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_CNL_RNM", "OUT_HSP_END_CNL_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_OUTCOME_RNM", "OUT_HSP_END_OUTCOME_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_DAYS", "HSP_DAYS", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LCT_RNM", "LCT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@URGEDBACK_DT", "URGEDBACK_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BACK_DT", "BACK_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_RNM", "BORROWERDIV_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_DIV_RNM", "TAKER_DIV_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_NM", "TAKER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDCLERK_NM", "LENDCLERK_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@REMARKS", "REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_CD", "BORROWER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@ERR_FLG", "ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_GRP", "BORROWERDIV_GRP", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LCT_CD", "LCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@MNGSTATUS_CD", "MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@PASSEDDAYS", "PASSEDDAYS", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_NM_DIV", "BORROWER_NM_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@BORROWER_DSPORDER", "BORROWER_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LCT_DSPORDER", "LCT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@MNGSTATUS_DSPORDER", "MNGSTATUS_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@TARGET_ORDER", "TARGET_ORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@DOCTOR_CD", "DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@WARD_CD", "WARD_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@HSP_START_CNL_CD", "HSP_START_CNL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_CNL_CD", "OUT_HSP_END_CNL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@OUT_HSP_END_OUTCOME_CD", "OUT_HSP_END_OUTCOME_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@GENDER_CD", "GENDER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_DIV", "TAKER_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@TAKER_CD", "TAKER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LENDCLERK_CD", "LENDCLERK_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar), _
+                                                  New clsZALVANO020F010.RptPrmInfo("@LASTUPD_DT", Nothing, TELREMEX.clsDB.Enum_dbType.dbDateTime)}
 
     ''' <summary>
     ''' 帳票タイトル
@@ -156,7 +156,7 @@ Public Class ZALVANO020R080
 
         ' With pValuePrint the report is sent to the printer. Without it, the report is previewed
         ' instead; the flag is passed unchanged to clsReportFunc.
-        pFrm.log(clsSysMst.logLevel.LV_INFO, "exeReport", "印刷・プレビュー処理（返却督促一覧） Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "exeReport", "印刷・プレビュー処理（返却督促一覧） Start")
 
         Dim sPath As String = Nothing               ' 帳票保存パス
         Dim acs As clsXTM_PRINTSETTING_ACCESS = Nothing
@@ -219,7 +219,7 @@ Public Class ZALVANO020R080
                         rpt.exeHeaderIns(db, hed, True)
 
                         'トランザクション開始
-                        .ctlTran(clsDB.Enum_TranCtl.vBEGIN)
+                        .ctlTran(clsDB.Enum_TranMode.Begin)
                         ' All detail inserts share one transaction, so the report sees either
                         ' every selected row or none of them.
                         Try
@@ -375,12 +375,12 @@ Public Class ZALVANO020R080
 
                             ' The commit happens before AcPrint is called. A later print failure
                             ' leaves the committed rows in the work table.
-                            .ctlTran(clsDB.Enum_TranCtl.vCOMMIT)
+                            .ctlTran(clsDB.Enum_TranMode.Commit)
                         Catch ex As Exception
                             ' Rolls back only while a transaction is still open, so a failure
                             ' raised after the commit does not attempt a second rollback. The bare
                             ' Throw keeps the original exception and stack trace for the caller.
-                            If .statTran Then .ctlTran(clsDB.Enum_TranCtl.vROLLBACK)
+                            If .statTran Then .ctlTran(clsDB.Enum_TranMode.RollBack)
                             Throw
                         End Try
 
@@ -437,7 +437,7 @@ Public Class ZALVANO020R080
     Private Function getHeaderData(ByVal strCondInfo As clsZALVANO020F010.ConditionInfo_Back) As datHeader
         ' Builds the header row written before the detail rows. Title, comments, department, title
         ' string, reminder date, user and time all come from here.
-        pFrm.log(clsSysMst.logLevel.LV_INFO, "getHeaderData", "ヘッダーデータ取得 Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "getHeaderData", "ヘッダーデータ取得 Start")
 
         Dim prm As datHeader                        ' ヘッダー部取得用データクラス
         Dim acsp As clsXTM_PREMISES            ' 施設設定アクセスクラス
@@ -519,7 +519,7 @@ Public Class ZALVANO020R080
     ''' <remarks></remarks>
     Private Sub setParm(ByVal db As clsDB, ByVal pRow As DataRow, ByVal pRptParm As clsZALVANO020F010.RptPrmInfo())
         ' setParm runs once per detail row, so this line is logged once for every row inserted.
-        pFrm.log(clsSysMst.logLevel.LV_INFO, "setParm", "MDB登録パラメータセット Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "setParm", "MDB登録パラメータセット Start")
 
         ' A String typed as Nothing, passed to setVal to bind NULL for numeric parameters whose
         ' value is empty.
@@ -539,7 +539,7 @@ Public Class ZALVANO020R080
                         'パラメータをセット
                         .setParam(parm.PrmNm_To, parm.DbType)
 
-                        If parm.DbType = clsDB.Enum_dbType.vNUMERIC Then
+                        If parm.DbType = clsDB.Enum_dbType.dbNumeric Then
                             ' DBNull.ToString gives an empty string, so a DBNull or an empty value
                             ' in a numeric column is bound as NULL rather than being converted.
                             If String.IsNullOrEmpty(pRow(parm.ColNm_From).ToString) Then

@@ -16,41 +16,41 @@ Public Class ZALVANO020R090
 
     '# レポート出力パラメータ定義
     Private strParm As clsZALVANO020F010.RptPrmInfo() = {
-        New clsZALVANO020F010.RptPrmInfo("@HOST_NM", Nothing, TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@PRT_ID", Nothing, TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@SORTKEY1", "SORTKEY1", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@CH_NO", "CH_NO", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_NM", "LENDAIM_NM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", TELREMEX.clsDB.Enum_dbType.dvDate),
-        New clsZALVANO020F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_NM", "BORROWERDIV_NM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@BORROWER_CD", "BORROWER_CD", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", TELREMEX.clsDB.Enum_dbType.dvDate),
-        New clsZALVANO020F010.RptPrmInfo("@LASTLEFTHSP_DT", "LASTLEFTHSP_DT", TELREMEX.clsDB.Enum_dbType.dvDate),
-        New clsZALVANO020F010.RptPrmInfo("@ERR_FLG", "ERR_FLG", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDSERIAL_NO", "LENDSERIAL_NO", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_RNM", "BORROWERDIV_RNM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", TELREMEX.clsDB.Enum_dbType.dvInteger),
-        New clsZALVANO020F010.RptPrmInfo("@START_DT", "START_DT", TELREMEX.clsDB.Enum_dbType.dvDate),
-        New clsZALVANO020F010.RptPrmInfo("@END_DT", "END_DT", TELREMEX.clsDB.Enum_dbType.dvDate),
-        New clsZALVANO020F010.RptPrmInfo("@LCT_RNM", "LCT_RNM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, TELREMEX.clsDB.Enum_dbType.dvString),
-        New clsZALVANO020F010.RptPrmInfo("@LASTUPD_DT", Nothing, TELREMEX.clsDB.Enum_dbType.dvDate)
+        New clsZALVANO020F010.RptPrmInfo("@HOST_NM", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@PRT_ID", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@SORTKEY1", "SORTKEY1", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@PATIENT_NO", "PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@HSP_HISTORY_NO", "HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@CH_NO", "CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@BYOREKI_NO", "BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@DEPT_CD", "DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDITEM_CD", "LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDITEM_NM", "LENDITEM_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_CD", "LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_NM", "LENDAIM_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@ISSUE_DT", "ISSUE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO020F010.RptPrmInfo("@BORROWER_DIV", "BORROWER_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_NM", "BORROWERDIV_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@BORROWER_CD", "BORROWER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@BORROWER_NM", "BORROWER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@EXPECTBACK_DT", "EXPECTBACK_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO020F010.RptPrmInfo("@LASTLEFTHSP_DT", "LASTLEFTHSP_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO020F010.RptPrmInfo("@ERR_FLG", "ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDSERIAL_NO", "LENDSERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@SLIP_CD", "SLIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDITEM_RNM", "LENDITEM_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@DEPT_RNM", "DEPT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_RNM", "LENDAIM_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_RNM", "BORROWERDIV_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@DEPT_DSPORDER", "DEPT_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@BORROWERDIV_DSPORDER", "BORROWERDIV_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@LENDAIM_DSPORDER", "LENDAIM_DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt),
+        New clsZALVANO020F010.RptPrmInfo("@START_DT", "START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO020F010.RptPrmInfo("@END_DT", "END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime),
+        New clsZALVANO020F010.RptPrmInfo("@LCT_RNM", "LCT_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@PATIENT_NM", "PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LASTUPDUSER_CD", Nothing, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
+        New clsZALVANO020F010.RptPrmInfo("@LASTUPD_DT", Nothing, TELREMEX.clsDB.Enum_dbType.dbDateTime)
     }
 
     '# 台帳名　
@@ -103,7 +103,7 @@ Public Class ZALVANO020R090
 
         ' Returns False if no print settings are found or the print step fails. Every
         ' exception is rethrown to the caller.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.Level2, "exeReport", "印刷・プレビュー処理（返却督促準備一覧） Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "exeReport", "印刷・プレビュー処理（返却督促準備一覧） Start")
 
         Try
             accessSett = New BRIVIVEL.clsXTM_PRINTSETTING_ACCESS        '# 外だしテーブル用クラス生成
@@ -226,7 +226,7 @@ Public Class ZALVANO020R090
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getHeaderData(ByVal strCondInfo As clsZALVANO020F010.ConditionInfo_Prepare) As BRIVIVEL.datHeader
-        pFrm.log(TELREMEX.clsSysMst.logLevel.Level2, "getHeaderData", "ヘッダーデータ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "getHeaderData", "ヘッダーデータ取得 Start")
 
         Dim department As BRIVIVEL.clsXTM_PREMISES
         Dim tmPremises As BRIVIVEL.datPremises_OneRec = Nothing
@@ -288,7 +288,7 @@ Public Class ZALVANO020R090
     Private Sub setParm(ByVal db As TELREMEX.clsDB, ByVal pRow As DataRow, ByVal pRptParm() As clsZALVANO020F010.RptPrmInfo)
 
         ' setParm runs once per row, so this line is logged once for each inserted row.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.Level2, "setParm", "MDB登録パラメータセット Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "setParm", "MDB登録パラメータセット Start")
 
         Dim strParm As String = Nothing
         Dim rptParam As clsZALVANO020F010.RptPrmInfo = Nothing
@@ -303,7 +303,7 @@ Public Class ZALVANO020R090
                     If Not String.IsNullOrEmpty(rptParam.ColNm_From) Then
                         '# パラメータ作成
                         .setParam(rptParam.PrmNm_To, CInt(rptParam.DbType))
-                        If rptParam.DbType = TELREMEX.clsDB.Enum_dbType.dvInteger Then
+                        If rptParam.DbType = TELREMEX.clsDB.Enum_dbType.dbInt Then
                             ' DBNull.ToString gives an empty string, so a NULL integer column
                             ' is sent as the still-Nothing strParm rather than zero.
                             If String.IsNullOrEmpty(pRow(rptParam.ColNm_From).ToString) Then

@@ -1,6 +1,6 @@
 Imports System.Data.SqlTypes
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Print helper for screen ZALVANO010F010. GetPrintMasterData must run first, because every lookup
@@ -187,7 +187,7 @@ Public NotInheritable Class clsZALVANO010F010
     Public Function GetPrintMasterData(ByVal pFrm As ZALVANO010F010) As Boolean
         ' Call once before the header and data methods. The tables loaded here are what every
         ' getXxxRow lookup reads.
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetPrintMasterData", "マスタデータ取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetPrintMasterData", "マスタデータ取得処理")
 
         Try
             cliCom = New BRIVIVEL.clsCom
@@ -253,7 +253,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function GetPrintReceiptHeaderDataReturn(ByVal pFrm As ZALVANO010F010) As datReceiptHeader
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetPrintReceiptHeaderDataReturn", "受領：出力用ヘッダーデータ取得 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetPrintReceiptHeaderDataReturn", "受領：出力用ヘッダーデータ取得 Start")
 
         Try
             cliCom = New BRIVIVEL.clsCom
@@ -708,7 +708,7 @@ Public NotInheritable Class clsZALVANO010F010
     Private Function chkLendItem(ByVal pFrm As ZALVANO010F010, ByVal dat As DataTable, ByVal enumLendItem_Cd As clsConst.Enum_Lenditem) As Boolean
         ' Select runs on the whole DataTable, so rows hidden by the grid's view filter and
         ' unchecked rows also count. A Nothing table throws.
-        pFrm.log(clsSysMst.logLevel.TRACE, "chkLendItem", "貸出物存在判定")
+        pFrm.log(clsSysMst.logLevel.DBG, "chkLendItem", "貸出物存在判定")
 
         ' This local clsCom hides the field of the same name. The Finally clears only the local.
         Dim cliCom As New BRIVIVEL.clsCom
@@ -735,7 +735,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function GetPrintLendHeaderDataReturn(ByVal pFrm As ZALVANO010F010, ByVal pExedMode As ZALVANO010F010.Enum_ExecStatusLend) As datLendHeader
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetPrintLendHeaderDataReturn", "貸出：出力用ヘッダーデータ取得 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetPrintLendHeaderDataReturn", "貸出：出力用ヘッダーデータ取得 Start")
 
         Try
             cliCom = New BRIVIVEL.clsCom
@@ -906,7 +906,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function GetPrintBackHeaderDataReturn(ByVal pFrm As ZALVANO010F010) As datBackHeader
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetPrintBackHeaderDataReturn", "返却：出力用ヘッダーデータ取得 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetPrintBackHeaderDataReturn", "返却：出力用ヘッダーデータ取得 Start")
 
         Try
             cliCom = New BRIVIVEL.clsCom
@@ -953,7 +953,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function GetPrintDataReturn(ByVal pFrm As ZALVANO010F010, ByVal bDisplayName As Boolean, Optional ByVal pNonPutFlg As Boolean = False) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetPrintDataReturn", "受領・貸出：出力用データ取得 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetPrintDataReturn", "受領・貸出：出力用データ取得 Start")
 
         Dim dt As DataTable = Nothing
 
@@ -1396,7 +1396,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <returns>Excel用印刷設定マスタ情報</returns>
     ''' <remarks></remarks>
     Public Function GetPrintSettingExcel(ByVal pFrm As ZALVANO010F010, ByVal pPrtId As String, ByRef pFilePath As String, Optional ByVal pChkAddShtNm As String = Nothing) As BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetPrintSettingExcel", "Excel用印刷設定情報の取得 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetPrintSettingExcel", "Excel用印刷設定情報の取得 Start")
 
         Dim cliXTM_PRINTSETTING_EXCEL As BRIVIVEL.clsXTM_PRINTSETTING_EXCEL
         Dim cliExcelFunc As BRIVIVEL.clsExcelFunc
@@ -1468,7 +1468,7 @@ Public NotInheritable Class clsZALVANO010F010
                                 ByVal pRunMacroMode As Enum_RunMacroMode, _
                                 Optional ByVal pPutStartCol As Integer = 1, _
                                 Optional ByVal pPutStartRow As Integer = 2) As Boolean
-        pFrm.log(clsSysMst.logLevel.TRACE, "exePutExcel", "Excel出力 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "exePutExcel", "Excel出力 Start")
 
         Dim cliExcelFunc As BRIVIVEL.clsExcelFunc
         Dim strMacroPrm() As String
@@ -1783,7 +1783,7 @@ Public NotInheritable Class clsZALVANO010F010
             ByVal To_Y As Integer, _
             ByVal pPutStartRow As Integer, _
             ByVal strFormat As String)
-        pFrm.log(clsSysMst.logLevel.TRACE, "SetFormat", "Excel書式設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetFormat", "Excel書式設定 Start")
         Dim xlFmtCell As String
 
         Try
@@ -1806,7 +1806,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function AddColumns(ByVal pFrm As ZALVANO010F010, ByVal dt As DataTable) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "AddColumns", "不足分の列追加処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "AddColumns", "不足分の列追加処理")
         Dim addItem As String
         Dim addItem_Integer As String
         Try
@@ -1928,7 +1928,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getDeptAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getDeptAll", "診療科マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getDeptAll", "診療科マスタ全件取得処理")
         Dim dt As DataTable
         Try
             dt = New DataTable
@@ -1960,7 +1960,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getMngStatusAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getMngStatusAll", "貸出物管理状況マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getMngStatusAll", "貸出物管理状況マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -1998,7 +1998,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getLctAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getLctAll", "貸出物所在場所マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getLctAll", "貸出物所在場所マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2030,7 +2030,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getArgStatusAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getArgStatusAll", "貸出物整理状況マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getArgStatusAll", "貸出物整理状況マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2064,7 +2064,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getKeepLctAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getKeepLctAll", "貸出物保管場所マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getKeepLctAll", "貸出物保管場所マスタ全件取得処理")
 
         Dim dt As DataTable
 
@@ -2098,7 +2098,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getLendAimAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getLendAimAll", "貸出目的マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getLendAimAll", "貸出目的マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2131,7 +2131,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getOutHspCnlAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getOutHspCnlAll", "退院経路マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getOutHspCnlAll", "退院経路マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2164,7 +2164,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getOutHspOutComeAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getOutHspOutComeAll", "退院転帰マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getOutHspOutComeAll", "退院転帰マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2196,7 +2196,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getHspCnlAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getHspCnlAll", "入院経路マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getHspCnlAll", "入院経路マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2228,7 +2228,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getWardAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getWardAll", "病棟マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getWardAll", "病棟マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2261,7 +2261,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getStaffAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getStaffAll", "職員マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getStaffAll", "職員マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2293,7 +2293,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getStaffDivAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getStaffDivAll", "職員部門マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getStaffDivAll", "職員部門マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2326,7 +2326,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getGenderAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getGenderAll", "性別全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getGenderAll", "性別全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2356,7 +2356,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getLendItemAll(ByVal pFrm As ZALVANO010F010) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getLendItemAll", "貸出物マスタ全件取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getLendItemAll", "貸出物マスタ全件取得処理")
 
         Dim dt As DataTable
         Try
@@ -2388,7 +2388,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getCh(ByVal pFrm As ZALVANO010F010, ByVal strPatient_No As String, ByVal iHsp_History_No As Integer, ByVal iCh_No As Integer) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getCh", "科歴情報取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getCh", "科歴情報取得処理")
 
         Dim dt As DataTable
 
@@ -2413,11 +2413,11 @@ Public NotInheritable Class clsZALVANO010F010
                         "WHERE PATIENT_NO = @PATIENT_NO " & _
                         "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                         "  AND CH_NO = @CH_NO", False)
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", strPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                    .setParamDa("@CH_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@CH_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@CH_NO", iCh_No.ToString)
                     .execQueryDa(dt)
                 End With
@@ -2435,7 +2435,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getHsp(ByVal pFrm As ZALVANO010F010, ByVal strPatient_No As String, ByVal iHsp_History_No As Integer) As DataTable
-        pFrm.log(clsSysMst.logLevel.TRACE, "getHsp", "入退院歴情報取得処理")
+        pFrm.log(clsSysMst.logLevel.DBG, "getHsp", "入退院歴情報取得処理")
 
         Dim dt As DataTable
 
@@ -2457,9 +2457,9 @@ Public NotInheritable Class clsZALVANO010F010
                         "FROM LORRIRIA_HSP " & _
                         "WHERE PATIENT_NO = @PATIENT_NO " & _
                         "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", strPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
                     .execQueryDa(dt)
                 End With
@@ -2478,7 +2478,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getDeptRow(ByVal pFrm As ZALVANO010F010, ByVal strDept_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getDeptRow", "診療科マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getDeptRow", "診療科マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2502,7 +2502,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getMngStatusRow(ByVal pFrm As ZALVANO010F010, ByVal strLendItem_Cd As String, ByVal strMngStatus_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getMngStatusRow", "貸出物管理状況マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getMngStatusRow", "貸出物管理状況マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
 
@@ -2527,7 +2527,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getLctRow(ByVal pFrm As ZALVANO010F010, ByVal strLct_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getLctRow", "貸出物所在場所マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getLctRow", "貸出物所在場所マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2551,7 +2551,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getArgStatusRow(ByVal pFrm As ZALVANO010F010, ByVal strLendItem_Cd As String, ByVal strArgStatus_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getArgStatusRow", "貸出物整理状況マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getArgStatusRow", "貸出物整理状況マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
 
@@ -2576,7 +2576,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getKeepLctRow(ByVal pFrm As ZALVANO010F010, ByVal strLendItem_Cd As String, ByVal strKeepLct_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getKeepLctRow", "貸出物保管場所マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getKeepLctRow", "貸出物保管場所マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2600,7 +2600,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getLendAimRow(ByVal pFrm As ZALVANO010F010, ByVal strLendAim_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getLendAimRow", "貸出目的マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getLendAimRow", "貸出目的マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2623,7 +2623,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getOutHspCnlRow(ByVal pFrm As ZALVANO010F010, ByVal strOutHspCnl As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getOutHspCnlRow", "退院経路マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getOutHspCnlRow", "退院経路マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2646,7 +2646,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getOutHspOutComeRow(ByVal pFrm As ZALVANO010F010, ByVal strOutHspOutCome As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getOutHspOutComeRow", "退院転帰マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getOutHspOutComeRow", "退院転帰マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2669,7 +2669,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getHspCnlRow(ByVal pFrm As ZALVANO010F010, ByVal strHspCnl As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getHspCnlRow", "入院経路マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getHspCnlRow", "入院経路マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2691,7 +2691,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getWardRow(ByVal pFrm As ZALVANO010F010, ByVal strWard_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getWardRow", "病棟マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getWardRow", "病棟マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2714,7 +2714,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getStaffRow(ByVal pFrm As ZALVANO010F010, ByVal strStaff_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getStaffRow", "職員１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getStaffRow", "職員１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2736,7 +2736,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getStaffDivRow(ByVal pFrm As ZALVANO010F010, ByVal strStaffDiv_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getStaffDivRow", "職員部門１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getStaffDivRow", "職員部門１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2758,7 +2758,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getGenderRow(ByVal pFrm As ZALVANO010F010, ByVal strGender_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getGenderRow", "性別１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getGenderRow", "性別１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2781,7 +2781,7 @@ Public NotInheritable Class clsZALVANO010F010
     '''' <returns></returns>
     '''' <remarks></remarks>
     Private Function getLendItemRow(ByVal pFrm As ZALVANO010F010, ByVal strLendItem_Cd As String) As DataRow
-        pFrm.log(clsSysMst.logLevel.TRACE, "getLendItemRow", "貸出物マスタ１レコード取得")
+        pFrm.log(clsSysMst.logLevel.DBG, "getLendItemRow", "貸出物マスタ１レコード取得")
 
         Dim dtrRow() As DataRow
         Try
@@ -2803,7 +2803,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <param name="pFrm">対象画面</param>
     ''' <remarks></remarks>
     Public Function GetDpmNm(ByVal pFrm As ZALVANO010F010) As String
-        pFrm.log(clsSysMst.logLevel.TRACE, "GetDpmNm", "部署名取得 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "GetDpmNm", "部署名取得 Start")
 
         Dim cliXTM_HSPNAME As BRIVIVEL.clsXTM_HSPNAME
         Dim strDpmNm As String = Nothing
@@ -2834,7 +2834,7 @@ Public NotInheritable Class clsZALVANO010F010
     ''' <param name="pFrm">対象画面</param>
     ''' <remarks></remarks>
     Public Sub DelWorkTbl(ByVal pFrm As ZALVANO010F010)
-        pFrm.log(clsSysMst.logLevel.TRACE, "DelWorkTbl", "ワークテーブル削除 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "DelWorkTbl", "ワークテーブル削除 Start")
 
         Try
             Using cliDB As New clsDB(clsSysMst.ctlConfigData, False)
@@ -2852,13 +2852,13 @@ Public NotInheritable Class clsZALVANO010F010
                             "  AND (PRT_ID = @PRT_ID_1 " & _
                             "   OR PRT_ID = @PRT_ID_2 " & _
                             "   OR PRT_ID = @PRT_ID_3)", False)
-                        .setParam("@HOST_NM", clsDB.Enum_dbType.VarChar)
+                        .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                        .setParam("@PRT_ID_1", clsDB.Enum_dbType.VarChar)
+                        .setParam("@PRT_ID_1", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_1", PRT_ID_ZALVANO010R010)
-                        .setParam("@PRT_ID_2", clsDB.Enum_dbType.VarChar)
+                        .setParam("@PRT_ID_2", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_2", PRT_ID_ZALVANO010R020)
-                        .setParam("@PRT_ID_3", clsDB.Enum_dbType.VarChar)
+                        .setParam("@PRT_ID_3", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_3", PRT_ID_ZALVANO010R030)
                         .execNonQuery(False)
 
@@ -2866,7 +2866,7 @@ Public NotInheritable Class clsZALVANO010F010
                         ' of DEL_PRT_WORK_SQL, inside the same transaction.
                         For i = 0 To DEL_PRT_WORK_SQL.Length - 1
                             .setSQL(DEL_PRT_WORK_SQL(i).ToString, False)
-                            .setParam("@HOST_NM", clsDB.Enum_dbType.VarChar)
+                            .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@HOST_NM", clsConst.CST_HOST_NM)
                             .execNonQuery(False)
                         Next i
@@ -2900,7 +2900,7 @@ Public NotInheritable Class clsZALVANO010F010
     Private Function getSummaryInfo(ByVal pfrm As ZALVANO010F010, _
                                         ByVal strPatient_No As String, _
                                         ByVal iHsp_History_No As Integer) As DataTable
-        pfrm.log(clsSysMst.logLevel.TRACE, "getSummaryInfo", "サマリ歴取得処理")
+        pfrm.log(clsSysMst.logLevel.DBG, "getSummaryInfo", "サマリ歴取得処理")
 
         Try
             Using _clsDB As New clsDB(clsSysMst.ctlConfigData, False)
@@ -2948,15 +2948,15 @@ Public NotInheritable Class clsZALVANO010F010
                               " ORDER BY LI.CH_NO"
 
                     .setSQLDa(strSQL, False)
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", strPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.Int)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
 
-                    .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@LENDITEM_CD2", Enum_Lenditem.LENDITEM_CD2)
                     If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_IN_ALARM_DSP_FLG) = Enum_DisableMode.Disabled Then
-                        .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.Int)
+                        .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setValDa("@CHECKBOX_FLG_ON", Enum_CheckboxFlg.ON)
                     End If
                     .execQueryDa(dt)
@@ -2981,7 +2981,7 @@ Public NotInheritable Class clsZALVANO010F010
                                   ByVal iHsp_History_No As Integer, _
                                   ByVal iCh_No As Integer, _
                                   ByVal strLendItem_Cd As String) As DataTable
-        pfrm.log(clsSysMst.logLevel.TRACE, "getLendInfo", "貸出情報取得処理")
+        pfrm.log(clsSysMst.logLevel.DBG, "getLendInfo", "貸出情報取得処理")
 
         Try
             Using _clsDB As New clsDB(clsSysMst.ctlConfigData, False)
@@ -3004,13 +3004,13 @@ Public NotInheritable Class clsZALVANO010F010
                                   "  AND CH_NO = @CH_NO " & _
                                   "  AND LENDITEM_CD = @LENDITEM_CD " & _
                                   "  AND BACK_DT IS NULL", False)
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", strPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.Int)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                    .setParamDa("@CH_NO", clsDB.Enum_dbType.Int)
+                    .setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@CH_NO", iCh_No.ToString)
-                    .setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@LENDITEM_CD", strLendItem_Cd)
                     .execQueryDa(dt)
                     Return dt
@@ -3034,7 +3034,7 @@ Public NotInheritable Class clsZALVANO010F010
                                   ByVal iHsp_History_No As Integer, _
                                   ByVal iCh_No As Integer, _
                                   ByVal strLendItem_Cd As String) As DataTable
-        pfrm.log(clsSysMst.logLevel.TRACE, "getLendItmInfo", "貸出物情報取得処理")
+        pfrm.log(clsSysMst.logLevel.DBG, "getLendItmInfo", "貸出物情報取得処理")
 
         Try
             Using _clsDB As New clsDB(clsSysMst.ctlConfigData, False)
@@ -3142,11 +3142,11 @@ Public NotInheritable Class clsZALVANO010F010
                             Return Nothing
                     End Select
                     ' Bound after the Select so all four queries share the same three parameters.
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.VarChar)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", strPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.Int)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                    .setParamDa("@CH_NO", clsDB.Enum_dbType.Int)
+                    .setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@CH_NO", iCh_No.ToString)
 
                     .execQueryDa(dt)

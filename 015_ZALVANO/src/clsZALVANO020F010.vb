@@ -2,10 +2,10 @@ Option Explicit On
 Imports BCP.clsCom
 Imports System.Runtime.InteropServices
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
-Imports XCM.clsDB
-Imports XCM.frmBase
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
+Imports TELREMEX.frmBase
 Imports BRIVIVEL
 Imports BRIVIVEL.clsExcel
 Imports BRIVIVEL.clsExcel.datComboList
@@ -16,7 +16,7 @@ Imports BRIVIVEL.clsXCH_MENU
 Imports BRIVIVEL.clsXTO_DEPT_BRWRAUTH
 Imports BRIVIVEL.clsXTO_WARD_BRWRAUTH
 Imports BRIVIVEL.clsXTO_BINDER_BRWRAUTH
-Imports XCM.datEnv
+Imports TELREMEX.datEnv
 Imports BRIVIVEL.clsCopyCHRCD
 Imports BRIVIVEL.clsXTM_LCT
 Imports BRIVIVEL.clsXTO_INDIVI_BRWRAUTH
@@ -574,7 +574,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintDataReturn(ByVal pFrm As ZALVANO020F010) As ArrayList
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：出力用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：出力用データ取得 Start")
 
         Dim dtFromDGV As DataTable = Nothing
 
@@ -706,7 +706,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetColInfoReturn(ByRef pFrm As ZALVANO020F010)
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：共通列情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：共通列情報設定 Start")
 
         Dim StrOrder() As String
 
@@ -873,7 +873,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
         ' Returns the managed status of one chart. It needs cliLORRIRIA_LENDITM created by the
         ' public entry point and dtStatus loaded by SetColInfoReturn.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：共通情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：共通情報設定 Start")
 
         Dim TblLORRIRIA_LendItm As Hashtable = Nothing
 
@@ -918,7 +918,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' Works on a copy of dtFrom and returns that copy. It fills the group, destination,
         ' interval, status, transfer and comment columns for each row, leaving the input table
         ' unchanged.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：入退院科歴情報付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：入退院科歴情報付与 Start")
 
         Dim st As SummaryStatus
         Dim dtDep As DataTable = Nothing
@@ -1191,7 +1191,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' Uses the same group, destination, interval, status and name handling as
         ' SetInfoReturnHspCh. It differs by filling up to five transfer slots and the
         ' introduced and reference names at admission level.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：入退院情報のみ付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：入退院情報のみ付与 Start")
 
         Dim st As SummaryStatus
 
@@ -1522,7 +1522,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' Counts the selected rows per group key and returns the count table plus the
         ' conditions. The keys come from the raw grid columns, not from the columns the
         ' SetInfo methods add.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：集計用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：集計用データ取得 Start")
 
         Dim dtSel As DataTable = Nothing
         Dim dtToReport As DataTable = Nothing
@@ -1805,7 +1805,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Public Function exePutCountCommon(ByVal pFrm As ZALVANO020F010) As Boolean
         ' Builds the count table and writes it to the Excel template. It returns False only
         ' when no print setting exists for the chosen template.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返納督促：件数集計表共通出力処理 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：件数集計表共通出力処理 Start")
 
         Dim CountData As ArrayList = Nothing
         Dim excelFunc As BRIVIVEL.clsExcelFunc = Nothing
@@ -1906,7 +1906,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintDataBack(ByVal pFrm As ZALVANO020F010) As ArrayList
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促：出力用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：出力用データ取得 Start")
 
         Dim dtFromDGV As DataTable = Nothing
 
@@ -2003,7 +2003,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </summary>
     Private Function setChange_Dept_History(ByVal pFrm As ZALVANO020F010, ByVal dt As DataTable) As DataTable
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "転科歴情報設定処理")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "転科歴情報設定処理")
 
         Dim chRow As DataRow
         Dim deptCd As String
@@ -2084,7 +2084,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetColInfoBack(ByRef pFrm As ZALVANO020F010)
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促：共通列情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：共通列情報設定 Start")
 
         Dim StrOrder() As String
 
@@ -2167,7 +2167,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Function GetConditionInfoBack(ByRef pFrm As ZALVANO020F010,
                                           ByRef dtSelect As DataTable) As ConditionInfo_Back
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促：画面等の条件情報取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：画面等の条件情報取得 Start")
 
         Dim strSplitCol As String()
 
@@ -2270,7 +2270,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
         ' Works on a copy of dtFrom. Group 1 has a code only, while groups 2 and 3 each have a
         ' display order and a code.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促：追加列情報付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：追加列情報付与 Start")
 
         Dim dtToReport As DataTable = Nothing
 
@@ -2396,7 +2396,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintDataPrepare(ByVal pFrm As ZALVANO020F010) As ArrayList
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促準備：出力用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：出力用データ取得 Start")
 
         Dim dtFromDGV As DataTable = Nothing
 
@@ -2496,7 +2496,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetColInfoPrepare(ByRef pFrm As ZALVANO020F010)
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促準備：共通列情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：共通列情報設定 Start")
 
         Try
             pColInfPrepare = New ColInfo_Prepare
@@ -2521,7 +2521,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Function GetConditionInfoPrepare(ByRef pFrm As ZALVANO020F010,
                                           ByRef dtSelect As DataTable) As ConditionInfo_Prepare
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促準備：画面等の条件情報取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：画面等の条件情報取得 Start")
 
         'ローカル変数初期化
         GetConditionInfoPrepare = New ConditionInfo_Prepare
@@ -2580,7 +2580,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Private Function SetInfoPrepare(ByRef pFrm As ZALVANO020F010,
                                     ByVal dtFrom As DataTable) As DataTable
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "返却督促準備：追加列情報付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：追加列情報付与 Start")
 
         Dim dtToReport As DataTable = Nothing
 
@@ -2645,7 +2645,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Public Sub DelWorkTbl(pFrm As ZALVANO020F010)
         Dim cliDB As clsDB                       'DBクライアント
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "ワークテーブル削除 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "ワークテーブル削除 Start")
 
         Try
 
@@ -2737,7 +2737,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <returns>ソート済みデータテーブル</returns>
     ''' <remarks></remarks>
     Private Function GetSortedData(ByRef pFrm As ZALVANO020F010, pDtFrom As DataTable, pSort As String) As DataTable
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "データテーブルのソート Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "データテーブルのソート Start")
 
         Dim dv As DataView
         Dim recvRow As DataRowView
@@ -2775,7 +2775,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <param name="pFrm">呼び出し元画面オブジェクト</param>
     ''' <remarks></remarks>
     Public Function GetDpmNm(ByVal pFrm As ZALVANO020F010) As String
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "部署名取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "部署名取得 Start")
 
         Dim clsHspName As BRIVIVEL.clsXTM_HSPNAME
 
@@ -2807,7 +2807,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintSettingExcel(ByVal pFrm As ZALVANO020F010, ByVal pPrtId As String, ByRef pFilePath As String,
                                          Optional pChkAddShtNm As String = Nothing) As BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "Excel用印刷設定情報の取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "Excel用印刷設定情報の取得 Start")
 
         Dim clsSetExcel As BRIVIVEL.clsXTM_PRINTSETTING_EXCEL        'EXCELF印刷設定マスタデータクラスのクラス変数宣言
         Dim excelFunc As BRIVIVEL.clsExcelFunc = Nothing             'EXCELF関連処理クラス変数宣言
@@ -2872,7 +2872,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' pDtData. It then runs the macro and prints or shows the book, depending on
         ' pRunMacroMode and pPrintFlg. It returns True whenever it returns; failures arrive as
         ' exceptions.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "Excel出力 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "Excel出力 Start")
 
         exePutExcel = False
 
@@ -3185,7 +3185,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                           ByVal To_Y As Integer,
                           ByVal pPutStartRow As Integer,
                           ByVal strFormat As String)
-        pFrm.log(TELREMEX.clsSysMst.logLevel.CST_LOG_LEVEL_DEBUG, , "Excel書式設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "Excel書式設定 Start")
 
         Dim retStr As String = Nothing
 

@@ -161,7 +161,7 @@ Public NotInheritable Class clsZALVANO020F020
                                  ByVal eConditonExeMode As ZALVANO020F020.Enum_SrchExeMode,
                                  ByVal eSelType As clsZALVANO020F020.Enum_SelType) As String
 
-        pFrm.log(clsSysMst.logLevel.Debug, "SetDetailSql", "条件検索ＳＱＬ作成 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetDetailSql", "条件検索ＳＱＬ作成 Start")
 
         Try
             Dim stbSql As New System.Text.StringBuilder(0)
@@ -210,7 +210,7 @@ Public NotInheritable Class clsZALVANO020F020
                                       ByVal eConditonExeMode As ZALVANO020F020.Enum_SrchExeMode,
                                       ByVal eSelType As clsZALVANO020F020.Enum_SelType) As Hashtable
 
-        pFrm.log(clsSysMst.logLevel.Debug, "SetDetailSqlByTbl", "対象テーブル別条件検索ＳＱＬ作成 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetDetailSqlByTbl", "対象テーブル別条件検索ＳＱＬ作成 Start")
 
         Try
 
@@ -647,7 +647,7 @@ Public NotInheritable Class clsZALVANO020F020
                                    ByVal eConditonExeMode As ZALVANO020F020.Enum_SrchExeMode,
                                    ByVal eSelType As clsZALVANO020F020.Enum_SelType)
 
-        pFrm.log(clsSysMst.logLevel.Debug, "SetDetailParameters", "条件検索パラメータ作成 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetDetailParameters", "条件検索パラメータ作成 Start")
 
         Try
             Dim stbSql As New System.Text.StringBuilder(0)
@@ -739,7 +739,7 @@ Public NotInheritable Class clsZALVANO020F020
                                  ByRef frmCondition As ZALVANO020F020,
                                  ByVal eSelType As clsZALVANO020F020.Enum_SelType)
 
-        pFrm.log(clsSysMst.logLevel.Debug, "SetConditionInfo", "条件値を設定 Start")
+        pFrm.log(clsSysMst.logLevel.DBG, "SetConditionInfo", "条件値を設定 Start")
         Try
 
             'SQL文を連結する前の条件情報を格納する
@@ -798,7 +798,7 @@ Public NotInheritable Class clsZALVANO020F020
                         ' The cut-off is now minus N days. For example, N = 30 gives the day 30
                         ' days before today in yyyy/MM/dd, and the format drops the time of day.
                         BeginDT = CType(DateAdd(DateInterval.Day, CType(.nud004ZALVANO020F020.Text, Integer) * (-1), Now()), Date)
-                        pOrdConditionInfo.Add(.chk003ZALVANO020F020.Name, New CtlValues("ELAPSED_DAYS", "@ELAPSED_DAYS", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.SingleValue, BeginDT.ToString("yyyy/MM/dd")))
+                        pOrdConditionInfo.Add(.chk003ZALVANO020F020.Name, New CtlValues("ELAPSED_DAYS", "@ELAPSED_DAYS", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.SingleValue, BeginDT.ToString("yyyy/MM/dd")))
                     End If
 
                 End If
@@ -806,7 +806,7 @@ Public NotInheritable Class clsZALVANO020F020
                 If CheckPageList.Contains(.tpg007ZALVANO020F020.Name) Then
                     '患者番号
                     If .chk008ZALVANO020F020.Checked Then
-                        pOrdConditionInfo.Add(.chk008ZALVANO020F020.Name, New CtlValues("@B_PATIENT_NO", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, .msk009ZALVANO020F020.Text))
+                        pOrdConditionInfo.Add(.chk008ZALVANO020F020.Name, New CtlValues("@B_PATIENT_NO", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, .msk009ZALVANO020F020.Text))
                     End If
 
                     '患者氏名
@@ -815,12 +815,12 @@ Public NotInheritable Class clsZALVANO020F020
                         ' value of @B_RDO_PATIENT_KNM and chooses where the wildcard goes in
                         ' SetDetailParameters.
                         pOrdConditionInfo.Add(.chk010ZALVANO020F020.Name,
-                            New CtlValues("@B_PATIENT_KNM", "@B_RDO_PATIENT_KNM", clsDB.Enum_dbType.DBstr, Enum_CtlValueType.PluralValue_BroadMatch, .txt011ZALVANO020F020.Text, CType(.lik012ZALVANO020F020.MatchingCriteria, Int32).ToString))
+                            New CtlValues("@B_PATIENT_KNM", "@B_RDO_PATIENT_KNM", clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.PluralValue_BroadMatch, .txt011ZALVANO020F020.Text, CType(.lik012ZALVANO020F020.MatchingCriteria, Int32).ToString))
                     End If
 
                     '性別
                     If .chk013ZALVANO020F020.Checked Then
-                        pOrdConditionInfo.Add(.chk013ZALVANO020F020.Name, New CtlValues("@B_GENDER_CD", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, .cmb014ZALVANO020F020.Text))
+                        pOrdConditionInfo.Add(.chk013ZALVANO020F020.Name, New CtlValues("@B_GENDER_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, .cmb014ZALVANO020F020.Text))
                     End If
 
                     '初回入院日、を抽出条件情報に追加
@@ -830,19 +830,19 @@ Public NotInheritable Class clsZALVANO020F020
                         ' empty element is what selects the one-sided or IS NULL forms in
                         ' SetDetailSqlByTbl.
                         StringDateArray = cliCom.getFromToValue(.dte017ZALVANO020F020.Text, .dte019ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk016ZALVANO020F020.Name, New CtlValues("@B_FIRSTHSPVST_DTFROM", "@B_FIRSTHSPVST_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk016ZALVANO020F020.Name, New CtlValues("@B_FIRSTHSPVST_DTFROM", "@B_FIRSTHSPVST_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
                     '最終退院日、を抽出条件情報に追加
                     If .chk020ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte021ZALVANO020F020.Text, .dte023ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk020ZALVANO020F020.Name, New CtlValues("@B_LASTLEFTHSP_DTFROM", "@B_LASTLEFTHSP_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk020ZALVANO020F020.Name, New CtlValues("@B_LASTLEFTHSP_DTFROM", "@B_LASTLEFTHSP_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
                     '最終診察日、を抽出条件情報に追加
                     If .chk024ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte025ZALVANO020F020.Text, .dte027ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk024ZALVANO020F020.Name, New CtlValues("@B_LASTHSPVST_DTFROM", "@B_LASTHSPVST_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk024ZALVANO020F020.Name, New CtlValues("@B_LASTHSPVST_DTFROM", "@B_LASTHSPVST_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
                 End If
@@ -854,34 +854,34 @@ Public NotInheritable Class clsZALVANO020F020
                         strDBparam = "@HSP_BYOREKI_NO"
                         strSelValue = .msk030ZALVANO020F020.Text
 
-                        pOrdConditionInfo.Add(.chk029ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, strSelValue))
+                        pOrdConditionInfo.Add(.chk029ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, strSelValue))
                     End If
 
                     '病棟
                     If .chk031ZALVANO020F020.Checked Then
                         strDBparam = "@HSP_WARD_CD"
                         hspSelValue = .cmb032ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk031ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, hspSelValue))
+                        pOrdConditionInfo.Add(.chk031ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, hspSelValue))
                     End If
 
                     '診療科
                     If .chk034ZALVANO020F020.Checked Then
                         strDBparam = "@HSP_DEPT_CD"
                         hspSelValue = .cmb035ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk034ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, hspSelValue))
+                        pOrdConditionInfo.Add(.chk034ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, hspSelValue))
 
                     End If
                     '主治医
                     If .chk037ZALVANO020F020.Checked Then
                         strDBparam = "@HSP_DOCTOR_CD"
                         hspSelValue = .cmb039ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk037ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, hspSelValue))
+                        pOrdConditionInfo.Add(.chk037ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, hspSelValue))
 
                     End If
                     '入院日
                     If .chk041ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte042ZALVANO020F020.Text, .dte044ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk041ZALVANO020F020.Name, New CtlValues("@HSP_OUT_HSP_DTFROM", "@HSP_OUT_HSP_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk041ZALVANO020F020.Name, New CtlValues("@HSP_OUT_HSP_DTFROM", "@HSP_OUT_HSP_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
 
 
                     End If
@@ -895,34 +895,34 @@ Public NotInheritable Class clsZALVANO020F020
                         strDBparam = "@CH_BYOREKI_NO"
                         strSelValue = .msk047ZALVANO020F020.Text
 
-                        pOrdConditionInfo.Add(.chk046ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, strSelValue))
+                        pOrdConditionInfo.Add(.chk046ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, strSelValue))
                     End If
 
                     '病棟
                     If .chk048ZALVANO020F020.Checked Then
                         strDBparam = "@CH_WARD_CD"
                         strSelValue = .cmb049ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk048ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, strSelValue))
+                        pOrdConditionInfo.Add(.chk048ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, strSelValue))
 
                     End If
                     '診療科
                     If .chk051ZALVANO020F020.Checked Then
                         strDBparam = "@CH_DEPT_CD"
                         strSelValue = .cmb052ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk051ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, strSelValue))
+                        pOrdConditionInfo.Add(.chk051ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, strSelValue))
 
                     End If
                     '主治医
                     If .chk054ZALVANO020F020.Checked Then
                         strDBparam = "@CH_DOCTOR_CD"
                         strSelValue = .cmb056ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk054ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, strSelValue))
+                        pOrdConditionInfo.Add(.chk054ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, strSelValue))
 
                     End If
                     '退院日、
                     If .chk058ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte059ZALVANO020F020.Text, .dte061ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk058ZALVANO020F020.Name, New CtlValues("@CH_END_DTFROM", "@CH_END_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk058ZALVANO020F020.Name, New CtlValues("@CH_END_DTFROM", "@CH_END_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
                 End If
@@ -939,24 +939,24 @@ Public NotInheritable Class clsZALVANO020F020
                     ' calendar day three years back. DateAdd moves 29 February to 28 February when
                     ' the target year is not a leap year.
                     BeginDT = CType(DateAdd(DateInterval.Year, CType(.nud064ZALVANO020F020.Text, Integer) * (-1), Now), Date)
-                    pOrdConditionInfo.Add(.nud064ZALVANO020F020.Name, New CtlValues("@MAX_LEFTHSP_DT", String.Empty, clsDB.Enum_dbType.DBdate, Enum_CtlValueType.SingleValue, BeginDT.ToString("yyyy/MM/dd")))
+                    pOrdConditionInfo.Add(.nud064ZALVANO020F020.Name, New CtlValues("@MAX_LEFTHSP_DT", String.Empty, clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.SingleValue, BeginDT.ToString("yyyy/MM/dd")))
                 End If
 
                 '⑦貸出情報
                 If CheckPageList.Contains(.tpg066ZALVANO020F020.Name) Then
                     If .chk067ZALVANO020F020.Checked Then
-                        pOrdConditionInfo.Add(.chk067ZALVANO020F020.Name, New CtlValues("@L_LENDITEM_CD", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, .cmb068ZALVANO020F020.Text))
+                        pOrdConditionInfo.Add(.chk067ZALVANO020F020.Name, New CtlValues("@L_LENDITEM_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, .cmb068ZALVANO020F020.Text))
                     End If
 
                     '伝票番号
                     If .chk070ZALVANO020F020.Checked Then
-                        pOrdConditionInfo.Add(.chk070ZALVANO020F020.Name, New CtlValues("@L_SLIP_CD", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, .msk071ZALVANO020F020.Text))
+                        pOrdConditionInfo.Add(.chk070ZALVANO020F020.Name, New CtlValues("@L_SLIP_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, .msk071ZALVANO020F020.Text))
                     End If
 
                     '受出月日
                     If .chk072ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte073ZALVANO020F020.Text, .dte075ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk072ZALVANO020F020.Name, New CtlValues("@L_ISSUE_DTFROM", "@L_ISSUE_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk072ZALVANO020F020.Name, New CtlValues("@L_ISSUE_DTFROM", "@L_ISSUE_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
                     '借受者区分
@@ -970,7 +970,7 @@ Public NotInheritable Class clsZALVANO020F020
                             strSelValue = "1"
                         End If
                         'クエリーパラメータに渡す項目
-                        pOrdConditionInfo.Add(.chk076ZALVANO020F020.Name, New CtlValues("@L_BORROWER_DIV", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.PluralValue_NotMatch, .cmb077ZALVANO020F020.Text, strSelValue))
+                        pOrdConditionInfo.Add(.chk076ZALVANO020F020.Name, New CtlValues("@L_BORROWER_DIV", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.PluralValue_NotMatch, .cmb077ZALVANO020F020.Text, strSelValue))
                     End If
 
                     '借用目的
@@ -981,7 +981,7 @@ Public NotInheritable Class clsZALVANO020F020
                         Else
                             strSelValue = "1"
                         End If
-                        pOrdConditionInfo.Add(.chk080ZALVANO020F020.Name, New CtlValues("@L_LENDAIM_CD", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.PluralValue_NotMatch, .cmb081ZALVANO020F020.Text, strSelValue))
+                        pOrdConditionInfo.Add(.chk080ZALVANO020F020.Name, New CtlValues("@L_LENDAIM_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.PluralValue_NotMatch, .cmb081ZALVANO020F020.Text, strSelValue))
                     End If
 
                     'ロケーション記号
@@ -992,19 +992,19 @@ Public NotInheritable Class clsZALVANO020F020
                         Else
                             strSelValue = "1"
                         End If
-                        pOrdConditionInfo.Add(.chk084ZALVANO020F020.Name, New CtlValues("@L_LCT_CD", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.PluralValue_NotMatch, .cmb085ZALVANO020F020.Text, strSelValue))
+                        pOrdConditionInfo.Add(.chk084ZALVANO020F020.Name, New CtlValues("@L_LCT_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.PluralValue_NotMatch, .cmb085ZALVANO020F020.Text, strSelValue))
                     End If
 
                     '貸出期間(過去分も)
                     If .chk088ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte089ZALVANO020F020.Text, .dte091ZALVANO020F020.Text)
-                        pOrdConditionInfo.Add(.chk088ZALVANO020F020.Name, New CtlValues("@L_EXPECTBACK_DTFROM", "@L_EXPECTBACK_DTTO", clsDB.Enum_dbType.DBdate, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
+                        pOrdConditionInfo.Add(.chk088ZALVANO020F020.Name, New CtlValues("@L_EXPECTBACK_DTFROM", "@L_EXPECTBACK_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
                     '借受者コード
                     If .chk092ZALVANO020F020.Checked Then
                         hspSelValue = .cmb094ZALVANO020F020.Text
-                        pOrdConditionInfo.Add(.chk092ZALVANO020F020.Name, New CtlValues("@L_BORROWER_CD", String.Empty, clsDB.Enum_dbType.DBstr, Enum_CtlValueType.SingleValue, hspSelValue))
+                        pOrdConditionInfo.Add(.chk092ZALVANO020F020.Name, New CtlValues("@L_BORROWER_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, hspSelValue))
                     End If
                 End If
             End With

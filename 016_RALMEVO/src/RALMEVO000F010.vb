@@ -58,7 +58,7 @@ Public Class RALMEVO000F010
     ''' 終了ボタンクリック処理
     ''' </summary>
     Private Sub btn004RALMEVO000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004RALMEVO000F010.Click
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "終了ボタンクリックイベント start")
 
         Try
@@ -82,7 +82,7 @@ Public Class RALMEVO000F010
     ''' 終了ボタンクリック時の処理
     ''' </summary>
     Protected Overridable Sub EndProc()
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "終了処理 Start")
         ' Validation is turned off before Close so that a failing Validating handler on the
         ' focused control cannot cancel the close.
@@ -102,7 +102,7 @@ Public Class RALMEVO000F010
     ''' </summary>
     ''' <returns>True = 閉じる画面を閉じる</returns>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "Ｆ１２キー押下 Start")
 
         Try

@@ -1,6 +1,6 @@
 Imports BRIVIVEL.clsComFnc
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Partial Public Class RALMEVO010F010
     Inherits RALMEVO000F010
@@ -53,7 +53,7 @@ Partial Public Class RALMEVO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub RALMEVO010F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームを開くイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームを開くイベント Start")
 
         Dim userData As BRIVIVEL.clsXTM_USER
         Try
@@ -268,7 +268,7 @@ Partial Public Class RALMEVO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub RALMEVO010F010_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
 
         Try
 
@@ -377,7 +377,7 @@ Partial Public Class RALMEVO010F010
     ''' <param name="e" >System.Windows.Forms.FormClosingEventArgs</param>
     ''' <remarks></remarks>
     Private Sub RALMEVO010F010_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクローズ Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームクローズ Start")
         Try
             ' Values are saved only when neither the cancel flag nor the exclusive flag is set.
             If Not Me.cancelFlg AndAlso Not Me.pbExclusive Then
@@ -424,7 +424,7 @@ Partial Public Class RALMEVO010F010
     Private Sub btn005RALMEVO000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         btn005RALMEVO000F010.Click
 
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "連携開始ボタンクリックイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "連携開始ボタンクリックイベント Start")
 
         Try
 
@@ -449,7 +449,7 @@ Partial Public Class RALMEVO010F010
     Private Sub chk120RALMEVO010F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles chk120RALMEVO010F010.CheckedChanged
 
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "医療費チェックボックスチェンジイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "医療費チェックボックスチェンジイベント Start")
         Try
             ' The start button is unavailable while the visible medical cost box is checked. That
             ' import runs only through its own button. A hidden box never blocks the start button.
@@ -474,7 +474,7 @@ Partial Public Class RALMEVO010F010
     ''' <param name="e">EventArgs</param>
     ''' <remarks></remarks>
     Private Sub btn128RALMEVO010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn128RALMEVO010F010.Click
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "医療費取込ボタンクリックイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "医療費取込ボタンクリックイベント Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -554,7 +554,7 @@ Partial Public Class RALMEVO010F010
 #End Region
 
     Private Sub btn129RALMEVO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn129RALMEVO010F010.Click
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "医療費更新ボタンクリックイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "医療費更新ボタンクリックイベント Start")
 
         Try
             ralmevo010F020open()
@@ -572,7 +572,7 @@ Partial Public Class RALMEVO010F010
     ''' <remarks></remarks>
     Private Sub btn001RALMEVO010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn001RALMEVO010F010.Click
 
-        Call log(logLevel.Info, System.Reflection.MethodBase.GetCurrentMethod.Name, "貸出取込ボタンクリックイベント Start")
+        Call log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "貸出取込ボタンクリックイベント Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor

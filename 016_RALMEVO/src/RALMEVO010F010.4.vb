@@ -1,15 +1,15 @@
 Imports System.IO
 Imports System.Reflection
 Imports TELREMEX
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 Imports XCM.clsDef
-Imports XCM.clsSysMst
-Imports XCM.datEnv
-Imports XCM.clsMSG
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.datEnv
+Imports TELREMEX.clsMSG
 Imports XCM.clsLANG
-Imports XCM.clsExcel
+Imports BRIVIVEL.clsExcel
 Imports XCM.clsXml
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Partial Public Class RALMEVO010F010
     Inherits RALMEVO000F010
 
@@ -22,7 +22,7 @@ Partial Public Class RALMEVO010F010
     ''' <remarks></remarks>
     Private Sub printBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(clsSysMst.logLevel.info, MethodBase.GetCurrentMethod().Name, "印刷ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod().Name, "印刷ボタンクリック Start")
 
         Dim btn As Button = Nothing
         Dim rep As RALMEVO010R000 = Nothing
@@ -102,7 +102,7 @@ Partial Public Class RALMEVO010F010
     ''' <remarks></remarks>
     Private Sub previewBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(clsSysMst.logLevel.info, MethodBase.GetCurrentMethod().Name, "プレビューボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod().Name, "プレビューボタンクリック Start")
 
         Dim btn As Button = Nothing
         Dim rep As RALMEVO010R000 = Nothing
@@ -175,7 +175,7 @@ Partial Public Class RALMEVO010F010
     ''' <remarks></remarks>
     Private Sub openFileBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        log(clsSysMst.logLevel.info, MethodBase.GetCurrentMethod().Name, "ファイルダイアログクリックイベント Start")
+        log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod().Name, "ファイルダイアログクリックイベント Start")
 
         Dim btn As Button = Nothing
 
@@ -226,7 +226,7 @@ Partial Public Class RALMEVO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setBtnImage()
-        log(clsSysMst.logLevel.debug, MethodBase.GetCurrentMethod().Name, "ボタンイメージ設定 Start")
+        log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod().Name, "ボタンイメージ設定 Start")
 
         Dim bmp As clsBmp
 
@@ -254,7 +254,7 @@ Partial Public Class RALMEVO010F010
     ''' <remarks></remarks>
     Private Sub setCsvFilePath(ByVal txtBox As TextBox)
 
-        log(clsSysMst.logLevel.debug, MethodBase.GetCurrentMethod().Name, "ファイルダイアログ Start")
+        log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod().Name, "ファイルダイアログ Start")
 
         Try
             ' The dialog offers the CSV filter first and then all files.
@@ -272,7 +272,7 @@ Partial Public Class RALMEVO010F010
     ''' <remarks></remarks>
     Private Sub runProc()
 
-        log(clsSysMst.logLevel.debug, MethodBase.GetCurrentMethod().Name, "連携開始 Start")
+        log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod().Name, "連携開始 Start")
 
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor

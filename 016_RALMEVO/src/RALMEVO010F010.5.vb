@@ -19,7 +19,7 @@ Partial Public Class RALMEVO010F010
     ''' </summary>
     Private Function chkInput() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入力チェック Start")
 
         '----------------------------
         '▽入力チェック
@@ -142,7 +142,7 @@ Partial Public Class RALMEVO010F010
 
         ' Applies the same rules as chkInput to the medical cost target alone. No search-pattern
         ' path is accepted here, so the file must exist as typed.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入力チェック(医療費取込) Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入力チェック(医療費取込) Start")
 
         '----------------------------
         '▽入力チェック
@@ -193,7 +193,7 @@ Partial Public Class RALMEVO010F010
 
         ' The loan file and the return file are checked independently. At least one must be
         ' ticked, and each ticked one needs an existing file.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入力チェック(貸出取込) Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "入力チェック(貸出取込) Start")
 
         Try
             '【指定された項目・および連携対象が選択されているかチェック】-------------------------------------
@@ -263,7 +263,7 @@ Partial Public Class RALMEVO010F010
         ' Updates the count labels of the import named by pSMode. pSlightErrCnt and pNameChangeCnt
         ' are shown only for renkei_SYORI_NORMAL and renkei_JYUKENHAN_ICHIRAN_KESSEKI. Other modes
         ' ignore them, and a mode not listed changes nothing.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "カウンター更新 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "カウンター更新 Start")
 
         'フォーム更新＆DoEvents
         If rCnt Mod 1000 = 0 Then
@@ -420,7 +420,7 @@ Partial Public Class RALMEVO010F010
 
         ' Opens RALMEVO020F010 through nextForm. Errors go to ErrorProc rather than to the caller, and
         ' the cursor is always restored.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "医療費更新画面起動 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "医療費更新画面起動 Start")
 
         Dim w_formRALMEVO010F020 As RALMEVO020F010 = Nothing
         Try
@@ -447,7 +447,7 @@ Partial Public Class RALMEVO010F010
     ''' </summary>
     Protected Function getCsvCnt(ByVal fileNames() As String) As Integer
 
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "複数CSVファイル行数カウント Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "複数CSVファイル行数カウント Start")
 
         Try
             Dim w_retCnt As Integer = 0
@@ -473,7 +473,7 @@ Partial Public Class RALMEVO010F010
         ' Counts records as TextFieldParser reads them, not physical lines: a quoted field
         ' spanning lines counts once, and blank lines are skipped. A header row, if present, is
         ' counted. A malformed line makes ReadFields throw, and the error is rethrown.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "CSV行数カウント Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "CSV行数カウント Start")
 
         Try
             Dim w_retCnt As Integer = 0
@@ -507,7 +507,7 @@ Partial Public Class RALMEVO010F010
         ' Backs up filePath into BackUp\<prefix><yyyyMMddHHmmss> next to it, then prunes that
         ' kind's oldest folders beyond the count set in the environment master. kind 0 uses
         ' RenkeiBackup, kind 1 uses ReHiyoBackup, and any other value uses an empty prefix.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "ファイル移動 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "ファイル移動 Start")
 
         Try
             '移動先の指定をします
@@ -577,7 +577,7 @@ Partial Public Class RALMEVO010F010
 
         ' Marks this screen and its owner as cancelled, then closes through EndProc. EndProc runs
         ' from Finally, so it runs even if marking fails.
-        log(clsSysMst.logLevel.DEBUG_Renamed, System.Reflection.MethodInfo.GetCurrentMethod().Name, "画面開設中止 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodInfo.GetCurrentMethod().Name, "画面開設中止 Start")
 
         Try
             cancelFlg = True

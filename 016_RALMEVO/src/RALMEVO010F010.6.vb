@@ -8,7 +8,7 @@ Partial Public Class RALMEVO010F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub getCode()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "コードを処理前に読込 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "コードを処理前に読込 Start")
         Try
             ' Without this Clear, a second load would throw ArgumentException on the first
             ' fixCode.Add, because Dictionary.Add rejects an existing key.
@@ -489,7 +489,7 @@ Partial Public Class RALMEVO010F010
     ''' <returns>True:含まれる False:含まれない</returns>
     ''' <remarks></remarks>
     Public Function fixCodeContainsCode(eCode As Enum_CODE, code As String) As Boolean
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "固定コードに一致するコードに含まれるか判定 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "固定コードに一致するコードに含まれるか判定 Start")
         Try
             ' An empty code would become "@@", and that appears at every join between two entries.
             ' For example, "@3@@31@" contains "@@" at index 2, so an empty input would wrongly be

@@ -34,7 +34,7 @@ Public Class RALMEVO010R110
     ''' <param name="pDb">DBオブジェクト</param>
     ''' <returns>True:データあり、False:なし</returns>
     Protected Overrides Function getWorkData(pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getWorkData", _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getWorkData", _
          CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
         Try
             ' Stays False if neither pOkPrint nor pErrprint is set. In that case no query runs
@@ -116,7 +116,7 @@ Public Class RALMEVO010R120
     ''' <param name="pDb">DBオブジェクト</param>
     ''' <returns>True:データあり、False:なし</returns>
     Protected Overrides Function getWorkData(pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getWorkData", CST_LOG_PRODUCT, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getWorkData", CST_LOG_PRODUCT, _
                 CST_LOG_CLASS, "ワークデータ確認 START")
         Try
             ' Stays False if neither print option is set, and no query runs.

@@ -72,7 +72,7 @@ Public MustInherit Class RALMEVO010R000
         ' False with no message. Next the header row is replaced. Then work data is checked, and
         ' if there is none, E0003 is shown and False is returned. Last comes printing. Exceptions
         ' are rethrown unchanged.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "exeReport", CST_LOG_PRODUCT, CST_LOG_CLASS, "印刷・プレビュー処理 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "exeReport", CST_LOG_PRODUCT, CST_LOG_CLASS, "印刷・プレビュー処理 START")
 
         Dim acSetAdp As BRIVIVEL.clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim cmnAcSet As BRIVIVEL.clsCom = Nothing
@@ -133,7 +133,7 @@ Public MustInherit Class RALMEVO010R000
     ''' ヘッダー情報の設定
     ''' </summary>
     Protected Overridable Function getHeaderData() As BRIVIVEL.datHeader
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHedderData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ヘッダ情報編集 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHedderData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ヘッダ情報編集 START")
 
         Dim ret As BRIVIVEL.datHeader = Nothing
 
@@ -178,7 +178,7 @@ Public Class RALMEVO010R010
     ''' parameter value changes. With no flag set, the result is False and exeReport shows E0003.
     ''' </summary>
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -242,7 +242,7 @@ Public NotInheritable Class RALMEVO010R020
     ''' although the flag is still written to the header.
     ''' </summary>
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -292,7 +292,7 @@ Public Class RALMEVO010R030
     End Sub
 
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -342,7 +342,7 @@ Public Class RALMEVO010R040
     End Sub
 
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -392,7 +392,7 @@ Public Class RALMEVO010R050
     End Sub
 
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -442,7 +442,7 @@ Public Class RALMEVO010R060
     End Sub
 
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -491,7 +491,7 @@ Public Class RALMEVO010R070
     End Sub
 
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -543,7 +543,7 @@ Public Class RALMEVO010R080
     ''' Like RALMEVO010R010, this checks all three ERR_FLG values 0, 1 and 2.
     ''' </summary>
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -611,7 +611,7 @@ Public NotInheritable Class RALMEVO010R090
     ''' ヘッダー情報の設定
     ''' </summary>
     Protected Overrides Function getHeaderData() As BRIVIVEL.datHeader
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHedderData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ヘッダ情報編集 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getHedderData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ヘッダ情報編集 START")
 
         Dim ret As BRIVIVEL.datHeader = Nothing
 
@@ -634,7 +634,7 @@ Public NotInheritable Class RALMEVO010R090
     ''' pDerimi.
     ''' </summary>
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 
@@ -673,7 +673,7 @@ Public Class RALMEVO010R100
     End Sub
 
     Protected Overrides Function getWorkData(ByVal pDb As TELREMEX.clsDB) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType().Assembly.GetName.Name, Me.GetType().Name, "getWorkData", CST_LOG_PRODUCT, CST_LOG_CLASS, "ワークデータ確認 START")
 
         Dim ret As Boolean = False
 

@@ -174,7 +174,7 @@ Partial Public Class RALMEVO010F010
         ' off. A later call with True re-enables only those names, so controls that were already
         ' disabled stay disabled. Calling with True before any Form-level disable leaves every
         ' control unchanged.
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod().Name, "コントロールのEnabledプロパティ設定 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "コントロールのEnabledプロパティ設定 Start")
 
         Try
             'Formの場合は、変更対象コントロール登録用配列の初期化
@@ -239,7 +239,7 @@ Partial Public Class RALMEVO010F010
         ' F7 follows btn005RALMEVO000F010. While that button is disabled the key does nothing, so
         ' disabling the screen through setEnabled also blocks the shortcut. True is returned in
         ' both cases.
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下処理 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下処理 Start")
         Try
             'ボタンの状態を判定する
             If btn005RALMEVO000F010.Enabled = False Then

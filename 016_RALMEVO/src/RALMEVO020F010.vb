@@ -29,7 +29,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub RALMEVO020F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "フォームロード START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "フォームロード START")
 
         Try
             '再描画
@@ -50,7 +50,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub RALMEVO020F010_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "フォーム表示 START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "フォーム表示 START")
 
         Try
             '開始と終了の初期値設定
@@ -94,7 +94,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub RALMEVO020F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "フォーム終了 START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "フォーム終了 START")
 
         Try
             ' The owner is cast to frmBase, so this form must be opened with an frmBase owner.
@@ -126,7 +126,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn005RALMEVO000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005RALMEVO000F010.Click
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "実行ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "実行ボタンクリック START")
 
         Try
             '処理実行
@@ -144,7 +144,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdo003RALMEVO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo003RALMEVO020F010.CheckedChanged
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "ラジオボタンチェック START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "ラジオボタンチェック START")
 
         Try
 
@@ -165,7 +165,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdo007RALMEVO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo007RALMEVO020F010.CheckedChanged
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "ラジオボタンチェック START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "ラジオボタンチェック START")
 
         Try
             If Not CType(sender, BT_RadioButton).Checked Then Return
@@ -183,7 +183,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdo009RALMEVO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo009RALMEVO020F010.CheckedChanged
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "ラジオボタンチェック START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "ラジオボタンチェック START")
 
         Try
             If Not CType(sender, BT_RadioButton).Checked Then Return
@@ -203,7 +203,7 @@ Partial Public Class RALMEVO020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setCtlStatus()
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "ラジオボタン変更時のコントロールのEnabled設定 START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "ラジオボタン変更時のコントロールのEnabled設定 START")
 
         Try
             'データ取込日
@@ -233,7 +233,7 @@ Partial Public Class RALMEVO020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub CancelProc()
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "画面開設中止")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "画面開設中止")
 
         Try
             '呼元フォームのキャンセルフラグを設定
@@ -261,7 +261,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns>True=正常 False=エラー</returns>
     ''' <remarks></remarks>
     Private Function chkInput() As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "入力データチェック")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "入力データチェック")
 
         Try
 
@@ -327,7 +327,7 @@ Partial Public Class RALMEVO020F010
     '''         ワーク格納情報を更新した後、ワーク削除してしまう為、処理件数のカウントを逆にした。
     ''' </history>
     Private Sub runProc()
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費更新処理")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費更新処理")
 
         Try
 
@@ -363,7 +363,7 @@ Partial Public Class RALMEVO020F010
                     Try
 
                         '[Transaction Start]
-                        db.ctlTran(clsDB.ctlTranCT.START, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                         Dim pCount As Integer = 0
                         '2016/08/24PG-16-014 #7716
@@ -378,14 +378,14 @@ Partial Public Class RALMEVO020F010
 
                             '医療費内訳と入退院歴の関連付け
                             If Not detailRelation(db, pNo) Then
-                                db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 Return
                             End If
                         Next
 
                         '関連付けの行わなかった（退院歴のない）レコードを抽出し削除。
                         If Not delDetailDataNoRel(db) Then
-                            db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             Return
                         End If
 
@@ -396,20 +396,20 @@ Partial Public Class RALMEVO020F010
                         ' Old totals for the affected stays are deleted before calcMedCost inserts
                         ' new ones. Without this, the old rows would stay beside the new rows.
                         If Not delMedCosPre(db) Then
-                            db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             Return
                         End If
 
                         Me.showMsgBar("I0020", frmBase.Enum_MsgIcon.None, New String() {"医療費情報", Nothing})
                         Me.sst001frmBase.Refresh()
                         If Not calcMedCost(db) Then
-                            db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             Return
                         End If
 
                         '医療費削除
                         If Not delMedCostZero(db) Then
-                            db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             Return
                         End If
 
@@ -419,13 +419,13 @@ Partial Public Class RALMEVO020F010
                         ' Runs last because it reads the LORRIRIA_MED_COST rows and, in transfer mode,
                         ' the LORRIRIA_CH totals written by the steps above.
                         If Not UpdateMedCost(db, totalMedCost) Then
-                            db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             Return
                         End If
 
 
                         '[Transaction Commit]
-                        db.ctlTran(clsDB.ctlTranCT.COMMIT, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         'ワーク削除
                         delWrk(db)
@@ -434,12 +434,12 @@ Partial Public Class RALMEVO020F010
                     Catch ex As SqlException
                         ' A SqlException is rolled back and reported here and goes no further. Any
                         ' other exception is rolled back and rethrown to the caller.
-                        If db.statTran() Then db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                        If db.statTran() Then db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         ErrorProc(ex, True)
                         Return
 
                     Catch
-                        If db.statTran() Then db.ctlTran(clsDB.ctlTranCT.ROLLBACK, False)
+                        If db.statTran() Then db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         Throw
 
                     Finally
@@ -477,7 +477,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getPatientList(ByVal pDb As clsDB) As List(Of String)
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "対象患者リスト作成")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "対象患者リスト作成")
 
         Dim lstPatientNo As List(Of String) = Nothing
 
@@ -568,7 +568,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="pDb"></param>
     ''' <remarks></remarks>
     Private Function setMTW_MED_COST_INFO(ByVal pDb As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "対象患者リスト作成")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "対象患者リスト作成")
 
         Dim cRecord As Integer = -1
 
@@ -706,7 +706,7 @@ Partial Public Class RALMEVO020F010
     '''         WHERE MTW_MED_COST_INFO.MED_COST_DATE < LORRIRIA_HSP.HSP_DT　AND 退院日 を除外
     ''' </history>
     Private Function detailRelation(ByVal pDb As clsDB, ByVal patientNo As String) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費明細の関連付け Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費明細の関連付け Start")
 
 #Region "処理概要"
         '処理概要
@@ -894,7 +894,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function delDetailDataNoRel(ByRef pDb As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "対象外の医療費明細ワーク削除 Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "対象外の医療費明細ワーク削除 Start")
 
         Dim cRecord As Integer = -1
 
@@ -934,7 +934,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function delMedCosPre(ByRef pDb As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費の削除 Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費の削除 Start")
 
         Dim cRecord As Integer = -1
 
@@ -1005,7 +1005,7 @@ Partial Public Class RALMEVO020F010
     '''         更新の前計算処理のタイミングをワーク格納前に修正
     ''' </history>
     Private Function calcMedCost(ByVal pDb As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費情報計算 Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費情報計算 Start")
 
         Dim cRecord As Integer = -1
 
@@ -1102,7 +1102,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function delMedCostZero(ByRef pDb As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費情報の削除（医療費無しのもの） Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費情報の削除（医療費無しのもの） Start")
 
         Dim cRecord As Integer = -1
 
@@ -1179,7 +1179,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function UpdateMedCost(ByRef pDb As clsDB, ByVal totalMedCost As String) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費合計、医療費数の更新 Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費合計、医療費数の更新 Start")
 
         Dim cRecord As Integer = -1
 
@@ -1371,7 +1371,7 @@ Partial Public Class RALMEVO020F010
     ''' <param name="pDb"></param>
     ''' <remarks></remarks>
     Private Function delWrk(ByRef pDb As clsDB) As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "ワークテーブルの削除 Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "ワークテーブルの削除 Start")
 
         Try
 
@@ -1400,7 +1400,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getTotalField() As String
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "医療費の合計フィールド文字列取得")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "医療費の合計フィールド文字列取得")
 
         Dim totalString As String = Nothing
 
@@ -1468,7 +1468,7 @@ Partial Public Class RALMEVO020F010
     ' 終了前の処理
     '-----------------------------------------------------------------------------------------------------
     Protected Overrides Sub EndProc()
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "終了処理 Start")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "終了処理 Start")
 
         Try
             'クロース - 本画面のフラグを設定
@@ -1486,7 +1486,7 @@ Partial Public Class RALMEVO020F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, MethodInfo.GetCurrentMethod.Name, "Ｆ７キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "Ｆ７キー押下処理 START")
 
         Try
             'No1. 更新

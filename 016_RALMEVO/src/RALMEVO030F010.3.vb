@@ -3,8 +3,8 @@ Imports System.Exception
 Imports System.String
 Imports TELREMEX
 Imports XCM.clsDefine
-Imports XCM.clsSysMst
-Imports XCM.clsCom
+Imports TELREMEX.clsSysMst
+Imports BRIVIVEL.clsCom
 
 Imports BRIVIVEL.clsCom
 
@@ -23,7 +23,7 @@ Partial Public Class RALMEVO030F010
 #End Region
 
     Private Sub RALMEVO030F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームを閉じるイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "フォームを閉じるイベント Start")
         Try
 
             ' While a job runs the close is cancelled, and the Finally block below skips all
@@ -81,7 +81,7 @@ Partial Public Class RALMEVO030F010
 
 #Region "ボタン（F5, 実行）押下処理"
     Private Sub btn005RALMEVO000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005RALMEVO000F010.Click
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "実行ボタンクリックイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "実行ボタンクリックイベント Start")
 
         Try
 
@@ -99,7 +99,7 @@ Partial Public Class RALMEVO030F010
     ''' for the print handlers below.
     ''' </summary>
     Private Sub openFileBtn_Click(sender As Object, e As EventArgs)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "ファイルダイアログクリックイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "ファイルダイアログクリックイベント Start")
 
         Dim btn As Button = Nothing
         Try
@@ -133,7 +133,7 @@ Partial Public Class RALMEVO030F010
 
 #Region "印刷ボタンクリック"
     Private Sub printBtn_Click(sender As Object, e As EventArgs)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "印刷ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "印刷ボタンクリック Start")
 
         Dim btn As Button = Nothing
         Dim clsPrint As RALMEVO010R000 = Nothing
@@ -183,7 +183,7 @@ Partial Public Class RALMEVO030F010
 
 #Region "印刷プレビューボタンクリック"
     Private Sub printPreviewBtn_Click(sender As Object, e As EventArgs)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "印刷プレビューボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "印刷プレビューボタンクリック Start")
 
         Dim btn As Button = Nothing
         Dim clsPrint As RALMEVO010R000 = Nothing
@@ -232,7 +232,7 @@ Partial Public Class RALMEVO030F010
 #Region "DSD.OZ.ST170-22⑩ 20121229 START"
 #Region "印刷ボタンクリック"
     Private Sub printChangeNameBtn_Click(sender As Object, e As EventArgs)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "氏名変更患者印刷ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "氏名変更患者印刷ボタンクリック Start")
 
         Dim btn As Button = Nothing
         Dim clsPrint As RALMEVO010R000 = Nothing
@@ -280,7 +280,7 @@ Partial Public Class RALMEVO030F010
 
 #Region "印刷プレビューボタンクリック"
     Private Sub printPreviewChangeNameBtn_Click(sender As Object, e As EventArgs)
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "氏名変更患者印刷プレビューボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "氏名変更患者印刷プレビューボタンクリック Start")
 
         Dim btn As Button = Nothing
         Dim clsPrint As RALMEVO010R000 = Nothing
@@ -329,7 +329,7 @@ Partial Public Class RALMEVO030F010
 #Region "SSP.R.154.1.008 20130607 Start"
     Private Sub dgv044RALMEVO030F010_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellClick
 
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルクリックイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルクリックイベント Start")
 
         Dim btn As Button = Nothing
         Try
@@ -409,7 +409,7 @@ Partial Public Class RALMEVO030F010
 #End Region
 
     Private Sub dgv044RALMEVO030F010_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellContentClick
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルコンテンツクリックイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルコンテンツクリックイベント Start")
 
         Try
             ' A quick second click raises CellContentDoubleClick rather than CellContentClick, so
@@ -424,7 +424,7 @@ Partial Public Class RALMEVO030F010
     End Sub
 
     Private Sub dgv044RALMEVO030F010_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellContentDoubleClick
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルコンテンツダブルクリックイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルコンテンツダブルクリックイベント Start")
 
         Try
             clickGridButton(CType(sender, TELREMEX.BT_DataGridView), e.RowIndex, e.ColumnIndex)
@@ -440,7 +440,7 @@ Partial Public Class RALMEVO030F010
     ''' row's selection.
     ''' </summary>
     Private Sub dgvRALMEVO030F010_EnabledChanged(sender As Object, e As EventArgs) Handles dgv044RALMEVO030F010.EnabledChanged
-        log(clsSysMst.logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用可／不可変更イベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用可／不可変更イベント Start")
 
         Try
 
@@ -504,7 +504,7 @@ Partial Public Class RALMEVO030F010
     ''' through EndProc.
     ''' </summary>
     Private Sub CancelProc()
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面開設中止 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "画面開設中止 Start")
 
         Try
             '中止フラグをセット

@@ -32,7 +32,7 @@ Public Class RALMEVO030R010
     '********************************************
     Protected Overrides Function getHeaderData() As datHeader
 
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG _
                             , Me.GetType().Assembly.GetName.Name _
                             , Me.GetType().Name _
                             , "getHedderData" _
@@ -74,7 +74,7 @@ Public Class RALMEVO030R010
     '********************************************
     Protected Overrides Function getWorkData(ByVal pDb As clsDB) As Boolean
 
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG _
                             , Me.GetType().Assembly.GetName.Name _
                             , Me.GetType().Name _
                             , "getWorkData" _

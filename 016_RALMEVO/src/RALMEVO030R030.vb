@@ -26,7 +26,7 @@ Public Class RALMEVO030R030
     '********************************************
     Protected Overrides Function getWorkData(ByVal pDb As clsDB) As Boolean
 
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG _
                             , Me.GetType().Assembly.GetName.Name _
                             , Me.GetType().Name _
                             , "getWorkData" _

@@ -371,7 +371,7 @@ Public Class clsThread
 
         Catch ex As Exception
             ' Exceptions never leave the worker thread. They are handed to the form's ErrorProc,
-            ' so srcForm must also be an XCM.frmBase.
+            ' so srcForm must also be an TELREMEX.frmBase.
             CType(srcForm, TELREMEX.frmBase).ErrorProc(ex, True)
         End Try
     End Sub

@@ -28,7 +28,7 @@ Partial Public Class clsRALMEVO_BT4
         ' real instances when a row is found, because every field is assigned on them. The method
         ' name in the log entry comes from reflection, so renaming the method changes the log
         ' text. Only the start is logged here.
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name,
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name,
                                 System.Reflection.MethodBase.GetCurrentMethod().Name,
                                 "システム連携", "連携共通",
                                 "科歴情報取得 Start")

@@ -1,7 +1,7 @@
 Imports TELREMEX
 Imports XCM.clsCommon
 Imports XCM.clsDBBase
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL
 
 Partial Public Class clsRALMEVO_BT4
@@ -26,7 +26,7 @@ Partial Public Class clsRALMEVO_BT4
                         ) As DataTable
 
         '2014/03/28 直接使われていないので、ログレベルを引き下げ--------------------------
-        logEx(logLevel.DebugLevel, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "科歴情報取得 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "科歴情報取得 Start")
         '--------------------------------------------------------------------------
 
         Dim sSql As String = Nothing
@@ -222,7 +222,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function getsqlParam_LORRIRIA_HSP(ByVal pDb As clsDB, ByVal pPatientNo As String _
                         , Optional ByVal pDeptCd As String = Nothing, Optional ByVal pStartDate As String = Nothing) As DataTable
         '2014/03/28 直接使われていないので、ログレベルを引き下げ--------------------------
-        logEx(logLevel.DebugLevel, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "入退院情報取得 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "入退院情報取得 Start")
         '--------------------------------------------------------------------------
 
         Dim sSql As String = Nothing
@@ -354,7 +354,7 @@ Partial Public Class clsRALMEVO_BT4
 	'　備考    ：
 	'*********************************************************************************
 	Protected Function getLendItmData(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, Optional ByVal pDb As clsDB = Nothing) As ArrayList
-		logEx(logLevel.DebugLevel, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "管理物情報取得 Start")
+		logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "管理物情報取得 Start")
 		Dim db As clsDB = Nothing
 		Dim alLORRIRIA_LENDITM As ArrayList = Nothing
 		Try
@@ -453,7 +453,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Sub setSqlParam_MTT_IMP_LOG_PATIENT_NM(ByVal pDb As clsDB _
                                                     , ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM _
                                                     , ByVal derimiCd As String)
-        logEx(logLevel.DebugLevel, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "氏名変更ログ登録 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "氏名変更ログ登録 Start")
 
         Try
             pDb.setSQL(" INSERT INTO MTT_IMP_LOG_PATIENT_NM( " _

@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4
         ' Builds, fills and executes the INSERT or UPDATE for one QUAVOTEC_BASICINFO row in one call,
         ' so no separate execute step is needed afterwards. Only the entry is logged, at debug
         ' level. Neither success nor failure writes a log entry here.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.KIND_DEBUG _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                           , "RALMEVO" _
                           , Me.GetType().Name _
                           , System.Reflection.MethodInfo.GetCurrentMethod().Name _
@@ -323,7 +323,7 @@ Partial Public Class clsRALMEVO_BT4
 
         ' Builds the UPDATE for one LORRIRIA_HSP row, fills its parameters through setSqlParam_LORRIRIA_HSP,
         ' then executes it within this call. Only the entry is logged, at debug level.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.KIND_DEBUG _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                           , "RALMEVO" _
                           , Me.GetType().Name _
                           , System.Reflection.MethodInfo.GetCurrentMethod().Name _

@@ -21,7 +21,7 @@ Partial Public Class clsRALMEVO_BT4
         ' Inserts one new row from cliHsp and does not look for an existing one first, so calling
         ' it twice for the same record tries to add it twice. The registration date is set to now
         ' on every call.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                         "システム連携", "連携共通", "登録SQL設定[入退院情報] Start")
 
@@ -159,7 +159,7 @@ Partial Public Class clsRALMEVO_BT4
         ' Fills every INSERT parameter from cliHsp. bCaptureDateUpd affects only the capture date;
         ' the registration date, last-update date and user are always set here, whatever cliHsp
         ' holds.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                         "システム連携", "連携共通", "SQLパラメータ設定[入退院情報] Start")
 

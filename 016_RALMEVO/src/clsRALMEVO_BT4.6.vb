@@ -4,9 +4,9 @@ Option Explicit On
 Imports TELREMEX
 Imports XCM.clsLibrary
 Imports XCM.clsReadConfig
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports XCM.clsUtil
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL
 Imports BRIVIVEL.clsStackTrace
 
@@ -33,7 +33,7 @@ Partial Public Class clsRALMEVO_BT4
         ' partial update. The entry is logged before the Try block, and the method name is taken
         ' by reflection, which is what tells this entry apart from the insert's, since the message
         ' text is the same. Only a Start entry is written and no completion entry follows.
-        logEx(logLevel.DebugLevel, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科歴情報] Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科歴情報] Start")
 
         ' Covers statement selection, binding and execution. Any failure in those steps is passed
         ' up unchanged.
@@ -309,7 +309,7 @@ Partial Public Class clsRALMEVO_BT4
 
         ' Inserts one LORRIRIA_CH row from cliCh. This is logged with the same message text as the
         ' update method, and only the reflected method name tells the two apart.
-        logEx(logLevel.DebugLevel, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科歴情報] Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科歴情報] Start")
 
         ' Covers statement setup, binding and execution. Failures go to the caller unchanged.
         Try

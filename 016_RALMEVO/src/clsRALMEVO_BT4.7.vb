@@ -2,9 +2,9 @@ Option Strict On
 Option Explicit On
 
 Imports XCM.clsCnfg
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsFileSt
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports XCM.clsValChk
 
 Imports System.IO.File
@@ -22,7 +22,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' </summary>
     Private Sub setSqlParam_LORRIRIA_CH(ByVal pDb As TELREMEX.clsDB, ByVal cliCh As clsRALMEVO_LORRIRIA_CH, ByVal bCaptureDateUpd As Boolean)
 
-        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NetProceed, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[入退院情報] Start")
+        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[入退院情報] Start")
 
         Try
 
@@ -263,7 +263,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' </summary>
     Protected Sub setSqlParam_LORRIRIA_DOCTOR(ByVal pDb As TELREMEX.clsDB, ByVal tran As Boolean, ByVal sqlIdx As Enum_SqlIdx, ByVal cliLORRIRIA_DOCTOR As clsRALMEVO_LORRIRIA_DOCTOR)
 
-        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NetProceed, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[医師情報] Start")
+        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[医師情報] Start")
 
         Try
             '■ＳＱＬ文
@@ -355,7 +355,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' </summary>
     Protected Sub setSqlParam_LORRIRIA_DEATH(ByVal pDb As TELREMEX.clsDB, ByVal tran As Boolean, ByVal sqlIdx As Enum_SqlIdx, ByVal cliLORRIRIA_DEATH As clsRALMEVO_LORRIRIA_DEATH)
 
-        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NetProceed, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[死亡情報] Start")
+        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[死亡情報] Start")
 
         Try
             '■ＳＱＬ文
@@ -500,7 +500,7 @@ Partial Public Class clsRALMEVO_BT4
 
         Dim sd As Date, ed As Date
 
-        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NetProceed, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "指定期間の年月日を取得 Start")
+        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "指定期間の年月日を取得 Start")
 
         Try
 
@@ -540,7 +540,7 @@ Partial Public Class clsRALMEVO_BT4
         ' plusDay is added after DateDiff. For example, a start on the 1st and an end on the 3rd
         ' of one month gives 2, or 3 with plusDay = 1 so that both end days count. An end before
         ' the start gives a negative count.
-        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NetProceed, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "指定期間の日数を取得 Start")
+        Call TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "指定期間の日数を取得 Start")
 
         Dim sd As Date, ed As Date
         Dim diffDay As Long = 0   '日数

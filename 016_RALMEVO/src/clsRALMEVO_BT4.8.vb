@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Partial Public Class clsRALMEVO_BT4
     Implements System.IDisposable
@@ -16,7 +16,7 @@ Partial Public Class clsRALMEVO_BT4
         ' Date) give 0. When the dates differ, InHspDiv "1" counts both ends, "2" counts both ends
         ' only when outHsp is True, and any other value leaves out the end date. A start and end
         ' two days apart count as 3 inclusive and 2 exclusive.
-        clsSysMst.logEx(logLevel.info_reference, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "指定期間の日数を取得(在院日数) Start")
+        clsSysMst.logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "指定期間の日数を取得(在院日数) Start")
 
         Dim cntDays As Long = 0
 
@@ -86,7 +86,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function dateCompare(ByVal Date1 As String, ByVal Date2 As String) As Integer
         ' Passes empty times so the four-argument overload compares the dates without a time of
         ' day.
-        clsSysMst.logEx(logLevel.info_reference, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "日付を比較 Start")
+        clsSysMst.logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "日付を比較 Start")
         Try
 
             Return dateCompare(Date1, String.Empty, Date2, String.Empty)
@@ -110,7 +110,7 @@ Partial Public Class clsRALMEVO_BT4
         ' Returns a negative number when the first value is earlier, 0 when equal, and positive
         ' when later. A value that fails to parse stays at Date.MinValue and so sorts before every
         ' real date, and two unreadable values compare equal.
-        clsSysMst.logEx(logLevel.info_reference, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "時間を含めた日付を比較 Start")
+        clsSysMst.logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "時間を含めた日付を比較 Start")
         Dim d1 As Date = Nothing
         Dim d2 As Date = Nothing
         Try
@@ -135,7 +135,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' must be set before this is called, since every non-empty result comes from its fixCode.
     ''' </summary>
     Protected Function getDeathDiv(ByVal hspStartDate As String, ByVal hspStartTime As String, ByVal deathDate As String, ByVal deathTime As String) As String
-        clsSysMst.logEx(logLevel.info_reference, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "死亡区分取得 Start")
+        clsSysMst.logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "連携共通", "死亡区分取得 Start")
 
         Dim wk_Diff As Long
         Dim hspDateTime As Date
@@ -220,7 +220,7 @@ Partial Public Class clsRALMEVO_BT4
         ' LORRIRIA_HSP, LORRIRIA_CH, LORRIRIA_EMERGENCY and LORRIRIA_OPE, and LORRIRIA_CB when gender is not "1". For
         ' gender "1" the childbirth rows are deleted and CB_COUNT on LORRIRIA_CH is set to 0 instead.
         ' Every statement runs in or out of a transaction according to tran.
-        clsSysMst.logEx(logLevel.info_reference, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "入退院連携", "生年月日が変更された場合の処理 Start")
+        clsSysMst.logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "入退院連携", "生年月日が変更された場合の処理 Start")
 
         Dim alData As ArrayList = Nothing
 

@@ -1,7 +1,7 @@
 Option Strict On
 
 Imports System.Reflection
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL
 Imports TELREMEX
 
@@ -86,7 +86,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' callers must check errFlg to tell them apart.
     ''' </summary>
     Protected Function chkCsvMNGITEM_CD(ByVal dtLTM_MNGITEM_ALL As DataTable, ByVal strMngItem_Cd As String, ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Integer
-        TELREMEX.clsSysMst.logEx(logLevel.eInfo, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "連携項目の患者番号チェック Start")
+        TELREMEX.clsSysMst.logEx(logLevel.NRM, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "連携項目の患者番号チェック Start")
 
         ' Starts at -1 and is incremented before the comparison, so the first row reports index 0.
         Dim tblIndex As Integer = -1
@@ -139,7 +139,7 @@ Partial Public Class clsRALMEVO_BT4
                                                        ByVal sqlIdx As Enum_SqlIdx,
                                                        ByVal cliSubjectConsultation As BRIVIVEL.clsXTM_SUBJECT_CONSULTATION)
 
-        TELREMEX.clsSysMst.logEx(logLevel.eInfo, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科別受診情報] Start")
+        TELREMEX.clsSysMst.logEx(logLevel.NRM, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科別受診情報] Start")
         Try
             'SQLごとにパラメータを設定する
             Select Case sqlIdx

@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsImport
 Imports System.Text
 Imports TELREMEX
@@ -118,7 +118,7 @@ Partial Public Class clsRALMEVO_BT4
 #Region "処理件数の表示切替数を取得"
     Protected Function getModCount(ByVal allCount As Long) As Integer
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -151,7 +151,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvDisit(ByVal oneCsv As List(Of String), ByVal disit As List(Of Integer), _
                                    ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String, Optional ByVal IName As List(Of String) = Nothing) As Boolean
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -191,7 +191,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvRequiredItem(ByVal requiredItem As String, _
                                    ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -220,7 +220,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvDATA_TYPE(ByVal dataType As String, ByVal searchChars() As Char, _
                                        ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -254,7 +254,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvPATIENT_NO(ByVal patientNo As String, _
                                         ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -301,7 +301,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' <remarks></remarks>
     Protected Function chkCsvGender(ByVal genderCode As String, _
                                     ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -330,7 +330,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvNum(ByVal num As String, _
                                   ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -366,7 +366,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvDate(ByVal dateItem As String, _
                                   ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
         '日付は1868年10月22日以降とする。
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -402,7 +402,7 @@ Partial Public Class clsRALMEVO_BT4
     Protected Function chkCsvTime(ByVal time As String, _
                                   ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Boolean
 
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _
@@ -434,7 +434,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Function changeFlg(ByVal flg As String) As String
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
         System.Reflection.MethodBase.GetCurrentMethod().Name, _
         "システム連携", _
         "連携共通", _
@@ -464,7 +464,7 @@ Partial Public Class clsRALMEVO_BT4
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Function changeOnOff(ByVal onOff As String) As String
-        logEx(logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, _
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType().Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _
               "システム連携", _
               "連携共通", _

@@ -50,7 +50,7 @@ Public Class clsRALMEVO_BT4BB
         ' chkCSV, setData and exeSQL in that order, and a failure at any stage skips the rest
         ' for that record. Every record, good or bad, gets exactly one MTT_IMP_LOG_CB row. The
         ' normal, error and processed counts are returned in a clsThread.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -228,7 +228,7 @@ Public Class clsRALMEVO_BT4BB
 
                                 Loop
 
-                                clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+                                clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                                              "RALMEVO", _
                                              Me.GetType.Name, _
                                              System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -297,7 +297,7 @@ Public Class clsRALMEVO_BT4BB
         ' record against the mother's patient row and her department history, then fills
         ' cliLORRIRIA_CB and arrChild for exeSQL. On the first failed check it sets ERR_FLG, ERR_CD
         ' and MESSAGE and returns False. It only reads from the database and never writes.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -365,7 +365,7 @@ Public Class clsRALMEVO_BT4BB
                         " WHERE " + _
                         "     PATIENT_NO      = @PATIENT_NO", False)
 
-                .setParamDa("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
@@ -1012,7 +1012,7 @@ Public Class clsRALMEVO_BT4BB
         ' width and attribute checks run first, and the per-field checks run only if those
         ' pass. Either check stops at the first failure. The log row therefore carries only
         ' that first error.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -1559,7 +1559,7 @@ Public Class clsRALMEVO_BT4BB
         ' Maximum width of each field, in the same V4 order as chkCSV's value list. Entry i is
         ' the width for arrOneCsvData(i). Date fields allow 10 characters, time fields 5, and
         ' patient and newborn numbers 10. A new list is built on every call.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -1967,7 +1967,7 @@ Public Class clsRALMEVO_BT4BB
         ' V3 positions, while chkCSV and setInputDisit number every field in V4 order. Only
         ' fields 1 to 119 of the 123 are read. The three stature values are set to empty at
         ' the end and are never taken from the row.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -2365,7 +2365,7 @@ Public Class clsRALMEVO_BT4BB
     ''' <remarks></remarks>
     Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_CB)
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -2786,7 +2786,7 @@ Public Class clsRALMEVO_BT4BB
         ' discharge date falls before it. It returns True in every other case: sDate is not a
         ' date, the environment setting matches neither table, no row is found, or both dates
         ' are empty.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                      "RALMEVO", _
                      Me.GetType.Name, _
                      System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -2923,9 +2923,9 @@ Public Class clsRALMEVO_BT4BB
                             "LORRIRIA_CH.HSP_HISTORY_NO   = @HSP_HISTORY_NO AND " + _
                             "LORRIRIA_CH.CH_NO            = @CH_NO", False)
 
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                    .setParamDa("@CH_NO", clsDB.Enum_ParamType.eInt)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                     .setValDa("@PATIENT_NO", patientNo)
                     ' HSP_HISTORY_NO and CH_NO are declared Int and are given the text read
@@ -3013,8 +3013,8 @@ Public Class clsRALMEVO_BT4BB
                         "     PATIENT_NO              = @PATIENT_NO AND " + _
                         "LORRIRIA_HSP.HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
 
-                    .setParamDa("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                     .setValDa("@PATIENT_NO", patientNo)
                     .setValDa("@HSP_HISTORY_NO", hspHistoryNo)
@@ -3092,7 +3092,7 @@ Public Class clsRALMEVO_BT4BB
         ' result is eExecute after a commit, eSqlError for a unique-key violation and eError
         ' for any other SQL error. Any other exception is rolled back and rethrown, and
         ' runProc does not catch it.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                     "RALMEVO", _
                     Me.GetType.Name, _
                     System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -3261,7 +3261,7 @@ Public Class clsRALMEVO_BT4BB
         ' deletes by PATIENT_NO, HSP_HISTORY_NO and CH_NO. Values arrive as strings and are
         ' bound to the parameter types declared below, which is where text becomes Int,
         ' DateTime or Decimal.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                    "RALMEVO", _
                    Me.GetType.Name, _
                    System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -3335,31 +3335,31 @@ Public Class clsRALMEVO_BT4BB
                                 ",@LASTUPD_DT" + _
                                 ")", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_DT", clsDB.Enum_ParamType.eDateTime)
-                        .setParam("@CB_AGE", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_MONTH_AGE", clsDB.Enum_ParamType.eInt)
-                        .setParam("@GESTATIONAL_WEEK_COUNT", clsDB.Enum_ParamType.eInt)
-                        .setParam("@GESTATIONAL_DAY_COUNT", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CHD_COUNT", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_DIV1", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_DIV2", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_DIV3", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_DIV4", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@PREMATURE_BIRTH", clsDB.Enum_ParamType.eInt)
-                        .setParam("@MISCARRIAGE", clsDB.Enum_ParamType.eInt)
-                        .setParam("@BLEEDING_VOLUME", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CAESAREAN_OPE_CD", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_CHK1", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_CHK2", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_CHK3", clsDB.Enum_ParamType.eInt)
-                        .setParam("@REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@DATA_CAPTURE_DT", clsDB.Enum_ParamType.eDateTime)
-                        .setParam("@NEW_REG_DT", clsDB.Enum_ParamType.eDateTime)
-                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@LASTUPD_DT", clsDB.Enum_ParamType.eDateTime)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_DT", clsDB.Enum_dbType.dbDateTime)
+                        .setParam("@CB_AGE", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                        .setParam("@GESTATIONAL_WEEK_COUNT", clsDB.Enum_dbType.dbInt)
+                        .setParam("@GESTATIONAL_DAY_COUNT", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CHD_COUNT", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_DIV1", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_DIV2", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_DIV3", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_DIV4", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@PREMATURE_BIRTH", clsDB.Enum_dbType.dbInt)
+                        .setParam("@MISCARRIAGE", clsDB.Enum_dbType.dbInt)
+                        .setParam("@BLEEDING_VOLUME", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CAESAREAN_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_CHK1", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_CHK2", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_CHK3", clsDB.Enum_dbType.dbInt)
+                        .setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
+                        .setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                         .setVal("@PATIENT_NO", cliLORRIRIA_CB.PATIENT_NO)
                         .setVal("@HSP_HISTORY_NO", cliLORRIRIA_CB.HSP_HISTORY_NO)
@@ -3410,9 +3410,9 @@ Public Class clsRALMEVO_BT4BB
                                 "HSP_HISTORY_NO  = @HSP_HISTORY_NO AND " + _
                                 "CH_NO           = @CH_NO", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                         .setVal("@PATIENT_NO", cliLORRIRIA_CB.PATIENT_NO)
                         .setVal("@HSP_HISTORY_NO", cliLORRIRIA_CB.HSP_HISTORY_NO)
@@ -3455,7 +3455,7 @@ Public Class clsRALMEVO_BT4BB
 
         ' Same eIns and eDel pattern as setSqlParam_LORRIRIA_CB, applied to LORRIRIA_CB_CHILD. The
         ' delete ignores CB_SERIAL_NO and removes every child of the key.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                    "RALMEVO", _
                    Me.GetType.Name, _
                    System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -3536,40 +3536,40 @@ Public Class clsRALMEVO_BT4BB
                                 ",@LASTUPD_DT" + _
                                 ")", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_SERIAL_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@GENDER_CD", clsDB.Enum_ParamType.eNVarChar)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
                         ' These Decimal and Int types are the reason setData substitutes "0"
                         ' for a missing stature or weight.
-                        .setParam("@NEWBORN_STATURE", clsDB.Enum_ParamType.eDecimal)
-                        .setParam("@NEWBORN_WEIGHT", clsDB.Enum_ParamType.eInt)
+                        .setParam("@NEWBORN_STATURE", clsDB.Enum_dbType.dbNumeric)
+                        .setParam("@NEWBORN_WEIGHT", clsDB.Enum_dbType.dbInt)
                         ' Apgar scores are bound as text and are not numeric-checked in
                         ' chkCSV. They are stored exactly as received.
-                        .setParam("@APGARSCORE_1MIN", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@APGARSCORE_5MIN", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@IMMATURE", clsDB.Enum_ParamType.eInt)
-                        .setParam("@DEFORMITY", clsDB.Enum_ParamType.eInt)
-                        .setParam("@STILLBIRTH", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_PTN1", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_PTN2", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_PTN3", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CB_PTN4", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@NEWBORN_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CHD_CB_DT", clsDB.Enum_ParamType.eDateTime)
-                        .setParam("@CHD_CB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CHD_BLOODTYPE_CD", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CHD_RH_CD", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CHD_PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CHD_REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@CHD_CB_CHK1", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CHD_CB_CHK2", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CHD_CB_CHK3", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CHD_CB_CHK4", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CHD_CB_CHK5", clsDB.Enum_ParamType.eInt)
-                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@LASTUPD_DT", clsDB.Enum_ParamType.eDateTime)
+                        .setParam("@APGARSCORE_1MIN", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@APGARSCORE_5MIN", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@IMMATURE", clsDB.Enum_dbType.dbInt)
+                        .setParam("@DEFORMITY", clsDB.Enum_dbType.dbInt)
+                        .setParam("@STILLBIRTH", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_PTN1", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_PTN2", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_PTN3", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CB_PTN4", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@NEWBORN_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CHD_CB_DT", clsDB.Enum_dbType.dbDateTime)
+                        .setParam("@CHD_CB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CHD_BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CHD_RH_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CHD_PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CHD_REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@CHD_CB_CHK1", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CHD_CB_CHK2", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CHD_CB_CHK3", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CHD_CB_CHK4", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CHD_CB_CHK5", clsDB.Enum_dbType.dbInt)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                         .setVal("@PATIENT_NO", cliLORRIRIA_CB_CHILD.PATIENT_NO)
                         .setVal("@HSP_HISTORY_NO", cliLORRIRIA_CB_CHILD.HSP_HISTORY_NO)
@@ -3616,9 +3616,9 @@ Public Class clsRALMEVO_BT4BB
                                 "HSP_HISTORY_NO  = @HSP_HISTORY_NO AND " + _
                                 "CH_NO           = @CH_NO", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                         .setVal("@PATIENT_NO", cliLORRIRIA_CB_CHILD.PATIENT_NO)
                         .setVal("@HSP_HISTORY_NO", cliLORRIRIA_CB_CHILD.HSP_HISTORY_NO)
@@ -3660,7 +3660,7 @@ Public Class clsRALMEVO_BT4BB
         ' Same eIns and eDel pattern, applied to LORRIRIA_CB_SB. Its rows share key and serial
         ' number with the child they belong to. The three check fields come from changeOnOff
         ' and are bound as NVarChar.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                   "RALMEVO", _
                   Me.GetType.Name, _
                   System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -3713,22 +3713,22 @@ Public Class clsRALMEVO_BT4BB
                                 ",@LASTUPD_DT" + _
                                 ")", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CB_SERIAL_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@SB_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@SB_DT", clsDB.Enum_ParamType.eDateTime)
-                        .setParam("@SB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@WEEK_COUNT", clsDB.Enum_ParamType.eInt)
-                        .setParam("@SB_LCT", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@AUTOPSY_CHK", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@AUTOPSY_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@INDUCED_ABORTION_CHK", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@MOTHER_CMPC_CHK", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@LASTUPD_DT", clsDB.Enum_ParamType.eDateTime)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@SB_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SB_DT", clsDB.Enum_dbType.dbDateTime)
+                        .setParam("@SB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@WEEK_COUNT", clsDB.Enum_dbType.dbInt)
+                        .setParam("@SB_LCT", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@INDUCED_ABORTION_CHK", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@MOTHER_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                         .setVal("@PATIENT_NO", cliLORRIRIA_CB_SB.PATIENT_NO)
                         .setVal("@HSP_HISTORY_NO", cliLORRIRIA_CB_SB.HSP_HISTORY_NO)
@@ -3761,9 +3761,9 @@ Public Class clsRALMEVO_BT4BB
                                 "HSP_HISTORY_NO  = @HSP_HISTORY_NO AND " + _
                                 "CH_NO           = @CH_NO", False)
 
-                        .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        .setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                         .setVal("@PATIENT_NO", cliLORRIRIA_CB_SB.PATIENT_NO)
                         .setVal("@HSP_HISTORY_NO", cliLORRIRIA_CB_SB.HSP_HISTORY_NO)
@@ -3797,7 +3797,7 @@ Public Class clsRALMEVO_BT4BB
         ' exeSQL has committed or rolled back and is not part of that transaction. A log row
         ' therefore remains even when the data change was undone. An exception here is not
         ' caught by runProc and ends the import.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                    "RALMEVO", _
                    Me.GetType.Name, _
                    System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -4085,142 +4085,142 @@ Public Class clsRALMEVO_BT4BB
                 ' Only REG_DT, SERIAL_NO, ERR_FLG and LASTUPD_DT are typed. Every CSV field is
                 ' bound as NVarChar text exactly as mapped. A value that failed a numeric or
                 ' date check is still logged as received, with no conversion.
-                .setParam("@REG_DT", clsDB.Enum_ParamType.eDateTime)
-                .setParam("@SERIAL_NO", clsDB.Enum_ParamType.eInt)
-                .setParam("@ERR_FLG", clsDB.Enum_ParamType.eInt)
-                .setParam("@DATA_TYPE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@DEPT_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@HSP_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@GESTATIONAL_WEEK_COUNT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@GESTATIONAL_DAY_COUNT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD_COUNT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_DIV1", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_DIV2", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_DIV3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_DIV4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@PREMATURE_BIRTH", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@MISCARRIAGE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_CHK1", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_CHK2", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CB_CHK3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@BLEEDING_VOLUME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CAESAREAN_OPE_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_GENDER_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_BLOODTYPE_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_RH_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_NEWBORN_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_NEWBORN_WEIGHT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_APGARSCORE_1MIN", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_APGARSCORE_5MIN", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_IMMATURE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_DEFORMITY", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_SB", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CB_DIV3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CB_DIV4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CB_DIV5", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CB_DIV6", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CHK1", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CHK2", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CHK3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CHK4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_CHK5", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_SB_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_SB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_SB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_SB_WEEK_COUNT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_SB_LCT_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_AUTOPSY_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_AUTOPSY_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_INDUCED_ABORTION_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_MOTHER_CMPC_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD1_COMMENT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_GENDER_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_BLOODTYPE_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_RH_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_NEWBORN_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_NEWBORN_WEIGHT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_APGARSCORE_1MIN", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_APGARSCORE_5MIN", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_IMMATURE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_DEFORMITY", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_SB", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CB_DIV3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CB_DIV4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CB_DIV5", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CB_DIV6", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CHK1", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CHK2", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CHK3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CHK4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_CHK5", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_SB_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_SB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_SB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_SB_WEEK_COUNT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_SB_LCT_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_AUTOPSY_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_AUTOPSY_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_INDUCED_ABORTION_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_MOTHER_CMPC_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_COMMENT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_GENDER_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_BLOODTYPE_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_RH_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_NEWBORN_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_NEWBORN_WEIGHT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_APGARSCORE_1MIN", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_APGARSCORE_5MIN", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_IMMATURE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_DEFORMITY", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_SB", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CB_DIV3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CB_DIV4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CB_DIV5", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CB_DIV6", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CHK1", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CHK2", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CHK3", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CHK4", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_CHK5", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_REMARKS", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_SB_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_SB_DT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_SB_TIME", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_SB_WEEK_COUNT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_SB_LCT_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_AUTOPSY_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_AUTOPSY_NO", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_INDUCED_ABORTION_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_MOTHER_CMPC_CHK", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_COMMENT", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@SPARE01", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@SPARE02", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@SPARE03", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@SPARE04", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@MODULE_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@ERR_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@MESSAGE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@LASTUPDUSER_CD", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@LASTUPD_DT", clsDB.Enum_ParamType.eDateTime)
+                .setParam("@REG_DT", clsDB.Enum_dbType.dbDateTime)
+                .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
+                .setParam("@ERR_FLG", clsDB.Enum_dbType.dbInt)
+                .setParam("@DATA_TYPE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@GESTATIONAL_WEEK_COUNT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@GESTATIONAL_DAY_COUNT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD_COUNT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_DIV1", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_DIV2", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_DIV3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_DIV4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@PREMATURE_BIRTH", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MISCARRIAGE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_CHK1", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_CHK2", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CB_CHK3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@BLEEDING_VOLUME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CAESAREAN_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_RH_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_NEWBORN_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_NEWBORN_WEIGHT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_APGARSCORE_1MIN", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_APGARSCORE_5MIN", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_IMMATURE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_DEFORMITY", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_SB", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CB_DIV3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CB_DIV4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CB_DIV5", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CB_DIV6", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CHK1", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CHK2", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CHK3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CHK4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_CHK5", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_SB_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_SB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_SB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_SB_WEEK_COUNT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_SB_LCT_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_INDUCED_ABORTION_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_MOTHER_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD1_COMMENT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_RH_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_NEWBORN_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_NEWBORN_WEIGHT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_APGARSCORE_1MIN", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_APGARSCORE_5MIN", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_IMMATURE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_DEFORMITY", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_SB", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CB_DIV3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CB_DIV4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CB_DIV5", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CB_DIV6", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CHK1", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CHK2", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CHK3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CHK4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_CHK5", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_SB_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_SB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_SB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_SB_WEEK_COUNT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_SB_LCT_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_INDUCED_ABORTION_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_MOTHER_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_COMMENT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_RH_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_NEWBORN_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_NEWBORN_WEIGHT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_APGARSCORE_1MIN", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_APGARSCORE_5MIN", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_IMMATURE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_DEFORMITY", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_SB", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CB_DIV3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CB_DIV4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CB_DIV5", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CB_DIV6", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CHK1", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CHK2", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CHK3", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CHK4", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_CHK5", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_SB_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_SB_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_SB_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_SB_WEEK_COUNT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_SB_LCT_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_INDUCED_ABORTION_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_MOTHER_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_COMMENT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE01", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE02", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE03", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE04", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MODULE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@ERR_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MESSAGE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' The stature columns are placed last. For V3 records they hold empty strings,
                 ' not the "0" written to LORRIRIA_CB_CHILD.
-                .setParam("@CHD1_NEWBORN_STATURE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD2_NEWBORN_STATURE", clsDB.Enum_ParamType.eNVarChar)
-                .setParam("@CHD3_NEWBORN_STATURE", clsDB.Enum_ParamType.eNVarChar)
+                .setParam("@CHD1_NEWBORN_STATURE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD2_NEWBORN_STATURE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@CHD3_NEWBORN_STATURE", clsDB.Enum_dbType.dbNVarChar)
 
                 ' SERIAL_NO restarts at 1 with every runProc call. Only REG_DT tells one run's
                 ' rows apart from another's.

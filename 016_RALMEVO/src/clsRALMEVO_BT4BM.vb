@@ -35,7 +35,7 @@ Public Class clsRALMEVO_BT4BM
         ' Reads the file record by record. Each record is mapped by layout, checked, resolved
         ' against the masters and written in its own transaction. Every record gets one log
         ' row whatever its outcome. Returns the normal, error and processed counts.
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                       , "システム連携", "病名連携", "【病名】連携処理 Start")
 
         ' The expected total comes from the text of a label on the import screen, not from the
@@ -212,7 +212,7 @@ Public Class clsRALMEVO_BT4BM
                                 ' The read figure logged here is the expected total from the
                                 ' screen. The number of records actually processed is wCount,
                                 ' which goes into ProcessCount below.
-                                Call clsSysMst.logEx(clsSysMst.logLevel.Info, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+                                Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                            , "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("病名，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", wallCount, wOkCount, wError))
 
                                 clsThread.NormalCount = wOkCount
@@ -250,7 +250,7 @@ Public Class clsRALMEVO_BT4BM
         ' the serial, resolves codes, groups and flags, and decides the cancer status. It
         ' returns False with the error fields set when the record must be rejected. Database
         ' failures propagate.
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                       , "システム連携", "病名連携", "【病名】DB内データと整合性チェック + 更新用領域にセット Start")
 
         Try
@@ -308,9 +308,9 @@ Public Class clsRALMEVO_BT4BM
                         & "     PATIENT_NO      = @PATIENT_NO" _
                         & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                         & " AND CH_NO           = @CH_NO", False)
-                    Call pDb.setParamDa("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParamDa("@CH_NO", clsDB.Enum_ParamType.eInt)
+                    Call pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                     Call pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                     Call pDb.setValDa("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
                     Call pDb.setValDa("@CH_NO", cliLORRIRIA_DISEASE.CH_NO)
@@ -419,7 +419,7 @@ Public Class clsRALMEVO_BT4BM
                                                         & " WHERE " _
                                                         & " MNG_NO = @MNG_NO" _
                                                         & " ORDER BY MNG_DIV", False)
-                        Call pDb.setParamDa("@MNG_NO", clsDB.Enum_ParamType.eInt)
+                        Call pDb.setParamDa("@MNG_NO", clsDB.Enum_dbType.dbInt)
                         Call pDb.setValDa("@MNG_NO", cliOneCsvData.MNG_NO)
                     Else
                         ' This query has no ORDER BY. When a receipt code matches several
@@ -443,7 +443,7 @@ Public Class clsRALMEVO_BT4BM
                                                         & " MTM_DISEASE " _
                                                         & " WHERE " _
                                                         & " RECEIPT_CD = @RECEIPT_CD", False)
-                        Call pDb.setParamDa("@RECEIPT_CD", clsDB.Enum_ParamType.eNVarChar)
+                        Call pDb.setParamDa("@RECEIPT_CD", clsDB.Enum_dbType.dbNVarChar)
                         Call pDb.setValDa("@RECEIPT_CD", cliOneCsvData.RECEIPT_CD)
                     End If
 
@@ -504,7 +504,7 @@ Public Class clsRALMEVO_BT4BM
                                                         & " MTM_DISEASE_S_GRP " _
                                                         & " WHERE " _
                                                         & " S_GRP_CD    = @S_GRP_CD", False)
-                    Call pDb.setParamDa("@S_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
+                    Call pDb.setParamDa("@S_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
                     ' Small groups are keyed by the first three characters of the code.
                     ' PadRight(3) keeps Substring from failing on shorter codes. Examples:
                     ' "C169" gives "C16", and "C1" gives "C1 " with a trailing space.
@@ -539,7 +539,7 @@ Public Class clsRALMEVO_BT4BM
                                                         & " MTM_DISEASE_CNV_C_GRP " _
                                                         & " WHERE " _
                                                         & " ICD10_CD    = @ICD10_CD", False)
-                    Call pDb.setParamDa("@ICD10_CD", clsDB.Enum_ParamType.eNVarChar)
+                    Call pDb.setParamDa("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
                     ' The three-character key gives default GRP300, C_GRP and DEATH_GRP
                     ' values, which a code of four or more characters may refine below.
                     Call pDb.setValDa("@ICD10_CD", cliOneCsvData.ICD10_CD.PadRight(3).Substring(0, 3))
@@ -576,7 +576,7 @@ Public Class clsRALMEVO_BT4BM
                                                           & " MTM_DISEASE_CNV_C_GRP4 " _
                                                           & " WHERE " _
                                                           & " ICD10_CD    = @ICD10_CD", False)
-                        Call pDb.setParamDa("@ICD10_CD", clsDB.Enum_ParamType.eNVarChar)
+                        Call pDb.setParamDa("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
                         Call pDb.setValDa("@ICD10_CD", cliOneCsvData.ICD10_CD.Substring(0, 4))
                         Using wMTM = New DataTable
 #Enable Warning BC42105 ' 関数からすべてのパスで値を返すわけではありません
@@ -596,7 +596,7 @@ Public Class clsRALMEVO_BT4BM
                                                           & " MTM_DEATH_GRP_4CNV " _
                                                           & " WHERE " _
                                                           & " ICD10_CD    = @ICD10_CD", False)
-                        Call pDb.setParamDa("@ICD10_CD", clsDB.Enum_ParamType.eNVarChar)
+                        Call pDb.setParamDa("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
                         Call pDb.setValDa("@ICD10_CD", cliOneCsvData.ICD10_CD.Substring(0, 4))
                         Using wMTM = New DataTable
 #Enable Warning BC42105 ' 関数からすべてのパスで値を返すわけではありません
@@ -622,7 +622,7 @@ Public Class clsRALMEVO_BT4BM
                                                           & " MTM_DISEASE_CNVT_ABC_DIV " _
                                                           & " WHERE " _
                                                           & " C_GRP_CD     = @C_GRP_CD", False)
-                        Call pDb.setParamDa("@C_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
+                        Call pDb.setParamDa("@C_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
                         Call pDb.setValDa("@C_GRP_CD", cliLORRIRIA_DISEASE.C_GRP_CD)
                         Using wMTM = New DataTable
 #Enable Warning BC42105 ' 関数からすべてのパスで値を返すわけではありません
@@ -654,7 +654,7 @@ Public Class clsRALMEVO_BT4BM
                                                           & " MTM_DISEASE9_M_GRP " _
                                                           & " WHERE " _
                                                           & "      M_GRP_CD   = @M_GRP_CD", False)
-                    Call pDb.setParamDa("@M_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
+                    Call pDb.setParamDa("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
                     Call pDb.setValDa("@M_GRP_CD", cliOneCsvData.ICD9_CD.PadRight(3).Substring(0, 3))
                     Using wMTM = New DataTable
 #Enable Warning BC42105 ' 関数からすべてのパスで値を返すわけではありません
@@ -706,7 +706,7 @@ Public Class clsRALMEVO_BT4BM
                                                         & " MTM_CAUSE_GRP " _
                                                         & " WHERE " _
                                                         & " CAUSE_GRP_CD     = @CAUSE_GRP_CD", False)
-                    Call pDb.setParamDa("@CAUSE_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
+                    Call pDb.setParamDa("@CAUSE_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
                     Call pDb.setValDa("@CAUSE_GRP_CD", cliOneCsvData.CAUSE_GRP_CD)
                     Using wMTM = New DataTable
 #Enable Warning BC42105 ' 関数からすべてのパスで値を返すわけではありません
@@ -748,8 +748,8 @@ Public Class clsRALMEVO_BT4BM
                                                           & " WHERE " _
                                                           & "     CAUSE_4GRP_PTN  = @CAUSE_4GRP_PTN" _
                                                           & " AND CAUSE_4DIGS_CD  = @CAUSE_4DIGS_CD", False)
-                    Call pDb.setParamDa("@CAUSE_4GRP_PTN", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParamDa("@CAUSE_4DIGS_CD", clsDB.Enum_ParamType.eNVarChar)
+                    Call pDb.setParamDa("@CAUSE_4GRP_PTN", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParamDa("@CAUSE_4DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
                     Call pDb.setValDa("@CAUSE_4GRP_PTN", cliLORRIRIA_DISEASE.CAUSE_4GRP_PTN)
                     Call pDb.setValDa("@CAUSE_4DIGS_CD", cliLORRIRIA_DISEASE.CAUSE_4DIGS_CD)
                     Using wMTM = New DataTable
@@ -785,13 +785,13 @@ Public Class clsRALMEVO_BT4BM
                                                       & "     PATIENT_NO      = @PATIENT_NO" _
                                                       & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                                                       & " AND CH_NO           = @CH_NO", False)
-                    Call pDb.setParamDa("@MainDisease ", clsDB.Enum_ParamType.eNVarChar)
+                    Call pDb.setParamDa("@MainDisease ", clsDB.Enum_dbType.dbNVarChar)
 
 
-                    Call pDb.setParamDa("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParamDa("@CH_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParamDa("@FLG_ON", clsDB.Enum_ParamType.eInt)
+                    Call pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParamDa("@FLG_ON", clsDB.Enum_dbType.dbInt)
                     Call pDb.setValDa("@MainDisease ", 1)
                     Call pDb.setValDa("@PATIENT_NO", cliLORRIRIA_DISEASE.PATIENT_NO)
                     Call pDb.setValDa("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
@@ -1013,7 +1013,7 @@ Public Class clsRALMEVO_BT4BM
     ''' <param name="cliOneCsvData">チェック元1レコードCSVデータ</param>
     ''' <returns>チェック結果</returns>
     Private Function chkCSV(ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_DISEASE) As Boolean
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                         , "システム連携", "病名連携", "【病名】CSVチェック処理 Start")
 
         ' Only "A" and "B" are accepted. setData and exeSQL handle no other type.
@@ -1161,7 +1161,7 @@ Public Class clsRALMEVO_BT4BM
 
     Private Function setInputDisit() As List(Of Integer)
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                     , "システム連携", "病名連携", "【病名】桁数定義 Start")
 
         Dim wDisitList As List(Of Integer) = Nothing
@@ -1232,7 +1232,7 @@ Public Class clsRALMEVO_BT4BM
     End Function
 
     Private Sub setV3Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_DISEASE)
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                         , "システム連携", "病名連携", "【病名】V3レイアウト変換 Start")
 
         Try
@@ -1293,7 +1293,7 @@ Public Class clsRALMEVO_BT4BM
     Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_DISEASE)
 
         ' Maps a 45-field row. Fields are cleaned before mapping, unlike in setV3Cls.
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                             , "システム連携", "病名連携", "【病名】V4レイアウト変換 Start")
 
         Try
@@ -1359,7 +1359,7 @@ Public Class clsRALMEVO_BT4BM
     ''' <param name="icd10Code">チェック用ICD10コード</param>
     Private Function chkICD10CODERange(ByVal icd10Code As String) As Boolean
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                              , "システム連携", "病名連携", "【病名】ＩＣＤ１０コード範囲チェック Start")
 
         Dim wICD10CODEStart As List(Of String) = Nothing
@@ -1450,7 +1450,7 @@ Public Class clsRALMEVO_BT4BM
         ' Writes one checked record and refreshes the history's counters. eExecute means
         ' committed. A SQL failure returns eSqlError or eError after rollback, and anything
         ' else is rethrown.
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                , "システム連携", "病名連携", "【病名】登録/更新 Start")
 
         Try
@@ -1519,9 +1519,9 @@ Public Class clsRALMEVO_BT4BM
                     & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                     & " AND CH_NO           = @CH_NO", False)
 
-                Call pDb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                Call pDb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+                Call pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                Call pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 Call pDb.setVal("@PATIENT_NO", cliLORRIRIA_DISEASE.PATIENT_NO)
                 Call pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
@@ -1549,9 +1549,9 @@ Public Class clsRALMEVO_BT4BM
                 ' shifted serial. A division missing from MTM_DISEASE_DIV gives a NULL
                 ' DSPORDER, and SQL Server sorts NULL first in ascending order, so such rows
                 ' get the lowest numbers.
-                Call pDb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                Call pDb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+                Call pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                Call pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 Call pDb.setVal("@PATIENT_NO", cliLORRIRIA_DISEASE.PATIENT_NO)
                 Call pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
@@ -1577,11 +1577,11 @@ Public Class clsRALMEVO_BT4BM
                             & " AND HSP_HISTORY_NO      = @HSP_HISTORY_NO" _
                             & " AND CH_NO               = @CH_NO" _
                             & " AND DISEASE_SERIAL_NO   = @prmDISEASE_SERIAL_NO_WHERE", False)
-                        Call pDb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                        Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                        Call pDb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
-                        Call pDb.setParam("@prmDISEASE_SERIAL_NO_WHERE", clsDB.Enum_ParamType.eInt)
-                        Call pDb.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_ParamType.eInt)
+                        Call pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        Call pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                        Call pDb.setParam("@prmDISEASE_SERIAL_NO_WHERE", clsDB.Enum_dbType.dbInt)
+                        Call pDb.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
                         Call pDb.setVal("@PATIENT_NO", cliLORRIRIA_DISEASE.PATIENT_NO)
                         Call pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
@@ -1693,7 +1693,7 @@ Public Class clsRALMEVO_BT4BM
     ''' <param name="DiseaseDiv">病名区分</param>
     ''' <returns>データのある場合、被る病名シリアルを返す </returns>
     Private Function getLORRIRIA_DISEASE(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, ByVal Icd10Cd As String, ByVal DiseaseDiv As String, Optional ByVal pDb As TELREMEX.clsDB = Nothing) As ArrayList
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                            , "システム連携", "病名連携", "【病名】重複病名取得 Start")
 
         Dim wdb As TELREMEX.clsDB = Nothing
@@ -1725,11 +1725,11 @@ Public Class clsRALMEVO_BT4BM
                   & " ORDER BY " _
                   & " DISEASE_SERIAL_NO DESC ", False)
 
-            wdb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-            wdb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-            wdb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
-            wdb.setParam("@ICD10_CD", clsDB.Enum_ParamType.eNVarChar)
-            wdb.setParam("@DISEASE_DIV", clsDB.Enum_ParamType.eNVarChar)
+            wdb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            wdb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            wdb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            wdb.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
+            wdb.setParam("@DISEASE_DIV", clsDB.Enum_dbType.dbNVarChar)
 
             wdb.setVal("@PATIENT_NO", patientNo)
             wdb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -1763,7 +1763,7 @@ Public Class clsRALMEVO_BT4BM
     ''' <returns>病名件数</returns>
     Private Function getDiseaseCount(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, Optional ByVal pDb As TELREMEX.clsDB = Nothing) As ArrayList
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                        , "システム連携", "病名連携", "【病名】病名数取得 Start")
 
         Dim wdb As TELREMEX.clsDB = Nothing
@@ -1788,9 +1788,9 @@ Public Class clsRALMEVO_BT4BM
                 & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                 & " AND CH_NO           = @CH_NO", False)
 
-            wdb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-            wdb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-            wdb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+            wdb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            wdb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            wdb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             wdb.setVal("@PATIENT_NO", patientNo)
             wdb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -1821,7 +1821,7 @@ Public Class clsRALMEVO_BT4BM
     ''' <returns>がん登録数、登録予定数</returns>
     Private Function getDiseaseCnrRegStatusCount(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, Optional ByVal pDb As TELREMEX.clsDB = Nothing) As ArrayList
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                        , "システム連携", "病名連携", "【病名】がん登録数、登録予定数更新 Start")
 
         Dim wdb As TELREMEX.clsDB = Nothing
@@ -1849,12 +1849,12 @@ Public Class clsRALMEVO_BT4BM
                             & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                             & " AND CH_NO           = @CH_NO", False)
 
-            wdb.setParam("@prmClrRegStatusPlan", clsDB.Enum_ParamType.eNVarChar)
-            wdb.setParam("@prmClrRegStatusFinish", clsDB.Enum_ParamType.eNVarChar)
+            wdb.setParam("@prmClrRegStatusPlan", clsDB.Enum_dbType.dbNVarChar)
+            wdb.setParam("@prmClrRegStatusFinish", clsDB.Enum_dbType.dbNVarChar)
 
-            wdb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-            wdb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-            wdb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+            wdb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            wdb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            wdb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             ' 1 is the planned status and 2 the finished one, matching the STATUSPLAN and
             ' STATUSFINISH aliases.
@@ -1889,7 +1889,7 @@ Public Class clsRALMEVO_BT4BM
                             , ByVal sqlIdx As Enum_SqlIdx _
                             , ByVal cliLORRIRIA_DISEASE As clsRALMEVO_LORRIRIA_DISEASE)
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                  , "システム連携", "病名連携", "【病名】SQLパラメータ設定 Start")
 
         Try
@@ -1903,9 +1903,9 @@ Public Class clsRALMEVO_BT4BM
                         & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                         & " AND CH_NO           = @CH_NO", False)
 
-                    Call pDb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
+                    Call pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                     Call pDb.setVal("@PATIENT_NO", cliLORRIRIA_DISEASE.PATIENT_NO)
                     Call pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
@@ -2108,66 +2108,66 @@ Public Class clsRALMEVO_BT4BM
 
                     End If
 
-                    Call pDb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@CH_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_ParamType.eInt)
+                    Call pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
-                    Call pDb.setParam("@HSP_CHANCE_DISEASE_FLG", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@DISEASE_MED_RES_FLG1", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@DISEASE_MED_RES_FLG2", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@DEATH_DISEASE_FLG", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@DISEASE_DIV", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DISEASE", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DIAGNOSIS_DT", clsDB.Enum_ParamType.eDateTime)
-                    Call pDb.setParam("@ONSET_DT", clsDB.Enum_ParamType.eDateTime)
-                    Call pDb.setParam("@END_DT", clsDB.Enum_ParamType.eDateTime)
-                    Call pDb.setParam("@ICD10_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@PLURAL_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@REMARKS1", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@REMARKS2", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@HSP_DISEASE_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICD9_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CAUSE_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DEATH_CAUSE_FLG", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@SPECIMEN_NO", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICDO_FORM_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICDO_FORM_6DIGS_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@L_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@M_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@S_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@GRP300_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@A_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@B_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@C_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DEATH_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CAUSE_L_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CAUSE_DEATH_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CAUSE_4GRP_PTN", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CAUSE_4DIGS_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICD9_L_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICD9_M_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICD9_ASST_GRP1_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICD9_ASST_GRP2_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICD9_ASST_GRP3_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DISEASE_MNG_DIV", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DISEASE_MNG_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@HSP_DISEASE_FLG", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@AFTER_HSP_DISEASE_FLG", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@CNR_REG_STATUS_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CNR_REG_EXTRACT_DT", clsDB.Enum_ParamType.eDateTime)
-                    Call pDb.setParam("@ICDO_MNG_DIV", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@ICDO_MNG_NO", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@ICDO_FORM_NM", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DIRECT_DEATH_DISEASE_FLG", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@DIRECT_DEATH_CAUSE_FLG_V3", clsDB.Enum_ParamType.eInt)
-                    Call pDb.setParam("@CAUSE_GRP_NM", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@CAUSE_4GRP_NM", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@DATA_CAPTURE_DT", clsDB.Enum_ParamType.eDateTime)
-                    Call pDb.setParam("@NEW_REG_DT", clsDB.Enum_ParamType.eDateTime)
-                    Call pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_ParamType.eNVarChar)
-                    Call pDb.setParam("@LASTUPD_DT", clsDB.Enum_ParamType.eDateTime)
+                    Call pDb.setParam("@HSP_CHANCE_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@DISEASE_MED_RES_FLG1", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@DISEASE_MED_RES_FLG2", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@DEATH_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@DISEASE_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DISEASE", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DIAGNOSIS_DT", clsDB.Enum_dbType.dbDateTime)
+                    Call pDb.setParam("@ONSET_DT", clsDB.Enum_dbType.dbDateTime)
+                    Call pDb.setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
+                    Call pDb.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@PLURAL_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@REMARKS2", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@HSP_DISEASE_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICD9_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CAUSE_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DEATH_CAUSE_FLG", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@SPECIMEN_NO", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICDO_FORM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICDO_FORM_6DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@S_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@GRP300_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@A_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@B_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@C_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DEATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CAUSE_L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CAUSE_DEATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CAUSE_4GRP_PTN", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CAUSE_4DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICD9_L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICD9_M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICD9_ASST_GRP1_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICD9_ASST_GRP2_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICD9_ASST_GRP3_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DISEASE_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DISEASE_MNG_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@HSP_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@AFTER_HSP_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@CNR_REG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CNR_REG_EXTRACT_DT", clsDB.Enum_dbType.dbDateTime)
+                    Call pDb.setParam("@ICDO_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@ICDO_MNG_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@ICDO_FORM_NM", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DIRECT_DEATH_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@DIRECT_DEATH_CAUSE_FLG_V3", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParam("@CAUSE_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@CAUSE_4GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
+                    Call pDb.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
+                    Call pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     Call pDb.setVal("@PATIENT_NO", cliLORRIRIA_DISEASE.PATIENT_NO)
                     Call pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_DISEASE.HSP_HISTORY_NO)
@@ -2242,7 +2242,7 @@ Public Class clsRALMEVO_BT4BM
     ''' <param name="pDb">データベーサブルーチン</param>
     Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_DISEASE)
 
-        Call clsSysMst.logEx(clsSysMst.logLevel.Detail, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name _
                                                 , "システム連携", "病名連携", "【病名】ログ登録 Start")
 
         Try
@@ -2360,59 +2360,59 @@ Public Class clsRALMEVO_BT4BM
             ' The log keeps each record's CSV text as received. Dates, flags and codes are
             ' bound as strings, so values that failed a check can still be logged. Only
             ' REG_DT, SERIAL_NO, ERR_FLG and LASTUPD_DT are typed.
-            Call pDb.setParam("@REG_DT", clsDB.Enum_ParamType.eDateTime)
-            Call pDb.setParam("@SERIAL_NO", clsDB.Enum_ParamType.eInt)
-            Call pDb.setParam("@ERR_FLG", clsDB.Enum_ParamType.eInt)
-            Call pDb.setParam("@DATA_TYPE", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@PATIENT_NO", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DEPT_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@HSP_DT", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ICD10_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DISEASE_DIV", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DISEASE", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DIAGNOSIS_DT", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ONSET_DT", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@END_DT", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@PLURAL_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@REMARKS1", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@REMARKS2", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@HSP_DISEASE_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@HSP_CHANCE_DISEASE_FLG", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DISEASE_MED_RES_FLG1", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DISEASE_MED_RES_FLG2", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DEATH_DISEASE_FLG", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@MNG_NO", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@RECEIPT_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@CAUSE_GRP_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@CAUSE_4DIGS_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DEATH_CAUSE_FLG", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPECIMEN_NO", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ICDO_FORM_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ICDO_FORM_6DIGS_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ICD9_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@HSP_DISEASE_FLG", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@AFTER_HSP_DISEASE_FLG", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ICDO_FORM_NM", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@DIRECT_DEATH_DISEASE_FLG", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@CAUSE_GRP_NM", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@CAUSE_4GRP_NM", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE01", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE02", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE03", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE04", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE05", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE06", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE07", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE08", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE09", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE10", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@SPARE11", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@MODULE_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@ERR_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@MESSAGE", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_ParamType.eNVarChar)
-            Call pDb.setParam("@LASTUPD_DT", clsDB.Enum_ParamType.eDateTime)
+            Call pDb.setParam("@REG_DT", clsDB.Enum_dbType.dbDateTime)
+            Call pDb.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            Call pDb.setParam("@ERR_FLG", clsDB.Enum_dbType.dbInt)
+            Call pDb.setParam("@DATA_TYPE", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@HSP_DT", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DISEASE_DIV", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DISEASE", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DIAGNOSIS_DT", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ONSET_DT", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@END_DT", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@PLURAL_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@REMARKS2", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@HSP_DISEASE_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@HSP_CHANCE_DISEASE_FLG", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DISEASE_MED_RES_FLG1", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DISEASE_MED_RES_FLG2", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DEATH_DISEASE_FLG", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@MNG_NO", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@RECEIPT_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@CAUSE_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@CAUSE_4DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DEATH_CAUSE_FLG", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPECIMEN_NO", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ICDO_FORM_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ICDO_FORM_6DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ICD9_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@HSP_DISEASE_FLG", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@AFTER_HSP_DISEASE_FLG", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ICDO_FORM_NM", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@DIRECT_DEATH_DISEASE_FLG", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@CAUSE_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@CAUSE_4GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE01", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE02", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE03", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE04", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE05", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE06", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE07", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE08", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE09", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE10", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@SPARE11", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@MODULE_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@ERR_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@MESSAGE", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            Call pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             Call pDb.setVal("@REG_DT", DateTime.Now)
             Call pDb.setVal("@SERIAL_NO", cliOneCsvData.SERIAL_NO)

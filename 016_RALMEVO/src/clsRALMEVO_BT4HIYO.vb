@@ -141,7 +141,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Returns the normal, error and processed counts in a clsThread. Each line is committed or
         ' rolled back on its own in exeSQL, so when an exception ends the run, the lines before it
         ' stay in the database and their log rows remain.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】連携処理 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】連携処理 Start")
 
         '***************************************************************
         '* 変　　数
@@ -308,7 +308,7 @@ Public Class clsRALMEVO_BT4HIYO
                                 End While
 
 
-                                clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("医療費，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", totalLineCount, normalCount, errorCount))
+                                clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("医療費，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", totalLineCount, normalCount, errorCount))
 
                                 'スレッドに件数をセット
                                 cliThread.NormalCount = normalCount
@@ -358,7 +358,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Runs only for lines that passed chkCSV. The two flags decide which holders are filled. A
         ' False return means a lookup found no matching history row, and the holder already
         ' carries E0015.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】DB内データと整合性チェック + 更新用領域にセット Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】DB内データと整合性チェック + 更新用領域にセット Start")
 
         Try
 
@@ -409,7 +409,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Fills Me from the checked line plus the history keys found in the database. Returns
         ' False with E0015 when no admission row or department-history row matches; the caller
         ' then skips exeSQL.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】DB内データと整合性チェック + 更新用領域にセット[医療費] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】DB内データと整合性チェック + 更新用領域にセット[医療費] Start")
 
         Try
 
@@ -643,7 +643,7 @@ Public Class clsRALMEVO_BT4HIYO
 
         ' Fills the LORRIRIA_OTHER_DEPT holder for types A and B. Returns False with E0015 when no
         ' department-history row matches.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】DB内データと整合性チェック + 更新用領域にセット[対診科] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】DB内データと整合性チェック + 更新用領域にセット[対診科] Start")
 
         Try
 
@@ -754,7 +754,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Stops at the first failing field and returns False; the check helpers write the error
         ' flag, code and message into the holder. The two flags are passed ByRef and are only set
         ' to True here, so the caller resets them for each line.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】CSVチェック処理 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】CSVチェック処理 Start")
 
         Dim dataTypeChk As Char()
         Dim chkDisit As List(Of Integer) = Nothing  'タグ・データテーブルチェック用長さリスト
@@ -1009,7 +1009,7 @@ Public Class clsRALMEVO_BT4HIYO
     ''' </summary>
     Private Function setInputDisit() As List(Of Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】桁数定義 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】桁数定義 Start")
 
         Dim chkDisit As List(Of Integer) = Nothing
 
@@ -1119,7 +1119,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Field positions of a 38-field V3 line: 0 to 3 are the header, 4 to 33 the 30 costs, 34
         ' the total, 35 the consulting-department string and 36 MNG_NO. Field 37 is not read.
         ' Unlike V4, values are taken without removing NUL characters or trailing spaces.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】V3レイアウト変換 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】V3レイアウト変換 Start")
 
         Try
 
@@ -1199,7 +1199,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Field positions of a 55-field V4 line: 0 to 3 are the header, 4 to 48 the 45 costs, 49
         ' the total, 50 the consulting-department string and 51 MNG_NO. Fields 52 to 54 are not
         ' read.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】V4レイアウト変換 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】V4レイアウト変換 Start")
 
         Dim idx As Integer
 
@@ -1286,7 +1286,7 @@ Public Class clsRALMEVO_BT4HIYO
 
         ' Resets only the row held by this class. The error fields live on the log holder, which
         ' the caller clears separately.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】更新用データ保持領域クリア Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】更新用データ保持領域クリア Start")
 
         Try
 
@@ -1374,7 +1374,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Writes one line inside its own transaction on pDb and commits; eExecute means the line
         ' was committed. A SqlException rolls back and returns eSqlError or eError. Any other
         ' exception rolls back and is rethrown.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】登録/更新 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】登録/更新 Start")
 
         Try
 
@@ -1540,7 +1540,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Recalculates the stored totals after a type A or B line. Layouts 1 and 2 update the
         ' admission total in LORRIRIA_HSP. Layouts 3 and 4 update the department-history row in LORRIRIA_CH,
         ' rebuild the admission-level cost row with CH_NO 0, and then update LORRIRIA_HSP.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】医療費合計更新 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】医療費合計更新 Start")
 
         Try
 
@@ -1760,7 +1760,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' and the leading "+" is then removed. Returns Nothing when no item is flagged, which
         ' tells callers to use the CSV total. Reads on its own connection, outside the line's
         ' transaction.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】医療費の合計フィールド文字列取得 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】医療費の合計フィールド文字列取得 Start")
 
         Dim rslt As String = Nothing
 
@@ -1823,7 +1823,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Sums totalField over the LORRIRIA_MED_COST row for the given keys. When pDb is given, the
         ' query runs on it inside the caller's transaction and pDb is not disposed here. When pDb
         ' is omitted, a connection is opened and then disposed in Finally.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】医療費の合計フィールド文字列取得 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】医療費の合計フィールド文字列取得 Start")
 
         Dim kmkSql As clsDB = Nothing                   '項目情報マスタ用
         Dim rslt As datSumCost
@@ -1901,7 +1901,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' Sums TOTAL_MED_COST over all department-history rows of one admission. Because it runs
         ' on the caller's connection, the caller's uncommitted LORRIRIA_CH update is included. An empty
         ' result gives 0.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】科歴情報から医療費の合計を取得 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】科歴情報から医療費の合計を取得 Start")
 
         Dim rslt As datSumCost
         Dim rsltList As ArrayList
@@ -1969,7 +1969,7 @@ Public Class clsRALMEVO_BT4HIYO
 
         ' Writes Me's cost row with the statement chosen by sqlIdx; tran is passed on to
         ' execNonQuery.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】SQLパラメータ設定[医療費] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】SQLパラメータ設定[医療費] Start")
 
         Try
 
@@ -2255,7 +2255,7 @@ Public Class clsRALMEVO_BT4HIYO
                                            ByVal sqlIdx As Enum_SqlIdx,
                                            ByVal cliLORRIRIA_OTHER_DEPT As clsRALMEVO_LORRIRIA_OTHER_DEPT)
 
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】登録/更新SQLパラメータ設定[対診科] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】登録/更新SQLパラメータ設定[対診科] Start")
 
         Try
 
@@ -2491,7 +2491,7 @@ Public Class clsRALMEVO_BT4HIYO
 
         ' Each type C line adds one detail row. Its SERIAL_NO comes from setMED_COST, and any
         ' replacement of rows with the same MNG_NO has already run in exeSQL.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】SQLパラメータ設定[医療費明細] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】SQLパラメータ設定[医療費明細] Start")
 
         Try
 
@@ -2670,7 +2670,7 @@ Public Class clsRALMEVO_BT4HIYO
         ' therefore appear in file order, with slots 31 to 45 shown as "0", not in the spread
         ' order used for LORRIRIA_MED_COST. SERIAL_NO is the running count of records read. This runs
         ' after the line's transaction has ended.
-        clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】ログ登録 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "医療費連携", "【医療費】ログ登録 Start")
 
         Try
 

@@ -25,7 +25,7 @@ Partial Public Class clsRALMEVO_BT4HSK
         ' Returns False only after setting ERR_FLG, ERR_CD and MESSAGE on cliOneCsvData, so the
         ' caller reads the rejection reason from the row itself. If neither asst1Upd nor asst2Upd
         ' is set, no lookup runs, neither container is touched, and the result is True.
-        clsSysMst.logEx(clsSysMst.logLevel.Infomation, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】DB内データと整合性チェック + 更新用領域にセット Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】DB内データと整合性チェック + 更新用領域にセット Start")
 
         '科歴№
         Dim hspHistoryNo As String = String.Empty

@@ -21,7 +21,7 @@ Partial Public Class clsRALMEVO_BT4HSK
     Private Function chkCSV(cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_ASST, _
                             ByRef retAsst1Upd As Boolean, ByRef retAsst2Upd As Boolean) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.debug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                         "システム連携", "補足項目連携", "【補足項目】CSVチェック処理 Start")
 
         '------------------------------------------------------------------------
@@ -338,7 +338,7 @@ Partial Public Class clsRALMEVO_BT4HSK
     Private Function setInputDisit() As List(Of Integer)
         ' Each entry is the permitted width for the field at the same position in strDataFormat in
         ' chkCSV, so the two lists must keep the same order.
-        clsSysMst.logEx(clsSysMst.logLevel.debug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                         "システム連携", "補足項目連携", "【補足項目】桁数定義 Start")
 
         Dim intStoreDigit As List(Of Integer) = Nothing         'データ桁数

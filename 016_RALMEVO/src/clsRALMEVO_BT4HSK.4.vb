@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports System.data.SqlClient
 
 Partial Public Class clsRALMEVO_BT4HSK
@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4HSK
     ''' </summary>
     Private Sub setV3Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_ASST)
 
-        clsSysMst.logEx(clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】V3レイアウト変換 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】V3レイアウト変換 Start")
 
         Try
 
@@ -238,7 +238,7 @@ Partial Public Class clsRALMEVO_BT4HSK
     ''' </summary>
     Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_ASST)
 
-        clsSysMst.logEx(clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】V4レイアウト変換 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】V4レイアウト変換 Start")
 
         Dim R As Integer
 
@@ -393,7 +393,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                             ByVal cliLORRIRIA_ASST1 As clsRALMEVO_LORRIRIA_ASST1, _
                             ByVal cliLORRIRIA_ASST2 As clsRALMEVO_LORRIRIA_ASST2, _
                             ByVal asst1Upd As Boolean, ByVal asst2Upd As Boolean) As Enum_ExeReturnFlg
-        clsSysMst.logEx(clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】登録/更新 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】登録/更新 Start")
 
         Try
             ' Each table group runs in its own transaction, and the steps run in a fixed order:
@@ -402,7 +402,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                 '======================================================================================================================
                 '①MTI_ASST1 補足項目
                 '======================================================================================================================
-                pDb.ctlTran(clsDB.E_TRAN_FLG.CONNECT_OPEN_BEGIN_TRAN, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
                 ' The same variable holds two different lookups. The first Finally clears it after
                 ' the insert/update decision, and 409 then loads it again with the ASSTOFF rows.
                 Dim cliLORRIRIA_ASST1_ASSTOFF As ArrayList = Nothing
@@ -475,13 +475,13 @@ Partial Public Class clsRALMEVO_BT4HSK
                 ' Step 1 is committed here, before step 2 opens its own transaction. If step 2
                 ' fails, its rollback cannot undo step 1, so LORRIRIA_ASST1 and the ASST_ITM1_COUNT
                 ' change stay saved.
-                pDb.ctlTran(clsDB.E_TRAN_FLG.COMMIT_CLOSE, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
             End If
             If asst2Upd Then
                 '======================================================================================================================
                 '②MTI_ASST2 補足②項目
                 '======================================================================================================================
-                pDb.ctlTran(clsDB.E_TRAN_FLG.CONNECT_OPEN_BEGIN_TRAN, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
                 Dim cliLORRIRIA_ASST2_ASSTOFF As ArrayList = Nothing
                 Try
                     'LORRIRIA_ASST2の更新件数確認
@@ -524,7 +524,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                     ' succeeds.
                     If Not clieLORRIRIA_CH Is Nothing Then clieLORRIRIA_CH.Dispose()
                 End Try
-                pDb.ctlTran(clsDB.E_TRAN_FLG.COMMIT_CLOSE, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
             End If
 
             ' eExecute is also returned when both asst1Upd and asst2Upd are False, in which case
@@ -536,7 +536,7 @@ Partial Public Class clsRALMEVO_BT4HSK
             ' after step 1's commit but before step 2 begins therefore leaves nothing to roll
             ' back.
             If pDb.statTran Then
-                pDb.ctlTran(clsDB.E_TRAN_FLG.ROLLBACK_CLOSE, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
             ' The error is reported through ErrorProc before the return flag is chosen, so every
             ' SqlException is reported even though it is not rethrown.
@@ -556,7 +556,7 @@ Partial Public Class clsRALMEVO_BT4HSK
             ' Any other exception also rolls back an open transaction and is then rethrown
             ' unchanged.
             If pDb.statTran Then
-                pDb.ctlTran(clsDB.E_TRAN_FLG.ROLLBACK_CLOSE, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
             Throw
         End Try

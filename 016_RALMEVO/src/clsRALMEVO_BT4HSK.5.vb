@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 Imports XCM.clsUtil
-Imports XCM.clsDB
-Imports XCM.clsSysMst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
 
 Partial Public Class clsRALMEVO_BT4HSK
 	Inherits clsRALMEVO_BT4
@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4HSK
 	Private Sub setSqlParam_LORRIRIA_ASST1(ByVal pDb As TELREMEX.clsDB, ByVal tran As Boolean, ByVal sqlIdx As clsRALMEVO_BT4.Enum_SqlIdx, ByVal cliLORRIRIA_ASST1 As clsRALMEVO_LORRIRIA_ASST1)
 		' Only an entry line is logged. The method name in the message comes from reflection at
 		' run time, so renaming the method changes what appears in the log.
-		logEx(logLevel.I, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+		logEx(logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
 			  "システム連携", "補足項目連携", "【補足項目】SQLパラメータ設定[補足項目１] Start")
 
 		' Everything from building the SQL to running it sits inside this Try. A failure in any

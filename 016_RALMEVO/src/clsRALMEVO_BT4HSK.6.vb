@@ -27,7 +27,7 @@ Partial Public Class clsRALMEVO_BT4HSK
         ' with the not-entered sentinel, and executes it. This entry is written at DEBUG level, so
         ' it appears only when that level is enabled.
         TELREMEX.clsSysMst.logEx( _
-            clsSysMst.logLevel.DEBUG_, "RALMEVO", _
+            clsSysMst.logLevel.DBG, "RALMEVO", _
             Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "システム連携", "補足項目連携", _
                 "【補足項目】SQLパラメータ設定[補足項目２] Start" _

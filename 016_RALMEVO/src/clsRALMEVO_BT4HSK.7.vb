@@ -20,7 +20,7 @@ Partial Public Class clsRALMEVO_BT4HSK
 
         ' Returns the LORRIRIA_ASST1 rows that already exist for this patient, visit and channel. An
         ' empty list means no entry yet, and more than one means duplicates.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "補足項目連携", "【補足項目】補足項目１重複取得 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "補足項目連携", "【補足項目】補足項目１重複取得 Start")
 
         Dim oDb As TELREMEX.clsDB = Nothing
 
@@ -97,7 +97,7 @@ Partial Public Class clsRALMEVO_BT4HSK
 
         ' Same lookup as getLORRIRIA_ASST1, run against LORRIRIA_ASST2. Keep the two WHERE clauses in step
         ' so both tables are checked on the same keys.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "補足項目連携", "【補足項目】補足項目２重複取得 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "補足項目連携", "【補足項目】補足項目２重複取得 Start")
 
         Dim oDb As TELREMEX.clsDB = Nothing
 
@@ -163,7 +163,7 @@ Partial Public Class clsRALMEVO_BT4HSK
         ' Returns the rows for this patient, visit and channel in which all 132 items ASST_ITM001
         ' to ASST_ITM132 are off. An empty list means no such row exists, or at least one item in
         ' each matching row is on.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "補足項目連携", "【補足項目】補足項目１情報すべてOFFを取得 Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "補足項目連携", "【補足項目】補足項目１情報すべてOFFを取得 Start")
 
         Dim oDb As TELREMEX.clsDB = Nothing
 

@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4HSK
   ''' </summary>
   Public Function runProc() As clsThread
     'ログ出力
-    clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INF, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】連携処理 Start")
+    clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "補足項目連携", "【補足項目】連携処理 Start")
 
     ''エラー項目が存在するか判定するフラグ
     Dim errFlg As Boolean = False
@@ -124,7 +124,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                 End If
               Loop
 
-              TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NML, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("補足項目，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", ExportCnt, CorrectCnt, ErrorCnt))
+              TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("補足項目，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", ExportCnt, CorrectCnt, ErrorCnt))
               oThread.NormalCount = CorrectCnt
               oThread.ErrorCount = ErrorCnt
               oThread.ProcessCount = ProcessCnt

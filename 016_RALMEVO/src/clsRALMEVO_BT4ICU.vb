@@ -31,7 +31,7 @@ Public Class clsRALMEVO_BT4ICU
     '　メイン処理
     '--------------
     Public Function runProc() As clsThread
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】連携処理 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】連携処理 Start")
 
         Dim iRecCnt As Long = 0                        ' レコード件数
 
@@ -155,7 +155,7 @@ Public Class clsRALMEVO_BT4ICU
                                     End If
 
                                 End While
-                                Call clsSysMst.logEx(clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("救命救急，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", iRecCnt, iNrCnt, iErCnt))
+                                Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("救命救急，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", iRecCnt, iNrCnt, iErCnt))
 
                                 ' Counts are returned on the clsThread object. The form receives
                                 ' only the interim updates sent through BeginInvoke.
@@ -185,7 +185,7 @@ Public Class clsRALMEVO_BT4ICU
         ' insert. Check order: birth date against entering and leaving dates, department history
         ' exists, not finalized, entering date in range, then the serial number and derived
         ' values.
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】DB内データと整合性チェック + 更新用領域にセット Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】DB内データと整合性チェック + 更新用領域にセット Start")
         ' Holds BIRTH_DT as a string despite the name. It stays empty when the patient has no
         ' basic-info row, and then the birth-date checks are skipped.
         Dim strPreMonthAge As String = String.Empty
@@ -241,7 +241,7 @@ Public Class clsRALMEVO_BT4ICU
                 & " WHERE " _
                 & "     PATIENT_NO      = @PATIENT_NO" _
                 , False)
-                .setParamDa("@PATIENT_NO", clsDB.enmDataType.eVarChar)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
 
@@ -327,9 +327,9 @@ Public Class clsRALMEVO_BT4ICU
                                 & " AND CH_NO           = @CH_NO" _
                     , False)
 
-                .setParamDa("@PATIENT_NO", clsDB.enmDataType.eVarChar)
-                .setParamDa("@HSP_HISTORY_NO", clsDB.enmDataType.eDecimal)
-                .setParamDa("@CH_NO", clsDB.enmDataType.eDecimal)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                .setParamDa("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
 
                 .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
@@ -391,7 +391,7 @@ Public Class clsRALMEVO_BT4ICU
 
     'CSV内容チェック処理
     Private Function chkCSV(ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_EMERGENCY) As Boolean
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】CSVチェック処理 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】CSVチェック処理 Start")
 
         ' Passed to chkCsvDATA_TYPE as its character list.
         Dim halfwidthsingBYTE() As Char = {"A"c}
@@ -497,7 +497,7 @@ Public Class clsRALMEVO_BT4ICU
 
     '桁数定義を作成する
     Private Function setInputDisit() As List(Of Integer)
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】桁数定義 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】桁数定義 Start")
 
         Dim pOneDisit As New List(Of Integer)
         Try
@@ -532,7 +532,7 @@ Public Class clsRALMEVO_BT4ICU
         ' V3 layout: 11 fields with no time columns, so positions 4 and 5 are the entering and
         ' leaving dates and positions 9 and 10 are not stored. Unlike V4, no NUL replacement or
         ' trimming is done here.
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】V3レイアウト変換 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】V3レイアウト変換 Start")
 
         Try
             'クリア
@@ -561,7 +561,7 @@ Public Class clsRALMEVO_BT4ICU
     Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_EMERGENCY)
         ' V4 layout: 15 fields, of which positions 0 to 10 are mapped. Positions 11 to 14 are read
         ' but not stored.
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】V4レイアウト変換 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】V4レイアウト変換 Start")
 
         Try
 
@@ -595,13 +595,13 @@ Public Class clsRALMEVO_BT4ICU
 
     '登録処理
     Private Function exeSQL(ByVal pDb As clsDB, ByVal cliLORRIRIA_EMERGENCY As clsRALMEVO_LORRIRIA_EMERGENCY) As Enum_ExeReturnFlg
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】登録 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】登録 Start")
 
         Try
             ' One transaction per row: the LORRIRIA_EMERGENCY insert and the LORRIRIA_CH count update commit
             ' or roll back together. Rows imported earlier in the run are already committed and
             ' stay that way if a later row aborts the run.
-            pDb.ctlTran(clsDB.enmTranType.eBegin, False)
+            pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
             ' テーブルカラムに対応するパラメータをセット
             'DBへの登録処理（LORRIRIA_EMERGENCYに登録）
             Call setSqlParam_LORRIRIA_EMERGENCY(pDb, False, cliLORRIRIA_EMERGENCY)
@@ -639,11 +639,11 @@ Public Class clsRALMEVO_BT4ICU
                 Call setUpdSql_LORRIRIA_CH(pDb, False, Enum_Upd.eChange, oDb, False)
             End Using
 
-            pDb.ctlTran(clsDB.enmTranType.eCommit, False)
+            pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
             Return Enum_ExeReturnFlg.eExecute
 
         Catch ex As SqlException
-            If pDb.statTran Then pDb.ctlTran(clsDB.enmTranType.eRollBack, False)
+            If pDb.statTran Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
 
             cliRALMEVO010F010.ErrorProc(ex, True)
             ' 2627 is the SQL Server unique-key violation, for example the same PATIENT_NO,
@@ -658,7 +658,7 @@ Public Class clsRALMEVO_BT4ICU
         Catch ex As Exception
             ' Non-SQL exceptions roll back this row and propagate out of runProc, ending the whole
             ' import instead of logging this row as an error.
-            If pDb.statTran Then pDb.ctlTran(clsDB.enmTranType.eRollBack, False)
+            If pDb.statTran Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             Throw
         End Try
 
@@ -666,7 +666,7 @@ Public Class clsRALMEVO_BT4ICU
 
     '救命救急情報登録
     Private Sub setSqlParam_LORRIRIA_EMERGENCY(ByVal pDb As clsDB, ByVal tran As Boolean, ByVal cliLORRIRIA_EMERGENCY As clsRALMEVO_LORRIRIA_EMERGENCY)
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】SQLパラメータ設定 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】SQLパラメータ設定 Start")
 
         '2.項目設定
         Try
@@ -718,27 +718,27 @@ Public Class clsRALMEVO_BT4ICU
                     & ",@LASTUPD_DT)", False)
 
 
-                .setParam("@PATIENT_NO", clsDB.enmDataType.eVarChar)
-                .setParam("@HSP_HISTORY_NO", clsDB.enmDataType.eDecimal)
-                .setParam("@CH_NO", clsDB.enmDataType.eDecimal)
-                .setParam("@EMERGENCY_SERIAL_NO", clsDB.enmDataType.eDecimal)
-                .setParam("@IN_METHOD_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@OUT_METHOD_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@ENTERING_DT", clsDB.enmDataType.eDateTime)
-                .setParam("@ENTERING_TIME", clsDB.enmDataType.eVarChar)
-                .setParam("@LEAVING_DT", clsDB.enmDataType.eDateTime)
-                .setParam("@LEAVING_TIME", clsDB.enmDataType.eVarChar)
-                .setParam("@ENTERING_AGE", clsDB.enmDataType.eDecimal)
-                .setParam("@ENTERING_MONTH_AGE", clsDB.enmDataType.eDecimal)
-                .setParam("@ENTERING_DAY_AGE", clsDB.enmDataType.eDecimal)
-                .setParam("@LEAVING_AGE", clsDB.enmDataType.eDecimal)
-                .setParam("@LEAVING_MONTH_AGE", clsDB.enmDataType.eDecimal)
-                .setParam("@LEAVING_DAY_AGE", clsDB.enmDataType.eDecimal)
-                .setParam("@IN_ROOM_DAYS", clsDB.enmDataType.eDecimal)
-                .setParam("@SEVERE_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@MED_REQUIRED_TIME", clsDB.enmDataType.eVarChar)
-                .setParam("@LASTUPDUSER_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@LASTUPD_DT", clsDB.enmDataType.eDateTime)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@IN_METHOD_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@OUT_METHOD_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@ENTERING_DT", clsDB.Enum_dbType.dbDateTime)
+                .setParam("@ENTERING_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LEAVING_DT", clsDB.Enum_dbType.dbDateTime)
+                .setParam("@LEAVING_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@ENTERING_AGE", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@ENTERING_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@ENTERING_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@LEAVING_AGE", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@LEAVING_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@LEAVING_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@IN_ROOM_DAYS", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@SEVERE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MED_REQUIRED_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                 .setVal("@PATIENT_NO", cliLORRIRIA_EMERGENCY.PATIENT_NO)
                 .setVal("@HSP_HISTORY_NO", cliLORRIRIA_EMERGENCY.HSP_HISTORY_NO)
@@ -776,7 +776,7 @@ Public Class clsRALMEVO_BT4ICU
         ' Uses the caller's connection when given, so the count sees that connection's open
         ' transaction. Otherwise it opens its own connection and disposes it in Finally. COUNT
         ' always yields one row.
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】救命救急数取得 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】救命救急数取得 Start")
 
         Dim oDb As clsDB = Nothing
         Dim oArrData As ArrayList = Nothing
@@ -801,9 +801,9 @@ Public Class clsRALMEVO_BT4ICU
                        & " AND CH_NO           = @CH_NO", False)
 
             'パラメータ接続
-            oDb.setParam("@PATIENT_NO", clsDB.enmDataType.eVarChar)
-            oDb.setParam("@HSP_HISTORY_NO", clsDB.enmDataType.eDecimal)
-            oDb.setParam("@CH_NO", clsDB.enmDataType.eDecimal)
+            oDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            oDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+            oDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
             'パラメータ設定
             oDb.setVal("@PATIENT_NO", patientNo)
@@ -828,7 +828,7 @@ Public Class clsRALMEVO_BT4ICU
     Private Function chkEnteringDate(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, ByVal enteringDt As String) As Boolean
         ' Returns False only when the entering date falls outside the history's range. Input that
         ' is not a date returns True, because chkCSV has already ruled on format.
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】入室日が登録可能範囲かチェック Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】入室日が登録可能範囲かチェック Start")
 
 
         ' 開始日時と終了日時
@@ -957,9 +957,9 @@ Public Class clsRALMEVO_BT4ICU
 & " AND LORRIRIA_CH.CH_NO            = @CH_NO" _
                             , False)
 
-                        .setParamDa("@PATIENT_NO", clsDB.enmDataType.eVarChar)
-                        .setParamDa("@HSP_HISTORY_NO", clsDB.enmDataType.eDecimal)
-                        .setParamDa("@CH_NO", clsDB.enmDataType.eDecimal)
+                        .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                        .setParamDa("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
                         .setValDa("@PATIENT_NO", patientNo)
                         .setValDa("@HSP_HISTORY_NO", hspHistoryNo)
@@ -1046,8 +1046,8 @@ Public Class clsRALMEVO_BT4ICU
                             , False)
 
                         '患者No、院内履歴一致
-                        .setParamDa("@PATIENT_NO", clsDB.enmDataType.eVarChar)
-                        .setParamDa("@HSP_HISTORY_NO", clsDB.enmDataType.eDecimal)
+                        .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
 
                         'データ取得
                         .setValDa("@PATIENT_NO", patientNo)
@@ -1097,7 +1097,7 @@ Public Class clsRALMEVO_BT4ICU
     Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_EMERGENCY)
         ' This class assigns nothing to SPARE01 to SPARE04, so they carry whatever clear() leaves.
         ' ERR_FLG is sent as a decimal from the "0" or "1" string.
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】ログ登録 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "【救命救急】ログ登録 Start")
         Try
             'エラーログ登録処理（MTT_IMP_LOG    /   一時ログ）
             With pDb
@@ -1149,29 +1149,29 @@ Public Class clsRALMEVO_BT4ICU
                         & ",@LASTUPDUSER_CD" _
                         & ",@LASTUPD_DT)", False)
 
-                .setParam("@REG_DT", clsDB.enmDataType.eDateTime)
-                .setParam("@SERIAL_NO", clsDB.enmDataType.eDecimal)
-                .setParam("@ERR_FLG", clsDB.enmDataType.eDecimal)
-                .setParam("@DATA_TYPE", clsDB.enmDataType.eVarChar)
-                .setParam("@PATIENT_NO", clsDB.enmDataType.eVarChar)
-                .setParam("@DEPT_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@HSP_DT", clsDB.enmDataType.eVarChar)
-                .setParam("@ENTERING_DT", clsDB.enmDataType.eVarChar)
-                .setParam("@ENTERING_TIME", clsDB.enmDataType.eVarChar)
-                .setParam("@LEAVING_DT", clsDB.enmDataType.eVarChar)
-                .setParam("@LEAVING_TIME", clsDB.enmDataType.eVarChar)
-                .setParam("@IN_METHOD_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@OUT_METHOD_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@SEVERE_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@SPARE01", clsDB.enmDataType.eVarChar)
-                .setParam("@SPARE02", clsDB.enmDataType.eVarChar)
-                .setParam("@SPARE03", clsDB.enmDataType.eVarChar)
-                .setParam("@SPARE04", clsDB.enmDataType.eVarChar)
-                .setParam("@MODULE_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@ERR_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@MESSAGE", clsDB.enmDataType.eVarChar)
-                .setParam("@LASTUPDUSER_CD", clsDB.enmDataType.eVarChar)
-                .setParam("@LASTUPD_DT", clsDB.enmDataType.eDateTime)
+                .setParam("@REG_DT", clsDB.Enum_dbType.dbDateTime)
+                .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@ERR_FLG", clsDB.Enum_dbType.dbNumeric)
+                .setParam("@DATA_TYPE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@ENTERING_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@ENTERING_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LEAVING_DT", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LEAVING_TIME", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@IN_METHOD_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@OUT_METHOD_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SEVERE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE01", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE02", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE03", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SPARE04", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MODULE_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@ERR_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MESSAGE", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                 .setVal("@REG_DT", DateTime.Now)
                 .setVal("@SERIAL_NO", cliOneCsvData.SERIAL_NO)
@@ -1213,7 +1213,7 @@ Public Class clsRALMEVO_BT4ICU
         ' next day gives 1575 minutes, which is "0026:15".
         Dim sdtm As Date
         Dim edtm As Date
-        Call clsSysMst.logEx(clsSysMst.logLevel.eInfo, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "救命救急所要時間計算 Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "救命救急連携", "救命救急所要時間計算 Start")
         Dim dtmdiff As Long
 
         Dim strRtn As String = String.Empty

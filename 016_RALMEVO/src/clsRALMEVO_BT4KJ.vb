@@ -48,7 +48,7 @@ Public Class clsRALMEVO_BT4KJ
     ''' Results come back through ERR_FLG, ERR_CD and MESSAGE on cliOneCsvData.
     ''' </summary>
     Private Overloads Sub setData(pDb As clsDB, cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC, cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
-        clsSysMst.logEX(clsSysMst.logLevel.DevelopMsg, "RALMEVO", Me.GetType().Name, _
+        clsSysMst.logEX(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                           System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                           "【基本情報】DB内データと整合性チェック + 更新用領域にセット Start")
 
@@ -538,7 +538,7 @@ Public Class clsRALMEVO_BT4KJ
     ''' format checks item by item, then date order against the birth date. Exceptions are rethrown.
     ''' </summary>
     Private Overloads Function chkCSV(cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC) As Boolean
-        clsSysMst.logEX(clsSysMst.logLevel.DevelopMsg, "RALMEVO", Me.GetType().Name, _
+        clsSysMst.logEX(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                             System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                             "【基本情報】CSVチェック処理 Start")
 
@@ -712,7 +712,7 @@ Public Class clsRALMEVO_BT4KJ
     ''' </summary>
     ''' <returns>List(Of Integer)</returns>
     Private Function setInputDisit() As List(Of Integer)
-        clsSysMst.logEX(clsSysMst.logLevel.DevelopMsg, "RALMEVO", Me.GetType().Name, _
+        clsSysMst.logEX(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                                System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                                "【基本情報】桁数定義 Start")
 
@@ -767,7 +767,7 @@ Public Class clsRALMEVO_BT4KJ
     ''' <remarks>
     ''' </remarks>
     Private Overloads Sub setV3Cls(oneCsv As String(), cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC)
-        clsSysMst.logEX(clsSysMst.logLevel.DevelopMsg, "RALMEVO", Me.GetType().Name, _
+        clsSysMst.logEX(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                        System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                        "【基本情報】V3レイアウト変換 Start")
 
@@ -827,7 +827,7 @@ Public Class clsRALMEVO_BT4KJ
     ''' <remarks>
     ''' </remarks>
     Private Overloads Sub setV4Cls(oneCsv As String(), cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC)
-        clsSysMst.logEX(clsSysMst.logLevel.DevelopMsg, "RALMEVO", Me.GetType().Name, _
+        clsSysMst.logEX(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                                System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                                "【基本情報】V4レイアウト変換 Start")
 
@@ -888,7 +888,7 @@ Public Class clsRALMEVO_BT4KJ
         ' Writes the row as it stands at call time, including whatever ERR_FLG, ERR_CD and MESSAGE
         ' the checks or setData left. The same insert therefore serves rows with and without
         ' errors.
-        clsSysMst.logEX(clsSysMst.logLevel.DevelopMsg, "RALMEVO", Me.GetType().Name, _
+        clsSysMst.logEX(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                                System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                                "【基本情報】ログ登録 Start")
         Try

@@ -18,7 +18,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         '(移動フラグ（MOVE_FLG）が 0 または Null)
         '終了日（END_DT）が Null
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LV_LOW, "RALMEVO", Me.GetType.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name _
                       , System.Reflection.MethodBase.GetCurrentMethod.Name _
                       , "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院・移動)データ種別B Start")
 
@@ -421,7 +421,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                      ) As Boolean
 
         '共通処理
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LV_LOW, "RALMEVO", Me.GetType.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name _
                    , System.Reflection.MethodBase.GetCurrentMethod.Name _
                    , "システム連携", "入退院連携", "整合性チェック(入院・退院・移動)データ種別B Start")
 
@@ -517,7 +517,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         '(移動フラグ（MOVE_FLG）が 0 または Null)
         '終了日（END_DT）が Null
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.LV_LOW, "RALMEVO", Me.GetType.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name _
                       , System.Reflection.MethodBase.GetCurrentMethod.Name _
                       , "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院・移動)データ種別C Start")
 

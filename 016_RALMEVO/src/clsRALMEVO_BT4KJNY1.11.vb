@@ -3,8 +3,8 @@ Option Explicit On
 
 Imports XCM.clsUtil
 Imports XCM.CommonConst
-Imports XCM.clsSysMst
-Imports XCM.datEnv
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.datEnv
 Imports BRIVIVEL.CommonConst
 
 Partial Public Class clsRALMEVO_BT4KJNY1
@@ -26,7 +26,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                        , ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP _
                                        , ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
 
-        logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "システム連携", "入退院連携", "整合性チェック(入院・退院・移動)データ種別C Start")
 
         Try
@@ -179,7 +179,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     , ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP _
                     , ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH)
 
-        logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "システム連携", "入退院連携", "更新(入院・退院・移動)データ種別C_転科 Start")
 
         Try

@@ -22,7 +22,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' The start is logged before any check runs, so rows that are later rejected still leave
         ' an entry.
         TELREMEX.clsSysMst.logEx( _
-            TELREMEX.clsSysMst.logLevel.info _
+            TELREMEX.clsSysMst.logLevel.NRM _
           , "RALMEVO" _
           , Me.GetType.Name _
           , System.Reflection.MethodBase.GetCurrentMethod.Name _
@@ -96,13 +96,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       & " AND CH_NO           = @CH_NO" _
                       & " AND MAIN_WARD_FLG   = @MAIN_WARD_FLG_Where" _
                       , False)
-                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_DB_NTYPE.STR)
-                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                    pDb.setParam("@MAIN_WARD_FLG", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                    pDb.setParam("@MAIN_WARD_FLG_Where", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_DB_NTYPE.STR)
-                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_DB_NTYPE.DT)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@MAIN_WARD_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@MAIN_WARD_FLG_Where", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                     pDb.setVal("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                     pDb.setVal("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)
                     pDb.setVal("@CH_NO", cliCh_DB.CH_NO)
@@ -191,7 +191,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' The start is logged before the records are loaded and checked, so rejected rows still
         ' appear in the log.
         TELREMEX.clsSysMst.logEx( _
-            TELREMEX.clsSysMst.logLevel.info _
+            TELREMEX.clsSysMst.logLevel.NRM _
           , "RALMEVO" _
           , Me.GetType.Name _
           , System.Reflection.MethodBase.GetCurrentMethod.Name _
@@ -227,27 +227,27 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ''★★基本情報削除するの時、同時に転科中保持テーブルも削除が必要
                         ''処理番号：09.記録更新
                         Try
-                            pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eSTART, False)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                             ' This deletes the admission history for this patient and stay number.
                             ' It is reached only after every check in chkDataPattern3_G has
                             ' passed.
                             delHsp(pDb, False, cliCh_DB.PATIENT_NO, cliCh_DB.HSP_HISTORY_NO)
 
-                            pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eCOMMIT, False)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                         Catch SqlEx As SqlClient.SqlException
                             ' An SQL error is rolled back, reported through ErrorProc, and marks
                             ' the CSV row with ERR_FLG "1". The method then returns normally
                             ' instead of throwing. statTran makes sure a rollback is attempted
                             ' only while a transaction is open.
-                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eROOLBACK, False)
+                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             cliRALMEVO010F010.ErrorProc(SqlEx, True)
                             cliOneCsvData.ERR_FLG = "1"
                         Catch ex As Exception
                             ' Any other exception is rolled back the same way and then propagated
                             ' to the caller.
-                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eROOLBACK, False)
+                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             Throw
                         Finally
                         End Try
@@ -277,7 +277,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                              ) As Boolean
 
         TELREMEX.clsSysMst.logEx( _
-          TELREMEX.clsSysMst.logLevel.info _
+          TELREMEX.clsSysMst.logLevel.NRM _
         , "RALMEVO" _
         , Me.GetType.Name _
         , System.Reflection.MethodBase.GetCurrentMethod.Name _
@@ -368,7 +368,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       )
 
         TELREMEX.clsSysMst.logEx( _
-            TELREMEX.clsSysMst.logLevel.info _
+            TELREMEX.clsSysMst.logLevel.NRM _
           , "RALMEVO" _
           , Me.GetType.Name _
           , System.Reflection.MethodBase.GetCurrentMethod.Name _
@@ -403,7 +403,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' Reopening the ward row, the department record and the admission
                             ' record, together with the lending step, all run in one transaction.
                             ' A failure in any of them leaves none applied.
-                            pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eSTART, False)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                             Dim o As Object = Nothing
 
@@ -433,12 +433,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 & " AND WARD_SERIAL_NO  = @WARD_SERIAL_NO" _
                                                 , False _
                                                 )
-                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_DB_NTYPE.STR)
-                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                                    pDb.setParam("@WARD_SERIAL_NO", TELREMEX.clsDB.Enum_DB_NTYPE.INT)
-                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_DB_NTYPE.STR)
-                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_DB_NTYPE.DT)
+                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                    pDb.setParam("@WARD_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                                     pDb.setVal("@PATIENT_NO", cliDb.PATIENT_NO)
                                     pDb.setVal("@HSP_HISTORY_NO", cliDb.HSP_HISTORY_NO)
                                     pDb.setVal("@CH_NO", cliDb.CH_NO)
@@ -516,17 +516,17 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                             ' The commit comes only after the lending-management step, so a
                             ' failure there also undoes the reopening above.
-                            pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eCOMMIT, False)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                         Catch SqlEx As SqlClient.SqlException
                             ' As with type G, an SQL error is rolled back, reported, and flagged
                             ' on the CSV row without being rethrown.
-                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eROOLBACK, False)
+                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             cliRALMEVO010F010.ErrorProc(SqlEx, True)
                             cliOneCsvData.ERR_FLG = "1"
                         Catch ex As Exception
                             ' Any other exception is rolled back and propagated.
-                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_ctlTran.eROOLBACK, False)
+                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             Throw
                         Finally
                         End Try
@@ -556,7 +556,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                              ) As Boolean
 
         TELREMEX.clsSysMst.logEx( _
-          TELREMEX.clsSysMst.logLevel.info _
+          TELREMEX.clsSysMst.logLevel.NRM _
         , "RALMEVO" _
         , Me.GetType.Name _
         , System.Reflection.MethodBase.GetCurrentMethod.Name _

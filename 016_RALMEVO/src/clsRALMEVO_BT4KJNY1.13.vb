@@ -1,8 +1,8 @@
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsDB
-Imports XCM.clsSysMst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
 
 Partial Public Class clsRALMEVO_BT4KJNY1
     Inherits clsRALMEVO_BT4
@@ -11,7 +11,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
     Private Sub setDataPattern3_I(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP, ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
 
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院・移動)データ種別I Start")
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院・移動)データ種別I Start")
         Try
             Using cliBasicInfo_DB As New clsRALMEVO_QUAVOTEC_BASICINFO
                 Using cliHsp_DB As New clsRALMEVO_LORRIRIA_HSP
@@ -300,7 +300,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     ''' 移動をして転科していたら移動取消をしたことにしているため。
     ''' </remarks>
     Private Function chkDataPattern3_I(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP, ByVal cliBasicInfo_DB As clsRALMEVO_QUAVOTEC_BASICINFO, ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP, ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院・移動)データ種別I Start")
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院・移動)データ種別I Start")
         '------------------------------------------------------------------------------
         'CH登録状況が確定されていたら取消をできない
         '------------------------------------------------------------------------------

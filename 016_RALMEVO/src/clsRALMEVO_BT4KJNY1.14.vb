@@ -35,7 +35,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     Private Function chkCsv(ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP) As Boolean
 
         ' ログ出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                               , "RALMEVO" _
                               , Me.GetType().Name _
                               , System.Reflection.MethodInfo.GetCurrentMethod.Name _
@@ -493,7 +493,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     Private Function setInputDisit() As List(Of Integer)
 
         ' ログ出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                             , "RALMEVO" _
                             , Me.GetType().Name _
                             , System.Reflection.MethodInfo.GetCurrentMethod.Name _
@@ -785,7 +785,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     Private Function getCsvCheckItemList(ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP) As List(Of String)
 
         ' ログ出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                               , "RALMEVO" _
                               , Me.GetType().Name _
                               , System.Reflection.MethodInfo.GetCurrentMethod.Name _

@@ -8,7 +8,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
     Private Sub setV3Cls(ByVal oneCsv As String(), ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Verbose, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "V3レイアウト変換 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "V3レイアウト変換 Start")
 
         Try
 
@@ -79,7 +79,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     End Sub
     Private Sub setV4Cls(ByVal oneCsv As String(), ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Verbose, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "V4レイアウト変換 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "V4レイアウト変換 Start")
 
         Try
 
@@ -166,7 +166,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                              ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM, _
                              ByVal cliBasicInfo_DB As clsRALMEVO_QUAVOTEC_BASICINFO, _
                              ByVal cliBasicInfo As clsRALMEVO_QUAVOTEC_BASICINFO)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Verbose, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "基本情報登録 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "基本情報登録 Start")
 
         Try
 
@@ -259,7 +259,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     End Sub
     Private Function getByorekiNo(ByVal patientNo As String, ByVal byorekiNo As String) As String
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Verbose, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "病歴番号取得 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "病歴番号取得 Start")
 
         Dim iStartPos As Integer = 0
         Dim iLength As Integer = 0
@@ -304,7 +304,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP, _
                     ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Integer
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Verbose, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "最新基本、入退院、科歴取得 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, (System.Reflection.MethodBase.GetCurrentMethod()).Name, "システム連携", "入退院連携", "最新基本、入退院、科歴取得 Start")
 
         Try
             ' LORRIRIA_CH drives the query, and basic info and admission are left-joined onto it. A

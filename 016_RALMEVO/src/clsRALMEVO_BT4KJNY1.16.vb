@@ -19,7 +19,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' GetType().Name logs the runtime class, which may be a derived class, while
         ' GetCurrentMethod logs this method's name. Both overloads share that name, so only the
         ' message text tells them apart in the log.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "最新基本、入退院、科歴取得 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "最新基本、入退院、科歴取得 Start")
 
         ' LORRIRIA_CH drives both joins and both are LEFT JOINs. A stay with no QUAVOTEC_BASICINFO row, or
         ' no LORRIRIA_HSP row for the same PATIENT_NO and HSP_HISTORY_NO, is still returned, with that
@@ -269,7 +269,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
         ' The "(1-1G)" suffix is the only thing in the log that separates this overload from the
         ' one above.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "最新基本、入退院、科歴取得(1-1G) Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "最新基本、入退院、科歴取得(1-1G) Start")
 
         ' The SELECT list, joins, aliases and ORDER BY are the same as in the other overload; only
         ' the WHERE clause differs. A column added to one query and not the other gives

@@ -12,7 +12,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 	''' Returns the first query's row count.
 	''' </summary>
 	Protected Function setBasicHspCh_NEW(ByVal pDb As TELREMEX.clsDB, ByVal patientNo As String, ByVal cliBasicInfo_DB As clsRALMEVO_QUAVOTEC_BASICINFO, ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP, ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Integer
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFOMATION, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "入退院連携", "最新基本、入退院、科歴をデータクラスにセット Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "入退院連携", "最新基本、入退院、科歴をデータクラスにセット Start")
 
 		Try
 			' The table is disposed on exit. Only the string values copied into the three data

@@ -20,7 +20,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     Private Function getWardData(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String _
                                  , Optional ByVal pDb As clsDB = Nothing) As ArrayList
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DebugInfo, "RALMEVO", Me.GetType.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                     Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "病棟情報取得 Start")
 
         Dim cDB As TELREMEX.clsDB = Nothing
@@ -59,11 +59,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         " ORDER BY " &
                         " WARD_SERIAL_NO DESC", False)
             'パラメータ設定
-            cDB.setParam("@PATIENT_NO", clsDB.paramType.Char)
+            cDB.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' hspHistoryNo and chNo arrive as strings but are bound as Int parameters, so they
             ' must hold integer text.
-            cDB.setParam("@HSP_HISTORY_NO", clsDB.paramType.Int)
-            cDB.setParam("@CH_NO", clsDB.paramType.Int)
+            cDB.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            cDB.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             '値設定
             cDB.setVal("@PATIENT_NO", patientNo)
             cDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -98,7 +98,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                        ByVal sqlIdx As Enum_SqlIdx, _
                                        ByVal cliLORRIRIA_WARD As clsRALMEVO_LORRIRIA_WARD)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DebugInfo, "RALMEVO", Me.GetType.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                     Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[医師情報] Start")
         Try
             ' Only eIns, eUpd and eDel set a statement. Any other value leaves pDb holding
@@ -132,19 +132,19 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     End If
 
                     'パラメータ設定
-                    pDb.setParam("@PATIENT_NO", clsDB.paramType.Char)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     ' INSERT and UPDATE share one parameter list. The INSERT stores every value as
                     ' given, while the UPDATE keeps the stored value wherever a value is NULL.
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.paramType.Int)
-                    pDb.setParam("@CH_NO", clsDB.paramType.Int)
-                    pDb.setParam("@WARD_SERIAL_NO", clsDB.paramType.Int)
-                    pDb.setParam("@MAIN_WARD_FLG", clsDB.paramType.Int)
-                    pDb.setParam("@WARD_CD", clsDB.paramType.Char)
-                    pDb.setParam("@WARD_START_DT", clsDB.paramType.DateTime)
-                    pDb.setParam("@WARD_END_DT", clsDB.paramType.DateTime)
-                    pDb.setParam("@WARD_DAYS", clsDB.paramType.Int)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.paramType.Char)
-                    pDb.setParam("@LASTUPD_DT", clsDB.paramType.DateTime)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@MAIN_WARD_FLG", clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@WARD_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@WARD_START_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@WARD_END_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@WARD_DAYS", clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     '値設定
                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_WARD.PATIENT_NO)
@@ -176,9 +176,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                        " AND CH_NO           = @CH_NO", False)
 
                     'パラメータ設定
-                    pDb.setParam("@PATIENT_NO", clsDB.paramType.Char)
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.paramType.Int)
-                    pDb.setParam("@CH_NO", clsDB.paramType.Int)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     '値設定
                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_WARD.PATIENT_NO)
                     pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_WARD.HSP_HISTORY_NO)
@@ -206,7 +206,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     Private Sub setSqlParam_LORRIRIA_LENDITM(ByVal pDb As clsDB, ByVal tran As Boolean, ByVal sqlIdx As Enum_SqlIdx, ByVal cliLORRIRIA_LENDITM As clsRALMEVO_LORRIRIA_LENDITM)
 
 
-        clsSysMst.logEx(clsSysMst.logLevel.DebugInfo, "RALMEVO", Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                               Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "管理物連携", "【管理物】SQLパラメータ設定 Start")
 
         Try
@@ -257,40 +257,40 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             End If
             'パラメータ設定
-            pDb.setParam("@PATIENT_NO", clsDB.paramType.Char)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' All 29 parameters are bound for both the INSERT and the UPDATE. A new column must be
             ' added to both statements and to this list, or a statement will refer to an unbound
             ' parameter.
-            pDb.setParam("@HSP_HISTORY_NO", clsDB.paramType.Int)
-            pDb.setParam("@CH_NO", clsDB.paramType.Int)
+            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             ' Each of the five document groups, the medical record, the summary and OTHER1 to
             ' OTHER3, has its own count and status columns, and these are bound one by one.
-            pDb.setParam("@RECORD_COUNT", clsDB.paramType.Int)
-            pDb.setParam("@RECORD_RECEIPT_DT", clsDB.paramType.DateTime)
-            pDb.setParam("@RECORD_RECIPIENT_CD", clsDB.paramType.Char)
-            pDb.setParam("@RECORD_KEEPLCT_CD", clsDB.paramType.Char)
-            pDb.setParam("@RECORD_ARG_STATUS_CD", clsDB.paramType.Char)
-            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.paramType.Char)
-            pDb.setParam("@SUMMARY_COUNT", clsDB.paramType.Int)
-            pDb.setParam("@SUMMARY_RECEIPT_DT", clsDB.paramType.DateTime)
-            pDb.setParam("@SUMMARY_KEEPLCT_CD", clsDB.paramType.Char)
-            pDb.setParam("@SUMMARY_MAKER_CD", clsDB.paramType.Char)
-            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.paramType.Char)
-            pDb.setParam("@OTHER1_COUNT", clsDB.paramType.Int)
-            pDb.setParam("@OTHER1_RECEIPT_DT", clsDB.paramType.DateTime)
-            pDb.setParam("@OTHER1_KEEPLCT_CD", clsDB.paramType.Char)
-            pDb.setParam("@OTHER1_MNGSTATUS_CD", clsDB.paramType.Char)
-            pDb.setParam("@OTHER2_COUNT", clsDB.paramType.Int)
-            pDb.setParam("@OTHER2_RECEIPT_DT", clsDB.paramType.DateTime)
-            pDb.setParam("@OTHER2_KEEPLCT_CD", clsDB.paramType.Char)
-            pDb.setParam("@OTHER2_MNGSTATUS_CD", clsDB.paramType.Char)
-            pDb.setParam("@OTHER3_COUNT", clsDB.paramType.Int)
-            pDb.setParam("@OTHER3_RECEIPT_DT", clsDB.paramType.DateTime)
-            pDb.setParam("@OTHER3_KEEPLCT_CD", clsDB.paramType.Char)
-            pDb.setParam("@OTHER3_MNGSTATUS_CD", clsDB.paramType.Char)
-            pDb.setParam("@SUMMARY_APPROVAL_DT", clsDB.paramType.DateTime)
-            pDb.setParam("@LASTUPDUSER_CD", clsDB.paramType.Char)
-            pDb.setParam("@LASTUPD_DT", clsDB.paramType.DateTime)
+            pDb.setParam("@RECORD_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@RECORD_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@RECORD_RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@SUMMARY_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@SUMMARY_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_MAKER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER1_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER1_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@OTHER1_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER1_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER2_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER2_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@OTHER2_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER2_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER3_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER3_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@OTHER3_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER3_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_APPROVAL_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             '値設定
             pDb.setVal("@PATIENT_NO", cliLORRIRIA_LENDITM.PATIENT_NO)
             pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_LENDITM.HSP_HISTORY_NO)

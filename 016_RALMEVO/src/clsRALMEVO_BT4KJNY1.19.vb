@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' Removes every row for one hospital stay from each LORRIRIA_ table listed below. patientNo and
         ' hspHistoryNo must be numeric text, because they are bound as Decimal and BigInt. A table
         ' with no rows for the stay is simply left unchanged; deleting zero rows is not an error.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "入退院関連情報削除 Start")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "入退院関連情報削除 Start")
 
         ' The same tran value is passed to every execNonQuery, so all deletes follow one setting.
         ' If one statement throws, the rest are skipped and the exception reaches the caller; what
@@ -278,7 +278,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' Removes the rows of one department episode (CH_NO) within a stay. Rows of other episodes
         ' of the same stay are kept. All three keys must be numeric text, because they are bound
         ' as Decimal and BigInt.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "科歴関連情報削除 Start")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "科歴関連情報削除 Start")
 
         ' As in delHsp, one tran value covers every delete, and the first failure stops the
         ' remaining statements and rethrows.
@@ -581,7 +581,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
         ' Returns the LORRIRIA_CH rows of the stay that are flagged as main department, read into
         ' datPatient objects.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "主科の科歴を取得 Start")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "主科の科歴を取得 Start")
 
         Dim db As TELREMEX.clsDB = Nothing
         Dim aryObj As ArrayList = Nothing
@@ -653,7 +653,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
         ' Returns the total of HSP_DAYS over the stay's department episodes. Episodes whose
         ' HSP_DAYS is NULL count as 0.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "在院日数取得(入退院情報) Start")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "在院日数取得(入退院情報) Start")
 
         Dim db As TELREMEX.clsDB = Nothing
         Dim aryObj As ArrayList = Nothing
@@ -738,7 +738,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
         ' Returns the AREA_CD for a postal code from MTM_ADDRESS, or an empty string when there is
         ' no code or no match.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "住所マスタから診療圏コードを取得 Start")
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "住所マスタから診療圏コードを取得 Start")
 
         Dim rtn As String = String.Empty
 

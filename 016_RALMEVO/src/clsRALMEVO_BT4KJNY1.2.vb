@@ -22,7 +22,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                    , ByVal cliCh As clsRALMEVO_LORRIRIA_CH _
                                    , ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name _
                             , "システム連携" _
                             , "入退院連携" _
                             , "病棟情報登録(入院・退院　重複なし)データ種別B Start")
@@ -392,7 +392,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                          , ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP _
                                          , ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name _
                             , "システム連携" _
                             , "入退院連携" _
                             , "整合性チェック(入院・退院　重複なし)データ種別B Start")

@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' from the flagged rows into cliHsp. A flag counts as set only when it equals -1. The loop
         ' runs from highest to lowest CH_NO, so when several rows carry the same flag, the row
         ' with the lowest CH_NO is applied last and its values win.
-        clsSysMst.logEx(clsSysMst.logLevel.All,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                          "RALMEVO",
                          Me.GetType.Name,
                          System.Reflection.MethodBase.GetCurrentMethod.Name,
@@ -382,7 +382,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' Turns MAIN_DPM_FLG off on every other department-history row of the same stay. The chNo
         ' row itself is not changed, so after this update it is the only row that can still carry
         ' the flag.
-        clsSysMst.logEx(clsSysMst.logLevel.All, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "chNoで指定した科歴以外の主科フラグをOFFで更新する Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "chNoで指定した科歴以外の主科フラグをOFFで更新する Start")
 
 
         Try

@@ -2,7 +2,7 @@ Option Explicit On
 Option Strict On
 Option Infer Off
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
 
 #Region "当院基本情報 入退院連携"
@@ -21,7 +21,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                           Optional ByVal endDt As String = "", _
                           Optional ByVal outHspFlg As String = "")
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         "RALMEVO", Me.GetType().Name, _
                         System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "システム連携", "入退院連携", _
@@ -272,12 +272,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                                    "AND END_DT                          IS NOT NULL ", False)
                         ' The history number is bound as Decimal although it is passed as a
                         ' string, so it must hold a numeric value.
-                        pDb.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Decimal)
-                        pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@LASTUPD_DT", clsDB.Enum_DbType.DateTime)
+                        pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                        pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                         pDb.setVal("@PATIENT_NO", patientNo)
                         pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -303,12 +303,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                                        "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
                                        "AND RECORD_MNGSTATUS_CD             = @prmMNGSTATUS_CD_Where " & _
                                        "AND END_DT                          IS NOT NULL ", False)
-                            pDb.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-                            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Decimal)
-                            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_DbType.NVarChar)
-                            pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_DbType.NVarChar)
-                            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_DbType.NVarChar)
-                            pDb.setParam("@LASTUPD_DT", clsDB.Enum_DbType.DateTime)
+                            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                             pDb.setVal("@PATIENT_NO", patientNo)
                             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -343,12 +343,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                                "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
                                "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
                                "AND END_DT                          IS NOT NULL ", False)
-                    pDb.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Decimal)
-                    pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_DbType.NVarChar)
-                    pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_DbType.NVarChar)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_DbType.NVarChar)
-                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_DbType.DateTime)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@PATIENT_NO", patientNo)
                     pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -374,12 +374,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                                "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
                                "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
                                "AND END_DT                          IS NOT NULL ", False)
-                        pDb.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Decimal)
-                        pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_DbType.NVarChar)
-                        pDb.setParam("@LASTUPD_DT", clsDB.Enum_DbType.DateTime)
+                        pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                        pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                         pDb.setVal("@PATIENT_NO", patientNo)
                         pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -408,12 +408,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                            "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
                            "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
                            "AND END_DT                          IS NOT NULL ", False)
-                pDb.setParam("@PATIENT_NO", clsDB.Enum_DbType.NVarChar)
-                pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_DbType.Decimal)
-                pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_DbType.NVarChar)
-                pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_DbType.NVarChar)
-                pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_DbType.NVarChar)
-                pDb.setParam("@LASTUPD_DT", clsDB.Enum_DbType.DateTime)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                 pDb.setVal("@PATIENT_NO", patientNo)
                 pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)

@@ -2,10 +2,10 @@ Option Strict Off
 Option Explicit On
 Imports System.Collections.Generic
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsEvent
-Imports XCM.clsReport
-Imports XCM.clsSysMst
+Imports BRIVIVEL.clsReport
+Imports TELREMEX.clsSysMst
 Imports XCM.clsUserDefine
 Imports System.String
 Imports XCM.clsUserDefine.clsCmb
@@ -43,7 +43,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
         ' Sets the lending status of the patient's record and summary from one admission entry,
         ' then inserts or updates the lending tracking row for each unit in unitArray. Key
         ' arguments are strings and are compared as text, for example "1" and "0".
-        logEx(logLevel.info, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "貸出物の管理状況を変更(重複あり特殊パターン) Start")
+        logEx(logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "貸出物の管理状況を変更(重複あり特殊パターン) Start")
 
         Dim lnItem As Dictionary(Of Integer, Dictionary(Of Enum_Lenditem, String)) = Nothing
         Dim hspData As Dictionary(Of Enum_LendUnit, datLendItm) = Nothing
@@ -276,7 +276,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
     ''' <remarks></remarks>
     Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP)
 
-        logEx(logLevel.info, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "ログ登録 Start")
+        logEx(logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "ログ登録 Start")
 
         Try
             ' One row is written per imported record, with 54 columns. The column list, the VALUES

@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                  ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP, _
                                  ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
 
-        clsSysMst.logEx(clsSysMst.logLevel.Info, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複あり)データ種別A Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複あり)データ種別A Start")
 
         Try
             'QUAVOTEC_BASICINFO
@@ -387,7 +387,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                          ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP, _
                                          ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.Info, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院　重複あり)データ種別A Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院　重複あり)データ種別A Start")
 
         Try
             ' Any death record for the patient rejects the record, whatever its date and whatever

@@ -14,7 +14,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' Handles a type B record that overlaps an existing stay. It validates the record first.
         ' Then, in one transaction, it updates basic info, the change row, ward, doctor, death and
         ' stay rows and writes handover entries.
-        clsSysMst.logEx(clsSysMst.logLevel.info, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複あり)データ種別B Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複あり)データ種別B Start")
 
         Try
             Dim _BasicKey As Integer

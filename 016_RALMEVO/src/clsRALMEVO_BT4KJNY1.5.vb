@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         ' This checks a discharge row of data type B against the department history found by the
         ' caller. chCount is the number of matching histories. On False the row carries ERR_FLG
         ' "1", ERR_CD and MESSAGE; True means it may be applied.
-        Call clsSysMst.logEx(clsSysMst.logLevel.info, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院　重複あり)データ種別B Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院　重複あり)データ種別B Start")
 
         Try
 
@@ -160,7 +160,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                   , ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP)
         ' This applies a cancellation row of data type G: it looks up the history, validates it,
         ' and then deletes or corrects records in one transaction.
-        Call clsSysMst.logEx(clsSysMst.logLevel.info, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複あり)データ種別G Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複あり)データ種別G Start")
 
         Try
 
@@ -197,7 +197,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' transaction. If the cancelled history carries the admission flag,
                             ' the whole admission is deleted. chkDataPattern1_2_G has already
                             ' rejected that case when any other history shares the admission.
-                            pDb.ctlTran(clsDB.Enum_TRAN_CTL.eSTART, False)
+                            pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             '入院情報削除
                             If cliCh_DB.HSP_FLG = CStr(TELREMEX.Enum_FLG.eON) Then
@@ -380,14 +380,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                             'トランザクション制御[終了 コミット]
                             '3-3.DBコミット
-                            Call pDb.ctlTran(clsDB.Enum_TRAN_CTL.eCOMMIT, False)
+                            Call pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         Catch ex As SqlException
                             ' A SQL error rolls back only if a transaction is open, marks this row
                             ' as failed and lets processing continue with the next row. Any other
                             ' exception rolls back and propagates.
                             If pDb.statTran = True Then
-                                pDb.ctlTran(clsDB.Enum_TRAN_CTL.eROLLBACK, False)
+                                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
 
                             Call cliRALMEVO010F010.ErrorProc(ex, True)
@@ -396,7 +396,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             cliOneCsvData.ERR_FLG = "1"
                         Catch ex As Exception
                             If pDb.statTran = True Then
-                                pDb.ctlTran(clsDB.Enum_TRAN_CTL.eROLLBACK, False)
+                                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
 
                             Throw
@@ -430,7 +430,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
         ' Checks run in a fixed order and the first failure decides the error code and message.
         ' The completed-status check comes before every data query.
-        Call clsSysMst.logEx(clsSysMst.logLevel.info, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院　重複あり)データ種別G Start")
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "入退院連携", "整合性チェック(入院・退院　重複あり)データ種別G Start")
 
         Try
 

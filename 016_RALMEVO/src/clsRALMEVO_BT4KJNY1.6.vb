@@ -1,4 +1,4 @@
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports XCM.clsCNV
 Imports XCM.clsRegExp
 Imports System.Data.SqlClient
@@ -15,7 +15,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     ''' <param name="cliLOG_PATIENT_NM">LOG_PATIENT_NMオブジェクト</param>
     Private Sub setDataPattern2_1_B(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP, ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
         ' Marks the start of type B processing for a discharge with no duplicate.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DETAIL_LOG, "RALMEVO", Me.GetType().Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", _
                             "整合性チェック + 更新(退院　重複なし)データ種別B Start")
 

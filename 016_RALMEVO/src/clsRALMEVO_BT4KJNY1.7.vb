@@ -19,7 +19,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         cliCh_DB As clsRALMEVO_LORRIRIA_CH _
         ) As Boolean
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック(退院　重複なし)データ種別B Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック(退院　重複なし)データ種別B Start")
         Try
             '---------------------------------------------------
             '退院したい患者の死亡チェック

@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 Imports System.Data.SqlClient
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 
 Partial Public Class clsRALMEVO_BT4KJNY1
@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                   , ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM _
                                    )
 
-        logEx(TELREMEX.clsSysMst.logLevel.Debug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
           , "システム連携", "入退院連携", "整合性チェック + 更新(退院　重複あり)データ種別B Start")
 
         Try
@@ -288,13 +288,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                            " AND REG_STATUS_CD   = @prmWhereREG_STATUS_CD", False)
                                     ' Parameters are declared first and then given values.
                                     ' LASTUPD_DT is typed as the current time.
-                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.enumDataType.Str)
-                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enumDataType.Num)
-                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.enumDataType.Num)
-                                    pDb.setParam("@REG_STATUS_CD", TELREMEX.clsDB.enumDataType.Str)
-                                    pDb.setParam("@prmWhereREG_STATUS_CD", TELREMEX.clsDB.enumDataType.Str)
-                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.enumDataType.Str)
-                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.enumDataType.Now)
+                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                    pDb.setParam("@REG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                    pDb.setParam("@prmWhereREG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
 
                                     pDb.setVal("@PATIENT_NO", cliTmpCH.PATIENT_NO)

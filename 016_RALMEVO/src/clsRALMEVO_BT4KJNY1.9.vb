@@ -27,7 +27,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                          ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP, _
                                          ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.ログ出力, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック(退院　重複あり)データ種別B Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック(退院　重複あり)データ種別B Start")
 
         Try
             '死亡者のデータチェック
@@ -125,8 +125,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                & " AND HSP_HISTORY_NO      = @HSP_HISTORY_NO" _
                                & " AND END_DT              IS NULL", False)
 
-                    pDb.setParamDa("@PATIENT_NO", clsDB.enumDBType.eNum)
-                    pDb.setParamDa("@HSP_HISTORY_NO", clsDB.enumDBType.eInt)
+                    pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbInt)
+                    pDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                     pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                     pDb.setValDa("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)
@@ -162,7 +162,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     ''' <remarks></remarks>
     Private Sub setDataPattern3_A(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP, ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
 
-        clsSysMst.logEx(clsSysMst.logLevel.ログ出力, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院・移動)データ種別A Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院・移動)データ種別A Start")
 
         Try
             Using cliBasicInfo_DB As New clsRALMEVO_QUAVOTEC_BASICINFO, cliHsp_DB As New clsRALMEVO_LORRIRIA_HSP, cliCh_DB As New clsRALMEVO_LORRIRIA_CH
@@ -182,7 +182,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Dim year As Integer, month As Integer, day As Integer
 
                         'データベースと更新前に戻す(Start)***************************************
-                        pDb.ctlTran(clsDB.enumTranType.eStart, False)
+                        pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         '基本情報更新
                         setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM, cliBasicInfo_DB, BasicInfo_DB_New)
 
@@ -364,13 +364,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' The commit is reached only when every insert above has succeeded. The
                         ' basic-info, department-history, ward, doctor, admission and lending
                         ' updates are kept or discarded together.
-                        pDb.ctlTran(clsDB.enumTranType.eEnd, False)
+                        pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
                         'DB更新処理(End)*******************************************************
 
                     End Using
                 Catch cli_sqlEx As SqlException                                                         'SQLエラー
                     If (pDb.statTran() = True) Then
-                        pDb.ctlTran(clsDB.enumTranType.eRollback, False)                                'ロールバック
+                        pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)                                'ロールバック
                     End If
 
                     ' A SqlException is not rethrown. The record is marked failed and the method
@@ -383,7 +383,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' guards both rollbacks because the failure may come before the transaction
                     ' has started.
                     If (pDb.statTran() = True) Then
-                        pDb.ctlTran(clsDB.enumTranType.eRollback, False)                                'ロールバック
+                        pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)                                'ロールバック
                     End If
                     Throw
                 End Try
@@ -411,7 +411,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                        ByVal cliHsp_DB As clsRALMEVO_LORRIRIA_HSP, _
                                        ByVal cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.ログ出力, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック(入院・退院・移動)データ種別A Start")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "入退院連携", "整合性チェック(入院・退院・移動)データ種別A Start")
 
         Try
             '死亡者のデータチェック
@@ -463,9 +463,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                & " ORDER BY  HSP_TIME DESC", False)
 
 
-                    pDb.setParamDa("@PATIENT_NO", clsDB.enumDBType.eNum)
-                    pDb.setParamDa("@DEPT_CD", clsDB.enumDBType.eNum)
-                    pDb.setParamDa("@HSP_DT", clsDB.enumDBType.eDate)
+                    pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbInt)
+                    pDb.setParamDa("@DEPT_CD", clsDB.Enum_dbType.dbInt)
+                    pDb.setParamDa("@HSP_DT", clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                     pDb.setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)

@@ -21,7 +21,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                          , cliBasicInfo_DB As clsRALMEVO_QUAVOTEC_BASICINFO _
                                          , cliHsp_DB As clsRALMEVO_LORRIRIA_HSP _
                                          , cliCh_DB As clsRALMEVO_LORRIRIA_CH) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Info, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                             "システム連携", "入退院連携", "整合性チェック(入院・退院　重複なし)データ種別A Start")
         ' Checks run in a fixed order and stop at the first failure, so the record carries only
         ' the first error code found. Each failure sets ERR_FLG "1", ERR_CD and MESSAGE together.
@@ -110,9 +110,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                    & " AND DEPT_CD     = @DEPT_CD" _
                                    & " AND HSP_DT      = @HSP_DT" _
                                    & " ORDER BY  HSP_TIME DESC")
-                        pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_DbType.VarChar)
-                        pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_DbType.VarChar)
-                        pDb.setParamDa("@HSP_DT", TELREMEX.clsDB.Enum_DbType.DateTime)
+                        pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParamDa("@HSP_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                         pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                         pDb.setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)
                         pDb.setValDa("@HSP_DT", cliOneCsvData.HSP_DT)
@@ -164,7 +164,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     ''' <param name="cliLOG_PATIENT_NM"></param>
     ''' <remarks></remarks>
     Private Sub setDataPattern1_1_B(pDb As TELREMEX.clsDB, cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP, cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Info, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                             "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複なし)データ種別B Start")
 
         Try
@@ -357,13 +357,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                            & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                                                            & " AND CH_NO          <> @CH_NO" _
                                                            & " AND REG_STATUS_CD   = @prmWhereREG_STATUS_CD")
-                                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_DbType.VarChar)
-                                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_DbType.Int)
-                                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_DbType.Int)
-                                                    pDb.setParam("@REG_STATUS_CD", TELREMEX.clsDB.Enum_DbType.VarChar)
-                                                    pDb.setParam("@prmWhereREG_STATUS_CD", TELREMEX.clsDB.Enum_DbType.VarChar)
-                                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_DbType.VarChar)
-                                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_DbType.DateTime)
+                                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                                    pDb.setParam("@REG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@prmWhereREG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                                                     pDb.setVal("@PATIENT_NO", cliCh_New.PATIENT_NO)
                                                     pDb.setVal("@HSP_HISTORY_NO", cliCh_New.HSP_HISTORY_NO)
                                                     pDb.setVal("@CH_NO", cliCh_New.CH_NO)

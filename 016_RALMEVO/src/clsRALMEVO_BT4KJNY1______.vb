@@ -39,7 +39,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
     Private Sub setData(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP,
                         ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name,
                 "システム連携", "入退院連携", "整合性チェック + 更新 Start")
 
         Try
@@ -136,7 +136,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_BASIC_HSP,
                                     ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name,
                     "システム連携", "入退院連携", "整合性チェック + 更新(入院・退院　重複なし)データ種別A Start")
 
         Try
@@ -166,7 +166,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     Using newHsp As New clsRALMEVO_LORRIRIA_HSP
 
                                         'トランザクション開始
-                                        pDb.ctlTran(clsDB.Enum_Tran.eStart, False)
+                                        pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                                         '基本情報
                                         Call setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM, InfoByHsp, infoByHpsNow)
@@ -390,7 +390,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         Call setLendMngPattern1(pDb, enum_HspIndex.hsp, newCh.PATIENT_NO, newCh.HSP_HISTORY_NO, newCh.CH_NO, newHsp.HSP_DT, newHsp.OUT_HSP_DT, newCh.END_DT, newCh.OUT_HSP_FLG)
 
                                         'コミット
-                                        pDb.ctlTran(clsDB.Enum_Tran.eCommit, False)
+                                        pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                                     End Using
                                 End Using
@@ -404,7 +404,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' error is logged, and only this record gets ERR_FLG "1". The
                                 ' rollback is guarded because the failure can come before the
                                 ' transaction starts.
-                                pDb.ctlTran(clsDB.Enum_Tran.eRollBack, False)
+                                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             'エラーログ出力
                             cliRALMEVO010F010.ErrorProc(ex, True)
@@ -417,7 +417,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' Any other exception also undoes the transaction, but it is then
                                 ' rethrown, so it ends this method rather than just flagging the
                                 ' record.
-                                pDb.ctlTran(clsDB.Enum_Tran.eRollBack, False)
+                                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             '階層をぬけるのでスロー
                             Throw

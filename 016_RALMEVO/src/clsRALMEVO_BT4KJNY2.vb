@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports System.Data.SqlClient
 Imports Microsoft.VisualBasic.FileIO
 Imports BRIVIVEL
@@ -50,7 +50,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' skips the rest. Every row, passed or failed, gets one log row. Returns the counts for
         ' the run. An exception other than a malformed line or a SQL error ends the run and is
         ' rethrown to the caller.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】連携処理 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】連携処理 Start")
 
         ' This comes from the form's label, not from counting the file. It sets the progress
         ' interval and the final progress call, so the label must hold the file's row count as
@@ -233,7 +233,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                                             End If
 
                                         Loop
-                                        logEx(clsSysMst.logLevel.INFO,
+                                        logEx(clsSysMst.logLevel.NRM,
                 "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name,
                 "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携",
                 String.Format("入退院歴補足，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", CntCSVRecord, CntOk, CntErr))
@@ -294,7 +294,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' keep their transfer class. Loads cliBasicInfo_DB, cliHsp_DB and cliCh_DB for exeSQL.
         ' Returns False with ERR_FLG, ERR_CD and MESSAGE set, and exeSQL is then never called for
         ' the row.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】DB内データと整合性チェック + 更新用領域にセット Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】DB内データと整合性チェック + 更新用領域にセット Start")
 
         Try
             'SQLパラメータ（各DB）
@@ -406,7 +406,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' first, then required items 0 to 3, then type checks by position, then the death and
         ' transfer pair. The first failing check ends the method with False, so a log row names
         ' only one problem.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】CSVチェック処理 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】CSVチェック処理 Start")
 
         Dim chars() As Char
         Dim disit As List(Of Integer) = Nothing  'チェック用桁数定義
@@ -662,7 +662,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' Returns the maximum length of each item, in the same order as the list in chkCSV, so
         ' entry i limits item i. Changing an order here without changing chkCSV checks items
         ' against the wrong lengths.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】桁数定義 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】桁数定義 Start")
 
         Dim MTT_IMP_LOG_HSP_ASST As List(Of Integer) = Nothing
 
@@ -840,7 +840,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' lengths, and indices 91 to 112 only for the 114-field layout. Items the V3 layout does
         ' not carry are set to empty, so every update skips them. Unlike setV4Cls, values are
         ' taken as read, with no NUL replacement or trimming, so a field of spaces is not empty.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】V3レイアウト変換 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】V3レイアウト変換 Start")
 
         Try
 
@@ -1136,7 +1136,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
         ' Maps a V4 row by position. Column i of the file lands in the item at list position i in
         ' chkCSV, for i from 0 to 132. Columns 133 to 139 are not read.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】V4レイアウト変換 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】V4レイアウト変換 Start")
 
         Try
             ' Every field has NUL characters turned into spaces and trailing spaces removed. A
@@ -1376,7 +1376,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' only the objects loaded in setData, not each other's results. Returns eExecute after
         ' commit. After a SQL failure it rolls back and returns eSqlError or eError. Any other
         ' failure is rolled back and rethrown.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】登録 Start")
 
         Dim mainDoctor As String
 
@@ -1387,7 +1387,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
             ' Each CSV row gets its own transaction. A row is written to every table or to none,
             ' and one row's rollback never touches rows committed before it.
-            pDb.ctlTran(clsDB.ENUM_TRANSACTION_TYPE.eBEGIN, False)
+            pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
             '■■■医師情報
             exeSqlDoctor(pDb, cliOneCsvData, cliCh_DB, mainDoctor)
@@ -1409,14 +1409,14 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
             ' The commit is reached only if every step returned normally. Any exception skips it
             ' and is handled below.
-            pDb.ctlTran(clsDB.ENUM_TRANSACTION_TYPE.eCOMMIT, False)
+            pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
             Return Enum_ExeReturnFlg.eExecute
 
         Catch ex As SqlException
 
             ' The rollback runs only while a transaction is still open.
-            If pDb.statTran Then pDb.ctlTran(clsDB.ENUM_TRANSACTION_TYPE.eROLLBACK, False)
+            If pDb.statTran Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
 
             ' The error is reported to the form here. This branch sets nothing on the log data, so
             ' runProc marks the row as failed from the return value.
@@ -1435,7 +1435,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
             ' A non-SQL exception rolls back this row and then leaves runProc, which ends the
             ' whole import. Rows committed earlier stay committed. This row gets no log entry,
             ' because the log insert comes after exeSQL returns.
-            If pDb.statTran Then pDb.ctlTran(clsDB.ENUM_TRANSACTION_TYPE.eROLLBACK, False)
+            If pDb.statTran Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             Throw
 
         End Try
@@ -1456,7 +1456,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' Replaces the doctor rows of the stay: all are deleted, then one row is inserted per
         ' filled slot 1 to 6. retMainDoctor receives the code of the first slot whose main flag is
         ' on.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】医師情報登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】医師情報登録 Start")
 
         Dim mainDoctor As String = String.Empty
 
@@ -1659,7 +1659,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' it only if at least one does. An empty item in the file never clears stored data. Flag
         ' items go through changeFlg or changeOnOff before the compare, so the converted value is
         ' compared and stored.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】科歴登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】科歴登録 Start")
 
         Dim isSaveCh As Boolean = False
 
@@ -2170,7 +2170,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' trial and infection items. Remarks, DPC number and free items apply whatever the flags,
         ' so a stay with none of the three flags set can still change them. Saved only if some
         ' item differs.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】入退院登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】入退院登録 Start")
 
         Dim isSaveHsp As Boolean = False
 
@@ -2474,7 +2474,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
         ' Patient-level items. Each is written only when the file fills it and it differs from
         ' stored data.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】基本情報登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】基本情報登録 Start")
 
         Dim isSaveBasic As Boolean = False
 
@@ -2688,7 +2688,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' admission and stay numbers both "0", 1 with the stay number "0", and 0 with both real
         ' numbers. Only the first entry found is used, and when none is found nothing is written
         ' for records.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】貸出物情報更新[サマリ] Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】貸出物情報更新[サマリ] Start")
 
         Dim lendItm_DB As datLendItm = Nothing          '貸出物情報
         Try
@@ -2831,7 +2831,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
         ' Same scheme as the record loan entry, but always looked up at stay level, ignoring
         ' lendItmUnit. In exeSQL it runs before the record loan update.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】貸出物情報更新[サマリ] Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】貸出物情報更新[サマリ] Start")
 
         Dim lendItm_DB As datLendItm = Nothing          '貸出物情報
         Try
@@ -2949,7 +2949,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' Prepares an UPDATE for one loan entry but does not run it. Each column keeps its stored
         ' value when its parameter is NULL, so one statement serves both the record and the
         ' summary updates. LASTUPDUSER_CD and LASTUPD_DT are always written.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴連携", "【入退院歴補足】SQLパラメータ設定[管理物] Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴連携", "【入退院歴補足】SQLパラメータ設定[管理物] Start")
 
         Try
             ' For the three date columns, 9999/99/99 sets the column to NULL, a NULL parameter
@@ -3066,7 +3066,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' It inserts when no record exists and updates otherwise. It reads the stay's end date and
         ' time and the admission date and time as loaded by setData, not as changed later in the
         ' same transaction.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】死亡情報登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】死亡情報登録 Start")
 
 
         Try
@@ -3239,7 +3239,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         ' and the setParam and setVal calls must stay in step. VALUES is positional, so a skipped
         ' or moved name puts data in the wrong column. Most items are sent as strings, as read,
         ' including values that failed the type checks.
-        logEx(clsSysMst.logLevel.DEBUG_P, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】ログ登録 Start")
+        logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, "システム連携", "入退院歴補足連携", "【入退院歴補足】ログ登録 Start")
 
         Try
 

@@ -80,7 +80,7 @@ Public Class clsRALMEVO_BT4KSDS0
     ' Reads the CSV row by row, validates each row, writes it to LORRIRIA_LENDITM and logs every row
     ' to MTT_IMP_LOG_LENDITM, reporting progress to the form. Returns the normal, error and
     ' processed counts.
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】連携処理 Start")
 
     ' allCnt comes from the form's count label, not from the file. Progress, and the final
@@ -219,7 +219,7 @@ Public Class clsRALMEVO_BT4KSDS0
                 End While
 
 #End Region
-                clsSysMst.logEx(clsSysMst.logLevel.INFO, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+                clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                                 "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("管理物，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", allCnt, normalCnt, errCnt))
 
                 'クラスに格納
@@ -256,7 +256,7 @@ Public Class clsRALMEVO_BT4KSDS0
   ''' are rethrown. SUMMARY_APPROVAL_DT is always left empty here.
   ''' </summary>
   Private Function setData(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_LENDITM, ByVal cliLORRIRIA_LENDITM As clsRALMEVO_LORRIRIA_LENDITM) As Boolean
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】DB内データと整合性チェック + 更新用領域にセット Start")
 
     Try
@@ -396,7 +396,7 @@ Public Class clsRALMEVO_BT4KSDS0
     ' Validates one parsed row: lengths and required fields through chkCsvDisit, then per-field
     ' required, type, patient ID and date checks. Returns False on the first failure, with
     ' ERR_FLG, ERR_CD and MESSAGE set on the log object.
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】CSVチェック処理 Start")
 
 #Region " 変数定義 "
@@ -583,7 +583,7 @@ Public Class clsRALMEVO_BT4KSDS0
   ''' </history>
   Private Function setInputDisit() As List(Of Integer)
 
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】桁数定義 Start")
 
     Dim listDisit As List(Of Integer) = Nothing
@@ -646,7 +646,7 @@ Public Class clsRALMEVO_BT4KSDS0
                        ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_LENDITM)
 
     ' Maps fields 0 to 26 of a 29-field row by position. The last two fields are not stored.
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】V3レイアウト変換 Start")
 
     Try
@@ -704,7 +704,7 @@ Public Class clsRALMEVO_BT4KSDS0
 
     ' Maps fields 0 to 26 of a 30-field row after cleaning every field. The last three fields
     ' are not stored.
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】V4レイアウト変換 Start")
 
     Dim cnt As Integer      'ループカウント
@@ -773,7 +773,7 @@ Public Class clsRALMEVO_BT4KSDS0
     ' Inserts or updates one LORRIRIA_LENDITM row keyed by PATIENT_NO, HSP_HISTORY_NO and CH_NO, in
     ' its own transaction. SQL errors are rolled back, logged and returned as eSqlError or
     ' eError. Other exceptions are rolled back and rethrown.
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】登録/更新 Start")
 
     Dim arrListBt3 As ArrayList = Nothing   '検索結果戻り
@@ -792,7 +792,7 @@ Public Class clsRALMEVO_BT4KSDS0
 #Region "更新 or 登録"
 
       'トランザクション開始
-      pDb.ctlTran(TELREMEX.clsDB.TranControl.eBegin, False)
+      pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
       ' When a row already exists for the key it is updated, so several CSV rows for the same
       ' key are applied in file order.
@@ -805,7 +805,7 @@ Public Class clsRALMEVO_BT4KSDS0
       End If
 
       'コミット
-      pDb.ctlTran(TELREMEX.clsDB.TranControl.eCommit, False)
+      pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
 #End Region
 
@@ -815,7 +815,7 @@ Public Class clsRALMEVO_BT4KSDS0
       If pDb.statTran = True Then
         ' Rolls back only if a transaction is open, because the exception may come from the
         ' lookup before the transaction begins.
-        pDb.ctlTran(TELREMEX.clsDB.TranControl.eRollBack, False)
+        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
       End If
 
       '個別機能詳細エラーログ出力
@@ -831,7 +831,7 @@ Public Class clsRALMEVO_BT4KSDS0
     Catch ex As Exception
       'トランザクションRollBack
       If pDb.statTran = True Then
-        pDb.ctlTran(TELREMEX.clsDB.TranControl.eRollBack, False)
+        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
       End If
       '上位でキャッチ
 
@@ -861,7 +861,7 @@ Public Class clsRALMEVO_BT4KSDS0
                                    ByVal sqlIdx As Enum_SqlIdx, _
                                    ByVal cliLORRIRIA_LENDITM As clsRALMEVO_LORRIRIA_LENDITM)
 
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】SQLパラメータ設定 Start")
 
     Try
@@ -975,47 +975,47 @@ Public Class clsRALMEVO_BT4KSDS0
           End If
 
           'パラメータ設定
-          pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.DbType.eString)
+          pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
           ' Keys and counts are typed as numbers and dates as Datetime. The values passed are
           ' the strings held in cliLORRIRIA_LENDITM.
-          pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@CH_NO", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@RECORD_COUNT", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@RECORD_RECEIPT_DT", TELREMEX.clsDB.DbType.eDatetime)
-          pDb.setParam("@RECORD_RECIPIENT_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@RECORD_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@RECORD_ARG_STATUS_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@RECORD_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@SUMMARY_COUNT", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@SUMMARY_RECEIPT_DT", TELREMEX.clsDB.DbType.eDatetime)
-          pDb.setParam("@SUMMARY_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@SUMMARY_MAKER_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@SUMMARY_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@OTHER1_COUNT", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@OTHER1_RECEIPT_DT", TELREMEX.clsDB.DbType.eDatetime)
-          pDb.setParam("@OTHER1_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@OTHER1_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@OTHER2_COUNT", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@OTHER2_RECEIPT_DT", TELREMEX.clsDB.DbType.eDatetime)
-          pDb.setParam("@OTHER2_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@OTHER2_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@OTHER3_COUNT", TELREMEX.clsDB.DbType.eLong)
-          pDb.setParam("@OTHER3_RECEIPT_DT", TELREMEX.clsDB.DbType.eDatetime)
-          pDb.setParam("@OTHER3_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@OTHER3_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@SUMMARY_APPROVAL_DT", TELREMEX.clsDB.DbType.eDatetime)
-          pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.DbType.eString)
-          pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.DbType.eDatetime)
+          pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@RECORD_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@RECORD_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+          pDb.setParam("@RECORD_RECIPIENT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@RECORD_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@RECORD_ARG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@RECORD_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@SUMMARY_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@SUMMARY_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+          pDb.setParam("@SUMMARY_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@SUMMARY_MAKER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@SUMMARY_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@OTHER1_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@OTHER1_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+          pDb.setParam("@OTHER1_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@OTHER1_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@OTHER2_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@OTHER2_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+          pDb.setParam("@OTHER2_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@OTHER2_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@OTHER3_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt)
+          pDb.setParam("@OTHER3_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+          pDb.setParam("@OTHER3_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@OTHER3_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@SUMMARY_APPROVAL_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+          pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
           '重複起因のデータは、更新の時のみ
           If sqlIdx = Enum_SqlIdx.eUpd Then
             ' These flag parameters appear only in the UPDATE text, so they are declared and set
             ' only for eUpd.
-            pDb.setParam("@RECORD_UPD", TELREMEX.clsDB.DbType.eLong)
-            pDb.setParam("@SUMMARY_UPD", TELREMEX.clsDB.DbType.eLong)
-            pDb.setParam("@OTHER1_UPD", TELREMEX.clsDB.DbType.eLong)
-            pDb.setParam("@OTHER2_UPD", TELREMEX.clsDB.DbType.eLong)
-            pDb.setParam("@OTHER3_UPD", TELREMEX.clsDB.DbType.eLong)
+            pDb.setParam("@RECORD_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@SUMMARY_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER1_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER2_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER3_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
           End If
 
           '値設定
@@ -1111,7 +1111,7 @@ Public Class clsRALMEVO_BT4KSDS0
   ''' </history>
   Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As clsDB, _
                                      ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_LENDITM)
-    clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod().Name,
                     "システム連携", "管理物連携", "【管理物】ログ登録 Start")
 
     Try
@@ -1198,46 +1198,46 @@ Public Class clsRALMEVO_BT4KSDS0
             & "@LASTUPD_DT)", False)
 
       'パラメータ設定
-      pDb.setParam("@REG_DT", TELREMEX.clsDB.DbType.eDatetime)
+      pDb.setParam("@REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
       ' SERIAL_NO and ERR_FLG are typed as numbers, while every data field is a string, so the
       ' raw CSV text is logged even when it failed validation.
-      pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.DbType.eLong)
-      pDb.setParam("@ERR_FLG", TELREMEX.clsDB.DbType.eLong)
-      pDb.setParam("@DATA_TYPE", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@DEPT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@HSP_DT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@RECORD_COUNT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@RECORD_RECEIPT_DT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@RECORD_RECIPIENT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@RECORD_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@RECORD_ARG_STATUS_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@RECORD_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SUMMARY_COUNT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SUMMARY_RECEIPT_DT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SUMMARY_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SUMMARY_MAKER_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SUMMARY_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER1_COUNT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER1_RECEIPT_DT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER1_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER1_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER2_COUNT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER2_RECEIPT_DT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER2_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER2_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER3_COUNT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER3_RECEIPT_DT", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER3_KEEPLCT_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@OTHER3_MNGSTATUS_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SPARE01", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SPARE02", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@SPARE03", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@MODULE_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@ERR_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@MESSAGE", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.DbType.eString)
-      pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.DbType.eDatetime)
+      pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+      pDb.setParam("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+      pDb.setParam("@DATA_TYPE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@HSP_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@RECORD_COUNT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@RECORD_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@RECORD_RECIPIENT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@RECORD_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@RECORD_ARG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@RECORD_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SUMMARY_COUNT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SUMMARY_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SUMMARY_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SUMMARY_MAKER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SUMMARY_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER1_COUNT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER1_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER1_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER1_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER2_COUNT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER2_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER2_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER2_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER3_COUNT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER3_RECEIPT_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER3_KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@OTHER3_MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SPARE01", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SPARE02", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@SPARE03", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@MODULE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@ERR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@MESSAGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+      pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
       '値設定
       pDb.setVal("@REG_DT", Date.Now)

@@ -23,7 +23,7 @@ Public Class clsRALMEVO_BT4KSDS1
     Public Function runProc() As clsThread
         ' Reads the records one at a time, stores each valid one, logs every one, and returns the
         ' normal, error and processed counts.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】連携処理 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】連携処理 Start")
 
         ' TotalCount comes from the screen label, not from the file. A label that is not a whole
         ' number throws InvalidCastException, and one outside the Integer range throws
@@ -159,7 +159,7 @@ CheckError:
                                 Loop
 
                                 ''ログ出力
-                                TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eINFO, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("貸出，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", TotalCount, CntNormal, CntError))
+                                TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("貸出，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", TotalCount, CntNormal, CntError))
 
                                 ''コール元に返却する値を設定
                                 clsThread.NormalCount = CntNormal '件数(正常)
@@ -197,7 +197,7 @@ CheckError:
         ' Resolves the history and chapter numbers, rejects items still on loan, assigns the next
         ' serial and copies the fields. It returns False with the ERR fields filled on a
         ' rejection.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】DB内データと整合性チェック + 更新用領域にセット Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】DB内データと整合性チェック + 更新用領域にセット Start")
 
         Try
             Dim WORK_HSP_HISTORY_NO As String = String.Empty '入院時科歴連番
@@ -339,7 +339,7 @@ CheckError:
     Private Function chkCSV(ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_LEND) As Boolean
         ' Returns False on the first length, required or format failure, with ERR_FLG, ERR_CD and
         ' MESSAGE filled by the failing check.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】CSVチェック処理 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】CSVチェック処理 Start")
 
         Dim DataTypeArr() As Char
         Dim Disit As List(Of Integer) = Nothing
@@ -473,7 +473,7 @@ CheckError:
     ''' 桁数定義
     ''' </summary>
     Private Function setInputDisit() As List(Of Integer)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】桁数定義 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】桁数定義 Start")
 
         ''入力項目数分の配列数でよい
         Dim Disit As List(Of Integer) = Nothing
@@ -522,7 +522,7 @@ CheckError:
     ''' V3レイアウト変換
     ''' </summary>
     Private Sub setV3Cls(ByVal oneCsv() As String, ByVal cliCsvData As clsRALMEVO_MTT_IMP_LOG_LEND)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】V3レイアウト変換 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】V3レイアウト変換 Start")
 
         Try
 
@@ -563,7 +563,7 @@ CheckError:
     ''' V4レイアウト変換
     ''' </summary>
     Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliCsvData As clsRALMEVO_MTT_IMP_LOG_LEND)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】V4レイアウト変換 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】V4レイアウト変換 Start")
 
         Try
 
@@ -616,7 +616,7 @@ CheckError:
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function exeSQL(ByVal cliLORRIRIA_LEND As clsRALMEVO_LORRIRIA_LEND) As Enum_ExeReturnFlg
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】登録 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】登録 Start")
 
         Try
 
@@ -684,7 +684,7 @@ CheckError:
     ''' 貸し出し物履歴の登録
     ''' </summary>
     Private Function setSqlParam_LORRIRIA_LEND(ByVal pDb As TELREMEX.clsDB, ByVal tran As Boolean, ByVal cliLORRIRIA_LEND As clsRALMEVO_LORRIRIA_LEND) As Boolean
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】SQLパラメータ設定 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】SQLパラメータ設定 Start")
 
         Try
 
@@ -808,7 +808,7 @@ CheckError:
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_LEND)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】ログ登録 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "貸出連携", "【貸出】ログ登録 Start")
 
         Try
 

@@ -67,7 +67,7 @@ Public Class clsRALMEVO_BT4LKJ
                                      , ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC _
                                      , ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM) As Boolean
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "更新(入院・退院　重複なし)データ種別 Start")
 
         Dim wFlg As Boolean
@@ -472,7 +472,7 @@ Public Class clsRALMEVO_BT4LKJ
                              , ByVal cliBasicInfo_DB As clsRALMEVO_QUAVOTEC_BASICINFO _
                              , ByVal cliBasicInfo As clsRALMEVO_QUAVOTEC_BASICINFO)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "基本情報登録 Start")
 
         Try
@@ -557,7 +557,7 @@ Public Class clsRALMEVO_BT4LKJ
                                        , ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC _
                                        , ByVal cliSubjectConsultation As BRIVIVEL.clsXTM_SUBJECT_CONSULTATION)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "科別受診情報登録 Start")
 
         Dim dt As DataTable = Nothing
@@ -617,7 +617,7 @@ Public Class clsRALMEVO_BT4LKJ
 
         ' Maps one split CSV line onto the log row object by fixed position. The line must have at
         ' least 23 fields (indexes 0 to 22); a shorter array fails when the missing index is read.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "V4レイアウト変換 Start")
 
         Try
@@ -691,7 +691,7 @@ Public Class clsRALMEVO_BT4LKJ
         ' Writes one import-log row for every CSV line, successful or not. ERR_FLG, ERR_CD and
         ' MESSAGE carry the result set by chkCsv or setData. strMngItem_Cd is stored as given, so
         ' it may be empty for rows that never reached item creation.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】ログ登録 Start")
 
         Try
@@ -870,7 +870,7 @@ Public Class clsRALMEVO_BT4LKJ
         ' Checks one row in three passes: width, then required fields, then per-column format. The
         ' first failure returns False with the error fields set, so each row carries at most one
         ' error.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "CSVチェック処理（レコード毎のチェック） Start")
 
         Dim chkItemType As Boolean
@@ -1041,7 +1041,7 @@ l_Next:
 
         ' Maximum widths per CSV column in layout order, one entry per index 0 to 22. Changing the
         ' layout means changing this list, setItemName and the data list in chkCsv together.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】桁数定義 Start")
 
         Dim wIsDisitCount As List(Of Integer) = Nothing
@@ -1089,7 +1089,7 @@ l_Next:
     ''' <returns>名称設定リスト</returns>
     Private Function setItemName() As List(Of String)
 
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                                                 , CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】名称設定 Start")
 
         Dim wItemNames As List(Of String) = Nothing

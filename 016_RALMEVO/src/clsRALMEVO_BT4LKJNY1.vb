@@ -42,7 +42,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' setSqlParam_MTT_IMP_LOG writes to the log.
 	''' </summary>
 	Private Function setData(ByVal pDb As TELREMEX.clsDB, ByVal iIdx As Integer, ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC_HSP, ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM) As Boolean
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "更新(入院・退院　重複なし)データ種別 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "更新(入院・退院　重複なし)データ種別 Start")
 		Dim sMNGITEM_SET_CD As String = String.Empty
 		Dim dtOld As DataTable = Nothing
 		Dim cliLTI_MNGITEMINFO As BRIVIVEL.datLTI_MNGITEMINFO_IMP = Nothing
@@ -312,7 +312,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' history when the name changed.
 	''' </summary>
 	Private Sub setBasicInfo(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC_HSP, ByVal cliLOG_PATIENT_NM As clsRALMEVO_MTT_IMP_LOG_PATIENT_NM, ByVal cliBasicInfo_DB As clsRALMEVO_QUAVOTEC_BASICINFO, ByVal cliBasicInfo As clsRALMEVO_QUAVOTEC_BASICINFO)
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "基本情報登録 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "基本情報登録 Start")
 
 		Try
 			cliBasicInfo.PATIENT_NO = cliOneCsvData.PATIENT_NO
@@ -385,7 +385,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' TO_DEPT_BYOREKI_NO is column 40 here and 45 in V4.
 	''' </summary>
 	Private Sub setV3Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC_HSP)
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "V3レイアウト変換 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "V3レイアウト変換 Start")
 		Try
 			cliOneCsvData.clear()
 
@@ -446,7 +446,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' Maps V4 columns 0 to 45. Columns from 46 up to the V4 count of 50 are not mapped.
 	''' </summary>
 	Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC_HSP)
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "V4レイアウト変換 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "V4レイアウト変換 Start")
 
 		Try
 			'文字列後方にあるヌルを除去
@@ -517,7 +517,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' their own DateTime.Now. SERIAL_NO is taken from the record, not computed here.
 	''' </summary>
 	Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC_HSP)
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】ログ登録 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】ログ登録 Start")
 
 		Try
 			pDb.ctlTran(0, False)
@@ -656,7 +656,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' into cliOneCsvData by the check helpers.
 	''' </summary>
 	Private Function chkCsv(ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_BASIC_HSP) As Boolean
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "CSVチェック処理（レコード毎のチェック） Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "CSVチェック処理（レコード毎のチェック） Start")
 
 		Dim cliInputDisit As List(Of Integer) = Nothing
 		Dim listCsvData As List(Of String) = Nothing
@@ -809,7 +809,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' number) allows 10, index 2 (name) 20, index 30 (address) 80 and index 42 (DPC) 20.
 	''' </summary>
 	Private Function setInputDisit() As List(Of Integer)
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】桁数定義 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】桁数定義 Start")
 
 		Dim listInputDisit As List(Of Integer) = Nothing
 
@@ -873,7 +873,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 	''' 49. They are used to name the failing field in error messages.
 	''' </summary>
 	Private Function setItemName() As List(Of String)
-		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Normal, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】名称設定 Start")
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】名称設定 Start")
 		Dim listItemName As List(Of String) = Nothing
 
 		Try

@@ -49,7 +49,7 @@ Public Class clsRALMEVO_BT4LKSDS1
         ' rejected if the item is missing or if its newest lend has no return date; otherwise
         ' the next lend number is inserted. Rejections come back through the row's ERR_FLG,
         ' ERR_CD and MESSAGE.
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                 Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                 CST_PRD_NM, CST_FNC_NM, _
                 "【貸出予約情報】データ登録処理 Start")
@@ -80,22 +80,22 @@ Public Class clsRALMEVO_BT4LKSDS1
                            " FROM LTI_MNGITEMINFO" & _
                            " WHERE PATIENT_NO=@PATIENT_NO AND MNGITEM_CD=@MNGITEM_CD" & sqlWhere, False)
 
-                pDb.setParamDa("@PATIENT_NO", clsDB.enumDataType.CHR)
-                pDb.setParamDa("@MNGITEM_CD", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                 pDb.setValDa("@MNGITEM_CD", cliOneCsvData.MNGITEM_CD)
 
                 If Not String.IsNullOrEmpty(cliOneCsvData.DIV1_CD) Then
-                    pDb.setParamDa("@DIV1_CD", clsDB.enumDataType.CHR)
+                    pDb.setParamDa("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
                     pDb.setValDa("@DIV1_CD", cliOneCsvData.DIV1_CD)
                 End If
                 If Not String.IsNullOrEmpty(cliOneCsvData.DIV2_CD) Then
-                    pDb.setParamDa("@DIV2_CD", clsDB.enumDataType.CHR)
+                    pDb.setParamDa("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
                     pDb.setValDa("@DIV2_CD", cliOneCsvData.DIV2_CD)
                 End If
                 If Not String.IsNullOrEmpty(cliOneCsvData.VOLUMEKEY) Then
-                    pDb.setParamDa("@VOLUMEKEY", clsDB.enumDataType.CHR)
+                    pDb.setParamDa("@VOLUMEKEY", clsDB.Enum_dbType.dbNVarChar)
                     pDb.setValDa("@VOLUMEKEY", cliOneCsvData.VOLUMEKEY)
                 End If
 
@@ -143,9 +143,9 @@ Public Class clsRALMEVO_BT4LKSDS1
                             " WHERE PATIENT_NO=@PATIENT_NO AND MNGITEM_CD=@MNGITEM_CD AND SERIAL_NO=@SERIALNO" & _
                             " ORDER BY LENDSERIAL_NO DESC ", False)
 
-                pDb.setParamDa("@PATIENT_NO", clsDB.enumDataType.CHR)
-                pDb.setParamDa("@MNGITEM_CD", clsDB.enumDataType.CHR)
-                pDb.setParamDa("@SERIALNO", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@SERIALNO", clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                 pDb.setValDa("@MNGITEM_CD", cliOneCsvData.MNGITEM_CD)
@@ -170,7 +170,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 End If
                 ' The transaction opens only after both checks pass, so a rejected row never
                 ' begins one.
-                pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.BEGIN, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                 pDb.setSQL("INSERT INTO LTI_LENDINFO " & _
                     "( PATIENT_NO, MNGITEM_CD, SERIAL_NO, LENDSERIAL_NO,   LENDAIM_CD, LCT_CD, LCT_NM, ISSUE_DT, EXPECTBACK_DT,   BACK_DT, BORROWER_CD, BORROWER_NM, TAKER_CD, TAKER_NM,  LENDCLERK_CD, PERSONOFBACK_CD, BACKCLERK_CD, REMARKS, LENDCMB1,  LENDCMB2, LENDTEXT1, LENDTEXT2, LENDCHK1, LENDCHK2, LASTUPDUSER_CD, LASTUPD_DT)" & _
@@ -184,56 +184,56 @@ Public Class clsRALMEVO_BT4LKSDS1
                     "@LENDCMB2, @LENDTEXT1, @LENDTEXT2, @LENDCHK1, @LENDCHK2," & _
                     "@LASTUPDUSER_CD, @LASTUPD_DT)", False)
 
-                pDb.setParam("@PATIENT_NO", clsDB.enumDataType.CHR)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
-                pDb.setParam("@MNGITEM_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@MNGITEM_CD", cliOneCsvData.MNGITEM_CD)
 
-                pDb.setParam("@SERIAL_NO", clsDB.enumDataType.NUM)
+                pDb.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 pDb.setVal("@SERIAL_NO", cliOneCsvData.SERIAL_NO)
 
-                pDb.setParam("@LENDAIM_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDAIM_CD", cliOneCsvData.LENDAIM_CD)
 
-                pDb.setParam("@LCT_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@LCT_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LCT_CD", cliOneCsvData.LCT_CD)
 
-                pDb.setParam("@LCT_NM", clsDB.enumDataType.CHR)
+                pDb.setParam("@LCT_NM", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LCT_NM", cliOneCsvData.LCT_NM)
 
-                pDb.setParam("@ISSUE_DT", clsDB.enumDataType.DAY)
+                pDb.setParam("@ISSUE_DT", clsDB.Enum_dbType.dbDateTime)
                 pDb.setVal("@ISSUE_DT", cliOneCsvData.ISSUE_DT)
 
-                pDb.setParam("@EXPECTBACK_DT", clsDB.enumDataType.DAY)
+                pDb.setParam("@EXPECTBACK_DT", clsDB.Enum_dbType.dbDateTime)
                 pDb.setVal("@EXPECTBACK_DT", cliOneCsvData.EXPECTBACK_DT)
 
 
-                pDb.setParam("@BORROWER_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@BORROWER_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@BORROWER_CD", cliOneCsvData.BORROWER_CD)
 
-                pDb.setParam("@BORROWER_NM", clsDB.enumDataType.CHR)
+                pDb.setParam("@BORROWER_NM", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@BORROWER_NM", cliOneCsvData.BORROWER_NM)
 
-                pDb.setParam("@TAKER_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@TAKER_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@TAKER_CD", cliOneCsvData.TAKER_CD)
 
-                pDb.setParam("@TAKER_NM", clsDB.enumDataType.CHR)
+                pDb.setParam("@TAKER_NM", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@TAKER_NM", cliOneCsvData.TAKER_NM)
 
-                pDb.setParam("@LENDCLERK_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDCLERK_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDCLERK_CD", cliOneCsvData.LENDCLERK_CD)
 
-                pDb.setParam("@BACK_DT", clsDB.enumDataType.CHR)
+                pDb.setParam("@BACK_DT", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@BACK_DT", cliOneCsvData.BACK_DT)
 
-                pDb.setParam("@PERSONOFBACK_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@PERSONOFBACK_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@PERSONOFBACK_CD", cliOneCsvData.PERSONOFBACK_CD)
 
-                pDb.setParam("@PERSONOFBACK_NM", clsDB.enumDataType.CHR)
+                pDb.setParam("@PERSONOFBACK_NM", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@PERSONOFBACK_NM", cliOneCsvData.PERSONOFBACK_NM)
 
-                pDb.setParam("@BACKCLERK_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@BACKCLERK_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' Only Nothing falls back to the login user; an empty string is stored as
                 ' given.
                 If cliOneCsvData.BACKCLERK_CD Is Nothing Then
@@ -242,48 +242,48 @@ Public Class clsRALMEVO_BT4LKSDS1
                     pDb.setVal("@BACKCLERK_CD", cliOneCsvData.BACKCLERK_CD)
                 End If
 
-                pDb.setParam("@REMARKS", clsDB.enumDataType.CHR)
+                pDb.setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@REMARKS", cliOneCsvData.COMMENT)
 
-                pDb.setParam("@LENDCMB1", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDCMB1", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDCMB1", cliOneCsvData.LENDCMB1)
 
-                pDb.setParam("@LENDCMB2", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDCMB2", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDCMB2", cliOneCsvData.LENDCMB2)
 
-                pDb.setParam("@LENDTEXT1", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDTEXT1", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDTEXT1", cliOneCsvData.LENDTEXT1)
 
-                pDb.setParam("@LENDTEXT2", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDTEXT2", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDTEXT2", cliOneCsvData.LENDTEXT2)
 
-                pDb.setParam("@LENDCHK1", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDCHK1", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDCHK1", cliOneCsvData.LENDCHK1)
 
-                pDb.setParam("@LENDCHK2", clsDB.enumDataType.CHR)
+                pDb.setParam("@LENDCHK2", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDCHK2", cliOneCsvData.LENDCHK2)
 
-                pDb.setParam("@LASTUPDUSER_CD", clsDB.enumDataType.CHR)
+                pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO030F010._userID)
-                pDb.setParam("@LASTUPD_DT", clsDB.enumDataType.DAY)
+                pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 pDb.setVal("@LASTUPD_DT", DateTime.Now)
 
                 pDb.execNonQuery(False)
 
-                pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.COMMIT, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
             Catch ex As SqlClient.SqlException
                 ' On a SQL error the work is rolled back, reported through ErrorProc and
                 ' marked on the row with ERR_FLG "1". The exception is not rethrown, so the
                 ' caller gets a failed row instead of an exception. ERR_CD and MESSAGE keep
                 ' whatever they held before. Any other exception is rolled back and rethrown.
-                If pDb.statTran() Then pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.ROLLBACK, False)
+                If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 cliRALMEVO030F010.ErrorProc(ex, True)
                 cliOneCsvData.ERR_FLG = "1"
 
             Catch ex As Exception
                 ' A transaction is rolled back only if one is open, because the early exits
                 ' above leave none.
-                If pDb.statTran() Then pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.ROLLBACK, False)
+                If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 Throw
             End Try
         Catch ex As Exception
@@ -299,7 +299,7 @@ Public Class clsRALMEVO_BT4LKSDS1
         ' Records a lending reservation for one row. It makes sure an LTI_LENDPREPARE header
         ' exists for the slip code derived from the appointment date and location. It then
         ' inserts or updates the matching LTI_LENDPREPARE_DETAIL row.
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                 Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                 CST_PRD_NM, CST_FNC_NM, _
                 "【貸出予約情報】データ登録処理 Start")
@@ -332,7 +332,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                             " , LASTUPD_DT " & _
                             " FROM LTI_LENDPREPARE" & _
                             " WHERE SLIP_CD =@SLIP_CD", False)
-                pDb.setParamDa("@SLIP_CD", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@SLIP_CD", clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setValDa("@SLIP_CD", SLIP_CD)
 
@@ -343,7 +343,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 If dt Is Nothing OrElse dt.Rows.Count <= 0 Then
                     ' The header has its own transaction and is committed before the detail is
                     ' touched. A later failure on the detail leaves the header in place.
-                    pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.BEGIN, False)
+                    pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     pDb.setSQL(" INSERT INTO LTI_LENDPREPARE" & _
                                " ( SLIP_CD" & _
@@ -355,11 +355,11 @@ Public Class clsRALMEVO_BT4LKSDS1
                                " VALUES " & _
                                "(@SLIP_CD,@RESULT_DT,@RESULTUSER_CD,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
 
-                    pDb.setParam("@SLIP_CD", clsDB.enumDataType.CHR)
-                    pDb.setParam("@RESULT_DT", clsDB.enumDataType.CHR)
-                    pDb.setParam("@RESULTUSER_CD", clsDB.enumDataType.CHR)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.enumDataType.CHR)
-                    pDb.setParam("@LASTUPD_DT", clsDB.enumDataType.CHR)
+                    pDb.setParam("@SLIP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@RESULT_DT", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@RESULTUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbNVarChar)
 
                     pDb.setVal("@SLIP_CD", SLIP_CD)
                     ' RESULT_DT and LASTUPD_DT come from separate DateTime.Now calls and can
@@ -371,7 +371,7 @@ Public Class clsRALMEVO_BT4LKSDS1
 
 
                     pDb.execNonQuery(False)
-                    pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.COMMIT, False)
+                    pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
                 End If
 
 
@@ -381,10 +381,10 @@ Public Class clsRALMEVO_BT4LKSDS1
                             " , LASTUPD_DT " & _
                             " FROM LTI_LENDPREPARE_DETAIL" & _
                             " WHERE SLIP_CD =@SLIP_CD AND PATIENT_NO =@PATIENT_NO AND MNGITEM_CD =@MNGITEM_CD AND SERIAL_NO =@SERIAL_NO", False)
-                pDb.setParamDa("@SLIP_CD", clsDB.enumDataType.CHR)
-                pDb.setParamDa("@PATIENT_NO", clsDB.enumDataType.CHR)
-                pDb.setParamDa("@MNGITEM_CD", clsDB.enumDataType.CHR)
-                pDb.setParamDa("@SERIAL_NO", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@SLIP_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@SERIAL_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setValDa("@SLIP_CD", SLIP_CD)
                 pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
@@ -475,37 +475,37 @@ Public Class clsRALMEVO_BT4LKSDS1
 
                 ' The transaction begins after the statement is chosen, so the existence check
                 ' above runs outside it.
-                pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.BEGIN, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
-                pDb.setParam("@SLIP_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@PATIENT_NO", clsDB.enumDataType.CHR)
-                pDb.setParam("@MNGITEM_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@SERIAL_NO", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDAIM_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@LCT_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@LCT_NM", clsDB.enumDataType.CHR)
-                pDb.setParam("@ISSUE_DT", clsDB.enumDataType.CHR)
-                pDb.setParam("@EXPECTBACK_DT", clsDB.enumDataType.CHR)
-                pDb.setParam("@BACK_DT", clsDB.enumDataType.CHR)
-                pDb.setParam("@BORROWER_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@BORROWER_NM", clsDB.enumDataType.CHR)
-                pDb.setParam("@TAKER_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@TAKER_NM", clsDB.enumDataType.CHR)
-                pDb.setParam("@PERSONOFBACK_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@PERSONOFBACK_NM", clsDB.enumDataType.CHR)
-                pDb.setParam("@BACKCLERK_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@REMARKS", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDCMB1", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDCMB2", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDTEXT1", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDTEXT2", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDCHK1", clsDB.enumDataType.CHR)
-                pDb.setParam("@LENDCHK2", clsDB.enumDataType.CHR)
-                pDb.setParam("@APPOINTMENT_DT", clsDB.enumDataType.CHR)
-                pDb.setParam("@APPOINTMENT_TIME", clsDB.enumDataType.CHR)
-                pDb.setParam("@DEL_FLG", clsDB.enumDataType.CHR)
-                pDb.setParam("@LASTUPDUSER_CD", clsDB.enumDataType.CHR)
-                pDb.setParam("@LASTUPD_DT", clsDB.enumDataType.CHR)
+                pDb.setParam("@SLIP_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LCT_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LCT_NM", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@ISSUE_DT", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@EXPECTBACK_DT", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@BACK_DT", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@BORROWER_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@BORROWER_NM", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@TAKER_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@TAKER_NM", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@PERSONOFBACK_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@PERSONOFBACK_NM", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@BACKCLERK_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDCMB1", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDCMB2", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDTEXT1", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDTEXT2", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDCHK1", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LENDCHK2", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@APPOINTMENT_DT", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@APPOINTMENT_TIME", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DEL_FLG", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setVal("@SLIP_CD", SLIP_CD)
                 pDb.setVal("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
@@ -526,7 +526,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                     ' ahead of the line that binds @EXPECTBACK_DT below. A value assigned to
                     ' the field after binding does not reach the statement.
                     pDb.setSQLDa("SELECT LENDDAYS FROM LTM_LENDAIM WHERE LENDAIM_CD =@LENDAIM_CD", False)
-                    pDb.setParam("@LENDAIM_CD", clsDB.enumDataType.CHR)
+                    pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
                     pDb.setVal("@LENDAIM_CD", cliOneCsvData.LENDAIM_CD)
                     Using dt_lendim As New DataTable
                         pDb.execQueryDa(dt_lendim)
@@ -570,16 +570,16 @@ Public Class clsRALMEVO_BT4LKSDS1
 
                 pDb.execNonQuery(False)
 
-                pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.COMMIT, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
             Catch ex As SqlClient.SqlException
                 ' Errors are handled the same way as in setData_A: SQL errors mark the row and
                 ' are not rethrown, others are rolled back and rethrown.
-                If pDb.statTran() Then pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.ROLLBACK, False)
+                If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 cliRALMEVO030F010.ErrorProc(ex, True)
                 cliOneCsvData.ERR_FLG = "1"
 
             Catch ex As Exception
-                If pDb.statTran() Then pDb.ctlTran(clsDB.ENUM_TRAN_TYPE.ROLLBACK, False)
+                If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 Throw
             End Try
         Catch ex As Exception
@@ -593,7 +593,7 @@ Public Class clsRALMEVO_BT4LKSDS1
     Private Sub setV4Cls(oneCsv As String(), cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_LENDINFO)
         ' Maps one split CSV line onto the row object by fixed position; the target is cleared
         ' first.
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                 Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                 CST_PRD_NM, CST_FNC_NM, _
                 "【貸出予約情報】V4レイアウト変換 Start")
@@ -665,7 +665,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                             pDb As clsDB) As Boolean
         ' Returns True only when every check passes. It returns False at the first failing
         ' check, with the reason left in the row's error fields.
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                CST_PRD_NM, CST_FNC_NM, _
                "【貸出予約情報】CSVチェック処理 Start")
@@ -844,7 +844,7 @@ Public Class clsRALMEVO_BT4LKSDS1
     ''' shifts every later limit.
     ''' </summary>
     Private Function setInputDisit() As List(Of Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                   Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                   CST_PRD_NM, CST_FNC_NM, _
                   "【貸出予約情報】桁数定義 Start")
@@ -904,7 +904,7 @@ Public Class clsRALMEVO_BT4LKSDS1
     ''' length list. Each name is tied to its index, not to a field.
     ''' </summary>
     Private Function getItemName() As List(Of String)
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                   Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                   CST_PRD_NM, CST_FNC_NM, _
                   "【貸出予約情報】名称設定 Start")
@@ -964,7 +964,7 @@ Public Class clsRALMEVO_BT4LKSDS1
     Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_LTT_IMP_LOG_LENDINFO)
         ' Writes one log row for an imported CSV line, including its error flag, code and
         ' message. No transaction is begun here.
-        clsSysMst.logEx(clsSysMst.logLevel.INF, "RALMEVO", _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", _
                 Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                 CST_PRD_NM, CST_FNC_NM, _
                 "【貸出予約情報】ログ登録 Start")
@@ -1018,49 +1018,49 @@ Public Class clsRALMEVO_BT4LKSDS1
                        " VALUES " & _
                        "(@REG_DT,@SERIAL_NO,@ERR_FLG,@DATA_TYPE,@PATIENT_NO,@MNGITEM_CD,@DIV1_CD,@DIV2_CD,@VOLUMEKEY,@PREPARE_GRP_CD,@LENDAIM_CD,@LCT_CD,@LCT_NM,@ISSUE_DT,@EXPECTBACK_DT,@BACK_DT,@BORROWER_CD,@BORROWER_NM,@TAKER_CD,@TAKER_NM,@LENDCLERK_CD,@PERSONOFBACK_CD,@PERSONOFBACK_NM,@BACKCLERK_CD,@LENDCMB1,@LENDCMB2,@LENDTEXT1,@LENDTEXT2,@LENDCHK1,@LENDCHK2,@COMMENT,@APPOINTMENT_DT,@APPOINTMENT_TIME,@SPARE01,@SPARE02,@SPARE03,@SPARE04,@SPARE05,@MODULE_CD,@ERR_CD,@MESSAGE,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
 
-            pDb.setParam("@REG_DT", clsDB.enumDataType.DAY)
-            pDb.setParam("@SERIAL_NO", clsDB.enumDataType.NUM)
-            pDb.setParam("@ERR_FLG", clsDB.enumDataType.NUM)
-            pDb.setParam("@DATA_TYPE", clsDB.enumDataType.CHR)
-            pDb.setParam("@PATIENT_NO", clsDB.enumDataType.CHR)
-            pDb.setParam("@MNGITEM_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@DIV1_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@DIV2_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@VOLUMEKEY", clsDB.enumDataType.CHR)
-            pDb.setParam("@PREPARE_GRP_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDAIM_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@LCT_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@LCT_NM", clsDB.enumDataType.CHR)
-            pDb.setParam("@ISSUE_DT", clsDB.enumDataType.DAY)
-            pDb.setParam("@EXPECTBACK_DT", clsDB.enumDataType.DAY)
-            pDb.setParam("@BACK_DT", clsDB.enumDataType.DAY)
-            pDb.setParam("@BORROWER_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@BORROWER_NM", clsDB.enumDataType.CHR)
-            pDb.setParam("@TAKER_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@TAKER_NM", clsDB.enumDataType.CHR)
-            pDb.setParam("@PERSONOFBACK_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@PERSONOFBACK_NM", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDCLERK_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@BACKCLERK_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDCMB1", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDCMB2", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDTEXT1", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDTEXT2", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDCHK1", clsDB.enumDataType.CHR)
-            pDb.setParam("@LENDCHK2", clsDB.enumDataType.CHR)
-            pDb.setParam("@COMMENT", clsDB.enumDataType.CHR)
-            pDb.setParam("@APPOINTMENT_DT", clsDB.enumDataType.DAY)
-            pDb.setParam("@APPOINTMENT_TIME", clsDB.enumDataType.CHR)
-            pDb.setParam("@SPARE01", clsDB.enumDataType.CHR)
-            pDb.setParam("@SPARE02", clsDB.enumDataType.CHR)
-            pDb.setParam("@SPARE03", clsDB.enumDataType.CHR)
-            pDb.setParam("@SPARE04", clsDB.enumDataType.CHR)
-            pDb.setParam("@SPARE05", clsDB.enumDataType.CHR)
-            pDb.setParam("@MODULE_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@ERR_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@MESSAGE", clsDB.enumDataType.CHR)
-            pDb.setParam("@LASTUPDUSER_CD", clsDB.enumDataType.CHR)
-            pDb.setParam("@LASTUPD_DT", clsDB.enumDataType.DAY)
+            pDb.setParam("@REG_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@ERR_FLG", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@DATA_TYPE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@VOLUMEKEY", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREPARE_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LCT_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ISSUE_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@EXPECTBACK_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@BACK_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@BORROWER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BORROWER_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@TAKER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@TAKER_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PERSONOFBACK_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PERSONOFBACK_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDCLERK_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BACKCLERK_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDCMB1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDCMB2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDTEXT1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDTEXT2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDCHK1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LENDCHK2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@COMMENT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@APPOINTMENT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@APPOINTMENT_TIME", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE01", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE02", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE03", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE04", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE05", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MODULE_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ERR_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MESSAGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             ' REG_DT and LASTUPD_DT come from separate DateTime.Now calls and can differ
             ' slightly.
@@ -1145,22 +1145,22 @@ Public Class clsRALMEVO_BT4LKSDS1
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", clsDB.enumDataType.CHR)
+            pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
 
-            pDb.setParamDa("@MNGITEM_CD", clsDB.enumDataType.CHR)
+            pDb.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@MNGITEM_CD", strMngItem_Cd)
 
             If Not String.IsNullOrEmpty(strDiv1_Cd) Then
-                pDb.setParamDa("@DIV1_CD", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV1_CD", strDiv1_Cd)
             End If
             If Not String.IsNullOrEmpty(strDiv2_Cd) Then
-                pDb.setParamDa("@DIV2_CD", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV2_CD", strDiv2_Cd)
             End If
             If Not String.IsNullOrEmpty(strVolumeKey) Then
-                pDb.setParamDa("@VOLUMEKEY", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@VOLUMEKEY", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@VOLUMEKEY", strVolumeKey)
             End If
 
@@ -1208,18 +1208,18 @@ Public Class clsRALMEVO_BT4LKSDS1
             strSQL += "   AND VOLUMEKEY IS NULL"
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", clsDB.enumDataType.CHR)
+            pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
 
-            pDb.setParamDa("@MNGITEM_CD", clsDB.enumDataType.CHR)
+            pDb.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@MNGITEM_CD", strMngItem_Cd)
 
             If Not String.IsNullOrEmpty(strDiv1_Cd) Then
-                pDb.setParamDa("@DIV1_CD", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV1_CD", strDiv1_Cd)
             End If
             If Not String.IsNullOrEmpty(strDiv2_Cd) Then
-                pDb.setParamDa("@DIV2_CD", clsDB.enumDataType.CHR)
+                pDb.setParamDa("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV2_CD", strDiv2_Cd)
             End If
 
@@ -1257,7 +1257,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                          " , LASTUPD_DT " & _
                          " FROM LTI_LENDPREPARE" & _
                          " WHERE SLIP_CD =@SLIP_CD", False)
-            pDb.setParamDa("@SLIP_CD", clsDB.enumDataType.CHR)
+            pDb.setParamDa("@SLIP_CD", clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setValDa("@SLIP_CD", cliOneCsvData.LCT_CD)
 

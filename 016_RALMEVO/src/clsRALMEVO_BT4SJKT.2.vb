@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' On a rejected record, sets ERR_FLG "1", ERR_CD and MESSAGE on cliOneCsvData and returns
         ' False. By then cliLORRIRIA_OPE may already hold HSP_HISTORY_NO, CH_NO or OPE_SERIAL_NO.
         ' Returns True only after every update field has been set. Exceptions are rethrown.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】DB内データと整合性チェック + 更新用領域にセット(手術) Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】DB内データと整合性チェック + 更新用領域にセット(手術) Start")
         '生年月日
         Dim BIRTH_DT As String
         BIRTH_DT = String.Empty

@@ -29,7 +29,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Checks run in order: birth date, department history, duplicate date, serial number,
         ' master codes, then field copy. The first failure stops processing, so the later fields
         ' of cliLORRIRIA_TEST stay unset.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                       , "RALMEVO" _
                       , Me.GetType().Name _
                       , MethodBase.GetCurrentMethod.Name _
@@ -313,7 +313,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
         ' Same sequence as the test path, but it writes into cliLORRIRIA_CARE and uses the care table,
         ' care settings and care division.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG _
                       , "RALMEVO" _
                       , Me.GetType().Name _
                       , MethodBase.GetCurrentMethod.Name _

@@ -16,7 +16,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Checks one converted record in a fixed order: lengths of all fields first, then, field
         ' by field, a required check followed by a type check. It returns False at the first
         ' failing field, so later fields are not checked. Exceptions are rethrown.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                          Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", _
                          "手術連携", "【手術】CSVチェック処理 Start")
 
@@ -240,7 +240,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' chkCSV. For example, position 8 (OPE_NM) allows 80, position 27 (SPT_DISEASE_NM) allows
         ' 50, and each doctor code allows 8. Any change to the field order in chkCSV needs the
         ' same change here.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                         Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", _
                         "手術連携", "【手術】桁数定義 Start")
 
@@ -327,7 +327,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Maps the older layout, whose fields sit at other positions than in V4 (K_CD at 18,
         ' MNG_NO at 19). Non-S rows read only the shared fields. Every row needs at least 20
         ' values and S rows at least 33; otherwise an IndexOutOfRangeException is rethrown.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                         Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", _
                         "手術連携", "【手術】V3レイアウト変換 Start")
 
@@ -422,7 +422,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Maps the newer layout. Positions 0 to 9, 24 and 48 to 51 are read for every row; the
         ' rest are read only for S rows. A row with fewer than 52 values throws an
         ' IndexOutOfRangeException.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, _
                         Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", _
                         "手術連携", "【手術】V4レイアウト変換 Start")
 

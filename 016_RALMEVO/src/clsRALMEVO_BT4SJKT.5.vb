@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Returns True (no error) when the performed date does not parse, when the range parameter
         ' matches neither 0 nor 1, or when no stay row is found. It returns False only when a
         ' bound that was found lies on the wrong side of startDt.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】実施日が登録可能範囲かチェック[手術] Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】実施日が登録可能範囲かチェック[手術] Start")
 
         '入院年月日
         Dim startDtCH As String = String.Empty
@@ -186,7 +186,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     Private Function chkStartDate_TEST(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, ByVal startDt As String) As Boolean
         ' Same rules as chkStartDate_OPE, driven by the test range parameter. Keep the three
         ' chkStartDate methods in step when changing the bound rules.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】実施日が登録可能範囲かチェック[検査] Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】実施日が登録可能範囲かチェック[検査] Start")
 
         '入院年月日
         Dim startDtCH As String = String.Empty
@@ -339,7 +339,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' </returns>
     Private Function chkStartDate_CARE(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, ByVal startDt As String) As Boolean
         ' Same rules as chkStartDate_OPE, driven by the care range parameter.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】実施日が登録可能範囲かチェック[治療処置] Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】実施日が登録可能範囲かチェック[治療処置] Start")
 
         '入院年月日
         Dim startDtCH As String = String.Empty
@@ -496,7 +496,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Finds surgery rows matching all six keys, selecting only OPE_SERIAL_NO, with the highest
         ' serial number first. An empty list means no row with the same keys exists yet. Any
         ' exception is rethrown to the caller unchanged.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】重複手術取得 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】重複手術取得 Start")
         'DB操作クラス
         Dim db As TELREMEX.clsDB = Nothing
         '結果コレクション
@@ -582,7 +582,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         ' Same contract as getLORRIRIA_OPE for test rows: all six keys must match, only TEST_SERIAL_NO
         ' is selected, and results come highest serial first. An empty list means no matching test
         ' row exists.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】重複検査取得 Start")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name, "システム連携", "手術連携", "【手術】重複検査取得 Start")
         'DB操作クラス
         Dim db As TELREMEX.clsDB = Nothing
         '結果コレクション

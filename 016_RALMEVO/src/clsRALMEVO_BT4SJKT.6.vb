@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Imports System
 Imports System.Windows.Forms
@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' 重複治療処置取得
     ''' </summary>
     Private Function getLORRIRIA_CARE(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, ByVal icd9Cmcd As String, ByVal careDt As String, ByVal careDiv As String, Optional ByVal pDb As clsDB = Nothing) As ArrayList
-        logEx(logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】重複治療処置取得 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】重複治療処置取得 Start")
 
         '=====================================================
         '内部変数定義
@@ -78,7 +78,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' 登録/更新SQL発行
     ''' </summary>
     Private Function exeSQL(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE, ByVal cliSJKTData As Object) As Enum_ExeReturnFlg
-        logEx(logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】登録/更新 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】登録/更新 Start")
 
         Try
 
@@ -109,7 +109,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' 手術登録/更新発行
     ''' </summary>
     Private Function exeOpeSQL(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE, ByVal cliLORRIRIA_OPE As clsRALMEVO_LORRIRIA_OPE) As Enum_ExeReturnFlg
-        logEx(logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】手術登録/更新 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】手術登録/更新 Start")
 
         'TRANの開始
         Try
@@ -261,7 +261,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' 検査登録/更新発行
     ''' </summary>
     Private Function exeTestSQL(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE, ByVal cliLORRIRIA_TEST As clsRALMEVO_LORRIRIA_TEST) As Enum_ExeReturnFlg
-        logEx(logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】検査登録/更新 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】検査登録/更新 Start")
 
         'TRANの開始
         Try
@@ -375,7 +375,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' 治療処置登録/更新発行
     ''' </summary>
     Private Function exeCareSQL(ByVal pDb As clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE, ByVal cliLORRIRIA_CARE As clsRALMEVO_LORRIRIA_CARE) As Enum_ExeReturnFlg
-        logEx(logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】治療処置登録/更新 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】治療処置登録/更新 Start")
 
         'TRANの開始
         Try
@@ -488,7 +488,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' 手術医師登録
     ''' </summary>
     Private Sub setOpeDoctor(ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE, ByVal cliLORRIRIA_OPE As clsRALMEVO_LORRIRIA_OPE, ByVal pDb As clsDB)
-        logEx(logLevel.eDebug, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】手術医師追加 Start")
+        logEx(logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】手術医師追加 Start")
 
         Try
 

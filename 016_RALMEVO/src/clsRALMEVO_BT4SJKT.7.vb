@@ -21,7 +21,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
         ' Writes one interface-DB log entry at the start of each call. Insert, update and delete
         ' all go through this one method, so the entry is the same whichever statement runs.
-        clsSysMst.logEx(clsSysMst.logLevel.eIFCntDB, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】SQLパラメータ設定[手術] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】SQLパラメータ設定[手術] Start")
 
         Try
             Select Case sqlIdx
@@ -199,58 +199,58 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     ' reads @DATA_CAPTURE_DT or @NEW_REG_DT, so those two only take effect on
                     ' insert. When adding a column, add it to the INSERT column list, the VALUES
                     ' list, the UPDATE CASE list, and to both the setParam and setVal blocks.
-                    pDb.setParam("@PATIENT_NO", clsDB.DBType.VarChar)
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@CH_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_SERIAL_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_DIV", clsDB.DBType.VarChar)
-                    pDb.setParam("@OPE_NM", clsDB.DBType.VarChar)
-                    pDb.setParam("@OPE_DT", clsDB.DBType.DateTime)
-                    pDb.setParam("@OPE_TIME", clsDB.DBType.VarChar)
-                    pDb.setParam("@OPE_REQUIRED_TIME", clsDB.DBType.VarChar)
-                    pDb.setParam("@OPE_AGE", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_MONTH_AGE", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_DAY_AGE", clsDB.DBType.Decimal)
-                    pDb.setParam("@ANESTHESIA_DIV1", clsDB.DBType.VarChar)
-                    pDb.setParam("@ANESTHESIA_TIME", clsDB.DBType.VarChar)
-                    pDb.setParam("@ANESTHESIA_DIV2", clsDB.DBType.VarChar)
-                    pDb.setParam("@ASST_DIV1", clsDB.DBType.VarChar)
-                    pDb.setParam("@ASST_DIV2", clsDB.DBType.VarChar)
-                    pDb.setParam("@REMARKS1", clsDB.DBType.VarChar)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@OPE_NM", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@OPE_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@OPE_TIME", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@OPE_REQUIRED_TIME", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@OPE_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@ANESTHESIA_DIV1", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@ANESTHESIA_TIME", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@ANESTHESIA_DIV2", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@ASST_DIV1", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@ASST_DIV2", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
                     ' REMARKS2 is declared as Text while REMARKS1 and the other strings are
                     ' VarChar. Keep the two declarations matched to their own column types when
                     ' changing either.
-                    pDb.setParam("@REMARKS2", clsDB.DBType.Text)
-                    pDb.setParam("@SPT_DISEASE_SERIAL_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@ICD9CM_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@L_GRP_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@M_GRP_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@DIGS3_GRP_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@MNG_DIV", clsDB.DBType.VarChar)
-                    pDb.setParam("@MNG_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_COUNT_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@OPE_PART_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@END_DT", clsDB.DBType.DateTime)
-                    pDb.setParam("@END_TIME", clsDB.DBType.VarChar)
-                    pDb.setParam("@SPT_DISEASE_NM", clsDB.DBType.VarChar)
-                    pDb.setParam("@SPT_DISEASE_ICD10_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@SPT_DISEASE_OUTCOME_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@SPT_DISEASE_MNG_DIV1", clsDB.DBType.VarChar)
-                    pDb.setParam("@SPT_DISEASE_MNG_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@SCORE_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@AFTER_OPE_DAYS", clsDB.DBType.Decimal)
-                    pDb.setParam("@AFTER_OPE_CMPC_CHK", clsDB.DBType.VarChar)
-                    pDb.setParam("@HSP_OPE_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@PRE_OPE_DAYS", clsDB.DBType.Decimal)
-                    pDb.setParam("@PLAN_EMERGENCY_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@ASA_PS_GRP_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@TIME_OUT_FLG", clsDB.DBType.Decimal)
-                    pDb.setParam("@BLEEDING_VOLUME", clsDB.DBType.Decimal)
-                    pDb.setParam("@BLOOD_TRAN_VOLUME", clsDB.DBType.Decimal)
-                    pDb.setParam("@DATA_CAPTURE_DT", clsDB.DBType.DateTime)
-                    pDb.setParam("@NEW_REG_DT", clsDB.DBType.DateTime)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@LASTUPD_DT", clsDB.DBType.DateTime)
+                    pDb.setParam("@REMARKS2", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@SPT_DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@ICD9CM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DIGS3_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@MNG_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_COUNT_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@OPE_PART_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@END_TIME", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@SPT_DISEASE_NM", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@SPT_DISEASE_ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@SPT_DISEASE_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@SPT_DISEASE_MNG_DIV1", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@SPT_DISEASE_MNG_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@SCORE_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@AFTER_OPE_DAYS", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@AFTER_OPE_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@PRE_OPE_DAYS", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@PLAN_EMERGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@ASA_PS_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@TIME_OUT_FLG", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@BLEEDING_VOLUME", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@BLOOD_TRAN_VOLUME", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
 
                     ' These four values form the key in the UPDATE WHERE clause: PATIENT_NO,
@@ -326,9 +326,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
                     ' The delete binds only the three key parameters its WHERE clause uses. The
                     ' other fields of cliLORRIRIA_OPE are not read on this path.
-                    pDb.setParam("@PATIENT_NO", clsDB.DBType.VarChar)
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@CH_NO", clsDB.DBType.Decimal)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
                     ' Values are bound only after all three parameters are declared above, in the
                     ' same order as the declarations.
@@ -365,7 +365,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
         ' Only surgeon inserts are built here. Surgeon rows have no update statement in this
         ' class; removal goes through setSqlDelParam_LORRIRIA_OPE_DOCTOR.
-        clsSysMst.logEx(clsSysMst.logLevel.eIFCntDB, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】登録SQLパラメータ設定[手術医師] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】登録SQLパラメータ設定[手術医師] Start")
 
         Try
             Select Case sqlIdx
@@ -394,15 +394,15 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
                     ' OPE_DOCTOR_SERIAL_NO is added to the four operation key columns, so one
                     ' operation can hold several surgeon rows, one per serial number.
-                    pDb.setParam("@PATIENT_NO", clsDB.DBType.VarChar)
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@CH_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_SERIAL_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_DOCTOR_SERIAL_NO", clsDB.DBType.Decimal)
-                    pDb.setParam("@OPE_DOCTOR_DIV", clsDB.DBType.VarChar)
-                    pDb.setParam("@DOCTOR_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.DBType.VarChar)
-                    pDb.setParam("@LASTUPD_DT", clsDB.DBType.DateTime)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_DOCTOR_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     ' The first four values must match the parent operation's key, or the surgeon
                     ' row will not fall under that operation's HISTORY_DEL or SERIAL_DEL scope.
@@ -444,7 +444,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
         ' Logs the start before the delete kind is chosen, so the entry does not show which scope
         ' ran.
-        clsSysMst.logEx(clsSysMst.logLevel.eIFCntDB, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】削除SQLパラメータ設定[手術医師] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】削除SQLパラメータ設定[手術医師] Start")
 
         Try
             Select Case delKbn
@@ -469,9 +469,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' Both delete kinds filter on these three key columns, so they are declared once for
             ' either branch. Each name is declared with setParam before setVal assigns its value.
-            pDb.setParam("@PATIENT_NO", clsDB.DBType.VarChar)
-            pDb.setParam("@HSP_HISTORY_NO", clsDB.DBType.Decimal)
-            pDb.setParam("@CH_NO", clsDB.DBType.Decimal)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+            pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
             pDb.setVal("@PATIENT_NO", cliLORRIRIA_OPE_DOCTOR.PATIENT_NO)            'PATIENT_NO
             pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_OPE_DOCTOR.HSP_HISTORY_NO)    'HSP_HISTORY_NO
             pDb.setVal("@CH_NO", cliLORRIRIA_OPE_DOCTOR.CH_NO)                      'CH_NO
@@ -480,7 +480,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             ' references it. Moving this declaration into the common block would bind a parameter
             ' the HISTORY_DEL text does not use.
             If delKbn = Enum_OPE_DOCTOR_Del_Kbn.SERIAL_DEL Then
-                pDb.setParam("@OPE_SERIAL_NO", clsDB.DBType.Decimal)
+                pDb.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
                 pDb.setVal("@OPE_SERIAL_NO", cliLORRIRIA_OPE_DOCTOR.OPE_SERIAL_NO)      'OPE_SERIAL_NO
             End If
 

@@ -17,7 +17,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <remarks></remarks>
     Private Sub setSqlParam_LORRIRIA_TEST(ByVal pDb As clsDB, ByVal tran As Boolean, ByVal sqlIdx As Enum_SqlIdx, ByVal cliLORRIRIA_TEST As clsRALMEVO_LORRIRIA_TEST)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
                         , "システム連携", "手術連携", "【手術】SQLパラメータ設定[検査] Start")
         Try
 
@@ -199,7 +199,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <remarks></remarks>
     Private Sub setSqlParam_LORRIRIA_CARE(ByVal pDb As clsDB, ByVal tran As Boolean, ByVal sqlIdx As Enum_SqlIdx, ByVal cliLORRIRIA_CARE As clsRALMEVO_LORRIRIA_CARE)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
                         , "システム連携", "手術連携", "【手術】SQLパラメータ設定[治療処置] Start")
         Try
 
@@ -378,7 +378,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <param name="pDb">対象のDB</param>
     ''' <remarks></remarks>
     Private Function getOpeCount(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, Optional ByVal pDb As clsDB = Nothing) As ArrayList
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
                        , "システム連携", "手術連携", "【手術】手術数取得 Start")
         Dim db As clsDB = Nothing
         getOpeCount = Nothing
@@ -438,7 +438,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <param name="pDb">対象のDB</param>
     ''' <remarks></remarks>
     Private Function getTestCount(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, Optional ByVal pDb As clsDB = Nothing) As ArrayList
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
                         , "システム連携", "手術連携", "【手術】検査数取得 Start")
         Dim db As clsDB = Nothing
         getTestCount = Nothing
@@ -497,7 +497,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <param name="pDb">対象のDB</param>
     ''' <remarks></remarks>
     Private Function getCareCount(ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String, Optional ByVal pDb As clsDB = Nothing) As ArrayList
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
                         , "システム連携", "手術連携", "【手術】治療処置数取得 Start")
         Dim db As clsDB = Nothing
         getCareCount = Nothing
@@ -556,7 +556,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <param name="pDb"></param>
     ''' <remarks></remarks>
     Private Sub sortOpe(ByVal pDb As clsDB, ByVal tran As Boolean, ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name _
                         , "システム連携", "手術連携", "【手術】手術情報並び替え Start")
         Try
             Dim aryOPE As ArrayList

@@ -26,13 +26,13 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <summary>
     ''' 検査情報のシリアルNO並び換え
     ''' </summary>
-    ''' <param name="pDB">XCM.clsDB</param>
+    ''' <param name="pDB">TELREMEX.clsDB</param>
     ''' <param name="tran">トランザクション有無</param>
     ''' <param name="patientNo">患者Ｎｏ</param>
     ''' <param name="hspHistoryNo">病歴ＮＯ</param>
     ''' <param name="chNo">チャートNＯ</param>
     Private Sub sortTest(ByVal pDB As TELREMEX.clsDB, ByVal tran As Boolean, ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String)
-        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】検査情報並び替え Start")
+        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】検査情報並び替え Start")
         Try
             '検査記録シリアルＮｏＵＰＤＡＴＥ
             pDB.setSQL(" UPDATE LORRIRIA_TEST" & _
@@ -141,13 +141,13 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <summary>
     ''' 治療処置情報のシリアルNO並び換え
     ''' </summary>
-    ''' <param name="pDB">XCM.clsDB</param>
+    ''' <param name="pDB">TELREMEX.clsDB</param>
     ''' <param name="tran">トランザクション有無</param>
     ''' <param name="patientNo">患者Ｎｏ</param>
     ''' <param name="hspHistoryNo">病歴ＮＯ</param>
     ''' <param name="chNo">チャートNＯ</param>
     Private Sub sortCare(ByVal pDB As TELREMEX.clsDB, ByVal tran As Boolean, ByVal patientNo As String, ByVal hspHistoryNo As String, ByVal chNo As String)
-        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】治療処置情報並び替え Start")
+        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】治療処置情報並び替え Start")
         Try
             '治療処置記録シリアルＮｏＵＰＤＡＴＥ
 
@@ -252,10 +252,10 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <summary>
     ''' MTT_IMP_LOGテーブルに登録
     ''' </summary>
-    ''' <param name="pDb">XCM.clsDB</param>
+    ''' <param name="pDb">TELREMEX.clsDB</param>
     ''' <param name="cliOneCsvData">RALMEVO.clsRALMEVO_MTT_IMP_LOG_OPE</param>
     Private Sub setSqlParam_MTT_IMP_LOG(ByVal pDb As TELREMEX.clsDB, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE)
-        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】ログ登録 Start")
+        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "【手術】ログ登録 Start")
         Try
             ' The column list and the VALUES list must stay in the same order and have the same
             ' count, because values are matched by position. Each placeholder also needs its own
@@ -562,7 +562,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     ''' <returns>手術所要時間</returns>
     Private Function getDiffTime(ByVal sDate As String, ByVal sTime As String _
                                , ByVal eDate As String, ByVal eTime As String) As String
-        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "手術所要時間計算 Start")
+        clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "手術連携", "手術所要時間計算 Start")
         Dim Res1 As String = String.Empty
         Dim DatStart As DateTime
         Dim DatEnd As DateTime

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 
 Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
@@ -23,7 +23,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
     ''' <remarks></remarks>
     Public Function runProc() As TELREMEX.clsThread
 
-        logEx(logLevel.eINF, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
+        logEx(logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                               "システム連携", "手術連携",
                               "【手術】連携処理 Start")
 
@@ -191,7 +191,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
 
                             End While
 
-                            logEx(logLevel.eWAR, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
+                            logEx(logLevel.ERR, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                                   "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携",
                                   String.Format("手術，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2})", cntAll, cntNOR, cntERR))
 
@@ -224,7 +224,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
                              ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_OPE,
                              ByVal cliSJKTData As Object) As Boolean
 
-        logEx(logLevel.eINF, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
+        logEx(logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
               "システム連携", "手術連携",
               "【手術】DB内データと整合性チェック + 更新用領域にセット Start")
 

@@ -1,4 +1,4 @@
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 
 Public Class clsRALMEVO_LORRIRIA_HSP
     Implements IDisposable

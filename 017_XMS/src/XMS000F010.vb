@@ -57,7 +57,7 @@ Public Class XMS000F010
     '
     Public Overridable Sub EndProc()
 
-        log(TELREMEX.clsSysMst.logLevel.NOMAL, "EndProc", "終了処理 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "EndProc", "終了処理 START")
         Try
 
             '終了処理を行う
@@ -78,9 +78,9 @@ Public Class XMS000F010
     '
     Protected Sub CancelProc()
 
-        log(TELREMEX.clsSysMst.logLevel.NOMAL, "CancelProc", "画面開設中止 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "CancelProc", "画面開設中止 Start")
 
-        ' The owner must be an XCM.frmBase for this cast to succeed; with no owner, only the
+        ' The owner must be an TELREMEX.frmBase for this cast to succeed; with no owner, only the
         ' screen itself closes.
         Try
 
@@ -108,7 +108,7 @@ Public Class XMS000F010
                                      ByVal prPrintFlg As Boolean) _
                                     As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.NOMAL, "printProc", "印刷・プレビュー処理 START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "printProc", "印刷・プレビュー処理 START")
         Try
 
             '帳票ＩＤなしの場合は、処理を抜ける。
@@ -143,7 +143,7 @@ Public Class XMS000F010
         'デザイナー時は行わない
         If Me.DesignMode Then Exit Sub
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "XMS000F010_Load", "フォームロード START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "XMS000F010_Load", "フォームロード START")
 
         Try
 
@@ -168,7 +168,7 @@ Public Class XMS000F010
                                  ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                                 Handles MyBase.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "XMS000F010_FormClosing", "フォームクロージング START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "XMS000F010_FormClosing", "フォームクロージング START")
 
         Try
 
@@ -190,7 +190,7 @@ Public Class XMS000F010
                                  ByVal e As System.EventArgs) _
                                  Handles btn004XMS000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn004XMS000F010_Click", "プレビューボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn004XMS000F010_Click", "プレビューボタンクリック START")
 
         ' The result of printProc is not checked; False here means preview, and the print button
         ' passes True.
@@ -213,7 +213,7 @@ Public Class XMS000F010
                                  ByVal e As System.EventArgs) _
                                  Handles btn005XMS000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn005XMS000F010_Click", "印刷ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn005XMS000F010_Click", "印刷ボタンクリック START")
 
         Try
             '印刷・プレビュー処理
@@ -234,7 +234,7 @@ Public Class XMS000F010
                                  ByVal e As System.EventArgs) _
                                  Handles btn008XMS000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "btn008XMS000F010_Click", "閉じるボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn008XMS000F010_Click", "閉じるボタンクリック Start")
 
         Try
 
@@ -255,7 +255,7 @@ Public Class XMS000F010
     '
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             '親クラスのＦ１２キー処理を実行

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsFncMst
 Imports BRIVIVEL.clsReportMastFunc
 Imports System.ComponentModel
@@ -180,7 +180,7 @@ Public Class XMS000F020
 
         If Me.DesignMode Then Exit Sub
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "XMS000F020_Load", "画面＿初期設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "XMS000F020_Load", "画面＿初期設定 Start")
 
         Try
             pFrm = CType(Me.Owner, TELREMEX.frmBase)
@@ -218,7 +218,7 @@ Public Class XMS000F020
         If Me.IsDisposed Then Exit Sub 'アプリ終了でもForm_Load後にフォームが消されるパターンあり
         If Me.DesignMode Then Exit Sub
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "XMS000F020_FormClosing", "画面＿閉じる Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "XMS000F020_FormClosing", "画面＿閉じる Start")
         Try
             If PrevSearch IsNot Nothing Then
                 PrevSearch.Dispose()
@@ -251,7 +251,7 @@ Public Class XMS000F020
     Private Sub btn006XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006XMS000F010.Click
         If Me.DesignMode Then Exit Sub
 
-        log(TELREMEX.clsSysMst.logLevel.Start, "btn006XMS000F010_Click", "保存ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             F7KeyProc()
@@ -262,7 +262,7 @@ Public Class XMS000F020
     End Sub
 
     Private Sub btn007XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007XMS000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Start, "btn007XMS000F010_Click", "削除ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn007XMS000F010_Click", "削除ボタンクリック Start")
 
         Try
             F5KeyProc()
@@ -279,7 +279,7 @@ Public Class XMS000F020
     '/* 
     '/*********************************************************/
     Private Sub dgv001XMS000F020_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv001XMS000F020.CellDoubleClick
-        log(TELREMEX.clsSysMst.logLevel.DataFlow, "dgv001XMS000F020_CellDoubleClick", "セルDoubleClick Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "dgv001XMS000F020_CellDoubleClick", "セルDoubleClick Start")
         Try
             ' A double-click on the column header arrives with RowIndex -1 and is ignored.
             If e.RowIndex <= -1 Then Exit Sub
@@ -401,7 +401,7 @@ Public Class XMS000F020
     ''' <returns>True:正常または処理不要　False:異常</returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Start, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
         Try
             If Me.ActiveControl.Name = dgv001XMS000F020.Name Then
                 If dgv001XMS000F020.CurrentCell Is Nothing OrElse _
@@ -464,7 +464,7 @@ Public Class XMS000F020
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
         If Not Me.DesignMode Then
-            log(TELREMEX.clsSysMst.logLevel.Start, "F5KeyProc", "Ｆ５キーイン Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キーイン Start")
         End If
 
         Try
@@ -554,7 +554,7 @@ Public Class XMS000F020
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
         If Not Me.DesignMode Then
-            log(TELREMEX.clsSysMst.logLevel.Start, "F7KeyProc", "Ｆ７キーイン Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キーイン Start")
         End If
         Dim isOk As Boolean = False
         Try

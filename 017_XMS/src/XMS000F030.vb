@@ -9,7 +9,7 @@ Public Class XMS000F030
     ''' 検索ボタンクリック 
     ''' </summary>
     Private Sub btn001XMS000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001XMS000F030.Click
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btn001XMS000F030_Click", "検索ボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn001XMS000F030_Click", "検索ボタンクリック START")
 
         Try
             '---F11キー処理
@@ -23,7 +23,7 @@ Public Class XMS000F030
     ''' クリアボタンクリック　時
     ''' </summary>
     Private Sub btn002XMS000F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002XMS000F030.Click
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btn002XMS000F030_Click", "クリアボタンクリック START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn002XMS000F030_Click", "クリアボタンクリック START")
 
         Try
             '---グリッドをクリア
@@ -55,7 +55,7 @@ Public Class XMS000F030
     Public Overrides Function F11KeyProc() As Boolean
         Dim result As Boolean
         If Not Me.DesignMode Then
-            log(TELREMEX.clsSysMst.logLevel.INFO, "F11KeyProc", "Ｆ１１キーイン Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キーイン Start")
         End If
 
         '--MainLoop

@@ -89,7 +89,7 @@ Public Class XMS000F040
     Private Sub XMS000F040_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Me.IsDisposed Then Return
         If Me.DesignMode Then Return
-        log(TELREMEX.clsSysMst.logLevel.INFO, "XMS000F040_Load", "画面＿初期設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "XMS000F040_Load", "画面＿初期設定 Start")
 
         Try
             ' The Owner must be a frmBase before this form is shown. Any other owner type throws
@@ -117,7 +117,7 @@ Public Class XMS000F040
     Private Sub XMS000F040_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.IsDisposed Then Return
         If Me.DesignMode Then Return
-        log(TELREMEX.clsSysMst.logLevel.INFO, "XMS000F040_FormClosing", "画面＿閉じる Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "XMS000F040_FormClosing", "画面＿閉じる Start")
 
         Try
             ' The Finally block releases the owner reference and the tooltip even if returning to
@@ -138,7 +138,7 @@ Public Class XMS000F040
 
     Private Sub btn006XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006XMS000F010.Click
         If Me.DesignMode Then Return
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btn006XMS000F010_Click", "保存ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             '---F7キー処理
@@ -153,7 +153,7 @@ Public Class XMS000F040
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean
         If Not Me.DesignMode Then
-            log(TELREMEX.clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キーイン Start")
+            log(TELREMEX.clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キーイン Start")
         End If
 
         Dim result As Boolean
@@ -180,22 +180,22 @@ Public Class XMS000F040
                     Try
                         ' The two modify calls share one transaction, and the commit happens only
                         ' after both succeed.
-                        DB.ctlTran(TELREMEX.clsDB.ctlMode.Start, False)
+                        DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
                         mstMente.modifyDataAllEnt(DB, CreateNotEntered)
                         modifyDataEx(DB)
-                        DB.ctlTran(TELREMEX.clsDB.ctlMode.Commit, False)
+                        DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     Catch sqlEx As SqlClient.SqlException
                         ' Rolls back only while DB.statTran reports an open transaction.
                         If DB.statTran Then
-                            DB.ctlTran(TELREMEX.clsDB.ctlMode.Rollback, False)
+                            DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         ' Rethrown so the outer catch reports the error and the I0004 message is
                         ' skipped.
                         Throw
                     Catch ex As Exception
                         If DB.statTran Then
-                            DB.ctlTran(TELREMEX.clsDB.ctlMode.Rollback, False)
+                            DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try

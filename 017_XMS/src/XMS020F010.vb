@@ -1,9 +1,9 @@
 Imports System.Globalization
 Imports TELREMEX
-Imports XCM.clsDB
-Imports XCM.clsSysMst
-Imports XCM.clsConst
-Imports XCM.frmBase
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.frmBase
 Imports BRIVIVEL
 Imports BRIVIVEL.clsCSV
 Imports BRIVIVEL.clsGridStyle
@@ -106,7 +106,7 @@ Partial Public Class XMS020F010
 
         If IsDisposed Then Exit Sub
 
-        log(clsSysMst.logLevel.INF, "XMS020F010_Load", "職員マスタ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.NRM, "XMS020F010_Load", "職員マスタ画面＿初期設定 Start")
         Try
 
             ' 呼び元フォーム
@@ -168,7 +168,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub XMS020F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.INF, "XMS020F010_FormClosing", "職員マスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.NRM, "XMS020F010_FormClosing", "職員マスタ画面＿閉じる Start")
         Try
 
             ' クローズフラグON
@@ -216,7 +216,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub btn006XMS000F010_Click(sender As Object, e As EventArgs) Handles btn006XMS000F010.Click
 
-        log(clsSysMst.logLevel.INF, "btn006XMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
         Try
 
             ' 職員追加・更新処理
@@ -241,7 +241,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub btn007XMS000F010_Click(sender As Object, e As EventArgs) Handles btn007XMS000F010.Click
 
-        log(clsSysMst.logLevel.INF, "btn007XMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn007XMS000F010_Click", "削除ボタンクリック Start")
         Try
 
             ' 職員削除処理
@@ -262,7 +262,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub dgv021XMS020F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv019XMS020F010.CellDoubleClick
 
-        log(clsSysMst.logLevel.INF, "dgv021XMS020F010_CellDoubleClick", "職員一覧データグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv021XMS020F010_CellDoubleClick", "職員一覧データグリッドダブルクリック Start")
         ' Header clicks report a row or column index of -1 and are ignored. After a pick,
         ' Staff_CD_tmp is set to the shown code, so a following Validated on the code box sees no
         ' change and does not reload.
@@ -296,7 +296,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub btn007XMS020F010_Click(sender As Object, e As EventArgs) Handles btn007XMS020F010.Click
 
-        log(clsSysMst.logLevel.INF, "btn007XMS020F010_Click", "職員部門コードボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn007XMS020F010_Click", "職員部門コードボタンクリック Start")
         Dim frm As XMS020F020
         Try
 
@@ -321,7 +321,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub btn010XMS020F010_Click(sender As Object, e As EventArgs) Handles btn010XMS020F010.Click
 
-        log(clsSysMst.logLevel.INF, "btn010XMS020F010_Click", "職員職種コードボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn010XMS020F010_Click", "職員職種コードボタンクリック Start")
         Dim frm As XMS020F030
         Try
 
@@ -349,7 +349,7 @@ Partial Public Class XMS020F010
     ''' <param name="e"></param>
     Private Sub txt002XMS020F010_GotFocus(sender As Object, e As EventArgs) Handles txt002XMS020F010.GotFocus
 
-        log(clsSysMst.logLevel.INF, "txt002XMS020F010_GotFocus", "職員コードフォーカス Start")
+        log(clsSysMst.logLevel.NRM, "txt002XMS020F010_GotFocus", "職員コードフォーカス Start")
         ' Remembers the code on entry so Validated can tell whether it changed.
         Try
 
@@ -371,7 +371,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub txt002XMS020F010_Validated(sender As Object, e As EventArgs) Handles txt002XMS020F010.Validated
 
-        log(clsSysMst.logLevel.INF, "txt002XMS020F010_Validated", "職員コード入力 Start")
+        log(clsSysMst.logLevel.NRM, "txt002XMS020F010_Validated", "職員コード入力 Start")
         ' The fields are reloaded only when the code differs from the value held on focus or at
         ' the last grid pick. The comparison ignores case, kana type and width, so "ａｂ1" and "AB1"
         ' count as equal. Leaving the box unchanged keeps edits in the other fields.
@@ -410,7 +410,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub rdo021XMS020F010_Click(sender As Object, e As EventArgs) Handles rdo021XMS020F010.Click
 
-        log(clsSysMst.logLevel.INF, "rdo021XMS020F010_Click", "職員ラジオボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "rdo021XMS020F010_Click", "職員ラジオボタンクリック Start")
         Try
             ' Clearing TabStop after each click keeps the print choice out of the Tab order,
             ' matching Load.
@@ -430,7 +430,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub rdo022XMS020F010_Click(sender As Object, e As EventArgs) Handles rdo022XMS020F010.Click
 
-        log(clsSysMst.logLevel.INF, "rdo022XMS020F010_Click", "医師ラジオボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "rdo022XMS020F010_Click", "医師ラジオボタンクリック Start")
         Try
             rdo022XMS020F010.TabStop = False
         Catch ex As Exception
@@ -452,7 +452,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub btn020XMS020F010_Click(sender As Object, e As EventArgs) Handles btn020XMS020F010.Click
 
-        log(clsSysMst.logLevel.INF, "btn020XMS020F010_Click", "CSV出力ボタン START")
+        log(clsSysMst.logLevel.NRM, "btn020XMS020F010_Click", "CSV出力ボタン START")
         Cursor = Cursors.WaitCursor
 
         Try
@@ -479,7 +479,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.TRC, "UpdProc", "職員追加・更新処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "職員追加・更新処理 Start")
 
         ' After saving, the grid is reloaded and the row is selected by the code still in the text
         ' box; only then does setData(INIT) clear the fields. Swapping the last two would lose the
@@ -522,7 +522,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
 
-        log(clsSysMst.logLevel.TRC, "ChkData", "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック Start")
 
         Dim ret As Boolean = False
 
@@ -594,7 +594,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub UpdXTM_STAFF()
 
-        log(clsSysMst.logLevel.TRC, "UpdXTM_STAFF", "職員マスタ更新 Start")
+        log(clsSysMst.logLevel.DBG, "UpdXTM_STAFF", "職員マスタ更新 Start")
         Dim lst As ArrayList = Nothing
         Dim ret As Integer
 
@@ -706,7 +706,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub DelProc()
 
-        log(clsSysMst.logLevel.TRC, "DelProc", "職員削除処理 Start")
+        log(clsSysMst.logLevel.DBG, "DelProc", "職員削除処理 Start")
         Dim Cnt As Integer
 
         Try
@@ -769,7 +769,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub DelXTM_STAFF()
 
-        log(clsSysMst.logLevel.TRC, "DelXTM_STAFF", "職員マスタ削除 Start")
+        log(clsSysMst.logLevel.DBG, "DelXTM_STAFF", "職員マスタ削除 Start")
         Try
 
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -842,7 +842,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Function getAllStaff() As DataTable
 
-        log(clsSysMst.logLevel.TRC, "getAllStaff", "職員一覧 Start")
+        log(clsSysMst.logLevel.DBG, "getAllStaff", "職員一覧 Start")
 
         Try
 
@@ -903,7 +903,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Function setData(argTrigger As ENUM_DISP_TRIGGER) As Boolean
 
-        log(clsSysMst.logLevel.TRC, System.Reflection.MethodBase.GetCurrentMethod.Name, "マスタ表示 Start")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "マスタ表示 Start")
 
         Dim Row As DataRow = Nothing
 
@@ -1041,7 +1041,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Function chkDataCount() As Boolean
 
-        log(clsSysMst.logLevel.TRC, "chkDataCount", "データの有無チェック Start")
+        log(clsSysMst.logLevel.DBG, "chkDataCount", "データの有無チェック Start")
 
         Dim iRow() As DataRow
 
@@ -1068,7 +1068,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Function getGridCount() As Integer
 
-        log(clsSysMst.logLevel.TRC, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(clsSysMst.logLevel.DBG, "getGridCount", "グリッドの選択レコード取得 Start")
 
         Dim Cnt As Integer = 0
         Dim WkStr As String
@@ -1105,7 +1105,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub selGridRecord(selectNo As Integer, Prc As Integer)
 
-        log(clsSysMst.logLevel.TRC, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(clsSysMst.logLevel.DBG, "selGridRecord", "グリッドのレコード選択処理 Start")
 
         Try
 
@@ -1169,7 +1169,7 @@ Partial Public Class XMS020F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub exePutCsv()
-        log(clsSysMst.logLevel.TRC, "exePutCsv", "CSV出力処理 START")
+        log(clsSysMst.logLevel.DBG, "exePutCsv", "CSV出力処理 START")
 
         Dim lst As ArrayList = Nothing
         Dim lstCsv As ArrayList = Nothing
@@ -1285,7 +1285,7 @@ Partial Public Class XMS020F010
     ''' <param name="pArData">対象ArrData</param>
     ''' <remarks></remarks>
     Private Sub setPutCSVMei(ByVal pDataRow As DataRow, ByVal pArData As ArrayList)
-        log(clsSysMst.logLevel.TRC, "setPutCSVMei", "CSVデータ明細セット START")
+        log(clsSysMst.logLevel.DBG, "setPutCSVMei", "CSVデータ明細セット START")
 
         Try
             With pDataRow
@@ -1312,7 +1312,7 @@ Partial Public Class XMS020F010
     ''' <returns>True:削除可能,False:削除不能</returns>
     ''' <remarks></remarks>
     Private Function chkDeletableUser(pUserCd As String) As Boolean
-        log(clsSysMst.logLevel.TRC, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除可能ユーザーチェック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "削除可能ユーザーチェック START")
 
         ' The comparison ignores case, kana type and width, so such variants of CST_ADMIN_USER are
         ' refused as well.
@@ -1347,7 +1347,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INF, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
 
@@ -1377,7 +1377,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INF, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
 
@@ -1408,7 +1408,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(fret As Enum_FormReturn, de As DictionaryEntry)
 
-        log(clsSysMst.logLevel.TRC, "rcvData", "子画面よりデータ取得処理 Start")
+        log(clsSysMst.logLevel.DBG, "rcvData", "子画面よりデータ取得処理 Start")
 
         Try
 
@@ -1484,7 +1484,7 @@ Partial Public Class XMS020F010
     ''' <remarks>arCtl.Validatingが終わり次第、最後に行う</remarks>
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.INF, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try
 
@@ -1530,7 +1530,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Protected Overrides Function printProc(prRepid As Enum_ReportId, prPrintFlg As Boolean) As Boolean
 
-        log(clsSysMst.logLevel.TRC, "printProc", "印刷・プレビュー処理 START")
+        log(clsSysMst.logLevel.DBG, "printProc", "印刷・プレビュー処理 START")
 
         Try
 
@@ -1567,7 +1567,7 @@ Partial Public Class XMS020F010
     ''' <remarks></remarks>
     Private Sub chgMstName(ByRef dgvList As DataGridView, ByRef cmbMst As BT_MultiComboBox)
 
-        log(clsSysMst.logLevel.TRC, System.Reflection.MethodBase.GetCurrentMethod.Name, "一覧マスタ名称変更 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "一覧マスタ名称変更 START")
 
         Dim wCode As String = Nothing
         Dim reKbn As String = Nothing

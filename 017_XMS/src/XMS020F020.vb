@@ -43,7 +43,7 @@ Public Class XMS020F020
         ' ロード時の処理が出来ない場合、クローズさせる
         If Me.IsDisposed Then Exit Sub
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "XMS020F020_Load", "職員部門マスタ画面＿初期設定 Start")
         Try
             '呼出し元フォームのインスタンス取得
@@ -76,7 +76,7 @@ Public Class XMS020F020
         ByVal e As System.Windows.Forms.FormClosingEventArgs _
     ) Handles Me.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "XMS020F020_FormClosing", "職員部門マスタ画面＿閉じる Start")
         Try
             ' 強制終了ではない為、クローズフラグをセット
@@ -109,7 +109,7 @@ Public Class XMS020F020
         ByVal e As System.EventArgs _
     ) Handles btn006XMS000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "btn006XMS000F010_Click", "保存ボタンクリック Start")
         Try
             UpdProc()
@@ -128,7 +128,7 @@ Public Class XMS020F020
         ByVal e As System.EventArgs _
     ) Handles btn007XMS000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "btn007XMS000F010_Click", "削除ボタンクリック Start")
         Try
             DelProc()
@@ -149,7 +149,7 @@ Public Class XMS020F020
         ByVal e As System.Windows.Forms.DataGridViewCellEventArgs _
     ) Handles dgv011XMS020F020.CellDoubleClick
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "dgv012XMS020F020_CellDoubleClick", "職員部門一覧データグリッドダブルクリック Start")
         Try
             ' Header clicks come with a row or column index of -1 and are ignored.
@@ -179,7 +179,7 @@ Public Class XMS020F020
         ByVal e As System.EventArgs _
     ) Handles txt002XMS020F020.GotFocus
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "txt002XMS020F020_GotFocus", "職員部門コードフォーカス Start")
         Try
             ' Holds the code as it was on entry, so Validated can tell whether the user changed
@@ -200,7 +200,7 @@ Public Class XMS020F020
         ByVal e As System.EventArgs _
     ) Handles txt002XMS020F020.Validated
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "txt002XMS020F020_TextChanged", "職員部門入力 Start")
         Try
 
@@ -236,7 +236,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "UpdProc", "職員部門追加・更新処理 Start")
 
         Try
@@ -268,7 +268,7 @@ Public Class XMS020F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "ChkData", "入力チェック Start")
 
         Dim bRtn As Boolean = False
@@ -320,7 +320,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdXTM_STAFFDIV()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "UpdXTM_STAFFDIV", "職員部門マスタ更新 Start")
 
         ' 初期化
@@ -345,7 +345,7 @@ Public Class XMS020F020
                 "WHERE " & _
                     "STAFFDIV_CD=@STAFFDIV_CD", False)
 
-            cnDb.setParam("@STAFFDIV_CD", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_CHAR)
+            cnDb.setParam("@STAFFDIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             cnDb.setVal("@STAFFDIV_CD", Me.txt002XMS020F020.Text)
 
             ' The row count decides the statement: 0 inserts, 1 updates.
@@ -389,13 +389,13 @@ Public Class XMS020F020
 
             ' @STAFFDIV_CD is declared again, together with the rest, for the INSERT or UPDATE now
             ' set.
-            cnDb.setParam("@STAFFDIV_CD", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_CHAR)
-            cnDb.setParam("@STAFFDIV_NM", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_CHAR)
-            cnDb.setParam("@STAFFDIV_RNM", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_CHAR)
-            cnDb.setParam("@NONDSP_FLG", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_NUMBER)
-            cnDb.setParam("@DSPORDER", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_NUMBER)
-            cnDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_CHAR)
-            cnDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_DATETIME)
+            cnDb.setParam("@STAFFDIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cnDb.setParam("@STAFFDIV_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cnDb.setParam("@STAFFDIV_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cnDb.setParam("@NONDSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cnDb.setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cnDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cnDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             cnDb.setVal("@STAFFDIV_CD", Me.txt002XMS020F020.Text)
             cnDb.setVal("@STAFFDIV_NM", Me.txt004XMS020F020.Text)
@@ -421,7 +421,7 @@ Public Class XMS020F020
 
             Catch ex As Exception
                 If cnDb.statTran Then
-                    cnDb.ctlTran(TELREMEX.clsDB.cnTRAN_PTN.TRAN_ROLLBACK, False)
+                    cnDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
         End If
                 Throw
             End Try
@@ -439,7 +439,7 @@ Public Class XMS020F020
 #Region "削除"
 
     Private Sub DelProc()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "DelProc", "職員削除処理 Start")
 
         ' Index of the deleted row in the grid before the reload. selGridRecord uses it to pick
@@ -495,7 +495,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub DelXTM_STAFFDIV()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "DelXTM_STAFFDIV", "職員部門マスタ削除 Start")
 
         Dim rCnt As Integer
@@ -503,17 +503,17 @@ Public Class XMS020F020
             Using cnDb As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                 Try
                     ' トランザクション開始
-                    cnDb.ctlTran(TELREMEX.clsDB.cnTRAN_PTN.TRAN_BEGIN, False)
+                    cnDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
                     cnDb.setSQL("DELETE FROM XTM_STAFFDIV " & _
                                 "WHERE STAFFDIV_CD=@STAFFDIV_CD", False)
 
-                    cnDb.setParam("@STAFFDIV_CD", TELREMEX.clsDB.cnDB_VAL_TYPE.VALUE_CHAR)
+                    cnDb.setParam("@STAFFDIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     cnDb.setVal("@STAFFDIV_CD", Me.txt002XMS020F020.Text)
                     ' A count of 0 is possible when the row is already gone. DelProc still reloads
                     ' the grid and sets CHANGED.
                     rCnt = cnDb.execNonQuery(False)
                     ' コミット
-                    cnDb.ctlTran(TELREMEX.clsDB.cnTRAN_PTN.TRAN_COMMIT, False)
+                    cnDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     ' The commit comes before this check, so a count other than 1 rolls nothing
                     ' back.
@@ -522,7 +522,7 @@ Public Class XMS020F020
                     End If
                 Catch ex As Exception
                     If cnDb.statTran Then
-                        cnDb.ctlTran(TELREMEX.clsDB.cnTRAN_PTN.TRAN_ROLLBACK, False)
+                        cnDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 End Try
@@ -540,7 +540,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SelXTM_STAFFDIV()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "SelXTM_STAFFDIV", "職員部門マスタ表示 Start")
         Dim col As DataGridViewColumn
 
@@ -586,7 +586,7 @@ Public Class XMS020F020
     ''' <remarks></remarks>
     Private Function chkNULL(ByVal pValue As Object) As String
 
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "chkNULL", "DBNULL対応 START")
 
         Try
@@ -610,7 +610,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Function getAllStaffDiv() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "getAllStaffDiv", "職員部門一覧 Start")
 
         Dim dTbl As New DataTable
@@ -646,7 +646,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub delInput()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "delInput", "各入力項目クリア処理 Start")
 
         Try
@@ -670,7 +670,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setInput()
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "setInput", "各入力項目表示 Start")
 
         Try
@@ -718,7 +718,7 @@ Public Class XMS020F020
     ''' <returns>True:データあり False:データなし</returns>
     ''' <remarks></remarks>
     Private Function chkDataCount() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "chkDataCount", "データの有無チェック Start")
 
         Try
@@ -747,7 +747,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Private Function getGridCount() As Integer
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "getGridCount", "グリッドの選択レコード取得 Start")
 
         Dim iCnt As Integer = 0
@@ -791,7 +791,7 @@ Public Class XMS020F020
     Private Sub selGridRecord(ByVal selectNo As Integer, _
                               ByVal Prc As Integer)
 
-        log(TELREMEX.clsSysMst.logLevel.SysLog, _
+        log(TELREMEX.clsSysMst.logLevel.NRM, _
             "selGridRecord", "グリッドのレコード選択処理 Start")
 
         Try
@@ -847,7 +847,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
@@ -872,7 +872,7 @@ Public Class XMS020F020
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
     "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
@@ -899,7 +899,7 @@ Public Class XMS020F020
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.DebugLog, _
+        log(TELREMEX.clsSysMst.logLevel.DBG, _
             "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try

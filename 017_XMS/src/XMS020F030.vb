@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 Imports BRIVIVEL
 Imports BRIVIVEL.clsGridStyle
 
@@ -37,7 +37,7 @@ Public Class XMS020F030
             Exit Sub
         End If
 
-        log(clsSysMst.logLevel.INFO, "XMS020F020_Load", "職員職種マスタ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.NRM, "XMS020F020_Load", "職員職種マスタ画面＿初期設定 Start")
 
         Try
             '親フォームの認識
@@ -73,7 +73,7 @@ Public Class XMS020F030
 
     Private Sub XMS020F030_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.INFO, "XMS020F030_FormClosing", "職員職種マスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.NRM, "XMS020F030_FormClosing", "職員職種マスタ画面＿閉じる Start")
 
         Try
             setCloseFlg()
@@ -100,7 +100,7 @@ Public Class XMS020F030
 
     Private Sub btn006XMS000F010_Click(sender As Object, e As EventArgs) Handles btn006XMS000F010.Click
 
-        log(clsSysMst.logLevel.INFO, "btn006XMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             '更新処理
@@ -113,7 +113,7 @@ Public Class XMS020F030
 
     Private Sub btn007XMS000F010_Click(sender As Object, e As EventArgs) Handles btn007XMS000F010.Click
 
-        log(clsSysMst.logLevel.INFO, "btn007XMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn007XMS000F010_Click", "削除ボタンクリック Start")
 
         Try
             '削除処理
@@ -136,7 +136,7 @@ Public Class XMS020F030
     ''' <remarks></remarks>
     Private Sub dgv020XMS020F030_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv013XMS020F030.CellDoubleClick
 
-        log(clsSysMst.logLevel.INFO, "dgv020XMS020F030_CellDoubleClick", "職員一覧データグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv020XMS020F030_CellDoubleClick", "職員一覧データグリッドダブルクリック Start")
 
         Try
 
@@ -162,7 +162,7 @@ Public Class XMS020F030
 
     Private Sub txt002XMS020F030_GotFocus(sender As Object, e As System.EventArgs) Handles txt002XMS020F030.GotFocus
 
-        log(clsSysMst.logLevel.INFO, "txt002XMS020F030_GotFocus", "職員職種コードフォーカス Start")
+        log(clsSysMst.logLevel.NRM, "txt002XMS020F030_GotFocus", "職員職種コードフォーカス Start")
 
         Try
 
@@ -176,7 +176,7 @@ Public Class XMS020F030
 
     Private Sub txt002XMS020F030_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt002XMS020F030.Validated
 
-        log(clsSysMst.logLevel.INFO, "txt002XMS020F030_Validated", "職員職種入力 Start")
+        log(clsSysMst.logLevel.NRM, "txt002XMS020F030_Validated", "職員職種入力 Start")
 
         Try
             '前の情報と異なる場合入力
@@ -201,7 +201,7 @@ Public Class XMS020F030
 #Region "更新系"
 
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.DEBUG, "UpdProc", "職員職種追加・更新処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "職員職種追加・更新処理 Start")
 
         Try
             'チェック処理
@@ -229,7 +229,7 @@ Public Class XMS020F030
     ''' </summary>
     Private Function ChkData() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "ChkData", "入力チェック Start")
+        log(clsSysMst.logLevel.DBG, "ChkData", "入力チェック Start")
         Dim chk As Boolean = False
         Try
             'Validate処理
@@ -277,7 +277,7 @@ Public Class XMS020F030
     ''' </summary>
     Private Sub UpdXTM_STAFFOPK()
 
-        log(clsSysMst.logLevel.DEBUG, "UpdXTM_STAFFOPK", "職員職種マスタ更新 Start")
+        log(clsSysMst.logLevel.DBG, "UpdXTM_STAFFOPK", "職員職種マスタ更新 Start")
 
         Dim r As Integer
         Dim lst As ArrayList
@@ -383,7 +383,7 @@ Public Class XMS020F030
 
     Private Sub DelProc()
 
-        log(clsSysMst.logLevel.DEBUG, "DelProc", "職員職種削除処理 Start")
+        log(clsSysMst.logLevel.DBG, "DelProc", "職員職種削除処理 Start")
 
         Dim selNo As Integer
 
@@ -426,7 +426,7 @@ Public Class XMS020F030
 
     Private Sub DelXTM_STAFFOPK()
 
-        log(clsSysMst.logLevel.DEBUG, "DelXTM_STAFFOPK", "職員職種マスタ削除 Start")
+        log(clsSysMst.logLevel.DBG, "DelXTM_STAFFOPK", "職員職種マスタ削除 Start")
 
         Dim r As Integer
 
@@ -460,7 +460,7 @@ Public Class XMS020F030
     '職員職種表示
     Private Sub SelXTM_STAFFOPK()
 
-        log(clsSysMst.logLevel.DEBUG, "getAllStaff", "職員職種マスタ表示 Start")
+        log(clsSysMst.logLevel.DBG, "getAllStaff", "職員職種マスタ表示 Start")
 
         Try
             '無選択時は処理を抜ける
@@ -502,7 +502,7 @@ Public Class XMS020F030
     'DBNULL対応
     Private Function chkNULL(ByVal pValue As Object) As String
 
-        log(clsSysMst.logLevel.DEBUG, "chkNULL", "DBNULL対応 START")
+        log(clsSysMst.logLevel.DBG, "chkNULL", "DBNULL対応 START")
 
         Try
             ' DBNull becomes an empty string so the text boxes never receive DBNull.
@@ -519,7 +519,7 @@ Public Class XMS020F030
     '職員職種一覧抽出
     Private Function getAllStaffOpk() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getAllStaffOpk", "職員職種一覧 Start")
+        log(clsSysMst.logLevel.DBG, "getAllStaffOpk", "職員職種一覧 Start")
 
         Dim dt As New DataTable
 
@@ -554,7 +554,7 @@ Public Class XMS020F030
     '職員職種入力項目クリア
     Private Sub delInput()
 
-        log(clsSysMst.logLevel.DEBUG, "delInput", "各入力項目クリア処理 Start")
+        log(clsSysMst.logLevel.DBG, "delInput", "各入力項目クリア処理 Start")
 
         Try
             txt002XMS020F030.Text = Nothing
@@ -572,7 +572,7 @@ Public Class XMS020F030
     '職員職種入力項目入力
     Private Sub setInput()
 
-        log(clsSysMst.logLevel.DEBUG, "setInput", "各入力項目表示 Start")
+        log(clsSysMst.logLevel.DBG, "setInput", "各入力項目表示 Start")
 
         Try
             '職員職種一覧から取得
@@ -612,7 +612,7 @@ Public Class XMS020F030
     '職員職種存在チェック
     Private Function chkDataCount() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "chkDataCount", "データの有無チェック Start")
+        log(clsSysMst.logLevel.DBG, "chkDataCount", "データの有無チェック Start")
 
         Try
             '職員職種一覧から取得
@@ -642,7 +642,7 @@ Public Class XMS020F030
     '選択コード番号格納
     Private Function getGridCount() As Integer
 
-        log(clsSysMst.logLevel.DEBUG, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(clsSysMst.logLevel.DBG, "getGridCount", "グリッドの選択レコード取得 Start")
 
         Dim selectNo As Integer = 0
         Dim strCode As String
@@ -667,7 +667,7 @@ Public Class XMS020F030
     '選択コードデータ選択
     Private Sub selGridRecord(ByVal selectNo As Integer, ByVal Prc As Integer)
 
-        log(clsSysMst.logLevel.DEBUG, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(clsSysMst.logLevel.DBG, "selGridRecord", "グリッドのレコード選択処理 Start")
 
         Try
             ' With Prc 0 the passed index is ignored and the row is found by code. A code found at
@@ -714,7 +714,7 @@ Public Class XMS020F030
 #Region "Shortcut"
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             ' The base handling runs first. Errors from UpdProc go to the caller here, whereas F5
@@ -733,7 +733,7 @@ Public Class XMS020F030
 
     Public Overrides Function F5KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
             MyBase.F5KeyProc()
@@ -751,7 +751,7 @@ Public Class XMS020F030
 
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
 
         Try
             ' Enter on the grid loads the current row and returns True. Elsewhere the base class

@@ -19,7 +19,7 @@ Partial Public Class XMS030F010
     Private Sub XMS030F010_Load(sender As Object, e As EventArgs) Handles Me.Load
         If Me.IsDisposed Then Exit Sub
 
-        log(clsSysMst.logLevel.MEDIA, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用者マスタ画面＿初期設定 Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用者マスタ画面＿初期設定 Start")
 
         Try
             'パスワード
@@ -59,7 +59,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub XMS030F010_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.MEDIA, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用者マスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用者マスタ画面＿閉じる Start")
 
         Try
             setCloseFlg()
@@ -103,7 +103,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub btn006XMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        log(clsSysMst.logLevel.MEDIA, "btn006XMS000F010_Click", "保存ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             'アップデート処理
@@ -118,7 +118,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub btn007XMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        log(clsSysMst.logLevel.MEDIA, "btn007XMS000F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn007XMS000F010_Click", "削除ボタンクリック Start")
 
         Try
             'デリート処理
@@ -133,7 +133,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub btn001XMS030F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001XMS030F010.Click
-        log(clsSysMst.logLevel.MEDIA, "btn040XMS030F010_Click", "職員検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn040XMS030F010_Click", "職員検索ボタンクリック Start")
         Dim staNyusi As clsStaff = Nothing
         Try
             staNyusi = New clsStaff
@@ -152,7 +152,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub cmb002XMS030F010_GotFocus(sender As Object, e As EventArgs) Handles cmb002XMS030F010.GotFocus
-        log(clsSysMst.logLevel.MEDIA, "cmb002XMS030F010_GotFocus", "使用者コードフォーカス Start")
+        log(clsSysMst.logLevel.NRM, "cmb002XMS030F010_GotFocus", "使用者コードフォーカス Start")
         Try
             'バックキー設定
             BackKeyCd = cmb002XMS030F010.Text
@@ -166,7 +166,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub cmb002XMS030F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002XMS030F010.Validated
-        log(clsSysMst.logLevel.MEDIA, "cmb002XMS030F010_Validated", "使用者コンボ選択 Start")
+        log(clsSysMst.logLevel.NRM, "cmb002XMS030F010_Validated", "使用者コンボ選択 Start")
 
         Try
             ' The user is reloaded only when the text differs from what it held on GotFocus, so
@@ -187,7 +187,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub cmb002XMS030F010_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb002XMS030F010.SelectedIndexChanged
-        log(clsSysMst.logLevel.MEDIA, "cmb002XMS030F010_SelectedIndexChanged", "使用者コンボ選択インデックス変更処理 Start")
+        log(clsSysMst.logLevel.NRM, "cmb002XMS030F010_SelectedIndexChanged", "使用者コンボ選択インデックス変更処理 Start")
         Try
             ' The whole tab control, with every rights page, is enabled only when chkDeletableUser
             ' returns True for the code in the combo.
@@ -202,7 +202,7 @@ Partial Public Class XMS030F010
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub dgv214XMS030F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv214XMS030F010.CellDoubleClick
-        log(clsSysMst.logLevel.MEDIA, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用者一覧データグリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用者一覧データグリッドダブルクリック Start")
         Try
             ' A header cell reports -1 for the row (column header) or for the column (row header),
             ' and those double clicks load nothing.
@@ -219,7 +219,7 @@ Partial Public Class XMS030F010
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub rdoMedicalRefernceOn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         '処理開始ログ
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
           "診療情報管理・参照権限ラジオボタン変更 Start")
 
         Try
@@ -239,7 +239,7 @@ Partial Public Class XMS030F010
     ''' <param name="e">         イベント発生時のデータ　	</param>
     Private Sub rdoLendTourokuOn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         '処理開始ログ
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
           "貸出管理・登録／貸出権限ラジオボタン変更 Start")
 
         Try
@@ -283,7 +283,7 @@ Partial Public Class XMS030F010
     '''   	使用者コンボセット(内部)
     ''' </summary>
     Private Sub setStaffCombo()
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
               "使用者コンボ設定 Start")
 
         Try
@@ -310,7 +310,7 @@ Partial Public Class XMS030F010
     '''   	システム名選択処理(内部)
     ''' </summary>
     Private Sub setTabProduct()  '20120208
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
               "タブ表示制御 Start")
         Dim prd As clsXTM_PRODUCT = Nothing
         Dim aryLicence As ArrayList = Nothing
@@ -403,7 +403,7 @@ Partial Public Class XMS030F010
                                     , ByRef tpgProduct As TabPage _
                                     , Optional ByVal aryLicence As ArrayList = Nothing _
                                     ) As Boolean
-        log(clsSysMst.logLevel.DEBUG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
              "タブ内ラジオボタン表示制御 Start")
         Try
             ' One helper is made per product, and the rows below are registered with it.

@@ -21,7 +21,7 @@ Partial Public Class XMS030F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setGridData()
-        log(TELREMEX.clsSysMst.logLevel.TRACE, System.Reflection.MethodBase.GetCurrentMethod().Name, "使用者一覧設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "使用者一覧設定 Start")
 
         Dim dt As DataTable = Nothing
         Try
@@ -77,7 +77,7 @@ Partial Public Class XMS030F010
     ''' <remarks></remarks>
     Private Sub setGrantMeisaiData(ByVal usercd As String)
 
-        log(TELREMEX.clsSysMst.logLevel.TRACE, System.Reflection.MethodBase.GetCurrentMethod().Name, "権限明細一覧設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "権限明細一覧設定 Start")
 
         Dim dt As DataTable = Nothing
         Try
@@ -110,7 +110,7 @@ Partial Public Class XMS030F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(TELREMEX.clsSysMst.logLevel.TRACE, "UpdProc", "使用者追加・更新処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "UpdProc", "使用者追加・更新処理 Start")
 
         Try
             ' 入力値チェック
@@ -140,7 +140,7 @@ Partial Public Class XMS030F010
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.TRACE, "ChkData", "入力チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "ChkData", "入力チェック Start")
 
         Try
             ' 相関チェック用
@@ -188,7 +188,7 @@ Partial Public Class XMS030F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdData()
-        log(TELREMEX.clsSysMst.logLevel.TRACE, System.Reflection.MethodBase.GetCurrentMethod().Name, "マスタ更新 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "マスタ更新 Start")
 
         Dim arlTmp As ArrayList = Nothing
         Dim lngRecCnt As Integer
@@ -485,7 +485,7 @@ Partial Public Class XMS030F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function DelProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.TRACE, "DelProc", "使用者削除処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "DelProc", "使用者削除処理 Start")
 
         Dim itmRow As Integer
         Try
@@ -531,7 +531,7 @@ Partial Public Class XMS030F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub DelData()
-        log(TELREMEX.clsSysMst.logLevel.TRACE, System.Reflection.MethodBase.GetCurrentMethod().Name, "マスタ削除 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "マスタ削除 Start")
 
         Dim cDb As clsDB
         Dim strKey As String
@@ -612,7 +612,7 @@ Partial Public Class XMS030F010
     ''' <remarks></remarks>
     Private Function chkDataCount() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.TRACE, "chkDataCount", "データの有無チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "chkDataCount", "データの有無チェック Start")
 
         Dim drw() As DataRow
 
@@ -656,7 +656,7 @@ Partial Public Class XMS030F010
     Private Function setData(ByVal argTrigger As ENUM_DISP_TRIGGER) As Boolean
 
         Dim dr As DataRow
-        log(TELREMEX.clsSysMst.logLevel.TRACE, System.Reflection.MethodBase.GetCurrentMethod().Name, "マスタ表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "マスタ表示 Start")
 
         Try
             dr = Nothing
@@ -839,7 +839,7 @@ Partial Public Class XMS030F010
     ''' <param name="ProductNo"></param>
     ''' <remarks></remarks>
     Private Function getCDbCol(ByVal ProductNo As Integer) As String
-        log(TELREMEX.clsSysMst.logLevel.TRACE, System.Reflection.MethodBase.GetCurrentMethod().Name, "製品番号を元にＤＢフラグ項目を取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "製品番号を元にＤＢフラグ項目を取得 Start")
 
         Try
             Select Case ProductNo

@@ -1,9 +1,9 @@
 Imports TELREMEX
-Imports XCM.clsDB
+Imports TELREMEX.clsDB
 Imports XCM.clsCmn
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsXTM_USER
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Partial Public Class XMS030F010
     Inherits XMS000F010
@@ -130,7 +130,7 @@ Partial Public Class XMS030F010
     ''' Ｆ７キープロシージャ
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
         Try
             MyBase.F7KeyProc()
             ' The base handling runs before the update, and any exception from either goes to the
@@ -145,7 +145,7 @@ Partial Public Class XMS030F010
     ''' Ｆ５キープロシージャ
     ''' </summary>
     Public Overrides Function F5KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F5KeyProc", "Ｆ５キー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "F5KeyProc", "Ｆ５キー押下 Start")
         Try
             MyBase.F5KeyProc()
             ' Unlike F7, errors here go to ErrorProc instead of propagating, and the key is still
@@ -160,7 +160,7 @@ Partial Public Class XMS030F010
     ''' Enterキープロシージャ
     ''' </summary>
     Public Overrides Function EnterProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
+        Call log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキーによるグリッド入力部反映 Start")
         Try
             If (Me.ActiveControl.Name = dgv214XMS030F010.Name) Then
                 ' A True result means the input was bad, so the base Enter handling is skipped.
@@ -178,7 +178,7 @@ Partial Public Class XMS030F010
     ''' Ｆ１キープロシージャ（メガボタンの入出力項目にカーソルがある場合のみ有効)
     ''' </summary>
     Public Overrides Function StaffFormProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "StaffFormProc", "Ｆ１キー押下による検索 Start")
+        Call log(clsSysMst.logLevel.NRM, "StaffFormProc", "Ｆ１キー押下による検索 Start")
         Dim clsStaff As BRIVIVEL.clsStaff
         Try
             clsStaff = New BRIVIVEL.clsStaff
@@ -199,7 +199,7 @@ Partial Public Class XMS030F010
     ''' Ｆ１０キープロシージャ
     ''' </summary>
     Public Overrides Function F10KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F10KeyProc", "Ｆ１０キー押下処理 START")
+        Call log(clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下処理 START")
         Try
             ' If validation fails, the current tab is kept and the key still counts as handled.
             ' Otherwise the selection moves on and wraps from the last tab to the first.

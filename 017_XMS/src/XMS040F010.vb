@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsReportMastFunc
 
 ''' <summary>
@@ -45,10 +45,10 @@ Public Class XMS040F010
             Return
         End If
 
-        log(logLevel.INFO, "XMS040F010_Load", "病院名マスタ画面＿初期設定 Start")
+        log(logLevel.NRM, "XMS040F010_Load", "病院名マスタ画面＿初期設定 Start")
 
         ' Any failure here is reported and the screen is cancelled. If Owner is not an
-        ' XCM.frmBase, the DirectCast throws and ends up here.
+        ' TELREMEX.frmBase, the DirectCast throws and ends up here.
         Try
             '呼び出し元フォームをメンバー変数に退避
             pFrm = DirectCast(Me.Owner, TELREMEX.frmBase)
@@ -78,7 +78,7 @@ Public Class XMS040F010
     Private Sub XMS040F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
     Handles MyBase.FormClosing
 
-        log(logLevel.INFO, "XMS040F010_FormClosing", "病院名マスタ画面＿閉じる Start")
+        log(logLevel.NRM, "XMS040F010_FormClosing", "病院名マスタ画面＿閉じる Start")
 
         Try
             setCloseFlg()
@@ -114,7 +114,7 @@ Public Class XMS040F010
     Private Sub btn006XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles btn006XMS000F010.Click
 
-        log(logLevel.INFO, "btn006XMS000F010_Click", "保存ボタンクリック Start")
+        log(logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
 
         Try
             ' UpdProc rethrows, so all save failures are reported here.
@@ -138,7 +138,7 @@ Public Class XMS040F010
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(logLevel.DEBUG, "UpdProc", "病院名登録・更新処理 Start")
+        log(logLevel.DBG, "UpdProc", "病院名登録・更新処理 Start")
 
         Try
 
@@ -170,7 +170,7 @@ Public Class XMS040F010
     ''' <remarks></remarks>
     Private Function ChkData() As Boolean
 
-        log(logLevel.DEBUG, "ChkData", "入力チェック Start")
+        log(logLevel.DBG, "ChkData", "入力チェック Start")
 
         Dim psRtn As Boolean = False
 
@@ -211,7 +211,7 @@ Public Class XMS040F010
     ''' <remarks></remarks>
     Private Sub UpdXTM_HSPNAME()
 
-        log(logLevel.DEBUG, "UpdXTM_HSPNAME", "病院名マスタ更新 Start")
+        log(logLevel.DBG, "UpdXTM_HSPNAME", "病院名マスタ更新 Start")
 
         Dim psAL As ArrayList
 
@@ -314,7 +314,7 @@ Public Class XMS040F010
     ''' <remarks></remarks>
     Private Sub SelXTM_HSPNAME()
 
-        log(logLevel.DEBUG, "SelXTM_HSPNAME", "使用者マスタ表示 Start")
+        log(logLevel.DBG, "SelXTM_HSPNAME", "使用者マスタ表示 Start")
 
         Dim psAL As ArrayList
 
@@ -388,7 +388,7 @@ Public Class XMS040F010
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
 

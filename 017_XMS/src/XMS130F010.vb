@@ -117,7 +117,7 @@ Public Class XMS130F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub XMS130F010_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関マスタ画面＿閉じる Start")
 
@@ -166,7 +166,7 @@ Public Class XMS130F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub XMS130F010_Load(sender As Object, e As System.EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関マスタ画面＿初期設定 Start")
 
@@ -228,7 +228,7 @@ Public Class XMS130F010
     ''' 入力項目の設定を行う。（すでに別の方法で値を設定している場合は処理不要とする）
     ''' </remarks>
     Private Sub XMS130F010_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "医療機関マスタ画面＿初期値設定 Start")
 
@@ -259,7 +259,7 @@ Public Class XMS130F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn006XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006XMS000F010.Click
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "保存ボタンクリック時 Start")
 
@@ -278,7 +278,7 @@ Public Class XMS130F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn007XMS000F010_Click(sender As Object, e As EventArgs) Handles btn007XMS000F010.Click
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "削除ボタンクリック時 Start")
 
@@ -297,7 +297,7 @@ Public Class XMS130F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn001XMS130F010_Click(sender As Object, e As EventArgs) Handles btn001XMS130F010.Click
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "CSV出力ボタンクリック時 Start")
 
@@ -342,7 +342,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub btn006XMS130F010_Click(sender As System.Object, e As System.EventArgs) _
                                                               Handles btn006XMS130F010.Click
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関グループコードボタンクリック時 Start")
 
@@ -362,7 +362,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub btn009XMS130F010_Click(sender As Object, e As EventArgs) _
                                                         Handles btn009XMS130F010.Click
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "郵便番号ボタンクリック時 Start")
 
@@ -383,7 +383,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub btn021XMS130F010_Click(sender As System.Object, e As System.EventArgs) _
                                                              Handles btn021XMS130F010.Click
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "絞込みボタンクリック時 Start")
 
@@ -403,7 +403,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub btn022XMS130F010_Click(sender As System.Object, e As System.EventArgs) _
                                                              Handles btn022XMS130F010.Click
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "クリアボタンクリック時 Start")
 
@@ -424,7 +424,7 @@ Public Class XMS130F010
     Private Sub dgv023XMS130F010_CellDoubleClick(sender As Object, _
                                                  e As DataGridViewCellEventArgs) _
                                              Handles dgv023XMS130F010.CellDoubleClick
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関一覧グリッドダブルクリック時 Start")
 
@@ -452,7 +452,7 @@ Public Class XMS130F010
     ''' </remarks>
     Private Sub txt003XMS130F010_Enter(sender As Object, e As EventArgs) _
                                                                                 Handles txt003XMS130F010.Enter
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関コード入力開始 START")
 
@@ -476,7 +476,7 @@ Public Class XMS130F010
     ''' </remarks>
     Private Sub txt003XMS130F010_Validated(sender As Object, e As EventArgs) _
                                                                     Handles txt003XMS130F010.Validated
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関コード入力 Start")
 
@@ -544,7 +544,7 @@ Public Class XMS130F010
     ''' </remarks>
     Private Sub msk010XMS130F010_Validated(sender As Object, e As EventArgs) _
                                                               Handles msk010XMS130F010.Validated
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "郵便番号入力 Start")
 
@@ -590,7 +590,7 @@ Public Class XMS130F010
     Private Sub dgv023XMS130F010_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) _
                                                         Handles dgv023XMS130F010.ColumnHeaderMouseClick
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
                System.Reflection.MethodBase.GetCurrentMethod().Name, _
                "グリッドソート Start")
         Me.Cursor = Cursors.WaitCursor
@@ -625,7 +625,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub setGridSortCriteria()
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
           System.Reflection.MethodBase.GetCurrentMethod().Name, _
           "独自ソート条件作成 Start")
         Dim alCriteria As ArrayList
@@ -676,7 +676,7 @@ Public Class XMS130F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setRowGrid()
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "グリッドデータ設定 START")
 
@@ -719,7 +719,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub SearchProc()
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関検索処理 Start")
 
@@ -762,7 +762,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Function getMED_AGENCY() As DataTable
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "医療機関一覧データ取得 Start")
 
@@ -781,7 +781,7 @@ Public Class XMS130F010
                               "LEFT JOIN MTM_AREA AR ON AG.AREA_CD=AR.AREA_CD ) " & _
                               "WHERE @MED_AGENCY_NM IS NULL OR AG.MED_AGENCY_NM LIKE @MED_AGENCY_NM " & _
                               "ORDER BY MED_AGENCY_CD", False)
-                    .setParamDa("@MED_AGENCY_NM", clsDB.Enm_XCMDbType.dbString)                 '医療機関名
+                    .setParamDa("@MED_AGENCY_NM", clsDB.Enum_dbType.dbNVarChar)                 '医療機関名
                     ' Search text "clinic" becomes "%clinic%", which matches anywhere in the name.
                     ' A % or _ typed by the user also acts as a LIKE wildcard. The last argument
                     ' is True exactly when the box is empty, and the query's IS NULL branch then
@@ -806,7 +806,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Function chkChSave() As Boolean
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関情報を保存する際のチェック Start")
 
@@ -855,7 +855,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Function chkChDel() As Boolean
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "医療機関情報を削除する際のチェック Start")
 
@@ -884,7 +884,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub getInputData()
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "入力値を内部構造体に保持")
 
@@ -923,7 +923,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name, "保存処理")
 
         Try
@@ -939,7 +939,7 @@ Public Class XMS130F010
             Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
                 Using clsTRTMMedAgncy As New clsMTM_MED_AGENCY
                     'トランザクション開始
-                    clsDB.ctlTran(clsDB.Enm_Transaction.eBegin, False)
+                    clsDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
                     Try
                         '新規登録不可の場合
                         If clsTRTMMedAgncy.execInsUpdMTM_MED_AGENCY_GRP_OneRec(clsDB, _Med, True) = 0 Then
@@ -948,10 +948,10 @@ Public Class XMS130F010
                             clsTRTMMedAgncy.execInsUpdMTM_MED_AGENCY_GRP_OneRec(clsDB, _Med, False)
                         End If
                         'コミット
-                        clsDB.ctlTran(clsDB.Enm_Transaction.eCommit, False)
+                        clsDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Catch ex As Exception
                         'ロールバック
-                        clsDB.ctlTran(clsDB.Enm_Transaction.eRollback, False)
+                        clsDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         Throw
                     End Try
                 End Using
@@ -977,7 +977,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub DelProc()
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "削除処理")
 
@@ -990,16 +990,16 @@ Public Class XMS130F010
             Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
                 Using clsTRTMMedAgncy As New clsMTM_MED_AGENCY
                     'トランザクション開始
-                    clsDB.ctlTran(clsDB.Enm_Transaction.eBegin, False)
+                    clsDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
                     Try
                         ' Deletes by the code in the box, which may have been typed rather than
                         ' picked from the list.
                         clsTRTMMedAgncy.execDelMED_AGENCYPatient(clsDB, txt003XMS130F010.Text)
                         'コミット
-                        clsDB.ctlTran(clsDB.Enm_Transaction.eCommit, False)
+                        clsDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Catch ex As Exception
                         'ロールバック
-                        clsDB.ctlTran(clsDB.Enm_Transaction.eRollback, False)
+                        clsDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         Throw
                     End Try
                 End Using
@@ -1022,7 +1022,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub ClearProc()
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name, "クリア処理")
         Try
             txt003XMS130F010.Text = Nothing
@@ -1059,7 +1059,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Function PutCSV(ByVal pFilePath As String, ByVal pFileNm As String) As Boolean
 
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "CSV出力")
 
@@ -1146,7 +1146,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub SetDetailToArray(ByVal pDataRow As DataRow, ByRef pArData As ArrayList)
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "明細を配列に設定")
 
@@ -1174,7 +1174,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub setAddress(ByVal AddressRec As datMTM_ADDRESS_OneRec, _
                            ByVal bOverWrite As Boolean)
-        log(clsSysMst.logLevel.Debugdata, _
+        log(clsSysMst.logLevel.DBG, _
             System.Reflection.MethodBase.GetCurrentMethod().Name, _
             "住所設定 Start")
 
@@ -1203,7 +1203,7 @@ Public Class XMS130F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Function execXMS130F020() As Boolean
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "医療機関グループマスタ画面を起動 Start")
 
@@ -1232,7 +1232,7 @@ Public Class XMS130F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Function execBRIVIVEL090F010() As Boolean
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "住所検索画面を起動 Start")
 
@@ -1258,7 +1258,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Private Sub SetGrid()
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "グリッドセット START")
 
@@ -1308,7 +1308,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Public Overrides Sub repaint()
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "画面再描画 Start")
 
@@ -1343,7 +1343,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Protected Overrides Function printProc(ByVal prRepid As clsReportMastFunc.Enum_ReportId, ByVal prPrintFlg As Boolean) As Boolean
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "印刷・プレビュー処理 START")
 
@@ -1365,7 +1365,7 @@ Public Class XMS130F010
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal fret As Enum_FormReturn, ByVal de As DictionaryEntry)
 
-        log(clsSysMst.logLevel.Debugdata,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "子画面からデータ受信時 Start")
 
@@ -1452,7 +1452,7 @@ Public Class XMS130F010
     ''' 医療機関グループマスタ画面を起動(ヘルプ機能は本画面に適用しない)
     ''' </remarks>
     Public Overrides Function F1KeyProc() As Boolean
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "Ｆ１キー押下 Start")
 
@@ -1487,7 +1487,7 @@ Public Class XMS130F010
     ''' 機能：削除
     ''' </remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "Ｆ５キー押下 Start")
 
@@ -1520,7 +1520,7 @@ Public Class XMS130F010
     ''' 機能：保存
     ''' </remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "Ｆ７キー押下 Start")
 
@@ -1546,7 +1546,7 @@ Public Class XMS130F010
     ''' 機能：検索
     ''' </remarks>
     Public Overrides Function F11KeyProc() As Boolean
-        log(clsSysMst.logLevel.Trace,
+        log(clsSysMst.logLevel.DBG,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
             "Ｆ１１キー押下 Start")
 
@@ -1571,7 +1571,7 @@ Public Class XMS130F010
     ''' 機能オーバーライド
     ''' </remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.Trace, _
+        log(clsSysMst.logLevel.DBG, _
         System.Reflection.MethodBase.GetCurrentMethod().Name, _
         "ENTER処理 Start")
 

@@ -1,10 +1,10 @@
 Imports XCM.clsReportBaseMgr
 Imports XCM.clsProgressBarMgr
 Imports XCM.clsNVL
-Imports XCM.clsMisc
-Imports XCM.clsDB
-Imports XCM.clsSysMst
-Imports XCM.frmBase
+Imports TELREMEX.clsMisc
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.frmBase
 Imports BRIVIVEL
 Imports TELREMEX
 Imports XCM.ctlInputSupportTextBox
@@ -78,7 +78,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub XMS130F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループマスタ画面＿閉じる Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループマスタ画面＿閉じる Start")
 
         Try
 
@@ -123,7 +123,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub XMS130F020_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループマスタ画面＿初期設定 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループマスタ画面＿初期設定 Start")
 
         ' Me.Owner is converted to XMS130F010 on assignment. An owner of another type throws, and
         ' the form is cancelled through CancelProc. Without an owner, pFrm stays Nothing and
@@ -169,7 +169,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub XMS130F020_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループマスタ画面＿初期値設定 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループマスタ画面＿初期値設定 Start")
 
         ' A fresh record is created before repaint, so a save made before any code is entered
         ' still has a record to fill. return_FLG becomes Init only after repaint succeeds.
@@ -203,7 +203,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub btn006XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006XMS000F010.Click
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "保存ボタンクリック時 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "保存ボタンクリック時 Start")
 
         Try
 
@@ -224,7 +224,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub btn007XMS000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn007XMS000F010.Click
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "削除ボタンクリック時 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "削除ボタンクリック時 Start")
 
         Try
 
@@ -249,7 +249,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub dgv008XMS130F020_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv008XMS130F020.CellDoubleClick
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループ一覧グリッドダブルクリック時 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループ一覧グリッドダブルクリック時 Start")
 
         Try
 
@@ -275,7 +275,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub txt002XMS130F020_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt002XMS130F020.Enter
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループコード入力開始 START")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループコード入力開始 START")
 
         Try
 
@@ -296,7 +296,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub txt002XMS130F020_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt002XMS130F020.Validated
 
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループコード入力 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループコード入力 Start")
 
         Try
 
@@ -363,7 +363,7 @@ Partial Public Class XMS130F020
     ''' <remarks>グリッドソート処理</remarks>
     Private Sub dgv008XMS130F020_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv008XMS130F020.ColumnHeaderMouseClick
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "グリッドソート Start")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "グリッドソート Start")
 
         'カーソルを変更する
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -406,7 +406,7 @@ Partial Public Class XMS130F020
     ''' </summary>
     ''' <remarks>独自ソート条件作成</remarks>
     Private Sub setGridSortCriteria()
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "独自ソート条件作成 Start")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "独自ソート条件作成 Start")
         Try
             Dim ahList As ArrayList
 
@@ -434,7 +434,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub setRowGrid()
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "一覧への反映 START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "一覧への反映 START")
 
         Try
 
@@ -479,7 +479,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Function chkChSave() As Boolean
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループ情報を保存する際のチェック START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループ情報を保存する際のチェック START")
 
         ' All checks run before any error is shown, so every failing field is listed at once.
         ' Display order is not required.
@@ -538,7 +538,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Function chkChDel() As Boolean
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループ情報を削除する際のチェック START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "医療機関グループ情報を削除する際のチェック START")
 
         Try
 
@@ -578,7 +578,7 @@ Partial Public Class XMS130F020
     ''' <remarks>入力値を構造体に保持する</remarks>
     Private Sub getInputData()
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "入力値を内部構造体に保持 START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "入力値を内部構造体に保持 START")
 
         Try
             ' Voに反映する
@@ -613,7 +613,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "保存処理 START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "保存処理 START")
 
         Try
             ' The cursor is restored in Finally, including when validation fails and the method
@@ -681,7 +681,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub DelProc()
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "削除処理 START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "削除処理 START")
 
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -738,7 +738,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Private Sub SetGrid()
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "グリッドセット START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "グリッドセット START")
 
         Dim strCurCD As String = Nothing
 
@@ -803,7 +803,7 @@ Partial Public Class XMS130F020
     ''' <remarks>画面再描画を行う。</remarks>
     Public Overrides Sub repaint()
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "画面再描画 Start")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "画面再描画 Start")
 
         ' SetGrid must run while txt002 still holds the code just saved or deleted, because it
         ' uses that code to reselect the grid row. The input fields are cleared only afterwards.
@@ -844,7 +844,7 @@ Partial Public Class XMS130F020
     ''' <remarks></remarks>
     Protected Overrides Function printProc(ByVal prRepid As BRIVIVEL.clsReportMastFunc.Enum_ReportId, ByVal prPrintFlg As Boolean) As Boolean
 
-        log(logLevel.Debug, Reflection.MethodBase.GetCurrentMethod().Name, "印刷・プレビュー処理 START")
+        log(logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "印刷・プレビュー処理 START")
 
         Try
 
@@ -870,7 +870,7 @@ Partial Public Class XMS130F020
     Public Overrides Function F5KeyProc() As Boolean
 
         ' F5 runs the shared master-maintenance handling in the base class, then deletes.
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ５キー押下 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ５キー押下 Start")
 
         Try
 
@@ -897,7 +897,7 @@ Partial Public Class XMS130F020
     Public Overrides Function F7KeyProc() As Boolean
 
         ' F7 runs the shared master-maintenance handling in the base class, then saves.
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下 Start")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下 Start")
 
         Try
 
@@ -923,7 +923,7 @@ Partial Public Class XMS130F020
     ''' <returns>Enter後動作しないフラグ(True：動作しない、False：動作する)</returns>
     ''' <remarks>子フォームのEnterキー押下処理</remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(logLevel.Info, Reflection.MethodBase.GetCurrentMethod().Name, "ENTER処理 START")
+        log(logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "ENTER処理 START")
 
         Try
             ' On the grid, Enter loads the current row as a double click does, instead of running

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsComDateFunc
 
 ''' <summary>
@@ -37,7 +37,7 @@ Public Class XMS130R010
 
 #Region "コンストラクタ"
     ''' <summary>
-    ''' The form must be an XCM.frmBase; any other Form fails the implicit conversion here with an
+    ''' The form must be an TELREMEX.frmBase; any other Form fails the implicit conversion here with an
     ''' InvalidCastException.
     ''' </summary>
     Public Sub New(ByVal pForm As Form)
@@ -53,7 +53,7 @@ Public Class XMS130R010
     '  備考：
     '*************************************************************************************
     Public Function Prn_MED_AGENCY(ByVal pValuePrint As Boolean) As Boolean
-        pFrm.log(logLevel.DEBUG_PROCESS, "Prn_MED_AGENCY", "印刷・プレビュー処理（医療機関マスタ） START")
+        pFrm.log(logLevel.DBG, "Prn_MED_AGENCY", "印刷・プレビュー処理（医療機関マスタ） START")
 
         Dim clsAccess As New BRIVIVEL.clsXTM_PRINTSETTING_ACCESS                         '設定情報取得用クラス
         Dim clsCom As New BRIVIVEL.clsCom                                                '各種メソッド用クラス
@@ -120,7 +120,7 @@ Public Class XMS130R010
     '　機能：ヘッダー部データ取得
     '*************************************************************************************
     Private Function getHeaderData() As BRIVIVEL.datHeader
-        logEx(logLevel.DEBUG_PROCESS, "XMS", Me.GetType().Name, "getHeaderData", _
+        logEx(logLevel.DBG, "XMS", Me.GetType().Name, "getHeaderData", _
               "医療機関マスタ印刷", "医療機関マスタ（Report）", "ヘッダーデータ取得 START")
 
         Dim retDat As New BRIVIVEL.datHeader
@@ -144,7 +144,7 @@ Public Class XMS130R010
     '　戻値：見出し項目を除いた総明細データ件数
     '*************************************************************************************
     Private Function getDetailDataCount(ByVal db As TELREMEX.clsDB) As Integer
-        logEx(logLevel.DEBUG_PROCESS, "XMS", Me.GetType().Name, "getDetailDataCount", _
+        logEx(logLevel.DBG, "XMS", Me.GetType().Name, "getDetailDataCount", _
              "医療機関マスタ印刷", "医療機関マスタ（Report）", "明細データ件数取得 START")
 
         Dim readDat As New ArrayList

@@ -47,7 +47,7 @@ Public Class clsColumn
     End Enum
 
     Private _ColumnName As String = String.Empty
-    Private _DbType As TELREMEX.clsDB.Enum_dbType = TELREMEX.clsDB.Enum_dbType.Text
+    Private _DbType As TELREMEX.clsDB.Enum_dbType = TELREMEX.clsDB.Enum_dbType.dbNVarChar
     Private _PrimaryKey As Boolean = False
     Private _SearchItem As Boolean = False
     Private _SearchLike As Boolean = False
@@ -88,7 +88,7 @@ Public Class clsColumn
     ''' </summary>
     <Category("データ")> _
     <Browsable(True)> _
-    <DefaultValue(TELREMEX.clsDB.Enum_dbType.Text)> _
+    <DefaultValue(TELREMEX.clsDB.Enum_dbType.dbNVarChar)> _
     <Description("ＤＢタイプを取得、設定します。")> _
     Public Property DbType() As TELREMEX.clsDB.Enum_dbType
         Get

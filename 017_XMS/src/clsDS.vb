@@ -1,6 +1,6 @@
 Imports System.ComponentModel
-Imports XCM.clsCom
-Imports XCM.clsDB
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsDB
 Imports XcmConstant
 Imports XmsConstant
 ''' <summary>
@@ -193,11 +193,11 @@ Public Class clsRowControl
         End Set
     End Property
 
-    Private _DbType As TELREMEX.clsDB.Enum_dbType = TELREMEX.clsDB.Enum_dbType.dbsNull
+    Private _DbType As TELREMEX.clsDB.Enum_dbType = TELREMEX.clsDB.Enum_dbType.dbNull
     ''' <summary>
     ''' ＤＢタイプの取得、設定
     ''' </summary>
-    <Browsable(True), [Category]("データ"), DefaultValue(TELREMEX.clsDB.Enum_dbType.dbsNull), 
+    <Browsable(True), [Category]("データ"), DefaultValue(TELREMEX.clsDB.Enum_dbType.dbNull), 
     Description("ＤＢタイプを取得、設定します。")> _
     Public Property DbType() As TELREMEX.clsDB.Enum_dbType
         Get

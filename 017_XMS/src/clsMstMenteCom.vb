@@ -1,13 +1,13 @@
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsMisc
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsMisc
 Imports XCM.PUB_SUB
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.msgcls
-Imports XCM.BT_MultiComboBox
-Imports XCM.clsMSG
+Imports TELREMEX.BT_MultiComboBox
+Imports TELREMEX.clsMSG
 
 Imports System.Windows.Forms
 

@@ -45,7 +45,7 @@ Public Class BRIVIVEL000F010
 
     Public Overridable Sub EndProc()
 
-        log(TELREMEX.clsSysMst.logLevel.depth, "EndProc", "終了処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "EndProc", "終了処理 Start")
 
         Try
             ' Validation is switched off first, so that a control failing validation cannot hold
@@ -60,7 +60,7 @@ Public Class BRIVIVEL000F010
 
     Private Sub BRIVIVEL000F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.info, "BRIVIVEL000F010_FormClosing", "フォームクローズ START")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "BRIVIVEL000F010_FormClosing", "フォームクローズ START")
 
         Try
             ' Hands focus back to the owner. Any error from this is swallowed so the close still

@@ -103,7 +103,7 @@ Public Class BRIVIVEL000F020
             Catch ex As Exception
                 'デザイナーモードは除く
                 If Not Me.DesignMode AndAlso Not Me.TopLevelControl Is Nothing Then
-                    ' The top-level control must be an XCM.frmBase, or this cast throws inside the
+                    ' The top-level control must be an TELREMEX.frmBase, or this cast throws inside the
                     ' error handler.
                     CType(Me.TopLevelControl, TELREMEX.frmBase).ErrorProc(ex, True)
                 End If
@@ -120,7 +120,7 @@ Public Class BRIVIVEL000F020
     ''' <returns>取得した患者情報</returns>
     ''' <remarks></remarks>
     Public Function getPatientInfo(ByVal strPatient_No As String, ByVal iHsp_History_No As Integer, ByVal iCH_No As Integer) As DataTable
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_LOG, "getPatientInfo", "患者情報取得処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getPatientInfo", "患者情報取得処理")
         Try
             Dim ctlSet As New DataTable
 
@@ -273,7 +273,7 @@ Public Class BRIVIVEL000F020
     ''' </summary>
     ''' <remarks>データソースの情報をもとに患者基本情報を表示する</remarks>
     Private Sub setPatientData()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_LOG, "getPatientInfo", "患者情報取得処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getPatientInfo", "患者情報取得処理")
         Try
             Dim strRyakugou As String = ""
 
@@ -376,7 +376,7 @@ Public Class BRIVIVEL000F020
     ''' <remarks></remarks>
     Public Overridable Sub EndProc()
 
-        log(TELREMEX.clsSysMst.logLevel.DEBUG_LOG, "EndProc", "終了処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "EndProc", "終了処理 Start")
 
         Try
             ' Validation is turned off before closing. Otherwise a control that fails its

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsCom
+Imports BRIVIVEL.clsCom
 Imports System.Reflection
 
 ''' <summary>
@@ -211,7 +211,7 @@ Public Class BRIVIVEL000F030
 
     ''' <summary>患者登録＆更新</summary>
     Private Sub btn004BRIVIVEL000F030_Click(sender As Object, e As System.EventArgs) Handles btn004BRIVIVEL000F030.Click
-        log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "データ登録＆更新ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "データ登録＆更新ボタンクリック START")
         Try
             ' True means the confirmation and completion messages are shown.
             InsUpdProc(True)
@@ -222,7 +222,7 @@ Public Class BRIVIVEL000F030
 
     ''' <summary>削除ボタン</summary>
     Private Sub btn005BRIVIVEL000F030_Click(sender As Object, e As System.EventArgs) Handles btn005BRIVIVEL000F030.Click
-        log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "データ削除ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "データ削除ボタンクリック START")
         Try
             DelProc()
         Catch ex As Exception
@@ -232,7 +232,7 @@ Public Class BRIVIVEL000F030
 
     ''' <summary>閉じるボタン</summary>
     Private Sub btn006BRIVIVEL000F030_Click(sender As Object, e As System.EventArgs) Handles btn006BRIVIVEL000F030.Click
-        log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック START")
         Try
             ' Closing depends on how the screen was opened. In NoPatientNo mode it is cleared for
             ' the next entry, not closed.
@@ -248,9 +248,9 @@ Public Class BRIVIVEL000F030
         ' CanFocus is False while the control is hidden or disabled, so changes made before the
         ' screen is usable are logged at the lower D level.
         If cmb023BRIVIVEL000F030.CanFocus = True Then
-            log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "性別変更イベント START")
+            log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "性別変更イベント START")
         Else
-            log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "性別変更イベント START")
+            log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "性別変更イベント START")
         End If
         Try
             ' The gender handling itself is left to the subclass override.
@@ -262,7 +262,7 @@ Public Class BRIVIVEL000F030
 
     ''' <summary>科別情報ボタンクリックイベント処理</summary>
     Private Sub btn044BRIVIVEL000F030_Click(sender As Object, e As System.EventArgs) Handles btn044BRIVIVEL000F030.Click
-        log(clsSysMst.logLevel.SD, "btn044BRIVIVEL000F030_Click", "科別情報ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn044BRIVIVEL000F030_Click", "科別情報ボタンクリックイベント")
 
         'メニュー
         Try
@@ -290,7 +290,7 @@ Public Class BRIVIVEL000F030
         ' Skipped in the designer and after a failed load, so a screen already closing does not
         ' query the database.
         If Me.DesignMode = False AndAlso _errloadflg = False Then
-            clsSysMst.logEx(clsSysMst.logLevel.D, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "画面表示 Start")
+            clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "画面表示 Start")
 
             ' arXTM_SUBJECT_CONSULTATION_Mng is Shared, so every open instance of this class reads
             ' and replaces the same table. The save paths write the per-department rows from
@@ -319,7 +319,7 @@ Public Class BRIVIVEL000F030
     ''' 新規登録処理を呼ぶか、更新処理を呼ぶかの分岐
     ''' </remarks>
     Private Function InsUpdProc(Optional msgput As Boolean = True) As Boolean
-        log(clsSysMst.logLevel.D, System.Reflection.MethodBase.GetCurrentMethod.Name, "データ更新処理（登録処理、更新処理の分岐を行う） START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "データ更新処理（登録処理、更新処理の分岐を行う） START")
         Try
             ' Reset on every save, so only tables written in this call get their last-update
             ' display refreshed.
@@ -345,7 +345,7 @@ Public Class BRIVIVEL000F030
     Private Sub EndProc(ByVal eOpenMode As Enum_BRIVIVEL000F030_OpenMode)
         ' Close handling for the F12 key and the close button. It checks validation and unsaved
         ' changes, then closes or clears depending on eOpenMode.
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "画面閉じる処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "画面閉じる処理 START")
         Try
             ' If a child control fails validation, the screen stays open and no save is attempted.
             If ValidateChildren = False Then
@@ -407,12 +407,12 @@ Public Class BRIVIVEL000F030
     ''' or the death set. Both sets end with the last-updater and timestamp parameters.
     ''' </summary>
     Private Sub setSqlParam(db As TELREMEX.clsDB, eprm As Enum_BRIVIVEL000F030_SqlParam)
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "ＳＱＬパラメータ設定 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "ＳＱＬパラメータ設定 START")
         Try
             With db
                 ' @PATIENT_NO is always taken from the patient-number box, not from
                 ' datQUAVOTEC_BASICINFO. The box text must match the record being saved.
-                .setParam("@PATIENT_NO", clsDB.Enum_param_type.NVarChar)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", txt047BRIVIVEL000F030.Text)
 
                 ' Basic-info parameters read datQUAVOTEC_BASICINFO. Death parameters read datLORRIRIA_DEATH.
@@ -420,14 +420,14 @@ Public Class BRIVIVEL000F030
                 If eprm = Enum_BRIVIVEL000F030_SqlParam.prmBasicInfo Then
                     ' 重複チェック一致項目の設定
                     '----------------------------
-                    .setParam("@PATIENT_NM", clsDB.Enum_param_type.NVarChar)                      '氏名
-                    .setParam("@PATIENT_KNM", clsDB.Enum_param_type.NVarChar)                     '氏名／カナ
-                    .setParam("@PREVIOUS1_NM", clsDB.Enum_param_type.NVarChar)                    '旧氏名１
-                    .setParam("@PREVIOUS1_KNM", clsDB.Enum_param_type.NVarChar)                   '旧氏名１／カナ
-                    .setParam("@PREVIOUS2_NM", clsDB.Enum_param_type.NVarChar)                    '旧氏名２
-                    .setParam("@PREVIOUS2_KNM", clsDB.Enum_param_type.NVarChar)                   '旧氏名２／カナ
-                    .setParam("@GENDER_CD", clsDB.Enum_param_type.NVarChar)                       '性別区分
-                    .setParam("@BIRTH_DT", clsDB.Enum_param_type.DateTime)                        '生年月日
+                    .setParam("@PATIENT_NM", clsDB.Enum_dbType.dbNVarChar)                      '氏名
+                    .setParam("@PATIENT_KNM", clsDB.Enum_dbType.dbNVarChar)                     '氏名／カナ
+                    .setParam("@PREVIOUS1_NM", clsDB.Enum_dbType.dbNVarChar)                    '旧氏名１
+                    .setParam("@PREVIOUS1_KNM", clsDB.Enum_dbType.dbNVarChar)                   '旧氏名１／カナ
+                    .setParam("@PREVIOUS2_NM", clsDB.Enum_dbType.dbNVarChar)                    '旧氏名２
+                    .setParam("@PREVIOUS2_KNM", clsDB.Enum_dbType.dbNVarChar)                   '旧氏名２／カナ
+                    .setParam("@GENDER_CD", clsDB.Enum_dbType.dbNVarChar)                       '性別区分
+                    .setParam("@BIRTH_DT", clsDB.Enum_dbType.dbDateTime)                        '生年月日
 
                     ' 一致チェック項目の設定
                     '-----------------------
@@ -445,30 +445,30 @@ Public Class BRIVIVEL000F030
                         ' These parameters are set only in full mode (prdM). The partial
                         ' statements do not name them, so this block must stay in step with the
                         ' column lists of the full INSERT and UPDATE.
-                        .setParam("@BLOODTYPE_CD", clsDB.Enum_param_type.NVarChar)                ' 血液型
-                        .setParam("@RH_CD", clsDB.Enum_param_type.NVarChar)                       ' Rh
-                        .setParam("@BLOOD_TRAN_CHK", clsDB.Enum_param_type.NVarChar)              ' 輸血歴
-                        .setParam("@RELATION_PATIENT_NO", clsDB.Enum_param_type.NVarChar)         ' 関係者 患者番号
-                        .setParam("@SMOKING_CHK", clsDB.Enum_param_type.NVarChar)                 ' 喫煙歴の有無
-                        .setParam("@SMOKING_START_AGE", clsDB.Enum_param_type.Int32)              ' 喫煙開始（歳）
-                        .setParam("@SMOKING_END_AGE", clsDB.Enum_param_type.Int32)                ' 喫煙終了（歳）
-                        .setParam("@SMOKING_COUNT", clsDB.Enum_param_type.Int32)                  ' 喫煙本数
-                        .setParam("@SMOKING_AGE", clsDB.Enum_param_type.Int32)                    ' 喫煙期間
-                        .setParam("@DRINKING_CHK", clsDB.Enum_param_type.NVarChar)                ' 飲酒歴
-                        .setParam("@PREGNANCY_CHK", clsDB.Enum_param_type.NVarChar)               ' 妊娠歴の有無
-                        .setParam("@PREGNANCY_COUNT", clsDB.Enum_param_type.Int32)                ' 分娩回数
-                        .setParam("@CB_CHK", clsDB.Enum_param_type.NVarChar)                      ' 流産・死産の有無
-                        .setParam("@CB_COUNT", clsDB.Enum_param_type.Int32)                       ' 流産・死産の回数
-                        .setParam("@MENARCHE_AGE", clsDB.Enum_param_type.Int32)                   ' 初潮（歳）
-                        .setParam("@MENOPAUSE_AGE", clsDB.Enum_param_type.Int32)                  ' 閉経（歳）
-                        .setParam("@NATIONALITY_CD", clsDB.Enum_param_type.NVarChar)              ' 国籍
-                        .setParam("@DOMICILE_ADDRESS_CD", clsDB.Enum_param_type.NVarChar)         ' 定住外国人登録番号
-                        .setParam("@DOMICILE_ADDRESS", clsDB.Enum_param_type.NVarChar)            ' 定住外国人住所
-                        .setParam("@CONTACT_PATIENT_NM", clsDB.Enum_param_type.NVarChar)          ' 連絡先名称
-                        .setParam("@CONTACT_RELATION", clsDB.Enum_param_type.NVarChar)            ' 続柄
-                        .setParam("@CONTACT_ZIP_CD", clsDB.Enum_param_type.NVarChar)              ' 郵便番号
-                        .setParam("@CONTACT_TELNUMBER", clsDB.Enum_param_type.NVarChar)           ' 電話番号
-                        .setParam("@CONTACT_ADDRESS", clsDB.Enum_param_type.NVarChar)             ' 住所
+                        .setParam("@BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)                ' 血液型
+                        .setParam("@RH_CD", clsDB.Enum_dbType.dbNVarChar)                       ' Rh
+                        .setParam("@BLOOD_TRAN_CHK", clsDB.Enum_dbType.dbNVarChar)              ' 輸血歴
+                        .setParam("@RELATION_PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 関係者 患者番号
+                        .setParam("@SMOKING_CHK", clsDB.Enum_dbType.dbNVarChar)                 ' 喫煙歴の有無
+                        .setParam("@SMOKING_START_AGE", clsDB.Enum_dbType.dbInt)              ' 喫煙開始（歳）
+                        .setParam("@SMOKING_END_AGE", clsDB.Enum_dbType.dbInt)                ' 喫煙終了（歳）
+                        .setParam("@SMOKING_COUNT", clsDB.Enum_dbType.dbInt)                  ' 喫煙本数
+                        .setParam("@SMOKING_AGE", clsDB.Enum_dbType.dbInt)                    ' 喫煙期間
+                        .setParam("@DRINKING_CHK", clsDB.Enum_dbType.dbNVarChar)                ' 飲酒歴
+                        .setParam("@PREGNANCY_CHK", clsDB.Enum_dbType.dbNVarChar)               ' 妊娠歴の有無
+                        .setParam("@PREGNANCY_COUNT", clsDB.Enum_dbType.dbInt)                ' 分娩回数
+                        .setParam("@CB_CHK", clsDB.Enum_dbType.dbNVarChar)                      ' 流産・死産の有無
+                        .setParam("@CB_COUNT", clsDB.Enum_dbType.dbInt)                       ' 流産・死産の回数
+                        .setParam("@MENARCHE_AGE", clsDB.Enum_dbType.dbInt)                   ' 初潮（歳）
+                        .setParam("@MENOPAUSE_AGE", clsDB.Enum_dbType.dbInt)                  ' 閉経（歳）
+                        .setParam("@NATIONALITY_CD", clsDB.Enum_dbType.dbNVarChar)              ' 国籍
+                        .setParam("@DOMICILE_ADDRESS_CD", clsDB.Enum_dbType.dbNVarChar)         ' 定住外国人登録番号
+                        .setParam("@DOMICILE_ADDRESS", clsDB.Enum_dbType.dbNVarChar)            ' 定住外国人住所
+                        .setParam("@CONTACT_PATIENT_NM", clsDB.Enum_dbType.dbNVarChar)          ' 連絡先名称
+                        .setParam("@CONTACT_RELATION", clsDB.Enum_dbType.dbNVarChar)            ' 続柄
+                        .setParam("@CONTACT_ZIP_CD", clsDB.Enum_dbType.dbNVarChar)              ' 郵便番号
+                        .setParam("@CONTACT_TELNUMBER", clsDB.Enum_dbType.dbNVarChar)           ' 電話番号
+                        .setParam("@CONTACT_ADDRESS", clsDB.Enum_dbType.dbNVarChar)             ' 住所
 
                         .setVal("@BLOODTYPE_CD", datQUAVOTEC_BASICINFO.BLOODTYPE_CD)                   ' 血液型
                         .setVal("@RH_CD", datQUAVOTEC_BASICINFO.RH_CD)                                 ' Rh
@@ -497,11 +497,11 @@ Public Class BRIVIVEL000F030
                     End If
                     ' 付帯情報に関する設定
                     '----------------
-                    .setParam("@REMARKS", clsDB.Enum_param_type.NVarChar)                         'コメント
-                    .setParam("@FIRSTHSPVST_DT", clsDB.Enum_param_type.DateTime)                  '初回来院日
-                    .setParam("@LASTDEPT_CD", clsDB.Enum_param_type.NVarChar)                     '最終受診科
-                    .setParam("@LASTHSPVST_DT", clsDB.Enum_param_type.DateTime)                   '最終来院日
-                    .setParam("@LASTLEFTHSP_DT", clsDB.Enum_param_type.DateTime)                  '最終退院日
+                    .setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)                         'コメント
+                    .setParam("@FIRSTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)                  '初回来院日
+                    .setParam("@LASTDEPT_CD", clsDB.Enum_dbType.dbNVarChar)                     '最終受診科
+                    .setParam("@LASTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)                   '最終来院日
+                    .setParam("@LASTLEFTHSP_DT", clsDB.Enum_dbType.dbDateTime)                  '最終退院日
 
                     .setVal("@REMARKS", datQUAVOTEC_BASICINFO.REMARKS)                                 'コメント
                     .setVal("@FIRSTHSPVST_DT", datQUAVOTEC_BASICINFO.FIRSTHSPVST_DT)                   '初回来院日
@@ -512,7 +512,7 @@ Public Class BRIVIVEL000F030
                     ' NEW_REG_DT is set only for new registration, since no UPDATE statement
                     ' writes that column.
                     If _exemode = Enum_BRIVIVEL000F030_ExeMode.Ins Then
-                        .setParam("@NEW_REG_DT", clsDB.Enum_param_type.DateTime)                  '新規登録日
+                        .setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)                  '新規登録日
                         ' The new-registration date gets the same timestamp as LASTUPD_DT, so both
                         ' columns hold the same value on a new record.
                         .setVal("@NEW_REG_DT", datQUAVOTEC_BASICINFO.LASTUPD_DT)                       '新規登録日
@@ -520,22 +520,22 @@ Public Class BRIVIVEL000F030
                 Else
                     ' 死亡
                     '-----
-                    .setParam("@DEATH_DT", clsDB.Enum_param_type.DateTime)              '死亡年月日
-                    .setParam("@DEATH_TIME", clsDB.Enum_param_type.NVarChar)            '死亡時刻
-                    .setParam("@DEATH_AGE", clsDB.Enum_param_type.Int32)                '死亡時年齢（年）
-                    .setParam("@DEATH_MONTH_AGE", clsDB.Enum_param_type.Int32)          '死亡時年齢（月齢）
-                    .setParam("@DEATH_DAY_AGE", clsDB.Enum_param_type.Int32)            '死亡時年齢（日齢）
-                    .setParam("@AUTOPSY_CHK", clsDB.Enum_param_type.NVarChar)           '剖検有無
-                    .setParam("@AUTOPSY_NO", clsDB.Enum_param_type.NVarChar)            '剖検例番号
-                    .setParam("@DEATH_DIV", clsDB.Enum_param_type.NVarChar)             '死亡統計分類コード
-                    .setParam("@AFTER_OPE_DEATH_DIV", clsDB.Enum_param_type.NVarChar)   '手術後死亡統計分類
-                    .setParam("@DEATH_LCT_CD", clsDB.Enum_param_type.NVarChar)          '死亡場所分類コード
-                    .setParam("@DEATH_LCT", clsDB.Enum_param_type.NVarChar)             '死亡場所の種類
-                    .setParam("@DEATH_DISEASE1_CD", clsDB.Enum_param_type.NVarChar)     '死亡原因疾患該当コード1
-                    .setParam("@DEATH_DISEASE1", clsDB.Enum_param_type.NVarChar)        '死亡原因コメント
-                    .setParam("@DEATH_DISEASE2_CD", clsDB.Enum_param_type.NVarChar)     '死亡原因疾患該当コード2
-                    .setParam("@DEATH_DISEASE2", clsDB.Enum_param_type.NVarChar)        '死亡原因推定コメント
-                    .setParam("@DEATH_REMARKS", clsDB.Enum_param_type.NVarChar)         '死亡原因その他所見
+                    .setParam("@DEATH_DT", clsDB.Enum_dbType.dbDateTime)              '死亡年月日
+                    .setParam("@DEATH_TIME", clsDB.Enum_dbType.dbNVarChar)            '死亡時刻
+                    .setParam("@DEATH_AGE", clsDB.Enum_dbType.dbInt)                '死亡時年齢（年）
+                    .setParam("@DEATH_MONTH_AGE", clsDB.Enum_dbType.dbInt)          '死亡時年齢（月齢）
+                    .setParam("@DEATH_DAY_AGE", clsDB.Enum_dbType.dbInt)            '死亡時年齢（日齢）
+                    .setParam("@AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)           '剖検有無
+                    .setParam("@AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)            '剖検例番号
+                    .setParam("@DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)             '死亡統計分類コード
+                    .setParam("@AFTER_OPE_DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)   '手術後死亡統計分類
+                    .setParam("@DEATH_LCT_CD", clsDB.Enum_dbType.dbNVarChar)          '死亡場所分類コード
+                    .setParam("@DEATH_LCT", clsDB.Enum_dbType.dbNVarChar)             '死亡場所の種類
+                    .setParam("@DEATH_DISEASE1_CD", clsDB.Enum_dbType.dbNVarChar)     '死亡原因疾患該当コード1
+                    .setParam("@DEATH_DISEASE1", clsDB.Enum_dbType.dbNVarChar)        '死亡原因コメント
+                    .setParam("@DEATH_DISEASE2_CD", clsDB.Enum_dbType.dbNVarChar)     '死亡原因疾患該当コード2
+                    .setParam("@DEATH_DISEASE2", clsDB.Enum_dbType.dbNVarChar)        '死亡原因推定コメント
+                    .setParam("@DEATH_REMARKS", clsDB.Enum_dbType.dbNVarChar)         '死亡原因その他所見
                     .setVal("@DEATH_DT", datLORRIRIA_DEATH.DEATH_DT)              '死亡年月日
                     .setVal("@DEATH_TIME", datLORRIRIA_DEATH.DEATH_TIME)            '死亡時刻
                     .setVal("@DEATH_AGE", datLORRIRIA_DEATH.DEATH_AGE)                '死亡時年齢（年）
@@ -557,10 +557,10 @@ Public Class BRIVIVEL000F030
                 '---------------------------
                 ' 更新者、最終更新日 --- Start
                 '---------------------------
-                .setParam("@LASTUPDUSER_CD", clsDB.Enum_param_type.NVarChar)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' The user code comes from _userID here. The per-department rows and the
                 ' last-updater labels use clsSysMst.getLoginId() instead.
-                .setParam("@LASTUPD_DT", clsDB.Enum_param_type.DateTime)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPDUSER_CD", _userID)
                 If eprm = Enum_BRIVIVEL000F030_SqlParam.prmBasicInfo Then
                     .setVal("@LASTUPD_DT", datQUAVOTEC_BASICINFO.LASTUPD_DT)
@@ -591,7 +591,7 @@ Public Class BRIVIVEL000F030
         ' Returns True when the screen matches the snapshot taken at the last load or save, and
         ' False as soon as one field differs. EndProc(eOpenMode) uses this to decide whether to
         ' ask about unsaved changes.
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "読み込んだ時のデータと画面の情報が一致するかチェック START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "読み込んだ時のデータと画面の情報が一致するかチェック START")
         Try
             Dim datBASICINFO As datBRIVIVEL000F030_Basicinfo = Nothing
             Dim datDEATH As datBRIVIVEL000F030_Death = Nothing
@@ -711,7 +711,7 @@ Public Class BRIVIVEL000F030
     End Function
 
     Protected Function getStaffName(ByVal pStaffCd As String) As String
-        log(clsSysMst.logLevel.D, "getStaffName", " 職員名取得 START")
+        log(clsSysMst.logLevel.DBG, "getStaffName", " 職員名取得 START")
         Try
             ' Returns Nothing both when the staff list is not loaded yet and when no staff code
             ' matches.
@@ -743,7 +743,7 @@ Public Class BRIVIVEL000F030
     ''' <returns>なし</returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "F7キークリック")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "F7キークリック")
         Try
             MyBase.F7KeyProc()
 
@@ -763,7 +763,7 @@ Public Class BRIVIVEL000F030
     ''' <returns>なし</returns>
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "F5キークリック")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "F5キークリック")
         Try
             MyBase.F5KeyProc()
             ' Delete is available only in update mode.
@@ -783,7 +783,7 @@ Public Class BRIVIVEL000F030
     ''' <returns>なし</returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.SD, Reflection.MethodBase.GetCurrentMethod.Name, "F12キークリック")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "F12キークリック")
         Try
             MyBase.F12KeyProc()
             ' F12 goes through the same path as the close button, including the unsaved-change
@@ -804,7 +804,7 @@ Public Class BRIVIVEL000F030
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ret As TELREMEX.frmBase.Enum_FormReturn,
                                  de As System.Collections.DictionaryEntry)
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.D, "rcvData", "子画面処理後の処理")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(clsSysMst.logLevel.DBG, "rcvData", "子画面処理後の処理")
 
         Dim objCom As clsCom = Nothing
         Try
@@ -834,7 +834,7 @@ Public Class BRIVIVEL000F030
     ''' <summary>終了処理</summary>
     ''' <remarks>戻り値を設定して終了</remarks>
     Protected Overridable Sub EndProc()
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
         Try
             ' Automatic validation is turned off first, so an invalid field cannot cancel this
             ' close.
@@ -857,7 +857,7 @@ Public Class BRIVIVEL000F030
     ''' </param>
     ''' <remarks>更新実行区分の値を、各種戻り値に設定する</remarks>
     Protected Overridable Sub setReturnValues(ByVal iMode As clsBRIVIVEL000F030.Enum_ExeFlg, Optional ByVal general As String = Nothing)
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "戻り値設定処理")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "戻り値設定処理")
 
         Dim strBirthDay As String = Nothing
         Dim strBarcode As String = Nothing
@@ -923,7 +923,7 @@ Public Class BRIVIVEL000F030
         ' True, and writes basic info, death info (full mode only) and per-department rows in one
         ' transaction. Returns True only after commit. Returns False when the check fails or the
         ' user declines.
-        log(clsSysMst.logLevel.D, System.Reflection.MethodBase.GetCurrentMethod.Name, "新規登録処理 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "新規登録処理 START")
 
         Dim bRet As Boolean = False                     'メッセージ出力戻り値
         Dim LinkCheck As Boolean = False
@@ -1144,7 +1144,7 @@ Public Class BRIVIVEL000F030
                             ' table loaded in the Shown handler.
                             Dim sbjList As DataView = New DataView(arXTM_SUBJECT_CONSULTATION_Mng)
                             .setSQL("DELETE FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO=@PATIENT_NO", False)
-                            .setParam("@PATIENT_NO", clsDB.Enum_param_type.NVarChar)
+                            .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@PATIENT_NO", txt047BRIVIVEL000F030.Text)
                             .execNonQuery(False)
 
@@ -1221,7 +1221,7 @@ RTN_END:
     Protected Overridable Function DelProc() As Boolean
         ' Deletes every row stored under the patient number in one transaction, then sets the eDel
         ' return values and closes.
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "削除処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "削除処理 START")
         Try
             ' With no patient number, there is nothing to delete, and no prompt is shown.
             If String.IsNullOrEmpty(txt047BRIVIVEL000F030.Text) Then
@@ -1299,7 +1299,7 @@ RTN_END:
         ' death row is not written and deathDellflg is set in full mode, only the death rows are
         ' deleted. The per-department rows are then replaced, and the birth-date and gender
         ' follow-ups run, all before commit.
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "更新処理 START")
 
         Dim arInfoBasic As ArrayList = Nothing               '排他チェック用バッファ
 
@@ -1395,7 +1395,7 @@ RTN_END:
                                   & ",LASTUPD_DT " _
                                   & "FROM QUAVOTEC_BASICINFO  WITH(UPDLOCK,ROWLOCK,NOWAIT) " _
                                   & " WHERE PATIENT_NO = @PATIENT_NO", False)
-                            .setParam("@PATIENT_NO", clsDB.Enum_param_type.NVarChar)
+                            .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@PATIENT_NO", txt047BRIVIVEL000F030.Text)
                             ' The SELECT runs inside the transaction with UPDLOCK, ROWLOCK and
                             ' NOWAIT. It holds the patient row until commit or rollback. If
@@ -1642,7 +1642,7 @@ RTN_END:
                             ' from the database too.
                             Dim sbjList As DataView = New DataView(arXTM_SUBJECT_CONSULTATION_Mng)
                             .setSQL("DELETE FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO=@PATIENT_NO", False)
-                            .setParam("@PATIENT_NO", clsDB.Enum_param_type.NVarChar)
+                            .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@PATIENT_NO", txt047BRIVIVEL000F030.Text)
                             .execNonQuery(False)
 
@@ -1753,7 +1753,7 @@ RTN_END:
     ''' <summary>基本情報最終更新日の更新表示</summary>
     ''' <remarks>更新一境に合わせて表示内容が異なる</remarks>
     Protected Overridable Sub setBasicLastUpd(insFlg As Boolean)
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "基本情報最終更新日更新 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "基本情報最終更新日更新 START")
         Try
             ' The new-registration label changes only on insert, and it shows the same timestamp
             ' as the last update.
@@ -1785,7 +1785,7 @@ RTN_END:
 
 #Region "画面モード"
     Protected Overridable Sub setInitScreen()
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "継承元＿画面ロード時の画面初期化処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "継承元＿画面ロード時の画面初期化処理 START")
         Dim db As TELREMEX.clsDB = Nothing
         Dim clsXTM_STAFF1 As clsXTM_STAFF = Nothing
 
@@ -1834,7 +1834,7 @@ RTN_END:
         ' the patient number, 1 the department, 3 the first visit, 4 the second-to-last visit and
         ' 5 the last visit. Position 2 is not read. The table's column order must keep these
         ' positions.
-        log(clsSysMst.logLevel.D, Reflection.MethodBase.GetCurrentMethod.Name, "科別受診情報登録 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "科別受診情報登録 START")
         Try
             Dim csubcs As New clsXTM_SUBJECT_CONSULTATION
             csubcs.PATIENT_NO = arXTM_SUBJECT_CONSULTATION_Mng.Rows(p_index).Item(0)
@@ -1874,12 +1874,12 @@ RTN_END:
 
 
     ''' <summary>登録情報を設定します</summary>
-    ''' <param name="pDb">XCM.clsDB</param>
+    ''' <param name="pDb">TELREMEX.clsDB</param>
     ''' <param name="cliSubjectConsultation">設定する内容</param>
     ''' <remarks></remarks>
     Protected Sub setSqlParam_XTM_SUBJECT_CONSULTATION(pDb As TELREMEX.clsDB, tran As Boolean, sqlIdx As String,
                                                        cliSubjectConsultation As clsXTM_SUBJECT_CONSULTATION)
-        clsSysMst.logEx(clsSysMst.logLevel.D, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科別受診情報] Start")
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "SQLパラメータ設定[科別受診情報] Start")
 
         Try
             Select Case sqlIdx
@@ -1922,14 +1922,14 @@ RTN_END:
                           & " AND DEPT_CD    = @DEPT_CD", False)
                     End If
 
-                    pDb.setParam("@PATIENT_NO", clsDB.Enum_param_type.NVarChar)
-                    pDb.setParam("@DEPT_CD", clsDB.Enum_param_type.NVarChar)
-                    pDb.setParam("@FIRSTHSPVST_DT", clsDB.Enum_param_type.DateTime)
-                    pDb.setParam("@SECOND_LASTHSPVST_DT", clsDB.Enum_param_type.DateTime)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@FIRSTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@SECOND_LASTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)
                     ' @LASTHSPVST_DT is written to the column FINALHSPVST_DT in both statements.
-                    pDb.setParam("@LASTHSPVST_DT", clsDB.Enum_param_type.DateTime)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_param_type.NVarChar)
-                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_param_type.DateTime)
+                    pDb.setParam("@LASTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@PATIENT_NO", cliSubjectConsultation.PATIENT_NO)
                     pDb.setVal("@DEPT_CD", cliSubjectConsultation.DEPT_CD)

@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsConst
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Patient search dialog built on BRIVIVEL000F010. Confirming fills the owner controls given to the
@@ -109,7 +109,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Sub BRIVIVEL010F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面＿初期表示" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面＿初期表示" + " Start")
 
         Try
 
@@ -195,7 +195,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Sub BRIVIVEL010F010_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面＿初期値表示" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面＿初期値表示" + " Start")
 
         Try
 
@@ -236,7 +236,7 @@ Public Class BRIVIVEL010F010
     Private Sub BRIVIVEL010F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
         Handles Me.FormClosing
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面＿終了処理" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面＿終了処理" + " Start")
         Try
 
             ' Saved before the grid data is released below.
@@ -300,7 +300,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "確定ボタンクリック" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "確定ボタンクリック" + " Start")
 
         Try
             ''確定処理
@@ -320,7 +320,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック" + " Start")
 
         Try
             ''終了処理
@@ -340,7 +340,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Sub btn022BRIVIVEL010F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn014BRIVIVEL010F010.Click
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "検索ボタンクリック" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "検索ボタンクリック" + " Start")
 
         Try
             ''検索
@@ -361,7 +361,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Sub dgv023BRIVIVEL010F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv015BRIVIVEL010F010.ColumnHeaderMouseClick
 
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者一覧グリッド列ヘッダクリック（独自ソート） Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者一覧グリッド列ヘッダクリック（独自ソート） Start")
 
         ' Reset in Finally, which also runs after Exit Try.
         Me.Cursor = Cursors.WaitCursor
@@ -405,7 +405,7 @@ Public Class BRIVIVEL010F010
                                                  ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
         Handles dgv015BRIVIVEL010F010.CellDoubleClick
 
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者一覧グリッドダブルクリック" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者一覧グリッドダブルクリック" + " Start")
 
         Try
             ''ヘッダー行だった場合は、何もしない。
@@ -435,7 +435,7 @@ Public Class BRIVIVEL010F010
     ''' </remarks>
     Private Function getPatient() As DataTable
 
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者一覧データ取得 Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者一覧データ取得 Start")
         Dim outData As New DataTable
         Try
 
@@ -609,7 +609,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks></remarks>
     Private Sub setBirthDayFormat(ByVal datData As DataTable)
 
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "生年月日の再設定 START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "生年月日の再設定 START")
 
         Dim CalendarData As clsCalender = Nothing
         Dim JapaneseCalendars As Globalization.JapaneseCalendar = Nothing
@@ -653,7 +653,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub setSqlPara(ByVal db As clsDB)
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "SQLパラメータをセットする Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "SQLパラメータをセットする Start")
 
         Dim Bgrcrt As String = Nothing
         Dim Egrcrt As String = Nothing
@@ -743,7 +743,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub UpdProc()
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "確定処理 Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "確定処理 Start")
         Try
 
             ' Confirming also runs validation. A failed check leaves the form open with nothing
@@ -785,7 +785,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub SearchProc()
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索処理 Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索処理 Start")
         Try
 
             ''妥当性チェック
@@ -838,7 +838,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub getReturnPatient()
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "戻り値用患者情報取得 Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "戻り値用患者情報取得 Start")
 
         Dim datQUAVOTEC_BASICINFO_OneRec As datQUAVOTEC_BASICINFO_OneRec = Nothing
         Dim cliQUAVOTEC_BASICINFO As clsQUAVOTEC_BASICINFO = Nothing
@@ -890,7 +890,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Private Sub setGridSortCriteria()
-        log(logLevel.INFO, System.Reflection.MethodBase.GetCurrentMethod.Name, "独自ソート条件作成 Start")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "独自ソート条件作成 Start")
         Dim aryList As ArrayList
         Try
 
@@ -963,7 +963,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下" + " Start")
         Try
             ' Base handling runs first. The key is reported as handled even when UpdProc found no
             ' row.
@@ -982,7 +982,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下" + " Start")
         Try
             MyBase.F12KeyProc()
             ''終了処理
@@ -998,7 +998,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Public Overrides Function F11KeyProc() As Boolean
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１１キー押下" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１１キー押下" + " Start")
         Try
             MyBase.F11KeyProc()
             ''検索処理
@@ -1015,7 +1015,7 @@ Public Class BRIVIVEL010F010
     ''' <remarks>
     ''' </remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(logLevel.DBGSEQ, System.Reflection.MethodBase.GetCurrentMethod.Name, "ＥＮＴＥＲキー押下" + " Start")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "ＥＮＴＥＲキー押下" + " Start")
         Try
 
             ' Enter confirms only when the grid has focus and a current cell; anywhere else the

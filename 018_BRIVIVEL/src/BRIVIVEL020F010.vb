@@ -67,7 +67,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: イベント定義＿初期表示
   '-------------------------------------------------------------
   Private Sub BRIVIVEL020F010_Load(sender As Object, e As System.EventArgs) Handles Me.Load
-    log(clsSysMst.logLevel.DEBUG2, MethodBase.GetCurrentMethod.Name, "並び替え画面＿初期表示 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "並び替え画面＿初期表示 Start")
     Dim pDtListData As DataTable
     Try
       '基本オブジェクト設定
@@ -131,7 +131,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: フォームクラスクロースイベント
   '-------------------------------------------------------------
   Private Sub BRIVIVEL020F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-    log(clsSysMst.logLevel.DEBUG2, MethodBase.GetCurrentMethod.Name, "並び替え画面＿終了処理 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "並び替え画面＿終了処理 Start")
     Try
       setCloseFlg()
 
@@ -148,7 +148,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: 確定ボタン押下イベント
   '-------------------------------------------------------------
   Private Sub btn004BRIVIVEL000F010_Click(sender As Object, e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-    log(clsSysMst.logLevel.DEBUG2, MethodBase.GetCurrentMethod.Name, "確定ボタンクリック Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "確定ボタンクリック Start")
     Try
       UpdProc()
     Catch ex As Exception
@@ -159,7 +159,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: 閉じるボタン押下イベント
   '-------------------------------------------------------------
   Private Sub btn005BRIVIVEL000F010_Click(sender As Object, e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-    log(clsSysMst.logLevel.DEBUG2, MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック Start")
     Try
       EndProc()
     Catch ex As Exception
@@ -173,7 +173,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: 確定処理
   '-------------------------------------------------------------
   Private Sub UpdProc()
-    log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "確定処理 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "確定処理 Start")
     Try
 
       If chkData() = True Then
@@ -189,7 +189,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: 並べ替え一覧作成
   '-------------------------------------------------------------
   Private Function getDataTable() As DataTable
-    log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "並べ替え一覧作成 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "並べ替え一覧作成 Start")
     Dim _retDataTable As DataTable = Nothing
     Try
       Dim newRow As DataRow
@@ -220,7 +220,7 @@ Partial Public Class BRIVIVEL020F010
   End Function
 
   Private Function chkData() As Boolean
-    log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "チェック処理 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "チェック処理 Start")
 
     Dim _rtn As Boolean = False
     Dim sortColumns As String = Nothing
@@ -282,7 +282,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: 並べ替え一覧データ設定
   '-------------------------------------------------------------
   Private Function getSortItm(ByVal _selVal As Object, ByVal desc As Boolean) As String
-    log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "選択したソート項目を取得 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "選択したソート項目を取得 Start")
     Dim _retVal As String = Nothing
     Dim _alcolumns As ArrayList = Nothing
     Dim _ecolumns As DictionaryEntry
@@ -334,7 +334,7 @@ Partial Public Class BRIVIVEL020F010
   ''' ソート項目の初期表示
   ''' </summary>
   Private Sub setSortValue()
-    log(clsSysMst.logLevel.DEBUG, MethodBase.GetCurrentMethod.Name, "固定項目の設定 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "固定項目の設定 Start")
     Dim clsComCls As clsCom = Nothing
     Try
       clsComCls = New clsCom
@@ -396,7 +396,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: Ｆ７キー押下時処理
   '-------------------------------------------------------------
   Public Overrides Function F7KeyProc() As Boolean
-    log(clsSysMst.logLevel.DEBUG2, MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下 Start")
     Try
       ' F7 acts like the confirm button. It returns True even when validation fails and the dialog
       ' stays open.
@@ -413,7 +413,7 @@ Partial Public Class BRIVIVEL020F010
   '機能: Ｆ１２キー押下時処理
   '-------------------------------------------------------------
   Public Overrides Function F12KeyProc() As Boolean
-    log(clsSysMst.logLevel.DEBUG2, MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
+    log(clsSysMst.logLevel.DBG, MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
     Try
       Call MyBase.F12KeyProc()
 

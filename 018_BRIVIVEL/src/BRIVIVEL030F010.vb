@@ -81,7 +81,7 @@ Public Class BRIVIVEL030F010
 #Region "画面制御"
     Private Sub BRIVIVEL030F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
                                 Handles MyBase.Load
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員検索画面＿初期表示 Start")
 
         Dim clsComboCom As clsComboCom = Nothing
@@ -95,7 +95,7 @@ Public Class BRIVIVEL030F010
             cliQUAVOTEC_LASTVALUE = New TELREMEX.clsQUAVOTEC_LASTVALUE(CType(Me, System.Windows.Forms.Form))
 
             clsComboCom = New clsComboCom()
-            ' The owner must be an XCM.frmBase. The write-back, the cancel flag and backForm all
+            ' The owner must be an TELREMEX.frmBase. The write-back, the cancel flag and backForm all
             ' go through it.
             OwnerForm = CType(Me.Owner, TELREMEX.frmBase)
             cliGridStyle.setGridHeight(dgv013BRIVIVEL030F010)
@@ -144,7 +144,7 @@ Public Class BRIVIVEL030F010
     Private Sub BRIVIVEL030F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) _
                     Handles MyBase.Shown
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員検索画面＿画面表示 Start")
 
         Dim cliQUAVOTEC_LASTVALUE As TELREMEX.clsQUAVOTEC_LASTVALUE
@@ -221,7 +221,7 @@ Public Class BRIVIVEL030F010
     Private Sub BRIVIVEL030F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) _
                                         Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
         "職員検索画面＿終了処理 Start")
 
         ' Focus returns to the first target control before the caller is resumed.
@@ -267,7 +267,7 @@ Public Class BRIVIVEL030F010
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                      Handles btn004BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "確定ボタンクリック Start")
 
         Try
@@ -280,7 +280,7 @@ Public Class BRIVIVEL030F010
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                     Handles btn005BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "閉じるボタンクリック Start")
 
         Try
@@ -292,7 +292,7 @@ Public Class BRIVIVEL030F010
     End Sub
     Private Sub btn012BRIVIVEL030F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn012BRIVIVEL030F010.Click
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, "検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "検索ボタンクリック Start")
 
         Try
             SearchProc()
@@ -306,7 +306,7 @@ Public Class BRIVIVEL030F010
 #Region "ソート、ダブルクリック"
     Private Sub dgv013BRIVIVEL030F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv013BRIVIVEL030F010.ColumnHeaderMouseClick
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員一覧グリッド列ヘッダクリック（独自ソート） Start")
 
         Me.Cursor = Cursors.WaitCursor
@@ -339,7 +339,7 @@ Public Class BRIVIVEL030F010
                                       ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
                                       Handles dgv013BRIVIVEL030F010.CellDoubleClick
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員一覧グリッドダブルクリック Start")
 
         Try
@@ -360,7 +360,7 @@ Public Class BRIVIVEL030F010
 #Region "データ取得"
     Public Function getStaff() As DataTable
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員一覧データ取得（職員検索画面DataGridView用） Start")
 
         Dim dt As DataTable = Nothing
@@ -401,7 +401,7 @@ Public Class BRIVIVEL030F010
     End Function
     Private Sub setSqlPara(ByVal db As TELREMEX.clsDB)
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "SQLパラメータをセットする Start")
 
         Try
@@ -446,7 +446,7 @@ Public Class BRIVIVEL030F010
     ''' </summary>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "確定処理 Start")
 
         Try
@@ -521,7 +521,7 @@ Public Class BRIVIVEL030F010
     End Sub
     Private Sub SearchProc()
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員検索処理 Start")
 
         Try
@@ -564,7 +564,7 @@ Public Class BRIVIVEL030F010
 #Region "リターン値"
     Private Sub getReturnStaff()
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員コード・職員名取得 Start")
 
         Dim col As DataGridViewColumn
@@ -605,7 +605,7 @@ Public Class BRIVIVEL030F010
     ''' </summary>
     Private Sub setGridSortCriteria()
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "独自ソート条件作成 Start")
         Dim aryList As System.Collections.ArrayList
 
@@ -660,7 +660,7 @@ Public Class BRIVIVEL030F010
     End Sub
     Private Sub setForcusCtl1()
 
-        log(clsSysMst.logLevel.debug, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "職員選択コンボフォーカス設定 Start")
         Dim frmCtl() As Control
 
@@ -687,7 +687,7 @@ Public Class BRIVIVEL030F010
 
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "Ｆ７キー押下による確定 Start")
 
         Try
@@ -705,7 +705,7 @@ Public Class BRIVIVEL030F010
     End Function
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "Ｆ１２キー押下による終了 Start")
 
         Try
@@ -721,7 +721,7 @@ Public Class BRIVIVEL030F010
     End Function
     Public Overrides Function F11KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "Ｆ１１キー押下による検索 Start")
 
         Try
@@ -737,7 +737,7 @@ Public Class BRIVIVEL030F010
     End Function
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.info, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             "ＥＮＴＥＲキーによる職員確定 Start")
 
         Try

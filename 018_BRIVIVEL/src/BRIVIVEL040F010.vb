@@ -67,7 +67,7 @@ Public Class BRIVIVEL040F010
     ''' 画面ロードイベント
     ''' </summary>
     Private Sub BRIVIVEL040F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "画面ロード START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "画面ロード START")
 
         Try
 
@@ -92,7 +92,7 @@ Public Class BRIVIVEL040F010
     ''' 画面オープン後イベント
     ''' </summary>
     Private Sub BRIVIVEL040F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "画面表示 START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "画面表示 START")
 
         Dim curRow As DataRow = Nothing
         Dim newRow As DataRow = Nothing
@@ -209,7 +209,7 @@ Public Class BRIVIVEL040F010
     ''' 画面クローズイベント
     ''' </summary>
     Private Sub BRIVIVEL040F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "画面クローズ START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "画面クローズ START")
 
         Try
 
@@ -254,7 +254,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "終了ボタン START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "終了ボタン START")
 
         Try
 
@@ -273,7 +273,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn004BRIVIVEL040F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL040F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "選択項目を↑に移動ボタン START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "選択項目を↑に移動ボタン START")
 
         Dim cRow As Integer = 0
         Dim cCol As Integer = 0
@@ -334,7 +334,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn005BRIVIVEL040F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL040F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "選択項目を↓に移動ボタン START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "選択項目を↓に移動ボタン START")
 
         Dim cRow As Integer = 0
         Dim cCol As Integer = 0
@@ -389,7 +389,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn001BRIVIVEL040F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL040F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "全選択ボタン START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "全選択ボタン START")
 
         Try
 
@@ -406,7 +406,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn002BRIVIVEL040F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002BRIVIVEL040F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "全解除ボタン START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "全解除ボタン START")
 
         Try
 
@@ -425,7 +425,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn003BRIVIVEL040F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn003BRIVIVEL040F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "初期値ボタン START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "初期値ボタン START")
 
         Try
             If pValueInit Is Nothing Then
@@ -458,7 +458,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "確定ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "確定ボタンクリック START")
 
         Try
             ' Unlike the other buttons, errors here are rethrown instead of passed to ErrorProc.
@@ -479,7 +479,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub dgv006BRIVIVEL040F010_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv006BRIVIVEL040F010.CellContentClick
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "チェックボックスクリック START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "チェックボックスクリック START")
 
         Try
             'チェックボックスのON/OFFはその場でコミット
@@ -509,7 +509,7 @@ Public Class BRIVIVEL040F010
     '''  </returns>
     Private Function chkListCheck() As Boolean
 
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "一覧にチェックがあるか確認 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "一覧にチェックがあるか確認 START")
 
         Dim datr() As DataRow = Nothing
         Try
@@ -539,7 +539,7 @@ Public Class BRIVIVEL040F010
     ''' </returns>
     Private Function setGrid() As DataTable
 
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド用のデータテーブル作成 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド用のデータテーブル作成 START")
 
         '戻り値
         Dim pDt As DataTable = Nothing
@@ -574,7 +574,7 @@ Public Class BRIVIVEL040F010
     ''' </param>
     Private Sub FuncEnd(ByVal pEndFlg As Boolean)
 
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "終了処理 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "終了処理 START")
 
         Dim pMsgRes As Object
 
@@ -624,7 +624,7 @@ Public Class BRIVIVEL040F010
     ''' グリッドの編集
     ''' </summary>
     Private Sub exeUpdDgv()
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド精査 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド精査 START")
 
         Dim hideCnt As Integer
         Dim pChk As Boolean
@@ -676,7 +676,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub exeInit()
 
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "初期値設定（グリッド） START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "初期値設定（グリッド） START")
 
         Dim newRow As DataRow = Nothing
         Dim ChkKey As String = String.Empty
@@ -732,7 +732,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Private Sub setInitDsporder()
 
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド初期化ソート START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド初期化ソート START")
 
         Dim gSort As clsGridSort = Nothing '共通クラス（ソート用）
         Dim pArray As ArrayList = Nothing
@@ -769,7 +769,7 @@ Public Class BRIVIVEL040F010
     ''' False : 全解除
     ''' </param>
     Private Sub setGridSelect(ByVal pSelected As Boolean)
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "項目選択 START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "項目選択 START")
 
         Dim curRow As DataRow = Nothing
 
@@ -804,7 +804,7 @@ Public Class BRIVIVEL040F010
     ''' <param name="mIndex">移動元の行番号</param>
     ''' <param name="sIndex">移動先の行番号</param>
     Private Sub setChangeRow(ByVal mIndex As Integer, ByVal sIndex As Integer)
-        log(clsSysMst.logLevel.デバック, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド項目の入れ替え START")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod().Name, "グリッド項目の入れ替え START")
 
         Dim pDspOrder1 As Integer = 0
         Dim pClmName1 As String = Nothing
@@ -866,7 +866,7 @@ Public Class BRIVIVEL040F010
     ''' F7キークリック処理
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "F7キークリック START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "F7キークリック START")
 
         Try
 
@@ -887,7 +887,7 @@ Public Class BRIVIVEL040F010
     ''' </summary>
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.情報, Reflection.MethodBase.GetCurrentMethod().Name, "F12キークリック START")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod().Name, "F12キークリック START")
 
         Try
             MyBase.F12KeyProc()

@@ -325,17 +325,17 @@ Partial Class BRIVIVEL050F010
     Private WithEvents txt017BRIVIVEL050F010 As TELREMEX.BT_TextBox
     Private WithEvents lbl014BRIVIVEL050F010 As System.Windows.Forms.Label
     Private WithEvents lbl016BRIVIVEL050F010 As System.Windows.Forms.Label
-    Private WithEvents txt015BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt018BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt019BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt020BRIVIVEL050F010 As Global.XCM.BT_TextBox
+    Private WithEvents txt015BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt018BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt019BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt020BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
     Private WithEvents lbl021BRIVIVEL050F010 As System.Windows.Forms.Label
     Private WithEvents btn012BRIVIVEL050F010 As System.Windows.Forms.Button
-    Private WithEvents txt003BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt005BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt007BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt011BRIVIVEL050F010 As Global.XCM.BT_TextBox
-    Private WithEvents txt009BRIVIVEL050F010 As Global.XCM.BT_TextBox
+    Private WithEvents txt003BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt005BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt007BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt011BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
+    Private WithEvents txt009BRIVIVEL050F010 As Global.TELREMEX.BT_TextBox
     Private WithEvents grp023BRIVIVEL050F010 As System.Windows.Forms.GroupBox
     Private WithEvents lbl022BRIVIVEL050F010 As System.Windows.Forms.Label
 End Class

@@ -76,7 +76,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL050F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL050F010_Load", "頭書入力画面＿初期設定 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL050F010_Load", "頭書入力画面＿初期設定 Start")
 
         Try
             ' The owner must be a frmBase. Any other owner type throws here, and the catch cancels
@@ -141,7 +141,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL050F010_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL050F010_FormClosing", "頭書入力マスタ画面＿閉じる Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL050F010_FormClosing", "頭書入力マスタ画面＿閉じる Start")
 
         Try
             setCloseFlg()                       '閉じるボタン制御用フラグを設定
@@ -163,7 +163,7 @@ Public Class BRIVIVEL050F010
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
         '終了しますか？
 
-        log(clsSysMst.logLevel.DEBUG, "btn005BRIVIVEL000F010_Click", "終了ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "終了ボタンクリック Start")
 
         Try
             ' The overridden EndProc asks about unsaved changes before closing.
@@ -184,7 +184,7 @@ Public Class BRIVIVEL050F010
     End Sub
 
     Private Sub btn012BRIVIVEL050F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn012BRIVIVEL050F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn012BRIVIVEL050F010_Click", "クリアボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn012BRIVIVEL050F010_Click", "クリアボタンクリック Start")
         Try
             ' Both left boxes are cleared because only one is visible per mode. Title boxes stay
             ' as they are, and dtPremises changes only when the boxes are next written back by a
@@ -203,9 +203,9 @@ Public Class BRIVIVEL050F010
 
     Private Sub rdo002BRIVIVEL050F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo002BRIVIVEL050F010.CheckedChanged
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo002BRIVIVEL050F010_CheckedChanged", "頭書タイトル１ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo002BRIVIVEL050F010_CheckedChanged", "頭書タイトル１ラジオボタン選択 Start")
         Else
-            log(clsSysMst.logLevel.DEBUG_2, "rdo002BRIVIVEL050F010_CheckedChanged", "頭書タイトル１ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo002BRIVIVEL050F010_CheckedChanged", "頭書タイトル１ラジオボタン選択 Start")
         End If
         Try
             setPremisesTitleTabbing()
@@ -231,9 +231,9 @@ Public Class BRIVIVEL050F010
 
     Private Sub rdo004BRIVIVEL050F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo004BRIVIVEL050F010.CheckedChanged
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo004BRIVIVEL050F010_CheckedChanged", "頭書タイトル２ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo004BRIVIVEL050F010_CheckedChanged", "頭書タイトル２ラジオボタン選択 Start")
         Else
-            log(clsSysMst.logLevel.DEBUG_2, "rdo004BRIVIVEL050F010_CheckedChanged", "頭書タイトル２ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo004BRIVIVEL050F010_CheckedChanged", "頭書タイトル２ラジオボタン選択 Start")
         End If
         Try
             setPremisesTitleTabbing()
@@ -253,9 +253,9 @@ Public Class BRIVIVEL050F010
 
     Private Sub rdo006BRIVIVEL050F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo006BRIVIVEL050F010.CheckedChanged
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo006BRIVIVEL050F010_CheckedChanged", "頭書タイトル３ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo006BRIVIVEL050F010_CheckedChanged", "頭書タイトル３ラジオボタン選択 Start")
         Else
-            log(clsSysMst.logLevel.DEBUG_2, "rdo006BRIVIVEL050F010_CheckedChanged", "頭書タイトル３ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo006BRIVIVEL050F010_CheckedChanged", "頭書タイトル３ラジオボタン選択 Start")
         End If
         Try
             setPremisesTitleTabbing()
@@ -275,9 +275,9 @@ Public Class BRIVIVEL050F010
 
     Private Sub rdo008BRIVIVEL050F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo008BRIVIVEL050F010.CheckedChanged
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo008BRIVIVEL050F010_CheckedChanged", "頭書タイトル４ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo008BRIVIVEL050F010_CheckedChanged", "頭書タイトル４ラジオボタン選択 Start")
         Else
-            log(clsSysMst.logLevel.DEBUG_2, "rdo008BRIVIVEL050F010_CheckedChanged", "頭書タイトル４ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo008BRIVIVEL050F010_CheckedChanged", "頭書タイトル４ラジオボタン選択 Start")
         End If
         Try
             setPremisesTitleTabbing()
@@ -297,9 +297,9 @@ Public Class BRIVIVEL050F010
 
     Private Sub rdo010BRIVIVEL050F010_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdo010BRIVIVEL050F010.CheckedChanged
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
-            log(clsSysMst.logLevel.DEBUG, "rdo010BRIVIVEL050F010_CheckedChanged", "頭書タイトル５ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo010BRIVIVEL050F010_CheckedChanged", "頭書タイトル５ラジオボタン選択 Start")
         Else
-            log(clsSysMst.logLevel.DEBUG_2, "rdo010BRIVIVEL050F010_CheckedChanged", "頭書タイトル５ラジオボタン選択 Start")
+            log(clsSysMst.logLevel.DBG, "rdo010BRIVIVEL050F010_CheckedChanged", "頭書タイトル５ラジオボタン選択 Start")
         End If
         Try
             setPremisesTitleTabbing()
@@ -396,7 +396,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub Dsp_lbl_text()
 
-        log(clsSysMst.logLevel.DEBUG_2, "Dsp_lbl_text", "ラベル・テキストボックス表示処理 Start")
+        log(clsSysMst.logLevel.DBG, "Dsp_lbl_text", "ラベル・テキストボックス表示処理 Start")
 
         Try
             '各モード毎に、表示するテキストボックス、ラベル制御
@@ -427,7 +427,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Function getDtPremises() As System.Data.DataTable
 
-        log(clsSysMst.logLevel.DEBUG_2, "getDtPremises", "マスタよりデータテーブルにデータを挿入 Start")
+        log(clsSysMst.logLevel.DBG, "getDtPremises", "マスタよりデータテーブルにデータを挿入 Start")
 
         Dim dt As System.Data.DataTable = Nothing
         Try
@@ -439,9 +439,9 @@ Public Class BRIVIVEL050F010
                     'ただし、選択フラグは１とする
                     .setSQLDa(" SELECT TITLE_NO, TITLE_NM, COMMENT_TOP, COMMENT_LEFT, COMMENT_RIGHT, COMMENT1, COMMENT2, SELECT_FLG FROM XTM_PREMISES WITH(UPDLOCK,ROWLOCK,NOWAIT) " & _
                               " WHERE SCREEN_CD=@SCREEN_CD AND SCREEN_DISCRIMI_NO=@SCREEN_DISCRIMI_NO AND USER_CD=@USER_CD", False)
-                    .setParamDa("@SCREEN_CD", TELREMEX.clsDB.dbType.VarChar)
-                    .setParamDa("@SCREEN_DISCRIMI_NO", TELREMEX.clsDB.dbType.Int)
-                    .setParamDa("@USER_CD", TELREMEX.clsDB.dbType.VarChar)
+                    .setParamDa("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@SCREEN_DISCRIMI_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     ' The calling form's Name is the SCREEN_CD key. Together with the identifying
                     ' number and the user, each calling screen owns its own five variants.
                     .setValDa("@SCREEN_CD", pFrm.Name)
@@ -490,7 +490,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub setPremisesTitleTabbing()
 
-        log(clsSysMst.logLevel.DEBUG_2, "setPremisesTitleTabbing", "頭書タイトルのTAB移動制御処理 Start")
+        log(clsSysMst.logLevel.DBG, "setPremisesTitleTabbing", "頭書タイトルのTAB移動制御処理 Start")
 
         Try
 
@@ -552,7 +552,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub setPremisesTitle()
 
-        log(clsSysMst.logLevel.DEBUG_2, "setDatatable", "各頭書テキストにデータ設定 Start")
+        log(clsSysMst.logLevel.DBG, "setDatatable", "各頭書テキストにデータ設定 Start")
 
         Try
 
@@ -575,7 +575,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub setPremisestext()
 
-        log(clsSysMst.logLevel.DEBUG_2, "setPremisestext", "各頭書テキストにデータ設定 Start")
+        log(clsSysMst.logLevel.DBG, "setPremisestext", "各頭書テキストにデータ設定 Start")
 
         Try
             ' The row count, five once getDtPremises has filled the gaps, also serves as the
@@ -599,7 +599,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub getRdoSelectFlg()
 
-        log(clsSysMst.logLevel.DEBUG_2, "getRdoSelectFlg", "初期選択するラジオボタンを取得 START")
+        log(clsSysMst.logLevel.DBG, "getRdoSelectFlg", "初期選択するラジオボタンを取得 START")
 
         Try
             ' The last row with SELECT_FLG 1 wins, and if no row is flagged RdoCheckNum keeps its
@@ -623,7 +623,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub chkPremisesRdo()
 
-        log(clsSysMst.logLevel.DEBUG_2, "chkPremisesRdo", "頭書タイトルラジオボタンチェック処理 START")
+        log(clsSysMst.logLevel.DBG, "chkPremisesRdo", "頭書タイトルラジオボタンチェック処理 START")
 
         Try
             ' Setting Checked raises that button's CheckedChanged handler, which sets RdoCheckNum
@@ -655,7 +655,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub updPremisesTitle()
 
-        log(clsSysMst.logLevel.DEBUG_2, "updPremisesTitle", "各頭書タイトルをデータテーブルに保存 START")
+        log(clsSysMst.logLevel.DBG, "updPremisesTitle", "各頭書タイトルをデータテーブルに保存 START")
 
         Try
             For rowx As Integer = 0 To dtPremises.Rows.Count - 1
@@ -676,7 +676,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub updTITLE_NM()
 
-        log(clsSysMst.logLevel.DEBUG_2, "updTITLE_NM", "選択フラグをデータテーブルに保存 START")
+        log(clsSysMst.logLevel.DBG, "updTITLE_NM", "選択フラグをデータテーブルに保存 START")
 
         Try
             For rowx As Integer = 0 To dtPremises.Rows.Count - 1
@@ -702,7 +702,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub updPremisestext()
 
-        log(clsSysMst.logLevel.DEBUG_2, "updPremisestext", "各頭書テキストをデータテーブルに保存 START")
+        log(clsSysMst.logLevel.DBG, "updPremisestext", "各頭書テキストをデータテーブルに保存 START")
 
         Try
             ' Writes only into the row of the variant being shown, so it must run before
@@ -725,13 +725,13 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Private Sub updLMN_PREMISES()
 
-        log(clsSysMst.logLevel.DEBUG_2, "updLMN_PREMISES", "データテーブルを頭書マスタに保存 START")
+        log(clsSysMst.logLevel.DBG, "updLMN_PREMISES", "データテーブルを頭書マスタに保存 START")
 
         Try
             Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
 
                 'トランザクション開始
-                db.ctlTran(TELREMEX.clsDB.tranCtl.Start, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                 Try
 
@@ -763,13 +763,13 @@ Public Class BRIVIVEL050F010
 
                     Next
 
-                    db.ctlTran(TELREMEX.clsDB.tranCtl.Commit, False)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                 Catch ex As Exception
                     ' Roll back only while a transaction is still open, then rethrow so UpdProc
                     ' does not refresh its baseline.
                     If db.statTran() Then
-                        db.ctlTran(TELREMEX.clsDB.tranCtl.Rollback, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 End Try
@@ -784,19 +784,19 @@ Public Class BRIVIVEL050F010
     Private Sub setUpdParam(ByVal rowidx As Integer, ByVal db As TELREMEX.clsDB)
         Try
             With db
-                .setParam("@SCREEN_CD", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@SCREEN_DISCRIMI_NO", TELREMEX.clsDB.dbType.Int)
-                .setParam("@USER_CD", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@TITLE_NO", TELREMEX.clsDB.dbType.Decimal)
-                .setParam("@TITLE_NM", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@COMMENT_TOP", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@COMMENT_LEFT", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@COMMENT_RIGHT", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@COMMENT1", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@COMMENT2", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@SELECT_FLG", TELREMEX.clsDB.dbType.Decimal)
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.dbType.VarChar)
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.dbType.DateTime)
+                .setParam("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SCREEN_DISCRIMI_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@TITLE_NO", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                .setParam("@TITLE_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@COMMENT_TOP", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@COMMENT_LEFT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@COMMENT_RIGHT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@COMMENT1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@COMMENT2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SELECT_FLG", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@SCREEN_CD", pFrm.Name)
                 .setVal("@SCREEN_DISCRIMI_NO", eSikibetuNo)
                 .setVal("@USER_CD", _userID)
@@ -822,7 +822,7 @@ Public Class BRIVIVEL050F010
     ''' <remarks></remarks>
     Public Overrides Sub EndProc()
 
-        log(clsSysMst.logLevel.DEBUG_2, "終了処理", "終了処理 START")
+        log(clsSysMst.logLevel.DBG, "終了処理", "終了処理 START")
 
         Try
             'データ変更判定
@@ -849,7 +849,7 @@ Public Class BRIVIVEL050F010
     End Sub
 
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F7KeyProc", "F7キークリック START")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "F7キークリック START")
         Try
             UpdProc(False)
         Catch ex As Exception
@@ -859,7 +859,7 @@ Public Class BRIVIVEL050F010
     End Function
 
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             ' Closing goes through EndProc, so unsaved changes are asked about first.

@@ -56,7 +56,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 画面クローズ時
     ''' </summary>
     Private Sub BRIVIVEL060F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL060F010_FormClosing", "画面終了時（遷移元に返す） START")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL060F010_FormClosing", "画面終了時（遷移元に返す） START")
         Try
             ' The owner is flagged as closing before the result is handed back to it.
             mFrm.setCloseFlg()
@@ -81,7 +81,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 初期表示処理
     ''' </summary>
     Private Sub BRIVIVEL060F010_Load(sender As Object, e As System.EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL060F010_Load", "画面ロード START")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL060F010_Load", "画面ロード START")
         Try
             '親フォームの取得
             mFrm = CType(Me.Owner, frmBase)
@@ -109,7 +109,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 追加ボタンクリック
     ''' </summary>
     Private Sub btn001BRIVIVEL060F010_Click(sender As Object, e As System.EventArgs) Handles btn001BRIVIVEL060F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn001BRIVIVEL060F010_Click", "追加ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn001BRIVIVEL060F010_Click", "追加ボタンクリック START")
         Try
             '追加処理
             exeInsProc()
@@ -122,7 +122,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 更新ボタンクリック
     ''' </summary>
     Private Sub btn002BRIVIVEL060F010_Click(sender As Object, e As System.EventArgs) Handles btn002BRIVIVEL060F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn002BRIVIVEL060F010_Click", "更新ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn002BRIVIVEL060F010_Click", "更新ボタンクリック START")
         Try
             '更新処理
             exeUpdProc()
@@ -135,7 +135,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 削除ボタンクリック
     ''' </summary>
     Private Sub btn004BRIVIVEL000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn004BRIVIVEL000F010_Click", "削除ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn004BRIVIVEL000F010_Click", "削除ボタンクリック START")
         Try
             exeDelProc()
         Catch ex As Exception
@@ -147,7 +147,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 閉じるボタンクリック
     ''' </summary>
     Private Sub btn005BRIVIVEL000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック START")
         Try
             '前フォームに返す
             CloseProc()
@@ -160,7 +160,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 追加処理
     ''' </summary>
     Private Sub exeInsProc()
-        log(clsSysMst.logLevel.INFO, "exeInsProc", "追加処理 START")
+        log(clsSysMst.logLevel.NRM, "exeInsProc", "追加処理 START")
         Dim pInsTitleNo As Integer = 0
         Try
             '入力チェック後、"はい"押下時
@@ -192,7 +192,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 更新処理
     ''' </summary>
     Private Sub exeUpdProc()
-        log(clsSysMst.logLevel.INFO, "exeUpdProc", "更新処理 START")
+        log(clsSysMst.logLevel.NRM, "exeUpdProc", "更新処理 START")
         Try
             '入力チェック後、"はい"押下時
             If Me.chkData() AndAlso Me.confMsg("Q0005", "タイトルを更新", Nothing) = MsgBoxResult.Yes Then
@@ -220,7 +220,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 削除処理
     ''' </summary>
     Private Sub exeDelProc()
-        log(clsSysMst.logLevel.INFO, "exeDelProc", "削除処理 START")
+        log(clsSysMst.logLevel.NRM, "exeDelProc", "削除処理 START")
         Try
             ' Unlike add and update, the confirmation here passes the second button as the
             ' default, so a quick Enter does not pick the first button.
@@ -243,7 +243,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 前フォームに戻る
     ''' </summary>
     Private Sub CloseProc()
-        log(clsSysMst.logLevel.INFO, "EndProc", "画面クロース START")
+        log(clsSysMst.logLevel.NRM, "EndProc", "画面クロース START")
         Try
             '遷移元に返す値をセット
             setReturnData(BRIVIVEL060F010.Enum_Mode.eCancel)
@@ -261,7 +261,7 @@ Partial Public Class BRIVIVEL060F010
     ''' <param name="pMode">処理モード</param>
     ''' <param name="pInsSerialNo">追加したシリアルNo</param>
     Private Sub setReturnData(pMode As BRIVIVEL060F010.Enum_Mode, Optional pInsSerialNo As Integer = -1)
-        log(clsSysMst.logLevel.INFO, "setReturnData", "遷移元に返す戻り値をセット START")
+        log(clsSysMst.logLevel.NRM, "setReturnData", "遷移元に返す戻り値をセット START")
         Try
             Select Case pMode
                 ' The owner gets the newly numbered title, for example 5 after getMaxTitleNo
@@ -294,7 +294,7 @@ Partial Public Class BRIVIVEL060F010
     ''' <returns>追加 or 更新</returns>
     ''' <remarks></remarks>
     Private Function getMode() As Boolean
-        log(clsSysMst.logLevel.INFO, "getMode", "処理モードを返す START")
+        log(clsSysMst.logLevel.NRM, "getMode", "処理モードを返す START")
         Try
             ' A positive number means an existing title is being edited; zero or a negative number
             ' means a new one is being added. True is returned for add mode.
@@ -314,7 +314,7 @@ Partial Public Class BRIVIVEL060F010
     ''' 入力チェック
     ''' </summary>
     Private Function chkData() As Boolean
-        log(clsSysMst.logLevel.INFO, "chkData", "入力チェック START")
+        log(clsSysMst.logLevel.NRM, "chkData", "入力チェック START")
         Try
             '必須チェック
             If String.IsNullOrEmpty(Me.txt004BRIVIVEL060F010.Text) Then
@@ -339,7 +339,7 @@ Partial Public Class BRIVIVEL060F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F5KeyProc", "F5キークリック START")
+        log(clsSysMst.logLevel.DBG, "F5KeyProc", "F5キークリック START")
         Try
             ' Disabling the buttons does not stop the function key, so the mode is checked here
             ' again; in add mode F5 does nothing.
@@ -356,7 +356,7 @@ Partial Public Class BRIVIVEL060F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F7KeyProc", "F7キークリック START")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "F7キークリック START")
         Try
             ' Same guard as F5. F7 only updates a title that already exists.
             If getMode() = False Then
@@ -372,7 +372,7 @@ Partial Public Class BRIVIVEL060F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F3KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "F3KeyProc", "F3キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "F3KeyProc", "F3キークリック START")
         Try
             ' Adding is allowed in both modes, so F3 has no mode check.
             btn001BRIVIVEL060F010_Click(Me.btn001BRIVIVEL060F010, New System.EventArgs())
@@ -386,7 +386,7 @@ Partial Public Class BRIVIVEL060F010
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "F12KeyProc", "F12キークリック START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "F12KeyProc", "F12キークリック START")
         Try
             CloseProc()
         Catch ex As Exception

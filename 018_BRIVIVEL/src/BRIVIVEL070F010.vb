@@ -5,7 +5,7 @@ Imports XCM.clsLib
 Imports XCM.clsLibDB
 Imports XCM.clsLibFile
 Imports XCM.clsMessage
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Public Class BRIVIVEL070F010
 
 #Region "メンバー変数宣言"

@@ -233,7 +233,7 @@ Public Class BRIVIVEL080E010
 
         ' Prints or previews one slip for each selected loan. Returns False when the print
         ' setting, the lend item master or the data is missing. Any other failure is rethrown.
-        pFrm.log(clsSysMst.logLevel.関数呼び出し, _
+        pFrm.log(clsSysMst.logLevel.NRM, _
                  "exePrint_KashidashiHyo", "印刷・プレビュー処理（貸出票） START")
 
         '*** エクセルヘルパー定義 ***
@@ -604,7 +604,7 @@ Public Class BRIVIVEL080E010
                 )
         ' Applies strFormat to columns Fromx to Tox, from row 2 down to row Toy + 2. For example,
         ' Toy = 3 covers rows 2 to 5.
-        pFrm.log(clsSysMst.logLevel.関数呼び出し,
+        pFrm.log(clsSysMst.logLevel.NRM,
                  "SetFormat", "書式設定 START")
 
         Dim sFormat As String
@@ -634,7 +634,7 @@ Public Class BRIVIVEL080E010
 
         ' Runs one query per selected loan, each on its own connection. All results are merged
         ' into one table. A loan whose query returns no rows is simply absent from the result.
-        pFrm.log(clsSysMst.logLevel.関数呼び出し,
+        pFrm.log(clsSysMst.logLevel.NRM,
                  "getLendList", "貸出票データ取得 START")
 
         '----- DB関連 -----
@@ -1050,7 +1050,7 @@ Public Class BRIVIVEL080E010
         ' Sets CH_HISTORY to the short department names of every CH record of the admission, in
         ' CH_NO order, joined by C_SPLITER. For example, three CH rows with short names A, B and C
         ' give "A-B-C".
-        pFrm.log(clsSysMst.logLevel.関数呼び出し,
+        pFrm.log(clsSysMst.logLevel.NRM,
                  "setChange_Dept", "転科歴情報設定処理")
 
         Dim strDept As String
@@ -1129,7 +1129,7 @@ Public Class BRIVIVEL080E010
     ''' </summary>
     Private Function setSummaryInfo(ByVal dt As DataTable) As DataTable
 
-        pFrm.log(clsSysMst.logLevel.関数呼び出し,
+        pFrm.log(clsSysMst.logLevel.NRM,
                  "setSummaryInfo", "サマリ歴設定処理")
 
         Try
@@ -1256,7 +1256,7 @@ Public Class BRIVIVEL080E010
     ''' <remarks></remarks>
     Private Function getSQLHspCh(ByVal eLendItem_Cd As clsConst.Enum_Lenditem) As String
 
-        pFrm.log(clsSysMst.logLevel.関数呼び出し,
+        pFrm.log(clsSysMst.logLevel.NRM,
                  "getSQLHspCh", "入退院情報、科歴情報を単位判定より取得")
 
         Dim strSQL As String
@@ -1381,7 +1381,7 @@ Public Class BRIVIVEL080E010
 
         ' For HspHspH lending items, keeps the first row of each patient and deletes the others.
         ' The returned table is a sorted copy, not the table that was passed in.
-        pFrm.log(clsSysMst.logLevel.関数呼び出し,
+        pFrm.log(clsSysMst.logLevel.NRM,
                  "updPatientTani", "患者単位のデータを１件にする。")
 
 

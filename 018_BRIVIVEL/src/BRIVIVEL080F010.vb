@@ -144,11 +144,11 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub BRIVIVEL080F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(clsSysMst.logLevel.TRC, "BRIVIVEL080F010_Load", "フォームが開くイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F010_Load", "フォームが開くイベント")
 
         Try
 
-            log(clsSysMst.logLevel.TRC, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+            log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                 String.Format(CST_LOAD_LOG, pstrPatient_No, piHsp_History_No, piCh_No))
 
             pclsLI = New List(Of datLENDITM)
@@ -231,7 +231,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub BRIVIVEL080F010_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        log(clsSysMst.logLevel.TRC, "BRIVIVEL080F010_Shown", "フォームが開いたイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F010_Shown", "フォームが開いたイベント")
         Try
 
             Dim lctlControls As Control()
@@ -271,7 +271,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub BRIVIVEL080F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.TRC, "BRIVIVEL080F010_FormClosing", "フォームが閉じるイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F010_FormClosing", "フォームが閉じるイベント")
 
         With Me
 
@@ -343,7 +343,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn005BRIVIVEL000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F020.Click
 
-        log(clsSysMst.logLevel.TRC, "btn005BRIVIVEL000F020_Click", "閉じるボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F020_Click", "閉じるボタンクリックイベント")
 
         Try
 
@@ -363,7 +363,7 @@ Public Class BRIVIVEL080F010
     ''' <param name="e">イベント引数</param>
     Private Sub btn053BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn053BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn053BRIVIVEL080F010_Click", "貸出票プレビューボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn053BRIVIVEL080F010_Click", "貸出票プレビューボタンクリックイベント")
 
         With Me
 
@@ -415,7 +415,7 @@ Public Class BRIVIVEL080F010
     ''' <param name="e">イベント引数</param>
     Private Sub btn054BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn054BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn054BRIVIVEL080F010_Click", "貸出票プレビューボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn054BRIVIVEL080F010_Click", "貸出票プレビューボタンクリックイベント")
 
         With Me
 
@@ -464,7 +464,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn055BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn055BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn055BRIVIVEL080F010_Click", "貸出更新処理起動")
+        log(clsSysMst.logLevel.DBG, "btn055BRIVIVEL080F010_Click", "貸出更新処理起動")
 
         Try
 
@@ -494,7 +494,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn056BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn056BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn056BRIVIVEL080F010_Click", "返却処理起動")
+        log(clsSysMst.logLevel.DBG, "btn056BRIVIVEL080F010_Click", "返却処理起動")
 
         Try
 
@@ -521,7 +521,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn057BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn057BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn057BRIVIVEL080F010_Click", "貸出履歴処理起動")
+        log(clsSysMst.logLevel.DBG, "btn057BRIVIVEL080F010_Click", "貸出履歴処理起動")
 
         Try
 
@@ -545,7 +545,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn002BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn002BRIVIVEL080F010_Click", "受領処理起動（カルテ）")
+        log(clsSysMst.logLevel.DBG, "btn002BRIVIVEL080F010_Click", "受領処理起動（カルテ）")
 
         Try
 
@@ -573,7 +573,7 @@ Public Class BRIVIVEL080F010
     ''' 貸出ボタン押下時に行う処理を定義します。
     ''' </summary>
     Private Sub btn003BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn003BRIVIVEL080F010.Click
-        log(clsSysMst.logLevel.TRC, "btn003BRIVIVEL080F010_Click", "貸出処理起動（カルテ）")
+        log(clsSysMst.logLevel.DBG, "btn003BRIVIVEL080F010_Click", "貸出処理起動（カルテ）")
 
         Try
 
@@ -600,7 +600,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn004BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn004BRIVIVEL080F010_Click", "更新処理起動（カルテ）")
+        log(clsSysMst.logLevel.DBG, "btn004BRIVIVEL080F010_Click", "更新処理起動（カルテ）")
 
         Try
 
@@ -624,7 +624,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn016BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn016BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn016BRIVIVEL080F010_Click", "受領処理起動（サマリ）")
+        log(clsSysMst.logLevel.DBG, "btn016BRIVIVEL080F010_Click", "受領処理起動（サマリ）")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -652,7 +652,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn017BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn017BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn017BRIVIVEL080F010_Click", "貸出処理起動（サマリ）")
+        log(clsSysMst.logLevel.DBG, "btn017BRIVIVEL080F010_Click", "貸出処理起動（サマリ）")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -674,7 +674,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn018BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn018BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn018BRIVIVEL080F010_Click", "更新処理起動（サマリ）")
+        log(clsSysMst.logLevel.DBG, "btn018BRIVIVEL080F010_Click", "更新処理起動（サマリ）")
 
         Try
 
@@ -699,7 +699,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn028BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn028BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn028BRIVIVEL080F010_Click", "受領処理起動（他１）")
+        log(clsSysMst.logLevel.DBG, "btn028BRIVIVEL080F010_Click", "受領処理起動（他１）")
 
         Try
 
@@ -725,7 +725,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn029BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn029BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn029BRIVIVEL080F010_Click", "貸出処理起動（他１）")
+        log(clsSysMst.logLevel.DBG, "btn029BRIVIVEL080F010_Click", "貸出処理起動（他１）")
 
         Try
 
@@ -750,7 +750,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn030BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn030BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn030BRIVIVEL080F010_Click", "更新処理起動（他１）")
+        log(clsSysMst.logLevel.DBG, "btn030BRIVIVEL080F010_Click", "更新処理起動（他１）")
 
         Try
 
@@ -775,7 +775,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn036BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn036BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn036BRIVIVEL080F010_Click", "受領処理起動（他２）")
+        log(clsSysMst.logLevel.DBG, "btn036BRIVIVEL080F010_Click", "受領処理起動（他２）")
 
         Try
 
@@ -801,7 +801,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn037BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn037BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn037BRIVIVEL080F010_Click", "貸出処理起動（他２）")
+        log(clsSysMst.logLevel.DBG, "btn037BRIVIVEL080F010_Click", "貸出処理起動（他２）")
 
         Try
 
@@ -826,7 +826,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn038BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn038BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn038BRIVIVEL080F010_Click", "更新処理起動（他２）")
+        log(clsSysMst.logLevel.DBG, "btn038BRIVIVEL080F010_Click", "更新処理起動（他２）")
 
         Try
 
@@ -851,7 +851,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn044BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn044BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn044BRIVIVEL080F010_Click", "受領処理起動（他３）")
+        log(clsSysMst.logLevel.DBG, "btn044BRIVIVEL080F010_Click", "受領処理起動（他３）")
 
         Try
 
@@ -877,7 +877,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn045BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn045BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn045BRIVIVEL080F010_Click", "貸出処理起動（他３）")
+        log(clsSysMst.logLevel.DBG, "btn045BRIVIVEL080F010_Click", "貸出処理起動（他３）")
 
         Try
 
@@ -901,7 +901,7 @@ Public Class BRIVIVEL080F010
     ''' </summary>
     Private Sub btn046BRIVIVEL080F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn046BRIVIVEL080F010.Click
 
-        log(clsSysMst.logLevel.TRC, "btn046BRIVIVEL080F010_Click", "更新処理起動（他３）")
+        log(clsSysMst.logLevel.DBG, "btn046BRIVIVEL080F010_Click", "更新処理起動（他３）")
 
         Try
 
@@ -931,7 +931,7 @@ Public Class BRIVIVEL080F010
     ''' <param name="enumLendItem_Cd">貸出物コード</param>
     Private Function getLendItm_Info_Rec(ByVal enumLendItem_Cd As TELREMEX.clsConst.Enum_Lenditem) As datLENDITM_INFO
 
-        log(clsSysMst.logLevel.INF, "getLendItm_Info_Rec", "貸出物情報レコード取得処理")
+        log(clsSysMst.logLevel.NRM, "getLendItm_Info_Rec", "貸出物情報レコード取得処理")
 
         Dim datLendInfo As datLENDITM_INFO
 
@@ -962,7 +962,7 @@ Public Class BRIVIVEL080F010
     ''' 貸出情報DataTableを設定します。
     ''' </summary>
     Private Sub setLending()
-        log(clsSysMst.logLevel.INF, "setLending", "貸出情報取得設定処理")
+        log(clsSysMst.logLevel.NRM, "setLending", "貸出情報取得設定処理")
 
         Try
             pdtLending = New DataTable
@@ -1085,7 +1085,7 @@ Public Class BRIVIVEL080F010
     ''' 返却済の貸出情報が存在するかチェックします。
     ''' </summary>
     Private Function chkBacked() As Boolean
-        log(clsSysMst.logLevel.INF, "chkBacked", "返却済貸出情報存在チェック")
+        log(clsSysMst.logLevel.NRM, "chkBacked", "返却済貸出情報存在チェック")
 
         Try
             Using dtLending As New DataTable
@@ -1186,7 +1186,7 @@ Public Class BRIVIVEL080F010
     ''' コントロールの設定を行います。
     ''' </summary>
     Private Sub setControl()
-        log(clsSysMst.logLevel.INF, "setControl", "コントロール設定処理")
+        log(clsSysMst.logLevel.NRM, "setControl", "コントロール設定処理")
 
         Try
 
@@ -1363,7 +1363,7 @@ Public Class BRIVIVEL080F010
     '''          表示する系統の項目から項目名取得</remarks>
     Private Sub setLendItem()
 
-        log(clsSysMst.logLevel.INF, "setLendItem", "貸出情報設定処理")
+        log(clsSysMst.logLevel.NRM, "setLendItem", "貸出情報設定処理")
 
         Try
 
@@ -1649,7 +1649,7 @@ Public Class BRIVIVEL080F010
                               , ByVal iCh_No As Integer _
                               ) As Boolean
 
-        log(clsSysMst.logLevel.INF, "chkUnMatch", "データ整合性チェック処理")
+        log(clsSysMst.logLevel.NRM, "chkUnMatch", "データ整合性チェック処理")
 
         Try
 
@@ -1688,7 +1688,7 @@ Public Class BRIVIVEL080F010
     ''' <param name="de">キーと戻り値のDictionaryEntry</param>
     Public Overrides Sub rcvData(ByVal ret As TELREMEX.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
 
-        log(clsSysMst.logLevel.INF, "rcvData", "子画面処理後の処理")
+        log(clsSysMst.logLevel.NRM, "rcvData", "子画面処理後の処理")
 
         With Me
 
@@ -1767,7 +1767,7 @@ Public Class BRIVIVEL080F010
     ''' <returns>ファンクションキーの処理を実行しない場合はTrue、それ以外はFalseを返却します。</returns>
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.TRC, "F12KeyProc", "F12キー処理")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "F12キー処理")
 
         Try
 

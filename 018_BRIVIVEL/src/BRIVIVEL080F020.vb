@@ -1,9 +1,9 @@
 Imports TELREMEX
 Imports XCM.XCM000C010
-Imports XCM.frmBase
-Imports XCM.clsConst
+Imports TELREMEX.frmBase
+Imports TELREMEX.clsConst
 Imports System.Data.SqlClient
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.BRIVIVEL000C010
 
 Partial Public Class BRIVIVEL080F020
@@ -149,7 +149,7 @@ Partial Public Class BRIVIVEL080F020
     Private Sub BRIVIVEL080F020_Load(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL080F020_Load", "フォームが開くイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F020_Load", "フォームが開くイベント")
 
         Try
             '共通処理クラスのインスタンス化
@@ -334,7 +334,7 @@ Partial Public Class BRIVIVEL080F020
     ''' フォームが閉じる時のイベント
     ''' </summary>
     Private Sub BRIVIVEL080F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL080F020_FormClosing", "フォームが閉じるイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F020_FormClosing", "フォームが閉じるイベント")
         Try
             'フォームを抜ける場合、
             '閉じるフラグを立てる
@@ -410,7 +410,7 @@ Partial Public Class BRIVIVEL080F020
     ''' </summary>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, _
                                        ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント")
         Try
             ' The close button has CausesValidation off, so cancelling works even while a field
             ' holds an invalid value.
@@ -429,7 +429,7 @@ Partial Public Class BRIVIVEL080F020
     ''' </summary>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, _
                                        ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn004BRIVIVEL000F010_Click", "確定ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn004BRIVIVEL000F010_Click", "確定ボタンクリックイベント")
         Try
             'カーソル砂時計
             Me.Cursor = Cursors.WaitCursor
@@ -453,7 +453,7 @@ Partial Public Class BRIVIVEL080F020
     ''' 代表医師ボタンクリックイベント
     ''' </summary>
     Private Sub btn025BRIVIVEL080F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn025BRIVIVEL080F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn025BRIVIVEL080F020_Click", "代表医師ボタンクリック処理")
+        log(clsSysMst.logLevel.DBG, "btn025BRIVIVEL080F020_Click", "代表医師ボタンクリック処理")
         Try
             'カーソル砂時計
             Me.Cursor = Cursors.WaitCursor
@@ -474,7 +474,7 @@ Partial Public Class BRIVIVEL080F020
                 'データベースクラスのインスタンス化
                 Using cliDB As New clsDB(ctlConfigData, False)
                     Try
-                        cliDB.ctlTran(clsDB.Enum_Tran.START, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         '主治医更新処理
                         Dim intret As Integer = cliMain_Doctor.updMain_Doctor(cliDB, pstrPatient_No, piHsp_History_No, piCh_No, cmb023BRIVIVEL080F020.Text, _userID)
 
@@ -484,32 +484,32 @@ Partial Public Class BRIVIVEL080F020
                         If intret = 1 Then              '区分マスタもしくは２種マスタに存在していない場合
                             'ロールバック
                             If cliDB.statTran() = True Then
-                                cliDB.ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                                cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             showMsg("E0015", C_MSG_DOCTOR_DIV_NOTFOUND, Nothing)
                             Exit Sub
                         ElseIf intret = 2 Then          '科歴情報がない場合
                             'ロールバック
                             If cliDB.statTran() = True Then
-                                cliDB.ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                                cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             showMsg("E0015", C_MSG_CH_NOTFOUND, Nothing)
                             Exit Sub
                         ElseIf intret = 3 Then          '入退院情報がない場合
                             'ロールバック
                             If cliDB.statTran() = True Then
-                                cliDB.ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                                cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             showMsg("E0015", C_MSG_HSP_NOTFOUND, Nothing)
                             Exit Sub
                         ElseIf intret = 9 Then
                             'ロールバック
                             If cliDB.statTran() = True Then
-                                cliDB.ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                                cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Exit Sub
                         End If
-                        cliDB.ctlTran(clsDB.Enum_Tran.COMMIT, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
                         ' The button is disabled after a successful commit, so the same
                         ' registration cannot be sent twice from this form. Its caption and the
                         ' stored doctor code are not refreshed.
@@ -517,13 +517,13 @@ Partial Public Class BRIVIVEL080F020
                     Catch sqlex As SqlException
                         'ロールバック
                         If cliDB.statTran() = True Then
-                            cliDB.ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                            cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         ErrorProc(sqlex, True)
                     Catch ex As Exception
                         'ロールバック
                         If cliDB.statTran() = True Then
-                            cliDB.ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                            cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         ErrorProc(ex, True)
                     End Try
@@ -545,7 +545,7 @@ Partial Public Class BRIVIVEL080F020
     ''' 受領者ボタンクリックイベント
     ''' </summary>
     Private Sub btn019BRIVIVEL080F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn019BRIVIVEL080F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn019BRIVIVEL080F020_Click", "受領者ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn019BRIVIVEL080F020_Click", "受領者ボタンクリックイベント")
         Try
             'カーソル砂時計
             Me.Cursor = Cursors.WaitCursor
@@ -572,7 +572,7 @@ Partial Public Class BRIVIVEL080F020
     ''' 作成者ボタンボタンクリックイベント
     ''' </summary>
     Private Sub btn022BRIVIVEL080F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn022BRIVIVEL080F020.Click
-        log(clsSysMst.logLevel.DEBUG, "btn022BRIVIVEL080F020_Click", "作成者ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn022BRIVIVEL080F020_Click", "作成者ボタンクリックイベント")
         Try
             'カーソル砂時計
             Me.Cursor = Cursors.WaitCursor
@@ -598,7 +598,7 @@ Partial Public Class BRIVIVEL080F020
     ''' </summary>
     Private Function updProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "updProc", C_TEXT_UPDATE)
+        log(clsSysMst.logLevel.NRM, "updProc", C_TEXT_UPDATE)
         Try
             '入力チェック
             If Not chkInput(penumMode) Then
@@ -648,7 +648,7 @@ Partial Public Class BRIVIVEL080F020
     ''' </summary>
     Private Function chkInput(ByVal eMode As BRIVIVEL080F010.Enum_Mode) As Boolean
 
-        log(clsSysMst.logLevel.INFO, "chkInput", "入力チェック処理")
+        log(clsSysMst.logLevel.NRM, "chkInput", "入力チェック処理")
 
         Try
             ' Only visible controls are validated, so the fields setControl hides for the current
@@ -700,7 +700,7 @@ Partial Public Class BRIVIVEL080F020
     ''' </summary>
     Private Function updRecept() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "updRecept", "受領登録処理")
+        log(clsSysMst.logLevel.NRM, "updRecept", "受領登録処理")
 
         Dim datLORRIRIA_LENDITM As datLORRIRIA_LENDITM = Nothing
         Try
@@ -716,7 +716,7 @@ Partial Public Class BRIVIVEL080F020
             Using cliDB As New clsDB(ctlConfigData, False)
                 With cliDB
                     Try
-                        .ctlTran(clsDB.Enum_Tran.START, False)
+                        .ctlTran(clsDB.Enum_TranMode.Begin, False)
                         Dim cliPARAMLIST As New ArrayList
 
                         'Selectクエリ作成(受領の場合)
@@ -889,11 +889,11 @@ Partial Public Class BRIVIVEL080F020
                                 retCnt = cliLorriria_LendItm.updLendItm5(cliDB, datLORRIRIA_LENDITM)
                             Case Else
                         End Select
-                        .ctlTran(clsDB.Enum_Tran.COMMIT, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Catch sqlex As SqlException
 
                         If cliDB.statTran() = True Then
-                            .ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                            .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         ErrorProc(sqlex, True)
                         ' The exception is rethrown after rollback so the caller does not treat a
@@ -902,7 +902,7 @@ Partial Public Class BRIVIVEL080F020
                     Catch ex As Exception
                         'ロールバック
                         If cliDB.statTran() = True Then
-                            .ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                            .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try
@@ -960,7 +960,7 @@ Partial Public Class BRIVIVEL080F020
     ''' </summary>
     Private Function updUpdate() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "updUpdate", C_TEXT_UPDATE)
+        log(clsSysMst.logLevel.NRM, "updUpdate", C_TEXT_UPDATE)
 
         Try
             Dim datLORRIRIA_LENDITM As New datLORRIRIA_LENDITM()
@@ -974,7 +974,7 @@ Partial Public Class BRIVIVEL080F020
             Using cliDB As New clsDB(ctlConfigData, False)
                 With cliDB
                     Try
-                        .ctlTran(clsDB.Enum_Tran.START, False)
+                        .ctlTran(clsDB.Enum_TranMode.Begin, False)
                         Dim cliPARAMLIST As New ArrayList
 
                         'Selectクエリ作成(更新の場合)
@@ -1093,18 +1093,18 @@ Partial Public Class BRIVIVEL080F020
                                 retCnt = cliLorriria_LendItm.updVarLendItm5(cliDB, datLORRIRIA_LENDITM)
                             Case Else
                         End Select
-                        .ctlTran(clsDB.Enum_Tran.COMMIT, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Catch sqlex As SqlException
 
                         If cliDB.statTran() = True Then
-                            .ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                            .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         ErrorProc(sqlex, True)
                         Throw
                     Catch ex As Exception
                         'ロールバック
                         If cliDB.statTran() = True Then
-                            .ctlTran(clsDB.Enum_Tran.ROLLBACK, False)
+                            .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try
@@ -1158,7 +1158,7 @@ Partial Public Class BRIVIVEL080F020
     ''' <remarks>モードにより画面タイトル、テキスト、ボタン名を切り分ける</remarks>
     Private Sub setControl()
 
-        log(clsSysMst.logLevel.INFO, "setControl", "コントロール設定処理")
+        log(clsSysMst.logLevel.NRM, "setControl", "コントロール設定処理")
 
         Try
             'モードにより画面タイトル、テキスト、ボタン名を切り分ける
@@ -1251,7 +1251,7 @@ Partial Public Class BRIVIVEL080F020
 
 #Region "F7キー処理"
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F7KeyProc", "F7キー処理")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "F7キー処理")
 
         Try
             '更新処理
@@ -1269,7 +1269,7 @@ Partial Public Class BRIVIVEL080F020
 
 #Region "F12キー処理"
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F12KeyProc", "F12キー処理")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "F12キー処理")
         Try
             ' F12 cancels the same way as the close button.
             pRetFormValue = Enum_FormReturn.RETURN_CANCEL
@@ -1284,7 +1284,7 @@ Partial Public Class BRIVIVEL080F020
 
 #Region "職員検索処理"
     Public Overrides Function StaffFormProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "StaffFormProc", "職員検索処理（F1）")
+        log(clsSysMst.logLevel.DBG, "StaffFormProc", "職員検索処理（F1）")
 
         Try
             ' F1 assumes the focused control is a BT_MultiComboBox. Any other focused control

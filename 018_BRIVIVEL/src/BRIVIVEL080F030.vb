@@ -145,7 +145,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL080F030_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.Lv1, "BRIVIVEL080F030_Load", "フォームが開くイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL080F030_Load", "フォームが開くイベント")
 
         Try
             '' インスタンス作成
@@ -271,7 +271,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL080F030_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.Lv1, "BRIVIVEL080F030_Shown", "フォームが開いたイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL080F030_Shown", "フォームが開いたイベント")
         Try
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -285,7 +285,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL080F030_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.Lv1, "BRIVIVEL080F030_FormClosing", "フォームが閉じるイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL080F030_FormClosing", "フォームが閉じるイベント")
 
         Try
             '' ステータスバー用のラベルコントロール
@@ -352,7 +352,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.Lv1, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント")
         Try
             Call EndProc()
             Exit Sub
@@ -366,7 +366,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn001BRIVIVEL080F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL080F030.Click
-        log(clsSysMst.logLevel.Lv1, "btn001BRIVIVEL080F030_Click", "貸出中一覧起動処理")
+        log(clsSysMst.logLevel.NRM, "btn001BRIVIVEL080F030_Click", "貸出中一覧起動処理")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -387,7 +387,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn019BRIVIVEL080F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn019BRIVIVEL080F030.Click
-        log(clsSysMst.logLevel.Lv1, "btn019BRIVIVEL080F030_Click", "借用者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn019BRIVIVEL080F030_Click", "借用者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -409,7 +409,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn025BRIVIVEL080F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn025BRIVIVEL080F030.Click
-        log(clsSysMst.logLevel.Lv1, "btn025BRIVIVEL080F030_Click", "帯出者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn025BRIVIVEL080F030_Click", "帯出者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -432,7 +432,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn033BRIVIVEL080F030_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn033BRIVIVEL080F030.Click
-        log(clsSysMst.logLevel.Lv1, "btn033BRIVIVEL080F030_click", "貸出取扱者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn033BRIVIVEL080F030_click", "貸出取扱者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -454,7 +454,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn039BRIVIVEL080F030_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn039BRIVIVEL080F030.Click
-        log(clsSysMst.logLevel.Lv1, "btn039BRIVIVEL080F030_click", "返却取扱者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn039BRIVIVEL080F030_click", "返却取扱者ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -476,7 +476,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn018BRIVIVEL080F030_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn018BRIVIVEL080F030.Click
-        log(clsSysMst.logLevel.Lv1, "btn018BRIVIVEL080F030_Click", "主治医に貸出ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn018BRIVIVEL080F030_Click", "主治医に貸出ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -503,7 +503,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb009BRIVIVEL080F030_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb009BRIVIVEL080F030.Validated
-        log(clsSysMst.logLevel.Lv1, "cmb009BRIVIVEL080F030_Validated", "貸出目的検証後イベント")
+        log(clsSysMst.logLevel.NRM, "cmb009BRIVIVEL080F030_Validated", "貸出目的検証後イベント")
 
         Try
             ' The expected return date is recomputed only when the purpose differs from the value
@@ -524,7 +524,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub dte015BRIVIVEL080F030_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles dte015BRIVIVEL080F030.Validated
-        log(clsSysMst.logLevel.Lv1, "dte015BRIVIVEL080F030_Validated", "貸出日検証後イベント")
+        log(clsSysMst.logLevel.NRM, "dte015BRIVIVEL080F030_Validated", "貸出日検証後イベント")
 
         Try
             ' Same rule as the purpose handler. The recompute runs only on a real change of lend
@@ -544,7 +544,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb020BRIVIVEL080F030_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb020BRIVIVEL080F030.SelectedIndexChanged
-        log(clsSysMst.logLevel.Lv1, "cmb020BRIVIVEL080F030_SelectedIndexChanged", "借用者コード変更イベント")
+        log(clsSysMst.logLevel.NRM, "cmb020BRIVIVEL080F030_SelectedIndexChanged", "借用者コード変更イベント")
 
         Dim iIndex As Integer
         Try
@@ -581,7 +581,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb023BRIVIVEL080F030_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb023BRIVIVEL080F030.Validated
-        log(clsSysMst.logLevel.Lv1, "cmb023BRIVIVEL080F030_Validated", "借用者部門コード検証後イベント")
+        log(clsSysMst.logLevel.NRM, "cmb023BRIVIVEL080F030_Validated", "借用者部門コード検証後イベント")
 
         Try
             '' コード変更なしの場合は処理終了
@@ -611,7 +611,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb023BRIVIVEL080F030_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb023BRIVIVEL080F030.Enter
-        log(clsSysMst.logLevel.Lv1, "cmb023BRIVIVEL080F030_Enter", "借用者部門コードENTER時イベント")
+        log(clsSysMst.logLevel.NRM, "cmb023BRIVIVEL080F030_Enter", "借用者部門コードENTER時イベント")
 
         Try
             pstrBorrowerDiv_CD = cmb023BRIVIVEL080F030.Text
@@ -625,7 +625,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb026BRIVIVEL080F030_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb026BRIVIVEL080F030.SelectedIndexChanged
-        log(clsSysMst.logLevel.Lv1, "cmb026BRIVIVEL080F030_SelectedIndexChanged", "帯出者コード変更イベント")
+        log(clsSysMst.logLevel.NRM, "cmb026BRIVIVEL080F030_SelectedIndexChanged", "帯出者コード変更イベント")
 
         Dim iIndex As Integer
         Try
@@ -660,7 +660,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb029BRIVIVEL080F030_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb029BRIVIVEL080F030.Validated
-        log(clsSysMst.logLevel.Lv1, "cmb029BRIVIVEL080F030_Validated", "帯出者部門コード検証後イベント")
+        log(clsSysMst.logLevel.NRM, "cmb029BRIVIVEL080F030_Validated", "帯出者部門コード検証後イベント")
 
         Try
             '' コード変更なしの場合は処理終了
@@ -688,7 +688,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmb029BRIVIVEL080F030_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb029BRIVIVEL080F030.Enter
-        log(clsSysMst.logLevel.Lv1, "cmb029BRIVIVEL080F030_Enter", "帯出者部門コードENTER時イベント")
+        log(clsSysMst.logLevel.NRM, "cmb029BRIVIVEL080F030_Enter", "帯出者部門コードENTER時イベント")
 
         Try
             pstrTakerDiv_CD = cmb029BRIVIVEL080F030.Text
@@ -702,7 +702,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.Lv1, "btn004BRIVIVEL000F010_Click", "貸出・返却・貸出更新ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "貸出・返却・貸出更新ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
             exeUpdate()
@@ -728,7 +728,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub exeUpdate()
-        log(clsSysMst.logLevel.Lv2, "exeUpdate", "更新処理実行")
+        log(clsSysMst.logLevel.DBG, "exeUpdate", "更新処理実行")
 
         Try
             ' Both keys are resolved through the item list for this item code. Every read and
@@ -781,7 +781,7 @@ Public Class BRIVIVEL080F030
     ''' <remarks></remarks>
     Private Function addLend(ByVal iHsp_History_No As Integer, _
                              ByVal iCh_No As Integer) As Boolean
-        log(clsSysMst.logLevel.Lv2, "addLend", C_TEXT_LEND)
+        log(clsSysMst.logLevel.DBG, "addLend", C_TEXT_LEND)
 
         Dim cliQUAVOTEC_UPDMNG As clsQUAVOTEC_UPDMNG
         Dim datLorririaLendItmMngStatus As datLORRIRIA_LENDITM_MNGSTATUS
@@ -1080,7 +1080,7 @@ Public Class BRIVIVEL080F030
     ''' <remarks></remarks>
     Private Function updBack(ByVal iHsp_History_No As Integer, _
                              ByVal iCh_No As Integer) As Boolean
-        log(clsSysMst.logLevel.Lv2, "updBack", C_TEXT_BACK)
+        log(clsSysMst.logLevel.DBG, "updBack", C_TEXT_BACK)
 
         Dim datLorririaLendItmMngStatus As datLORRIRIA_LENDITM_MNGSTATUS
         Dim datLorririaLend As datLORRIRIA_LEND
@@ -1255,7 +1255,7 @@ Public Class BRIVIVEL080F030
     ''' <remarks></remarks>
     Private Function updLendUpd(ByVal iHsp_History_No As Integer, _
                              ByVal iCh_No As Integer) As Boolean
-        log(clsSysMst.logLevel.Lv2, "updLendUpd", C_TEXT_LENDUPD)
+        log(clsSysMst.logLevel.DBG, "updLendUpd", C_TEXT_LENDUPD)
 
         Dim datLorririaLend As datLORRIRIA_LEND
         Dim iRtn As Integer
@@ -1375,7 +1375,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setControl()
-        log(clsSysMst.logLevel.Lv2, "setControl", "コントロール設定処理")
+        log(clsSysMst.logLevel.DBG, "setControl", "コントロール設定処理")
 
         Dim strMain_Doctor As String
         Try
@@ -1512,7 +1512,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setCanInput(ByVal bFlag As Boolean)
-        log(clsSysMst.logLevel.Lv2, "setCanInput", "モード設定処理")
+        log(clsSysMst.logLevel.DBG, "setCanInput", "モード設定処理")
 
         Try
             ' The return date and return clerk controls are not in this list. They stay editable
@@ -1542,7 +1542,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Function setData() As Boolean
-        log(clsSysMst.logLevel.Lv2, "setData", "データ取得・設定処理")
+        log(clsSysMst.logLevel.DBG, "setData", "データ取得・設定処理")
 
         Dim datLorririaLend As datLORRIRIA_LEND
         Try
@@ -1605,7 +1605,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setBorrower_Cd()
-        log(clsSysMst.logLevel.Lv2, "setBorrower_Cd", "借用者コード絞り込み処理")
+        log(clsSysMst.logLevel.DBG, "setBorrower_Cd", "借用者コード絞り込み処理")
 
         Dim drData() As DataRow
         Try
@@ -1632,7 +1632,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setTaker_Cd()
-        log(clsSysMst.logLevel.Lv2, "setTaker_Cd", "帯出者コード絞り込み処理")
+        log(clsSysMst.logLevel.DBG, "setTaker_Cd", "帯出者コード絞り込み処理")
 
         Dim drData() As DataRow
         Try
@@ -1660,7 +1660,7 @@ Public Class BRIVIVEL080F030
                                  ByVal cmb As TELREMEX.BT_MultiComboBox, _
                                  ByVal dte As TELREMEX.BT_Date, _
                                  ByVal dteExpectBack_Dt As TELREMEX.BT_Date)
-        log(clsSysMst.logLevel.Lv1, "setExpectBack_Dt", "返却予定日設定処理")
+        log(clsSysMst.logLevel.NRM, "setExpectBack_Dt", "返却予定日設定処理")
 
         Dim iIdx As Integer
         Dim strExpectBack_Dt As String
@@ -1691,7 +1691,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Function chkLend() As Boolean
-        log(clsSysMst.logLevel.Lv2, "chkLend", "貸出・貸出更新チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkLend", "貸出・貸出更新チェック処理")
 
         Try
             '' 入力項目チェック
@@ -1730,7 +1730,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Private Function chkBack() As Boolean
-        log(clsSysMst.logLevel.Lv2, "chkBack", "返却チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkBack", "返却チェック処理")
 
         Try
             '' 入力項目チェック
@@ -1769,7 +1769,7 @@ Public Class BRIVIVEL080F030
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.Lv1, "F7KeyProc", "F7キー処理")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "F7キー処理")
 
         Try
             ' F7 is ignored in reference mode, where the button is hidden. In that case the
@@ -1799,7 +1799,7 @@ Public Class BRIVIVEL080F030
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.Lv1, "F12KeyProc", "F12キー処理")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "F12キー処理")
 
         Try
             ' 復帰値設定
@@ -1823,7 +1823,7 @@ Public Class BRIVIVEL080F030
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function StaffFormProc() As Boolean
-        log(clsSysMst.logLevel.Lv1, "StaffFormProc", "職員検索処理（F1）")
+        log(clsSysMst.logLevel.NRM, "StaffFormProc", "職員検索処理（F1）")
 
         Try
             ' The active control must be a BT_MultiComboBox. CType throws for any other control.

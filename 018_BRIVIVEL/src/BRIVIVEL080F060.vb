@@ -92,7 +92,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : フォームロード処理
     Private Sub BRIVIVEL080F060_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL080F060_Load", "フォームが開く時のイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL080F060_Load", "フォームが開く時のイベント")
 
         Try
             '貸出物インスタンス化
@@ -177,7 +177,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : フォームが開いたときに発生するイベント
     Private Sub BRIVIVEL080F060_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
 
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL080F060_Shown", "フォームが開いた時のイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL080F060_Shown", "フォームが開いた時のイベント")
 
         ' Focus is set in Shown rather than in Load because a control cannot take focus before the
         ' form is visible.
@@ -194,7 +194,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : フォームを閉じるときに発生するイベント
     Private Sub BRIVIVEL080F060_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL080F060_FormClosing", "フォームが閉じる時のイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL080F060_FormClosing", "フォームが閉じる時のイベント")
 
         Try
             Try
@@ -251,7 +251,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : 返却取消ボタン押下時に発生するイベント
     Private Sub btn001BRIVIVEL080F060_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL080F060.Click
-        log(clsSysMst.logLevel.INFO, "btn001BRIVIVEL080F060_Click", "返却取消ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn001BRIVIVEL080F060_Click", "返却取消ボタンクリックイベント")
         Try
             Cursor = Cursors.WaitCursor
             ' 返却取消処理
@@ -265,7 +265,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : 修正ボタン押下時に発生するイベント
     Private Sub btn002BRIVIVEL080F060_Click(sender As System.Object, e As System.EventArgs) Handles btn002BRIVIVEL080F060.Click
-        log(clsSysMst.logLevel.INFO, "btn002BRIVIVEL080F060_Click", "修正ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn002BRIVIVEL080F060_Click", "修正ボタンクリックイベント")
         Try
             Cursor = Cursors.WaitCursor
             ' 更新開始処理
@@ -280,7 +280,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : 削除ボタン押下時に発生するイベント
     Private Sub btn003BRIVIVEL080F060_Click(sender As System.Object, e As System.EventArgs) Handles btn003BRIVIVEL080F060.Click
-        log(clsSysMst.logLevel.INFO, "btn003BRIVIVEL080F060_Click", "削除ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn003BRIVIVEL080F060_Click", "削除ボタンクリックイベント")
         Try
             Cursor = Cursors.WaitCursor
             ' 貸出情報削除
@@ -294,7 +294,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : 保存ボタン押下時に発生するイベント
     Private Sub btn004BRIVIVEL080F060_Click(sender As System.Object, e As System.EventArgs) Handles btn004BRIVIVEL080F060.Click
-        log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL080F060_Click", "保存ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL080F060_Click", "保存ボタンクリックイベント")
         Try
             Cursor = Cursors.WaitCursor
             ' 返却日更新
@@ -308,7 +308,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : 取消ボタン押下時に発生するイベント
     Private Sub btn004BRIVIVEL000F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F020.Click
-        log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F020_Click", "取消ボタンクリック処理")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F020_Click", "取消ボタンクリック処理")
 
         Try
             Cursor = Cursors.WaitCursor
@@ -323,7 +323,7 @@ Public Class BRIVIVEL080F060
 
     ' 機能      : 閉じるボタン押下時に発生するイベント
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F020.Click
-        log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント")
 
         Try
             ' The close button has CausesValidation off in the designer, so a half-typed return
@@ -342,9 +342,9 @@ Public Class BRIVIVEL080F060
         ' It is logged at INFO only when the combo can take focus, which means the event came from
         ' the user rather than from setup.
         If cmb006BRIVIVEL080F060.CanFocus Then
-            log(clsSysMst.logLevel.INFO, "cmb006BRIVIVEL080F060_SelectedIndexChanged", "貸出物コード選択時イベント")
+            log(clsSysMst.logLevel.NRM, "cmb006BRIVIVEL080F060_SelectedIndexChanged", "貸出物コード選択時イベント")
         Else
-            log(clsSysMst.logLevel.DEBUG, "cmb006BRIVIVEL080F060_SelectedIndexChanged", "貸出物コード選択時イベント")
+            log(clsSysMst.logLevel.DBG, "cmb006BRIVIVEL080F060_SelectedIndexChanged", "貸出物コード選択時イベント")
         End If
 
         Try
@@ -368,9 +368,9 @@ Public Class BRIVIVEL080F060
     Private Sub dgv008BRIVIVEL080F060_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles dgv008BRIVIVEL080F060.SelectionChanged
 
         If dgv008BRIVIVEL080F060.CanFocus Then
-            log(clsSysMst.logLevel.INFO, "dgv008BRIVIVEL080F060_SelectionChanged", "明細選択行変更イベント")
+            log(clsSysMst.logLevel.NRM, "dgv008BRIVIVEL080F060_SelectionChanged", "明細選択行変更イベント")
         Else
-            log(clsSysMst.logLevel.DEBUG, "dgv008BRIVIVEL080F060_SelectionChanged", "明細選択行変更イベント")
+            log(clsSysMst.logLevel.DBG, "dgv008BRIVIVEL080F060_SelectionChanged", "明細選択行変更イベント")
         End If
 
         Try
@@ -390,7 +390,7 @@ Public Class BRIVIVEL080F060
         '処理概要：コントロールスタイル設定処理
         '------------------------------------------------------------------------------
 
-        log(clsSysMst.logLevel.DEBUG, "setControlStyle", "コントロールスタイル設定処理")
+        log(clsSysMst.logLevel.DBG, "setControlStyle", "コントロールスタイル設定処理")
 
         Try
             ' After every mode change the authority block at the end runs again, so buttons hidden
@@ -511,7 +511,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 貸出情報取得処理
     ' 説明      : 貸出情報を取得する
     Public Function getLend() As DataTable
-        log(clsSysMst.logLevel.DEBUG, "getLend", "貸出情報取得処理")
+        log(clsSysMst.logLevel.DBG, "getLend", "貸出情報取得処理")
 
         Try
             ' Dates come back as yyyy/mm/dd strings from CONVERT style 111, with '' for NULL.
@@ -595,7 +595,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 貸出中レコード削除処理
     ' 説明      : 貸出中のレコードを削除する
     Private Function delLending(ByVal dt As DataTable) As DataTable
-        log(clsSysMst.logLevel.DEBUG, "delLending", "貸出中レコード削除処理")
+        log(clsSysMst.logLevel.DBG, "delLending", "貸出中レコード削除処理")
 
         Dim row As DataRow
 
@@ -628,7 +628,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 貸出物選択処理
     ' 説明      : 選択された貸出物に該当する情報を抽出する
     Private Function getLendFromLendItem_CD(ByVal dt As DataTable) As DataTable
-        log(clsSysMst.logLevel.DEBUG, "getLendFromLendItem_CD", "貸出物コードより抽出処理")
+        log(clsSysMst.logLevel.DBG, "getLendFromLendItem_CD", "貸出物コードより抽出処理")
 
         Dim rows() As DataRow
 
@@ -655,7 +655,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 返却取消処理
     ' 説明      : 選択された貸出物情報の返却取消を行う
     Private Sub cancelBack()
-        log(clsSysMst.logLevel.DEBUG, "cancelBack", "返却取消処理")
+        log(clsSysMst.logLevel.DBG, "cancelBack", "返却取消処理")
 
         Try
             ' The status to restore is the entry of the item's management status master for the
@@ -695,14 +695,14 @@ Public Class BRIVIVEL080F060
 
                     ' The status read and both updates share one transaction, and any early exit
                     ' below rolls it back first.
-                    conDB.ctlTran(clsDB.Enum_Tran.BEGIN_, False)
+                    conDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     With cliLorriria_LendItm
                         datMLMS = .getLendItmMngStatus(conDB, pstrPatient_No, iHsp_History_No, iCh_No)
 
                         If datMLMS Is Nothing Then
                             If conDB.statTran Then
-                                conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                                conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
 
                             Me.showMsg("E0015", "貸出物情報", Nothing)
@@ -725,7 +725,7 @@ Public Class BRIVIVEL080F060
                         If iRows = 0 Then
 
                             If conDB.statTran Then
-                                conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                                conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
 
                             Exit Sub
@@ -769,13 +769,13 @@ Public Class BRIVIVEL080F060
 
                     If iRows = 0 Then
                         If conDB.statTran Then
-                            conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                            conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Me.showMsg("E0012", "削除", Nothing)
                     Else
                         ' The commit happens only when both the status update and this update
                         ' touched a row.
-                        conDB.ctlTran(clsDB.Enum_Tran.COMMIT_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
                     End If
 
                     ' 貸出用
@@ -819,12 +819,12 @@ Public Class BRIVIVEL080F060
                     updDataTable(datLI)
                 Catch ex As SqlClient.SqlException
                     If conDB.statTran Then
-                        conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 Catch ex As Exception
                     If conDB.statTran Then
-                        conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 Finally
@@ -844,7 +844,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 返却日時更新開始処理
     ' 説明      : 返却日時の修正処理を開始する
     Private Sub exeUpdating()
-        log(clsSysMst.logLevel.DEBUG, "exeUpdating", "返却日修正開始処理")
+        log(clsSysMst.logLevel.DBG, "exeUpdating", "返却日修正開始処理")
 
         Try
             '明細が選択されていない場合
@@ -875,7 +875,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 貸出情報削除処理
     ' 説明      : 選択された貸出物情報の貸出を削除する
     Private Sub delLend()
-        log(clsSysMst.logLevel.DEBUG, "delLend", "履歴削除処理")
+        log(clsSysMst.logLevel.DBG, "delLend", "履歴削除処理")
 
         Try
             ' Button2 makes No the default answer.
@@ -899,7 +899,7 @@ Public Class BRIVIVEL080F060
 
                     ' The delete is committed even when it matched no row. The message below is
                     ' the only sign of that.
-                    conDB.ctlTran(clsDB.Enum_Tran.BEGIN_, False)
+                    conDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     With conDB
                         .setSQL("DELETE FROM LORRIRIA_LEND " &
@@ -925,7 +925,7 @@ Public Class BRIVIVEL080F060
                         End If
                     End With
 
-                    conDB.ctlTran(clsDB.Enum_Tran.COMMIT_, False)
+                    conDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     ' 貸出用
                     With datLD
@@ -962,12 +962,12 @@ Public Class BRIVIVEL080F060
                     updDataTable(datLI)
                 Catch ex As SqlClient.SqlException
                     If conDB.statTran Then
-                        conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 Catch ex As Exception
                     If conDB.statTran Then
-                        conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 Finally
@@ -985,7 +985,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : 返却日時更新処理
     ' 説明      : 選択された貸出物の返却日を更新する
     Private Sub updBack_Dt()
-        log(clsSysMst.logLevel.DEBUG, "updBack_Dt", "返却日保存処理")
+        log(clsSysMst.logLevel.DBG, "updBack_Dt", "返却日保存処理")
 
         Try
             ' This runs the date control's own validation before the checks below.
@@ -1024,7 +1024,7 @@ Public Class BRIVIVEL080F060
                     iCh_No = CInt(Me.getRowData(Me.dgv008BRIVIVEL080F060.CurrentRow, "CH_NO").ToString)
                     iLendserial_No = CInt(Me.getRowData(Me.dgv008BRIVIVEL080F060.CurrentRow, "LENDSERIAL_NO").ToString)
 
-                    conDB.ctlTran(clsDB.Enum_Tran.BEGIN_, False)
+                    conDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     With conDB
                         .setSQL("UPDATE LORRIRIA_LEND SET " &
@@ -1056,7 +1056,7 @@ Public Class BRIVIVEL080F060
                     End With
 
                     ' The commit happens regardless of how many rows were updated.
-                    conDB.ctlTran(clsDB.Enum_Tran.COMMIT_, False)
+                    conDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     ' 貸出用
                     With datLD
@@ -1099,12 +1099,12 @@ Public Class BRIVIVEL080F060
                     updDataTable(datLI)
                 Catch ex As SqlClient.SqlException
                     If conDB.statTran Then
-                        conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 Catch ex As Exception
                     If conDB.statTran Then
-                        conDB.ctlTran(clsDB.Enum_Tran.ROLLBACK_, False)
+                        conDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 Finally
@@ -1123,7 +1123,7 @@ Public Class BRIVIVEL080F060
     ' 説明      : DataGridViewロウより指定の名称の項目を取得する
     Private Function getRowData(ByVal row As DataGridViewRow, ByVal strItemName As String) As Object
 
-        log(clsSysMst.logLevel.DEBUG, "getRowData", "データグリッドビューロウより値取得処理")
+        log(clsSysMst.logLevel.DBG, "getRowData", "データグリッドビューロウより値取得処理")
 
         Try
             If Not row Is Nothing Then
@@ -1142,7 +1142,7 @@ Public Class BRIVIVEL080F060
     ' 機能      : データテーブル更新処理
     ' 説明      : GRIDに閉じる画面での更新情報をセット
     Private Sub updDataTable(ByVal datLI As datLENDITM)
-        log(clsSysMst.logLevel.DEBUG, "updDataTable", "データテーブル更新処理")
+        log(clsSysMst.logLevel.DBG, "updDataTable", "データテーブル更新処理")
 
         Dim iCurrent As Integer
 
@@ -1213,7 +1213,7 @@ Public Class BRIVIVEL080F060
 
     'F3キーの処理
     Public Overrides Function F3KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F3KeyProc", "F3キー処理")
+        log(clsSysMst.logLevel.NRM, "F3KeyProc", "F3キー処理")
         Try
             ' Each F-key follows the same Visible and Enabled state as its button, so hidden or
             ' disabled actions cannot be reached from the keyboard.
@@ -1231,7 +1231,7 @@ Public Class BRIVIVEL080F060
 
     'F4キーの処理
     Public Overrides Function F4KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F4KeyProc", "F4キー処理")
+        log(clsSysMst.logLevel.NRM, "F4KeyProc", "F4キー処理")
         Try
             If btn002BRIVIVEL080F060.Visible AndAlso btn002BRIVIVEL080F060.Enabled Then
                 Me.exeUpdating()
@@ -1247,7 +1247,7 @@ Public Class BRIVIVEL080F060
 
     'F5キーの処理
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F5KeyProc", "F5キー処理")
+        log(clsSysMst.logLevel.NRM, "F5KeyProc", "F5キー処理")
         Try
             If btn003BRIVIVEL080F060.Visible AndAlso btn003BRIVIVEL080F060.Enabled Then
                 Me.delLend()
@@ -1263,7 +1263,7 @@ Public Class BRIVIVEL080F060
 
     'F7キーの処理
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F7KeyProc", "F7キー処理")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "F7キー処理")
         Try
             If btn004BRIVIVEL080F060.Visible AndAlso btn004BRIVIVEL080F060.Enabled Then
                 Me.updBack_Dt()
@@ -1279,7 +1279,7 @@ Public Class BRIVIVEL080F060
 
     'F8キーの処理
     Public Overrides Function F8KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F8KeyProc", "F8キー処理")
+        log(clsSysMst.logLevel.NRM, "F8KeyProc", "F8キー処理")
         Try
             If btn004BRIVIVEL000F020.Visible AndAlso btn004BRIVIVEL000F020.Enabled Then
                 '通常モードに遷移
@@ -1295,7 +1295,7 @@ Public Class BRIVIVEL080F060
 
     'F12キーの処理
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F12KeyProc", "F12キー処理")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "F12キー処理")
         Try
             ' Closing is always allowed, including in read-only mode.
             EndProc()

@@ -103,7 +103,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL080F070_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL080F070_Load", "フォームを開く時のイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F070_Load", "フォームを開く時のイベント")
         Dim strColName As String
         Try
             cliGridStyle = New clsGridStyle         'クラス : グリッドスタイル
@@ -186,7 +186,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL080F070_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL080F070_FormClosing", "フォームを閉じる時のイベント")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL080F070_FormClosing", "フォームを閉じる時のイベント")
         Try
             ' The owner is told about the close before the table is disposed. The Finally block
             ' clears the fields even if that call fails.
@@ -214,7 +214,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn004BRIVIVEL000F010_Click", "印刷ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn004BRIVIVEL000F010_Click", "印刷ボタンクリックイベント")
         Dim BRIVIVEL080R070 As BRIVIVEL080R070
         Try
             '砂時計表示
@@ -257,7 +257,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn005BRIVIVEL000F010_Click", "終了ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "終了ボタンクリックイベント")
         Try
             EndProc()
         Catch ex As Exception
@@ -274,7 +274,7 @@ Public Partial Class BRIVIVEL080F070
     ''' </summary>
     ''' <remarks></remarks>
     Public Function getLend() As DataTable
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "getLend", "貸出情報取得処理")
+        log(clsSysMst.logLevel.DBG, "getLend", "貸出情報取得処理")
         Dim blnIsRetry As Boolean
         Dim intRetry As Integer = 0                 '再実行回数
         Dim dt As DataTable
@@ -582,7 +582,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="eLendItem_Cd">貸出物コード</param>
     ''' <remarks></remarks>
     Private Function getSQLHspCh(ByVal eLendItem_Cd As clsConst.Enum_Lenditem) As String
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "getSQLHspCh", "入退院情報、科歴情報を単位判定より取得")
+        log(clsSysMst.logLevel.DBG, "getSQLHspCh", "入退院情報、科歴情報を単位判定より取得")
         Dim datLendItem As datMTM_LENDITEM
         Try
             getSQLHspCh = String.Empty
@@ -684,7 +684,7 @@ Public Partial Class BRIVIVEL080F070
     ''' </summary>
     ''' <remarks></remarks>
     Private Function chkKonzai() As Boolean
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "chkKonzai", "貸出物の管理単位混在チェック処理")
+        log(clsSysMst.logLevel.DBG, "chkKonzai", "貸出物の管理単位混在チェック処理")
         Dim strUnit_Cd As String
         Dim cnt As Integer
         Dim datLendItem As datMTM_LENDITEM
@@ -735,7 +735,7 @@ Public Partial Class BRIVIVEL080F070
     ''' </summary>
     ''' <remarks></remarks>
     Private Function updPatientTani(ByVal dt As DataTable) As DataTable
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "updPatientTani", "患者単位のデータを１件にする。")
+        log(clsSysMst.logLevel.DBG, "updPatientTani", "患者単位のデータを１件にする。")
         Dim strPntNo As String
         Dim datLendItem As datMTM_LENDITEM
         Dim rows() As DataRow
@@ -801,7 +801,7 @@ Public Partial Class BRIVIVEL080F070
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setGridStyle()
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "setGridStyle", "グリッドの書式設定")
+        log(clsSysMst.logLevel.DBG, "setGridStyle", "グリッドの書式設定")
         Dim intLendItmRowIndex As Integer
         Dim intOwnerRowIndex As Integer
         Dim row As DataGridViewRow
@@ -836,7 +836,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="strItemName">取得項目名</param>
     ''' <remarks></remarks>
     Private Function getRowData(ByVal row As DataGridViewRow, ByVal strItemName As String) As Object
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "getRowData", "データグリッドビューロウより値取得処理")
+        log(clsSysMst.logLevel.DBG, "getRowData", "データグリッドビューロウより値取得処理")
         Try
             If Not row Is Nothing Then
                 ' This works only while DataSource is a DataTable, so each row's DataBoundItem is
@@ -856,7 +856,7 @@ Public Partial Class BRIVIVEL080F070
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub createCellStyles()
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "createCellStyles", "セルスタイル作成")
+        log(clsSysMst.logLevel.DBG, "createCellStyles", "セルスタイル作成")
         Dim cWinColor As Color
         Dim intColor_R As Integer = 0
         Dim intColor_G As Integer = 0
@@ -924,7 +924,7 @@ Public Partial Class BRIVIVEL080F070
     ''' <param name="strMngItem_Cd">貸出物コード</param>
     ''' <remarks></remarks>
     Private Function getRowIndex(ByVal strMngItem_Cd As String) As Integer
-        log(clsSysMst.logLevel.DEBUG_DETAIL, "getRowIndex", "データグリッドビュー行スタイルインデックス取得")
+        log(clsSysMst.logLevel.DBG, "getRowIndex", "データグリッドビュー行スタイルインデックス取得")
 
         Try
             ' The first match wins, so when a LENDITEM_CD appears twice, the earlier master
@@ -959,7 +959,7 @@ Public Partial Class BRIVIVEL080F070
     ''' 継承先フォームで[F12]キー押下時の処理を追加する際に、本メソッドをオーバーライドする
     ''' </remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG, "F12KeyProc", "F12キー処理")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "F12キー処理")
         Try
             EndProc()
         Catch ex As Exception

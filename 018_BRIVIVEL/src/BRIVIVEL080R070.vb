@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsReportFunc
+Imports BRIVIVEL.clsReportFunc
 Public Class BRIVIVEL080R070
     Inherits System.Runtime.ConstrainedExecution.CriticalFinalizerObject
     Implements IDisposable
@@ -109,7 +109,7 @@ Public Class BRIVIVEL080R070
     ''' or previews the report depending on pValuePrint.
     ''' </summary>
     Public Function Prn_Lending_List(ByVal da As DataGridView, ByVal strBorrowerName As String, ByVal pValuePrint As Boolean) As Boolean
-        pFrm.log(clsSysMst.logLevel.LV1, "Prn_Lending_List", "印刷・プレビュー処理（貸出中一覧） START")
+        pFrm.log(clsSysMst.logLevel.NRM, "Prn_Lending_List", "印刷・プレビュー処理（貸出中一覧） START")
 
         Dim datXTM As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim datXTM_OneRec As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -267,7 +267,7 @@ Public Class BRIVIVEL080R070
     ''' <returns>ヘッダークラス</returns>
     Private Function getHeaderData(ByVal BYOREKI_NO_TITLE As String, ByVal END_DT_TITLE As String, _
                                    ByVal BORROWER_NAME As String) As datHeader
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.LV1, "BRIVIVEL", Me.GetType.Name, "getHeaderData", _
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "getHeaderData", _
                                "貸出中一覧", "貸出中一覧（Report）", "ヘッダーデータ取得 START")
         Dim datHead As datHeader = Nothing
 
@@ -295,7 +295,7 @@ Public Class BRIVIVEL080R070
     End Function
 #End Region
     Private Sub setParm(ByVal db As TELREMEX.clsDB, ByVal pRow As DataRow)
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.LV1, "BRIVIVEL", Me.GetType.Name, "setParm", _
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setParm", _
                        "貸出中一覧", "貸出中一覧（Report）", "MDB登録パラメータセット START")
         Dim Ins_Dt As Date = Now
 
@@ -365,7 +365,7 @@ Public Class BRIVIVEL080R070
     ''' <returns>部署名称</returns>
     Public Function GetDpmNm(ByVal pFrm As BRIVIVEL080F070) As String
 
-        pFrm.log(clsSysMst.logLevel.LV1, "GetDpmNm", "部署名取得 Start")
+        pFrm.log(clsSysMst.logLevel.NRM, "GetDpmNm", "部署名取得 Start")
         Dim XTD As clsXTM_HSPNAME = Nothing
         Dim strDspMode As String
         Dim strDpmNm As String = Nothing

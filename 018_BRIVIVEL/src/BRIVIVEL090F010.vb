@@ -1,7 +1,7 @@
 Imports TELREMEX
-Imports XCM.frmBase
-Imports XCM.clsSysMst
-Imports XCM.clsConst
+Imports TELREMEX.frmBase
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Address lookup dialog. The search tab queries the address master with the checked conditions,
@@ -83,7 +83,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL090F010_Load(sender As Object, e As EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL090F010_Load", "住所検索画面＿初期表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL090F010_Load", "住所検索画面＿初期表示 Start")
         Try
             ' クラスのインスタンス生成
             cliCom = New clsCom
@@ -159,7 +159,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL090F010_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL090F010_Load", "住所検索画面＿初期値表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL090F010_Load", "住所検索画面＿初期値表示 Start")
         Try
 
             '画面項目の値設定
@@ -190,7 +190,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL090F010_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL090F010_FormClosing", "住所検索画面＿終了処理 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL090F010_FormClosing", "住所検索画面＿終了処理 Start")
         Dim lastValueEx As Exception = Nothing
 
         Try
@@ -278,7 +278,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
         Try
             UpdProc()
 
@@ -294,7 +294,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
             EndProc()
 
@@ -310,7 +310,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn020BRIVIVEL090F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn020BRIVIVEL090F010.Click
-        log(clsSysMst.logLevel.INFO, "btn020BRIVIVEL090F010_Click", "検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn020BRIVIVEL090F010_Click", "検索ボタンクリック Start")
         Try
 
             SearchProc()
@@ -328,7 +328,7 @@ Public Class BRIVIVEL090F010
     ''' <remarks></remarks>
     Private Sub dgv022BRIVIVEL090F010_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv022BRIVIVEL090F010.SelectionChanged
 
-        log(clsSysMst.logLevel.INFO, "dgv022BRIVIVEL090F010_SelectionChanged", "都道府県コード一覧グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv022BRIVIVEL090F010_SelectionChanged", "都道府県コード一覧グリッド内容変更 Start")
         Dim arrRows() As DataRow
 
         Try
@@ -372,7 +372,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv023BRIVIVEL090F010_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv023BRIVIVEL090F010.SelectionChanged
-        log(clsSysMst.logLevel.INFO, "dgv023BRIVIVEL090F010_SelectionChanged", "市区町村コード一覧グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv023BRIVIVEL090F010_SelectionChanged", "市区町村コード一覧グリッド内容変更 Start")
         Dim arrRows() As DataRow
 
         Try
@@ -424,7 +424,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv024BRIVIVEL090F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv024BRIVIVEL090F010.CellDoubleClick
-        log(clsSysMst.logLevel.INFO, "dgv024BRIVIVEL090F010_CellDoubleClick", "住所検索結果一覧グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv024BRIVIVEL090F010_CellDoubleClick", "住所検索結果一覧グリッドダブルクリック Start")
         Try
             ' A header-row double-click gives RowIndex -1.
             If e.RowIndex < 0 Then        'タイトル行
@@ -444,7 +444,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub tab003BRIVIVEL090F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tab003BRIVIVEL090F010.Click
-        log(clsSysMst.logLevel.INFO, "tab003BRIVIVEL090F010_Click", "検索タブ変更 Start")
+        log(clsSysMst.logLevel.NRM, "tab003BRIVIVEL090F010_Click", "検索タブ変更 Start")
         Try
 
             ' フォーカス設定
@@ -464,7 +464,7 @@ Public Class BRIVIVEL090F010
     ''' <remarks></remarks>
     Private Function getMTM_ADDRESS() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_ADDRESS", "住所マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_ADDRESS", "住所マスタ一覧データ取得 Start")
         Try
 
             getMTM_ADDRESS = New DataTable
@@ -502,7 +502,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getMTM_ADDRESS_ALL() As DataTable
-        log(clsSysMst.logLevel.DEBUG, "getMTM_ADDRESS_ALL", "住所マスタ一覧データ全件取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_ADDRESS_ALL", "住所マスタ一覧データ全件取得 Start")
 
         Try
             getMTM_ADDRESS_ALL = New DataTable
@@ -530,7 +530,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getMTM_ADDRESS_PREFECTURE_CD() As DataTable
-        log(clsSysMst.logLevel.DEBUG, "getMTM_ADDRESS_PREFECTURE_CD", "住所マスタ都道府県コード一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_ADDRESS_PREFECTURE_CD", "住所マスタ都道府県コード一覧データ取得 Start")
         Try
             getMTM_ADDRESS_PREFECTURE_CD = New DataTable
             With getMTM_ADDRESS_PREFECTURE_CD
@@ -556,7 +556,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getMTM_ADDRESS_MUNICIPALITY_CD() As DataTable
-        log(clsSysMst.logLevel.DEBUG, "getMTM_ADDRESS_MUNICIPALITY_CD", "住所マスタ市区町村コード一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_ADDRESS_MUNICIPALITY_CD", "住所マスタ市区町村コード一覧データ取得 Start")
 
         Try
 
@@ -588,7 +588,7 @@ Public Class BRIVIVEL090F010
     ''' <param name="db"></param>
     ''' <remarks></remarks>
     Private Sub setSqlPara(db As clsDB)
-        log(clsSysMst.logLevel.DEBUG, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
         Dim strNM1 As String = Nothing
         Dim strNM2 As String = Nothing
         Dim strNM3 As String = Nothing
@@ -667,7 +667,7 @@ Public Class BRIVIVEL090F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SearchProc()
-        log(clsSysMst.logLevel.DEBUG, "SearchProc", "検索タブ住所検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "検索タブ住所検索処理 Start")
 
         Try
             ' A control failing validation blocks the search.
@@ -702,7 +702,7 @@ Public Class BRIVIVEL090F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.DEBUG, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
             If Not ValidateChildren() Then
@@ -738,7 +738,7 @@ Public Class BRIVIVEL090F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SetFocus()
-        log(clsSysMst.logLevel.DEBUG, "SetFocus", "フォーカス処理 Start")
+        log(clsSysMst.logLevel.DBG, "SetFocus", "フォーカス処理 Start")
 
         Try
             Select Case True
@@ -775,7 +775,7 @@ Public Class BRIVIVEL090F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub getReturnADDRESS()
-        log(clsSysMst.logLevel.DEBUG, "getReturnADDRESS", "戻り値用住所マスタ情報取得 Start")
+        log(clsSysMst.logLevel.DBG, "getReturnADDRESS", "戻り値用住所マスタ情報取得 Start")
         Dim arrResult As Collections.ArrayList
         Dim clsMTM_ADDRESS As clsMTM_ADDRESS = Nothing
         Dim MTM_ADDRESS_One As datMTM_ADDRESS_OneRec = Nothing
@@ -834,7 +834,7 @@ Public Class BRIVIVEL090F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setGridSortCriteria()
-        log(clsSysMst.logLevel.DEBUG, "setGridSortCriteria", "独自ソート条件作成 Start")
+        log(clsSysMst.logLevel.DBG, "setGridSortCriteria", "独自ソート条件作成 Start")
         Dim arrColumn1 As Collections.ArrayList
         Try
             arrColumn1 = New Collections.ArrayList
@@ -864,7 +864,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
         Try
             MyBase.F7KeyProc()
             ' F7 confirms the same way as the confirm button.
@@ -883,7 +883,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F10KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F10KeyProc", "Ｆ１０キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下 Start")
         Try
             MyBase.F10KeyProc()
             ' F10 toggles between the two tabs.
@@ -911,7 +911,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             ' Validation is turned off first, so an invalid focused control cannot block closing.
@@ -930,7 +930,7 @@ Public Class BRIVIVEL090F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F11KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
         Try
             MyBase.F11KeyProc()
             ' F11 searches only on the search tab.
@@ -958,7 +958,7 @@ Public Class BRIVIVEL090F010
     ''' <returns>機能識別情報_変更後</returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
             Select Case True

@@ -121,7 +121,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Function getMED_AGENCY() As DataTable
 
-        log(clsSysMst.logLevel.DEBUGLOG, "getMED_AGENCY", "医療機関一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMED_AGENCY", "医療機関一覧データ取得 Start")
 
         Try
             ' The LEFT JOIN keeps agencies that have no matching group row. Results are ordered by
@@ -168,7 +168,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub setSqlPara(ByVal db As clsDB)
 
-        log(clsSysMst.logLevel.DEBUGLOG, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Try
             ' Every parameter name is declared before any value is set. The names must match the
@@ -212,7 +212,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.DEBUGLOG, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
 
@@ -253,7 +253,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub SearchProc()
 
-        log(clsSysMst.logLevel.DEBUGLOG, "SearchProc", "医療機関検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "医療機関検索処理 Start")
 
         Try
 
@@ -294,7 +294,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub setGridSortCriteria()
 
-        log(clsSysMst.logLevel.DEBUGLOG, "setGridSortCriteria", "独自ソート条件作成 Start")
+        log(clsSysMst.logLevel.DBG, "setGridSortCriteria", "独自ソート条件作成 Start")
 
         Try
             '***ソート優先順位
@@ -323,7 +323,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL100F010_Load(sender As Object, e As EventArgs) Handles Me.Load
 
-        log(clsSysMst.logLevel.INFOLOG, "BRIVIVEL100F010_Load", "医療機関検索画面＿初期表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL100F010_Load", "医療機関検索画面＿初期表示 Start")
 
         Try
 
@@ -371,7 +371,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL100F010_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
-        log(clsSysMst.logLevel.INFOLOG, "BRIVIVEL100F010_Shown", "医療機関検索画面＿初期値表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL100F010_Shown", "医療機関検索画面＿初期値表示 Start")
 
         Try
 
@@ -431,7 +431,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL100F010_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.INFOLOG, "BRIVIVEL100F010_FormClosing", "医療機関検索画面＿終了処理 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL100F010_FormClosing", "医療機関検索画面＿終了処理 Start")
 
         Dim beforeEx As Exception = Nothing
 
@@ -511,7 +511,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFOLOG, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             MyBase.F7KeyProc()
@@ -533,7 +533,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFOLOG, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             MyBase.F12KeyProc()
@@ -555,7 +555,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <summary>F11キー押下処理</summary>
     Public Overrides Function F11KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFOLOG, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             MyBase.F11KeyProc()
@@ -573,7 +573,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <summary>ENTER キー押下処理</summary>
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.INFOLOG, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
 
@@ -611,7 +611,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(sender As Object, e As EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.INFOLOG, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
 
         Try
             UpdProc()
@@ -629,7 +629,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(sender As Object, e As EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.INFOLOG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
 
         Try
             EndProc()
@@ -647,7 +647,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub btn010BRIVIVEL100F010_Click(sender As Object, e As EventArgs) Handles btn010BRIVIVEL100F010.Click
 
-        log(clsSysMst.logLevel.INFOLOG, "btn010BRIVIVEL100F010_Click", "検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn010BRIVIVEL100F010_Click", "検索ボタンクリック Start")
 
         Try
             '検索処理を呼び出す
@@ -672,7 +672,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub dgv011BRIVIVEL100F010_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv011BRIVIVEL100F010.ColumnHeaderMouseClick
 
-        log(clsSysMst.logLevel.INFOLOG, "dgv011BRIVIVEL100F010_ColumnHeaderMouseClick", "医療機関一覧グリッド列ヘッダクリック（独自ソート） Start")
+        log(clsSysMst.logLevel.NRM, "dgv011BRIVIVEL100F010_ColumnHeaderMouseClick", "医療機関一覧グリッド列ヘッダクリック（独自ソート） Start")
 
         Try
             'データグリッドにデータがない場合、処理終了
@@ -697,7 +697,7 @@ Partial Public Class BRIVIVEL100F010
     ''' <remarks></remarks>
     Private Sub dgv011BRIVIVEL100F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv011BRIVIVEL100F010.CellDoubleClick
 
-        log(clsSysMst.logLevel.INFOLOG, "dgv011BRIVIVEL100F010_CellDoubleClick", "医療機関一覧グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv011BRIVIVEL100F010_CellDoubleClick", "医療機関一覧グリッドダブルクリック Start")
 
         Try
 

@@ -6,7 +6,7 @@ Partial Public Class BRIVIVEL110F010
 #Region "フォームロードイベント"
     Private Sub BRIVIVEL110F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "BRIVIVEL110F010_Load", "病名検索画面＿初期表示 Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL110F010_Load", "病名検索画面＿初期表示 Start")     '呼び出し
 
         Try
             ' ProgressDialogが処理しているタイミングで時間がかかるとエラーになることがある為、初期化子で行っていた各処理をLoadイベント内に移動
@@ -19,7 +19,7 @@ Partial Public Class BRIVIVEL110F010
             _MTM_DISEASEOneRec.Key = _OwnerCtl
             cliBmp = New TELREMEX.clsBmp()
             Returnsar = New System.Collections.ArrayList()
-            ' The owner must be an XCM.frmBase. Any other owner makes CType throw, and Load ends
+            ' The owner must be an TELREMEX.frmBase. Any other owner makes CType throw, and Load ends
             ' through the Catch.
             OwnerForm = CType(Me.Owner, TELREMEX.frmBase)
 
@@ -126,7 +126,7 @@ Partial Public Class BRIVIVEL110F010
 
     Private Sub BRIVIVEL110F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "BRIVIVEL110F010_Shown", "病名検索画面＿初期値表示 Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL110F010_Shown", "病名検索画面＿初期値表示 Start")     '呼び出し
 
         Dim NumOfRow As Integer         '取得レコード数
         Dim DspLamList As System.Collections.ArrayList
@@ -342,7 +342,7 @@ Partial Public Class BRIVIVEL110F010
 
     Private Sub BRIVIVEL110F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "BRIVIVEL110F010_FormClosing", "病名検索画面＿終了処理 Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL110F010_FormClosing", "病名検索画面＿終了処理 Start")     '呼び出し
 
         'ローカル変数の宣言
         Dim ArrayLst As System.Collections.ArrayList = Nothing
@@ -572,7 +572,7 @@ Partial Public Class BRIVIVEL110F010
     ' ********************************************************************************
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")     '呼び出し
         Try
             ' The wait cursor is reset in Finally, even when UpdProc throws.
             Cursor = Cursors.WaitCursor
@@ -595,7 +595,7 @@ Partial Public Class BRIVIVEL110F010
     ' ********************************************************************************
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")     '呼び出し
         Try
             Cursor = Cursors.WaitCursor
 
@@ -619,7 +619,7 @@ Partial Public Class BRIVIVEL110F010
     Private Sub btn006BRIVIVEL110F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn006BRIVIVEL110F010.Click
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "btn006BRIVIVEL110F010_Click", "追加ボタンクリック Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn006BRIVIVEL110F010_Click", "追加ボタンクリック Start")     '呼び出し
 
         Try
 
@@ -652,7 +652,7 @@ Partial Public Class BRIVIVEL110F010
     Private Sub btn004BRIVIVEL110F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL110F010.Click
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.LOG_LV_2, "btn004BRIVIVEL110F010_Click", "印刷ボタンクリック Start")     '呼び出し
+        log(TELREMEX.clsSysMst.logLevel.DBG, "btn004BRIVIVEL110F010_Click", "印刷ボタンクリック Start")     '呼び出し
 
         Dim DFPRN As BRIVIVEL110R010
 

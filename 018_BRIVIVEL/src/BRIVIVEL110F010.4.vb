@@ -12,7 +12,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub btn003BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn003BRIVIVEL110F010.Click
         'データがない場合エラーメッセージ出力して戻る
-        log(clsSysMst.logLevel.LEVEL_1, "btn003BRIVIVEL110F010_Click", "プレビューボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn003BRIVIVEL110F010_Click", "プレビューボタンクリック Start")
         Try
             ' The preview needs a current cell in the result grid. A grid with no rows, or one
             ' whose current cell was never set, shows the message instead of opening the report.
@@ -41,7 +41,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub btn005BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL110F010.Click
-        log(clsSysMst.logLevel.LEVEL_1, "btn005BRIVIVEL110F010_Click", "CSV出力ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL110F010_Click", "CSV出力ボタンクリック Start")
 
         Dim fname As String = Nothing
         Dim fdir As String = Nothing
@@ -102,7 +102,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub btn033BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn033BRIVIVEL110F010.Click
-        log(clsSysMst.logLevel.LEVEL_1, "btn033BRIVIVEL110F010_Click", "検索タブ検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn033BRIVIVEL110F010_Click", "検索タブ検索ボタンクリック Start")
         Try
             SearchProc()
         Catch ex As Exception
@@ -119,7 +119,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo021BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo021BRIVIVEL110F010.CheckedChanged, rdo022BRIVIVEL110F010.CheckedChanged, rdo023BRIVIVEL110F010.CheckedChanged, rdo024BRIVIVEL110F010.CheckedChanged, rdo025BRIVIVEL110F010.CheckedChanged, rdo026BRIVIVEL110F010.CheckedChanged, rdo027BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo021BRIVIVEL110F010_CheckedChanged", "検索タブ検索種類変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo021BRIVIVEL110F010_CheckedChanged", "検索タブ検索種類変更 Start")
         Try
             ' CheckedChanged fires for the button being unchecked as well as the one being
             ' checked. Only the newly checked one does the work, so it runs once per switch.
@@ -166,7 +166,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub dgv035BRIVIVEL110F010_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv035BRIVIVEL110F010.SelectionChanged
-        log(clsSysMst.logLevel.LEVEL_1, "dgv035BRIVIVEL110F010_SelectionChanged", "分類検索病名大分類一覧グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv035BRIVIVEL110F010_SelectionChanged", "分類検索病名大分類一覧グリッド内容変更 Start")
 
         Dim DRs As DataRow()
 
@@ -203,7 +203,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub dgv036BRIVIVEL110F010_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv036BRIVIVEL110F010.SelectionChanged
-        log(clsSysMst.logLevel.LEVEL_1, "dgv036BRIVIVEL110F010_SelectionChanged", "分類検索病名小分類一覧グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv036BRIVIVEL110F010_SelectionChanged", "分類検索病名小分類一覧グリッド内容変更 Start")
 
         Dim DRs As DataRow()
         Try
@@ -268,7 +268,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub btn045BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn045BRIVIVEL110F010.Click
-        log(clsSysMst.logLevel.LEVEL_1, "btn045BRIVIVEL110F010_Click", "索引用語検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn045BRIVIVEL110F010_Click", "索引用語検索ボタンクリック Start")
         Try
             SearchProc1()
             ' The result grid gets focus but no selection, so the index-term grid's handler binds
@@ -289,7 +289,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo039BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo039BRIVIVEL110F010.CheckedChanged, rdo040BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo039BRIVIVEL110F010_CheckedChanged", "索引用語検索タブ検索種類変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo039BRIVIVEL110F010_CheckedChanged", "索引用語検索タブ検索種類変更 Start")
         Try
             If DirectCast(sender, BT_RadioButton).Checked Then
                 SetFocus(False)
@@ -316,7 +316,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub dgv046BRIVIVEL110F010_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv046BRIVIVEL110F010.SelectionChanged
-        log(clsSysMst.logLevel.LEVEL_1, "dgv046BRIVIVEL110F010_SelectionChanged", "索引用語検索タブ検索グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv046BRIVIVEL110F010_SelectionChanged", "索引用語検索タブ検索グリッド内容変更 Start")
 
         Dim DRs As DataRow()
         Try
@@ -371,7 +371,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub btn057BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn057BRIVIVEL110F010.Click
-        log(clsSysMst.logLevel.LEVEL_1, "btn057BRIVIVEL110F010_Click", "複数文字列検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn057BRIVIVEL110F010_Click", "複数文字列検索ボタンクリック Start")
 
         Try
             SearchProc2()
@@ -388,7 +388,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo049BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo049BRIVIVEL110F010.CheckedChanged, rdo050BRIVIVEL110F010.CheckedChanged, rdo051BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo049BRIVIVEL110F010_CheckedChanged", "複数文字列検索タブ検索種類変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo049BRIVIVEL110F010_CheckedChanged", "複数文字列検索タブ検索種類変更 Start")
 
         Try
             If DirectCast(sender, BT_RadioButton).Checked Then
@@ -419,7 +419,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo055BRIVIVEL110F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo055BRIVIVEL110F010.CheckedChanged, rdo056BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo055BRIVIVEL110F010_CheckedChanged", "複数文字列検索タブ検索方法変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo055BRIVIVEL110F010_CheckedChanged", "複数文字列検索タブ検索方法変更 Start")
 
         Try
             ' SetFocus runs only for the newly checked button.
@@ -443,7 +443,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub dgv059BRIVIVEL110F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv059BRIVIVEL110F010.SelectionChanged
-        log(clsSysMst.logLevel.LEVEL_1, "dgv059BRIVIVEL110F010_SelectionChanged", "検索結果グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv059BRIVIVEL110F010_SelectionChanged", "検索結果グリッド内容変更 Start")
 
         Dim DtRes As DataTable = Nothing
         Try
@@ -609,7 +609,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub dgv059BRIVIVEL110F010_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv059BRIVIVEL110F010.CellClick
-        log(clsSysMst.logLevel.LEVEL_1, "dgv059BRIVIVEL110F010_CellClick", "検索結果グリッドボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv059BRIVIVEL110F010_CellClick", "検索結果グリッドボタンクリック Start")
 
         Try
             Dim target As DataGridView = CType(sender, DataGridView)
@@ -636,7 +636,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub dgv059BRIVIVEL110F010_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv059BRIVIVEL110F010.CellMouseDoubleClick
-        log(clsSysMst.logLevel.LEVEL_1, "dgv059BRIVIVEL110F010_CellMouseDoubleClick", "検索結果グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv059BRIVIVEL110F010_CellMouseDoubleClick", "検索結果グリッドダブルクリック Start")
         Try
             ' Select Case True picks the current mode. NORMAL and KANZI_SEARCH both open for
             ' update, ADDITION adds, and EXTRACTION does nothing. SetFocus runs in every mode.
@@ -668,7 +668,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo008BRIVIVEL110F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo008BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo008BRIVIVEL110F010_CheckedChanged", "管理記号標準選択変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo008BRIVIVEL110F010_CheckedChanged", "管理記号標準選択変更 Start")
         Try
             Dim rb As BT_RadioButton = CType(sender, BT_RadioButton)
             ' The reload runs only for the newly checked button, once per switch.
@@ -688,7 +688,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo009BRIVIVEL110F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo009BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo009BRIVIVEL110F010_CheckedChanged", "管理記号ユーザ作成選択変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo009BRIVIVEL110F010_CheckedChanged", "管理記号ユーザ作成選択変更 Start")
         Try
             Dim rb As BT_RadioButton = CType(sender, BT_RadioButton)
             If rb.Checked = True Then
@@ -707,7 +707,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub rdo010BRIVIVEL110F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo010BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "rdo010BRIVIVEL110F010_CheckedChanged", "管理記号すべて選択変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdo010BRIVIVEL110F010_CheckedChanged", "管理記号すべて選択変更 Start")
         Try
             Dim rb As BT_RadioButton = CType(sender, BT_RadioButton)
             If rb.Checked = True Then
@@ -726,7 +726,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub chk012BRIVIVEL110F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk012BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "chk012BRIVIVEL110F010_CheckedChanged", "表示分類項目１選択変更 Start")
+        log(clsSysMst.logLevel.NRM, "chk012BRIVIVEL110F010_CheckedChanged", "表示分類項目１選択変更 Start")
         Try
             ' A checkbox reloads on both check and uncheck, because either state changes which
             ' columns are shown.
@@ -744,7 +744,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="sender">イベントの発生元</param>
     ''' <param name="e">イベントの内容が格納されているクラス</param>
     Private Sub chk013BRIVIVEL110F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk013BRIVIVEL110F010.CheckedChanged
-        log(clsSysMst.logLevel.LEVEL_1, "chk013BRIVIVEL110F010_CheckedChanged", "表示分類項目２選択変更 Start")
+        log(clsSysMst.logLevel.NRM, "chk013BRIVIVEL110F010_CheckedChanged", "表示分類項目２選択変更 Start")
         Try
             ChangedDataMTM_DISEASE()
         Catch ex As Exception

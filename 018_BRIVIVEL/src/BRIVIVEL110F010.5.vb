@@ -14,7 +14,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub chk014BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk014BRIVIVEL110F010.CheckedChanged
-        Call log(clsSysMst.logLevel.DEBUG, "chk014BRIVIVEL110F010_CheckedChanged", "表示分類項目３選択変更 Start")
+        Call log(clsSysMst.logLevel.DBG, "chk014BRIVIVEL110F010_CheckedChanged", "表示分類項目３選択変更 Start")
 
         ' Exceptions are handed to ErrorProc here so that none escapes the event handler.
         ' Every display-filter checkbox reruns the same refresh.
@@ -32,7 +32,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub chk015BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk015BRIVIVEL110F010.CheckedChanged
-        Call log(clsSysMst.logLevel.DEBUG, "chk015BRIVIVEL110F010_CheckedChanged", "表示分類項目４選択変更 Start")
+        Call log(clsSysMst.logLevel.DBG, "chk015BRIVIVEL110F010_CheckedChanged", "表示分類項目４選択変更 Start")
 
         Try
             Call ChangedDataMTM_DISEASE()
@@ -48,7 +48,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub chk016BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk016BRIVIVEL110F010.CheckedChanged
-        Call log(clsSysMst.logLevel.DEBUG, "chk016BRIVIVEL110F010_CheckedChanged", "表示分類項目５選択変更 Start")
+        Call log(clsSysMst.logLevel.DBG, "chk016BRIVIVEL110F010_CheckedChanged", "表示分類項目５選択変更 Start")
 
         Try
             Call ChangedDataMTM_DISEASE()
@@ -64,7 +64,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub chk017BRIVIVEL110F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk017BRIVIVEL110F010.CheckedChanged
-        Call log(clsSysMst.logLevel.DEBUG, "chk017BRIVIVEL110F010_CheckedChanged", "非表示を表示選択変更 Start")
+        Call log(clsSysMst.logLevel.DBG, "chk017BRIVIVEL110F010_CheckedChanged", "非表示を表示選択変更 Start")
 
         Try
             Call ChangedDataMTM_DISEASE()
@@ -80,7 +80,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn069BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn069BRIVIVEL110F010.Click
-        Call log(clsSysMst.logLevel.DEBUG, "btn069BRIVIVEL110F010_Click", "複数ＩＣＤ候補検索ボタンクリック Start")
+        Call log(clsSysMst.logLevel.DBG, "btn069BRIVIVEL110F010_Click", "複数ＩＣＤ候補検索ボタンクリック Start")
         Try
             ' The candidate search reads the current grid row, so it only runs when a row is
             ' selected. Otherwise the click is ignored and focus is left as it is.
@@ -102,7 +102,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn070BRIVIVEL110F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn070BRIVIVEL110F010.Click
-        Call log(clsSysMst.logLevel.DEBUG, "btn070BRIVIVEL110F010_Click", "複数ＩＣＤ候補確定ボタンクリック Start")
+        Call log(clsSysMst.logLevel.DBG, "btn070BRIVIVEL110F010_Click", "複数ＩＣＤ候補確定ボタンクリック Start")
 
         Try
             ' Select Case True runs only the first case whose expression is true. NORMAL and
@@ -132,7 +132,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub tab018BRIVIVEL110F010_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tab018BRIVIVEL110F010.SelectedIndexChanged
-        Call log(clsSysMst.logLevel.DEBUG, "tab018BRIVIVEL110F010_SelectedIndexChanged", "検索タブ変更 Start")
+        Call log(clsSysMst.logLevel.DBG, "tab018BRIVIVEL110F010_SelectedIndexChanged", "検索タブ変更 Start")
         Try
             ' Changing the search tab only resets focus. The search results are not refreshed.
             Call SetFocus(False)
@@ -152,7 +152,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE", "病名マスタ一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE", "病名マスタ一覧データ取得 Start")
 
         Try
             'データテーブル取得
@@ -238,7 +238,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function setMTM_DISEASE() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "setMTM_DISEASE", "病名マスタ一覧データ再検索 Start")
+        Call log(clsSysMst.logLevel.DBG, "setMTM_DISEASE", "病名マスタ一覧データ再検索 Start")
 
         Try
             'データテーブル取得
@@ -446,7 +446,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_ALL() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_ALL", "病名マスタ一覧データ全件取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_ALL", "病名マスタ一覧データ全件取得 Start")
 
         Try
             'データテーブル取得
@@ -495,7 +495,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_Plurals() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_ALL", "病名マスタ(複数文字列)一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_ALL", "病名マスタ(複数文字列)一覧データ取得 Start")
 
         Try
             'データテーブル取得
@@ -578,7 +578,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_PLURAL_ICD_CANDIDATE() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_PLURAL_ICD_CANDIDATE", "病名マスタ(複数分類)一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_PLURAL_ICD_CANDIDATE", "病名マスタ(複数分類)一覧データ取得 Start")
 
         Try
             'データテーブル取得
@@ -635,7 +635,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名索引用語マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_INDEX_WORD() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_INDEX_WORD", "病名索引用語マスタ一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_INDEX_WORD", "病名索引用語マスタ一覧データ取得 Start")
 
         Try
             'データテーブル取得
@@ -679,7 +679,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名索引用語マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_INDEX_WORD_ALL() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_INDEX_WORD_ALL", "病名索引用語マスタ一覧データ取得全件 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_INDEX_WORD_ALL", "病名索引用語マスタ一覧データ取得全件 Start")
 
         Try
             'データテーブル取得
@@ -715,7 +715,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_FROM_INDEX_WORD() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_FROM_INDEX_WORD", "病名マスタ一覧データ取得（病名索引用語より） Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_FROM_INDEX_WORD", "病名マスタ一覧データ取得（病名索引用語より） Start")
 
         Try
             'データテーブル取得
@@ -784,7 +784,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名大分類マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_L_GRP() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_L_GRP", "病名大分類マスタ一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_L_GRP", "病名大分類マスタ一覧データ取得 Start")
 
         Try
             'データテーブル取得
@@ -814,7 +814,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名小分類マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_S_GRP() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_S_GRP", "病名小分類マスタ一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_S_GRP", "病名小分類マスタ一覧データ取得 Start")
 
         Try
             'データテーブル取得
@@ -845,7 +845,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns>病名分類表示項目マスタ一覧データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_DIV_DSP_ITM() As DataTable
-        Call log(clsSysMst.logLevel.TRACE, "getMTM_DISEASE_DIV_DSP_ITM", "病名分類表示項目マスタ一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getMTM_DISEASE_DIV_DSP_ITM", "病名分類表示項目マスタ一覧データ取得 Start")
 
         Try
             'データテーブル取得

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.BT_Like
+Imports TELREMEX.BT_Like
 
 Partial Public Class BRIVIVEL110F010
     Inherits BRIVIVEL.BRIVIVEL000F010
@@ -15,7 +15,7 @@ Partial Public Class BRIVIVEL110F010
         Dim strEnd As String = Nothing
         Dim strTop As String = Nothing
 
-        log(clsSysMst.logLevel.Debug, "setSqlPara", "索引用語検索タブ用SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "索引用語検索タブ用SQLパラメータをセットする Start")
 
         Try
             '検索コード
@@ -57,7 +57,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>検索タブの検索処理を行う</remarks>
     Private Sub SearchProc()
-        log(clsSysMst.logLevel.Debug, "SearchProc", "検索タブ検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "検索タブ検索処理 Start")
 
         Try
             ' ＷｉagCursor
@@ -138,7 +138,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>検索タブの検索処理を行う</remarks>
     Private Sub SearchProc1()
-        log(clsSysMst.logLevel.Debug, "SearchProc1", "索引用語検索タブ検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc1", "索引用語検索タブ検索処理 Start")
 
         Try
             ' ＷｉagCursor
@@ -182,7 +182,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>検索タブの検索処理を行う</remarks>
     Private Sub SearchProc2()
-        log(clsSysMst.logLevel.Debug, "SearchProc2", "複数文字列検索タブ病名検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc2", "複数文字列検索タブ病名検索処理 Start")
 
         Try
             ' ＷｉagCursor
@@ -250,7 +250,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>検索タブの検索処理を行う</remarks>
     Private Sub SearchProc3()
-        log(clsSysMst.logLevel.Debug, "SearchProc3", "複数ＩＣＤ候補検索病名検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc3", "複数ＩＣＤ候補検索病名検索処理 Start")
 
         Try
             ' ＷｉagCursor
@@ -311,7 +311,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>確定処理を行う</remarks>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.Debug, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
             If ValidateChildren() = True Then
@@ -359,7 +359,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>確定処理を行う</remarks>
     Private Sub UpdProc1()
-        log(clsSysMst.logLevel.Debug, "UpdProc1", "確定処理(複数分類) Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc1", "確定処理(複数分類) Start")
 
         Try
             ' Unlike UpdProc, this does not reject a row whose first cell is empty.
@@ -398,7 +398,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>追加処理を行う</remarks>
     Private Sub AddProc()
-        log(clsSysMst.logLevel.Debug, "AddProc", "追加処理 Start")
+        log(clsSysMst.logLevel.DBG, "AddProc", "追加処理 Start")
 
         Try
             ' Unlike UpdProc there is no ValidateChildren call. Each successful call appends
@@ -442,7 +442,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>追加処理を行う</remarks>
     Private Sub AddProc1()
-        log(clsSysMst.logLevel.Debug, "AddProc1", "追加処理(複数分類) Start")
+        log(clsSysMst.logLevel.DBG, "AddProc1", "追加処理(複数分類) Start")
 
         Try
             If dgv059BRIVIVEL110F010.CurrentCell Is Nothing OrElse dgv059BRIVIVEL110F010.CurrentCell.ColumnIndex < 0 Then
@@ -478,7 +478,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <param name="pTextSelectAll">[入力]テキストボックスのテキストが全選択された状態の場合はtrue</param>
     ''' <remarks>フォーカス制御</remarks>
     Private Sub setFocus(Optional ByVal pTextSelectAll As Object = False)
-        log(clsSysMst.logLevel.Debug, "SetFocus", "フォーカス処理 Start")
+        log(clsSysMst.logLevel.DBG, "SetFocus", "フォーカス処理 Start")
 
         Try
             ' Tabs 0, 2 and 3 focus their search box and tab 1 the group grid. Any other index
@@ -523,7 +523,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>データテーブルを表示用に変更する。</remarks>
     Private Sub ChangedDataMTM_DISEASE()
-        log(clsSysMst.logLevel.Debug, "ChangedDataMTM_DISEASE", "データテーブル変更 Start")
+        log(clsSysMst.logLevel.DBG, "ChangedDataMTM_DISEASE", "データテーブル変更 Start")
 
         Try
             Dim row As DataRow()                    ' データ行
@@ -639,7 +639,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>戻り値用病名マスタ情報取得する。</remarks>
     Private Sub getReturnDISEASE()
-        log(clsSysMst.logLevel.Debug, "getReturnDISEASE", "戻り値用病名マスタ情報取得 Start")
+        log(clsSysMst.logLevel.DBG, "getReturnDISEASE", "戻り値用病名マスタ情報取得 Start")
         Dim obj_MtmDisease As clsMTM_DISEASE
         Dim data_MtmDisease As datMTM_DISEASE_OneRec = Nothing
 
@@ -701,7 +701,7 @@ Partial Public Class BRIVIVEL110F010
     ''' </summary>
     ''' <remarks>戻り値用病名マスタ情報追加する。</remarks>
     Private Sub AddReturnDISEASE()
-        log(clsSysMst.logLevel.Debug, "AddReturnDISEASE", "戻り値用病名マスタ情報追加 Start")
+        log(clsSysMst.logLevel.DBG, "AddReturnDISEASE", "戻り値用病名マスタ情報追加 Start")
         Dim obj_MtmDisease As clsMTM_DISEASE
         Dim data_MtmDisease As datMTM_DISEASE_OneRec = Nothing
 
@@ -757,7 +757,7 @@ Partial Public Class BRIVIVEL110F010
     ''' 検索結果が存在しない場合、Falseを返す
     ''' </remarks>
     Private Function ChkPrintCondition() As Boolean
-        log(clsSysMst.logLevel.Debug, "ChkPrintCondition", "出力条件のチェック")
+        log(clsSysMst.logLevel.DBG, "ChkPrintCondition", "出力条件のチェック")
         Dim chk As Boolean = False
 
         Try

@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Partial Public Class BRIVIVEL110F010
     Inherits BRIVIVEL.BRIVIVEL000F010
@@ -31,7 +31,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <remarks></remarks>
     Private Function PutCSV(ByVal pFilePath As String, ByVal pFileNm As String, ByVal dtCsvData As DataTable) As Boolean
 
-        log(logLevel.DEBUG, "PutCSV", "CSV出力")
+        log(logLevel.DBG, "PutCSV", "CSV出力")
 
         Dim pResult As Boolean = False
         Dim pArAll As ArrayList = Nothing '返却配列
@@ -123,7 +123,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <remarks></remarks>
     Private Sub SetDetailToArray(ByVal pDataRow As DataRow, ByRef pArData As ArrayList)
 
-        log(logLevel.DEBUG, "SetDetailToArray", "明細を配列に設定")
+        log(logLevel.DBG, "SetDetailToArray", "明細を配列に設定")
 
         Dim i As Integer
 
@@ -157,7 +157,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <remarks></remarks>
     Private Function ConvComma(ByVal pPrevString As String) As String
 
-        log(logLevel.DEBUG, "ConvComma", "カンマをアンダーバーに変更")
+        log(logLevel.DBG, "ConvComma", "カンマをアンダーバーに変更")
 
         ConvComma = String.Empty
 
@@ -188,7 +188,7 @@ Partial Public Class BRIVIVEL110F010
             Return False
         End If
 
-        log(logLevel.EVT, "F3KeyProc", "Ｆ３キー押下 Start")
+        log(logLevel.NRM, "F3KeyProc", "Ｆ３キー押下 Start")
 
         Try
             MyBase.F3KeyProc()
@@ -219,7 +219,7 @@ Partial Public Class BRIVIVEL110F010
             Return False
         End If
 
-        log(logLevel.EVT, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             MyBase.F7KeyProc()
@@ -243,7 +243,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns></returns>
     Public Overrides Function F10KeyProc() As Boolean
 
-        log(logLevel.EVT, "F10KeyProc", "Ｆ１０キー押下 Start")
+        log(logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下 Start")
 
         Try
 
@@ -287,7 +287,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns></returns>
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(logLevel.EVT, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             ' Validation is disabled before EndProc so that a failing Validating handler cannot
@@ -313,7 +313,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns></returns>
     Public Overrides Function F11KeyProc() As Boolean
 
-        log(logLevel.EVT, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             MyBase.F11KeyProc()
@@ -361,7 +361,7 @@ Partial Public Class BRIVIVEL110F010
     ''' <returns></returns>
     Public Overrides Function EnterProc() As Boolean
 
-        log(logLevel.EVT, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
 

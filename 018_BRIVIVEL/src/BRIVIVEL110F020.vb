@@ -36,11 +36,11 @@ Public Class BRIVIVEL110F020
     ''' <param name="sender">呼出し元</param>
     ''' <param name="e">イベント</param>
     Private Sub BRIVIVEL110F020_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(TELREMEX.clsSysMst.logLevel.Method, "BRIVIVEL110F020_Load", "病名検索画面＿初期表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "BRIVIVEL110F020_Load", "病名検索画面＿初期表示 Start")
         Try
             ' OwnerForm is set before anything else that can fail, because the Catch below uses it
             ' to cancel and return to the owner. DirectCast throws if the owner is not an
-            ' XCM.frmBase.
+            ' TELREMEX.frmBase.
             OwnerForm = DirectCast(Me.Owner, TELREMEX.frmBase)
             ' Both tables are loaded here, before Shown runs, and Shown reads them without
             ' checking for Nothing.
@@ -73,7 +73,7 @@ Public Class BRIVIVEL110F020
     ''' <param name="sender">呼出し元</param>
     ''' <param name="e">イベント</param>
     Private Sub BRIVIVEL110F020_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        log(TELREMEX.clsSysMst.logLevel.Method, "BRIVIVEL110F020_Shown", "病名マスタ参照画面＿初期値表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "BRIVIVEL110F020_Shown", "病名マスタ参照画面＿初期値表示 Start")
         Try
             '画面上の初期化
             Dim RowCount As Integer = DataMTM_DISEASE_DIV_DSP_ITM.Rows.Count
@@ -200,7 +200,7 @@ Public Class BRIVIVEL110F020
     ''' <param name="sender">呼出し元</param>
     ''' <param name="e">イベント</param>
     Private Sub BRIVIVEL110F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(TELREMEX.clsSysMst.logLevel.Method, "BRIVIVEL110F020_FormClosing", "病名マスタ参照画面＿終了処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "BRIVIVEL110F020_FormClosing", "病名マスタ参照画面＿終了処理 Start")
         Try
             ' The inner Try reports a failed dispose or backForm call without ending the close,
             ' and the Finally still drops the references.
@@ -231,7 +231,7 @@ Public Class BRIVIVEL110F020
     ''' <param name="sender">呼び出し元</param>
     ''' <param name="e">イベント</param>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Method, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
             ' EndProc is the same exit path used by F12 and by the error handlers.
             EndProc()
@@ -246,7 +246,7 @@ Public Class BRIVIVEL110F020
     ''' <param name="sender">呼出し元</param>
     ''' <param name="e">イベント</param>
     Private Sub btn001BRIVIVEL110F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL110F020.Click
-        log(TELREMEX.clsSysMst.logLevel.Method, "btn001BRIVIVEL110F020_Click", "プレビューボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn001BRIVIVEL110F020_Click", "プレビューボタンクリック Start")
         Try
             ' The Using block disposes the report object after each run, so every click builds a
             ' new one. The third argument of Prn_DISEASE_details is False here and True in the
@@ -265,7 +265,7 @@ Public Class BRIVIVEL110F020
     ''' <param name="sender">呼出し元</param>
     ''' <param name="e">イベント</param>
     Private Sub btn002BRIVIVEL110F020_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn002BRIVIVEL110F020.Click
-        log(TELREMEX.clsSysMst.logLevel.Method, "btn002BRIVIVEL110F020_Click", "印刷ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn002BRIVIVEL110F020_Click", "印刷ボタンクリック Start")
         Try
             ' This is the same report call as the other button, with True as the third argument.
             Using cls As New BRIVIVEL110R020(Me)
@@ -286,7 +286,7 @@ Public Class BRIVIVEL110F020
     ''' <returns>取得データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.Debug, "getMTM_DISEASE", "病名マスタ一覧データ取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getMTM_DISEASE", "病名マスタ一覧データ取得 Start")
         Dim dt As DataTable
 
         Try
@@ -362,7 +362,7 @@ Public Class BRIVIVEL110F020
     ''' <param name="db">DB接続クラス</param>
     ''' <remarks></remarks>
     Private Sub setSqlPara(ByVal db As TELREMEX.clsDB)
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setSqlPara", "SQLパラメータをセットする Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Try
             ' These declare the two parameters before their values are set. setSqlPara must run
@@ -385,7 +385,7 @@ Public Class BRIVIVEL110F020
     ''' <returns>取得データ</returns>
     ''' <remarks></remarks>
     Private Function getMTM_DISEASE_DIV_DSP_ITM() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.Debug, "getMTM_DISEASE_DIV_DSP_ITM", "病名分類表示項目マスタ一覧データ取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getMTM_DISEASE_DIV_DSP_ITM", "病名分類表示項目マスタ一覧データ取得 Start")
         Dim dt As DataTable
 
         Try
@@ -411,7 +411,7 @@ Public Class BRIVIVEL110F020
     ''' <returns>true：成功　false：失敗</returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Method, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             MyBase.F12KeyProc()

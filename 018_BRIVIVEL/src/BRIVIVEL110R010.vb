@@ -58,7 +58,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
         ' Steps run in this order: clear this host's header and work rows, write the header, copy
         ' the grid rows into MTW_DISEASE_SEARCH, then print. The report reads only what the tables
         ' hold when AcPrint runs.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DEBUG, "Prn_DISEASE_search", "印刷・プレビュー処理（病名検索） START")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "Prn_DISEASE_search", "印刷・プレビュー処理（病名検索） START")
         '印刷関連クラス
         Dim acsPrintSetting As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim accPrintSetting As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -203,7 +203,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getHeaderData() As datHeader
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "getHeaderData", "病名検索", "病名マスタ（Report）", "ヘッダーデータ取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getHeaderData", "病名検索", "病名マスタ（Report）", "ヘッダーデータ取得 START")
         Dim accData As New datHeader
 
         Try
@@ -230,7 +230,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
     Private Sub setParm(ByVal db As TELREMEX.clsDB, ByVal pRow As DataRow)
         ' pRow(intCnt) is read by position, so the bound table's columns must be in strParm order:
         ' MNG_DIV at 0 through LASTUPD_DT at 21. Otherwise values land in the wrong parameters.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "setParm", LEDGERSHEET_TITLE, "病名マスタ（Report）", "MDB登録パラメータセット START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "setParm", LEDGERSHEET_TITLE, "病名マスタ（Report）", "MDB登録パラメータセット START")
         Dim intCnt As Integer
         Dim dtmDate As Date = Now
 

@@ -1,6 +1,6 @@
-Imports XCM.clsSysMst
-Imports XCM.clsDB
-Imports XCM.frmBase
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsDB
+Imports TELREMEX.frmBase
 ''' <summary>
 ''' 帳票一覧クラス
 ''' </summary>
@@ -55,7 +55,7 @@ Public Class BRIVIVEL110R020 : Inherits System.Runtime.ConstrainedExecution.Crit
 
         ' Only a header row is written for this report, with no work table. The chosen disease
         ' reaches the report only through STR1 and STR2.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DEBUG, "Prn_DISEASE_details", "印刷・プレビュー処理（病名マスタ詳細） START")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, "Prn_DISEASE_details", "印刷・プレビュー処理（病名マスタ詳細） START")
 
         '印刷関連クラス
         Dim acsPrintSetting As clsXTM_PRINTSETTING_ACCESS = Nothing
@@ -115,7 +115,7 @@ Public Class BRIVIVEL110R020 : Inherits System.Runtime.ConstrainedExecution.Crit
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function getHeaderData(ByVal MNG_DIV As String, ByVal MNG_NO As Integer) As datHeader
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "getHeaderData", LEDGERSHEET_TITLE, "病名マスタ詳細（Report）", "ヘッダーデータ取得 START")
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getHeaderData", LEDGERSHEET_TITLE, "病名マスタ詳細（Report）", "ヘッダーデータ取得 START")
         Dim accData As New datHeader
 
         Try

@@ -85,12 +85,12 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub BRIVIVEL120F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL120F010_Load", "組織形態検索画面＿初期表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL120F010_Load", "組織形態検索画面＿初期表示 Start")
         Try
             cliCom = New clsCom
             cliGridSort = New clsGridSort
             cliGridStyle = New clsGridStyle
-            ' The form must be opened with an owner of type XCM.frmBase, since the load failure
+            ' The form must be opened with an owner of type TELREMEX.frmBase, since the load failure
             ' path and every close path call into it.
             OwnerForm = Me.Owner
             '組織形態の全データ一括取得（コンボボックスの件数分SELECT発行しない）
@@ -124,7 +124,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub BRIVIVEL120F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL120F010_Shown", "組織形態検索画面＿初期値表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL120F010_Shown", "組織形態検索画面＿初期値表示 Start")
         Try
             '最終入力データ値抽出処理
             If SearchMode = Enum_Mode.NORMAL Then
@@ -170,7 +170,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub BRIVIVEL120F010_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL120F010_FormClosing", "組織形態検索画面＿終了処理 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL120F010_FormClosing", "組織形態検索画面＿終了処理 Start")
         Dim ex As Exception = Nothing
         Try
             ' If Shown never completed, nothing is saved and the owner is told the dialog was
@@ -242,7 +242,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
         Try
             UpdProc()
         Catch ex As Exception
@@ -258,7 +258,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
             EndProc()
         Catch ex As Exception
@@ -274,7 +274,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub btn011BRIVIVEL120F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn011BRIVIVEL120F010.Click
-        log(clsSysMst.logLevel.INFO, "btn011BRIVIVEL120F010_Click", "検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn011BRIVIVEL120F010_Click", "検索ボタンクリック Start")
         Try
             SearchProc()
             dgv014BRIVIVEL120F010.Focus()
@@ -291,7 +291,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub dgv013BRIVIVEL120F010_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv013BRIVIVEL120F010.CellClick
-        log(clsSysMst.logLevel.INFO, "dgv013BRIVIVEL120F010_CellClick", "分類検索一覧グリッド内容クリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv013BRIVIVEL120F010_CellClick", "分類検索一覧グリッド内容クリック Start")
         Try
             pGrpSelected = True
         Catch ex As Exception
@@ -307,7 +307,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub dgv013BRIVIVEL120F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv013BRIVIVEL120F010.SelectionChanged
-        log(clsSysMst.logLevel.INFO, "dgv013BRIVIVEL120F010_SelectionChanged", "分類検索一覧グリッド内容クリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv013BRIVIVEL120F010_SelectionChanged", "分類検索一覧グリッド内容クリック Start")
         Try
             ' Cleared first so that an exception below does not leave the previous count on
             ' screen.
@@ -353,7 +353,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub dgv014BRIVIVEL120F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv014BRIVIVEL120F010.CellDoubleClick
-        log(clsSysMst.logLevel.INFO, "dgv014BRIVIVEL120F010_CellDoubleClick", "組織形態一覧グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv014BRIVIVEL120F010_CellDoubleClick", "組織形態一覧グリッドダブルクリック Start")
         Try
             '無効なセルオブジェクトをクリックした
             If (e.RowIndex < 0) Then : Exit Sub : End If
@@ -372,7 +372,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub dgv014BRIVIVEL120F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv014BRIVIVEL120F010.SelectionChanged
-        log(clsSysMst.logLevel.INFO, "dgv014BRIVIVEL120F010_SelectionChanged", "組織形態一覧グリッド内容変更 Start")
+        log(clsSysMst.logLevel.NRM, "dgv014BRIVIVEL120F010_SelectionChanged", "組織形態一覧グリッド内容変更 Start")
         Try
             '分化度は未選択にしておく
             If dgv017BRIVIVEL120F010.CurrentRow Is Nothing Then : Exit Sub : End If
@@ -391,7 +391,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub dgv017BRIVIVEL120F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv017BRIVIVEL120F010.CellDoubleClick
-        log(clsSysMst.logLevel.INFO, "dgv017BRIVIVEL120F010_CellDoubleClick", "分化度一覧グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv017BRIVIVEL120F010_CellDoubleClick", "分化度一覧グリッドダブルクリック Start")
         Try
             '無効なセルオブジェクトをクリックした
             If (e.RowIndex < 0) Then : Exit Sub : End If
@@ -414,7 +414,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     Handles rdo004BRIVIVEL120F010.CheckedChanged, _
     rdo005BRIVIVEL120F010.CheckedChanged, _
     rdo006BRIVIVEL120F010.CheckedChanged
-        log(clsSysMst.logLevel.INFO, "rdoBRIVIVEL120F010_CheckedChanged", "検索種類変更 Start")
+        log(clsSysMst.logLevel.NRM, "rdoBRIVIVEL120F010_CheckedChanged", "検索種類変更 Start")
         Try
             ' CheckedChanged also fires for the button being cleared; only the newly checked one
             ' acts.
@@ -443,7 +443,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub tab001BRIVIVEL120F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tab001BRIVIVEL120F010.Click
-        log(clsSysMst.logLevel.INFO, "tab001BRIVIVEL120F010_Click", "検索タブ変更 Start")
+        log(clsSysMst.logLevel.NRM, "tab001BRIVIVEL120F010_Click", "検索タブ変更 Start")
         Try
             SetFocus()
         Catch ex As Exception
@@ -464,7 +464,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '------------------------------------------------------------
     Private Function getDISEASE_FORM() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getDISEASE_FORM", "組織形態一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getDISEASE_FORM", "組織形態一覧データ取得 Start")
         Dim dt As DataTable
         Try
             dt = New DataTable
@@ -509,7 +509,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '------------------------------------------------------------
     Private Function getDISEASE_FORM_ALL() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getDISEASE_FORM_ALL", "組織形態一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getDISEASE_FORM_ALL", "組織形態一覧データ取得 Start")
         Dim dt As DataTable
         Try
             dt = New DataTable
@@ -537,7 +537,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '------------------------------------------------------------
     Private Function getDISEASE_FORM_DIV() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getDISEASE_FORM_DIV", "分類形態一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getDISEASE_FORM_DIV", "分類形態一覧データ取得 Start")
         Dim dt As DataTable
         Try
             dt = New DataTable
@@ -565,7 +565,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '------------------------------------------------------------
     Private Function getDISEASE_FORM_6DIG_CD() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getDISEASE_FORM_6DIG_CD", "分化度一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getDISEASE_FORM_6DIG_CD", "分化度一覧データ取得 Start")
         Dim dt As DataTable
         Try
             dt = New DataTable
@@ -592,7 +592,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub setSqlPara(ByVal db As TELREMEX.clsDB)
-        log(clsSysMst.logLevel.DEBUG, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
         Dim initialStr As String = Nothing
         Dim LastStr As String = Nothing
 
@@ -632,7 +632,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub SearchProc()
-        log(clsSysMst.logLevel.DEBUG, "SearchProc", "組織形態検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "組織形態検索処理 Start")
         ' Nothing is searched while any child control fails validation.
         Try
             '検証エラーあり?
@@ -672,7 +672,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.DEBUG, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
         Try
             '検証エラーあり?
             If ValidateChildren() Then
@@ -709,7 +709,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub SetFocus()
-        log(clsSysMst.logLevel.DEBUG, "SetFocus", "フォーカス処理 Start")
+        log(clsSysMst.logLevel.DBG, "SetFocus", "フォーカス処理 Start")
         Try
             Select Case True
                 Case tab001BRIVIVEL120F010.SelectedIndex = 0 '検索
@@ -738,7 +738,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub getReturnDISEASE_FORM()
-        log(clsSysMst.logLevel.DEBUG, "getReturnDISEASE_FORM", "戻り値用組織形態情報取得 Start")
+        log(clsSysMst.logLevel.DBG, "getReturnDISEASE_FORM", "戻り値用組織形態情報取得 Start")
         Dim clsDISEASE_FORM As clsMTM_DISEASE_FORM
         Dim DISEASE_FORMOneRec As datMTM_DISEASE_FORM_OneRec = Nothing
         Try
@@ -811,7 +811,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Private Sub setGridSortCriteria()
-        log(clsSysMst.logLevel.DEBUG, "setGridSortCriteria", "独自ソート条件作成 Start")
+        log(clsSysMst.logLevel.DBG, "setGridSortCriteria", "独自ソート条件作成 Start")
         Dim _sortCriteria As ArrayList
         Try
             _sortCriteria = New ArrayList
@@ -837,7 +837,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
         Try
             MyBase.F7KeyProc()
             UpdProc()
@@ -857,7 +857,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Public Overrides Function F10KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F10KeyProc", "Ｆ１０キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下 Start")
         Try
             MyBase.F10KeyProc()
             Select Case True
@@ -883,7 +883,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             ' Validation on focus change is turned off first, so an invalid entry does not stop
@@ -906,7 +906,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Public Overrides Function F11KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
         Try
             MyBase.F11KeyProc()
             Select Case True
@@ -932,7 +932,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     '
     '------------------------------------------------------------
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
         Try
             Select Case True
                 ' Enter in the result grid confirms when a real cell is current; otherwise the

@@ -139,7 +139,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub BRIVIVEL130F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Call log(clsSysMst.logLevel.INFO, "BRIVIVEL130F010_Load", "外因分類検索画面＿初期表示 Start")
+        Call log(clsSysMst.logLevel.NRM, "BRIVIVEL130F010_Load", "外因分類検索画面＿初期表示 Start")
 
         Try
             'データクラス生成
@@ -193,7 +193,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub BRIVIVEL130F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Call log(clsSysMst.logLevel.INFO, "BRIVIVEL130F010_Shown", "外因分類検索画面＿初期値表示 Start")
+        Call log(clsSysMst.logLevel.NRM, "BRIVIVEL130F010_Shown", "外因分類検索画面＿初期値表示 Start")
 
         Try
             ' In NORMAL mode the saved settings are restored before the major-group grid is bound.
@@ -239,7 +239,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub BRIVIVEL130F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Call log(clsSysMst.logLevel.INFO, "BRIVIVEL130F010_FormClosing", "外因分類検索画面＿終了処理 Start")
+        Call log(clsSysMst.logLevel.NRM, "BRIVIVEL130F010_FormClosing", "外因分類検索画面＿終了処理 Start")
 
         Dim returnExcept As Exception = Nothing
         Try
@@ -326,7 +326,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        Call log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        Call log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
 
         Try
             UpdProc()
@@ -344,7 +344,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        Call log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        Call log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
 
         Try
             'フォームを閉じる。
@@ -363,7 +363,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub btn010BRIVIVEL130F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn010BRIVIVEL130F010.Click
-        Call log(clsSysMst.logLevel.INFO, "btn010BRIVIVEL130F010_Click", "検索ボタンクリック Start")
+        Call log(clsSysMst.logLevel.NRM, "btn010BRIVIVEL130F010_Click", "検索ボタンクリック Start")
 
         Try
             SearchProc()
@@ -383,7 +383,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub dgv012BRIVIVEL130F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv012BRIVIVEL130F010.SelectionChanged
-        Call log(clsSysMst.logLevel.INFO, "dgv012BRIVIVEL130F010_SelectionChanged", "分類検索一覧グリッド内容変更 Start")
+        Call log(clsSysMst.logLevel.NRM, "dgv012BRIVIVEL130F010_SelectionChanged", "分類検索一覧グリッド内容変更 Start")
 
         Try
             lbl014BRIVIVEL130F010.Text = Nothing
@@ -427,7 +427,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub dgv013BRIVIVEL130F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv013BRIVIVEL130F010.CellDoubleClick
-        Call log(clsSysMst.logLevel.INFO, "dgv013BRIVIVEL130F010_CellDoubleClick", "外因分類一覧グリッドダブルクリック Start")
+        Call log(clsSysMst.logLevel.NRM, "dgv013BRIVIVEL130F010_CellDoubleClick", "外因分類一覧グリッドダブルクリック Start")
 
         Try
             ' A header double-click gives RowIndex -1 and must not confirm.
@@ -450,7 +450,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub dgv012BRIVIVEL130F010_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv012BRIVIVEL130F010.CellClick
-        Call log(clsSysMst.logLevel.INFO, "dgv012BRIVIVEL130F010_CellClick", "外因分類一覧グリッド内容クリック Start")
+        Call log(clsSysMst.logLevel.NRM, "dgv012BRIVIVEL130F010_CellClick", "外因分類一覧グリッド内容クリック Start")
 
         Try
             pGrpSelected = True
@@ -468,7 +468,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub dgv013BRIVIVEL130F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv013BRIVIVEL130F010.SelectionChanged
-        Call log(clsSysMst.logLevel.INFO, "dgv013BRIVIVEL130F010_SelectionChanged", "外因分類一覧グリッド内容変更 Start")
+        Call log(clsSysMst.logLevel.NRM, "dgv013BRIVIVEL130F010_SelectionChanged", "外因分類一覧グリッド内容変更 Start")
 
         Try
             If dgv013BRIVIVEL130F010.CurrentRow Is Nothing OrElse dgv013BRIVIVEL130F010.CurrentRow.Index < 0 Then
@@ -507,7 +507,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub dgv016BRIVIVEL130F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016BRIVIVEL130F010.CellDoubleClick
-        Call log(clsSysMst.logLevel.INFO, "dgv016BRIVIVEL130F010_CellDoubleClick", "外因細分類一覧グリッドダブルクリック Start")
+        Call log(clsSysMst.logLevel.NRM, "dgv016BRIVIVEL130F010_CellDoubleClick", "外因細分類一覧グリッドダブルクリック Start")
 
         Try
             ' A header double-click gives RowIndex -1 and must not confirm.
@@ -530,7 +530,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub rdo004BRIVIVEL130F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo004BRIVIVEL130F010.CheckedChanged, rdo005BRIVIVEL130F010.CheckedChanged
-        Call log(clsSysMst.logLevel.INFO, "rdo004BRIVIVEL130F010_CheckedChanged", "検索種類変更 Start")
+        Call log(clsSysMst.logLevel.NRM, "rdo004BRIVIVEL130F010_CheckedChanged", "検索種類変更 Start")
 
         Try
             ' Both radio buttons share this handler, and CheckedChanged also fires for the button
@@ -559,7 +559,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub tab001BRIVIVEL130F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tab001BRIVIVEL130F010.Click
-        Call log(clsSysMst.logLevel.INFO, "tab001BRIVIVEL130F010_Click", "検索タブ変更 Start")
+        Call log(clsSysMst.logLevel.NRM, "tab001BRIVIVEL130F010_Click", "検索タブ変更 Start")
         Try
             SetFocus()
         Catch ex As Exception
@@ -576,7 +576,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Function getCAUSE_GRP() As DataTable
-        Call log(clsSysMst.logLevel.DEBUG, "getCAUSE_GRP", "外因分類一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getCAUSE_GRP", "外因分類一覧データ取得 Start")
 
         Dim dt As New DataTable
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -611,7 +611,7 @@ Public Class BRIVIVEL130F010
     End Function
 
     Private Function getCAUSE_GRP_ALL() As DataTable
-        Call log(clsSysMst.logLevel.DEBUG, "getCAUSE_GRP_ALL", "外因分類一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getCAUSE_GRP_ALL", "外因分類一覧データ取得 Start")
 
         Dim table As New DataTable
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -635,7 +635,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Function getCAUSE_LGRP_DIV() As DataTable
-        Call log(clsSysMst.logLevel.DEBUG, "getCAUSE_LGRP_DIV", "分類形態一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getCAUSE_LGRP_DIV", "分類形態一覧データ取得 Start")
 
         Dim table As New DataTable
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -659,7 +659,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Function getCAUSE_4GRP() As DataTable
-        Call log(clsSysMst.logLevel.DEBUG, "getCAUSE_4GRP", "分化度一覧データ取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getCAUSE_4GRP", "分化度一覧データ取得 Start")
 
         Dim table As New DataTable
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -683,7 +683,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Private Sub setSqlPara(ByVal db As clsDB)
-        Call log(clsSysMst.logLevel.DEBUG, "setSqlPara", "SQLパラメータをセットする Start")
+        Call log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Dim postWildcard As String = Nothing
         Dim preWildcard As String = Nothing
@@ -693,7 +693,7 @@ Public Class BRIVIVEL130F010
             'NULLを設定すると検索条件がヒットしないため、該当する場合のパラメータには
             'NULL、又は、空文字を設定してください。
 
-            db.setParamDa("@SEARCH_CD", clsDB.Enum_DB_TYPES.DB_TYPE_VARCHAR)
+            db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)
 
             ' The wildcards depend on the match mode. Example with text "W0": prefix gives "W0%",
             ' suffix gives "%W0", partial gives "%W0%", and exact gives "W0".
@@ -723,7 +723,7 @@ Public Class BRIVIVEL130F010
     End Sub
 
     Private Sub SearchProc()
-        Call log(clsSysMst.logLevel.DEBUG, "SearchProc", "外因分類検索処理 Start")
+        Call log(clsSysMst.logLevel.DBG, "SearchProc", "外因分類検索処理 Start")
 
         Try
             ' If validation fails, nothing is searched and no message is shown from here.
@@ -754,7 +754,7 @@ Public Class BRIVIVEL130F010
     End Sub
 
     Private Sub UpdProc()
-        Call log(clsSysMst.logLevel.DEBUG, "UpdProc", "確定処理 Start")
+        Call log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Dim returnOneRecMTM_CAUSE_GRP As datMTM_CAUSE_GRP_OneRec = Nothing
 
@@ -790,7 +790,7 @@ Public Class BRIVIVEL130F010
     End Sub
 
     Private Sub SetFocus()
-        Call log(clsSysMst.logLevel.DEBUG, "SetFocus", "フォーカス処理 Start")
+        Call log(clsSysMst.logLevel.DBG, "SetFocus", "フォーカス処理 Start")
 
         Try
             Select Case True
@@ -808,7 +808,7 @@ Public Class BRIVIVEL130F010
     End Sub
 
     Private Sub getReturnCAUSE_GRP()
-        Call log(clsSysMst.logLevel.DEBUG, "getReturnCAUSE_GRP", "戻り値用外因分類情報取得 Start")
+        Call log(clsSysMst.logLevel.DBG, "getReturnCAUSE_GRP", "戻り値用外因分類情報取得 Start")
         Dim cliMTM_CAUSE_GRP As clsMTM_CAUSE_GRP = Nothing
         Dim oneRecMTM_CAUSE_GRP As datMTM_CAUSE_GRP_OneRec = Nothing
 
@@ -860,7 +860,7 @@ Public Class BRIVIVEL130F010
     End Sub
 
     Private Sub setGridSortCriteria()
-        Call log(clsSysMst.logLevel.DEBUG, "setGridSortCriteria", "独自ソート条件作成 Start")
+        Call log(clsSysMst.logLevel.DBG, "setGridSortCriteria", "独自ソート条件作成 Start")
 
         Try
             Dim ar As New ArrayList()
@@ -884,7 +884,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Public Overrides Function F7KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             '基底処理をコール
@@ -907,7 +907,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Public Overrides Function F10KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F10KeyProc", "Ｆ１０キー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下 Start")
 
         Try
             '基底処理をコール
@@ -937,7 +937,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Public Overrides Function F12KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             '基底処理をコール
@@ -962,7 +962,7 @@ Public Class BRIVIVEL130F010
     '* 作成日時  :
     '************************************************************************************************
     Public Overrides Function F11KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "F11KeyProc", "Ｆ１１キー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             '基底処理をコール
@@ -988,7 +988,7 @@ Public Class BRIVIVEL130F010
     ''' <returns>判定結果【True:移動/False:処理終了】。</returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        Call log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
             Select Case True

@@ -118,7 +118,7 @@ Partial Public Class BRIVIVEL140F010
     ''' <param name="e">イベントデータ</param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL140F010_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        log(TELREMEX.clsSysMst.logLevel.All, "BRIVIVEL140F010_Load", "手術名検索画面＿初期表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL140F010_Load", "手術名検索画面＿初期表示 Start")
 
         Try
             'ダブルクリックでデータ取得する為の手術コードをキーにした手術レコードを取得し

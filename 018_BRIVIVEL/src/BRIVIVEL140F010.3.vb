@@ -14,7 +14,7 @@ Partial Public Class BRIVIVEL140F010
         ' Sets up the group checkboxes, restores the last search settings, then adjusts the screen
         ' for SearchMode. Shown_Flg is set only when every step succeeds, and FormClosing reads it
         ' to decide whether to save and return a result.
-        Me.log(clsSysMst.logLevel.INFO, "BRIVIVEL140F010_Shown", "手術名検索画面＿初期値表示 Start")
+        Me.log(clsSysMst.logLevel.NRM, "BRIVIVEL140F010_Shown", "手術名検索画面＿初期値表示 Start")
         Try
             ' Each entry pairs a settings key with a control name. FormClosing builds the same
             ' list for saving, so an entry added or removed here must change there too.
@@ -254,7 +254,7 @@ Partial Public Class BRIVIVEL140F010
     Private Sub BRIVIVEL140F010_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Saves settings, hands the result back to OwnerForm, and releases the tables. Close is
         ' cancelled only in non-extraction modes when saving or returning fails.
-        Me.log(clsSysMst.logLevel.INFO, "BRIVIVEL140F010_FormClosing", "手術名検索画面＿終了処理 Start")
+        Me.log(clsSysMst.logLevel.NRM, "BRIVIVEL140F010_FormClosing", "手術名検索画面＿終了処理 Start")
 
         Dim aryEmp As System.Collections.ArrayList = Nothing
         Dim aryTmp As ArrayList = Nothing
@@ -418,7 +418,7 @@ Partial Public Class BRIVIVEL140F010
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn004BRIVIVEL000F010.Click
         ' UpdProc does the confirm work. Finally restores the cursor even when it throws.
-        Me.log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        Me.log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
         Try
             '砂時計表示
             Cursor = Cursors.WaitCursor
@@ -439,7 +439,7 @@ Partial Public Class BRIVIVEL140F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn005BRIVIVEL000F010.Click
-        Me.log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        Me.log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
             '砂時計表示
             Cursor = Cursors.WaitCursor
@@ -460,7 +460,7 @@ Partial Public Class BRIVIVEL140F010
     ''' <remarks></remarks>
     Private Sub btn008BRIVIVEL140F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn008BRIVIVEL140F010.Click
         ' SetFocus(True) runs only when AddProc returns without error.
-        Me.log(clsSysMst.logLevel.INFO, "btn008BRIVIVEL140F010_Click", "追加ボタンクリック Start")
+        Me.log(clsSysMst.logLevel.NRM, "btn008BRIVIVEL140F010_Click", "追加ボタンクリック Start")
         Try
             '砂時計表示
             Cursor = Cursors.WaitCursor
@@ -483,7 +483,7 @@ Partial Public Class BRIVIVEL140F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn006BRIVIVEL140F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn006BRIVIVEL140F010.Click
-        Me.log(clsSysMst.logLevel.INFO, "btn006BRIVIVEL140F010_Click", "印刷ボタンクリック Start")
+        Me.log(clsSysMst.logLevel.NRM, "btn006BRIVIVEL140F010_Click", "印刷ボタンクリック Start")
 
         Try
             ' Printing needs a current cell in dgv051. A grid with no current cell shows message
@@ -512,7 +512,7 @@ Partial Public Class BRIVIVEL140F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL140F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn005BRIVIVEL140F010.Click
-        Me.log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL140F010_Click", "プレビューボタンクリック Start")
+        Me.log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL140F010_Click", "プレビューボタンクリック Start")
 
         Try
             ' Same current-cell check as the print button.

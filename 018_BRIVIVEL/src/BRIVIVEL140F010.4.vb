@@ -1,5 +1,5 @@
 Imports Microsoft.VisualBasic
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 
 Partial Public Class BRIVIVEL140F010
@@ -36,7 +36,7 @@ Partial Public Class BRIVIVEL140F010
 
     'CSV出力ボタンクリック
     Private Sub btn007BRIVIVEL140F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn007BRIVIVEL140F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn007BRIVIVEL140F010_Click", "CSV出力ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn007BRIVIVEL140F010_Click", "CSV出力ボタンクリック Start")
         Dim strFilePath As String
         Dim strFileName As String = Nothing
         Dim strDirName As String = Nothing
@@ -77,7 +77,7 @@ Partial Public Class BRIVIVEL140F010
 
     '検索タブ検索ボタンクリック
     Private Sub btn035BRIVIVEL140F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn035BRIVIVEL140F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn035BRIVIVEL140F010_Click", "検索タブ検索ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn035BRIVIVEL140F010_Click", "検索タブ検索ボタンクリック Start")
         Try
             SearchProc()
         Catch ex As Exception
@@ -87,7 +87,7 @@ Partial Public Class BRIVIVEL140F010
 
     '検索タブ検索種類変更
     Private Sub rdo023BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo023BRIVIVEL140F010.CheckedChanged, rdo024BRIVIVEL140F010.CheckedChanged, rdo025BRIVIVEL140F010.CheckedChanged, rdo026BRIVIVEL140F010.CheckedChanged, rdo027BRIVIVEL140F010.CheckedChanged, rdo028BRIVIVEL140F010.CheckedChanged, rdo029BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "rdo023BRIVIVEL140F010_CheckedChanged", "検索タブ検索種類変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "rdo023BRIVIVEL140F010_CheckedChanged", "検索タブ検索種類変更 Start")
         Try
             ' CheckedChanged fires on the button being unchecked as well as the one being checked.
             ' This guard makes the body run once per change.
@@ -119,7 +119,7 @@ Partial Public Class BRIVIVEL140F010
 
     '分類検索手術名大分類一覧グリッド内容変更
     Private Sub dgv037BRIVIVEL140F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv037BRIVIVEL140F010.SelectionChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv037BRIVIVEL140F010_SelectionChanged", "分類検索手術名大分類一覧グリッド内容変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv037BRIVIVEL140F010_SelectionChanged", "分類検索手術名大分類一覧グリッド内容変更 Start")
         Dim drs As DataRow()
         Try
             If Not (dgv037BRIVIVEL140F010.CurrentRow IsNot Nothing AndAlso dgv037BRIVIVEL140F010.CurrentRow.Index >= 0) Then
@@ -145,7 +145,7 @@ Partial Public Class BRIVIVEL140F010
 
     '分類検索手術名中分類一覧グリッド内容変更
     Private Sub dgv038BRIVIVEL140F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv038BRIVIVEL140F010.SelectionChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv038BRIVIVEL140F010_SelectionChanged", "分類検索手術名中分類一覧グリッド内容変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv038BRIVIVEL140F010_SelectionChanged", "分類検索手術名中分類一覧グリッド内容変更 Start")
         Dim drs As DataRow()
         Try
             lbl053BRIVIVEL140F010.Text = Nothing
@@ -186,7 +186,7 @@ Partial Public Class BRIVIVEL140F010
 
     '複数文字列検索ボタンクリック
     Private Sub btn049BRIVIVEL140F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn049BRIVIVEL140F010.Click
-        log(TELREMEX.clsSysMst.logLevel.Info, "btn049BRIVIVEL140F010_Click", "複数文字列検索ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn049BRIVIVEL140F010_Click", "複数文字列検索ボタンクリック Start")
         Try
             SearchProc1()
         Catch ex As Exception
@@ -196,7 +196,7 @@ Partial Public Class BRIVIVEL140F010
 
     '複数文字列検索タブ検索種類変更
     Private Sub rdo041BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo041BRIVIVEL140F010.CheckedChanged, rdo042BRIVIVEL140F010.CheckedChanged, rdo043BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "rdo041BRIVIVEL140F010_CheckedChanged", "複数文字列検索タブ検索種類変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "rdo041BRIVIVEL140F010_CheckedChanged", "複数文字列検索タブ検索種類変更 Start")
         Try
             If CType(sender, TELREMEX.BT_RadioButton).Checked Then
                 SetFocus(False)
@@ -216,7 +216,7 @@ Partial Public Class BRIVIVEL140F010
 
     '複数文字列検索タブ検索方法変更
     Private Sub rdo047BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo047BRIVIVEL140F010.CheckedChanged, rdo048BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "rdo047BRIVIVEL140F010_CheckedChanged", "複数文字列検索タブ検索方法変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "rdo047BRIVIVEL140F010_CheckedChanged", "複数文字列検索タブ検索方法変更 Start")
         Try
             ' Only the button that became checked resets focus. The TabStop reset below runs for
             ' both events.
@@ -232,7 +232,7 @@ Partial Public Class BRIVIVEL140F010
 
     '検索結果グリッド内容変更
     Private Sub dgv051BRIVIVEL140F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv051BRIVIVEL140F010.SelectionChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv051BRIVIVEL140F010_SelectionChanged", "検索結果グリッド内容変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv051BRIVIVEL140F010_SelectionChanged", "検索結果グリッド内容変更 Start")
         Try
             If Not (dgv051BRIVIVEL140F010.CurrentRow IsNot Nothing AndAlso dgv051BRIVIVEL140F010.CurrentRow.Index >= 0) Then
                 Exit Sub
@@ -258,7 +258,7 @@ Partial Public Class BRIVIVEL140F010
 
     '検索結果グリッドボタンクリック
     Private Sub dgv051BRIVIVEL140F010_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv051BRIVIVEL140F010.CellClick
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv051BRIVIVEL140F010_CellClick", "検索結果グリッドボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv051BRIVIVEL140F010_CellClick", "検索結果グリッドボタンクリック Start")
         Try
             Dim dgv As DataGridView = CType(sender, DataGridView)
             ' RowIndex -1 is the header row. Only clicks on data cells in the management-code
@@ -279,7 +279,7 @@ Partial Public Class BRIVIVEL140F010
 
     '検索結果グリッドダブルクリック
     Private Sub dgv051BRIVIVEL140F010_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv051BRIVIVEL140F010.CellMouseDoubleClick
-        log(TELREMEX.clsSysMst.logLevel.Info, "dgv051BRIVIVEL140F010_CellMouseDoubleClick", "検索結果グリッドダブルクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv051BRIVIVEL140F010_CellMouseDoubleClick", "検索結果グリッドダブルクリック Start")
         Try
             Select Case True
                 ' NORMAL and KANZI_SEARCH open the record for update, and ADDITION opens it for
@@ -301,7 +301,7 @@ Partial Public Class BRIVIVEL140F010
 
     '管理記号標準選択変更
     Private Sub rdo010BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo010BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "rdo010BRIVIVEL140F010_CheckedChanged", "管理記号標準選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "rdo010BRIVIVEL140F010_CheckedChanged", "管理記号標準選択変更 Start")
         Try
             ' Only the newly checked button reloads the list, so a switch between options reloads
             ' it once. The checkbox handlers below reload on both states because either state
@@ -314,7 +314,7 @@ Partial Public Class BRIVIVEL140F010
 
     '管理記号ユーザ作成選択変更
     Private Sub rdo011BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo011BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "rdo011BRIVIVEL140F010_CheckedChanged", "管理記号ユーザ作成選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "rdo011BRIVIVEL140F010_CheckedChanged", "管理記号ユーザ作成選択変更 Start")
         Try
             If CType(sender, TELREMEX.BT_RadioButton).Checked Then ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -324,7 +324,7 @@ Partial Public Class BRIVIVEL140F010
 
     '管理記号すべて選択変更
     Private Sub rdo012BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo012BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "rdo012BRIVIVEL140F010_CheckedChanged", "管理記号すべて選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "rdo012BRIVIVEL140F010_CheckedChanged", "管理記号すべて選択変更 Start")
         Try
             If CType(sender, TELREMEX.BT_RadioButton).Checked Then ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -334,7 +334,7 @@ Partial Public Class BRIVIVEL140F010
 
     '表示分類項目１選択変更
     Private Sub chk014BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk014BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "chk014BRIVIVEL140F010_CheckedChanged", "表示分類項目１選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chk014BRIVIVEL140F010_CheckedChanged", "表示分類項目１選択変更 Start")
         Try
             ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -344,7 +344,7 @@ Partial Public Class BRIVIVEL140F010
 
     '表示分類項目２選択変更
     Private Sub chk015BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk015BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "chk015BRIVIVEL140F010_CheckedChanged", "表示分類項目２選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chk015BRIVIVEL140F010_CheckedChanged", "表示分類項目２選択変更 Start")
         Try
             ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -354,7 +354,7 @@ Partial Public Class BRIVIVEL140F010
 
     '表示分類項目３選択変更
     Private Sub chk016BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk016BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "chk016BRIVIVEL140F010_CheckedChanged", "表示分類項目３選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chk016BRIVIVEL140F010_CheckedChanged", "表示分類項目３選択変更 Start")
         Try
             ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -364,7 +364,7 @@ Partial Public Class BRIVIVEL140F010
 
     '表示分類項目４選択変更
     Private Sub chk017BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk017BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "chk017BRIVIVEL140F010_CheckedChanged", "表示分類項目４選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chk017BRIVIVEL140F010_CheckedChanged", "表示分類項目４選択変更 Start")
         Try
             ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -374,7 +374,7 @@ Partial Public Class BRIVIVEL140F010
 
     '表示分類項目５選択変更
     Private Sub chk018BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk018BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "chk018BRIVIVEL140F010_CheckedChanged", "表示分類項目５選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chk018BRIVIVEL140F010_CheckedChanged", "表示分類項目５選択変更 Start")
         Try
             ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -384,7 +384,7 @@ Partial Public Class BRIVIVEL140F010
 
     '非表示を表示選択変更
     Private Sub chk019BRIVIVEL140F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk019BRIVIVEL140F010.CheckedChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "chk019BRIVIVEL140F010_CheckedChanged", "非表示を表示選択変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chk019BRIVIVEL140F010_CheckedChanged", "非表示を表示選択変更 Start")
         Try
             ChangedDataMTM_OPE_NM()
         Catch ex As Exception
@@ -394,7 +394,7 @@ Partial Public Class BRIVIVEL140F010
 
     '検索タブ変更
     Private Sub tab020BRIVIVEL140F010_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tab020BRIVIVEL140F010.SelectedIndexChanged
-        log(TELREMEX.clsSysMst.logLevel.Info, "tab020BRIVIVEL140F010_SelectedIndexChanged", "検索タブ変更 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "tab020BRIVIVEL140F010_SelectedIndexChanged", "検索タブ変更 Start")
         Try
             SetFocus(False)
         Catch ex As Exception
@@ -408,7 +408,7 @@ Partial Public Class BRIVIVEL140F010
 
     '手術名マスタ一覧データ取得
     Private Function getMTM_OPE_NM() As DataTable
-        log(TELREMEX.clsSysMst.logLevel.Debug, "getMTM_DISEASE", "手術名マスタ一覧データ取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getMTM_DISEASE", "手術名マスタ一覧データ取得 Start")
         Dim dtData As DataTable
         Dim strAfter As String
         Dim strBefore As String

@@ -1,8 +1,8 @@
 Imports TELREMEX
 Imports XCM.Const
 Imports XCM.clsDef
-Imports XCM.clsExcel
-Imports XCM.clsReport
+Imports BRIVIVEL.clsExcel
+Imports BRIVIVEL.clsReport
 Imports System.Math
 
 Partial Public Class BRIVIVEL140F010
@@ -15,7 +15,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function setMTM_OPE_NM() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "setMTM_OPE_NM", "手術名マスタ一覧データ再検索 Start")
+        log(clsSysMst.logLevel.DBG, "setMTM_OPE_NM", "手術名マスタ一覧データ再検索 Start")
 
         Try
             Dim dtMTM_OPE_NM As New DataTable()
@@ -265,7 +265,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function getMTM_OPE_NM_ALL_GE() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_OPE_NM_ALL_GE", "手術名マスタ一覧データ全件取得(性別あり) Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_OPE_NM_ALL_GE", "手術名マスタ一覧データ全件取得(性別あり) Start")
 
         Try
 
@@ -297,7 +297,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function getMTM_OPE_NM_ALL() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_OPE_NM_ALL", "手術名マスタ一覧データ全件取得(性別なし) Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_OPE_NM_ALL", "手術名マスタ一覧データ全件取得(性別なし) Start")
 
         Try
 
@@ -327,7 +327,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function getMTM_OPE_NM_Plurals() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_OPE_NM_Plurals", "手術名マスタ(複数文字列)一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_OPE_NM_Plurals", "手術名マスタ(複数文字列)一覧データ取得 Start")
 
         Try
 
@@ -425,7 +425,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function getMTM_OPE_LGRP() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_OPE_LGRP", "手術名大分類マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_OPE_LGRP", "手術名大分類マスタ一覧データ取得 Start")
 
         Try
 
@@ -454,7 +454,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function getMTM_OPE_MGRP() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_OPE_MGRP", "手術名中分類マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_OPE_MGRP", "手術名中分類マスタ一覧データ取得 Start")
 
         Try
 
@@ -483,7 +483,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Function getMTM_OPE_NM_DIV_DSP_ITM() As DataTable
 
-        log(clsSysMst.logLevel.DEBUG, "getMTM_OPE_NM_DIV_DSP_ITM", "手術名分類表示項目マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getMTM_OPE_NM_DIV_DSP_ITM", "手術名分類表示項目マスタ一覧データ取得 Start")
 
         Try
 
@@ -509,11 +509,11 @@ Inherits BRIVIVEL000F010
 
     '*******************************************************************************
     '*  機能   : SQLパラメータのセットを行う
-    '*  引数   : XCM.clsDB db
+    '*  引数   : TELREMEX.clsDB db
     '*******************************************************************************
     Private Sub setSqlPara(ByVal db As TELREMEX.clsDB)
 
-        log(clsSysMst.logLevel.DEBUG, "setSqlPara1", "全件検索用SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara1", "全件検索用SQLパラメータをセットする Start")
 
         Try
             ' @GENDER_NM is declared with size 5.
@@ -549,7 +549,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub SearchProc()
 
-        log(clsSysMst.logLevel.DEBUG, "SearchProc", "検索タブ検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "検索タブ検索処理 Start")
 
         Try
 
@@ -639,7 +639,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub SearchProc1()
 
-        log(clsSysMst.logLevel.DEBUG, "SearchProc1", "複数文字列検索タブ検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc1", "複数文字列検索タブ検索処理 Start")
 
         Try
 
@@ -703,7 +703,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.DEBUG, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
             '入力チェック
@@ -742,7 +742,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub AddProc()
 
-        log(clsSysMst.logLevel.DEBUG, "AddProc", "追加処理 Start")
+        log(clsSysMst.logLevel.DBG, "AddProc", "追加処理 Start")
 
         Try
             Select Case True
@@ -777,7 +777,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub SetFocus(Optional ByVal pTextSelectAll As Object = False)
 
-        log(clsSysMst.logLevel.DEBUG, "SetFocus", "フォーカス処理 Start")
+        log(clsSysMst.logLevel.DBG, "SetFocus", "フォーカス処理 Start")
 
         Try
             Select Case True
@@ -828,7 +828,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub ChangedDataMTM_OPE_NM()
 
-        log(clsSysMst.logLevel.DEBUG, "ChangedDataMTM_OPE_NM", "データテーブル変更 Start")
+        log(clsSysMst.logLevel.DBG, "ChangedDataMTM_OPE_NM", "データテーブル変更 Start")
 
         Try
             Dim iWheCnt As Int32 = 0
@@ -952,7 +952,7 @@ Inherits BRIVIVEL000F010
     ''' </summary>
     Private Sub getReturnOPE_NM()
 
-        log(clsSysMst.logLevel.DEBUG, "getReturnDISEASE", "戻り値用手術名マスタ情報取得 Start")
+        log(clsSysMst.logLevel.DBG, "getReturnDISEASE", "戻り値用手術名マスタ情報取得 Start")
 
         Dim clsMTM_OPE_NM As clsMTM_OPE_NM = Nothing
 

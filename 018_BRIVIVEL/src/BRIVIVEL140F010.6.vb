@@ -49,7 +49,7 @@ Partial Public Class BRIVIVEL140F010
     '	備考：　
     '*************************************************************************************
     Private Sub AddReturnOPE_NM()
-        Call log(clsSysMst.logLevel.INFO, "AddReturnDISEASE", "戻り値用手術名マスタ情報追加 Start")
+        Call log(clsSysMst.logLevel.NRM, "AddReturnDISEASE", "戻り値用手術名マスタ情報追加 Start")
 
         Dim wTblOPE_NM As clsMTM_OPE_NM = Nothing
         Dim wDatCol As DataGridViewColumn
@@ -105,7 +105,7 @@ Partial Public Class BRIVIVEL140F010
     '	備考：　
     '*************************************************************************************
     Private Function ChkPrintCondition() As Boolean
-        Call log(clsSysMst.logLevel.INFO, "ChkPrintCondition", "出力条件のチェック")
+        Call log(clsSysMst.logLevel.NRM, "ChkPrintCondition", "出力条件のチェック")
 
         Dim rtn As Boolean = False
 
@@ -146,7 +146,7 @@ Partial Public Class BRIVIVEL140F010
                           , ByVal pFileNm As String _
                           , ByVal dtCsvData As DataTable) As Boolean
 
-        Call log(clsSysMst.logLevel.INFO, "PutCSV", "CSV出力")
+        Call log(clsSysMst.logLevel.NRM, "PutCSV", "CSV出力")
 
         Dim ret As Boolean = False
 
@@ -243,7 +243,7 @@ PutCSV_END:
     '	機能：　
     '*************************************************************************************
     Private Sub SetDetailToArray(ByVal pDataRow As DataRow, ByRef pArData As ArrayList)
-        Call log(clsSysMst.logLevel.INFO, "SetDetailToArray", "明細を配列に設定")
+        Call log(clsSysMst.logLevel.NRM, "SetDetailToArray", "明細を配列に設定")
 
         Try
             With pDataRow
@@ -271,7 +271,7 @@ PutCSV_END:
     '	機能：　
     '*************************************************************************************
     Private Function ConvComma(ByVal pPrevString As String) As String
-        Call log(clsSysMst.logLevel.INFO, "ConvComma", "カンマをアンダーバーに変更")
+        Call log(clsSysMst.logLevel.NRM, "ConvComma", "カンマをアンダーバーに変更")
 
         Dim ret As String = String.Empty
 
@@ -312,7 +312,7 @@ PutCSV_END:
         ' not run.
         If btn008BRIVIVEL140F010.Visible = False Then Return F3KeyProc
 
-        Call log(clsSysMst.logLevel.DBG2, "F3KeyProc", "Ｆ３キー押下 Start")
+        Call log(clsSysMst.logLevel.DBG, "F3KeyProc", "Ｆ３キー押下 Start")
 
         Try
             MyBase.F3KeyProc()
@@ -340,7 +340,7 @@ PutCSV_END:
         ' F7 depends on the update button of the base form, not on a control of this form.
         If btn004BRIVIVEL000F010.Visible = False Then Return F7KeyProc
 
-        Call log(clsSysMst.logLevel.DBG2, "F7KeyProc", "Ｆ７キー押下 Start")
+        Call log(clsSysMst.logLevel.DBG, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             MyBase.F7KeyProc()
@@ -364,7 +364,7 @@ PutCSV_END:
     '*************************************************************************************
     Public Overrides Function F10KeyProc() As Boolean
         F10KeyProc = False
-        Call log(clsSysMst.logLevel.DBG2, "F10KeyProc", "Ｆ１０キー押下 Start")
+        Call log(clsSysMst.logLevel.DBG, "F10KeyProc", "Ｆ１０キー押下 Start")
 
         Try
             MyBase.F10KeyProc()
@@ -398,7 +398,7 @@ PutCSV_END:
     '	機能
     '*************************************************************************************
     Public Overrides Function F12KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.DBG2, "F12KeyProc", "Ｆ１２キー押下 Start")
+        Call log(clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             MyBase.F12KeyProc()
@@ -424,7 +424,7 @@ PutCSV_END:
     '	機能
     '*************************************************************************************
     Public Overrides Function F11KeyProc() As Boolean
-        Call log(clsSysMst.logLevel.DBG2, "F11KeyProc", "Ｆ１１キー押下 Start")
+        Call log(clsSysMst.logLevel.DBG, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             MyBase.F11KeyProc()
@@ -458,7 +458,7 @@ PutCSV_END:
     '	機能	Enterキー押下時のフォーカス移動を行う
     '*************************************************************************************
     Public Overrides Function EnterProc() As Boolean
-        Call log(clsSysMst.logLevel.DBG2, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        Call log(clsSysMst.logLevel.DBG, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
             Select Case True

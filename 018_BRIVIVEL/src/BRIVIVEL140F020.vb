@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Read-only view of one MTM_OPE_NM record, chosen by management division and number, with up to
@@ -90,7 +90,7 @@ Public Class BRIVIVEL140F020
 
         ' Both tables are loaded here and read in Shown, so Shown depends on this handler having
         ' completed.
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL140F020_Load", "手術名検索画面＿初期表示 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL140F020_Load", "手術名検索画面＿初期表示 Start")
 
         'エラーハンドリング
         Try
@@ -154,7 +154,7 @@ Public Class BRIVIVEL140F020
     '***************************************************************
     Private Sub BRIVIVEL140F020_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL140F020_Shown", "手術名マスタ参照画面＿初期値表示 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL140F020_Shown", "手術名マスタ参照画面＿初期値表示 Start")
 
         'エラーハンドリング
         Try
@@ -302,7 +302,7 @@ Public Class BRIVIVEL140F020
     '***************************************************************
     Private Sub BRIVIVEL140F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(clsSysMst.logLevel.DEBUG, "BRIVIVEL140F020_FormClosing", "手術名マスタ参照画面＿終了処理 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL140F020_FormClosing", "手術名マスタ参照画面＿終了処理 Start")
 
         ' The Finally clears both table fields even if Dispose or backForm throws, so no disposed
         ' table stays reachable.
@@ -361,7 +361,7 @@ Public Class BRIVIVEL140F020
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
         ' Closing goes through EndProc, the same path as F12 and as the error handlers.
-        log(clsSysMst.logLevel.DEBUG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
 
         Try
             ' The close button is set in the designer not to cause validation, so this path closes
@@ -386,7 +386,7 @@ Public Class BRIVIVEL140F020
 
         ' Preview passes False and print passes True as the last argument. Both hand only the two
         ' keys to the report class, not the tables loaded by this form.
-        log(clsSysMst.logLevel.DEBUG, "btn001BRIVIVEL140F020_Click", "プレビューボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn001BRIVIVEL140F020_Click", "プレビューボタンクリック Start")
 
         'エラーハンドリング
         Try
@@ -418,7 +418,7 @@ Public Class BRIVIVEL140F020
     ''' <remarks></remarks>
     Private Sub btn002BRIVIVEL140F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn002BRIVIVEL140F020.Click
 
-        log(clsSysMst.logLevel.DEBUG, "btn002BRIVIVEL140F020_Click", "印刷ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn002BRIVIVEL140F020_Click", "印刷ボタンクリック Start")
 
         'エラーハンドリング
         Try
@@ -461,7 +461,7 @@ Public Class BRIVIVEL140F020
     '***************************************************************
     Private Function getDataMTM_OPE_NM() As DataTable
 
-        log(clsSysMst.logLevel.TRACE, "getDataMTM_OPE_NM", "手術名マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getDataMTM_OPE_NM", "手術名マスタ一覧データ取得 Start")
 
         Try
 
@@ -511,7 +511,7 @@ Public Class BRIVIVEL140F020
     '***************************************************************
     Private Sub setSqlPara(ByVal db As clsDB)
 
-        log(clsSysMst.logLevel.TRACE, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Try
 
@@ -553,7 +553,7 @@ Public Class BRIVIVEL140F020
     '***************************************************************
     Private Function getDataMTM_OPE_NM_DIV_DSP_ITM() As DataTable
 
-        log(clsSysMst.logLevel.TRACE, "getDataMTM_OPE_NM_DIV_DSP_ITM", "手術名分類表示項目マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getDataMTM_OPE_NM_DIV_DSP_ITM", "手術名分類表示項目マスタ一覧データ取得 Start")
 
         Try
 
@@ -595,7 +595,7 @@ Public Class BRIVIVEL140F020
     '***************************************************************
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
 

@@ -1,8 +1,8 @@
 Imports TELREMEX
-Imports XCM.clsDB
-Imports XCM.clsSysMst
-Imports XCM.clsReportFunc
-Imports XCM.clsConst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
+Imports BRIVIVEL.clsReportFunc
+Imports TELREMEX.clsConst
 Imports XCM.ExceptionBox
 Imports BRIVIVEL.SharedClass
 
@@ -92,7 +92,7 @@ Public Class BRIVIVEL140R010
     ''' when printing fails.
     ''' </summary>
     Public Function Prn_OPE_NM_search(da As DataGridView, pValuePrint As Boolean) As Boolean
-        pFrm.log(clsSysMst.logLevel.TRACE, "Prn_OPE_NM_search", "印刷・プレビュー処理（手術名等検索） START")
+        pFrm.log(clsSysMst.logLevel.DBG, "Prn_OPE_NM_search", "印刷・プレビュー処理（手術名等検索） START")
 
         Dim clsXTM_PRINTSETTING_ACCESS As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim pTargetDataRowRec As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -190,7 +190,7 @@ Public Class BRIVIVEL140R010
     ''' ヘッダーデータ取得処理
     ''' </summary>
     Private Function getHeaderData() As datHeader
-        logEx(clsSysMst.logLevel.TRACE, "BRIVIVEL", Me.GetType().Name, _
+        logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType().Name, _
               "getHeaderData", "手術名等検索", _
               "手術マスタ（Report）", _
               "ヘッダーデータ取得 START")
@@ -220,7 +220,7 @@ Public Class BRIVIVEL140R010
     ''' </summary>
     ''' <param name="db">clsDB型 データベース操作クラス</param>
     Private Sub setParm(db As clsDB, pRow As DataRow)
-        logEx(clsSysMst.logLevel.TRACE, "BRIVIVEL", Me.GetType().Name, _
+        logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType().Name, _
         "setParm", LEDGERSHEET_TITLE, _
         "手術マスタ（Report）", _
         "MDB登録パラメータセット START")

@@ -1,8 +1,8 @@
 Imports TELREMEX
-Imports XCM.clsDB
-Imports XCM.clsSysMst
-Imports XCM.clsReportFunc
-Imports XCM.clsConst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsSysMst
+Imports BRIVIVEL.clsReportFunc
+Imports TELREMEX.clsConst
 Imports XCM.ExceptionBox
 Imports BRIVIVEL.SharedClass
 
@@ -46,7 +46,7 @@ Public Class BRIVIVEL140R020
     ''' the lookup succeeds.
     ''' </summary>
     Public Function Prn_OPE_NM_details(ByVal pMng_Div As String, pMng_No As Integer, pValuePrint As Boolean) As Boolean
-        pFrm.log(clsSysMst.logLevel.TRACE, "Prn_DISEASE_details", "印刷・プレビュー処理（手術名マスタ詳細） START")
+        pFrm.log(clsSysMst.logLevel.DBG, "Prn_DISEASE_details", "印刷・プレビュー処理（手術名マスタ詳細） START")
 
         Dim clsXTM_PRINTSETTING_ACCESS As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim pTargetDataRowRec As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
@@ -102,7 +102,7 @@ Public Class BRIVIVEL140R020
     ''' ヘッダーデータ取得処理
     ''' </summary>
     Private Function getHeaderData(MNG_DIV As String, MNG_NO As Integer) As datHeader
-        logEx(clsSysMst.logLevel.TRACE, "BRIVIVEL", Me.GetType().Name, _
+        logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType().Name, _
               "getHeaderData", "手術名マスタ参照", _
               "手術名マスタ詳細（Report）", _
               "ヘッダーデータ取得 START")

@@ -9,7 +9,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL160F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.Enum_INFO, "BRIVIVEL160F010_Load", "フォームが開く時のイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL160F010_Load", "フォームが開く時のイベント")
         Try
             '-- インスタンス ---------------------------------------------------------------------------
             pRetData = New List(Of clsOUT_Inspect)
@@ -312,7 +312,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL160F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.Enum_INFO, "BRIVIVEL160F010_Shown", "フォームが開いた時のイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL160F010_Shown", "フォームが開いた時のイベント")
         Try
 
             '-- 最終画面項目値の設定
@@ -361,7 +361,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL160F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.Enum_INFO, "BRIVIVEL160F010_FormClosing", "フォームが閉じる時のイベント")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL160F010_FormClosing", "フォームが閉じる時のイベント")
 
         Try
             Try
@@ -532,7 +532,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn001BRIVIVEL160F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Enum_INFO, "btn001BRIVIVEL160F010_Click", "前へボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn001BRIVIVEL160F010_Click", "前へボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -591,7 +591,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn002BRIVIVEL160F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn002BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Enum_INFO, "btn002BRIVIVEL160F010_Click", "後ろへボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn002BRIVIVEL160F010_Click", "後ろへボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -648,7 +648,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.Enum_INFO, "btn005BRIVIVEL000F010_Click", "終了ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "終了ボタンクリックイベント")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -674,7 +674,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn031BRIVIVEL160F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn031BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Enum_INFO, "btn031BRIVIVEL160F010_Click", "作成者ボタンクリックイベント")
+        log(clsSysMst.logLevel.NRM, "btn031BRIVIVEL160F010_Click", "作成者ボタンクリックイベント")
         Try
             Me.Cursor = Cursors.WaitCursor
 

@@ -13,7 +13,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn038BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn038BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn038BRIVIVEL160F010_Click", "代表医師ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn038BRIVIVEL160F010_Click", "代表医師ボタンクリックイベント")
 
         Try
             'カーソルを待機中にする
@@ -36,7 +36,7 @@ Partial Public Class BRIVIVEL160F010
                 Dim intResult As Integer = 0
 
                 Using o_clsDB As New clsDB(clsSysMst.ctlConfigData, False)
-                    o_clsDB.ctlTran(clsDB.Enum_ctlTran.A0_START, False)
+                    o_clsDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                     intResult = updMainDoctor(o_clsDB)
 
@@ -46,7 +46,7 @@ Partial Public Class BRIVIVEL160F010
                     If intResult = 1 Then
                         'データ存在チェック(データなし)
                         If o_clsDB.statTran = True Then
-                            o_clsDB.ctlTran(clsDB.Enum_ctlTran.C2_ROLLBACK, False)
+                            o_clsDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Call showMsg("E0015", C_MSG_DOCTOR_DIV_NOTFOUND, Nothing)
                         ' Exit Sub still disposes o_clsDB and runs the Finally block, so the
@@ -55,25 +55,25 @@ Partial Public Class BRIVIVEL160F010
                     ElseIf intResult = 2 Then
                         'データ存在チェック(データなし)
                         If o_clsDB.statTran = True Then
-                            o_clsDB.ctlTran(clsDB.Enum_ctlTran.C2_ROLLBACK, False)
+                            o_clsDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Call showMsg("E0015", C_MSG_CH_NOTFOUND, Nothing)
                         Exit Sub
                     ElseIf intResult = 3 Then
                         'データ存在チェック(データなし)
                         If o_clsDB.statTran = True Then
-                            o_clsDB.ctlTran(clsDB.Enum_ctlTran.C2_ROLLBACK, False)
+                            o_clsDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Call showMsg("E0015", C_MSG_HSP_NOTFOUND, Nothing)
                         Exit Sub
                     ElseIf intResult = 9 Then
                         'データ存在チェック(データなし)
                         If o_clsDB.statTran = True Then
-                            o_clsDB.ctlTran(clsDB.Enum_ctlTran.C2_ROLLBACK, False)
+                            o_clsDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Exit Sub
                     Else
-                        o_clsDB.ctlTran(clsDB.Enum_ctlTran.B1_COMMIT, False)
+                        o_clsDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         btn038BRIVIVEL160F010.Text = "代表医師より"
                     End If
@@ -109,7 +109,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn037BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn037BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn037BRIVIVEL160F010_Click", "サマリ作成者コード前回よりコピーイベント")
+        log(clsSysMst.logLevel.DBG, "btn037BRIVIVEL160F010_Click", "サマリ作成者コード前回よりコピーイベント")
         Try
             ' With no previous author recorded, the button does nothing and shows no message.
             If Not String.IsNullOrEmpty(pstrPrevDoctor) Then
@@ -131,7 +131,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dte040BRIVIVEL160F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dte040BRIVIVEL160F010.Validated
-        log(clsSysMst.logLevel.Trace, "dte040BRIVIVEL160F010_Validated", "監査１日付検証時イベント")
+        log(clsSysMst.logLevel.DBG, "dte040BRIVIVEL160F010_Validated", "監査１日付検証時イベント")
         Try
             ' Validated runs only after the date has passed validation, so setInspect1Combo sees
             ' the accepted value. Rounds 2 and 3 below follow the same pattern.
@@ -148,7 +148,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dte042BRIVIVEL160F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dte042BRIVIVEL160F010.Validated
-        log(clsSysMst.logLevel.Trace, "dte042BRIVIVEL160F010_Validated", "監査２日付検証時イベント")
+        log(clsSysMst.logLevel.DBG, "dte042BRIVIVEL160F010_Validated", "監査２日付検証時イベント")
         Try
             Call setInspect2Combo()
         Catch ex As Exception
@@ -163,7 +163,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dte044BRIVIVEL160F010_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dte044BRIVIVEL160F010.Validated
-        log(clsSysMst.logLevel.Trace, "dte044BRIVIVEL160F010_Validated", "監査３日付検証時イベント")
+        log(clsSysMst.logLevel.DBG, "dte044BRIVIVEL160F010_Validated", "監査３日付検証時イベント")
         Try
             Call setInspect3Combo()
         Catch ex As Exception
@@ -183,7 +183,7 @@ Partial Public Class BRIVIVEL160F010
         ' CanFocus is false while the box is hidden or disabled, so only changes on a reachable
         ' box are traced. The date logic below runs either way.
         If chk045BRIVIVEL160F010.CanFocus Then
-            log(clsSysMst.logLevel.Trace, "chk045BRIVIVEL160F010_CheckedChanged", "完了チェックボックス変更イベント")
+            log(clsSysMst.logLevel.DBG, "chk045BRIVIVEL160F010_CheckedChanged", "完了チェックボックス変更イベント")
         End If
 
         Try
@@ -217,7 +217,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn047BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn047BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn047BRIVIVEL160F010_Click", "監査人ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn047BRIVIVEL160F010_Click", "監査人ボタンクリックイベント")
         Try
             'カーソルを待機中にする
             Cursor = Cursors.WaitCursor
@@ -252,7 +252,7 @@ Partial Public Class BRIVIVEL160F010
                 btn410BRIVIVEL160F010.Click, btn421BRIVIVEL160F010.Click, btn432BRIVIVEL160F010.Click, btn443BRIVIVEL160F010.Click, btn454BRIVIVEL160F010.Click, _
                 btn465BRIVIVEL160F010.Click, btn476BRIVIVEL160F010.Click, btn487BRIVIVEL160F010.Click, btn498BRIVIVEL160F010.Click, btn509BRIVIVEL160F010.Click, _
                 btn520BRIVIVEL160F010.Click, btn531BRIVIVEL160F010.Click, btn542BRIVIVEL160F010.Click, btn553BRIVIVEL160F010.Click, btn564BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, sender.name & "_Click", "医師ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, sender.name & "_Click", "医師ボタンクリックイベント")
         Try
             'カーソルを待機中にする
             Cursor = Cursors.WaitCursor
@@ -320,7 +320,7 @@ Partial Public Class BRIVIVEL160F010
                 cmb549BRIVIVEL160F010.TextChanged, cmb551BRIVIVEL160F010.TextChanged, cmb558BRIVIVEL160F010.TextChanged, cmb560BRIVIVEL160F010.TextChanged, cmb562BRIVIVEL160F010.TextChanged
         ' As with the completion box, only changes on a combo that can take focus are traced.
         If DirectCast(sender, BT_MultiComboBox).CanFocus Then
-            log(clsSysMst.logLevel.Trace, sender.name & "_TextChanged", "監査チェックテキスト変更イベント")
+            log(clsSysMst.logLevel.DBG, sender.name & "_TextChanged", "監査チェックテキスト変更イベント")
         End If
 
         Try
@@ -358,7 +358,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn060BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn060BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn060BRIVIVEL160F010_Click", "○１＿１ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn060BRIVIVEL160F010_Click", "○１＿１ボタンクリックイベント")
         Try
             ' btn060 and btn318 both run the same setCheckOn.
             Call setCheckOn()
@@ -374,7 +374,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn062BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn062BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn062BRIVIVEL160F010_Click", "コピー１＿２ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn062BRIVIVEL160F010_Click", "コピー１＿２ボタンクリックイベント")
         Try
             ' btn062 and btn320 share setCopy2, and btn064 and btn322 share setCopy3.
             Call setCopy2()
@@ -390,7 +390,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn064BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn064BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn064BRIVIVEL160F010_Click", "コピー１＿３ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn064BRIVIVEL160F010_Click", "コピー１＿３ボタンクリックイベント")
         Try
             Call setCopy3()
         Catch ex As Exception
@@ -405,7 +405,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn318BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn318BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn318BRIVIVEL160F010_Click", "○２＿１ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn318BRIVIVEL160F010_Click", "○２＿１ボタンクリックイベント")
         Try
             Call setCheckOn()
         Catch ex As Exception
@@ -420,7 +420,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn320BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn320BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn320BRIVIVEL160F010_Click", "コピー２＿２ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn320BRIVIVEL160F010_Click", "コピー２＿２ボタンクリックイベント")
         Try
             Call setCopy2()
         Catch ex As Exception
@@ -435,7 +435,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn322BRIVIVEL160F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn322BRIVIVEL160F010.Click
-        log(clsSysMst.logLevel.Trace, "btn322BRIVIVEL160F010_Click", "コピー２＿３ボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn322BRIVIVEL160F010_Click", "コピー２＿３ボタンクリックイベント")
         Try
             Call setCopy3()
         Catch ex As Exception
@@ -452,7 +452,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.Trace, "btn004BRIVIVEL000F010_Click", "元に戻すボタンクリックイベント")
+        log(clsSysMst.logLevel.DBG, "btn004BRIVIVEL000F010_Click", "元に戻すボタンクリックイベント")
         Try
             ' Undo re-runs setInspectData. The button is hidden in read-only mode.
             Call setInspectData()
@@ -464,7 +464,7 @@ Partial Public Class BRIVIVEL160F010
 
 #Region "コントロールセットアップ"
     Private Sub setControlsStyle()
-        log(clsSysMst.logLevel.Debug, "SetControlsStyle", "コントロールスタイル設定処理")
+        log(clsSysMst.logLevel.DBG, "SetControlsStyle", "コントロールスタイル設定処理")
 
         Try
             For i As Integer = 0 To tab050BRIVIVEL160F010.TabCount - 1
@@ -656,7 +656,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <returns>TRUE:表示,FALSE:非表示</returns>
     ''' <remarks></remarks>
     Private Function chkVisible(ByVal eCT As Enum_ControlType, ByVal iIdx As Integer) As Boolean
-        log(clsSysMst.logLevel.Debug, "chkVisible", "監査マスタより表示判定処理")
+        log(clsSysMst.logLevel.DBG, "chkVisible", "監査マスタより表示判定処理")
 
         Try
             ' An index past the last row of pdtMTM_Inspect, or a missing table, hides every
@@ -729,7 +729,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setMoveButton()
-        log(clsSysMst.logLevel.Debug, "setMoveButton", "移動ボタン制御処理")
+        log(clsSysMst.logLevel.DBG, "setMoveButton", "移動ボタン制御処理")
 
         Try
             ' A single record, or none loaded, disables both move buttons. Otherwise btn001 is

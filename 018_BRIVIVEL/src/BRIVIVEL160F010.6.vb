@@ -1,7 +1,7 @@
-Imports XCM.clsCom
-Imports XCM.clsConst
-Imports XCM.clsSysMst
-Imports XCM.clsDB
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsDB
 
 Imports System.Data.SqlClient
 
@@ -27,7 +27,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>画面データ設定処理</summary>
     Private Function setAllData() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "setAllData", "画面データ設定処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setAllData", "画面データ設定処理")
 
         Try
             '============================================================================================
@@ -237,7 +237,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査情報データ設定処理</summary>
     Private Sub setInspectData()
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "setInspectData", "監査情報データ設定")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setInspectData", "監査情報データ設定")
         Try
 
             Me.cmb019BRIVIVEL160F010.Text = Nothing                         '場所
@@ -349,7 +349,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査タブマスタ取得処理</summary>
     Private Function getInspect_Tab() As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "getInspect_Tab", "監査タブマスタ取得処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getInspect_Tab", "監査タブマスタ取得処理")
 
         Try
             ' The return value is a new table filled by the query. An empty master gives an empty
@@ -385,7 +385,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>患者情報取得処理</summary>
     Private Function getPatientInfo() As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "getPatientInfo", "患者情報取得処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getPatientInfo", "患者情報取得処理")
 
         Try
 
@@ -458,7 +458,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査情報取得処理</summary>
     Private Function getInspectInfo(ByVal db As TELREMEX.clsDB) As DataTable
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "getInspectInfo", "監査情報取得処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getInspectInfo", "監査情報取得処理")
 
         Try
 
@@ -538,7 +538,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査情報登録処理</summary>
     Private Function addInspect(ByVal db As TELREMEX.clsDB) As Integer
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "addInspect", "監査情報登録処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "addInspect", "監査情報登録処理")
 
         Try
 
@@ -602,7 +602,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査情報削除処理</summary>
     Private Function delInspect(ByVal db As TELREMEX.clsDB) As Integer
 
-        log(TELREMEX.clsSysMst.logLevel.DetailLog, "delInspect", "監査情報削除処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "delInspect", "監査情報削除処理")
 
         Try
 

@@ -52,7 +52,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <returns>更新結果</returns>
     Private Function updInspect(ByVal db As TELREMEX.clsDB) As Integer
 
-        log(TELREMEX.clsSysMst.logLevel.Debug, "updInspect", "監査情報更新")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "updInspect", "監査情報更新")
 
         Try
             ' Holds 0 until the update runs; an exception before then is rethrown, not returned as
@@ -240,19 +240,19 @@ Partial Public Class BRIVIVEL160F010
 
                 ' Patient number, hospitalization history number and charge number together select
                 ' the row to update.
-                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_DbType.VarChar)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pstrPatient_No)
-                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_DbType.Int)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' Integer keys are passed as text, as setVal takes strings.
                 .setVal("@HSP_HISTORY_NO", piHsp_History_No.ToString)
-                .setParam("@CH_NO", TELREMEX.clsDB.Enum_DbType.Int)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", piCh_No.ToString)
-                .setParam("@INSPECT1_DT", TELREMEX.clsDB.Enum_DbType.Date)
+                .setParam("@INSPECT1_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Audit dates are sent as the date controls' text.
                 .setVal("@INSPECT1_DT", Me.dte040BRIVIVEL160F010.Text)
-                .setParam("@INSPECT2_DT", TELREMEX.clsDB.Enum_DbType.Date)
+                .setParam("@INSPECT2_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@INSPECT2_DT", Me.dte042BRIVIVEL160F010.Text)
-                .setParam("@INSPECT3_DT", TELREMEX.clsDB.Enum_DbType.Date)
+                .setParam("@INSPECT3_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@INSPECT3_DT", Me.dte044BRIVIVEL160F010.Text)
 
                 '監査１～３
@@ -272,33 +272,33 @@ Partial Public Class BRIVIVEL160F010
                     If ctrl.Length > 0 Then
                         ' Format(cnt, "000") pads to three digits, e.g. 7 becomes "007", matching
                         ' the column names in the SQL.
-                        .setParam(String.Format(C_ITM_INSPECT1, Format(cnt, "000")), TELREMEX.clsDB.Enum_DbType.VarChar)
+                        .setParam(String.Format(C_ITM_INSPECT1, Format(cnt, "000")), TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal(String.Format(C_ITM_INSPECT1, Format(cnt, "000")), ctrl(0).Text)
                     End If
                     '監査２項目
                     ctrl = Controls.Find(C_INSPECT2(idx), True)
                     If ctrl.Length > 0 Then
-                        .setParam(String.Format(C_ITM_INSPECT2, Format(cnt, "000")), TELREMEX.clsDB.Enum_DbType.VarChar)
+                        .setParam(String.Format(C_ITM_INSPECT2, Format(cnt, "000")), TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal(String.Format(C_ITM_INSPECT2, Format(cnt, "000")), ctrl(0).Text)
                     End If
                     '監査３項目
                     ctrl = Controls.Find(C_INSPECT3(idx), True)
                     If ctrl.Length > 0 Then
-                        .setParam(String.Format(C_ITM_INSPECT3, Format(cnt, "000")), TELREMEX.clsDB.Enum_DbType.VarChar)
+                        .setParam(String.Format(C_ITM_INSPECT3, Format(cnt, "000")), TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal(String.Format(C_ITM_INSPECT3, Format(cnt, "000")), ctrl(0).Text)
                     End If
                     '医師コード
                     ctrl = Controls.Find(C_DOCTOR(idx), True)
                     If ctrl.Length > 0 Then
-                        .setParam(String.Format(C_ITM_DOCTOR, Format(cnt, "000")), TELREMEX.clsDB.Enum_DbType.VarChar)
+                        .setParam(String.Format(C_ITM_DOCTOR, Format(cnt, "000")), TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal(String.Format(C_ITM_DOCTOR, Format(cnt, "000")), ctrl(0).Text)
                     End If
                 Next
 
-                .setParam("@AUDITOR_CD", TELREMEX.clsDB.Enum_DbType.VarChar)
+                .setParam("@AUDITOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' The auditor code is taken from the combo box text.
                 .setVal("@AUDITOR_CD", Me.cmb048BRIVIVEL160F010.Text)
-                .setParam("@FINISHING_FLG", TELREMEX.clsDB.Enum_DbType.Int)
+                .setParam("@FINISHING_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' A checked box is stored as -1, the integer value of True in VB, and unchecked as
                 ' C_FLS_S; the same pair is copied into pdatOutIns below and the two must stay in
                 ' step.
@@ -307,11 +307,11 @@ Partial Public Class BRIVIVEL160F010
                 Else
                     .setVal("@FINISHING_FLG", clsConst.C_FLS_S)
                 End If
-                .setParam("@INSPECT_FINISHING_DT", TELREMEX.clsDB.Enum_DbType.Date)
+                .setParam("@INSPECT_FINISHING_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@INSPECT_FINISHING_DT", Me.dte046BRIVIVEL160F010.Text)
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_DbType.VarChar)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", _userID)
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_DbType.Date)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Uses the local machine's clock, not the database server's.
                 .setVal("@LASTUPD_DT", Now())
 
@@ -351,7 +351,7 @@ Partial Public Class BRIVIVEL160F010
             ByVal enumLendItem_Cd As TELREMEX.clsConst.Enum_Lenditem _
                                         ) As datLENDITM_INFO
 
-        log(TELREMEX.clsSysMst.logLevel.Debug, "getLendItm_Info_Rec", "貸出物情報レコード取得処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "getLendItm_Info_Rec", "貸出物情報レコード取得処理")
 
         Try
             ' Linear search; the first matching record wins if codes repeat.
@@ -376,7 +376,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査１チェックオン処理</summary>
     Private Sub setCheckOn()
 
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setCheckOn", "監査１チェックオン処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setCheckOn", "監査１チェックオン処理")
 
         Try
             For idx As Integer = C_INSPECT1.GetLowerBound(0) To C_INSPECT1.GetUpperBound(0)
@@ -411,7 +411,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査２コピー処理</summary>
     Private Sub setCopy2()
 
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setCopy2", "監査２コピー処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setCopy2", "監査２コピー処理")
 
         Try
             For idx As Integer = C_INSPECT2.GetLowerBound(0) To C_INSPECT2.GetUpperBound(0)
@@ -446,7 +446,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>監査３コピー処理</summary>
     Private Sub setCopy3()
 
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setCopy3", "監査３コピー処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setCopy3", "監査３コピー処理")
 
         Try
             For idx As Integer = C_INSPECT3.GetLowerBound(0) To C_INSPECT2.GetUpperBound(0)
@@ -479,7 +479,7 @@ Partial Public Class BRIVIVEL160F010
 
     ''' <summary>先頭コントロールにフォーカス設定</summary>
     Private Sub setFocusToTop()
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setFocusToTop", "先頭コントロールにフォーカス設定")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setFocusToTop", "先頭コントロールにフォーカス設定")
 
         Try
 
@@ -511,7 +511,7 @@ Partial Public Class BRIVIVEL160F010
 
     ''' <summary>監査１コンボボックス設定</summary>
     Private Sub setInspect1Combo()
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setInspect1Combo", "監査１コンボボックス設定")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setInspect1Combo", "監査１コンボボックス設定")
 
         Try
 
@@ -538,7 +538,7 @@ Partial Public Class BRIVIVEL160F010
 
     ''' <summary>監査２コンボボックス設定</summary>
     Private Sub setInspect2Combo()
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setInspect2Combo", "監査２コンボボックス設定")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setInspect2Combo", "監査２コンボボックス設定")
 
         Try
 
@@ -573,7 +573,7 @@ Partial Public Class BRIVIVEL160F010
 
     ''' <summary>監査３コンボボックス設定</summary>
     Private Sub setInspect3Combo()
-        log(TELREMEX.clsSysMst.logLevel.Debug, "setInspect3Combo", "監査３コンボボックス設定")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "setInspect3Combo", "監査３コンボボックス設定")
 
         Try
 
@@ -608,7 +608,7 @@ Partial Public Class BRIVIVEL160F010
 
     ''' <summary>終了処理</summary>
     Private Function UpdateProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Debug, "UpdateProc", "終了処理")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "UpdateProc", "終了処理")
 
         Try
 
@@ -649,7 +649,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <returns>処理結果 True:正常 False:異常</returns>
     Public Overrides Function F8KeyProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "F8KeyProc", "Ｆ８キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F8KeyProc", "Ｆ８キー押下処理 Start")
 
         Try
 
@@ -665,7 +665,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>Ｆ１０キー押下処理</summary>
     ''' <returns>処理結果 True:正常 False:異常</returns>
     Public Overrides Function F10KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Info, "F10KeyProc", "Ｆ１０キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下処理 Start")
 
         Try
             With Me.tab050BRIVIVEL160F010
@@ -688,7 +688,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>Ｆ１２キー押下処理</summary>
     ''' <returns>処理結果 True:正常 False:異常</returns>
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.Info, "F12KeyProc", "Ｆ１２キー押下処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 Start")
 
         Try
 
@@ -712,7 +712,7 @@ Partial Public Class BRIVIVEL160F010
     ''' <summary>職員検索処理（F1）</summary>
     Public Overrides Function StaffFormProc() As Boolean
 
-        log(TELREMEX.clsSysMst.logLevel.Info, "StaffFormProc", "職員検索処理（F1）")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "StaffFormProc", "職員検索処理（F1）")
 
         Try
 

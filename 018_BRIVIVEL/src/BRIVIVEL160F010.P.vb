@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports System.Data.SqlClient
 
 Partial Public Class BRIVIVEL160F010
@@ -14,7 +14,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <returns>True：入力有り、False：全て空</returns>
     Private Function existInput() As Boolean
-        log(clsSysMst.logLevel.Med, "existInput", "全項目入力有無チェック処理")
+        log(clsSysMst.logLevel.NRM, "existInput", "全項目入力有無チェック処理")
         Try
             Dim ctls() As Control = Nothing
             Dim ctls1() As Control = Nothing
@@ -83,7 +83,7 @@ Partial Public Class BRIVIVEL160F010
     ''' </summary>
     ''' <returns>True：エラーなし、False：エラーあり（エラーは全てメッセージ出力）</returns>
     Private Function chkData() As Boolean
-        log(clsSysMst.logLevel.Med, "chkData", "入力データチェック処理")
+        log(clsSysMst.logLevel.NRM, "chkData", "入力データチェック処理")
         Try
             'ValidateChildrenイベント実行
             If Not ValidateChildren() Then
@@ -166,7 +166,7 @@ Partial Public Class BRIVIVEL160F010
     ''' 貸出物情報更新
     ''' </summary>
     Private Function updLendItem(ByVal db As clsDB) As Boolean
-        log(clsSysMst.logLevel.Med, "updLendItem", "貸出物情報更新")
+        log(clsSysMst.logLevel.NRM, "updLendItem", "貸出物情報更新")
         Try
             Dim iRet As Integer = 0                             '戻り値
             Dim arDtls As ArrayList                             '取得データリスト    
@@ -370,7 +370,7 @@ Partial Public Class BRIVIVEL160F010
     ''' 代表医師更新処理（MAIN_DOCTORテーブル）
     ''' </summary>
     Private Function updMainDoctor(ByVal db As clsDB) As Integer
-        log(clsSysMst.logLevel.Med, "updMainDoctor", "代表医師更新処理")
+        log(clsSysMst.logLevel.NRM, "updMainDoctor", "代表医師更新処理")
         Try
             Dim iRet As Integer                                 '戻り値
 
@@ -390,14 +390,14 @@ Partial Public Class BRIVIVEL160F010
                 ' The transaction is rolled back here before ErrorProc, so nothing written earlier
                 ' in it is kept.
                 If db.statTran Then
-                    db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                 End If
 
                 '基本クラスのエラー処理を実行
                 ErrorProc(ex, True)
             Catch ex As Exception
                 If db.statTran Then
-                    db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                 End If
 
                 '基本クラスのエラー処理を実行
@@ -413,7 +413,7 @@ Partial Public Class BRIVIVEL160F010
     ''' データ更新処理
     ''' </summary>
     Private Function updData() As Enum_UpdateStatus
-        log(clsSysMst.logLevel.Med, "updData", "更新処理")
+        log(clsSysMst.logLevel.NRM, "updData", "更新処理")
         Try
             Dim iRet As Integer                                 '戻り値
             Dim blnRet As Boolean
@@ -445,7 +445,7 @@ Partial Public Class BRIVIVEL160F010
                     ' written.
                     Using db As New clsDB(clsSysMst.ctlConfigData, False)
                         Try
-                            db.ctlTran(clsDB.Enum_Status_Tran.Begin, False)
+                            db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             ' A new return record is created on each save attempt, so values from
                             ' an earlier failed attempt do not carry over.
@@ -470,7 +470,7 @@ Partial Public Class BRIVIVEL160F010
                                     '医師区分が未登録の場合
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                                     End If
 
                                     showMsg("E0015", C_MSG_DOCTOR_DIV_NOTFOUND, Nothing)
@@ -480,7 +480,7 @@ Partial Public Class BRIVIVEL160F010
                                     '科歴情報なし
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                                     End If
 
                                     showMsg("E0015", C_MSG_CH_NOTFOUND, Nothing)
@@ -490,7 +490,7 @@ Partial Public Class BRIVIVEL160F010
                                     '入退院情報なし
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                                     End If
 
                                     showMsg("E0015", C_MSG_HSP_NOTFOUND, Nothing)
@@ -500,7 +500,7 @@ Partial Public Class BRIVIVEL160F010
                                     '代表医師更新でエラーが発生した場合
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                                     End If
 
                                     Return Enum_UpdateStatus.UpdateError
@@ -518,7 +518,7 @@ Partial Public Class BRIVIVEL160F010
 
                             If Not blnRet Then
                                 If db.statTran Then
-                                    db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                                 End If
 
                                 showMsg("E0015", C_MSG_LENDITM, Nothing)
@@ -598,7 +598,7 @@ Partial Public Class BRIVIVEL160F010
                                 If updInspect(db) = 0 Then
 
                                     If db.statTran Then
-                                        db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                                     End If
 
                                     Return Enum_UpdateStatus.UpdateError
@@ -613,7 +613,7 @@ Partial Public Class BRIVIVEL160F010
                             ' The exclusive status is cleared, the previous doctor is recorded and
                             ' the return data is added only after the commit, so a failed save
                             ' leaves all of them unchanged.
-                            db.ctlTran(clsDB.Enum_Status_Tran.Commit, False) 'ErrFlg:Commit
+                            db.ctlTran(clsDB.Enum_TranMode.Commit, False) 'ErrFlg:Commit
 
                             '排他対象フラグチェック
 
@@ -639,7 +639,7 @@ Partial Public Class BRIVIVEL160F010
 
                         Catch ex As SqlException
                             If db.statTran Then
-                                db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                             End If
 
                             '基本クラスのエラー処理を実行
@@ -647,7 +647,7 @@ Partial Public Class BRIVIVEL160F010
                             Return Enum_UpdateStatus.UpdateError
                         Catch ex As Exception
                             If db.statTran Then
-                                db.ctlTran(clsDB.Enum_Status_Tran.RoleBack, False)     'ErrFlg:RoleBack
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                             End If
 
                             '基本クラスのエラー処理を実行

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 Public Class BRIVIVEL170F010
     Inherits BRIVIVEL000F010
@@ -112,7 +112,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL170F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.Always, "BRIVIVEL170F010_Load", "フォームを開くイベント START")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL170F010_Load", "フォームを開くイベント START")
         Dim mBmp As clsBmp = Nothing
 
         Try
@@ -174,7 +174,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL170F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.Always, "BRIVIVEL170F010_Shown", "フォーム初回起動時のイベント START")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL170F010_Shown", "フォーム初回起動時のイベント START")
 
         Dim lastValueList As ArrayList = Nothing
         Try
@@ -220,7 +220,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn001BRIVIVEL170F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL170F010.Click
-        log(clsSysMst.logLevel.Always, "btn001BRIVIVEL170F010_Click", "患者番号ボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn001BRIVIVEL170F010_Click", "患者番号ボタンクリックイベント START")
         Try
             execBRIVIVEL010F010()
 
@@ -238,7 +238,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn003BRIVIVEL170F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn003BRIVIVEL170F010.Click
-        log(clsSysMst.logLevel.Always, "btn003BRIVIVEL170F010_Click", "前回複写ボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn003BRIVIVEL170F010_Click", "前回複写ボタンクリックイベント START")
         Try
             execLastCopy()
         Catch ex As Exception
@@ -253,7 +253,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.Always, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント START")
 
         Try
             ' Closing returns no patient. eClose tells the owner that nothing was chosen.
@@ -272,7 +272,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.Always, "btn004BRIVIVEL000F010_Click", "了解ボタンクリックイベント START")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "了解ボタンクリックイベント START")
         Try
             setPatientNo()
         Catch ex As Exception
@@ -295,7 +295,7 @@ Public Class BRIVIVEL170F010
         ' Only the newly checked button acts.
         If pbInit OrElse Me.rdo005BRIVIVEL170F010.Checked = False Then Exit Sub
 
-        log(clsSysMst.logLevel.Always, "rdo005BRIVIVEL170F010_CheckedChanged", "入退・科歴一覧ラジオボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "rdo005BRIVIVEL170F010_CheckedChanged", "入退・科歴一覧ラジオボタンクリック START")
         Try
             retSetUpMode = Enum_BRIVIVEL170F010_SetUpMode.eMode_Lend
         Catch ex As Exception
@@ -312,7 +312,7 @@ Public Class BRIVIVEL170F010
     Private Sub rdo006BRIVIVEL170F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo006BRIVIVEL170F010.CheckedChanged
         If pbInit OrElse Me.rdo006BRIVIVEL170F010.Checked = False Then Exit Sub
 
-        log(clsSysMst.logLevel.Always, "rdo006BRIVIVEL170F010_CheckedChanged", "科歴一覧ラジオボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "rdo006BRIVIVEL170F010_CheckedChanged", "科歴一覧ラジオボタンクリック START")
         Try
             retSetUpMode = Enum_BRIVIVEL170F010_SetUpMode.eMode_Hsp
         Catch ex As Exception
@@ -330,7 +330,7 @@ Public Class BRIVIVEL170F010
         ' Both input-mode buttons call the same routine, which checks rdo008 to decide the mode.
         If pbInit OrElse Me.rdo008BRIVIVEL170F010.Checked = False Then Exit Sub
 
-        log(clsSysMst.logLevel.Always, "rdo008BRIVIVEL170F010_CheckedChanged", "キーボード入力ラジオボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "rdo008BRIVIVEL170F010_CheckedChanged", "キーボード入力ラジオボタンクリック START")
         Try
             setPatientNoLength()
         Catch ex As Exception
@@ -347,7 +347,7 @@ Public Class BRIVIVEL170F010
     Private Sub rdo009BRIVIVEL170F010_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo009BRIVIVEL170F010.CheckedChanged
         If pbInit OrElse Me.rdo009BRIVIVEL170F010.Checked = False Then Exit Sub
 
-        log(clsSysMst.logLevel.Always, "rdo009BRIVIVEL170F010_CheckedChanged", "バーコード入力ラジオボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "rdo009BRIVIVEL170F010_CheckedChanged", "バーコード入力ラジオボタンクリック START")
         Try
             setPatientNoLength()
         Catch ex As Exception
@@ -364,7 +364,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BRIVIVEL170F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        log(clsSysMst.logLevel.Always, "BRIVIVEL170F010_FormClosing", "メモリ解放 START")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL170F010_FormClosing", "メモリ解放 START")
         Dim retDe As New DictionaryEntry
         Try
             If pbExclusive = False Then
@@ -447,7 +447,7 @@ Public Class BRIVIVEL170F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Function execBRIVIVEL010F010() As Boolean
-        log(clsSysMst.logLevel.Information, "execBRIVIVEL010F010", "患者検索画面を起動 START")
+        log(clsSysMst.logLevel.NRM, "execBRIVIVEL010F010", "患者検索画面を起動 START")
 
         Try
             frmBRIVIVEL010F010 = Nothing
@@ -474,7 +474,7 @@ Public Class BRIVIVEL170F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub execLastCopy()
-        log(clsSysMst.logLevel.Information, System.Reflection.MethodBase.GetCurrentMethod.Name, "前回複写処理 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "前回複写処理 START")
 
         Try
             ' Copies only when the constructor was given a non-blank number. Otherwise the field
@@ -496,7 +496,7 @@ Public Class BRIVIVEL170F010
     ''' <returns>True(エラーなし) / False(エラーあり)</returns>
     ''' <remarks></remarks>
     Private Function chkInput() As Boolean
-        log(clsSysMst.logLevel.Information, "chkInput", "入力チェック START")
+        log(clsSysMst.logLevel.NRM, "chkInput", "入力チェック START")
 
         Dim mBarcode As clsBarcode = Nothing
         Try
@@ -558,7 +558,7 @@ Public Class BRIVIVEL170F010
     ''' <returns>True(エラーなし) / False(エラーあり)</returns>
     ''' <remarks></remarks>
     Private Function chkBarcode() As Boolean
-        log(clsSysMst.logLevel.Information, "chkBarcode", "バーコードチェック START")
+        log(clsSysMst.logLevel.NRM, "chkBarcode", "バーコードチェック START")
 
         Dim arlChStatus As ArrayList = Nothing
         Dim arlHspStatus As ArrayList = Nothing
@@ -671,7 +671,7 @@ Public Class BRIVIVEL170F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setPatientNo()
-        log(clsSysMst.logLevel.Information, "setPatientNo", "患者番号設定処理 START")
+        log(clsSysMst.logLevel.NRM, "setPatientNo", "患者番号設定処理 START")
 
         Try
             If chkInput() = False Then Exit Sub
@@ -682,7 +682,7 @@ Public Class BRIVIVEL170F010
             Using clsQUAVOTEC_BASICINFO As New TELREMEX.clsQUAVOTEC_BASICINFO
                 Select Case eMode
                     Case Enum_ExeMode.eLendIns, Enum_ExeMode.eLendReference
-                        log(clsSysMst.logLevel.Always, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者番号：" & Me.msk002BRIVIVEL170F010.Text & " 患者番号確定処理 START")
+                        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者番号：" & Me.msk002BRIVIVEL170F010.Text & " 患者番号確定処理 START")
                         ' Lending modes look the patient up by the typed text. Medical modes use
                         ' datBarcodeRec.Patient_No, which a barcode lookup may have replaced.
                         retDatBasicInfo = clsQUAVOTEC_BASICINFO.getPatientOneRec(Me.msk002BRIVIVEL170F010.Text)
@@ -692,7 +692,7 @@ Public Class BRIVIVEL170F010
 
                     Case Enum_ExeMode.eMedicalIns, Enum_ExeMode.eMedicalReference
                         retDatBasicInfo = Nothing
-                        log(clsSysMst.logLevel.Always, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者番号：" & datBarcodeRec.Patient_No & " 患者番号確定処理 START")
+                        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者番号：" & datBarcodeRec.Patient_No & " 患者番号確定処理 START")
                         retDatBasicInfoPlus = clsQUAVOTEC_BASICINFO.getPatientPlusOneRec(datBarcodeRec.Patient_No)
 
                     Case Else
@@ -803,7 +803,7 @@ Public Class BRIVIVEL170F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub setPatientNoLength()
-        log(clsSysMst.logLevel.Information, "setPatientNoLength", "患者番号文字幅変更 START")
+        log(clsSysMst.logLevel.NRM, "setPatientNoLength", "患者番号文字幅変更 START")
         Try
             With Me.msk002BRIVIVEL170F010
                 If Me.rdo008BRIVIVEL170F010.Checked Then
@@ -841,7 +841,7 @@ Public Class BRIVIVEL170F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F1KeyProc() As Boolean
-        log(clsSysMst.logLevel.Information, "F1KeyProc", "Ｆ１キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "F1KeyProc", "Ｆ１キー押下処理 START")
 
         Try
             ' The search screen opens only in keyboard mode with focus in the number field.
@@ -864,7 +864,7 @@ Public Class BRIVIVEL170F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.Always, "F7KeyProc", "Ｆ７キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下処理 START")
 
         Try
             setPatientNo()
@@ -880,7 +880,7 @@ Public Class BRIVIVEL170F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.Always, "F12KeyProc", "Ｆ１２キー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下処理 START")
 
         Try
             '閉じる場合は何もセットしない
@@ -901,7 +901,7 @@ Public Class BRIVIVEL170F010
     ''' <returns>True(処理実行) / False(処理未実行)</returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(clsSysMst.logLevel.Always, "EnterProc", "Enterキー押下処理 START")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "Enterキー押下処理 START")
 
         Try
             If Me.ActiveControl.Equals(Me.msk002BRIVIVEL170F010) Then
@@ -928,7 +928,7 @@ Public Class BRIVIVEL170F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function EndKeyProc() As Boolean
-        log(clsSysMst.logLevel.Always, System.Reflection.MethodBase.GetCurrentMethod.Name, "Endキー押下処理 START")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "Endキー押下処理 START")
 
         Try
             ' Copies only when the number field has focus, but the key is always reported as
@@ -955,7 +955,7 @@ Public Class BRIVIVEL170F010
     ''' <param name="de">データ</param>
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        log(clsSysMst.logLevel.Information, "rcvData", "子画面処理後の処理 START")
+        log(clsSysMst.logLevel.NRM, "rcvData", "子画面処理後の処理 START")
 
         Dim pinputdata As TELREMEX.datQUAVOTEC_BASICINFO_OneRec = Nothing
         Dim retBrivivel000f030 As clsBRIVIVEL000F030 = Nothing

@@ -1,15 +1,15 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
-Imports XCM.clsSysMst.logLevel
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsSysMst.logLevel
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 Imports XCM.ErrorHandler
 Imports XCM.msgHandler
 Imports System.Windows.Forms.Cursor
 Imports XCM.clsMM
 Imports BRIVIVEL.BRIVIVEL000F030
 Imports XCM.clsDBMaintenance
-Imports XCM.clsBmp
+Imports TELREMEX.clsBmp
 Partial Public Class BRIVIVEL180F010
     Inherits BRIVIVEL000F030
 

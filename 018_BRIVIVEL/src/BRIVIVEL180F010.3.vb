@@ -1,15 +1,15 @@
 Imports TELREMEX
-Imports XCM.clsCom
-Imports XCM.clsConst
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsConst
 Imports XCM.clsComFnc
 Imports XCM.clsMRLib
-Imports XCM.clsComboCom
+Imports BRIVIVEL.clsComboCom
 Imports XCM.clsBRIVIVELLib
 Imports XCM.clsReportFnc
 
-Imports XCM.clsDB
-Imports XCM.clsConfig
-Imports XCM.clsSysMst
+Imports TELREMEX.clsDB
+Imports TELREMEX.clsConfig
+Imports TELREMEX.clsSysMst
 
 Partial Public Class BRIVIVEL180F010
     Inherits BRIVIVEL000F030
@@ -25,9 +25,9 @@ Partial Public Class BRIVIVEL180F010
     Private Sub cmb040BRIVIVEL180F010_TextChanged(sender As System.Object, e As System.EventArgs) Handles cmb040BRIVIVEL180F010.TextChanged
         ' Logged at LV1 only when the combo can take focus, otherwise at LV2.
         If Me.cmb040BRIVIVEL180F010.CanFocus = True Then
-            log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "出産歴有無選択変更イベント START")
+            log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "出産歴有無選択変更イベント START")
         Else
-            log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "出産歴有無選択変更イベント START")
+            log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "出産歴有無選択変更イベント START")
         End If
 
         Try
@@ -50,7 +50,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub btn068BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn068BRIVIVEL180F010.Click
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "履歴コピー処理 START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "履歴コピー処理 START")
 
         Try
 
@@ -81,7 +81,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub btn077BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn077BRIVIVEL180F010.Click
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報修正ボタンクリック START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報修正ボタンクリック START")
 
         Dim da_temp As String = Nothing
         Dim dcode As datMTM_DEATH_LCT_OneRec = Nothing
@@ -169,7 +169,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub btn078BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn078BRIVIVEL180F010.Click
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報削除ボタンクリック START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報削除ボタンクリック START")
 
         Try
             '画面クリア
@@ -191,9 +191,9 @@ Partial Public Class BRIVIVEL180F010
     ''' ---------------------------------------------------------------
     Private Sub cmb080BRIVIVEL180F010_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmb080BRIVIVEL180F010.SelectedIndexChanged
         If Me.cmb080BRIVIVEL180F010.CanFocus = True Then
-            log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡場所選択変更イベント START")
+            log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡場所選択変更イベント START")
         Else
-            log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡場所選択変更イベント START")
+            log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡場所選択変更イベント START")
         End If
 
         Try
@@ -213,7 +213,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub dte084BRIVIVEL180F010_Validated(sender As System.Object, e As System.EventArgs) Handles dte084BRIVIVEL180F010.Validated
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡日入力確定イベント START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡日入力確定イベント START")
 
         Try
             ' Runs on both date fields, so age is worked out again whichever date changes last.
@@ -232,7 +232,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub dte026BRIVIVEL000F030_Validated(sender As System.Object, e As System.EventArgs) Handles dte026BRIVIVEL000F030.Validated
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "生年月日入力確定イベント START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "生年月日入力確定イベント START")
 
         Try
             setNenTukiNiti()
@@ -250,7 +250,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub btn104BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn104BRIVIVEL180F010.Click
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡病名１ボタンクリック START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡病名１ボタンクリック START")
 
         Try
             Icd10FormProc(Me.cmb105BRIVIVEL180F010)
@@ -268,7 +268,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub btn107BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn107BRIVIVEL180F010.Click
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡病名２ボタンクリック START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡病名２ボタンクリック START")
 
         Try
             Icd10FormProc(Me.cmb108BRIVIVEL180F010)
@@ -292,7 +292,7 @@ Partial Public Class BRIVIVEL180F010
     '''     生年月日と死亡日を条件として、年齢、月齢、日齢を計算。</remarks>
     ''' ---------------------------------------------------------------
     Private Sub setNenTukiNiti()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡時の年齢、月齢、日齢を計算してコントロールに設定する START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡時の年齢、月齢、日齢を計算してコントロールに設定する START")
         Dim struNen As Integer = 0
         Dim struTuki As Integer = 0
         Dim struNiti As Integer = 0
@@ -333,7 +333,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <param name="emode">　画面のモード</param>
     ''' ---------------------------------------------------------------
     Private Sub setDeathStatus(ByVal emode As Enum_DeathStatus)
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報画面ステータス設定 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報画面ステータス設定 START")
 
         Try
             '入力可/不可の場合の画面のステータスを設定
@@ -390,7 +390,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub setDeathInOutStatus()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "院内・院外選択時の画面制御 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "院内・院外選択時の画面制御 START")
 
         Try
             With Me.cmb080BRIVIVEL180F010
@@ -535,7 +535,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub setGenderStatus()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "性別選択画面制御 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "性別選択画面制御 START")
 
         Try
             '女性
@@ -561,7 +561,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <remarks></remarks>
     ''' ---------------------------------------------------------------
     Private Sub PatientFormProc()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面表示 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "患者検索画面表示 START")
 
         Try
             frmBRIVIVEL010F010 = Nothing
@@ -580,7 +580,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <remarks></remarks>
     ''' ---------------------------------------------------------------
     Private Sub Icd10FormProc(ByVal cmb As BT_MultiComboBox)
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "病名検索画面表示 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "病名検索画面表示 START")
 
         Try
             frmBRIVIVEL110F010 = Nothing
@@ -600,7 +600,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <remarks></remarks>
     ''' ---------------------------------------------------------------
     Private Sub AddressFormProc(ByVal msk As BT_Mask)
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "住所検索画面表示 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "住所検索画面表示 START")
 
         Try
             frmBRIVIVEL090F010 = Nothing
@@ -624,7 +624,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub setPregencyChangeStatus()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "妊娠歴変更処理 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "妊娠歴変更処理 START")
 
         Try
             ' Pregnancy "1" enables the pregnancy count and the birth-history choice. Any other
@@ -649,7 +649,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub setCbChangeStatus()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "出産歴変更処理 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "出産歴変更処理 START")
 
         Try
             ' The birth count needs both pregnancy and birth history at "1". A birth-history value
@@ -672,7 +672,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub setClearScreenDeath()
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報をクリアする START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "死亡情報をクリアする START")
 
         Try
             '死亡場所
@@ -725,7 +725,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <remarks></remarks>
     ''' ---------------------------------------------------------------
     Private Function getDtRXScreen(ByVal dtTbl As DataTable, ByVal itm As String) As String
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "データテーブルの有無を判断して項目を返す START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "データテーブルの有無を判断して項目を返す START")
 
         Try
             ' Returns Nothing when the table is missing or has no rows. Only the first row is
@@ -812,7 +812,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub btn069BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn069BRIVIVEL180F010.Click
-        log(logLevel.LV1, System.Reflection.MethodBase.GetCurrentMethod.Name, "郵便番号ボタンクリック START")
+        log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "郵便番号ボタンクリック START")
 
         Try
             AddressFormProc(Me.msk070BRIVIVEL180F010)
@@ -832,7 +832,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub msk011BRIVIVEL180F010_Validated(sender As System.Object, e As System.EventArgs) Handles msk011BRIVIVEL180F010.Validated
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "関連患者番号入力終了 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "関連患者番号入力終了 START")
 
         Try
             If cliQUAVOTEC_BASICINFO.isExist(Me.msk011BRIVIVEL180F010.Text, Me.lbl012BRIVIVEL180F010.Text) Then
@@ -851,7 +851,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </remarks>
     ''' ---------------------------------------------------------------
     Private Sub msk070BRIVIVEL180F010_Leave(sender As System.Object, e As System.EventArgs) Handles msk070BRIVIVEL180F010.Leave
-        log(logLevel.LV2, System.Reflection.MethodBase.GetCurrentMethod.Name, "郵便番号入力終了 START")
+        log(logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "郵便番号入力終了 START")
 
         Dim zipList As ArrayList = Nothing
         Dim miRow As datMTM_ADDRESS_OneRec = Nothing

@@ -1,5 +1,5 @@
-Imports XCM.clsCom
-Imports XCM.frmBase
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.frmBase
 
 Partial Public Class BRIVIVEL180F010
     Inherits BRIVIVEL.BRIVIVEL000F030
@@ -27,7 +27,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setInitScreen()
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "ロード時の画面初期化処理 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "ロード時の画面初期化処理 START")
         Dim dtView As DataTable = Nothing
         Dim dt2 As DataTable = Nothing
 
@@ -104,7 +104,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <param name="de">戻り値（シンプル）</param>
     ''' <remarks></remarks>
     Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "戻り処理 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "戻り処理 START")
 
         Try
             Select Case de.Key
@@ -290,7 +290,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setClearScreen()
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面情報初期化 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面情報初期化 START")
         Try
             Me.txt047BRIVIVEL000F030.Text = Nothing
             Me.txt011BRIVIVEL000F030.Text = Nothing
@@ -351,7 +351,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setDeathLastUpd()
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, "死亡情報最終更新日更新 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "死亡情報最終更新日更新 START")
         Try
             ' This shows the local clock at the time of the call, not a stored value; "/" in a
             ' custom format is the current culture's date separator.
@@ -370,7 +370,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <remarks></remarks>
     Protected Overrides Sub setMemoryData(ByRef datBasic As datBRIVIVEL000F030_Basicinfo, _
                                           ByRef datDeath As datBRIVIVEL000F030_Death)
-        log(TELREMEX.clsSysMst.logLevel.Trace, System.Reflection.MethodBase.GetCurrentMethod().Name, " 画面の内容を保存メモリに保持 START")
+        log(TELREMEX.clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, " 画面の内容を保存メモリに保持 START")
 
         Dim de As datMTM_DEATH_LCT_OneRec = Nothing
         Try

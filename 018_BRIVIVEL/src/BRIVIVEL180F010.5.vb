@@ -27,7 +27,7 @@ Partial Public Class BRIVIVEL180F010
     '''     画面内容をDB情報で更新する </summary>
     ''' --------------------------------------------------------------------
     Protected Overrides Sub setUpdScreen()
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "DB情報で画面内容を更新する START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "DB情報で画面内容を更新する START")
         Dim dtbBasicInfoDa As DataTable = Nothing
         Dim datDeathOneRec As datLORRIRIA_DEATH_OneRec
         Dim datMTM_DEATH_LCT_OneRec As datMTM_DEATH_LCT_OneRec
@@ -346,7 +346,7 @@ Partial Public Class BRIVIVEL180F010
     '''      False :NG</returns>
     ''' --------------------------------------------------------------------
     Protected Overrides Function ChkData() As Boolean
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "入力チェック START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "入力チェック START")
         Dim datMTM_DEATH_LCT_OneRec As datMTM_DEATH_LCT_OneRec = Nothing
         Dim clsDB As clsDB
 
@@ -458,7 +458,7 @@ Partial Public Class BRIVIVEL180F010
     '''     F1キークリック時に発生する処理 </summary>
     ''' --------------------------------------------------------------------
     Public Overrides Function F1KeyProc() As Boolean
-        log(clsSysMst.logLevel.ACTIVE, MethodInfo.GetCurrentMethod.Name, "F1キークリック START")
+        log(clsSysMst.logLevel.NRM, MethodInfo.GetCurrentMethod.Name, "F1キークリック START")
         Try
 
             ' 共通処理
@@ -500,7 +500,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <param name="e"></param>
     ''' --------------------------------------------------------------------
     Protected Overrides Sub GenderIndexChanged(sender As System.Object, e As System.EventArgs)
-        log(clsSysMst.logLevel.DEBUG, MethodInfo.GetCurrentMethod.Name, "性別変更イベント START")
+        log(clsSysMst.logLevel.DBG, MethodInfo.GetCurrentMethod.Name, "性別変更イベント START")
         ' Gender-dependent control states are refreshed on every index change, including changes
         ' made while loading data.
         Try

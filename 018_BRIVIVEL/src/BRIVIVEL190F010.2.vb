@@ -13,7 +13,7 @@ Partial Public Class BRIVIVEL190F010
     ''' shows a message and jumps to Label1, so nothing is added.
     ''' </summary>
     Private Sub AddProc()
-        log(clsSysMst.logLevel.INFO, "AddProc", "追加処理 Start")
+        log(clsSysMst.logLevel.NRM, "AddProc", "追加処理 Start")
 
         Try
             Dim strSeqNo As String
@@ -150,12 +150,12 @@ Label1:
 #Region "ファンクション"
     Public Overrides Function F3KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F3KeyProc", "Ｆ３キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F3KeyProc", "Ｆ３キー押下 Start")
 
         Try
             MyBase.F3KeyProc()
 
-            log(clsSysMst.logLevel.DEBUG, "btn033BRIVIVEL190F010_Click", "追加ボタンクリック Start")
+            log(clsSysMst.logLevel.DBG, "btn033BRIVIVEL190F010_Click", "追加ボタンクリック Start")
 
             ' With no selected row the function returns False, its default, rather than True.
             If dgv027BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv027BRIVIVEL190F010.CurrentRow.Index < 0 Then Exit Function
@@ -177,7 +177,7 @@ Label1:
 
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             MyBase.F7KeyProc()
@@ -193,7 +193,7 @@ Label1:
 
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             MyBase.F12KeyProc()
@@ -212,7 +212,7 @@ Label1:
 
     Public Overrides Function F11KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             MyBase.F11KeyProc()
@@ -232,7 +232,7 @@ Label1:
 
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(clsSysMst.logLevel.DBG, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
 

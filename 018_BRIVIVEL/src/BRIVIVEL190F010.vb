@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.frmBase
+Imports TELREMEX.frmBase
 Imports XCM.clsComLib
 
 Partial Public Class BRIVIVEL190F010
@@ -13,7 +13,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 接頭語削除ボタンクリック
     ''' </summary>
     Private Sub btn032BRIVIVEL190F010_Click(sender As Object, e As EventArgs) Handles btn032BRIVIVEL190F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn032BRIVIVEL190F010_Click", "接頭語削除ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn032BRIVIVEL190F010_Click", "接頭語削除ボタンクリック Start")
 
         Try
             If dgv029BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv029BRIVIVEL190F010.CurrentRow.Index < 0 Then
@@ -35,7 +35,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 接尾語上矢印ボタンクリック
     ''' </summary>
     Private Sub btn038BRIVIVEL190F010_Click(sender As Object, e As EventArgs) Handles btn038BRIVIVEL190F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn038BRIVIVEL190F010_Click", "接尾語上矢印ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn038BRIVIVEL190F010_Click", "接尾語上矢印ボタンクリック Start")
         Try
             If dgv037BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv037BRIVIVEL190F010.CurrentRow.Index < 0 Then
                 Return
@@ -78,7 +78,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 接尾語下矢印ボタンクリック
     ''' </summary>
     Private Sub btn039BRIVIVEL190F010_Click(sender As Object, e As EventArgs) Handles btn039BRIVIVEL190F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn039BRIVIVEL190F010_Click", "接尾語下矢印ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn039BRIVIVEL190F010_Click", "接尾語下矢印ボタンクリック Start")
         Try
             If dgv037BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv037BRIVIVEL190F010.CurrentRow.Index < 0 Then
                 Return
@@ -124,7 +124,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 接尾語削除ボタンクリック
     ''' </summary>
     Private Sub btn040BRIVIVEL190F010_Click(sender As Object, e As EventArgs) Handles btn040BRIVIVEL190F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn040BRIVIVEL190F010_Click", "接尾語削除ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn040BRIVIVEL190F010_Click", "接尾語削除ボタンクリック Start")
 
         Try
             If dgv037BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv037BRIVIVEL190F010.CurrentRow.Index < 0 Then
@@ -145,7 +145,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 右矢印ボタンクリック
     ''' </summary>
     Private Sub btn034BRIVIVEL190F010_Click(sender As Object, e As EventArgs) Handles btn034BRIVIVEL190F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn034BRIVIVEL190F010_Click", "右矢印ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn034BRIVIVEL190F010_Click", "右矢印ボタンクリック Start")
 
         Try
             If dgv029BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv029BRIVIVEL190F010.CurrentRow.Index < 0 Then
@@ -195,7 +195,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 左矢印ボタンクリック
     ''' </summary>
     Private Sub btn035BRIVIVEL190F010_Click(sender As Object, e As EventArgs) Handles btn035BRIVIVEL190F010.Click
-        log(clsSysMst.logLevel.DEBUG, "btn035BRIVIVEL190F010_Click", "左矢印ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn035BRIVIVEL190F010_Click", "左矢印ボタンクリック Start")
 
         Try
             If dgv037BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv037BRIVIVEL190F010.CurrentRow.Index < 0 Then
@@ -242,7 +242,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 検索種類変更
     ''' </summary>
     Private Sub rdo018BRIVIVEL190F010_CheckedChanged(sender As Object, e As EventArgs) Handles rdo018BRIVIVEL190F010.CheckedChanged, rdo019BRIVIVEL190F010.CheckedChanged, rdo020BRIVIVEL190F010.CheckedChanged, rdo021BRIVIVEL190F010.CheckedChanged
-        log(clsSysMst.logLevel.DEBUG, "rdoBRIVIVEL120F010_CheckedChanged", "検索種類変更 Start")
+        log(clsSysMst.logLevel.DBG, "rdoBRIVIVEL120F010_CheckedChanged", "検索種類変更 Start")
 
         Try
             ' CheckedChanged also fires on the button losing its check. Only the newly checked
@@ -273,7 +273,7 @@ Partial Public Class BRIVIVEL190F010
     ''' 検索結果ダブルクリック
     ''' </summary>
     Private Sub dgv027BRIVIVEL190F010_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv027BRIVIVEL190F010.CellDoubleClick
-        log(clsSysMst.logLevel.DEBUG, "dgv027BRIVIVEL190F010_CellDoubleClick", "検索結果ダブルクリック Start")
+        log(clsSysMst.logLevel.DBG, "dgv027BRIVIVEL190F010_CellDoubleClick", "検索結果ダブルクリック Start")
 
         Try
             If dgv027BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv027BRIVIVEL190F010.CurrentRow.Index < 0 Then
@@ -297,7 +297,7 @@ Partial Public Class BRIVIVEL190F010
     ''' </summary>
     ''' <returns>修飾語マスタ一覧データ</returns>
     Private Function getMTM_DISEASE_MDFR() As DataTable
-        log(clsSysMst.logLevel.INFO, "getMTM_DISEASE_MDFR", "修飾語マスタ一覧データ取得 Start")
+        log(clsSysMst.logLevel.NRM, "getMTM_DISEASE_MDFR", "修飾語マスタ一覧データ取得 Start")
 
         Try
             Dim dt As New DataTable
@@ -343,7 +343,7 @@ Partial Public Class BRIVIVEL190F010
     ''' </summary>
     ''' <returns>修飾語マスタ一覧データ</returns>
     Private Function getMTM_DISEASE_MDFR_ALL() As DataTable
-        log(clsSysMst.logLevel.INFO, "getMTM_DISEASE_MDFR_ALL", "修飾語マスタ一覧データ全件取得 Start")
+        log(clsSysMst.logLevel.NRM, "getMTM_DISEASE_MDFR_ALL", "修飾語マスタ一覧データ全件取得 Start")
 
         Try
             Dim dt As New DataTable
@@ -364,7 +364,7 @@ Partial Public Class BRIVIVEL190F010
     End Function
 
     Private Sub setSqlPara(ByVal db As clsDB)
-        log(clsSysMst.logLevel.INFO, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.NRM, "setSqlPara", "SQLパラメータをセットする Start")
 
         Dim par_front, par_back As String
         par_front = Nothing
@@ -397,7 +397,7 @@ Partial Public Class BRIVIVEL190F010
     ''' Builds the result from both lists and closes the form.
     ''' </summary>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.INFO, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.NRM, "UpdProc", "確定処理 Start")
 
         Try
             Dim xx As New ArrayList()
@@ -453,7 +453,7 @@ Partial Public Class BRIVIVEL190F010
     ''' Runs the search and fills the result grid.
     ''' </summary>
     Private Sub SearchProc()
-        log(clsSysMst.logLevel.INFO, "SearchProc", "検索処理 Start")
+        log(clsSysMst.logLevel.NRM, "SearchProc", "検索処理 Start")
 
         Try
             If ValidateChildren() Then

@@ -105,7 +105,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：無し
     '============================================================================
     Private Sub BRIVIVEL200F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        log(clsSysMst.logLevel.Info, "BRIVIVEL200F010_Load", "クリニカルパス検索＿Ｌｏａｄ処理 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL200F010_Load", "クリニカルパス検索＿Ｌｏａｄ処理 Start")
 
         ' コンボボックス設定Class
         Dim cliCombo As clsComboCom
@@ -182,7 +182,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：無し
     '============================================================================
     Private Sub BRIVIVEL200F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        log(clsSysMst.logLevel.Info, "BRIVIVEL200F010_Shown", "クリニカルパス検索＿初期値表示 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL200F010_Shown", "クリニカルパス検索＿初期値表示 Start")
         Try
 
             ' 項目復元
@@ -224,7 +224,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub dgv013BRIVIVEL200F010_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv013BRIVIVEL200F010.DoubleClick
 
-        log(clsSysMst.logLevel.Info, "dgv013BRIVIVEL200F010_DoubleClick", "グリッドダブルクリック処理 Start")
+        log(clsSysMst.logLevel.NRM, "dgv013BRIVIVEL200F010_DoubleClick", "グリッドダブルクリック処理 Start")
         Try
 
             If _Mode = Enum_Mode.eSel Then
@@ -258,7 +258,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub btn001BRIVIVEL200F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL200F010.Click
 
-        log(clsSysMst.logLevel.Info, "btn001BRIVIVEL200F010_Click", "追加ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn001BRIVIVEL200F010_Click", "追加ボタンクリック Start")
         Try
 
             ' 追加処理
@@ -282,7 +282,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub btn012BRIVIVEL200F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn012BRIVIVEL200F010.Click
 
-        log(clsSysMst.logLevel.Info, "btn012BRIVIVEL200F010_Click", "検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn012BRIVIVEL200F010_Click", "検索ボタンクリック Start")
         Try
 
             ' 検索処理
@@ -305,7 +305,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.Info, "btn004BRIVIVEL000F010_Click", "クリニカルパス検索＿終了処理 Start")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "クリニカルパス検索＿終了処理 Start")
         Try
 
             ' 確定処理
@@ -326,7 +326,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.Info, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
 
             ' 終了処理
@@ -349,7 +349,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub BRIVIVEL200F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(clsSysMst.logLevel.Info, "BRIVIVEL200F010_FormClosing", "クリニカルパス検索＿終了処理 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL200F010_FormClosing", "クリニカルパス検索＿終了処理 Start")
         Try
 
             ' 対象画面の内容を退避させる
@@ -390,7 +390,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：無し
     '============================================================================
     Private Sub setControlFocus()
-        log(clsSysMst.logLevel.Trace, "setControlFocus", "チェック状態によりフォーカス変更処理 Start")
+        log(clsSysMst.logLevel.DBG, "setControlFocus", "チェック状態によりフォーカス変更処理 Start")
 
         Try
 
@@ -424,7 +424,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub SearchProc()
 
-        log(clsSysMst.logLevel.Trace, "SearchProc", "クリニカルパス検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "クリニカルパス検索処理 Start")
 
         Try
             Try
@@ -467,7 +467,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：データテーブル
     '============================================================================
     Private Function getPathData() As DataTable
-        log(clsSysMst.logLevel.Trace, "getPathData", "クリニカルパスデータ取得 Start")
+        log(clsSysMst.logLevel.DBG, "getPathData", "クリニカルパスデータ取得 Start")
 
         Try
             Dim dt As New DataTable
@@ -498,7 +498,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：なし
     '============================================================================
     Private Sub setSqlPara(ByVal db As TELREMEX.clsDB)
-        log(clsSysMst.logLevel.Trace, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Dim p1 As String = Nothing ' コード前方検索文字
         Dim p2 As String = Nothing ' 名称前方検索文字
@@ -561,7 +561,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub AddProc()
 
-        log(clsSysMst.logLevel.Trace, "AddProc", "追加処理 Start")
+        log(clsSysMst.logLevel.DBG, "AddProc", "追加処理 Start")
 
         Try
             ' カーソル位置のPK取得
@@ -604,7 +604,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.Trace, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
 
@@ -661,7 +661,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Private Sub getReturnReason()
 
-        log(clsSysMst.logLevel.Trace, "getReturnReason", "戻り値用クリニカルパス情報取得 Start")
+        log(clsSysMst.logLevel.DBG, "getReturnReason", "戻り値用クリニカルパス情報取得 Start")
 
         Try
 
@@ -705,7 +705,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：無し
     ' ************************************************************************************************
     Public Overrides Sub EndProc()
-        log(clsSysMst.logLevel.Trace, "EndProc", "終了処理 Start")
+        log(clsSysMst.logLevel.DBG, "EndProc", "終了処理 Start")
 
         Try
 
@@ -736,7 +736,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Public Overrides Function F3KeyProc() As Boolean
         If Not btn001BRIVIVEL200F010.Visible Then Return False
-        log(clsSysMst.logLevel.Info, "F3KeyProc", "Ｆ３キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F3KeyProc", "Ｆ３キー押下 Start")
         Try
             MyBase.F3KeyProc()
             ' 追加処理
@@ -755,7 +755,7 @@ Public Class BRIVIVEL200F010
     '============================================================================
     Public Overrides Function F7KeyProc() As Boolean
         If Not btn004BRIVIVEL000F010.Visible Then Return False
-        log(clsSysMst.logLevel.Info, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
         Try
             MyBase.F7KeyProc()
             UpdProc()
@@ -772,7 +772,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：True：実行した / False：実行せず
     '============================================================================
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.Info, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             ' バリデートの解除
@@ -792,7 +792,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：True：実行した / False：実行せず
     '============================================================================
     Public Overrides Function F11KeyProc() As Boolean
-        log(clsSysMst.logLevel.Info, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
         Try
             MyBase.F11KeyProc()
             ' 検索処理
@@ -811,7 +811,7 @@ Public Class BRIVIVEL200F010
     ' 戻値：True：実行した / False：実行せず
     '============================================================================
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal KeyData As Keys) As Boolean
-        log(clsSysMst.logLevel.Trace, "ProcessCmdKey", "コマンドキー処理 Start")
+        log(clsSysMst.logLevel.DBG, "ProcessCmdKey", "コマンドキー処理 Start")
 
         Try
             If msg.Msg = 256 OrElse msg.Msg = 260 Then

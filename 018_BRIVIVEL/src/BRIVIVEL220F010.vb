@@ -95,7 +95,7 @@ Public Class BRIVIVEL220F010
     ''' フォームロード処理
     ''' </summary>
     Private Sub BRIVIVEL220F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス理由検索＿Ｌｏａｄ処理 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス理由検索＿Ｌｏａｄ処理 Start")
         Try
             '呼び出し元フォーム
             OwnerForm = DirectCast(Owner, TELREMEX.frmBase)
@@ -134,7 +134,7 @@ Public Class BRIVIVEL220F010
     End Sub
 
     Private Sub BRIVIVEL220F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス理由検索＿初期値表示 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス理由検索＿初期値表示 Start")
         Try
 
             ' Without a variance code, the tab and the two checkbox states saved at the last close
@@ -174,7 +174,7 @@ Public Class BRIVIVEL220F010
     ''' タブ選択変更イベント
     ''' </summary>
     Private Sub tab001BRIVIVEL220F010_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tab001BRIVIVEL220F010.SelectedIndexChanged
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "タブ選択切り替え Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "タブ選択切り替え Start")
         Try
             setTabFocus()
         Catch ex As Exception
@@ -193,7 +193,7 @@ Public Class BRIVIVEL220F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv003BRIVIVEL220F010_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgv003BRIVIVEL220F010.MouseClick
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "大分類マウスクリック処理 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "大分類マウスクリック処理 Start")
         Dim chkHitTest As DataGridView.HitTestInfo = Nothing
         Try
             chkHitTest = dgv003BRIVIVEL220F010.HitTest(e.X, e.Y)
@@ -214,7 +214,7 @@ Public Class BRIVIVEL220F010
     End Sub
 
     Private Sub dgv003BRIVIVEL220F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv003BRIVIVEL220F010.GotFocus
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "大分類フォーカス取得 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "大分類フォーカス取得 Start")
         Try
             If fLGrpFlg = True Then
                 dgv003BRIVIVEL220F010.FirstDisplayedCell = Nothing
@@ -231,7 +231,7 @@ Public Class BRIVIVEL220F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv003BRIVIVEL220F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv003BRIVIVEL220F010.SelectionChanged
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "大分類セルチェンジ Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "大分類セルチェンジ Start")
         Try
             ' Rebinding a grid's DataSource can also raise SelectionChanged. Requiring focus means
             ' only the user's own moves in this grid re-run the filtering.
@@ -257,7 +257,7 @@ Public Class BRIVIVEL220F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv004BRIVIVEL220F010_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgv004BRIVIVEL220F010.MouseClick
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "中分類マウスクリック処理 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "中分類マウスクリック処理 Start")
         Dim chkHitTest As DataGridView.HitTestInfo = Nothing
         Try
             chkHitTest = dgv004BRIVIVEL220F010.HitTest(e.X, e.Y)
@@ -280,7 +280,7 @@ Public Class BRIVIVEL220F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv004BRIVIVEL220F010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv004BRIVIVEL220F010.GotFocus
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "中分類フォーカス取得 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "中分類フォーカス取得 Start")
         Try
             If fMGrpFlg = True Then
                 dgv004BRIVIVEL220F010.FirstDisplayedCell = Nothing
@@ -297,7 +297,7 @@ Public Class BRIVIVEL220F010
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgv004BRIVIVEL220F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv004BRIVIVEL220F010.SelectionChanged
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "中分類セルチェンジ Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "中分類セルチェンジ Start")
         Try
             If Not dgv004BRIVIVEL220F010.Focused Then Exit Sub
             If dgv004BRIVIVEL220F010.CurrentCell Is Nothing Then Exit Sub
@@ -318,7 +318,7 @@ Public Class BRIVIVEL220F010
 #Region "理由　グリッドイベント"
 
     Private Sub dgv011BRIVIVEL220F010_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgv011BRIVIVEL220F010.MouseDoubleClick
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "検索結果グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "検索結果グリッドダブルクリック Start")
         Try
             UpdProc()
         Catch ex As Exception
@@ -328,7 +328,7 @@ Public Class BRIVIVEL220F010
 #End Region
 #Region "検索タブボタンイベント"
     Private Sub btn010BRIVIVEL220F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn010BRIVIVEL220F010.Click
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "検索ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "検索ボタンクリック Start")
 
         Try
             SearchProc()
@@ -340,7 +340,7 @@ Public Class BRIVIVEL220F010
 #End Region
 #Region "ボタンクリックイベント"
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "確定ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "確定ボタンクリック Start")
 
         Try
             UpdProc()
@@ -350,7 +350,7 @@ Public Class BRIVIVEL220F010
     End Sub
 
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "閉じるボタンクリック Start")
 
         Try
             EndProc()
@@ -362,7 +362,7 @@ Public Class BRIVIVEL220F010
 #End Region
 
     Private Sub BRIVIVEL220F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス理由検索＿終了処理 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス理由検索＿終了処理 Start")
         Dim objErr As Exception = Nothing
         Try
             ' Shown_Flg is False when Load or Shown failed or the form closed before Shown
@@ -430,7 +430,7 @@ Public Class BRIVIVEL220F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "確定処理 Start")
         Try
             ' A current cell in the result grid is required. Without one, message E0020 is shown
             ' and the dialog stays open.
@@ -454,7 +454,7 @@ Public Class BRIVIVEL220F010
     ''' バリアンス検索処理
     ''' </summary>
     Private Sub SearchProc()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス検索処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "バリアンス検索処理 Start")
 
         Dim strWhere As String = String.Empty
         Dim strSort As String = String.Empty
@@ -522,7 +522,7 @@ Public Class BRIVIVEL220F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub getReturnReason()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "戻り値用バリアンス理由情報取得 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "戻り値用バリアンス理由情報取得 Start")
 
         Try
             If dgv011BRIVIVEL220F010.CurrentCell Is Nothing OrElse dgv011BRIVIVEL220F010.CurrentCell.ColumnIndex < 0 OrElse _
@@ -544,7 +544,7 @@ Public Class BRIVIVEL220F010
     ''' タブ位置によりフォーカスを変更
     ''' </summary>
     Private Sub setTabFocus()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "タブ位置によりフォーカスを変更 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "タブ位置によりフォーカスを変更 Start")
         Dim blnError As Boolean = True
         Try
             ' The code box takes focus before the name box when both are checked. With neither
@@ -573,7 +573,7 @@ Public Class BRIVIVEL220F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SeldgvLGrp()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "大分類選択時処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "大分類選択時処理 Start")
         Try
             ' Choosing a large group resets the medium flag, so the rebuilt medium grid starts
             ' with no row chosen.
@@ -595,7 +595,7 @@ Public Class BRIVIVEL220F010
     End Sub
 
     Private Sub SeldgvMGrp()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "中分類選択時処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "中分類選択時処理 Start")
         Try
             fMGrpFlg = False
             'バリアンス理由マスタ抽出
@@ -612,7 +612,7 @@ Public Class BRIVIVEL220F010
     ''' <param name="aSelect">選択モード</param>
     ''' <remarks></remarks>
     Private Sub SeldgvReason(ByVal aSelect As Enum_Select_Grp_Mode)
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "理由抽出処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "理由抽出処理 Start")
         Dim drsArray As DataRow() = Nothing
         Dim strWhere As String = String.Empty
         Dim strSort As String = String.Empty
@@ -661,7 +661,7 @@ Public Class BRIVIVEL220F010
     ''' fret is set to RET_CAN before the base ends the form, so FormClosing returns no record.
     ''' </summary>
     Public Overrides Sub EndProc()
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
         Try
             fret = frmBase.Enum_FormReturn.RET_CAN
             MyBase.EndProc()
@@ -682,7 +682,7 @@ Public Class BRIVIVEL220F010
     ''' </summary>
     Public Overrides Function F7KeyProc() As Boolean               '2012/02/23　F1⇔F7置換
 
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ７キー押下 Start")
         Try
             MyBase.F7KeyProc()
             UpdProc()
@@ -694,7 +694,7 @@ Public Class BRIVIVEL220F010
     End Function
 
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１２キー押下 Start")
         Try
             MyBase.F12KeyProc()
             '標準処理　発生元画面へ戻る
@@ -707,7 +707,7 @@ Public Class BRIVIVEL220F010
         Return True
     End Function
     Public Overrides Function F11KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１１キー押下 Start")
 
         Try
             MyBase.F11KeyProc()
@@ -719,7 +719,7 @@ Public Class BRIVIVEL220F010
         Return True
     End Function
     Public Overrides Function F10KeyProc() As Boolean
-        log(clsSysMst.logLevel.INFO, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１０キー押下処理")
+        log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "Ｆ１０キー押下処理")
         Dim blnret As Boolean = True
         Try
             If dgv003BRIVIVEL220F010.CurrentCell Is Nothing Then
@@ -744,7 +744,7 @@ Public Class BRIVIVEL220F010
 
 #Region "フォームクリック処理"
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal KeyData As System.Windows.Forms.Keys) As Boolean
-        log(clsSysMst.logLevel.DEBUG, Reflection.MethodBase.GetCurrentMethod.Name, "コマンドキー処理 Start")
+        log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "コマンドキー処理 Start")
 
         Try
             ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN. Other messages go straight to the

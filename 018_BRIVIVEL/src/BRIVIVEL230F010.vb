@@ -1,13 +1,13 @@
 Imports TELREMEX
 Imports XCM.clsAdditional
-Imports XCM.frmBase
-Imports XCM.clsCom
-Imports XCM.clsSysMst
-Imports XCM.clsConst
+Imports TELREMEX.frmBase
+Imports BRIVIVEL.clsCom
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsConst
 Imports XCM.datMTM_DISEASE9
 
 ''' <summary>
-''' This is the ICD-9 disease search dialog, opened from an XCM.frmBase owner. On confirmation,
+''' This is the ICD-9 disease search dialog, opened from an TELREMEX.frmBase owner. On confirmation,
 ''' backForm receives an entry keyed by the calling control name that holds the overwrite/add choice
 ''' and the selected record.
 ''' </summary>
@@ -164,14 +164,14 @@ Public Class BRIVIVEL230F010
 
     Private Sub BRIVIVEL230F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        log(logLevel.INF, "BRIVIVEL230F010_Load", "病名９検索画面＿初期表示 Start")
+        log(logLevel.NRM, "BRIVIVEL230F010_Load", "病名９検索画面＿初期表示 Start")
 
         Try
             'クラスのインスタンスを生成する
             cliCom = New clsCom                                                 '共通処理
             cliGridSort = New clsGridSort                                       'グリッドのソート処理を行う
             cliGridStyle = New clsGridStyle                                     'グリッドのスタイルを設定する
-            ' The owner must be an XCM.frmBase, because the closing paths and the Load error path
+            ' The owner must be an TELREMEX.frmBase, because the closing paths and the Load error path
             ' all call into it.
             OwnerForm = DirectCast(Me.Owner, TELREMEX.frmBase)
 
@@ -213,7 +213,7 @@ Public Class BRIVIVEL230F010
 
     Private Sub BRIVIVEL230F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        log(logLevel.INF, "BRIVIVEL230F010_Shown", "病名９検索画面＿初期値表示 Start")
+        log(logLevel.NRM, "BRIVIVEL230F010_Shown", "病名９検索画面＿初期値表示 Start")
 
         Try
             ' Last values are restored only in NORMAL mode. FormClosing saves them only in NORMAL
@@ -252,7 +252,7 @@ Public Class BRIVIVEL230F010
 
     Private Sub BRIVIVEL230F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(logLevel.INF, "BRIVIVEL230F010_FormClosing", "病名９検索画面＿終了処理 Start")
+        log(logLevel.NRM, "BRIVIVEL230F010_FormClosing", "病名９検索画面＿終了処理 Start")
 
         Dim ex2 As Exception = Nothing
 
@@ -344,7 +344,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(logLevel.INF, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
 
         Try
             Call UpdProc()
@@ -363,7 +363,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(logLevel.INF, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
 
         Try
             Call EndProc()
@@ -381,7 +381,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub btn014BRIVIVEL230F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn014BRIVIVEL230F010.Click
 
-        log(logLevel.INF, "btn014BRIVIVEL230F010_Click", "検索タブ検索ボタンクリック Start")
+        log(logLevel.NRM, "btn014BRIVIVEL230F010_Click", "検索タブ検索ボタンクリック Start")
 
         Try
             Call SearchProc1()
@@ -401,7 +401,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub btn028BRIVIVEL230F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn028BRIVIVEL230F010.Click
 
-        log(logLevel.INF, "btn028BRIVIVEL230F010_Click", "複数文字列検索タブ検索ボタンクリック Start")
+        log(logLevel.NRM, "btn028BRIVIVEL230F010_Click", "複数文字列検索タブ検索ボタンクリック Start")
 
         Try
             Call SearchProc2()
@@ -421,7 +421,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub dgv016BRIVIVEL230F010_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgv016BRIVIVEL230F010.SelectionChanged
 
-        log(logLevel.INF, "dgv016BRIVIVEL230F010_SelectionChanged", "分類検索病名大分類一覧グリッド内容変更 Start")
+        log(logLevel.NRM, "dgv016BRIVIVEL230F010_SelectionChanged", "分類検索病名大分類一覧グリッド内容変更 Start")
 
         Dim rows() As DataRow
 
@@ -468,7 +468,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub dgv017BRIVIVEL230F010_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgv017BRIVIVEL230F010.SelectionChanged
 
-        log(logLevel.INF, "dgv017BRIVIVEL230F010_SelectionChanged", "分類検索病名中分類一覧グリッド内容変更 Start")
+        log(logLevel.NRM, "dgv017BRIVIVEL230F010_SelectionChanged", "分類検索病名中分類一覧グリッド内容変更 Start")
 
         Dim rows() As DataRow
 
@@ -532,7 +532,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub dgv029BRIVIVEL230F010_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv029BRIVIVEL230F010.SelectionChanged
 
-        log(logLevel.INF, "dgv029BRIVIVEL230F010_SelectionChanged", "病名検索結果一覧グリッド内容変更 Start")
+        log(logLevel.NRM, "dgv029BRIVIVEL230F010_SelectionChanged", "病名検索結果一覧グリッド内容変更 Start")
 
         Try
             If dgv029BRIVIVEL230F010.CurrentRow Is Nothing OrElse _
@@ -610,7 +610,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub dgv029BRIVIVEL230F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv029BRIVIVEL230F010.CellDoubleClick
 
-        log(logLevel.INF, "dgv029BRIVIVEL230F010_CellDoubleClick", "病名検索結果一覧グリッドダブルクリック Start")
+        log(logLevel.NRM, "dgv029BRIVIVEL230F010_CellDoubleClick", "病名検索結果一覧グリッドダブルクリック Start")
 
         Try
             ' A double-click on the header row (index -1) is ignored.
@@ -635,7 +635,7 @@ Public Class BRIVIVEL230F010
     Private Sub rdo006BRIVIVEL230F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         rdo006BRIVIVEL230F010.CheckedChanged, rdo007BRIVIVEL230F010.CheckedChanged, rdo008BRIVIVEL230F010.CheckedChanged, rdo009BRIVIVEL230F010.CheckedChanged
 
-        log(logLevel.INF, "rdo006BRIVIVEL230F010_CheckedChanged", "検索タブ検索種類変更 Start")
+        log(logLevel.NRM, "rdo006BRIVIVEL230F010_CheckedChanged", "検索タブ検索種類変更 Start")
 
         Try
             ' CheckedChanged fires for the button losing its check and for the one gaining it.
@@ -674,7 +674,7 @@ Public Class BRIVIVEL230F010
     Private Sub rdo020BRIVIVEL230F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         rdo020BRIVIVEL230F010.CheckedChanged, rdo021BRIVIVEL230F010.CheckedChanged
 
-        log(logLevel.INF, "rdo020BRIVIVEL230F010_CheckedChanged", "複数文字列検索タブ検索種類変更 Start")
+        log(logLevel.NRM, "rdo020BRIVIVEL230F010_CheckedChanged", "複数文字列検索タブ検索種類変更 Start")
 
         Try
             If DirectCast(sender, TELREMEX.BT_RadioButton).Checked = True Then
@@ -703,7 +703,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub rdo026BRIVIVEL230F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo026BRIVIVEL230F010.CheckedChanged, rdo027BRIVIVEL230F010.CheckedChanged
 
-        log(logLevel.INF, "rdo026BRIVIVEL230F010_CheckedChanged", "複数文字列検索タブ検索方法変更 Start")
+        log(logLevel.NRM, "rdo026BRIVIVEL230F010_CheckedChanged", "複数文字列検索タブ検索方法変更 Start")
 
         Try
             ' This runs for both buttons of the pair and only moves focus, so the Checked state is
@@ -723,7 +723,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Private Sub tab003BRIVIVEL230F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tab003BRIVIVEL230F010.Click
 
-        log(logLevel.INF, "tab003BRIVIVEL230F010_Click", "検索タブ変更 Start")
+        log(logLevel.NRM, "tab003BRIVIVEL230F010_Click", "検索タブ変更 Start")
 
         Try
             ' Only a mouse click on the tab strip raises Click. F10 changes SelectedIndex without
@@ -1324,7 +1324,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(logLevel.INF, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
 
@@ -1348,7 +1348,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Public Overrides Function F10KeyProc() As Boolean
 
-        log(logLevel.INF, "F10KeyProc", "Ｆ１０キー押下 Start")
+        log(logLevel.NRM, "F10KeyProc", "Ｆ１０キー押下 Start")
 
         Try
             MyBase.F10KeyProc()
@@ -1379,7 +1379,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(logLevel.INF, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
 
@@ -1407,7 +1407,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Public Overrides Function F11KeyProc() As Boolean
 
-        log(logLevel.INF, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(logLevel.NRM, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             MyBase.F11KeyProc()
@@ -1440,7 +1440,7 @@ Public Class BRIVIVEL230F010
     '----------------------------------------------------------------------------------
     Public Overrides Function EnterProc() As Boolean
 
-        log(logLevel.INF, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
             Select Case True

@@ -2,8 +2,8 @@ Option Strict On
 Option Explicit On
 
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsDB
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsDB
 Imports BRIVIVEL.clsBRIVIVEL000
 
 Public Class BRIVIVEL240F010
@@ -116,7 +116,7 @@ Public Class BRIVIVEL240F010
     Private Sub BRIVIVEL240F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "BRIVIVEL240F010_Load", "フォームを開く時 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "BRIVIVEL240F010_Load", "フォームを開く時 Start")
         Dim cls As clsCom
         Dim GridStyle As clsGridStyle
         Try
@@ -267,7 +267,7 @@ Public Class BRIVIVEL240F010
             'エラー処理
             ErrorProc(ex, True)
             ' On a load failure the owner is told to cancel and the form closes. Owner must be an
-            ' XCM.frmBase for this cast.
+            ' TELREMEX.frmBase for this cast.
             CType(Me.Owner, TELREMEX.frmBase).setCancelFlg(True)
             EndProc()
         Finally
@@ -319,7 +319,7 @@ Public Class BRIVIVEL240F010
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             Me.fret = Enum_FormReturn.Cancel
@@ -343,7 +343,7 @@ Public Class BRIVIVEL240F010
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
@@ -368,7 +368,7 @@ Public Class BRIVIVEL240F010
     Private Sub dgv001BRIVIVEL240F010_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv001BRIVIVEL240F010.SelectionChanged
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "dgv001BRIVIVEL240F010_SelectionChanged", "管理物グループ選択時 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001BRIVIVEL240F010_SelectionChanged", "管理物グループ選択時 Start")
         Dim cls As clsCom
         Try
             Dim Rows() As DataRow
@@ -406,7 +406,7 @@ Public Class BRIVIVEL240F010
     Private Sub dgv002BRIVIVEL240F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv002BRIVIVEL240F010.CellDoubleClick
 
         'ログ出力
-        log(TELREMEX.clsSysMst.logLevel.INFO, "dgv002BRIVIVEL240F010_CellDoubleClick", "管理物一覧ダブルクリック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "dgv002BRIVIVEL240F010_CellDoubleClick", "管理物一覧ダブルクリック Start")
         Try
             ' A double-click on the header has row index -1 and is ignored.
             If e.RowIndex < 0 Then
@@ -425,7 +425,7 @@ Public Class BRIVIVEL240F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(TELREMEX.clsSysMst.logLevel.DEBUG, "UpdProc", "確定処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
             ' With no selected item or an empty code, the result becomes Restart and the form
@@ -454,7 +454,7 @@ Public Class BRIVIVEL240F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
 
@@ -477,7 +477,7 @@ Public Class BRIVIVEL240F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
 
@@ -502,7 +502,7 @@ Public Class BRIVIVEL240F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
-        log(TELREMEX.clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
         Try
             Select Case True
                 ' Enter in the item grid confirms only when a real cell is current. Otherwise the

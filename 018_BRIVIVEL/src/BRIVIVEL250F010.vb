@@ -80,7 +80,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL250F010_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
-        log(clsSysMst.logLevel.INFO, "BRIVIVEL250F010_Load", "フォームを開く時 Start")
+        log(clsSysMst.logLevel.NRM, "BRIVIVEL250F010_Load", "フォームを開く時 Start")
 
         Dim cls As clsCom
 
@@ -241,7 +241,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Private Sub btn005BRIVIVEL000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.INFO, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -265,7 +265,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Private Sub btn004BRIVIVEL000F010_Click(sender As System.Object, e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
 
-        log(clsSysMst.logLevel.INFO, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(clsSysMst.logLevel.NRM, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -287,7 +287,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Private Sub dgv001BRIVIVEL250F010_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles dgv001BRIVIVEL250F010.SelectionChanged
 
-        log(clsSysMst.logLevel.INFO, "dgv001BRIVIVEL250F010_SelectionChanged", "区分グループ選択時 Start")
+        log(clsSysMst.logLevel.NRM, "dgv001BRIVIVEL250F010_SelectionChanged", "区分グループ選択時 Start")
 
         Dim cls As clsCom
 
@@ -330,7 +330,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Private Sub dgv002BRIVIVEL250F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv002BRIVIVEL250F010.CellDoubleClick
 
-        log(clsSysMst.logLevel.INFO, "dgv002BRIVIVEL250F010_CellDoubleClick", "区分一覧ダブルクリック Start")
+        log(clsSysMst.logLevel.NRM, "dgv002BRIVIVEL250F010_CellDoubleClick", "区分一覧ダブルクリック Start")
 
         Try
 
@@ -355,7 +355,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Private Sub UpdProc()
 
-        log(clsSysMst.logLevel.DEBUG_LV, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
 
@@ -506,7 +506,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             '親処理
@@ -529,7 +529,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.NRM, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         Try
             '親処理
@@ -551,7 +551,7 @@ Public Class BRIVIVEL250F010
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.INFO, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(clsSysMst.logLevel.NRM, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
             Select Case True

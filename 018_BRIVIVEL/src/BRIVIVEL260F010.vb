@@ -108,7 +108,7 @@ Partial Public Class BRIVIVEL260F010
     ''' フォーム表示時に行う初期化処理について記述します。
     ''' </remarks>
     Private Sub BRIVIVEL260F010_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        log(clsSysMst.logLevel.DEBUG1, "BRIVIVEL260F010_Load", "科別受診情報画面＿初期表示 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL260F010_Load", "科別受診情報画面＿初期表示 Start")
 
         Try
             'グリッドソートクラスインスタンス化
@@ -173,7 +173,7 @@ Partial Public Class BRIVIVEL260F010
     ''' フォーム表示時に呼ばれる処理です。
     ''' </remarks>
     Private Sub BRIVIVEL260F010_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        log(clsSysMst.logLevel.DEBUG1, "BRIVIVEL260F010_Shown", "科別受診情報画面＿初期値表示 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL260F010_Shown", "科別受診情報画面＿初期値表示 Start")
         Try
             'グリッドにも表示がほしので
             Me._strPATIENT_NO = Me._strPATIENT_NO
@@ -213,7 +213,7 @@ Partial Public Class BRIVIVEL260F010
     ''' </remarks>
     Private Sub BRIVIVEL260F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
             Handles Me.FormClosing
-        log(clsSysMst.logLevel.DEBUG1, "BRIVIVEL260F010_FormClosing", "科別受診情報画面＿終了処理 Start")
+        log(clsSysMst.logLevel.DBG, "BRIVIVEL260F010_FormClosing", "科別受診情報画面＿終了処理 Start")
 
         Dim expErr As Exception = Nothing
         Try
@@ -300,7 +300,7 @@ Partial Public Class BRIVIVEL260F010
     ''' ボタンがクリックされた時に、確定処理を行います。
     ''' </remarks>
     Private Sub btn004BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn004BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG1, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn004BRIVIVEL000F010_Click", "確定ボタンクリック Start")
         Try
             UpdProc()
         Catch expErr As Exception
@@ -316,7 +316,7 @@ Partial Public Class BRIVIVEL260F010
     ''' ボタンがクリックされた時に、フォームを閉じるための処理を行います。
     ''' </remarks>
     Private Sub btn005BRIVIVEL000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn005BRIVIVEL000F010.Click
-        log(clsSysMst.logLevel.DEBUG1, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
 
 
         Try
@@ -338,7 +338,7 @@ Partial Public Class BRIVIVEL260F010
     Private Sub dgv011BRIVIVEL100F010_ColumnHeaderMouseClick(ByVal sender As Object, _
                                                         ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) _
                                                         Handles dgv020BRIVIVEL260F010.ColumnHeaderMouseClick
-        log(clsSysMst.logLevel.DEBUG1, "dgv011BRIVIVEL100F010_ColumnHeaderMouseClick", "科別受診情報一覧グリッド列ヘッダクリック（独自ソート） Start")
+        log(clsSysMst.logLevel.DBG, "dgv011BRIVIVEL100F010_ColumnHeaderMouseClick", "科別受診情報一覧グリッド列ヘッダクリック（独自ソート） Start")
 
         Try
 
@@ -372,7 +372,7 @@ Partial Public Class BRIVIVEL260F010
     ''' 検索結果グリッドがダブルクリックされた時に、選択行の内容を入力欄に表示します。
     ''' </remarks>
     Private Sub dgv020BRIVIVEL260F010_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv020BRIVIVEL260F010.DoubleClick
-        log(clsSysMst.logLevel.DEBUG1, "dgv020BRIVIVEL260F010_DoubleClick", "検索結果グリッドダブルクリック Start")
+        log(clsSysMst.logLevel.DBG, "dgv020BRIVIVEL260F010_DoubleClick", "検索結果グリッドダブルクリック Start")
         Try
             SelGrid_Disp()
 
@@ -389,7 +389,7 @@ Partial Public Class BRIVIVEL260F010
 
 
     Private Function getSUBJECT_CONSULTATION_LIST() As DataTable
-        log(clsSysMst.logLevel.DEBUG2, "getSUBJECT_CONSULTATION_LIST", _
+        log(clsSysMst.logLevel.DBG, "getSUBJECT_CONSULTATION_LIST", _
             "科別受診情報一覧データ取得 Start")
 
         Dim dt As DataTable
@@ -429,7 +429,7 @@ Partial Public Class BRIVIVEL260F010
 
 
     Private Sub setSqlPara(ByVal db As clsDB)
-        log(clsSysMst.logLevel.DEBUG2, "setSqlPara", "SQLパラメータをセットする Start")
+        log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Try
             db.setParamDa("@MED_AGENCY_NM", 5)
@@ -458,7 +458,7 @@ Partial Public Class BRIVIVEL260F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub UpdProc()
-        log(clsSysMst.logLevel.DEBUG2, "UpdProc", "確定処理 Start")
+        log(clsSysMst.logLevel.DBG, "UpdProc", "確定処理 Start")
 
         Try
             Dim iRow As Integer
@@ -564,7 +564,7 @@ Partial Public Class BRIVIVEL260F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SearchProc()
-        log(clsSysMst.logLevel.DEBUG2, "SearchProc", "科別受診情報検索処理 Start")
+        log(clsSysMst.logLevel.DBG, "SearchProc", "科別受診情報検索処理 Start")
 
         Try
             If Me.ValidateChildren = True Then
@@ -594,7 +594,7 @@ Partial Public Class BRIVIVEL260F010
     ''' カレントセルの行の内容を入力項目にセットする
     ''' </remarks>
     Private Sub SelGrid_Disp()
-        log(clsSysMst.logLevel.DEBUG2, "SelGrid_Disp", "グリット選択表示 Start")
+        log(clsSysMst.logLevel.DBG, "SelGrid_Disp", "グリット選択表示 Start")
         Try
             ' Without a current row nothing changes.
             If dgv020BRIVIVEL260F010.CurrentRow Is Nothing OrElse dgv020BRIVIVEL260F010.CurrentRow.Index < 0 Then
@@ -653,7 +653,7 @@ Partial Public Class BRIVIVEL260F010
     ''' <returns>処理結果(常にTrue)</returns>
     ''' <remarks></remarks>
     Public Overrides Function F7KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG1, "F7KeyProc", "Ｆ７キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F7KeyProc", "Ｆ７キー押下 Start")
 
         Try
             '処理の前にprarent処理を行う
@@ -678,7 +678,7 @@ Partial Public Class BRIVIVEL260F010
     ''' <returns>処理結果(常にTrue)</returns>
     ''' <remarks></remarks>
     Public Overrides Function F12KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG1, "F12KeyProc", "Ｆ１２キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F12KeyProc", "Ｆ１２キー押下 Start")
 
         ' Validation is switched off before ending, so a field holding an invalid value does not
         ' block closing.
@@ -709,7 +709,7 @@ Partial Public Class BRIVIVEL260F010
     ''' <returns>処理結果(常にTrue)</returns>
     ''' <remarks></remarks>
     Public Overrides Function F11KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG1, "F11KeyProc", "Ｆ１１キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F11KeyProc", "Ｆ１１キー押下 Start")
 
         Try
             '処理の前にprarent処理を行う
@@ -737,7 +737,7 @@ Partial Public Class BRIVIVEL260F010
     ''' <remarks></remarks>
     Public Overrides Function EnterProc() As Boolean
 
-        log(clsSysMst.logLevel.DEBUG1, "EnterProc", "ＥＮＴＥＲキー押下 Start")
+        log(clsSysMst.logLevel.DBG, "EnterProc", "ＥＮＴＥＲキー押下 Start")
 
         Try
 
@@ -777,7 +777,7 @@ Partial Public Class BRIVIVEL260F010
     ''' <returns>処理別終了True</returns>
     ''' <remarks></remarks>
     Public Overrides Function F5KeyProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG1, "F5KeyProc", "Ｆ５キー押下 Start")
+        log(clsSysMst.logLevel.DBG, "F5KeyProc", "Ｆ５キー押下 Start")
 
         Try
             '処理の前にprarent処理を行う
@@ -801,7 +801,7 @@ Partial Public Class BRIVIVEL260F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Function DelProc() As Boolean
-        log(clsSysMst.logLevel.DEBUG2, "DelProc", "科別受診情報削除処理 Start")
+        log(clsSysMst.logLevel.DBG, "DelProc", "科別受診情報削除処理 Start")
 
         Try
             Dim iRow As Integer
@@ -852,7 +852,7 @@ Partial Public Class BRIVIVEL260F010
 
 
     Private Function getGridCount() As Integer
-        log(clsSysMst.logLevel.DEBUG2, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(clsSysMst.logLevel.DBG, "getGridCount", "グリッドの選択レコード取得 Start")
 
         Try
             Dim iRet As Integer = -1
@@ -890,7 +890,7 @@ Partial Public Class BRIVIVEL260F010
 
 #Region "btn001BRIVIVEL260F010_Click"
     Private Sub btn001BRIVIVEL260F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn001BRIVIVEL260F010.Click
-        log(clsSysMst.logLevel.DEBUG1, "btn001BRIVIVEL260F010_Click", "削除ボタンクリック Start")
+        log(clsSysMst.logLevel.DBG, "btn001BRIVIVEL260F010_Click", "削除ボタンクリック Start")
 
         Try
             ' The delete button runs the same steps as the F5 key.
@@ -909,7 +909,7 @@ Partial Public Class BRIVIVEL260F010
 
     '管理コンボ選択
     Private Sub cmb006BRIVIVEL260F010_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb006BRIVIVEL260F010.Validated
-        log(clsSysMst.logLevel.DEBUG1, "cmb006BRIVIVEL260F010_Validated", "管理物コンボ選択 Start")
+        log(clsSysMst.logLevel.DBG, "cmb006BRIVIVEL260F010_Validated", "管理物コンボ選択 Start")
         Try
             Dim intI As Integer
 

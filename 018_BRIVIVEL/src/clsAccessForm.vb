@@ -1,5 +1,5 @@
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
 Imports TELREMEX

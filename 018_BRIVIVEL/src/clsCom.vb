@@ -3,7 +3,7 @@ Imports BRIVIVEL.clsCom
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 ''' <summary>
 ''' Shared helpers used across forms. They build folder and file paths from the startup folder, show
@@ -68,7 +68,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Sub setFirstCellSelect(ByVal _dgv As DataGridView, Optional ByVal drTarget As DataGridViewRow = Nothing, Optional ByVal iTarget As Integer = -1)
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setFirstCellSelect", "共通", "共通メソッド", "先頭のセルにフォーカスを設定する START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setFirstCellSelect", "共通", "共通メソッド", "先頭のセルにフォーカスを設定する START")
 
         Try
 
@@ -116,7 +116,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Sub setFirstRowAndCellSelect(ByVal _dgv As DataGridView, Optional ByVal drTarget As DataGridViewRow = Nothing, Optional ByVal iTarget As Integer = -1)
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setFirstRowAndCellSelect", "共通", "共通メソッド", "先頭行の選択と先頭セルのフォーカスを設定する START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setFirstRowAndCellSelect", "共通", "共通メソッド", "先頭行の選択と先頭セルのフォーカスを設定する START")
 
         Try
 
@@ -151,7 +151,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Function setExcelTemplatePath(ByVal pFileName As String) As String
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setExcelTemplatePath", "共通", "共通メソッド", "EXCELひな形ファイルパス設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setExcelTemplatePath", "共通", "共通メソッド", "EXCELひな形ファイルパス設定 START")
 
         Dim strFullName As String = pFileName
 
@@ -184,7 +184,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Function setExcelPutPath(ByVal pFileName As String) As String
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setExcelPutPath", "共通", "共通メソッド", "EXCEL出力ファイルパス設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setExcelPutPath", "共通", "共通メソッド", "EXCEL出力ファイルパス設定 START")
 
         Dim strFullName As String = pFileName
 
@@ -210,7 +210,7 @@ Public Class clsCom
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function getExcelFolder() As String
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setExcelPutPath", "共通", "共通メソッド", "EXCEL出力ファイルパスのみ取得 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setExcelPutPath", "共通", "共通メソッド", "EXCEL出力ファイルパスのみ取得 START")
 
         Dim FullFolderName As String = Nothing
 
@@ -235,7 +235,7 @@ Public Class clsCom
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function getTokeCsvFolder() As String
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "getTokeCsvFolder", "共通", "共通メソッド", "統計CSV出力ファイルパスのみ取得 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "getTokeCsvFolder", "共通", "共通メソッド", "統計CSV出力ファイルパスのみ取得 START")
 
         Dim FullFolderName As String = Nothing
 
@@ -262,7 +262,7 @@ Public Class clsCom
     ''' <remarks></remarks>
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Function setRenkeiPath(ByVal pFileName As String) As String
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setRenkeiPath", "共通", "共通メソッド", "連携取込ファイルパス設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setRenkeiPath", "共通", "共通メソッド", "連携取込ファイルパス設定 START")
 
         Dim strFullName As String = pFileName
 
@@ -291,7 +291,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Function getFolderPath(ByVal pDefaultFolderNm As String) As String
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "getFolderPath", "共通", "共通メソッド", "フォルダ指定ダイアログを表示してフォルダ名を取得 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "getFolderPath", "共通", "共通メソッド", "フォルダ指定ダイアログを表示してフォルダ名を取得 START")
 
         Dim returnFolder As String = Nothing
 
@@ -336,7 +336,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Function getFilePath(ByVal pDefaultFullPath As String, ByVal pDialogType As Enum_FileDialogType) As String
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setFileDialog", "共通", "共通メソッド", "ファイルダイアログ設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setFileDialog", "共通", "共通メソッド", "ファイルダイアログ設定 START")
 
         Dim returnFile As String = Nothing
 
@@ -418,7 +418,7 @@ Public Class clsCom
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Function setReportPath(ByVal pFileName As String) As String
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setReportPath", "共通", "共通メソッド", "Reportファイルパス設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setReportPath", "共通", "共通メソッド", "Reportファイルパス設定 START")
 
         Dim strFullName As String = pFileName
 
@@ -541,7 +541,7 @@ Public Class clsCom
     ''' ----------------------------------------------------------------------------
     Public Function getFileName(ByVal pFile As String) As String
 
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "getFileName", "共通", "共通メソッド", "禁止文字を考慮したファイル名を返す START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "getFileName", "共通", "共通メソッド", "禁止文字を考慮したファイル名を返す START")
 
         Dim arrInvalidChars As Char()
 
@@ -596,7 +596,7 @@ Public Class clsCom
     ''' <remarks></remarks>
     ''' ----------------------------------------------------------------------------
     Public Function setSaveFileDialog(ByVal pDefaultFile As String, ByVal pDefaultPath As String, ByVal pDialogType As Enum_FileDialogType) As String
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setSaveFileDialog", "共通", "共通メソッド", "保存ダイアログ設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setSaveFileDialog", "共通", "共通メソッド", "保存ダイアログ設定 START")
 
         Dim returnStr As String = Nothing
 
@@ -666,7 +666,7 @@ Public Class clsCom
     ''' <remarks></remarks>
     ''' -----------------------------------------------------------------------------------------------
     Public Overloads Sub setFileDialog(ByVal pFrm As frmBase, ByVal pControl As Control, ByVal ParamArray pDialogType() As Enum_FileDialogType)
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setFileDialog", "共通", "共通メソッド", "ファイルダイアログ設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setFileDialog", "共通", "共通メソッド", "ファイルダイアログ設定 START")
 
         Try
 
@@ -685,7 +685,7 @@ Public Class clsCom
     ''' Same as setFileDialog, but the user may enter a file name that does not exist.
     ''' </summary>
     Public Overloads Sub setFileDialogNotCheckFile(ByVal pFrm As frmBase, ByVal pControl As Control, ByVal ParamArray pDialogType() As Enum_FileDialogType)
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setFileDialog", "共通", "共通メソッド", "ファイルダイアログ設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setFileDialog", "共通", "共通メソッド", "ファイルダイアログ設定 START")
 
         Try
 
@@ -800,7 +800,7 @@ Public Class clsCom
     ''' <remarks></remarks>
     ''' ----------------------------------------------------------------------------
     Public Sub setFolderDialog(ByVal pControl As Control)
-        logEx(logLevel.INFO, "BRIVIVEL", Me.GetType.Name, "setFolderDialog", "共通", "共通メソッド", "フォルダーダイアログ設定 START")
+        logEx(logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "setFolderDialog", "共通", "共通メソッド", "フォルダーダイアログ設定 START")
 
         Try
 
@@ -933,7 +933,7 @@ Public Class clsCom
                 Return True
             End If
 
-            logEx(logLevel.ERROR, "BRIVIVEL", Me.GetType.Name, "exeMakeZip", "共通", "共通メソッド", "ZIP処理エラー（" & My.Computer.FileSystem.CombinePath(Application.StartupPath, CST_ZIP_DLL) & "がありません。） START")
+            logEx(logLevel.ERR, "BRIVIVEL", Me.GetType.Name, "exeMakeZip", "共通", "共通メソッド", "ZIP処理エラー（" & My.Computer.FileSystem.CombinePath(Application.StartupPath, CST_ZIP_DLL) & "がありません。） START")
             Return False
 
         Catch ex As Exception

@@ -1,5 +1,5 @@
 Imports System.Runtime.InteropServices
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 ''' <summary>
 ''' Wraps one spreadsheet application instance. Dispose always releases the COM object, but quits
 ''' the application only when the constructor flag was True or setError was called. Quit always

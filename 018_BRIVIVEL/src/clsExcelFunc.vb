@@ -329,7 +329,7 @@ Public Class clsExcelFunc
     Public Function chkSheetFind(ByVal pExcelFile As String, _
                                  ByVal pSheetName As String) As Boolean
         'ログ
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             "BRIVIVEL", _
                             Me.GetType().Name, _
                             "chkSheetFind", _
@@ -394,7 +394,7 @@ Public Class clsExcelFunc
     Public Sub initExcel(ByVal xlOSheets As clsExcelSheets, _
                          ByVal xlOSheet As clsExcelSheet)
         'ログ
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             "BRIVIVEL", _
                             Me.GetType().Name, _
                             "initExcel", _
@@ -444,7 +444,7 @@ Public Class clsExcelFunc
                                 ByRef pErrMsgCd As String, _
                                 ByRef pErrMsgParm() As String) As Boolean
         'ログ
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             "BRIVIVEL", _
                             Me.GetType().Name, _
                             "chkFileName", _
@@ -528,7 +528,7 @@ Public Class clsExcelFunc
     ''' <returns>シート名リスト</returns>
     Public Function getSheetNames(ByVal pExcelFile As String) As ArrayList
         'ログ
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.Debug, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             "BRIVIVEL", _
                             Me.GetType().Name, _
                             "getSheetNames", _

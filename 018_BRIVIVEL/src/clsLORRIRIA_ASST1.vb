@@ -1072,7 +1072,7 @@ Public NotInheritable Class clsLORRIRIA_ASST1
         ' deleted. The delete methods take the caller's db and do not dispose it, so connection
         ' lifetime stays with the caller. Several deletes and an insert can therefore run on one
         ' instance.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
              Me.GetType().Assembly.GetName().Name, Me.GetType().Name, _
              System.Reflection.MethodBase.GetCurrentMethod().Name, _
              "共通基盤", _
@@ -1130,7 +1130,7 @@ Public NotInheritable Class clsLORRIRIA_ASST1
 
         ' The Start entry is logged before the parameter check, so it appears even when the keys
         ' are refused.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
              Me.GetType().Assembly.GetName().Name, Me.GetType().Name, _
              System.Reflection.MethodBase.GetCurrentMethod().Name, _
              "共通基盤", _
@@ -1194,7 +1194,7 @@ Public NotInheritable Class clsLORRIRIA_ASST1
 
         ' The Start entry is logged before the parameter check, so it appears even when the keys
         ' are refused.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
              Me.GetType().Assembly.GetName().Name, Me.GetType().Name, _
              System.Reflection.MethodBase.GetCurrentMethod().Name, _
              "共通基盤", _
@@ -1285,7 +1285,7 @@ Public NotInheritable Class clsLORRIRIA_ASST1
 
         ' The Start entry is logged before the Nothing and all-zero checks, so it appears even for
         ' calls that insert nothing.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
              Me.GetType().Assembly.GetName().Name, Me.GetType().Name, _
              System.Reflection.MethodBase.GetCurrentMethod().Name, _
              "共通基盤", _

@@ -440,7 +440,7 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                                  )
 
         ' Written before the key check, so skipped calls are logged too.
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "１患者分の補足項目２情報を削除 Start")
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "１患者分の補足項目２情報を削除 Start")
 
         Try
 
@@ -484,7 +484,7 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                              )
 
         ' Logged before validation, as in the other write methods.
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "１入退院分の補足項目２情報を削除 Start")
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "１入退院分の補足項目２情報を削除 Start")
 
         Try
 
@@ -534,7 +534,7 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                                 , ByVal pChNo As Integer _
                                 )
 
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "補足項目２情報１データを削除 Start")
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "補足項目２情報１データを削除 Start")
 
         Try
 
@@ -608,7 +608,7 @@ Public NotInheritable Class clsLORRIRIA_ASST2
 
         ' This log entry is written before the null and blank checks, so it also appears for calls
         ' that insert nothing.
-        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "補足項目２情報１データを追加 Start")
+        TELREMEX.clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "補足項目２情報アクセスクラス", "補足項目２情報１データを追加 Start")
 
         Try
 

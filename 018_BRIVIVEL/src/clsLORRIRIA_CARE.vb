@@ -2,8 +2,8 @@ Option Explicit On
 Option Strict On
 
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 Imports XCM.clsCommon
 Imports XCM.clsCL_COMMON
 

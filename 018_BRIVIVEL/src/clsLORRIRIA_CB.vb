@@ -71,7 +71,7 @@ Public NotInheritable Class clsLORRIRIA_CB
     ''' insert.
     ''' </summary>
     Private Function getCbRecFromDataRow(pRow As System.Data.DataRow) As datLORRIRIA_CB_OneRec
-        clsSysMst.logEx(clsSysMst.logLevel.Trace,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name, "共通基盤", "分娩情報アクセスクラス", "DataRow より分娩情報クラスを作成 Start")
         Dim setFlg As Boolean
@@ -537,7 +537,7 @@ Public NotInheritable Class clsLORRIRIA_CB
     ''' <param name="pPatientNo">患者番号</param>
     ''' <remarks></remarks>
     Public Sub execDelCbPatient(db As clsDB, pPatientNo As String)
-        clsSysMst.logEx(clsSysMst.logLevel.Trace,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name, "共通基盤", "分娩情報アクセスクラス", "１患者分の分娩情報を削除 Start")
         Try
@@ -566,7 +566,7 @@ Public NotInheritable Class clsLORRIRIA_CB
     ''' <param name="pHspHistoryNo">入院番号</param>
     ''' <remarks></remarks>
     Public Sub execDelCbHsp(db As clsDB, pPatientNo As String, pHspHistoryNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.Trace,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name, "共通基盤", "分娩情報アクセスクラス", "１入退院分の分娩情報を削除 Start")
         Try
@@ -599,7 +599,7 @@ Public NotInheritable Class clsLORRIRIA_CB
     ''' <param name="pChNo"></param>
     ''' <remarks></remarks>
     Public Sub execDelCbOneRec(db As clsDB, pPatientNo As String, pHspHistoryNo As Integer, pChNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.Trace,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name, "共通基盤", "分娩情報アクセスクラス", "分娩情報１データを削除 Start")
         Try
@@ -674,7 +674,7 @@ Public NotInheritable Class clsLORRIRIA_CB
     ''' record as given; no parameter check is made on them here.
     ''' </summary>
     Public Function execInsCbOneRec(db As clsDB, pCbRec As datLORRIRIA_CB_OneRec, bLastUpdate As Boolean) As Integer
-        clsSysMst.logEx(clsSysMst.logLevel.Trace,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name, Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name, "共通基盤", "分娩情報アクセスクラス", "分娩情報１データを追加 Start")
         Try

@@ -195,7 +195,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
     ''' <remarks></remarks>
     Private Function getCbChildRecFromDataRow(ByVal pRow As System.Data.DataRow) As datLORRIRIA_CB_CHILD_OneRec
 
-        clsSysMst.logEx(clsSysMst.logLevel.Dbg, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                            "共通基盤", "分娩子情報アクセスクラス", "DataRow より分娩子情報クラスを作成 Start")
 
         Dim wRecType As Type = Nothing
@@ -1184,7 +1184,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
     Public Sub execDelCbChildPatient(ByVal db As clsDB, _
                                      ByVal pPatientNo As String)
 
-        clsSysMst.logEx(clsSysMst.logLevel.Dbg, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                            "共通基盤", "分娩子情報アクセスクラス", "１患者分の分娩子情報を削除 Start")
 
         Try
@@ -1217,7 +1217,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                                  ByVal pPatientNo As String, _
                                  ByVal pHspHistoryNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.Dbg, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                            "共通基盤", "分娩子情報アクセスクラス", "１入退院分の分娩子情報を削除 Start")
 
         Try
@@ -1253,7 +1253,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                                     ByVal pHspHistoryNo As Integer, _
                                     ByVal pChNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.Dbg, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                            "共通基盤", "分娩子情報アクセスクラス", "１科歴分の分娩子情報を削除 Start")
 
         Try
@@ -1293,7 +1293,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                                     ByVal pChNo As Integer, _
                                     ByVal pCbSerialNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.Dbg, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                            "共通基盤", "分娩子情報アクセスクラス", "分娩子情報１データを削除 Start")
 
         Try
@@ -1447,7 +1447,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                                          ByVal bLastUpdate As Boolean) _
                                          As Integer
 
-        clsSysMst.logEx(clsSysMst.logLevel.Dbg, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, _
                            "共通基盤", "分娩子情報アクセスクラス", "分娩子情報１データを追加 Start")
 
         Try

@@ -5,7 +5,7 @@ Option Explicit On
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.datLORRIRIA_CB_SB_OneRec
 
 
@@ -89,7 +89,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
     ''' Nothing when the row is Nothing, has no columns, or gives no non-null value to any field.
     ''' </summary>
     Private Function getCbSbRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_CB_SB_OneRec
-        logEx(clsSysMst.logLevel.eDebug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "DataRow より分娩子流死産情報クラスを作成 Start")
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "DataRow より分娩子流死産情報クラスを作成 Start")
         Dim oRec As datLORRIRIA_CB_SB_OneRec
         Dim oType As Type = Nothing
         Dim oFields As FieldInfo() = Nothing
@@ -308,7 +308,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
     ' 分娩子流死産情報 患者コードを指定して削除.
     Public Sub execDelCbSbPatient(ByVal db As clsDB, ByVal pPatientNo As String)
         ' Removes every entry for the patient across all admissions and department histories.
-        logEx(clsSysMst.logLevel.eDebug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "１患者分の分娩子流死産情報を削除 Start")
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "１患者分の分娩子流死産情報を削除 Start")
         Try
             ' On invalid keys each delete exits without running SQL and without an error, so the
             ' caller cannot tell this apart from a delete that matched nothing.
@@ -328,7 +328,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
     ' 分娩子流死産情報 入退院履歴番号を指定して削除.
     Public Sub execDelCbSbHsp(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer)
         ' Removes every entry under one admission of the patient.
-        logEx(clsSysMst.logLevel.eDebug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "１入退院分の分娩子流死産情報を削除 Start")
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "１入退院分の分娩子流死産情報を削除 Start")
         Try
             If chkParam(pPatientNo, pHspHistoryNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
@@ -348,7 +348,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
     ' 分娩子流死産情報 科歴番号を指定して削除.
     Public Sub execDelCbSbCh(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer)
         ' Removes every entry under one department history of one admission.
-        logEx(clsSysMst.logLevel.eDebug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "１科歴分の分娩子流死産情報を削除 Start")
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "１科歴分の分娩子流死産情報を削除 Start")
         Try
             If chkParam(pPatientNo, pHspHistoryNo, pChNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
@@ -369,7 +369,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
 #Region "公開メソッド：分娩子流死産情報1件を削除"
     ' 分娩子流死産情報1件を削除.
     Public Sub execDelCbSbOneRec(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer, ByVal pCbSerialNo As Integer)
-        logEx(clsSysMst.logLevel.eDebug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "分娩子流死産情報１データを削除 Start")
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "分娩子流死産情報１データを削除 Start")
         Try
             If chkParam(pPatientNo, pHspHistoryNo, pChNo, pCbSerialNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
@@ -434,7 +434,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
     ''' record's own values are kept where they are set.
     ''' </summary>
     Public Function execInsCbSbOneRec(ByVal db As clsDB, ByVal pCbSbRec As datLORRIRIA_CB_SB_OneRec, ByVal bLastUpdate As Boolean) As Integer
-        logEx(clsSysMst.logLevel.eDebug, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "分娩子流死産情報１データを追加 Start")
+        logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, MethodInfo.GetCurrentMethod.Name, "共通基盤", "分娩子流死産情報アクセスクラス", "分娩子流死産情報１データを追加 Start")
         Try
             ' In an Integer function, Return Nothing gives 0. A missing record therefore looks the
             ' same as an insert that changed no rows.

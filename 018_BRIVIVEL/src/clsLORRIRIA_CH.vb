@@ -1323,7 +1323,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' before the check, so it also appears when a blank patient number makes the method
         ' return without deleting. No row count is returned.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -1365,7 +1365,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Deletes every record of one admission. It returns without touching the table when
         ' the patient number is blank or the history number is below 1.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -1409,7 +1409,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Deletes the single record for the three keys. Any invalid key makes it return
         ' without deleting.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -1536,7 +1536,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' without touching the database when pChRec is Nothing. The key values are inserted as
         ' given, with no chkParam check.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -1912,7 +1912,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' currently holding pRegStatusHsp change. The row count returned is 0 both when no
         ' other record holds that code and when a key or either code is missing.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -1987,7 +1987,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' key returns 0 without updating. The returned row count is also 0 when the record
         ' does not exist.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2051,7 +2051,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Same as execUpdChDiseaseCount, but also writes both cancer-registration counts in
         ' the same statement. All three counts must be 0 or more, or nothing is written.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2126,7 +2126,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Sets OPE_COUNT only. OPE_CHK keeps its current value, so the two can disagree after
         ' a call.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2189,7 +2189,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' execUpdChOpeCount, which leaves OPE_CHK alone, so an existing "1" stays when the
         ' count drops to 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2264,7 +2264,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' execUpdChDiseaseCount: 0 is allowed, and a negative count or invalid key writes
         ' nothing and returns 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2326,7 +2326,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Sets TEST_COUNT to the given value. 0 is allowed, and a negative count or invalid
         ' key writes nothing and returns 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2388,7 +2388,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Sets ASST_ITM1_COUNT to the given value. 0 is allowed, and a negative count or
         ' invalid key writes nothing and returns 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2450,7 +2450,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Sets ASST_ITM2_COUNT to the given value. 0 is allowed, and a negative count or
         ' invalid key writes nothing and returns 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2512,7 +2512,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Sets CB_COUNT to the given value. 0 is allowed, and a negative count or invalid key
         ' writes nothing and returns 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2574,7 +2574,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' Sets EMERGENCY_COUNT to the given value. 0 is allowed, and a negative count or
         ' invalid key writes nothing and returns 0.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2646,7 +2646,7 @@ Public NotInheritable Class clsLORRIRIA_CH
         ' key writes nothing and returns 0. Like the other count updates, it stamps the login
         ' ID and current time on the row.
         clsSysMst.logEx(
-            clsSysMst.logLevel.dbg,
+            clsSysMst.logLevel.DBG,
             MyBase.GetType().Assembly.GetName().Name,
             MyBase.GetType().Name,
             System.Reflection.MethodBase.GetCurrentMethod().Name,

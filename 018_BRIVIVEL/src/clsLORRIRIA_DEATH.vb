@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Data access for LORRIRIA_DEATH, keyed by patient number. Each read has two overloads: one opens its
-''' own XCM.clsDB and disposes it, the other uses a db the caller owns and leaves it open.
+''' own TELREMEX.clsDB and disposes it, the other uses a db the caller owns and leaves it open.
 ''' </summary>
 Public NotInheritable Class clsLORRIRIA_DEATH
     Implements IDisposable
@@ -290,7 +290,7 @@ Public NotInheritable Class clsLORRIRIA_DEATH
     ''' </summary>
     Public Sub execDelDeathOneRec(db As TELREMEX.clsDB, pPatientNo As String)
         ' The log entry is written before validation, so a call that is skipped still logs Start.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.log_info, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, _
                             Me.GetType.Assembly.GetName().Name, _
                             Me.GetType.Name, _
                             System.Reflection.MethodInfo.GetCurrentMethod.Name, _
@@ -332,7 +332,7 @@ Public NotInheritable Class clsLORRIRIA_DEATH
     Public Function execInsDeathOneRec(db As TELREMEX.clsDB, pDeathRec As datLORRIRIA_DEATH_OneRec, bLastUpdate As Boolean) As Integer
         ' Nothing here checks for an existing row for the same patient. Removing one is the
         ' separate job of execDelDeathOneRec.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.log_info, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, _
                     Me.GetType.Assembly.GetName().Name, _
                     Me.GetType.Name, _
                     System.Reflection.MethodInfo.GetCurrentMethod.Name, _
@@ -427,7 +427,7 @@ Public NotInheritable Class clsLORRIRIA_DEATH
     Public Function execInsDeathOneRec(db As TELREMEX.clsDB, pDeathPlusRec As datLORRIRIA_DEATH_PLUS_OneRec, bLastUpdate As Boolean) As Integer
         ' Only the LORRIRIA_DEATH columns are inserted. Lookup names read through the join are not
         ' written back.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.log_info, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, _
                     Me.GetType.Assembly.GetName().Name, _
                     Me.GetType.Name, _
                     System.Reflection.MethodInfo.GetCurrentMethod.Name, _

@@ -2,8 +2,8 @@ Option Explicit On
 Option Strict On
 
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsConst.Enum_CheckBox_Flg
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsConst.Enum_CheckBox_Flg
 
 ''' <summary>
 ''' Data access for LORRIRIA_DISEASE rows. Each read comes in two overloads. One opens its own clsDB. The
@@ -198,7 +198,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     ''' fields are not.
     ''' </summary>
     Public Function getDiseaseRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_DISEASE_OneRec
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "DataRow より病名情報クラスを作成 Start")
@@ -267,7 +267,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     ''' fields the plus type inherits from a base class are not filled.
     ''' </summary>
     Public Function getDiseasePlusRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_DISEASE_PLUS_OneRec
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "DataRow より病名情報＋名称クラスを作成 Start")
@@ -1602,7 +1602,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     '==============================================
     Public Sub execDelDiseasePatient(ByVal db As clsDB, ByVal pPatientNo As String)
         '==========ログ作成==========
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "１患者分の病名情報を削除 Start")
@@ -1638,7 +1638,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     '==============================================
     Public Sub execDelDiseaseHsp(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer)
         '==========ログ作成==========
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "１入退院分の病名情報を削除 Start")
@@ -1674,7 +1674,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     '==============================================
     Public Sub execDelDiseaseCh(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer)
         '==========ログ作成==========
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "１科歴分の病名情報を削除 Start")
@@ -1711,7 +1711,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     '==============================================
     Public Sub execDelDiseaseOneRec(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer, ByVal pDiseaseSerialNo As Integer)
         '==========ログ作成==========
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "病名情報１データを削除 Start")
@@ -1820,7 +1820,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
     '==============================================
     Public Function execInsDiseaseOneRec(ByVal db As clsDB, ByVal pDiseaseRec As datLORRIRIA_DISEASE_OneRec, ByVal bLastUpdate As Boolean) As Integer
         '==========ログ作成==========
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                         "共通基盤", "病名情報アクセスクラス",
                         "病名情報１データを追加 Start")

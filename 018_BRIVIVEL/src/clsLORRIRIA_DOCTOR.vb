@@ -127,7 +127,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
     ''' <returns>医師情報</returns>
     ''' <remarks></remarks>
     Private Function getDoctorRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_DOCTOR_OneRec
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -870,7 +870,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
     ''' <remarks></remarks>
     Public Sub execDelDoctorPatient(ByVal db As TELREMEX.clsDB, _
                               ByVal pPatientNo As String)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -909,7 +909,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
     Public Sub execDelDoctorHsp(ByVal db As TELREMEX.clsDB, _
                               ByVal pPatientNo As String, _
                               ByVal pHspHistoryNo As Integer)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -952,7 +952,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                                ByVal pPatientNo As String, _
                                ByVal pHspHistoryNo As Integer, _
                                ByVal pChNo As Integer)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -999,7 +999,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                                    ByVal pHspHistoryNo As Integer, _
                                    ByVal pChNo As Integer, _
                                    ByVal pDoctorSerialNo As Integer)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod.Name, _
@@ -1112,7 +1112,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
     Public Function execInsDoctorOneRec(ByVal db As TELREMEX.clsDB, _
                                         ByVal pDoctorRec As datLORRIRIA_DOCTOR_OneRec, _
                                         ByVal bLastUpdate As Boolean) As Integer
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod.Name, _

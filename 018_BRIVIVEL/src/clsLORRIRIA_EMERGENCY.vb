@@ -109,7 +109,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
     ''' 救命救急情報１データ取得
     ''' </summary>
     Private Function getEmergencyRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_EMERGENCY_OneRec
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "共通基盤", "救命救急情報アクセスクラス", "DataRow より救命救急情報クラスを作成 Start")
         Dim ret As datLORRIRIA_EMERGENCY_OneRec = Nothing
@@ -1057,7 +1057,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
     ''' １患者分の救命救急情報を削除（検索（PatientNo）＞）
     ''' </summary>
     Public Sub execDelEmergencyPatient(ByVal db As clsDB, ByVal pPatientNo As String)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "共通基盤", "救命救急情報アクセスクラス", "１患者分の救命救急情報を削除 Start")
 
@@ -1084,7 +1084,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
     ''' １入退院分の救命救急情報を削除（検索（PatientNo,HspHistoryNo）＞）
     ''' </summary>
     Public Sub execDelEmergencyHsp(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "共通基盤", "救命救急情報アクセスクラス", "１入退院分の救命救急情報を削除 Start")
 
@@ -1112,7 +1112,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
     ''' １科歴分の救命救急情報を削除（検索（PatientNo,HspHistoryNo,ChNo）＞）
     ''' </summary>
     Public Sub execDelEmergencyCh(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "共通基盤", "救命救急情報アクセスクラス", "１科歴分の救命救急情報を削除 Start")
 
@@ -1143,7 +1143,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
     ''' 救命救急情報を削除（検索（PatientNo,HspHistoryNo,ChNo,EmergencySerialNo）＞）
     ''' </summary>
     Public Sub execDelEmergencyOneRec(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer, ByVal pEmergencySerialNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "共通基盤", "救命救急情報アクセスクラス", "救命救急情報１データを削除 Start")
 
@@ -1225,7 +1225,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
     Public Function execInsEmergencyOneRec(ByVal db As clsDB, _
                                            ByVal pEmergencyRec As datLORRIRIA_EMERGENCY_OneRec, _
                                            ByVal bLastUpdate As Boolean) As Integer
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, _
                         "共通基盤", "救命救急情報アクセスクラス", "救命救急情報１データを追加 Start")
 

@@ -190,7 +190,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
                     , sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_Plus_OneRec
                     ' @PATIENT_NO is bound for every query that passed the check above,
                     ' because all of them filter on the patient.
-                    db.setParam("@PATIENT_NO", enmDbType.dbString)
+                    db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@PATIENT_NO", pPatientNo)
 
                 ' The Da queries use setParamDa and setValDa throughout, matching setSQLDa
@@ -198,7 +198,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
                 Case sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_Patient_Da _
                     , sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_OneRec_Da, sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_Plus_Patient_Da _
                     , sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_Plus_OneRec_Da
-                    db.setParamDa("@PATIENT_NO", enmDbType.dbString)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@PATIENT_NO", pPatientNo)
 
                 Case Else
@@ -213,11 +213,11 @@ Public NotInheritable Class clsLORRIRIA_HSP
                 Case sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_OneRec, sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_Plus_OneRec
                     ' setParam comes before setVal for each name, the same order used
                     ' throughout this class.
-                    db.setParam("@HSP_HISTORY_NO", enmDbType.dbInteger)
+                    db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
                 Case sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_OneRec_Da, sqlLORRIRIA_HSP.Enum_SqlNo.sqlSelHsp_Plus_OneRec_Da
-                    db.setParamDa("@HSP_HISTORY_NO", enmDbType.dbInteger)
+                    db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
                 Case Else
@@ -817,16 +817,16 @@ Public NotInheritable Class clsLORRIRIA_HSP
                 .setSQL(sql, False)
 
                 '***バーコード情報より特定できる項目***
-                .setParam("@PATIENT_NO", enmDbType.dbString)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pBarcode.Patient_No)
                 ' Byoreki_No is bound only when it was added to the WHERE clause above.
                 If pBarcode.Byoreki_No IsNot Nothing Then
-                    .setParam("@BYOREKI_NO", enmDbType.dbString)
+                    .setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@BYOREKI_NO", pBarcode.Byoreki_No)
                 End If
                 ' Dept_Cd is bound only when it was added to the WHERE clause above.
                 If pBarcode.Dept_Cd IsNot Nothing Then
-                    .setParam("@DEPT_CD", enmDbType.dbString)
+                    .setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@DEPT_CD", pBarcode.Dept_Cd)
                 End If
                 ' The date string is parsed again so dtTmp holds the same value that decided
@@ -837,11 +837,11 @@ Public NotInheritable Class clsLORRIRIA_HSP
                     ' (@HSP_DT or @OUT_HSP_DT) no longer match.
                     Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eBarCodeInDt)
                         Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.In)
-                            .setParam("@HSP_DT", enmDbType.dbDate)
+                            .setParam("@HSP_DT", clsDB.Enum_dbType.dbDateTime)
                             .setVal("@HSP_DT", dtTmp)
 
                         Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.Out)
-                            .setParam("@OUT_HSP_DT", enmDbType.dbDate)
+                            .setParam("@OUT_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                             .setVal("@OUT_HSP_DT", dtTmp)
 
                         Case Else
@@ -879,7 +879,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
     Public Sub execDelHspPatient(ByVal db As clsDB, ByVal pPatientNo As String)
         ' The start is logged before validation, so a log entry appears even when a blank
         ' patient number makes the method return without deleting.
-        clsSysMst.logEx(clsSysMst.logLevel.USR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                     "共通基盤", "入退院情報アクセスクラス", "１患者分の入退院情報を削除 Start")
 
         Try
@@ -893,7 +893,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
                 ' This removes every stay of the patient in one statement on the caller's db.
                 ' Nothing here commits or rolls back.
                 .setSQL("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = @PATIENT_NO", False)
-                .setParam("@PATIENT_NO", enmDbType.dbString)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
                 .execNonQuery(False)
 
@@ -917,7 +917,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
     'かんすう  : F
     '***********************************************************************************
     Public Sub execDelHspOneRec(ByVal db As clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.USR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                     "共通基盤", "入退院情報アクセスクラス", "入退院情報１データを削除 Start")
         Try
 
@@ -932,8 +932,8 @@ Public NotInheritable Class clsLORRIRIA_HSP
                 .setSQL("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
                 ' Both parameters are declared before either value is set. clsDB gets each
                 ' value by name, so this order is not required but matches the SQL.
-                .setParam("@PATIENT_NO", enmDbType.dbString)
-                .setParam("@HSP_HISTORY_NO", enmDbType.dbInteger)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@PATIENT_NO", pPatientNo)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
                 .execNonQuery(False)
@@ -1022,7 +1022,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
     Public Function execInsHspOneRec(ByVal db As clsDB, ByVal pHspRec As datLORRIRIA_HSP_OneRec, ByVal bLastUpdate As Boolean) As Integer
 
         ' The start is logged even when the record is Nothing and nothing is inserted.
-        clsSysMst.logEx(clsSysMst.logLevel.USR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "入退院情報アクセスクラス", "入退院情報１データを追加 Start")
         Try
             'Rec情報がない時は処理中断
@@ -1034,128 +1034,128 @@ Public NotInheritable Class clsLORRIRIA_HSP
                 '入退院情報の追加
                 '------------------------------------------------------------------------------------------------------------------
                 .setSQL("INSERT INTO LORRIRIA_HSP ( PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, DOCTOR_CD, HSP_CNL_CD, READMISSION_FLG, HSP_AIM_CD, HSP_FORM_CD, HSP_DT, HSP_TIME, HSP_AGE, HSP_MONTH_AGE, HSP_DAY_AGE, OUT_HSP_DT, OUT_HSP_TIME, OUT_HSP_AGE, OUT_HSP_MONTH_AGE, OUT_HSP_DAY_AGE, OUT_HSP_CNL_CD, OUT_HSP_OUTCOME_CD, HSP_DAYS, CHANGE_DEPT_CHK, HOLD_DEPT_CHK, TAKE_AMBULANCE_CHK, PLAN_EMERGENCY_CD, CLINICAL_TRIAL_CHK, LAST_SELF_OTHER_HSP_DIV, LAST_OUT_HSP_DT, DPC_NO, TOTAL_MED_COST, MED_COST_COUNT, EXCLUDE_STATISTICS_FLG, SAME_DISEASE_LAST_HSP_DT, REMARKS, HSP_INFECTION_CHK, HSP_FREEITEM1, HSP_FREEITEM2, HSP_FREEITEM3, HSP_FREEITEM4, HSP_FREEITEM5, HSP_FREEITEM6, DISEASE_READMISSION_FLG, STATURE, WEIGHT, TIME_OUT_FLG, DATA_CAPTURE_DT, NEW_REG_DT, INTRODUCED_CD, INTRODUCED_NM, INTRODUCED_DOCTOR_NM, INTRODUCED_REMARKS, REFERENCE_CD, REFERENCE_NM, REFERENCE_DOCTOR_NM, REFERENCE_REMARKS, LASTUPDUSER_CD, LASTUPD_DT) VALUES (@PATIENT_NO,@HSP_HISTORY_NO,@BYOREKI_NO,@DEPT_CD,@WARD_CD,@DOCTOR_CD,@HSP_CNL_CD,@READMISSION_FLG,@HSP_AIM_CD,@HSP_FORM_CD,@HSP_DT,@HSP_TIME,@HSP_AGE,@HSP_MONTH_AGE,@HSP_DAY_AGE,@OUT_HSP_DT,@OUT_HSP_TIME,@OUT_HSP_AGE,@OUT_HSP_MONTH_AGE,@OUT_HSP_DAY_AGE,@OUT_HSP_CNL_CD,@OUT_HSP_OUTCOME_CD,@HSP_DAYS,@CHANGE_DEPT_CHK,@HOLD_DEPT_CHK,@TAKE_AMBULANCE_CHK,@PLAN_EMERGENCY_CD,@CLINICAL_TRIAL_CHK,@LAST_SELF_OTHER_HSP_DIV,@LAST_OUT_HSP_DT,@DPC_NO,@TOTAL_MED_COST,@MED_COST_COUNT,@EXCLUDE_STATISTICS_FLG,@SAME_DISEASE_LAST_HSP_DT,@REMARKS,@HSP_INFECTION_CHK,@HSP_FREEITEM1,@HSP_FREEITEM2,@HSP_FREEITEM3,@HSP_FREEITEM4,@HSP_FREEITEM5,@HSP_FREEITEM6,@DISEASE_READMISSION_FLG,@STATURE,@WEIGHT,@TIME_OUT_FLG,@DATA_CAPTURE_DT,@NEW_REG_DT,@INTRODUCED_CD,@INTRODUCED_NM,@INTRODUCED_DOCTOR_NM,@INTRODUCED_REMARKS,@REFERENCE_CD,@REFERENCE_NM,@REFERENCE_DOCTOR_NM,@REFERENCE_REMARKS,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                .setParam("@PATIENT_NO", enmDbType.dbString)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pHspRec.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", enmDbType.dbInteger)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspRec.HSP_HISTORY_NO, False)
-                .setParam("@BYOREKI_NO", enmDbType.dbString)
+                .setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@BYOREKI_NO", pHspRec.BYOREKI_NO)
-                .setParam("@DEPT_CD", enmDbType.dbString)
+                .setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DEPT_CD", pHspRec.DEPT_CD)
-                .setParam("@WARD_CD", enmDbType.dbString)
+                .setParam("@WARD_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@WARD_CD", pHspRec.WARD_CD)
-                .setParam("@DOCTOR_CD", enmDbType.dbString)
+                .setParam("@DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_CD", pHspRec.DOCTOR_CD)
-                .setParam("@HSP_CNL_CD", enmDbType.dbString)
+                .setParam("@HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_CNL_CD", pHspRec.HSP_CNL_CD)
-                .setParam("@READMISSION_FLG", enmDbType.dbInteger)
+                .setParam("@READMISSION_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@READMISSION_FLG", pHspRec.READMISSION_FLG, False)
-                .setParam("@HSP_AIM_CD", enmDbType.dbString)
+                .setParam("@HSP_AIM_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_AIM_CD", pHspRec.HSP_AIM_CD)
-                .setParam("@HSP_FORM_CD", enmDbType.dbString)
+                .setParam("@HSP_FORM_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FORM_CD", pHspRec.HSP_FORM_CD)
-                .setParam("@HSP_DT", enmDbType.dbDate)
+                .setParam("@HSP_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@HSP_DT", pHspRec.HSP_DT)
-                .setParam("@HSP_TIME", enmDbType.dbString)
+                .setParam("@HSP_TIME", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_TIME", pHspRec.HSP_TIME)
-                .setParam("@HSP_AGE", enmDbType.dbInteger)
+                .setParam("@HSP_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_AGE", pHspRec.HSP_AGE, False)
-                .setParam("@HSP_MONTH_AGE", enmDbType.dbInteger)
+                .setParam("@HSP_MONTH_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_MONTH_AGE", pHspRec.HSP_MONTH_AGE, False)
-                .setParam("@HSP_DAY_AGE", enmDbType.dbInteger)
+                .setParam("@HSP_DAY_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_DAY_AGE", pHspRec.HSP_DAY_AGE, False)
-                .setParam("@OUT_HSP_DT", enmDbType.dbDate)
+                .setParam("@OUT_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@OUT_HSP_DT", pHspRec.OUT_HSP_DT)
-                .setParam("@OUT_HSP_TIME", enmDbType.dbString)
+                .setParam("@OUT_HSP_TIME", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OUT_HSP_TIME", pHspRec.OUT_HSP_TIME)
-                .setParam("@OUT_HSP_AGE", enmDbType.dbInteger)
+                .setParam("@OUT_HSP_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@OUT_HSP_AGE", pHspRec.OUT_HSP_AGE, False)
-                .setParam("@OUT_HSP_MONTH_AGE", enmDbType.dbInteger)
+                .setParam("@OUT_HSP_MONTH_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@OUT_HSP_MONTH_AGE", pHspRec.OUT_HSP_MONTH_AGE, False)
-                .setParam("@OUT_HSP_DAY_AGE", enmDbType.dbInteger)
+                .setParam("@OUT_HSP_DAY_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@OUT_HSP_DAY_AGE", pHspRec.OUT_HSP_DAY_AGE, False)
-                .setParam("@OUT_HSP_CNL_CD", enmDbType.dbString)
+                .setParam("@OUT_HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OUT_HSP_CNL_CD", pHspRec.OUT_HSP_CNL_CD)
-                .setParam("@OUT_HSP_OUTCOME_CD", enmDbType.dbString)
+                .setParam("@OUT_HSP_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OUT_HSP_OUTCOME_CD", pHspRec.OUT_HSP_OUTCOME_CD)
-                .setParam("@HSP_DAYS", enmDbType.dbInteger)
+                .setParam("@HSP_DAYS", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_DAYS", pHspRec.HSP_DAYS, False)
-                .setParam("@CHANGE_DEPT_CHK", enmDbType.dbString)
+                .setParam("@CHANGE_DEPT_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@CHANGE_DEPT_CHK", pHspRec.CHANGE_DEPT_CHK)
-                .setParam("@HOLD_DEPT_CHK", enmDbType.dbString)
+                .setParam("@HOLD_DEPT_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOLD_DEPT_CHK", pHspRec.HOLD_DEPT_CHK)
-                .setParam("@TAKE_AMBULANCE_CHK", enmDbType.dbString)
+                .setParam("@TAKE_AMBULANCE_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@TAKE_AMBULANCE_CHK", pHspRec.TAKE_AMBULANCE_CHK)
-                .setParam("@PLAN_EMERGENCY_CD", enmDbType.dbString)
+                .setParam("@PLAN_EMERGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PLAN_EMERGENCY_CD", pHspRec.PLAN_EMERGENCY_CD)
-                .setParam("@CLINICAL_TRIAL_CHK", enmDbType.dbString)
+                .setParam("@CLINICAL_TRIAL_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@CLINICAL_TRIAL_CHK", pHspRec.CLINICAL_TRIAL_CHK)
-                .setParam("@LAST_SELF_OTHER_HSP_DIV", enmDbType.dbString)
+                .setParam("@LAST_SELF_OTHER_HSP_DIV", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LAST_SELF_OTHER_HSP_DIV", pHspRec.LAST_SELF_OTHER_HSP_DIV)
-                .setParam("@LAST_OUT_HSP_DT", enmDbType.dbDate)
+                .setParam("@LAST_OUT_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LAST_OUT_HSP_DT", pHspRec.LAST_OUT_HSP_DT)
-                .setParam("@DPC_NO", enmDbType.dbString)
+                .setParam("@DPC_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DPC_NO", pHspRec.DPC_NO)
-                .setParam("@TOTAL_MED_COST", enmDbType.dbInteger)
+                .setParam("@TOTAL_MED_COST", clsDB.Enum_dbType.dbInt)
                 .setVal("@TOTAL_MED_COST", pHspRec.TOTAL_MED_COST, False)
-                .setParam("@MED_COST_COUNT", enmDbType.dbInteger)
+                .setParam("@MED_COST_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@MED_COST_COUNT", pHspRec.MED_COST_COUNT, False)
-                .setParam("@EXCLUDE_STATISTICS_FLG", enmDbType.dbInteger)
+                .setParam("@EXCLUDE_STATISTICS_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@EXCLUDE_STATISTICS_FLG", pHspRec.EXCLUDE_STATISTICS_FLG, False)
-                .setParam("@SAME_DISEASE_LAST_HSP_DT", enmDbType.dbDate)
+                .setParam("@SAME_DISEASE_LAST_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@SAME_DISEASE_LAST_HSP_DT", pHspRec.SAME_DISEASE_LAST_HSP_DT)
-                .setParam("@REMARKS", enmDbType.dbString)
+                .setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REMARKS", pHspRec.REMARKS)
-                .setParam("@HSP_INFECTION_CHK", enmDbType.dbString)
+                .setParam("@HSP_INFECTION_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_INFECTION_CHK", pHspRec.HSP_INFECTION_CHK)
-                .setParam("@HSP_FREEITEM1", enmDbType.dbString)
+                .setParam("@HSP_FREEITEM1", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FREEITEM1", pHspRec.HSP_FREEITEM1)
-                .setParam("@HSP_FREEITEM2", enmDbType.dbString)
+                .setParam("@HSP_FREEITEM2", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FREEITEM2", pHspRec.HSP_FREEITEM2)
-                .setParam("@HSP_FREEITEM3", enmDbType.dbString)
+                .setParam("@HSP_FREEITEM3", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FREEITEM3", pHspRec.HSP_FREEITEM3)
-                .setParam("@HSP_FREEITEM4", enmDbType.dbString)
+                .setParam("@HSP_FREEITEM4", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FREEITEM4", pHspRec.HSP_FREEITEM4)
-                .setParam("@HSP_FREEITEM5", enmDbType.dbString)
+                .setParam("@HSP_FREEITEM5", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FREEITEM5", pHspRec.HSP_FREEITEM5)
-                .setParam("@HSP_FREEITEM6", enmDbType.dbString)
+                .setParam("@HSP_FREEITEM6", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FREEITEM6", pHspRec.HSP_FREEITEM6)
-                .setParam("@DISEASE_READMISSION_FLG", enmDbType.dbInteger)
+                .setParam("@DISEASE_READMISSION_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@DISEASE_READMISSION_FLG", pHspRec.DISEASE_READMISSION_FLG, False)
                 ' STATURE and WEIGHT are bound as decimals, unlike the other numeric columns,
                 ' which are bound as integers.
-                .setParam("@STATURE", enmDbType.dbDecimal)
+                .setParam("@STATURE", clsDB.Enum_dbType.dbNumeric)
                 .setVal("@STATURE", pHspRec.STATURE, False)
-                .setParam("@WEIGHT", enmDbType.dbDecimal)
+                .setParam("@WEIGHT", clsDB.Enum_dbType.dbNumeric)
                 .setVal("@WEIGHT", pHspRec.WEIGHT, False)
-                .setParam("@TIME_OUT_FLG", enmDbType.dbInteger)
+                .setParam("@TIME_OUT_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@TIME_OUT_FLG", pHspRec.TIME_OUT_FLG, False)
                 ' DATA_CAPTURE_DT and NEW_REG_DT are taken from the record as given and are
                 ' never filled in here, unlike the update user and time below.
-                .setParam("@DATA_CAPTURE_DT", enmDbType.dbDate)
+                .setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@DATA_CAPTURE_DT", pHspRec.DATA_CAPTURE_DT)
-                .setParam("@NEW_REG_DT", enmDbType.dbDate)
+                .setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@NEW_REG_DT", pHspRec.NEW_REG_DT)
 
-                .setParam("@INTRODUCED_CD", enmDbType.dbString)
+                .setParam("@INTRODUCED_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_CD", pHspRec.INTRODUCED_CD)
-                .setParam("@INTRODUCED_NM", enmDbType.dbString)
+                .setParam("@INTRODUCED_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_NM", pHspRec.INTRODUCED_NM)
-                .setParam("@INTRODUCED_DOCTOR_NM", enmDbType.dbString)
+                .setParam("@INTRODUCED_DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_DOCTOR_NM", pHspRec.INTRODUCED_DOCTOR_NM)
-                .setParam("@INTRODUCED_REMARKS", enmDbType.dbString)
+                .setParam("@INTRODUCED_REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_REMARKS", pHspRec.INTRODUCED_REMARKS)
-                .setParam("@REFERENCE_CD", enmDbType.dbString)
+                .setParam("@REFERENCE_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_CD", pHspRec.REFERENCE_CD)
-                .setParam("@REFERENCE_NM", enmDbType.dbString)
+                .setParam("@REFERENCE_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_NM", pHspRec.REFERENCE_NM)
-                .setParam("@REFERENCE_DOCTOR_NM", enmDbType.dbString)
+                .setParam("@REFERENCE_DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_DOCTOR_NM", pHspRec.REFERENCE_DOCTOR_NM)
-                .setParam("@REFERENCE_REMARKS", enmDbType.dbString)
+                .setParam("@REFERENCE_REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_REMARKS", pHspRec.REFERENCE_REMARKS)
 
                 '排他関連項目
-                .setParam("@LASTUPDUSER_CD", enmDbType.dbString)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' With bLastUpdate False, the record's user is kept when present, and the
                 ' login id is used only when it is Nothing or empty. With bLastUpdate True,
                 ' the login id always wins.
@@ -1165,7 +1165,7 @@ Public NotInheritable Class clsLORRIRIA_HSP
                     .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
                 End If
 
-                .setParam("@LASTUPD_DT", enmDbType.dbDate)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' DateTime.MinValue stands for "not set" on the record. With bLastUpdate False
                 ' a set value is kept and MinValue falls back to Now. With True, Now is always
                 ' written.

@@ -278,9 +278,9 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                 , False)
             ' Each name passed to setParam and setVal must match a placeholder in the SQL text
             ' above. The VarChar/Int types follow the key columns.
-            db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
-            db.setParam("@CH_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -513,9 +513,9 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                         & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                         & " AND CH_NO = @CH_NO" _
                   , False)
-            db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-            db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
-            db.setParamDa("@CH_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -540,7 +540,7 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                                      pPatientNo As String)
         ' The log entry is written before chkParam runs. It therefore appears even when the
         ' arguments fail the check and nothing is deleted.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG,
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG,
                             Me.GetType.Assembly.GetName.Name,
                             Me.GetType.Name,
                             System.Reflection.MethodBase.GetCurrentMethod.Name,
@@ -553,7 +553,7 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                 db.setSQL("DELETE FROM LORRIRIA_INSPECT" _
                          & " WHERE PATIENT_NO = @PATIENT_NO" _
                   , False)
-                db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", pPatientNo)
 
                 db.execNonQuery(False)
@@ -569,7 +569,7 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
     Public Sub execDelInspectHsp(db As TELREMEX.clsDB,
                                  pPatientNo As String,
                                  pHspHistoryNo As Integer)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG,
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG,
                             Me.GetType.Assembly.GetName.Name,
                             Me.GetType.Name,
                             System.Reflection.MethodBase.GetCurrentMethod.Name,
@@ -582,8 +582,8 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                          & " WHERE PATIENT_NO = @PATIENT_NO" _
                          & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                   , False)
-                db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-                db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -601,7 +601,7 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                                     pPatientNo As String,
                                     pHspHistoryNo As Integer,
                                     pChNo As Integer)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG,
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG,
                             Me.GetType.Assembly.GetName.Name,
                             Me.GetType.Name,
                             System.Reflection.MethodBase.GetCurrentMethod.Name,
@@ -615,9 +615,9 @@ Public NotInheritable Class clsLORRIRIA_INSPECT
                          & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                          & " AND CH_NO = @CH_NO" _
                   , False)
-                db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-                db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
-                db.setParam("@CH_NO", TELREMEX.clsDB.dbType.Int)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)

@@ -4,7 +4,7 @@ Imports System.Data
 Imports TELREMEX
 Imports XCM.ClsCommon
 Imports XCM.ClsCommonMT
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.ClsMedical
 
 ''' <summary>
@@ -1431,7 +1431,7 @@ Public NotInheritable Class clsLORRIRIA_LEND
 
            ' The log entry is written before the argument check, so it also appears when nothing
            ' is deleted.
-           TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.OperationHist, Me.GetType.Assembly.GetName.Name,
+           TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name,
                Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "貸出情報アクセスクラス", "１患者分の貸出情報を削除 Start")
 
            Try
@@ -1465,7 +1465,7 @@ Public NotInheritable Class clsLORRIRIA_LEND
        ''' <remarks></remarks>
        Public Sub execDelLendHsp(db As clsDB, pPatientNo As String, pHspHistoryNo As Integer)
 
-           TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.OperationHist, Me.GetType.Assembly.GetName.Name,
+           TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name,
                Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "貸出情報アクセスクラス", "１入退院分の貸出情報を削除 Start")
 
            Try
@@ -1505,7 +1505,7 @@ Public NotInheritable Class clsLORRIRIA_LEND
        ''' <remarks></remarks>
        Public Sub execDelLendCh(db As clsDB, pPatientNo As String, pHspHistoryNo As Integer, pChNo As Integer)
 
-           TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.OperationHist, Me.GetType.Assembly.GetName.Name,
+           TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, Me.GetType.Assembly.GetName.Name,
                Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, "共通基盤", "貸出情報アクセスクラス", "１科歴分の貸出情報を削除 Start")
 
            Try

@@ -2126,7 +2126,7 @@ Public Class clsLORRIRIA_LENDITM
 
         ' The log line is written before the blank test, so Start appears even when nothing is
         ' deleted.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2162,7 +2162,7 @@ Public Class clsLORRIRIA_LENDITM
                                   pPatientNo As String,
                                   pHspHistoryNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2203,7 +2203,7 @@ Public Class clsLORRIRIA_LENDITM
                               pHspHistoryNo As Integer,
                               pChNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name,
@@ -2265,7 +2265,7 @@ Public Class clsLORRIRIA_LENDITM
                                           pLendItemRec As datLORRIRIA_LENDITM_OneRec,
                                           bLastUpdate As Boolean) As Integer
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodBase.GetCurrentMethod().Name,

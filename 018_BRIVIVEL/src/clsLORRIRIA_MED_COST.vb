@@ -1,6 +1,6 @@
 Option Strict On
-Imports XCM.clsSysMst
-Imports XCM.clsDB
+Imports TELREMEX.clsSysMst
+Imports TELREMEX.clsDB
 Imports System.Reflection
 
 ''' <summary>
@@ -623,7 +623,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST
 
         ' db is neither created nor disposed here. The caller owns it and its transaction, and
         ' this method commits nothing itself. The Start line is logged before the parameter check.
-        logEx(logLevel.DEBUG, _
+        logEx(logLevel.DBG, _
                 Me.GetType.Assembly.GetName.Name, _
                 Me.GetType.Name, _
                 MethodInfo.GetCurrentMethod.Name, _
@@ -665,7 +665,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST
                                  ByVal pHspHistoryNo As Integer)
         ' Logged before the check, so the Start line appears even when invalid input skips the
         ' delete.
-        logEx(logLevel.DEBUG, _
+        logEx(logLevel.DBG, _
                 Me.GetType.Assembly.GetName.Name, _
                 Me.GetType.Name, _
                 MethodInfo.GetCurrentMethod.Name, _
@@ -708,7 +708,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST
                                     ByVal pPatientNo As String, _
                                     ByVal pHspHistoryNo As Integer, _
                                     ByVal pChNo As Integer)
-        logEx(logLevel.DEBUG, _
+        logEx(logLevel.DBG, _
                 Me.GetType.Assembly.GetName.Name, _
                 Me.GetType.Name, _
                 MethodInfo.GetCurrentMethod.Name, _
@@ -770,7 +770,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST
                                          ByVal bLastUpdate As Boolean) As Integer
         ' The Start line is logged before the Nothing and all-zero checks, so it appears even when
         ' nothing is inserted.
-        logEx(logLevel.DEBUG, _
+        logEx(logLevel.DBG, _
                 Me.GetType.Assembly.GetName.Name, _
                 Me.GetType.Name, _
                 MethodInfo.GetCurrentMethod.Name, _

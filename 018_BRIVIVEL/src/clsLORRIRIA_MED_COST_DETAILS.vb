@@ -1,6 +1,6 @@
 Option Strict On
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 ''' <summary>
 ''' Access class for LORRIRIA_MED_COST_DETAILS. Each read has a form that opens and disposes its own
 ''' clsDB and a form that uses the caller's clsDB, so several reads can share one connection.
@@ -1900,7 +1900,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST_DETAILS
 
         ' The Start line is logged before chkParam. A call with a blank patient number still
         ' writes it although no DELETE runs.
-        logEx(logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                 , "共通基盤", "医療費明細情報アクセスクラス", "１患者分の医療費明細情報を削除 Start")
 
         Try
@@ -1931,7 +1931,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST_DETAILS
 
         ' The Start line is logged before the parameters are checked. It appears even when invalid
         ' input means nothing is deleted.
-        logEx(logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                 , "共通基盤", "医療費明細情報アクセスクラス", "開始日以降の医療費明細情報を削除 Start")
 
         Try
@@ -1970,7 +1970,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST_DETAILS
 
         ' The Start line is written before any check. A delegated call logs again, so a blank end
         ' and blank start produce three Start lines for one delete.
-        logEx(logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                 , "共通基盤", "医療費明細情報アクセスクラス", "日付範囲の医療費明細情報を削除 Start")
 
         Try
@@ -2013,7 +2013,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST_DETAILS
                         , pMedCostDate As String _
                         , pSerialNo As Integer)
 
-        logEx(logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                 , "共通基盤", "医療費明細情報アクセスクラス", "医療費明細情報１データを削除 Start")
 
         Try
@@ -2093,7 +2093,7 @@ Public NotInheritable Class clsLORRIRIA_MED_COST_DETAILS
     ''' </summary>
     Public Function execInsMedCostDetailsOneRec(db As clsDB, pMedCostDetailsRec As datLORRIRIA_MED_COST_DETAILS_OneRec, bLastUpdate As Boolean) As Integer
 
-        logEx(logLevel.INFO, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
+        logEx(logLevel.NRM, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name _
                 , "共通基盤", "医療費明細情報アクセスクラス", "医療費明細情報１データを追加 Start")
 
         Try

@@ -130,7 +130,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
     Public Function getOpeRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_OPE_OneRec
         ' Builds a datLORRIRIA_OPE_OneRec from any DataRow by matching field names to column names.
         ' Rows from the Da queries fit because they select the same LORRIRIA_OPE column names.
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "DataRow より手術情報クラスを作成 Start")
 
@@ -214,7 +214,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
         ' Same mapping as getOpeRecFromDataRow, but for datLORRIRIA_OPE_PLUS_OneRec. The name fields
         ' are filled only when the row comes from a query that selects the aliases used in the
         ' joined queries.
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "DataRow より手術情報＋名称クラスを作成 Start")
 
@@ -1426,7 +1426,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
     ''' </summary>
     Public Sub execDelOpePatient(ByVal db As clsDB, _
                                  ByVal pPatientNo As String)
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "１患者分の手術情報を削除 Start")
         Try
@@ -1452,7 +1452,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
     Public Sub execDelOpeHsp(ByVal db As clsDB, _
                              ByVal pPatientNo As String, _
                              ByVal pHspHistoryNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "１入退院分の手術情報を削除 Start")
         Try
@@ -1479,7 +1479,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
                             ByVal pPatientNo As String, _
                             ByVal pHspHistoryNo As Integer, _
                             ByVal pChNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "１科歴分の手術情報を削除 Start")
         Try
@@ -1509,7 +1509,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
                                 ByVal pHspHistoryNo As Integer, _
                                 ByVal pChNo As Integer, _
                                 ByVal pOpeSerialNo As Integer)
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "手術情報１データを削除 Start")
         Try
@@ -1620,7 +1620,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
     Public Function execInsOpeOneRec(ByVal db As clsDB, _
                                      ByVal pOpeRec As datLORRIRIA_OPE_OneRec, _
                                      ByVal bLastUpdate As Boolean) As Integer
-        clsSysMst.logEx(clsSysMst.logLevel.TRACE, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, _
               Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
               "共通基盤", "手術情報アクセスクラス", "手術情報１データを追加 Start")
         Try

@@ -103,7 +103,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                                                           As datLORRIRIA_OPE_DOCTOR_OneRec
 
     ' The trace entry is written on every call, including calls that go on to return Nothing.
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                     , MethodBase.GetCurrentMethod.Name _
                     , "共通基盤", "手術医師情報アクセスクラス", _
@@ -182,7 +182,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
   Public Function getOpeDoctorPlusRecFromDataRow(ByVal pRow As DataRow) _
                                                       As datLORRIRIA_OPE_DOCTOR_PLUS_OneRec
 
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                     , MethodBase.GetCurrentMethod.Name _
                     , "共通基盤", "手術医師情報アクセスクラス", _
@@ -1297,7 +1297,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
 
     ' The delete methods take only a caller-supplied db. None opens or disposes its own, so
     ' several deletes and inserts can run on one clsDB.
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                      , MethodBase.GetCurrentMethod.Name _
                      , "共通基盤", "手術医師情報アクセスクラス", _
@@ -1334,7 +1334,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
   Public Sub execDelOpeDoctorHsp(ByVal db As clsDB, ByVal pPatientNo As String, _
                                  ByVal pHspHistoryNo As Integer)
 
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                      , MethodBase.GetCurrentMethod.Name _
                      , "共通基盤", "手術医師情報アクセスクラス", _
@@ -1373,7 +1373,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
   Public Sub execDelOpeDoctorCh(ByVal db As clsDB, ByVal pPatientNo As String, _
                                 ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer)
 
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                      , MethodBase.GetCurrentMethod.Name _
                      , "共通基盤", "手術医師情報アクセスクラス", _
@@ -1416,7 +1416,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                                     ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer, _
                                     ByVal pOpeSerialNo As Integer)
 
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                      , MethodBase.GetCurrentMethod.Name _
                      , "共通基盤", "手術医師情報アクセスクラス", _
@@ -1464,7 +1464,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                                     ByVal pOpeSerialNo As Integer, _
                                     ByVal pOpeDoctorSerialNo As Integer)
 
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                     , MethodBase.GetCurrentMethod.Name _
                     , "共通基盤", "手術医師情報アクセスクラス", _
@@ -1643,7 +1643,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
 
     ' This trace is written before the Nothing check, so it also appears for calls that insert
     ' nothing.
-    clsSysMst.logEx(clsSysMst.logLevel.cTRACE, _
+    clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                     Me.GetType.Assembly.GetName.Name, Me.GetType.Name _
                      , MethodBase.GetCurrentMethod.Name _
                      , "共通基盤", "手術医師情報アクセスクラス", _

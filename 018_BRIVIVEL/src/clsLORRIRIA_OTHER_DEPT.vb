@@ -151,7 +151,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                                        ByVal pChNo As Integer) As datLORRIRIA_OTHER_DEPT_OneRec
 
         Try
-            ' A clsDB is built from XCM.clsSysMst.ctlConfigData for this call only. It is disposed
+            ' A clsDB is built from TELREMEX.clsSysMst.ctlConfigData for this call only. It is disposed
             ' when the Using block ends, on Return as well as on an exception, and the record is
             ' read before that.
             Using db As TELREMEX.clsDB = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
@@ -261,9 +261,9 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                       " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                       " AND CH_NO = @CH_NO", False)
 
-            db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
-            db.setParam("@CH_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -416,9 +416,9 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
 
             ' This query is set up only through the Da calls: setSQLDa, setParamDa, setValDa and
             ' execQueryDa.
-            db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-            db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
-            db.setParamDa("@CH_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -451,7 +451,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                                                ByVal pPatientNo As String)
 
         'トレース開始ログを出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.TRACE, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod().Name, _
@@ -477,7 +477,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                       "WHERE PATIENT_NO = @PATIENT_NO", False)
 
             '●SQLパラメータを設定
-            db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             '●パラメータに値をセット
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -506,7 +506,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                                            ByVal pHspHistoryNo As Integer)
 
         'トレース開始ログを出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.TRACE, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod().Name, _
@@ -530,10 +530,10 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                       "AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
             '●SQLパラメータを設定
-            db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             ' The @ names given to setParam and setVal must match the ones in the SQL text
             ' exactly.
-            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             '●パラメータに値をセット
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -564,7 +564,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                                               ByVal pChNo As Integer)
 
         'トレース開始ログを出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.TRACE, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod().Name, _
@@ -593,9 +593,9 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                       "AND CH_NO = @CH_NO", False)
 
             '●SQLパラメータを設定
-            db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
-            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
-            db.setParam("@CH_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             '●パラメータに値をセット
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -656,7 +656,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                                            ByVal bLastUpdate As Boolean) As Integer
 
         'トレース開始ログを出力
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.TRACE, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, _
                             Me.GetType().Assembly.GetName().Name, _
                             Me.GetType().Name, _
                             System.Reflection.MethodBase.GetCurrentMethod().Name, _
@@ -796,123 +796,123 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
                     ")", False)
 
             '●SQLパラメータを設定
-            db.setParam("@PATIENT_NO", TELREMEX.clsDB.dbType.VarChar)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pOtherDeptRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pOtherDeptRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pOtherDeptRec.CH_NO, False)
 
             ' Each of the 52 OTHER_DEPT placeholders in the SQL text has its own setParam and
             ' setVal with the same name, all typed Int. The names in the SQL text and in these
             ' calls must match one for one.
-            db.setParam("@OTHER_DEPT01", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT01", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT01", pOtherDeptRec.OTHER_DEPT01, False)
-            db.setParam("@OTHER_DEPT02", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT02", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT02", pOtherDeptRec.OTHER_DEPT02, False)
-            db.setParam("@OTHER_DEPT03", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT03", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT03", pOtherDeptRec.OTHER_DEPT03, False)
-            db.setParam("@OTHER_DEPT04", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT04", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT04", pOtherDeptRec.OTHER_DEPT04, False)
-            db.setParam("@OTHER_DEPT05", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT05", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT05", pOtherDeptRec.OTHER_DEPT05, False)
-            db.setParam("@OTHER_DEPT06", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT06", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT06", pOtherDeptRec.OTHER_DEPT06, False)
-            db.setParam("@OTHER_DEPT07", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT07", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT07", pOtherDeptRec.OTHER_DEPT07, False)
-            db.setParam("@OTHER_DEPT08", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT08", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT08", pOtherDeptRec.OTHER_DEPT08, False)
-            db.setParam("@OTHER_DEPT09", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT09", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT09", pOtherDeptRec.OTHER_DEPT09, False)
-            db.setParam("@OTHER_DEPT10", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT10", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT10", pOtherDeptRec.OTHER_DEPT10, False)
-            db.setParam("@OTHER_DEPT11", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT11", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT11", pOtherDeptRec.OTHER_DEPT11, False)
-            db.setParam("@OTHER_DEPT12", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT12", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT12", pOtherDeptRec.OTHER_DEPT12, False)
-            db.setParam("@OTHER_DEPT13", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT13", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT13", pOtherDeptRec.OTHER_DEPT13, False)
-            db.setParam("@OTHER_DEPT14", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT14", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT14", pOtherDeptRec.OTHER_DEPT14, False)
-            db.setParam("@OTHER_DEPT15", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT15", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT15", pOtherDeptRec.OTHER_DEPT15, False)
-            db.setParam("@OTHER_DEPT16", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT16", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT16", pOtherDeptRec.OTHER_DEPT16, False)
-            db.setParam("@OTHER_DEPT17", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT17", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT17", pOtherDeptRec.OTHER_DEPT17, False)
-            db.setParam("@OTHER_DEPT18", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT18", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT18", pOtherDeptRec.OTHER_DEPT18, False)
-            db.setParam("@OTHER_DEPT19", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT19", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT19", pOtherDeptRec.OTHER_DEPT19, False)
-            db.setParam("@OTHER_DEPT20", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT20", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT20", pOtherDeptRec.OTHER_DEPT20, False)
-            db.setParam("@OTHER_DEPT21", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT21", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT21", pOtherDeptRec.OTHER_DEPT21, False)
-            db.setParam("@OTHER_DEPT22", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT22", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT22", pOtherDeptRec.OTHER_DEPT22, False)
-            db.setParam("@OTHER_DEPT23", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT23", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT23", pOtherDeptRec.OTHER_DEPT23, False)
-            db.setParam("@OTHER_DEPT24", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT24", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT24", pOtherDeptRec.OTHER_DEPT24, False)
-            db.setParam("@OTHER_DEPT25", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT25", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT25", pOtherDeptRec.OTHER_DEPT25, False)
-            db.setParam("@OTHER_DEPT26", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT26", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT26", pOtherDeptRec.OTHER_DEPT26, False)
-            db.setParam("@OTHER_DEPT27", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT27", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT27", pOtherDeptRec.OTHER_DEPT27, False)
-            db.setParam("@OTHER_DEPT28", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT28", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT28", pOtherDeptRec.OTHER_DEPT28, False)
-            db.setParam("@OTHER_DEPT29", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT29", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT29", pOtherDeptRec.OTHER_DEPT29, False)
-            db.setParam("@OTHER_DEPT30", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT30", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT30", pOtherDeptRec.OTHER_DEPT30, False)
-            db.setParam("@OTHER_DEPT31", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT31", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT31", pOtherDeptRec.OTHER_DEPT31, False)
-            db.setParam("@OTHER_DEPT32", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT32", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT32", pOtherDeptRec.OTHER_DEPT32, False)
-            db.setParam("@OTHER_DEPT33", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT33", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT33", pOtherDeptRec.OTHER_DEPT33, False)
-            db.setParam("@OTHER_DEPT34", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT34", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT34", pOtherDeptRec.OTHER_DEPT34, False)
-            db.setParam("@OTHER_DEPT35", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT35", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT35", pOtherDeptRec.OTHER_DEPT35, False)
-            db.setParam("@OTHER_DEPT36", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT36", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT36", pOtherDeptRec.OTHER_DEPT36, False)
-            db.setParam("@OTHER_DEPT37", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT37", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT37", pOtherDeptRec.OTHER_DEPT37, False)
-            db.setParam("@OTHER_DEPT38", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT38", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT38", pOtherDeptRec.OTHER_DEPT38, False)
-            db.setParam("@OTHER_DEPT39", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT39", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT39", pOtherDeptRec.OTHER_DEPT39, False)
-            db.setParam("@OTHER_DEPT40", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT40", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT40", pOtherDeptRec.OTHER_DEPT40, False)
-            db.setParam("@OTHER_DEPT41", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT41", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT41", pOtherDeptRec.OTHER_DEPT41, False)
-            db.setParam("@OTHER_DEPT42", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT42", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT42", pOtherDeptRec.OTHER_DEPT42, False)
-            db.setParam("@OTHER_DEPT43", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT43", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT43", pOtherDeptRec.OTHER_DEPT43, False)
-            db.setParam("@OTHER_DEPT44", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT44", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT44", pOtherDeptRec.OTHER_DEPT44, False)
-            db.setParam("@OTHER_DEPT45", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT45", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT45", pOtherDeptRec.OTHER_DEPT45, False)
-            db.setParam("@OTHER_DEPT46", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT46", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT46", pOtherDeptRec.OTHER_DEPT46, False)
-            db.setParam("@OTHER_DEPT47", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT47", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT47", pOtherDeptRec.OTHER_DEPT47, False)
-            db.setParam("@OTHER_DEPT48", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT48", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT48", pOtherDeptRec.OTHER_DEPT48, False)
-            db.setParam("@OTHER_DEPT49", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT49", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT49", pOtherDeptRec.OTHER_DEPT49, False)
-            db.setParam("@OTHER_DEPT50", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT50", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT50", pOtherDeptRec.OTHER_DEPT50, False)
-            db.setParam("@OTHER_DEPT51", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT51", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT51", pOtherDeptRec.OTHER_DEPT51, False)
-            db.setParam("@OTHER_DEPT52", TELREMEX.clsDB.dbType.Int)
+            db.setParam("@OTHER_DEPT52", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER_DEPT52", pOtherDeptRec.OTHER_DEPT52, False)
 
 
-            db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.dbType.VarChar)
+            db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             ' With bLastUpdate True, the login ID of the current user is always stored, whatever
             ' the record holds. With False, the record's own LASTUPDUSER_CD is kept unless it is
@@ -931,7 +931,7 @@ Public NotInheritable Class clsLORRIRIA_OTHER_DEPT
 
             End If
 
-            db.setParam("@LASTUPD_DT", TELREMEX.clsDB.dbType.DateTime)
+            db.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             ' The time follows the same rule. DateTime.MinValue, the default of a Date, counts as
             ' not set, so such a record gets the current time even when bLastUpdate is False. Any

@@ -154,7 +154,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
     ''' <remarks></remarks>
     Private Function getPathRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_PATH_OneRec
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "パス情報アクセスクラス", "DataRow よりパス情報クラスを作成 Start")
 
@@ -930,7 +930,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
         ' The delete and insert methods only accept a caller's clsDB and never open one. The
         ' caller therefore owns the connection and decides how these statements run together
         ' with others on it.
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "パス情報アクセスクラス", "１患者分のパス情報を削除 Start")
 
@@ -968,7 +968,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                               ByVal pPatientNo As String, _
                               ByVal pHspHistoryNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "パス情報アクセスクラス", "１入退院分のパス情報を削除 Start")
 
@@ -1010,7 +1010,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                              ByVal pHspHistoryNo As Integer, _
                              ByVal pChNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "パス情報アクセスクラス", "１科歴分のパス情報を削除 Start")
 
@@ -1057,7 +1057,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                                  ByVal pChNo As Integer, _
                                  ByVal pPathSerialNo As Integer)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "パス情報アクセスクラス", "パス情報１データを削除 Start")
 
@@ -1224,7 +1224,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                                       ByVal pPathRec As datLORRIRIA_PATH_OneRec, _
                                       ByVal bLastUpdate As Boolean) As Integer
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                         MethodBase.GetCurrentMethod.Name, _
                         "共通基盤", "パス情報アクセスクラス", "パス情報１データを追加 Start")
 

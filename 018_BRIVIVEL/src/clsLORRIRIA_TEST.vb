@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 Imports System.Data.SqlClient
 Imports System.Reflection
 
@@ -204,7 +204,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
 
         ' Logs at DEBUG_INFO on every call, so mapping a table row by row writes one log entry per
         ' row.
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -292,7 +292,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
     ''' <remarks></remarks>
     Public Function getTestPlusRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_TEST_PLUS_OneRec
 
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -469,7 +469,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             '----------------------------------------------
             ' 値設定
@@ -583,7 +583,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             '----------------------------------------------
             ' 値設定
@@ -703,9 +703,9 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Declared Int to match the Integer argument; the value set below is bound as given.
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -819,8 +819,8 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParamDa("@HSP_HISTORY_NO", Enum_DbType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -944,9 +944,9 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParam("@CH_NO", Enum_DbType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -1064,9 +1064,9 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParamDa("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParamDa("@CH_NO", Enum_DbType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -1196,10 +1196,10 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParam("@CH_NO", Enum_DbType.Int)
-            db.setParam("@TEST_SERIAL_NO", Enum_DbType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@TEST_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -1332,10 +1332,10 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParamDa("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParamDa("@CH_NO", Enum_DbType.Int)
-            db.setParamDa("@TEST_SERIAL_NO", Enum_DbType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@TEST_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -1459,7 +1459,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             '----------------------------------------------
             ' 値設定
@@ -1570,7 +1570,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             '----------------------------------------------
             ' 値設定
@@ -1692,8 +1692,8 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -1808,8 +1808,8 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParamDa("@HSP_HISTORY_NO", Enum_DbType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -1937,9 +1937,9 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParam("@CH_NO", Enum_DbType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -2060,9 +2060,9 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParamDa("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParamDa("@CH_NO", Enum_DbType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -2193,10 +2193,10 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParam("@CH_NO", Enum_DbType.Int)
-            db.setParam("@TEST_SERIAL_NO", Enum_DbType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@TEST_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -2331,10 +2331,10 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド
             '----------------------------------------------
-            db.setParamDa("@PATIENT_NO", Enum_DbType.NVarChar)
-            db.setParamDa("@HSP_HISTORY_NO", Enum_DbType.Int)
-            db.setParamDa("@CH_NO", Enum_DbType.Int)
-            db.setParamDa("@TEST_SERIAL_NO", Enum_DbType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@TEST_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '----------------------------------------------
             ' 値設定
@@ -2366,7 +2366,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                                  )
 
         ' Logged before the key check, so the entry is written even when no DELETE runs.
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -2392,7 +2392,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                 '----------------------------------------------
                 ' パラメータバインド
                 '----------------------------------------------
-                db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 '----------------------------------------------
                 ' 値設定
@@ -2422,7 +2422,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                               , ByVal pHspHistoryNo As Integer _
                              )
 
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -2446,8 +2446,8 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                 '----------------------------------------------
                 ' パラメータバインド
                 '----------------------------------------------
-                db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-                db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                 '----------------------------------------------
                 ' 値設定
@@ -2480,7 +2480,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                               , ByVal pChNo As Integer _
                              )
 
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -2504,9 +2504,9 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                 '----------------------------------------------
                 ' パラメータバインド
                 '----------------------------------------------
-                db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-                db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
-                db.setParam("@CH_NO", Enum_DbType.Int)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 '----------------------------------------------
                 ' 値設定
@@ -2542,7 +2542,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                               , ByVal pTestSerialNo As Integer _
                              )
 
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -2566,10 +2566,10 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                 '----------------------------------------------
                 ' パラメータバインド
                 '----------------------------------------------
-                db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
-                db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
-                db.setParam("@CH_NO", Enum_DbType.Int)
-                db.setParam("@TEST_SERIAL_NO", Enum_DbType.Int)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@TEST_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
                 '----------------------------------------------
                 ' 値設定
@@ -2736,7 +2736,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                                 ) As Integer
 
         ' Logged before the Nothing check, so the entry appears even when nothing is inserted.
-        logEx(logLevel.DEBUG_INFO _
+        logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _
             , Me.GetType.Name _
             , MethodBase.GetCurrentMethod.Name _
@@ -2807,29 +2807,29 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             '----------------------------------------------
             ' パラメータバインド、値設定
             '----------------------------------------------
-            db.setParam("@PATIENT_NO", Enum_DbType.NVarChar)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' No key check runs before the insert, so the key values are bound exactly as the
             ' record holds them. Each placeholder gets setParam and then setVal. The 22 names in
             ' the INSERT list and the 22 placeholders in VALUES pair by position, so a new column
             ' needs an entry in both lists and its own parameter here.
             db.setVal("@PATIENT_NO", pTestRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", Enum_DbType.Int)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pTestRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", Enum_DbType.Int)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pTestRec.CH_NO, False)
-            db.setParam("@TEST_SERIAL_NO", Enum_DbType.Int)
+            db.setParam("@TEST_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@TEST_SERIAL_NO", pTestRec.TEST_SERIAL_NO, False)
-            db.setParam("@TEST_DIV", Enum_DbType.NVarChar)
+            db.setParam("@TEST_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEST_DIV", pTestRec.TEST_DIV)
-            db.setParam("@TEST_NM", Enum_DbType.NVarChar)
+            db.setParam("@TEST_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEST_NM", pTestRec.TEST_NM)
-            db.setParam("@TEST_DT", Enum_DbType.DateTime)
+            db.setParam("@TEST_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@TEST_DT", pTestRec.TEST_DT)
-            db.setParam("@ASST_DIV", Enum_DbType.NVarChar)
+            db.setParam("@ASST_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ASST_DIV", pTestRec.ASST_DIV)
-            db.setParam("@REMARKS1", Enum_DbType.NVarChar)
+            db.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS1", pTestRec.REMARKS1)
-            db.setParam("@REMARKS2", Enum_DbType.SmallInt)
+            db.setParam("@REMARKS2", clsDB.Enum_dbType.dbInt)
             ' REMARKS2 is nullable, and reading Value while HasValue is False throws
             ' InvalidOperationException, so the check must come first. The parameter is SmallInt,
             ' which holds -32768 to 32767.
@@ -2839,29 +2839,29 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                 ' Nothing is passed when the record has no REMARKS2 value.
                 db.setVal("@REMARKS2", Nothing)
             End If
-            db.setParam("@ICD9CM_CD", Enum_DbType.NVarChar)
+            db.setParam("@ICD9CM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9CM_CD", pTestRec.ICD9CM_CD)
-            db.setParam("@L_GRP_CD", Enum_DbType.NVarChar)
+            db.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@L_GRP_CD", pTestRec.L_GRP_CD)
-            db.setParam("@M_GRP_CD", Enum_DbType.NVarChar)
+            db.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@M_GRP_CD", pTestRec.M_GRP_CD)
-            db.setParam("@DIGS3_GRP_CD", Enum_DbType.NVarChar)
+            db.setParam("@DIGS3_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DIGS3_GRP_CD", pTestRec.DIGS3_GRP_CD)
-            db.setParam("@MNG_DIV", Enum_DbType.NVarChar)
+            db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNG_DIV", pTestRec.MNG_DIV)
-            db.setParam("@MNG_NO", Enum_DbType.Int)
+            db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
             ' MNG_NO is passed straight from the record, with no HasValue check like the one on
             ' REMARKS2.
             db.setVal("@MNG_NO", pTestRec.MNG_NO, False)
-            db.setParam("@SCORE_CD", Enum_DbType.NVarChar)
+            db.setParam("@SCORE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SCORE_CD", pTestRec.SCORE_CD)
-            db.setParam("@HSP_OPE_CD", Enum_DbType.NVarChar)
+            db.setParam("@HSP_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@HSP_OPE_CD", pTestRec.HSP_OPE_CD)
-            db.setParam("@DATA_CAPTURE_DT", Enum_DbType.DateTime)
+            db.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DATA_CAPTURE_DT", pTestRec.DATA_CAPTURE_DT)
-            db.setParam("@NEW_REG_DT", Enum_DbType.DateTime)
+            db.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@NEW_REG_DT", pTestRec.NEW_REG_DT)
-            db.setParam("@LASTUPDUSER_CD", Enum_DbType.NVarChar)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' The record's user is kept only when bLastUpdate is False and LASTUPDUSER_CD is
             ' neither Nothing nor empty. Otherwise getLoginId supplies it. Example: bLastUpdate
             ' False with LASTUPDUSER_CD "" still stores the login id.
@@ -2870,7 +2870,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             Else
                 db.setVal("@LASTUPDUSER_CD", pTestRec.LASTUPDUSER_CD)
             End If
-            db.setParam("@LASTUPD_DT", Enum_DbType.DateTime)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Date.MinValue is the default of an unset Date and lies below the range of the SQL
             ' Server datetime type, so it is replaced with the current time. Any other value is
             ' kept as the record holds it when bLastUpdate is False.

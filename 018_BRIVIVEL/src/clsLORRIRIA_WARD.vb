@@ -84,7 +84,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
     ''' <returns></returns>
     Private Function getWardRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_WARD_OneRec
         ' This is logged on every conversion, including for rows that end up returning Nothing.
-        Call clsSysMst.logEx(clsSysMst.logLevel.サブルーチン処理開始, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                              "共通基盤", "病棟情報アクセスクラス", _
@@ -1083,7 +1083,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
     Public Sub execDelWardPatient(ByVal db As TELREMEX.clsDB, ByVal pPatientNo As String)
         ' The start entry is written before the key check, so it appears even when an invalid key
         ' makes the method return without deleting.
-        Call clsSysMst.logEx(clsSysMst.logLevel.サブルーチン処理開始, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                              "共通基盤", "病棟情報アクセスクラス", _
@@ -1121,7 +1121,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
                               ByVal pPatientNo As String, _
                               ByVal pHspHistoryNo As Integer)
         ' The start entry is logged before the key is validated, as in the other delete methods.
-        Call clsSysMst.logEx(clsSysMst.logLevel.サブルーチン処理開始, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                              "共通基盤", "病棟情報アクセスクラス", _
@@ -1160,7 +1160,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
                              ByVal pHspHistoryNo As Integer, _
                              ByVal pChNo As Integer)
         ' The entry is written even when the key check below returns without deleting.
-        Call clsSysMst.logEx(clsSysMst.logLevel.サブルーチン処理開始, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                              "共通基盤", "病棟情報アクセスクラス", _
@@ -1201,7 +1201,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
                                  ByVal pChNo As Integer, _
                                  ByVal pWardSerialNo As Integer)
         ' The entry is written even when the key check below returns without deleting.
-        Call clsSysMst.logEx(clsSysMst.logLevel.サブルーチン処理開始, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                              "共通基盤", "病棟情報アクセスクラス", _
@@ -1289,7 +1289,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
     Public Function execInsWardOneRec(ByVal db As TELREMEX.clsDB, _
                                       ByVal pWardRec As datLORRIRIA_WARD_OneRec, _
                                       ByVal bLastUpdate As Boolean) As Integer
-        Call clsSysMst.logEx(clsSysMst.logLevel.サブルーチン処理開始, _
+        Call clsSysMst.logEx(clsSysMst.logLevel.NRM, _
                              Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                              System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                              "共通基盤", "病棟情報アクセスクラス", _

@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 Public NotInheritable Class clsLTI_MNGITEMINFO
     Implements IDisposable
@@ -678,7 +678,7 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
     ''' <returns>シリアル№</returns>
     ''' <remarks></remarks>
     Public Function getSerialNo(ByVal strPATIENT_NO As String, ByVal strMNGITEM_CD As String) As Integer
-        Call logEx(logLevel.LOG_INFO, "BRIVIVEL", _
+        Call logEx(logLevel.NRM, "BRIVIVEL", _
                "clsLTI_MNGITEMINFO", _
                "getSerialNo", _
                "共通", "管理物情報アクセスクラス", "管理物情報最大連番取得")

@@ -5,7 +5,7 @@ Imports System
 Imports System.Data
 Imports TELREMEX
 Imports XCM.clsVal
-Imports XCM.clsConfig
+Imports TELREMEX.clsConfig
 
 ''' <summary>
 ''' Data access for LTM_MNGITEM. Each parameterless method opens and disposes its own clsDB; the
@@ -62,8 +62,8 @@ Public NotInheritable Class clsLTM_MNGITEM
                 With db
                     'SQL作成
                     .setSQLDa(" SELECT MNGITEM_CD FROM LTM_MNGITEM WHERE MNGITEM_CD<>@MNGITEM_CD AND FIXED_CD1=@FIXED_CD1", False)
-                    .setParamDa("@MNGITEM_CD", clsDB.enmDbType.VarChar)
-                    .setParamDa("@FIXED_CD1", clsDB.enmDbType.VarChar)
+                    .setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
                     'バインド変数
                     .setValDa("@MNGITEM_CD", mngitem)
                     ' Only items whose FIXED_CD1 is '1' are returned, and the passed code itself
@@ -124,7 +124,7 @@ Public NotInheritable Class clsLTM_MNGITEM
                 strGetSQL &= " ORDER BY DSPORDER, MNGITEM_CD"
                 db.setSQLDa(strGetSQL, False)
 
-                db.setParamDa("@MNGITEM_COM_FLG", clsDB.enmDbType.Char)
+                db.setParamDa("@MNGITEM_COM_FLG", clsDB.Enum_dbType.dbNVarChar)
                 db.setValDa("@MNGITEM_COM_FLG", "0", False)
 
             Else
@@ -192,7 +192,7 @@ Public NotInheritable Class clsLTM_MNGITEM
                 db.setSQL("SELECT MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, MNGITEM_GRP_CD, DIV1TITLE, DIV1TITLE_RNM, DIV1TEXT_FLG, DIV2TITLE, DIV2TITLE_RNM, DIV2TEXT_FLG, DATE1TITLE, DATE1TITLE_RNM, DATE1NEED_FLG, DATE2TITLE, DATE2TITLE_RNM, DATE2NEED_FLG, BYOREKINONEED_FLG, MNGITEMCMB1TITLE, MNGITEMCMB1TITLE_RNM, MNGITEMCMB2TITLE, MNGITEMCMB2TITLE_RNM, MNGITEMTEXT1TITLE, MNGITEMTEXT1TITLE_RNM, MNGITEMTEXT2TITLE, MNGITEMTEXT2TITLE_RNM, MNGITEMCHK1TITLE, MNGITEMCHK1TITLE_RNM, MNGITEMCHK1TITLE1, MNGITEMCHK2TITLE, MNGITEMCHK2TITLE_RNM, MNGITEMCHK2TITLE1, MNGITEMCHK3TITLE, MNGITEMCHK3TITLE_RNM, MNGITEMCHK3TITLE1, MNGITEMCHK4TITLE, MNGITEMCHK4TITLE_RNM, MNGITEMCHK4TITLE1, COLOR_CD_R,COLOR_CD_G,COLOR_CD_B, DSPORDER, FIXED_CD1, PATIENT_NO_SET_FLG,PATIENT_NO_STA_POS, PATIENT_NO_DIGITS, DUPLICATION_CHK_FLG, BYOREKITITLE,BYOREKITITLE_RNM,DOCTORDSP_FLG,MNGITEMTEXT3TITLE,MNGITEMTEXT3TITLE_RNM, " & _
                            " LASTUPDUSER_CD, LASTUPD_DT FROM LTM_MNGITEM MI WHERE MI.MNGITEM_CD = @MNGITEM_CD " & _
                            " ORDER BY DSPORDER", False)
-                db.setParam("@MNGITEM_CD", clsDB.enmDbType.VarChar)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", pMngItemCd)
                 db.execQuery(GetType(datLTM_MNGITEM_OneRec), arReturn, True)
             End Using
@@ -259,7 +259,7 @@ Public NotInheritable Class clsLTM_MNGITEM
                 With db
                     .setSQLDa("SELECT MNGITEM_CD,MNGITEM_NM FROM LTM_MNGITEM WHERE DIV1TEXT_FLG = @DIVTEXT_FLG " & _
                               " ORDER BY DSPORDER,MNGITEM_CD ASC", False)
-                    .setParamDa("@DIVTEXT_FLG", clsDB.enmDbType.VarChar)
+                    .setParamDa("@DIVTEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
                     ' Only items whose DIV1TEXT_FLG is '0' are returned; NULL flags do not match.
                     .setValDa("@DIVTEXT_FLG", "0")
                     .execQueryDa(dtRet)
@@ -287,7 +287,7 @@ Public NotInheritable Class clsLTM_MNGITEM
                 With db
                     .setSQLDa("SELECT MNGITEM_CD,MNGITEM_NM FROM LTM_MNGITEM WHERE DIV2TEXT_FLG = @DIVTEXT_FLG " & _
                               " ORDER BY DSPORDER,MNGITEM_CD ASC", False)
-                    .setParamDa("@DIVTEXT_FLG", clsDB.enmDbType.VarChar)
+                    .setParamDa("@DIVTEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
                     ' Only items whose DIV2TEXT_FLG is '0' are returned; NULL flags do not match.
                     .setValDa("@DIVTEXT_FLG", "0")
                     .execQueryDa(dtRet)

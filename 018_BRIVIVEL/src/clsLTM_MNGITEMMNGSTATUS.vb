@@ -1,5 +1,5 @@
 Imports TELREMEX
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 Imports XCM.clsUtil
 
 ''' <summary>

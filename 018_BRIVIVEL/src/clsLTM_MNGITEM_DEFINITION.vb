@@ -507,7 +507,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
     ''' and DATE1NEED_FLG.
     ''' </summary>
     Public Function getMNGITEM_DEFINITION_ALL(ByVal db As TELREMEX.clsDB) As Object
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
          "共通基盤", "明細一括作成マスタアクセスクラス", "管理物マスタ、明細一括作成マスタ取得" & " Start")
         Dim tmpTbl As DataTable = Nothing
         Try
@@ -529,7 +529,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
     ''' ArgumentException for them.
     ''' </summary>
     Public Function getMNGITEM_DEFINITION_ALL(ByVal db As TELREMEX.clsDB, ByVal mngitemcd As String) As Object
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
          "共通基盤", "明細一括作成マスタアクセスクラス", "管理物マスタ、明細一括作成マスタ取得" & " Start")
         Dim tmpTbl As DataTable = Nothing
         Try
@@ -559,7 +559,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
         ' Fills only items whose flag is absent, "0" or empty, from the stored value or its
         ' default; items with any other flag stay unset. PATIENT_NO is not set and no value is
         ' checked.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
      "共通基盤", "明細一括作成マスタアクセスクラス", "明細一括作成マスタより管理物情報（取得元が入力値のみ）を作成" & " Start")
         Dim dtLTI_MNGITEMINFO_IMP As datLTI_MNGITEMINFO_IMP = Nothing
         Try
@@ -619,7 +619,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
         ' any, and an admission or department-stay row. rowMngItem_Definition must come from
         ' the first getMNGITEM_DEFINITION_ALL overload. strENV_00013 selects the rule set in
         ' checkAvailableItem.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
          "共通基盤", "明細一括作成マスタアクセスクラス", "明細一括作成マスタより管理物情報を作成" & " Start")
         Dim cliNextFunc As clsNextFunc = Nothing
         Dim dtLTI_MNGITEMINFO_IMP As datLTI_MNGITEMINFO_IMP = Nothing
@@ -1074,7 +1074,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
         ' getPatient instead of an admission row. CSV columns come from GetCsvItemName_basic
         ' and are not passed through checkAvailableItem. Divisions are not checked as
         ' required, only for the date format of date-type divisions.
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
          "共通基盤", "明細一括作成マスタアクセスクラス", "明細一括作成マスタより管理物情報を作成" & " Start")
         Dim dtLTI_MNGITEMINFO_IMP As datLTI_MNGITEMINFO_IMP = Nothing
         Dim strCsvItemName As String = String.Empty
@@ -1324,7 +1324,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
     ''' from the record and columns named by CurrentItems, so both must be set.
     ''' </summary>
     Public Function GetCsvItemName(ByVal strItemName As String) As String
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
          "共通基盤", "明細一括作成マスタアクセスクラス", "管理物情報項目名よりＣＳＶファイル項目名称取得" & " Start")
         Dim cliNextFunc As clsNextFunc = Nothing
         Try
@@ -1420,7 +1420,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
     ''' title or its settings select nothing.
     ''' </summary>
     Public Function GetCsvItemName_basic(ByVal strItemName As String) As String
-        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG_, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        Call TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
          "共通基盤", "明細一括作成マスタアクセスクラス", "管理物情報項目名よりＣＳＶファイル項目名称取得" & " Start")
         Dim cliNextFunc As clsNextFunc = Nothing
         Try

@@ -61,9 +61,9 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                                 " WHERE " & _
                                     "PATIENT_NO = @PATIENT_NO" & _
                                 "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-                        .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", strPatient_No)
-                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         ' Integers are passed as strings, and the declared Int type leaves the
                         ' conversion to the parameter.
                         .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
@@ -77,11 +77,11 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                                     "PATIENT_NO = @PATIENT_NO" & _
                                 "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                                 "   AND CH_NO = @CH_NO", False)
-                        .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", strPatient_No)
-                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                        .setParam("@CH_NO", TELREMEX.clsDB.enmDataType.Int)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@CH_NO", iCh_No.ToString)
                     End If
                     iRet = .execQuery(GetType(datDOCTOR), alParamsDoctor, True)
@@ -137,11 +137,11 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                             "PATIENT_NO = @PATIENT_NO" & _
                         "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                         "   AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                .setParam("@CH_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", iCh_No.ToString)
                 iRet = .execQuery(GetType(datDOCTOR_MAIN_DPM_FLG), alParamsDoctorMainDpmFlg, True)
                 ' CStr converts the flag to text before the check. A missing row or an empty flag
@@ -301,11 +301,11 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                         " WHERE PATIENT_NO = @PATIENT_NO" & _
                         "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                         "   AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                .setParam("@CH_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", iCh_No.ToString)
                 ' This returns True even when no row was deleted, because a first assignment has
                 ' nothing to remove. Failures surface only as exceptions.
@@ -367,25 +367,25 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                             " @LASTUPD_DT" & _
                         " )", False)
 
-                .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                .setParam("@CH_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", iCh_No.ToString)
-                .setParam("@DOCTOR_SERIAL_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@DOCTOR_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' The serial number is fixed at 1 and the row is always flagged as the main
                 ' doctor, because the preceding delete leaves no other doctor rows for this key.
                 .setVal("@DOCTOR_SERIAL_NO", 1.ToString)
-                .setParam("@MAIN_DOCTOR_FLG", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@MAIN_DOCTOR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@MAIN_DOCTOR_FLG", "-1")
-                .setParam("@DOCTOR_DIV", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@DOCTOR_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_DIV", strDoctor_Div_Cd)
-                .setParam("@DOCTOR_CD", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_CD", strDoctor_Cd)
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", strUserId)
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.enmDataType.DateTime)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Each update takes its own Now, so LORRIRIA_DOCTOR, LORRIRIA_CH and LORRIRIA_HSP timestamps from
                 ' one call can differ slightly.
                 .setVal("@LASTUPD_DT", Now)
@@ -434,17 +434,17 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                         " WHERE PATIENT_NO = @PATIENT_NO" & _
                         "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                         "   AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                .setParam("@CH_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", iCh_No.ToString)
-                .setParam("@DOCTOR_CD", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_CD", strDoctor_Cd)
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", strUserId)
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.enmDataType.DateTime)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 iRet = .execNonQuery(False)
@@ -493,15 +493,15 @@ Public NotInheritable Class clsMAIN_DOCTOR : Implements IDisposable
                         " LASTUPD_DT = @LASTUPD_DT" & _
                         " WHERE PATIENT_NO = @PATIENT_NO" & _
                         "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-                .setParam("@PATIENT_NO", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.enmDataType.Int)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                .setParam("@DOCTOR_CD", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_CD", strDoctor_Cd)
-                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.enmDataType.VarChar)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", strUserId)
-                .setParam("@LASTUPD_DT", TELREMEX.clsDB.enmDataType.DateTime)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 iRet = .execNonQuery(False)

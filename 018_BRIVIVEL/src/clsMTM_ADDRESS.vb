@@ -132,7 +132,7 @@ Public NotInheritable Class clsMTM_ADDRESS
     ''' <summary>
     ''' 住所マスタから引数一致のリストと取得する ※固定参照テーブル
     ''' </summary>
-    ''' <param name="db">実行するDBトランザクション<see cref="XCM.clsDB"/></param>
+    ''' <param name="db">実行するDBトランザクション<see cref="TELREMEX.clsDB"/></param>
     ''' <param name="ZIP_CD">存在するキー - 郵便番号</param>
     ''' <returns>結果セットを戻り値とする - arraylist </returns>
     ''' <remarks>

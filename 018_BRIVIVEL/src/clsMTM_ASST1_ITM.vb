@@ -47,7 +47,7 @@ Public NotInheritable Class clsMTM_ASST1_ITM
     ''' <summary>
     ''' 第１項目名称マスタの情報を取得する
     ''' </summary>
-    ''' <param name="db">実行するDBトランザクション<see cref="XCM.clsDB"/></param>
+    ''' <param name="db">実行するDBトランザクション<see cref="TELREMEX.clsDB"/></param>
     ''' <returns>結果セットを戻り値とする - ArrayList </returns>
     ''' <remarks>
     ''' <para>制限条件 - なし</para>
@@ -90,7 +90,7 @@ Public NotInheritable Class clsMTM_ASST1_ITM
     ''' <summary>
     ''' 第１項目名称マスタの情報を取得する。並び順は入力画面の画面項目の並び順とする
     ''' </summary>
-    ''' <param name="db">実行するDBトランザクション<see cref="XCM.clsDB"/></param>
+    ''' <param name="db">実行するDBトランザクション<see cref="TELREMEX.clsDB"/></param>
     ''' <returns>結果セットを戻り値とする - ArrayList </returns>
     ''' <remarks>
     ''' <para>制限条件 - なし</para>
@@ -134,7 +134,7 @@ Public NotInheritable Class clsMTM_ASST1_ITM
     ''' <summary>
     ''' 第１項目名称マスタの情報をSortedListに取得する。並び順は入力画面の画面項目の並び順とする
     ''' </summary>
-    ''' <param name="db">実行するDBトランザクション<see cref="XCM.clsDB"/></param>
+    ''' <param name="db">実行するDBトランザクション<see cref="TELREMEX.clsDB"/></param>
     ''' <returns>結果セットを戻り値とする - SortedList </returns>
     ''' <remarks>
     ''' <para>制限条件 - なし</para>

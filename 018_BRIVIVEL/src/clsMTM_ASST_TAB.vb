@@ -54,7 +54,7 @@ Public NotInheritable Class clsMTM_ASST_TAB
     ''' <summary>
     ''' 指定されたタイトル名称マスタ取得する
     ''' </summary>
-    ''' <param name="db">実行するDBトランザクション<see cref="XCM.clsDB"/></param>
+    ''' <param name="db">実行するDBトランザクション<see cref="TELREMEX.clsDB"/></param>
     ''' <param name="TAB_CD">タイトル区分コード</param>
     ''' <returns>結果セットを戻り値とする - datMTM_ASST_TAB</returns>
     ''' <remarks>

@@ -319,7 +319,7 @@ Public NotInheritable Class clsMTM_DISEASE
     Public Function execInsMTM_DISEASE_OneRec(ByVal db As TELREMEX.clsDB, ByVal DISEASERec As datMTM_DISEASE_OneRec) _
                                    As Object
         ' Only the start is logged. No end or error entry is written from this method.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.TRC, Me.GetType.Assembly.GetName.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, _
                             Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, _
                             "共通基盤", "病名マスタ情報アクセスクラス", "病名マスタ情報１データを追加 Start")
 

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports XCM.cfSQL
 Imports XCM.cfDirectory
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Reads the lending purpose master MTM_LENDAIM. The class holds no resources of its own; each

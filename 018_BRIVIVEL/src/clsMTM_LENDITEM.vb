@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 Imports XCM.cfSQL
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Reads the lending item master MTM_LENDITEM. Also derives colours and numbers from an item's

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports XCM.cfSQL
 Imports XCM.cfDirectory
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Reads the status codes of each lending item from MTM_LENDITEM_ARG_STATUS. A status code is only

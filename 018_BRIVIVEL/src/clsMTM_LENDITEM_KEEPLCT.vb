@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports XCM.cfSQL
 Imports XCM.cfDirectory
-Imports XCM.clsConst
+Imports TELREMEX.clsConst
 
 ''' <summary>
 ''' Reads the storage locations of each lending item from MTM_LENDITEM_KEEPLCT. A location code is

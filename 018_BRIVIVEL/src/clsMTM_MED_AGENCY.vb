@@ -112,7 +112,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY
                                     "LEFT JOIN MTM_AREA AR ON AG.AREA_CD=AR.AREA_CD ) " &
                                     "WHERE MED_AGENCY_CD = @MED_AGENCY_CD", False)
                 ' The code goes in as an NVarChar parameter and is not pasted into the SQL text.
-                db.setParam("@MED_AGENCY_CD", clsDB.enumDbType.NVarChar)
+                db.setParam("@MED_AGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MED_AGENCY_CD", pMed_cd)
 
                 'SQL実行
@@ -196,7 +196,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY
 
         ' This log line is written before the code is checked, so a call that deletes nothing
         ' still logs Start.
-        clsSysMst.logEx(clsSysMst.logLevel.Lv2Dtl,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodInfo.GetCurrentMethod().Name,
@@ -212,7 +212,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY
                 db.setSQL("DELETE FROM MTM_MED_AGENCY " & "WHERE MED_AGENCY_CD = @MED_AGENCY_CD", False)
                 ' The affected row count from execNonQuery is discarded. Deleting a code that does
                 ' not exist finishes without an error.
-                db.setParam("@MED_AGENCY_CD", clsDB.enumDbType.NVarChar)
+                db.setParam("@MED_AGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MED_AGENCY_CD", pMed_cd)
 
                 '----------------------------------
@@ -250,7 +250,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY
         Const KEY_LASTUPDUSER_CD As String = "@LASTUPDUSER_CD" '最終更新者CD
         Const KEY_LASTUPD_DT As String = "@LASTUPD_DT" '最終更新日時
 
-        clsSysMst.logEx(clsSysMst.logLevel.Lv2Dtl,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodInfo.GetCurrentMethod().Name,
@@ -293,24 +293,24 @@ Public NotInheritable Class clsMTM_MED_AGENCY
                             KEY_LASTUPD_DT & ")", False)
 
             End If
-            db.setParam(KEY_MED_AGENCY_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_MED_AGENCY_CD, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_MED_AGENCY_CD, MED_AGENCY_Rec.MED_AGENCY_CD)
-            db.setParam(KEY_MED_AGENCY_NM, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_MED_AGENCY_NM, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_MED_AGENCY_NM, MED_AGENCY_Rec.MED_AGENCY_NM)
-            db.setParam(KEY_MED_AGENCY_GRP_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_MED_AGENCY_GRP_CD, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_MED_AGENCY_GRP_CD, MED_AGENCY_Rec.MED_AGENCY_GRP_CD)
 
 
-            db.setParam(KEY_ZIP_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_ZIP_CD, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_ZIP_CD, MED_AGENCY_Rec.ZIP_CD)
-            db.setParam(KEY_AREA_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_AREA_CD, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_AREA_CD, MED_AGENCY_Rec.AREA_CD)
-            db.setParam(KEY_ADDRESS_NM, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_ADDRESS_NM, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_ADDRESS_NM, MED_AGENCY_Rec.ADDRESS_NM)
-            db.setParam(KEY_TELNUMBER, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_TELNUMBER, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_TELNUMBER, MED_AGENCY_Rec.TELNUMBER)
 
-            db.setParam(KEY_DSPORDER, clsDB.enumDbType.Int)
+            db.setParam(KEY_DSPORDER, clsDB.Enum_dbType.dbInt)
             ' A missing DSPORDER is stored as 0, never NULL.
             If MED_AGENCY_Rec.DSPORDER.HasValue = True Then
                 db.setVal(KEY_DSPORDER, MED_AGENCY_Rec.DSPORDER.Value, False)
@@ -318,11 +318,11 @@ Public NotInheritable Class clsMTM_MED_AGENCY
                 db.setVal(KEY_DSPORDER, 0)
             End If
 
-            db.setParam(KEY_LASTUPDUSER_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_LASTUPDUSER_CD, clsDB.Enum_dbType.dbNVarChar)
             ' The last-update user and time always come from the current login and the local clock
             ' (Now), whatever the record holds.
             db.setVal(KEY_LASTUPDUSER_CD, clsSysMst.getLoginId())
-            db.setParam(KEY_LASTUPD_DT, clsDB.enumDbType.DateTime)
+            db.setParam(KEY_LASTUPD_DT, clsDB.Enum_dbType.dbDateTime)
             ' The value of execNonQuery is returned to the caller. An UPDATE whose code matches no
             ' row changes nothing and raises no error.
             db.setVal(KEY_LASTUPD_DT, Now)

@@ -107,7 +107,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY_GRP
 
                 ' The group code goes in as an NVarChar parameter and is not pasted into the SQL
                 ' text.
-                db.setParam("@MED_AGENCY_GRP_CD", clsDB.enumDbType.NVarChar)
+                db.setParam("@MED_AGENCY_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MED_AGENCY_GRP_CD", pMed_Grp_cd)
 
                 'SQL実行
@@ -181,7 +181,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY_GRP
                                         , ByVal pMed_Grp_cd As String)
 
         ' Logged before the code is checked, so a call that deletes nothing still logs Start.
-        clsSysMst.logEx(clsSysMst.logLevel.Lv2Dtl,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodInfo.GetCurrentMethod().Name,
@@ -198,7 +198,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY_GRP
                 ' Only the group row is deleted. Institutions that hold this group code keep it,
                 ' and the institution list then shows them with a DBNull group name. The affected
                 ' row count is discarded.
-                db.setParam("@MED_AGENCY_GRP_CD", clsDB.enumDbType.NVarChar)
+                db.setParam("@MED_AGENCY_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MED_AGENCY_GRP_CD", pMed_Grp_cd)
 
                 '----------------------------------
@@ -231,7 +231,7 @@ Public NotInheritable Class clsMTM_MED_AGENCY_GRP
         Const KEY_LASTUPDUSER_CD As String = "@LASTUPDUSER_CD" '最終更新者CD
         Const KEY_LASTUPD_DT As String = "@LASTUPD_DT" '最終更新日時
 
-        clsSysMst.logEx(clsSysMst.logLevel.Lv2Dtl,
+        clsSysMst.logEx(clsSysMst.logLevel.DBG,
                         Me.GetType().Assembly.GetName().Name,
                         Me.GetType().Name,
                         System.Reflection.MethodInfo.GetCurrentMethod().Name,
@@ -263,12 +263,12 @@ Public NotInheritable Class clsMTM_MED_AGENCY_GRP
                             KEY_LASTUPD_DT & ")", False)
 
             End If
-            db.setParam(KEY_MED_AGENCY_GRP_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_MED_AGENCY_GRP_CD, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_MED_AGENCY_GRP_CD, MED_AGENCY_GRPRec.MED_AGENCY_GRP_CD)
-            db.setParam(KEY_MED_AGENCY_GRP_NM, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_MED_AGENCY_GRP_NM, clsDB.Enum_dbType.dbNVarChar)
             db.setVal(KEY_MED_AGENCY_GRP_NM, MED_AGENCY_GRPRec.MED_AGENCY_GRP_NM)
 
-            db.setParam(KEY_DSPORDER, clsDB.enumDbType.Int)
+            db.setParam(KEY_DSPORDER, clsDB.Enum_dbType.dbInt)
             ' A missing DSPORDER is stored as 0, never NULL.
             If MED_AGENCY_GRPRec.DSPORDER.HasValue = True Then
                 db.setVal(KEY_DSPORDER, MED_AGENCY_GRPRec.DSPORDER.Value, False)
@@ -276,11 +276,11 @@ Public NotInheritable Class clsMTM_MED_AGENCY_GRP
                 db.setVal(KEY_DSPORDER, 0)
             End If
 
-            db.setParam(KEY_LASTUPDUSER_CD, clsDB.enumDbType.NVarChar)
+            db.setParam(KEY_LASTUPDUSER_CD, clsDB.Enum_dbType.dbNVarChar)
             ' The last-update user and time always come from the current login and the local clock
             ' (Now), whatever the record holds.
             db.setVal(KEY_LASTUPDUSER_CD, clsSysMst.getLoginId())
-            db.setParam(KEY_LASTUPD_DT, clsDB.enumDbType.DateTime)
+            db.setParam(KEY_LASTUPD_DT, clsDB.Enum_dbType.dbDateTime)
             db.setVal(KEY_LASTUPD_DT, Now)
             '----------------------------------
             'SQL実行

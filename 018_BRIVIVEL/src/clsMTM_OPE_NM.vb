@@ -101,8 +101,8 @@ Public NotInheritable Class clsMTM_OPE_NM
         Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
           db.setSQL(strSelect, False)
-          db.setParam("@MNG_DIV", TELREMEX.clsDB.ADBTypes.adChar)
-          db.setParam("@MNG_NO", TELREMEX.clsDB.ADBTypes.adInteger)
+          db.setParam("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+          db.setParam("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
           db.setVal("@MNG_DIV", MNG_DIV)
           db.setVal("@MNG_NO", MNG_NO, False)
           '手術名マスタ情報を取得するSQLを実行
@@ -197,7 +197,7 @@ Public NotInheritable Class clsMTM_OPE_NM
         Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
           db.setSQL(strSelect, False)
 
-          db.setParam("@ICD9CM1_CD", TELREMEX.clsDB.ADBTypes.adChar)
+          db.setParam("@ICD9CM1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
           db.setVal("@ICD9CM1_CD", ICD9CM_CD)
 
@@ -292,8 +292,8 @@ Public NotInheritable Class clsMTM_OPE_NM
         Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
           db.setSQL(strSelect, False)
-          db.setParam("@MNG_DIV", TELREMEX.clsDB.ADBTypes.adChar)       '管理区分
-          db.setParam("@MNG_NO", TELREMEX.clsDB.ADBTypes.adInteger)     '管理番号
+          db.setParam("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)       '管理区分
+          db.setParam("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)     '管理番号
           db.setVal("@MNG_DIV", MNG_DIV)
           db.setVal("@MNG_NO", MNG_NO, False)
 
@@ -392,7 +392,7 @@ Public NotInheritable Class clsMTM_OPE_NM
         Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
           db.setSQL(strSelect, False)
 
-          db.setParam("@ICD9CM1_CD", TELREMEX.clsDB.ADBTypes.adChar)
+          db.setParam("@ICD9CM1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
           db.setVal("@ICD9CM1_CD", ICD9CM_CD)
 
@@ -441,7 +441,7 @@ Public NotInheritable Class clsMTM_OPE_NM
         ' separate call on another connection.
         db.setSQLDa("SELECT MAX(MNG_NO) as MNG_NO  FROM MTM_OPE_NM " & _
                     " WHERE MNG_DIV =@MNG_DIV", False)
-        db.setParamDa("@MNG_DIV", TELREMEX.clsDB.ADBTypes.adChar)                    '管理区分
+        db.setParamDa("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                    '管理区分
 
         db.setValDa("@MNG_DIV", MNG_DIV)
 
@@ -489,7 +489,7 @@ Public NotInheritable Class clsMTM_OPE_NM
     Dim strInsert As String
 
     '開始ログ出力
-    TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG,
+    TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG,
                         Me.GetType.Assembly.GetName.Name,
                         Me.GetType.Name,
                         Reflection.MethodBase.GetCurrentMethod.Name,
@@ -573,69 +573,69 @@ Public NotInheritable Class clsMTM_OPE_NM
 
       ' MNG_DIV and MNG_NO are taken from the record exactly as given. This method never assigns
       ' the number itself.
-      db.setParam("@MNG_DIV", TELREMEX.clsDB.ADBTypes.adChar)                    '管理区分
+      db.setParam("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                    '管理区分
       db.setVal("@MNG_DIV", OPE_NMRec.MNG_DIV)
-      db.setParam("@MNG_NO", TELREMEX.clsDB.ADBTypes.adInteger)                '管理番号
+      db.setParam("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)                '管理番号
       db.setVal("@MNG_NO", OPE_NMRec.MNG_NO, False)
-      db.setParam("@OPE_KANJI", TELREMEX.clsDB.ADBTypes.adChar)          '手術名（漢字）
+      db.setParam("@OPE_KANJI", TELREMEX.clsDB.Enum_dbType.dbNVarChar)          '手術名（漢字）
       db.setVal("@OPE_KANJI", OPE_NMRec.OPE_KANJI)
-      db.setParam("@OPE_KNM", TELREMEX.clsDB.ADBTypes.adChar)          '手術名（カナ）
+      db.setParam("@OPE_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)          '手術名（カナ）
       db.setVal("@OPE_KNM", OPE_NMRec.OPE_KNM)
-      db.setParam("@SPT_STATUS_CD", TELREMEX.clsDB.ADBTypes.adChar)   'SPT状態
+      db.setParam("@SPT_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   'SPT状態
       db.setVal("@SPT_STATUS_CD", OPE_NMRec.SPT_STATUS_CD)
-      db.setParam("@ICD9CM1_CD", TELREMEX.clsDB.ADBTypes.adChar)           'ICD9CM第1分類コード
+      db.setParam("@ICD9CM1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           'ICD9CM第1分類コード
       db.setVal("@ICD9CM1_CD", OPE_NMRec.ICD9CM1_CD)
-      db.setParam("@ICD9CM2_CD", TELREMEX.clsDB.ADBTypes.adChar)           'ICD9CM第2分類コード
+      db.setParam("@ICD9CM2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           'ICD9CM第2分類コード
       db.setVal("@ICD9CM2_CD", OPE_NMRec.ICD9CM2_CD)
-      db.setParam("@ICD9CM3_CD", TELREMEX.clsDB.ADBTypes.adChar)           'ICD9CM第3分類コード
+      db.setParam("@ICD9CM3_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           'ICD9CM第3分類コード
       db.setVal("@ICD9CM3_CD", OPE_NMRec.ICD9CM3_CD)
-      db.setParam("@ICD9CM4_CD", TELREMEX.clsDB.ADBTypes.adChar)           'ICD9CM第4分類コード
+      db.setParam("@ICD9CM4_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           'ICD9CM第4分類コード
       db.setVal("@ICD9CM4_CD", OPE_NMRec.ICD9CM4_CD)
-      db.setParam("@ICD9CM5_CD", TELREMEX.clsDB.ADBTypes.adChar)           'ICD9CM第5分類コード
+      db.setParam("@ICD9CM5_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           'ICD9CM第5分類コード
       db.setVal("@ICD9CM5_CD", OPE_NMRec.ICD9CM5_CD)
-      db.setParam("@L_GRP_CD", TELREMEX.clsDB.ADBTypes.adChar)           '大グループコード
+      db.setParam("@L_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           '大グループコード
       db.setVal("@L_GRP_CD", OPE_NMRec.L_GRP_CD)
-      db.setParam("@M_GRP_CD", TELREMEX.clsDB.ADBTypes.adChar)           '中グループコード
+      db.setParam("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           '中グループコード
       db.setVal("@M_GRP_CD", OPE_NMRec.M_GRP_CD)
-      db.setParam("@DIGS3_GRP_CD", TELREMEX.clsDB.ADBTypes.adChar)   '3桁集計グループコード
+      db.setParam("@DIGS3_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '3桁集計グループコード
       db.setVal("@DIGS3_GRP_CD", OPE_NMRec.DIGS3_GRP_CD)
-      db.setParam("@SOCIETY_ENGLISH_NM", TELREMEX.clsDB.ADBTypes.adChar)   '学会標準用語
+      db.setParam("@SOCIETY_ENGLISH_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '学会標準用語
       db.setVal("@SOCIETY_ENGLISH_NM", OPE_NMRec.SOCIETY_ENGLISH_NM)
-      db.setParam("@SUBDIVISION", TELREMEX.clsDB.ADBTypes.adChar)   'SUBDIVISION
+      db.setParam("@SUBDIVISION", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   'SUBDIVISION
       db.setVal("@SUBDIVISION", OPE_NMRec.SUBDIVISION)
-      db.setParam("@MODEL_CD", TELREMEX.clsDB.ADBTypes.adChar)   'モデルコード
+      db.setParam("@MODEL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   'モデルコード
       db.setVal("@MODEL_CD", OPE_NMRec.MODEL_CD)
-      db.setParam("@REVISION_DT", TELREMEX.clsDB.ADBTypes.adChar)   '改定年月日
+      db.setParam("@REVISION_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '改定年月日
       db.setVal("@REVISION_DT", OPE_NMRec.REVISION_DT)
-      db.setParam("@AUTHORITY_CD", TELREMEX.clsDB.ADBTypes.adChar)   '管掌コード
+      db.setParam("@AUTHORITY_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '管掌コード
       db.setVal("@AUTHORITY_CD", OPE_NMRec.AUTHORITY_CD)
-      db.setParam("@RECEIPT_MASTER", TELREMEX.clsDB.ADBTypes.adChar)   'レセプト電算マスタ
+      db.setParam("@RECEIPT_MASTER", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   'レセプト電算マスタ
       db.setVal("@RECEIPT_MASTER", OPE_NMRec.RECEIPT_MASTER)
-      db.setParam("@GENDER_NM", TELREMEX.clsDB.ADBTypes.adChar)   '性別名称
+      db.setParam("@GENDER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '性別名称
       db.setVal("@GENDER_NM", OPE_NMRec.GENDER_NM)
-      db.setParam("@RECEIPT_CD", TELREMEX.clsDB.ADBTypes.adChar)   'レセプトコード
+      db.setParam("@RECEIPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   'レセプトコード
       db.setVal("@RECEIPT_CD", OPE_NMRec.RECEIPT_CD)
-      db.setParam("@K_CD", TELREMEX.clsDB.ADBTypes.adChar)   '告示コード
+      db.setParam("@K_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '告示コード
       db.setVal("@K_CD", OPE_NMRec.K_CD)
-      db.setParam("@NONDSP_FLG", TELREMEX.clsDB.ADBTypes.adInteger)          '非表示フラグ
+      db.setParam("@NONDSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)          '非表示フラグ
       db.setVal("@NONDSP_FLG", OPE_NMRec.NONDSP_FLG, False)
-      db.setParam("@DSP_GRP1_FLG", TELREMEX.clsDB.ADBTypes.adInteger)          '表示グループ1フラグ
+      db.setParam("@DSP_GRP1_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)          '表示グループ1フラグ
       db.setVal("@DSP_GRP1_FLG", OPE_NMRec.DSP_GRP1_FLG, False)
-      db.setParam("@DSP_GRP2_FLG", TELREMEX.clsDB.ADBTypes.adInteger)          '表示グループ2フラグ
+      db.setParam("@DSP_GRP2_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)          '表示グループ2フラグ
       db.setVal("@DSP_GRP2_FLG", OPE_NMRec.DSP_GRP2_FLG, False)
-      db.setParam("@DSP_GRP3_FLG", TELREMEX.clsDB.ADBTypes.adInteger)          '表示グループ3フラグ
+      db.setParam("@DSP_GRP3_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)          '表示グループ3フラグ
       db.setVal("@DSP_GRP3_FLG", OPE_NMRec.DSP_GRP3_FLG, False)
-      db.setParam("@DSP_GRP4_FLG", TELREMEX.clsDB.ADBTypes.adInteger)          '表示グループ4フラグ
+      db.setParam("@DSP_GRP4_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)          '表示グループ4フラグ
       db.setVal("@DSP_GRP4_FLG", OPE_NMRec.DSP_GRP4_FLG, False)
-      db.setParam("@DSP_GRP5_FLG", TELREMEX.clsDB.ADBTypes.adInteger)          '表示グループ5フラグ
+      db.setParam("@DSP_GRP5_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)          '表示グループ5フラグ
       db.setVal("@DSP_GRP5_FLG", OPE_NMRec.DSP_GRP5_FLG, False)
-      db.setParam("@HSP_OPE_CD", TELREMEX.clsDB.ADBTypes.adChar)   '院内手術コード
+      db.setParam("@HSP_OPE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '院内手術コード
       db.setVal("@HSP_OPE_CD", OPE_NMRec.HSP_OPE_CD)
       ' The record's own LASTUPDUSER_CD and LASTUPD_DT are ignored. The login ID and the current
       ' local time are always written instead.
-      db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.ADBTypes.adChar)   '最終更新者コード
+      db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)   '最終更新者コード
       db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
-      db.setParam("@LASTUPD_DT", TELREMEX.clsDB.ADBTypes.adDate)     '最終更新日時
+      db.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)     '最終更新日時
       db.setVal("@LASTUPD_DT", Now)
 
       '与えられたレコードのデータを挿入するSQLを実行

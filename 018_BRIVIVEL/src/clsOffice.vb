@@ -1,6 +1,6 @@
 Imports System.Runtime.ConstrainedExecution
 Imports System.Runtime.InteropServices
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 Imports Microsoft.Office.Interop
 
 Public Class clsExcelBooks

@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 Imports System.Data.SqlClient
 Public Class clsQUAVOTEC_LOG
 
@@ -10,20 +10,20 @@ Public Class clsQUAVOTEC_LOG
     ''' <param name="pDate"></param>
     ''' <remarks></remarks>
     Public Sub putLogFile(ByVal pDate As Date)
-        logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログをファイルに出力 Start")
+        logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログをファイルに出力 Start")
 
         Try
-            logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "削除対象日=(" & pDate.ToString() & ")")
+            logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "削除対象日=(" & pDate.ToString() & ")")
 
             Do While True
 
                 Dim minDate = getMinimumLogDate()
-                logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ最小日=(" & minDate.ToString() & ")")
+                logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ最小日=(" & minDate.ToString() & ")")
 
                 ' Only the date parts are compared, so the time of day in pDate does not matter
                 ' here.
                 If minDate.Date >= pDate.Date Then
-                    logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "処理終了　ログ最小日>=削除対象日")
+                    logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "処理終了　ログ最小日>=削除対象日")
                     Exit Do
                 End If
 
@@ -57,15 +57,15 @@ Public Class clsQUAVOTEC_LOG
                         db.setParam("@TO_LOG_DT", 2)
                         db.setVal("@FROM_LOG_DT", minDate)
                         db.setVal("@TO_LOG_DT", toDate)
-                        logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "検索期間(" & minDate & "～" & toDate & ")")
-                        logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ検索開始")
+                        logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "検索期間(" & minDate & "～" & toDate & ")")
+                        logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ検索開始")
 
                         Dim wCnt As Integer = db.execQuery(GetType(datQUAVOTEC_LOG), al, True)
 
                         ' Deletion runs only after every row has gone to putCSV. An exception
                         ' while writing leaves the rows in the table.
                         If wCnt > 0 Then
-                            logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ検索終了→CSV出力開始")
+                            logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ検索終了→CSV出力開始")
                             For Each dt As datQUAVOTEC_LOG In al
                                 ' The same list is reused for each row. Values must be added in
                                 ' the SELECT column order, 14 fields per line.
@@ -93,7 +93,7 @@ Public Class clsQUAVOTEC_LOG
                                 csvDt.putCSV(al2)
                             Next
 
-                            logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "CSV出力終了→ログ削除開始")
+                            logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "CSV出力終了→ログ削除開始")
 
                             db.setSQL("DELETE QUAVOTEC_LOG WHERE LASTUPD_DT BETWEEN @FROM_LOG_DT AND @TO_LOG_DT", False)
                             db.setParam("@FROM_LOG_DT", 2)
@@ -103,7 +103,7 @@ Public Class clsQUAVOTEC_LOG
                             db.setVal("@TO_LOG_DT", toDate)
                             db.execNonQuery()
 
-                            logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ削除終了")
+                            logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "ログ削除終了")
                         End If
 
                     Catch ex As Exception
@@ -192,7 +192,7 @@ Public Class clsQUAVOTEC_LOG
 
         ' Deletes every row up to and including pDate, time included, and writes no file. Unlike
         ' putLogFile, rows from earlier that same day are also removed.
-        logEx(clsSysMst.logLevel.Info, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "delLogdata", "指定日以前のログを削除 Start")
+        logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "delLogdata", "指定日以前のログを削除 Start")
 
         Try
 

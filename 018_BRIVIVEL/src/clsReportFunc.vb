@@ -72,7 +72,7 @@ Public Class clsReportFunc
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub exeWorkDel(ByVal db As clsDB, ByVal pReportId As String, ByVal pMeiDelSql As String, ByVal pStrDelParamRpt As String, ByVal pStrDelParamHst As String)
-        clsSysMst.logEx(clsSysMst.logLevel.T_INFO, "BRIVIVEL", "clsReport", "exeWorkDel", "共通", "レポート共通", "MDBワーク削除ワーク削除（ホスト名　＋　レポートID指定） START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", "clsReport", "exeWorkDel", "共通", "レポート共通", "MDBワーク削除ワーク削除（ホスト名　＋　レポートID指定） START")
 
         Try
             '---------------------------------------------------------------------------------------------
@@ -93,8 +93,8 @@ Public Class clsReportFunc
                     ' pStrDelParamRpt. Their declaration order, host first, matches the marker
                     ' order used in exeHeaderDel. The host value is always this machine's
                     ' constant.
-                    .setParam(pStrDelParamHst, clsDB.DBDataType.datString)
-                    .setParam(pStrDelParamRpt, clsDB.DBDataType.datString)
+                    .setParam(pStrDelParamHst, clsDB.Enum_dbType.dbNVarChar)
+                    .setParam(pStrDelParamRpt, clsDB.Enum_dbType.dbNVarChar)
                     .setVal(pStrDelParamHst, clsConst.CST_HOST_NM)
                     .setVal(pStrDelParamRpt, pReportId)
                     .execNonQuery() '6.2.6 コミットを外だし
@@ -110,7 +110,7 @@ Public Class clsReportFunc
     ''' </summary>
     ''' <remarks>delete入れ替え</remarks>
     Public Sub exeWorkDel(ByVal db As clsDB, ByVal pMeiDelSql As String, ByVal pStrDelParamHst As String, Optional ByVal pTran As Boolean = True)
-        clsSysMst.logEx(clsSysMst.logLevel.T_INFO, "BRIVIVEL", "clsReport", "exeWorkDel", "共通", "レポート共通", "MDBワーク削除ワーク削除（ホスト名の指定） START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", "clsReport", "exeWorkDel", "共通", "レポート共通", "MDBワーク削除ワーク削除（ホスト名の指定） START")
 
         Try
             ' When the SQL is empty or Nothing, nothing is deleted beyond the log line above. Only
@@ -122,7 +122,7 @@ Public Class clsReportFunc
                     'ユーザーIDのみ（Paraが１つ)で消す（実/上回りハイドア用：最初のSQLのみ違う)
                     '---------------------------------------------------------------------------------------------
                     .setSQL(pMeiDelSql, False)
-                    .setParam(pStrDelParamHst, clsDB.DBDataType.datString)
+                    .setParam(pStrDelParamHst, clsDB.Enum_dbType.dbNVarChar)
                     .setVal(pStrDelParamHst, clsConst.CST_HOST_NM)                  'Parameterマーカーへの値の設定 - 
                     ' pTran is True when the caller omits it.
                     .execNonQuery(pTran)                                          '   
@@ -138,7 +138,7 @@ Public Class clsReportFunc
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub exeHeaderDel(ByVal db As clsDB, ByVal pReportId As String, ByVal pTran As Boolean)
-        clsSysMst.logEx(clsSysMst.logLevel.T_INFO, "BRIVIVEL", "clsReport", "exeHedderDel", "共通", "レポート共通", "ヘッダーワークのDelete START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", "clsReport", "exeHedderDel", "共通", "レポート共通", "ヘッダーワークのDelete START")
         '---------------------------------------------------------------------------------------------
         'MDBヘッダーワークの削除
         '引数のレポート名とHOST_NMの組で消す
@@ -150,8 +150,8 @@ Public Class clsReportFunc
                 '2.5.1 change start
                 .setSQL(" DELETE FROM XTW_HEADER_WORK " & _
                         "WHERE HOST_NM=@HOST_NM AND PRT_ID=@PRT_ID", False)
-                .setParam("@HOST_NM", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@PRT_ID", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@PRT_ID", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)                  'Parameterマーカーへの値の設定 - 
                 .setVal("@PRT_ID", pReportId)                  'Parameterマーカーへの値の設定 - 
                 .execNonQuery(pTran)                                          '   
@@ -171,7 +171,7 @@ Public Class clsReportFunc
     Public Sub exeHeaderIns(ByVal db As clsDB, ByVal pInsDat As datHeader, ByVal pTran As Boolean)
         ' This only adds a row. It never deletes an earlier row for the same host and report ID;
         ' exeHeaderDel does that.
-        clsSysMst.logEx(clsSysMst.logLevel.T_INFO, "BRIVIVEL", Me.GetType.Name(), "exeHedderIns", "共通", "レポート共通", "ヘッダーワークのINSERT START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", Me.GetType.Name(), "exeHedderIns", "共通", "レポート共通", "ヘッダーワークのINSERT START")
         '---------------------------------------------------------------------------------------------
         'XTW_HEADER_WORK のINSERT
         '---------------------------------------------------------------------------------------------
@@ -333,78 +333,78 @@ Public Class clsReportFunc
                 ' columns. The column list, the markers, these declarations and the setVal calls
                 ' below must name the same 71 parameters. The declarations follow the column
                 ' order.
-                .setParam("@HOST_NM", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@PRT_ID", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@TITLE_NM", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@COMMENT_TOP", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@COMMENT_LEFT", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@COMMENT_RIGHT", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@COMMENT1", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@COMMENT2", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@DPM_NM", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR1", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR2", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR3", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR4", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR5", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR6", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR7", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR8", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR9", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR10", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR11", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR12", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR13", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR14", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR15", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR16", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR17", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR18", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR19", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR20", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR21", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR22", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR23", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR24", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR25", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR26", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR27", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR28", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR29", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR30", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR31", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR32", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR33", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@PRT_ID", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@TITLE_NM", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@COMMENT_TOP", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@COMMENT_LEFT", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@COMMENT_RIGHT", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@COMMENT1", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@COMMENT2", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@DPM_NM", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR1", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR2", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR3", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR4", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR5", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR6", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR7", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR8", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR9", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR10", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR11", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR12", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR13", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR14", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR15", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR16", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR17", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR18", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR19", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR20", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR21", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR22", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR23", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR24", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR25", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR26", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR27", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR28", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR29", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR30", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR31", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR32", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR33", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
 
-                .setParam("@STR34", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR35", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR36", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR37", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR38", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR39", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR40", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR41", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR42", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR43", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR44", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR45", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR46", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR47", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR48", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR49", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR50", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR51", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR52", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR53", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR54", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR55", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR56", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR57", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR58", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR59", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@STR60", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@LASTUPDUSER_CD", clsDB.DBDataType.datString)                'Parameterマーカーの宣言 - 
-                .setParam("@LASTUPD_DT", clsDB.DBDataType.datDateTime)                'Parameterマーカーの宣言 - 
+                .setParam("@STR34", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR35", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR36", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR37", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR38", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR39", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR40", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR41", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR42", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR43", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR44", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR45", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR46", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR47", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR48", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR49", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR50", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR51", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR52", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR53", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR54", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR55", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR56", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR57", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR58", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR59", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@STR60", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)                'Parameterマーカーの宣言 - 
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)                'Parameterマーカーの宣言 - 
 
                 ' HOST_NM comes from the machine constant, not from pInsDat. Each row is therefore
                 ' keyed to this machine, and exeHeaderDel with the same report ID removes it.
@@ -626,9 +626,9 @@ Public Class clsReportFunc
                 'マクロの実行が中断された時はメッセージを出す必要ない
                 'A-0493225 START ログファイルにスタックトレースを出す
                 If Not pValueFrm Is Nothing Then
-                    pValueFrm.log(clsSysMst.logLevel.T_ERROR, Reflection.MethodBase.GetCurrentMethod().Name, msg)
+                    pValueFrm.log(clsSysMst.logLevel.ERR, Reflection.MethodBase.GetCurrentMethod().Name, msg)
                 Else
-                    clsSysMst.logEx(clsSysMst.logLevel.T_ERROR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod().Name, "共通", "レポート出力", msg)
+                    clsSysMst.logEx(clsSysMst.logLevel.ERR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, Reflection.MethodBase.GetCurrentMethod().Name, "共通", "レポート出力", msg)
                 End If
                 'A-0493225 END ログファイルにスタックトレースを出す
             Else
@@ -865,7 +865,7 @@ Public Class clsReportFunc
     ''' <remarks></remarks>
     Public Function AcPrint(Optional ByVal pCopies As Integer = 1) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.T_INFO, "BRIVIVEL", Me.GetType.Name, "AcPrint", "共通", "レポート共通", "レポート出力 START")
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "BRIVIVEL", Me.GetType.Name, "AcPrint", "共通", "レポート共通", "レポート出力 START")
 
         '---------------------------------------------------------------------------------------------
         'Accessレポート出力する

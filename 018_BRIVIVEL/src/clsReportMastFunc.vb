@@ -216,7 +216,7 @@ Public Class clsReportMastFunc
   ''' <remarks></remarks>
   Public Function exeReport() As Boolean
     'ログ出力
-    TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "exeReport", "共通", "レポートクラス", "印刷・プレビュー処理 START")
+    TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "exeReport", "共通", "レポートクラス", "印刷・プレビュー処理 START")
 
     ' Returns False without printing when no print-setting row exists for this screen ID and
     ' report ID, or when AcPrint reports failure. Returns True otherwise.
@@ -275,7 +275,7 @@ Public Class clsReportMastFunc
   ''' </remarks>
   Private Function getHeaderData() As datHeader
     'ログ出力
-    TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DEBUG, "LSR", Me.GetType.Name, "getHedderData", "", "", "ヘッダーデータ取得 START")
+    TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "LSR", Me.GetType.Name, "getHedderData", "", "", "ヘッダーデータ取得 START")
 
     ' Only slots 0 to 19 reach STR1 to STR20, so slots 20 to 50 are never copied. TITLE_NM keeps
     ' its default when no title was set.

@@ -119,7 +119,7 @@ Public Class clsSearch
     '備考      :
     '==============================================================================
     Public Sub delControl()
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "delControl", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "delControl", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "データクリア START")
 
         ' After this, getSqlWhere and setDbParam fail until getSearch runs again.
@@ -143,7 +143,7 @@ Public Class clsSearch
     '==============================================================================
     Public Sub addContorl(ByVal datInput() As datSearchInput)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "addContorl", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "addContorl", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "入力データ追加 START")
 
         ' Each call adds one array as a group. Groups stay until delControl.
@@ -167,7 +167,7 @@ Public Class clsSearch
     '==============================================================================
     Public Function getSearch(ByVal ctl As Control) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getSearch", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getSearch", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "検索処理 START")
 
         Dim ctlInput As Control
@@ -251,7 +251,7 @@ Public Class clsSearch
     '==============================================================================
     Public Function getSqlWhere(Optional ByVal pTableCd As String = Nothing, Optional ByVal pWhere As Boolean = False) As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getSqlWhere", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getSqlWhere", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL条件文取得 START")
 
         Dim retSQL As String = Nothing
@@ -309,7 +309,7 @@ Public Class clsSearch
     '==============================================================================
     Public Sub setDbParam(ByVal db As clsDB, Optional ByVal pTableCd As String = Nothing)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setDbParam", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setDbParam", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "DBパラメータ設定 START")
 
 
@@ -343,7 +343,7 @@ Public Class clsSearch
     ''' </summary>
     Public Sub setDbParamDa(ByVal db As clsDB, Optional ByVal pTableCd As String = Nothing)
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setDbParamDa", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "setDbParamDa", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "DBパラメータ設定 START")
 
 
@@ -376,7 +376,7 @@ Public Class clsSearch
 
     Private Function Search_Normal(ByVal ctl As Control, ByVal cliInput As datSearchInput, ByVal cliRet As datSearchOutput) As datSearchOutput
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_Normal", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_Normal", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索 START")
 
         Dim clsInput As datSearchInput.clsLinkControls
@@ -452,7 +452,7 @@ Public Class clsSearch
 
     Private Function Search_ExistsMngItemCd(ByVal ctl As Control, ByVal cliInput As datSearchInput, ByVal cliRet As datSearchOutput) As datSearchOutput
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_ExistsMngItemCd", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_ExistsMngItemCd", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "標準検索 START")
 
         Dim clsInput As datSearchInput.clsLinkControls
@@ -493,7 +493,7 @@ Public Class clsSearch
 
     Private Function Search_Range(ByVal ctl As Control, ByVal cliInput As datSearchInput, ByVal cliRet As datSearchOutput) As datSearchOutput
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_Range", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_Range", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "範囲検索 START")
 
         Dim clsInput(1) As datSearchInput.clsLinkControls
@@ -531,7 +531,7 @@ Public Class clsSearch
 
                         '大小逆の場合入替
                         Select Case clsInput(0).DbType
-                            Case clsDB.Enum_dbType.dbInteger, clsDB.Enum_dbType.dbNumeric
+                            Case clsDB.Enum_dbType.dbInt, clsDB.Enum_dbType.dbNumeric
                                 strRet = {getValue(ctlInput(0)), getValue(ctlInput(1))}
                                 ' Values compare as Double, so "9" sorts before "10". From 50 and
                                 ' To 10 are bound as 10 and 50. Text that is not numeric makes
@@ -620,7 +620,7 @@ Public Class clsSearch
 
     Private Function Search_Like(ByVal ctl As Control, ByVal cliInput As datSearchInput, ByVal cliRet As datSearchOutput, Optional ByVal SearchType As ENUM_SEARCH_TYPE = ENUM_SEARCH_TYPE.AMBIGUOUS) As datSearchOutput
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_Like", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "Search_Like", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "Like検索 START")
 
         Dim clsInput As datSearchInput.clsLinkControls
@@ -704,7 +704,7 @@ Public Class clsSearch
 
     Private Function findControl(ByVal ctl As Control, ByVal ctlName As String) As Control
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "findControl", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "findControl", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール名よりコントロールを取得 START")
 
         Dim retCtl() As Control
@@ -737,7 +737,7 @@ Public Class clsSearch
 
     Private Function chkCtlEmpty(ByRef ctlInput As Control) As Boolean
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "chkCtlEmpty", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "chkCtlEmpty", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール未入力判定 START")
 
         Try
@@ -774,7 +774,7 @@ Public Class clsSearch
 
     Private Function getValue(ByVal ctlInput As Control) As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getValue", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getValue", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "コントロール値取得 START")
 
         Try
@@ -864,7 +864,7 @@ Public Class clsSearch
 
     Private Function getSqlWhere(ByVal Format As String, ByVal ColName As String, ByVal ParamArray PrmName() As String) As String
 
-        clsSysMst.logEx(clsSysMst.logLevel.DEBUG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getSqlWhere", _
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName().Name, Me.GetType.Name, "getSqlWhere", _
                         CST_LOG_PRODUCT, CST_LOG_CLASS, "SQL条件文生成 START")
 
         Dim strRet As String = Nothing              '戻り値

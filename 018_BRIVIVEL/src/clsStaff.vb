@@ -10,7 +10,7 @@ End Enum
 
 
     ''' <summary>
-    ''' pForm must be an XCM.frmBase, or the assignment to cForm fails at run time with
+    ''' pForm must be an TELREMEX.frmBase, or the assignment to cForm fails at run time with
     ''' InvalidCastException.
     ''' </summary>
     Public Sub dspStaffForm(ByVal pForm As System.Windows.Forms.Form, ByVal pLinkCtlNm1 As String, ByVal pLinkCtlNm2 As String, ByVal pDspMode As Enum_DspMode, ByVal docmode As Boolean)

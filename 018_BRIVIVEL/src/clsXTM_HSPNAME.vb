@@ -1,6 +1,6 @@
 Imports TELREMEX
-Imports XCM.clsConst
-Imports XCM.clsSysMst
+Imports TELREMEX.clsConst
+Imports TELREMEX.clsSysMst
 
 ''' -----------------------------------------------------------------------------
 ''' Project	 : BRIVIVEL
@@ -24,7 +24,7 @@ Public Class clsXTM_HSPNAME
 
         ' "First record" means the row with the smallest ID. An empty master gives an empty table,
         ' not Nothing. The column list must stay in step with the two data-class versions below.
-        logEx(clsSysMst.logLevel.Debug, "BRIVIVEL", Me.GetType.Name, "getHspName_OneRec_DataTable", "共通", "病院名マスタアクセスクラス", "病院名マスタデータ取得（データテーブル） START")
+        logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getHspName_OneRec_DataTable", "共通", "病院名マスタアクセスクラス", "病院名マスタデータ取得（データテーブル） START")
 
         Dim wDt As DataTable = Nothing
 
@@ -56,7 +56,7 @@ Public Class clsXTM_HSPNAME
     Public Function getHspName_OneRec_DataClass() As datHspName_OneRec
 
         ' Opens and disposes its own connection. Returns Nothing when the master has no rows.
-        logEx(clsSysMst.logLevel.Debug, "BRIVIVEL", Me.GetType.Name, "getHspName_OneRec_DataClass", "共通", "病院名マスタアクセスクラス", "病院名マスタデータ取得（データクラス） START")
+        logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getHspName_OneRec_DataClass", "共通", "病院名マスタアクセスクラス", "病院名マスタデータ取得（データクラス） START")
 
         Dim wAl As ArrayList = Nothing
         Try
@@ -92,7 +92,7 @@ Public Class clsXTM_HSPNAME
 
         ' Runs on the caller's db, so it follows that connection's transaction. db is not disposed
         ' here and remains the caller's to close. Returns Nothing when the master has no rows.
-        logEx(clsSysMst.logLevel.Debug, "BRIVIVEL", Me.GetType.Name, "getHspName_OneRec_DataClass", "共通", "病院名マスタアクセスクラス", "病院名マスタデータ取得（データクラス） START")
+        logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getHspName_OneRec_DataClass", "共通", "病院名マスタアクセスクラス", "病院名マスタデータ取得（データクラス） START")
 
         Dim wAl As ArrayList = Nothing
         Try

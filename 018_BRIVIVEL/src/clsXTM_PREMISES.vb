@@ -30,7 +30,7 @@ Public Class clsXTM_PREMISES
     Public Function getPremises_OneRec_DataClass(ByVal pName As String, ByVal pSikibetuNo As Integer) As datPremises_OneRec
 
         'ログ出力
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "getPremises_OneRec_DataClass", "共通", "頭書マスタアクセスクラス", "頭書マスタデータ取得（データクラス） START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getPremises_OneRec_DataClass", "共通", "頭書マスタアクセスクラス", "頭書マスタデータ取得（データクラス） START")
 
         Dim alPremises As ArrayList = Nothing
 

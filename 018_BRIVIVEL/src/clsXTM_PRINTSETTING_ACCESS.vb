@@ -32,7 +32,7 @@ Public Class clsXTM_PRINTSETTING_ACCESS
 
 
         'ログ出力
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "getAccessSettingOneRec", "共通", "ACCESS印刷設定クラス", "ACCESS印刷設定一件取得 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getAccessSettingOneRec", "共通", "ACCESS印刷設定クラス", "ACCESS印刷設定一件取得 START")
 
         Dim alPrintSetting As ArrayList = Nothing
         Dim cliComCust As clsCom = Nothing

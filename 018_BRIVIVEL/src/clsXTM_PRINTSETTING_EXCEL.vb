@@ -34,7 +34,7 @@ Public Class clsXTM_PRINTSETTING_EXCEL
                                          As datXTM_PRINTSETTING_EXCEL_OneRec
 
         'ログ出力
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "getExcelSettingOneRec", "共通", "EXCEL印刷設定クラス", "EXCEL印刷設定一件取得 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getExcelSettingOneRec", "共通", "EXCEL印刷設定クラス", "EXCEL印刷設定一件取得 START")
 
         ' pFilePath is in/out: when Nothing it is filled with the template path built from
         ' FILE_NM, otherwise the caller's path is used and FILE_NM is ignored. Without
@@ -137,7 +137,7 @@ Public Class clsXTM_PRINTSETTING_EXCEL
                                          As datXTM_PRINTSETTING_EXCEL_OneRec
 
         'ログ出力
-        Call clsSysMst.logEx(clsSysMst.logLevel.DEBUG, "BRIVIVEL", Me.GetType.Name, "getExcelSettingOneRec", "共通", "EXCEL印刷設定クラス", "EXCEL印刷設定一件取得 START")
+        Call clsSysMst.logEx(clsSysMst.logLevel.DBG, "BRIVIVEL", Me.GetType.Name, "getExcelSettingOneRec", "共通", "EXCEL印刷設定クラス", "EXCEL印刷設定一件取得 START")
 
         ' Unchecked lookup: it shows no messages and does no file check. It returns the first
         ' matching row, or Nothing when there is none.

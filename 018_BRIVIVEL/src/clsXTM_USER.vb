@@ -1,4 +1,4 @@
-Imports XCM.clsSysMst
+Imports TELREMEX.clsSysMst
 
 ''' <summary>
 ''' Data access for XTM_USER and XTM_USER_DETAIL. Each Enum_Authority value is a 1-based character
@@ -126,7 +126,7 @@ Public Class clsXTM_USER
     Public Function getAuthority(ByVal eAuthority As Enum_Authority) As Boolean
         ' Opens its own connection for this one check. Use the overload that takes db when a
         ' connection or transaction is already open.
-        Call logEx(logLevel.DEBUG_X, "BRIVIVEL", Me.GetType.Name, _
+        Call logEx(logLevel.DBG, "BRIVIVEL", Me.GetType.Name, _
                     "getAuthority", "共通", "使用者マスタアクセスクラス", "権限取得メソッド(getAuthority(ByVal eAuthority As Enum_Authority) START")
 
         Dim wKengenString As String = Nothing
@@ -148,7 +148,7 @@ Public Class clsXTM_USER
     Public Function getAuthority(ByVal db As TELREMEX.clsDB, ByVal eAuthority As Enum_Authority) As Boolean
         ' Checks the login user's flag at position eAuthority. A missing user row gives False. So
         ' does a position past the end of the string, or any character other than "1".
-        Call logEx(logLevel.DEBUG_X, "BRIVIVEL", Me.GetType.Name, _
+        Call logEx(logLevel.DBG, "BRIVIVEL", Me.GetType.Name, _
                     "getAuthority", "共通", "使用者マスタアクセスクラス", "権限取得メソッド(getAuthority(db As clsDB, eAuthority As Enum_Authority)) START")
 
         Dim wKengenString As String = Nothing
@@ -331,7 +331,7 @@ Public Class clsXTM_USER
         ' bParentCheckFlg is True, the function flag from getAuthority must also be "1"; that is
         ' checked first, on the same connection. A missing detail row gives False. An iMeisaiNo
         ' below 1 makes Mid throw.
-        Call logEx(logLevel.DEBUG_X, "BRIVIVEL", Me.GetType.Name, _
+        Call logEx(logLevel.DBG, "BRIVIVEL", Me.GetType.Name, _
                    "getAuthorityMeisai", "共通", "使用者マスタアクセスクラス", "権限明細取得メソッド START")
 
         Dim wKengenString As String = Nothing
