@@ -18,7 +18,7 @@ Public Class XSY040F010
             cliXTM_USER = New BRIVIVEL.clsXTM_USER
 
             'パスワード有効期間
-            ENV_PASS = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PASSWD_LIFE_PERIOD_D)
+            ENV_PASS = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00122)
 
             If Not (setStartStatus(False)) Then
                 setCloseFlg()

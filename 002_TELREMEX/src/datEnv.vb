@@ -543,6 +543,285 @@ Public Class datEnv
         ''' <summary>誤送信防止機能_設定データ保持パス</summary>
         ENV_00120 = 120
 
+        ''' <summary> バーコードの患者番号桁数（1～10） </summary>
+        ENV_00121 = 121
+
+        ''' <summary> パスワード有効期間（日） </summary>
+        ENV_00122 = 122
+
+        ''' <summary> バーコード入力の選択を表示（1:表示） </summary>
+        ENV_00123 = 123
+
+        ''' <summary> 入退院時刻の自動登録（1:する） </summary>
+        ENV_00124 = 124
+
+        ''' <summary> バーコード読取時の日付条件（入院日／退院日） </summary>
+        ENV_00125 = 125
+
+        ''' <summary> 在院日数の算出方法（0:入院日から算出 1:科歴から合算） </summary>
+        ENV_00126 = 126
+
+        ''' <summary> 在院日数に終了日を含める（1:含める 2:退院時のみ含める） </summary>
+        ENV_00127 = 127
+
+        ''' <summary> 同日入退院の在院日数 </summary>
+        ENV_00128 = 128
+
+        ''' <summary> 分院名称 </summary>
+        ENV_00129 = 129
+
+        ''' <summary> 病院名の略称 </summary>
+        ENV_00130 = 130
+
+        ''' <summary> CSV出力先フォルダ </summary>
+        ENV_00131 = 131
+
+        ''' <summary> 病歴番号の開始桁（患者番号から取得） </summary>
+        ENV_00132 = 132
+
+        ''' <summary> 病歴番号の桁数（患者番号から取得） </summary>
+        ENV_00133 = 133
+
+        ''' <summary> 退院経路の初期値 </summary>
+        ENV_00134 = 134
+
+        ''' <summary> 入院経路の初期値 </summary>
+        ENV_00135 = 135
+
+        ''' <summary> 帳票に部署名を印字（1:する） </summary>
+        ENV_00136 = 136
+
+        ''' <summary> 連携の取込モード </summary>
+        ENV_00137 = 137
+
+        ''' <summary> 連携の繰返し </summary>
+        ENV_00138 = 138
+
+        ''' <summary> 医療費CSVの管理No使用（1:使用） </summary>
+        ENV_00139 = 139
+
+        ''' <summary> 医療費CSVのレイアウト（1:パック 2:パック科別 3:科別 4:科別） </summary>
+        ENV_00140 = 140
+
+        ''' <summary> 医療費の紐付方向（1,2:入退院歴 0,3,4:転科歴） </summary>
+        ENV_00141 = 141
+
+        ''' <summary> 医療費取込の使用（0:非表示 1,3:更新ボタン非表示） </summary>
+        ENV_00142 = 142
+
+        ''' <summary> チェックボックスの表示文言 </summary>
+        ENV_00143 = 143
+
+        ''' <summary> 初期日付（0:システム日付 1:空白） </summary>
+        ENV_00144 = 144
+
+        ''' <summary> 転科歴の出力（1:する） </summary>
+        ENV_00145 = 145
+
+        ''' <summary> サマリ歴の出力（1:する） </summary>
+        ENV_00146 = 146
+
+        ''' <summary> 帳票の出力方向 </summary>
+        ENV_00147 = 147
+
+        ''' <summary> 転科時の転科元終了日（0:転科日 1:転科日の前日） </summary>
+        ENV_00148 = 148
+
+        ''' <summary> 病名通番の振り直し（1:する） </summary>
+        ENV_00149 = 149
+
+        ''' <summary> 病名の登録チェック対象（1:全区分 2:主病名のみ） </summary>
+        ENV_00150 = 150
+
+        ''' <summary> 病名データの重複時の取扱い（0:追加 1:上書き 2:エラー） </summary>
+        ENV_00151 = 151
+
+        ''' <summary> 検査データの重複時の取扱い（0:追加 1:上書き 2:エラー） </summary>
+        ENV_00152 = 152
+
+        ''' <summary> 治療処置データの重複時の取扱い（0:追加 1:上書き 2:エラー） </summary>
+        ENV_00153 = 153
+
+        ''' <summary> 手術ファイル取込時の重複チェック </summary>
+        ENV_00154 = 154
+
+        ''' <summary> 検査ファイル取込時の重複チェック </summary>
+        ENV_00155 = 155
+
+        ''' <summary> 治療処置ファイル取込時の重複チェック </summary>
+        ENV_00156 = 156
+
+        ''' <summary> 手術整列フラグ（1:医学管理システムにてソートを行う） </summary>
+        ENV_00157 = 157
+
+        ''' <summary> 検査整列フラグ（1:医学管理システムにてソートを行う） </summary>
+        ENV_00158 = 158
+
+        ''' <summary> 治療処置整列フラグ（1:医学管理システムにてソートを行う） </summary>
+        ENV_00159 = 159
+
+        ''' <summary> バーコードの区分設定（I:患者番号 K:診療科 D:日付 の順） </summary>
+        ENV_00160 = 160
+
+        ''' <summary> バーコードの補完区分（1:患者番号10桁の下3桁を病歴番号とする） </summary>
+        ENV_00161 = 161
+
+        ''' <summary> 手術通番の並び順（1:手術日順 2:表示順） </summary>
+        ENV_00162 = 162
+
+        ''' <summary> 検査通番の並び順（1:記録日時 2:実施区分） </summary>
+        ENV_00163 = 163
+
+        ''' <summary> 治療処置通番の並び順（1:記録日時 2:実施区分） </summary>
+        ENV_00164 = 164
+
+        ''' <summary> 手術・処置・検査の日付範囲チェック（0:科歴 1:入退院歴） </summary>
+        ENV_00165 = 165
+
+        ''' <summary> 定型項目繰返し数 </summary>
+        ENV_00166 = 166
+
+        ''' <summary> 在院患者数のカウント（1:重複なし 2:重複あり） </summary>
+        ENV_00167 = 167
+
+        ''' <summary> 履歴管理（0:選択した科歴で判定） </summary>
+        ENV_00168 = 168
+
+        ''' <summary> 取込ファイルのバックアップ（0:画面の指定に従う それ以外:バックアップ） </summary>
+        ENV_00169 = 169
+
+        ''' <summary> 転貸機能の使用 </summary>
+        ENV_00170 = 170
+
+        ''' <summary> 内線番号 </summary>
+        ENV_00171 = 171
+
+        ''' <summary> 入院中アラームの表示 </summary>
+        ENV_00172 = 172
+
+        ''' <summary> 再入院情報の判定元（1:主担当科 2:入院科） </summary>
+        ENV_00173 = 173
+
+        ''' <summary> 帳票フッタに部門長名を出力（1:する） </summary>
+        ENV_00174 = 174
+
+        ''' <summary> 薬品名表記（後発品採用薬） </summary>
+        ENV_00175 = 175
+
+        ''' <summary> 患者氏名の表示 </summary>
+        ENV_00176 = 176
+
+        ''' <summary> 患者氏名カナの表示 </summary>
+        ENV_00177 = 177
+
+        ''' <summary> 言語コード </summary>
+        ENV_00178 = 178
+
+        ''' <summary> 手術データの優先設定 </summary>
+        ENV_00179 = 179
+
+        ''' <summary> 個人情報の注意文言 </summary>
+        ENV_00180 = 180
+
+        ''' <summary> 貸出物の受領日（診療録）の上書き（0:未設定時のみ 1:常に） </summary>
+        ENV_00181 = 181
+
+        ''' <summary> 貸出物の受領日（サマリ）の上書き（0:未設定時のみ 1:常に） </summary>
+        ENV_00182 = 182
+
+        ''' <summary> 貸出物の承認日（サマリ）の上書き（0:未設定時のみ 1:常に） </summary>
+        ENV_00183 = 183
+
+        ''' <summary> 個人情報のマスキング要否 </summary>
+        ENV_00184 = 184
+
+        ''' <summary> 医療費の集計範囲（A/B/H/C/S） </summary>
+        ENV_00185 = 185
+
+        ''' <summary> 入院ステータスの参照範囲（1:ログインした病棟 2:全ユーザの制御用 ＝在院・転科でも退院予約とする） </summary>
+        ENV_00186 = 186
+
+        ''' <summary> 入院日の判定（科歴終了日の翌日） </summary>
+        ENV_00187 = 187
+
+        ''' <summary> 保存年数 </summary>
+        ENV_00188 = 188
+
+        ''' <summary> 患者番号の表示 </summary>
+        ENV_00189 = 189
+
+        ''' <summary> キーワードモード </summary>
+        ENV_00190 = 190
+
+        ''' <summary> サマリの返却基準日 </summary>
+        ENV_00191 = 191
+
+        ''' <summary> 診療録の返却基準日 </summary>
+        ENV_00192 = 192
+
+        ''' <summary> 返却期限日数 </summary>
+        ENV_00193 = 193
+
+        ''' <summary> 医療費取込ファイルの保持世代数 </summary>
+        ENV_00194 = 194
+
+        ''' <summary> 診療録のスキャン </summary>
+        ENV_00195 = 195
+
+        ''' <summary> サマリのスキャン </summary>
+        ENV_00196 = 196
+
+        ''' <summary> SKTマスタの検索（2:検索する） </summary>
+        ENV_00197 = 197
+
+        ''' <summary> 手術マスタの検索（2:検索する） </summary>
+        ENV_00198 = 198
+
+        ''' <summary> サマリ作成者区分 </summary>
+        ENV_00199 = 199
+
+        ''' <summary> サマリ歴テーブルの使用 </summary>
+        ENV_00200 = 200
+
+        ''' <summary> 冊の親の表示名 </summary>
+        ENV_00201 = 201
+
+        ''' <summary> 冊の子の表示名 </summary>
+        ENV_00202 = 202
+
+        ''' <summary> 出血量・輸血量の単位 </summary>
+        ENV_00203 = 203
+
+        ''' <summary> 在科日数の記録方法 </summary>
+        ENV_00204 = 204
+
+        ''' <summary> 連携取込先（患者データ BT4KJ.CSV） </summary>
+        ENV_00205 = 205
+
+        ''' <summary> 連携取込先（入退院歴 BT4KJNY1.CSV） </summary>
+        ENV_00206 = 206
+
+        ''' <summary> 連携取込先（入退院歴 BT4KJNY2.CSV） </summary>
+        ENV_00207 = 207
+
+        ''' <summary> 連携取込先（病名 BT4BM.CSV） </summary>
+        ENV_00208 = 208
+
+        ''' <summary> 連携取込先（手術・処置・検査 BT4SJKT.CSV） </summary>
+        ENV_00209 = 209
+
+        ''' <summary> 連携取込先（BT4HSK.CSV） </summary>
+        ENV_00210 = 210
+
+        ''' <summary> 連携取込先（BT4ICU.CSV） </summary>
+        ENV_00211 = 211
+
+        ''' <summary> 連携取込先（BT4BB.CSV） </summary>
+        ENV_00212 = 212
+
+        ''' <summary> 連携取込先（医療費 BT4HIYO.CSV） </summary>
+        ENV_00213 = 213
+
     End Enum
 
 End Class

@@ -771,7 +771,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
             ' Nothing, which fails at IndexOf. Any "{0}" is replaced with the language code.
             strHeader = getHeader()
             If strHeader.IndexOf("{0}") >= 0 Then
-                strHeader = String.Format(strHeader, ctlEnvData.getEnv(datEnv.Enum_ENV.LANGUAGE_CD))
+                strHeader = String.Format(strHeader, ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00178))
             End If
             aryHead = strHeader.Split(",")
 

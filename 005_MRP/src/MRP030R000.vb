@@ -190,7 +190,7 @@ Public Class MRP030R000
 				.TITLE_NM = Me.pTitle
 				' VB converts True to -1, so Abs gives "1" for privacy on and "0" for off.
 				.STR1 = Math.Abs(CInt(Me.pPrivacy)).ToString()
-				.STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.DIRECTION)
+				.STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00147)
 			End With
 			Return datHeader
 		Catch ex As Exception

@@ -106,7 +106,7 @@ Public Class MRP040E020
             LendParam = True
 
             Dim tableM As String
-            Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.PAREA)
+            Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00185)
                 Case datEnv.PAREA.A, datEnv.PAREA.B
                     ' For areas A and B, costs are summed over every LORRIRIA_MED_COST row of the
                     ' admission whatever its CH_NO, and the result is labelled CH_NO 0 so the

@@ -247,12 +247,12 @@ Public Class MRP040R000
                 ' VB converts True to -1 and False to 0. Abs turns these into "1" and "0", so
                 ' "1" suppresses personal details.
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString               ''個人情報出力有無(1：出力なし)
-                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BRANCH_NM)
+                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00129)
                 '   (2013/12/25) @ADD.s(チケット発番)
                 '   帳票上に表示する名称を、環境設定値から取得に変更
-                .STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HOSPITALNAME)
+                .STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00062)
                 '   (2013/12/25) @ADD.s(チケット発番)
-                .STR4 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.AGE)
+                .STR4 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050)
             End With
             Return hDat
         Catch e As Exception
@@ -441,11 +441,11 @@ Public Class MRP040R000
                         '2010/03/31 医事仕様更新通知No:0039対応
                         '入院日数算出の仕方の変更
 
-                        .setVal("@NISUU_INIT", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.INIT_HSP_DAY), False)                                   ''入院日
+                        .setVal("@NISUU_INIT", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00006), False)                                   ''入院日
                         ' A setting of 2 adds 1 day, and any other value is added unchanged.
                         ' Admitted 10 days ago with setting 2 gives 11; with setting 0 it
                         ' gives 10.
-                        Dim kasan As Integer = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_DAY_CALC))
+                        Dim kasan As Integer = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00004))
                         If kasan = 2 Then
                             kasan = kasan - 1
                         End If
@@ -523,7 +523,7 @@ Public Class MRP040R000
                         .setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)                    ''年齢反映設定環境変数
                         ' '1' takes the ages at admission; any other value takes the ages at
                         ' discharge.
-                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.AGE), False)
+                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050), False)
                         .setParam("@LENDUNIT_M", clsDB.Enum_dbType.dbNVarChar)              ''貸出単位
                         ' The loan unit decides which LORRIRIA_LENDITM row supplies
                         ' RECORD_MNGSTATUS_CD. Any other unit leaves it NULL.

@@ -1052,7 +1052,7 @@ Public Class MRP040R110
                                       " WHERE OPE_SERIAL_NO < 6"
 
                         '手術データの優先設定の確認
-                        Dim settei As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.入退院情報_手術データ優先設定).ToLower
+                        Dim settei As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00179).ToLower
                         Try
                             ' The environment setting is lower-cased, so "A" and "a" behave the
                             ' same. For "a" to "d", operations must have the chosen column not

@@ -1490,7 +1490,7 @@ Public Class MRP050E010
                         ' where the BYOREKI_NO column sits. {1} holds the free-item names, placed
                         ' between 院内感染有無 and the five department triples.
                         sColH = String.Format("患者番号,入退院歴番号,{0},診療科,診療科(略称),病棟,病棟(略称),医師,入院日,入院時刻,入院時年齢,入院時月齢,入院時日齢,入院経路,入院経路(略称),予定緊急,時間外フラグ,救急車搬送有無,入院目的,入院目的(略称),退院日,退院時刻,退院時年齢,退院時月齢,退院時日齢,退院経路,退院経路(略称),退院転帰,退院転帰(略称),在院日数,入院形態,入院形態(略称),身長,体重,再入院フラグ,前回自他院,前回退院日,同一疾病自院再入院フラグ,同一疾病自院前回退院日,医療費合計,ＤＰＣ,備考,転科有無,兼科有無,治験有無,院内感染有無{1},診療科１,診療科１(略称),診療科１開始日,診療科２,診療科２(略称),診療科２開始日,診療科３,診療科３(略称),診療科３開始日,診療科４,診療科４(略称),診療科４開始日,診療科５,診療科５(略称),診療科５開始日", _
-                                              clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.st_hsp_name), sColH2)
+                                              clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), sColH2)
 
                     Case ENUM_SHEET.CH
                         ' The infection names for codes '1' to '6' follow the order of
@@ -1509,7 +1509,7 @@ Public Class MRP050E010
                         ' {0} is the same environment label, standing over BYOREKI_NO. {1} holds
                         ' the six infection names that follow 紹介先医師名, matching the SELECT.
                         sColH = String.Format("患者番号,入退院歴番号,科歴番号,入院フラグ,退院フラグ,主科フラグ,{0},診療科,診療科(略称),転科元名,転科元名(略称),転科先名,転科先名(略称),病棟,病棟(略称),医師,郵便番号,診療圏,診療圏(略称),住所,電話番号,開始日,開始時刻,開始時年齢,開始時月齢,開始時日齢,開始経路,開始経路(略称),予定緊急,時間外フラグ,救急車搬送有無,入院目的,入院目的(略称),終了日,終了時刻,終了時年齢,終了時月齢,終了時日齢,終了経路,終了経路(略称),終了転帰,終了転帰(略称),在院日数,入院形態,入院形態(略称),身長,体重,再入院フラグ,前回自他院,前回退院日,同一疾病自院再入院フラグ,同一疾病自院前回退院日,医療費合計,輸血有無,手術有無,治験有無,院内感染,対診有無,初診日,紹介状有無,紹介元名,紹介元医師名,紹介先名,紹介先医師名{1},感染症その他,アレルギー１,アレルギー２,アレルギー３,アレルギー４,アレルギー５,アレルギー６,アレルギーその他,現職,現職(略称),既職,既職(略称),ＤＰＣ,備考,保険１,保険１(略称),保険２,保険２(略称),保険３,保険３(略称),世帯主,続柄,続柄(略称),同居状況,コメント,がん登録数,がん登録予定数,登録状況,登録状況(略称),登録完了日,登録者,統計対象外フラグ,病名数,手術数,治療処置数,検査数,補足項目１数,補足項目２数,分娩数,救命救急数,対診科数,医療費数,パス数,主病名ＩＣＤ１０コード,主病名", _
-                                              clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.st_hsp_name), sColH2)
+                                              clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), sColH2)
 
 
                     Case ENUM_SHEET.WARD

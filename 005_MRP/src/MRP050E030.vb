@@ -204,7 +204,7 @@ Public Class MRP050E030
                     ' The medical-cost master is read, and LORRIRIA_MED_COST joined, only for a POACS
                     ' or CSV upstream. Every other kind outputs the 45 columns empty, so the first
                     ' sub sheet keeps its 232 columns either way.
-                    Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(Enum_ENV.ENV__UPSTREAM_SYS_KIND)
+                    Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(Enum_ENV.ENV_00012)
                         Case TELREMEX.clsConst.Enum_ENV__UPSTREAM_SYS_KIND.POACS, TELREMEX.clsConst.Enum_ENV__UPSTREAM_SYS_KIND.CSV   'POACS or CSV
 
                             db.setSQLDa(

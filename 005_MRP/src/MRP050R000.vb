@@ -222,11 +222,11 @@ Public Class MRP050R000
 				' A VB True converts to -1, so Abs makes the privacy flag "1" for True and "0"
 				' for False.
 				.STR1 = Math.Abs(CType(Me.pPrivacy, Integer)).ToString
-				.STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_GENGO)
+				.STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030)
 				'キーワードモード
-				.STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_KEYMD)
+				.STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00190)
 				'履歴時用年齢モード
-				.STR4 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_HISTORY_AGE_MD)
+				.STR4 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050)
 			End With
 			Return sHeader
 		Catch ex As Exception
@@ -451,10 +451,10 @@ Public Class MRP050R000
 							' The time of day is dropped, so the equality test and DATEDIFF
 							' work on the calendar day.
 							.setVal("@SYSDATE", Now().ToString("yyyy/MM/dd"))
-							.setVal("@NISUU_INIT", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_NISUU_INIT), False)
+							.setVal("@NISUU_INIT", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00006), False)
 							' A setting of 2 adds no days, and any other value is added as it
 							' is. For a start 3 days ago, 1 gives 4 and 2 gives 3.
-							Dim iNisuu As Integer = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_NISUU)
+							Dim iNisuu As Integer = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00004)
 							If iNisuu = 2 Then iNisuu = 0
 							.setVal("@NISUU_PLUS", iNisuu, False)
 						End If
@@ -505,7 +505,7 @@ Public Class MRP050R000
 						' An ENV_AGE of '1' shows the ages at the start of the stay. Any other
 						' value shows the ages at the end.
 						.setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)
-						.setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CST_ENV_HISTORY_AGE_MD))
+						.setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))
 					' Patient-level lending records are stored with HSP_HISTORY_NO and CH_NO
 					' of 0. INNER JOIN leaves rows with no lending record unchanged.
 					Case ENUM_SQLTYPE.UPD_REC_Pat		'患者別

@@ -33,7 +33,7 @@ Partial Public Class MRP050R110
         Try
             ' The unit is read once per call and inserted into the bleeding and transfusion labels
             ' for every row.
-            Dim envUNT_PRC As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.単位)
+            Dim envUNT_PRC As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00203)
 
             Using dtOpe As Data.DataTable = getDetailData(db, ENUM_DPC_DETAIL_SQL.UPD_OPE)
 
@@ -403,7 +403,7 @@ Partial Public Class MRP050R110
 
         Try
 
-            Dim envUNT_PRC As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.単位)
+            Dim envUNT_PRC As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00203)
 
             Using dtCb As Data.DataTable = getDetailData(db, ENUM_DPC_DETAIL_SQL.UPD_CB)
 

@@ -116,7 +116,7 @@ Public Class MRP060R000
                 ' In VB, CInt(True) is -1, so the flag is stored as "1" for True and "0" for
                 ' False.
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DAY_FORMAT)
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00030)
             End With
             Return header
         Catch e As Exception
@@ -268,7 +268,7 @@ Public Class MRP060R000
                             & "WHERE w.HOST_NM=@HOST_NM", False)
 
                         .setParam("@ENV_AGE", 5)
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.AGE_POSITION))
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
                     ' DEL sets nothing, so it also skips the shared parameters below.
                     Case Else  'ENUM_SQLTYPE.DEL
                         Exit Sub

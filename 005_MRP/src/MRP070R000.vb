@@ -182,7 +182,7 @@ Public Class MRP070R000
                 .TITLE_NM = Me.pTitle
                 ' CInt(True) is -1 in VB, hence Math.Abs: True gives "1" and False gives "0".
                 .STR1 = Math.Abs(CInt(Me.pPrivacy)).ToString
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_HOSPITAL_NM)
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00062)
 
             End With
             Return brivivelHead
@@ -384,7 +384,7 @@ Public Class MRP070R000
                         ' ENV_AGE "1" picks the ages at the start of the department stay. Any
                         ' other value, empty included, picks the ages at its end.
                         .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_AGE))
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
 
                     ' DEL and any other kind return here, before the shared host and
                     ' last-update parameters are added.

@@ -344,7 +344,7 @@ Public Class MRP080R010
                         .setParam("@ENV_AGE", 5)
                         ' The age columns use the start ages only when this setting is '1'.
                         ' Any other value takes the end ages.
-                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.オーダー実施時の年齢処理_50_c))
+                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))
                     Case Else
                         Return
                 End Select

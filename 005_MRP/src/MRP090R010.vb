@@ -179,7 +179,7 @@ Public Class MRP090R010
                 ' CType(True, Integer) is -1 in VB, so Math.Abs turns True into "1" and False
                 ' into "0".
                 .STR1 = Math.Abs(CType(Me.pPrivacy, Integer)).ToString                      '入退院歴表示区分
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV01)
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001)
             End With
 
             Return acReport
@@ -340,7 +340,7 @@ Public Class MRP090R010
                         .setParam("@ENV_AGE", 5)
                         '値設定
                         '環境設定取得
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV50))       '年齢表示
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))       '年齢表示
                     ' Exits before the common parameters, so no SQL or HOST_NM is set for
                     ' other types.
                     Case Else

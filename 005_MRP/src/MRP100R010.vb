@@ -248,8 +248,8 @@ Public Class MRP100R010
                 ' CInt(True) is -1 in Visual Basic, so Math.Abs yields "1" for True and "0" for
                 ' False.
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.KANJA_NAME_HYOUJI)
-                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.KANJA_NM_KANA)
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00176)
+                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00177)
                 Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData)
                     Using dta As New DataTable
                         intRoop = 0
@@ -430,7 +430,7 @@ Public Class MRP100R010
                         Call .setParam("@ENV_AGE", 5)
                         ' When @ENV_AGE is '1', PATIENT_AGE, PATIENT_MONTH_AGE and PATIENT_DAY_AGE
                         ' take the start ages; any other value takes the end ages.
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.KANJA_US_YASEIJIKANJA_AGE_KUBUN))
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
                     Case Else
                         ' DEL and any other type return here without binding the shared parameters
                         ' below.

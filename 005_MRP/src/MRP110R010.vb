@@ -281,7 +281,7 @@ Public Class MRP110R010
                 ' CInt(True) is -1 in Visual Basic, so Math.Abs turns the flag into "1" for True
                 ' and "0" for False.
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString()
-                .STR2 = ctlEnvData.getEnv(datEnv.Enum_ENV.マスキングログ) ' ログインにてマスキングの要否をDBから取ってきているのでここから取得
+                .STR2 = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00184) ' ログインにてマスキングの要否をDBから取ってきているのでここから取得
                 ' The first index of ITM_RNM is the item type (0 text, 1 number, 2 date, 3 combo).
                 ' Its range follows the page counts 10, 10, 4 and 12, giving 36 headings in STR4
                 ' to STR39.
@@ -480,7 +480,7 @@ Public Class MRP110R010
                         .setParam("@ENV_AGE", enmDBType.Character)
                         ' An age rule of '1' takes the age columns at the case start. Any other
                         ' value takes the ages at the case end.
-                        .setVal("@ENV_AGE", ctlEnvData.getEnv(datEnv.Enum_ENV.年齢表示))                '年齢算出ルール
+                        .setVal("@ENV_AGE", ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))                '年齢算出ルール
 
                     Case Else
                         ' Any type other than INS or UPD returns before the shared HOST_NM, user

@@ -229,7 +229,7 @@ Public Class MRP120R010
                 .TITLE_NM = pTitle
                 ' CInt(True) is -1 in VB, so Abs turns True into "1" and False into "0".
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString
-                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_KANGO_SHORICYU_PSN01)
+                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
 
                 ' This opens its own connection, separate from the one exeReport uses for the
                 ' work table.
@@ -469,7 +469,7 @@ Public Class MRP120R010
                         ' An environment value of '1' makes PATIENT_AGE and its month and day
                         ' parts come from the START_ columns. Any other value, including
                         ' empty, uses the END_ columns.
-                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_KANGO_SHORICYU_PSN50))
+                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))
                     ' Any other type, including DEL, returns before the shared parameters are
                     ' set, so db is left as it was.
                     Case Else

@@ -222,7 +222,7 @@ Public Class MRP130R000
                 .TITLE_NM = pTitle
                 ' CInt(True) is -1 in VB, so Math.Abs turns True into "1" and False into "0".
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString
-                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_OrganizationIdentifier)
+                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00062)
 
                 ' This opens its own connection, separate from the one exeReport passes to
                 ' setWorkData.
@@ -524,7 +524,7 @@ Public Class MRP130R000
                         ' When ENV_Age is "1", the age columns use the admission-start age. Any
                         ' other value, including an empty one, uses the end age.
                         .setParam("@ENV_AGE", SqlDbType.VarChar)
-                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_Age))
+                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))
                     Case Else
                         ' For any other type no statement or common parameter is set, so whatever
                         ' was last prepared on db stays in place.

@@ -200,7 +200,7 @@ Public Class MRP140R010
                 .TITLE_NM = pTitle
                 ' CInt(True) is -1 in VB, so Abs turns True into "1" and False into "0".
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.MT_KYU1002)
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001)
             End With
         Catch ex As Exception
             Throw
@@ -393,7 +393,7 @@ Public Class MRP140R010
                         .setParam("@ENV_AGE", SqlDbType.NVarChar)
                         ' With @ENV_AGE = "1" the PATIENT_* ages come from the department-stay
                         ' start (START_AGE…); any other value takes the end ages (END_AGE…).
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.MT_AGE_BASE))
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
 
                     ' DEL and any other type return here, so the common parameters below are not
                     ' set for them.

@@ -162,7 +162,7 @@ Public Class MRP150R000
                 .TITLE_NM = pTitle
                 ' CInt(True) is -1 in VB, so Abs gives "1". False gives "0".
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString
-                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SETTING1) 'カルテ情報を印字するか否か
+                .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001) 'カルテ情報を印字するか否か
             End With
             Return datHeader
         Catch ex As Exception
@@ -329,7 +329,7 @@ Public Class MRP150R000
                                 & " WHERE w.HOST_NM=@HOST_NM", False)
                         .setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)
                         ' Read on every call, so a changed setting applies to the next print.
-                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SETTING50))
+                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))
                     Case Else
                         Exit Sub
                 End Select

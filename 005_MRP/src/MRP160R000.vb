@@ -198,12 +198,12 @@ Public Class MRP160R000
                     ' pLendUnit is compared numerically here. "0" or "1" prints the LBL_PRIVACY
                     ' label; any other numeric unit leaves STR2 empty.
                     Case 0, 1
-                        .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.LBL_PRIVACY)
+                        .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00180)
                     Case Else
                         .STR2 = Nothing
                 End Select
                 '内線
-                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.EXTENSION)
+                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00171)
                 '出納単位（単位説明）
                 .STR4 = pLendUnit
                 '出納単位名
@@ -525,7 +525,7 @@ Public Class MRP160R000
 
                         .setSQL(appendSQL, False)
                         .setParam("@ENV_AGE", 5)
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PATIENT_AGE), False)
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050), False)
 
                         .setParam("@LENDITEM_CD", 5)
                         .setVal("@LENDITEM_CD", pLendItem, False)

@@ -205,11 +205,11 @@ Public Class MRP170R000
                     ' Retention years go to STR2 only for chart-unit ("0") and partial ("1")
                     ' lending. Summary ("2") and any other unit get Nothing.
                     Case CStr(0), CStr(1)                   ' ＣＨ単位, 部分貸出
-                        .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RetentionYears)
+                        .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00188)
                     Case Else
                         .STR2 = Nothing
                 End Select
-                .STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Disp_PATIENT_NO)
+                .STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00189)
             End With
 
             Return ret
@@ -597,7 +597,7 @@ Public Class MRP170R000
                         ' value takes the end-side ones (OUT_HSP_ or END_). The summary statement
                         ' has no age columns, but the value is bound for every unit.
                         .setParam("@ENV_AGE", 5)
-                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.DisplayedAgeStartTime), False)
+                        .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050), False)
                         .setParam("@LENDITEM_M", 5)
                         .setParam("@LENDITEM_S", 5)
                         .setParam("@LENDITEM_1", 5)

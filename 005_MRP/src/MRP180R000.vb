@@ -211,9 +211,9 @@ Public Class MRP180R000
                 .TITLE_NM = pTitle    '任意設定のタイトル
                 ' ===== #1624 =====
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString      ' 個人情報を印刷するか ====== #1624 ======
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.NENREI)        ' 年齢表記 ===== #1624 =====
-                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.DATE_FORMAT)   ' 和暦 ===== #1624 =====
-                .STR4 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.KANA_YAKUMEI)  ' 薬品名表記(後発品採用薬) ===== #1624 =====
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050)        ' 年齢表記 ===== #1624 =====
+                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030)   ' 和暦 ===== #1624 =====
+                .STR4 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00175)  ' 薬品名表記(後発品採用薬) ===== #1624 =====
             End With
 
             Return strHeaderData
@@ -398,7 +398,7 @@ Public Class MRP180R000
                         ' In the UPDATE, '1' takes the age at the start of the stay. Any other
                         ' value takes the age at the end.
                         .setParam("@ENV_AGE", SqlDbType.Char)
-                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.KANA_YAKUMEI))
+                        .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
 
                     Case Else
                         ' For DEL or any other value, the method returns without touching db.

@@ -1312,7 +1312,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
 
                         ' This value is read on every run, so a change to the setting applies to
                         ' the next setDpcWork call without a restart of this object.
-                        Dim ope_div As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LANVANO_PRI).ToLower
+                        Dim ope_div As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00179).ToLower
 
                         Try
                             Select Case ope_div

@@ -325,7 +325,7 @@ Partial Public Class MSS010F010
                     Dim trkFlg As String
 
                     ' Any setting other than the two cases below returns 0 with nothing inserted.
-                    trkFlg = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.KLT_RIREKI_BASIS)
+                    trkFlg = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00026)
 
                     Select Case trkFlg
                         Case clsDat.Enum_KLT_RIREKI_BASIS.OUT_HSP_DDTTMM
@@ -431,7 +431,7 @@ Partial Public Class MSS010F010
         Try
             Dim trkFlg As String
 
-            trkFlg = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.NG_RIREKI_BASIS)
+            trkFlg = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00027)
 
             Select Case trkFlg
                 Case clsDat.Enum_NG_RIREKI_BASIS.OUT_HSP_DDTTMM

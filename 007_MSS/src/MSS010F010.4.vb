@@ -338,7 +338,7 @@ Partial Public Class MSS010F010
                 Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Ka
 
                     ' 環境データ取得
-                    env = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.COMMON_ENV_26)
+                    env = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00026)
 
                     Select Case env
 
@@ -436,7 +436,7 @@ Partial Public Class MSS010F010
             Dim env As String
 
             ' 環境データ取得(サマリ基準)
-            env = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.COMMON_ENV_27)
+            env = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00027)
 
             ' Environment setting 27 picks the date basis for the unmade-summary count. 27_1 and
             ' 27_3 use the discharge date, 27_2 uses END_DT, and any other value returns 0 without

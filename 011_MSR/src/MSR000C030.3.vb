@@ -96,7 +96,7 @@ Partial Public Class MSR000C030
             Try
                 ' An empty or missing setting leaves the designer text in place; otherwise both
                 ' check boxes get this same label.
-                txtLabel = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MSR101IsLabelTxt)
+                txtLabel = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00143)
                 If txtLabel IsNot Nothing AndAlso txtLabel.Length > 0 Then
                     '環境マスタからラベルテキスト取得
                     chk020MSR000C030.Text = txtLabel 'チェックボックス依頼完了ステータス
@@ -106,7 +106,7 @@ Partial Public Class MSR000C030
                 txtLabel = Nothing
             End Try
             '初期日付 環境マスタより取得：0＝システム日付 1＝空白
-            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MSR000C030Date)
+            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00144)
                 Case 0
                     dte016MSR000C030.DateStyle = BT_Date.Enum_DateStyle.DateNow
                 Case 1

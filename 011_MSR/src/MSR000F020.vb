@@ -131,7 +131,7 @@ Public Class MSR000F020
             ' status only when this form set it.
             StartStatus = True
 
-            Dim maxCnt As Integer = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MSR_MAX_KENSAKU))
+            Dim maxCnt As Integer = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055))
             '検索データ取得
             Dim dataCnt As Integer = getDataCnt()
             ' getDataCnt must be overridden. The base returns Nothing, which is 0 for Integer, so
@@ -307,7 +307,7 @@ Public Class MSR000F020
             'グリッドにデータを取得する
             dt = getGridData()
             '生年月日
-            If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.birthDay_format) = 1 Then
+            If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030) = 1 Then
                 setBirthDayFormat(dt, dgvList)
             End If
             With dgvList

@@ -79,7 +79,7 @@ Partial Public Class MSR010C010
             Try
                 ' If the setting is missing or empty, both checkboxes keep their designer
                 ' captions. Otherwise both get the same text.
-                wkEnv = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DEFAULT_DEATH_CHK)
+                wkEnv = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00143)
 
                 If Not wkEnv Is Nothing AndAlso 0 < wkEnv.Length Then
                     chk024MSR010C010.Text = wkEnv
@@ -90,7 +90,7 @@ Partial Public Class MSR010C010
             End Try
 
             '日付表示形式の設定
-            Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DATE_STYLE)
+            Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00030)
                 ' A DATE_STYLE of "0" selects the Western calendar and "1" the Japanese era
                 ' calendar. Any other value leaves the style dte016 already has.
                 Case CStr(0)

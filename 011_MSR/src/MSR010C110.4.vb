@@ -33,7 +33,7 @@ Partial Public Class MSR010C110
             ' This option takes its caption from ENV_027: "2" gives the end-date caption, "1" the
             ' discharge-date caption, and any other value clears the label.
             If CST_IDX = rdo248MSR010C110.Checked Then
-                Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_027)
+                Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00026)
                     Case CStr(2) : lbl252MSR010C110.Text = CST_6_END
                     Case CStr(1) : lbl252MSR010C110.Text = CST_6_OUT
                     Case Else : lbl252MSR010C110.Text = String.Empty
@@ -43,7 +43,7 @@ Partial Public Class MSR010C110
             ElseIf CST_IDX = rdo249MSR010C110.Checked OrElse CST_IDX = rdo250MSR010C110.Checked Then
                 ' The other two options share ENV_028: "2" gives the end-date caption, "1" or "3"
                 ' the discharge-date caption, and anything else clears the label.
-                Dim iOPT As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_028)
+                Dim iOPT As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00027)
 #Region " 【オプション　退院あり】 "
                 If iOPT = CStr(2) Then
                     lbl252MSR010C110.Text = CST_6_END

@@ -527,7 +527,7 @@ Partial Public Class MSR010F010
 
                     ' CInt throws if the configured value is missing or not numeric, and the open
                     ' transaction is then rolled back in Finally.
-                    Dim maxCnt As Integer = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Max検索結果数))
+                    Dim maxCnt As Integer = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055))
 
                     ' iRet is the row count reported by the main statement. A maxCnt of zero or
                     ' less turns the limit off, and AND_SEARCH is never refused by this check.

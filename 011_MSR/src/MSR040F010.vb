@@ -286,7 +286,7 @@ Public Class MSR040F010
 
             ' The medical-record-number column takes its caption from the site's patient_No
             ' setting.
-            Call setListHeader(c17001MSR040F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.patient_No), Nothing, False)
+            Call setListHeader(c17001MSR040F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
             Dim tHsh As New Hashtable 'ハッシュテーブル宣言
 
@@ -712,7 +712,7 @@ Public Class MSR040F010
                     ' counts follow the client clock, not the server's.
                     Call tObjDBA.setValDa("@SYSDATE", Now.ToString("yyyy/MM/dd"))
                     ' Shown as the day count when the admission date equals today.
-                    Call tObjDBA.setValDa("@NISUU_INIT", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.PRM_INITDATE_CD), False)
+                    Call tObjDBA.setValDa("@NISUU_INIT", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00006), False)
 
                     ' HSP_DAYS in the query keeps the stored value when it is non-zero or a
                     ' discharge date exists. Otherwise an admission dated today shows @NISUU_INIT,
@@ -720,7 +720,7 @@ Public Class MSR040F010
                     ' 2 is added as 1, and any other value is added as it stands. Example:
                     ' admitted three days before today with setting 2 gives 3 + 1 = 4; with
                     ' setting 0 it gives 3. CInt throws if the setting is not numeric.
-                    tShort = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.PRM_DISTINCTDATE_CD))
+                    tShort = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00004))
                     If tShort = 2 Then
                         tShort = tShort - 1
                     End If

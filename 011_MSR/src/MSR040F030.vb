@@ -40,7 +40,7 @@ Public Class MSR040F030
 
             ' The values 1 and 2 match the cases setSql uses for both readmission rechecks. Any
             ' other value leaves the designer text "（設定）" on both labels.
-            Dim lgReNyuinSikaKbn As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.再入院判定時の取扱い)
+            Dim lgReNyuinSikaKbn As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00173)
             Select Case lgReNyuinSikaKbn
                 Case 1
                     lbl005MSR040F030.Text = "（主科より）"
@@ -290,7 +290,7 @@ Public Class MSR040F030
 
                             '在科日数(LORRIRIA_HSP)を更新する場合
                         Case key Like "*H"
-                            Dim lgKirokuHoho As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.記録方法)
+                            Dim lgKirokuHoho As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00204)
                             Select Case lgKirokuHoho
                                 Case 0
                                     ' Admission-level count taken straight from the admission
@@ -360,17 +360,17 @@ Public Class MSR040F030
                     db.setParam("@NISUU_INIT", 0)
                     ' Both day-count parameters are added for every length-of-stay statement. The
                     ' values come from the environment settings at the time this method runs.
-                    db.setVal("@NISUU_INIT", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.当日の在院日数))
+                    db.setVal("@NISUU_INIT", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00006))
                     '在院日数日上限=加算値
                     db.setParam("@NISUU_PLUS", 0)
                     ' The value 2 does not add 2. It switches both formulas to their conditional
                     ' "add 1" branch.
-                    db.setVal("@NISUU_PLUS", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.翌日の在院日数))
+                    db.setVal("@NISUU_PLUS", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00004))
 
                     '再入院の再チェック
                 Case key = Me.chk004MSR040F030.Name
                     '変数 GLV_READMISSION_CHK_MAIN_DPM_CHG_HSP_FLG=“１：主担当科のみで判定する”又は “０：入院持たない転科の時は直前の主診療科で再入院判定する”場合
-                    Dim lgReNyuinHandan As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.再入院判定時の取扱い)
+                    Dim lgReNyuinHandan As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00173)
                     ' Setting 1 copies the readmission fields from the department-stay row flagged
                     ' MAIN_DPM_FLG. Setting 2 copies them from the row flagged HSP_FLG.
                     Select Case lgReNyuinHandan
@@ -414,7 +414,7 @@ Public Class MSR040F030
 
                     '同一疾病自院再入院の再チェック
                 Case key = Me.chk006MSR040F030.Name
-                    Dim lgReNyuinHandan As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.再入院判定時の取扱い)
+                    Dim lgReNyuinHandan As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00173)
                     ' This uses the same setting and the same row choice as the readmission
                     ' recheck above, but copies the same-disease fields instead.
                     Select Case lgReNyuinHandan

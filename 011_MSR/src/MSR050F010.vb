@@ -111,7 +111,7 @@ Public Class MSR050F010
 
             da = New BRIVIVEL.clsMTM_LENDITEM
             '一覧:科番
-            setListHeader(c23001MSR050F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_1), Nothing, False)
+            setListHeader(c23001MSR050F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001), Nothing, False)
             ' The header of c59001MSR050F010 is built from the lending-item name: a name X gives
             ' "X管理状況". When no row comes back, the designer header "診療録管理状況" stays.
             dt = da.getLendItemOneRecDa(clsConst.Enum_Lenditem.Official) '科歴（１診療録１科番）
@@ -702,8 +702,8 @@ Public Class MSR050F010
                 db.setValDa("@SYSDATE", Now.ToString("yyyy/MM/dd"))
                 ' ENV_6 and ENV_4 must hold whole numbers. Otherwise CInt throws, and the
                 ' exception leaves this method through the rethrow below.
-                db.setValDa("@NISUU_INIT", CInt(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_6)), False)
-                intNissuPlus = CInt(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_4))
+                db.setValDa("@NISUU_INIT", CInt(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00006)), False)
+                intNissuPlus = CInt(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00004))
 
                 ' An ENV_4 value of 2 adds nothing. Every other value is added to the day count as
                 ' it stands, so 1 adds one day and 0 adds none.

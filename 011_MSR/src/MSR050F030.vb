@@ -34,7 +34,7 @@ Public Class MSR050F030
     Try
       ' The caption takes the record-number name from the environment settings, so it matches the
       ' configured term.
-      chk012MSR050F030.Text = String.Format("{0}の再設定", ctlEnvData.getEnv(datEnv.Enum_ENV.主活動病歴番号))
+      chk012MSR050F030.Text = String.Format("{0}の再設定", ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001))
       setCombo()
     Catch ex As Exception
       ErrorProc(ex, True)
@@ -742,7 +742,7 @@ Public Class MSR050F030
         ' Copies the values just written on LORRIRIA_CH up to LORRIRIA_HSP, so it must run after the two
         ' statements above. Setting "1" takes them from the row with MAIN_DPM_FLG on, and "2" from
         ' the row with HSP_FLG on.
-        Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.最終入院病歴判定)
+        Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173)
           Case "1"
             .setSQL(" UPDATE h   " _
                   & "  SET h.LASTUPD_DT                     =@LASTUPD_DT   " _
@@ -854,7 +854,7 @@ Public Class MSR050F030
 
         ' Copies the two same-disease values from LORRIRIA_CH to LORRIRIA_HSP after they are written above.
         ' "1" uses the row with MAIN_DPM_FLG on, and "2" the row with HSP_FLG on.
-        Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.最終入院病歴判定)
+        Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173)
           Case "1"
             .setSQL(" UPDATE h   " _
                   & "  SET h.LASTUPD_DT                     =@LASTUPD_DT   " _
@@ -964,8 +964,8 @@ Public Class MSR050F030
 
 
       '病歴番号再設定項目取得
-      byorekiBPoint = ctlEnvData.getEnv(datEnv.Enum_ENV.主活動病歴番号開始桁数)  '開始桁数
-      byorekiCount = ctlEnvData.getEnv(datEnv.Enum_ENV.主活動病歴番号桁数)  '桁数
+      byorekiBPoint = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00132)  '開始桁数
+      byorekiCount = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00133)  '桁数
 
       '計画されたテーブル更新処理実施
       For i As Integer = 0 To typeList.Length - 1

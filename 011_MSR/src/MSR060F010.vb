@@ -403,7 +403,7 @@ Partial Public Class MSR060F010
 
             ' The header of the BYOREKI_NO column comes from the RECEIPT_DISPLAY_CD environment
             ' setting, not from the designer text.
-            setListHeader(Me.c20001MSR060F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RECEIPT_DISPLAY_CD), Nothing, False)
+            setListHeader(Me.c20001MSR060F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
         Catch ex As Exception
 

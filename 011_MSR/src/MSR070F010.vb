@@ -357,7 +357,7 @@ Public Class MSR070F010
             '   一覧設定を表示する場合
             '       → setListHeader(列名, setEnvData(CENV.DATA_SET文字列), True)
             '------------------------------------------------------------------------------------------
-            setListHeader(c20001MSR070F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.FORM1_FIELD), Nothing, False)
+            setListHeader(c20001MSR070F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
         Catch ex As Exception
             Throw

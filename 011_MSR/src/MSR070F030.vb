@@ -269,7 +269,7 @@ Public Class MSR070F030
 
             ''環境情報
             ''術前日数一括更新時の計算方法
-            updPreDTTYPE = CType(CInt(ctlEnvData.getEnv(Enum_ENV.ePreOpeCalcSel)), Enum_PreOpeCalcSel)
+            updPreDTTYPE = CType(CInt(ctlEnvData.getEnv(Enum_ENV.ENV_00078)), Enum_PreOpeCalcSel)
 
             Select Case True
                 ''術前日数が０日のみ計算
@@ -379,7 +379,7 @@ Public Class MSR070F030
         Try
 
             ' Despite its name, updPreDTTYPE holds the post-op setting here.
-            updPreDTTYPE = CType(CInt(ctlEnvData.getEnv(Enum_ENV.eAfterOpeCalcSel)), Enum_AfterOpeCalcSel)
+            updPreDTTYPE = CType(CInt(ctlEnvData.getEnv(Enum_ENV.ENV_00079)), Enum_AfterOpeCalcSel)
 
             Select Case True
                 Case rdo009MSR070F030.Checked

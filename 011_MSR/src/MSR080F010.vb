@@ -116,7 +116,7 @@ Public Class MSR080F010
         Try
             ' The header of the column bound to BYOREKI_NO is taken from the PATIENT_NO
             ' environment setting.
-            Call Me.setListHeader(c20001MSR080F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PATIENT_NO), Nothing, False)
+            Call Me.setListHeader(c20001MSR080F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
         Catch ex As Exception
             Throw

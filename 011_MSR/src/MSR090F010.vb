@@ -116,7 +116,7 @@ Partial Public Class MSR090F010
         Try
 
             ' The header of the 病歴番号 column comes from the login environment setting.
-            setListHeader(c20001MSR090F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_LOGIN_KANJA_HEADER), Nothing, False)
+            setListHeader(c20001MSR090F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
         Catch ex As Exception
             Throw

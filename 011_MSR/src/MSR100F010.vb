@@ -105,7 +105,7 @@ Partial Public Class MSR100F010
 
         Try
             '項目の変更'
-            setListHeader(c20001MSR100F010.Name, ctlEnvData.getEnv(datEnv.Enum_ENV.GRID_HDITEM_MSR100F010))
+            setListHeader(c20001MSR100F010.Name, ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001))
 
             ' Maps each three-digit item key to its grid column. The key is zero-padded text, so
             ' "001" and "1" are different keys. Hashtable.Add throws on a duplicate key, so every

@@ -8,7 +8,7 @@ Partial Public Class MSR110F010
         log(clsSysMst.logLevel.NRM, "setListHeader", "一覧ヘッダ項目の変更 START")
 
         Try
-            Me.setListHeader(Me.c20001MSR110F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ctrlCode), Nothing, False)
+            Me.setListHeader(Me.c20001MSR110F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
             ' Keys are field names and values are grid column names. Hashtable.Add throws
             ' ArgumentException on a repeated key, so each field name may appear only once. The

@@ -61,7 +61,7 @@ Public Class MSR120F010
 
         Try
             '病歴番号
-            setListHeader(Me.c20001MSR120F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO))
+            setListHeader(Me.c20001MSR120F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001))
 
             '分娩区分
             Dim hTbl As Hashtable

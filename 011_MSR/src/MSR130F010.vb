@@ -113,7 +113,7 @@ Public Class MSR130F010
 
         Try
             '病歴番号
-            Me.setListHeader(Me.c20001MSR130F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV01), Nothing, False)
+            Me.setListHeader(Me.c20001MSR130F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
             '分娩区分
             dict = New Hashtable()

@@ -111,7 +111,7 @@ Public Class MSR140F010
 
             ' Replaces the header of the BYOREKI_NO column with the caption taken from the
             ' environment settings.
-            setListHeader(c20001MSR140F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_CAPTION), Nothing, False)
+            setListHeader(c20001MSR140F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
         Catch ex As Exception
 

@@ -119,7 +119,7 @@ Public Class MSR150F010
         Try
             ' The header of the c20001 column is taken from the MSR_KETUCHAKUKEN environment
             ' setting, not from the designer text.
-            setListHeader(Me.c20001MSR150F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MSR_KETUCHAKUKEN), Nothing, False)
+            setListHeader(Me.c20001MSR150F010.Name, clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
         Catch ex As Exception
             Throw
         End Try

@@ -160,7 +160,7 @@ Public Class MSR160F010
         '------------------------------------------------------------------------------
         Try
             '一覧のヘッダの値を変更
-            Call setListHeader(c20001MSR160F010.Name, ctlEnvData.getEnv(datEnv.Enum_ENV.病歴番号名称), Nothing, False)
+            Call setListHeader(c20001MSR160F010.Name, ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
         Catch ex As Exception
             ' Throw without an argument rethrows the exception with its original stack trace,
             ' leaving reporting to the caller. The other Catch blocks of this class do the same.

@@ -127,7 +127,7 @@ Public Class MSR170F010
         ' PROC_2.
         Try
             ' ヘッダー表示変更
-            Me.setListHeader(c14001MSR170F010.Name, TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PROC_2), Nothing, False)
+            Me.setListHeader(c14001MSR170F010.Name, TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001), Nothing, False)
         Catch ex As Exception
             Throw
         End Try

@@ -72,7 +72,7 @@ Public Class MSR180F010
         Dim htbl As Hashtable
         Try
             '//個人情報表示チェック
-            Call Me.setListHeader(Me.c20001MSR180F010.Name, ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_HIDE_PATIENT_INFO), Nothing, False)
+            Call Me.setListHeader(Me.c20001MSR180F010.Name, ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001), Nothing, False)
 
             ' Keys are INSPECT_CD values as three-digit zero-padded strings ("001" to "040"). Each
             ' one must match the ITEM_CD the SQL below returns, or that master row finds no

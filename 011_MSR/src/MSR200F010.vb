@@ -939,7 +939,7 @@ Public Class MSR200F010
                     For Each dr In dtTable.Rows
                         If dr("TABLE_CD") = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_MED_COST Then
                             '定型項目繰返し数
-                            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.EN_MSR_RSP)
+                            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00166)
                                 Case "0"
                                     '項目を隠す
                                     dr.Delete()

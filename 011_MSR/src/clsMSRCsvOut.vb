@@ -509,12 +509,12 @@ Partial Public Class clsMSRCsvOut
                                         ' The display name comes from the BYOREKI_NO environment
                                         ' setting rather than a master table, so these rows are
                                         ' never removed.
-                                        .Item("DSP_FIELD_NM") = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO)
+                                        .Item("DSP_FIELD_NM") = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
                                         If Screen Then
                                             ' DSP_NM keeps its text up to and including the first
                                             ' "|", and the rest is replaced. With no "|" in it,
                                             ' the whole value becomes the new name.
-                                            .Item("DSP_NM") = .Item("DSP_NM").ToString.Substring(0, .Item("DSP_NM").ToString.IndexOf("|") + 1) & clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO)
+                                            .Item("DSP_NM") = .Item("DSP_NM").ToString.Substring(0, .Item("DSP_NM").ToString.IndexOf("|") + 1) & clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
                                         End If
                                     End With
                                 ' In Like, # matches exactly one digit and the pattern must cover
@@ -547,9 +547,9 @@ Partial Public Class clsMSRCsvOut
                             Select Case True
                                 Case .Rows(lp).Item("FIELD_NM").ToString = "BYOREKI_NO"
                                     With .Rows(lp)
-                                        .Item("DSP_FIELD_NM") = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO)
+                                        .Item("DSP_FIELD_NM") = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
                                         If Screen Then
-                                            .Item("DSP_NM") = .Item("DSP_NM").ToString.Substring(0, .Item("DSP_NM").ToString.IndexOf("|") + 1) & clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO)
+                                            .Item("DSP_NM") = .Item("DSP_NM").ToString.Substring(0, .Item("DSP_NM").ToString.IndexOf("|") + 1) & clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
                                         End If
                                     End With
 

@@ -57,7 +57,7 @@ Partial Public Class LSR010F060
 
             '貸出機能表示判定(CT-191)
             '//貸出記録画面使用区分取得
-            pUseSubLetting = (CType(TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.prcUseSubLetting), clsConst.Enum_UseSubLetting))
+            pUseSubLetting = (CType(TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00170), clsConst.Enum_UseSubLetting))
 
             ' Only the exact Enabled value keeps the lending columns. Any other environment value
             ' removes both check box columns.

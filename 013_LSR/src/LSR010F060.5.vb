@@ -369,7 +369,7 @@ Partial Public Class LSR010F060
                 ' DBNull.ToString gives "", so null birth dates are skipped, along with any text
                 ' IsDate cannot parse. Those rows keep their stored value.
                 If String.IsNullOrEmpty(row("BIRTH_DT").ToString) = False AndAlso IsDate(row("BIRTH_DT").ToString) Then
-                    nengo = TELREMEX.clsSysMst.ctlEnvData.getEnv(Enum_ENV.WarekiKbn)
+                    nengo = TELREMEX.clsSysMst.ctlEnvData.getEnv(Enum_ENV.ENV_00030)
                     ' Only the half-width era setting rewrites dates. Any other setting leaves
                     ' every BIRTH_DT as stored, though the loop still visits each row.
                     If nengo = CStr(Enum_GengoKbn.Half) Then

@@ -274,8 +274,8 @@ Partial Public Class LSR010F060
                     ' The limit is inclusive: with a limit of 1000, 1000 rows pass and 1001 rows
                     ' show E0017 and return False. The setting is read with CLng, so a non-numeric
                     ' value throws.
-                    If tblKensu.Rows.Count > CLng(ctlEnvData.getEnv(Enum_ENV.LendResultListAll_Cnt)) Then
-                        showMsg("E0017", "表示件数が" & CStr(CLng(ctlEnvData.getEnv(Enum_ENV.LendResultListAll_Cnt))) & "件を", "条件を見直し、再度検索してください。")
+                    If tblKensu.Rows.Count > CLng(ctlEnvData.getEnv(Enum_ENV.ENV_00055)) Then
+                        showMsg("E0017", "表示件数が" & CStr(CLng(ctlEnvData.getEnv(Enum_ENV.ENV_00055))) & "件を", "条件を見直し、再度検索してください。")
                         Return False
                     End If
                     Return True
@@ -327,8 +327,8 @@ Partial Public Class LSR010F060
                     .setValDa("@LENDCMB4", CStr(Enum_Div.LendCmb4))
                     .setValDa("@DivText", CStr(Enum_Text.Text1))
                     .setValDa("@DivTextDate", CStr(Enum_Text.Text2))
-                    .setValDa("@VolumeParent", ctlEnvData.getEnv(Enum_ENV.VolumeParent))
-                    .setValDa("@VolumeChildren", ctlEnvData.getEnv(Enum_ENV.VolumeChildren))
+                    .setValDa("@VolumeParent", ctlEnvData.getEnv(Enum_ENV.ENV_00201))
+                    .setValDa("@VolumeChildren", ctlEnvData.getEnv(Enum_ENV.ENV_00202))
                 End If
             End With
         Catch ex As Exception

@@ -109,7 +109,7 @@ Partial Public Class LSR010F080
 
             ''↓↓2013/02/05 MOD BEGIN
             '副傷病を使用するかどうかのフラグ
-            pUseSubLetting = CType(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eSUBLETTING), clsConst.Enum_UseSubLetting)
+            pUseSubLetting = CType(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00170), clsConst.Enum_UseSubLetting)
             If pUseSubLetting = clsConst.Enum_UseSubLetting.eUSE Then
                 ''↑↑2013/02/05 MOD END
             Else

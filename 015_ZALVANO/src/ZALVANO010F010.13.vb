@@ -355,7 +355,7 @@ Partial Public Class ZALVANO010F010
             If peBarcode_Use = Enum_YesNo.Yes Then
                 ' The receipt-print setting is read only on this branch. When barcodes are off,
                 ' peBarcode_Recipt_Print keeps whatever value it had before.
-                peBarcode_Recipt_Print = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.BarcodeRecipt_Print)
+                peBarcode_Recipt_Print = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00104)
 
                 If peBarcode_Recipt_Print = Enum_YesNo.Yes Then
                     '利用者管理権限によるバーコード印刷の制御（有りの場合は権限チェックする）

@@ -371,7 +371,7 @@ Partial Public Class ZALVANO010F010
                 ' product list itself is built only when the user also has the No_xxx006
                 ' authority, so without it cmb478 gets no DataSource here.
                 If peBarcode_Use = Enum_YesNo.Yes Then
-                    peBarcode_Recipt_Print = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eBarcodeReceipt_Print)
+                    peBarcode_Recipt_Print = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00104)
                     If cliXTM_User.getAuthority(clsXTM_USER.Enum_Authority.No_xxx006) Then
                         ' パラメータの品名マスタはブランク行を日ないため、ダミーを追加する
                         Dim dtTable As DataTable

@@ -197,8 +197,8 @@ Partial Public Class ZALVANO010F010
             End If
 
             '最大件数チェック
-            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAXDispCount)) Then
-                showMsg("E0017", "表示件数が" & CStr(CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAXDispCount))) & "件を", _
+            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
+                showMsg("E0017", "表示件数が" & CStr(CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055))) & "件を", _
                                  "条件を見直し、再度検索してください。")
                 Return
             End If

@@ -96,11 +96,11 @@ Partial Public Class ZALVANO010F010
             End If
 
             '取得件数制限
-            If dt.Rows.Count > CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.MaxRowCount)) Then
+            If dt.Rows.Count > CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055)) Then
                 ' A count equal to the limit is still shown: with a limit of 1000, 1000 rows pass
                 ' and 1001 stop here. On this exit pdtLend and the grid keep their previous
                 ' contents. CLng throws if the setting is not numeric.
-                showMsg("E0017", "表示件数が" & CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.MaxRowCount)) & "件を", "条件を見直し、再度検索してください。")
+                showMsg("E0017", "表示件数が" & CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055)) & "件を", "条件を見直し、再度検索してください。")
                 Exit Sub
             End If
 

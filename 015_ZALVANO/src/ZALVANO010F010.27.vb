@@ -216,11 +216,11 @@ Partial Public Class ZALVANO010F010
             ' The limit is tested on the new result alone, before it is merged into pdtBack, so
             ' rows kept from earlier searches do not count toward it. A result equal to the limit
             ' is allowed: with a limit of 500, 500 rows are shown and 501 are rejected.
-            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_CNT_DSP)) Then
+            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
 
                 ' CLng throws on a setting that is not numeric, and the Catch below rethrows it to
                 ' the caller.
-                showMsg("E0017", "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_CNT_DSP)) & "件を", "条件を見直し、再度検索してください。")
+                showMsg("E0017", "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", "条件を見直し、再度検索してください。")
                 Exit Sub
 
             End If

@@ -477,9 +477,9 @@ Partial Public Class ZALVANO010F010
 
             ' The limit applies to the new result alone, not to the merged total. With MAXLINE
             ' 500, a result of 501 rows is refused and the grid stays as it was.
-            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAXLINE)) Then
+            If dt.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
                 '検索結果の件数が最大取得数を超える場合
-                showMsg("E0017", {"表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAXLINE)) & "件を", "条件を見直し、再度検索してください。"})
+                showMsg("E0017", {"表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", "条件を見直し、再度検索してください。"})
 
                 Exit Sub
             End If

@@ -576,8 +576,8 @@ Partial Public Class ZALVANO010F010
             ' The limit is checked against this search's hits, not the merged total. With a limit
             ' of 500, a search with 501 hits shows E0017 and exits without rebinding, and any rows
             ' cleared above stay cleared.
-            If dtb.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._055_LIST_SELECT_MAX)) Then
-                showMsg("E0017", "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._055_LIST_SELECT_MAX)) & "件を", "条件を見直し、再度検索してください。")
+            If dtb.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
+                showMsg("E0017", "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", "条件を見直し、再度検索してください。")
                 Exit Sub
             End If
 

@@ -161,9 +161,9 @@ Partial Public Class ZALVANO010F010
             End If
 
             ' 最大画面表示件数を超える場合は終了
-            If dtInspect.Rows.Count > CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.cSearchRowsMax)) Then
+            If dtInspect.Rows.Count > CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055)) Then
 
-                showMsg("E0017", "表示件数が" & CStr(CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.cSearchRowsMax))) & "件を", _
+                showMsg("E0017", "表示件数が" & CStr(CLng(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055))) & "件を", _
                           "条件を見直し、再度検索してください。")
                 Exit Sub
 

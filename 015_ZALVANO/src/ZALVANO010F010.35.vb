@@ -60,9 +60,9 @@ Partial Public Class ZALVANO010F010
                                     ' --------------------------------------------------
                                     '取得件数が環境設定の最大表示件数を超えている場合はエラーメッセージを表示する 
                                     ' --------------------------------------------------
-                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) Then
+                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
                                         showMsg("E0017", _
-                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) & "件を", _
+                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", _
                                          "条件を見直し、再度検索してください。")
                                         ' Leaving here skips the grid style, count labels, control
                                         ' states, Activate and focus steps below. The Using still
@@ -124,9 +124,9 @@ Partial Public Class ZALVANO010F010
                                     ' --------------------------------------------------
                                     '取得件数が環境設定の最大表示件数を超えている場合はエラーメッセージを表示する 
                                     ' --------------------------------------------------
-                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) Then
+                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
                                         showMsg("E0017", _
-                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) & "件を", _
+                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", _
                                          "条件を見直し、再度検索してください。")
                                         Exit Sub
                                     End If
@@ -180,9 +180,9 @@ Partial Public Class ZALVANO010F010
                                     ' --------------------------------------------------
                                     '取得件数が環境設定の最大表示件数を超えている場合はエラーメッセージを表示する 
                                     ' --------------------------------------------------
-                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) Then
+                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
                                         showMsg("E0017", _
-                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) & "件を", _
+                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", _
                                          "条件を見直し、再度検索してください。")
                                         Exit Sub
                                     End If
@@ -236,9 +236,9 @@ Partial Public Class ZALVANO010F010
                                     ' --------------------------------------------------
                                     '取得件数が環境設定の最大表示件数を超えている場合はエラーメッセージを表示する 
                                     ' --------------------------------------------------
-                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) Then
+                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
                                         showMsg("E0017", _
-                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) & "件を", _
+                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", _
                                          "条件を見直し、再度検索してください。")
                                         Exit Sub
                                     End If
@@ -289,9 +289,9 @@ Partial Public Class ZALVANO010F010
                                     ' --------------------------------------------------
                                     '取得件数が環境設定の最大表示件数を超えている場合はエラーメッセージを表示する 
                                     ' --------------------------------------------------
-                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) Then
+                                    If dtaZalvano.Rows.Count > CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) Then
                                         showMsg("E0017", _
-                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.MAX_DISP_CNT)) & "件を", _
+                                         "表示件数が" & CLng(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00055)) & "件を", _
                                          "条件を見直し、再度検索してください。")
                                         Exit Sub
                                     End If

@@ -75,8 +75,8 @@ Partial Public Class ZALVANO010F010
 
             ' LCT_CD_REQUIRE is read twice, here as text and below as Enum_Required_Flg. Both
             ' fields must come from the same key.
-            pstrByoreki_No_Title = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.BYOREKI_NO_TITLE))
-            pstrLct_Cd_Require = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.LCT_CD_REQUIRE))
+            pstrByoreki_No_Title = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001))
+            pstrLct_Cd_Require = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00028))
 
             '--- 権限の取得 ---
             If cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.ZALVANO000F010) = True Then
@@ -115,15 +115,15 @@ Partial Public Class ZALVANO010F010
             pdtStaffInfo = getStaffInfo()
 
             '--- 環境マスタより設定値を取得 ---
-            peBarcode_Use = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.BARCODE_USE), Enum_YesNo)
+            peBarcode_Use = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00103), Enum_YesNo)
 
-            pstrBarcode_DateType = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.BARCODE_DATETYPE))
+            pstrBarcode_DateType = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00125))
 
-            peLct_Cd_Require = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.LCT_CD_REQUIRE), Enum_Required_Flg)
+            peLct_Cd_Require = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00028), Enum_Required_Flg)
 
-            peSummaryTani = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.SUMMARY_TANI), Enum_SummaryMakeRetDt)
+            peSummaryTani = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00027), Enum_SummaryMakeRetDt)
             '貸出予定
-            peLendPrepare_Use = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.LENDPREPARE_USE), TELREMEX.clsConst.Enum_UseLendPrepare)
+            peLendPrepare_Use = CType(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00102), TELREMEX.clsConst.Enum_UseLendPrepare)
 
             '------------------------------------------------------------
             '   コンボボックスの値設定

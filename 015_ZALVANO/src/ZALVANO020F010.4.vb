@@ -176,16 +176,16 @@ Partial Public Class ZALVANO020F010
             '******************************
             ' 日付設定
             '******************************
-            pReturnBaseDay_Summary = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RETURNBASEDAY_SUMMARY)
-            pReturnBaseDay_Medical = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RETURNBASEDAY_MEDICAL)
-            pReturnLimitDays = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RETURNLIMITDAYS)
+            pReturnBaseDay_Summary = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00191)
+            pReturnBaseDay_Medical = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00192)
+            pReturnLimitDays = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00193)
             ' An unset return-limit setting becomes "0" days rather than an empty string.
             If String.IsNullOrEmpty(pReturnLimitDays) Then pReturnLimitDays = "0"
 
             '******************************
             ' MTM_LENDITEM からマスタ情報取得
             '******************************
-            pByorekiNoTitle = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.DISEASE_CDNO_TITLE)
+            pByorekiNoTitle = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
             ' With no lend item master the screen cannot work. Return skips all later setup, and
             ' pbExclusive stays False.
             If SetLendItem() = False Then

@@ -417,11 +417,11 @@ Partial Public Class ZALVANO020F010
             If bChkNoData AndAlso (dtData Is Nothing OrElse dtData.Rows.Count = 0) Then
                 showMsg("E0004")
                 bRtn = False
-            ElseIf (dtData.Rows.Count > CType(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DspLimit), Long)) Then
+            ElseIf (dtData.Rows.Count > CType(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055), Long)) Then
                 ' The rows are cleared in the caller's table, not in a copy, so nothing over the
                 ' limit is shown.
                 dtData.Rows.Clear()
-                showMsg("E0017", "表示件数が" & CType(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DspLimit), Long) & "件を", _
+                showMsg("E0017", "表示件数が" & CType(clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055), Long) & "件を", _
                                  "条件を見直し、再度検索してください。")
                 bRtn = False
             End If

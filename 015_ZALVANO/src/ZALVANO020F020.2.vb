@@ -38,7 +38,7 @@ Partial Public Class ZALVANO020F020
             cliCombo = New BRIVIVEL.clsComboCom
             cliStaff = New BRIVIVEL.clsStaff
 
-            pByorekiNoTitle = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.BYOREKI_NO_TITLE)
+            pByorekiNoTitle = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001)
             chk029ZALVANO020F020.Comment = pByorekiNoTitle
             chk029ZALVANO020F020.Text = pByorekiNoTitle
             chk046ZALVANO020F020.Comment = pByorekiNoTitle

@@ -97,7 +97,7 @@ Partial Public Class ZALVANO020F020
                     rDtSelect = Nothing
             End Select
             'レコード数取得
-            iMaxRow = CInt(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.sysenvZALVANOMaxRow))
+            iMaxRow = CInt(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00055))
 
             Select Case True
                 ' The Nothing test comes first and OrElse short-circuits, so the Rows.Count checks

@@ -687,7 +687,7 @@ Public NotInheritable Class clsZALVANO010F010
 
             ' DPM_NM is Nothing unless the DSP_DPM_NM setting equals "1".
             udtDataRow.DPM_NM = GetDpmNm(pFrm)
-            udtDataRow.BYOREKI_NO_TITLE = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_TITLE)
+            udtDataRow.BYOREKI_NO_TITLE = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
 
             Return udtDataRow
         Catch ex As Exception
@@ -887,7 +887,7 @@ Public NotInheritable Class clsZALVANO010F010
             End If
 
             udtDataRow.DPM_NM = GetDpmNm(pFrm)
-            udtDataRow.BYOREKI_NO_TITLE = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_TITLE)
+            udtDataRow.BYOREKI_NO_TITLE = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
 
             Return udtDataRow
         Catch ex As Exception
@@ -932,7 +932,7 @@ Public NotInheritable Class clsZALVANO010F010
             udtDataRow.TITLE = C_TITLE_BACK
 
             udtDataRow.DPM_NM = GetDpmNm(pFrm)
-            udtDataRow.BYOREKI_NO_TITLE = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_TITLE)
+            udtDataRow.BYOREKI_NO_TITLE = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
 
 
             Return udtDataRow
@@ -1323,7 +1323,7 @@ Public NotInheritable Class clsZALVANO010F010
                         pFrm.tab001ZALVANO010F010.SelectedTab.Name = pFrm.tpg381ZALVANO010F010.Name Then
                         '貸出担当者部門ソート用追加 '2017/11/22（貸出のみ）
 
-                        If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SUMMARY_TBL_USE) = Enum_UseDiv.USE Then
+                        If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00200) = Enum_UseDiv.USE Then
                             'サマリ歴ソートデータに設定
                             Dim _tblSummary As DataTable
                             _tblSummary = getSummaryInfo(pFrm, dtrRow("PATIENT_NO").ToString, CInt(dtrRow("HSP_HISTORY_NO").ToString))
@@ -2810,7 +2810,7 @@ Public NotInheritable Class clsZALVANO010F010
 
         Try
             '2014/04/28 (法律対応) Add Start -----
-            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.DSP_DPM_NM)
+            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00136)
                 Case CST_DSP_DPM_NM
                     cliXTM_HSPNAME = New BRIVIVEL.clsXTM_HSPNAME
                     strDpmNm = cliXTM_HSPNAME.getHspName_OneRec_DataClass().DPM_NM
@@ -2927,7 +2927,7 @@ Public NotInheritable Class clsZALVANO010F010
                     ' This test and the one that binds @CHECKBOX_FLG_ON must stay identical. If
                     ' they differ, the query either refers to a parameter that was never set or
                     ' binds one it does not use.
-                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_IN_ALARM_DSP_FLG) = Enum_DisableMode.Disabled Then
+                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00172) = Enum_DisableMode.Disabled Then
                         ' With the setting disabled, only lend-item rows whose chart row has CH_NO
                         ' above zero and MAIN_DPM_FLG on are returned, so fewer than five slots
                         ' may be filled.
@@ -2955,7 +2955,7 @@ Public NotInheritable Class clsZALVANO010F010
 
                     .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@LENDITEM_CD2", Enum_Lenditem.LENDITEM_CD2)
-                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_IN_ALARM_DSP_FLG) = Enum_DisableMode.Disabled Then
+                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00172) = Enum_DisableMode.Disabled Then
                         .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setValDa("@CHECKBOX_FLG_ON", Enum_CheckboxFlg.ON)
                     End If

@@ -658,7 +658,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
                     ' The department-history chain is built only when the SITE_TYPE setting is
                     ' 1, after the branch above has filled the other columns.
-                    If CStr(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SITE_TYPE)) = CST_INT_ONE Then
+                    If CStr(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00145)) = CST_INT_ONE Then
                         dtFromDGV = setChange_Dept_History(pFrm, dtFromDGV)
                     End If
 
@@ -2788,7 +2788,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
             ' Returns Nothing unless the CONF_HSP_PRT_TITLE setting equals "1"
             ' (CST_DSP_DPM_NM); only then is the department name read.
-            If CStr(ctlEnvData.getEnv(Enum_ENV.CONF_HSP_PRT_TITLE)) = CST_DSP_DPM_NM Then
+            If CStr(ctlEnvData.getEnv(Enum_ENV.ENV_00136)) = CST_DSP_DPM_NM Then
                 clsHspName = New BRIVIVEL.clsXTM_HSPNAME
                 GetDpmNm = clsHspName.getHspName_OneRec_DataClass.DPM_NM
             End If

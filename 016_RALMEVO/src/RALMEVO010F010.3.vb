@@ -165,7 +165,7 @@ Partial Public Class RALMEVO010F010
 
             ' Only "1", "2" and "3" are recognised. Any other value, including empty, shows the
             ' placeholder text.
-            Dim revision As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eREVISION)
+            Dim revision As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00013)
             If revision = "1" Then
                 lbl147RALMEVO010F010.Text = "１（入院・退院）"
             ElseIf revision = "2" Then
@@ -176,7 +176,7 @@ Partial Public Class RALMEVO010F010
                 lbl147RALMEVO010F010.Text = "？？？？？"
             End If
 
-            Dim COUNT_IN_HOSPITAL As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eCOUNT_IN_HOSPITAL)
+            Dim COUNT_IN_HOSPITAL As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00167)
             If COUNT_IN_HOSPITAL = "1" Then
                 lbl148RALMEVO010F010.Text = "重複なし"
             ElseIf COUNT_IN_HOSPITAL = "2" Then
@@ -187,7 +187,7 @@ Partial Public Class RALMEVO010F010
 
             ' A flag of "0" hides the whole medical cost row, including its import and update
             ' buttons.
-            If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eMAIN_ACTIVE_FLG) = "0" Then
+            If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00142) = "0" Then
                 Me.lbl113RALMEVO010F010.Visible = False
                 Me.lbl114RALMEVO010F010.Visible = False
                 Me.lbl115RALMEVO010F010.Visible = False
@@ -209,15 +209,15 @@ Partial Public Class RALMEVO010F010
 
             ' With "1" or "3" only the update button is hidden. Its visibility also decides
             ' whether the medical import opens RALMEVO010F020 afterwards.
-            If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eMAIN_ACTIVE_FLG) = "1" _
-                    OrElse TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eMAIN_ACTIVE_FLG) = "3" Then
+            If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00142) = "1" _
+                    OrElse TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00142) = "3" Then
                 Me.btn129RALMEVO010F010.Visible = False
             End If
 
 
             ' These two rows have no default path. An empty setting hides the row, so that file
             ' cannot be selected.
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(BRIVIVEL.datEnv2.Enum_ENV.eH1124)) Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00108)) Then
                 Me.chk130RALMEVO010F010.Visible = False
                 Me.txt131RALMEVO010F010.Visible = False
                 Me.btn132RALMEVO010F010.Visible = False
@@ -228,7 +228,7 @@ Partial Public Class RALMEVO010F010
                 Me.btn137RALMEVO010F010.Visible = False
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(BRIVIVEL.datEnv2.Enum_ENV.eLEND)) Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00109)) Then
                 Me.chk138RALMEVO010F010.Visible = False
                 Me.txt139RALMEVO010F010.Visible = False
                 Me.btn140RALMEVO010F010.Visible = False
@@ -242,8 +242,8 @@ Partial Public Class RALMEVO010F010
 
             ' With neither lending path configured, the lending import button is hidden. The form
             ' also shrinks to 640 so the hidden rows leave no gap.
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(BRIVIVEL.datEnv2.Enum_ENV.eH1124)) _
-                    AndAlso String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(BRIVIVEL.datEnv2.Enum_ENV.eLEND)) Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00108)) _
+                    AndAlso String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00109)) Then
                 Me.btn001RALMEVO010F010.Visible = False
                 Me.Height = 640
             End If
@@ -274,65 +274,65 @@ Partial Public Class RALMEVO010F010
 
             ' Each path uses the configured value when it is set, and the default link path
             ' otherwise.
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eOTHER_COND)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00205)) = True Then
                 Me.txt093RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4KJ)
             Else
-                Me.txt093RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eOTHER_COND)
+                Me.txt093RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00205)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eERR_LOG_PASS)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00206)) = True Then
                 Me.txt033RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4KJNY1)
             Else
-                Me.txt033RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eERR_LOG_PASS)
+                Me.txt033RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00206)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eCOUNT_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00207)) = True Then
                 Me.txt085RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4KJNY2)
             Else
-                Me.txt085RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eCOUNT_PASSWORD)
+                Me.txt085RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00207)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eACCEPTANCE_CHECK_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00208)) = True Then
                 Me.txt045RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4BM)
             Else
-                Me.txt045RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eACCEPTANCE_CHECK_PASSWORD)
+                Me.txt045RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00208)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eSJKT_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00209)) = True Then
                 Me.txt053RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4SJKT)
             Else
-                Me.txt053RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eSJKT_PASSWORD)
+                Me.txt053RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00209)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eHSK_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00210)) = True Then
                 Me.txt061RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4HSK)
             Else
-                Me.txt061RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eHSK_PASSWORD)
+                Me.txt061RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00210)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eICU_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00211)) = True Then
                 Me.txt069RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4ICU)
             Else
-                Me.txt069RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eICU_PASSWORD)
+                Me.txt069RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00211)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eBB_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00212)) = True Then
                 Me.txt077RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4BB)
             Else
-                Me.txt077RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eBB_PASSWORD)
+                Me.txt077RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00212)
             End If
 
-            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eMEDICAL_COST_FIX_EQ_PASSWORD)) = True Then
+            If String.IsNullOrEmpty(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00213)) = True Then
                 Me.txt121RALMEVO010F010.Text = Me.cliCom.setRenkeiPath(CST_PATH_BT4HIYO)
             Else
-                Me.txt121RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eMEDICAL_COST_FIX_EQ_PASSWORD)
+                Me.txt121RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00213)
             End If
 
             ' No default here. An empty value leaves the box empty, and Load has already hidden
             ' this row.
-            Me.txt131RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(BRIVIVEL.datEnv2.Enum_ENV.eH1124)
+            Me.txt131RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00108)
 
-            Me.txt139RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(BRIVIVEL.datEnv2.Enum_ENV.eLEND)
+            Me.txt139RALMEVO010F010.Text = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00109)
 
             ' This runs after the paths are filled. It only touches the check boxes and radio
             ' buttons listed in LastValueCtl.
@@ -503,7 +503,7 @@ Partial Public Class RALMEVO010F010
 
             ' A missing or non-numeric setting leaves ret at 0, which takes the delete path below.
             ' Any non-zero value always moves the file to backup, whatever radio is chosen.
-            Integer.TryParse(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.eSCREEN_TYPE), ret)
+            Integer.TryParse(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00169), ret)
 
             Using cliDb As TELREMEX.clsDB = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                 'ログテーブル削除

@@ -344,7 +344,7 @@ Partial Public Class RALMEVO010F010
             ' files are never backed up: they are deleted only when rdo008 is checked and are
             ' otherwise left in place. Any other value moves every imported file to backup,
             ' whatever that radio button says.
-            Integer.TryParse(clsSysMst.ctlEnvData.getEnv(Enum_ENV.eIMP_BACKUP), shoriPeriod)
+            Integer.TryParse(clsSysMst.ctlEnvData.getEnv(Enum_ENV.ENV_00169), shoriPeriod)
 
             '前回処理分のログを削除する
             Using DB As New clsDB(clsSysMst.ctlConfigData, False)

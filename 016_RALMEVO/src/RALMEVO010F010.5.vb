@@ -548,7 +548,7 @@ Partial Public Class RALMEVO010F010
             '保持する世代数(環境マスタより取得)
             Dim w_SaveFileCostCnt As Integer
             ' TryParse leaves 0 when the setting is missing or is not a number.
-            Integer.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SAVE_FILE_COST_FLDCNT), w_SaveFileCostCnt)
+            Integer.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00194), w_SaveFileCostCnt)
 
             ' Only direct subfolders whose names start with this kind's prefix are counted, so
             ' each kind is pruned on its own. The folder just created is among them.

@@ -738,7 +738,7 @@ Partial Public Class RALMEVO020F010
             alRecord1 = New ArrayList
 
             '①患者を入退院歴及び転科歴の値を配列に取得
-            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.医療費_紐付方向_転科更新時_更新_不変_前倒期間対象)
+            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00141)
                 ' Setting values 1 and 2 link lines to stays in LORRIRIA_HSP, and values 0, 3 and 4
                 ' link them to transfers in LORRIRIA_CH. Any other value leaves the list empty, so no
                 ' line is linked and delDetailDataNoRel later removes every work row.
@@ -961,7 +961,7 @@ Partial Public Class RALMEVO020F010
 
 
             '転科分も削除する : 2017/1/5
-            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.医療費_紐付方向_転科更新時_更新_不変_前倒期間対象)
+            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00141)
                 ' In transfer mode, the per-transfer rows matching each work row's CH_NO are
                 ' removed as well.
                 Case 0, 3, 4
@@ -1046,7 +1046,7 @@ Partial Public Class RALMEVO020F010
 
 
             '転科分も計算する : 2017/1/5
-            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.医療費_紐付方向_転科更新時_更新_不変_前倒期間対象)
+            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00141)
                 Case 0, 3, 4
 
                     ' Rolls the per-transfer rows just inserted up into one stay-level row with
@@ -1185,7 +1185,7 @@ Partial Public Class RALMEVO020F010
 
         Try
 
-            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.医療費_紐付方向_転科更新時_更新_不変_前倒期間対象)
+            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00141)
                 Case 1, 2
 
                     If String.IsNullOrEmpty(totalMedCost) Then

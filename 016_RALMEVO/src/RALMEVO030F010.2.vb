@@ -73,7 +73,7 @@ Partial Public Class RALMEVO030F010
             End If
 
             '2019/X/XX 対応No.Env (S)
-            strENV_00013 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eENV_00013)
+            strENV_00013 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00013)
             '2019/X/XX 対応No.Env (E)
 
             Using cDB As New clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
@@ -127,7 +127,7 @@ Partial Public Class RALMEVO030F010
             c.btnOpenFolder = btn052RALMEVO030F010
             ' Each export takes its default file name from its own environment key; the file name
             ' text box is filled from it in the loop below.
-            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.eENV_00015, CST_FILE_KJ)
+            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.ENV_00015, CST_FILE_KJ)
             c.lblAllCount = lbl053RALMEVO030F010
             c.lblNormalCount = lbl054RALMEVO030F010
             c.lblErrorCount = lbl055RALMEVO030F010
@@ -150,7 +150,7 @@ Partial Public Class RALMEVO030F010
             c.chkControl = chk022RALMEVO030F010
             c.txtFileName = txt023RALMEVO030F010
             c.btnOpenFolder = btn024RALMEVO030F010
-            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.eENV_00108, CST_FILE_KSDS2)
+            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.ENV_00108, CST_FILE_KSDS2)
             c.lblAllCount = lbl026RALMEVO030F010
             c.lblNormalCount = lbl028RALMEVO030F010
             c.lblErrorCount = lbl030RALMEVO030F010
@@ -168,7 +168,7 @@ Partial Public Class RALMEVO030F010
             c.chkControl = chk072RALMEVO030F010
             c.txtFileName = txt073RALMEVO030F010
             c.btnOpenFolder = btn074RALMEVO030F010
-            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.eENV_00113, CST_FILE_KSDS3)
+            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.ENV_00113, CST_FILE_KSDS3)
             c.lblAllCount = lbl075RALMEVO030F010
             c.lblNormalCount = lbl076RALMEVO030F010
             c.lblSlightCount = lbl078RALMEVO030F010
@@ -185,7 +185,7 @@ Partial Public Class RALMEVO030F010
             c.chkControl = chk080RALMEVO030F010
             c.txtFileName = txt081RALMEVO030F010
             c.btnOpenFolder = btn082RALMEVO030F010
-            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.eENV_00114, CST_FILE_LKJ)
+            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.ENV_00114, CST_FILE_LKJ)
             c.dgvMngItem = dgv086RALMEVO030F010
             c.strSelected = CST_COL_HSP_SELECTED1
             c.strMngItem_Nm = CST_COL_HSP_MNGITEM_NM1
@@ -211,7 +211,7 @@ Partial Public Class RALMEVO030F010
             c.chkControl = chk039RALMEVO030F010
             c.txtFileName = txt040RALMEVO030F010
             c.btnOpenFolder = btn041RALMEVO030F010
-            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.eENV_00109, CST_FILE_KJNY1)
+            c.DefaultFileName = getDefaultFileName(datEnv.Enum_ENV.ENV_00109, CST_FILE_KJNY1)
             c.dgvMngItem = dgv044RALMEVO030F010
             c.strSelected = CST_COL_HSP_SELECTED
             c.strMngItem_Nm = CST_COL_HSP_MNGITEM_NM

@@ -43,12 +43,12 @@ Partial Public Class clsRALMEVO_BT4
                 ' A same-day stay takes its length from the ValidDay setting instead of date
                 ' arithmetic, whatever InHspDiv and outHsp say. A non-numeric setting leaves the
                 ' count at 0.
-                Long.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ValidDay), cntDays)
+                Long.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00128), cntDays)
 
                 '開始日と、終了日が異なる場合
             Else
                 '在院区分=1、または在院区分=2で退院日をカウントする場合
-                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.InHspDiv) = "1" OrElse (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.InHspDiv) = "2" AndAlso outHsp) Then
+                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00127) = "1" OrElse (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00127) = "2" AndAlso outHsp) Then
                     '第二引数 終了日を含む(+1)
                     cntDays = DateDiff(DateInterval.Day, d1, d2) + 1
 

@@ -2806,7 +2806,7 @@ Public Class clsRALMEVO_BT4BB
             ' 環境設定2.0対応 2014/02/13
             'get Lorriria_ch or Lorriria_hsp
 
-            If (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Env22_LorririaSystemVer) = CStr(datEnv.Enum_EnvVal22.LorririaCh)) Then
+            If (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00022) = CStr(datEnv.Enum_EnvVal22.LorririaCh)) Then
 
                 ' Env22_LorririaSystemVer decides which table holds the stay dates. One choice is
                 ' LORRIRIA_CH, matched down to CH_NO and using START_DT and END_DT. The other is
@@ -2950,7 +2950,7 @@ Public Class clsRALMEVO_BT4BB
                     End Using
                 End With
 
-            ElseIf (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Env22_LorririaSystemVer) = CStr(datEnv.Enum_EnvVal22.LorririaHsp)) Then
+            ElseIf (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00022) = CStr(datEnv.Enum_EnvVal22.LorririaHsp)) Then
 
                 ' LORRIRIA_HSP has no CH_NO. Every department history within the same stay is
                 ' therefore checked against the same admission and discharge dates.

@@ -351,7 +351,7 @@ Public Class clsRALMEVO_BT4BM
                             ' the new serial. "1" takes the serial of the newest duplicate, so
                             ' exeSQL updates that row. "2" rejects the record with E0037. Any
                             ' other value behaves like "0".
-                            Select Case clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DISEASE_SAME_DATA)
+                            Select Case clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00151)
                                 Case "0"
                                     '処理なし
                                 Case "1"
@@ -970,8 +970,8 @@ Public Class clsRALMEVO_BT4BM
                         ' DISEASE_REG_TARGET "1" checks every division, and "2" checks only
                         ' the main disease. Any other value skips the check. Example: with
                         ' "2", a secondary disease gets no status.
-                        If clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DISEASE_REG_TARGET) <> "1" AndAlso
-                            (clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DISEASE_REG_TARGET) <> "2" OrElse
+                        If clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00150) <> "1" AndAlso
+                            (clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00150) <> "2" OrElse
                              cliLORRIRIA_DISEASE.DISEASE_DIV <> cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.diseaseDivMainDisease)) Then
                             '環境設定でがん連携を行わない
                             '環境設定で主病名以外連携
@@ -1469,7 +1469,7 @@ Public Class clsRALMEVO_BT4BM
             ' division is updated under the serial setData took from it. Otherwise the record
             ' is always inserted. After a type B delete no duplicate can remain, so type B
             ' always inserts.
-            If clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DISEASE_SAME_DATA) = "1" Then
+            If clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00151) = "1" Then
 
 
                 Dim wDataList As ArrayList = Nothing
@@ -1505,7 +1505,7 @@ Public Class clsRALMEVO_BT4BM
             ' assigns, so no update lands on a serial another row still holds. This holds
             ' while a history has at most 1000 disease rows. Example: serials 1, 2 and 5
             ' become 1001, 1002 and 1005, then 1, 2 and 3 in display order.
-            If clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.DISEASE_NO_SORT) = "1" Then
+            If clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00149) = "1" Then
 
                 '全件更新
 

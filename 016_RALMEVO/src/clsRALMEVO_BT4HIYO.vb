@@ -419,7 +419,7 @@ Public Class clsRALMEVO_BT4HIYO
                     ' The layout setting is a string but is compared here with integer cases,
                     ' while elsewhere it is compared with the strings "1" to "4". Only those four
                     ' values fill HSP_HISTORY_NO and CH_NO; any other value leaves both empty.
-                    Dim csvLayOut As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE)
+                    Dim csvLayOut As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140)
                     Select Case csvLayOut
                         Case 1, 2
                             '1:パック 2:パック科別
@@ -465,7 +465,7 @@ Public Class clsRALMEVO_BT4HIYO
                 ' LORRIRIA_MED_COST_DETAILS, keyed by patient, date and SERIAL_NO.
                 Case "C"
                     '検索キーが違う
-                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CSV_SAGE_KOMOKU_01) = CStr(1) AndAlso _
+                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00139) = CStr(1) AndAlso _
                        String.IsNullOrEmpty(cliOneCsvData.MNG_NO) = False Then
                         '管理No有り
                         pDb.setSQLDa(" SELECT  ISNULL(MAX(SERIAL_NO),0) +1 " & _
@@ -969,7 +969,7 @@ Public Class clsRALMEVO_BT4HIYO
                                 End If
 
                                 '判定条件は科別レイアウトのみ
-                                If (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE) = CStr(3)) OrElse (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE) = CStr(4)) Then
+                                If (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140) = CStr(3)) OrElse (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140) = CStr(4)) Then
                                     '対診科更新フラグ
                                     If (cliOneCsvData.OTHER_DEPT_INFO.IndexOf("1") > -1) Then otherDeptUpd = True
                                 End If
@@ -1466,7 +1466,7 @@ Public Class clsRALMEVO_BT4HIYO
                 ' always change together.
                 Case "C"
                     '削除処理
-                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CSV_SAGE_KOMOKU_01) = CStr(1) AndAlso _
+                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00139) = CStr(1) AndAlso _
                        String.IsNullOrEmpty(Me.MNG_NO) = False Then
                         '管理No有り
                         pDb.setSQL("DELETE FROM LORRIRIA_MED_COST_DETAILS " & _
@@ -1551,8 +1551,8 @@ Public Class clsRALMEVO_BT4HIYO
             Else
 
                 '入退院の医療費の合計を更新
-                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE) = CStr(1) OrElse _
-                    clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE) = CStr(2) Then
+                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140) = CStr(1) OrElse _
+                    clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140) = CStr(2) Then
 
                     '入退院の医療費の合計
                     Dim sumCost As String = String.Empty
@@ -1597,8 +1597,8 @@ Public Class clsRALMEVO_BT4HIYO
             Else
 
                 '科歴の医療費の合計を更新
-                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE) = CStr(3) OrElse _
-                   clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV._CSV_SAGE_LAYOUT_TYPE) = CStr(4) Then
+                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140) = CStr(3) OrElse _
+                   clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00140) = CStr(4) Then
 
                     ' sumCost stays empty when only otherDeptUpd is raised, and it is used only
                     ' under the cost flag.

@@ -842,7 +842,7 @@ Public Class clsRALMEVO_BT4ICU
 
 
             '履歴管理の設定が0の場合、選択した科歴で判定
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eHIST_LOG) = CStr(0) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00168) = CStr(0) Then
                 '選択した科歴の開始終了で有効期間を算出
                 Using oDb As New clsDB(clsSysMst.ctlConfigData, False)
                     With oDb

@@ -109,7 +109,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 ' This default applies only to a non-death
                                                 ' discharge. In the death branch an empty reason is
                                                 ' replaced by the death reason instead.
-                                                _Ch_NEW.END_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.defaultDischarge)
+                                                _Ch_NEW.END_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00134)
                                             End If
 
                                         End If
@@ -235,7 +235,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         _Ch_NEW.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)
 
                                         'パイロット病院の設定が2以外の場合には、下記処理を実行
-                                        If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.pilotHsp) <> CStr(2) Then
+                                        If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00186) <> CStr(2) Then
                                             pDb.setSQL(" UPDATE LORRIRIA_CH" & _
                                                        " SET  REG_STATUS_CD   = @REG_STATUS_CD" & _
                                                        ",LASTUPDUSER_CD  = @LASTUPDUSER_CD" & _
@@ -345,7 +345,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         ' getHspDays work them out inside the open
                                         ' transaction, after the stay update has been queued.
                                         ' Any other value leaves HSP_DAYS unset.
-                                        Dim param_HspDays_Pattern4 As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.HspDays)
+                                        Dim param_HspDays_Pattern4 As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00126)
                                         If param_HspDays_Pattern4 = "0" Then
                                             _Hsp_NEW.HSP_DAYS = getDiffHspDays(_Hsp.HSP_DT, cliOneCsvData.OUT_HSP_DT, _Ch_NEW.OUT_HSP_FLG = CStr(-1)).ToString
                                         ElseIf param_HspDays_Pattern4 = "1" Then

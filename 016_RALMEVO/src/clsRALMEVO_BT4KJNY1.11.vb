@@ -203,7 +203,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' ends on the transfer date. With "1" it ends the day before, so a
                         ' transfer on day D closes the channel on D-1. Any other value leaves
                         ' END_DT unset here.
-                        Dim strDischargeDt As String = ctlEnvData.getEnv(Enum_ENV.DISCHARGE_DT)
+                        Dim strDischargeDt As String = ctlEnvData.getEnv(Enum_ENV.ENV_00148)
                         If (strDischargeDt = "0") Then
                             cliCh.END_DT = cliOneCsvData.HSP_DT
                         ElseIf (strDischargeDt = "1") Then
@@ -221,7 +221,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' The end time is copied only when automatic times are on and the channel
                         ' ends on the transfer date itself ("0"). With the day-before rule the
                         ' transfer time would not belong to the end date.
-                        If (ctlEnvData.getEnv(Enum_ENV.AUTO_REGIST_HSP_TIME) = "1") AndAlso ctlEnvData.getEnv(Enum_ENV.DISCHARGE_DT) = "0" Then
+                        If (ctlEnvData.getEnv(Enum_ENV.ENV_00124) = "1") AndAlso ctlEnvData.getEnv(Enum_ENV.ENV_00148) = "0" Then
                             cliCh.END_TIME = cliOneCsvData.HSP_TIME
                         End If
 
@@ -298,7 +298,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         End If
 
                         'パス情報の環境設定により移動元CHの登録状況を設定する
-                        If ctlEnvData.getEnv(Enum_ENV.PATH_INFO) = "2" Then
+                        If ctlEnvData.getEnv(Enum_ENV.ENV_00186) = "2" Then
                             ' With PATH_INFO "2" the closed channel is marked with the discharge
                             ' status. With any other value it keeps the admission status.
                             cliCh.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)
@@ -430,7 +430,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                         cliCh.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusHsp)
                         cliCh.START_DT = cliOneCsvData.HSP_DT
-                        If (ctlEnvData.getEnv(Enum_ENV.AUTO_REGIST_HSP_TIME) = "1") AndAlso ctlEnvData.getEnv(Enum_ENV.DISCHARGE_DT) = "0" Then
+                        If (ctlEnvData.getEnv(Enum_ENV.ENV_00124) = "1") AndAlso ctlEnvData.getEnv(Enum_ENV.ENV_00148) = "0" Then
                             cliCh.START_TIME = cliOneCsvData.HSP_TIME
                         End If
 

@@ -55,7 +55,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' move date from the CSV row, so the old and new wards share that day. With b,
                     ' it is the day before, so only the new ward counts the move day. Any other
                     ' value sets no end date here.
-                    Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.OtherSystemLinkStartDate29)
+                    Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00029)
                         Case ENV00027.a
                             cliLorriria_Ward_Upd.WARD_END_DT = cliOneCsvData.HSP_DT
                         Case ENV00027.b

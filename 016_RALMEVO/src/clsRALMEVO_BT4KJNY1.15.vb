@@ -269,8 +269,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             ' If a setting is missing or not numeric, TryParse leaves the value at 0. That sends
             ' the lookup to the fallback below.
-            Integer.TryParse(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ByorekiNoIndexStartNo), iStartPos)
-            Integer.TryParse(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ByorekiNoIndexLength), iLength)
+            Integer.TryParse(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00132), iStartPos)
+            Integer.TryParse(TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00133), iLength)
 
             ' Falls back to the byoreki number passed in when the patient number is empty or
             ' either setting is zero or negative.

@@ -219,7 +219,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                                 ' Only "0" and "1" are handled; with any other setting
                                 ' WARD_START_DT is not assigned here before the comparison below.
-                                Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ActiveDateStart)
+                                Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00029)
                                     'システム日付が営業日付
                                     Case cStart
                                         cliWard_INS.WARD_START_DT = CType(arrWard.Item(0), datWard).WARD_END_DT.ToString                 '病棟開始日(退院日)

@@ -179,7 +179,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 If CH.HSP_FLG = -1 Then
 
                     '外部入力は医科システムと介護では項目名が異なる
-                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SystemKind)
+                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173)
                         ' System kind "2" takes the readmission fields from the
                         ' admission-department row, while kind "1" takes them from the
                         ' main-department row further below. Each run takes exactly one of these
@@ -282,7 +282,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     cliHsp.DOCTOR_CD = CH.DOCTOR_CD
 
                     '外部入力は医科システムと介護では項目名が異なる
-                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SystemKind)
+                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173)
                         Case "1"
                             cliHsp.READMISSION_FLG = CH.READMISSION_FLG
                             If cliHsp.READMISSION_FLG = CStr(-1) Then

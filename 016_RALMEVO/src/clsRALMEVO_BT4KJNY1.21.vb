@@ -248,7 +248,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
             ' runs when records are tracked per department and record scanning is set to not in
             ' use, and only when both the in-hospital and discharged codes are configured.
             If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.Record)) = Enum_LendUnit.ThisHspThisDept AndAlso _
-                clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Scan) = CStr(clsConst.Enum_SCAN.NOT_USE) Then
+                clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00195) = CStr(clsConst.Enum_SCAN.NOT_USE) Then
                 If Not String.IsNullOrEmpty(dicInPatientMngStatus(Enum_Lenditem.Record)) _
                     AndAlso Not String.IsNullOrEmpty(dicOutPatientMngStatus(Enum_Lenditem.Record)) Then
                     '退院が確定していない時の更新処理
@@ -327,7 +327,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
             ' test is "not USE" instead of "equals NOT_USE", and there is no check that the two
             ' codes are configured.
             If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.Summary)) = Enum_LendUnit.ThisHspThisDept AndAlso _
-                clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SummaryScan) <> CStr(clsConst.Enum_SCAN.USE) Then
+                clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00196) <> CStr(clsConst.Enum_SCAN.USE) Then
                 If String.IsNullOrEmpty(outHspDt) Then
                     '退院が確定していない時の更新処理
                     pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _

@@ -101,7 +101,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                     ' This default must match the one used for the stay
                                                     ' row below, so that the course and the stay record
                                                     ' the same admission channel.
-                                                    cliCh_WKDB.START_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RegChannelKbn_TAIINJUTU)
+                                                    cliCh_WKDB.START_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00135)
                                                 Else
                                                     cliCh_WKDB.START_CNL_CD = cliOneCsvData.HSP_CNL_CD
                                                 End If
@@ -267,7 +267,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                                             '入力データが入院の場合
                                             If String.IsNullOrEmpty(cliOneCsvData.HSP_CNL_CD) Then
-                                                cliHsp_WKDB.HSP_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.RegChannelKbn_TAIINJUTU)
+                                                cliHsp_WKDB.HSP_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00135)
                                             Else
                                                 cliHsp_WKDB.HSP_CNL_CD = cliOneCsvData.HSP_CNL_CD
                                             End If

@@ -66,7 +66,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                         ' An empty cancel code falls back to the
                                                         ' defaultValDischargeFromHsp setting. The outcome
                                                         ' code is copied as received, even when empty.
-                                                        .END_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.defaultValDischargeFromHsp)
+                                                        .END_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00134)
                                                     Else
                                                         .END_CNL_CD = cliOneCsvData.OUT_HSP_CNL_CD
                                                     End If
@@ -136,7 +136,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                         If String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_CNL_CD) Then
                                                             ' Only the cancel code gets the default here; an
                                                             ' empty outcome code stays empty.
-                                                            .END_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.defaultValDischargeFromHsp)
+                                                            .END_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00134)
                                                         End If
                                                         'DPCは死亡は入れるが、それ以外はデフォルト値を追加
                                                         '2014.01.10. OFFもデフォルト値を入れる
@@ -265,7 +265,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 ' keeps hospital status.
                                                 Case "0"
                                                     'start 2016.09.01 DPC不具合対応
-                                                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.STATUS_SHOW_DPC) = CStr(optREG_STATUS_SHOW_DPC.SHOW_DISCCHARGE) Then
+                                                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00186) = CStr(optREG_STATUS_SHOW_DPC.SHOW_DISCCHARGE) Then
                                                         'end 2016.09.01 DPC不具合対応
                                                         .REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)
                                                     Else
@@ -276,7 +276,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                                                     '2016.09.01 DPC不具合対応
                                                     '既存のCHで’1’退院済のCHがあったら2に更新する
-                                                    If Not clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.STATUS_SHOW_DPC) = CStr(optREG_STATUS_SHOW_DPC.SHOW_DISCCHARGE) Then
+                                                    If Not clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00186) = CStr(optREG_STATUS_SHOW_DPC.SHOW_DISCCHARGE) Then
                                                         ' This runs only in the "1" branch and only when
                                                         ' STATUS_SHOW_DPC is not SHOW_DISCCHARGE. Every
                                                         ' other change of the same stay that is still in
@@ -451,7 +451,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                     .OUT_HSP_CNL_CD = _LORRIRIA_CH_UPD.END_CNL_CD
                                                     .OUT_HSP_OUTCOME_CD = _LORRIRIA_CH_UPD.END_OUTCOME_CD
                                                     '2013/01/08 主科退院　２重計算の為修正
-                                                    Dim wBaseMode As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.baseMode)
+                                                    Dim wBaseMode As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00126)
                                                     ' HSP_DAYS depends on baseMode. Pattern 1 counts
                                                     ' from the admission date to the discharge date.
                                                     ' Pattern 2 asks getHspDays, which runs after the

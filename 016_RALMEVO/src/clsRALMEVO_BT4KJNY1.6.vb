@@ -126,7 +126,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 If String.IsNullOrEmpty(cliOneCsvData.HSP_CNL_CD) Then
                                                     ' A blank admission channel takes the configured
                                                     ' default. A given channel is kept as sent.
-                                                    cliLORRIRIA_CH_After.START_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.hspChannelDefault)
+                                                    cliLORRIRIA_CH_After.START_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00135)
                                                 Else
                                                     ' An input channel is kept even when it differs from
                                                     ' the configured default.
@@ -228,7 +228,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                     '通常の退院である
                                                     If String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_CNL_CD) Then
                                                         '設定されていない場合は環境設定値を設定
-                                                        cliLORRIRIA_CH_After.END_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.hspChannelDefaultDisccharge)
+                                                        cliLORRIRIA_CH_After.END_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00134)
                                                     End If
                                                 End If
 
@@ -327,7 +327,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             Case "0"
                                                 '   転科の場合
                                                 ' 　  　サーバー設定値で申込にするか、退院にするか設定する
-                                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.serverState) = CStr(2) Then
+                                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00186) = CStr(2) Then
                                                     cliLORRIRIA_CH_After.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)
                                                 Else
                                                     cliLORRIRIA_CH_After.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusHsp)
@@ -344,7 +344,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 ' current chart is excluded by CH_NO and gets its
                                                 ' status through its own insert. Rows in any other
                                                 ' status are left as they are.
-                                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.serverState) <> CStr(2) Then
+                                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00186) <> CStr(2) Then
                                                     '他で退院として申込している場合は処理を行わない
                                                     pDb.setSQL(" UPDATE LORRIRIA_CH SET  REG_STATUS_CD   = @REG_STATUS_CD," & _
                                                                "LASTUPDUSER_CD  = @LASTUPDUSER_CD," & _
@@ -574,7 +574,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 ' date to this discharge date. 1 reads them back
                                                 ' from the database through getHspDays. Any other
                                                 ' value leaves HSP_DAYS unset.
-                                                Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.holdDeptHsp)
+                                                Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00126)
                                                     Case 0
 
                                                         ' Chart 1 uses the admission date set above for a

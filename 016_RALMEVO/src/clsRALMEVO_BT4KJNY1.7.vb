@@ -102,7 +102,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' The RALMEVO_DATE_DEF setting decides the expected HSP_DT. With START2END_one, a
                     ' history ending on day D expects day D+1. If the setting matches neither
                     ' case, or END_DT does not parse, tmpdt_CHEND stays Date.MinValue.
-                    Dim tmpidx As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.RALMEVO_DATE_DEF)
+                    Dim tmpidx As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00187)
                     Dim tmpdt_CHEND As Date
                     Select Case tmpidx
                         Case RALMEVO010F030.Enum_RALMEVO_DATE_DEF.START2END

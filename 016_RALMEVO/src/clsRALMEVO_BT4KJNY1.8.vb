@@ -119,7 +119,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 cliTmpCH.HSP_HISTORY_NO = (CInt(cliLORRIRIA_HSP.HSP_HISTORY_NO) + 1).ToString
                                 cliTmpCH.CH_NO = "1"
                                 If String.IsNullOrEmpty(cliOneCsvData.HSP_CNL_CD) Then
-                                    cliTmpCH.START_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.KEIRO) '外来
+                                    cliTmpCH.START_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00135) '外来
                                 Else
                                     cliTmpCH.START_CNL_CD = cliOneCsvData.HSP_CNL_CD
                                 End If
@@ -197,7 +197,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     If String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_CNL_CD) Then
                                         ' For a discharge that is not a death with no route given,
                                         ' the route comes from the environment setting.
-                                        cliTmpCH.END_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.CHANGE_HOLD_DEPT)  '環境マスタ
+                                        cliTmpCH.END_CNL_CD = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00134)  '環境マスタ
                                     End If
                                 End If
 
@@ -259,7 +259,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' With the registration-status setting at "2", a course that stays
                                 ' in hospital is still given the discharge-reserved status.
                                 ' Otherwise it gets the in-hospital status.
-                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.REG_STATUS_CD) = CStr(2) Then
+                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00186) = CStr(2) Then
                                     cliTmpCH.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)  '退院予約
 
                                 Else
@@ -270,7 +270,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             Case "1"   '退院
 
                                 cliTmpCH.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)  '退院予約
-                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.REG_STATUS_CD) <> CStr(2) Then
+                                If TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00186) <> CStr(2) Then
                                     ' For a discharge, other courses of the same stay still in the
                                     ' in-hospital status are moved to the discharge-reserved
                                     ' status. The CH_NO filter keeps the course being imported out
@@ -441,7 +441,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' chooses between counting from the admission date and summing per
                                 ' course through getHspDays. Any other setting value leaves
                                 ' HSP_DAYS unset.
-                                Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.GET_HSP_DAYS)
+                                Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00126)
                                     Case CStr(Enum_getHspDays.byHsp)
 
                                         If cliTmpCH.CH_NO = "1" Then

@@ -195,7 +195,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Ch_New.HSP_FLG = CStr(-1)
                         If String.IsNullOrEmpty(cliOneCsvData.HSP_CNL_CD) Then
                             'システムマスタ.入院経路 = データ上の経路区分
-                            Ch_New.START_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_CNL_CD)
+                            Ch_New.START_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00135)
                         Else
                             'データ上の経路区分
                             Ch_New.START_CNL_CD = cliOneCsvData.HSP_CNL_CD
@@ -320,7 +320,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Hsp_New.HSP_HISTORY_NO = (CType(cliHsp_DB.HSP_HISTORY_NO, Integer) + 1).ToString()
                         If String.IsNullOrEmpty(cliOneCsvData.HSP_CNL_CD) Then
                             'システムマスタ.入院経路 = データ上の経路区分
-                            Hsp_New.HSP_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_CNL_CD)
+                            Hsp_New.HSP_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00135)
                         Else
                             Hsp_New.HSP_CNL_CD = cliOneCsvData.HSP_CNL_CD
                         End If

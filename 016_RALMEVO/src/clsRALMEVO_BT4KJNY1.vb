@@ -262,7 +262,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                         ' A blank channel on a non-death discharge takes the
                                                         ' environment default. A supplied channel is kept as
                                                         ' imported.
-                                                        cliCh_New.END_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.defaultDischarge)
+                                                        cliCh_New.END_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00134)
                                                     End If
                                                 End If
                                             Case Else
@@ -330,7 +330,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 ' With searchPtStatusRange set to 2, even a
                                                 ' department left by transfer is marked discharged.
                                                 ' Otherwise it keeps the in-hospital status.
-                                                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.searchPtStatusRange) = 2 Then
+                                                If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00186) = 2 Then
                                                     '2)全ユーザの制御用_入院ステータスを参照する
                                                     cliCh_New.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)
                                                 Else
@@ -345,7 +345,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 ' stay from staying in-hospital.
                                                 cliCh_New.REG_STATUS_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.regStatusDisccharge)
                                                 '全ユーザの制御用_入院ステータスを参照しない場合
-                                                If Not clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.searchPtStatusRange) = 2 Then
+                                                If Not clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00186) = 2 Then
                                                     '同一患者ID、入院歴のステータス更新 2014/08/07
                                                     'Imp、同一入院歴時　更新する
                                                     pDb.setSQL(" UPDATE LORRIRIA_CH" _
@@ -446,7 +446,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             Case "0" '転科
                                             Case "1" '退院
                                                 '入院期間日数
-                                                Dim calcHspDayFlg As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.calcHspDay)
+                                                Dim calcHspDayFlg As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00126)
                                                 Select Case calcHspDayFlg
                                                     ' The calcHspDay setting picks the stay length. 0 is
                                                     ' the admission date to the discharge date, and 1 is

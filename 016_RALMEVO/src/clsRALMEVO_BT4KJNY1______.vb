@@ -23,8 +23,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         Me.csvFileNames = csvFileNames
         ' Both settings are read once per instance. A change made to the environment later is not
         ' seen by an instance that already exists.
-        Me.envRenMode = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CoopRenMode)
-        Me.envRepetition = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.CoopRepetition)
+        Me.envRenMode = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00137)
+        Me.envRepetition = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00138)
     End Sub
 
     '=========================================================================
@@ -201,7 +201,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                     ' A blank linkage code falls back to the system
                                                     ' default. The HSP row below uses the same rule, so
                                                     ' the two rows agree.
-                                                    newCh.START_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SysSysDefCnlCd)
+                                                    newCh.START_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00135)
                                                 Else
                                                     newCh.START_CNL_CD = cliOneCsvData.HSP_CNL_CD
                                                 End If
@@ -340,7 +340,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 newHsp.HSP_HISTORY_NO = (CInt(LastHsp.HSP_HISTORY_NO) + 1).ToString
                                                 '入院時連携納品先コードチェック
                                                 If String.IsNullOrEmpty(cliOneCsvData.HSP_CNL_CD) = True Then
-                                                    newHsp.HSP_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SysSysDefCnlCd)
+                                                    newHsp.HSP_CNL_CD = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00135)
                                                 Else
                                                     newHsp.HSP_CNL_CD = cliOneCsvData.HSP_CNL_CD
                                                 End If

@@ -2180,7 +2180,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 If cliCh_DB.HSP_FLG = CStr(clsDB.CST_FLG_ON) Then
 
                     '環境設定による初期項目
-                    If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_READMISS_SYNCRO) = "2" Then
+                    If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173) = "2" Then
 
                         '再入院チェックフラグ+前回の入院年月日
                         If String.IsNullOrEmpty(cliOneCsvData.READMISSION_FLG) Then
@@ -2317,7 +2317,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 If cliCh_DB.MAIN_DPM_FLG = CStr(clsDB.CST_FLG_ON) Then
 
                     '環境設定による
-                    If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.HSP_READMISS_SYNCRO) = "1" Then
+                    If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173) = "1" Then
 
                         '再入院チェックフラグ+前回の入院年月日
                         If String.IsNullOrEmpty(cliOneCsvData.READMISSION_FLG) Then
@@ -2751,8 +2751,8 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 Else
                     '未登録(9999/99/99)・常に上書き・登録済データが未設定の場合に更新
                     If cliOneCsvData.RECORD_RECEIPT_DT = "9999/99/99" OrElse
-                        clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LENDITM_ENV_REC) = "1" OrElse
-                        (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LENDITM_ENV_REC) = "0" AndAlso
+                        clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00181) = "1" OrElse
+                        (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00181) = "0" AndAlso
                         lendItm_DB.RECORD_RECEIPT_DT = Nothing) Then
                         ' The receipt date is written in three cases: the file says 9999/99/99, so
                         ' the SQL clears it; LENDITM_ENV_REC is "1"; or it is "0" and the stored
@@ -2870,8 +2870,8 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 Else
                     '未登録(9999/99/99)・常に上書き・登録済データが未設定の場合に更新
                     If cliOneCsvData.SUMMARY_RECEIPT_DT = "9999/99/99" OrElse
-                        clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LENDITM_ENV_SUM) = "1" OrElse
-                        (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LENDITM_ENV_SUM) = "0" AndAlso
+                        clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00182) = "1" OrElse
+                        (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00182) = "0" AndAlso
                         lendItm_DB.SUMMARY_RECEIPT_DT = Nothing) Then
                         ' Same rule as the record receipt date, controlled by LENDITM_ENV_SUM.
                         clsLendItm.SUMMARY_RECEIPT_DT = cliOneCsvData.SUMMARY_RECEIPT_DT
@@ -2906,8 +2906,8 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 Else
                     '未登録(9999/99/99)・常に上書き・登録済データが未設定の場合に更新
                     If cliOneCsvData.SUMMARY_APPROVAL_DT = "9999/99/99" OrElse
-                        clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LENDITM_ENV_APP) = "1" OrElse
-                        (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LENDITM_ENV_APP) = "0" AndAlso
+                        clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00183) = "1" OrElse
+                        (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00183) = "0" AndAlso
                         lendItm_DB.SUMMARY_APPROVAL_DT = Nothing) Then
                         ' Same rule again, controlled by LENDITM_ENV_APP.
                         clsLendItm.SUMMARY_APPROVAL_DT = cliOneCsvData.SUMMARY_APPROVAL_DT

@@ -238,7 +238,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                             ' "0" keeps the new serial and adds a row. "1" reuses the first
                             ' match's serial so that row is overwritten. "2" rejects the record
                             ' with E0037. Any other value behaves like "0".
-                            strENV = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.env35)
+                            strENV = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00035)
                             If strENV = CStr(0) Then
 
                             ElseIf strENV = CStr(1) Then
@@ -414,7 +414,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     If tblLORRIRIA_HSP.Rows.Count > 0 Then
                         ' env78 selects the third argument to getDiffDay for admission date to
                         ' operation date. Other values keep the default.
-                        strPRE_OPE_DAYS_DEF = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.env78)
+                        strPRE_OPE_DAYS_DEF = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00078)
                         If strPRE_OPE_DAYS_DEF = CStr(0) Then
                             cliLORRIRIA_OPE.PRE_OPE_DAYS = getDiffDay(tblLORRIRIA_HSP.Rows(0)("HSP_DT").ToString, cliOneCsvData.OPE_DT, 0).ToString
                         ElseIf strPRE_OPE_DAYS_DEF = CStr(1) Then
@@ -432,7 +432,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
                         ' env79 selects the third argument to getDiffDay for the end date to
                         ' discharge date span, in the same way as env78.
-                        strAFTER_OPE_DAYS_DEF = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.env79)
+                        strAFTER_OPE_DAYS_DEF = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00079)
 
                         If strAFTER_OPE_DAYS_DEF = CStr(0) Then
                             cliLORRIRIA_OPE.AFTER_OPE_DAYS = getDiffDay(strOUT_HSP_DT, tblLORRIRIA_HSP.Rows(0)("OUT_HSP_DT").ToString, 0).ToString

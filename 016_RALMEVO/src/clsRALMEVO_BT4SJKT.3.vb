@@ -149,7 +149,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         If sqlParams_TEST.Count > 0 Then
 
                             ''( 上書き方法 ) '1: 　選択対象 DB項目名:SELECT_USER_DIV
-                            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.OverwritingMethod_TEST)
+                            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00152)
                                 ' Setting 0 keeps the serial numbered above, so the duplicate is
                                 ' stored as a new record. A setting value other than 0, 1 or 2
                                 ' matches no branch and behaves the same way.
@@ -425,7 +425,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         If sqlParams_CARE.Count > 0 Then
 
                             ''( 上書き方法 ) '1: 　選択対象 DB項目名:SELECT_USER_DIV
-                            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.OverwritingMethod_CARE)
+                            Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00153)
                                 ' Same overwrite choices as for tests: 0 or an unknown value keeps
                                 ' the new serial, 1 reuses the first duplicate's serial, and 2
                                 ' rejects the row.

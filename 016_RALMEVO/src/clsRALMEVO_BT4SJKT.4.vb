@@ -131,11 +131,11 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         If cliOneCsvData.INFO_DIV = "S" Then
                             chkOn = True
                         End If
-                        If cliOneCsvData.INFO_DIV = "K" AndAlso clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SKTmode) <> CStr(2) Then
+                        If cliOneCsvData.INFO_DIV = "K" AndAlso clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00197) <> CStr(2) Then
                             'SKTマスタが検索しない場合
                             chkOn = True
                         End If
-                        If cliOneCsvData.INFO_DIV = "T" AndAlso clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.TKmode) <> CStr(2) Then
+                        If cliOneCsvData.INFO_DIV = "T" AndAlso clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00198) <> CStr(2) Then
                             '手術マスタが検索しない場合
                             chkOn = True
                         End If

@@ -35,7 +35,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             ' The parameter picks the range checked. 0 checks against the ward move row in LORRIRIA_CH
             ' for chNo, and 1 checks against the whole admission in LORRIRIA_HSP. Any other value skips
             ' both queries, leaves both bounds empty, and the check passes.
-            envVal = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PARAM_BT_OPE_CHK_DT_RNG_AREA)
+            envVal = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00165)
 
             ' envVal is a String compared with Integer cases, so VB converts it to a number first.
             ' "0" and "1" match, and non-numeric text raises InvalidCastException instead of
@@ -199,7 +199,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             End If
 
             Dim envVal As String
-            envVal = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PARAM_BT_TEST_CHK_DT_RNG_AREA)
+            envVal = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00165)
 
             Select Case envVal
                 Case 0
@@ -352,7 +352,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             End If
 
             Dim envVal As String
-            envVal = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.PARAM_BT_CARE_CHK_DT_RNG_AREA)
+            envVal = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00165)
 
             Select Case envVal
                 Case 0

@@ -136,7 +136,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 End Using
             End If
             '重複チェックを行う？
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO015_FileImport_Dupulicate_Check_Flg_OPE) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00154) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) Then
 
                 Dim cliLORRIRIA_OPE_LIST As ArrayList = Nothing
 
@@ -181,7 +181,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             '【手術】に手術通番の設定
             '手術整列フラグ（1：医学管理システムにてソートを行う）
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO016_FileImport_Sort_OPE_Flg) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) OrElse clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO016_FileImport_Sort_OPE_Flg) = CStr(Enum_Env_TrueFalse.eEnv_TuneSort) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00157) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) OrElse clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00157) = CStr(Enum_Env_TrueFalse.eEnv_TuneSort) Then
                 'SORT処理
                 sortOpe(pDb, False, cliLORRIRIA_OPE.PATIENT_NO, cliLORRIRIA_OPE.HSP_HISTORY_NO, cliLORRIRIA_OPE.CH_NO)
             End If
@@ -275,7 +275,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             End If
 
             '重複チェックを行う？
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO015_FileImport_Dupulicate_Check_Flg_TEST) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00155) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) Then
 
                 Dim cliLORRIRIA_TEST_LIST As ArrayList = Nothing
 
@@ -307,7 +307,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             '【検査】に検査通番の設定
             '検査整列フラグ（1：医学管理システムにてソートを行う）
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO016_FileImport_Sort_TEST_Flg) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) OrElse clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO016_FileImport_Sort_TEST_Flg) = CStr(Enum_Env_TrueFalse.eEnv_TuneSort) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00158) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) OrElse clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00158) = CStr(Enum_Env_TrueFalse.eEnv_TuneSort) Then
                 'SORT処理
                 sortTest(pDb, False, cliLORRIRIA_TEST.PATIENT_NO, cliLORRIRIA_TEST.HSP_HISTORY_NO, cliLORRIRIA_TEST.CH_NO)
             End If
@@ -387,7 +387,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             End If
             '重複チェックを行う？
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO015_FileImport_Dupulicate_Check_Flg_CARE) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00156) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) Then
 
                 Dim cliLORRIRIA_CARE_LIST As ArrayList = Nothing
 
@@ -419,7 +419,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             '【治療】に治療通番の設定
             '治療処置整列フラグ（1：医学管理システムにてソートを行う）
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO016_FileImport_Sort_CARE_Flg) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) OrElse clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eRALMEVO016_FileImport_Sort_CARE_Flg) = CStr(Enum_Env_TrueFalse.eEnv_TuneSort) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00159) = CStr(Enum_Env_TrueFalse.eEnv_TRUE) OrElse clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00159) = CStr(Enum_Env_TrueFalse.eEnv_TuneSort) Then
                 'SORT処理
                 sortCare(pDb, False, cliLORRIRIA_CARE.PATIENT_NO, cliLORRIRIA_CARE.HSP_HISTORY_NO, cliLORRIRIA_CARE.CH_NO)
 

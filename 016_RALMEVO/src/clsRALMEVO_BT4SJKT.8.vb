@@ -610,7 +610,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             ' Setting 1 orders by surgery date first, then display order. Setting 2 orders by
             ' display order first, then date. OPE_SERIAL_NO is the last sort key, so surgeries
             ' tied on every other key keep their prior relative order.
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Enum_ENV_CONVERSION_OPE_SERIAL) = CStr(1) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00162) = CStr(1) Then
                 ' The LEFT JOIN keeps surgeries whose OPE_DIV has no MTM_OPE_DIV row. They are
                 ' then renumbered too, instead of being left at their shifted serial.
                 pDb.setSQL(" SELECT " _
@@ -624,7 +624,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                            & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                            & " AND CH_NO           = @CH_NO" _
                            & " ORDER BY OPE_DT,DSPORDER,OPE_DIV,OPE_SERIAL_NO", False)
-            ElseIf clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.Enum_ENV_CONVERSION_OPE_SERIAL) = CStr(2) Then
+            ElseIf clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00162) = CStr(2) Then
                 'DSPORDERの順で取得
                 pDb.setSQL(" SELECT " _
                            & " OPE_SERIAL_NO" _

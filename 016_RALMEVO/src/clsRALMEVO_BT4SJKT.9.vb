@@ -50,7 +50,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             pDB.execNonQuery(tran)
 
             '1:「記録日時」、2:「実施区分」の順
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.KBN_SORT_KENSA) = CStr(1) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00163) = CStr(1) Then
                 ' The trailing TEST_SERIAL_NO breaks ties, so records with equal sort keys keep
                 ' their previous relative order. LEFT JOIN keeps records whose TEST_DIV has no
                 ' master row. Their DSPORDER is NULL, which SQL Server sorts before all other
@@ -65,7 +65,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                            " AND CH_NO           = @CH_NO" & _
                            " ORDER BY TEST_DT,DSPORDER,TEST_DIV,TEST_SERIAL_NO", False)
 
-            ElseIf clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.KBN_SORT_KENSA) = CStr(2) Then
+            ElseIf clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00163) = CStr(2) Then
                 ' This order has the same tie-break and NULL handling as the one above, but
                 ' display order and division come before the record time.
                 pDB.setSQL(" SELECT " & _
@@ -166,7 +166,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             pDB.execNonQuery(tran)
 
             '1:「記録日時」、2:「実施区分」の順
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.KBN_SORT_TR_SHR) = CStr(1) Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00164) = CStr(1) Then
                 ' The trailing CARE_SERIAL_NO keeps the prior relative order when all other keys
                 ' tie. Care records with no MTM_CARE_DIV row are still selected, and their NULL
                 ' DSPORDER sorts first.
@@ -180,7 +180,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                            " AND CH_NO           = @CH_NO" & _
                            " ORDER BY CARE_DT,DSPORDER,CARE_DIV,CARE_SERIAL_NO", False)
 
-            ElseIf clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.KBN_SORT_TR_SHR) = CStr(2) Then
+            ElseIf clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00164) = CStr(2) Then
                 ' This order puts display order and division first and the care time after them,
                 ' with the same tie-break.
                 pDB.setSQL(" SELECT " & _
