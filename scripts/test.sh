@@ -1,10 +1,11 @@
 #!/bin/bash
-# Builds every part in BT4.slnx and runs the tests under Mono and Xvfb.
-# The database stand-in is started first when its script is there (scripts/db.sh).
+# Builds every part in BT4.slnx and runs the tests under Mono and Xvfb, with the SQL Server stand-in up
+# (stubs/SqlServer/start.sh) on a fresh database (db/create.sh).
 set -e
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
-[ -f scripts/db.sh ] && bash scripts/db.sh start
-[ -f stubs/Native/build.sh ] && bash stubs/Native/build.sh
+bash stubs/SqlServer/start.sh
+bash db/create.sh
+[ -f stubs/Native/Makefile ] && make -s -C stubs/Native
 dotnet build BT4.slnx -v q -nologo
 xvfb-run -a dotnet test BT4.slnx --no-build -nologo

@@ -1,0 +1,14 @@
+-- XTM_FUNCTION: menu functions: 009_BT4MENU sqlBT4MenuMenu.selMenu, TELREMEX sqlXTM_FUNCTION (PRD_NO_TRUE), 006_ZALROREN inserts (FNC 86, 102).
+CREATE TABLE [dbo].[XTM_FUNCTION](
+	[FNC_NO] [int] NOT NULL,
+	[FNC_CD] [nvarchar](30) NOT NULL,
+	[FNC_NM] [nvarchar](60) NULL,
+	[PRD_NO] [int] NOT NULL,
+	[PRD_NO_TRUE] [int] NULL,
+	[ICON_ID] [int] NULL,
+	[DLL_CD] [nvarchar](30) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate()),
+	CONSTRAINT [PK_XTM_FUNCTION] PRIMARY KEY CLUSTERED ([FNC_NO] ASC)
+) ON [PRIMARY]
