@@ -165,24 +165,24 @@ Public Class XSY020F010
             '画面イメージ初期化 START
             '-------------------------------------------------------------------------------------------------------
             With Me.cliBmp
-                Me.btn029XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Folder)
+                Me.btn029XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.OpenFolder)
 
                 'チェック用イメージ
-                Me.pct004XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.CHECK_Trance)
-                Me.pct020XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.CHECK_Trance)
-                Me.pct031XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.CHECK_Trance)
-                Me.pct036XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.CHECK_Trance)
-                Me.pct022XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.CHECK_Trance)
-                Me.pct032XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.CHECK_Trance)
+                Me.pct004XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_DataBase)
+                Me.pct020XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_DataBase)
+                Me.pct031XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_DataBase)
+                Me.pct036XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_DataBase)
+                Me.pct022XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_DataBase)
+                Me.pct032XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_DataBase)
 
 
                 '個々のイメージリソース
-                Me.pct008XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.LOG)
-                Me.pct012XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Template)
+                Me.pct008XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_LogRelease)
+                Me.pct012XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Template)
 
                 'テンプレートイメージ
-                Me.pct023XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Template)
-                Me.pct033XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Template)
+                Me.pct023XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Template)
+                Me.pct033XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Template)
 
                 'コピー中
                 Me.pct016XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.COPY)
@@ -190,13 +190,13 @@ Public Class XSY020F010
                 Me.pct034XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.COPY)
 
                 '完了
-                Me.pct006XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Complete)
-                Me.pct014XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Complete)
-                Me.pct018XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Complete)
-                Me.pct026XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Complete)
-                Me.pct038XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.Complete)
+                Me.pct006XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Allow)
+                Me.pct014XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Allow)
+                Me.pct018XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Allow)
+                Me.pct026XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Allow)
+                Me.pct038XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_Allow)
 
-                Me.pct030XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.BACKUP)
+                Me.pct030XSY020F010.Image = .getBmp(clsBmp.Enum_BmpType.XSY020F010_FolderBig)
             End With
             '-------------------------------------------------------------------------------------------------------
             '画面イメージ初期化 END
@@ -1749,7 +1749,7 @@ Public Class XSY020F010
         Try
 
             Select Case ret
-                Case frmBase.Enum_FormReturn.RCV                       'データを受け取る
+                Case frmBase.Enum_FormReturn.OK                       'データを受け取る
                     Select Case de.Key
                         Case CST_XSY020F020                         'バックアップ設定データ
                             ' Replaces the whole settings object, including the server and client

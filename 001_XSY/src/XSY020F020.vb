@@ -18,7 +18,7 @@ Public Class XSY020F020
     ''' <summary>フォーム共通クラス</summary>
     Private pFrm As XSY020F010
     ''' <summary>戻り値</summary>
-    Private return_FLG As Enum_FormReturn = Enum_FormReturn.Cancel
+    Private return_FLG As Enum_FormReturn = Enum_FormReturn.CANSEL
     ''' <summary>共通描画クラス</summary>
     Private cliBmp As TELREMEX.clsBmp
     ''' <summary>共通処理クラス</summary>
@@ -51,8 +51,8 @@ Public Class XSY020F020
             cliBmp = New TELREMEX.clsBmp
 
             'ボタンにビットマップを設定する
-            btn006XSY020F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Folder)
-            btn012XSY020F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Folder)
+            btn006XSY020F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.OpenFolder)
+            btn012XSY020F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.OpenFolder)
 
 
         Catch ex As Exception

@@ -86,7 +86,7 @@ Public Class XSY030F020
             ' ソートクラスインスタンス化
             cliGridSort = New clsGridSort
 
-            btn005XSY030F020.Image = clsBmp.getBmp(clsBmp.Enum_BmpType.ENTER)
+            btn005XSY030F020.Image = clsBmp.getBmp(clsBmp.Enum_BmpType.Copy)
 
             '-----------------------------------------------------------------
             ' 製品No、Check、Labelのペアを順番に保持する いわば逆引き
@@ -205,7 +205,7 @@ Public Class XSY030F020
             ' 親画面が存在している場合に戻し処理でデータを連携する
             If Me.Owner IsNot Nothing AndAlso TypeOf Me.Owner Is frmBase Then
                 Dim frm As frmBase = CType(Me.Owner, frmBase)
-                frm.backForm(False, frmBase.Enum_FormReturn.ACTIVE_FORM, New DictionaryEntry(Me.Name, Nothing))
+                frm.backForm(False, frmBase.Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, Nothing))
             End If
 
         Catch ex As Exception

@@ -296,15 +296,15 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 
                     '有効／無効
                     .setParamDa("@FLG_ON", 0)
-                    .setValDa("@FLG_ON", Enum_CheckBox_Flg.CHECK_FLG_TRUE)
+                    .setValDa("@FLG_ON", Enum_CheckBox_Flg.CheckOn)
 
                     '検査コード-On
                     .setParamDa("@CHK_CD_ON", 0)
 
                     '検査コード-Off
                     .setParamDa("@CHK_CD_OFF", 0)
-                    .setValDa("@CHK_CD_ON", Enum_Chk.CHECK_TRUE)
-                    .setValDa("@CHK_CD_OFF", Enum_Chk.CHECK_FALSE)
+                    .setValDa("@CHK_CD_ON", Enum_Chk.ChkOn)
+                    .setValDa("@CHK_CD_OFF", Enum_Chk.ChkOff)
 
                     '検査名称-On
                     .setParamDa("@CHK_NM_ON", 5)
@@ -314,8 +314,8 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 
                     '名称設定
                     dt = getExist()
-                    .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(dt, Enum_Chk.CHECK_TRUE))
-                    .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(dt, Enum_Chk.CHECK_FALSE))
+                    .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(dt, Enum_Chk.ChkOn))
+                    .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(dt, Enum_Chk.ChkOff))
                     dt = Nothing
 
 
@@ -323,11 +323,11 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 
                     '検査フラグコード
                     .setParamDa("@FLG_CD_ON", 0)
-                    .setValDa("@FLG_CD_ON", Enum_CheckBox_Flg.CHECK_FLG_TRUE)
+                    .setValDa("@FLG_CD_ON", Enum_CheckBox_Flg.CheckOn)
 
                     '検査フラグ名称
                     .setParamDa("@FLG_NM_ON", 5)
-                    .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(getCheckBox, Enum_CheckBox_Flg.CHECK_FLG_TRUE))
+                    .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(getCheckBox, Enum_CheckBox_Flg.CheckOn))
 
 
                     If LendParam Then
@@ -338,18 +338,18 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                         .setParamDa("@LENDITEM_1", 5)
                         .setParamDa("@LENDITEM_2", 5)
                         .setParamDa("@LENDITEM_3", 5)
-                        .setValDa("@LENDITEM_M", Enum_LendItem.LendItem_M)
-                        .setValDa("@LENDITEM_S", Enum_LendItem.LendItem_S)
-                        .setValDa("@LENDITEM_1", Enum_LendItem.LendItem_1)
-                        .setValDa("@LENDITEM_2", Enum_LendItem.LendItem_2)
-                        .setValDa("@LENDITEM_3", Enum_LendItem.LendItem_3)
+                        .setValDa("@LENDITEM_M", Enum_LendItem.MedicalRecord)
+                        .setValDa("@LENDITEM_S", Enum_LendItem.Summary)
+                        .setValDa("@LENDITEM_1", Enum_LendItem.LendItem3)
+                        .setValDa("@LENDITEM_2", Enum_LendItem.LendItem4)
+                        .setValDa("@LENDITEM_3", Enum_LendItem.LendItem5)
 
                         .setParamDa("@LENDUNIT_VALB", 5)
                         .setParamDa("@LENDUNIT_VALH", 5)
                         .setParamDa("@LENDUNIT_VALC", 5)
-                        .setValDa("@LENDUNIT_VALB", Enum_LendUnit.LendUnit_valB)
-                        .setValDa("@LENDUNIT_VALH", Enum_LendUnit.LendUnit_valH)
-                        .setValDa("@LENDUNIT_VALC", Enum_LendUnit.LendUnit_valC)
+                        .setValDa("@LENDUNIT_VALB", Enum_LendUnit.Each_Patient)
+                        .setValDa("@LENDUNIT_VALH", Enum_LendUnit.Each_Hosp)
+                        .setValDa("@LENDUNIT_VALC", Enum_LendUnit.Each_Dept)
 
                         .setParamDa("@LENDUNIT_M", 5)
                         .setParamDa("@LENDUNIT_S", 5)
@@ -368,15 +368,15 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                         ' last row wins.
                         For Each dr As DataRow In clsMRPCOMMON.getLendItemAll.Rows
                             Dim LendItemCd As String = dr.Item("LENDITEM_CD").ToString
-                            If LendItemCd = CStr(Enum_LendItem.LendItem_M) Then
+                            If LendItemCd = CStr(Enum_LendItem.MedicalRecord) Then
                                 .setValDa("@LENDUNIT_M", dr.Item("UNIT_CD").ToString)
-                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem_S) Then
+                            ElseIf LendItemCd = CStr(Enum_LendItem.Summary) Then
                                 .setValDa("@LENDUNIT_S", dr.Item("UNIT_CD").ToString)
-                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem_1) Then
+                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem3) Then
                                 .setValDa("@LENDUNIT_1", dr.Item("UNIT_CD").ToString)
-                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem_2) Then
+                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem4) Then
                                 .setValDa("@LENDUNIT_2", dr.Item("UNIT_CD").ToString)
-                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem_3) Then
+                            ElseIf LendItemCd = CStr(Enum_LendItem.LendItem5) Then
                                 .setValDa("@LENDUNIT_3", dr.Item("UNIT_CD").ToString)
                             End If
                         Next

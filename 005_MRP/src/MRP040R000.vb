@@ -527,7 +527,7 @@ Public Class MRP040R000
                         .setParam("@LENDUNIT_M", clsDB.Enum_dbType.dbNVarChar)              ''貸出単位
                         ' The loan unit decides which LORRIRIA_LENDITM row supplies
                         ' RECORD_MNGSTATUS_CD. Any other unit leaves it NULL.
-                        .setVal("@LENDUNIT_M", clsMRPCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.RecordMngStatus))
+                        .setVal("@LENDUNIT_M", clsMRPCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.MedicalRecord))
                         .setParam("@LENDUNIT_VALB", clsDB.Enum_dbType.dbNVarChar)              ''単位値
                         .setParam("@LENDUNIT_VALH", clsDB.Enum_dbType.dbNVarChar)              ''単位値
                         .setParam("@LENDUNIT_VALC", clsDB.Enum_dbType.dbNVarChar)              ''単位値

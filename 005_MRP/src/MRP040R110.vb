@@ -841,7 +841,7 @@ Public Class MRP040R110
                         ' @FIXED_CD is used only by slot 1. @FLG_ON is shared by all four
                         ' subqueries.
                         .setParam("@FLG_ON", 0)
-                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.チェックあり)
+                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
                         .setParam("@FIXED_CD", 5)
                         .setVal("@FIXED_CD", 1)
 
@@ -917,7 +917,7 @@ Public Class MRP040R110
                                       " WHERE p.HOST_NM = @HOST_NM"
                                       )
                         .setParam("@FLG_ON", 0)
-                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.チェックあり)
+                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                     ' This is the same scheme as UPD_DISEASE5, using AFTER_HSP_DISEASE_FLG for
                     ' slots 9 to 12. Admissions with no such disease are left untouched.
@@ -989,7 +989,7 @@ Public Class MRP040R110
                                       " WHERE p.HOST_NM = @HOST_NM"
                                       )
                         .setParam("@FLG_ON", 0)
-                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.チェックあり)
+                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                     Case ENUM_SQLTYPE2.INS_OPE
                         '-----------------------------
@@ -1305,14 +1305,14 @@ Public Class MRP040R110
                         Return
                     Case ENUM_SQLTYPE2.UPD_ASST1
                         .setParam("@FLG_ON", 0)
-                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.チェックあり)
+                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                         ' The table from clsConst.getCheckBox is used only to look up the text for
                         ' the checked flag. The Finally disposes it even if the lookup throws.
                         Dim dt As DataTable = clsConst.getCheckBox()
                         Try
                             .setParam("@FLG_NM_ON", 5)
-                            .setVal("@FLG_NM_ON", clsMRPCOMMON.getDtItem(dt, clsConst.Enum_CheckBox_Flg.チェックあり))
+                            .setVal("@FLG_NM_ON", clsMRPCOMMON.getDtItem(dt, clsConst.Enum_CheckBox_Flg.CheckOn))
                         Finally
                             dt.Dispose()
                             dt = Nothing
@@ -1325,7 +1325,7 @@ Public Class MRP040R110
 
                     Case ENUM_SQLTYPE2.UPD_ASST2
                         .setParam("@FLG_ON", 0)
-                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.チェックあり)
+                        .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                         .setParam("@CONTENT", 5)
                         .setParam("@SERIAL_NO", 0)

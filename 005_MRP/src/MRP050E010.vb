@@ -1274,13 +1274,13 @@ Public Class MRP050E010
                     DtWk = clsConst.getExist()
                     ' The display texts for check on and off come from clsConst.getExist(). The
                     ' flag-on text comes from getCheckBox(). All sheets share these values.
-                    .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(DtWk, clsConst.Enum_Chk.Value1))
-                    .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(DtWk, clsConst.Enum_Chk.Value0))
+                    .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(DtWk, clsConst.Enum_Chk.ChkOn))
+                    .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(DtWk, clsConst.Enum_Chk.ChkOff))
 
                     .setParamDa("@FLG_CD_ON", clsMRPCOMMON.Enum_TP_DB.NUM)
                     .setValDa("@FLG_CD_ON", -1, False)
                     .setParamDa("@FLG_NM_ON", clsMRPCOMMON.Enum_TP_DB.STR)
-                    .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(clsConst.getCheckBox(), clsConst.Enum_CheckBox_Flg.Checked))
+                    .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(clsConst.getCheckBox(), clsConst.Enum_CheckBox_Flg.CheckOn))
 
 
                     Select Case itm

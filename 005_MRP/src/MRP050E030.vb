@@ -283,7 +283,7 @@ Public Class MRP050E030
                             ' one extra join. ITEM_TYPE 4 is written out as yyyy/mm/dd text. Any
                             ' other type is selected as stored.
                             Select Case row("ITEM_TYPE")
-                                Case Enum_Asst2Type.制御選択値
+                                Case Enum_Asst2Type.cmb_type
 
                                     ' Two title cells are added here because the SQL part adds two
                                     ' columns, CNT_NM and CNT_RNM.

@@ -283,7 +283,7 @@ Public Class MRP050R000
 							' The lending unit code sets how lending records are matched: 2 by
 							' patient, 1 by hospitalization, 0 by department stay. Any other
 							' value skips the lending status update.
-							Dim LiExist As String = clsMRPCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.Pat)
+							Dim LiExist As String = clsMRPCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.MedicalRecord)
 							If LiExist = CStr(2) Then
 								setSql(db, ENUM_SQLTYPE.UPD_REC_Pat)
 							ElseIf LiExist = CStr(1) Then

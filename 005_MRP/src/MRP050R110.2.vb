@@ -834,8 +834,8 @@ Partial Public Class MRP050R110
                 ' propagates.
                 Dim dtExist As DataTable = getExist()
                 Try
-                    .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(dtExist, Enum_Chk.CHK_ON))
-                    .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(dtExist, Enum_Chk.CHK_OFF))
+                    .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(dtExist, Enum_Chk.ChkOn))
+                    .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(dtExist, Enum_Chk.ChkOff))
                 Finally
                     dtExist.Dispose()
                     dtExist = Nothing
@@ -852,7 +852,7 @@ Partial Public Class MRP050R110
                 .setParamDa("@FLG_NM_ON", clsDB.Enum_dbType.dbNVarChar)
                 ' The ON label for FLG columns comes from the CHECKED entry of getCheckBox(). The
                 ' CHK labels come from getExist().
-                .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(getCheckBox(), Enum_CheckBox_Flg.CHECKED))
+                .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(getCheckBox(), Enum_CheckBox_Flg.CheckOn))
                 .setParamDa("@FLG_NM_OFF", clsDB.Enum_dbType.dbNVarChar)
                 ' The OFF label for flags is a single full-width space, not an empty string. An
                 ' off flag therefore prints as a blank-looking value, while an unmatched code, a

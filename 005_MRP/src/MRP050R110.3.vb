@@ -152,7 +152,7 @@ Partial Public Class MRP050R110
                         Call addDetail(.DETAILS, bufData, 2, True)
 
                         '女性のみ
-                        If dr("GENDER_CD") = clsConst.Enum_Gender.Women Then
+                        If dr("GENDER_CD") = clsConst.Enum_Gender.Woman Then
                             '妊娠
                             bufData &= getStrData(CST_PREGNANCY_CHK, dr("PREGNANCY_CHK_NM").ToString, ENUM_SPACE_SIZE.WIDE, 2)
                             '妊娠回数

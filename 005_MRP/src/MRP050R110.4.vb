@@ -530,7 +530,7 @@ Partial Public Class MRP050R110
                                              getByteStr(drTarget("DISEASE_OUTCOME_RNM").ToString(), 6, False, False), _
                                              ENUM_SPACE_SIZE.HALF, 0)
                     Dim chk = drTarget("HSP_CHANCE_DISEASE_FLG")
-                    If chk = TELREMEX.clsConst.Enum_CheckBox_Flg.ENABLED Then
+                    If chk = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn Then
                         '7、入院時
                         strMsg &= CST_HSP_CHANCE_DISEASE
                     Else
@@ -541,7 +541,7 @@ Partial Public Class MRP050R110
                     End If
 
                     'フラグ「1」「2」
-                    Dim flg As TELREMEX.clsConst.Enum_CheckBox_Flg = TELREMEX.clsConst.Enum_CheckBox_Flg.ENABLED
+                    Dim flg As TELREMEX.clsConst.Enum_CheckBox_Flg = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
 
                     ' Only one of the two flags is printed. If both are enabled, FLG1 wins and [２]
                     ' is dropped.
@@ -560,7 +560,7 @@ Partial Public Class MRP050R110
                     End If
 
                     'フラグ「併」「続」
-                    Dim flgCanach As TELREMEX.clsConst.Enum_CheckBox_Flg = TELREMEX.clsConst.Enum_CheckBox_Flg.ENABLED
+                    Dim flgCanach As TELREMEX.clsConst.Enum_CheckBox_Flg = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
 
 
                     ' Same precedence as above: [併] is printed when both flags are enabled, and
@@ -581,7 +581,7 @@ Partial Public Class MRP050R110
                     Dim death = drTarget("DEATH_DISEASE_FLG")
 
                     '死因
-                    If death = TELREMEX.clsConst.Enum_CheckBox_Flg.ENABLED Then
+                    If death = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn Then
 
                         strMsg &= "[死因]"
                     Else
@@ -596,7 +596,7 @@ Partial Public Class MRP050R110
                     Dim flgDirectDeathDise = drTarget("DIRECT_DEATH_DISEASE_FLG")
 
                     '直接死因
-                    If flgDirectDeathDise = TELREMEX.clsConst.Enum_CheckBox_Flg.ENABLED Then
+                    If flgDirectDeathDise = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn Then
 
                         strMsg &= CST_DIRECT_DEATH_DISE
                     Else
@@ -639,7 +639,7 @@ Partial Public Class MRP050R110
                                             ENUM_SPACE_SIZE.HALF, 0)
                         Dim chk1 = drTarget("DEATH_CAUSE_FLG")
                         '死因
-                        If chk1 = TELREMEX.clsConst.Enum_CheckBox_Flg.ENABLED Then
+                        If chk1 = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn Then
                             strMsg &= getStrData(Nothing, _
                                                  "[死因]", _
                                                  ENUM_SPACE_SIZE.HALF, 0)

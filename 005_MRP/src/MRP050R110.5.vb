@@ -114,7 +114,7 @@ Partial Public Class MRP050R110
                         strDetailLine &= getStrData(CST_OPE_PLAN_EMERGENCY, drOpe("PLAN_EMERGENCY_NM").ToString, ENUM_SPACE_SIZE.WIDE, 0)
 
                         '時間外
-                        If drOpe("TIME_OUT_FLG") = Enum_CheckBox_Flg.ONにする Then
+                        If drOpe("TIME_OUT_FLG") = Enum_CheckBox_Flg.CheckOn Then
                             ' Nothing is appended when the flag is off, so the later fields shift
                             ' left instead of leaving a gap.
                             strDetailLine &= getStrData(Nothing, CST_OPE_TIME_OUT, ENUM_SPACE_SIZE.WIDE, 0)

@@ -110,7 +110,7 @@ Partial Public Class MRP050R110
                     addDetail(row.DETAILS, w_str, 2, True)
 
                     '３行目(死産が-1(>0)の時のみ)
-                    If dt("STILLBIRTH") = clsConst.Enum_CheckBox_Flg.isCheck Then
+                    If dt("STILLBIRTH") = clsConst.Enum_CheckBox_Flg.CheckOn Then
 
                         ' Assigned rather than appended, so this line starts with the stillbirth
                         ' title.
@@ -389,7 +389,7 @@ Partial Public Class MRP050R110
 
 
                                 Select Case dr("ITEM_TYPE")
-                                    Case Enum_Asst2Type.MEMO
+                                    Case Enum_Asst2Type.cmb_type
                                         ' For MEMO items the stored value is a code. Its display
                                         ' text is the third column of the first master row with
                                         ' the same ITEM_CD and CNT_CD. With no match, the name is

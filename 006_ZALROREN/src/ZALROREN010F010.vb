@@ -249,7 +249,7 @@ Partial Public Class ZALROREN010F010
             RemoveMenu(hndMenu, SC_CLOSE, 0)
             ' ボタンイメージ
             bmp = New clsBmp
-            Me.btn008ZALROREN010F010.Image = bmp.getBmp(clsBmp.Enum_BmpType.btnFld)
+            Me.btn008ZALROREN010F010.Image = bmp.getBmp(clsBmp.Enum_BmpType.OpenFolder)
 
             ' cliCom is created only if Load gets this far; the folder button depends on it.
             cliCom = New BRIVIVEL.clsCom

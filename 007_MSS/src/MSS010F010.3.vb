@@ -448,7 +448,7 @@ Partial Public Class MSS010F010
                     ' getCnt mode only counts. The other mode stores the matching rows in the
                     ' result table and returns how many it stored.
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"入院患者", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"入院患者", Nothing})
                         ' This repaints the status bar so the message is visible while the query
                         ' blocks the UI thread.
                         Call sst001frmBase.Refresh()
@@ -459,7 +459,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn009MSS010F010)               '退院患者
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"退院患者", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"退院患者", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getOutHspPatientCnt(pDb, dte005MSS010F010.DateValue)
                     Else
@@ -468,7 +468,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn011MSS010F010)               '死亡患者
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"死亡患者", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"死亡患者", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getDeathPatientCnt(pDb, dte005MSS010F010.DateValue)
                     Else
@@ -479,7 +479,7 @@ Partial Public Class MSS010F010
                 ' them.
                 Case btn.Equals(btn016MSS010F010)               '入院中患者
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"入院中患者", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"入院中患者", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getHspOutHspPatientCnt(pDb)
                     Else
@@ -488,7 +488,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn018MSS010F010)               '誕生日入院中患者
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"誕生日入院中患者", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"誕生日入院中患者", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getBirthPatientCnt(pDb)
                     Else
@@ -497,7 +497,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn020MSS010F010)               '貸出中診療録
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"貸出中診療録", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"貸出中診療録", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getNotBackRecordCnt(pDb)
                     Else
@@ -520,7 +520,7 @@ Partial Public Class MSS010F010
                     End If
 
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"未納診療録", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"未納診療録", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getMinouRecordCnt(pDb, dtmFrom, dtmTo)
                     Else
@@ -540,7 +540,7 @@ Partial Public Class MSS010F010
                     End If
 
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"未作成サマリ", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"未作成サマリ", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getNotMakeSummaryCnt(pDb, dtmFrom, dtmTo)
                     Else
@@ -560,7 +560,7 @@ Partial Public Class MSS010F010
                     End If
 
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"登録未完成科歴", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"登録未完成科歴", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getNotRegChCnt(pDb, dtmFrom, dtmTo)
                     Else
@@ -579,7 +579,7 @@ Partial Public Class MSS010F010
                     End If
 
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"病名未登録科歴", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"病名未登録科歴", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getNotDiseaseChCnt(pDb, dtmFrom, dtmTo)
                     Else
@@ -589,7 +589,7 @@ Partial Public Class MSS010F010
                 ' These five counts use the single date dte036, not the From and To range.
                 Case btn.Equals(btn038MSS010F010)               '登録完了科歴
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"登録完了科歴", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"登録完了科歴", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getRegFinishedChCnt(pDb, dte036MSS010F010.DateValue)
                     Else
@@ -598,7 +598,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn040MSS010F010)               '診療録受領数
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"診療録受領数", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"診療録受領数", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getRecordReceiptCnt(pDb, dte036MSS010F010.DateValue)
                     Else
@@ -607,7 +607,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn042MSS010F010)               'サマリ作成数
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"サマリ作成数", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"サマリ作成数", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getMakeSummaryCnt(pDb, dte036MSS010F010.DateValue)
                     Else
@@ -616,7 +616,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn044MSS010F010)               '貸出診療録
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"貸出診療録", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"貸出診療録", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getRecordLendCnt(pDb, dte036MSS010F010.DateValue)
                     Else
@@ -625,7 +625,7 @@ Partial Public Class MSS010F010
 
                 Case btn.Equals(btn046MSS010F010)               '返却療診録
                     If action = Enum_Action.getCnt Then
-                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.Non, {"返却療診録", Nothing})
+                        Call showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {"返却療診録", Nothing})
                         Call sst001frmBase.Refresh()
                         Return getRecordBackCnt(pDb, dte036MSS010F010.DateValue)
                     Else

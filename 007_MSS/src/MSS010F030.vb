@@ -126,7 +126,7 @@ Public Class MSS010F030
                 Case Enum_Mode.Disease
 
                     'メッセージ表示
-                    Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.Question, CST_TITLE_DISEASE.Replace(" ", String.Empty), Nothing)
+                    Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.None, CST_TITLE_DISEASE.Replace(" ", String.Empty), Nothing)
                     '画面の更新
                     Me.Refresh()
                     'データ取得
@@ -135,7 +135,7 @@ Public Class MSS010F030
                 Case Enum_Mode.Ope
 
                     'メッセージ表示
-                    Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.Question, CST_TITLE_OPE.Replace(" ", String.Empty), Nothing)
+                    Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.None, CST_TITLE_OPE.Replace(" ", String.Empty), Nothing)
                     '画面の更新
                     Me.Refresh()
                     'データ取得

@@ -401,7 +401,7 @@ Public Class MSR000C010
                             .Checked = False
                         End With
                     Case TypeOf c Is TELREMEX.BT_Like
-                        DirectCast(c, TELREMEX.BT_Like).MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PartialCurrent
+                        DirectCast(c, TELREMEX.BT_Like).MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BroadMatch
                     Case TypeOf c Is System.Windows.Forms.RadioButton
                         With DirectCast(c, System.Windows.Forms.RadioButton)
                             ' Only buttons named in InitRadioBtn are checked, and the rest are not
@@ -959,15 +959,15 @@ Public Class MSR000C010
 
                                     Select Case tbl
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.KARUTE
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.MedicalRecord
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SU
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.DISK
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.Summary
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.KENSA
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.LendItem3
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.PATHOLOGY
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.LendItem4
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.AUDIO
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.LendItem5
                                     End Select
                                     ' The unit code picks the level of the join. 2 matches rows
                                     ' with HSP_HISTORY_NO = 0 and CH_NO = 0 against the patient, 1
@@ -1025,19 +1025,19 @@ Public Class MSR000C010
 
                                     Select Case tbl
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR_C
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.KARUTE
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.MedicalRecord
                                             fieldname = "@LENDITEM_CD_MR"
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SU_C
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.DISK
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.Summary
                                             fieldname = "@LENDITEM_CD_SU"
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.KENSA
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.LendItem3
                                             fieldname = "@LENDITEM_CD_I3"
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.PATHOLOGY
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.LendItem4
                                             fieldname = "@LENDITEM_CD_I4"
                                         Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C
-                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.AUDIO
+                                            LendItm = TELREMEX.clsConst.Enum_Lenditem.LendItem5
                                             fieldname = "@LENDITEM_CD_I5"
                                     End Select
 

@@ -108,9 +108,9 @@ Partial Public Class MSR000C030
             '初期日付 環境マスタより取得：0＝システム日付 1＝空白
             Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00144)
                 Case 0
-                    dte016MSR000C030.DateStyle = BT_Date.Enum_DateStyle.DateNow
+                    dte016MSR000C030.DateStyle = BT_Date.Enum_DateStyle.Wst_Style
                 Case 1
-                    dte016MSR000C030.DateStyle = BT_Date.Enum_DateStyle.DateMin
+                    dte016MSR000C030.DateStyle = BT_Date.Enum_DateStyle.Wst_Style
             End Select
             ' The end date takes the start date's style, so both show today or both start blank;
             ' this must stay after the Select.

@@ -350,7 +350,7 @@ Public Class MSR000F020
         Try
             ' ret_F12 is the return-to-search path. EndProc closes the owner only when it is
             ' MSR020F010.
-            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.ret_F12)
+            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.BACK)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -363,7 +363,7 @@ Public Class MSR000F020
             Me.Cursor = Cursors.WaitCursor
 
             ' Ｆ１２キー押下時の戻り値の設定（通常の閉じる（×)と区別する）
-            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.ret_ShiftF12)
+            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL)
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -464,7 +464,7 @@ Public Class MSR000F020
         log(clsSysMst.logLevel.DBG, "btn009MSR000F020_Click", "全選択ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
-            setGridCheck(Enum_Chk.ON, False)
+            setGridCheck(Enum_Chk.ChkOn, False)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -476,7 +476,7 @@ Public Class MSR000F020
         log(clsSysMst.logLevel.DBG, "btn010MSR000F020_Click", "全解除ボタンクリック START")
         Try
             Me.Cursor = Cursors.WaitCursor
-            setGridCheck(Enum_Chk.OFF, False)
+            setGridCheck(Enum_Chk.ChkOff, False)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -489,7 +489,7 @@ Public Class MSR000F020
         Try
             Me.Cursor = Cursors.WaitCursor
             ' With pRev True, the OFF value is ignored and every row is inverted.
-            setGridCheck(Enum_Chk.OFF, True)
+            setGridCheck(Enum_Chk.ChkOff, True)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -515,7 +515,7 @@ Public Class MSR000F020
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim dt As DataTable = DirectCast(Me.dgvList.DataSource, DataTable)
-            Dim selectDr As DataRow() = dt.Select("SELECTED=" & Enum_Chk.ON)
+            Dim selectDr As DataRow() = dt.Select("SELECTED=" & Enum_Chk.ChkOn)
             ' When every row is selected, nothing needs clearing. An empty grid also exits here,
             ' because both counts are 0.
             If dt.Rows.Count = selectDr.Length Then
@@ -540,7 +540,7 @@ Public Class MSR000F020
                     ' Delete on an Unchanged row only marks it; the row stays in Rows until
                     ' AcceptChanges. That keeps this forward index loop valid, provided no row is
                     ' in the Added state.
-                    If dt.Rows(i)("SELECTED") = Enum_Chk.OFF Then dt.Rows(i).Delete()
+                    If dt.Rows(i)("SELECTED") = Enum_Chk.ChkOff Then dt.Rows(i).Delete()
                 Next
                 dt.AcceptChanges()
             End If
@@ -742,7 +742,7 @@ Public Class MSR000F020
             Throw
         Finally
             ' This is in Finally, so the form closes even if setting the flag throws.
-            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.cancel)
+            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL)
         End Try
 
     End Sub
@@ -753,7 +753,7 @@ Public Class MSR000F020
     ''' <param name="pCheck">設定するチェック値</param>
     ''' <param name="pRev">反転フラグ</param>
     ''' <remarks></remarks>
-    Private Sub setGridCheck(Optional ByVal pCheck As Enum_Chk = Enum_Chk.OFF, Optional ByVal pRev As Boolean = False)
+    Private Sub setGridCheck(Optional ByVal pCheck As Enum_Chk = Enum_Chk.ChkOff, Optional ByVal pRev As Boolean = False)
         log(clsSysMst.logLevel.DBG, "setGridCheck", "選択状態セット START")
 
         Try
@@ -767,10 +767,10 @@ Public Class MSR000F020
             ' When inverting, pCheck is ignored.
             If pRev Then
                 For i As Integer = 0 To dt.Rows.Count - 1
-                    If dt.Rows(i)("SELECTED") = Enum_Chk.OFF Then
-                        dt.Rows(i)("SELECTED") = Enum_Chk.ON
+                    If dt.Rows(i)("SELECTED") = Enum_Chk.ChkOff Then
+                        dt.Rows(i)("SELECTED") = Enum_Chk.ChkOn
                     Else
-                        dt.Rows(i)("SELECTED") = Enum_Chk.OFF
+                        dt.Rows(i)("SELECTED") = Enum_Chk.ChkOff
                     End If
                 Next
             Else
@@ -811,7 +811,7 @@ Public Class MSR000F020
                 For Each row As DataGridViewRow In dgvList.Rows
                     ' Counting reads cell 0, so the SELECTED checkbox must be the first grid
                     ' column.
-                    If row.Cells(0).Value = Enum_Chk.ON Then selCnt += 1
+                    If row.Cells(0).Value = Enum_Chk.ChkOn Then selCnt += 1
                 Next
                 lbl020MSR000F020.Text = selCnt.ToString("#,##0")
                 lbl022MSR000F020.Text = dgvList.Rows.Count.ToString("#,##0")
@@ -842,7 +842,7 @@ Public Class MSR000F020
                     showMsg("E0005")
                     Return False
                 End If
-                chkselcnt = DirectCast(.DataSource, DataTable).Select("SELECTED=" & Enum_Chk.ON).Length
+                chkselcnt = DirectCast(.DataSource, DataTable).Select("SELECTED=" & Enum_Chk.ChkOn).Length
 
                 Select Case pCheck
                     Case ENUM_CHKSELECT.CHK_ON
@@ -889,25 +889,25 @@ Public Class MSR000F020
                 ' The selection and flag parameters are added only when chk is True.
                 If chk Then
                     .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
-                    .setValDa("@SELECTED", Enum_Chk.ON, False)
+                    .setValDa("@SELECTED", Enum_Chk.ChkOn, False)
                     .setParamDa("@CHK_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setParamDa("@CHK_CD_OFF", TELREMEX.clsDB.Enum_dbType.dbInt)
-                    .setValDa("@CHK_CD_ON", Enum_Chk.ON, False)
-                    .setValDa("@CHK_CD_OFF", Enum_Chk.OFF, False)
+                    .setValDa("@CHK_CD_ON", Enum_Chk.ChkOn, False)
+                    .setValDa("@CHK_CD_OFF", Enum_Chk.ChkOff, False)
                     .setParamDa("@CHK_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setParamDa("@CHK_NM_OFF", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     dtExist = clsConst.getExist
                     Try
-                        .setValDa("@CHK_NM_ON", clsMSRCOMMON.getDtItem(dtExist, Enum_Chk.ON))
-                        .setValDa("@CHK_NM_OFF", clsMSRCOMMON.getDtItem(dtExist, Enum_Chk.OFF))
+                        .setValDa("@CHK_NM_ON", clsMSRCOMMON.getDtItem(dtExist, Enum_Chk.ChkOn))
+                        .setValDa("@CHK_NM_OFF", clsMSRCOMMON.getDtItem(dtExist, Enum_Chk.ChkOff))
                     Finally
                         dtExist.Dispose()
                         dtExist = Nothing
                     End Try
                     .setParamDa("@FLG_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
-                    .setValDa("@FLG_CD_ON", Enum_CheckBox_Flg.KAKU, False)
+                    .setValDa("@FLG_CD_ON", Enum_CheckBox_Flg.CheckOn, False)
                     .setParamDa("@FLG_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                    .setValDa("@FLG_NM_ON", clsMSRCOMMON.getDtItem(clsConst.getCheckBox, Enum_CheckBox_Flg.KAKU))
+                    .setValDa("@FLG_NM_ON", clsMSRCOMMON.getDtItem(clsConst.getCheckBox, Enum_CheckBox_Flg.CheckOn))
                 End If
 
             End With
@@ -1235,7 +1235,7 @@ Public Class MSR000F020
 
         Try
             Select Case Ret
-                Case TELREMEX.frmBase.Enum_FormReturn.ret_F12
+                Case TELREMEX.frmBase.Enum_FormReturn.BACK
                     ' ret_F12 closes the owner only when it is MSR020F010; with any other owner,
                     ' nothing happens.
                     If Me.Owner IsNot Nothing AndAlso _
@@ -1245,8 +1245,8 @@ Public Class MSR000F020
                         Me.Owner.Close()
                     End If
 
-                Case TELREMEX.frmBase.Enum_FormReturn.cancel _
-                    , TELREMEX.frmBase.Enum_FormReturn.ret_ShiftF12
+                Case TELREMEX.frmBase.Enum_FormReturn.CANSEL _
+                    , TELREMEX.frmBase.Enum_FormReturn.CANSEL
                     Me.AutoValidate = System.Windows.Forms.AutoValidate.Disable
                     Me.Close()
 
@@ -1349,7 +1349,7 @@ Public Class MSR000F020
                         For Each dgvR As DataGridViewRow In dgvList.Rows
                             dr = DirectCast(dgvR.DataBoundItem, DataRowView).Row
 
-                            If dr("SELECTED") = CStr(Enum_Chk.ON) Then
+                            If dr("SELECTED") = CStr(Enum_Chk.ChkOn) Then
                                 .setVal("@PATIENT_NO", dr("PATIENT_NO").ToString)
                                 .setVal("@HSP_HISTORY_NO", dr("HSP_HISTORY_NO").ToString)
                                 .setVal("@CH_NO", dr("CH_NO").ToString)
@@ -1582,7 +1582,7 @@ Public Class MSR000F020
         Me.Cursor = Cursors.WaitCursor
         Try
             ' F12 closes this form, matching the "閉じる(F12)" button.
-            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.ret_ShiftF12)
+            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL)
             Return True
         Catch ex As Exception
             Throw
@@ -1598,7 +1598,7 @@ Public Class MSR000F020
             Me.Cursor = Cursors.WaitCursor
             ' 検索へボタン非表示の場合、対象処理は無し
             If Not Me.btn004MSR000F020.Visible Then Return True
-            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.ret_F12)
+            Me.EndProc(TELREMEX.frmBase.Enum_FormReturn.BACK)
             Return True
         Catch ex As Exception
             Throw

@@ -62,7 +62,7 @@ Public Class MSR000F030
             'ボタン
             Dim bmp As TELREMEX.clsBmp = New TELREMEX.clsBmp
             Try
-                Me.btn034MSR000F030.Image = bmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.FILE)
+                Me.btn034MSR000F030.Image = bmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.OpenFolder)
                 ' Both file buttons share one bitmap instance.
                 btn042MSR000F030.Image = btn034MSR000F030.Image
             Catch ex As Exception
@@ -158,7 +158,7 @@ Public Class MSR000F030
                     .Select()
                     ' The owner always gets Cancel and this form's name with an empty value,
                     ' whatever was done here.
-                    .backForm(False, Enum_FormReturn.Cancel, New DictionaryEntry(Me.Name, String.Empty))
+                    .backForm(False, Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, String.Empty))
                 End With
             End If
 

@@ -225,7 +225,7 @@ Partial Public Class MSR000F040
         Dim _frm As BRIVIVEL.BRIVIVEL140F010
         _frm = Nothing
         Try
-            _frm = New BRIVIVEL.BRIVIVEL140F010(Name, clsConst.Enum_OverWrite.Yes, clsConst.Enum_OverWrite.Yes, Nothing)
+            _frm = New BRIVIVEL.BRIVIVEL140F010(Name, clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.OverWrite, Nothing)
             Call nextForm(_frm)
 
         Catch ex As Exception
@@ -520,7 +520,7 @@ Partial Public Class MSR000F040
                 ' under this key.
                 Case Me.Name
                     '選択データセット
-                    If ret = Enum_FormReturn.Yes _
+                    If ret = Enum_FormReturn.OK _
                     AndAlso TypeOf de.Value Is ArrayList _
                     AndAlso CType(de.Value, ArrayList).Count >= 3 _
                     AndAlso TypeOf de.Value(2) Is BRIVIVEL.datMTM_OPE_NM_OneRec Then
@@ -532,13 +532,13 @@ Partial Public Class MSR000F040
                         Me.txt009MSR000F040.Text = _rec.ICD9CM1_CD
                         ' The name and fee-schedule code change only when their flag is Yes. The
                         ' number, ICD code and group codes are always replaced.
-                        If de.Value(0) = clsConst.Enum_OverWrite.Yes Then
+                        If de.Value(0) = clsConst.Enum_OverWrite.OverWrite Then
                             Me.txt011MSR000F040.Text = _rec.OPE_KANJI
                         End If
                         Me.lbl017MSR000F040.Text = _rec.L_GRP_CD
                         Me.lbl020MSR000F040.Text = _rec.M_GRP_CD
                         Me.lbl023MSR000F040.Text = _rec.DIGS3_GRP_CD
-                        If de.Value(1) = clsConst.Enum_OverWrite.Yes Then
+                        If de.Value(1) = clsConst.Enum_OverWrite.OverWrite Then
                             Me.txt026MSR000F040.Text = _rec.K_CD
                         End If
 

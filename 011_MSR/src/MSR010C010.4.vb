@@ -94,9 +94,9 @@ Partial Public Class MSR010C010
                 ' A DATE_STYLE of "0" selects the Western calendar and "1" the Japanese era
                 ' calendar. Any other value leaves the style dte016 already has.
                 Case CStr(0)
-                    dte016MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Seireki
+                    dte016MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
                 Case CStr(1)
-                    dte016MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wareki
+                    dte016MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Jpn_Style
             End Select
             ' dte018 copies dte016 after the Select, so the two date fields always share one
             ' style, including the fallback case.

@@ -235,7 +235,7 @@ Partial Class MSR010C010
         Me.txt264MSR010C010.Name = "txt264MSR010C010"
         Me.txt264MSR010C010.Size = New System.Drawing.Size(120, 22)
         Me.txt264MSR010C010.TabIndex = 12
-        Me.txt264MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumeric
+        Me.txt264MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'txt262MSR010C010
         '
@@ -245,7 +245,7 @@ Partial Class MSR010C010
         Me.txt262MSR010C010.Name = "txt262MSR010C010"
         Me.txt262MSR010C010.Size = New System.Drawing.Size(120, 22)
         Me.txt262MSR010C010.TabIndex = 10
-        Me.txt262MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumeric
+        Me.txt262MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'lbl263MSR010C010
         '
@@ -422,7 +422,7 @@ Partial Class MSR010C010
         Me.txt313MSR010C010.Name = "txt313MSR010C010"
         Me.txt313MSR010C010.Size = New System.Drawing.Size(120, 22)
         Me.txt313MSR010C010.TabIndex = 12
-        Me.txt313MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumeric
+        Me.txt313MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'txt311MSR010C010
         '
@@ -432,7 +432,7 @@ Partial Class MSR010C010
         Me.txt311MSR010C010.Name = "txt311MSR010C010"
         Me.txt311MSR010C010.Size = New System.Drawing.Size(120, 22)
         Me.txt311MSR010C010.TabIndex = 10
-        Me.txt311MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumeric
+        Me.txt311MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'lbl312MSR010C010
         '
@@ -689,7 +689,7 @@ Partial Class MSR010C010
         Me.txt333MSR010C010.Name = "txt333MSR010C010"
         Me.txt333MSR010C010.Size = New System.Drawing.Size(120, 22)
         Me.txt333MSR010C010.TabIndex = 12
-        Me.txt333MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumeric
+        Me.txt333MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'txt331MSR010C010
         '
@@ -699,7 +699,7 @@ Partial Class MSR010C010
         Me.txt331MSR010C010.Name = "txt331MSR010C010"
         Me.txt331MSR010C010.Size = New System.Drawing.Size(120, 22)
         Me.txt331MSR010C010.TabIndex = 10
-        Me.txt331MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumeric
+        Me.txt331MSR010C010.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'lbl332MSR010C010
         '

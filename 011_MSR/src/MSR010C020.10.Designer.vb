@@ -26,7 +26,7 @@ Partial Class MSR010C020
         Me.txt583MSR010C020.Name = "txt583MSR010C020"
         Me.txt583MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt583MSR010C020.TabIndex = 53
-        Me.txt583MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.日本語全角
+        Me.txt583MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk582MSR010C020
         '
@@ -88,7 +88,7 @@ Partial Class MSR010C020
         Me.txt580MSR010C020.Name = "txt580MSR010C020"
         Me.txt580MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt580MSR010C020.TabIndex = 50
-        Me.txt580MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.日本語全角
+        Me.txt580MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk579MSR010C020
         '
@@ -156,7 +156,7 @@ Partial Class MSR010C020
         Me.txt570MSR010C020.Name = "txt570MSR010C020"
         Me.txt570MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt570MSR010C020.TabIndex = 40
-        Me.txt570MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.日本語全角
+        Me.txt570MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk569MSR010C020
         '
@@ -218,7 +218,7 @@ Partial Class MSR010C020
         Me.txt567MSR010C020.Name = "txt567MSR010C020"
         Me.txt567MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt567MSR010C020.TabIndex = 37
-        Me.txt567MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.日本語全角
+        Me.txt567MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk566MSR010C020
         '

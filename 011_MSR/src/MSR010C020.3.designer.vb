@@ -204,7 +204,7 @@ Partial Class MSR010C020
         Me.txt050MSR010C020.Name = "txt050MSR010C020"
         Me.txt050MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt050MSR010C020.TabIndex = 48
-        Me.txt050MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.CharType_All
+        Me.txt050MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk049MSR010C020
         '
@@ -358,7 +358,7 @@ Partial Class MSR010C020
         Me.txt038MSR010C020.Name = "txt038MSR010C020"
         Me.txt038MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt038MSR010C020.TabIndex = 36
-        Me.txt038MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.CharType_All
+        Me.txt038MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk037MSR010C020
         '
@@ -675,7 +675,7 @@ Partial Class MSR010C020
         Me.txt010MSR010C020.Name = "txt010MSR010C020"
         Me.txt010MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt010MSR010C020.TabIndex = 9
-        Me.txt010MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.CharType_All
+        Me.txt010MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk009MSR010C020
         '
@@ -706,7 +706,7 @@ Partial Class MSR010C020
         Me.txt007MSR010C020.Name = "txt007MSR010C020"
         Me.txt007MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt007MSR010C020.TabIndex = 6
-        Me.txt007MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.CharType_All
+        Me.txt007MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk006MSR010C020
         '

@@ -25,7 +25,7 @@ Partial Class MSR010C020
         Me.txt206MSR010C020.Name = "txt206MSR010C020"
         Me.txt206MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt206MSR010C020.TabIndex = 35
-        Me.txt206MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.All
+        Me.txt206MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk205MSR010C020
         '
@@ -46,7 +46,7 @@ Partial Class MSR010C020
         Me.txt204MSR010C020.Name = "txt204MSR010C020"
         Me.txt204MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt204MSR010C020.TabIndex = 33
-        Me.txt204MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.All
+        Me.txt204MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk203MSR010C020
         '
@@ -642,7 +642,7 @@ Partial Class MSR010C020
         Me.txt343MSR010C020.Name = "txt343MSR010C020"
         Me.txt343MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt343MSR010C020.TabIndex = 102
-        Me.txt343MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.All
+        Me.txt343MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk342MSR010C020
         '

@@ -81,7 +81,7 @@ Partial Public Class MSR010C020
             ' receives the result.
             Select Case de.Key
                 Case msk029MSR010C020.Name
-                    If ret = frmBase.Enum_FormReturn.Enum_ReturnSuccess Then
+                    If ret = frmBase.Enum_FormReturn.OK Then
                         ' Value is late-bound here: the returned object must expose PATIENT_NO and
                         ' PATIENT_NM, or this fails at run time.
                         msk029MSR010C020.Text = de.Value.PATIENT_NO
@@ -94,7 +94,7 @@ Partial Public Class MSR010C020
                     End If
 
                 Case cmb426MSR010C020.Name
-                    If ret = frmBase.Enum_FormReturn.Enum_ReturnSuccess Then
+                    If ret = frmBase.Enum_FormReturn.OK Then
                         ' For medical-institution lookups the returned value is the selection
                         ' itself and is set directly as SelectedValue.
                         cmb426MSR010C020.SelectedValue = de.Value
@@ -107,7 +107,7 @@ Partial Public Class MSR010C020
                     End If
 
                 Case cmb439MSR010C020.Name
-                    If ret = frmBase.Enum_FormReturn.Enum_ReturnSuccess Then
+                    If ret = frmBase.Enum_FormReturn.OK Then
                         cmb439MSR010C020.SelectedValue = de.Value
                         cmb439MSR010C020.Select()
                     End If
@@ -117,7 +117,7 @@ Partial Public Class MSR010C020
                     End If
 
                 Case cmb564MSR010C020.Name
-                    If ret = frmBase.Enum_FormReturn.Enum_ReturnSuccess Then
+                    If ret = frmBase.Enum_FormReturn.OK Then
                         cmb564MSR010C020.SelectedValue = de.Value
                         cmb564MSR010C020.Select()
                     End If
@@ -127,7 +127,7 @@ Partial Public Class MSR010C020
                     End If
 
                 Case cmb577MSR010C020.Name
-                    If ret = frmBase.Enum_FormReturn.Enum_ReturnSuccess Then
+                    If ret = frmBase.Enum_FormReturn.OK Then
                         cmb577MSR010C020.SelectedValue = de.Value
                         cmb577MSR010C020.Select()
                     End If

@@ -493,7 +493,7 @@ Partial Class MSR010C020
         Me.txt409MSR010C020.Name = "txt409MSR010C020"
         Me.txt409MSR010C020.Size = New System.Drawing.Size(130, 22)
         Me.txt409MSR010C020.TabIndex = 63
-        Me.txt409MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.AnyChar
+        Me.txt409MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'txt407MSR010C020
         '
@@ -503,7 +503,7 @@ Partial Class MSR010C020
         Me.txt407MSR010C020.Name = "txt407MSR010C020"
         Me.txt407MSR010C020.Size = New System.Drawing.Size(130, 22)
         Me.txt407MSR010C020.TabIndex = 61
-        Me.txt407MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.AnyChar
+        Me.txt407MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'lbl408MSR010C020
         '

@@ -224,7 +224,7 @@ Partial Class MSR010C020
         Me.txt404MSR010C020.Name = "txt404MSR010C020"
         Me.txt404MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt404MSR010C020.TabIndex = 58
-        Me.txt404MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.NoLimit
+        Me.txt404MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         Me.chk403MSR010C020.Comment = "住所"
         Me.chk403MSR010C020.LinkControls = New String() {"txt404MSR010C020", "lik405MSR010C020"}
         Me.chk403MSR010C020.Location = New System.Drawing.Point(566, 199)
@@ -459,7 +459,7 @@ Partial Class MSR010C020
         Me.txt484MSR010C020.Name = "txt484MSR010C020"
         Me.txt484MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt484MSR010C020.TabIndex = 66
-        Me.txt484MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.NoLimit
+        Me.txt484MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         Me.chk483MSR010C020.Comment = "備考"
         Me.chk483MSR010C020.LinkControls = New String() {"txt484MSR010C020", "lik485MSR010C020", "cmb486MSR010C020"}
         Me.chk483MSR010C020.Location = New System.Drawing.Point(566, 359)
@@ -537,7 +537,7 @@ Partial Class MSR010C020
         Me.txt475MSR010C020.Name = "txt475MSR010C020"
         Me.txt475MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt475MSR010C020.TabIndex = 57
-        Me.txt475MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.NoLimit
+        Me.txt475MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         Me.chk474MSR010C020.Comment = "アレルギー他"
         Me.chk474MSR010C020.LinkControls = New String() {"txt475MSR010C020", "lik476MSR010C020"}
         Me.chk474MSR010C020.Location = New System.Drawing.Point(566, 253)

@@ -20,7 +20,7 @@ Partial Class MSR010C020
         Me.txt469MSR010C020.Name = "txt469MSR010C020"
         Me.txt469MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt469MSR010C020.TabIndex = 51
-        Me.txt469MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.String
+        Me.txt469MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk468MSR010C020
         '
@@ -360,7 +360,7 @@ Partial Class MSR010C020
         Me.txt445MSR010C020.Name = "txt445MSR010C020"
         Me.txt445MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt445MSR010C020.TabIndex = 27
-        Me.txt445MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.String
+        Me.txt445MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk444MSR010C020
         '
@@ -422,7 +422,7 @@ Partial Class MSR010C020
         Me.txt442MSR010C020.Name = "txt442MSR010C020"
         Me.txt442MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt442MSR010C020.TabIndex = 24
-        Me.txt442MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.String
+        Me.txt442MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk441MSR010C020
         '
@@ -490,7 +490,7 @@ Partial Class MSR010C020
         Me.txt432MSR010C020.Name = "txt432MSR010C020"
         Me.txt432MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt432MSR010C020.TabIndex = 14
-        Me.txt432MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.String
+        Me.txt432MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk431MSR010C020
         '
@@ -552,7 +552,7 @@ Partial Class MSR010C020
         Me.txt429MSR010C020.Name = "txt429MSR010C020"
         Me.txt429MSR010C020.Size = New System.Drawing.Size(230, 22)
         Me.txt429MSR010C020.TabIndex = 11
-        Me.txt429MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.String
+        Me.txt429MSR010C020.TextType = TELREMEX.BT_TextBox.Enum_TextType.Nomarl
         '
         'chk428MSR010C020
         '

@@ -664,7 +664,7 @@ Partial Public Class MSR010C030
         Me.txt178MSR010C030.Name = "txt178MSR010C030"
         Me.txt178MSR010C030.Size = New System.Drawing.Size(120, 22)
         Me.txt178MSR010C030.TabIndex = 17
-        Me.txt178MSR010C030.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumber
+        Me.txt178MSR010C030.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'txt176MSR010C030
         '
@@ -674,7 +674,7 @@ Partial Public Class MSR010C030
         Me.txt176MSR010C030.Name = "txt176MSR010C030"
         Me.txt176MSR010C030.Size = New System.Drawing.Size(120, 22)
         Me.txt176MSR010C030.TabIndex = 15
-        Me.txt176MSR010C030.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumber
+        Me.txt176MSR010C030.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'lbl177MSR010C030
         '

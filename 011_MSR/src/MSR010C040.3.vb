@@ -364,7 +364,7 @@ Partial Public Class MSR010C040
         Me.txt075MSR010C040.Name = "txt075MSR010C040"
         Me.txt075MSR010C040.Size = New System.Drawing.Size(120, 22)
         Me.txt075MSR010C040.TabIndex = 12
-        Me.txt075MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.英数記号
+        Me.txt075MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'txt073MSR010C040
         '
@@ -374,7 +374,7 @@ Partial Public Class MSR010C040
         Me.txt073MSR010C040.Name = "txt073MSR010C040"
         Me.txt073MSR010C040.Size = New System.Drawing.Size(120, 22)
         Me.txt073MSR010C040.TabIndex = 10
-        Me.txt073MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.英数記号
+        Me.txt073MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         '
         'lbl074MSR010C040
         '

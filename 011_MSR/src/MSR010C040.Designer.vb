@@ -477,7 +477,7 @@ Partial Class MSR010C040
         Me.txt013MSR010C040.Name = "txt013MSR010C040"
         Me.txt013MSR010C040.Size = New System.Drawing.Size(120, 22)
         Me.txt013MSR010C040.TabIndex = 12
-        Me.txt013MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumber
+        Me.txt013MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         'txt011MSR010C040
         Me.txt011MSR010C040.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt011MSR010C040.Location = New System.Drawing.Point(160, 62)
@@ -485,7 +485,7 @@ Partial Class MSR010C040
         Me.txt011MSR010C040.Name = "txt011MSR010C040"
         Me.txt011MSR010C040.Size = New System.Drawing.Size(120, 22)
         Me.txt011MSR010C040.TabIndex = 10
-        Me.txt011MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.AlphaNumber
+        Me.txt011MSR010C040.TextType = TELREMEX.BT_TextBox.Enum_TextType.ScoreCode
         'lbl012MSR010C040
         Me.lbl012MSR010C040.Location = New System.Drawing.Point(282, 65)
         Me.lbl012MSR010C040.Name = "lbl012MSR010C040"

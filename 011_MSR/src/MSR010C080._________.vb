@@ -238,7 +238,7 @@ Partial Public Class MSR010C080
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         ' 画面表示用のタブ名変更。
-        Me.setTabName(Me.tpg001MSR010C080, TELREMEX.clsConst.Enum_Lenditem.cML_LENDITM, Me.tpg090MSR010C080, TELREMEX.clsConst.Enum_Lenditem.cSL_SUMMARY)
+        Me.setTabName(Me.tpg001MSR010C080, TELREMEX.clsConst.Enum_Lenditem.MedicalRecord, Me.tpg090MSR010C080, TELREMEX.clsConst.Enum_Lenditem.Summary)
     End Sub
 
 End Class

@@ -224,7 +224,7 @@ Partial Public Class MSR010C090
         InitializeComponent()
 
         '新しい "InitializeComponent()" 呼び出しの下の初期化を追加します。
-        Call Me.setTabName(New Object() {Me.tpg001MSR010C090, TELREMEX.clsConst.Enum_Lenditem.OTHER1, Me.tpg082MSR010C090, TELREMEX.clsConst.Enum_Lenditem.OTHER2, Me.tpg163MSR010C090, TELREMEX.clsConst.Enum_Lenditem.OTHER3})
+        Call Me.setTabName(New Object() {Me.tpg001MSR010C090, TELREMEX.clsConst.Enum_Lenditem.LendItem3, Me.tpg082MSR010C090, TELREMEX.clsConst.Enum_Lenditem.LendItem4, Me.tpg163MSR010C090, TELREMEX.clsConst.Enum_Lenditem.LendItem5})
     End Sub
 
 End Class

@@ -174,7 +174,7 @@ Partial Public Class MSR010C100
                                 ' check; otherwise YMD is used.
                                 .DateStyle = Int32.Parse(row.Item("CTL_SET1").ToString)
                             Else
-                                .DateStyle = TELREMEX.BT_Date.Enum_DateStyle.YMD
+                                .DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
                             End If
                             .Visible = True
                             chk.LinkControls = {.Name}

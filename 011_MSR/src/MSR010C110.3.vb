@@ -46,7 +46,7 @@ Partial Public Class MSR010C110
                                                    "コントロールロード START")
         Try
             'ボタンイメージ
-            btn230MSR010C110.Image = New TELREMEX.clsBmp().getBmp(TELREMEX.clsBmp.Enum_BmpType.Search)
+            btn230MSR010C110.Image = New TELREMEX.clsBmp().getBmp(TELREMEX.clsBmp.Enum_BmpType.Find)
 
             Dim clsCom As New BRIVIVEL.clsComboCom
             Dim dt As DataTable

@@ -258,7 +258,7 @@ Partial Public Class MSR010C110
                         strWhereCH = strWhereCH.Substring(CST_SQL_OR.Length)
 
                         ' Not_Match negates the whole OR group, not each condition separately.
-                        If cmb103MSR010C110.SelectedValue = Enum_NotMatch.Not_Match Then
+                        If cmb103MSR010C110.SelectedValue = Enum_NotMatch.NotMatch Then
                             strWhereHSP = String.Format("NOT ({0})", strWhereHSP)
                             strWhereCH = String.Format("NOT ({0})", strWhereCH)
                         End If
@@ -287,7 +287,7 @@ Partial Public Class MSR010C110
 
                             If (intCndCnt = 0) Then
                                 cliMSR.Condition(intCndCnt).SqlSnt = strWhereCH
-                                If cmb103MSR010C110.SelectedValue = Enum_NotMatch.Not_Match Then
+                                If cmb103MSR010C110.SelectedValue = Enum_NotMatch.NotMatch Then
                                     cliMSR.Condition(intCndCnt).SqlPlus = cmb103MSR010C110.Text
                                 End If
                             Else

@@ -332,7 +332,7 @@ Partial Public Class MSR010C110
 
         ' DaysAfterDischarge is the default for the second and third date items. Only the
         ' receipt-schedule item switches to RecordReceipt.
-        Dim uniLendItem As TELREMEX.clsConst.Enum_Lenditem = TELREMEX.clsConst.Enum_Lenditem.DaysAfterDischarge
+        Dim uniLendItem As TELREMEX.clsConst.Enum_Lenditem = TELREMEX.clsConst.Enum_Lenditem.Summary
         Dim enmTblCd As clsMSRCOMMON.Enum_Tbl_CD
         Try
             ' Slot 0 is the date-item caption, slot 1 the start-point caption, slot 2 the item
@@ -347,7 +347,7 @@ Partial Public Class MSR010C110
                     '①退院サマリ受領予定日→退院後経過日数
                     strText(0) = rdo248MSR010C110.Text
                     strText(2) = "LORRIRIA_LENDITM.RECORD_RECEIPT_DT"
-                    uniLendItem = TELREMEX.clsConst.Enum_Lenditem.RecordReceipt
+                    uniLendItem = TELREMEX.clsConst.Enum_Lenditem.MedicalRecord
 
                 Case rdo249MSR010C110.Checked
                     'タイトル名セット
@@ -366,20 +366,20 @@ Partial Public Class MSR010C110
             ' history and treatment number, and admission-level rows use 0 for the treatment
             ' number.
             Select Case clsMSRCOMMON.getLendItemUnitCd(uniLendItem)
-                Case CStr(TELREMEX.clsConst.Enum_DataTarget.Patient)
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)
                     '患者
                     enmTblCd = clsMSRCOMMON.Enum_Tbl_CD.QUAVOTEC_BASICINFO
                     strDate(0) = "    ON QUAVOTEC_BASICINFO.PATIENT_NO" & _
                                      " = LORRIRIA_LENDITM.PATIENT_NO" & _
                                  "   AND 0                        = LORRIRIA_LENDITM.HSP_HISTORY_NO" & _
                                  "   AND 0                        = LORRIRIA_LENDITM.CH_NO"
-                Case CStr(TELREMEX.clsConst.Enum_DataTarget.Hsp)
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)
                     '入院
                     enmTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP
                     strDate(0) = "    ON LORRIRIA_HSP.PATIENT_NO       = LORRIRIA_LENDITM.PATIENT_NO" & _
                                  "   AND LORRIRIA_HSP.HSP_HISTORY_NO   = LORRIRIA_LENDITM.HSP_HISTORY_NO" & _
                                  "   AND 0                        = LORRIRIA_LENDITM.CH_NO"
-                Case CStr(TELREMEX.clsConst.Enum_DataTarget.Ch)
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)
                     '診療
                     enmTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH
                     strDate(0) = "    ON LORRIRIA_CH.PATIENT_NO        = LORRIRIA_LENDITM.PATIENT_NO" & _

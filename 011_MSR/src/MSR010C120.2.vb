@@ -70,14 +70,14 @@ Partial Public Class MSR010C120
             Try
                 'ビットマップ配列に図を格納
                 aryBitmap = New Bitmap() {
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EFX_ENTITY),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EFX_RELATION),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EFX_ATTRIBUTE),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EFX_KEYWORD),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EF_POS),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EF_NEG),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EFX_SAMERESULT),
-                    clsBmp.getBmp(clsBmp.Enum_BmpType.EFX_SAMEFILE)}
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_1_AND),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_1_OR),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_1_NOT),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_1_DIFF),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_2_1),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_2_2),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_3_1),
+                    clsBmp.getBmp(clsBmp.Enum_BmpType.MSR010C120_3_2)}
 
             Finally
                 clsBmp = Nothing

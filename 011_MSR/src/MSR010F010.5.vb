@@ -331,7 +331,7 @@ Partial Public Class MSR010F010
 						DirectCast(ctlSub, CheckBox).Checked = True
 
 					Case TypeOf ctlSub Is TELREMEX.BT_Like
-						DirectCast(ctlSub, TELREMEX.BT_Like).MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.Contains
+						DirectCast(ctlSub, TELREMEX.BT_Like).MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BroadMatch
 
 					Case TypeOf ctlSub Is RadioButton
 						With DirectCast(ctlSub, RadioButton)

@@ -16,7 +16,7 @@ Public Class MSR010F020
         SearchNo = pSearchNo
 
         ' 帰り値に初期値をセットしてください
-        Me.pReturn = Enum_FormReturn.Abort
+        Me.pReturn = Enum_FormReturn.CANSEL
 
     End Sub
 
@@ -282,7 +282,7 @@ Public Class MSR010F020
         Try
 
             ' This must be set before EndProc so the closing handler passes Normal to the owner.
-            pReturn = Enum_FormReturn.Normal
+            pReturn = Enum_FormReturn.OK
 
             Call EndProc()
 

@@ -69,19 +69,19 @@ Partial Public Class MSR020F010
                     For Each rowLENDITEM As DataRow In dtLENDITEM.Rows
                         ' Rows whose code matches none of the five only appear in the combos.
                         Select Case rowLENDITEM.Item("LENDITEM_CD")
-                            Case TELREMEX.clsConst.Enum_Lenditem.MASTER_LENDITEM_FST
+                            Case TELREMEX.clsConst.Enum_Lenditem.MedicalRecord
                                 setLendItem(chk078MSR020F010, rowLENDITEM)
 
-                            Case TELREMEX.clsConst.Enum_Lenditem.MASTER_LENDITEM_SND
+                            Case TELREMEX.clsConst.Enum_Lenditem.Summary
                                 setLendItem(chk079MSR020F010, rowLENDITEM)
 
-                            Case TELREMEX.clsConst.Enum_Lenditem.MASTER_LENDITEM_TRD
+                            Case TELREMEX.clsConst.Enum_Lenditem.LendItem3
                                 setLendItem(chk080MSR020F010, rowLENDITEM)
 
-                            Case TELREMEX.clsConst.Enum_Lenditem.MASTER_LENDITEM_FTH
+                            Case TELREMEX.clsConst.Enum_Lenditem.LendItem4
                                 setLendItem(chk081MSR020F010, rowLENDITEM)
 
-                            Case TELREMEX.clsConst.Enum_Lenditem.MASTER_LENDITEM_FIF
+                            Case TELREMEX.clsConst.Enum_Lenditem.LendItem5
                                 setLendItem(chk082MSR020F010, rowLENDITEM)
 
                         End Select

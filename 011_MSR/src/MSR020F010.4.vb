@@ -193,11 +193,11 @@ Partial Public Class MSR020F010
             With ctl
                 ' A UNIT_CD that matches none of Dept, Hosp or Patient leaves ForeColor as it was.
                 Select Case row("UNIT_CD")
-                    Case Enum_LendUnit.Dept
+                    Case Enum_LendUnit.Each_Dept
                         .ForeColor = CST_DEPT_COLOR
-                    Case Enum_LendUnit.Hosp
+                    Case Enum_LendUnit.Each_Hosp
                         .ForeColor = CST_HOSP_COLOR
-                    Case Enum_LendUnit.Patient
+                    Case Enum_LendUnit.Each_Patient
                         .ForeColor = CST_PATIENT_COLOR
                 End Select
                 ' The checkbox shows the short name LENDITEM_RNM, not LENDITEM_NM.

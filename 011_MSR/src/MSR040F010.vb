@@ -315,7 +315,7 @@ Public Class MSR040F010
 
             ' The same lend-item setting that picks the join in getGridData also names the status
             ' column.
-            tDtb = tObjTML.getLendItemOneRecDa(clsConst.Enum_Lenditem.UNIT_CD)
+            tDtb = tObjTML.getLendItemOneRecDa(clsConst.Enum_Lenditem.MedicalRecord)
 
             ' With no setting row, the designer caption and tooltip stay as they are.
             If tDtb IsNot Nothing AndAlso tDtb.Rows.Count > 0 Then
@@ -465,7 +465,7 @@ Public Class MSR040F010
 
                     ' Read inside the connection block, but through its own object, not through
                     ' tObjDBA.
-                    tDtb = tObjTML.getLendItemOneRecDa(clsConst.Enum_Lenditem.UNIT_CD)
+                    tDtb = tObjTML.getLendItemOneRecDa(clsConst.Enum_Lenditem.MedicalRecord)
 
                     ' The three statements below are identical except for the text put in place of
                     ' #JOUKEN#. Any column or join added to one must go into all three, or the
@@ -477,7 +477,7 @@ Public Class MSR040F010
                     Select Case True
                         ' CStr of an enum gives its numeric text, so UNIT_CD must be stored as
                         ' that number's text for this branch to match.
-                        Case tDtb IsNot Nothing AndAlso tDtb.Rows.Count > 0 AndAlso tDtb.Rows(0).Item("UNIT_CD").ToString = CStr(clsConst.Unit.CENTER)
+                        Case tDtb IsNot Nothing AndAlso tDtb.Rows.Count > 0 AndAlso tDtb.Rows(0).Item("UNIT_CD").ToString = CStr(clsConst.Enum_LendUnit.Each_Hosp)
                             Call tObjDBA.setSQLDa(("SELECT @SELECTED AS SELECTED," & _
                                 "ROW_NUMBER() OVER(ORDER BY s.PATIENT_NO,s.HSP_HISTORY_NO) AS SORT_SEQ," & _
                                 "s.PATIENT_NO,s.HSP_HISTORY_NO,b.PATIENT_NM,b.PATIENT_KNM,XTM_GENDER.GENDER_NM," & _
@@ -550,7 +550,7 @@ Public Class MSR040F010
                                 " AND 0                     = l.CH_NO"), False)
                         ' HSP branch: only the LORRIRIA_CH row carrying the main-department flag
                         ' selects which lend record is shown.
-                        Case tDtb IsNot Nothing AndAlso tDtb.Rows.Count > 0 AndAlso tDtb.Rows(0).Item("UNIT_CD").ToString = CStr(clsConst.Unit.HSP)
+                        Case tDtb IsNot Nothing AndAlso tDtb.Rows.Count > 0 AndAlso tDtb.Rows(0).Item("UNIT_CD").ToString = CStr(clsConst.Enum_LendUnit.Each_Dept)
                             Call tObjDBA.setSQLDa(("SELECT @SELECTED AS SELECTED," & _
                                 "ROW_NUMBER() OVER(ORDER BY s.PATIENT_NO,s.HSP_HISTORY_NO) AS SORT_SEQ," & _
                                 "s.PATIENT_NO,s.HSP_HISTORY_NO,b.PATIENT_NM,b.PATIENT_KNM,XTM_GENDER.GENDER_NM," & _

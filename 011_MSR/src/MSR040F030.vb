@@ -168,7 +168,7 @@ Public Class MSR040F030
                     ' any SQL runs.
                     lgWorkMsg = aChk.Text & "を処理中、更新"
                     '処理中メッセージ
-                    showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.INFO_, aChk.Text, Nothing)
+                    showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, aChk.Text, Nothing)
 
                     'トランザクション開始
                     db.ctlTran(0)

@@ -114,7 +114,7 @@ Public Class MSR050F010
             setListHeader(c23001MSR050F010.Name, clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001), Nothing, False)
             ' The header of c59001MSR050F010 is built from the lending-item name: a name X gives
             ' "X管理状況". When no row comes back, the designer header "診療録管理状況" stays.
-            dt = da.getLendItemOneRecDa(clsConst.Enum_Lenditem.Official) '科歴（１診療録１科番）
+            dt = da.getLendItemOneRecDa(clsConst.Enum_Lenditem.MedicalRecord) '科歴（１診療録１科番）
             If Not dt Is Nothing AndAlso 0 < dt.Rows.Count Then
                 ' Header and tooltip use the same LENDITEM_RNM value. If that column is missing
                 ' from the returned table, the indexer throws ArgumentException, which the Catch
@@ -272,7 +272,7 @@ Public Class MSR050F010
                 '科カルテ対応 2012/08/09 追加ココから ------------------------------------------------------------------------------------------------
                 'マスタのキャッシュでOK
 
-                dt = da.getLendItemOneRecDa(clsConst.Enum_Lenditem.Official) '科歴（１診療録１科番）
+                dt = da.getLendItemOneRecDa(clsConst.Enum_Lenditem.MedicalRecord) '科歴（１診療録１科番）
                 ' The lending-item master row for the official record decides how LORRIRIA_LENDITM is
                 ' joined. The Else branch is taken when there is no table, no row, a DBNull
                 ' UNIT_CD (whose ToString gives an empty string), or any code other than "1" or

@@ -94,7 +94,7 @@ Partial Class MSR050F030
         '
         'dte008MSR050F030
         '
-        Me.dte008MSR050F030.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.YearMonthDay
+        Me.dte008MSR050F030.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
         Me.dte008MSR050F030.DateValue = New Date(0)
         Me.dte008MSR050F030.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte008MSR050F030.ImeMode = System.Windows.Forms.ImeMode.Disable

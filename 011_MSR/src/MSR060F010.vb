@@ -599,7 +599,7 @@ Partial Public Class MSR060F010
                 Case CST_SHOW_MSR060F040_ID
 
                     ' A cancelled or failed search screen leaves the current checks as they are.
-                    If ret = frmBase.Enum_FormReturn.ENM_SUCCESS = True Then
+                    If ret = frmBase.Enum_FormReturn.OK = True Then
 
                         ' matchData runs before setSelectCnt so that the count shows the flags
                         ' after they change.

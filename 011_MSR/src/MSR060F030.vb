@@ -519,7 +519,7 @@ Partial Public Class MSR060F030
             ' The search screen is opened in overwrite mode, so a picked record also brings its
             ' disease name (see rcvData).
             frm = New BRIVIVEL.BRIVIVEL110F010(Me.Name,
-                                     clsConst.Enum_OverWrite.Over,
+                                     clsConst.Enum_OverWrite.OverWrite,
                                      Nothing,
                                      Nothing
                                      )
@@ -890,7 +890,7 @@ Partial Public Class MSR060F030
                 ' counted in neither total.
                 .setParam("@FIX_CD", clsDB.Enum_dbType.dbInt)
 
-                .setVal("@FIX_CD", CInt(clsConst.enum_FIX_CD.NonFixed))
+                .setVal("@FIX_CD", CInt(clsConst.Enum_ClrRegStatus_Fix1.Plan))
 
                 .execNonQuery(False)
 
@@ -921,7 +921,7 @@ Partial Public Class MSR060F030
                 ' same correlation as the previous statement.
                 .setParam("@FIX_CD", clsDB.Enum_dbType.dbInt)
 
-                .setVal("@FIX_CD", CInt(clsConst.enum_FIX_CD.Fixed))
+                .setVal("@FIX_CD", CInt(clsConst.Enum_ClrRegStatus_Fix1.Finish))
 
                 .execNonQuery(False)
 
@@ -1602,7 +1602,7 @@ Partial Public Class MSR060F030
                     Case Me.Name
 
                         '検索語画面値設定
-                        If ret = frmBase.Enum_FormReturn.Run AndAlso
+                        If ret = frmBase.Enum_FormReturn.OK AndAlso
                            TypeOf de.Value Is ArrayList AndAlso
                            DirectCast(de.Value, ArrayList).Count >= 2 AndAlso
                            TypeOf de.Value(1) Is BRIVIVEL.datMTM_DISEASE_OneRec Then
@@ -1622,10 +1622,10 @@ Partial Public Class MSR060F030
                                 txt008MSR060F030.Text = .ICD10_CD
 
                                 ' 病名
-                                If de.Value(0) = clsConst.Enum_OverWrite.Over Then
+                                If de.Value(0) = clsConst.Enum_OverWrite.OverWrite Then
 
                                     ' The disease name is copied only when item 0 of the reply is
-                                    ' Enum_OverWrite.Over. Otherwise the name already typed is
+                                    ' Enum_OverWrite.OverWrite. Otherwise the name already typed is
                                     ' kept.
                                     txt010MSR060F030.Text = .DISEASE_NM
                                 End If

@@ -17,7 +17,7 @@ Public Class MSR060F040
     '検索フラグ
     Private SchFlg As MSR060F010.Enum_Scarch_Mode
     '復帰値
-    Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.RET_CANCEL
+    Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.CANSEL
     '復帰パラメータ
     Private retSch As DictionaryEntry
 #End Region
@@ -197,7 +197,7 @@ Public Class MSR060F040
                             ' fret is set to RET_OK only after the query has run and the table is
                             ' handed to the owner, so closing the dialog before a successful
                             ' search reports RET_CANCEL.
-                            fret = frmBase.Enum_FormReturn.RET_OK
+                            fret = frmBase.Enum_FormReturn.OK
                         End With
                     End Using
                 End Using

@@ -318,15 +318,15 @@ Public Class MSR070F010
                         Case Enum_Scarch_Mode.S_AND
                             ' CStr on an enum yields its numeric text, not its name, so this
                             ' compares against the code stored in SELECTED.
-                            If dr("SELECTED") = CStr(ENUM_CHK.ON) Then
+                            If dr("SELECTED") = CStr(ENUM_CHK.ChkOn) Then
                                 If Schdt.Select(keyStr).Length = 0 Then
-                                    dr("SELECTED") = CStr(ENUM_CHK.OFF)
+                                    dr("SELECTED") = CStr(ENUM_CHK.ChkOff)
                                 End If
                             End If
                         Case Enum_Scarch_Mode.S_OR
-                            If dr("SELECTED") = CStr(ENUM_CHK.OFF) Then
+                            If dr("SELECTED") = CStr(ENUM_CHK.ChkOff) Then
                                 If Schdt.Select(keyStr).Length <> 0 Then
-                                    dr("SELECTED") = CStr(ENUM_CHK.ON)
+                                    dr("SELECTED") = CStr(ENUM_CHK.ChkOn)
                                 End If
                             End If
                         ' Any other mode leaves the row as it is.
@@ -1195,7 +1195,7 @@ Public Class MSR070F010
             Select Case keyStr
                 ' de.Key must equal "MSR070F040" exactly for this branch to run.
                 Case CST_SHOW_MSR070F040_ID
-                    If ret = Enum_FormReturn.DO_PROC Then
+                    If ret = Enum_FormReturn.OK Then
                         ' 一覧の選択を解除する
                         Call matchData()
                         ' Called after matchData so it sees the check marks as matchData left

@@ -11,7 +11,7 @@ Public Class MSR070F040
     ''' <summary>
     ''' Stays BackNew unless a query completes, so closing without running a search returns BackNew.
     ''' </summary>
-    Private fret As Enum_FormReturn = Enum_FormReturn.BackNew
+    Private fret As Enum_FormReturn = Enum_FormReturn.CANSEL
     ''' <summary>
     ''' Key is set to this form's name on closing; Value is never assigned here, so the owner
     ''' identifies the return by Key alone.
@@ -158,7 +158,7 @@ Public Class MSR070F040
                         DirectCast(Me.Owner, MSR070F010).Schdt = dt
                         ' Set only after the query and hand-off succeed; an exception above leaves
                         ' fret unchanged.
-                        fret = Enum_FormReturn.BackRefresh
+                        fret = Enum_FormReturn.OK
 
                     End Using
 

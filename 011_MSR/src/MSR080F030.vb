@@ -126,7 +126,7 @@ Public Class MSR080F030
             ' Built before the transaction starts so the SqlException handler can show it.
             msg = Me.lbl001MSR000F040.Text & "情報を処理中、更新"
 
-            Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.Information, Me.lbl001MSR000F040.Text, Nothing)
+            Me.showMsgBar("I0022", frmBase.Enum_MsgIcon.None, Me.lbl001MSR000F040.Text, Nothing)
             db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
             If Me.updData(db) Then

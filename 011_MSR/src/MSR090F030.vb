@@ -109,7 +109,7 @@ Partial Public Class MSR090F030
             sProrcessName = lbl001MSR000F040.Text & "情報を処理中、更新"
             '------------------------------------------------------------------------------------------------------
             '----- メッセージ
-            showMsgBar("I0022", frmBase.Enum_MsgIcon.Information, lbl001MSR000F040.Text, Nothing)
+            showMsgBar("I0022", frmBase.Enum_MsgIcon.None, lbl001MSR000F040.Text, Nothing)
             '------------------------------------------------------------------------------------------------------
             db.ctlTran(0, False)
             If updData(db) Then

@@ -599,7 +599,7 @@ Partial Public Class MSR100F030
             wStep = "更新処理中、更新"
 
             ' The progress message is cleared in Finally whether the update succeeds or fails.
-            showMsgBar("I0022", frmBase.Enum_MsgIcon.Info, "更新処理", Nothing)
+            showMsgBar("I0022", frmBase.Enum_MsgIcon.None, "更新処理", Nothing)
 
             '開始（トランザクション）
             db.ctlTran(0, False)

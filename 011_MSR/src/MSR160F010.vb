@@ -1336,11 +1336,11 @@ Public Class MSR160F010
                 objDb.setParamDa("@LENDITEM_1", enumVarType.BigInt)
                 objDb.setParamDa("@LENDITEM_2", enumVarType.BigInt)
                 objDb.setParamDa("@LENDITEM_3", enumVarType.BigInt)
-                objDb.setValDa("@LENDITEM_M", CInt(Enum_Lenditem.カルテ), False)
-                objDb.setValDa("@LENDITEM_S", CInt(Enum_Lenditem.サマリー), False)
-                objDb.setValDa("@LENDITEM_1", CInt(Enum_Lenditem.その他1), False)
-                objDb.setValDa("@LENDITEM_2", CInt(Enum_Lenditem.その他2), False)
-                objDb.setValDa("@LENDITEM_3", CInt(Enum_Lenditem.その他3), False)
+                objDb.setValDa("@LENDITEM_M", CInt(Enum_Lenditem.MedicalRecord), False)
+                objDb.setValDa("@LENDITEM_S", CInt(Enum_Lenditem.Summary), False)
+                objDb.setValDa("@LENDITEM_1", CInt(Enum_Lenditem.LendItem3), False)
+                objDb.setValDa("@LENDITEM_2", CInt(Enum_Lenditem.LendItem4), False)
+                objDb.setValDa("@LENDITEM_3", CInt(Enum_Lenditem.LendItem5), False)
                 '単位
                 objDb.setParamDa("@LENDUNIT_VALB", enumVarType.BigInt)
                 ' These three codes are compared in the CASE expressions with each kind's UNIT_CD
@@ -1374,15 +1374,15 @@ Public Class MSR160F010
                     ' ignored. If the master holds two rows for one kind, the later row sets the
                     ' unit.
                     Select Case drLendItem("LENDITEM_CD").ToString
-                        Case Enum_Lenditem.カルテ
+                        Case Enum_Lenditem.MedicalRecord
                             objDb.setValDa("@LENDUNIT_M", drLendItem("UNIT_CD").ToString, False)
-                        Case Enum_Lenditem.サマリー
+                        Case Enum_Lenditem.Summary
                             objDb.setValDa("@LENDUNIT_S", drLendItem("UNIT_CD").ToString, False)
-                        Case Enum_Lenditem.その他1
+                        Case Enum_Lenditem.LendItem3
                             objDb.setValDa("@LENDUNIT_1", drLendItem("UNIT_CD").ToString, False)
-                        Case Enum_Lenditem.その他2
+                        Case Enum_Lenditem.LendItem4
                             objDb.setValDa("@LENDUNIT_2", drLendItem("UNIT_CD").ToString, False)
-                        Case Enum_Lenditem.その他3
+                        Case Enum_Lenditem.LendItem5
                             objDb.setValDa("@LENDUNIT_3", drLendItem("UNIT_CD").ToString, False)
                     End Select
                 Next

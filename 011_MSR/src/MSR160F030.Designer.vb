@@ -134,7 +134,7 @@ Partial Class MSR160F030
         '
         'dte008MSR160F030
         '
-        Me.dte008MSR160F030.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Full
+        Me.dte008MSR160F030.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
         Me.dte008MSR160F030.DateValue = New Date(CType(0, Long))
         Me.dte008MSR160F030.Enabled = False
         Me.dte008MSR160F030.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))

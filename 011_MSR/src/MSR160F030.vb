@@ -60,23 +60,23 @@ Public Class MSR160F030
                 ' If pLendItem matches no case, both combo types keep their default value.
                 Select Case pLendItem
 
-                    Case MSR000F010.Enum_Lenditem.BLD
+                    Case clsConst.Enum_Lenditem.MedicalRecord
                         cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.BLD_MNGSTATUS
                         cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_BLD_KEEPLCT
 
-                    Case MSR000F010.Enum_Lenditem.ALBUMIN
+                    Case clsConst.Enum_Lenditem.Summary
                         cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.ALBUMIN_MNGSTATUS
                         cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_ALBUMIN_KEEPLCT
 
-                    Case MSR000F010.Enum_Lenditem.GLOBULIN
+                    Case clsConst.Enum_Lenditem.LendItem3
                         cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.GLOBULIN_MNGSTATUS
                         cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_GLOBULIN_KEEPLCT
 
-                    Case MSR000F010.Enum_Lenditem.OTHER1
+                    Case clsConst.Enum_Lenditem.LendItem4
                         cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.OTHER1_MNGSTATUS
                         cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_OTHER1_KEEPLCT
 
-                    Case MSR000F010.Enum_Lenditem.OTHER2
+                    Case clsConst.Enum_Lenditem.LendItem5
                         cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.OTHER2_MNGSTATUS
                         cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_OTHER2_KEEPLCT
 
@@ -386,19 +386,19 @@ Public Class MSR160F030
                 ' below; the column prefix differs from the item name from GLOBULIN on.
                 Select Case pLendItem
 
-                    Case MSR000F010.Enum_Lenditem.BLD
+                    Case clsConst.Enum_Lenditem.MedicalRecord
                         strUpd(0) &= ",RECORD_MNGSTATUS_CD = @MNGSTATUS_CD"
 
-                    Case MSR000F010.Enum_Lenditem.ALBUMIN
+                    Case clsConst.Enum_Lenditem.Summary
                         strUpd(0) &= ",SUMMARY_MNGSTATUS_CD = @MNGSTATUS_CD"
 
-                    Case MSR000F010.Enum_Lenditem.GLOBULIN
+                    Case clsConst.Enum_Lenditem.LendItem3
                         strUpd(0) &= ",OTHER1_MNGSTATUS_CD = @MNGSTATUS_CD"
 
-                    Case MSR000F010.Enum_Lenditem.OTHER1
+                    Case clsConst.Enum_Lenditem.LendItem4
                         strUpd(0) &= ",OTHER2_MNGSTATUS_CD = @MNGSTATUS_CD"
 
-                    Case MSR000F010.Enum_Lenditem.OTHER2
+                    Case clsConst.Enum_Lenditem.LendItem5
                         strUpd(0) &= ",OTHER3_MNGSTATUS_CD = @MNGSTATUS_CD"
 
                 End Select
@@ -414,19 +414,19 @@ Public Class MSR160F030
 
                     Select Case pLendItem
 
-                        Case MSR000F010.Enum_Lenditem.BLD
+                        Case clsConst.Enum_Lenditem.MedicalRecord
                             strReceiptForm = ",RECORD_RECEIPT_DT = {0}"
 
-                        Case MSR000F010.Enum_Lenditem.ALBUMIN
+                        Case clsConst.Enum_Lenditem.Summary
                             strReceiptForm = ",SUMMARY_RECEIPT_DT = {0}"
 
-                        Case MSR000F010.Enum_Lenditem.GLOBULIN
+                        Case clsConst.Enum_Lenditem.LendItem3
                             strReceiptForm = ",OTHER1_RECEIPT_DT = {0}"
 
-                        Case MSR000F010.Enum_Lenditem.OTHER1
+                        Case clsConst.Enum_Lenditem.LendItem4
                             strReceiptForm = ",OTHER2_RECEIPT_DT = {0}"
 
-                        Case MSR000F010.Enum_Lenditem.OTHER2
+                        Case clsConst.Enum_Lenditem.LendItem5
                             strReceiptForm = ",OTHER3_RECEIPT_DT = {0}"
 
                     End Select
@@ -468,19 +468,19 @@ Public Class MSR160F030
 
                 Select Case pLendItem
 
-                    Case MSR000F010.Enum_Lenditem.BLD
+                    Case clsConst.Enum_Lenditem.MedicalRecord
                         strUpd(0) &= ",RECORD_KEEPLCT_CD = @KEEPLCT_CD"
 
-                    Case MSR000F010.Enum_Lenditem.ALBUMIN
+                    Case clsConst.Enum_Lenditem.Summary
                         strUpd(0) &= ",SUMMARY_KEEPLCT_CD = @KEEPLCT_CD"
 
-                    Case MSR000F010.Enum_Lenditem.GLOBULIN
+                    Case clsConst.Enum_Lenditem.LendItem3
                         strUpd(0) &= ",OTHER1_KEEPLCT_CD = @KEEPLCT_CD"
 
-                    Case MSR000F010.Enum_Lenditem.OTHER1
+                    Case clsConst.Enum_Lenditem.LendItem4
                         strUpd(0) &= ",OTHER2_KEEPLCT_CD = @KEEPLCT_CD"
 
-                    Case MSR000F010.Enum_Lenditem.OTHER2
+                    Case clsConst.Enum_Lenditem.LendItem5
                         strUpd(0) &= ",OTHER3_KEEPLCT_CD = @KEEPLCT_CD"
 
                 End Select
@@ -488,7 +488,7 @@ Public Class MSR160F030
             End If
 
             '更新対象の項目を表示
-            showMsgBar(CST_MSGCD_I0022, TELREMEX.frmBase.Enum_MsgIcon.Wait, {msgUpd.Substring("・".Length), Nothing})
+            showMsgBar(CST_MSGCD_I0022, TELREMEX.frmBase.Enum_MsgIcon.None, {msgUpd.Substring("・".Length), Nothing})
             ' msgUpd always starts with "・", so the first separator is dropped, e.g. "・管理状況・受領日"
             ' becomes "管理状況・受領日". ChkData ensures at least one box is checked; with none, msgUpd
             ' would be Nothing and Substring would throw.

@@ -203,15 +203,15 @@ Public Class MSR170F010
                         Try
                             SqlPlus = getSchWhere(xDB, bTblCd, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND.ToString, "i", False)
                             Select Case pLendItem
-                                Case CStr(Enum_Lenditem.Medical)
+                                Case CStr(Enum_Lenditem.MedicalRecord)
                                     bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR
                                 Case CStr(Enum_Lenditem.Summary)
                                     bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SM
-                                Case CStr(Enum_Lenditem.Other1)
+                                Case CStr(Enum_Lenditem.LendItem3)
                                     bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3
-                                Case CStr(Enum_Lenditem.Other2)
+                                Case CStr(Enum_Lenditem.LendItem4)
                                     bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4
-                                Case CStr(Enum_Lenditem.Other3)
+                                Case CStr(Enum_Lenditem.LendItem5)
                                     bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5
                                 Case Else
                                     ' This return comes after SqlPlus already holds the common
@@ -234,7 +234,7 @@ Public Class MSR170F010
                     ' Patient-level loans are stored with HSP_HISTORY_NO and CH_NO of 0. The
                     ' search rows are grouped by patient first, so a patient found on three
                     ' admissions still counts each loan once, not three times.
-                    Case CStr(clsMSRCOMMON.Enum_LendUnit.Hsp_history)
+                    Case CStr(clsConst.Enum_LendUnit.Each_Patient)
                         '患者単位
                         sSql = "SELECT COUNT(*) AS CNT FROM (" & _
                                     "SELECT PATIENT_NO{2} " & _
@@ -251,7 +251,7 @@ Public Class MSR170F010
                     ' Only search rows with an admission number above 0 take part. Grouping by
                     ' patient and admission keeps a loan from being counted once per stay of that
                     ' admission. Loans at this level carry CH_NO 0.
-                    Case CStr(clsMSRCOMMON.Enum_LendUnit.Hsp)
+                    Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
                         '入院単位
                         sSql = "SELECT COUNT(*) AS CNT FROM (" & _
                                     "SELECT PATIENT_NO,HSP_HISTORY_NO{2} " & _
@@ -268,7 +268,7 @@ Public Class MSR170F010
                                " WHERE i.PATIENT_NO Is Not NULL {0}"
                     ' Each search row names one stay, and rows with HSP_HISTORY_NO or CH_NO of 0
                     ' are left out.
-                    Case CStr(clsMSRCOMMON.Enum_LendUnit.Ch)
+                    Case CStr(clsConst.Enum_LendUnit.Each_Dept)
                         '科単位
                         sSql = "SELECT COUNT(*) AS CNT FROM MTT_SEARCH_RESULT AS s INNER JOIN LORRIRIA_LEND AS i" & _
                                             "    ON s.PATIENT_NO           = i.PATIENT_NO" & _
@@ -350,7 +350,7 @@ Public Class MSR170F010
                     ' joined. Items kept per admission or per stay therefore show NULL in their
                     ' stock columns here. The admission and stay columns are NULL placeholders so
                     ' that all three shapes return the same column set for the grid bindings.
-                    Case CStr(clsMSRCOMMON.Enum_LendUnit.Hsp_history)
+                    Case CStr(clsConst.Enum_LendUnit.Each_Patient)
                         '患者単位
 
                         sSql = "SELECT @SELECTED AS SELECTED," & _
@@ -513,7 +513,7 @@ Public Class MSR170F010
                     ' admission has more than one flagged stay, its loan rows repeat once per
                     ' flagged stay. Stay-level columns stay NULL; admission dates and department
                     ' come from LORRIRIA_HSP.
-                    Case CStr(clsMSRCOMMON.Enum_LendUnit.Hsp)
+                    Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
                         '入院単位
 
                         sSql = "SELECT @SELECTED AS SELECTED," & _
@@ -688,7 +688,7 @@ Public Class MSR170F010
                     ' Each item's stock data comes from the stay, admission or patient row
                     ' according to that item's unit. Stay details come from LORRIRIA_CH and admission
                     ' dates from LORRIRIA_HSP.
-                    Case CStr(clsMSRCOMMON.Enum_LendUnit.Ch)
+                    Case CStr(clsConst.Enum_LendUnit.Each_Dept)
                         '科単位
 
                         sSql = "SELECT @SELECTED AS SELECTED," & _
@@ -905,11 +905,11 @@ Public Class MSR170F010
                 xDB.setParamDa("@LENDITEM_1", SqlDbType.VarChar)
                 xDB.setParamDa("@LENDITEM_2", SqlDbType.VarChar)
                 xDB.setParamDa("@LENDITEM_3", SqlDbType.VarChar)
-                xDB.setValDa("@LENDITEM_M", CInt(Enum_Lenditem.Medical), False)
+                xDB.setValDa("@LENDITEM_M", CInt(Enum_Lenditem.MedicalRecord), False)
                 xDB.setValDa("@LENDITEM_S", CInt(Enum_Lenditem.Summary), False)
-                xDB.setValDa("@LENDITEM_1", CInt(Enum_Lenditem.Other1), False)
-                xDB.setValDa("@LENDITEM_2", CInt(Enum_Lenditem.Other2), False)
-                xDB.setValDa("@LENDITEM_3", CInt(Enum_Lenditem.Other3), False)
+                xDB.setValDa("@LENDITEM_1", CInt(Enum_Lenditem.LendItem3), False)
+                xDB.setValDa("@LENDITEM_2", CInt(Enum_Lenditem.LendItem4), False)
+                xDB.setValDa("@LENDITEM_3", CInt(Enum_Lenditem.LendItem5), False)
 
                 ' VALB, VALH and VALC carry the patient, admission and stay unit codes. In the SQL
                 ' each item's stock columns come from ib, ih or ic, depending on which of these
@@ -919,9 +919,9 @@ Public Class MSR170F010
                 xDB.setParamDa("@LENDUNIT_VALB", SqlDbType.VarChar)
                 xDB.setParamDa("@LENDUNIT_VALH", SqlDbType.VarChar)
                 xDB.setParamDa("@LENDUNIT_VALC", SqlDbType.VarChar)
-                xDB.setValDa("@LENDUNIT_VALB", CInt(clsMSRCOMMON.Enum_LendUnit.Hsp_history), False)
-                xDB.setValDa("@LENDUNIT_VALH", CInt(clsMSRCOMMON.Enum_LendUnit.Hsp), False)
-                xDB.setValDa("@LENDUNIT_VALC", CInt(clsMSRCOMMON.Enum_LendUnit.Ch), False)
+                xDB.setValDa("@LENDUNIT_VALB", CInt(clsConst.Enum_LendUnit.Each_Patient), False)
+                xDB.setValDa("@LENDUNIT_VALH", CInt(clsConst.Enum_LendUnit.Each_Hosp), False)
+                xDB.setValDa("@LENDUNIT_VALC", CInt(clsConst.Enum_LendUnit.Each_Dept), False)
 
                 ' The five per-item units start empty and are filled from getLendItemAll. An item
                 ' absent from that table keeps the initial value.
@@ -941,15 +941,15 @@ Public Class MSR170F010
                 ' code appears twice, the last row wins.
                 For Each xRow As DataRow In clsMSRCOMMON.getLendItemAll.Rows
                     Select Case xRow.Item("LENDITEM_CD").ToString
-                        Case CStr(Enum_Lenditem.Medical)
+                        Case CStr(Enum_Lenditem.MedicalRecord)
                             xDB.setValDa("@LENDUNIT_M", xRow.Item("UNIT_CD").ToString, False)
                         Case CStr(Enum_Lenditem.Summary)
                             xDB.setValDa("@LENDUNIT_S", xRow.Item("UNIT_CD").ToString, False)
-                        Case CStr(Enum_Lenditem.Other1)
+                        Case CStr(Enum_Lenditem.LendItem3)
                             xDB.setValDa("@LENDUNIT_1", xRow.Item("UNIT_CD").ToString, False)
-                        Case CStr(Enum_Lenditem.Other2)
+                        Case CStr(Enum_Lenditem.LendItem4)
                             xDB.setValDa("@LENDUNIT_2", xRow.Item("UNIT_CD").ToString, False)
-                        Case CStr(Enum_Lenditem.Other3)
+                        Case CStr(Enum_Lenditem.LendItem5)
                             xDB.setValDa("@LENDUNIT_3", xRow.Item("UNIT_CD").ToString, False)
                     End Select
                 Next

@@ -29,7 +29,7 @@ Public Class MSR190F010
         Try
 
             '画像付きボタンにイメージセット
-            Me.btn003MSR190F010.Image = New clsBmp().getBmp(clsBmp.Enum_BmpType.OpenBtn)
+            Me.btn003MSR190F010.Image = New clsBmp().getBmp(clsBmp.Enum_BmpType.OpenFolder)
             '使用書式名
             txt002MSR190F010.Text = Tempalte
             ' The destination folder is computed once at load. The create button reuses this label
@@ -58,9 +58,9 @@ Public Class MSR190F010
                 ' created. Both branches pass ExcelId and RetVale, so the owner may receive a
                 ' Nothing path.
                 If Not frmOwner.getCancelFlg AndAlso Not RetVale Is Nothing Then
-                    frmOwner.backForm(False, frmBase.Enum_FormReturn.DO_ACTION, New DictionaryEntry(Me.Name, New String() {ExcelId, RetVale}))
+                    frmOwner.backForm(False, frmBase.Enum_FormReturn.OK, New DictionaryEntry(Me.Name, New String() {ExcelId, RetVale}))
                 Else
-                    frmOwner.backForm(False, frmBase.Enum_FormReturn.DONOT_ACTION, New DictionaryEntry(Me.Name, New String() {ExcelId, RetVale}))
+                    frmOwner.backForm(False, frmBase.Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, New String() {ExcelId, RetVale}))
                 End If
 
                 frmOwner.Select()

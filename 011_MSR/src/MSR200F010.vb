@@ -87,7 +87,7 @@ Public Class MSR200F010
     Private frmMSR200F020 As MSR200F020 = Nothing
 
     '戻り値
-    Private ReturnFlg As TELREMEX.frmBase.Enum_FormReturn = Enum_FormReturn.Insert
+    Private ReturnFlg As TELREMEX.frmBase.Enum_FormReturn = Enum_FormReturn.CANSEL
 
 
     ''' <summary>
@@ -581,8 +581,8 @@ Public Class MSR200F010
                                   "	ON t.TABLE_CD = f.TABLE_CD" & _
                                   " WHERE f.NONDSP_FLG = 0" & _
                                   " ORDER BY t.DSPORDER,f.TABLE_CD,f.FIELD_CD", False)
-                        .setParamDa("@SELECTED", clsSysMst.Param_Type.Int)
-                        .setValDa("@SELECTED", clsConst.Enum_Chk.Off, False)
+                        .setParamDa("@SELECTED", clsDB.Enum_dbType.dbInt)
+                        .setValDa("@SELECTED", clsConst.Enum_Chk.ChkOff, False)
 
                     Case ENUM_SQL.Sel_Ptn, _
                          ENUM_SQL.Sel_Ptn_List, _
@@ -649,14 +649,14 @@ Public Class MSR200F010
                         ' @PTN_NO is bound only when a number is passed. Sel_Ptn_List and
                         ' Sel_Max_PtnNo are called without one.
                         If val.Length > 0 Then
-                            .setParamDa("@PTN_NO", clsSysMst.Param_Type.Int)
+                            .setParamDa("@PTN_NO", clsDB.Enum_dbType.dbInt)
                             .setValDa("@PTN_NO", val(0))
                         End If
-                        .setParamDa("@SCREEN_CD", clsSysMst.Param_Type.Varchar)
+                        .setParamDa("@SCREEN_CD", clsDB.Enum_dbType.dbNVarChar)
                         ' Patterns are scoped by the owner form's Name and the lending unit, so
                         ' this form must have an Owner.
                         .setValDa("@SCREEN_CD", Me.Owner.Name)
-                        .setParamDa("@UNIT_CD", clsSysMst.Param_Type.Varchar)
+                        .setParamDa("@UNIT_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@UNIT_CD", pLendUnit, False)
 
                         'パターン登録
@@ -776,25 +776,25 @@ Public Class MSR200F010
 
                                 ' These parameters are declared with empty values; UpdProc fills
                                 ' them after this call.
-                                .setParam("@PTN_NM", clsSysMst.Param_Type.Varchar)
+                                .setParam("@PTN_NM", clsDB.Enum_dbType.dbNVarChar)
                                 Try
                                     ' Declares @REPEAT_COUNT1 to @REPEAT_COUNT23, from 24 boxes
                                     ' minus one, indices 0 to 22. The remaining repeat parameter
                                     ' is named with the numeric LORRIRIA_CBCOMMENT table code.
                                     For i = 0 To CtlNum.Length - 2
                                         Param = String.Format("@REPEAT_COUNT{0}", i + 1)
-                                        .setParam(Param, clsSysMst.Param_Type.Int)
+                                        .setParam(Param, clsDB.Enum_dbType.dbInt)
                                         .setVal(Param, String.Empty)
                                     Next
                                     Param = String.Format("@REPEAT_COUNT{0}", Integer.Parse(CStr(clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CBCOMMENT)))
-                                    .setParam(Param, clsSysMst.Param_Type.Int)
+                                    .setParam(Param, clsDB.Enum_dbType.dbInt)
                                     .setVal(Param, String.Empty)
 
                                     ' One @OPTn_FLG per check box, n counted from 1 in CtlChk
                                     ' order.
                                     For i = 0 To CtlChk.Length - 1
                                         Param = String.Format("@OPT{0}_FLG", i + 1)
-                                        .setParam(Param, clsSysMst.Param_Type.Int)
+                                        .setParam(Param, clsDB.Enum_dbType.dbInt)
                                         .setVal(Param, String.Empty)
                                     Next
                                 Catch ex As Exception
@@ -824,9 +824,9 @@ Public Class MSR200F010
                                             ",@LASTUPD_DT" & _
                                             ")", False)
                                 ' Their values are set per grid row in UpdProc.
-                                .setParam("@TABLE_CD", clsSysMst.Param_Type.Int)
-                                .setParam("@FIELD_CD", clsSysMst.Param_Type.Int)
-                                .setParam("@CSV_NO", clsSysMst.Param_Type.Int)
+                                .setParam("@TABLE_CD", clsDB.Enum_dbType.dbInt)
+                                .setParam("@FIELD_CD", clsDB.Enum_dbType.dbInt)
+                                .setParam("@CSV_NO", clsDB.Enum_dbType.dbInt)
                             Case ENUM_SQL.Del_Ptn
                                 .setSQL("DELETE FROM MTM_SEARCH_CSV_PATTERN" & _
                                         " WHERE SCREEN_CD = @SCREEN_CD" & _
@@ -839,17 +839,17 @@ Public Class MSR200F010
                                         "   AND PTN_NO    = @PTN_NO", False)
                         End Select
                         If val.Length > 0 Then
-                            .setParam("@PTN_NO", clsSysMst.Param_Type.Int)
+                            .setParam("@PTN_NO", clsDB.Enum_dbType.dbInt)
                             .setVal("@PTN_NO", val(0))
                         End If
-                        .setParam("@SCREEN_CD", clsSysMst.Param_Type.Varchar)
+                        .setParam("@SCREEN_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@SCREEN_CD", Me.Owner.Name)
-                        .setParam("@UNIT_CD", clsSysMst.Param_Type.Varchar)
+                        .setParam("@UNIT_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@UNIT_CD", pLendUnit, False)
 
-                        .setParam("@LASTUPDUSER_CD", clsSysMst.Param_Type.Varchar)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LASTUPDUSER_CD", _userID)
-                        .setParam("@LASTUPD_DT", clsSysMst.Param_Type.DateTime)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                         ' The timestamp comes from the client clock at the moment the SQL is
                         ' built.
                         .setVal("@LASTUPD_DT", Date.Now)
@@ -1139,7 +1139,7 @@ Public Class MSR200F010
                                     ' SELECTED On and CSV_NO 0 again.
                                     fieldDt.ImportRow(optDr)
                                     'レコードを選択済みに移動
-                                    optDr("SELECTED") = clsConst.Enum_Chk.On
+                                    optDr("SELECTED") = clsConst.Enum_Chk.ChkOn
                                     optDr("CSV_NO") = 0
                                 End If
                             Next
@@ -1236,7 +1236,7 @@ Public Class MSR200F010
                     ' Moving a field sets SELECTED instead of removing the row.
                     ss = String.Format("{0} = {1} AND {2} = {3}", _
                                             "SEL_TABLE_CD", .SelectedValue, _
-                                            "SELECTED", Integer.Parse(CStr(clsConst.Enum_Chk.Off)))
+                                            "SELECTED", Integer.Parse(CStr(clsConst.Enum_Chk.ChkOff)))
                 End If
             End With
             With lst031MSR200F010
@@ -1345,7 +1345,7 @@ Public Class MSR200F010
                 For Each item In ItemList
                     'チェックする
                     item.BeginEdit()
-                    item.Item("SELECTED") = clsConst.Enum_Chk.On
+                    item.Item("SELECTED") = clsConst.Enum_Chk.ChkOn
                     item.EndEdit()
                 Next
                 ItemList.Clear()
@@ -1389,7 +1389,7 @@ Public Class MSR200F010
                         ' Every candidate row, of any table, goes back to unselected, so the
                         ' filter shows it again.
                         For Each selDr In DirectCast(.DataSource, DataView).Table.Rows
-                            selDr.Item("SELECTED") = clsConst.Enum_Chk.Off
+                            selDr.Item("SELECTED") = clsConst.Enum_Chk.ChkOff
                         Next
                         .ClearSelected()
                         If .Items.Count > 0 Then .SelectedIndex = 0
@@ -1410,7 +1410,7 @@ Public Class MSR200F010
                             With DirectCast(lst031MSR200F010.DataSource, DataView).Table
                                 optdr = .Rows.Find(New Object() {r.Cells(C_COL_TABLE_CD).Value.ToString, r.Cells(C_COL_FIELD_CD).Value.ToString})
                                 If Not r Is Nothing Then
-                                    optdr.Item("SELECTED") = clsConst.Enum_Chk.Off
+                                    optdr.Item("SELECTED") = clsConst.Enum_Chk.ChkOff
                                 End If
                             End With
                             ListDr.Add(r.DataBoundItem.Row)
@@ -1826,7 +1826,7 @@ Public Class MSR200F010
                                     If db.execNonQuery(False) <> 1 Then
                                         '更新系のエラーを出力
                                         showMsg("E0013", New String() {"更新", Nothing})
-                                        ReturnFlg = Enum_FormReturn.Update
+                                        ReturnFlg = Enum_FormReturn.OK
                                         Return False
                                     End If
                                 Case ENUM_UPD_MODE.INS
@@ -1850,7 +1850,7 @@ Public Class MSR200F010
                                                     db.setVal("@PTN_NO", PtnNo)
                                                 Else
                                                     '更新系のエラーを出力
-                                                    ReturnFlg = Enum_FormReturn.Update
+                                                    ReturnFlg = Enum_FormReturn.OK
                                                     Throw
                                                 End If
                                             Else
@@ -1897,7 +1897,7 @@ Public Class MSR200F010
                     'トランザクション終了（コミット）
                     db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
-                    ReturnFlg = TELREMEX.frmBase.Enum_FormReturn.Update
+                    ReturnFlg = TELREMEX.frmBase.Enum_FormReturn.OK
                     Return True
                 Catch ex As Exception
                     Throw
@@ -2023,7 +2023,7 @@ Public Class MSR200F010
                     If Not frmMSR200F020 Is Nothing Then frmMSR200F020.Dispose()
                     frmMSR200F020 = Nothing
                     With cmb002MSR200F010
-                        If ret = Enum_FormReturn.Update Then
+                        If ret = Enum_FormReturn.OK Then
                             ' ＣＳＶパターンコンボの設定
                             setCmbCsv()
                             ' Reset so that selecting the saved pattern reloads it even when it is

@@ -20,7 +20,7 @@ Public Class MSR200F020
     ''' <summary>
     ''' Stays FC (the cancel value) unless a save succeeds.
     ''' </summary>
-    Dim ReturnFlg As Enum_FormReturn = Enum_FormReturn.FC
+    Dim ReturnFlg As Enum_FormReturn = Enum_FormReturn.CANSEL
 
 #End Region
 #Region "コンストラクタ"

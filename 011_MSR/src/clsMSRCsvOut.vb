@@ -1070,7 +1070,7 @@ LoopEnd:
                     ' stay within OptChk's upper bound of 4. Only True is written here, over the
                     ' False left by InitVariable.
                     For Each ct As Integer In [Enum].GetValues(GetType(ENUM_OPT_CHK))
-                        If .Item(String.Format("OPT{0}_FLG", ct)) = clsConst.Enum_CheckBox_Flg.Flg_True Then
+                        If .Item(String.Format("OPT{0}_FLG", ct)) = clsConst.Enum_CheckBox_Flg.CheckOn Then
                             OptChk(ct) = True
                         End If
                     Next
@@ -1733,16 +1733,16 @@ LoopEnd:
                 'チェックボックス（フラグ）変換文字
                 .setParamDa("@CHK_CD_ON", 0)
                 .setParamDa("@CHK_CD_OFF", 0)
-                .setValDa("@CHK_CD_ON", clsConst.Enum_Chk.CHK_Flg, False)
-                .setValDa("@CHK_CD_OFF", clsConst.Enum_Chk.NOCHK_Flg, False)
+                .setValDa("@CHK_CD_ON", clsConst.Enum_Chk.ChkOn, False)
+                .setValDa("@CHK_CD_OFF", clsConst.Enum_Chk.ChkOff, False)
                 .setParamDa("@CHK_NM_ON", 5)
                 .setParamDa("@CHK_NM_OFF", 5)
                 ' The check-box names come from getExist, and that table is disposed right after
                 ' use.
                 chkmst = clsConst.getExist
                 Try
-                    .setValDa("@CHK_NM_ON", getDtItem(chkmst, clsConst.Enum_Chk.CHK_Flg))
-                    .setValDa("@CHK_NM_OFF", getDtItem(chkmst, clsConst.Enum_Chk.NOCHK_Flg))
+                    .setValDa("@CHK_NM_ON", getDtItem(chkmst, clsConst.Enum_Chk.ChkOn))
+                    .setValDa("@CHK_NM_OFF", getDtItem(chkmst, clsConst.Enum_Chk.ChkOff))
                 Finally
                     chkmst.Dispose()
                     chkmst = Nothing
@@ -1750,18 +1750,18 @@ LoopEnd:
 
                 'チェックボックス（フラグ）変換文字
                 .setParamDa("@FLG_CD_ON", 0)
-                .setValDa("@FLG_CD_ON", clsConst.Enum_CheckBox_Flg.Flg_True, False)
+                .setValDa("@FLG_CD_ON", clsConst.Enum_CheckBox_Flg.CheckOn, False)
                 .setParamDa("@FLG_NM_ON", 5)
-                .setValDa("@FLG_NM_ON", getDtItem(clsConst.getCheckBox, clsConst.Enum_CheckBox_Flg.Flg_True))
+                .setValDa("@FLG_NM_ON", getDtItem(clsConst.getCheckBox, clsConst.Enum_CheckBox_Flg.CheckOn))
 
                 'マスク対応項目設定
                 .setParamDa("@FIXED_DEPT_CHANGE_HSP", 5)
-                .setValDa("@FIXED_DEPT_CHANGE_HSP", clsConst.NON_CHG_BUKA, False)
+                .setValDa("@FIXED_DEPT_CHANGE_HSP", clsConst.Enum_HspChannel_Fix1.ChangeDept, False)
                 .setParamDa("@FIXED_DEPT_CHANGE_OUT", 5)
-                .setValDa("@FIXED_DEPT_CHANGE_OUT", clsConst.NON_CHG_BUKA, False)
+                .setValDa("@FIXED_DEPT_CHANGE_OUT", clsConst.Enum_DiscchargeCannel_Fix1.ChangeDept, False)
 
                 .setParamDa("@FIXED_MAINDISEASE", 5)
-                .setValDa("@FIXED_MAINDISEASE", clsConst.NON_CHG_BYOMEI)
+                .setValDa("@FIXED_MAINDISEASE", clsConst.Enum_Disease_Div_Fix1.MainDisease)
 
                 '貸出項目関連パラメータ
                 .setParamDa("@LENDITEM_CD", 5)

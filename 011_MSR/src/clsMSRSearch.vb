@@ -1356,7 +1356,7 @@ Public Class clsMSRSearch
                         ' The default Date value means no date and yields Nothing.
                         Case dateTyp.Equals(ctlDate.DateValue)
                             Return Nothing
-                        Case ctlDate.DateStyle = BT_Date.Enum_DateStyle.MMdd
+                        Case ctlDate.DateStyle = BT_Date.Enum_DateStyle.Mon_Style
                             ' "/" in a custom format is the current culture's date separator.
                             Return ctlDate.DateValue.ToString("MM/dd")
                         Case Else

@@ -1308,7 +1308,7 @@ Public Class LMS040F010
                     ' Only an OK result with a different code changes the item. The stored focus
                     ' value is updated so the combo's Validated handler does not clear the inputs
                     ' again.
-                    If ret = Enum_FormReturn.EN_Ok AndAlso cmb002LMS040F010.Text <> de.Value Then
+                    If ret = Enum_FormReturn.OK AndAlso cmb002LMS040F010.Text <> de.Value Then
                         cliCom.setComboValue(cmb002LMS040F010, CType(de.Value, String))
                         delInput()
                         setDgvRowVisible(cmb002LMS040F010.Text)

@@ -98,7 +98,7 @@ Public Class LMS070F010
             cmb021LMS070F010.DisplayMember = "MNGITEMCMB_CD"
             cmb021LMS070F010.DisplayMemberEx = "MNGITEMCMB_NM"
             cmb021LMS070F010.ValueMember = "MNGITEMCMB_CD"
-            cmb021LMS070F010.DataSource = clsConst.getMngDefMstGetFrom(clsConst.Enum_MngDefMstGetFrom.管理物とメニューコンボ)
+            cmb021LMS070F010.DataSource = clsConst.getMngDefMstGetFrom(clsConst.Enum_MngDefMstGetFrom.Dept)
             cmb021LMS070F010.setDropDownWidth()
             ' When only one copy source exists, it is selected from the start.
             If cmb021LMS070F010.DataSource IsNot Nothing AndAlso _

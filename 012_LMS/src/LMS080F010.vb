@@ -121,7 +121,7 @@ Public Class LMS080F010
             cmb023LMS080F010.DisplayMember = "MNGITEMCMB_CD"
             cmb023LMS080F010.DisplayMemberEx = "MNGITEMCMB_NM"
             cmb023LMS080F010.ValueMember = "MNGITEMCMB_CD"
-            m_dtCopySource = clsConst.getMngDefMstGetFrom(clsConst.Enum_MngDefMstGetFrom.MTM)
+            m_dtCopySource = clsConst.getMngDefMstGetFrom(clsConst.Enum_MngDefMstGetFrom.Dept)
             cmb023LMS080F010.DataSource = m_dtCopySource
             cmb023LMS080F010.setDropDownWidth()
 
@@ -1114,8 +1114,8 @@ Public Class LMS080F010
                 db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
                 db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
 
-                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
-                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
+                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
+                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
                 db.execQueryDa(dt)
             End Using
         Catch ex As Exception
@@ -1238,8 +1238,8 @@ Public Class LMS080F010
                 db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
                 db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
 
-                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
-                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivTextFlg.Free))
+                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
+                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
                 db.execQueryDa(dt)
             End Using
         Catch ex As Exception

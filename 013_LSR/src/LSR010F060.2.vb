@@ -51,7 +51,7 @@ Partial Public Class LSR010F060
             ' lending columns, the column layout or pLoadFlg are set up.
             If Not chkKensu() Then
                 mFrm.setCancelFlg(True)
-                Call EndProc(TELREMEX.frmBase.Enum_FormReturn.RTN_CANCEL, False)
+                Call EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL, False)
                 Exit Sub
             End If
 
@@ -61,7 +61,7 @@ Partial Public Class LSR010F060
 
             ' Only the exact Enabled value keeps the lending columns. Any other environment value
             ' removes both check box columns.
-            If pUseSubLetting = TELREMEX.clsConst.Enum_UseSubLetting.Enabled Then
+            If pUseSubLetting = TELREMEX.clsConst.Enum_UseSubLetting.Use Then
             Else
                 ' Each Index is read when its RemoveAt runs, so the second call already sees the
                 ' positions shifted by the first removal. Both columns are removed before
@@ -102,7 +102,7 @@ Partial Public Class LSR010F060
                 ' check guards this call.
                 mFrm.setCancelFlg(True)
             End If
-            Call EndProc(TELREMEX.frmBase.Enum_FormReturn.RTN_CANCEL, False)
+            Call EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL, False)
         Finally
 
             clsGridStyle = Nothing
@@ -286,7 +286,7 @@ Partial Public Class LSR010F060
 
         Try
             '//選択チェックボックスチェック
-            Call setGridCheck(clsConst.Enum_CheckBox_Flg.FLG_ON)
+            Call setGridCheck(clsConst.Enum_CheckBox_Flg.CheckOn)
         Catch excp As Exception
             Call ErrorProc(excp, True)
 
@@ -309,7 +309,7 @@ Partial Public Class LSR010F060
 
         Try
             '//選択チェックボックスチェック解除
-            Call setGridCheck(clsConst.Enum_CheckBox_Flg.FLG_OFF)
+            Call setGridCheck(clsConst.Enum_CheckBox_Flg.CheckOff)
         Catch excp As Exception
             Call ErrorProc(excp, True)
 

@@ -49,7 +49,7 @@ Partial Public Class LSR010F060
         Try
             ' CHG tells the caller to return to the search screen, while the close button passes
             ' END_VAL.
-            EndProc(TELREMEX.frmBase.Enum_FormReturn.CHG)
+            EndProc(TELREMEX.frmBase.Enum_FormReturn.BACK)
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -60,7 +60,7 @@ Partial Public Class LSR010F060
     Private Sub btn015LSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn015LSR000F020.Click
         log(TELREMEX.clsSysMst.logLevel.NRM, "btn015LSR000F020_Click", "閉じるボタンクリック START")
         Try
-            EndProc(TELREMEX.frmBase.Enum_FormReturn.END_VAL)
+            EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL)
 
         Catch ex As Exception
             ErrorProc(ex, True)

@@ -419,7 +419,7 @@ Partial Public Class LSR010F060
             ' DataTable.Select searches the whole table rather than only the rows the grid shows,
             ' and rows marked deleted are left out. The DataSource must be a DataTable, or the
             ' CType cast throws.
-            Dtr = CType(Me.dgv001LSR010F060.DataSource, DataTable).Select("SELECTED=" & clsConst.Enum_CheckBox_Flg.CHK_FLG_ON)
+            Dtr = CType(Me.dgv001LSR010F060.DataSource, DataTable).Select("SELECTED=" & clsConst.Enum_CheckBox_Flg.CheckOn)
 
             ' The result is True when at least one row is ticked, and False when the table is
             ' empty.

@@ -249,7 +249,7 @@ Partial Public Class LSR010F060
             setLHedColor(CST_CLM_APPOINTMENT_TIME)
 
             ' 転貸区分の使用時、転貸列を有効にする
-            If pUseSubLetting = Enum_UseSubLetting.Enable Then
+            If pUseSubLetting = Enum_UseSubLetting.Use Then
                 ' When subletting is not in use these two columns are never looked up here. They
                 ' only need to exist in the grid when it is enabled.
                 setLHedColor(CST_CLM_SUBLETTING_FLG)

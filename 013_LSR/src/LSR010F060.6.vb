@@ -183,7 +183,7 @@ Partial Public Class LSR010F060
 
             ' F12 closes the screen with the F12 result. An error goes to ErrorProc and False is
             ' returned.
-            EndProc(TELREMEX.frmBase.Enum_FormReturn.FORMRET_F12, True)
+            EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL, True)
 
             F12KeyProc = True
 
@@ -243,7 +243,7 @@ Partial Public Class LSR010F060
 
             ' Shift+F12 closes the screen with the OK result. An error leaves the return value
             ' False.
-            EndProc(TELREMEX.frmBase.Enum_FormReturn.FORMRET_OK, True)
+            EndProc(TELREMEX.frmBase.Enum_FormReturn.BACK, True)
 
             ShiftF12KeyProc = True
 
@@ -274,7 +274,7 @@ Partial Public Class LSR010F060
                 Case CST_SHOW_LMN010F060
                     ' Grid rows are changed only when the screen returned OK and rdo019LSR000F020
                     ' is checked. Otherwise only the child screen is released.
-                    If ret = TELREMEX.frmBase.Enum_FormReturn.FORMRET_OK _
+                    If ret = TELREMEX.frmBase.Enum_FormReturn.OK _
                    AndAlso rdo019LSR000F020.Checked = True Then
 
                         If TypeOf (de.Value) Is ArrayList Then
@@ -283,7 +283,7 @@ Partial Public Class LSR010F060
                             Dim clsLMN010_Del As LMN.clsLMN010
                             For Each cltLMN010_FLG In CType(de.Value, ArrayList)
                                 Select Case cltLMN010_FLG.pExeFlg
-                                    Case TELREMEX.frmBase.Enum_FormReturn.FORMRET_OK
+                                    Case TELREMEX.frmBase.Enum_FormReturn.OK
                                         '貸出・返却・廃棄
                                         For Each cltLMN010 In cltLMN010_FLG.pArMngItem
                                             ' Only items still listed on this screen count. For
@@ -309,7 +309,7 @@ Partial Public Class LSR010F060
                                     ' For registration, the row stays and is reloaded from the
                                     ' database. Passing Nothing as status makes setMngitemUpd
                                     ' refresh every column from the joined record.
-                                    Case TELREMEX.frmBase.Enum_FormReturn.FORMRET_UPD
+                                    Case TELREMEX.frmBase.Enum_FormReturn.UPD
                                         '管理物登録
                                         For Each clsLMN010_Del In cltLMN010_FLG.pArMngItem
                                             If chkFindRecord(clsLMN010_Del.PATIENT_NO, clsLMN010_Del.MNGITEM_CD, clsLMN010_Del.SERIAL_NO, Nothing) Then

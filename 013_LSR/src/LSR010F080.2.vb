@@ -110,7 +110,7 @@ Partial Public Class LSR010F080
             ''↓↓2013/02/05 MOD BEGIN
             '副傷病を使用するかどうかのフラグ
             pUseSubLetting = CType(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00170), clsConst.Enum_UseSubLetting)
-            If pUseSubLetting = clsConst.Enum_UseSubLetting.eUSE Then
+            If pUseSubLetting = clsConst.Enum_UseSubLetting.Use Then
                 ''↑↑2013/02/05 MOD END
             Else
                 ' When the secondary-diagnosis option is off, both diagnosis columns come out of

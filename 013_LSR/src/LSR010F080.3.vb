@@ -38,7 +38,7 @@ Partial Public Class LSR010F080
 
         Try
             ' Sets the checkbox in every grid row to ON.
-            Call setGridCheck(TELREMEX.clsConst.Enum_CheckBox_Flg.Flg_ON)
+            Call setGridCheck(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -57,7 +57,7 @@ Partial Public Class LSR010F080
 
         Try
             ' Clears the checkbox in every grid row (OFF).
-            Call setGridCheck(TELREMEX.clsConst.Enum_CheckBox_Flg.Flg_OFF)
+            Call setGridCheck(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -79,7 +79,7 @@ Partial Public Class LSR010F080
         Try
 
             '終了処理
-            Call EndProc(TELREMEX.frmBase.Enum_FormReturn.LSR010F070_RET_KEY_BACK, True)
+            Call EndProc(TELREMEX.frmBase.Enum_FormReturn.BACK, True)
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try
@@ -97,7 +97,7 @@ Partial Public Class LSR010F080
 
         Try
 
-            Call EndProc(TELREMEX.frmBase.Enum_FormReturn.LSR010F070_RET_KEY_CLOSE, True)
+            Call EndProc(TELREMEX.frmBase.Enum_FormReturn.CANSEL, True)
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try

@@ -102,7 +102,7 @@ Partial Public Class ZALVANO010F010
             rdo275ZALVANO010F010.Text = pstrByoreki_No_Title
             rdo458ZALVANO010F010.Text = pstrByoreki_No_Title
             '貸出物１
-            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.CodeLendItem1)
+            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.MedicalRecord)
             ' A lending item counts as unused when there is no record for it or when its
             ' LENDITEM_NM is empty. The visible captions use LENDITEM_RNM instead, and their
             ' colour comes from UNIT_CD.
@@ -174,7 +174,7 @@ Partial Public Class ZALVANO010F010
             End If
 
             '貸出物２
-            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.CodeLendItem2)
+            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.Summary)
             If recZALVANO Is Nothing OrElse String.IsNullOrEmpty(recZALVANO.LENDITEM_NM) Then
                 chk004ZALVANO010F010.Visible = False
                 chk129ZALVANO010F010.Visible = False
@@ -233,7 +233,7 @@ Partial Public Class ZALVANO010F010
                 lbl313ZALVANO010F010.Text = Nothing
             End If
             '貸出物３
-            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.CodeLendItem3)
+            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.LendItem3)
             If recZALVANO Is Nothing OrElse String.IsNullOrEmpty(recZALVANO.LENDITEM_NM) Then
                 chk005ZALVANO010F010.Visible = False
                 chk130ZALVANO010F010.Visible = False
@@ -272,7 +272,7 @@ Partial Public Class ZALVANO010F010
             End If
 
             '貸出物４
-            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.CodeLendItem4)
+            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.LendItem4)
             If recZALVANO Is Nothing OrElse String.IsNullOrEmpty(recZALVANO.LENDITEM_NM) Then
                 chk006ZALVANO010F010.Visible = False
                 chk131ZALVANO010F010.Visible = False
@@ -311,7 +311,7 @@ Partial Public Class ZALVANO010F010
             End If
 
             '貸出物５
-            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.CodeLendItem5)
+            recZALVANO = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.LendItem5)
             If recZALVANO Is Nothing OrElse String.IsNullOrEmpty(recZALVANO.LENDITEM_NM) Then
                 chk007ZALVANO010F010.Visible = False
                 chk132ZALVANO010F010.Visible = False
@@ -399,7 +399,7 @@ Partial Public Class ZALVANO010F010
             End If
 
             '所在ｺｰﾄﾞ必須項目制御
-            If peLct_Cd_Require = Enum_Required_Flg.REQUIRE Then
+            If peLct_Cd_Require = Enum_Required_Flg.Required Then
                 lbl175ZALVANO010F010.ForeColor = CST_REQUIRED_COLOR
                 lbl409ZALVANO010F010.ForeColor = CST_REQUIRED_COLOR
             End If

@@ -38,9 +38,9 @@ Partial Public Class ZALVANO010F010
                 nud045ZALVANO010F010.Value = 1
                 ' All three defaults are the codes tied to the Ukeire fixed value for this item
                 ' kind, so the form opens in the receipt state.
-                cliCom.setComboValue(cmb047ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Anesthesia, clsConst.Enum_LendStat_Fix1.Ukeire, pdtMTM_LendItem_MngStatus))
-                cliCom.setComboValue(cmb050ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Anesthesia, clsConst.Enum_LendItemKeepLct_Fix1.Ukeire, pdtMTM_LendItem_KeepLct))
-                cliCom.setComboValue(cmb053ZALVANO010F010, cliMTM_LendItem_Arg_Status.getDefaultCdFromFix(clsConst.Enum_Lenditem.Anesthesia, clsConst.Enum_LendITemArgStatus_Fix1.Ukeire, pdtMTM_LendItem_Arg_Status))
+                cliCom.setComboValue(cmb047ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.MedicalRecord, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
+                cliCom.setComboValue(cmb050ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.MedicalRecord, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
+                cliCom.setComboValue(cmb053ZALVANO010F010, cliMTM_LendItem_Arg_Status.getDefaultCdFromFix(clsConst.Enum_Lenditem.MedicalRecord, clsConst.Enum_LendITemArgStatus_Fix1.Receiving, pdtMTM_LendItem_Arg_Status))
                 ' Only the anaesthesia section also defaults the payout status and sets the
                 ' recipient to the logged-in user. The other item sections set only the date,
                 ' quantity, status and place.
@@ -53,32 +53,32 @@ Partial Public Class ZALVANO010F010
                 nud063ZALVANO010F010.Value = 1
                 ' Same receipt defaults as above, for the thermometer's own status and place
                 ' combos.
-                cliCom.setComboValue(cmb064ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Thermometer, clsConst.Enum_LendStat_Fix1.Ukeire, pdtMTM_LendItem_MngStatus))
-                cliCom.setComboValue(cmb066ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Thermometer, clsConst.Enum_LendItemKeepLct_Fix1.Ukeire, pdtMTM_LendItem_KeepLct))
+                cliCom.setComboValue(cmb064ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Summary, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
+                cliCom.setComboValue(cmb066ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Summary, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud317ZALVANO010F010.ResetText()
             End If
             ' 血圧計情報
             If pnl076ZALVANO010F010.Visible Then
                 dte080ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud082ZALVANO010F010.Value = 1
-                cliCom.setComboValue(cmb083ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Blood_Measure, clsConst.Enum_LendStat_Fix1.Ukeire, pdtMTM_LendItem_MngStatus))
-                cliCom.setComboValue(cmb085ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Blood_Measure, clsConst.Enum_LendItemKeepLct_Fix1.Ukeire, pdtMTM_LendItem_KeepLct))
+                cliCom.setComboValue(cmb083ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.LendItem3, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
+                cliCom.setComboValue(cmb085ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.LendItem3, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud336ZALVANO010F010.ResetText()
             End If
             ' 聴診器情報
             If pnl087ZALVANO010F010.Visible Then
                 dte091ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud093ZALVANO010F010.Value = 1
-                cliCom.setComboValue(cmb094ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Stethoscope, clsConst.Enum_LendStat_Fix1.Ukeire, pdtMTM_LendItem_MngStatus))
-                cliCom.setComboValue(cmb096ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Stethoscope, clsConst.Enum_LendItemKeepLct_Fix1.Ukeire, pdtMTM_LendItem_KeepLct))
+                cliCom.setComboValue(cmb094ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.LendItem4, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
+                cliCom.setComboValue(cmb096ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.LendItem4, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud347ZALVANO010F010.ResetText()
             End If
             ' 消毒用ガーゼ情報
             If pnl098ZALVANO010F010.Visible Then
                 dte102ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud104ZALVANO010F010.Value = 1
-                cliCom.setComboValue(cmb105ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Disinfection_Gauze, clsConst.Enum_LendStat_Fix1.Ukeire, pdtMTM_LendItem_MngStatus))
-                cliCom.setComboValue(cmb107ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Disinfection_Gauze, clsConst.Enum_LendItemKeepLct_Fix1.Ukeire, pdtMTM_LendItem_KeepLct))
+                cliCom.setComboValue(cmb105ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.LendItem5, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
+                cliCom.setComboValue(cmb107ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.LendItem5, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud358ZALVANO010F010.ResetText()
             End If
 
@@ -107,27 +107,27 @@ Partial Public Class ZALVANO010F010
             cliCom.setComboValue(cmb245ZALVANO010F010, _userID)
 
             ' ボタン画像設定
-            btn120ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.frm0401)
-            btn121ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn122ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn196ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn197ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn203ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.frm0401)
-            btn204ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn205ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn209ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn253ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.frm0401)
-            btn254ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn255ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn374ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.frm0401)
-            btn375ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn376ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn430ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn431ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn437ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.frm0401)
-            btn438ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EXCEL出力)
-            btn439ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
-            btn443ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.csv出力)
+            btn120ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)
+            btn121ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn122ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn196ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn197ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn203ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)
+            btn204ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn205ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn209ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn253ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)
+            btn254ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn255ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn374ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)
+            btn375ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn376ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn430ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn431ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn437ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)
+            btn438ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn439ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
+            btn443ZALVANO010F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
 
         Catch ex As Exception
             ' A bare Throw rethrows with the original stack trace, so callers see where the
@@ -168,7 +168,7 @@ Partial Public Class ZALVANO010F010
                 cmb451ZALVANO010F010.setDropDownWidth()
 
                 ' 麻酔
-                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Anesthesia)
+                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.MedicalRecord)
                 ' The status and place lists of an item kind are filled only when parLendItem has
                 ' a record for that kind with a non-empty name. Otherwise both combos keep
                 ' whatever DataSource they had.
@@ -192,7 +192,7 @@ Partial Public Class ZALVANO010F010
 
 
                 ' 体温計
-                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Thermometer)
+                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Summary)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
@@ -212,7 +212,7 @@ Partial Public Class ZALVANO010F010
                 End If
 
                 '血圧計
-                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Blood_Measure)
+                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem3)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
@@ -232,7 +232,7 @@ Partial Public Class ZALVANO010F010
                 End If
 
                 '聴診器
-                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Stethoscope)
+                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem4)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
@@ -252,7 +252,7 @@ Partial Public Class ZALVANO010F010
                 End If
 
                 '消毒用ガーゼ
-                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Disinfection_Gauze)
+                drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem5)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態

@@ -521,7 +521,7 @@ Partial Public Class ZALVANO010F010
             ' string. Any other value falls to Case Else and returns an empty string, which adds
             ' no join.
             Select Case datLendItem.UNIT_CD
-                Case CStr(clsConst.Enum_Unit.CHART)
+                Case CStr(clsConst.Enum_LendUnit.Each_Dept)
                     ' The fragment must follow a FROM that aliases the lend list as LIS. Chart
                     ' units match one department history row on patient, admission and history
                     ' number. The TR conditions in WHERE drop LIS rows with no match, so the LEFT
@@ -551,7 +551,7 @@ Partial Public Class ZALVANO010F010
                 ' Admission units match LORRIRIA_HSP on patient and admission only, and they use only
                 ' LIS rows whose CH_NO is 0. MAIN_DPM_FLG and CH_NO are fixed so that TR has the
                 ' same columns as in the chart case.
-                Case CStr(clsConst.Enum_Unit.HOSPITAL)
+                Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
                     getSQLHspCh = " LEFT JOIN ( " & _
                                   " SELECT  " & _
                                   "  PATIENT_NO,  " & _
@@ -575,7 +575,7 @@ Partial Public Class ZALVANO010F010
 
                 ' Patient units use LIS rows with both numbers at 0 and join on patient alone.
                 ' Each such row therefore appears once for every admission of that patient.
-                Case CStr(clsConst.Enum_Unit.PATIENT)
+                Case CStr(clsConst.Enum_LendUnit.Each_Patient)
                     getSQLHspCh = " LEFT JOIN ( " & _
                                   " SELECT  " & _
                                   "  PATIENT_NO,  " & _
@@ -619,7 +619,7 @@ Partial Public Class ZALVANO010F010
             datLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, eLendItem_Cd)
 
             Select Case datLendItem.UNIT_CD
-                Case CStr(clsConst.Enum_Unit.CHART)
+                Case CStr(clsConst.Enum_LendUnit.Each_Dept)
                     ' Same joins as getSQLHspCh, further limited to the saved search rows of one
                     ' user and search. The caller must bind @USER_CD and @SEARCH_NO.
                     getSQLHspChFromSearch = " LEFT JOIN ( " & _
@@ -651,7 +651,7 @@ Partial Public Class ZALVANO010F010
                                             "  AND TR.CH_NO > 0"
                 ' The search rows are matched on patient and admission, to the same depth as the
                 ' TR join.
-                Case CStr(clsConst.Enum_Unit.HOSPITAL)
+                Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
                     getSQLHspChFromSearch = " LEFT JOIN ( " & _
                                             " SELECT  " & _
                                             "  PATIENT_NO,  " & _
@@ -679,7 +679,7 @@ Partial Public Class ZALVANO010F010
                                             "  AND TR.CH_NO = 0"
                 ' The search rows are matched on patient only. Each matching search row for the
                 ' patient multiplies the joined rows.
-                Case CStr(clsConst.Enum_Unit.PATIENT)
+                Case CStr(clsConst.Enum_LendUnit.Each_Patient)
                     getSQLHspChFromSearch = " LEFT JOIN ( " & _
                                             " SELECT  " & _
                                             "  PATIENT_NO,  " & _

@@ -486,8 +486,8 @@ Partial Public Class ZALVANO010F010
 
             ' Only summary rows are filtered. A row whose MAIN_DPM_FLG is null does not satisfy
             ' the comparison, so it is kept.
-            Dim dr() As DataRow = dt.Select("LENDITEM_CD = '" & CStr(TELREMEX.clsConst.Enum_Lenditem.Sumry) & "'" &
-                                                    " AND MAIN_DPM_FLG <> " & CStr(TELREMEX.clsConst.Enum_Main_Dpm_Flg.Main_Dpm))
+            Dim dr() As DataRow = dt.Select("LENDITEM_CD = '" & CStr(TELREMEX.clsConst.Enum_Lenditem.Summary) & "'" &
+                                                    " AND MAIN_DPM_FLG <> " & CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn))
 
             ' Select returns a separate array, so deleting rows while walking it does not disturb
             ' the loop.
@@ -617,8 +617,8 @@ Partial Public Class ZALVANO010F010
 
                             ' Only in-chart and summary items are reflected in this grid. Any
                             ' other lend item code leaves it untouched.
-                            If dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.InCh) OrElse
-                                            dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.Sumry) Then
+                            If dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord) OrElse
+                                            dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.Summary) Then
 
                                 Dim dr() As DataRow
 
@@ -639,7 +639,7 @@ Partial Public Class ZALVANO010F010
 
                                     If dat.SELECTUPDATE Then
 
-                                        If dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.InCh) Then
+                                        If dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord) Then
 
                                             If String.IsNullOrEmpty(dat.MNGSTATUS_CD) = False Then
                                                 row("RECORD_MNGSTATUS_CD") = dat.MNGSTATUS_CD
@@ -654,7 +654,7 @@ Partial Public Class ZALVANO010F010
                                                 row("RECORD_ARG_STATUS_RNM") = dat.ARG_STATUS_RNM
                                             End If
 
-                                        ElseIf dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.Sumry) Then
+                                        ElseIf dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.Summary) Then
 
                                             If String.IsNullOrEmpty(dat.MNGSTATUS_CD) = False Then
                                                 row("SUMMARY_MNGSTATUS_CD") = dat.MNGSTATUS_CD
@@ -668,14 +668,14 @@ Partial Public Class ZALVANO010F010
 
                                     Else
 
-                                        If dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.InCh) Then
+                                        If dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord) Then
 
                                             row("RECORD_MNGSTATUS_CD") = dat.MNGSTATUS_CD
                                             row("RECORD_MNGSTATUS_RNM") = dat.MNGSTATUS_RNM
                                             row("RECORD_ARG_STATUS_CD") = dat.ARG_STATUS_CD
                                             row("RECORD_ARG_STATUS_RNM") = dat.ARG_STATUS_RNM
 
-                                        ElseIf dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.Sumry) Then
+                                        ElseIf dat.LENDITEM_CD = CStr(TELREMEX.clsConst.Enum_Lenditem.Summary) Then
 
                                             row("SUMMARY_MNGSTATUS_CD") = dat.MNGSTATUS_CD
                                             row("SUMMARY_MNGSTATUS_RNM") = dat.MNGSTATUS_RNM

@@ -75,7 +75,7 @@ Partial Public Class ZALVANO010F010
 
                         Else
 
-                            If dat.LENDITEM_CD = CType(Enum_Lenditem.RECORD, String) OrElse dat.LENDITEM_CD = CType(Enum_Lenditem.SUMMARY, String) Then
+                            If dat.LENDITEM_CD = CType(Enum_Lenditem.MedicalRecord, String) OrElse dat.LENDITEM_CD = CType(Enum_Lenditem.SUMMARY, String) Then
 
 
                                 Dim drInfo() As DataRow
@@ -102,7 +102,7 @@ Partial Public Class ZALVANO010F010
 
                                 For Each dr As DataRow In drInfo
 
-                                    If dat.LENDITEM_CD = CType(Enum_Lenditem.RECORD, String) Then
+                                    If dat.LENDITEM_CD = CType(Enum_Lenditem.MedicalRecord, String) Then
 
                                         dr("RECORD_MNGSTATUS_CD") = dat.MNGSTATUS_CD
                                         dr("RECORD_MNGSTATUS_RNM") = dat.MNGSTATUS_RNM
@@ -265,7 +265,7 @@ Partial Public Class ZALVANO010F010
 
                                 For Each dr As DataRow In drInfo
 
-                                    If dat.LENDITEM_CD = CType(Enum_Lenditem.RECORD, String) Then
+                                    If dat.LENDITEM_CD = CType(Enum_Lenditem.MedicalRecord, String) Then
 
                                         dr("RECORD_MNGSTATUS_CD") = dat.MNGSTATUS_CD
                                         dr("RECORD_MNGSTATUS_RNM") = dat.MNGSTATUS_RNM
@@ -321,9 +321,9 @@ Partial Public Class ZALVANO010F010
                                 ' from dat. Summary rows are matched the same way below with
                                 ' SUMMARY.
                                 Dim drInfo_Record() As DataRow = dtGrd.Select("PATIENT_NO = '" & cliCom.getDtItmValue(dat.PATIENT_NO) & "'" & _
-                             " AND HSP_HISTORY_NO = " & cliCom.getDtItmValue(cliMTM_LendItem.getHsp_History_No(parLendItem, Enum_Lenditem.RECORD, dat.HSP_HISTORY_NO).ToString) & _
-                             " AND CH_NO = " & cliCom.getDtItmValue(cliMTM_LendItem.getCh_No(parLendItem, Enum_Lenditem.RECORD, dat.CH_NO).ToString) & _
-                             " AND LENDITEM_CD = '" & cliCom.getDtItmValue(CType(Enum_Lenditem.RECORD, String)) & "'")
+                             " AND HSP_HISTORY_NO = " & cliCom.getDtItmValue(cliMTM_LendItem.getHsp_History_No(parLendItem, Enum_Lenditem.MedicalRecord, dat.HSP_HISTORY_NO).ToString) & _
+                             " AND CH_NO = " & cliCom.getDtItmValue(cliMTM_LendItem.getCh_No(parLendItem, Enum_Lenditem.MedicalRecord, dat.CH_NO).ToString) & _
+                             " AND LENDITEM_CD = '" & cliCom.getDtItmValue(CType(Enum_Lenditem.MedicalRecord, String)) & "'")
 
                                 For Each dr As DataRow In drInfo_Record
 

@@ -82,7 +82,7 @@ Partial Public Class ZALVANO010F010
                     ' list branch below uses getSQLHspCh for the same type. The SELECT text is
                     ' otherwise repeated in both branches, so a change to one block usually needs
                     ' the same change in its twin.
-                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.Record)
+                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.MedicalRecord)
                     b = False
                 End If
 
@@ -172,7 +172,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.Other1)
+                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.LendItem3)
                     b = False
                 End If
 
@@ -211,7 +211,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.Other2)
+                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.LendItem4)
                     b = False
                 End If
 
@@ -250,7 +250,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.Other3)
+                    sRet &= getSQLHspChFromSearch(clsConst.Enum_Lenditem.LendItem5)
                     b = False
                 End If
 
@@ -290,7 +290,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.Record)
+                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.MedicalRecord)
                     b = False
                 End If
 
@@ -373,7 +373,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.Other1)
+                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem3)
                     b = False
                 End If
 
@@ -412,7 +412,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.Other2)
+                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem4)
                     b = False
                 End If
 
@@ -451,7 +451,7 @@ Partial Public Class ZALVANO010F010
                           & " TR.WARD_CD, " _
                           & " TR.MAIN_DPM_FLG " _
                           & "FROM LORRIRIA_LENDITM LIS"
-                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.Other3)
+                    sRet &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem5)
                     b = False
                 End If
 

@@ -13,7 +13,7 @@ Partial Public Class ZALVANO010F010
         Me.lbl051ZALVANO010F010.TabIndex = 36
         Me.lbl051ZALVANO010F010.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmb050ZALVANO010F010.ColWidths = New String() {"3", "40"}
-        Me.cmb050ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_KEEP_LCT
+        Me.cmb050ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_KEEPLCT
         Me.cmb050ZALVANO010F010.DisplayMember = "KEEPLCT_CD"
         Me.cmb050ZALVANO010F010.DisplayMemberEx = "KEEPLCT_NM"
         Me.cmb050ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -114,7 +114,7 @@ Partial Public Class ZALVANO010F010
         Me.lbl060ZALVANO010F010.TabIndex = 45
         Me.lbl060ZALVANO010F010.Text = "件"
         Me.cmb064ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb064ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_MNG_STATUS
+        Me.cmb064ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb064ZALVANO010F010.DisplayMember = "MNGSTATUS_CD"
         Me.cmb064ZALVANO010F010.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb064ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -150,7 +150,7 @@ Partial Public Class ZALVANO010F010
         Me.dte061ZALVANO010F010.Size = New System.Drawing.Size(111, 23)
         Me.dte061ZALVANO010F010.TabIndex = 46
         Me.cmb066ZALVANO010F010.ColWidths = New String() {"3", "40"}
-        Me.cmb066ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_KEEP_LCT
+        Me.cmb066ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_KEEPLCT
         Me.cmb066ZALVANO010F010.DisplayMember = "KEEPLCT_CD"
         Me.cmb066ZALVANO010F010.DisplayMemberEx = "KEEPLCT_NM"
         Me.cmb066ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -217,7 +217,7 @@ Partial Public Class ZALVANO010F010
         Me.rdo070ZALVANO010F010.TabStop = True
         Me.rdo070ZALVANO010F010.UseVisualStyleBackColor = True
         Me.cmb072ZALVANO010F010.ColWidths = New String() {"8", "40"}
-        Me.cmb072ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFF
+        Me.cmb072ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb072ZALVANO010F010.DisplayMember = "STAFF_CD"
         Me.cmb072ZALVANO010F010.DisplayMemberEx = "STAFF_NM"
         Me.cmb072ZALVANO010F010.DoctorFlg = True
@@ -374,7 +374,7 @@ Partial Public Class ZALVANO010F010
         Me.pnl098ZALVANO010F010.Size = New System.Drawing.Size(199, 100)
         Me.pnl098ZALVANO010F010.TabIndex = 33
         Me.cmb105ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb105ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_MNG_STATUS
+        Me.cmb105ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb105ZALVANO010F010.DisplayMember = "MNGSTATUS_CD"
         Me.cmb105ZALVANO010F010.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb105ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -418,7 +418,7 @@ Partial Public Class ZALVANO010F010
         Me.lbl099ZALVANO010F010.Size = New System.Drawing.Size(85, 15)
         Me.lbl099ZALVANO010F010.TabIndex = 0
         Me.cmb107ZALVANO010F010.ColWidths = New String() {"3", "40"}
-        Me.cmb107ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_KEEP_LCT
+        Me.cmb107ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_KEEPLCT
         Me.cmb107ZALVANO010F010.DisplayMember = "KEEPLCT_CD"
         Me.cmb107ZALVANO010F010.DisplayMemberEx = "KEEPLCT_NM"
         Me.cmb107ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -490,7 +490,7 @@ Partial Public Class ZALVANO010F010
         Me.lbl077ZALVANO010F010.Size = New System.Drawing.Size(85, 15)
         Me.lbl077ZALVANO010F010.TabIndex = 0
         Me.cmb085ZALVANO010F010.ColWidths = New String() {"3", "40"}
-        Me.cmb085ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_KEEP_LCT
+        Me.cmb085ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_KEEPLCT
         Me.cmb085ZALVANO010F010.DisplayMember = "KEEPLCT_CD"
         Me.cmb085ZALVANO010F010.DisplayMemberEx = "KEEPLCT_NM"
         Me.cmb085ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -511,7 +511,7 @@ Partial Public Class ZALVANO010F010
         Me.lbl084ZALVANO010F010.TabIndex = 7
         Me.lbl084ZALVANO010F010.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmb083ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb083ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LEN_MNG_STATUS
+        Me.cmb083ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb083ZALVANO010F010.DisplayMember = "MNGSTATUS_CD"
         Me.cmb083ZALVANO010F010.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb083ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

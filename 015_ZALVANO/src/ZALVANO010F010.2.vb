@@ -348,7 +348,7 @@ Me.lbl246ZALVANO010F010.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 ' cmb245ZALVANO010F010
 '
 Me.cmb245ZALVANO010F010.ColWidths = New String() {"8", "40"}
-Me.cmb245ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFF
+Me.cmb245ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
 Me.cmb245ZALVANO010F010.DisplayMember = "STAFF_CD"
 Me.cmb245ZALVANO010F010.DisplayMemberEx = "STAFF_NM"
 Me.cmb245ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -619,7 +619,7 @@ Me.c15241ZALVANO010F010.Width = 65
 ' c16241ZALVANO010F010
 '
 Me.c16241ZALVANO010F010.HeaderText = ""
-Me.c16241ZALVANO010F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete1_16
+Me.c16241ZALVANO010F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete
 Me.c16241ZALVANO010F010.Name = C_COL_BACK_DEL
 Me.c16241ZALVANO010F010.ReadOnly = True
 Me.c16241ZALVANO010F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]

@@ -392,7 +392,7 @@ Partial Public Class ZALVANO010F010
                                     ' With the main-department summary setting, the rows go
                                     ' through updMainDpm, and the empty check below is applied to
                                     ' its result.
-                                    If peSummaryTani = Enum_SummaryMakeRetDt.MainDpm Then
+                                    If peSummaryTani = Enum_SummaryMakeRetDt.MainDpmEnd Then
                                         dtReceipt = updMainDpm(dsReceipt)
                                     Else
                                         dtReceipt = dsReceipt
@@ -438,7 +438,7 @@ Partial Public Class ZALVANO010F010
                                                         ' The barcode date is matched exactly to END_DT when
                                                         ' the configured date type is TaiinDt, and to
                                                         ' START_DT otherwise.
-                                                        If pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.TaiinDt) Then
+                                                        If pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt) Then
                                                             strQuery &= " AND END_DT = @DATE_FROM"
                                                         Else
                                                             strQuery &= " AND START_DT = @DATE_FROM"

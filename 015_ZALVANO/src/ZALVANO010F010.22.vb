@@ -44,7 +44,7 @@ Partial Public Class ZALVANO010F010
                 Try
                     With CDB
                         '２）データベーストランザクション開始
-                        CDB.ctlTran(clsConst.Tran_Start, False)
+                        CDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         ' ３）変更行のデータを貸出物テーブルデータに移送
                         For Each Row As DataRow In wTbl.Rows()
                             '選択チェックＯＮ？
@@ -78,27 +78,27 @@ Partial Public Class ZALVANO010F010
                                     '貸出品種別毎の受領日をチェック
 
                                     Select Case Row("LENDITEM_CD").ToString
-                                        Case clsConst.Enum_Lenditem.D1
+                                        Case clsConst.Enum_Lenditem.MedicalRecord
                                             '診療録の受領日をチェック
                                             If Not String.IsNullOrEmpty(wLENDITM_MNGSTATUS.RECORD_RECEIPT_DT) Then
                                                 wYokyuDtConFlg = True
                                             End If
-                                        Case clsConst.Enum_Lenditem.D2
+                                        Case clsConst.Enum_Lenditem.Summary
                                             '診療要約の受領日をチェック
                                             If Not String.IsNullOrEmpty(wLENDITM_MNGSTATUS.SUMMARY_RECEIPT_DT) Then
                                                 wYokyuDtConFlg = True
                                             End If
-                                        Case clsConst.Enum_Lenditem.D3
+                                        Case clsConst.Enum_Lenditem.LendItem3
                                             '死亡診断書の受領日をチェック
                                             If Not String.IsNullOrEmpty(wLENDITM_MNGSTATUS.OTHER1_RECEIPT_DT) Then
                                                 wYokyuDtConFlg = True
                                             End If
-                                        Case clsConst.Enum_Lenditem.D4
+                                        Case clsConst.Enum_Lenditem.LendItem4
                                             '死体検案書の受領日をチェック
                                             If Not String.IsNullOrEmpty(wLENDITM_MNGSTATUS.OTHER2_RECEIPT_DT) Then
                                                 wYokyuDtConFlg = True
                                             End If
-                                        Case clsConst.Enum_Lenditem.D5
+                                        Case clsConst.Enum_Lenditem.LendItem5
                                             '死胎児検案書の受領日をチェック
                                             If Not String.IsNullOrEmpty(wLENDITM_MNGSTATUS.OTHER3_RECEIPT_DT) Then
                                                 wYokyuDtConFlg = True
@@ -137,7 +137,7 @@ Partial Public Class ZALVANO010F010
                                                 ' Every selected row of the same item kind gets the
                                                 ' same values from the input panel. Only the key
                                                 ' fields come from the row itself.
-                                                Case clsConst.Enum_Lenditem.D1
+                                                Case clsConst.Enum_Lenditem.MedicalRecord
                                                     If String.IsNullOrEmpty(nud045ZALVANO010F010.Text) Then
                                                         '新たに貸出の場合のみ上書き
                                                         If Not rdo112ZALVANO010F010.Checked Then
@@ -164,7 +164,7 @@ Partial Public Class ZALVANO010F010
                                                         wUpdatedRowCount = cliLORRIRIA_LendItm.updLendItm1(CDB, wTblLendItm)
                                                     End If
 
-                                                Case clsConst.Enum_Lenditem.D2
+                                                Case clsConst.Enum_Lenditem.Summary
                                                     If String.IsNullOrEmpty(nud063ZALVANO010F010.Text) Then
                                                         '新たに貸出の場合のみ上書き
                                                         If Not rdo112ZALVANO010F010.Checked Then
@@ -193,7 +193,7 @@ Partial Public Class ZALVANO010F010
                                                         wUpdatedRowCount = cliLORRIRIA_LendItm.updLendItm2(CDB, wTblLendItm)
                                                     End If
 
-                                                Case clsConst.Enum_Lenditem.D3
+                                                Case clsConst.Enum_Lenditem.LendItem3
                                                     If String.IsNullOrEmpty(nud082ZALVANO010F010.Text) Then
                                                         '新たに貸出の場合のみ上書き
                                                         If Not rdo112ZALVANO010F010.Checked Then
@@ -210,7 +210,7 @@ Partial Public Class ZALVANO010F010
                                                     Else
                                                         wUpdatedRowCount = cliLORRIRIA_LendItm.updLendItm3(CDB, wTblLendItm)
                                                     End If
-                                                Case clsConst.Enum_Lenditem.D4
+                                                Case clsConst.Enum_Lenditem.LendItem4
                                                     If String.IsNullOrEmpty(nud093ZALVANO010F010.Text) Then
                                                         '新たに貸出の場合のみ上書き
                                                         If Not rdo112ZALVANO010F010.Checked Then
@@ -227,7 +227,7 @@ Partial Public Class ZALVANO010F010
                                                     Else
                                                         wUpdatedRowCount = cliLORRIRIA_LendItm.updLendItm4(CDB, wTblLendItm)
                                                     End If
-                                                Case clsConst.Enum_Lenditem.D5
+                                                Case clsConst.Enum_Lenditem.LendItem5
                                                     If String.IsNullOrEmpty(nud104ZALVANO010F010.Text) Then
                                                         '新たに貸出の場合のみ上書き
                                                         If Not rdo112ZALVANO010F010.Checked Then
@@ -318,7 +318,7 @@ Partial Public Class ZALVANO010F010
                         Next Row
 
                         '４）データベーストランザクション終了（確定）
-                        .ctlTran(clsConst.Tran_End, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
                         ' The error list is shown only after the commit. Rows that failed or were
                         ' skipped do not undo the rows that were written.
                         If getZALVANO_ErrCount() > 0 Then nextZALVANO_ErrForm(True)
@@ -333,7 +333,7 @@ Partial Public Class ZALVANO010F010
                     If CDB.statTran() Then
                         ' The rollback is attempted only while a transaction is open, because the
                         ' failure may come before it starts or after it ends.
-                        CDB.ctlTran(clsConst.Tran_Rollback, False)
+                        CDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
 
                     ' This undoes every flag and display value written to the grid in this pass,
@@ -348,7 +348,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As Exception
                     '５）データベーストランザクション終了（ロールバック）
                     If CDB.statTran() Then
-                        CDB.ctlTran(clsConst.Tran_Rollback, False)
+                        CDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
 
                     wTbl.RejectChanges()

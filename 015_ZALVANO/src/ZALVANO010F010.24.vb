@@ -449,7 +449,7 @@ Partial Public Class ZALVANO010F010
                                                         ' pstrBarcode_DateType equals the DateType_2 code,
                                                         ' otherwise with START_DT. Both comparisons use
                                                         ' @DATE_FROM.
-                                                        If pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.DateType_2) Then
+                                                        If pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.OutDt) Then
                                                             strSql = strSql & " AND END_DT = @DATE_FROM"
                                                         Else
                                                             strSql = strSql & " AND START_DT = @DATE_FROM"

@@ -89,7 +89,7 @@ Partial Public Class ZALVANO010F010
                         End If
                         ' The barcode date matches END_DT or START_DT depending on the
                         ' reading-period level setting.
-                        If Me.pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.eEndDate) Then
+                        If Me.pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt) Then
                             strSELECT &= " END_DT = @DATE_FROM".Replace("@DATE_FROM", "'" & lstBarcode.Hsp_Dt & "'")
                         Else
                             strSELECT &= " START_DT = @DATE_FROM".Replace("@DATE_FROM", "'" & lstBarcode.Hsp_Dt & "'")

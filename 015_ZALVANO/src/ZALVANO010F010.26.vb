@@ -91,7 +91,7 @@ Partial Public Class ZALVANO010F010
                         End If
                         '貸出物管理状況何れかが未受領の場合受領以外をキャンセル扱いとする
                         Select Case row("LENDITEM_CD").ToString
-                            Case CStr(clsConst.Enum_Lenditem.RECORD)
+                            Case CStr(clsConst.Enum_Lenditem.MedicalRecord)
                                 If String.IsNullOrEmpty(datLendItmMngStatus.RECORD_RECEIPT_DT) Then
                                     flag = True
                                 End If
@@ -101,17 +101,17 @@ Partial Public Class ZALVANO010F010
                                     flag = True
                                 End If
                                 strUpdMngStatus = datLendItmMngStatus.SUMMARY_MNGSTATUS_CD
-                            Case CStr(clsConst.Enum_Lenditem.OTHER1)
+                            Case CStr(clsConst.Enum_Lenditem.LendItem3)
                                 If String.IsNullOrEmpty(datLendItmMngStatus.OTHER1_RECEIPT_DT) Then
                                     flag = True
                                 End If
                                 strUpdMngStatus = datLendItmMngStatus.OTHER1_MNGSTATUS_CD
-                            Case CStr(clsConst.Enum_Lenditem.OTHER2)
+                            Case CStr(clsConst.Enum_Lenditem.LendItem4)
                                 If String.IsNullOrEmpty(datLendItmMngStatus.OTHER2_RECEIPT_DT) Then
                                     flag = True
                                 End If
                                 strUpdMngStatus = datLendItmMngStatus.OTHER2_MNGSTATUS_CD
-                            Case CStr(clsConst.Enum_Lenditem.OTHER3)
+                            Case CStr(clsConst.Enum_Lenditem.LendItem5)
                                 If String.IsNullOrEmpty(datLendItmMngStatus.OTHER3_RECEIPT_DT) Then
                                     flag = True
                                 End If
@@ -135,7 +135,7 @@ Partial Public Class ZALVANO010F010
                         End If
 
                         '管理状況マスタから値を取得
-                        Dim datMNGSTATUS As DataRow = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(row("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.BeLentable, pdtMTM_LendItem_MngStatus)
+                        Dim datMNGSTATUS As DataRow = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(row("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.Lending, pdtMTM_LendItem_MngStatus)
                         If datMNGSTATUS Is Nothing Then
                             Call addZALVANO_ErrList("E0003", row("PATIENT_NO").ToString, CInt(row("HSP_HISTORY_NO").ToString), CInt(row("CH_NO").ToString), CInt(row("LENDITEM_CD").ToString), {C_MSG_MNGSTATUS_LENDABLE_ERR, C_MSG_LEND, Nothing})
                             row("UPDATED") = Enum_UpdateFlag.UpdatedError
@@ -160,7 +160,7 @@ Partial Public Class ZALVANO010F010
 
                         'データ取得
                         Dim datCurMNGSTATUS As DataRow = cliMTM_LendItem_MngStatus.getDataRow(CInt(row("LENDITEM_CD").ToString), strUpdMngStatus, pdtMTM_LendItem_MngStatus)
-                        If Not datCurMNGSTATUS Is Nothing AndAlso datCurMNGSTATUS.Item("FIXED_CD2").ToString = CStr(clsConst.Enum_LendStat_Fix2.BeLentable) Then
+                        If Not datCurMNGSTATUS Is Nothing AndAlso datCurMNGSTATUS.Item("FIXED_CD2").ToString = CStr(clsConst.Enum_LendStat_Fix2.NotLendable) Then
                             'エラーの場合は貸出不可能項目のままとする
                             '貸出可能な状態では無い場合
                             Call addZALVANO_ErrList("E0003", row("PATIENT_NO").ToString, CInt(row("HSP_HISTORY_NO").ToString), CInt(row("CH_NO").ToString), CInt(row("LENDITEM_CD").ToString), {C_MSG_MNGSTATUS_LENDABLE_ERR, C_MSG_LEND, Nothing})

@@ -407,7 +407,7 @@ Partial Public Class ZALVANO010F010
 
                                                         ' Whether the decoded date is compared with END_DT
                                                         ' or START_DT depends on the barcode date setting.
-                                                        If pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.IN_DT) Then
+                                                        If pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt) Then
                                                             '入院日
                                                             strSQL = strSQL & " AND END_DT = @DATE_FROM"
                                                         Else

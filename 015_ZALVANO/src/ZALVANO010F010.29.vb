@@ -23,7 +23,7 @@ Partial Public Class ZALVANO010F010
 
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 With db
-                    .ctlTran(clsConst.Enum_StartEnd.START, False)
+                    .ctlTran(clsDB.Enum_TranMode.Begin, False)
                     Try
                         For Each dr As DataRow In dt.Rows
                             '***************************************************************************
@@ -74,13 +74,13 @@ Partial Public Class ZALVANO010F010
                                 End If
 
                                 '返却状態のデフォルトを取得
-                                Dim dr2 As DataRow = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(dr("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.RA, pdtMTM_LendItem_MngStatus)
+                                Dim dr2 As DataRow = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(dr("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.Returning, pdtMTM_LendItem_MngStatus)
                                 ' The RA default is preferred. ST is tried only when the item has
                                 ' no RA default. When both are missing, the row fails with E0003
                                 ' at 80.
                                 If dr2 Is Nothing Then
                                     '返却がなかったら所内にする
-                                    dr2 = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(dr("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.ST, pdtMTM_LendItem_MngStatus)
+                                    dr2 = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(dr("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus)
                                 End If
                                 '業務用は所内がないので返却のときは返却エラー
                                 If dr2 Is Nothing Then
@@ -161,7 +161,7 @@ Partial Public Class ZALVANO010F010
                         ' Commit happens once, after every selected row. Rows skipped with
                         ' Continue For do not block it, so valid returns are saved even when other
                         ' rows were rejected.
-                        .ctlTran(clsConst.Enum_StartEnd.ENDCMT, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         'エラーがあったら顧客毎にエラーリストを出力する
                         If getZALVANO_ErrCount() > 0 Then
@@ -258,23 +258,23 @@ Partial Public Class ZALVANO010F010
 
             If chk261ZALVANO010F010.Checked Then
                 '検体をチェックした場合
-                arrchkCnt(clsConst.Enum_LendUnit.SEMPLE) = 1
+                arrchkCnt(clsConst.Enum_Lenditem.MedicalRecord) = 1
             End If
             If chk262ZALVANO010F010.Checked Then
                 '輸血をチェックした場合
-                arrchkCnt(clsConst.Enum_LendUnit.BLOODTRANS) = 1
+                arrchkCnt(clsConst.Enum_Lenditem.Summary) = 1
             End If
             If chk263ZALVANO010F010.Checked Then
                 '看護をチェックした場合
-                arrchkCnt(clsConst.Enum_LendUnit.NURSE) = 1
+                arrchkCnt(clsConst.Enum_Lenditem.LendItem3) = 1
             End If
             If chk264ZALVANO010F010.Checked Then
                 '放射線をチェックした場合
-                arrchkCnt(clsConst.Enum_LendUnit.XRAY) = 1
+                arrchkCnt(clsConst.Enum_Lenditem.LendItem4) = 1
             End If
             If chk265ZALVANO010F010.Checked Then
                 '業務をチェックした場合
-                arrchkCnt(clsConst.Enum_LendUnit.BUSINESS) = 1
+                arrchkCnt(clsConst.Enum_Lenditem.LendItem5) = 1
             End If
 
             ' chkKonzai gets one flag per checked unit. When it reports a mix, the search is
@@ -299,23 +299,23 @@ Partial Public Class ZALVANO010F010
 
             If chk261ZALVANO010F010.Checked Then
                 '検体をチェックした場合
-                arrChkCnt(clsConst.Enum_LendUnit.SEMPLE) = 1
+                arrChkCnt(clsConst.Enum_Lenditem.MedicalRecord) = 1
             End If
             If chk262ZALVANO010F010.Checked Then
                 '輸血をチェックした場合
-                arrChkCnt(clsConst.Enum_LendUnit.BLOODTRANS) = 1
+                arrChkCnt(clsConst.Enum_Lenditem.Summary) = 1
             End If
             If chk263ZALVANO010F010.Checked Then
                 '看護をチェックした場合
-                arrChkCnt(clsConst.Enum_LendUnit.NURSE) = 1
+                arrChkCnt(clsConst.Enum_Lenditem.LendItem3) = 1
             End If
             If chk264ZALVANO010F010.Checked Then
                 '放射線をチェックした場合
-                arrChkCnt(clsConst.Enum_LendUnit.XRAY) = 1
+                arrChkCnt(clsConst.Enum_Lenditem.LendItem4) = 1
             End If
             If chk265ZALVANO010F010.Checked Then
                 '業務をチェックした場合
-                arrChkCnt(clsConst.Enum_LendUnit.BUSINESS) = 1
+                arrChkCnt(clsConst.Enum_Lenditem.LendItem5) = 1
             End If
 
             ' getMaxUnit picks the unit from the checked flags only.

@@ -194,7 +194,7 @@ Partial Public Class ZALVANO010F010
         ' c14038ZALVANO010F010
         ' 
         Me.c14038ZALVANO010F010.HeaderText = ""
-        Me.c14038ZALVANO010F010.ImageIdx = clsBmp.Enum_BmpType.Cross
+        Me.c14038ZALVANO010F010.ImageIdx = clsBmp.Enum_BmpType.Delete
         Me.c14038ZALVANO010F010.Name = C_COL_RECEIPT_DEL
         Me.c14038ZALVANO010F010.ReadOnly = True
         Me.c14038ZALVANO010F010.Resizable = DataGridViewTriState.[False]
@@ -544,7 +544,7 @@ Partial Public Class ZALVANO010F010
         ' cmb096ZALVANO010F010
         ' 
         Me.cmb096ZALVANO010F010.ColWidths = New String() {"3", "40"}
-        Me.cmb096ZALVANO010F010.ComboTbl = BT_MultiComboBox.Enum_ComboTbl.LEND_KEEPLCT_MST
+        Me.cmb096ZALVANO010F010.ComboTbl = BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_KEEPLCT
         Me.cmb096ZALVANO010F010.DisplayMember = "KEEPLCT_CD"
         Me.cmb096ZALVANO010F010.DisplayMemberEx = "KEEPLCT_NM"
         Me.cmb096ZALVANO010F010.DrawMode = DrawMode.OwnerDrawFixed
@@ -561,7 +561,7 @@ Partial Public Class ZALVANO010F010
         ' cmb094ZALVANO010F010
         ' 
         Me.cmb094ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb094ZALVANO010F010.ComboTbl = BT_MultiComboBox.Enum_ComboTbl.LEND_MNGSTATUS_MST
+        Me.cmb094ZALVANO010F010.ComboTbl = BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb094ZALVANO010F010.DisplayMember = "MNGSTATUS_CD"
         Me.cmb094ZALVANO010F010.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb094ZALVANO010F010.DrawMode = DrawMode.OwnerDrawFixed

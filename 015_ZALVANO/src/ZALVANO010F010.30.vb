@@ -277,23 +277,23 @@ Partial Public Class ZALVANO010F010
                                     .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD1", IIf(chk261ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
                                     .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD1", CStr(clsCom.Enum_LendItem.eLendItem1_ChartShelves))
+                                    .setValDa("@LENDITEM_CD1", CStr(clsConst.Enum_LendItem.MedicalRecord))
                                     .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD2", IIf(chk262ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
                                     .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD2", CStr(clsCom.Enum_LendItem.eLendItem2_DocumentData))
+                                    .setValDa("@LENDITEM_CD2", CStr(clsConst.Enum_LendItem.Summary))
                                     .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD3", IIf(chk263ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
                                     .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD3", CStr(clsCom.Enum_LendItem.eLendItem3_MRF))
+                                    .setValDa("@LENDITEM_CD3", CStr(clsConst.Enum_LendItem.LendItem3))
                                     .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD4", IIf(chk264ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
                                     .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD4", CStr(clsCom.Enum_LendItem.eLendItem4_Result))
+                                    .setValDa("@LENDITEM_CD4", CStr(clsConst.Enum_LendItem.LendItem4))
                                     .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD5", IIf(chk265ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
                                     .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD5", CStr(clsCom.Enum_LendItem.eLendItem5_Summary))
+                                    .setValDa("@LENDITEM_CD5", CStr(clsConst.Enum_LendItem.LendItem5))
 
                                     ' NormalSelect needs no extra parameters here because its
                                     ' values come from liDBParam. SearchSelect binds the user and
@@ -320,7 +320,7 @@ Partial Public Class ZALVANO010F010
                                     ' With the MAIN_DpmDt summary setting, rows pass through
                                     ' updMainDpm first, and the empty check applies to that result
                                     ' rather than to the raw query.
-                                    If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.MAIN_DpmDt Then
+                                    If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.MainDpmEnd Then
                                         ret = updMainDpm(dt)
                                     Else
                                         ret = dt
@@ -367,7 +367,7 @@ Partial Public Class ZALVANO010F010
                                                         ' The barcode date is matched against END_DT or
                                                         ' START_DT, depending on the configured barcode date
                                                         ' type.
-                                                        If pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.EndDt) Then
+                                                        If pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.OutDt) Then
                                                             strSql &= " AND END_DT = @DATE_FROM"
                                                         Else
                                                             strSql &= " AND START_DT = @DATE_FROM"

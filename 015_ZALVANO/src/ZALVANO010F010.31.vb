@@ -31,7 +31,7 @@ Partial Public Class ZALVANO010F010
                     With cdb
                         ' One transaction spans every selected row. A failure on any row rolls
                         ' back the rows already written in this pass, not just the failing one.
-                        cdb.ctlTran(TELREMEX.clsConst.Enum_Tran.BeginTran, False)
+                        cdb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                         ' A row is processed only when its SELECTED cell text equals
                         ' CStr(CInt(True)). True converts to -1 in Visual Basic, so the cell must
@@ -71,7 +71,7 @@ Partial Public Class ZALVANO010F010
                                     datLendItm.LASTUPDUSER_CD = _userID
 
                                     Select Case drw.Item("LENDITEM_CD").ToString
-                                        Case clsConst.Enum_Lenditem.PatientFolder '患者カルテ（病院）
+                                        Case clsConst.Enum_Lenditem.MedicalRecord '患者カルテ（病院）
                                             ' With the count box empty, "0" is sent only when
                                             ' rdo366 is off. With rdo366 on, COUNT stays as the
                                             ' new object leaves it. The other item types below
@@ -96,7 +96,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm1(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.PatientFolderPatient '患者カルテ（患者）
+                                        Case clsConst.Enum_Lenditem.Summary '患者カルテ（患者）
                                             If (String.IsNullOrEmpty(nud317ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -130,7 +130,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm2(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.RadiogramFile '放射線診断レポート
+                                        Case clsConst.Enum_Lenditem.LendItem3 '放射線診断レポート
                                             If (String.IsNullOrEmpty(nud336ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -148,7 +148,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm3(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.EndoscopeReport '内視鏡レポート
+                                        Case clsConst.Enum_Lenditem.LendItem4 '内視鏡レポート
                                             If (String.IsNullOrEmpty(nud347ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -166,7 +166,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm4(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.EndoscopicPicture '内視鏡写真
+                                        Case clsConst.Enum_Lenditem.LendItem5 '内視鏡写真
                                             If (String.IsNullOrEmpty(nud358ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -255,7 +255,7 @@ Partial Public Class ZALVANO010F010
 
                         Next
 
-                        .ctlTran(TELREMEX.clsConst.Enum_Tran.EndTran, False)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                         '注意メッセージ画面表示
                         If 0 < getZALVANO_ErrCount() Then
@@ -274,7 +274,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As SqlClient.SqlException
                     'トランザクションをロールバックする。
                     If cdb.statTran() = True Then
-                        cdb.ctlTran(TELREMEX.clsConst.Enum_Tran.RollbackTran, False)
+                        cdb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
                     ' AcceptChanges has not run yet, so this undoes every cell edited in this
                     ' pass, including the UpdatedError flags set on skipped rows.
@@ -285,7 +285,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As Exception
                     'トランザクションをロールバックする。
                     If cdb.statTran() = True Then
-                        cdb.ctlTran(TELREMEX.clsConst.Enum_Tran.RollbackTran, False)
+                        cdb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
                     dtb.RejectChanges()       '画面表示の内容をロールバックする。
                     ErrorProc(ex, True)

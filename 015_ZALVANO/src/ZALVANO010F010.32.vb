@@ -318,7 +318,7 @@ Partial Public Class ZALVANO010F010
                                             End If
 
                                             If objBarcode.Hsp_Dt IsNot Nothing Then
-                                                If pstrBarcode_DateType = clsConst.getBarCodeInDt(Enum_BarCodeInDt.EXECUTE_DT) Then
+                                                If pstrBarcode_DateType = clsConst.getBarCodeInDt(Enum_BarCodeInDt.OutDt) Then
                                                     strSql &= " AND END_DT = @DATE_FROM"
                                                 Else
                                                     strSql &= " AND START_DT = @DATE_FROM"

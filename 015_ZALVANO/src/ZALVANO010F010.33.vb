@@ -269,7 +269,7 @@ Partial Public Class ZALVANO010F010
 
             ' The lending-item record for BYOREKI gives UNIT_CD, which sets how the record-level
             ' row LIR is joined.
-            Dim datLendItem As BRIVIVEL.datMTM_LENDITEM = cliMTM_LendItem.getLendItem_Rec(Me.parLendItem, TELREMEX.clsConst.Enum_Lenditem.BYOREKI)
+            Dim datLendItem As BRIVIVEL.datMTM_LENDITEM = cliMTM_LendItem.getLendItem_Rec(Me.parLendItem, TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
 
             '検索用SQL文の作成
             strSQL = "SELECT " _
@@ -582,10 +582,10 @@ Partial Public Class ZALVANO010F010
                                 .setValDa("@SEARCH_SEQ", piSearch_Seq_Inspect.ToString())
                                 'レンタル品コードをパラメタにセットする（1：病歴レンタル）
                                 .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD1", CStr(TELREMEX.clsConst.Enum_Lenditem.BYOREKI))
+                                .setValDa("@LENDITEM_CD1", CStr(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord))
                                 'レンタル品コードをパラメタにセットする（2：診療録レンタル） 
                                 .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD2", CStr(TELREMEX.clsConst.Enum_Lenditem.CH))
+                                .setValDa("@LENDITEM_CD2", CStr(TELREMEX.clsConst.Enum_Lenditem.Summary))
 
                                 .setParamDa("@FINISHING_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 ' FINISH shows ○ only when FINISHING_FLG equals -1, the True
@@ -642,7 +642,7 @@ Partial Public Class ZALVANO010F010
                                                     ' pstrBarcode_DateType decides which date the
                                                     ' barcode date matches. With the Fromdate type it is
                                                     ' compared to END_DT, otherwise to START_DT.
-                                                    If Me.pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.Fromdate) Then
+                                                    If Me.pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.OutDt) Then
                                                         strSQL &= " AND END_DT = @DATE_FROM"
                                                     Else
                                                         strSQL &= " AND START_DT = @DATE_FROM"

@@ -305,7 +305,7 @@ Partial Public Class ZALVANO010F010
                             ' Record status names are looked up under the RECORD lend item code,
                             ' and summary status names under the SUMMARY code, whatever item is
                             ' being searched.
-                            clsCurDb.setValDa("@LENDITEM_CD1", CStr(Enum_Lenditem.RECORD))
+                            clsCurDb.setValDa("@LENDITEM_CD1", CStr(Enum_Lenditem.MedicalRecord))
                             '要約の管理状態を設定
                             clsCurDb.setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNumeric)
                             clsCurDb.setValDa("@LENDITEM_CD2", CStr(Enum_Lenditem.SUMMARY))

@@ -30,7 +30,7 @@ Partial Public Class ZALVANO010F010
                 Case C_FRM_ZALVANO020F020
                     ' On a return other than eOK, the value passed in is neither loaded nor
                     ' disposed.
-                    If ret = Enum_FormReturn.eOK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' The target grid is chosen by the tab selected when the child closes, not
                         ' by the tab that opened the child. The lending correction tab (tpg381)
                         ' has no branch here, so nothing is loaded for it, but Activate and the
@@ -380,7 +380,7 @@ Partial Public Class ZALVANO010F010
                     ' 貸出/受入（更新）子画面からの遷移の場合 
                     ' --------------------------------------------------
                     ' 実行->終了時
-                    If ret = Enum_FormReturn.eOK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' --------------------------------------------------
                         ' 取得データがNULLでない場合処理を続行する 
                         ' --------------------------------------------------
@@ -468,7 +468,7 @@ Partial Public Class ZALVANO010F010
                     ' --------------------------------------------------
                     ' 列の並び替え(降順)を変更してきた場合 
                     ' --------------------------------------------------
-                    If ret = Enum_FormReturn.eOK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' A Nothing sort expression leaves every grid unchanged.
                         If de.Value Is Nothing Then
                             Exit Sub
@@ -528,7 +528,7 @@ Partial Public Class ZALVANO010F010
                     ' 対象班一覧からの遷移の場合 
                     ' --------------------------------------------------
                 Case (C_FRM_BRIVIVEL160F010)
-                    If ret = Enum_FormReturn.eOK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' --------------------------------------------------
                         ' 取得データがNULLでない場合処理を続行する 
                         ' --------------------------------------------------
@@ -595,7 +595,7 @@ Partial Public Class ZALVANO010F010
                     ' 出力子画面からの遷移の場合 
                     ' --------------------------------------------------
                     Dim clsItr As frmBase
-                    If ret = Enum_FormReturn.eOK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' The loop variable converts each owned form to frmBase, so an owned form
                         ' of any other type raises an exception that lands in the Catch below.
                         ' Only the first form whose Name matches the child ID is disposed.

@@ -91,7 +91,7 @@ Partial Public Class ZALVANO010F010
                 ' therefore built from rows in the order shown.
                 Dim dt2 As DataTable = pdtReceipt.DefaultView.ToTable
                 Dim draCheakRow As DataRow() =
-                    dt2.Select("SELECTED = " & Enum_CheckBox_Flg.Checked & " AND LENDITEM_CD = '" & strLendItmCode & "'")
+                    dt2.Select("SELECTED = " & Enum_CheckBox_Flg.CheckOn & " AND LENDITEM_CD = '" & strLendItmCode & "'")
 
                 If draCheakRow.Length > 0 Then
                     pdt = cliCom.getTableFromRows(pdt, draCheakRow)
@@ -124,7 +124,7 @@ Partial Public Class ZALVANO010F010
             For Each dr As DataRow In dt.Rows
                 ' Only rows that are checked and carry MngStatusUpdate or MngStatusMaxUpdate go to
                 ' auditing. Other checked rows are dropped without a message.
-                If dr("SELECTED").ToString() = CStr(Enum_CheckBox_Flg.Checked) _
+                If dr("SELECTED").ToString() = CStr(Enum_CheckBox_Flg.CheckOn) _
                     AndAlso (dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.MngStatusUpdate) OrElse dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.MngStatusMaxUpdate)) Then
                     iList.Add(New clsInspect(dr("PATIENT_NO").ToString(), _
                                              dr("HSP_HISTORY_NO").ToString(), _
@@ -145,7 +145,7 @@ Partial Public Class ZALVANO010F010
                     pdtInspect = mergeDataTableMngInfo(pdtInspect, pdt)
                     ' Every merged row starts checked and not yet updated.
                     For pIndex As Integer = pdtInspect.Rows.Count - 1 To 0 Step -1
-                        pdtInspect.Rows(pIndex)("SELECTED") = Enum_CheckBox_Flg.Checked
+                        pdtInspect.Rows(pIndex)("SELECTED") = Enum_CheckBox_Flg.CheckOn
                         pdtInspect.Rows(pIndex)("UPDATED") = Enum_UpdateFlag.UnUpdate
                     Next
                 End If
@@ -217,7 +217,7 @@ Partial Public Class ZALVANO010F010
                             If pdtLend.Rows(lCunt)("LENDCAP").ToString = CStr(Enum_Cap_Flg.On) Then
                                 '帽子がある場合は選択状態を未選択に戻し、更新対象とする。
                                 '新規 未更新
-                                pdtLend.Rows(lCunt)("SELECTED") = Enum_CheckBox_Flg.Checked
+                                pdtLend.Rows(lCunt)("SELECTED") = Enum_CheckBox_Flg.CheckOn
                                 pdtLend.Rows(lCunt)("UPDATED") = Enum_UpdateFlag.UnUpdate
                             Else
                                 '帽子がない場合は選択状態を未選択に戻し、更新対象とはしない
@@ -228,7 +228,7 @@ Partial Public Class ZALVANO010F010
                                     ' A row without a cap is kept only when chk151 is unchecked. A
                                     ' row with a cap is always kept and checked, whatever chk151
                                     ' says.
-                                    pdtLend.Rows(lCunt)("SELECTED") = Enum_CheckBox_Flg.Checked
+                                    pdtLend.Rows(lCunt)("SELECTED") = Enum_CheckBox_Flg.CheckOn
                                     pdtLend.Rows(lCunt)("UPDATED") = Enum_UpdateFlag.UnUpdate
                                 End If
                             End If

@@ -35,7 +35,7 @@ Partial Public Class ZALVANO010F010
         'cmb399ZALVANO010F010
         '
         Me.cmb399ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb399ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LENDAIM_TBL
+        Me.cmb399ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDAIM
         Me.cmb399ZALVANO010F010.DisplayMember = "LENDAIM_CD"
         Me.cmb399ZALVANO010F010.DisplayMemberEx = "LENDAIM_NM"
         Me.cmb399ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -73,7 +73,7 @@ Partial Public Class ZALVANO010F010
         'cmb410ZALVANO010F010
         '
         Me.cmb410ZALVANO010F010.ColWidths = New String() {"3", "40"}
-        Me.cmb410ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.LCT_TBL
+        Me.cmb410ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_LCT
         Me.cmb410ZALVANO010F010.DisplayMember = "LCT_CD"
         Me.cmb410ZALVANO010F010.DisplayMemberEx = "LCT_NM"
         Me.cmb410ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -111,7 +111,7 @@ Partial Public Class ZALVANO010F010
         'cmb407ZALVANO010F010
         '
         Me.cmb407ZALVANO010F010.ColWidths = New String() {"3", "20"}
-        Me.cmb407ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFFDIV_TBL
+        Me.cmb407ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFFDIV
         Me.cmb407ZALVANO010F010.DisplayMember = "STAFFDIV_CD"
         Me.cmb407ZALVANO010F010.DisplayMemberEx = "STAFFDIV_NM"
         Me.cmb407ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -140,7 +140,7 @@ Partial Public Class ZALVANO010F010
         'cmb404ZALVANO010F010
         '
         Me.cmb404ZALVANO010F010.ColWidths = New String() {"8", "40"}
-        Me.cmb404ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFF_TBL
+        Me.cmb404ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb404ZALVANO010F010.DisplayMember = "STAFF_CD"
         Me.cmb404ZALVANO010F010.DisplayMemberEx = "STAFF_NM"
         Me.cmb404ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -160,7 +160,7 @@ Partial Public Class ZALVANO010F010
         'cmb418ZALVANO010F010
         '
         Me.cmb418ZALVANO010F010.ColWidths = New String() {"3", "20"}
-        Me.cmb418ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFFDIV_TBL
+        Me.cmb418ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFFDIV
         Me.cmb418ZALVANO010F010.DisplayMember = "STAFFDIV_CD"
         Me.cmb418ZALVANO010F010.DisplayMemberEx = "STAFFDIV_NM"
         Me.cmb418ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -209,7 +209,7 @@ Partial Public Class ZALVANO010F010
         'cmb423ZALVANO010F010
         '
         Me.cmb423ZALVANO010F010.ColWidths = New String() {"8", "40"}
-        Me.cmb423ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFF_TBL
+        Me.cmb423ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb423ZALVANO010F010.DisplayMember = "STAFF_CD"
         Me.cmb423ZALVANO010F010.DisplayMemberEx = "STAFF_NM"
         Me.cmb423ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -239,7 +239,7 @@ Partial Public Class ZALVANO010F010
         'cmb415ZALVANO010F010
         '
         Me.cmb415ZALVANO010F010.ColWidths = New String() {"8", "40"}
-        Me.cmb415ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.STAFF_TBL
+        Me.cmb415ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb415ZALVANO010F010.DisplayMember = "STAFF_CD"
         Me.cmb415ZALVANO010F010.DisplayMemberEx = "STAFF_NM"
         Me.cmb415ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -564,7 +564,7 @@ Partial Public Class ZALVANO010F010
 
         'c15397ZALVANO010F010
         Me.c15397ZALVANO010F010.HeaderText = ""
-        Me.c15397ZALVANO010F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.FREE1
+        Me.c15397ZALVANO010F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete
         Me.c15397ZALVANO010F010.Name = C_COL_LENDUPDATE_DEL
         Me.c15397ZALVANO010F010.ReadOnly = True
         Me.c15397ZALVANO010F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]

@@ -289,7 +289,7 @@ Partial Public Class ZALVANO010F010
                         ' The flags are changed on the source row before ImportRow, so the copy
                         ' arrives checked and unchanged. pdtLend's own rows are altered as well,
                         ' but they are cleared further down.
-                        dRow.Item("SELECTED") = Enum_CheckBox_Flg.eChecked
+                        dRow.Item("SELECTED") = Enum_CheckBox_Flg.CheckOn
                         dRow.Item("UPDATED") = Enum_UpdateFlag.UnUpdate
                         pdtBack.ImportRow(dRow)
                     End If
@@ -363,7 +363,7 @@ Partial Public Class ZALVANO010F010
                 For Each dRow As DataRow In pdtLend.Rows
                     If dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.eAdd).ToString() _
                     OrElse dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.eUpdated).ToString() Then
-                        dRow.Item("SELECTED") = Enum_CheckBox_Flg.eChecked
+                        dRow.Item("SELECTED") = Enum_CheckBox_Flg.CheckOn
                         dRow.Item("UPDATED") = Enum_UpdateFlag.UnUpdate
                         pdtLendUpdate.ImportRow(dRow)
                     End If
@@ -544,7 +544,7 @@ Partial Public Class ZALVANO010F010
                 ' Read-only selection cells are skipped, so locked rows keep their current state
                 ' when all rows are selected.
                 If Not dgvRow.Cells(C_COL_LEND_SELECTED).ReadOnly Then
-                    dgvRow.Cells(C_COL_LEND_SELECTED).Value = CInt(Enum_CheckBox_Flg.eChecked)
+                    dgvRow.Cells(C_COL_LEND_SELECTED).Value = CInt(Enum_CheckBox_Flg.CheckOn)
                 End If
             Next
 

@@ -18,7 +18,7 @@ Partial Public Class ZALVANO010F010
         'c16474ZALVANO010F010
         '
         c16474ZALVANO010F010.HeaderText = ""
-        c16474ZALVANO010F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Tool
+        c16474ZALVANO010F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete
         c16474ZALVANO010F010.Name = C_COL_INSPECT_DEL
         c16474ZALVANO010F010.ReadOnly = True
         c16474ZALVANO010F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]

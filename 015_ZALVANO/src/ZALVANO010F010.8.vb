@@ -174,7 +174,7 @@ Partial Public Class ZALVANO010F010
 
                     ' A row gets a slip only when its select cell holds chk_ON and UPDATED is "1";
                     ' both are compared as strings.
-                    If r.Cells(C_COL_LEND_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.chk_ON) AndAlso
+                    If r.Cells(C_COL_LEND_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso
                        getRowData(r, "UPDATED").ToString = "1" Then
 
                         ' DataBoundItem is cast to DataRowView, so this grid must be bound to a
@@ -276,7 +276,7 @@ Partial Public Class ZALVANO010F010
                         r.Item("UPDATED").ToString = "8" Then
 
                         '未更新へ変更
-                        r.Item("SELECTED") = TELREMEX.clsConst.Enum_CheckBox_Flg.chk_ON
+                        r.Item("SELECTED") = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
                         ' These values are set on the pdtBack row before ImportRow copies it, so
                         ' the copy in pdtLend arrives as not updated, lendable and with no slip
                         ' code.
@@ -366,7 +366,7 @@ Partial Public Class ZALVANO010F010
 
                     '選択されているデータ抽出（更新状態に関しては未更新・登録済み再記憶・なしが対象）
                     If r.Item("LENDITEM_CD").ToString = "1" AndAlso
-                                                  r.Item("SELECTED").ToString = CStr(TELREMEX.clsConst.chk_ON) AndAlso
+                                                  r.Item("SELECTED").ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso
                                                   (r.Item("UPDATED").ToString = "1" OrElse
                                                    r.Item("UPDATED").ToString = "8") Then
 
@@ -396,7 +396,7 @@ Partial Public Class ZALVANO010F010
                     ' return grid is still cleared below.
                     If dtWk IsNot Nothing AndAlso dtWk.Rows.Count > 0 Then
 
-                        If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.SUP_MainDPM Then
+                        If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.MainDpmEnd Then
 
                             '2014/03/14 1患者につき１行用のデータを取得するロジック追記
                             pdtReceipt.Merge(updMainDpm(dtWk))
@@ -412,7 +412,7 @@ Partial Public Class ZALVANO010F010
 
                             ' pdtReceipt was emptied above, so every row here comes from this
                             ' merge and all of them are reset.
-                            pdtReceipt.Rows(i)("SELECTED") = TELREMEX.clsConst.Enum_CheckBox_Flg.chk_ON
+                            pdtReceipt.Rows(i)("SELECTED") = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
                             pdtReceipt.Rows(i)("UPDATED") = Enum_UpdateFlag.UnUpdate
 
                         Next
@@ -672,7 +672,7 @@ Partial Public Class ZALVANO010F010
                 ' that cannot be edited.
                 If r.Cells(C_COL_BACK_SELECTED).ReadOnly = False Then
 
-                    r.Cells(C_COL_BACK_SELECTED).Value = TELREMEX.clsConst.chk_ON
+                    r.Cells(C_COL_BACK_SELECTED).Value = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
 
                 End If
 
@@ -717,7 +717,7 @@ Partial Public Class ZALVANO010F010
                 ' editable rows.
                 If r.Cells(C_COL_BACK_SELECTED).ReadOnly = False Then
 
-                    r.Cells(C_COL_BACK_SELECTED).Value = TELREMEX.clsConst.chk_OFF
+                    r.Cells(C_COL_BACK_SELECTED).Value = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff
 
                 End If
 

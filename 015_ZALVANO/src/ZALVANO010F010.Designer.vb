@@ -770,7 +770,7 @@ Partial Class ZALVANO010F010
         'cmb047ZALVANO010F010
         '
         Me.cmb047ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb047ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.現品管理ステータスマスタ
+        Me.cmb047ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb047ZALVANO010F010.DisplayMember = "MNGSTATUS_CD"
         Me.cmb047ZALVANO010F010.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb047ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -852,7 +852,7 @@ Partial Class ZALVANO010F010
         'cmb056ZALVANO010F010
         '
         Me.cmb056ZALVANO010F010.ColWidths = New String() {"8", "40"}
-        Me.cmb056ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.職員マスタ
+        Me.cmb056ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb056ZALVANO010F010.DisplayMember = "STAFF_CD"
         Me.cmb056ZALVANO010F010.DisplayMemberEx = "STAFF_NM"
         Me.cmb056ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -881,7 +881,7 @@ Partial Class ZALVANO010F010
         'cmb053ZALVANO010F010
         '
         Me.cmb053ZALVANO010F010.ColWidths = New String() {"2", "40"}
-        Me.cmb053ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.持出資格状況マスタ
+        Me.cmb053ZALVANO010F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_ARG_STATUS
         Me.cmb053ZALVANO010F010.DisplayMember = "ARG_STATUS_CD"
         Me.cmb053ZALVANO010F010.DisplayMemberEx = "ARG_STATUS_NM"
         Me.cmb053ZALVANO010F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

@@ -217,12 +217,12 @@ Partial Public Class ZALVANO010F010
                 ' The key conditions added here must match the parameters set in the loop below
                 ' for the same UNIT_CD. A UNIT_CD matching none of these cases adds no key
                 ' condition, so every unreceived summary with this lend item code is returned.
-                Case CStr(TELREMEX.clsConst.Enum_ZALVANO_ModeUnitCd.Patient)     '処方単位
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)     '処方単位
                     sLiRecSQL += " AND LI.PATIENT_NO = @PATIENT_NO"
-                Case CStr(TELREMEX.clsConst.Enum_ZALVANO_ModeUnitCd.ReserveIssue)    '出庫単位
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)    '出庫単位
                     sLiRecSQL += " AND LI.PATIENT_NO = @PATIENT_NO"
                     sLiRecSQL += " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
-                Case CStr(TELREMEX.clsConst.Enum_ZALVANO_ModeUnitCd.ReserveZalvanoItem)     '品単位
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)     '品単位
                     sLiRecSQL += " AND LI.PATIENT_NO = @PATIENT_NO"
                     sLiRecSQL += " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
                     sLiRecSQL += " AND LI.CH_NO = @CH_NO"
@@ -262,15 +262,15 @@ Partial Public Class ZALVANO010F010
                                 .setSQLDa(sLiRecSQL, False)
 
                                 'データセット変数に設定
-                                .setParamDa("@SELECTED", TELREMEX.clsConst.Enum_DBParamType.INT)
+                                .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 ' -1 is the value of True in VB, so every row's SELECTED starts
                                 ' out matching the checkbox.
                                 .setValDa("@SELECTED", IIf(chk028ZALVANO010F010.Checked, CStr(-1), CStr(0)))
 
-                                .setParamDa("@SEARCH_SEQ", TELREMEX.clsConst.Enum_DBParamType.INT)
+                                .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@SEARCH_SEQ", piSearch_Seq_Receipt.ToString)
 
-                                .setParamDa("@LENDITEM_CD2", TELREMEX.clsConst.Enum_DBParamType.INT)
+                                .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 ' The same parameter both sets LENDITEM_CD on every row of the
                                 ' inner query and filters on it in the outer WHERE, so that filter
                                 ' always holds. The value also drives the joins to the lend item
@@ -282,25 +282,25 @@ Partial Public Class ZALVANO010F010
                                     ' Must declare exactly the parameters that the unit condition
                                     ' above put in the SQL. A missing one leaves the query
                                     ' referring to an undeclared parameter.
-                                    Case CStr(TELREMEX.clsConst.Enum_ZALVANO_ModeUnitCd.Patient)     '処方単位
-                                        .setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DBParamType.STR)
+                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)     '処方単位
+                                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@PATIENT_NO", oSummaryOnly.strPatient_No)
-                                    Case CStr(TELREMEX.clsConst.Enum_ZALVANO_ModeUnitCd.ReserveIssue)    '出庫単位
+                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)    '出庫単位
 
-                                        .setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DBParamType.STR)
+                                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@PATIENT_NO", oSummaryOnly.strPatient_No)
 
-                                        .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsConst.Enum_DBParamType.STR)
+                                        .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@HSP_HISTORY_NO", oSummaryOnly.iHsp_History_No.ToString)
 
-                                    Case CStr(TELREMEX.clsConst.Enum_ZALVANO_ModeUnitCd.ReserveZalvanoItem)     '品単位
-                                        .setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DBParamType.STR)
+                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)     '品単位
+                                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@PATIENT_NO", oSummaryOnly.strPatient_No)
 
-                                        .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsConst.Enum_DBParamType.STR)
+                                        .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@HSP_HISTORY_NO", oSummaryOnly.iHsp_History_No.ToString)
 
-                                        .setParamDa("@CH_NO", TELREMEX.clsConst.Enum_DBParamType.STR)
+                                        .setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@CH_NO", oSummaryOnly.iCh_No.ToString)
 
                                 End Select
@@ -310,7 +310,7 @@ Partial Public Class ZALVANO010F010
 
                                 ' Only in Receipt mode may updMainDpm replace the fetched table,
                                 ' so the check below also covers a Nothing it might return.
-                                If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.Receipt Then
+                                If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.MainDpmEnd Then
 
                                     ' 主傷病に値が入っている場合は当属する診療科に主科の情報を更新
                                     cnp = updMainDpm(cnp)

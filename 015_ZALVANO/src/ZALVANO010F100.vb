@@ -92,10 +92,10 @@ Public Class ZALVANO010F100
 
             ' MsgOut True reports BTN_04 to the owner and False reports BTN_05.
             If MsgOut Then
-                Call mFrm.backForm(False, TELREMEX.frmBase.Enum_FormReturn.BTN_04, New DictionaryEntry(Me.Name, Nothing))
+                Call mFrm.backForm(False, TELREMEX.frmBase.Enum_FormReturn.OK, New DictionaryEntry(Me.Name, Nothing))
 
             Else
-                Call mFrm.backForm(False, TELREMEX.frmBase.Enum_FormReturn.BTN_05, New DictionaryEntry(Me.Name, Nothing))
+                Call mFrm.backForm(False, TELREMEX.frmBase.Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, Nothing))
 
             End If
 

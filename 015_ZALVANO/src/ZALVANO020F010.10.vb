@@ -104,7 +104,7 @@ Partial Public Class ZALVANO020F010
                         ' other items follow their unit code. The settings are compared as numeric
                         ' strings.
                         Select Case eLendItem
-                            Case Enum_Lenditem.US
+                            Case Enum_Lenditem.MedicalRecord
                                 Select Case pReturnBaseDay_Medical
                                     Case CInt(Enum_RET_BASEDAY_MEDICAL.INOUT_DT).ToString
                                         '入退院日
@@ -114,7 +114,7 @@ Partial Public Class ZALVANO020F010
                                         eTitleDsp = Enum_LblTitle_LimitDay_DspMode.LeftDay
                                 End Select
 
-                            Case Enum_Lenditem.MR
+                            Case Enum_Lenditem.Summary
                                 ' Only MR adds a suffix to the limit-day label. The in/out date
                                 ' and lending-start settings add the ALL text, and any other
                                 ' setting adds the MAIN text.
@@ -138,7 +138,7 @@ Partial Public Class ZALVANO020F010
 
                             Case Else
                                 Select Case pMng_Info.UNIT_CD
-                                    Case CInt(Enum_LendUnit.HISTORY).ToString
+                                    Case CInt(Enum_LendUnit.Each_Dept).ToString
                                         '入退院日
                                         eTitleDsp = Enum_LblTitle_LimitDay_DspMode.EndDay
                                     Case Else
@@ -191,7 +191,7 @@ Partial Public Class ZALVANO020F010
                     ' Grid headers and the enabled state of rdo036–039 depend only on the unit
                     ' code, not on the display mode, so they are set even when the condition area
                     ' is hidden.
-                    If pMng_Info.UNIT_CD = CInt(Enum_LendUnit.HISTORY).ToString Then
+                    If pMng_Info.UNIT_CD = CInt(Enum_LendUnit.Each_Dept).ToString Then
                         'コントロールの設定（履歴No・備考）
                         dgv053ZALVANO020F010.Columns(C_RETURN_COL_HISTORY_NO).HeaderText = C_GRD_T_HISTORY_NO_1
                         dgv053ZALVANO020F010.Columns(C_RETURN_COL_START).HeaderText = C_GRD_T_START_1
@@ -228,7 +228,7 @@ Partial Public Class ZALVANO020F010
                 ' The audit doctor controls are shown only for MR, and rdo041 is checked whenever
                 ' they are shown. ChkInspectDoctor uses rdo041's caption as the field name in its
                 ' error message.
-                Case Enum_Lenditem.MR
+                Case Enum_Lenditem.Summary
                     rdo040ZALVANO020F010.Visible = True
                     rdo041ZALVANO020F010.Visible = True
                     cmb042ZALVANO020F010.Visible = True
@@ -480,13 +480,13 @@ Partial Public Class ZALVANO020F010
                 '督促一覧からの場合
 
                 Select Case GetLendItemCdFromSearch()
-                    Case Enum_Lenditem.US
+                    Case Enum_Lenditem.MedicalRecord
                         sDemandItemCd = "1"
-                    Case Enum_Lenditem.MR
+                    Case Enum_Lenditem.Summary
                         sDemandItemCd = "2"
-                    Case Enum_Lenditem.BD
+                    Case Enum_Lenditem.LendItem3
                         sDemandItemCd = "3"
-                    Case Enum_Lenditem.XP
+                    Case Enum_Lenditem.LendItem4
                         sDemandItemCd = "4"
                     Case Else
                         sDemandItemCd = "5"
@@ -536,19 +536,19 @@ Partial Public Class ZALVANO020F010
             Select Case True
                 Case pMngItemMode5
                     '5:その他
-                    Return Enum_Lenditem.CO
+                    Return Enum_Lenditem.LendItem5
                 Case pMngItemMode4
                     '4:レントゲンフィルム
-                    Return Enum_Lenditem.XP
+                    Return Enum_Lenditem.LendItem4
                 Case pMngItemMode3
                     '3:身障用紙
-                    Return Enum_Lenditem.BD
+                    Return Enum_Lenditem.LendItem3
                 Case pMngItemMode2
                     '2:看護記録ファイル
-                    Return Enum_Lenditem.MR
+                    Return Enum_Lenditem.Summary
                 Case Else
                     '1:患者ファイル
-                    Return Enum_Lenditem.US
+                    Return Enum_Lenditem.MedicalRecord
             End Select
 
         Catch ex As Exception
@@ -574,26 +574,26 @@ Partial Public Class ZALVANO020F010
             Select Case sDemandItemCd
                 Case "1"
                     '1:　カルテ
-                    Return Enum_Lenditem.US
+                    Return Enum_Lenditem.MedicalRecord
 
                 ' Two demand codes map to one lend item, so the mapping back from lend item to
                 ' demand code is not unique.
                 Case "2", "6"
                     '2:　看護記録ファイル
                     '6:　看護記録ファイル―拡張
-                    Return Enum_Lenditem.MR
+                    Return Enum_Lenditem.Summary
 
                 Case "3"
                     '3:　身障用紙
-                    Return Enum_Lenditem.BD
+                    Return Enum_Lenditem.LendItem3
 
                 Case "4"
                     '4:　レントゲンフィルム
-                    Return Enum_Lenditem.XP
+                    Return Enum_Lenditem.LendItem4
 
                 Case Else
                     '5:　その他
-                    Return Enum_Lenditem.CO
+                    Return Enum_Lenditem.LendItem5
 
             End Select
 
@@ -673,7 +673,7 @@ Partial Public Class ZALVANO020F010
                         ' CInt(...).ToString used in SetControlReturn. For patient-unit items
                         ' pdtReturn is replaced by the table updPatientTani returns, so the grid
                         ' is bound only after this.
-                        If DirectCast(phtLendItem(CStr(GetLendItemCd)), datMTM_LENDITEM).UNIT_CD = CStr(Enum_LendUnit.PATIENT) Then
+                        If DirectCast(phtLendItem(CStr(GetLendItemCd)), datMTM_LENDITEM).UNIT_CD = CStr(Enum_LendUnit.Each_Patient) Then
                             '管理物がカルテの場合
 
                             pdtReturn = updPatientTani(pdtReturn)

@@ -661,7 +661,7 @@ Partial Public Class ZALVANO020F010
                 ' shapes the later joins rely on: UNIT_CD '0' with history and change above 0, '1'
                 ' with a history number and change 0, and '2' with both 0. Rows of any other shape
                 ' are never listed.
-                Case clsConst.Enum_Lenditem.eReccord
+                Case clsConst.Enum_Lenditem.MedicalRecord
                     'カルテ
                     rtStr.AppendLine(" SELECT " & _
                           "  PATIENT_NO," & _
@@ -690,7 +690,7 @@ Partial Public Class ZALVANO020F010
                 ' Only the summary branch carries a real maker code and approval date. RECEIPT_DT
                 ' and SUMMARY_APPROVAL_DT become yyyy/mm/dd text with '' for NULL for display,
                 ' while the WHERE_ copies keep the raw values for the IS NULL tests.
-                Case clsConst.Enum_Lenditem.eReport
+                Case clsConst.Enum_Lenditem.Summary
                     'サマリー
                     rtStr.AppendLine(" SELECT " & _
                           "  PATIENT_NO," & _
@@ -719,7 +719,7 @@ Partial Public Class ZALVANO020F010
                           " (UNIT_CD = '1' AND HSP_HISTORY_NO > 0 AND CH_NO = 0) OR " & _
                           " (UNIT_CD = '2' AND HSP_HISTORY_NO = 0 AND CH_NO = 0)" & _
                           " )")
-                Case clsConst.Enum_Lenditem.eOther1
+                Case clsConst.Enum_Lenditem.LendItem3
                     'その他１
                     rtStr.AppendLine(" SELECT " & _
                           "  PATIENT_NO," & _
@@ -745,7 +745,7 @@ Partial Public Class ZALVANO020F010
                           " (UNIT_CD = '1' AND HSP_HISTORY_NO > 0 AND CH_NO = 0) OR " & _
                           " (UNIT_CD = '2' AND HSP_HISTORY_NO = 0 AND CH_NO = 0)" & _
                           " )")
-                Case clsConst.Enum_Lenditem.eOther2
+                Case clsConst.Enum_Lenditem.LendItem4
                     'その他２
                     rtStr.AppendLine(" SELECT " & _
                           "  PATIENT_NO," & _
@@ -1430,20 +1430,20 @@ Partial Public Class ZALVANO020F010
                     '診療科検索方法
                     Dim eHospSearchKind As clsConst.Enum_NotMatch = _
                                         If(cmb023ZALVANO020F010.Text = pNotMatchText, _
-                                        clsConst.Enum_NotMatch.eNotMatch, clsConst.Enum_NotMatch.eMatch)
+                                        clsConst.Enum_NotMatch.NotMatch, clsConst.Enum_NotMatch.Match)
 
                     ' An empty department with not-match means the row has some department. An
                     ' empty department with match means it has none.
                     If String.IsNullOrEmpty(cmb021ZALVANO020F010.Text) AndAlso _
-                        eHospSearchKind = clsConst.Enum_NotMatch.eNotMatch Then
+                        eHospSearchKind = clsConst.Enum_NotMatch.NotMatch Then
                         rtStr.AppendLine(" AND MHC.SRCH_DEPT_CD IS NOT NULL ")
 
                     ElseIf String.IsNullOrEmpty(cmb021ZALVANO020F010.Text) AndAlso _
-                        eHospSearchKind = clsConst.Enum_NotMatch.eMatch Then
+                        eHospSearchKind = clsConst.Enum_NotMatch.Match Then
                         rtStr.AppendLine(" AND MHC.SRCH_DEPT_CD IS NULL ")
 
                     ElseIf Not String.IsNullOrEmpty(cmb021ZALVANO020F010.Text) AndAlso _
-                        eHospSearchKind = clsConst.Enum_NotMatch.eNotMatch Then
+                        eHospSearchKind = clsConst.Enum_NotMatch.NotMatch Then
                         ' <> also drops rows whose SRCH_DEPT_CD is NULL, since a comparison with
                         ' NULL is never true, so not-match does not bring back rows with no
                         ' department.
@@ -1463,20 +1463,20 @@ Partial Public Class ZALVANO020F010
                     '病棟検索方法
                     Dim eWardSearchKind As clsConst.Enum_NotMatch = _
                                         If(cmb027ZALVANO020F010.Text = pNotMatchText, _
-                                        clsConst.Enum_NotMatch.eNotMatch, clsConst.Enum_NotMatch.eMatch)
+                                        clsConst.Enum_NotMatch.NotMatch, clsConst.Enum_NotMatch.Match)
 
                     ' An empty ward with not-match means the row has some ward. An empty ward with
                     ' match means it has none.
                     If String.IsNullOrEmpty(cmb025ZALVANO020F010.Text) AndAlso _
-                        eWardSearchKind = clsConst.Enum_NotMatch.eNotMatch Then
+                        eWardSearchKind = clsConst.Enum_NotMatch.NotMatch Then
                         rtStr.AppendLine(" AND MHC.SRCH_WARD_CD IS NOT NULL ")
 
                     ElseIf String.IsNullOrEmpty(cmb025ZALVANO020F010.Text) AndAlso _
-                        eWardSearchKind = clsConst.Enum_NotMatch.eMatch Then
+                        eWardSearchKind = clsConst.Enum_NotMatch.Match Then
                         rtStr.AppendLine(" AND MHC.SRCH_WARD_CD IS NULL ")
 
                     ElseIf Not String.IsNullOrEmpty(cmb025ZALVANO020F010.Text) AndAlso _
-                        eWardSearchKind = clsConst.Enum_NotMatch.eNotMatch Then
+                        eWardSearchKind = clsConst.Enum_NotMatch.NotMatch Then
                         ' <> also drops rows whose SRCH_WARD_CD is NULL.
                         rtStr.AppendLine(" AND MHC.SRCH_WARD_CD <> @WARD_CD")
                         htParm.Add("@WARD_CD", cmb025ZALVANO020F010.Text)

@@ -482,7 +482,7 @@ Partial Public Class ZALVANO020F010
                 Case CST_ZALVANO020F020
                     '(返却督促一覧　サマリー退院一覧「＜＜汎用選択に」画面からの戻り)
                     '戻り状態で分岐
-                    If ret = Enum_FormReturn.Selected Then
+                    If ret = Enum_FormReturn.OK Then
                         Dim bSucceed As Boolean
                         'グリッドをクリアする前に、編集状態のセル（更新があるかもしれないセル）を確定させる
                         pdtBack = dgv120ZALVANO020F010.DataSource
@@ -525,7 +525,7 @@ Partial Public Class ZALVANO020F010
 
                 Case CST_BRIVIVEL080F010		 '戻り先フォームで分岐(「貸出返却画面」)
 
-                    If ret = Enum_FormReturn.Selected Then		'戻り状態で分岐
+                    If ret = Enum_FormReturn.OK Then		'戻り状態で分岐
                         Me.Cursor = Cursors.WaitCursor
 
                         ' All three tables are read back from the grids, because a returned item
@@ -574,7 +574,7 @@ Partial Public Class ZALVANO020F010
                     End If
 
                 Case CST_BRIVIVEL020F010		 '戻り先フォームで分岐(「貸出検索」)
-                    If ret = Enum_FormReturn.Selected Then		'戻り状態で分岐
+                    If ret = Enum_FormReturn.OK Then		'戻り状態で分岐
                         Me.Cursor = Cursors.WaitCursor
                         Select Case CStr(tab001ZALVANO020F010.SelectedTab.Name)	'タブ切り替え
                             Case CStr(tpg002ZALVANO020F010.Name)		 '返却一覧タブ選択時
@@ -641,7 +641,7 @@ Partial Public Class ZALVANO020F010
                     End If
 
                 Case CST_ZALVANO010F100		 '戻り先フォームで分岐(「保留中画面」)
-                    If ret = Enum_FormReturn.Selected Then		 '戻り状態で分岐
+                    If ret = Enum_FormReturn.OK Then		 '戻り状態で分岐
                         Select Case CStr(tab001ZALVANO020F010.SelectedTab.Name)	 'タブ切り替え
                             ' On the return-list tab, a return from this form does nothing.
                             Case CStr(tpg083ZALVANO020F010.Name), CStr(tpg144ZALVANO020F010.Name)		'督促一覧、督促準備タブ選択時

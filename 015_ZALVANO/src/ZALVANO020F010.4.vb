@@ -37,18 +37,18 @@ Partial Public Class ZALVANO020F010
             '******************************
             ' ボタン画像設定
             '******************************
-            btn057ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.SEARCH16)       '検索
-            btn061ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.SEARCH16)       '検索
-            btn062ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.DEL)            '削除
-            btn068ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.REQUENT16)      '再督促
-            btn069ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.SEARCH16)       '検索
-            btn070ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.DEL)            '削除
-            btn129ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.REQUENT16)      '再督促
-            btn130ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.SEARCH16)       '検索
-            btn131ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.DEL)            '削除
-            btn174ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.REQUENT16)      '再督促
-            btn175ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.SEARCH16)       '検索
-            btn176ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.DEL)            '削除
+            btn057ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
+            btn061ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
+            btn062ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
+            btn068ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '再督促
+            btn069ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
+            btn070ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
+            btn129ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '再督促
+            btn130ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
+            btn131ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
+            btn174ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '再督促
+            btn175ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
+            btn176ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
 
             '******************************
             ' コンボボックス設定
@@ -242,7 +242,7 @@ Partial Public Class ZALVANO020F010
             SetControlCommon()
             ' This is the same item as the default radio button rdo006. It is called again here
             ' because the masters are only loaded by this point.
-            SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000001)
+            SetControlReturn(clsConst.Enum_Lenditem.MedicalRecord)
 
             ' スタッフ情報
             pdtStaffInfo = GetStaffInfo()
@@ -305,7 +305,7 @@ Partial Public Class ZALVANO020F010
                         ' showing an empty list.
                         If bRes = False Then
                             setCancelFlg(True)
-                            rFormReturn = TELREMEX.frmBase.Enum_FormReturn.CANCEL
+                            rFormReturn = TELREMEX.frmBase.Enum_FormReturn.CANSEL
                             EndProc()
                             Return
                         End If
@@ -342,7 +342,7 @@ Partial Public Class ZALVANO020F010
 
             ' This is set last, so an exception earlier in Shown leaves rFormReturn at its prior
             ' value when the owner is called back on close.
-            rFormReturn = TELREMEX.frmBase.Enum_FormReturn.REFRESH
+            rFormReturn = TELREMEX.frmBase.Enum_FormReturn.OK
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -486,7 +486,7 @@ Partial Public Class ZALVANO020F010
             ' Only the newly checked button applies its item type; the event for the button losing
             ' the check is ignored.
             If rdo.Checked = True Then
-                SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000001)
+                SetControlReturn(clsConst.Enum_Lenditem.MedicalRecord)
             End If
 
         Catch ex As Exception
@@ -505,7 +505,7 @@ Partial Public Class ZALVANO020F010
 
         Try
             If rdo.Checked = True Then
-                SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000002)
+                SetControlReturn(clsConst.Enum_Lenditem.Summary)
             End If
 
         Catch ex As Exception
@@ -524,7 +524,7 @@ Partial Public Class ZALVANO020F010
 
         Try
             If rdo.Checked = True Then
-                SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000002)
+                SetControlReturn(clsConst.Enum_Lenditem.Summary)
             End If
 
         Catch ex As Exception
@@ -543,7 +543,7 @@ Partial Public Class ZALVANO020F010
 
         Try
             If rdo.Checked = True Then
-                SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000003)
+                SetControlReturn(clsConst.Enum_Lenditem.LendItem3)
             End If
 
         Catch ex As Exception
@@ -561,7 +561,7 @@ Partial Public Class ZALVANO020F010
 
         Try
             If rdo.Checked = True Then
-                SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000004)
+                SetControlReturn(clsConst.Enum_Lenditem.LendItem4)
             End If
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -578,7 +578,7 @@ Partial Public Class ZALVANO020F010
 
         Try
             If rdo.Checked = True Then
-                SetControlReturn(clsConst.Enum_Lenditem.ZALVANO5000005)
+                SetControlReturn(clsConst.Enum_Lenditem.LendItem5)
             End If
         Catch ex As Exception
             ErrorProc(ex, True)

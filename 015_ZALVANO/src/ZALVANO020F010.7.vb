@@ -419,11 +419,11 @@ Partial Public Class ZALVANO020F010
         Dim _ret As Boolean = False
         Dim datMTM_LENDITEM As BRIVIVEL.datMTM_LENDITEM = Nothing
         Dim _Arr As TELREMEX.clsConst.Enum_Lenditem() = {
-                                             TELREMEX.clsConst.Enum_Lenditem.Paper,
-                                             TELREMEX.clsConst.Enum_Lenditem.Film_Xray,
-                                             TELREMEX.clsConst.Enum_Lenditem.Film_MRI,
-                                             TELREMEX.clsConst.Enum_Lenditem.Film_CT,
-                                             TELREMEX.clsConst.Enum_Lenditem.Other
+                                             TELREMEX.clsConst.Enum_Lenditem.MedicalRecord,
+                                             TELREMEX.clsConst.Enum_Lenditem.Summary,
+                                             TELREMEX.clsConst.Enum_Lenditem.LendItem3,
+                                             TELREMEX.clsConst.Enum_Lenditem.LendItem4,
+                                             TELREMEX.clsConst.Enum_Lenditem.LendItem5
                                              }
 
         Try

@@ -909,7 +909,7 @@ Partial Class ZALVANO020F010
         'c15053ZALVANO020F010
         '
         Me.c15053ZALVANO020F010.HeaderText = ""
-        Me.c15053ZALVANO020F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.End
+        Me.c15053ZALVANO020F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete
         Me.c15053ZALVANO020F010.Name = "c15053ZALVANO020F010"
         Me.c15053ZALVANO020F010.ReadOnly = True
         Me.c15053ZALVANO020F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
@@ -1938,7 +1938,7 @@ Partial Class ZALVANO020F010
         'c16120ZALVANO020F010
         '
         Me.c16120ZALVANO020F010.HeaderText = ""
-        Me.c16120ZALVANO020F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.End
+        Me.c16120ZALVANO020F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete
         Me.c16120ZALVANO020F010.Name = "c16120ZALVANO020F010"
         Me.c16120ZALVANO020F010.ReadOnly = True
         Me.c16120ZALVANO020F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
@@ -2729,7 +2729,7 @@ Partial Class ZALVANO020F010
         'c15156ZALVANO020F010
         '
         Me.c15156ZALVANO020F010.HeaderText = ""
-        Me.c15156ZALVANO020F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.End
+        Me.c15156ZALVANO020F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.Delete
         Me.c15156ZALVANO020F010.Name = "c15156ZALVANO020F010"
         Me.c15156ZALVANO020F010.ReadOnly = True
         Me.c15156ZALVANO020F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]

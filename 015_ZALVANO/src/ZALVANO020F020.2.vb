@@ -479,7 +479,7 @@ Partial Public Class ZALVANO020F020
 
             ' The return value is set to Cancel before EndProc, so FormClosing passes Cancel to
             ' the owner.
-            Me.rFormReturn = TELREMEX.frmBase.Enum_FormReturn.Cancel
+            Me.rFormReturn = TELREMEX.frmBase.Enum_FormReturn.CANSEL
 
             EndProc()
 

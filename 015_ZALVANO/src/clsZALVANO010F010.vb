@@ -274,28 +274,28 @@ Public NotInheritable Class clsZALVANO010F010
             Dim strLendItem_Nm5 As String = String.Empty
 
             '// 貸出物(1〜5)
-            udtDataRow.LENDITEM_CD1 = Enum_Lenditem.LENDITEM_CD1
-            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LENDITEM_CD1)
+            udtDataRow.LENDITEM_CD1 = Enum_Lenditem.MedicalRecord
+            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.MedicalRecord)
             If dtrRow IsNot Nothing AndAlso Not String.IsNullOrEmpty(dtrRow("LENDITEM_NM").ToString) Then
                 strLendItem_Nm1 = dtrRow("LENDITEM_NM").ToString
             End If
-            udtDataRow.LENDITEM_CD2 = Enum_Lenditem.LENDITEM_CD2
-            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LENDITEM_CD2)
+            udtDataRow.LENDITEM_CD2 = Enum_Lenditem.Summary
+            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.Summary)
             If dtrRow IsNot Nothing AndAlso Not String.IsNullOrEmpty(dtrRow("LENDITEM_NM").ToString) Then
                 strLendItem_Nm2 = dtrRow("LENDITEM_NM").ToString
             End If
-            udtDataRow.LENDITEM_CD3 = Enum_Lenditem.LENDITEM_CD3
-            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LENDITEM_CD3)
+            udtDataRow.LENDITEM_CD3 = Enum_Lenditem.LendItem3
+            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LendItem3)
             If dtrRow IsNot Nothing AndAlso Not String.IsNullOrEmpty(dtrRow("LENDITEM_NM").ToString) Then
                 strLendItem_Nm3 = dtrRow("LENDITEM_NM").ToString
             End If
-            udtDataRow.LENDITEM_CD4 = Enum_Lenditem.LENDITEM_CD4
-            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LENDITEM_CD4)
+            udtDataRow.LENDITEM_CD4 = Enum_Lenditem.LendItem4
+            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LendItem4)
             If dtrRow IsNot Nothing AndAlso Not String.IsNullOrEmpty(dtrRow("LENDITEM_NM").ToString) Then
                 strLendItem_Nm4 = dtrRow("LENDITEM_NM").ToString
             End If
-            udtDataRow.LENDITEM_CD5 = Enum_Lenditem.LENDITEM_CD5
-            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LENDITEM_CD5)
+            udtDataRow.LENDITEM_CD5 = Enum_Lenditem.LendItem5
+            dtrRow = Me.getLendItemRow(pFrm, Enum_Lenditem.LendItem5)
             If dtrRow IsNot Nothing AndAlso Not String.IsNullOrEmpty(dtrRow("LENDITEM_NM").ToString) Then
                 strLendItem_Nm5 = dtrRow("LENDITEM_NM").ToString
             End If
@@ -306,7 +306,7 @@ Public NotInheritable Class clsZALVANO010F010
             '部門の誤設定を防ぐ。
             If pFrm.tab001ZALVANO010F010.SelectedTab.Name = pFrm.tpg002ZALVANO010F010.Name Then
                 '受領
-                If Not String.IsNullOrEmpty(strLendItem_Nm1) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD1) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm1) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.MedicalRecord) Then
                     udtDataRow.LENDITEM_NM1 = strLendItem_Nm1
                     '-----------------------------------------------------------------------
                     '// 貸出物1
@@ -323,7 +323,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.RECORD_KEEPLCT_CD = pFrm.cmb050ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD1, udtDataRow.RECORD_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.MedicalRecord, udtDataRow.RECORD_KEEPLCT_CD)
                     ' A code on screen with no master row leaves the name and short name unset.
                     ' The same holds for the status lookups that follow.
                     If dtrRow IsNot Nothing Then
@@ -333,7 +333,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　整理状況
                     udtDataRow.RECORD_ARG_STATUS_CD = pFrm.cmb053ZALVANO010F010.Text
                     '整理状況マスタから該当データを取得
-                    dtrRow = Me.getArgStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD1, udtDataRow.RECORD_ARG_STATUS_CD)
+                    dtrRow = Me.getArgStatusRow(pFrm, Enum_Lenditem.MedicalRecord, udtDataRow.RECORD_ARG_STATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.RECORD_ARG_STATUS_NM = dtrRow("ARG_STATUS_NM").ToString
                         udtDataRow.RECORD_ARG_STATUS_RNM = dtrRow("ARG_STATUS_RNM").ToString
@@ -342,7 +342,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　管理状況
                     udtDataRow.RECORD_MNGSTATUS_CD = pFrm.cmb047ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD1, udtDataRow.RECORD_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.MedicalRecord, udtDataRow.RECORD_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.RECORD_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         ' The short name comes from MNGSTATUS1_RNM. MNGSTATUS2_RNM is loaded with
@@ -355,7 +355,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm2) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD2) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm2) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.Summary) Then
                     udtDataRow.LENDITEM_NM2 = strLendItem_Nm2
                     '-----------------------------------------------------------------------
                     '// 貸出物2
@@ -368,7 +368,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.SUMMARY_KEEPLCT_CD = pFrm.cmb066ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD2, udtDataRow.SUMMARY_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.Summary, udtDataRow.SUMMARY_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.SUMMARY_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.SUMMARY_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -376,7 +376,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　管理状況
                     udtDataRow.SUMMARY_MNGSTATUS_CD = pFrm.cmb064ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD2, udtDataRow.SUMMARY_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.Summary, udtDataRow.SUMMARY_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.SUMMARY_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.SUMMARY_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -399,7 +399,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm3) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD3) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm3) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LendItem3) Then
                     udtDataRow.LENDITEM_NM3 = strLendItem_Nm3
                     '-----------------------------------------------------------------------
                     '// その他１
@@ -412,7 +412,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.OTHER1_KEEPLCT_CD = pFrm.cmb085ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD3, udtDataRow.OTHER1_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LendItem3, udtDataRow.OTHER1_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER1_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.OTHER1_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -420,7 +420,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　状況
                     udtDataRow.OTHER1_MNGSTATUS_CD = pFrm.cmb083ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD3, udtDataRow.OTHER1_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LendItem3, udtDataRow.OTHER1_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER1_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.OTHER1_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -431,7 +431,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm4) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD4) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm4) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LendItem4) Then
                     udtDataRow.LENDITEM_NM4 = strLendItem_Nm4
                     '-----------------------------------------------------------------------
                     '// その他２
@@ -444,7 +444,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.OTHER2_KEEPLCT_CD = pFrm.cmb096ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD4, udtDataRow.OTHER2_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LendItem4, udtDataRow.OTHER2_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER2_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.OTHER2_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -452,7 +452,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　状況
                     udtDataRow.OTHER2_MNGSTATUS_CD = pFrm.cmb094ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD4, udtDataRow.OTHER2_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LendItem4, udtDataRow.OTHER2_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER2_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.OTHER2_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -463,7 +463,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm5) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD5) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm5) AndAlso chkLendItem(pFrm, pFrm.dgv038ZALVANO010F010.DataSource, Enum_Lenditem.LendItem5) Then
                     udtDataRow.LENDITEM_NM5 = strLendItem_Nm5
                     '-----------------------------------------------------------------------
                     '// その他３
@@ -476,7 +476,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.OTHER3_KEEPLCT_CD = pFrm.cmb107ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD5, udtDataRow.OTHER3_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LendItem5, udtDataRow.OTHER3_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER3_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.OTHER3_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -484,7 +484,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　状況
                     udtDataRow.OTHER3_MNGSTATUS_CD = pFrm.cmb105ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD5, udtDataRow.OTHER3_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LendItem5, udtDataRow.OTHER3_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER3_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.OTHER3_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -501,7 +501,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm1) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD1) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm1) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.MedicalRecord) Then
                     udtDataRow.LENDITEM_NM1 = strLendItem_Nm1
                     '-----------------------------------------------------------------------
                     '// 貸出物1
@@ -518,7 +518,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.RECORD_KEEPLCT_CD = pFrm.cmb304ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD1, udtDataRow.RECORD_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.MedicalRecord, udtDataRow.RECORD_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.RECORD_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.RECORD_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -526,7 +526,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　整理状況
                     udtDataRow.RECORD_ARG_STATUS_CD = pFrm.cmb307ZALVANO010F010.Text
                     '整理状況マスタから該当データを取得
-                    dtrRow = Me.getArgStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD1, udtDataRow.RECORD_ARG_STATUS_CD)
+                    dtrRow = Me.getArgStatusRow(pFrm, Enum_Lenditem.MedicalRecord, udtDataRow.RECORD_ARG_STATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.RECORD_ARG_STATUS_NM = dtrRow("ARG_STATUS_NM").ToString
                         udtDataRow.RECORD_ARG_STATUS_RNM = dtrRow("ARG_STATUS_RNM").ToString
@@ -535,7 +535,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　管理状況
                     udtDataRow.RECORD_MNGSTATUS_CD = pFrm.cmb301ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD1, udtDataRow.RECORD_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.MedicalRecord, udtDataRow.RECORD_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.RECORD_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.RECORD_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -547,7 +547,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm2) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD2) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm2) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.Summary) Then
                     udtDataRow.LENDITEM_NM2 = strLendItem_Nm2
                     '-----------------------------------------------------------------------
                     '// 貸出物2
@@ -560,7 +560,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.SUMMARY_KEEPLCT_CD = pFrm.cmb320ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD2, udtDataRow.SUMMARY_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.Summary, udtDataRow.SUMMARY_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.SUMMARY_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.SUMMARY_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -568,7 +568,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　管理状況
                     udtDataRow.SUMMARY_MNGSTATUS_CD = pFrm.cmb318ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD2, udtDataRow.SUMMARY_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.Summary, udtDataRow.SUMMARY_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.SUMMARY_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.SUMMARY_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -589,7 +589,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm3) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD3) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm3) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LendItem3) Then
                     udtDataRow.LENDITEM_NM3 = strLendItem_Nm3
                     '-----------------------------------------------------------------------
                     '// その他１
@@ -602,7 +602,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.OTHER1_KEEPLCT_CD = pFrm.cmb339ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD3, udtDataRow.OTHER1_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LendItem3, udtDataRow.OTHER1_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER1_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.OTHER1_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -610,7 +610,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　状況
                     udtDataRow.OTHER1_MNGSTATUS_CD = pFrm.cmb337ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD3, udtDataRow.OTHER1_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LendItem3, udtDataRow.OTHER1_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER1_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.OTHER1_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -621,7 +621,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm4) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD4) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm4) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LendItem4) Then
                     udtDataRow.LENDITEM_NM4 = strLendItem_Nm4
                     '-----------------------------------------------------------------------
                     '// その他２
@@ -634,7 +634,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.OTHER2_KEEPLCT_CD = pFrm.cmb350ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD4, udtDataRow.OTHER2_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LendItem4, udtDataRow.OTHER2_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER2_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.OTHER2_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -642,7 +642,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　状況
                     udtDataRow.OTHER2_MNGSTATUS_CD = pFrm.cmb348ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD4, udtDataRow.OTHER2_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LendItem4, udtDataRow.OTHER2_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER2_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.OTHER2_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -652,7 +652,7 @@ Public NotInheritable Class clsZALVANO010F010
                 '貸出物が存在するグリッドから、選択されている貸出物が存在するか確認する
                 '存在する場合のみ帳票出力し、存在しない場合はパラメータを空で渡すため、
                 '部門の誤設定を防ぐ。
-                If Not String.IsNullOrEmpty(strLendItem_Nm5) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LENDITEM_CD5) Then
+                If Not String.IsNullOrEmpty(strLendItem_Nm5) AndAlso chkLendItem(pFrm, pFrm.dgv292ZALVANO010F010.DataSource, Enum_Lenditem.LendItem5) Then
                     udtDataRow.LENDITEM_NM5 = strLendItem_Nm5
                     '-----------------------------------------------------------------------
                     '// その他３
@@ -665,7 +665,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　保管場所
                     udtDataRow.OTHER3_KEEPLCT_CD = pFrm.cmb361ZALVANO010F010.Text
                     '保管場所マスタから該当データを取得
-                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LENDITEM_CD5, udtDataRow.OTHER3_KEEPLCT_CD)
+                    dtrRow = Me.getKeepLctRow(pFrm, Enum_Lenditem.LendItem5, udtDataRow.OTHER3_KEEPLCT_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER3_KEEPLCT_NM = dtrRow("KEEPLCT_NM").ToString
                         udtDataRow.OTHER3_KEEPLCT_RNM = dtrRow("KEEPLCT_RNM").ToString
@@ -673,7 +673,7 @@ Public NotInheritable Class clsZALVANO010F010
                     '--　状況
                     udtDataRow.OTHER3_MNGSTATUS_CD = pFrm.cmb359ZALVANO010F010.Text
                     '管理状況マスタから該当データを取得
-                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LENDITEM_CD5, udtDataRow.OTHER3_MNGSTATUS_CD)
+                    dtrRow = Me.getMngStatusRow(pFrm, Enum_Lenditem.LendItem5, udtDataRow.OTHER3_MNGSTATUS_CD)
                     If dtrRow IsNot Nothing Then
                         udtDataRow.OTHER3_MNGSTATUS_NM = dtrRow("MNGSTATUS_NM").ToString
                         udtDataRow.OTHER3_MNGSTATUS_RNM = dtrRow("MNGSTATUS1_RNM").ToString
@@ -2954,7 +2954,7 @@ Public NotInheritable Class clsZALVANO010F010
                     .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
 
                     .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
-                    .setValDa("@LENDITEM_CD2", Enum_Lenditem.LENDITEM_CD2)
+                    .setValDa("@LENDITEM_CD2", Enum_Lenditem.Summary)
                     If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00172) = Enum_DisableMode.Disabled Then
                         .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.dbInt)
                         .setValDa("@CHECKBOX_FLG_ON", Enum_CheckboxFlg.ON)
@@ -3044,7 +3044,7 @@ Public NotInheritable Class clsZALVANO010F010
                     ' aliases. Columns an item does not have come back as ''. Any other code
                     ' returns Nothing before a parameter is bound.
                     Select Case strLendItem_Cd
-                        Case Enum_Lenditem.LENDITEM_CD1
+                        Case Enum_Lenditem.MedicalRecord
                             .setSQLDa("SELECT " & _
                                       " CASE WHEN RECORD_RECEIPT_DT IS NULL  " & _
                                       " THEN ''  " & _
@@ -3063,7 +3063,7 @@ Public NotInheritable Class clsZALVANO010F010
                                   "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                                   "  AND CH_NO = @CH_NO", False)
 
-                        Case Enum_Lenditem.LENDITEM_CD2
+                        Case Enum_Lenditem.Summary
                             .setSQLDa("SELECT " & _
                                       " CASE WHEN SUMMARY_RECEIPT_DT IS NULL  " & _
                                       " THEN ''  " & _
@@ -3084,7 +3084,7 @@ Public NotInheritable Class clsZALVANO010F010
                                   "WHERE PATIENT_NO = @PATIENT_NO " & _
                                   "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                                   "  AND CH_NO = @CH_NO", False)
-                        Case Enum_Lenditem.LENDITEM_CD3
+                        Case Enum_Lenditem.LendItem3
                             .setSQLDa("SELECT " & _
                                       " CASE WHEN OTHER1_RECEIPT_DT IS NULL  " & _
                                       " THEN ''  " & _
@@ -3102,7 +3102,7 @@ Public NotInheritable Class clsZALVANO010F010
                                   "WHERE PATIENT_NO = @PATIENT_NO " & _
                                   "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                                   "  AND CH_NO = @CH_NO", False)
-                        Case Enum_Lenditem.LENDITEM_CD4
+                        Case Enum_Lenditem.LendItem4
                             .setSQLDa("SELECT " & _
                                       " CASE WHEN OTHER2_RECEIPT_DT IS NULL  " & _
                                       " THEN ''  " & _
@@ -3120,7 +3120,7 @@ Public NotInheritable Class clsZALVANO010F010
                                   "WHERE PATIENT_NO = @PATIENT_NO " & _
                                   "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                                   "  AND CH_NO = @CH_NO", False)
-                        Case Enum_Lenditem.LENDITEM_CD5
+                        Case Enum_Lenditem.LendItem5
                             .setSQLDa("SELECT " & _
                                       " CASE WHEN OTHER3_RECEIPT_DT IS NULL  " & _
                                       " THEN ''  " & _

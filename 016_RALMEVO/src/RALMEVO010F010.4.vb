@@ -234,13 +234,13 @@ Partial Public Class RALMEVO010F010
             bmp = New clsBmp
             ' Each button collection gets one image type: file path, print or preview.
             For Each ctrl As Button In Me.openFileBtnCol
-                ctrl.Image = bmp.getBmp(clsBmp.Enum_BmpType.eFilePath)
+                ctrl.Image = bmp.getBmp(clsBmp.Enum_BmpType.OpenFolder)
             Next
             For Each ctrl As Button In Me.printBtnCol
-                ctrl.Image = bmp.getBmp(clsBmp.Enum_BmpType.ePrint)
+                ctrl.Image = bmp.getBmp(clsBmp.Enum_BmpType.Print)
             Next
             For Each ctrl As Button In Me.PreviewBtnCol
-                ctrl.Image = bmp.getBmp(clsBmp.Enum_BmpType.ePreview)
+                ctrl.Image = bmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
             Next
         Finally
             bmp = Nothing

@@ -127,7 +127,7 @@ Partial Class RALMEVO020F010
         '
         'dte004RALMEVO020F010
         '
-        Me.dte004RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.yyyymmdd
+        Me.dte004RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
         Me.dte004RALMEVO020F010.DateValue = New Date(CType(0, Long))
         Me.dte004RALMEVO020F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte004RALMEVO020F010.ImeMode = System.Windows.Forms.ImeMode.Disable
@@ -139,7 +139,7 @@ Partial Class RALMEVO020F010
         '
         'dte006RALMEVO020F010
         '
-        Me.dte006RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.yyyymmdd
+        Me.dte006RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
         Me.dte006RALMEVO020F010.DateValue = New Date(CType(0, Long))
         Me.dte006RALMEVO020F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte006RALMEVO020F010.ImeMode = System.Windows.Forms.ImeMode.Disable
@@ -172,7 +172,7 @@ Partial Class RALMEVO020F010
         '
         'dte010RALMEVO020F010
         '
-        Me.dte010RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.yyyymmdd
+        Me.dte010RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
         Me.dte010RALMEVO020F010.DateValue = New Date(CType(0, Long))
         Me.dte010RALMEVO020F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte010RALMEVO020F010.ImeMode = System.Windows.Forms.ImeMode.Disable
@@ -184,7 +184,7 @@ Partial Class RALMEVO020F010
         '
         'dte012RALMEVO020F010
         '
-        Me.dte012RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.yyyymmdd
+        Me.dte012RALMEVO020F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
         Me.dte012RALMEVO020F010.DateValue = New Date(CType(0, Long))
         Me.dte012RALMEVO020F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte012RALMEVO020F010.ImeMode = System.Windows.Forms.ImeMode.Disable

@@ -233,16 +233,16 @@ Partial Public Class RALMEVO030F010
             ' Every entry gets the open-folder image and handler; print handlers depend on whether
             ' the entry has a grid.
             For Each lendInfo As clsLendInfo In lstLendInfo
-                lendInfo.btnOpenFolder.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.eOpenFolder)
+                lendInfo.btnOpenFolder.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.OpenFolder)
                 lendInfo.txtFileName.Text = lendInfo.DefaultFileName
                 AddHandler lendInfo.btnOpenFolder.Click, AddressOf openFileBtn_Click
                 ' Grid entries have no btnPrint or btnPrintPreview assigned, so these are wired
                 ' only for entries without a grid; grid entries start checked here and are
                 ' re-evaluated on Shown.
                 If lendInfo.dgvMngItem Is Nothing Then
-                    lendInfo.btnPrint.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.ePrint)
+                    lendInfo.btnPrint.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
                     AddHandler lendInfo.btnPrint.Click, AddressOf printBtn_Click
-                    lendInfo.btnPrintPreview.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.ePrintPreview)
+                    lendInfo.btnPrintPreview.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
                     AddHandler lendInfo.btnPrintPreview.Click, AddressOf printPreviewBtn_Click
                 Else
                     ' Checked by default so the entry is selected unless Shown finds its grid
@@ -252,11 +252,11 @@ Partial Public Class RALMEVO030F010
                 ' Only the patient, batch-creation and non-standard order entries set the
                 ' change-name buttons; the other entries leave them Nothing, hence these checks.
                 If lendInfo.btnChangeNamePrint IsNot Nothing Then
-                    lendInfo.btnChangeNamePrint.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.ePrint)
+                    lendInfo.btnChangeNamePrint.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
                     AddHandler lendInfo.btnChangeNamePrint.Click, AddressOf printChangeNameBtn_Click
                 End If
                 If lendInfo.btnChangeNamePrintPreview IsNot Nothing Then
-                    lendInfo.btnChangeNamePrintPreview.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.ePrintPreview)
+                    lendInfo.btnChangeNamePrintPreview.Image = clsbitmap2.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
                     AddHandler lendInfo.btnChangeNamePrintPreview.Click, AddressOf printPreviewChangeNameBtn_Click
                 End If
             Next

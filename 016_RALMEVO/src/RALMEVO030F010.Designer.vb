@@ -622,7 +622,7 @@ Partial Class RALMEVO030F010
         'c09044RALMEVO030F010
         '
         Me.c09044RALMEVO030F010.HeaderText = ""
-        Me.c09044RALMEVO030F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.PREVIEW
+        Me.c09044RALMEVO030F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.PrintPreview
         Me.c09044RALMEVO030F010.Name = CST_COL_HSP_PRINTPREVIEW
         Me.c09044RALMEVO030F010.ReadOnly = True
         Me.c09044RALMEVO030F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
@@ -1428,7 +1428,7 @@ Partial Class RALMEVO030F010
         'c19086RALMEVO030F010
         '
         Me.c19086RALMEVO030F010.HeaderText = ""
-        Me.c19086RALMEVO030F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.PREVIEW
+        Me.c19086RALMEVO030F010.ImageIdx = TELREMEX.clsBmp.Enum_BmpType.PrintPreview
         Me.c19086RALMEVO030F010.Name = CST_COL_HSP_PRINTPREVIEW1
         Me.c19086RALMEVO030F010.ReadOnly = True
         Me.c19086RALMEVO030F010.Resizable = System.Windows.Forms.DataGridViewTriState.[False]

@@ -41,29 +41,29 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
             ' The order of the scopes only affects the order of reads and writes. Each scope is
             ' handled on its own.
             arSaibanCode = New List(Of Enum_LendUnit)
-            arSaibanCode.Add(Enum_LendUnit.ThisHspThisDept)
-            arSaibanCode.Add(Enum_LendUnit.ThisHspAllDept)
-            arSaibanCode.Add(Enum_LendUnit.AllHsp)
+            arSaibanCode.Add(Enum_LendUnit.Each_Dept)
+            arSaibanCode.Add(Enum_LendUnit.Each_Hosp)
+            arSaibanCode.Add(Enum_LendUnit.Each_Patient)
 
             saibanItemList = New List(Of Enum_Lenditem)
-            saibanItemList.Add(Enum_Lenditem.Record)
+            saibanItemList.Add(Enum_Lenditem.MedicalRecord)
             saibanItemList.Add(Enum_Lenditem.Summary)
 
             ' In-hospital and discharged codes for records and summaries are read from
             ' configuration once. Either one can be empty, and every use below checks for that
             ' first.
             dicInPatientMngStatus = New Dictionary(Of Enum_Lenditem, String)
-            dicInPatientMngStatus.Add(Enum_Lenditem.Record, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatHsp))
+            dicInPatientMngStatus.Add(Enum_Lenditem.MedicalRecord, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatHsp))
             dicInPatientMngStatus.Add(Enum_Lenditem.Summary, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.SummaryLendStatHsp))
 
             dicOutPatientMngStatus = New Dictionary(Of Enum_Lenditem, String)
-            dicOutPatientMngStatus.Add(Enum_Lenditem.Record, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatDisccharge))
+            dicOutPatientMngStatus.Add(Enum_Lenditem.MedicalRecord, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatDisccharge))
             dicOutPatientMngStatus.Add(Enum_Lenditem.Summary, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.SummaryLendStatDisccharge))
 
             ' An empty flag is treated as not discharged, so the discharge-confirmed updates below
             ' only run when the caller passes IsOutHsp explicitly.
             If String.IsNullOrEmpty(outHspFlg) Then
-                outHspFlg = CStr(clsConst.Enum_OutHsp.IsNotOutHsp)
+                outHspFlg = CStr(clsConst.Enum_CheckBox_Flg.CheckOff)
             End If
 
             dictAfLendMngStatus = New Dictionary(Of Integer, Dictionary(Of Enum_Lenditem, String))
@@ -77,13 +77,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
             For Each saibanCode As Enum_LendUnit In arSaibanCode
                 Try
                     Select Case saibanCode
-                        Case Enum_LendUnit.ThisHspThisDept
+                        Case Enum_LendUnit.Each_Dept
                             lendItmTable = getLendItmData(patientNo, hspHistoryNo, chNo, pDb)
 
-                        Case Enum_LendUnit.ThisHspAllDept
+                        Case Enum_LendUnit.Each_Hosp
                             lendItmTable = getLendItmData(patientNo, hspHistoryNo, "0", pDb)
 
-                        Case Enum_LendUnit.AllHsp
+                        Case Enum_LendUnit.Each_Patient
                             lendItmTable = getLendItmData(patientNo, "0", "0", pDb)
 
                         Case Else
@@ -93,11 +93,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                     If lendItmTable.Count > 0 Then
                         Dim tmpDicInPatientMngStatus As New Dictionary(Of Enum_Lenditem, String)
                         ' Only the first returned row is used as the current status for a scope.
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Record, DirectCast(lendItmTable(0), datLendItm).RECORD_MNGSTATUS_CD)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.MedicalRecord, DirectCast(lendItmTable(0), datLendItm).RECORD_MNGSTATUS_CD)
                         tmpDicInPatientMngStatus.Add(Enum_Lenditem.Summary, DirectCast(lendItmTable(0), datLendItm).SUMMARY_MNGSTATUS_CD)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Other1, DirectCast(lendItmTable(0), datLendItm).OTHER1_MNGSTATUS_CD)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Other2, DirectCast(lendItmTable(0), datLendItm).OTHER2_MNGSTATUS_CD)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Other3, DirectCast(lendItmTable(0), datLendItm).OTHER3_MNGSTATUS_CD)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.LendItem3, DirectCast(lendItmTable(0), datLendItm).OTHER1_MNGSTATUS_CD)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.LendItem4, DirectCast(lendItmTable(0), datLendItm).OTHER2_MNGSTATUS_CD)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.LendItem5, DirectCast(lendItmTable(0), datLendItm).OTHER3_MNGSTATUS_CD)
                         dictAfLendMngStatus.Add(saibanCode, tmpDicInPatientMngStatus)
 
                         dicBfLendMngStatus.Add(saibanCode, DirectCast(lendItmTable(0), datLendItm))
@@ -106,11 +106,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                         ' changeable in the loop below, so new rows can take the in-hospital or
                         ' discharged code.
                         Dim tmpDicInPatientMngStatus As New Dictionary(Of Enum_Lenditem, String)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Record, String.Empty)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.MedicalRecord, String.Empty)
                         tmpDicInPatientMngStatus.Add(Enum_Lenditem.Summary, String.Empty)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Other1, String.Empty)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Other2, String.Empty)
-                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.Other3, String.Empty)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.LendItem3, String.Empty)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.LendItem4, String.Empty)
+                        tmpDicInPatientMngStatus.Add(Enum_Lenditem.LendItem5, String.Empty)
                         dictAfLendMngStatus.Add(saibanCode, tmpDicInPatientMngStatus)
 
                         ' An empty datLendItm is stored so that its empty PATIENT_NO selects the
@@ -141,7 +141,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                 ' that scope's entry in dictAfLendMngStatus changes for the item. A configured
                 ' code that is empty leaves the current value as it is.
                 Select Case cliRALMEVO010F010.lendItmUnit(listItem)
-                    Case Enum_LendUnit.ThisHspThisDept
+                    Case Enum_LendUnit.Each_Dept
                         ' The department-level scope follows endDt, while the two wider scopes
                         ' follow outHspDt. A department stay can end without the patient leaving
                         ' the hospital.
@@ -155,7 +155,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                             End If
                         End If
 
-                    Case Enum_LendUnit.ThisHspAllDept
+                    Case Enum_LendUnit.Each_Hosp
                         If String.IsNullOrEmpty(outHspDt) Then
                             If Not String.IsNullOrEmpty(dicInPatientMngStatus(listItem)) Then
                                 dictAfLendMngStatus(cliRALMEVO010F010.lendItmUnit(listItem))(listItem) = dicInPatientMngStatus(listItem)
@@ -169,7 +169,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                             End If
                         End If
 
-                    Case Enum_LendUnit.AllHsp
+                    Case Enum_LendUnit.Each_Patient
                         ' The all-hospital row is changed only when the history number is "1". For
                         ' any other history number it keeps its current status.
                         If hspHistoryNo = "1" Then
@@ -196,7 +196,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                     Using datNewLorririaLendItm As New clsRALMEVO_LORRIRIA_LENDITM()
                         datNewLorririaLendItm.PATIENT_NO = patientNo
                         Select Case saibanCode
-                            Case Enum_LendUnit.ThisHspThisDept
+                            Case Enum_LendUnit.Each_Dept
                                 datNewLorririaLendItm.HSP_HISTORY_NO = hspHistoryNo
                                 datNewLorririaLendItm.CH_NO = chNo
 
@@ -204,11 +204,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                             ' wider scope, matching the keys used by getLendItmData above. For
                             ' example, patient P with history 2 and department 3 gets rows
                             ' (P,2,3), (P,2,0) and (P,0,0).
-                            Case Enum_LendUnit.ThisHspAllDept
+                            Case Enum_LendUnit.Each_Hosp
                                 datNewLorririaLendItm.HSP_HISTORY_NO = hspHistoryNo
                                 datNewLorririaLendItm.CH_NO = "0"
 
-                            Case Enum_LendUnit.AllHsp
+                            Case Enum_LendUnit.Each_Patient
                                 datNewLorririaLendItm.HSP_HISTORY_NO = "0"
                                 datNewLorririaLendItm.CH_NO = "0"
 
@@ -216,15 +216,15 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                         ' New rows start with every count at "0". The update branch below assigns
                         ' no count fields.
                         datNewLorririaLendItm.RECORD_COUNT = "0"
-                        datNewLorririaLendItm.RECORD_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Record)
+                        datNewLorririaLendItm.RECORD_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.MedicalRecord)
                         datNewLorririaLendItm.SUMMARY_COUNT = "0"
                         datNewLorririaLendItm.SUMMARY_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Summary)
                         datNewLorririaLendItm.OTHER1_COUNT = "0"
-                        datNewLorririaLendItm.OTHER1_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Other1)
+                        datNewLorririaLendItm.OTHER1_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.LendItem3)
                         datNewLorririaLendItm.OTHER2_COUNT = "0"
-                        datNewLorririaLendItm.OTHER2_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Other2)
+                        datNewLorririaLendItm.OTHER2_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.LendItem4)
                         datNewLorririaLendItm.OTHER3_COUNT = "0"
-                        datNewLorririaLendItm.OTHER3_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Other3)
+                        datNewLorririaLendItm.OTHER3_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.LendItem5)
                         Call setSqlParam_LORRIRIA_LENDITM(pDb, False, Enum_SqlIdx.eIns, datNewLorririaLendItm)
                     End Using
                 Else
@@ -234,11 +234,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                         datNewLorririaLendItm.PATIENT_NO = dicBfLendMngStatus(saibanCode).PATIENT_NO
                         datNewLorririaLendItm.HSP_HISTORY_NO = dicBfLendMngStatus(saibanCode).HSP_HISTORY_NO.ToString()
                         datNewLorririaLendItm.CH_NO = dicBfLendMngStatus(saibanCode).CH_NO.ToString()
-                        datNewLorririaLendItm.RECORD_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Record)
+                        datNewLorririaLendItm.RECORD_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.MedicalRecord)
                         datNewLorririaLendItm.SUMMARY_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Summary)
-                        datNewLorririaLendItm.OTHER1_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Other1)
-                        datNewLorririaLendItm.OTHER2_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Other2)
-                        datNewLorririaLendItm.OTHER3_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.Other3)
+                        datNewLorririaLendItm.OTHER1_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.LendItem3)
+                        datNewLorririaLendItm.OTHER2_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.LendItem4)
+                        datNewLorririaLendItm.OTHER3_MNGSTATUS_CD = dictAfLendMngStatus(saibanCode)(Enum_Lenditem.LendItem5)
                         Call setSqlParam_LORRIRIA_LENDITM(pDb, False, Enum_SqlIdx.eUpd, datNewLorririaLendItm)
                     End Using
                 End If
@@ -247,10 +247,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
             ' Bulk correction of the record status on this admission's department rows. It only
             ' runs when records are tracked per department and record scanning is set to not in
             ' use, and only when both the in-hospital and discharged codes are configured.
-            If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.Record)) = Enum_LendUnit.ThisHspThisDept AndAlso _
+            If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.MedicalRecord)) = Enum_LendUnit.Each_Dept AndAlso _
                 clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00195) = CStr(clsConst.Enum_SCAN.NOT_USE) Then
-                If Not String.IsNullOrEmpty(dicInPatientMngStatus(Enum_Lenditem.Record)) _
-                    AndAlso Not String.IsNullOrEmpty(dicOutPatientMngStatus(Enum_Lenditem.Record)) Then
+                If Not String.IsNullOrEmpty(dicInPatientMngStatus(Enum_Lenditem.MedicalRecord)) _
+                    AndAlso Not String.IsNullOrEmpty(dicOutPatientMngStatus(Enum_Lenditem.MedicalRecord)) Then
                     '退院が確定していない時の更新処理
                     If String.IsNullOrEmpty(outHspDt) Then
                         ' Before discharge is confirmed, department rows whose stay has an END_DT
@@ -281,15 +281,15 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
 
                         pDb.setVal("@PATIENT_NO", patientNo)
                         pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
-                        pDb.setVal("@RECORD_MNGSTATUS_CD", dicInPatientMngStatus(Enum_Lenditem.Record))
-                        pDb.setVal("@prmMNGSTATUS_CD_Where", dicOutPatientMngStatus(Enum_Lenditem.Record))
+                        pDb.setVal("@RECORD_MNGSTATUS_CD", dicInPatientMngStatus(Enum_Lenditem.MedicalRecord))
+                        pDb.setVal("@prmMNGSTATUS_CD_Where", dicOutPatientMngStatus(Enum_Lenditem.MedicalRecord))
                         pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)
                         pDb.setVal("@LASTUPD_DT", DateTime.Now)
 
                         pDb.execNonQuery(False)
                     Else
                         '退院が確定している場合の更新処理
-                        If outHspFlg = CStr(clsConst.Enum_OutHsp.IsOutHsp) Then
+                        If outHspFlg = CStr(clsConst.Enum_CheckBox_Flg.CheckOn) Then
                             pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _
                                        "SET RECORD_MNGSTATUS_CD      = @RECORD_MNGSTATUS_CD," & _
                                        "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _
@@ -312,8 +312,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
 
                             pDb.setVal("@PATIENT_NO", patientNo)
                             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
-                            pDb.setVal("@RECORD_MNGSTATUS_CD", dicOutPatientMngStatus(Enum_Lenditem.Record))
-                            pDb.setVal("@prmMNGSTATUS_CD_Where", dicInPatientMngStatus(Enum_Lenditem.Record))
+                            pDb.setVal("@RECORD_MNGSTATUS_CD", dicOutPatientMngStatus(Enum_Lenditem.MedicalRecord))
+                            pDb.setVal("@prmMNGSTATUS_CD_Where", dicInPatientMngStatus(Enum_Lenditem.MedicalRecord))
                             pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)
                             pDb.setVal("@LASTUPD_DT", DateTime.Now)
 
@@ -326,7 +326,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
             ' Same correction for summaries, with two differences from the record block. The scan
             ' test is "not USE" instead of "equals NOT_USE", and there is no check that the two
             ' codes are configured.
-            If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.Summary)) = Enum_LendUnit.ThisHspThisDept AndAlso _
+            If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.Summary)) = Enum_LendUnit.Each_Dept AndAlso _
                 clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00196) <> CStr(clsConst.Enum_SCAN.USE) Then
                 If String.IsNullOrEmpty(outHspDt) Then
                     '退院が確定していない時の更新処理
@@ -360,7 +360,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                     pDb.execNonQuery(False)
                 Else
                     '退院が確定している場合の更新処理
-                    If outHspFlg = CStr(clsConst.Enum_OutHsp.IsOutHsp) Then
+                    If outHspFlg = CStr(clsConst.Enum_CheckBox_Flg.CheckOn) Then
                         pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _
                                "SET SUMMARY_MNGSTATUS_CD     = @SUMMARY_MNGSTATUS_CD," & _
                                "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _

@@ -55,13 +55,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
         Dim data As ArrayList = Nothing
         Try
 
-            unitArray = New List(Of Enum_LendUnit) From {Enum_LendUnit.Patient}
-            itmArray = New List(Of Enum_Lenditem) From {Enum_Lenditem.Record, Enum_Lenditem.Summary}
+            unitArray = New List(Of Enum_LendUnit) From {Enum_LendUnit.Each_Dept}
+            itmArray = New List(Of Enum_Lenditem) From {Enum_Lenditem.MedicalRecord, Enum_Lenditem.Summary}
             ' addLendItm holds the admitted status code for each item and delLendItm the
             ' discharged code, both read through fixCode. Only Record and Summary are ever changed
             ' here. Other1 to Other3 are written back exactly as read.
-            addLendItm = New Dictionary(Of Enum_Lenditem, String) From {{Enum_Lenditem.Record, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatHsp)}, {Enum_Lenditem.Summary, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.SummaryLendStatHsp)}}
-            delLendItm = New Dictionary(Of Enum_Lenditem, String) From {{Enum_Lenditem.Record, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatDisccharge)}, {Enum_Lenditem.Summary, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.SummaryLendStatDisccharge)}}
+            addLendItm = New Dictionary(Of Enum_Lenditem, String) From {{Enum_Lenditem.MedicalRecord, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatHsp)}, {Enum_Lenditem.Summary, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.SummaryLendStatHsp)}}
+            delLendItm = New Dictionary(Of Enum_Lenditem, String) From {{Enum_Lenditem.MedicalRecord, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.RecordLendStatDisccharge)}, {Enum_Lenditem.Summary, cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.SummaryLendStatDisccharge)}}
 
             If String.IsNullOrEmpty(outHspFlg) Then outHspFlg = CStr(0)
             lnItem = New Dictionary(Of Integer, Dictionary(Of Enum_Lenditem, String))
@@ -71,12 +71,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
             For Each un In unitArray
                 Try
                     Select Case un
-                        Case Enum_LendUnit.Patient
+                        Case Enum_LendUnit.Each_Dept
                             '患者データ取得
                             data = getLendItmData(patientNo, hspHistoryNo, chNo, pDb)
-                        Case Enum_LendUnit.History
+                        Case Enum_LendUnit.Each_Hosp
                             data = getLendItmData(patientNo, hspHistoryNo, "0", pDb)
-                        Case Enum_LendUnit.Summary
+                        Case Enum_LendUnit.Each_Patient
                             data = getLendItmData(patientNo, "0", "0", pDb)
                         Case Else
                             data = New ArrayList
@@ -86,21 +86,21 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
                     ' blank entry is what later sends the unit down the insert path.
                     If data.Count > 0 Then
                         Dim wollApps As Dictionary(Of Enum_Lenditem, String) = New Dictionary(Of Enum_Lenditem, String)
-                        wollApps.Add(Enum_Lenditem.Record, CType(data(0), datLendItm).RECORD_MNGSTATUS_CD)
+                        wollApps.Add(Enum_Lenditem.MedicalRecord, CType(data(0), datLendItm).RECORD_MNGSTATUS_CD)
                         wollApps.Add(Enum_Lenditem.Summary, CType(data(0), datLendItm).SUMMARY_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.Other1, CType(data(0), datLendItm).OTHER1_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.Other2, CType(data(0), datLendItm).OTHER2_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.Other3, CType(data(0), datLendItm).OTHER3_MNGSTATUS_CD)
+                        wollApps.Add(Enum_Lenditem.LendItem3, CType(data(0), datLendItm).OTHER1_MNGSTATUS_CD)
+                        wollApps.Add(Enum_Lenditem.LendItem4, CType(data(0), datLendItm).OTHER2_MNGSTATUS_CD)
+                        wollApps.Add(Enum_Lenditem.LendItem5, CType(data(0), datLendItm).OTHER3_MNGSTATUS_CD)
                         lnItem.Add(un, wollApps)
                         hspData.Add(un, data(0))
                     Else
                         Dim wollApps As Dictionary(Of Enum_Lenditem, String) = New Dictionary(Of Enum_Lenditem, String)
                         '未登録の場合は空文字を設定
-                        wollApps.Add(Enum_Lenditem.Record, String.Empty)
+                        wollApps.Add(Enum_Lenditem.MedicalRecord, String.Empty)
                         wollApps.Add(Enum_Lenditem.Summary, String.Empty)
-                        wollApps.Add(Enum_Lenditem.Other1, String.Empty)
-                        wollApps.Add(Enum_Lenditem.Other2, String.Empty)
-                        wollApps.Add(Enum_Lenditem.Other3, String.Empty)
+                        wollApps.Add(Enum_Lenditem.LendItem3, String.Empty)
+                        wollApps.Add(Enum_Lenditem.LendItem4, String.Empty)
+                        wollApps.Add(Enum_Lenditem.LendItem5, String.Empty)
                         lnItem.Add(un, wollApps)
                         hspData.Add(un, New datLendItm)
                     End If
@@ -131,7 +131,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
                     Continue For
                 End If
                 Select Case cliRALMEVO010F010.lendItmUnit(itm)
-                    Case Enum_LendUnit.Patient
+                    Case Enum_LendUnit.Each_Dept
                         ' For the Patient unit only endDt decides the status, and outHspDt is not
                         ' consulted. An empty endDt sets the admitted code, and any endDt sets the
                         ' discharged code. If fixCode returned an empty code for the item, the
@@ -145,7 +145,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
                             '空でない場合のみ操作
                             If Not String.IsNullOrEmpty(delLendItm(itm)) Then lnItem(cliRALMEVO010F010.lendItmUnit(itm))(itm) = delLendItm(itm)
                         End If
-                    Case Enum_LendUnit.History
+                    Case Enum_LendUnit.Each_Hosp
                         '重複あり
                         '退院があるか
                         If String.IsNullOrEmpty(outHspDt) Then
@@ -164,7 +164,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
 
                     ' The summary-level row is touched only when hspHistoryNo is "1". Later
                     ' admission histories never change it.
-                    Case Enum_LendUnit.Summary
+                    Case Enum_LendUnit.Each_Patient
                         '重複あり
                         If hspHistoryNo = "1" Then
                             '要約は全部最初の入院(退院ステータスのみ著しく考慮)
@@ -198,26 +198,26 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
                         ' the two sides differ, the next lookup misses the stored row and the unit
                         ' is inserted again.
                         Select Case un
-                            Case Enum_LendUnit.Patient
+                            Case Enum_LendUnit.Each_Dept
                                 params.HSP_HISTORY_NO = hspHistoryNo
                                 params.CH_NO = chNo
-                            Case Enum_LendUnit.History
+                            Case Enum_LendUnit.Each_Hosp
                                 params.HSP_HISTORY_NO = hspHistoryNo
                                 params.CH_NO = "0"
-                            Case Enum_LendUnit.Summary
+                            Case Enum_LendUnit.Each_Patient
                                 params.HSP_HISTORY_NO = "0"
                                 params.CH_NO = "0"
                         End Select
                         params.RECORD_COUNT = "0"
-                        params.RECORD_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Record)
+                        params.RECORD_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.MedicalRecord)
                         params.SUMMARY_COUNT = "0"
                         params.SUMMARY_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Summary)
                         params.OTHER1_COUNT = "0"
-                        params.OTHER1_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Other1)
+                        params.OTHER1_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.LendItem3)
                         params.OTHER2_COUNT = "0"
-                        params.OTHER2_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Other2)
+                        params.OTHER2_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.LendItem4)
                         params.OTHER3_COUNT = "0"
-                        params.OTHER3_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Other3)
+                        params.OTHER3_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.LendItem5)
                         setSqlParam_LORRIRIA_LENDITM(pDb, False, clsRALMEVO_BT4.Enum_SqlIdx.eIns, params)
                     End Using
                 Else
@@ -227,11 +227,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
                         ' so the update targets the row that was read.
                         params.HSP_HISTORY_NO = hspData(un).HSP_HISTORY_NO.ToString()
                         params.CH_NO = hspData(un).CH_NO.ToString()
-                        params.RECORD_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Record)
+                        params.RECORD_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.MedicalRecord)
                         params.SUMMARY_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Summary)
-                        params.OTHER1_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Other1)
-                        params.OTHER2_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Other2)
-                        params.OTHER3_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.Other3)
+                        params.OTHER1_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.LendItem3)
+                        params.OTHER2_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.LendItem4)
+                        params.OTHER3_MNGSTATUS_CD = lnItem(un)(Enum_Lenditem.LendItem5)
                         setSqlParam_LORRIRIA_LENDITM(pDb, False, clsRALMEVO_BT4.Enum_SqlIdx.eUpd, params)
                     End Using
                 End If

@@ -153,15 +153,15 @@ Public Class clsRALMEVO_BT4LKJ
                 ' No row found and no lookup made are handled the same way: Nothing is passed as
                 ' the patient row. Only the first row of dtPatient is used.
                 If dtPatient Is Nothing OrElse dtPatient.Rows.Count <= 0 Then
-                    mngItemInfoData = cls.getMngItemInfo_FromDefinition_basic(TELREMEX.clsConst.Enum_MngItemStat_Fix3.eNO_DATA _
-                                                                                            , TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.eHOSPITAL _
+                    mngItemInfoData = cls.getMngItemInfo_FromDefinition_basic(TELREMEX.clsConst.Enum_MngItemStat_Fix3.Imp _
+                                                                                            , TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Imp _
                                                                                             , cliOneCsvData.PATIENT_NO _
                                                                                             , dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx) _
                                                                                             , Nothing _
                                                                                             , cliError)
                 Else
-                    mngItemInfoData = cls.getMngItemInfo_FromDefinition_basic(TELREMEX.clsConst.Enum_MngItemStat_Fix3.eNO_DATA _
-                                                                                            , TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.eHOSPITAL _
+                    mngItemInfoData = cls.getMngItemInfo_FromDefinition_basic(TELREMEX.clsConst.Enum_MngItemStat_Fix3.Imp _
+                                                                                            , TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Imp _
                                                                                             , cliOneCsvData.PATIENT_NO _
                                                                                             , dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx) _
                                                                                             , dtPatient.Rows(0) _
@@ -261,32 +261,32 @@ Public Class clsRALMEVO_BT4LKJ
                 ' SERIAL_NO has no parameter. The subquery numbers items per patient and item
                 ' code, starting at 1. For example, with serials 1 and 2 already stored, the new
                 ' row gets 3, and a first item gets ISNULL(NULL, 1) = 1.
-                pDb.setParam("@PATIENT_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEM_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@BYOREKI_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@DIV1_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@DIV2_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@FIRSTRECEIVING_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@LASTRECEIVING_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@RECIPIENT_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@KEEPLCT_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGSTATUS_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@REMARKS", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@DATE1", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@DATE2", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@DOCTOR_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMCMB1", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMCMB2", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMTEXT1", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMTEXT2", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMCHK1", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMCHK2", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMCHK3", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@MNGITEMCHK4", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@VOLUMEKEY", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@PERM_PRESERV_FLG", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-                pDb.setParam("@LASTUPD_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+                pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@FIRSTRECEIVING_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTRECEIVING_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@RECIPIENT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DATE1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DATE2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCMB1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCMB2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMTEXT1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMTEXT2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK4", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@VOLUMEKEY", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@PERM_PRESERV_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
 
                 'DB値設定
@@ -399,7 +399,7 @@ Public Class clsRALMEVO_BT4LKJ
                 "FROM QUAVOTEC_BASICINFO " & _
                 "WHERE PATIENT_NO = @PATIENT_NO" _
                 , False)
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
@@ -576,8 +576,8 @@ Public Class clsRALMEVO_BT4LKJ
                           & "AND DEPT_CD = @DEPT_CD" _
                           , False _
                         )
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParamDa("@DEPT_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
             pDb.setValDa("@DEPT_CD", cliOneCsvData.LASTDEPT_CD)
@@ -770,42 +770,42 @@ Public Class clsRALMEVO_BT4LKJ
                          & ",@LASTUPD_DT" _
                          & ")", False _
                         )
-            pDb.setParam("@REG_DT", TELREMEX.clsConst.Enum_DB_TYPE.eDatetime)
-            pDb.setParam("@SERIAL_NO", TELREMEX.clsConst.Enum_DB_TYPE.eNumer0)
-            pDb.setParam("@MNGITEM_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@ERR_FLG", TELREMEX.clsConst.Enum_DB_TYPE.eNumer0)
-            pDb.setParam("@DATA_TYPE", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@PATIENT_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@PATIENT_NM", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@PATIENT_KNM", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@GENDER_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@BIRTH_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@FIRSTHSPVST_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@LASTHSPVST_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@LASTDEPT_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@LASTLEFTHSP_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@REMARKS", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@OUT_HSP_DEATH_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@OUT_HSP_DEATH_LCT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@DEATH_REMARKS", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@NATIONALITY_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@DOMICILE_ADDRESS_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@DOMICILE_ADDRESS", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@CONTACT_PATIENT_NM", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@CONTACT_ZIP_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@CONTACT_ADDRESS", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@CONTACT_TELNUMBER", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@CONTACT_RELATION", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@SECOND_LASTHSPVST_DT", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+            pDb.setParam("@REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@DATA_TYPE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@GENDER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BIRTH_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@FIRSTHSPVST_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTHSPVST_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTDEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTLEFTHSP_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OUT_HSP_DEATH_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OUT_HSP_DEATH_LCT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEATH_REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@NATIONALITY_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOMICILE_ADDRESS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOMICILE_ADDRESS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_ZIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_ADDRESS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_TELNUMBER", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_RELATION", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SECOND_LASTHSPVST_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            pDb.setParam("@SPARE01", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@SPARE02", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@SPARE03", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@MODULE_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@ERR_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@MESSAGE", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
-            pDb.setParam("@LASTUPD_DT", TELREMEX.clsConst.Enum_DB_TYPE.eDatetime)
+            pDb.setParam("@SPARE01", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE02", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE03", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MODULE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ERR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MESSAGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
 
             ' REG_DT and LASTUPD_DT come from separate Date.Now calls, so they can differ by a few
@@ -1174,7 +1174,7 @@ l_Next:
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setValDa("@PATIENT_NO", strPatient_No)
 
@@ -1226,17 +1226,17 @@ l_Next:
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
-            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@MNGITEM_CD", strMngItem_Cd)
 
             If String.IsNullOrEmpty(strDiv1_Cd) = False Then
-                pDb.setParamDa("@DIV1_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+                pDb.setParamDa("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV1_CD", strDiv1_Cd)
             End If
             If String.IsNullOrEmpty(strDiv2_Cd) = False Then
-                pDb.setParamDa("@DIV2_CD", TELREMEX.clsConst.Enum_DB_TYPE.eString)
+                pDb.setParamDa("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV2_CD", strDiv2_Cd)
             End If
 

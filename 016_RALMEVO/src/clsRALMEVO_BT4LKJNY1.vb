@@ -140,9 +140,9 @@ Public Class clsRALMEVO_BT4LKJNY1
 					' With no lookup or no match, Nothing is passed as the old row. When several
 					' rows match, only the first is used.
 					If dtOld Is Nothing OrElse dtOld.Rows.Count <= 0 Then
-						cliLTI_MNGITEMINFO = cliLTM_MNGITEM_DEFINITION.getMngItemInfo_FromDefinition(TELREMEX.clsConst.Enum_MngItemStat_Fix3.Lent, TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Hospital, cliOneCsvData.PATIENT_NO, dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx), Nothing, cliLendInfo.strENV_00013, cliError)
+						cliLTI_MNGITEMINFO = cliLTM_MNGITEM_DEFINITION.getMngItemInfo_FromDefinition(TELREMEX.clsConst.Enum_MngItemStat_Fix3.Imp, TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Imp, cliOneCsvData.PATIENT_NO, dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx), Nothing, cliLendInfo.strENV_00013, cliError)
 					Else
-						cliLTI_MNGITEMINFO = cliLTM_MNGITEM_DEFINITION.getMngItemInfo_FromDefinition(TELREMEX.clsConst.Enum_MngItemStat_Fix3.Lent, TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Hospital, cliOneCsvData.PATIENT_NO, dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx), dtOld.Rows(0), cliLendInfo.strENV_00013, cliError)
+						cliLTI_MNGITEMINFO = cliLTM_MNGITEM_DEFINITION.getMngItemInfo_FromDefinition(TELREMEX.clsConst.Enum_MngItemStat_Fix3.Imp, TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Imp, cliOneCsvData.PATIENT_NO, dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx), dtOld.Rows(0), cliLendInfo.strENV_00013, cliError)
 					End If
 
 					' Nothing is tested first, because a missing result is treated as a failure

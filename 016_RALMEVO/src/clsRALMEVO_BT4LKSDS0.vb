@@ -52,7 +52,7 @@ Public Class clsRALMEVO_BT4LKSDS0
         ' passed to ErrorProc and recorded on the row as ERR_FLG "1" without being rethrown,
         ' so the call returns normally; ERR_CD and MESSAGE keep whatever they held. Any other
         ' exception is rolled back and rethrown.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsConst.Enum_LogLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
         CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】データ登録処理 Start")
 
         Dim i As Integer = 0
@@ -62,7 +62,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             Try
                 ' The transaction covers only this insert. A failure here never undoes rows
                 ' committed by earlier calls.
-                pDb.ctlTran(TELREMEX.clsConst.Enum_dbCtlTran.ctlBegin, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                 ' SERIAL_NO is worked out on the server as the next number for the same
                 ' PATIENT_NO and MNGITEM_CD. If serials 1 to 3 already exist, the new row gets
@@ -128,32 +128,32 @@ Public Class clsRALMEVO_BT4LKSDS0
                             & ",@LASTUPDUSER_CD" _
                             & ",@LASTUPD_DT" _
                             & ")", False)
-                pDb.setParam("@PATIENT_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEM_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@BYOREKI_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@DIV1_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@DIV2_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@FIRSTRECEIVING_DT", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@LASTRECEIVING_DT", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@RECIPIENT_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@KEEPLCT_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGSTATUS_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@REMARKS", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@DATE1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@DATE2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@DOCTOR_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMCMB1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMCMB2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMTEXT1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMTEXT2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMCHK1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMCHK2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMCHK3", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@MNGITEMCHK4", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@VOLUMEKEY", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@PERM_PRESERV_FLG", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-                pDb.setParam("@LASTUPD_DT", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+                pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@FIRSTRECEIVING_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTRECEIVING_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@RECIPIENT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DATE1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DATE2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCMB1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCMB2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMTEXT1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMTEXT2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@MNGITEMCHK4", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@VOLUMEKEY", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@PERM_PRESERV_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setVal("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                 pDb.setVal("@MNGITEM_CD", cliOneCsvData.MNGITEM_CD)
@@ -187,14 +187,14 @@ Public Class clsRALMEVO_BT4LKSDS0
 
                 pDb.execNonQuery(False)
 
-                pDb.ctlTran(TELREMEX.clsConst.Enum_dbCtlTran.ctlCommit, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Catch ex As SqlClient.SqlException
                 ' statTran is checked first, so a rollback is attempted only while a
                 ' transaction is open.
                 ws_dbIsTran = pDb.statTran()
                 If ws_dbIsTran = True Then
-                    pDb.ctlTran(TELREMEX.clsConst.Enum_dbCtlTran.ctlRollback, False)
+                    pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                 End If
 
                 cliRALMEVO030F010.ErrorProc(ex, True)
@@ -204,7 +204,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             Catch ex As Exception
                 ws_dbIsTran = pDb.statTran()
                 If ws_dbIsTran = True Then
-                    pDb.ctlTran(TELREMEX.clsConst.Enum_dbCtlTran.ctlRollback, False)
+                    pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                 End If
                 Throw
             End Try
@@ -222,7 +222,7 @@ Public Class clsRALMEVO_BT4LKSDS0
     ''' <param name="cliOneCsvData">CSV情報クラス</param>
     ''' <remarks></remarks>
     Private Sub setV4Cls(ByVal oneCsv() As String, ByVal cliOneCsvData As clsRALMEVO_MTT_IMP_LOG_L_MNGITEMINFO)
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsConst.Enum_LogLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
         CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】V4レイアウト変換 Start")
 
         Try
@@ -258,7 +258,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             ' MSTNONEDELETE. If that lookup also yields an empty value, chkCSV rejects the row
             ' with E0001.
             If String.IsNullOrEmpty(oneCsv(10)) Then
-                cliOneCsvData.MNGSTATUS_CD = cliLTM_MNGITEMMNGSTATUS.getDefaultMngStatus_Cd(cliOneCsvData.MNGITEM_CD, TELREMEX.clsConst.Enum_MngItemStat_Fix3.MSTNONEDELETE)
+                cliOneCsvData.MNGSTATUS_CD = cliLTM_MNGITEMMNGSTATUS.getDefaultMngStatus_Cd(cliOneCsvData.MNGITEM_CD, TELREMEX.clsConst.Enum_MngItemStat_Fix3.Imp)
             Else
                 cliOneCsvData.MNGSTATUS_CD = oneCsv(10)
             End If
@@ -297,7 +297,7 @@ Public Class clsRALMEVO_BT4LKSDS0
         ' a row that matches existing data. The checks run in this order: lengths, per-field
         ' checks, DIV date formats, patient basic info, fields the item master requires,
         ' status code, receiving date order, volume parent, duplicate.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsConst.Enum_LogLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】CSVチェック処理 Start")
 
         Dim validCharPatNo() As Char
@@ -429,7 +429,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                 ' DIV1_CD is checked as a date only when the item master gives DIV1 a title
                 ' and marks its text flag as DateText. Otherwise any value within the length
                 ' limit passes.
-                If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_TextTitleFlg.DateText) Then
+                If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) Then
                     ' The lower bound is compared as text, not as a date, so it orders like a
                     ' date only for values written as yyyy/MM/dd. "1868/10/22" itself is
                     ' rejected and "1868/10/23" passes. Or evaluates both sides, and the text
@@ -445,7 +445,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             End If
             ' Same rule for DIV2_CD, driven by the DIV2 title and text flag.
             If Not String.IsNullOrEmpty(dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV2TITLE").ToString) Then
-                If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_TextTitleFlg.DateText) Then
+                If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) Then
                     If Not String.IsNullOrEmpty(cliOneCsvData.DIV2_CD) AndAlso (Not IsDate(cliOneCsvData.DIV2_CD) Or cliOneCsvData.DIV2_CD <= "1868/10/22") Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0030"
@@ -466,7 +466,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             End If
 
             '管理項目選択チェック
-            If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DATE1NEED_FLG").ToString = TELREMEX.clsConst.Enum_NeedFlg.ON Then
+            If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DATE1NEED_FLG").ToString = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(cliOneCsvData.DATE1) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0001"
@@ -474,7 +474,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                     Return False
                 End If
             End If
-            If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DATE2NEED_FLG").ToString = TELREMEX.clsConst.Enum_NeedFlg.ON Then
+            If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DATE2NEED_FLG").ToString = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(cliOneCsvData.DATE2) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0001"
@@ -482,7 +482,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                     Return False
                 End If
             End If
-            If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("BYOREKINONEED_FLG").ToString = TELREMEX.clsConst.Enum_NeedFlg.ON Then
+            If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("BYOREKINONEED_FLG").ToString = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(cliOneCsvData.BYOREKI_NO) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0001"
@@ -565,7 +565,7 @@ Public Class clsRALMEVO_BT4LKSDS0
         ' (patient number) allows 10, index 20 (REMARKS) allows 100, and indexes 21 to 24
         ' (check flags) allow 1. The list holds 30 entries, five more than the 25 fields
         ' chkCSV passes.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsConst.Enum_LogLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
         CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】桁数定義 Start")
 
         Dim lst As List(Of Integer) = Nothing
@@ -622,7 +622,7 @@ Public Class clsRALMEVO_BT4LKSDS0
         ' Names by the same positions as chkCSV's list; chkCsvDisit receives them along with
         ' the values. Index 20 holds REMARKS and is labelled テキスト３, matching the log column
         ' MNGITEMTEXT3 that receives REMARKS.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsConst.Enum_LogLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
             CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】名称設定 Start")
 
         Dim lst As New List(Of String)
@@ -670,7 +670,7 @@ Public Class clsRALMEVO_BT4LKSDS0
         ' Writes one import-log row for a CSV row, including its ERR_FLG, ERR_CD and MESSAGE.
         ' Some columns are named differently from the item table: VOLUMEKEY goes to
         ' VOLUME_SERIAL_NO, REMARKS to MNGITEMTEXT3, and YOBI1 to YOBI5 to SPARE01 to SPARE05.
-        TELREMEX.clsSysMst.logEx(TELREMEX.clsConst.Enum_LogLevel.INFO, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
         CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】ログ登録 Start")
 
         Try
@@ -755,44 +755,44 @@ Public Class clsRALMEVO_BT4LKSDS0
                         & ",@LASTUPDUSER_CD" _
                         & ",@LASTUPD_DT" _
                         & ")", False)
-            pDb.setParam("@REG_DT", TELREMEX.clsConst.Enum_Db_Type.db_Date)
-            pDb.setParam("@SERIAL_NO", TELREMEX.clsConst.Enum_Db_Type.db_Decimal)
-            pDb.setParam("@ERR_FLG", TELREMEX.clsConst.Enum_Db_Type.db_Decimal)
-            pDb.setParam("@DATA_TYPE", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@PATIENT_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEM_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@DIV1_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@DIV2_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@VOLUME_SERIAL_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@FIRSTRECEIVING_DT", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@LASTRECEIVING_DT", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@RECIPIENT_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@KEEPLCT_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGSTATUS_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@PERM_PRESERV_FLG", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@BYOREKI_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@DATE1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@DATE2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@DOCTOR_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMCMB1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMCMB2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMTEXT1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMTEXT2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMTEXT3", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMCHK1", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMCHK2", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMCHK3", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MNGITEMCHK4", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@SPARE01", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@SPARE02", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@SPARE03", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@SPARE04", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@SPARE05", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MODULE_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@ERR_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@MESSAGE", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
-            pDb.setParam("@LASTUPD_DT", TELREMEX.clsConst.Enum_Db_Type.db_Date)
+            pDb.setParam("@REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            pDb.setParam("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+            pDb.setParam("@DATA_TYPE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@VOLUME_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@FIRSTRECEIVING_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTRECEIVING_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECIPIENT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@KEEPLCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PERM_PRESERV_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DATE1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DATE2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMCMB1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMCMB2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMTEXT1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMTEXT2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMTEXT3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMCHK1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMCHK2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMCHK3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MNGITEMCHK4", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE01", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE02", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE03", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE04", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE05", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MODULE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ERR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MESSAGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             ' REG_DT and LASTUPD_DT each read Date.Now separately, so they can differ
             ' slightly.
@@ -876,21 +876,21 @@ Public Class clsRALMEVO_BT4LKSDS0
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
-            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@MNGITEM_CD", strMngItem_Cd)
 
             If Not String.IsNullOrEmpty(strDiv1_Cd) Then
-                pDb.setParamDa("@DIV1_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+                pDb.setParamDa("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV1_CD", strDiv1_Cd)
             End If
             If Not String.IsNullOrEmpty(strDiv2_Cd) Then
-                pDb.setParamDa("@DIV2_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+                pDb.setParamDa("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV2_CD", strDiv2_Cd)
             End If
             If Not String.IsNullOrEmpty(strVolumeKey) Then
-                pDb.setParamDa("@VOLUMEKEY", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+                pDb.setParamDa("@VOLUMEKEY", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@VOLUMEKEY", strVolumeKey)
             End If
 
@@ -936,17 +936,17 @@ Public Class clsRALMEVO_BT4LKSDS0
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
-            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@MNGITEM_CD", strMngItem_Cd)
 
             If Not String.IsNullOrEmpty(strDiv1_Cd) Then
-                pDb.setParamDa("@DIV1_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+                pDb.setParamDa("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV1_CD", strDiv1_Cd)
             End If
             If Not String.IsNullOrEmpty(strDiv2_Cd) Then
-                pDb.setParamDa("@DIV2_CD", TELREMEX.clsConst.Enum_Db_Type.db_Varchar)
+                pDb.setParamDa("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DIV2_CD", strDiv2_Cd)
             End If
             strSQL = strSQL & "   AND VOLUMEKEY IS NULL"

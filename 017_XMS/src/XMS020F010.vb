@@ -968,7 +968,7 @@ Partial Public Class XMS020F010
                 cmb011XMS020F010.Text = Row("STAFFOPK_CD").ToString
 
                 ' 表示
-                If Row("NONDSP_FLG") = clsConst.Enum_Chk.ON Then
+                If Row("NONDSP_FLG") = clsConst.Enum_Chk.ChkOn Then
                     chk014XMS020F010.Checked = True
                 Else
                     chk014XMS020F010.Checked = False
@@ -978,7 +978,7 @@ Partial Public Class XMS020F010
                 num016XMS020F010.Text = Row("DSPORDER").ToString
 
                 ' 印刷
-                If Row("NONPRINT_FLG") = clsConst.Enum_Chk.ON Then
+                If Row("NONPRINT_FLG") = clsConst.Enum_Chk.ChkOn Then
                     chk018XMS020F010.Checked = True
                 Else
                     chk018XMS020F010.Checked = False

@@ -251,7 +251,7 @@ Public Class XMS020F020
                 delInput()
 
                 ' 戻り値変更
-                return_FLG = TELREMEX.frmBase.Enum_FormReturn.CHANGED
+                return_FLG = TELREMEX.frmBase.Enum_FormReturn.OK
                 ' 入力フォーカスを職員部門コードにセット
                 txt002XMS020F020.Select()
             End If
@@ -459,7 +459,7 @@ Public Class XMS020F020
                     DelXTM_STAFFDIV()
 
                     ' 処理結果(正常)を設定
-                    return_FLG = TELREMEX.frmBase.Enum_FormReturn.CHANGED
+                    return_FLG = TELREMEX.frmBase.Enum_FormReturn.OK
 
                     'グリッドにセット
                     dgv011XMS020F020.DataSource = getAllStaffDiv()

@@ -13,7 +13,7 @@ Public Class XMS020F030
     ''' Set to ReLoad after a save or delete, and passed to the parent on close so the parent knows
     ''' the master changed.
     ''' </summary>
-    Private return_FLG As Enum_FormReturn = Enum_FormReturn.ChildForm
+    Private return_FLG As Enum_FormReturn = Enum_FormReturn.NONE
 
     Private pFrm As XMS020F010                              '親フォーム
     Private cliGridStyle As clsGridStyle
@@ -214,7 +214,7 @@ Public Class XMS020F030
                 selGridRecord(0, 0)
                 delInput()
                 ' Set only after a successful check and write.
-                return_FLG = Enum_FormReturn.ReLoad
+                return_FLG = Enum_FormReturn.OK
                 txt002XMS020F030.Select()
             End If
         Catch ex As Exception
@@ -398,7 +398,7 @@ Public Class XMS020F030
                     ' that followed it). Deleting index 4 leaves 4 rows and selects index 3.
                     selNo = getGridCount()
                     DelXTM_STAFFOPK()
-                    return_FLG = Enum_FormReturn.ReLoad
+                    return_FLG = Enum_FormReturn.OK
                     dgv013XMS020F030.DataSource = getAllStaffOpk()
 
                     ' Prc 1 picks the row by stored index instead of by code, because the deleted

@@ -234,7 +234,7 @@ Partial Public Class XMS030F010
                 Case cmb002XMS030F010.Name
                     ' Data is loaded before the grid row is picked, since selGridRow matches on
                     ' the combo text set by the search. The code is then kept in BackKeyCd.
-                    If ret = Enum_FormReturn.RET Then
+                    If ret = Enum_FormReturn.OK Then
                         setData(ENUM_DISP_TRIGGER.CD)
                         selGridRow()
                         BackKeyCd = Me.cmb002XMS030F010.Text

@@ -23,7 +23,7 @@ Public Class XMS130F010
     Private pFrm As frmBase
 
     '次画面へ渡すパラメータ
-    Private return_FLG As Enum_FormReturn = Enum_FormReturn.eNoEvent
+    Private return_FLG As Enum_FormReturn = Enum_FormReturn.NONE
 
     '実行モード
     Private Enum Enum_RunMode
@@ -139,7 +139,7 @@ Public Class XMS130F010
                 ' Shown sets return_FLG to eRereshReturn. After the form has shown, a screen
                 ' opened from elsewhere always hands back its flag under the key Me.Name. eNoEvent
                 ' remains only if Shown never ran.
-                If eRunMode = Enum_RunMode.eFromMenu OrElse return_FLG = Enum_FormReturn.eNoEvent Then
+                If eRunMode = Enum_RunMode.eFromMenu OrElse return_FLG = Enum_FormReturn.NONE Then
                     pFrm.backForm(False)
                 Else
                     de = New DictionaryEntry(Me.Name, Nothing)
@@ -240,7 +240,7 @@ Public Class XMS130F010
             repaint()
 
             'メニュー画面に戻った時は再検索されるようにする
-            return_FLG = Enum_FormReturn.eRereshReturn
+            return_FLG = Enum_FormReturn.OK
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -957,7 +957,7 @@ Public Class XMS130F010
                 End Using
             End Using
             '呼び出し元への返却データの設定
-            return_FLG = Enum_FormReturn.eReturn
+            return_FLG = Enum_FormReturn.OK
             ' Reloads the list and empties the entry fields. return_FLG above is handed back to
             ' the caller on close.
             Call repaint()
@@ -1005,7 +1005,7 @@ Public Class XMS130F010
                 End Using
             End Using
             '呼び出し元への返却データの設定
-            return_FLG = Enum_FormReturn.eReturn
+            return_FLG = Enum_FormReturn.OK
             repaint()
 
         Catch ex As Exception
@@ -1381,13 +1381,13 @@ Public Class XMS130F010
                         frmBRIVIVEL090F010.Dispose()
                     End If
                     frmBRIVIVEL090F010 = Nothing
-                    If fret = Enum_FormReturn.eReturn Then
+                    If fret = Enum_FormReturn.OK Then
                         If Not de.Value Is Nothing AndAlso TypeOf de.Value Is ArrayList Then
                             Dim alRet As ArrayList = DirectCast(de.Value, ArrayList)
                             ' Item(0) holds the overwrite choice and Item(1) the address record. A
                             ' list with fewer than two items is ignored.
                             If alRet.Count > 1 Then
-                                Call setAddress(CType(alRet.Item(1), datMTM_ADDRESS_OneRec), (alRet.Item(0) = clsConst.Enum_OverWrite.eOverWrite))
+                                Call setAddress(CType(alRet.Item(1), datMTM_ADDRESS_OneRec), (alRet.Item(0) = clsConst.Enum_OverWrite.OverWrite))
                             End If
                             alRet = Nothing
                         End If
@@ -1403,7 +1403,7 @@ Public Class XMS130F010
                     End If
                     frmXMS130F020 = Nothing
 
-                    If fret = Enum_FormReturn.eReturn Then
+                    If fret = Enum_FormReturn.OK Then
                         '矢印キー押下の時⇒修正で使う
                         If Not dgv023XMS130F010.CurrentRow Is Nothing Then
                             MED_AGENCY_CD = DirectCast(dgv023XMS130F010.CurrentRow.DataBoundItem, _

@@ -37,7 +37,7 @@ Partial Public Class XMS130F020
     Private pFrm As XMS130F010
 
     ''' <summary>画面制御＿戻り値を設定</summary>
-    Private return_FLG As Enum_FormReturn = Enum_FormReturn.Non_Select
+    Private return_FLG As Enum_FormReturn = Enum_FormReturn.NONE
 
     ''' <summary>起動要因</summary>
     Private eRunMode As Enum_XMS130F020_RunMode = Enum_XMS130F020_RunMode.eFromMenu
@@ -90,7 +90,7 @@ Partial Public Class XMS130F020
 
                 ' return_FLG stays Non_Select only when Shown did not finish; backForm is then
                 ' called without a result.
-                If Me.return_FLG = Enum_FormReturn.Non_Select Then
+                If Me.return_FLG = Enum_FormReturn.NONE Then
                     pFrm.backForm(False)
                 Else
                     ' Passes the last result (Init or Save_Update) with this form's name as the
@@ -182,7 +182,7 @@ Partial Public Class XMS130F020
             Call repaint()
 
             ' 初期化OK
-            return_FLG = Enum_FormReturn.Init
+            return_FLG = Enum_FormReturn.CANSEL
 
         Catch ex As Exception
 
@@ -658,7 +658,7 @@ Partial Public Class XMS130F020
             End Using
 
             ' Set only after the commit succeeds; the parent receives it when this form closes.
-            Me.return_FLG = Enum_FormReturn.Save_Update
+            Me.return_FLG = Enum_FormReturn.OK
 
             ' 再描画
             Call repaint()
@@ -715,7 +715,7 @@ Partial Public Class XMS130F020
             End Using
 
             ' Set only after the commit succeeds; the parent receives it when this form closes.
-            Me.return_FLG = Enum_FormReturn.Save_Update
+            Me.return_FLG = Enum_FormReturn.OK
 
             ' 再描画
             Call repaint()
