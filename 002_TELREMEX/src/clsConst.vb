@@ -78,7 +78,7 @@ Public Class clsConst
     Public Shared ReadOnly CST_HOST_NM As String = "DRCM10"
 
     'SPREAD一覧画面共通処理用定数
-    Public Shared ReadOnly CST_SEARCH_ACTIVE_COLOR As Color
+    Public Shared ReadOnly CST_SEARCH_ACTIVE_COLOR As Color = Color.NavajoWhite
 
     ''' <summary>
     ''' These fragments go after a column name in a WHERE clause. Rows where the column is NULL
@@ -90,94 +90,94 @@ Public Class clsConst
     '---共通定数---
 
 #Region "項目制御区分の格段付けの色"
-    Public Shared ReadOnly CST_DEPT_COLOR As Color
-    Public Shared ReadOnly CST_HOSP_COLOR As Color
-    Public Shared ReadOnly CST_PATIENT_COLOR As Color
-    Public Shared ReadOnly CST_TO_MAINDOCTOR_COLOR As Color
-    Public Shared ReadOnly CST_FROM_MAINDOCTOR_COLOR As Color
-    Public Shared ReadOnly CST_OPTIONAL_REQUIRED_COLOR As Color
+    Public Shared ReadOnly CST_DEPT_COLOR As Color = Color.Fuchsia       'MSR020F010の「科歴」ラベル色
+    Public Shared ReadOnly CST_HOSP_COLOR As Color = Color.Blue          'MSR020F010の「入退院」ラベル色
+    Public Shared ReadOnly CST_PATIENT_COLOR As Color = Color.Purple     'MSR020F010の「患者」ラベル色
+    Public Shared ReadOnly CST_TO_MAINDOCTOR_COLOR As Color = Color.Khaki
+    Public Shared ReadOnly CST_FROM_MAINDOCTOR_COLOR As Color = Color.SpringGreen
+    Public Shared ReadOnly CST_OPTIONAL_REQUIRED_COLOR As Color = Color.Red  'BRIVIVEL180F010のデザイナ初期色
 #End Region
 
 #Region "受理画面定数"
-    Public Shared ReadOnly CST_BRIVIVEL110F010_ID As String
-    Public Shared ReadOnly CST_BRIVIVEL140F010_ID As String
-    Public Shared ReadOnly CST_BRIVIVEL190F010_ID As String
+    Public Shared ReadOnly CST_BRIVIVEL110F010_ID As String = "BRIVIVEL110F010"
+    Public Shared ReadOnly CST_BRIVIVEL140F010_ID As String = "BRIVIVEL140F010"
+    Public Shared ReadOnly CST_BRIVIVEL190F010_ID As String = "BRIVIVEL190F010"
 #End Region
 
-    Public Shared ReadOnly CST_MNGSIGN_F As String
-    Public Shared ReadOnly CST_MNGSIGN_U As String
-    Public Shared ReadOnly CST_MNGSIGN_A As String
-    Public Shared ReadOnly CST_DSP_GRP1_FLG As String
-    Public Shared ReadOnly CST_DSP_GRP2_FLG As String
-    Public Shared ReadOnly CST_DSP_GRP3_FLG As String
-    Public Shared ReadOnly CST_DSP_GRP4_FLG As String
-    Public Shared ReadOnly CST_DSP_GRP5_FLG As String
+    Public Shared ReadOnly CST_MNGSIGN_F As String = "F"
+    Public Shared ReadOnly CST_MNGSIGN_U As String = "U"
+    Public Shared ReadOnly CST_MNGSIGN_A As String = "A"
+    Public Shared ReadOnly CST_DSP_GRP1_FLG As String = "1"
+    Public Shared ReadOnly CST_DSP_GRP2_FLG As String = "2"
+    Public Shared ReadOnly CST_DSP_GRP3_FLG As String = "3"
+    Public Shared ReadOnly CST_DSP_GRP4_FLG As String = "4"
+    Public Shared ReadOnly CST_DSP_GRP5_FLG As String = "5"
 
-    Public Shared ReadOnly CST_MDFR1_BTN As String
-    Public Shared ReadOnly CST_MDFR2_BTN As String
-    Public Shared ReadOnly CST_MDFR3_BTN As String
-    Public Shared ReadOnly CST_MDFR4_BTN As String
-    Public Shared ReadOnly CST_MDFR5_BTN As String
-    Public Shared ReadOnly CST_MDFR6_BTN As String
-    Public Shared ReadOnly CST_MDFR7_BTN As String
-    Public Shared ReadOnly CST_MDFR8_BTN As String
-    Public Shared ReadOnly CST_MDFR1_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR2_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR3_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR4_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR5_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR6_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR7_CONPOSIDIV As String
-    Public Shared ReadOnly CST_MDFR8_CONPOSIDIV As String
+    Public Shared ReadOnly CST_MDFR1_BTN As String = "M1"
+    Public Shared ReadOnly CST_MDFR2_BTN As String = "M2"
+    Public Shared ReadOnly CST_MDFR3_BTN As String = "M3"
+    Public Shared ReadOnly CST_MDFR4_BTN As String = "M4"
+    Public Shared ReadOnly CST_MDFR5_BTN As String = "M5"
+    Public Shared ReadOnly CST_MDFR6_BTN As String = "M6"
+    Public Shared ReadOnly CST_MDFR7_BTN As String = "M7"
+    Public Shared ReadOnly CST_MDFR8_BTN As String = "M8"
+    Public Shared ReadOnly CST_MDFR1_CONPOSIDIV As String = "C1"   '前回値のOBJECT_NMキー（他に用例なし）
+    Public Shared ReadOnly CST_MDFR2_CONPOSIDIV As String = "C2"
+    Public Shared ReadOnly CST_MDFR3_CONPOSIDIV As String = "C3"
+    Public Shared ReadOnly CST_MDFR4_CONPOSIDIV As String = "C4"
+    Public Shared ReadOnly CST_MDFR5_CONPOSIDIV As String = "C5"
+    Public Shared ReadOnly CST_MDFR6_CONPOSIDIV As String = "C6"
+    Public Shared ReadOnly CST_MDFR7_CONPOSIDIV As String = "C7"
+    Public Shared ReadOnly CST_MDFR8_CONPOSIDIV As String = "C8"
 
     '要支援・要介護等の入力項目
-    Public Shared ReadOnly CST_DAYAGE_MAX As Integer
+    Public Shared ReadOnly CST_DAYAGE_MAX As Integer = 999    'clsCom.setCalcNenGetuNitiの日齢上限
 
     '----死亡の背景色----
-    Public Shared ReadOnly CST_DEATH_INSIDE_BACKCOLOR As Color
-    Public Shared ReadOnly CST_DEATH_OUTSIDE_BACKCOLOR As Color
+    Public Shared ReadOnly CST_DEATH_INSIDE_BACKCOLOR As Color = Color.LightGray
+    Public Shared ReadOnly CST_DEATH_OUTSIDE_BACKCOLOR As Color = Color.Gainsboro
     '----死亡の背景色----
 #Region "文字列定数"
-    Public Shared ReadOnly CST_MDB_PASSWORD As String
-    Public Shared ReadOnly CST_MSS010_STAENDDIF As String
-    Public Shared ReadOnly CST_ADMIN_USER As String
+    Public Shared ReadOnly CST_MDB_PASSWORD As String = clsMDB.MDBPASSWORD
+    Public Shared ReadOnly CST_MSS010_STAENDDIF As String = "10e_others"
+    Public Shared ReadOnly CST_ADMIN_USER As String = "ZZZZ"
 
-    Public Shared ReadOnly CST_L_PREPARE_TYPE As String     '種別
+    Public Shared ReadOnly CST_L_PREPARE_TYPE As String = "種別"     '種別
 
 #End Region
 
 #Region "固定値マスタ定数"
 
 #Region "固定表示文字列"
-    Private Shared Default_Str As String()
-    Private Shared MngItemStat_Fix1_Str As String()         '管理項目状態区分１
-    Private Shared MngItemStat_Fix2_Str As String()         '管理項目状態区分２
-    Private Shared MngItemStat_Fix3_Str As String()         '管理項目状態区分３
-    Private Shared MngItemKeepLct_Fix2_Str As String()      '管理項目保管場所名２
-    Private Shared Opk_Fix1_Str As String()                 'OPK管理項目１
-    Private Shared DivType_Str As String()                  'デリミタ区分_表示文字列（フラグ名にも使用）
-    Private Shared Chk_Str As String()                      'チェックボックス表示文字列
-    Private Shared Umu_Str As String()                      '有無表示文字列
-    Private Shared LendUnit_Str As String()                 '貸出単位名表示文字列
-    Private Shared Not_Str As String()                      '不一致表示文字列
-    Private Shared YesNo_Str As String()                    'チェックボックスはい・いいえ
-    Private Shared Exist_Str As String()                    'チェックボックス有り・未使用
-    Private Shared JpnYesNo_Str As String()                 'チェックボックスはい・いいえ表示文字列
-    Private Shared Match1_Str As String()                   'マッチ_前方
-    Private Shared Match2_Str As String()                   'マッチ_完全
-    Private Shared ZeroDispUmu_Str As String()              'ゼロ表示する・しないフラグ
-    Private Shared ImpDsp_Str As String()                   'インポート表示順名称
-    Private Shared BarCodeInDt As String()                  'バーコード_索引日に使用する値
-    Private Shared OverWrite As String()                    'データ上書き有無
-    Private Shared MngDefDate_Str As String()               '日付
-    Private Shared MngDefPreCd_ENum As Enum_MngDefPreCd()   '優先区分enum
-    Private Shared MngDefDataTypeCd_Str As String()         '日付種別
-    Private Shared MngDefToday_Str As String()              '日付コンボボックス
-    Private Shared MngDefRecipent_Str As String()           '取込者コンボボックス
-    Private Shared MngDefMstGetFrom_Str As String()      '取込み元コンボボックス表示名称
-    Private Shared MngDefMstGetFrom_ENum As Enum_MngDefPreCd()   '優先区分enum
-    Private Shared ChkCmb_Str As String()       'CheckBox_Flgコンボボックス枠専用
-    Private Shared ChkCmbPrint_Str As String()       'CheckBox_Flgコンボボックス枠専用（印刷用）
+    Private Shared Default_Str As String() = {"", "初期表示"}
+    Private Shared MngItemStat_Fix1_Str As String() = {"", "登録時", "貸出時", "返却時", "", "", "", "", "", "廃棄時"}         '管理項目状態区分１
+    Private Shared MngItemStat_Fix2_Str As String() = {"", "貸出不能"}         '管理項目状態区分２
+    Private Shared MngItemStat_Fix3_Str As String() = {"", "受入", "取込", "未受入"}         '管理項目状態区分３
+    Private Shared MngItemKeepLct_Fix2_Str As String() = {"", "受入", "取込"}      '管理項目保管場所名２
+    Private Shared Opk_Fix1_Str As String() = {"", "医師"}                 'OPK管理項目１
+    Private Shared DivType_Str As String() = {"コンボ", "テキスト", "日付"}                  'デリミタ区分_表示文字列（フラグ名にも使用）
+    Private Shared Chk_Str As String() = {"", "○"}                      'チェックボックス表示文字列
+    Private Shared Umu_Str As String() = {"無", "有"}                      '有無表示文字列
+    Private Shared LendUnit_Str As String() = {"科歴単位", "入院単位", "患者単位"}                 '貸出単位名表示文字列
+    Private Shared Not_Str As String() = {"一致", "不一致"}                      '不一致表示文字列
+    Private Shared YesNo_Str As String() = {"いいえ", "はい"}                    'チェックボックスはい・いいえ
+    Private Shared Exist_Str As String() = {"未使用", "有り"}                    'チェックボックス有り・未使用
+    Private Shared JpnYesNo_Str As String() = {"いいえ", "はい"}                 'チェックボックスはい・いいえ表示文字列
+    Private Shared Match1_Str As String() = {"未選択", "前方一致", "後方一致", "部分一致", "完全一致"}                   'マッチ_前方
+    Private Shared Match2_Str As String() = {"未選択", "前方", "後方", "部分", "完全"}                   'マッチ_完全
+    Private Shared ZeroDispUmu_Str As String() = {"表示しない", "表示する"}              'ゼロ表示する・しないフラグ
+    Private Shared ImpDsp_Str As String() = {"", "表示順", "コード順"}                   'インポート表示順名称
+    Private Shared BarCodeInDt As String() = {"0", "1"}                  'バーコード_索引日に使用する値（XTM_ENVの設定値）
+    Private Shared OverWrite As String() = {"", "上書きする", "上書きしない"}                    'データ上書き有無
+    Private Shared MngDefDate_Str As String() = {"入院日", "退院日", "最終来院日"}               '日付
+    Private Shared MngDefPreCd_ENum As Enum_MngDefPreCd() = {Enum_MngDefPreCd.Hsp, Enum_MngDefPreCd.Hsp, Enum_MngDefPreCd.Patient}   '優先区分enum
+    Private Shared MngDefDataTypeCd_Str As String() = {"入院", "入退院", "入院・移動"}         '日付種別
+    Private Shared MngDefToday_Str As String() = {"システム日付"}              '日付コンボボックス
+    Private Shared MngDefRecipent_Str As String() = {"ログインユーザー"}           '取込者コンボボックス
+    Private Shared MngDefMstGetFrom_Str As String() = {"診療科", "最終診療科"}      '取込み元コンボボックス表示名称
+    Private Shared MngDefMstGetFrom_ENum As Enum_MngDefPreCd() = {CType(Enum_MngDefMstGetFrom.Dept, Enum_MngDefPreCd), CType(Enum_MngDefMstGetFrom.LastDept, Enum_MngDefPreCd)}   '優先区分enum（getMngDefMstGetFromのePtnと比較）
+    Private Shared ChkCmb_Str As String() = {"チェックあり", "チェックなし", "更新しない"}       'CheckBox_Flgコンボボックス枠専用
+    Private Shared ChkCmbPrint_Str As String() = {"○", "", "更新しない"}       'CheckBox_Flgコンボボックス枠専用（印刷用）
 #End Region
 
 #Region "Enum定数"
@@ -923,26 +923,40 @@ Public Class clsConst
         Ch = 2
     End Enum
 
+    'テストデータ設定区分
+    Public Enum Enum_SetTestData
+        NoData = 0      '空値
+        RandomData = 1  'ランダム
+        Min = 2         '最小値
+        Max = 3         '最大値
+    End Enum
+
+    'スキャン使用区分
+    Public Enum Enum_Scan
+        NOT_USE = 0     '使用しない
+        USE = 1         '使用する
+    End Enum
+
 #End Region
 
 #Region "パス不要日数計算対象期間制御用定数"
 
     '定型帳票貼付 ファイル作成場所（FDR）
-    Public Shared ReadOnly CST_TEMP_FDR_NM As String
+    Public Shared ReadOnly CST_TEMP_FDR_NM As String = "Temp"
 
     '定型帳票貼付 テンプレート置き場（FDR）
-    Public Shared ReadOnly CST_TEMPLATE_FDR_NM As String
+    Public Shared ReadOnly CST_TEMPLATE_FDR_NM As String = "Template"
     '定型帳票貼付 テンプレート置き場（FDR）
-    Public Shared ReadOnly CST_CUSTOMIZE_TEMPLATE_FDR_NM As String
+    Public Shared ReadOnly CST_CUSTOMIZE_TEMPLATE_FDR_NM As String = "CustomizeTemplate"
     '退院時サマリ貼付 手術記録選択
-    Public Shared ReadOnly CST_CUSTOMIZEKJ_TEMPLATE_FDR_NM As String
+    Public Shared ReadOnly CST_CUSTOMIZEKJ_TEMPLATE_FDR_NM As String = "CustomizeKjTemplate"
 
-    Public Shared ReadOnly CST_BK_FDR_NM As String 'バックアップ置き場(FDR)
+    Public Shared ReadOnly CST_BK_FDR_NM As String = "Backup" 'バックアップ置き場(FDR)
 
-    Public Shared ReadOnly CST_LOGFILE_NM As String
-    Public Shared ReadOnly CST_LOGZIP_NM As String
-    Public Shared ReadOnly CST_DB_STARTSTATUS_NM As String
-    Public Shared ReadOnly CST_STARTSTATUS_MANEGEMENT As String
+    Public Shared ReadOnly CST_LOGFILE_NM As String = "QUAVOTEC_LOG_"     '年月と".log"が付く（他に用例なし）
+    Public Shared ReadOnly CST_LOGZIP_NM As String = "QUAVOTEC_LOG.zip"   '呼び出し元なし
+    Public Shared ReadOnly CST_DB_STARTSTATUS_NM As String = "StartStatus"
+    Public Shared ReadOnly CST_STARTSTATUS_MANEGEMENT As String = "Management"
 #End Region
 
 #Region "固定<管理項目件数>"
@@ -961,14 +975,14 @@ Public Class clsConst
     '[共通] EXCEL出力件数
     Public Const CST_EXCEL_OUTROWS_MAXCNT As Long = 10000
 
-    Public Shared ReadOnly CST_PASSWORD_CHAR As String
+    Public Shared ReadOnly CST_PASSWORD_CHAR As String = "@"
 
-    Public Shared ReadOnly CST_AICON_COLOR As Color
+    Public Shared ReadOnly CST_AICON_COLOR As Color = Color.Fuchsia     'アイコンの透過色（MELTANIA/VELRAVELのBmpと同じ）
 
-    Public Shared ReadOnly CST_REQUIRED_COLOR As Color
+    Public Shared ReadOnly CST_REQUIRED_COLOR As Color = Color.Blue     'デザイナの必須ラベル色
 
-    Public Shared ReadOnly CST_ACTIVE_BACK_COLOR As Color
-    Public Shared ReadOnly CST_INACTIVE_BACK_COLOR As Color
+    Public Shared ReadOnly CST_ACTIVE_BACK_COLOR As Color = Color.Fuchsia     'MELTANIA010F010と同じ
+    Public Shared ReadOnly CST_INACTIVE_BACK_COLOR As Color = Color.LightGray  'MSS010F010のコメント
 
 #Region "初期表示のコンボボックスに表示する文字列を取得する"
     ' *****************************************************************************
