@@ -11,5 +11,3 @@ RUN=(dotnet "$SQLSS_DIR/bin/SqlServerStandIn.dll")
 "${RUN[@]}" --run "$DB" "$HERE"/tables/*.sql
 "${RUN[@]}" --run "$DB" "$HERE"/seed/*.sql
 echo "database $DB: $(ls "$HERE"/tables/*.sql | wc -l) tables, seed loaded"
-# a running stand-in caches the old database's types: restart it
-bash "$HERE/../stubs/SqlServer/start.sh" >/dev/null

@@ -44,7 +44,7 @@ Public Class VELRAVEL010F010
     ''' The order here is the CSV column order. The first entry is replaced by a running number, and
     ''' the last is used only for sorting.
     ''' </summary>
-    Public ReadOnly CST_ERRORITEM() As String = {"項番", "区分", "患者番号", "入番", "科番", "テーブル名", "フィールド名", "内容", "変換前値", "変換後値", "テーブル名３桁"}
+    Public Shared ReadOnly CST_ERRORITEM() As String = {"項番", "区分", "患者番号", "入番", "科番", "テーブル名", "フィールド名", "内容", "変換前値", "変換後値", "テーブル名３桁"}
 
     Private Const WM_KEYDOWN As Integer = &H100
     Private Const WM_SYSKEYDOWN As Integer = &H104

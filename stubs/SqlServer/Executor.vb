@@ -152,6 +152,12 @@ Public Class Executor
         Catch ex As PostgresException
             cur = Nothing
             If InTran Then Raw("ROLLBACK TO SAVEPOINT tds_sp") : Raw("RELEASE SAVEPOINT tds_sp")
+            ' An index on a view (SQL Server's indexed view) has no PostgreSQL form: the view itself answers the same rows.
+            If ex.SqlState = "42809" AndAlso pg.Sql.TrimStart().StartsWith("CREATE", StringComparison.OrdinalIgnoreCase) AndAlso
+               pg.Sql.IndexOf(" INDEX ", StringComparison.OrdinalIgnoreCase) > 0 Then
+                If w IsNot Nothing Then w.Done(0, False, False)
+                Return
+            End If
             If mode = 0 AndAlso ex.SqlState = "0A000" AndAlso pg.SqlNoLock IsNot Nothing Then
                 Exec(pg, prms, w, True, scalarCb, 3) : Return
             End If

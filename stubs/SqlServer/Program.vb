@@ -21,7 +21,7 @@ Module Program
     End Function
 
     Function PgConnString(db As String) As String
-        Return $"Host={PgHost};Port={PgPort};Username={PgUser};Database={db};Include Error Detail=true;Timeout=15;Command Timeout=0"
+        Return $"Host={PgHost};Port={PgPort};Username={PgUser};Database={db};Include Error Detail=true;Timeout=15;Command Timeout=0;Pooling=false"
     End Function
 
     Function Main(args As String()) As Integer

@@ -154,7 +154,7 @@ Public Class LORRIRIA_CB_CHILD
             setColumnData(.Item("子分娩日"), dataRow, dt.CHD_CB_DTColumn)
             ' The source time passes through convDateToTime before it is stored in CHD_CB_TIME.
             ' The view later turns it back into hh:mi:ss text.
-            setColumnData(convDateToTime(.Item("子分娩時刻")), dataRow, dt.CHD_CB_TIMEColumn)
+            setColumnData(clsVELRAVELCom.convDateToTime(.Item("子分娩時刻")), dataRow, dt.CHD_CB_TIMEColumn)
             setColumnData(.Item("子血液型コード"), dataRow, dt.CHD_BLOODTYPE_CDColumn)
             setColumnData(.Item("子Ｒｈコード"), dataRow, dt.CHD_RH_CDColumn)
             setColumnData(.Item("子患者番号"), dataRow, dt.CHD_PATIENT_NOColumn)
@@ -171,6 +171,13 @@ Public Class LORRIRIA_CB_CHILD
         dataRow.LASTUPDUSER_CD = UPDATE_ID
 
         Return True
+    End Function
+
+    ''' <summary>V3 のアプガー指数（0～10）を MTM_CB_APGARSCORE.APGARSCORE_CD（2桁）に。空は DBNull、数値でないものはそのまま。</summary>
+    Private Function convAPGARSCORE_CD(ByVal value As Object) As Object
+        If Convert.IsDBNull(value) OrElse String.IsNullOrWhiteSpace(value.ToString) Then Return DBNull.Value
+        If IsNumeric(value) Then Return CInt(value).ToString("00")
+        Return value.ToString.Trim
     End Function
 
     Public Overrides ReadOnly Property toTableName As String

@@ -75,7 +75,7 @@ Public Class LORRIRIA_CB_SB
             setColumnData(.Item("流死産日"), dataRow, dt.SB_DTColumn)
             ' The stillbirth time goes through the same convDateToTime conversion as the child
             ' birth time.
-            setColumnData(convDateToTime(.Item("流死産時刻")), dataRow, dt.SB_TIMEColumn)
+            setColumnData(clsVELRAVELCom.convDateToTime(.Item("流死産時刻")), dataRow, dt.SB_TIMEColumn)
             setColumnData(.Item("週数"), dataRow, dt.WEEK_COUNTColumn)
             setColumnData(.Item("流死産場所コード"), dataRow, dt.SB_LCTColumn)
             setColumnData(.Item("剖検有無コード"), dataRow, dt.AUTOPSY_CHKColumn)

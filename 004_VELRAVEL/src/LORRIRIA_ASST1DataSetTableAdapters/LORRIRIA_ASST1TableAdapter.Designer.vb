@@ -1,7 +1,7 @@
 Namespace LORRIRIA_ASST1DataSetTableAdapters
     
     Partial Public Class LORRIRIA_ASST1TableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_ASST1DataSet.LORRIRIA_ASST1DataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace LORRIRIA_ASST2DataSetTableAdapters
     
     Partial Public Class LORRIRIA_ASST2TableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_ASST2DataSet.LORRIRIA_ASST2DataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

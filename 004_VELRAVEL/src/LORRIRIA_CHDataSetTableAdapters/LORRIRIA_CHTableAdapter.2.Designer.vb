@@ -1,7 +1,7 @@
 Namespace LORRIRIA_CHDataSetTableAdapters
     
     Partial Public Class LORRIRIA_CHTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_CHDataSet.LORRIRIA_CHDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

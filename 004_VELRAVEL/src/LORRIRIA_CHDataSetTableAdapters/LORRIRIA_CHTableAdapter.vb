@@ -1,6 +1,6 @@
 Namespace LORRIRIA_CHDataSetTableAdapters
 Partial Public Class LORRIRIA_CHTableAdapter
-    Inherits Global.System.ComponentModel.Component
+    Inherits Common.TableAdapterBase(Of LORRIRIA_CHDataSet.LORRIRIA_CHDataTable)
 
     ''' <summary>
     ''' This inserts one hospital-stay history row from 102 positional values and returns the

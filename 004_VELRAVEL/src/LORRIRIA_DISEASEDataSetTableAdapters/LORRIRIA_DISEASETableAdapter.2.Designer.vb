@@ -1,7 +1,7 @@
 Namespace LORRIRIA_DISEASEDataSetTableAdapters
     
     Partial Public Class LORRIRIA_DISEASETableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_DISEASEDataSet.LORRIRIA_DISEASEDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

@@ -1,7 +1,7 @@
 Namespace LORRIRIA_DPCDataSetTableAdapters
     
     Partial Public Class LORRIRIA_DPCTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_DPCDataSet.LORRIRIA_DPCDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace LORRIRIA_INSPECTDataSetTableAdapters
     
     Partial Public Class LORRIRIA_INSPECTTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_INSPECTDataSet.LORRIRIA_INSPECTDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

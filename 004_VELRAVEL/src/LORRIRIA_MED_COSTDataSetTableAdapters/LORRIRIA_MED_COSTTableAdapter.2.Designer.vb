@@ -1,7 +1,7 @@
 Namespace LORRIRIA_MED_COSTDataSetTableAdapters
     
     Partial Public Class LORRIRIA_MED_COSTTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_MED_COSTDataSet.LORRIRIA_MED_COSTDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

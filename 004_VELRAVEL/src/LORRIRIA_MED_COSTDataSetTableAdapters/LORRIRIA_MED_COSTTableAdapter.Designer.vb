@@ -1,11 +1,11 @@
 Namespace LORRIRIA_MED_COSTDataSetTableAdapters
     
     Partial Public Class LORRIRIA_MED_COSTTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_MED_COSTDataSet.LORRIRIA_MED_COSTDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace LORRIRIA_MED_COST_DETAILSDataSetTableAdapters
     
     Partial Public Class LORRIRIA_MED_COST_DETAILSTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_MED_COST_DETAILSDataSet.LORRIRIA_MED_COST_DETAILSDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace LORRIRIA_OTHER_DEPTDataSetTableAdapters
     
     Partial Public Class LORRIRIA_OTHER_DEPTTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of LORRIRIA_OTHER_DEPTDataSet.LORRIRIA_OTHER_DEPTDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

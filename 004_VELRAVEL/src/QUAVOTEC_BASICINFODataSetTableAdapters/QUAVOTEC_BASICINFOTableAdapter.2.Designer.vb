@@ -1,7 +1,7 @@
 Namespace QUAVOTEC_BASICINFODataSetTableAdapters
     
     Partial Public Class QUAVOTEC_BASICINFOTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of QUAVOTEC_BASICINFODataSet.QUAVOTEC_BASICINFODataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace QUAVOTEC_BASICINFODataSetTableAdapters
     
     Partial Public Class QUAVOTEC_BASICINFOTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Common.TableAdapterBase(Of QUAVOTEC_BASICINFODataSet.QUAVOTEC_BASICINFODataTable)
         
         ''' <summary>
         ''' Inserts one patient row through the adapter's InsertCommand and returns

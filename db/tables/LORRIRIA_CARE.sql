@@ -1,0 +1,26 @@
+-- LORRIRIA_CARE: columns, types, lengths and key from 004_VELRAVEL LORRIRIA_CAREDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[LORRIRIA_CARE](
+	[PATIENT_NO] [nvarchar](10) NOT NULL,
+	[HSP_HISTORY_NO] [int] NOT NULL,
+	[CH_NO] [int] NOT NULL,
+	[CARE_SERIAL_NO] [int] NOT NULL,
+	[CARE_DIV] [nvarchar](2) NULL,
+	[CARE_NM] [nvarchar](80) NULL,
+	[CARE_DT] [datetime] NULL,
+	[ASST_DIV] [nvarchar](2) NULL,
+	[REMARKS1] [nvarchar](10) NULL,
+	[REMARKS2] [float] NULL,
+	[ICD9CM_CD] [nvarchar](5) NULL,
+	[L_GRP_CD] [nvarchar](2) NULL,
+	[M_GRP_CD] [nvarchar](2) NULL,
+	[DIGS3_GRP_CD] [nvarchar](3) NULL,
+	[MNG_DIV] [nvarchar](1) NULL,
+	[MNG_NO] [int] NULL,
+	[SCORE_CD] [nvarchar](13) NULL,
+	[HSP_OPE_CD] [nvarchar](10) NULL,
+	[DATA_CAPTURE_DT] [datetime] NULL,
+	[NEW_REG_DT] [datetime] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NULL,
+	CONSTRAINT [PK_LORRIRIA_CARE] PRIMARY KEY CLUSTERED ([PATIENT_NO] ASC, [HSP_HISTORY_NO] ASC, [CH_NO] ASC, [CARE_SERIAL_NO] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,15 @@
+-- LORRIRIA_DOCTOR: columns, types, lengths and key from 004_VELRAVEL LORRIRIA_DOCTORDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[LORRIRIA_DOCTOR](
+	[PATIENT_NO] [nvarchar](10) NOT NULL,
+	[HSP_HISTORY_NO] [int] NOT NULL,
+	[CH_NO] [int] NOT NULL,
+	[DOCTOR_SERIAL_NO] [int] NOT NULL,
+	[MAIN_DOCTOR_FLG] [int] NULL,
+	[DOCTOR_DIV] [nvarchar](2) NULL,
+	[DOCTOR_CD] [nvarchar](8) NULL,
+	[ATTEND_START_DT] [datetime] NULL,
+	[ATTEND_END_DT] [datetime] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NULL,
+	CONSTRAINT [PK_LORRIRIA_DOCTOR] PRIMARY KEY CLUSTERED ([PATIENT_NO] ASC, [HSP_HISTORY_NO] ASC, [CH_NO] ASC, [DOCTOR_SERIAL_NO] ASC)
+) ON [PRIMARY]

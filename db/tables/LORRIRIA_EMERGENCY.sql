@@ -1,0 +1,25 @@
+-- LORRIRIA_EMERGENCY: columns, types, lengths and key from 004_VELRAVEL LORRIRIA_EMERGENCYDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[LORRIRIA_EMERGENCY](
+	[PATIENT_NO] [nvarchar](10) NOT NULL,
+	[HSP_HISTORY_NO] [int] NOT NULL,
+	[CH_NO] [int] NOT NULL,
+	[EMERGENCY_SERIAL_NO] [int] NOT NULL,
+	[IN_METHOD_CD] [nvarchar](2) NULL,
+	[OUT_METHOD_CD] [nvarchar](2) NULL,
+	[ENTERING_DT] [datetime] NULL,
+	[ENTERING_TIME] [nvarchar](5) NULL,
+	[LEAVING_DT] [datetime] NULL,
+	[LEAVING_TIME] [nvarchar](5) NULL,
+	[ENTERING_AGE] [int] NULL,
+	[ENTERING_MONTH_AGE] [int] NULL,
+	[ENTERING_DAY_AGE] [int] NULL,
+	[LEAVING_AGE] [int] NULL,
+	[LEAVING_MONTH_AGE] [int] NULL,
+	[LEAVING_DAY_AGE] [int] NULL,
+	[IN_ROOM_DAYS] [int] NULL,
+	[SEVERE_CD] [nvarchar](2) NULL,
+	[MED_REQUIRED_TIME] [nvarchar](7) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NULL,
+	CONSTRAINT [PK_LORRIRIA_EMERGENCY] PRIMARY KEY CLUSTERED ([PATIENT_NO] ASC, [HSP_HISTORY_NO] ASC, [CH_NO] ASC, [EMERGENCY_SERIAL_NO] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,28 @@
+-- LORRIRIA_LEND: columns, types, lengths and key from 004_VELRAVEL LORRIRIA_LENDDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[LORRIRIA_LEND](
+	[PATIENT_NO] [nvarchar](10) NOT NULL,
+	[HSP_HISTORY_NO] [int] NOT NULL,
+	[CH_NO] [int] NOT NULL,
+	[LENDITEM_CD] [nvarchar](1) NOT NULL,
+	[LENDSERIAL_NO] [int] NOT NULL,
+	[SLIP_CD] [nvarchar](10) NULL,
+	[LENDAIM_CD] [nvarchar](2) NULL,
+	[LCT_CD] [nvarchar](3) NULL,
+	[ISSUE_DT] [datetime] NULL,
+	[EXPECTBACK_DT] [datetime] NULL,
+	[URGEDBACK_DT] [datetime] NULL,
+	[BACK_DT] [datetime] NULL,
+	[BORROWER_DIV] [nvarchar](3) NULL,
+	[BORROWER_CD] [nvarchar](8) NULL,
+	[BORROWER_NM] [nvarchar](30) NULL,
+	[TAKER_DIV] [nvarchar](3) NULL,
+	[TAKER_CD] [nvarchar](8) NULL,
+	[TAKER_NM] [nvarchar](30) NULL,
+	[LENDCLERK_CD] [nvarchar](8) NULL,
+	[BACKCLERK_CD] [nvarchar](8) NULL,
+	[REMARKS] [nvarchar](100) NULL,
+	[IN_OUT_HSP_DIV] [nvarchar](2) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NULL,
+	CONSTRAINT [PK_LORRIRIA_LEND] PRIMARY KEY CLUSTERED ([PATIENT_NO] ASC, [HSP_HISTORY_NO] ASC, [CH_NO] ASC, [LENDITEM_CD] ASC, [LENDSERIAL_NO] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,9 @@
+-- MTM_CAESAREAN_OPERATION: columns, types, lengths and key from 004_VELRAVEL MTM_CAESAREAN_OPERATIONDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_CAESAREAN_OPERATION](
+	[CHK_CD] [nvarchar](10) NOT NULL,
+	[CHK_NM] [nvarchar](100) NULL,
+	[FIXED_CD] [nvarchar](1) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_CAESAREAN_OPERATION] PRIMARY KEY CLUSTERED ([CHK_CD] ASC)
+) ON [PRIMARY]

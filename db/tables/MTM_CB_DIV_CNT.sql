@@ -1,0 +1,11 @@
+-- MTM_CB_DIV_CNT: columns, types, lengths and key from 004_VELRAVEL MTM_CB_DIV_CNTDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_CB_DIV_CNT](
+	[ITEM_CD] [nvarchar](1) NOT NULL,
+	[CNT_CD] [nvarchar](2) NOT NULL,
+	[CNT_NM] [nvarchar](20) NULL,
+	[CNT_RNM] [nvarchar](6) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_CB_DIV_CNT] PRIMARY KEY CLUSTERED ([ITEM_CD] ASC, [CNT_CD] ASC)
+) ON [PRIMARY]

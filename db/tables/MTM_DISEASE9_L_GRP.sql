@@ -1,0 +1,8 @@
+-- MTM_DISEASE9_L_GRP: from the SQL text of 018_BRIVIVEL (BRIVIVEL230F010.vb, sqlBRIVIVEL230F010.vb): SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key L_GRP_CD (the master code).
+CREATE TABLE [dbo].[MTM_DISEASE9_L_GRP](
+	[L_GRP_CD] [nvarchar](2) NOT NULL,
+	[L_GRP_NM] [nvarchar](20) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NULL,
+	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate()),
+	CONSTRAINT [PK_MTM_DISEASE9_L_GRP] PRIMARY KEY CLUSTERED ([L_GRP_CD] ASC)
+) ON [PRIMARY]

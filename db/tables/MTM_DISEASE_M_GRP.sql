@@ -1,0 +1,8 @@
+-- MTM_DISEASE_M_GRP: from the SQL text of 011_MSR 018_BRIVIVEL (MSR060F030.vb, sqlMSR060F030.vb, BRIVIVEL110F020.vb ...): SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key M_GRP_CD (the master code).
+CREATE TABLE [dbo].[MTM_DISEASE_M_GRP](
+	[M_GRP_CD] [nvarchar](2) NOT NULL,
+	[M_GRP_NM] [nvarchar](40) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NULL,
+	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate()),
+	CONSTRAINT [PK_MTM_DISEASE_M_GRP] PRIMARY KEY CLUSTERED ([M_GRP_CD] ASC)
+) ON [PRIMARY]

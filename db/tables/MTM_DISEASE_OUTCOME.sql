@@ -1,0 +1,11 @@
+-- MTM_DISEASE_OUTCOME: columns, types, lengths and key from 004_VELRAVEL MTM_DISEASE_OUTCOMEDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_DISEASE_OUTCOME](
+	[DISEASE_OUTCOME_CD] [nvarchar](2) NOT NULL,
+	[DISEASE_OUTCOME_NM] [nvarchar](20) NULL,
+	[DISEASE_OUTCOME_RNM] [nvarchar](6) NULL,
+	[FIXED_CD] [nvarchar](1) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_DISEASE_OUTCOME] PRIMARY KEY CLUSTERED ([DISEASE_OUTCOME_CD] ASC)
+) ON [PRIMARY]

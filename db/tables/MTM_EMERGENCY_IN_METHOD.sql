@@ -1,0 +1,10 @@
+-- MTM_EMERGENCY_IN_METHOD: columns, types, lengths and key from 004_VELRAVEL MTM_EMERGENCY_IN_METHODDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_EMERGENCY_IN_METHOD](
+	[IN_METHOD_CD] [nvarchar](2) NOT NULL,
+	[IN_METHOD_NM] [nvarchar](20) NULL,
+	[IN_METHOD_RNM] [nvarchar](6) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_EMERGENCY_IN_METHOD] PRIMARY KEY CLUSTERED ([IN_METHOD_CD] ASC)
+) ON [PRIMARY]

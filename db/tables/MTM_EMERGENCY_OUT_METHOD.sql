@@ -1,0 +1,10 @@
+-- MTM_EMERGENCY_OUT_METHOD: columns, types, lengths and key from 004_VELRAVEL MTM_EMERGENCY_OUT_METHODDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_EMERGENCY_OUT_METHOD](
+	[OUT_METHOD_CD] [nvarchar](2) NOT NULL,
+	[OUT_METHOD_NM] [nvarchar](20) NULL,
+	[OUT_METHOD_RNM] [nvarchar](6) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_EMERGENCY_OUT_METHOD] PRIMARY KEY CLUSTERED ([OUT_METHOD_CD] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,8 @@
+-- MTM_INFECTION_FLG: columns, types, lengths and key from 004_VELRAVEL MTM_INFECTION_FLGDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_INFECTION_FLG](
+	[INFECTION_FLG_CD] [nvarchar](10) NOT NULL,
+	[INFECTION_FLG_NM] [nvarchar](100) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_INFECTION_FLG] PRIMARY KEY CLUSTERED ([INFECTION_FLG_CD] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,12 @@
+-- MTM_LENDITEM_ARG_STATUS: columns, types, lengths and key from 004_VELRAVEL MTM_LENDITEM_ARG_STATUSDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_LENDITEM_ARG_STATUS](
+	[LENDITEM_CD] [nvarchar](1) NOT NULL,
+	[ARG_STATUS_CD] [nvarchar](2) NOT NULL,
+	[ARG_STATUS_NM] [nvarchar](20) NULL,
+	[ARG_STATUS_RNM] [nvarchar](6) NULL,
+	[FIXED_CD] [nvarchar](1) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_LENDITEM_ARG_STATUS] PRIMARY KEY CLUSTERED ([LENDITEM_CD] ASC, [ARG_STATUS_CD] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,9 @@
+-- MTM_MED_AGENCY_GRP: columns, types, lengths and key from 004_VELRAVEL MTM_MED_AGENCY_GRPDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_MED_AGENCY_GRP](
+	[MED_AGENCY_GRP_CD] [nvarchar](9) NOT NULL,
+	[MED_AGENCY_GRP_NM] [nvarchar](30) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_MED_AGENCY_GRP] PRIMARY KEY CLUSTERED ([MED_AGENCY_GRP_CD] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,13 @@
+-- MTM_OUT_HSP_CNL: columns, types, lengths and key from 004_VELRAVEL MTM_OUT_HSP_CNLDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_OUT_HSP_CNL](
+	[OUT_HSP_CNL_CD] [nvarchar](2) NOT NULL,
+	[OUT_HSP_CNL_NM] [nvarchar](20) NULL,
+	[OUT_HSP_CNL_RNM] [nvarchar](6) NULL,
+	[FIXED_CD] [nvarchar](1) NULL,
+	[FIXED_CD3] [nvarchar](1) NULL,
+	[DSPORDER] [int] NULL,
+	[NONDSP_FLG] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_OUT_HSP_CNL] PRIMARY KEY CLUSTERED ([OUT_HSP_CNL_CD] ASC)
+) ON [PRIMARY]

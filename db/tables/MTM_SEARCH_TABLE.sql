@@ -1,0 +1,6 @@
+-- MTM_SEARCH_TABLE: search tables; the columns 004_VELRAVEL MTM_EXTRACT_ITM reads (SELECT TABLE_CD, TABLE_NM). The search screens' issue adds theirs.
+CREATE TABLE [dbo].[MTM_SEARCH_TABLE](
+	[TABLE_CD] [int] NOT NULL,
+	[TABLE_NM] [nvarchar](50) NULL,
+	CONSTRAINT [PK_MTM_SEARCH_TABLE] PRIMARY KEY CLUSTERED ([TABLE_CD] ASC)
+) ON [PRIMARY]

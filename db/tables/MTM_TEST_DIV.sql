@@ -1,0 +1,11 @@
+-- MTM_TEST_DIV: columns, types, lengths and key from 004_VELRAVEL MTM_TEST_DIVDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_TEST_DIV](
+	[TEST_DIV_CD] [nvarchar](2) NOT NULL,
+	[TEST_DIV_NM] [nvarchar](20) NULL,
+	[TEST_DIV_RNM] [nvarchar](6) NULL,
+	[FIXED_CD] [nvarchar](1) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_TEST_DIV] PRIMARY KEY CLUSTERED ([TEST_DIV_CD] ASC)
+) ON [PRIMARY]

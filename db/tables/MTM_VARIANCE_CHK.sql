@@ -1,0 +1,9 @@
+-- MTM_VARIANCE_CHK: columns, types, lengths and key from 004_VELRAVEL MTM_VARIANCE_CHKDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_VARIANCE_CHK](
+	[VARIANCE_CHK_CD] [nvarchar](2) NOT NULL,
+	[VARIANCE_CHK_NM] [nvarchar](10) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_VARIANCE_CHK] PRIMARY KEY CLUSTERED ([VARIANCE_CHK_CD] ASC)
+) ON [PRIMARY]

@@ -1,0 +1,9 @@
+-- MTM_VARIANCE_REASON: columns, types, lengths and key from 004_VELRAVEL MTM_VARIANCE_REASONDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_VARIANCE_REASON](
+	[REASON_CD] [nvarchar](5) NOT NULL,
+	[REASON_NM] [nvarchar](50) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_VARIANCE_REASON] PRIMARY KEY CLUSTERED ([REASON_CD] ASC)
+) ON [PRIMARY]

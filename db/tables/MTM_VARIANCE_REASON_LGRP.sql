@@ -1,0 +1,9 @@
+-- MTM_VARIANCE_REASON_LGRP: columns, types, lengths and key from 004_VELRAVEL MTM_VARIANCE_REASON_LGRPDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_VARIANCE_REASON_LGRP](
+	[L_GRP_CD] [nvarchar](1) NOT NULL,
+	[L_GRP_NM] [nvarchar](20) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_VARIANCE_REASON_LGRP] PRIMARY KEY CLUSTERED ([L_GRP_CD] ASC)
+) ON [PRIMARY]

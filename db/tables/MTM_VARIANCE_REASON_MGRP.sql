@@ -1,0 +1,9 @@
+-- MTM_VARIANCE_REASON_MGRP: columns, types, lengths and key from 004_VELRAVEL MTM_VARIANCE_REASON_MGRPDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_VARIANCE_REASON_MGRP](
+	[M_GRP_CD] [nvarchar](3) NOT NULL,
+	[M_GRP_NM] [nvarchar](40) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_VARIANCE_REASON_MGRP] PRIMARY KEY CLUSTERED ([M_GRP_CD] ASC)
+) ON [PRIMARY]

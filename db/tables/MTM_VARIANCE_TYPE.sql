@@ -1,0 +1,9 @@
+-- MTM_VARIANCE_TYPE: columns, types, lengths and key from 004_VELRAVEL MTM_VARIANCE_TYPEDataSet (typed DataSet), the table VELRAVEL's migration writes.
+CREATE TABLE [dbo].[MTM_VARIANCE_TYPE](
+	[VARIANCE_TYPE_CD] [nvarchar](10) NOT NULL,
+	[VARIANCE_TYPE_NM] [nvarchar](100) NULL,
+	[DSPORDER] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL,
+	CONSTRAINT [PK_MTM_VARIANCE_TYPE] PRIMARY KEY CLUSTERED ([VARIANCE_TYPE_CD] ASC)
+) ON [PRIMARY]

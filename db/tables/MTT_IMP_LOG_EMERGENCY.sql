@@ -1,0 +1,26 @@
+-- MTT_IMP_LOG_EMERGENCY: from the SQL text of 016_RALMEVO (RALMEVO010F010.4.vb, RALMEVO010F010.vb, RALMEVO010RXXX.aspx.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+CREATE TABLE [dbo].[MTT_IMP_LOG_EMERGENCY](
+	[REG_DT] [datetime] NULL,
+	[SERIAL_NO] [int] NULL,
+	[ERR_FLG] [int] NULL,
+	[DATA_TYPE] [nvarchar](255) NULL,
+	[PATIENT_NO] [nvarchar](255) NULL,
+	[DEPT_CD] [nvarchar](255) NULL,
+	[HSP_DT] [nvarchar](255) NULL,
+	[ENTERING_DT] [datetime] NULL,
+	[ENTERING_TIME] [nvarchar](255) NULL,
+	[LEAVING_DT] [datetime] NULL,
+	[LEAVING_TIME] [nvarchar](255) NULL,
+	[IN_METHOD_CD] [nvarchar](255) NULL,
+	[OUT_METHOD_CD] [nvarchar](255) NULL,
+	[SEVERE_CD] [nvarchar](255) NULL,
+	[SPARE01] [nvarchar](255) NULL,
+	[SPARE02] [nvarchar](255) NULL,
+	[SPARE03] [nvarchar](255) NULL,
+	[SPARE04] [nvarchar](255) NULL,
+	[MODULE_CD] [nvarchar](10) NULL,
+	[ERR_CD] [nvarchar](5) NULL,
+	[MESSAGE] [nvarchar](255) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate())
+) ON [PRIMARY]

@@ -1,0 +1,27 @@
+-- MTW_DISEASE_SEARCH: from the SQL text of 018_BRIVIVEL (BRIVIVEL110R010.vb, sqlBRIVIVEL110R010.vb): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+CREATE TABLE [dbo].[MTW_DISEASE_SEARCH](
+	[HOST_NM] [nvarchar](64) NULL,
+	[SERIAL_NO] [int] NULL,
+	[MNG_DIV] [nvarchar](1) NULL,
+	[MNG_NO] [int] NULL,
+	[ICD10_CD] [nvarchar](6) NULL,
+	[DISEASE_NM] [nvarchar](60) NULL,
+	[DISEASE_KNM] [nvarchar](100) NULL,
+	[RECEIPT_CD] [nvarchar](33) NULL,
+	[PLURAL_ICD_CANDIDATE] [nvarchar](150) NULL,
+	[L_GRP_CD] [nvarchar](2) NULL,
+	[M_GRP_CD] [nvarchar](2) NULL,
+	[S_GRP_CD] [nvarchar](3) NULL,
+	[ICD10_ACCURACY] [nvarchar](3) NULL,
+	[DISEASE_EXCHANGE_CD] [nvarchar](4) NULL,
+	[HSP_DISEASE_CD] [nvarchar](10) NULL,
+	[ABBREVIATION] [nvarchar](20) NULL,
+	[DSP_GRP1_FLG] [int] NULL,
+	[DSP_GRP2_FLG] [int] NULL,
+	[DSP_GRP3_FLG] [int] NULL,
+	[DSP_GRP4_FLG] [int] NULL,
+	[DSP_GRP5_FLG] [int] NULL,
+	[NONDSP_FLG] [int] NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate())
+) ON [PRIMARY]

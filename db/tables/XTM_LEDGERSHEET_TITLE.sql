@@ -1,0 +1,9 @@
+-- XTM_LEDGERSHEET_TITLE: as 006_ZALROREN sqlVer4_15_0_0 creates it (the newest version script that does), with the defaults it adds.
+CREATE TABLE [dbo].[XTM_LEDGERSHEET_TITLE](
+	[SCREEN_CD] [nvarchar](10) NOT NULL,
+	[TITLESERIAL_NO] [int] NOT NULL,
+	[TITLE] [nvarchar](100) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL DEFAULT ('ZZZZ'),
+	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate()),
+	CONSTRAINT [PK_XTM_LEDGERSHEET_TITLE] PRIMARY KEY CLUSTERED ([SCREEN_CD] ASC, [TITLESERIAL_NO] ASC)
+) ON [PRIMARY]
