@@ -1,4 +1,4 @@
--- LTT_IMP_LOG_BASIC: from the SQL text of 016_RALMEVO (RALMEVO.Base.RALMEVO030F010.sqlRALMEVO030F010.vb, RALMEVO030R020.vb, clsRALMEVO_BT4LKJ.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- LTT_IMP_LOG_BASIC: from the SQL text of 016_RALMEVO (RALMEVO.Base.RALMEVO030F010.sqlRALMEVO030F010.vb, RALMEVO030R020.vb, clsRALMEVO_BT4LKJ.vb ...): INSERT column lists, SELECT/WHERE columns, imported fields nvarchar(255) as in the LTT_IMP_LOG_* tables 006_ZALROREN creates; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[LTT_IMP_LOG_BASIC](
 	[REG_DT] [datetime] NULL,
 	[SERIAL_NO] [int] NULL,
@@ -9,11 +9,11 @@ CREATE TABLE [dbo].[LTT_IMP_LOG_BASIC](
 	[PATIENT_NM] [nvarchar](255) NULL,
 	[PATIENT_KNM] [nvarchar](255) NULL,
 	[GENDER_CD] [nvarchar](255) NULL,
-	[BIRTH_DT] [datetime] NULL,
-	[FIRSTHSPVST_DT] [datetime] NULL,
-	[LASTHSPVST_DT] [datetime] NULL,
+	[BIRTH_DT] [nvarchar](255) NULL,
+	[FIRSTHSPVST_DT] [nvarchar](255) NULL,
+	[LASTHSPVST_DT] [nvarchar](255) NULL,
 	[LASTDEPT_CD] [nvarchar](255) NULL,
-	[LASTLEFTHSP_DT] [datetime] NULL,
+	[LASTLEFTHSP_DT] [nvarchar](255) NULL,
 	[REMARKS] [nvarchar](255) NULL,
 	[OUT_HSP_DEATH_DT] [nvarchar](255) NULL,
 	[OUT_HSP_DEATH_LCT] [nvarchar](255) NULL,
@@ -26,7 +26,7 @@ CREATE TABLE [dbo].[LTT_IMP_LOG_BASIC](
 	[CONTACT_ADDRESS] [nvarchar](255) NULL,
 	[CONTACT_TELNUMBER] [nvarchar](255) NULL,
 	[CONTACT_RELATION] [nvarchar](255) NULL,
-	[SECOND_LASTHSPVST_DT] [datetime] NULL,
+	[SECOND_LASTHSPVST_DT] [nvarchar](255) NULL,
 	[SPARE01] [nvarchar](255) NULL,
 	[SPARE02] [nvarchar](255) NULL,
 	[SPARE03] [nvarchar](255) NULL,

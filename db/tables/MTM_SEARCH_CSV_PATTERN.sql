@@ -1,4 +1,4 @@
--- MTM_SEARCH_CSV_PATTERN: from the SQL text of 011_MSR (MSR000F030.vb, MSR200F010.vb, clsMSRCsvOut.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key SCREEN_CD, UNIT_CD, PTN_NO.
+-- MTM_SEARCH_CSV_PATTERN: from the SQL text of 011_MSR (MSR000F030.vb, MSR200F010.vb, clsMSRCsvOut.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key SCREEN_CD, UNIT_CD, PTN_NO (011_MSR MSR200F010 retries PTN_NO on error 2627).
 CREATE TABLE [dbo].[MTM_SEARCH_CSV_PATTERN](
 	[SCREEN_CD] [nvarchar](10) NOT NULL,
 	[UNIT_CD] [nvarchar](1) NOT NULL,

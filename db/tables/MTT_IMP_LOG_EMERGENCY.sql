@@ -1,4 +1,4 @@
--- MTT_IMP_LOG_EMERGENCY: from the SQL text of 016_RALMEVO (RALMEVO010F010.4.vb, RALMEVO010F010.vb, RALMEVO010RXXX.aspx.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTT_IMP_LOG_EMERGENCY: from the SQL text of 016_RALMEVO (RALMEVO010F010.4.vb, RALMEVO010F010.vb, RALMEVO010RXXX.aspx.vb ...): INSERT column lists, SELECT/WHERE columns, imported fields nvarchar(255) as in the LTT_IMP_LOG_* tables 006_ZALROREN creates; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTT_IMP_LOG_EMERGENCY](
 	[REG_DT] [datetime] NULL,
 	[SERIAL_NO] [int] NULL,
@@ -7,9 +7,9 @@ CREATE TABLE [dbo].[MTT_IMP_LOG_EMERGENCY](
 	[PATIENT_NO] [nvarchar](255) NULL,
 	[DEPT_CD] [nvarchar](255) NULL,
 	[HSP_DT] [nvarchar](255) NULL,
-	[ENTERING_DT] [datetime] NULL,
+	[ENTERING_DT] [nvarchar](255) NULL,
 	[ENTERING_TIME] [nvarchar](255) NULL,
-	[LEAVING_DT] [datetime] NULL,
+	[LEAVING_DT] [nvarchar](255) NULL,
 	[LEAVING_TIME] [nvarchar](255) NULL,
 	[IN_METHOD_CD] [nvarchar](255) NULL,
 	[OUT_METHOD_CD] [nvarchar](255) NULL,

@@ -7,7 +7,7 @@ CREATE TABLE [dbo].[MTT_SEARCH_CND](
 	[USER_CD] [nvarchar](8) NULL,
 	[SEARCH_NO] [int] NULL,
 	[SQL_SNT] [nvarchar](max) NULL,
-	[TABLE_CD] [int] NULL,
+	[TABLE_CD] [nvarchar](2) NULL,
 	[SERIAL_NO] [int] NULL,
 	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
 	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate())

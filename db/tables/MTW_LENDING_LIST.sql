@@ -18,7 +18,7 @@ CREATE TABLE [dbo].[MTW_LENDING_LIST](
 	[ISSUE_DT] [datetime] NULL,
 	[EXPECTBACK_DT] [datetime] NULL,
 	[URGEDBACK_DT] [datetime] NULL,
-	[BACK_DT] [nvarchar](255) NULL,
+	[BACK_DT] [datetime] NULL,
 	[BORROWER_DIV] [nvarchar](3) NULL,
 	[BORROWER_CD] [nvarchar](8) NULL,
 	[BORROWER_NM] [nvarchar](30) NULL,

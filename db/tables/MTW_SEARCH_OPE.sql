@@ -4,7 +4,7 @@ CREATE TABLE [dbo].[MTW_SEARCH_OPE](
 	[DSPORDER] [int] NULL,
 	[PATIENT_NO] [nvarchar](10) NULL,
 	[HSP_HISTORY_NO] [int] NULL,
-	[CH_NO] [nvarchar](255) NULL,
+	[CH_NO] [int] NULL,
 	[OPE_SERIAL_NO] [int] NULL,
 	[PATIENT_NM] [nvarchar](20) NULL,
 	[OPE_DIV] [nvarchar](2) NULL,

@@ -4,7 +4,7 @@ CREATE TABLE [dbo].[MTW_SEARCH_TEST](
 	[DSPORDER] [int] NULL,
 	[PATIENT_NO] [nvarchar](10) NULL,
 	[HSP_HISTORY_NO] [int] NULL,
-	[CH_NO] [nvarchar](255) NULL,
+	[CH_NO] [int] NULL,
 	[TEST_SERIAL_NO] [int] NULL,
 	[PATIENT_NM] [nvarchar](20) NULL,
 	[TEST_DIV] [nvarchar](2) NULL,

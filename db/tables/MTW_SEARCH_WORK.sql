@@ -1,4 +1,4 @@
--- MTW_SEARCH_WORK: from the SQL text of 005_MRP 011_MSR (MRP030E010.vb, MRP040E010.vb, MRP040E020.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key HOST_NM, PATIENT_NO, HSP_HISTORY_NO, CH_NO, SERIAL_NO.
+-- MTW_SEARCH_WORK: from the SQL text of 005_MRP 011_MSR (MRP030E010.vb, MRP040E010.vb, MRP040E020.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key HOST_NM, PATIENT_NO, HSP_HISTORY_NO, CH_NO, SERIAL_NO (005_MRP clsMakeWork skips duplicate rows on error 2627).
 CREATE TABLE [dbo].[MTW_SEARCH_WORK](
 	[HOST_NM] [nvarchar](64) NOT NULL,
 	[PATIENT_NO] [nvarchar](10) NOT NULL,

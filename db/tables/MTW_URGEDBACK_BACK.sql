@@ -2,7 +2,7 @@
 CREATE TABLE [dbo].[MTW_URGEDBACK_BACK](
 	[HOST_NM] [nvarchar](64) NULL,
 	[PRT_ID] [nvarchar](10) NULL,
-	[SORTKEY1] [nvarchar](255) NULL,
+	[SORTKEY1] [int] NULL,
 	[GROUP1_CD] [nvarchar](20) NULL,
 	[GROUP2_DSPORDER] [int] NULL,
 	[GROUP2_CD] [nvarchar](20) NULL,
@@ -34,7 +34,7 @@ CREATE TABLE [dbo].[MTW_URGEDBACK_BACK](
 	[ISSUE_DT] [datetime] NULL,
 	[EXPECTBACK_DT] [datetime] NULL,
 	[URGEDBACK_DT] [datetime] NULL,
-	[BACK_DT] [nvarchar](255) NULL,
+	[BACK_DT] [datetime] NULL,
 	[BORROWERDIV_RNM] [nvarchar](100) NULL,
 	[BORROWER_NM] [nvarchar](30) NULL,
 	[TAKER_DIV_RNM] [nvarchar](100) NULL,

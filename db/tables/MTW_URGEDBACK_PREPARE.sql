@@ -2,7 +2,7 @@
 CREATE TABLE [dbo].[MTW_URGEDBACK_PREPARE](
 	[HOST_NM] [nvarchar](64) NULL,
 	[PRT_ID] [nvarchar](10) NULL,
-	[SORTKEY1] [nvarchar](255) NULL,
+	[SORTKEY1] [int] NULL,
 	[PATIENT_NO] [nvarchar](10) NULL,
 	[HSP_HISTORY_NO] [int] NULL,
 	[CH_NO] [int] NULL,

@@ -2,7 +2,7 @@
 CREATE TABLE [dbo].[MTW_URGEDBACK_RTN_CH](
 	[HOST_NM] [nvarchar](64) NULL,
 	[PRT_ID] [nvarchar](10) NULL,
-	[SORTKEY1] [nvarchar](255) NULL,
+	[SORTKEY1] [int] NULL,
 	[GROUP1_DSPORDER] [int] NULL,
 	[GROUP1_CD] [nvarchar](20) NULL,
 	[GROUP2_DSPORDER] [int] NULL,
@@ -23,7 +23,7 @@ CREATE TABLE [dbo].[MTW_URGEDBACK_RTN_CH](
 	[HSP_DOCTOR_NM] [nvarchar](100) NULL,
 	[HSP_HSP_CNL_RNM] [nvarchar](100) NULL,
 	[CH_HSP_CNL_RNM] [nvarchar](100) NULL,
-	[HSP_DT] [nvarchar](255) NULL,
+	[HSP_DT] [datetime] NULL,
 	[OUT_HSP_DT] [datetime] NULL,
 	[OUT_HSP_CNL_NM] [nvarchar](20) NULL,
 	[OUT_HSP_OUTCOME_NM] [nvarchar](20) NULL,

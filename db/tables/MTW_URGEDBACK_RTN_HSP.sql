@@ -2,7 +2,7 @@
 CREATE TABLE [dbo].[MTW_URGEDBACK_RTN_HSP](
 	[HOST_NM] [nvarchar](64) NULL,
 	[PRT_ID] [nvarchar](10) NULL,
-	[SORTKEY1] [nvarchar](255) NULL,
+	[SORTKEY1] [int] NULL,
 	[GROUP1_DSPORDER] [int] NULL,
 	[GROUP1_CD] [nvarchar](20) NULL,
 	[GROUP2_DSPORDER] [int] NULL,
@@ -26,7 +26,7 @@ CREATE TABLE [dbo].[MTW_URGEDBACK_RTN_HSP](
 	[READMISSION_FLG] [int] NULL,
 	[HSP_AIM_RNM] [nvarchar](6) NULL,
 	[HSP_FORM_RNM] [nvarchar](6) NULL,
-	[HSP_DT] [nvarchar](255) NULL,
+	[HSP_DT] [datetime] NULL,
 	[HSP_AGE] [int] NULL,
 	[HSP_MONTH_AGE] [int] NULL,
 	[HSP_DAY_AGE] [int] NULL,

@@ -2,10 +2,10 @@
 CREATE TABLE [dbo].[XTW_ENV_WORK](
 	[HOST_NM] [nvarchar](64) NULL,
 	[PRT_ID] [nvarchar](10) NULL,
-	[SORTKEY1] [nvarchar](255) NULL,
-	[GRP_CD] [nvarchar](12) NULL,
+	[SORTKEY1] [int] NULL,
+	[GRP_CD] [int] NULL,
 	[GRP_NM] [nvarchar](12) NULL,
-	[PRD_NO] [nvarchar](255) NULL,
+	[PRD_NO] [int] NULL,
 	[PRD_NM] [nvarchar](30) NULL,
 	[GRP2_NM] [nvarchar](20) NULL,
 	[OPERATING_SET_CD] [nvarchar](5) NULL,
