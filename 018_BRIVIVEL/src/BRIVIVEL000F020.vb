@@ -281,7 +281,7 @@ Public Class BRIVIVEL000F020
             ' lbl012, lbl015 and lbl024 keep their last text.
             If Not _DataSource Is Nothing AndAlso _DataSource.Rows.Count > 0 Then
                 '院略称を設定する
-                strRyakugou = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.HOSP_R_NM)
+                strRyakugou = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00130)
                 ' The mode is chosen by comparing text with "0". This works because numeric
                 ' columns turn into "0" through ToString.
                 If CType(_DataSource.Rows(0).Item("HSP_HISTORY_NO").ToString, String) = C_NONE Then
@@ -324,12 +324,12 @@ Public Class BRIVIVEL000F020
                     lbl021BRIVIVEL000F020.Text = Nothing
                 Else
                     '生年月日の表示設定
-                    Dim strNenGouKbn As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.SHOW_NENGOU)
+                    Dim strNenGouKbn As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00030)
                     ' CStr of an enum gives its numeric value, so the setting must hold that
                     ' number as text. In this mode the birth date shows as era abbreviation,
                     ' two-digit era year and month/day. For example, era year 5 becomes "05".
                     ' JapaneseCalendar throws for dates before its supported range.
-                    If strNenGouKbn = CStr(TELREMEX.datEnv.Enum_NENGOU_KBN.CAR_T) Then
+                    If strNenGouKbn = CStr(TELREMEX.clsConst.Enum_BirthDtInput.Jp) Then
                         Dim CaT As New System.Globalization.JapaneseCalendar
                         Dim cmZCal As New clsCalender
                         lbl021BRIVIVEL000F020.Text = cmZCal.getGengoHalf(CDate(_DataSource.Rows(0).Item("BIRTH_DT"))) & CaT.GetYear(CDate(_DataSource.Rows(0).Item("BIRTH_DT"))).ToString("00") & "/" & CDate(_DataSource.Rows(0).Item("BIRTH_DT")).ToString("MM/dd")

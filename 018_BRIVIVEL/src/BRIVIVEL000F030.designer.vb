@@ -244,7 +244,7 @@ Partial Class BRIVIVEL000F030
         'cmb043BRIVIVEL000F030
         '
         Me.cmb043BRIVIVEL000F030.ColWidths = New String() {"2", "16"}
-        Me.cmb043BRIVIVEL000F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.M_Dept_Dsp
+        Me.cmb043BRIVIVEL000F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_DEPT
         Me.cmb043BRIVIVEL000F030.DisplayMember = "DEPT_CD"
         Me.cmb043BRIVIVEL000F030.DisplayMemberEx = "DEPT_NM"
         Me.cmb043BRIVIVEL000F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -472,7 +472,7 @@ Partial Class BRIVIVEL000F030
         'dte026BRIVIVEL000F030
         '
         Me.dte026BRIVIVEL000F030.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.dte026BRIVIVEL000F030.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.TypeWareki
+        Me.dte026BRIVIVEL000F030.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Jpn_Style
         Me.dte026BRIVIVEL000F030.DateValue = New Date(CType(0, Long))
         Me.dte026BRIVIVEL000F030.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte026BRIVIVEL000F030.ImeMode = System.Windows.Forms.ImeMode.Disable

@@ -814,7 +814,7 @@ Public Class BRIVIVEL000F030
             Select Case de.Key.ToString()
                 Case GetType(BRIVIVEL260F010).Name
                     '戻り情報の設定
-                    If ret = Enum_FormReturn.IRET_OK Then
+                    If ret = Enum_FormReturn.OK Then
                         objCom.setComboValue(cmb043BRIVIVEL000F030, de.Value)
                     End If
             End Select
@@ -876,7 +876,7 @@ Public Class BRIVIVEL000F030
 
             exeFlg = True
             ' Defaults to success. Only eNotRun below turns it into IRET_NG.
-            _retFlg = CType(Enum_FormReturn.IRET_OK, String)
+            _retFlg = CType(Enum_FormReturn.OK, String)
 
             Select Case iMode
                 Case clsBRIVIVEL000F030.Enum_ExeFlg.eIns,
@@ -885,7 +885,7 @@ Public Class BRIVIVEL000F030
                 Case clsBRIVIVEL000F030.Enum_ExeFlg.eNotRun
                     exeFlg = False
                     strBirthDay = ""
-                    _retFlg = CType(Enum_FormReturn.IRET_NG, String)
+                    _retFlg = CType(Enum_FormReturn.CANSEL, String)
             End Select
 
             ' The return object is created once and reused, so each call overwrites the previous
@@ -1805,9 +1805,9 @@ RTN_END:
 
                 ' 生年月日（西暦か和暦か）
                 If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030) = 0 Then
-                    dte026BRIVIVEL000F030.DateStyle = BT_Date.Enum_DateStyle.TypeSeireki
+                    dte026BRIVIVEL000F030.DateStyle = BT_Date.Enum_DateStyle.Wst_Style
                 Else
-                    dte026BRIVIVEL000F030.DateStyle = BT_Date.Enum_DateStyle.TypeWareki
+                    dte026BRIVIVEL000F030.DateStyle = BT_Date.Enum_DateStyle.Jpn_Style
                 End If
 
                 clsXTM_STAFF1 = New clsXTM_STAFF()

@@ -87,7 +87,7 @@ Partial Class BRIVIVEL010F010
         '
         'dte013BRIVIVEL010F010
         '
-        Me.dte013BRIVIVEL010F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.styWarekiYYYYMMDDBlank
+        Me.dte013BRIVIVEL010F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Jpn_Style
         Me.dte013BRIVIVEL010F010.DateValue = New Date(CType(0, Long))
         Me.dte013BRIVIVEL010F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte013BRIVIVEL010F010.ImeMode = System.Windows.Forms.ImeMode.Disable
@@ -358,7 +358,7 @@ Partial Class BRIVIVEL010F010
         Me.msk002BRIVIVEL010F010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk002BRIVIVEL010F010.Location = New System.Drawing.Point(128, 78)
         Me.msk002BRIVIVEL010F010.Mask = "CCCCCCCCCC"
-        Me.msk002BRIVIVEL010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ModeAlphaNum
+        Me.msk002BRIVIVEL010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk002BRIVIVEL010F010.Name = "msk002BRIVIVEL010F010"
         Me.msk002BRIVIVEL010F010.Size = New System.Drawing.Size(87, 22)
         Me.msk002BRIVIVEL010F010.TabIndex = 2

@@ -137,8 +137,8 @@ Public Class BRIVIVEL010F010
             cmb010BRIVIVEL010F010.setDropDownWidth()
 
             ''リンクボタンの初期設定
-            lik005BRIVIVEL010F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.StartWith
-            lik008BRIVIVEL010F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.StartWith
+            lik005BRIVIVEL010F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
+            lik008BRIVIVEL010F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
 
 
             ''データグリッドオートジェネレイト
@@ -150,27 +150,27 @@ Public Class BRIVIVEL010F010
             ' designer text.
             Select Case True
                 Case _Prd = Enum_BRIVIVEL010F010_Prd.prdM
-                    chk001BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_M)
-                    c02015BRIVIVEL010F010.HeaderText = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_M)
-                    c02015BRIVIVEL010F010.ToolTipText = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_M)
-                    chk018BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_M) & "を表示する"
+                    chk001BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
+                    c02015BRIVIVEL010F010.HeaderText = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
+                    c02015BRIVIVEL010F010.ToolTipText = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
+                    chk018BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001) & "を表示する"
                 Case _Prd = Enum_BRIVIVEL010F010_Prd.prdL
-                    chk001BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_L)
-                    c02015BRIVIVEL010F010.HeaderText = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_L)
-                    c02015BRIVIVEL010F010.ToolTipText = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_L)
-                    chk018BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO_L) & "を表示する"
+                    chk001BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
+                    c02015BRIVIVEL010F010.HeaderText = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
+                    c02015BRIVIVEL010F010.ToolTipText = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
+                    chk018BRIVIVEL010F010.Text = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001) & "を表示する"
                 Case Else
 
             End Select
 
 
-            ENV_BIRTH_DIV = ctlEnvData.getEnv(datEnv.Enum_ENV.BIRTH_DIV)
+            ENV_BIRTH_DIV = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030)
 
             ' A value of 0 selects Gregorian date input; every other value selects the era style.
             If ENV_BIRTH_DIV = 0 Then
-                dte013BRIVIVEL010F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.styYYYYMMDDBlank
+                dte013BRIVIVEL010F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
             Else
-                dte013BRIVIVEL010F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.styWarekiYYYYMMDDBlank
+                dte013BRIVIVEL010F010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Jpn_Style
             End If
 
         Catch ex As Exception
@@ -256,7 +256,7 @@ Public Class BRIVIVEL010F010
                 ''フォームを閉じられるように設定
                 setCloseFlg()
                 ''他のフォームに戻る
-                If fret = frmBase.Enum_FormReturn.Cancel Then
+                If fret = frmBase.Enum_FormReturn.CANSEL Then
                     OwnerForm.backForm(False)
                 Else
                     OwnerForm.backForm(False, fret, _PatientOneRec)
@@ -675,26 +675,26 @@ Public Class BRIVIVEL010F010
 
                 ''氏名の一致条件
                 Select Case lik005BRIVIVEL010F010.MatchingCriteria
-                    Case BT_Like.Enum_MatchingCriteria.ContainString  ''部分一致
+                    Case BT_Like.Enum_MatchingCriteria.BroadMatch  ''部分一致
                         Bgrcrt = WILDCARDCHAR
                         Egrcrt = WILDCARDCHAR
-                    Case BT_Like.Enum_MatchingCriteria.StartWith  ''前方一致
+                    Case BT_Like.Enum_MatchingCriteria.PrefixMatch  ''前方一致
                         Egrcrt = WILDCARDCHAR
-                    Case BT_Like.Enum_MatchingCriteria.EndWith  ''後方一致
+                    Case BT_Like.Enum_MatchingCriteria.BackwardMatch  ''後方一致
                         Bgrcrt = WILDCARDCHAR
-                    Case BT_Like.Enum_MatchingCriteria.Ideal  ''完全一致
+                    Case BT_Like.Enum_MatchingCriteria.ExactMatch  ''完全一致
                         ''何もしない
                 End Select
                 ''カナの一致条件
                 Select Case lik008BRIVIVEL010F010.MatchingCriteria
-                    Case BT_Like.Enum_MatchingCriteria.ContainString  ''部分一致
+                    Case BT_Like.Enum_MatchingCriteria.BroadMatch  ''部分一致
                         Gmichi = WILDCARDCHAR
                         Gright = WILDCARDCHAR
-                    Case BT_Like.Enum_MatchingCriteria.StartWith  ''前方一致
+                    Case BT_Like.Enum_MatchingCriteria.PrefixMatch  ''前方一致
                         Gright = WILDCARDCHAR
-                    Case BT_Like.Enum_MatchingCriteria.EndWith  ''後方一致
+                    Case BT_Like.Enum_MatchingCriteria.BackwardMatch  ''後方一致
                         Gmichi = WILDCARDCHAR
-                    Case BT_Like.Enum_MatchingCriteria.Ideal  ''完全一致
+                    Case BT_Like.Enum_MatchingCriteria.ExactMatch  ''完全一致
                         ''何もしない
                 End Select
 
@@ -703,31 +703,31 @@ Public Class BRIVIVEL010F010
                                    String.IsNullOrEmpty(msk002BRIVIVEL010F010.Text))
                 ' The SQL tests every _CHK parameter only with IS NULL, never by its value. The
                 ' third argument is True exactly when the box is unchecked.
-                .setValDa("@BYOREKI_NO_CHK", IIf(chk001BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.Enum_CheckBox_Flg_ON, ""), _
+                .setValDa("@BYOREKI_NO_CHK", IIf(chk001BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk001BRIVIVEL010F010.Checked = False)
 
                 ''氏名
                 .setValDa("@PATIENT_NM", Bgrcrt + txt004BRIVIVEL010F010.Text + Egrcrt, _
                                    String.IsNullOrEmpty(txt004BRIVIVEL010F010.Text))
-                .setValDa("@PATIENT_NM_CHK", IIf(chk003BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.Enum_CheckBox_Flg_ON, ""), _
+                .setValDa("@PATIENT_NM_CHK", IIf(chk003BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk003BRIVIVEL010F010.Checked = False)
 
                 ''カナ
                 .setValDa("@PATIENT_KNM", Gmichi + txt007BRIVIVEL010F010.Text + Gright, _
                                    String.IsNullOrEmpty(txt007BRIVIVEL010F010.Text))
-                .setValDa("@PATIENT_KNM_CHK", IIf(chk006BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.Enum_CheckBox_Flg_ON, ""), _
+                .setValDa("@PATIENT_KNM_CHK", IIf(chk006BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk006BRIVIVEL010F010.Checked = False)
 
                 ''性別
                 .setValDa("@GENDER_CD", cmb010BRIVIVEL010F010.Text, _
                                    String.IsNullOrEmpty(cmb010BRIVIVEL010F010.Text))
-                .setValDa("@GENDER_CD_CHK", IIf(chk009BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.Enum_CheckBox_Flg_ON, ""), _
+                .setValDa("@GENDER_CD_CHK", IIf(chk009BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk009BRIVIVEL010F010.Checked = False)
 
                 ''生年月日
                 .setValDa("@BIRTH_DT", dte013BRIVIVEL010F010.DateValue, _
                                    dte013BRIVIVEL010F010.DateValue.Equals(Date.MinValue))
-                .setValDa("@BIRTH_DT_CHK", IIf(chk012BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.Enum_CheckBox_Flg_ON, ""), _
+                .setValDa("@BIRTH_DT_CHK", IIf(chk012BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk012BRIVIVEL010F010.Checked = False)
 
             End With

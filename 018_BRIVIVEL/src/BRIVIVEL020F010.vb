@@ -136,7 +136,7 @@ Partial Public Class BRIVIVEL020F010
       setCloseFlg()
 
       If _fret = 0 Then
-        _OwnerForm.backForm(False, frmBase.Enum_FormReturn.Cancel, _deReturn)
+        _OwnerForm.backForm(False, frmBase.Enum_FormReturn.CANSEL, _deReturn)
       Else
         _OwnerForm.backForm(False, _fret, _deReturn)
       End If

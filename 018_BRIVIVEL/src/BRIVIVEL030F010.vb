@@ -23,7 +23,7 @@ Public Class BRIVIVEL030F010
     Private _DocMode As Boolean = False
     Private _DeptNm As String = Nothing
 
-    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.eCancel
+    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.CANSEL
     Private OwnerForm As TELREMEX.frmBase
     Private cliGridSort As clsGridSort
     Private cliGridStyle As clsGridStyle
@@ -245,7 +245,7 @@ Public Class BRIVIVEL030F010
             Try
                 setCloseFlg()
 
-                If fret = Enum_FormReturn.eCancel Then
+                If fret = Enum_FormReturn.CANSEL Then
                     OwnerForm.backForm(False)
                 Else
                     OwnerForm.backForm(False, fret, New DictionaryEntry(_CtlName1, _StaffCode))
@@ -420,13 +420,13 @@ Public Class BRIVIVEL030F010
             ' parameter is NULL, and the third argument here is True exactly when the checkbox is
             ' off. Appending "%" makes a prefix match: "山" becomes "山%".
             db.setValDa("@STAFF_NM", txt002BRIVIVEL030F010.Text & "%", String.IsNullOrEmpty(txt002BRIVIVEL030F010.Text))
-            db.setValDa("@STAFF_NM_CHK", IIf(chk001BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.Checked, ""), Not chk001BRIVIVEL030F010.Checked)
+            db.setValDa("@STAFF_NM_CHK", IIf(chk001BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, ""), Not chk001BRIVIVEL030F010.Checked)
             db.setValDa("@STAFF_KNM", txt004BRIVIVEL030F010.Text & "%", String.IsNullOrEmpty(txt004BRIVIVEL030F010.Text))
-            db.setValDa("@STAFF_KNM_CHK", IIf(chk003BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.Checked, ""), Not chk003BRIVIVEL030F010.Checked)
+            db.setValDa("@STAFF_KNM_CHK", IIf(chk003BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, ""), Not chk003BRIVIVEL030F010.Checked)
             db.setValDa("@STAFFDIV_CD", cmb006BRIVIVEL030F010.Text, String.IsNullOrEmpty(cmb006BRIVIVEL030F010.Text))
-            db.setValDa("@STAFFDIV_CD_CHK", IIf(chk005BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.Checked, ""), Not chk005BRIVIVEL030F010.Checked)
+            db.setValDa("@STAFFDIV_CD_CHK", IIf(chk005BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, ""), Not chk005BRIVIVEL030F010.Checked)
             db.setValDa("@STAFFOPK_CD", cmb009BRIVIVEL030F010.Text, String.IsNullOrEmpty(cmb009BRIVIVEL030F010.Text))
-            db.setValDa("@STAFFOPK_CD_CHK", IIf(chk008BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.Checked, ""), Not chk008BRIVIVEL030F010.Checked)
+            db.setValDa("@STAFFOPK_CD_CHK", IIf(chk008BRIVIVEL030F010.Checked, TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, ""), Not chk008BRIVIVEL030F010.Checked)
             ' The exclude-hidden button limits rows to NONDSP_FLG = 0. The include-hidden button
             ' sends an empty string with no third argument.
             db.setValDa("@NONDSP_FLG", IIf(rdo018BRIVIVEL030F010.Checked, CStr(0), ""))
@@ -509,7 +509,7 @@ Public Class BRIVIVEL030F010
 
             ' This is set only after both fields are written, so closing through any other path
             ' reports cancel.
-            fret = Enum_FormReturn.eOK
+            fret = Enum_FormReturn.OK
 
             ' フォーム終了
             EndProc()

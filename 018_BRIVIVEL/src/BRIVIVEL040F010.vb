@@ -149,7 +149,7 @@ Public Class BRIVIVEL040F010
                         If col.Name = .Item(dgv006BRIVIVEL040F010.Columns(CST_CLM_CLMCD).DataPropertyName).ToString Then
 
                             'レイアウトの表示順、チェックON/OFF情報はGridより取得
-                            .Item(dgv006BRIVIVEL040F010.Columns(CST_CLM_SELECT).DataPropertyName) = IIf(col.Visible, clsConst.Enum_CheckBox_Flg.ON_Flg, 0)
+                            .Item(dgv006BRIVIVEL040F010.Columns(CST_CLM_SELECT).DataPropertyName) = IIf(col.Visible, clsConst.Enum_CheckBox_Flg.CheckOn, 0)
                             .Item(dgv006BRIVIVEL040F010.Columns(CST_CLM_DSPORDER).DataPropertyName) = col.DisplayIndex
 
                             pChk = True
@@ -216,7 +216,7 @@ Public Class BRIVIVEL040F010
             ' The parent is told CANCEL on every close, including after confirm. Confirmed changes
             ' are already written straight into pValueDgv by exeUpdDgv.
             mFrm.setCloseFlg()
-            mFrm.backForm(False, TELREMEX.frmBase.Enum_FormReturn.CANCEL, New DictionaryEntry(Me.Name, ""))
+            mFrm.backForm(False, TELREMEX.frmBase.Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, ""))
 
             If dgv006BRIVIVEL040F010.DataSource IsNot Nothing Then
                 ' Disposes the copied table bound in the Shown event, not pValueInit or any parent
@@ -516,7 +516,7 @@ Public Class BRIVIVEL040F010
 
             ' Relies on DataSource being the DataTable from setGrid. The filter compares the check
             ' column with ON_Flg.
-            datr = CType(dgv006BRIVIVEL040F010.DataSource, DataTable).Select(dgv006BRIVIVEL040F010.Columns(CST_CLM_SELECT).DataPropertyName & "=" & clsConst.Enum_CheckBox_Flg.ON_Flg)
+            datr = CType(dgv006BRIVIVEL040F010.DataSource, DataTable).Select(dgv006BRIVIVEL040F010.Columns(CST_CLM_SELECT).DataPropertyName & "=" & clsConst.Enum_CheckBox_Flg.CheckOn)
 
             If datr.Length > 0 Then Return True
 
@@ -655,7 +655,7 @@ Public Class BRIVIVEL040F010
                 For Each col As DataGridViewColumn In pValueDgv.Columns
                     If dx.Cells(CST_CLM_CLMCD).Value = col.Name Then
                         'レイアウトの表示順、チェックON/OFF情報はGridより取得
-                        col.Visible = IIf(dx.Cells(CST_CLM_SELECT).Value = CStr(clsConst.Enum_CheckBox_Flg.ON_Flg), True, False)
+                        col.Visible = IIf(dx.Cells(CST_CLM_SELECT).Value = CStr(clsConst.Enum_CheckBox_Flg.CheckOn), True, False)
                         ' Parent columns that have no row in this list keep the leading display
                         ' positions, and the listed items follow them in list order. For example,
                         ' with hideCnt = 2, list row 0 gets DisplayIndex 2 and row 1 gets 3.
@@ -780,7 +780,7 @@ Public Class BRIVIVEL040F010
                 For Each dr As DataGridViewRow In .Rows
 
                     curRow = (CType(dr.DataBoundItem, DataRowView)).Row
-                    curRow.Item(.Columns(CST_CLM_SELECT).DataPropertyName) = IIf(pSelected, clsConst.Enum_CheckBox_Flg.ON_Flg, 0)
+                    curRow.Item(.Columns(CST_CLM_SELECT).DataPropertyName) = IIf(pSelected, clsConst.Enum_CheckBox_Flg.CheckOn, 0)
 
                 Next
 

@@ -267,20 +267,20 @@ Partial Public Class BRIVIVEL060F010
                 ' The owner gets the newly numbered title, for example 5 after getMaxTitleNo
                 ' returns 5.
                 Case BRIVIVEL060F010.Enum_Mode.eIns
-                    Me.pReturnFlg = frmBase.Enum_FormReturn.UPDATE
+                    Me.pReturnFlg = frmBase.Enum_FormReturn.OK
                     Me.pReturnTitleNo = pInsSerialNo
                 Case BRIVIVEL060F010.Enum_Mode.eUpd
-                    Me.pReturnFlg = frmBase.Enum_FormReturn.UPDATE
+                    Me.pReturnFlg = frmBase.Enum_FormReturn.OK
                     Me.pReturnTitleNo = Me.pValueTitleNo
                 Case BRIVIVEL060F010.Enum_Mode.eDel
-                    Me.pReturnFlg = frmBase.Enum_FormReturn.UPDATE
+                    Me.pReturnFlg = frmBase.Enum_FormReturn.OK
                     ' After a delete no title is left to select, so 0 is returned together with
                     ' UPDATE, and the owner reloads.
                     Me.pReturnTitleNo = 0
                 Case BRIVIVEL060F010.Enum_Mode.eCancel
                     ' Only closing without a save returns CANCEL. Add, update and delete all
                     ' return UPDATE.
-                    Me.pReturnFlg = frmBase.Enum_FormReturn.CANCEL
+                    Me.pReturnFlg = frmBase.Enum_FormReturn.CANSEL
                     Me.pReturnTitleNo = 0
             End Select
         Catch ex As Exception

@@ -34,11 +34,11 @@ Public Class BRIVIVEL070F010
         ' An empty or Nothing patient number opens the form in new mode; any other value opens the
         ' detail view.
         Me._patientno = pPatientNo
-        Me._prdmode = CInt(Enum_BRIVIVEL070F010_PrdMode.eTrtAcount)
+        Me._prdmode = CInt(Enum_BRIVIVEL000F030_PrdMode.prdL)
         If String.IsNullOrEmpty(pPatientNo) Then
-            Me._openmode = Enum_BRIVIVEL000F030_OpenMode.eNew
+            Me._openmode = Enum_BRIVIVEL000F030_OpenMode.NoPatientNo
         Else
-            Me._openmode = Enum_BRIVIVEL000F030_OpenMode.eDtl
+            Me._openmode = Enum_BRIVIVEL000F030_OpenMode.PatientNo
         End If
         ' The execution mode is stored as given, but setUpdScreen may later change it to eNew or
         ' eUpd.
@@ -52,13 +52,13 @@ Public Class BRIVIVEL070F010
         ' During design, or after a load error, the form skips all setup and leaves _frm unset.
         If Me.DesignMode OrElse Me._errloadflg Then Return
 
-        log(Enum_XCM_LOGLEVEL.eDetail, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面ロード START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面ロード START")
         Try
             ' 親FORM情報
             _frm = CType(Me.Owner, TELREMEX.frmBase)
 
             ' 排他制御情報設定
-            If Me._exemode = Enum_BRIVIVEL000F030_ExeMode.eUpd OrElse Me._exemode = Enum_BRIVIVEL000F030_ExeMode.eRef Then
+            If Me._exemode = Enum_BRIVIVEL000F030_ExeMode.Upd OrElse Me._exemode = Enum_BRIVIVEL000F030_ExeMode.Ref Then
                 ' 更新または参照の場合、ステータス開始処理
                 If Me._setstatus AndAlso Not String.IsNullOrEmpty(Me._patientno) AndAlso Not Me.setStartStatus(Me._patientno) Then
                     Me.setReturnValues(clsBRIVIVEL000F030.Enum_ExeFlg.eNotRun, Nothing)
@@ -89,7 +89,7 @@ Public Class BRIVIVEL070F010
             btn005BRIVIVEL000F030.Enabled = False               ' 患者削除
             btn006BRIVIVEL000F030.Text = CST_EXIT_TEXT                ' 終　了
             ' Reference mode locks every input, hides register and delete, and prefixes the title.
-            If Me._exemode = Enum_BRIVIVEL000F030_ExeMode.eRef Then
+            If Me._exemode = Enum_BRIVIVEL000F030_ExeMode.Ref Then
                 Me.Text = "【参照】" & Me.Text ' 【参照】
                 txt011BRIVIVEL000F030.CanInput = False
                 txt013BRIVIVEL000F030.CanInput = False
@@ -121,9 +121,9 @@ Public Class BRIVIVEL070F010
         If Me.DesignMode OrElse Me._errloadflg Then Return
 
         If String.IsNullOrEmpty(_patientno) Then
-            log(Enum_XCM_LOGLEVEL.eDetail, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面表示 START")
+            log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面表示 START")
         Else
-            log(Enum_XCM_LOGLEVEL.eDetail, System.Reflection.MethodBase.GetCurrentMethod().Name, "患者番号：" & _patientno & " 画面表示 START")
+            log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "患者番号：" & _patientno & " 画面表示 START")
         End If
         Try
             If String.IsNullOrEmpty(_patientno) Then
@@ -143,7 +143,7 @@ Public Class BRIVIVEL070F010
                 ' DB情報で画面内容を更新する（既存）
                 setUpdScreen()
 
-                If _exemode <> Enum_BRIVIVEL000F030_ExeMode.eRef Then
+                If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
                     txt011BRIVIVEL000F030.Select()
                 Else
                     txt047BRIVIVEL000F030.Select()
@@ -167,7 +167,7 @@ Public Class BRIVIVEL070F010
 
     Private Sub BRIVIVEL070F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        log(Enum_XCM_LOGLEVEL.eDetail, System.Reflection.MethodBase.GetCurrentMethod().Name, "フォームクロージング START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "フォームクロージング START")
         Dim deRet = New DictionaryEntry
         Try
 
@@ -198,7 +198,7 @@ Public Class BRIVIVEL070F010
 
                 ' backForm gets True only when the return flag matches eUpd; every other flag is
                 ' reported as False.
-                If CInt(_retFlg) = CStr(Enum_XCM_STSPARM.eUpd) Then
+                If CInt(_retFlg) = CStr(Enum_FormReturn.OK) Then
                     _frm.backForm(True, _retFlg, deRet)
                 Else
                     _frm.backForm(False, _retFlg, deRet)
@@ -217,7 +217,7 @@ Public Class BRIVIVEL070F010
     End Sub
 
     Public Overrides Sub rcvData(ret As TELREMEX.frmBase.Enum_FormReturn, de As System.Collections.DictionaryEntry)
-        log(Enum_XCM_LOGLEVEL.eDebug, System.Reflection.MethodBase.GetCurrentMethod().Name, "戻り処理 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "戻り処理 START")
         Try
 
 
@@ -231,7 +231,7 @@ Public Class BRIVIVEL070F010
                         frmBRIVIVEL170F010.Dispose()
                     End If
                     frmBRIVIVEL170F010 = Nothing                  ' 身分その他情報登録画面
-                    If ret = Enum_FormReturn.eOk Then
+                    If ret = Enum_FormReturn.OK Then
                         ' ステータス変更（新規->更新）
                         If _setstatus AndAlso Not Me.updStartStatus(CType(de.Value, datQUAVOTEC_BASICINFO_OneRec).PATIENT_NO) Then
                             ' 身分その他情報登録画面
@@ -253,13 +253,13 @@ Public Class BRIVIVEL070F010
                             arXTM_SUBJECT_CONSULTATION_Mng = cli.getDispClm(txt047BRIVIVEL000F030.Text, txt047BRIVIVEL000F030.Text)
                         End If
 
-                    ElseIf ret = Enum_FormReturn.eCancel Then
+                    ElseIf ret = Enum_FormReturn.CANSEL Then
                         EndProc()
                     End If
 
                 Case GetType(BRIVIVEL260F010).Name
                     ' 患者転棟転科履歴
-                    If ret = Enum_FormReturn.eOk Then
+                    If ret = Enum_FormReturn.OK Then
                         ' The most recent row comes first by FINALHSPVST_DT, and ties go to the
                         ' lower DEPT_CD. For example, two rows with the same latest date and codes
                         ' 20 and 10 give 10. Columns 1, 3 and 5 are read by position, so they
@@ -300,7 +300,7 @@ Public Class BRIVIVEL070F010
 #Region "画面制御"
 
     Protected Overrides Sub setClearScreen()
-        log(Enum_XCM_LOGLEVEL.eDebug, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面情報初期化 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面情報初期化 START")
 
         Try
 
@@ -337,7 +337,7 @@ Public Class BRIVIVEL070F010
     Protected Overrides Sub setMemoryData(ByRef datBasic As datBRIVIVEL000F030_Basicinfo, ByRef datDeath As datBRIVIVEL000F030_Death)
         ' datBasic and datDeath are ByRef, so the caller's fields are replaced. datDeath is always
         ' Nothing on this screen.
-        log(Enum_XCM_LOGLEVEL.eDebug, System.Reflection.MethodBase.GetCurrentMethod().Name, " 画面の内容を保存メモリに保持 START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, " 画面の内容を保存メモリに保持 START")
 
         Try
             datBasic = New datBRIVIVEL000F030_Basicinfo             ' QUAVOTEC_BASICINFOレイアウト
@@ -369,28 +369,28 @@ Public Class BRIVIVEL070F010
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overrides Sub setUpdScreen()
-        log(Enum_XCM_LOGLEVEL.eDebug, System.Reflection.MethodBase.GetCurrentMethod().Name, "DB情報で画面内容を更新する START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "DB情報で画面内容を更新する START")
 
         Dim rec As datQUAVOTEC_BASICINFO_OneRec = Nothing
         Try
 
             rec = cliQUAVOTEC_BASICINFO.getPatientOneRec(txt047BRIVIVEL000F030.Text)
             If rec Is Nothing Then
-                If _exemode = Enum_BRIVIVEL000F030_ExeMode.eRef Then
+                If _exemode = Enum_BRIVIVEL000F030_ExeMode.Ref Then
                     Me.showMsg("E0003", {"患者情報が存在しない", "表示", "画面を再度開き直して、処理を行ってください。"})
                     ' 復元用のメモリ情報を再設定(アンドゥを行うため)
                     setMemoryData(datSAVE_BASICINFO, datSAVE_DEATH)
                     Exit Sub
                 Else
                     ' 実行モードを新規登録に変更
-                    _exemode = Enum_BRIVIVEL000F030_ExeMode.eNew
+                    _exemode = Enum_BRIVIVEL000F030_ExeMode.Ins
                     rec = New datQUAVOTEC_BASICINFO_OneRec
                     rec.PATIENT_NO = txt047BRIVIVEL000F030.Text
                     rec.PATIENT_NM = Nothing
                 End If
             Else
                 ' 参照モードでない場合「更新」モード
-                If _exemode <> Enum_BRIVIVEL000F030_ExeMode.eRef Then _exemode = Enum_BRIVIVEL000F030_ExeMode.eUpd
+                If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then _exemode = Enum_BRIVIVEL000F030_ExeMode.Upd
                 btn004BRIVIVEL000F030.Enabled = True
                 btn004BRIVIVEL000F030.Text = CST_UPD_TEXT                 ' 登録　（写です。）
                 btn005BRIVIVEL000F030.Enabled = True               ' 患者削除
@@ -446,7 +446,7 @@ Public Class BRIVIVEL070F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Overrides Function ChkData() As Boolean
-        log(Enum_XCM_LOGLEVEL.eDebug, System.Reflection.MethodBase.GetCurrentMethod().Name, "入力チェック START")
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "入力チェック START")
         Try
 
             ' If any child control fails validation, the form stops here before the required and

@@ -301,12 +301,12 @@ Public Class BRIVIVEL080E010
             dtLend = updPatientTani(dtLend)
             ' When DeptChangeInfo is not 1, CH_HISTORY keeps the empty string selected in
             ' getLendList. The setting must hold a numeric value for CDbl.
-            If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.DeptChangeInfo)) = 1 Then
+            If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00145)) = 1 Then
                 dtLend = setChange_Dept(dtLend)
             End If
             ' With SummaryReki off, all twenty summary columns stay as the empty strings selected
             ' in getLendList.
-            If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SummaryReki)) = 1 Then 'サマリ歴を出力する場合
+            If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00146)) = 1 Then 'サマリ歴を出力する場合
                 dtLend = setSummaryInfo(dtLend)
             End If
 
@@ -341,7 +341,7 @@ Public Class BRIVIVEL080E010
                         ' BYOREKI_NO_TITLE is not a column of the row. It is the label from the
                         ' ByorekiNo setting, or C_TITLE_BYOREKI_TITLE when that setting is empty.
                         If datParamExcelFormat(i).ITEM_NAME = "BYOREKI_NO_TITLE" Then
-                            Dim byorekiTitle As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ByorekiNo)
+                            Dim byorekiTitle As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
                             If String.IsNullOrEmpty(byorekiTitle) Then
                                 byorekiTitle = C_TITLE_BYOREKI_TITLE
                             End If
@@ -756,7 +756,7 @@ Public Class BRIVIVEL080E010
                             ' parameter name, and the binding in the second Select Case must use
                             ' the same name.
                             Select Case p.LENDITEM_CD
-                                Case clsConst.Enum_Lenditem.easy
+                                Case clsConst.Enum_Lenditem.MedicalRecord
                                     strSQL = strSQL & "SELECT  LIS.PATIENT_NO" & _
                                                             ",  LIS.HSP_HISTORY_NO" & _
                                                             ",  LIS.CH_NO" & _
@@ -784,7 +784,7 @@ Public Class BRIVIVEL080E010
                                                         " FROM LORRIRIA_LENDITM LIS"
                                     ' getSQLHspCh reads parLendItem. The lend item master must
                                     ' therefore be loaded before getLendList runs.
-                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.easy)
+                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.MedicalRecord)
 
                                 Case clsConst.Enum_Lenditem.summary
                                     strSQL = strSQL & "SELECT  LIS.PATIENT_NO" & _
@@ -814,7 +814,7 @@ Public Class BRIVIVEL080E010
                                                             " FROM LORRIRIA_LENDITM LIS"
                                     strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.summary)
 
-                                Case clsConst.Enum_Lenditem.othr1
+                                Case clsConst.Enum_Lenditem.LendItem3
                                     strSQL = strSQL & "SELECT  LIS.PATIENT_NO" & _
                                         ",  LIS.HSP_HISTORY_NO" & _
                                         ",  LIS.CH_NO" & _
@@ -840,9 +840,9 @@ Public Class BRIVIVEL080E010
                                         ",  TR.HSP_DAYS" & _
                                         ",  TR.COMMENT" & _
                                     " FROM LORRIRIA_LENDITM LIS"
-                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.othr1)
+                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem3)
 
-                                Case clsConst.Enum_Lenditem.othr2
+                                Case clsConst.Enum_Lenditem.LendItem4
                                     strSQL = strSQL & "SELECT  LIS.PATIENT_NO" & _
                                 ",  LIS.HSP_HISTORY_NO" & _
                                 ",  LIS.CH_NO" & _
@@ -868,9 +868,9 @@ Public Class BRIVIVEL080E010
                                 ",  TR.HSP_DAYS" & _
                                 ",  TR.COMMENT" & _
                             " FROM LORRIRIA_LENDITM LIS"
-                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.othr2)
+                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem4)
 
-                                Case clsConst.Enum_Lenditem.othr3
+                                Case clsConst.Enum_Lenditem.LendItem5
                                     strSQL = strSQL & "SELECT  LIS.PATIENT_NO" & _
                                 ",  LIS.HSP_HISTORY_NO" & _
                                 ",  LIS.CH_NO" & _
@@ -896,7 +896,7 @@ Public Class BRIVIVEL080E010
                                 ",  TR.HSP_DAYS" & _
                                 ",  TR.COMMENT" & _
                             " FROM LORRIRIA_LENDITM LIS"
-                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.othr3)
+                                    strSQL &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem5)
                                 Case Else
 
                             End Select
@@ -974,52 +974,52 @@ Public Class BRIVIVEL080E010
                             .setSQLDa(strSQL, False)
 
                             '--- 患者ID
-                            .setParamDa("@PATIENT_NO", clsConst.Enum_DbType.VarChar)
+                            .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@PATIENT_NO", p.Patient_No)
 
                             '--- HSP_HISTORY_NO
-                            .setParamDa("@HSP_HISTORY_NO", clsConst.Enum_DbType.Int)
+                            .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                             .setValDa("@HSP_HISTORY_NO", p.HSP_HISTORY_NO.ToString)
 
                             '--- CH_NO
-                            .setParamDa("@CH_NO", clsConst.Enum_DbType.Int)
+                            .setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                             .setValDa("@CH_NO", p.CH_NO.ToString)
 
                             Select Case p.LENDITEM_CD
-                                Case clsConst.Enum_Lenditem.easy
+                                Case clsConst.Enum_Lenditem.MedicalRecord
                                     '--- 貸出物区分
-                                    .setParamDa("@LENDITEM_CD1", clsConst.Enum_DbType.VarChar)
+                                    .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
                                     ' The same code is selected as LENDITEM_CD in the result, and
                                     ' updPatientTani filters on that column.
-                                    .setValDa("@LENDITEM_CD1", clsConst.Enum_Lenditem.easy)
+                                    .setValDa("@LENDITEM_CD1", clsConst.Enum_Lenditem.MedicalRecord)
                                 Case clsConst.Enum_Lenditem.summary
                                     '--- 貸出物区分
-                                    .setParamDa("@LENDITEM_CD2", clsConst.Enum_DbType.VarChar)
+                                    .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
                                     .setValDa("@LENDITEM_CD2", clsConst.Enum_Lenditem.summary)
-                                Case clsConst.Enum_Lenditem.othr1
+                                Case clsConst.Enum_Lenditem.LendItem3
                                     '--- 貸出物区分
-                                    .setParamDa("@LENDITEM_CD3", clsConst.Enum_DbType.VarChar)
-                                    .setValDa("@LENDITEM_CD3", clsConst.Enum_Lenditem.othr1)
-                                Case clsConst.Enum_Lenditem.othr2
+                                    .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
+                                    .setValDa("@LENDITEM_CD3", clsConst.Enum_Lenditem.LendItem3)
+                                Case clsConst.Enum_Lenditem.LendItem4
 
                                     '--- 貸出物区分
-                                    .setParamDa("@LENDITEM_CD4", clsConst.Enum_DbType.VarChar)
-                                    .setValDa("@LENDITEM_CD4", clsConst.Enum_Lenditem.othr2)
-                                Case clsConst.Enum_Lenditem.othr3
+                                    .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
+                                    .setValDa("@LENDITEM_CD4", clsConst.Enum_Lenditem.LendItem4)
+                                Case clsConst.Enum_Lenditem.LendItem5
 
                                     '--- 貸出物区分
-                                    .setParamDa("@LENDITEM_CD5", clsConst.Enum_DbType.VarChar)
-                                    .setValDa("@LENDITEM_CD5", clsConst.Enum_Lenditem.othr3)
+                                    .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbNVarChar)
+                                    .setValDa("@LENDITEM_CD5", clsConst.Enum_Lenditem.LendItem5)
                                 Case Else
 
                             End Select
 
                             '--- 貸出管理SERIAL_NO
-                            .setParamDa("@LENDSERIAL_NO", clsConst.Enum_DbType.Int)
+                            .setParamDa("@LENDSERIAL_NO", clsDB.Enum_dbType.dbInt)
                             .setValDa("@LENDSERIAL_NO", CStr(p.LENDSERIAL_NO))
 
                             '--- フラグ
-                            .setParamDa("@CHECKBOX_FLG_ON", clsConst.Enum_DbType.Int)
+                            .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.dbInt)
                             ' Only the HspRec join from getSQLHspCh reads this parameter. It is
                             ' bound for every item anyway, so the statement works for whichever
                             ' unit was appended.
@@ -1078,11 +1078,11 @@ Public Class BRIVIVEL080E010
                                     " ORDER BY CH_NO", False
                                 )
                                 '--- PATIENT_NO
-                                .setParamDa("@PATIENT_NO", clsConst.Enum_DbType.VarChar)
+                                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", dr.Item("PATIENT_NO").ToString)
 
                                 '--- HSP_HISTORY_NO
-                                .setParamDa("@HSP_HISTORY_NO", clsConst.Enum_DbType.Int)
+                                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", dr.Item("HSP_HISTORY_NO").ToString)
 
                                 .execQueryDa(dtTmp)
@@ -1161,7 +1161,7 @@ Public Class BRIVIVEL080E010
 
                                 '----- <HOKAN259> ===== START =====
 
-                                If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SummaryRekiDiv)) = 3 Then
+                                If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00027)) = 3 Then
 
                                     ' This INNER JOIN removes CH rows that are not flagged as the
                                     ' main department. It only applies when SummaryRekiDiv is 3.
@@ -1185,21 +1185,21 @@ Public Class BRIVIVEL080E010
                                 .setSQLDa(cmd, False)
 
                                 '--- PATIENT_NO
-                                .setParamDa("@PATIENT_NO", clsConst.Enum_DbType.VarChar)
+                                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", dr.Item("PATIENT_NO").ToString)
 
                                 '--- HSP_HISTORY_NO
-                                .setParamDa("@HSP_HISTORY_NO", clsConst.Enum_DbType.Int)
+                                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", dr.Item("HSP_HISTORY_NO").ToString)
 
-                                .setParamDa("@LENDITEM_CD2", clsConst.Enum_DbType.VarChar)
+                                .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@LENDITEM_CD2", clsConst.Enum_Lenditem.summary)
 
                                 '----- <HOKAN259> ===== START =====
-                                If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.SummaryRekiDiv)) = 3 Then
+                                If CDbl(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00027)) = 3 Then
 
                                     '--- フラグ
-                                    .setParamDa("@CHECKBOX_FLG_ON", clsConst.Enum_DbType.Int)
+                                    .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.dbInt)
                                     ' This is bound only when the join above is present, because
                                     ' the base query does not reference it.
                                     .setValDa("@CHECKBOX_FLG_ON", CStr(-1))
@@ -1271,7 +1271,7 @@ Public Class BRIVIVEL080E010
             ' department CH row, with CH_NO reported as 0. HspHspH gives one blank row per
             ' admission. Other unit codes return an empty string.
             Select Case dat_Rec.UNIT_CD
-                Case clsConst.Enum_LenditemUnit.ChRec
+                Case clsConst.Enum_LendUnit.Each_Dept
                     strSQL = " LEFT JOIN" & _
                              " (" & _
                              "  SELECT " & _
@@ -1299,7 +1299,7 @@ Public Class BRIVIVEL080E010
                              "  AND LIS.CH_NO = @CH_NO"
 
                     '----- <HOKAN259> ===== START =====
-                Case clsConst.Enum_LenditemUnit.HspRec
+                Case clsConst.Enum_LendUnit.Each_Hosp
                     ' The MAIN_DPM_FLG condition sits inside the LEFT JOIN. An admission with no
                     ' flagged CH row still returns a row, just with a NULL comment.
                     strSQL = " LEFT JOIN" & _
@@ -1333,7 +1333,7 @@ Public Class BRIVIVEL080E010
                              "  AND LIS.CH_NO = @CH_NO"
                     '----- <HOKAN259> ===== END =====
 
-                Case clsConst.Enum_LenditemUnit.HspHspH
+                Case clsConst.Enum_LendUnit.Each_Patient
                     ' This join matches on PATIENT_NO only. Every admission of the patient
                     ' therefore yields its own row, and every detail field is blank, so the rows
                     ' are identical. updPatientTani reduces them to one row per patient.
@@ -1394,7 +1394,7 @@ Public Class BRIVIVEL080E010
             ' every row.
             For Each Call_Rec As datMTM_LENDITEM In parLendItem
                 '単位CD=2の時
-                If Call_Rec.UNIT_CD = clsConst.Enum_LenditemUnit.HspHspH Then _
+                If Call_Rec.UNIT_CD = clsConst.Enum_LendUnit.Each_Patient Then _
                     ArrItm.Add(Call_Rec.LENDITEM_CD)
             Next
 

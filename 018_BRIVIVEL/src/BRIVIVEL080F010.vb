@@ -194,8 +194,8 @@ Public Class BRIVIVEL080F010
             End If
 
             '貸出票ボタン
-            Me.btn053BRIVIVEL080F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PREVIEW)
-            Me.btn054BRIVIVEL080F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PRINTER)
+            Me.btn053BRIVIVEL080F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
+            Me.btn054BRIVIVEL080F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
 
             '貸出物マスタ一覧を取得する。
             parLendItem = cliMTM_LENDITEM.getAll()
@@ -312,7 +312,7 @@ Public Class BRIVIVEL080F010
                                 New System.Collections.DictionaryEntry(.Name, pclsLI))
                     Else
                         '呼び出し元フォームに値を返す。
-                        CType(.Owner, TELREMEX.frmBase).backForm(False, TELREMEX.frmBase.Enum_FormReturn.CANCEL, _
+                        CType(.Owner, TELREMEX.frmBase).backForm(False, TELREMEX.frmBase.Enum_FormReturn.CANSEL, _
                                 New System.Collections.DictionaryEntry(.Name, Nothing))
                     End If
 
@@ -555,9 +555,9 @@ Public Class BRIVIVEL080F010
             ' master list. The text shown on the item's lend button is passed along as the item
             ' name.
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.RECEIPT, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_KARUTE _
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piCh_No) _
+                                    , clsConst.Enum_Lenditem.MedicalRecord _
                                     , btn003BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
@@ -582,9 +582,9 @@ Public Class BRIVIVEL080F010
             ' A new loan is opened with serial number 0. The list buttons pass the existing
             ' LENDSERIAL_NO instead.
             Call nextForm(New BRIVIVEL080F030(penumUpdateMode, Enum_Mode.LEND, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_KARUTE, 0))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piCh_No) _
+                                    , clsConst.Enum_Lenditem.MedicalRecord, 0))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -607,9 +607,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.UPDATE, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_KARUTE, btn003BRIVIVEL080F010.ButtonText, "", ""))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piCh_No) _
+                                    , clsConst.Enum_Lenditem.MedicalRecord, btn003BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -632,11 +632,11 @@ Public Class BRIVIVEL080F010
             ' record. The button's panel is hidden when that record is missing, so the lookup is
             ' expected to find it here.
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.RECEIPT, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_SUMMARY _
-                                    , btn017BRIVIVEL080F010.ButtonText, getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_SUMMARY).SUMMARY_MAKER_CD _
-                                    , getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_SUMMARY).SUMMARY_APPROVAL_DT))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.Summary, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.Summary, piCh_No) _
+                                    , clsConst.Enum_Lenditem.Summary _
+                                    , btn017BRIVIVEL080F010.ButtonText, getLendItm_Info_Rec(clsConst.Enum_Lenditem.Summary).SUMMARY_MAKER_CD _
+                                    , getLendItm_Info_Rec(clsConst.Enum_Lenditem.Summary).SUMMARY_APPROVAL_DT))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -657,9 +657,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F030(penumUpdateMode, Enum_Mode.LEND, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_SUMMARY, 0))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.Summary, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.Summary, piCh_No) _
+                                    , clsConst.Enum_Lenditem.Summary, 0))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -681,9 +681,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.UPDATE, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_SUMMARY, btn017BRIVIVEL080F010.ButtonText, "", ""))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.Summary, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.Summary, piCh_No) _
+                                    , clsConst.Enum_Lenditem.Summary, btn017BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -706,9 +706,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.RECEIPT, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS1 _
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem3 _
                                     , btn029BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
@@ -732,9 +732,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F030(penumUpdateMode, Enum_Mode.LEND, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS1, 0))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem3, 0))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -757,9 +757,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.UPDATE, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS1, btn029BRIVIVEL080F010.ButtonText, "", ""))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem3, btn029BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -782,9 +782,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.RECEIPT, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS2 _
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem4 _
                                     , btn037BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
@@ -808,9 +808,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F030(penumUpdateMode, Enum_Mode.LEND, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS2, 0))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem4, 0))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -833,9 +833,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.UPDATE, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS2, btn037BRIVIVEL080F010.ButtonText, "", ""))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem4, btn037BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -858,9 +858,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.RECEIPT, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS3 _
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem5 _
                                     , btn045BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
@@ -884,9 +884,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F030(penumUpdateMode, Enum_Mode.LEND, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS3, 0))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem5, 0))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -908,9 +908,9 @@ Public Class BRIVIVEL080F010
             Me.Cursor = Cursors.WaitCursor
 
             Call nextForm(New BRIVIVEL080F020(penumUpdateMode, Enum_Mode.UPDATE, pstrPatient_No _
-                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piHsp_History_No) _
-                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piCh_No) _
-                                    , clsConst.Enum_Lenditem.KARTE_OTHERS3, btn045BRIVIVEL080F010.ButtonText, "", ""))
+                                    , cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piHsp_History_No) _
+                                    , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piCh_No) _
+                                    , clsConst.Enum_Lenditem.LendItem5, btn045BRIVIVEL080F010.ButtonText, "", ""))
 
         Catch ex As Exception
             Call ErrorProc(ex, True)
@@ -1039,35 +1039,35 @@ Public Class BRIVIVEL080F010
                 db.setParamDa("@PATIENT_NO", 5)
                 db.setValDa("@PATIENT_NO", pstrPatient_No)
                 db.setParamDa("@HSP_HISTORY_NO1", 0)
-                db.setValDa("@HSP_HISTORY_NO1", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piHsp_History_No).ToString)
+                db.setValDa("@HSP_HISTORY_NO1", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piHsp_History_No).ToString)
                 db.setParamDa("@CH_NO1", 0)
-                db.setValDa("@CH_NO1", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piCh_No).ToString)
+                db.setValDa("@CH_NO1", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piCh_No).ToString)
                 db.setParamDa("@LENDITEM_CD1", 5)
-                db.setValDa("@LENDITEM_CD1", CStr(clsConst.Enum_Lenditem.KARTE_KARUTE))
+                db.setValDa("@LENDITEM_CD1", CStr(clsConst.Enum_Lenditem.MedicalRecord))
                 db.setParamDa("@HSP_HISTORY_NO2", 0)
-                db.setValDa("@HSP_HISTORY_NO2", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piHsp_History_No).ToString)
+                db.setValDa("@HSP_HISTORY_NO2", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.Summary, piHsp_History_No).ToString)
                 db.setParamDa("@CH_NO2", 0)
-                db.setValDa("@CH_NO2", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piCh_No).ToString)
+                db.setValDa("@CH_NO2", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.Summary, piCh_No).ToString)
                 db.setParamDa("@LENDITEM_CD2", 5)
-                db.setValDa("@LENDITEM_CD2", CStr(clsConst.Enum_Lenditem.KARTE_SUMMARY))
+                db.setValDa("@LENDITEM_CD2", CStr(clsConst.Enum_Lenditem.Summary))
                 db.setParamDa("@HSP_HISTORY_NO3", 0)
-                db.setValDa("@HSP_HISTORY_NO3", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piHsp_History_No).ToString)
+                db.setValDa("@HSP_HISTORY_NO3", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piHsp_History_No).ToString)
                 db.setParamDa("@CH_NO3", 0)
-                db.setValDa("@CH_NO3", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piCh_No).ToString)
+                db.setValDa("@CH_NO3", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piCh_No).ToString)
                 db.setParamDa("@LENDITEM_CD3", 5)
-                db.setValDa("@LENDITEM_CD3", CStr(clsConst.Enum_Lenditem.KARTE_OTHERS1))
+                db.setValDa("@LENDITEM_CD3", CStr(clsConst.Enum_Lenditem.LendItem3))
                 db.setParamDa("@HSP_HISTORY_NO4", 0)
-                db.setValDa("@HSP_HISTORY_NO4", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piHsp_History_No).ToString)
+                db.setValDa("@HSP_HISTORY_NO4", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piHsp_History_No).ToString)
                 db.setParamDa("@CH_NO4", 0)
-                db.setValDa("@CH_NO4", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piCh_No).ToString)
+                db.setValDa("@CH_NO4", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piCh_No).ToString)
                 db.setParamDa("@LENDITEM_CD4", 5)
-                db.setValDa("@LENDITEM_CD4", CStr(clsConst.Enum_Lenditem.KARTE_OTHERS2))
+                db.setValDa("@LENDITEM_CD4", CStr(clsConst.Enum_Lenditem.LendItem4))
                 db.setParamDa("@HSP_HISTORY_NO5", 0)
-                db.setValDa("@HSP_HISTORY_NO5", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piHsp_History_No).ToString)
+                db.setValDa("@HSP_HISTORY_NO5", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piHsp_History_No).ToString)
                 db.setParamDa("@CH_NO5", 0)
-                db.setValDa("@CH_NO5", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piCh_No).ToString)
+                db.setValDa("@CH_NO5", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piCh_No).ToString)
                 db.setParamDa("@LENDITEM_CD5", 5)
-                db.setValDa("@LENDITEM_CD5", CStr(clsConst.Enum_Lenditem.KARTE_OTHERS3))
+                db.setValDa("@LENDITEM_CD5", CStr(clsConst.Enum_Lenditem.LendItem5))
 
                 db.execQueryDa(pdtLending)
 
@@ -1136,35 +1136,35 @@ Public Class BRIVIVEL080F010
                     db.setParamDa("@PATIENT_NO", 5)
                     db.setValDa("@PATIENT_NO", pstrPatient_No)
                     db.setParamDa("@HSP_HISTORY_NO1", 0)
-                    db.setValDa("@HSP_HISTORY_NO1", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piHsp_History_No).ToString)
+                    db.setValDa("@HSP_HISTORY_NO1", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piHsp_History_No).ToString)
                     db.setParamDa("@CH_NO1", 0)
-                    db.setValDa("@CH_NO1", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piCh_No).ToString)
+                    db.setValDa("@CH_NO1", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piCh_No).ToString)
                     db.setParamDa("@LENDITEM_CD1", 5)
-                    db.setValDa("@LENDITEM_CD1", CStr(clsConst.Enum_Lenditem.KARTE_KARUTE))
+                    db.setValDa("@LENDITEM_CD1", CStr(clsConst.Enum_Lenditem.MedicalRecord))
                     db.setParamDa("@HSP_HISTORY_NO2", 0)
-                    db.setValDa("@HSP_HISTORY_NO2", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piHsp_History_No).ToString)
+                    db.setValDa("@HSP_HISTORY_NO2", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.Summary, piHsp_History_No).ToString)
                     db.setParamDa("@CH_NO2", 0)
-                    db.setValDa("@CH_NO2", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piCh_No).ToString)
+                    db.setValDa("@CH_NO2", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.Summary, piCh_No).ToString)
                     db.setParamDa("@LENDITEM_CD2", 5)
-                    db.setValDa("@LENDITEM_CD2", CStr(clsConst.Enum_Lenditem.KARTE_SUMMARY))
+                    db.setValDa("@LENDITEM_CD2", CStr(clsConst.Enum_Lenditem.Summary))
                     db.setParamDa("@HSP_HISTORY_NO3", 0)
-                    db.setValDa("@HSP_HISTORY_NO3", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piHsp_History_No).ToString)
+                    db.setValDa("@HSP_HISTORY_NO3", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piHsp_History_No).ToString)
                     db.setParamDa("@CH_NO3", 0)
-                    db.setValDa("@CH_NO3", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piCh_No).ToString)
+                    db.setValDa("@CH_NO3", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piCh_No).ToString)
                     db.setParamDa("@LENDITEM_CD3", 5)
-                    db.setValDa("@LENDITEM_CD3", CStr(clsConst.Enum_Lenditem.KARTE_OTHERS1))
+                    db.setValDa("@LENDITEM_CD3", CStr(clsConst.Enum_Lenditem.LendItem3))
                     db.setParamDa("@HSP_HISTORY_NO4", 0)
-                    db.setValDa("@HSP_HISTORY_NO4", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piHsp_History_No).ToString)
+                    db.setValDa("@HSP_HISTORY_NO4", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piHsp_History_No).ToString)
                     db.setParamDa("@CH_NO4", 0)
-                    db.setValDa("@CH_NO4", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piCh_No).ToString)
+                    db.setValDa("@CH_NO4", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piCh_No).ToString)
                     db.setParamDa("@LENDITEM_CD4", 5)
-                    db.setValDa("@LENDITEM_CD4", CStr(clsConst.Enum_Lenditem.KARTE_OTHERS2))
+                    db.setValDa("@LENDITEM_CD4", CStr(clsConst.Enum_Lenditem.LendItem4))
                     db.setParamDa("@HSP_HISTORY_NO5", 0)
-                    db.setValDa("@HSP_HISTORY_NO5", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piHsp_History_No).ToString)
+                    db.setValDa("@HSP_HISTORY_NO5", cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piHsp_History_No).ToString)
                     db.setParamDa("@CH_NO5", 0)
-                    db.setValDa("@CH_NO5", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piCh_No).ToString)
+                    db.setValDa("@CH_NO5", cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piCh_No).ToString)
                     db.setParamDa("@LENDITEM_CD5", 5)
-                    db.setValDa("@LENDITEM_CD5", CStr(clsConst.Enum_Lenditem.KARTE_OTHERS3))
+                    db.setValDa("@LENDITEM_CD5", CStr(clsConst.Enum_Lenditem.LendItem5))
 
                     db.execQueryDa(dtLending)
 
@@ -1203,7 +1203,7 @@ Public Class BRIVIVEL080F010
                 .pnl043BRIVIVEL080F010.Visible = False
 
                 'カルテを取得
-                Dim drLenditem As datMTM_LENDITEM = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE)
+                Dim drLenditem As datMTM_LENDITEM = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.MedicalRecord)
                 'カルテの場合
                 If drLenditem IsNot Nothing Then
                     'カルテ項目名が空の場合
@@ -1218,7 +1218,7 @@ Public Class BRIVIVEL080F010
                     End If
                 End If
                 'サマリーを取得
-                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY)
+                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Summary)
                 'サマリーの場合
                 If drLenditem IsNot Nothing Then
                     'サマリー項目名が空の場合
@@ -1233,7 +1233,7 @@ Public Class BRIVIVEL080F010
                     End If
                 End If
                 'その他を取得
-                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1)
+                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem3)
                 'その他の場合
                 If drLenditem IsNot Nothing Then
                     'その他項目名が空の場合
@@ -1246,7 +1246,7 @@ Public Class BRIVIVEL080F010
                     End If
                 End If
                 'その他を取得
-                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2)
+                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem4)
                 'その他2の場合
                 If drLenditem IsNot Nothing Then
                     'その他2項目名が空の場合
@@ -1259,7 +1259,7 @@ Public Class BRIVIVEL080F010
                     End If
                 End If
                 'その他を取得
-                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3)
+                drLenditem = cliMTM_LENDITEM.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem5)
                 'その他3の場合
                 If drLenditem IsNot Nothing Then
                     'その他3項目名が空の場合
@@ -1374,7 +1374,7 @@ Public Class BRIVIVEL080F010
                 '------------------------------------------------------------------------------------------
                 '貸出物情報がない場合、処理をとびこす
                 '------------------------------------------------------------------------------------------
-                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_KARUTE)
+                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.MedicalRecord)
                 ' A record counts only if it exists and its unit code agrees with its numbers.
                 ' Otherwise the chart panel is hidden and none of its labels or buttons are
                 ' filled.
@@ -1401,9 +1401,9 @@ Public Class BRIVIVEL080F010
                         If bln貸出ボタン使用可能フラグ Then
 
                             '返却日がない場合、貸出可能
-                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piHsp_History_No) _
-                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_KARUTE, piCh_No) _
-                                                            , clsConst.Enum_Lenditem.KARTE_KARUTE) = True Then
+                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piHsp_History_No) _
+                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.MedicalRecord, piCh_No) _
+                                                            , clsConst.Enum_Lenditem.MedicalRecord) = True Then
 
                                 .btn003BRIVIVEL080F010.CanInput = False
                             Else
@@ -1434,7 +1434,7 @@ Public Class BRIVIVEL080F010
                 '------------------------------------------------------------------------------------------
                 'サマリーの場合
                 '------------------------------------------------------------------------------------------
-                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_SUMMARY)
+                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.Summary)
                 If datLendInfo IsNot Nothing AndAlso chkUnMatch(datLendInfo.UNIT_CD, datLendInfo.HSP_HISTORY_NO, datLendInfo.CH_NO) = False Then
 
                     Dim bln受領ボタン使用可能フラグ As Boolean
@@ -1451,9 +1451,9 @@ Public Class BRIVIVEL080F010
                         If bln貸出ボタン使用可能フラグ Then
 
                             '返却日がない場合、貸出可能
-                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piHsp_History_No) _
-                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_SUMMARY, piCh_No) _
-                                                    , clsConst.Enum_Lenditem.KARTE_SUMMARY) = True Then
+                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.Summary, piHsp_History_No) _
+                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.Summary, piCh_No) _
+                                                    , clsConst.Enum_Lenditem.Summary) = True Then
 
                                 .btn017BRIVIVEL080F010.CanInput = False
                             Else
@@ -1480,7 +1480,7 @@ Public Class BRIVIVEL080F010
                 '------------------------------------------------------------------------------------------
                 'その他の場合
                 '------------------------------------------------------------------------------------------
-                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_OTHERS1)
+                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.LendItem3)
                 If datLendInfo IsNot Nothing AndAlso chkUnMatch(datLendInfo.UNIT_CD, datLendInfo.HSP_HISTORY_NO, datLendInfo.CH_NO) = False Then
 
                     Dim bln受領ボタン使用可能フラグ As Boolean
@@ -1497,9 +1497,9 @@ Public Class BRIVIVEL080F010
                         If bln貸出ボタン使用可能フラグ Then
 
                             '返却日がない場合、貸出可能
-                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piHsp_History_No) _
-                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS1, piCh_No) _
-                                                    , clsConst.Enum_Lenditem.KARTE_OTHERS1) = True Then
+                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piHsp_History_No) _
+                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem3, piCh_No) _
+                                                    , clsConst.Enum_Lenditem.LendItem3) = True Then
 
                                 .btn029BRIVIVEL080F010.CanInput = False
                             Else
@@ -1534,7 +1534,7 @@ Public Class BRIVIVEL080F010
                 '------------------------------------------------------------------------------------------
                 ' その他2の場合
                 '------------------------------------------------------------------------------------------
-                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_OTHERS2)
+                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.LendItem4)
                 If datLendInfo IsNot Nothing AndAlso chkUnMatch(datLendInfo.UNIT_CD, datLendInfo.HSP_HISTORY_NO, datLendInfo.CH_NO) = False Then
 
                     Dim bln受領ボタン使用可能フラグ As Boolean
@@ -1551,9 +1551,9 @@ Public Class BRIVIVEL080F010
                         If bln貸出ボタン使用可能フラグ Then
 
                             '返却日がない場合、貸出可能
-                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piHsp_History_No) _
-                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS2, piCh_No) _
-                                                    , clsConst.Enum_Lenditem.KARTE_OTHERS2) = True Then
+                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piHsp_History_No) _
+                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem4, piCh_No) _
+                                                    , clsConst.Enum_Lenditem.LendItem4) = True Then
 
                                 .btn037BRIVIVEL080F010.CanInput = False
                             Else
@@ -1586,7 +1586,7 @@ Public Class BRIVIVEL080F010
                 '------------------------------------------------------------------------------------------
                 ' その他3の場合
                 '------------------------------------------------------------------------------------------
-                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.KARTE_OTHERS3)
+                datLendInfo = getLendItm_Info_Rec(clsConst.Enum_Lenditem.LendItem5)
                 If datLendInfo IsNot Nothing AndAlso chkUnMatch(datLendInfo.UNIT_CD, datLendInfo.HSP_HISTORY_NO, datLendInfo.CH_NO) = False Then
 
                     Dim bln受領ボタン使用可能フラグ As Boolean
@@ -1603,9 +1603,9 @@ Public Class BRIVIVEL080F010
                         If bln貸出ボタン使用可能フラグ Then
 
                             '返却日がない場合、貸出可能
-                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piHsp_History_No) _
-                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.KARTE_OTHERS3, piCh_No) _
-                                                    , clsConst.Enum_Lenditem.KARTE_OTHERS3) = True Then
+                            If cliLORRIRIA_Lend.chkLending(pstrPatient_No, cliMTM_LENDITEM.getHsp_History_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piHsp_History_No) _
+                                                            , cliMTM_LENDITEM.getCh_No(parLendItem, clsConst.Enum_Lenditem.LendItem5, piCh_No) _
+                                                    , clsConst.Enum_Lenditem.LendItem5) = True Then
 
                                 .btn045BRIVIVEL080F010.CanInput = False
                             Else
@@ -1656,12 +1656,12 @@ Public Class BRIVIVEL080F010
             ' A unit of KARTE needs a non-zero CH_NO, and a unit of HSP_HISTORY needs a non-zero
             ' HSP_HISTORY_NO. Any other unit code never counts as a mismatch. For example, UNIT_CD
             ' of KARTE with CH_NO 0 returns True, and setLendItem then hides that item's panel.
-            If strUnit_Cd = CStr(clsConst.Enum_LendUnit.KARTE) Then
+            If strUnit_Cd = CStr(clsConst.Enum_LendUnit.Each_Dept) Then
                 If iCh_No = 0 Then
                     Return True
                 End If
 
-            ElseIf strUnit_Cd = CStr(clsConst.Enum_LendUnit.HSP_HISTORY) Then
+            ElseIf strUnit_Cd = CStr(clsConst.Enum_LendUnit.Each_Hosp) Then
                 If iHsp_History_No = 0 Then
                     Return True
                 End If

@@ -84,7 +84,7 @@ Partial Class BRIVIVEL080F020
         'cmb011BRIVIVEL080F020
         '
         Me.cmb011BRIVIVEL080F020.ColWidths = New String() {"2", "20"}
-        Me.cmb011BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MTM_LENDITEM_MNGSTATUS
+        Me.cmb011BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb011BRIVIVEL080F020.DisplayMember = "MNGSTATUS_CD"
         Me.cmb011BRIVIVEL080F020.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb011BRIVIVEL080F020.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -112,7 +112,7 @@ Partial Class BRIVIVEL080F020
         'cmb014BRIVIVEL080F020
         '
         Me.cmb014BRIVIVEL080F020.ColWidths = New String() {"3", "20"}
-        Me.cmb014BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MTM_LENDITEM_KEEPLCT
+        Me.cmb014BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_KEEPLCT
         Me.cmb014BRIVIVEL080F020.DisplayMember = "KEEPLCT_CD"
         Me.cmb014BRIVIVEL080F020.DisplayMemberEx = "KEEPLCT_NM"
         Me.cmb014BRIVIVEL080F020.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -152,7 +152,7 @@ Partial Class BRIVIVEL080F020
         'cmb017BRIVIVEL080F020
         '
         Me.cmb017BRIVIVEL080F020.ColWidths = New String() {"2", "20"}
-        Me.cmb017BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MTM_LENDITEM_ARG_STATUS
+        Me.cmb017BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_ARG_STATUS
         Me.cmb017BRIVIVEL080F020.DisplayMember = "ARG_STATUS_CD"
         Me.cmb017BRIVIVEL080F020.DisplayMemberEx = "ARG_STATUS_NM"
         Me.cmb017BRIVIVEL080F020.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -190,7 +190,7 @@ Partial Class BRIVIVEL080F020
         'cmb020BRIVIVEL080F020
         '
         Me.cmb020BRIVIVEL080F020.ColWidths = New String() {"8", "40"}
-        Me.cmb020BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MST_STAFF_DSP
+        Me.cmb020BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb020BRIVIVEL080F020.DisplayMember = "STAFF_CD"
         Me.cmb020BRIVIVEL080F020.DisplayMemberEx = "STAFF_NM"
         Me.cmb020BRIVIVEL080F020.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -240,7 +240,7 @@ Partial Class BRIVIVEL080F020
         'cmb023BRIVIVEL080F020
         '
         Me.cmb023BRIVIVEL080F020.ColWidths = New String() {"8", "40"}
-        Me.cmb023BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MST_STAFF_DSP
+        Me.cmb023BRIVIVEL080F020.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb023BRIVIVEL080F020.DisplayMember = "STAFF_CD"
         Me.cmb023BRIVIVEL080F020.DisplayMemberEx = "STAFF_NM"
         Me.cmb023BRIVIVEL080F020.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

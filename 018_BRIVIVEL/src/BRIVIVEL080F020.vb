@@ -173,7 +173,7 @@ Partial Public Class BRIVIVEL080F020
             '利用者マスタクラスのインスタンス化
             cliXTM_User = New clsXTM_USER()
             'サマリ作成者区分を取得する
-            pstrSummary_Maker_Kbn = ctlEnvData.getEnv(datEnv.Enum_ENV.SUMMARY_MAKER_KBN)
+            pstrSummary_Maker_Kbn = ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00199)
             '貸出物管理状況マスタ情報を取得する
             pdtLendItem_MngStatus = cliLendItem_MngStatus.getAll()
             '検索条件を作成する
@@ -198,7 +198,7 @@ Partial Public Class BRIVIVEL080F020
                 ' For example, the staff list is loaded only for paper charts and the doctor list
                 ' only for summaries.
                 Select Case penumLendItem_Cd
-                    Case (TELREMEX.clsConst.Enum_Lenditem.PAPER)
+                    Case (TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
                         '職員マスタ情報を取得する
                         pdtStaff = cliComboCom.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_X_Staff_Dsp)
                         '貸出物引渡し先マスタのDataSourceを設定する
@@ -242,14 +242,14 @@ Partial Public Class BRIVIVEL080F020
                 dte007BRIVIVEL080F020.DateValue = Now
 
                 '管理状況コンボにデフォルト値を設定する
-                cmb011BRIVIVEL080F020.Text = cliLendItem_MngStatus.getDefaultCdFromFix1(penumLendItem_Cd, Enum_LendStat_Fix1.Receipt_Value, Nothing)
+                cmb011BRIVIVEL080F020.Text = cliLendItem_MngStatus.getDefaultCdFromFix1(penumLendItem_Cd, Enum_LendStat_Fix1.Receiving, Nothing)
                 '保管場所コンボにデフォルト値を設定する
-                cmb014BRIVIVEL080F020.Text = cliLendItem_KeepLct.getDefaultCdFromFix(penumLendItem_Cd, Enum_LendItemKeepLct_Fix1.Receipt_Value, Nothing)
+                cmb014BRIVIVEL080F020.Text = cliLendItem_KeepLct.getDefaultCdFromFix(penumLendItem_Cd, Enum_LendItemKeepLct_Fix1.Receiving, Nothing)
 
                 '貸出物が診療録の場合
-                If penumLendItem_Cd = Enum_Lenditem.PAPER Then
+                If penumLendItem_Cd = Enum_Lenditem.MedicalRecord Then
                     '引渡し先にデフォルト値を設定する
-                    cmb017BRIVIVEL080F020.Text = cliLendItem_ArgStatus.getDefaultCdFromFix(penumLendItem_Cd, Enum_LendITemArgStatus_Fix1.Receipt_Value, Nothing)
+                    cmb017BRIVIVEL080F020.Text = cliLendItem_ArgStatus.getDefaultCdFromFix(penumLendItem_Cd, Enum_LendITemArgStatus_Fix1.Receiving, Nothing)
 
                     '受領者に現在のユーザIDを設定する
                     cliCom.setComboValue(cmb020BRIVIVEL080F020, _userID)
@@ -290,7 +290,7 @@ Partial Public Class BRIVIVEL080F020
                 dte007BRIVIVEL080F020.DateValue = DateTime.MinValue
                 cmb011BRIVIVEL080F020.Text = Nothing
                 cmb014BRIVIVEL080F020.Text = Nothing
-                If penumLendItem_Cd = Enum_Lenditem.PAPER Then
+                If penumLendItem_Cd = Enum_Lenditem.MedicalRecord Then
                     cmb017BRIVIVEL080F020.Text = Nothing
                     cmb020BRIVIVEL080F020.Text = Nothing
                 End If
@@ -414,7 +414,7 @@ Partial Public Class BRIVIVEL080F020
         Try
             ' The close button has CausesValidation off, so cancelling works even while a field
             ' holds an invalid value.
-            pRetFormValue = Enum_FormReturn.RETURN_CANCEL
+            pRetFormValue = Enum_FormReturn.CANSEL
 
             EndProc()
         Catch ex As Exception
@@ -607,7 +607,7 @@ Partial Public Class BRIVIVEL080F020
             '受領処理
             If penumMode = BRIVIVEL080F010.Enum_Mode.RECEIPT Then
                 If Not updRecept() Then
-                    pRetFormValue = Enum_FormReturn.RETURN_CANCEL
+                    pRetFormValue = Enum_FormReturn.CANSEL
                     ' When the receipt or update step returns False (no lend row for this stay, or
                     ' a duplicate receipt), the result is set to cancel but True is still
                     ' returned. The caller therefore closes the form. Only a failed input check,
@@ -621,19 +621,19 @@ Partial Public Class BRIVIVEL080F020
                 If rdo004BRIVIVEL080F020.Checked Then
                     '受領処理
                     If Not updRecept() Then
-                        pRetFormValue = Enum_FormReturn.RETURN_CANCEL
+                        pRetFormValue = Enum_FormReturn.CANSEL
                         Return True
                     End If
                 Else
                     '更新処理
                     If Not updUpdate() Then
-                        pRetFormValue = Enum_FormReturn.RETURN_CANCEL
+                        pRetFormValue = Enum_FormReturn.CANSEL
                         Return True
                     End If
                 End If
             End If
 
-            pRetFormValue = Enum_FormReturn.RETURN_OK
+            pRetFormValue = Enum_FormReturn.OK
 
             Return True
         Catch ex As Exception
@@ -784,7 +784,7 @@ Partial Public Class BRIVIVEL080F020
                         '受領かつ受領日が存在する場合、二重登録
                         If penumMode = BRIVIVEL080F010.Enum_Mode.RECEIPT Then
                             Select Case penumLendItem_Cd
-                                Case (TELREMEX.clsConst.Enum_Lenditem.PAPER)
+                                Case (TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
                                     '受領日にデータがある場合
                                     If Not String.IsNullOrEmpty(CType(cliPARAMLIST(0), datLORRIRIA_LENDITM_CHK).RECORD_RECEIPT_DT) Then
                                         showMsg("E0012", C_MSG_RECIPT, Nothing)
@@ -798,21 +798,21 @@ Partial Public Class BRIVIVEL080F020
 
                                         Return False
                                     End If
-                                Case (TELREMEX.clsConst.Enum_Lenditem.OTHER1)
+                                Case (TELREMEX.clsConst.Enum_Lenditem.LendItem3)
                                     '受領日にデータがある場合
                                     If Not String.IsNullOrEmpty(CType(cliPARAMLIST(0), datLORRIRIA_LENDITM_CHK).OTHER1_RECEIPT_DT) Then
                                         showMsg("E0012", C_MSG_RECIPT, Nothing)
 
                                         Return False
                                     End If
-                                Case (TELREMEX.clsConst.Enum_Lenditem.OTHER2)
+                                Case (TELREMEX.clsConst.Enum_Lenditem.LendItem4)
                                     '受領日にデータがある場合
                                     If Not String.IsNullOrEmpty(CType(cliPARAMLIST(0), datLORRIRIA_LENDITM_CHK).OTHER2_RECEIPT_DT) Then
                                         showMsg("E0012", C_MSG_RECIPT, Nothing)
 
                                         Return False
                                     End If
-                                Case (TELREMEX.clsConst.Enum_Lenditem.OTHER3)
+                                Case (TELREMEX.clsConst.Enum_Lenditem.LendItem5)
                                     '受領日にデータがある場合
                                     If Not String.IsNullOrEmpty(CType(cliPARAMLIST(0), datLORRIRIA_LENDITM_CHK).OTHER3_RECEIPT_DT) Then
                                         showMsg("E0012", C_MSG_RECIPT, Nothing)
@@ -839,7 +839,7 @@ Partial Public Class BRIVIVEL080F020
                         datLORRIRIA_LENDITM.KEEPLCT_CD = cmb014BRIVIVEL080F020.Text
                         datLORRIRIA_LENDITM.MNGSTATUS_CD = cmb011BRIVIVEL080F020.Text
                         '貸出物を元に貸出物ごとの項目更新を行う
-                        If penumLendItem_Cd = Enum_Lenditem.PAPER Then
+                        If penumLendItem_Cd = Enum_Lenditem.MedicalRecord Then
                             datLORRIRIA_LENDITM.RECORD_ARG_STATUS_CD = cmb017BRIVIVEL080F020.Text
                             datLORRIRIA_LENDITM.RECORD_RECIPIENT_CD = cmb020BRIVIVEL080F020.Text
                         ElseIf penumLendItem_Cd = Enum_Lenditem.SUMMARY Then
@@ -858,7 +858,7 @@ Partial Public Class BRIVIVEL080F020
                             strMNGSTATUS1_RNM = pdtLendItem_MngStatus.Rows(intIdx).Item("MNGSTATUS1_RNM").ToString()
                         End If
                         '貸出物が診療録である場合
-                        If penumLendItem_Cd = Enum_Lenditem.PAPER Then
+                        If penumLendItem_Cd = Enum_Lenditem.MedicalRecord Then
                             '貸出物引渡し先状況情報を取得する
                             intIdx = cliCom.getIndexFromDataTable(pdtLendItem_Arg_Status, "ARG_STATUS_CD", datLORRIRIA_LENDITM.RECORD_ARG_STATUS_CD)
                             If intIdx > -1 Then
@@ -872,19 +872,19 @@ Partial Public Class BRIVIVEL080F020
                             strKEEPLCT_RNM = pdtLendItem_KeepLct.Rows(intIdx).Item("KEEPLCT_RNM").ToString()
                         End If
                         Select Case penumLendItem_Cd
-                            Case (TELREMEX.clsConst.Enum_Lenditem.PAPER)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
                                 '貸出更新(貸出物が診療録、受領の場合)
                                 retCnt = cliLorriria_LendItm.updLendItm1(cliDB, datLORRIRIA_LENDITM)
                             Case (TELREMEX.clsConst.Enum_Lenditem.SUMMARY)
                                 '貸出更新(貸出物がサマリー、受領の場合)
                                 retCnt = cliLorriria_LendItm.updLendItm2(cliDB, datLORRIRIA_LENDITM)
-                            Case (TELREMEX.clsConst.Enum_Lenditem.OTHER1)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.LendItem3)
                                 '貸出更新(貸出物がその他1、受領の場合)
                                 retCnt = cliLorriria_LendItm.updLendItm3(cliDB, datLORRIRIA_LENDITM)
-                            Case (TELREMEX.clsConst.Enum_Lenditem.OTHER2)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.LendItem4)
                                 '貸出更新(貸出物がその他2、受領の場合)
                                 retCnt = cliLorriria_LendItm.updLendItm4(cliDB, datLORRIRIA_LENDITM)
-                            Case (TELREMEX.clsConst.Enum_Lenditem.OTHER3)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.LendItem5)
                                 '貸出更新(貸出物がその他3、受領の場合)
                                 retCnt = cliLorriria_LendItm.updLendItm5(cliDB, datLORRIRIA_LENDITM)
                             Case Else
@@ -1046,7 +1046,7 @@ Partial Public Class BRIVIVEL080F020
                         datLORRIRIA_LENDITM.KEEPLCT_CD = cmb014BRIVIVEL080F020.Text
                         datLORRIRIA_LENDITM.MNGSTATUS_CD = cmb011BRIVIVEL080F020.Text
                         '貸出物を元に貸出物ごとの項目更新を行う
-                        If penumLendItem_Cd = Enum_Lenditem.PAPER Then
+                        If penumLendItem_Cd = Enum_Lenditem.MedicalRecord Then
                             datLORRIRIA_LENDITM.RECORD_ARG_STATUS_CD = cmb017BRIVIVEL080F020.Text
                             datLORRIRIA_LENDITM.RECORD_RECIPIENT_CD = cmb020BRIVIVEL080F020.Text
                         ElseIf penumLendItem_Cd = Enum_Lenditem.SUMMARY Then
@@ -1062,7 +1062,7 @@ Partial Public Class BRIVIVEL080F020
                             strMNGSTATUS1_RNM = pdtLendItem_MngStatus.Rows(intIdx).Item("MNGSTATUS1_RNM").ToString()
                         End If
                         '貸出物が診療録である場合
-                        If penumLendItem_Cd = Enum_Lenditem.PAPER Then
+                        If penumLendItem_Cd = Enum_Lenditem.MedicalRecord Then
                             '貸出物引渡し先状況情報を取得する
                             intIdx = cliCom.getIndexFromDataTable(pdtLendItem_Arg_Status, "ARG_STATUS_CD", datLORRIRIA_LENDITM.RECORD_ARG_STATUS_CD)
                             If intIdx > -1 Then
@@ -1076,19 +1076,19 @@ Partial Public Class BRIVIVEL080F020
                             strKEEPLCT_RNM = pdtLendItem_KeepLct.Rows(intIdx).Item("KEEPLCT_RNM").ToString()
                         End If
                         Select Case penumLendItem_Cd
-                            Case (TELREMEX.clsConst.Enum_Lenditem.PAPER)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
                                 '貸出更新(貸出物が診療録、更新の場合)
                                 retCnt = cliLorriria_LendItm.updVarLendItm1(cliDB, datLORRIRIA_LENDITM)
                             Case (TELREMEX.clsConst.Enum_Lenditem.SUMMARY)
                                 '貸出更新(貸出物がサマリー、更新の場合)
                                 retCnt = cliLorriria_LendItm.updVarLendItm2(cliDB, datLORRIRIA_LENDITM)
-                            Case (TELREMEX.clsConst.Enum_Lenditem.OTHER1)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.LendItem3)
                                 '貸出更新(貸出物がその他1、更新の場合)
                                 retCnt = cliLorriria_LendItm.updVarLendItm3(cliDB, datLORRIRIA_LENDITM)
-                            Case (TELREMEX.clsConst.Enum_Lenditem.OTHER2)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.LendItem4)
                                 '貸出更新(貸出物がその他2、更新の場合)
                                 retCnt = cliLorriria_LendItm.updVarLendItm4(cliDB, datLORRIRIA_LENDITM)
-                            Case (TELREMEX.clsConst.Enum_Lenditem.OTHER3)
+                            Case (TELREMEX.clsConst.Enum_Lenditem.LendItem5)
                                 '貸出更新(貸出物がその他3、更新の場合)
                                 retCnt = cliLorriria_LendItm.updVarLendItm5(cliDB, datLORRIRIA_LENDITM)
                             Case Else
@@ -1190,7 +1190,7 @@ Partial Public Class BRIVIVEL080F020
                 ' Paper charts hide the author, attending-doctor and approval-date controls.
                 ' Summaries hide the recipient and handover controls. The other items hide both
                 ' sets.
-                Case (TELREMEX.clsConst.Enum_Lenditem.PAPER)
+                Case (TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
                     ','診療録'
                     btn022BRIVIVEL080F020.Visible = False
                     cmb023BRIVIVEL080F020.Visible = False
@@ -1206,7 +1206,7 @@ Partial Public Class BRIVIVEL080F020
                     lbl016BRIVIVEL080F020.Visible = False
                     cmb017BRIVIVEL080F020.Visible = False
                     lbl018BRIVIVEL080F020.Visible = False
-                Case ((TELREMEX.clsConst.Enum_Lenditem.OTHER1), (TELREMEX.clsConst.Enum_Lenditem.OTHER2), (TELREMEX.clsConst.Enum_Lenditem.OTHER3))
+                Case (TELREMEX.clsConst.Enum_Lenditem.LendItem3), (TELREMEX.clsConst.Enum_Lenditem.LendItem4), (TELREMEX.clsConst.Enum_Lenditem.LendItem5)
                     ','その他'
                     lbl016BRIVIVEL080F020.Visible = False
                     cmb017BRIVIVEL080F020.Visible = False
@@ -1258,7 +1258,7 @@ Partial Public Class BRIVIVEL080F020
             If Not updProc() Then
                 Return False
             End If
-            pRetFormValue = Enum_FormReturn.RETURN_OK
+            pRetFormValue = Enum_FormReturn.OK
             EndProc()
             Return False
         Catch ex As Exception
@@ -1272,7 +1272,7 @@ Partial Public Class BRIVIVEL080F020
         log(clsSysMst.logLevel.DBG, "F12KeyProc", "F12キー処理")
         Try
             ' F12 cancels the same way as the close button.
-            pRetFormValue = Enum_FormReturn.RETURN_CANCEL
+            pRetFormValue = Enum_FormReturn.CANSEL
             EndProc()
         Catch ex As Exception
             Throw

@@ -110,7 +110,7 @@ Partial Class BRIVIVEL080F030
         'cmb040BRIVIVEL080F030
         '
         Me.cmb040BRIVIVEL080F030.ColWidths = New String() {"8", "40"}
-        Me.cmb040BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_X_Staff_Dsp
+        Me.cmb040BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb040BRIVIVEL080F030.DisplayMember = "STAFF_CD"
         Me.cmb040BRIVIVEL080F030.DisplayMemberEx = "STAFF_NM"
         Me.cmb040BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -261,7 +261,7 @@ Partial Class BRIVIVEL080F030
         'cmb034BRIVIVEL080F030
         '
         Me.cmb034BRIVIVEL080F030.ColWidths = New String() {"8", "40"}
-        Me.cmb034BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_X_Staff_Dsp
+        Me.cmb034BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb034BRIVIVEL080F030.DisplayMember = "STAFF_CD"
         Me.cmb034BRIVIVEL080F030.DisplayMemberEx = "STAFF_NM"
         Me.cmb034BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -283,7 +283,7 @@ Partial Class BRIVIVEL080F030
         'cmb009BRIVIVEL080F030
         '
         Me.cmb009BRIVIVEL080F030.ColWidths = New String() {"2", "20"}
-        Me.cmb009BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_M_LendAimXDays
+        Me.cmb009BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDAIM
         Me.cmb009BRIVIVEL080F030.DisplayMember = "LENDAIM_CD"
         Me.cmb009BRIVIVEL080F030.DisplayMemberEx = "LENDAIM_NM"
         Me.cmb009BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -312,7 +312,7 @@ Partial Class BRIVIVEL080F030
         'cmb012BRIVIVEL080F030
         '
         Me.cmb012BRIVIVEL080F030.ColWidths = New String() {"3", "20"}
-        Me.cmb012BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_M_LendItemLct
+        Me.cmb012BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_LCT
         Me.cmb012BRIVIVEL080F030.DisplayMember = "LCT_CD"
         Me.cmb012BRIVIVEL080F030.DisplayMemberEx = "LCT_NM"
         Me.cmb012BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -353,7 +353,7 @@ Partial Class BRIVIVEL080F030
         'cmb023BRIVIVEL080F030
         '
         Me.cmb023BRIVIVEL080F030.ColWidths = New String() {"3", "20"}
-        Me.cmb023BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_X_StaffDiv_Dsp
+        Me.cmb023BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFFDIV
         Me.cmb023BRIVIVEL080F030.DisplayMember = "STAFFDIV_CD"
         Me.cmb023BRIVIVEL080F030.DisplayMemberEx = "STAFFDIV_NM"
         Me.cmb023BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -394,7 +394,7 @@ Partial Class BRIVIVEL080F030
         'cmb020BRIVIVEL080F030
         '
         Me.cmb020BRIVIVEL080F030.ColWidths = New String() {"8", "40"}
-        Me.cmb020BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_X_Staff_Dsp
+        Me.cmb020BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb020BRIVIVEL080F030.DisplayMember = "STAFF_CD"
         Me.cmb020BRIVIVEL080F030.DisplayMemberEx = "STAFF_NM"
         Me.cmb020BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -426,7 +426,7 @@ Partial Class BRIVIVEL080F030
         'cmb029BRIVIVEL080F030
         '
         Me.cmb029BRIVIVEL080F030.ColWidths = New String() {"3", "20"}
-        Me.cmb029BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_X_StaffDiv_Dsp
+        Me.cmb029BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFFDIV
         Me.cmb029BRIVIVEL080F030.DisplayMember = "STAFFDIV_CD"
         Me.cmb029BRIVIVEL080F030.DisplayMemberEx = "STAFFDIV_NM"
         Me.cmb029BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -467,7 +467,7 @@ Partial Class BRIVIVEL080F030
         'cmb026BRIVIVEL080F030
         '
         Me.cmb026BRIVIVEL080F030.ColWidths = New String() {"8", "40"}
-        Me.cmb026BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_X_Staff_Dsp
+        Me.cmb026BRIVIVEL080F030.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_XTM_STAFF
         Me.cmb026BRIVIVEL080F030.DisplayMember = "STAFF_CD"
         Me.cmb026BRIVIVEL080F030.DisplayMemberEx = "STAFF_NM"
         Me.cmb026BRIVIVEL080F030.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

@@ -161,7 +161,7 @@ Public Class BRIVIVEL080F030
             cliXTM_User = New clsXTM_USER()
 
             '' 環境設定項目取得
-            pstrLct_Cd_Require = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_XCM028)
+            pstrLct_Cd_Require = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00028)
 
             '' 場所コードデータ取得
             parLendItem = cliMtm_LendItem.getAll()
@@ -218,7 +218,7 @@ Public Class BRIVIVEL080F030
             If rowLendItem Is Nothing Then
                 showMsg("E0004")
 
-                pRetFormValue = Enum_FormReturn.NG
+                pRetFormValue = Enum_FormReturn.CANSEL
                 CType(Me.Owner, TELREMEX.frmBase).setCancelFlg(True)
                 Call EndProc()
                 Exit Sub
@@ -247,7 +247,7 @@ Public Class BRIVIVEL080F030
 
                     '' 貸出情報表示設定
                     If setData() = False Then
-                        pRetFormValue = Enum_FormReturn.NG
+                        pRetFormValue = Enum_FormReturn.CANSEL
                         showMsg("E0004")
                         CType(Me.Owner, TELREMEX.frmBase).setCancelFlg(True)
                         Call EndProc()
@@ -712,7 +712,7 @@ Public Class BRIVIVEL080F030
             ' with NG instead of being left open.
             If TypeOf ex Is Data.SqlClient.SqlException Then
                 If CType(ex, System.Data.SqlClient.SqlException).Number = 1222 Then
-                    pRetFormValue = Enum_FormReturn.NG
+                    pRetFormValue = Enum_FormReturn.CANSEL
                     Call EndProc()
                 End If
             End If
@@ -803,7 +803,7 @@ Public Class BRIVIVEL080F030
             ' configured, the method stops before any transaction is started.
             strStatus = _
                 cliMtm_LendItem_MngStatus.getDefaultCdFromFix1(penumLendItem_Cd, _
-                                                               clsConst.Enum_LendStat_Fix1.ENUM_BACK_OK, _
+                                                               clsConst.Enum_LendStat_Fix1.Lending, _
                                                                pdtLendItem_MngStatus)
             If String.IsNullOrEmpty(strStatus) Then
                 showMsg("E0003", C_MSG_MNGSTATUS_LEND_ERR, C_MSG_LEND, Nothing)
@@ -818,7 +818,7 @@ Public Class BRIVIVEL080F030
             Using cliDB As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
 
                 Try
-                    cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Start, False)
+                    cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                     '' 貸出物PK情報チェック
                     datLorririaLendItmMngStatus = _
@@ -827,7 +827,7 @@ Public Class BRIVIVEL080F030
                                                                    iHsp_History_No, _
                                                                    iCh_No)
                     If datLorririaLendItmMngStatus Is Nothing Then
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         showMsg("E0015", C_MSG_LORRIRIA_LENDITM, Nothing)
                         Return False
                     End If
@@ -837,27 +837,27 @@ Public Class BRIVIVEL080F030
                     ' Each item kind reads its own status column. An item code outside these five
                     ' leaves rowMngStatus as Nothing and is refused below.
                     Select Case penumLendItem_Cd
-                        Case clsConst.Enum_Lenditem.eRecord
+                        Case clsConst.Enum_Lenditem.MedicalRecord
                             rowMngStatus = _
                                 cliMtm_LendItem_MngStatus.getDataRow(penumLendItem_Cd, _
                                                                           datLorririaLendItmMngStatus.RECORD_MNGSTATUS_CD, _
                                                                           pdtLendItem_MngStatus)
-                        Case clsConst.Enum_Lenditem.eAbstract
+                        Case clsConst.Enum_Lenditem.Summary
                             rowMngStatus = _
                                 cliMtm_LendItem_MngStatus.getDataRow(penumLendItem_Cd, _
                                                                           datLorririaLendItmMngStatus.SUMMARY_MNGSTATUS_CD, _
                                                                           pdtLendItem_MngStatus)
-                        Case clsConst.Enum_Lenditem.eOther1
+                        Case clsConst.Enum_Lenditem.LendItem3
                             rowMngStatus = _
                                 cliMtm_LendItem_MngStatus.getDataRow(penumLendItem_Cd, _
                                                                           datLorririaLendItmMngStatus.OTHER1_MNGSTATUS_CD, _
                                                                           pdtLendItem_MngStatus)
-                        Case clsConst.Enum_Lenditem.eOther2
+                        Case clsConst.Enum_Lenditem.LendItem4
                             rowMngStatus = _
                                 cliMtm_LendItem_MngStatus.getDataRow(penumLendItem_Cd, _
                                                                           datLorririaLendItmMngStatus.OTHER2_MNGSTATUS_CD, _
                                                                           pdtLendItem_MngStatus)
-                        Case clsConst.Enum_Lenditem.eOther3
+                        Case clsConst.Enum_Lenditem.LendItem5
                             rowMngStatus = _
                                 cliMtm_LendItem_MngStatus.getDataRow(penumLendItem_Cd, _
                                                                           datLorririaLendItmMngStatus.OTHER3_MNGSTATUS_CD, _
@@ -866,7 +866,7 @@ Public Class BRIVIVEL080F030
                     ' Lending is refused when the current status has no master row or is marked
                     ' with the LEND_NG fixed code.
                     If rowMngStatus Is Nothing OrElse _
-                       rowMngStatus("FIXED_CD2").ToString = CStr(clsConst.Enum_LendStat_Fix2.ENUM_LEND_NG) Then
+                       rowMngStatus("FIXED_CD2").ToString = CStr(clsConst.Enum_LendStat_Fix2.NotLendable) Then
                         showMsg("E0003", C_MSG_MNGSTATUS_LENDABLE_ERR, C_MSG_LEND, Nothing)
                         Return False
                     End If
@@ -878,7 +878,7 @@ Public Class BRIVIVEL080F030
                                                                                        piHsp_History_No, _
                                                                                        iCh_No)
                         If datEndDT Is Nothing Then
-                            If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                            If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             showMsg("E0004")
                             Return False
                         End If
@@ -886,7 +886,7 @@ Public Class BRIVIVEL080F030
                         ' uses the same zero-padded yyyy/MM/dd form, because then the character
                         ' order matches the date order.
                         If datEndDT.END_DT > dte015BRIVIVEL080F030.DateValue.ToString("yyyy/MM/dd") Then
-                            If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                            If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             showMsg("E0003", C_MSG_LNED_DATE_ERR, C_MSG_LEND, Nothing)
                             ' The form stays open so the lend date can be corrected.
                             bClose = False
@@ -911,7 +911,7 @@ Public Class BRIVIVEL080F030
                     ' on this path.
                     If iRtn = 0 Then
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Return False
                     End If
 
@@ -921,7 +921,7 @@ Public Class BRIVIVEL080F030
                     ' result means another terminal is issuing slip numbers. The form stays open
                     ' so the user can retry.
                     If cliQUAVOTEC_UPDMNG.chkUpdMng(cliDB, clsQUAVOTEC_UPDMNG.Enum_UpdMngCd.SLIP_CD) = False Then
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         showMsg("E0003", "他の端末で実行中の", C_MSG_LEND, "しばらくしてから再度実行して下さい。")
                         bClose = False
                         Return False
@@ -943,7 +943,7 @@ Public Class BRIVIVEL080F030
                         String.IsNullOrEmpty(datLendSerialNo.BACK_DT) = True Then
                         '' 実行概要：貸出中の場合エラーメッセージを表示
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         showMsg("E0012", C_MSG_LEND, Nothing)
                         Return False
                     End If
@@ -960,7 +960,7 @@ Public Class BRIVIVEL080F030
                     If strSlip_Cd = "DXXXX-XXXX" Then
                         '' 実行概要：伝票番号上限を超えている場合エラーメッセージを表示
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
 
                         ' This is reached only when getSlip_Cd returned the fixed over-limit
                         ' value. The rollback also discards the status update made earlier.
@@ -998,18 +998,18 @@ Public Class BRIVIVEL080F030
                     iRtn = cliLorriria_Lend.addLend(cliDB, datLorririaLend)
                     If iRtn = 0 Then
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Return False
                     End If
 
                     '' コミット
-                    cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Commit, False)
+                    cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     ''画面遷移時に情報を渡す
                     Dim drMngStatus As DataRow = _
                         cliMtm_LendItem_MngStatus.getDefaultDataRowFromFix1( _
                              penumLendItem_Cd, _
-                             clsConst.Enum_LendStat_Fix1.ENUM_BACK_OK, _
+                             clsConst.Enum_LendStat_Fix1.Lending, _
                              pdtLendItem_MngStatus)
                     Dim strStatus_Nm As String = Nothing
                     If drMngStatus IsNot Nothing Then _
@@ -1050,11 +1050,11 @@ Public Class BRIVIVEL080F030
 
                 Catch ex As System.Data.SqlClient.SqlException
                     '' ロールバック
-                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Catch ex As Exception
                     '' ロールバック
-                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Finally
                     datLorririaLend = Nothing
@@ -1100,12 +1100,12 @@ Public Class BRIVIVEL080F030
             ' If neither is configured, the return is refused before any write.
             strStatus = _
                 cliMtm_LendItem_MngStatus.getDefaultCdFromFix1(penumLendItem_Cd, _
-                                                               clsConst.Enum_LendStat_Fix1.ENUM_FOUND, _
+                                                               clsConst.Enum_LendStat_Fix1.Returning, _
                                                                pdtLendItem_MngStatus)
             If String.IsNullOrEmpty(strStatus) Then
                 strStatus = _
                     cliMtm_LendItem_MngStatus.getDefaultCdFromFix1(penumLendItem_Cd, _
-                                                                   clsConst.Enum_LendStat_Fix1.ENUM_LEND_NG, _
+                                                                   clsConst.Enum_LendStat_Fix1.Receiving, _
                                                                    pdtLendItem_MngStatus)
             End If
             If String.IsNullOrEmpty(strStatus) Then
@@ -1121,14 +1121,14 @@ Public Class BRIVIVEL080F030
             Using cliDB As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
 
                 Try
-                    cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Start, False)
+                    cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
                     datLorririaLendItmMngStatus = _
                             cliLorriria_LendItm.getLendItmMngStatus(cliDB, _
                                                           pstrPatient_No, _
                                                           iHsp_History_No, _
                                                           iCh_No)
                     If datLorririaLendItmMngStatus Is Nothing Then
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         showMsg("E0015", C_MSG_LORRIRIA_LENDITM, Nothing)
                         Return False
                     End If
@@ -1144,7 +1144,7 @@ Public Class BRIVIVEL080F030
 
                     If iRtn = 0 Then
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Return False
                     End If
 
@@ -1161,7 +1161,7 @@ Public Class BRIVIVEL080F030
                         String.IsNullOrEmpty(datLendSerialNo.BACK_DT) = False Then
                         '' 実行概要：すでに返却済みの場合エラーメッセージを表示
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         showMsg("E0012", C_MSG_BACK, Nothing)
                         Return False
                     End If
@@ -1169,7 +1169,7 @@ Public Class BRIVIVEL080F030
                     ' Without any loan row there is nothing to return.
                     If datLendSerialNo Is Nothing Then
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         showMsg("E0015", C_MSG_LORRIRIA_LEND, Nothing)
                         Return False
                     End If
@@ -1191,12 +1191,12 @@ Public Class BRIVIVEL080F030
                     iRtn = cliLorriria_Lend.updBack(cliDB, datLorririaLend)
                     If iRtn = 0 Then
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Return False
                     End If
 
                     '' コミット
-                    cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Commit, False)
+                    cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     ''画面遷移時に情報を渡す
                     Dim drMngStatus As DataRow = cliMtm_LendItem_MngStatus.getDataRow(penumLendItem_Cd, strStatus, pdtLendItem_MngStatus)
@@ -1227,11 +1227,11 @@ Public Class BRIVIVEL080F030
 
                 Catch ex As System.Data.SqlClient.SqlException
                     '' ロールバック
-                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Catch ex As Exception
                     '' ロールバック
-                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Finally
                     datLorririaLend = Nothing
@@ -1268,7 +1268,7 @@ Public Class BRIVIVEL080F030
             Using cliDB As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
 
                 Try
-                    cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Start, False)
+                    cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                     '' ロック用データ抽出
                     iRtn = cliLorriria_Lend.getDataFromPrimaryKeyLock(pstrPatient_No, _
@@ -1277,7 +1277,7 @@ Public Class BRIVIVEL080F030
                                                                  penumLendItem_Cd, _
                                                                  piLendSerial_No)
                     If iRtn = 0 Then
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         'loginの時と同様にエラーメッセージを表示して処理終了
                         showMsg("E0015", C_MSG_LORRIRIA_LEND, Nothing)
                         Return False
@@ -1312,12 +1312,12 @@ Public Class BRIVIVEL080F030
 
                     If iRtn = 0 Then
                         '' ロールバック
-                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                        If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Return False
                     End If
 
                     '' コミット
-                    cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Commit, False)
+                    cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     ''画面遷移時に情報を渡す
                     strLendAim_Nm = Nothing
@@ -1352,11 +1352,11 @@ Public Class BRIVIVEL080F030
 
                 Catch ex As System.Data.SqlClient.SqlException
                     '' ロールバック
-                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Catch ex As Exception
                     '' ロールバック
-                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsConst.Enum_TranCtl.Rollback, False)
+                    If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Finally
                     datLorririaLend = Nothing
@@ -1785,7 +1785,7 @@ Public Class BRIVIVEL080F030
             If TypeOf ex Is Data.SqlClient.SqlException Then
                 ' Same handling as the button click. A lock timeout closes the form with NG.
                 If CType(ex, System.Data.SqlClient.SqlException).Number = 1222 Then
-                    pRetFormValue = Enum_FormReturn.NG
+                    pRetFormValue = Enum_FormReturn.CANSEL
                     Call EndProc()
                 End If
             End If
@@ -1804,7 +1804,7 @@ Public Class BRIVIVEL080F030
         Try
             ' 復帰値設定
 
-            pRetFormValue = Enum_FormReturn.NG
+            pRetFormValue = Enum_FormReturn.CANSEL
 
             ' フォームを閉じる
             Call EndProc()

@@ -204,9 +204,9 @@ Public Class BRIVIVEL080F060
                 ' Cancel. This includes Nothing when Load failed early. This must run before the
                 ' Finally block drops the references.
                 If Not pRetData Is Nothing AndAlso pRetData.Count > 0 Then
-                    CType(Me.Owner, TELREMEX.frmBase).backForm(False, TELREMEX.frmBase.Enum_FormReturn.Modify, New DictionaryEntry(Me.Name, pRetData))
+                    CType(Me.Owner, TELREMEX.frmBase).backForm(False, TELREMEX.frmBase.Enum_FormReturn.OK, New DictionaryEntry(Me.Name, pRetData))
                 Else
-                    CType(Me.Owner, TELREMEX.frmBase).backForm(False, TELREMEX.frmBase.Enum_FormReturn.Cancel, New DictionaryEntry(Me.Name, pRetData))
+                    CType(Me.Owner, TELREMEX.frmBase).backForm(False, TELREMEX.frmBase.Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, pRetData))
                 End If
 
                 '明細クリア
@@ -577,11 +577,11 @@ Public Class BRIVIVEL080F060
                               "   OR  CH_NO = 0) " &
                               "ORDER BY ISSUE_DT DESC, SLIP_CD DESC", False)
 
-                    .setParamDa("@PATIENT_NO", ppText)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", pstrPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", ppText)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@HSP_HISTORY_NO", piHsp_History_No)
-                    .setParamDa("@CH_NO", ppText)
+                    .setParamDa("@CH_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@CH_NO", piCh_No)
                     .execQueryDa(getLend)
                 End With
@@ -662,7 +662,7 @@ Public Class BRIVIVEL080F060
             ' fixed RETURNALREADY state. If the master has no such entry, nothing is changed.
             Dim rowLendItm As DataRow = cliMtm_LendItem_MngStatus.getDefaultDataRowFromFix1(
                 CInt(Me.getRowData(Me.dgv008BRIVIVEL080F060.CurrentRow, "LENDITEM_CD").ToString),
-                clsConst.Enum_LendStat_Fix1.RETURNALREADY,
+                clsConst.Enum_LendStat_Fix1.Lending,
                 pdtLendItem_MngStatus)
 
             If rowLendItm Is Nothing Then
@@ -746,23 +746,23 @@ Public Class BRIVIVEL080F060
                                 "  AND CH_NO = @CH_NO " &
                                 "  AND LENDITEM_CD = @LENDITEM_CD " &
                                 "  AND LENDSERIAL_NO = @LENDSERIAL_NO", False)
-                        .setParam("@PATIENT_NO", ppText)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", pstrPatient_No)
-                        .setParam("@HSP_HISTORY_NO", ppNumber)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                        .setParam("@CH_NO", ppNumber)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@CH_NO", iCh_No.ToString)
-                        .setParam("@LENDITEM_CD", ppText)
+                        .setParam("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LENDITEM_CD", Me.cmb006BRIVIVEL080F060.Text)
-                        .setParam("@LENDSERIAL_NO", ppNumber)
+                        .setParam("@LENDSERIAL_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@LENDSERIAL_NO", iLendserial_No.ToString)
-                        .setParam("@BACK_DT", ppStr)
+                        .setParam("@BACK_DT", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@BACK_DT", String.Empty)
-                        .setParam("BACKCLERK_CD", ppText)
+                        .setParam("BACKCLERK_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("BACKCLERK_CD", String.Empty)
-                        .setParam("@LASTUPDUSER_CD", ppText)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LASTUPDUSER_CD", _userID)
-                        .setParam("@LASTUPD_DT", ppStr)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LASTUPD_DT", Now)
                         iRows = .execNonQuery(False)
                     End With
@@ -908,15 +908,15 @@ Public Class BRIVIVEL080F060
                                 "  AND CH_NO = @CH_NO " &
                                 "  AND LENDITEM_CD = @LENDITEM_CD " &
                                 "  AND LENDSERIAL_NO = @LENDSERIAL_NO", False)
-                        .setParam("@PATIENT_NO", ppText)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", pstrPatient_No)
-                        .setParam("@HSP_HISTORY_NO", ppNumber)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                        .setParam("@CH_NO", ppNumber)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@CH_NO", iCh_No.ToString)
-                        .setParam("@LENDITEM_CD", ppText)
+                        .setParam("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LENDITEM_CD", Me.cmb006BRIVIVEL080F060.Text)
-                        .setParam("@LENDSERIAL_NO", ppNumber)
+                        .setParam("@LENDSERIAL_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@LENDSERIAL_NO", iLendserial_No.ToString)
                         iRows = .execNonQuery(False)
 
@@ -1036,21 +1036,21 @@ Public Class BRIVIVEL080F060
                                 "  AND CH_NO = @CH_NO " &
                                 "  AND LENDITEM_CD = @LENDITEM_CD " &
                                 "  AND LENDSERIAL_NO = @LENDSERIAL_NO", False)
-                        .setParam("@PATIENT_NO", ppText)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", pstrPatient_No)
-                        .setParam("@HSP_HISTORY_NO", ppNumber)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                        .setParam("@CH_NO", ppNumber)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@CH_NO", iCh_No.ToString)
-                        .setParam("@LENDITEM_CD", ppText)
+                        .setParam("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LENDITEM_CD", Me.cmb006BRIVIVEL080F060.Text)
-                        .setParam("@LENDSERIAL_NO", ppNumber)
+                        .setParam("@LENDSERIAL_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@LENDSERIAL_NO", iLendserial_No.ToString)
-                        .setParam("@BACK_DT", ppStr)
+                        .setParam("@BACK_DT", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@BACK_DT", Me.dte010BRIVIVEL080F060.Text)
-                        .setParam("@LASTUPDUSER_CD", ppText)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LASTUPDUSER_CD", _userID)
-                        .setParam("@LASTUPD_DT", ppStr)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LASTUPD_DT", Now)
                         iRows = .execNonQuery(False)
                     End With

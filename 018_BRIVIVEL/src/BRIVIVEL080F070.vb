@@ -157,7 +157,7 @@ Public Partial Class BRIVIVEL080F070
 
             ' Row styles are set after binding, because setGridStyle walks the bound rows.
             dgv001BRIVIVEL080F070.DataSource = pdtLend
-            dgv001BRIVIVEL080F070.Columns(C_COL_BYOREKI_NO).HeaderText = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BYOREKI_NO)
+            dgv001BRIVIVEL080F070.Columns(C_COL_BYOREKI_NO).HeaderText = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00001)
 
             ' With one unit, and that unit Conversion_Single, the date is a history end date. Any
             ' mix, or a stay-based unit, gets the discharge-or-end title.
@@ -190,7 +190,7 @@ Public Partial Class BRIVIVEL080F070
         Try
             ' The owner is told about the close before the table is disposed. The Finally block
             ' clears the fields even if that call fails.
-            CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.CloseForm, New DictionaryEntry(Me.Name, Nothing))
+            CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.CANSEL, New DictionaryEntry(Me.Name, Nothing))
             If Not pdtLend Is Nothing Then
                 pdtLend.Dispose()
             End If
@@ -354,7 +354,7 @@ Public Partial Class BRIVIVEL080F070
                                          " TR.DOCTOR_CD" &
                                    " FROM LORRIRIA_LENDITM LIS"
 
-                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.Bed_Ward)
+                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.MedicalRecord)
                             bBorrowerCd_Flg = False
 
                             ' The flag is set to False just before each check, so UNION ALL is
@@ -380,7 +380,7 @@ Public Partial Class BRIVIVEL080F070
                                          " TR.DOCTOR_CD " &
                                    " FROM LORRIRIA_LENDITM LIS"
 
-                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.Cfm_Record)
+                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.Summary)
                             bBorrowerCd_Flg = False
 
                             If Not bBorrowerCd_Flg Then
@@ -404,7 +404,7 @@ Public Partial Class BRIVIVEL080F070
                                          " TR.DOCTOR_CD" &
                                    " FROM LORRIRIA_LENDITM LIS"
 
-                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.Tumu_Record)
+                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem3)
                             bBorrowerCd_Flg = False
 
                             If Not bBorrowerCd_Flg Then
@@ -428,7 +428,7 @@ Public Partial Class BRIVIVEL080F070
                                          " TR.DOCTOR_CD" &
                                    " FROM LORRIRIA_LENDITM LIS"
 
-                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.K_Card)
+                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem4)
                             bBorrowerCd_Flg = False
 
                             If Not bBorrowerCd_Flg Then
@@ -452,7 +452,7 @@ Public Partial Class BRIVIVEL080F070
                                          " TR.DOCTOR_CD" &
                                    " FROM LORRIRIA_LENDITM LIS"
 
-                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.Other1)
+                            selSQL &= getSQLHspCh(clsConst.Enum_Lenditem.LendItem5)
                             bBorrowerCd_Flg = False
 
                             ' LS keeps only the highest LENDSERIAL_NO per patient, history, CH_NO
@@ -532,15 +532,15 @@ Public Partial Class BRIVIVEL080F070
                             ' Each LENDITEM_CD parameter tags its subquery's rows with that item
                             ' code. The INNER JOIN to LORRIRIA_LEND then keeps only loans of that item.
                             .setParamDa("@LENDITEM_CD1", 5)
-                            .setValDa("@LENDITEM_CD1", clsConst.Enum_Lenditem.Bed_Ward)
+                            .setValDa("@LENDITEM_CD1", clsConst.Enum_Lenditem.MedicalRecord)
                             .setParamDa("@LENDITEM_CD2", 5)
-                            .setValDa("@LENDITEM_CD2", clsConst.Enum_Lenditem.Cfm_Record)
+                            .setValDa("@LENDITEM_CD2", clsConst.Enum_Lenditem.Summary)
                             .setParamDa("@LENDITEM_CD3", 5)
-                            .setValDa("@LENDITEM_CD3", clsConst.Enum_Lenditem.Tumu_Record)
+                            .setValDa("@LENDITEM_CD3", clsConst.Enum_Lenditem.LendItem3)
                             .setParamDa("@LENDITEM_CD4", 5)
-                            .setValDa("@LENDITEM_CD4", clsConst.Enum_Lenditem.K_Card)
+                            .setValDa("@LENDITEM_CD4", clsConst.Enum_Lenditem.LendItem4)
                             .setParamDa("@LENDITEM_CD5", 5)
-                            .setValDa("@LENDITEM_CD5", clsConst.Enum_Lenditem.Other1)
+                            .setValDa("@LENDITEM_CD5", clsConst.Enum_Lenditem.LendItem5)
 
                             .execQueryDa(dt)
                         End With
@@ -595,7 +595,7 @@ Public Partial Class BRIVIVEL080F070
                 ' The ward-history unit needs both HSP_HISTORY_NO and CH_NO above 0 and matches on
                 ' all three keys. The TR tests in WHERE drop unmatched rows, so this LEFT JOIN
                 ' works as an inner join.
-                Case clsConst.Enum_UnitCheck.Conversion_Single
+                Case clsConst.Enum_LendUnit.Each_Dept
 
                     '科歴の場合
                     getSQLHspCh = " LEFT JOIN (" &
@@ -621,7 +621,7 @@ Public Partial Class BRIVIVEL080F070
 
                 ' The stay unit keeps only loans with CH_NO = 0. It matches LORRIRIA_HSP on patient and
                 ' stay number, and uses the admission and discharge dates as the start and end.
-                Case clsConst.Enum_UnitCheck.Conversion_Hsp
+                Case clsConst.Enum_LendUnit.Each_Hosp
                     '入院の場合 入と科歴なしor入のみ
                     getSQLHspCh = " LEFT JOIN (" &
                                   "  SELECT  " &
@@ -646,7 +646,7 @@ Public Partial Class BRIVIVEL080F070
                 ' The patient unit keeps loans with stay 0 and CH_NO 0. It joins every stay of
                 ' that patient, so one loan gives one row per stay, with blank detail columns.
                 ' updPatientTani reduces this to one row.
-                Case clsConst.Enum_UnitCheck.Conversion_Patient
+                Case clsConst.Enum_LendUnit.Each_Patient
                     '患者の場合
                     getSQLHspCh = " LEFT JOIN (" &
                                   "  SELECT  " &
@@ -718,7 +718,7 @@ Public Partial Class BRIVIVEL080F070
             If cnt > 1 Then
                 'データに複数の管理単位が混在している場合
                 Return True
-            ElseIf strUnit_Cd = clsConst.Enum_UnitCheck.Conversion_Single Then
+            ElseIf strUnit_Cd = clsConst.Enum_LendUnit.Each_Dept Then
                 '科歴のみの場合
                 Return False
             End If
@@ -749,7 +749,7 @@ Public Partial Class BRIVIVEL080F070
             ' This collects the item codes whose unit is patient-level. Only rows of those items
             ' are thinned.
             For Each datLendItem In Me.parLendItem
-                If datLendItem.UNIT_CD = clsConst.Enum_UnitCheck.Conversion_Patient Then
+                If datLendItem.UNIT_CD = clsConst.Enum_LendUnit.Each_Patient Then
                     aryPatientTaniFlg.Add(datLendItem.LENDITEM_CD)
                 End If
             Next

@@ -114,7 +114,7 @@ Public Class BRIVIVEL080R070
         Dim datXTM As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim datXTM_OneRec As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
         Dim datHead As datHeader = Nothing
-        Dim ctlCom As TELREMEX.clsCom = Nothing
+        Dim ctlCom As clsCom = Nothing
         Dim DRow As DataRow = Nothing
         Dim strFileName As String = Nothing
 
@@ -123,7 +123,7 @@ Public Class BRIVIVEL080R070
             datXTM = New clsXTM_PRINTSETTING_ACCESS
             ctlCom = New clsCom
 
-            Dim strByoreki_No_Title As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.BYOREKI_NO_TITLE)
+            Dim strByoreki_No_Title As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00001)
             ' The return date heading comes from the calling form, so this cast fails for any
             ' other form.
             Dim strEnd_Dt_Title As String = CType(pFrm, BRIVIVEL080F070).pstrEnd_Dt_Title
@@ -372,7 +372,7 @@ Public Class BRIVIVEL080R070
 
         Try
             '環境テーブル「SCR_DPMNM」読込
-            strDspMode = clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.SCR_DPMNM)
+            strDspMode = clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00136)
 
             '環境テーブルより部署名称取得
             If strDspMode = CST_DSP_DPM_NM Then

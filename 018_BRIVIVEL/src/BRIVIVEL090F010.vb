@@ -44,7 +44,7 @@ Public Class BRIVIVEL090F010
     ''' <summary>
     ''' Stays Cancel unless UpdProc finds a selected row.
     ''' </summary>
-    Private fret As Enum_FormReturn = Enum_FormReturn.Enum_RET_CANCEL
+    Private fret As Enum_FormReturn = Enum_FormReturn.CANSEL
     Private OwnerForm As TELREMEX.frmBase                            '自呼出しフォーム
     Private cliGridSort As clsGridSort                          'グリッドソートクラス
     Private cliGridStyle As clsGridStyle                        'グリッドスタイルクラス
@@ -140,8 +140,8 @@ Public Class BRIVIVEL090F010
             '***********************
             '前方一致
             '***********************
-            lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_FRONT
-            lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_FRONT
+            lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
+            lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
 
         Catch ex As Exception
             ' After a load failure the owner is told to cancel. Shown_Flg stays False, so
@@ -613,26 +613,26 @@ Public Class BRIVIVEL090F010
             ' gives "abc%", back gives "%abc", forward match gives "%abc%", and perfect match
             ' leaves "abc". Select Case True takes the first true case, so only one mode applies.
             Select Case True
-                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_FRONT            '前方一致の場合
+                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch            '前方一致の場合
                     strNM3 = WILDCARDCHAR
-                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_BACK             '後方一致の場合
+                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch             '後方一致の場合
                     strNM1 = WILDCARDCHAR
-                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_FORWARD_MATCH    '前後一致の場合
+                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch    '前後一致の場合
                     strNM1 = WILDCARDCHAR
                     strNM3 = WILDCARDCHAR
-                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_PERFECT_MATCH     '完全一致の場合
+                Case lik016BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch     '完全一致の場合
             End Select
 
             ' Same scheme for the district text, with strNM2 as prefix and strNM5 as suffix.
             Select Case True
-                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_FRONT
+                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
                     strNM5 = WILDCARDCHAR
-                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_BACK
+                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch
                     strNM2 = WILDCARDCHAR
-                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_FORWARD_MATCH
+                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch
                     strNM2 = WILDCARDCHAR
                     strNM5 = WILDCARDCHAR
-                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Enum_PERFECT_MATCH
+                Case lik019BRIVIVEL090F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch
             End Select
 
             '郵便番号
@@ -712,11 +712,11 @@ Public Class BRIVIVEL090F010
             ' A row counts as chosen only when the result grid has a current cell. Otherwise fret
             ' goes back to Cancel and the form stays open.
             If dgv024BRIVIVEL090F010.CurrentCell Is Nothing OrElse dgv024BRIVIVEL090F010.CurrentCell.ColumnIndex < 0 Then
-                fret = Enum_FormReturn.Enum_RET_CANCEL
+                fret = Enum_FormReturn.CANSEL
                 showMsg("E0005")        '対象行を選択してください
                 Exit Sub
             Else
-                fret = Enum_FormReturn.Enum_RET_SUCCESS     'フォーム戻り値セット
+                fret = Enum_FormReturn.OK     'フォーム戻り値セット
             End If
 
             ' Must run before Close, because FormClosing sends _MTM_ADDRESS_OneRec to the owner.

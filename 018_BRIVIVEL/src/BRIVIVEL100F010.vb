@@ -23,7 +23,7 @@ Partial Public Class BRIVIVEL100F010
     Private _OwnerCtl As String = Nothing
 #Region "変数定義"
     ''' <summary>Return値</summary>
-    Private fret As TELREMEX.frmBase.Enum_FormReturn = Enum_FormReturn.RETURN_ESC
+    Private fret As TELREMEX.frmBase.Enum_FormReturn = Enum_FormReturn.CANSEL
     ''' <summary>当画面を呼んだ画面のConnctionForm</summary>
     Private OwnerForm As TELREMEX.frmBase
 
@@ -225,11 +225,11 @@ Partial Public Class BRIVIVEL100F010
                     dgv011BRIVIVEL100F010.CurrentCell.RowIndex < 0 Then
                     ' The result stays ESC, so closing after this message returns nothing to the
                     ' owner.
-                    fret = Enum_FormReturn.RETURN_ESC
+                    fret = Enum_FormReturn.CANSEL
                     showMsg("E0005", New String() {})
                     Return
                 End If
-                fret = Enum_FormReturn.RETURN_F7
+                fret = Enum_FormReturn.OK
                 ' The key is the calling control's name, so the owner knows which control receives
                 ' the code.
                 _MedAgencyOneRec.Key = _OwnerCtl
@@ -461,7 +461,7 @@ Partial Public Class BRIVIVEL100F010
                 Try
                     ' On ESC no record is passed back. Otherwise the owner receives the result
                     ' code and the selected code keyed by the calling control.
-                    If fret = Enum_FormReturn.RETURN_ESC Then
+                    If fret = Enum_FormReturn.CANSEL Then
                         OwnerForm.backForm(False)
                     Else
                         OwnerForm.backForm(False, fret, _MedAgencyOneRec)

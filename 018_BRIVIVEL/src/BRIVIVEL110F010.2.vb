@@ -17,7 +17,7 @@ Partial Public Class BRIVIVEL110F010
         iGender = 0
         _PDisease_nm = Nothing
         ' The form reports Cancel unless something later replaces this value.
-        fret = TELREMEX.frmBase.Enum_FormReturn.Cancel
+        fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
         Shown_Flg = False
         pbGrpSelected = False
 
@@ -45,7 +45,7 @@ Partial Public Class BRIVIVEL110F010
         _OwnerCtl = Nothing
         iGender = 0
         _PDisease_nm = Nothing
-        fret = TELREMEX.frmBase.Enum_FormReturn.Cancel
+        fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
         Shown_Flg = False
         pbGrpSelected = False
 
@@ -70,7 +70,7 @@ Partial Public Class BRIVIVEL110F010
         _OwnerCtl = Nothing
         iGender = 0
         _PDisease_nm = Nothing
-        fret = TELREMEX.frmBase.Enum_FormReturn.Cancel
+        fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
         Shown_Flg = False
         pbGrpSelected = False
 
@@ -96,7 +96,7 @@ Partial Public Class BRIVIVEL110F010
         _OwnerCtl = Nothing
         iGender = 0
         _PDisease_nm = Nothing
-        fret = TELREMEX.frmBase.Enum_FormReturn.Cancel
+        fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
         Shown_Flg = False
         pbGrpSelected = False
 

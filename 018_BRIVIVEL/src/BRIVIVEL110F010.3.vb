@@ -69,8 +69,8 @@ Partial Public Class BRIVIVEL110F010
             cliGridStyle.setGridHeight(Me.dgv059BRIVIVEL110F010)
             cliGridStyle.setGridHeight(Me.dgv068BRIVIVEL110F010)
 
-            btn003BRIVIVEL110F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.IMG_ADD)
-            btn004BRIVIVEL110F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.IMG_PRN)
+            btn003BRIVIVEL110F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)
+            btn004BRIVIVEL110F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)
             ' This list sets the order the overwrite combo indexes rely on in Shown.
             cmb002BRIVIVEL110F010.DataSource = clsConst.getOverWrite
             ' Columns for this grid come from the designer, so bound data does not add extra
@@ -81,10 +81,10 @@ Partial Public Class BRIVIVEL110F010
             tab018BRIVIVEL110F010.SelectedIndex = 0
 
             '全角あいまい検索
-            lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.FRONT_MATCH
+            lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
 
             '半角あいまい検索
-            lik044BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.FRONT_MATCH
+            lik044BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
 
             '病名一覧（大分類）
             rdo021BRIVIVEL110F010.Checked = True
@@ -243,12 +243,12 @@ Partial Public Class BRIVIVEL110F010
                         ' clsConst.getOverWrite, which is bound in Load.
                         Select Case _PJapanese
                             '上書き区分＝1
-                            Case clsConst.Enum_OverWrite.Add
+                            Case clsConst.Enum_OverWrite.OverWrite
                                 '上書き区分に追加を設定
                                 cmb002BRIVIVEL110F010.SelectedIndex = 0
 
                             '上書き区分＝2
-                            Case clsConst.Enum_OverWrite.Upd
+                            Case clsConst.Enum_OverWrite.NonOverWrite
                                 '上書き区分に更新を設定
                                 cmb002BRIVIVEL110F010.SelectedIndex = 1
                         End Select
@@ -276,12 +276,12 @@ Partial Public Class BRIVIVEL110F010
                     Else
                         Select Case _PJapanese
                             '上書き区分＝1
-                            Case clsConst.Enum_OverWrite.Add
+                            Case clsConst.Enum_OverWrite.OverWrite
                                 '上書き区分に追加を設定
                                 cmb002BRIVIVEL110F010.SelectedIndex = 0
 
                             '上書き区分＝2
-                            Case clsConst.Enum_OverWrite.Upd
+                            Case clsConst.Enum_OverWrite.NonOverWrite
                                 '上書き区分に更新を設定
                                 cmb002BRIVIVEL110F010.SelectedIndex = 1
                         End Select
@@ -443,7 +443,7 @@ Partial Public Class BRIVIVEL110F010
                         ' at close.
                         _MTM_DISEASEOneRec.Value = ArrayLst
 
-                        fret = Enum_FormReturn.RET_TRUE
+                        fret = Enum_FormReturn.OK
                         OwnerForm.backForm(False, fret, _MTM_DISEASEOneRec)
 
                         'CLOSEされた呼び元の処理制御

@@ -196,14 +196,14 @@ Partial Public Class BRIVIVEL110F010
                     '処理なし
             End Select
             Select Case True
-                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.FORWARD  '前方一致
+                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch  '前方一致
                     strHead = "%"
-                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BACKWARD  '後方一致
+                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch  '後方一致
                     strTail = "%"
-                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PARTIAL  '部分一致
+                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch  '部分一致
                     strTail = "%"
                     strHead = "%"
-                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PERFECT  '完全一致
+                Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch  '完全一致
                 Case Else
                     '処理なし
             End Select
@@ -283,14 +283,14 @@ Partial Public Class BRIVIVEL110F010
                         '処理なし
                 End Select
                 Select Case True
-                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.FORWARD  '前方一致
+                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch  '前方一致
                         strHead = "%"
-                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BACKWARD  '後方一致
+                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch  '後方一致
                         strTail = "%"
-                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PARTIAL  '部分一致
+                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch  '部分一致
                         strTail = "%"
                         strHead = "%"
-                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PERFECT  '完全一致
+                    Case lik032BRIVIVEL110F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch  '完全一致
                     Case Else
                         '処理なし
                 End Select

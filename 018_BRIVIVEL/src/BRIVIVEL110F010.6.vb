@@ -29,14 +29,14 @@ Partial Public Class BRIVIVEL110F010
             ' PartialMatch and nowhere for Equals. For PartialMatch and a text of A01 the
             ' parameter is % + getDtItmLike("A01") + %.
             Select Case True
-                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.EndWith
+                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.PrefixMatch
                     strEnd = "%"
-                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.StartWith
+                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.BackwardMatch
                     strTop = "%"
-                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.PartialMatch
+                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.BroadMatch
                     strTop = "%"
                     strEnd = "%"
-                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.Equals
+                Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.ExactMatch
             End Select
             ' 検索コード
             db.setValDa("@SEARCH_CD", strTop & cliCom.getDtItmLike(txt042BRIVIVEL110F010.Text) & strEnd, String.IsNullOrEmpty(txt042BRIVIVEL110F010.Text))
@@ -317,7 +317,7 @@ Partial Public Class BRIVIVEL110F010
             If ValidateChildren() = True Then
                 If dgv059BRIVIVEL110F010.CurrentCell Is Nothing OrElse dgv059BRIVIVEL110F010.CurrentCell.ColumnIndex < 0 Then
                     ' 「病名を選択してください」メッセージを出力する
-                    fret = Enum_FormReturn.CANCEL
+                    fret = Enum_FormReturn.CANSEL
                     ' A rejected attempt sets fret to CANCEL even when AddProc has already set UPD
                     ' for earlier picks.
                     showMsg("E0020", "病名を選択", Nothing)
@@ -327,7 +327,7 @@ Partial Public Class BRIVIVEL110F010
                         ' When the ICD candidate grid has rows, its current row must be selected
                         ' before a pick is accepted.
                         If dgv068BRIVIVEL110F010.CurrentRow.Selected = False Then
-                            fret = Enum_FormReturn.CANCEL
+                            fret = Enum_FormReturn.CANSEL
                             showMsg("E0020", "複数ＩＣＤ候補があります。選択", Nothing)
                             Exit Sub
                         End If
@@ -335,12 +335,12 @@ Partial Public Class BRIVIVEL110F010
                     ' DBNull.ToString gives an empty string, so a DBNull first cell is rejected
                     ' like a blank one.
                     If String.IsNullOrEmpty(dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(0).Value.ToString) Then
-                        fret = Enum_FormReturn.CANCEL
+                        fret = Enum_FormReturn.CANSEL
                         showMsg("E0020", "病名を選択", Nothing)
                         Exit Sub
                     End If
                     ' リターンコードに"確定"を設定する
-                    fret = Enum_FormReturn.UPD
+                    fret = Enum_FormReturn.OK
                     ' 戻り値用の情報を取得する
                     getReturnDISEASE()
                     ' 画面を閉じる
@@ -366,20 +366,20 @@ Partial Public Class BRIVIVEL110F010
             If ValidateChildren() = True Then
                 If dgv059BRIVIVEL110F010.CurrentCell Is Nothing OrElse dgv059BRIVIVEL110F010.CurrentCell.ColumnIndex < 0 Then
                     ' 「病名を選択してください」メッセージを出力する
-                    fret = Enum_FormReturn.CANCEL
+                    fret = Enum_FormReturn.CANSEL
                     showMsg("E0020", "病名を選択", Nothing)
                 Else
                     '複数ＩＣＤ候補がある病態病名の場合
                     If Not dgv068BRIVIVEL110F010.RowCount = 0 Then
                         If dgv068BRIVIVEL110F010.CurrentRow.Selected = False Then
-                            fret = Enum_FormReturn.CANCEL
+                            fret = Enum_FormReturn.CANSEL
                             showMsg("E0020", "複数ＩＣＤ候補があります。選択", Nothing)
                             Exit Sub
                         End If
                     End If
 
                     ' リターンコードに"確定"を設定する
-                    fret = Enum_FormReturn.UPD
+                    fret = Enum_FormReturn.OK
                     ' 戻り値用の情報を取得する
                     getReturnDISEASE()
                     ' 画面を閉じる
@@ -405,25 +405,25 @@ Partial Public Class BRIVIVEL110F010
             ' another record, and nothing here stops the same row being added twice.
             If dgv059BRIVIVEL110F010.CurrentCell Is Nothing OrElse dgv059BRIVIVEL110F010.CurrentCell.ColumnIndex < 0 Then
                 ' 「病名を選択してください」メッセージを出力する
-                fret = Enum_FormReturn.CANCEL
+                fret = Enum_FormReturn.CANSEL
                 showMsg("E0020", "病名を選択", Nothing)
                 lbl060BRIVIVEL110F010.Text = Nothing
             Else
                 '複数ＩＣＤ候補がある病態病名の場合
                 If Not dgv068BRIVIVEL110F010.RowCount = 0 Then
                     If dgv068BRIVIVEL110F010.CurrentRow.Selected = False Then
-                        fret = Enum_FormReturn.CANCEL
+                        fret = Enum_FormReturn.CANSEL
                         showMsg("E0020", "複数ＩＣＤ候補があります。選択", Nothing)
                         Exit Sub
                     End If
                 End If
                 If String.IsNullOrEmpty(dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(0).Value.ToString) Then
-                    fret = Enum_FormReturn.CANCEL
+                    fret = Enum_FormReturn.CANSEL
                     showMsg("E0020", "病名を選択", Nothing)
                     Exit Sub
                 End If
                 ' リターンコードに"確定"を設定する
-                fret = Enum_FormReturn.UPD
+                fret = Enum_FormReturn.OK
                 ' 戻り値用の情報を取得する
                 AddReturnDISEASE()
                 ' This is set only after AddReturnDISEASE returns without throwing. The next
@@ -447,20 +447,20 @@ Partial Public Class BRIVIVEL110F010
         Try
             If dgv059BRIVIVEL110F010.CurrentCell Is Nothing OrElse dgv059BRIVIVEL110F010.CurrentCell.ColumnIndex < 0 Then
                 ' 「病名を選択してください」メッセージを出力する
-                fret = Enum_FormReturn.CANCEL
+                fret = Enum_FormReturn.CANSEL
                 showMsg("E0020", "病名を選択", Nothing)
                 lbl060BRIVIVEL110F010.Text = Nothing
             Else
                 '複数ＩＣＤ候補がある病態病名の場合
                 If Not dgv068BRIVIVEL110F010.RowCount = 0 Then
                     If dgv068BRIVIVEL110F010.CurrentRow.Selected = False Then
-                        fret = Enum_FormReturn.CANCEL
+                        fret = Enum_FormReturn.CANSEL
                         showMsg("E0020", "複数ＩＣＤ候補があります。選択", Nothing)
                         Exit Sub
                     End If
                 End If
                 ' リターンコードに"確定"を設定する
-                fret = Enum_FormReturn.UPD
+                fret = Enum_FormReturn.OK
                 ' 戻り値用の情報を取得する
                 AddReturnDISEASE()
                 lbl060BRIVIVEL110F010.Text = "追加しました。"

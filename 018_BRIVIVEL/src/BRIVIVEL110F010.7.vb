@@ -4,8 +4,8 @@ Partial Public Class BRIVIVEL110F010
     Inherits BRIVIVEL.BRIVIVEL000F010
 
 #Region "定数定義"
-    Private Const CST_CSV_HEADER As String = _
-        "管理記号,管理番号,院内病名コード,ＩＣＤ１０,大分類コード,中分類コード,小分類コード,病名表記,病名表記カナ,レセ電算コード,非表示フラグ,表示分類フラグ１,表示分類フラグ２,表示分類フラグ３,表示分類フラグ４,表示分類フラグ５,略称"
+    '(重複: BRIVIVEL110F010.vb に同じ定数) Private Const CST_CSV_HEADER As String = _
+    '    "管理記号,管理番号,院内病名コード,ＩＣＤ１０,大分類コード,中分類コード,小分類コード,病名表記,病名表記カナ,レセ電算コード,非表示フラグ,表示分類フラグ１,表示分類フラグ２,表示分類フラグ３,表示分類フラグ４,表示分類フラグ５,略称"
 #End Region '定数定義
 
 #Region "変数定義"

@@ -49,11 +49,11 @@ Public Class BRIVIVEL110F020
 
             cliBmp = New TELREMEX.clsBmp
             btn001BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
-            btn002BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.Preview)
+            btn002BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
 
             ' Any other flag value leaves both buttons as the designer created them.
             Select Case _pPrint
-                Case TELREMEX.clsConst.Enum_NonPrt_Flg.Not_Prt
+                Case TELREMEX.clsConst.Enum_NonPrt_Flg.NonPrt
                     btn001BRIVIVEL110F020.Visible = False
                     btn002BRIVIVEL110F020.Visible = False
                 Case TELREMEX.clsConst.Enum_NonPrt_Flg.Prt
@@ -154,35 +154,35 @@ Public Class BRIVIVEL110F020
             ' display items never reads columns 26 to 28. Only the FALSE value leaves a box
             ' unchecked; any other value checks it.
             If chk063BRIVIVEL110F020.Visible = True Then
-                If DataMTM_DISEASE.Rows(0)(24) = TELREMEX.clsConst.Enum_CheckBox_Flg.FALSE Then
+                If DataMTM_DISEASE.Rows(0)(24) = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff Then
                     chk063BRIVIVEL110F020.Checked = False
                 Else
                     chk063BRIVIVEL110F020.Checked = True
                 End If
             End If
             If chk064BRIVIVEL110F020.Visible = True Then
-                If DataMTM_DISEASE.Rows(0)(25) = TELREMEX.clsConst.Enum_CheckBox_Flg.FALSE Then
+                If DataMTM_DISEASE.Rows(0)(25) = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff Then
                     chk064BRIVIVEL110F020.Checked = False
                 Else
                     chk064BRIVIVEL110F020.Checked = True
                 End If
             End If
             If chk065BRIVIVEL110F020.Visible = True Then
-                If DataMTM_DISEASE.Rows(0)(26) = TELREMEX.clsConst.Enum_CheckBox_Flg.FALSE Then
+                If DataMTM_DISEASE.Rows(0)(26) = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff Then
                     chk065BRIVIVEL110F020.Checked = False
                 Else
                     chk065BRIVIVEL110F020.Checked = True
                 End If
             End If
             If chk066BRIVIVEL110F020.Visible = True Then
-                If DataMTM_DISEASE.Rows(0)(27) = TELREMEX.clsConst.Enum_CheckBox_Flg.FALSE Then
+                If DataMTM_DISEASE.Rows(0)(27) = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff Then
                     chk066BRIVIVEL110F020.Checked = False
                 Else
                     chk066BRIVIVEL110F020.Checked = True
                 End If
             End If
             If chk067BRIVIVEL110F020.Visible = True Then
-                If DataMTM_DISEASE.Rows(0)(28) = TELREMEX.clsConst.Enum_CheckBox_Flg.FALSE Then
+                If DataMTM_DISEASE.Rows(0)(28) = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff Then
                     chk067BRIVIVEL110F020.Checked = False
                 Else
                     chk067BRIVIVEL110F020.Checked = True

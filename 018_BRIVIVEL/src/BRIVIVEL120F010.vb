@@ -38,7 +38,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
     ''' <summary>
     ''' Stays CANCEL unless a row is confirmed, so closing any other way returns no record.
     ''' </summary>
-    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.CANCEL
+    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.CANSEL
     Private OwnerForm As TELREMEX.frmBase
     Private cliGridSort As clsGridSort
     Private cliGridStyle As clsGridStyle
@@ -107,7 +107,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
             rdo004BRIVIVEL120F010.Checked = True    'コード
             ' These are only defaults. In NORMAL mode, Shown then restores the last-used values
             ' over them, including the match mode.
-            lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BEGIN
+            lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
         Catch ex As Exception
             ErrorProc(ex, True)
             ' The owner is told the dialog was cancelled before the form closes.
@@ -135,7 +135,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
                 tab001BRIVIVEL120F010.SelectedIndex = 0
                 rdo004BRIVIVEL120F010.Checked = True     'コード
                 txt008BRIVIVEL120F010.Text = _FORM_CD
-                lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BEGIN     '前方一致
+                lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch     '前方一致
             End If
 
             '分類の取得
@@ -193,7 +193,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
                 End If
 
                 Try
-                    If fret = TELREMEX.frmBase.Enum_FormReturn.CANCEL Then
+                    If fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL Then
                         OwnerForm.backForm(False)
                     Else
                         OwnerForm.backForm(False, fret, _FORM_CDOneRec)
@@ -603,17 +603,17 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
                 ' For search text ABC, BEGIN gives ABC%, INCLUDE gives %ABC (ends with), and
                 ' CONTAIN gives %ABC%. EQUAL leaves ABC, so LIKE must match the whole value. A %
                 ' or _ typed by the user still acts as a LIKE wildcard.
-                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BEGIN
+                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
                     '前方一致
                     LastStr = WILDCARDCHAR
-                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.INCLUDE
+                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch
                     '後方一致
                     initialStr = WILDCARDCHAR
-                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.CONTAIN
+                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch
                     '中間一致
                     initialStr = WILDCARDCHAR
                     LastStr = WILDCARDCHAR
-                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.EQUAL
+                Case lik010BRIVIVEL120F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch
                     '完全一致
             End Select
             db.setValDa("@SEARCH_CD", initialStr & txt008BRIVIVEL120F010.Text & LastStr, String.IsNullOrEmpty(txt008BRIVIVEL120F010.Text))
@@ -678,7 +678,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
             If ValidateChildren() Then
                 '選択なし?
                 If dgv014BRIVIVEL120F010.CurrentCell Is Nothing OrElse dgv014BRIVIVEL120F010.CurrentCell.ColumnIndex < 0 Then
-                    fret = TELREMEX.frmBase.Enum_FormReturn.CANCEL
+                    fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
                     showMsg("E0005", New String() {})
                 Else
 

@@ -175,7 +175,7 @@ Public Class BRIVIVEL130F010
             rdo004BRIVIVEL130F010.Checked = True
             ' This is only a default. Load runs before Shown, and Shown may replace it with the
             ' restored setting or the INPUT_SEARCH preset.
-            lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.前方一致
+            lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
         Catch ex As Exception
             ErrorProc(ex, True)
             '強制終了
@@ -207,7 +207,7 @@ Public Class BRIVIVEL130F010
                 tab001BRIVIVEL130F010.SelectedIndex = 0
                 rdo004BRIVIVEL130F010.Checked = True
                 txt007BRIVIVEL130F010.Text = _CAUSE_GRP_CD
-                lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.前方一致
+                lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
             End If
 
             '検索件数初期化
@@ -262,7 +262,7 @@ Public Class BRIVIVEL130F010
                 Try
                     ' UpdProc sets NORETURN when Confirm was pressed with no classification
                     ' current. The owner is then returned to without a record.
-                    If fret = Enum_FormReturn.OK_FORMCALL_NORETURN Then
+                    If fret = Enum_FormReturn.CANSEL Then
                         OwnerForm.backForm(False)
                     Else
                         OwnerForm.backForm(False, fret, _CAUSE_GRP_CDOneRec)
@@ -699,17 +699,17 @@ Public Class BRIVIVEL130F010
             ' suffix gives "%W0", partial gives "%W0%", and exact gives "W0".
             Select Case True
                 '前方一致
-                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.前方一致
+                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
                     postWildcard = WILDCARDCHAR
                     '後方一致
-                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.後方一致
+                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch
                     preWildcard = WILDCARDCHAR
                     '部分一致
-                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.部分一致
+                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch
                     preWildcard = WILDCARDCHAR
                     postWildcard = WILDCARDCHAR
                     '完全一致
-                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.完全一致
+                Case lik009BRIVIVEL130F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch
                     'nop
             End Select
 
@@ -764,12 +764,12 @@ Public Class BRIVIVEL130F010
                 ' open. fret stays NORETURN, so a later close returns no record unless Confirm
                 ' succeeds.
                 If dgv013BRIVIVEL130F010.CurrentCell Is Nothing OrElse dgv013BRIVIVEL130F010.CurrentCell.ColumnIndex < 0 Then
-                    fret = Enum_FormReturn.OK_FORMCALL_NORETURN
+                    fret = Enum_FormReturn.CANSEL
                     Call showMsg("E0005")
                     Exit Sub
                 End If
 
-                fret = Enum_FormReturn.OK_FORMCALL_RETURN
+                fret = Enum_FormReturn.OK
 
                 ' A fresh list is made on each confirm, so only the record from this confirm is
                 ' returned.

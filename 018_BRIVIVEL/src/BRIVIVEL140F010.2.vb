@@ -30,7 +30,7 @@ Partial Public Class BRIVIVEL140F010
     Private iGender As Integer = 0
 
     '検索実行によるフォームクローズの為の変数
-    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.Search
+    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.NONE
 
     '' 各種クラス
 
@@ -47,8 +47,8 @@ Partial Public Class BRIVIVEL140F010
     Public Sub New()
         InitializeComponent()
         ' Extraction mode starts with both overwrite options set to NONE.
-        _PJapanese = TELREMEX.clsConst.Enum_OverWrite.NONE
-        _PPoint_code = TELREMEX.clsConst.Enum_OverWrite.NONE
+        _PJapanese = Nothing
+        _PPoint_code = Nothing
         SearchMode = Enum_Mode.EXTRACTION
     End Sub
 
@@ -188,8 +188,8 @@ Partial Public Class BRIVIVEL140F010
                 '列名は大分類、中分類、小分類、改定する場合必要な列を追加する事
             End If
 
-            btn005BRIVIVEL140F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.BMP_NEW)
-            btn006BRIVIVEL140F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.BMP_RECALL)
+            btn005BRIVIVEL140F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
+            btn006BRIVIVEL140F010.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
 
             '各グリッドの行の高さを設定
             cliGridStyle.setGridHeight(dgv037BRIVIVEL140F010)    ' 登録項目グリッド
@@ -207,7 +207,7 @@ Partial Public Class BRIVIVEL140F010
             tab020BRIVIVEL140F010.SelectedIndex = 0
 
             ' 検索キャラクターの初期化
-            lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.EQUAL
+            lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.ExactMatch
 
             'CHG 2012/03/14 Ⅰ法へ改修 SYS-010) -----START-----
             rdo023BRIVIVEL140F010.Checked = True

@@ -122,9 +122,9 @@ Partial Public Class BRIVIVEL140F010
                         ' An empty _PJapanese, or a value other than P or J, keeps the restored
                         ' selection. Indexes 0 and 1 assume the combo lists P first and J second.
                         Select Case _PJapanese
-                            Case clsConst.Enum_OverWrite.P
+                            Case clsConst.Enum_OverWrite.OverWrite
                                 cmb002BRIVIVEL140F010.SelectedIndex = 0
-                            Case clsConst.Enum_OverWrite.J
+                            Case clsConst.Enum_OverWrite.NonOverWrite
                                 cmb002BRIVIVEL140F010.SelectedIndex = 1
                             Case Else
                         End Select
@@ -136,9 +136,9 @@ Partial Public Class BRIVIVEL140F010
                         ' Likewise, C maps to index 0 and S to index 1; anything else keeps the
                         ' restored selection.
                         Select Case _PPoint_code
-                            Case clsConst.Enum_OverWrite.C
+                            Case clsConst.Enum_OverWrite.OverWrite
                                 cmb004BRIVIVEL140F010.SelectedIndex = 0
-                            Case clsConst.Enum_OverWrite.S
+                            Case clsConst.Enum_OverWrite.NonOverWrite
                                 cmb004BRIVIVEL140F010.SelectedIndex = 1
                             Case Else
                         End Select
@@ -164,9 +164,9 @@ Partial Public Class BRIVIVEL140F010
                     If String.IsNullOrEmpty(_PJapanese) Then
                     Else
                         Select Case _PJapanese
-                            Case clsConst.Enum_OverWrite.P
+                            Case clsConst.Enum_OverWrite.OverWrite
                                 cmb002BRIVIVEL140F010.SelectedIndex = 0
-                            Case clsConst.Enum_OverWrite.J
+                            Case clsConst.Enum_OverWrite.NonOverWrite
                                 cmb002BRIVIVEL140F010.SelectedIndex = 1
                             Case Else
                         End Select
@@ -176,9 +176,9 @@ Partial Public Class BRIVIVEL140F010
                     If String.IsNullOrEmpty(_PPoint_code) Then
                     Else
                         Select Case _PPoint_code
-                            Case clsConst.Enum_OverWrite.C
+                            Case clsConst.Enum_OverWrite.OverWrite
                                 cmb004BRIVIVEL140F010.SelectedIndex = 0
-                            Case clsConst.Enum_OverWrite.S
+                            Case clsConst.Enum_OverWrite.NonOverWrite
                                 cmb004BRIVIVEL140F010.SelectedIndex = 1
                             Case Else
                         End Select

@@ -270,7 +270,7 @@ Partial Public Class BRIVIVEL140F010
                 Dim strVer As String = CStr(dgv051BRIVIVEL140F010.Rows(dgv051BRIVIVEL140F010.CurrentRow.Index).Cells(3).Value)
                 ' CInt fails on an empty or non-numeric version. The exception goes to ErrorProc
                 ' and no form opens.
-                nextForm(New BRIVIVEL140F020(strMngNo, CInt(strVer), Enum_NonPrt_Flg.OFF))
+                nextForm(New BRIVIVEL140F020(strMngNo, CInt(strVer), Enum_NonPrt_Flg.Prt))
             End If
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -449,11 +449,11 @@ Partial Public Class BRIVIVEL140F010
 
             '検索条件
             Select Case True
-                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.ForwardMatch
+                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PrefixMatch
                     strAfter = "%"
                 Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BackwardMatch
                     strBefore = "%"
-                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PartialMatch
+                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BroadMatch
                     strBefore = "%"
                     strAfter = "%"
                 Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.ExactMatch

@@ -78,20 +78,20 @@ Inherits BRIVIVEL000F010
             Select Case True
 
                 '前方一致
-                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.Forward
+                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PrefixMatch
                     strLikeSuf = "%"
 
                     '後方一致
-                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.Backward
+                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BackwardMatch
                     strLikePre = "%"
 
                     '前後一致
-                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.Both
+                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BroadMatch
                     strLikeSuf = "%"
                     strLikePre = "%"
 
                     '完全一致
-                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.Complete
+                Case lik034BRIVIVEL140F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.ExactMatch
 
             End Select
 
@@ -713,7 +713,7 @@ Inherits BRIVIVEL000F010
                     Case dgv051BRIVIVEL140F010.CurrentCell Is Nothing OrElse
                          dgv051BRIVIVEL140F010.CurrentCell.ColumnIndex < 0
 
-                        fret = TELREMEX.frmBase.Enum_FormReturn.Cancel
+                        fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
 
                         showMsg("E0005")
 
@@ -750,7 +750,7 @@ Inherits BRIVIVEL000F010
                 Case dgv051BRIVIVEL140F010.CurrentCell Is Nothing OrElse
                      dgv051BRIVIVEL140F010.CurrentCell.ColumnIndex < 0
 
-                    fret = TELREMEX.frmBase.Enum_FormReturn.Cancel
+                    fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
 
                     showMsg("E0005")
 

@@ -108,7 +108,7 @@ Public Class BRIVIVEL140F020
             cliBmp = New clsBmp
 
             'ボタン1と2にBitmapをセット
-            btn001BRIVIVEL140F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Preview)    'Previewボタン
+            btn001BRIVIVEL140F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)    'Previewボタン
             ' Both images are set even when the buttons are hidden afterwards.
             btn002BRIVIVEL140F020.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)      'Printボタン
 
@@ -116,10 +116,10 @@ Public Class BRIVIVEL140F020
             Select Case _pPrint
                 ' For any other flag value, the buttons keep their design-time visibility, which
                 ' the designer leaves at the default.
-                Case Enum_NonPrt_Flg.NonPrint
+                Case Enum_NonPrt_Flg.NonPrt
                     btn001BRIVIVEL140F020.Visible = False
                     btn002BRIVIVEL140F020.Visible = False
-                Case Enum_NonPrt_Flg.Print
+                Case Enum_NonPrt_Flg.Prt
                     btn001BRIVIVEL140F020.Visible = True
                     btn002BRIVIVEL140F020.Visible = True
             End Select
@@ -240,35 +240,35 @@ Public Class BRIVIVEL140F020
                 ' Row(0) indexes 25 to 29 are DSP_GRP1_FLG to DSP_GRP5_FLG. Only a value equal to
                 ' OFF clears the box; any other value checks it. A flag is read only when its box
                 ' was made visible above.
-                If DataMTM_OPE_NM.Rows(0)(25) = Enum_CheckBox_Flg.OFF Then
+                If DataMTM_OPE_NM.Rows(0)(25) = Enum_CheckBox_Flg.CheckOff Then
                     chk049BRIVIVEL140F020.Checked = False
                 Else
                     chk049BRIVIVEL140F020.Checked = True
                 End If
             End If
             If chk050BRIVIVEL140F020.Visible Then
-                If DataMTM_OPE_NM.Rows(0)(26) = Enum_CheckBox_Flg.OFF Then
+                If DataMTM_OPE_NM.Rows(0)(26) = Enum_CheckBox_Flg.CheckOff Then
                     chk050BRIVIVEL140F020.Checked = False
                 Else
                     chk050BRIVIVEL140F020.Checked = True
                 End If
             End If
             If chk051BRIVIVEL140F020.Visible Then
-                If DataMTM_OPE_NM.Rows(0)(27) = Enum_CheckBox_Flg.OFF Then
+                If DataMTM_OPE_NM.Rows(0)(27) = Enum_CheckBox_Flg.CheckOff Then
                     chk051BRIVIVEL140F020.Checked = False
                 Else
                     chk051BRIVIVEL140F020.Checked = True
                 End If
             End If
             If chk052BRIVIVEL140F020.Visible Then
-                If DataMTM_OPE_NM.Rows(0)(28) = Enum_CheckBox_Flg.OFF Then
+                If DataMTM_OPE_NM.Rows(0)(28) = Enum_CheckBox_Flg.CheckOff Then
                     chk052BRIVIVEL140F020.Checked = False
                 Else
                     chk052BRIVIVEL140F020.Checked = True
                 End If
             End If
             If chk053BRIVIVEL140F020.Visible Then
-                If DataMTM_OPE_NM.Rows(0)(29) = Enum_CheckBox_Flg.OFF Then
+                If DataMTM_OPE_NM.Rows(0)(29) = Enum_CheckBox_Flg.CheckOff Then
                     chk053BRIVIVEL140F020.Checked = False
                 Else
                     chk053BRIVIVEL140F020.Checked = True

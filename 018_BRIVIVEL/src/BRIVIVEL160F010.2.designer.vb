@@ -882,7 +882,7 @@ Partial Class BRIVIVEL160F010
     'cmb029BRIVIVEL160F010
     '
     Me.cmb029BRIVIVEL160F010.ColWidths = New String() {"2", "40"}
-    Me.cmb029BRIVIVEL160F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MNGSTATUS
+    Me.cmb029BRIVIVEL160F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
     Me.cmb029BRIVIVEL160F010.DisplayMember = "MNGSTATUS_CD"
     Me.cmb029BRIVIVEL160F010.DisplayMemberEx = "MNGSTATUS_NM"
     Me.cmb029BRIVIVEL160F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

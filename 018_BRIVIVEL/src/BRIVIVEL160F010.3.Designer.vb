@@ -9,7 +9,7 @@ Partial Class BRIVIVEL160F010
     Private Sub InitializeComponentPart2()
 
         Me.cmb024BRIVIVEL160F010.ColWidths = New String() {"2", "40"}
-        Me.cmb024BRIVIVEL160F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.NenpoMngStatus
+        Me.cmb024BRIVIVEL160F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb024BRIVIVEL160F010.DisplayMember = "ARG_STATUS_CD"
         Me.cmb024BRIVIVEL160F010.DisplayMemberEx = "ARG_STATUS_NM"
         Me.cmb024BRIVIVEL160F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
@@ -28,7 +28,7 @@ Partial Class BRIVIVEL160F010
         'cmb019BRIVIVEL160F010
         '
         Me.cmb019BRIVIVEL160F010.ColWidths = New String() {"2", "40"}
-        Me.cmb019BRIVIVEL160F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.MngStatus
+        Me.cmb019BRIVIVEL160F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_LENDITEM_MNGSTATUS
         Me.cmb019BRIVIVEL160F010.DisplayMember = "MNGSTATUS_CD"
         Me.cmb019BRIVIVEL160F010.DisplayMemberEx = "MNGSTATUS_NM"
         Me.cmb019BRIVIVEL160F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

@@ -50,11 +50,11 @@ Partial Public Class BRIVIVEL160F010
                 Exit Sub
             End If
 
-            btn037BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Enum_BtnBase)
-            btn062BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Enum_BtnBase)
-            btn064BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Enum_BtnBase)
-            btn320BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Enum_BtnBase)
-            btn322BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Enum_BtnBase)
+            btn037BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Copy)
+            btn062BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Copy)
+            btn064BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Copy)
+            btn320BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Copy)
+            btn322BRIVIVEL160F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Copy)
 
 
             '-- コンボの取得
@@ -467,10 +467,10 @@ Partial Public Class BRIVIVEL160F010
                 ' keyed by this form's Name. Load clears the list, so an opening that adds nothing
                 ' returns Enum_FormNotLoad with Nothing.
                 If Not pRetData Is Nothing AndAlso 0 < pRetData.Count Then
-                    CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.Enum_FormLoad, _
+                    CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.OK, _
                                                       New DictionaryEntry(Me.Name, pRetData))
                 Else
-                    CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.Enum_FormNotLoad, _
+                    CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.CANSEL, _
                                                       New DictionaryEntry(Me.Name, Nothing))
                 End If
             End Try

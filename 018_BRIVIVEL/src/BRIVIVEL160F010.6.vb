@@ -120,7 +120,7 @@ Partial Public Class BRIVIVEL160F010
             Me.parLendInfo = Me.cliLORRIRIA_LendItm.getLendItem(Me.pstrPatient_No, Me.piHsp_History_No, Me.piCh_No, Me.parLendItem)
 
             '   貸出（カルテ）の表示値を設定します　
-            Dim dataRec As datLENDITM_INFO = Me.getLendItm_Info_Rec(TELREMEX.clsConst.Enum_Lenditem.Karte)
+            Dim dataRec As datLENDITM_INFO = Me.getLendItm_Info_Rec(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord)
             If (dataRec Is Nothing) Then
                 Me.lbl017BRIVIVEL160F010.Text = Nothing                     '管理状態
                 Me.lbl022BRIVIVEL160F010.Text = Nothing                     '状態

@@ -305,7 +305,7 @@ Partial Public Class BRIVIVEL160F010
                 If Me.chk045BRIVIVEL160F010.Checked Then
                     .setVal("@FINISHING_FLG", CStr(-1))
                 Else
-                    .setVal("@FINISHING_FLG", clsConst.C_FLS_S)
+                    .setVal("@FINISHING_FLG", clsConst.Enum_CheckBox_Flg.CheckOff)
                 End If
                 .setParam("@INSPECT_FINISHING_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@INSPECT_FINISHING_DT", Me.dte046BRIVIVEL160F010.Text)
@@ -332,7 +332,7 @@ Partial Public Class BRIVIVEL160F010
                     ' agrees with the database.
                     pdatOutIns.FINISHING_FLG = CStr(-1)
                 Else
-                    pdatOutIns.FINISHING_FLG = CStr(clsConst.C_FLS_S)
+                    pdatOutIns.FINISHING_FLG = CStr(clsConst.Enum_CheckBox_Flg.CheckOff)
                 End If
                 pdatOutIns.INSPECT_FINISHING_DT = Me.dte046BRIVIVEL160F010.Text
 

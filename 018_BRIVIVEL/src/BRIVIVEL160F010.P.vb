@@ -211,11 +211,11 @@ Partial Public Class BRIVIVEL160F010
                 ' The row key is resolved separately for Record here and for APSummary below,
                 ' which is why the same query is issued twice.
                 .setVal("@HSP_HISTORY_NO", cliMTM_LENDITEM.getHsp_History_No(parLendItem, _
-                                                                          Enum_Lenditem.Record, _
+                                                                          Enum_Lenditem.MedicalRecord, _
                                                                           piHsp_History_No).ToString)
                 .setParam("@CH_NO", SqlDbType.BigInt)
                 .setVal("@CH_NO", cliMTM_LENDITEM.getCh_No(parLendItem, _
-                                                           Enum_Lenditem.Record, _
+                                                           Enum_Lenditem.MedicalRecord, _
                                                           piCh_No).ToString)
                 iRet = .execQuery(GetType(datLORRIRIA_LENDITM_INFO), arDtls, False)
 
@@ -248,11 +248,11 @@ Partial Public Class BRIVIVEL160F010
                     ' today's receipt date, the default keep location and the current user as
                     ' recipient filled in.
                     If String.IsNullOrEmpty(datTmp.RECORD_RECEIPT_DT) Then
-                        strMngStatus = cliLendItem_MngStatus.getDefaultCdFromFix1(Enum_Lenditem.Record, _
-                                            Enum_LendStat_Fix1.DEFAULT, pdtLendItem_MngStatus)
+                        strMngStatus = cliLendItem_MngStatus.getDefaultCdFromFix1(Enum_Lenditem.MedicalRecord, _
+                                            Enum_LendStat_Fix1.Receiving, pdtLendItem_MngStatus)
                         If datTmp.RECORD_MNGSTATUS_CD = strMngStatus Then
-                            strKeepLct = cliMTM_LendItem_KeepLct.getDefaultCdFromFix(Enum_Lenditem.Record, _
-                                             Enum_LendItemKeepLct_Fix1.DEFAULT, pdtLendItem_KeepLct)
+                            strKeepLct = cliMTM_LendItem_KeepLct.getDefaultCdFromFix(Enum_Lenditem.MedicalRecord, _
+                                             Enum_LendItemKeepLct_Fix1.Receiving, pdtLendItem_KeepLct)
                             datUpd.COUNT = 1                                            '回数
                             ' In a custom .NET format the slash is replaced by the current
                             ' culture's date separator.
@@ -305,11 +305,11 @@ Partial Public Class BRIVIVEL160F010
                 .setVal("@PATIENT_NO", pstrPatient_No)
                 .setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
                 .setVal("@HSP_HISTORY_NO", cliMTM_LENDITEM.getHsp_History_No(parLendItem, _
-                                                                          Enum_Lenditem.APSummary, _
+                                                                          Enum_Lenditem.Summary, _
                                                                           piHsp_History_No).ToString)
                 .setParam("@CH_NO", SqlDbType.BigInt)
                 .setVal("@CH_NO", cliMTM_LENDITEM.getCh_No(parLendItem, _
-                                                           Enum_Lenditem.APSummary, _
+                                                           Enum_Lenditem.Summary, _
                                                           piCh_No).ToString)
                 iRet = .execQuery(GetType(datLORRIRIA_LENDITM_INFO), arDtls, False)
 
@@ -336,11 +336,11 @@ Partial Public Class BRIVIVEL160F010
                     ' Same first-receipt rule as the record, using the summary's receipt date and
                     ' default codes.
                     If String.IsNullOrEmpty(datTmp.SUMMARY_RECEIPT_DT) Then
-                        strSummaryMngStatus = cliLendItem_MngStatus.getDefaultCdFromFix1(Enum_Lenditem.APSummary, _
-                                            Enum_LendStat_Fix1.DEFAULT, pdtLendItem_MngStatus)
+                        strSummaryMngStatus = cliLendItem_MngStatus.getDefaultCdFromFix1(Enum_Lenditem.Summary, _
+                                            Enum_LendStat_Fix1.Receiving, pdtLendItem_MngStatus)
                         If datTmp.SUMMARY_MNGSTATUS_CD = strSummaryMngStatus Then
-                            strSummaryKeepLct = cliMTM_LendItem_KeepLct.getDefaultCdFromFix(Enum_Lenditem.APSummary, _
-                                             Enum_LendItemKeepLct_Fix1.DEFAULT, pdtLendItem_KeepLct)
+                            strSummaryKeepLct = cliMTM_LendItem_KeepLct.getDefaultCdFromFix(Enum_Lenditem.Summary, _
+                                             Enum_LendItemKeepLct_Fix1.Receiving, pdtLendItem_KeepLct)
                             datUpdSummary.COUNT = 1                                     '回数
                             datUpdSummary.RECEIPT_DT = Now.ToString("yyyy/MM/dd")       '入庫日
                             datUpdSummary.KEEPLCT_CD = strSummaryKeepLct                '置き場所
@@ -466,7 +466,7 @@ Partial Public Class BRIVIVEL160F010
 
                                 ' Results 1, 2, 3 and 9 each roll back and end the save; any other
                                 ' value lets the save continue.
-                                If iRet = Enum_MainDoctorUpd.DoctorDivError Then        '1
+                                If iRet = 1 Then        '1
                                     '医師区分が未登録の場合
 
                                     If db.statTran Then
@@ -476,7 +476,7 @@ Partial Public Class BRIVIVEL160F010
                                     showMsg("E0015", C_MSG_DOCTOR_DIV_NOTFOUND, Nothing)
 
                                     Return Enum_UpdateStatus.UpdateError
-                                ElseIf iRet = Enum_MainDoctorUpd.ChNoError Then         '2
+                                ElseIf iRet = 2 Then         '2
                                     '科歴情報なし
 
                                     If db.statTran Then
@@ -486,7 +486,7 @@ Partial Public Class BRIVIVEL160F010
                                     showMsg("E0015", C_MSG_CH_NOTFOUND, Nothing)
 
                                     Return Enum_UpdateStatus.UpdateError
-                                ElseIf iRet = Enum_MainDoctorUpd.HspHistoryNoError Then '3
+                                ElseIf iRet = 3 Then '3
                                     '入退院情報なし
 
                                     If db.statTran Then
@@ -496,7 +496,7 @@ Partial Public Class BRIVIVEL160F010
                                     showMsg("E0015", C_MSG_HSP_NOTFOUND, Nothing)
 
                                     Return Enum_UpdateStatus.UpdateError
-                                ElseIf iRet = Enum_MainDoctorUpd.DBError Then           '9
+                                ElseIf iRet = 9 Then           '9
                                     '代表医師更新でエラーが発生した場合
 
                                     If db.statTran Then
@@ -530,7 +530,7 @@ Partial Public Class BRIVIVEL160F010
 
                             If Not String.IsNullOrEmpty(pdatOutIns.RECORD_MNGSTATUS_CD) Then
                                 Dim rowLendItem As DataRow = cliLendItem_MngStatus.getDataRow( _
-                                                                Enum_Lenditem.Record, _
+                                                                Enum_Lenditem.MedicalRecord, _
                                                                 pdatOutIns.RECORD_MNGSTATUS_CD, _
                                                                 pdtLendItem_MngStatus)
 
@@ -546,7 +546,7 @@ Partial Public Class BRIVIVEL160F010
                                 ' getDtItmValue before being placed between the quotes.
                                 Dim rowsArg_Status As DataRow() = _
                                                  pdtLendItem_Arg_Status.Select("LENDITEM_CD = '" & _
-                                                                               cliCom.getDtItmValue(Enum_Lenditem.Record) & _
+                                                                               cliCom.getDtItmValue(Enum_Lenditem.MedicalRecord) & _
                                                                                "' AND ARG_STATUS_CD = '" & _
                                                                                cliCom.getDtItmValue(pdatOutIns.RECORD_ARG_STATUS_CD) & "'")
                                 If rowsArg_Status.Length > 0 Then
@@ -558,7 +558,7 @@ Partial Public Class BRIVIVEL160F010
                             If Not String.IsNullOrEmpty(pdatOutIns.RECORD_KEEPLCT_CD) Then
                                 Dim rowsKeepLct As DataRow() = _
                                                  pdtLendItem_KeepLct.Select("LENDITEM_CD = '" & _
-                                                                            cliCom.getDtItmValue(Enum_Lenditem.Record) & _
+                                                                            cliCom.getDtItmValue(Enum_Lenditem.MedicalRecord) & _
                                                                             "' AND KEEPLCT_CD = '" & _
                                                                              cliCom.getDtItmValue(pdatOutIns.RECORD_KEEPLCT_CD) & "'")
                                 If rowsKeepLct.Length > 0 Then
@@ -570,7 +570,7 @@ Partial Public Class BRIVIVEL160F010
 
                             If Not String.IsNullOrEmpty(pdatOutIns.SUMMARY_MNGSTATUS_CD) Then
                                 Dim rowLendItem As DataRow = cliLendItem_MngStatus.getDataRow( _
-                                                    Enum_Lenditem.APSummary, _
+                                                    Enum_Lenditem.Summary, _
                                                     pdatOutIns.SUMMARY_MNGSTATUS_CD, _
                                                     pdtLendItem_MngStatus)
 
@@ -583,7 +583,7 @@ Partial Public Class BRIVIVEL160F010
                             If Not String.IsNullOrEmpty(pdatOutIns.SUMMARY_KEEPLCT_CD) Then
                                 Dim rowsKeepLct As DataRow() = _
                                                  pdtLendItem_KeepLct.Select("LENDITEM_CD = '" & _
-                                                                            cliCom.getDtItmValue(Enum_Lenditem.APSummary) & _
+                                                                            cliCom.getDtItmValue(Enum_Lenditem.Summary) & _
                                                                             "' AND KEEPLCT_CD = '" & _
                                                                              cliCom.getDtItmValue(pdatOutIns.SUMMARY_KEEPLCT_CD) & "'")
                                 If rowsKeepLct.Length > 0 Then

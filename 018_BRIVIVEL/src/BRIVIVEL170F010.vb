@@ -20,7 +20,7 @@ Public Class BRIVIVEL170F010
     ''' <summary>戻り値データ</summary>
     Private retArData As ArrayList = Nothing
     ''' <summary>戻り値外部処理フラグ( 子側で設定 )</summary>
-    Private retStrExeFlg As Enum_FormReturn = Enum_FormReturn.eNoProc
+    Private retStrExeFlg As Enum_FormReturn = Enum_FormReturn.NONE
     ''' <summary>戻り値患者情報基本レコード</summary>
     Private retDatBasicInfo As datQUAVOTEC_BASICINFO_OneRec = Nothing
     ''' <summary>戻り値患者情報基本レコード(エクスラテなし)</summary>
@@ -30,7 +30,7 @@ Public Class BRIVIVEL170F010
     ''' <summary>戻り値 CH番号</summary>
     Private retChNo As Integer = 0
     ''' <summary>戻り値 画面構成タイプ</summary>
-    Private retSetUpMode As Enum_BRIVIVEL170F010_SetUpMode = Enum_BRIVIVEL170F010_SetUpMode.eMode_Lend
+    Private retSetUpMode As Enum_BRIVIVEL170F010_SetUpMode = Enum_BRIVIVEL170F010_SetUpMode.HspCh
     ''' <summary>初回表示フラグ</summary>
     Private pbShown As Boolean = False
     ''' <summary>初期処理用フラグ</summary>
@@ -136,12 +136,12 @@ Public Class BRIVIVEL170F010
                     Me.grp007BRIVIVEL170F010.Visible = False
                 Case Enum_ExeMode.eMedicalIns, Enum_ExeMode.eMedicalReference
                     mBmp = New clsBmp
-                    Me.btn003BRIVIVEL170F010.Image = mBmp.getBmp(clsBmp.Enum_BmpType.eWindowCopy)
+                    Me.btn003BRIVIVEL170F010.Image = mBmp.getBmp(clsBmp.Enum_BmpType.Copy)
                     Me.btn003BRIVIVEL170F010.Visible = True
                     Me.grp004BRIVIVEL170F010.Visible = True
                     ' The keyboard/barcode choice is shown only when the authority setting is "1".
                     ' Otherwise keyboard input, the designer default, stays selected.
-                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.authority) = CStr(1) Then
+                    If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00123) = CStr(1) Then
                         Me.grp007BRIVIVEL170F010.Visible = True
                     Else
                         Me.grp007BRIVIVEL170F010.Visible = False
@@ -258,7 +258,7 @@ Public Class BRIVIVEL170F010
         Try
             ' Closing returns no patient. eClose tells the owner that nothing was chosen.
             retDatBasicInfo = Nothing
-            retStrExeFlg = Enum_FormReturn.eClose
+            retStrExeFlg = Enum_FormReturn.CANSEL
             EndProc()
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -297,7 +297,7 @@ Public Class BRIVIVEL170F010
 
         log(clsSysMst.logLevel.NRM, "rdo005BRIVIVEL170F010_CheckedChanged", "入退・科歴一覧ラジオボタンクリック START")
         Try
-            retSetUpMode = Enum_BRIVIVEL170F010_SetUpMode.eMode_Lend
+            retSetUpMode = Enum_BRIVIVEL170F010_SetUpMode.HspCh
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try
@@ -314,7 +314,7 @@ Public Class BRIVIVEL170F010
 
         log(clsSysMst.logLevel.NRM, "rdo006BRIVIVEL170F010_CheckedChanged", "科歴一覧ラジオボタンクリック START")
         Try
-            retSetUpMode = Enum_BRIVIVEL170F010_SetUpMode.eMode_Hsp
+            retSetUpMode = Enum_BRIVIVEL170F010_SetUpMode.Ch
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try
@@ -387,7 +387,7 @@ Public Class BRIVIVEL170F010
             If pbShown Then
                 ' The radio selections are saved only when a patient was confirmed, so closing or
                 ' cancelling leaves the previous choices in place.
-                If retStrExeFlg = Enum_FormReturn.eNext Then
+                If retStrExeFlg = Enum_FormReturn.OK Then
                     Select Case eMode
                         Case Enum_ExeMode.eMedicalIns, Enum_ExeMode.eMedicalReference
                             SaveLastValue(LastValueCtl, mFrm.Name)
@@ -428,7 +428,7 @@ Public Class BRIVIVEL170F010
                 Me.datBarcodeRec = Nothing
                 Me.mFrm = Nothing
                 Me.retArData = Nothing
-                Me.retStrExeFlg = Enum_FormReturn.eNoProc
+                Me.retStrExeFlg = Enum_FormReturn.NONE
                 retDatBasicInfo = Nothing
                 retDatBasicInfoPlus = Nothing
                 Me.frmBRIVIVEL010F010 = Nothing
@@ -518,7 +518,7 @@ Public Class BRIVIVEL170F010
                     ' empty" and "else if the mask is in barcode mode".
                     If IsCheckRequired = String.IsNullOrEmpty(Me.msk002BRIVIVEL170F010.Text) Then
                         addErrList("E0001", Me.msk002BRIVIVEL170F010.Name, Me.btn001BRIVIVEL170F010.ButtonText)
-                    ElseIf IsCheckRequired = (Me.msk002BRIVIVEL170F010.MaskMode = BT_Mask.Enm_MaskMode.eBarcode) Then
+                    ElseIf IsCheckRequired = (Me.msk002BRIVIVEL170F010.MaskMode = BT_Mask.Enm_MaskMode.BARCODE) Then
                         mBarcode = New clsBarcode
                         ' datBarcodeRec must be filled before chkBarcode, which reads and updates
                         ' it.
@@ -707,7 +707,7 @@ Public Class BRIVIVEL170F010
             ' found.
             If IsRecordExists = (Not retDatBasicInfo Is Nothing) Then
                 '患者情報取得完了フラグON
-                retStrExeFlg = Enum_FormReturn.eNext
+                retStrExeFlg = Enum_FormReturn.OK
 
                 'データ処理クラスのメモリ解放
                 MyBase.EndProc()
@@ -720,7 +720,7 @@ Public Class BRIVIVEL170F010
                     '↓↓更新中ユーザーチェック OK
                     pbExclusive = False
                     '患者情報取得完了フラグON
-                    retStrExeFlg = Enum_FormReturn.eNext
+                    retStrExeFlg = Enum_FormReturn.OK
 
                     ' The medical-mode result is positional: basic info plus, history number, CH
                     ' number, then setup mode. The receiving screen depends on this order.
@@ -749,7 +749,7 @@ Public Class BRIVIVEL170F010
                             retDatBasicInfo = New datQUAVOTEC_BASICINFO_OneRec
                             retDatBasicInfo.PATIENT_NO = Me.msk002BRIVIVEL170F010.Text
                             retDatBasicInfo.PATIENT_NM = String.Empty
-                            retStrExeFlg = Enum_FormReturn.eNext
+                            retStrExeFlg = Enum_FormReturn.OK
 
                             'データ処理クラスのメモリ解放
                             MyBase.EndProc()
@@ -763,7 +763,7 @@ Public Class BRIVIVEL170F010
                         ' A new registration screen is offered only for numeric keyboard entry. A
                         ' barcode that matches no patient only shows the not-found message.
                         ' Button2 makes "No" the default answer.
-                        If Me.msk002BRIVIVEL170F010.MaskMode = BT_Mask.Enm_MaskMode.eNumeric Then
+                        If Me.msk002BRIVIVEL170F010.MaskMode = BT_Mask.Enm_MaskMode.PID Then
                             '数値入力の場合のみ
                             '登録は何かのイベントを経由するため、新規登録画面からの登録を促すメッセージを表示する。
                             If confMsg("Q0005", MessageBoxButtons.YesNo _
@@ -807,14 +807,14 @@ Public Class BRIVIVEL170F010
         Try
             With Me.msk002BRIVIVEL170F010
                 If Me.rdo008BRIVIVEL170F010.Checked Then
-                    .MaskMode = BT_Mask.Enm_MaskMode.eNumeric
+                    .MaskMode = BT_Mask.Enm_MaskMode.PID
                     Me.btn001BRIVIVEL170F010.ButtonText = CST_BUTTONFACE_PID
                     Me.btn001BRIVIVEL170F010.CanInput = True
                     Me.btn003BRIVIVEL170F010.Visible = True
                 Else
                     ' In barcode mode the patient-number button cannot be used for input, and the
                     ' copy button is hidden.
-                    .MaskMode = BT_Mask.Enm_MaskMode.eBarcode
+                    .MaskMode = BT_Mask.Enm_MaskMode.BARCODE
                     Me.btn001BRIVIVEL170F010.ButtonText = CST_BUTTONFACE_BARCODE
                     Me.btn001BRIVIVEL170F010.CanInput = False
                     Me.btn003BRIVIVEL170F010.Visible = False
@@ -885,7 +885,7 @@ Public Class BRIVIVEL170F010
         Try
             '閉じる場合は何もセットしない
             retDatBasicInfo = Nothing
-            retStrExeFlg = Enum_FormReturn.eClose
+            retStrExeFlg = Enum_FormReturn.CANSEL
 
             MyBase.EndProc()
 
@@ -973,7 +973,7 @@ Public Class BRIVIVEL170F010
                     frmBRIVIVEL010F010 = Nothing
 
                     ' Only eNext carries a value. Any other result just disposes the child form.
-                    If ret = Enum_FormReturn.eNext Then
+                    If ret = Enum_FormReturn.OK Then
                         '受け取れるデータがある場合
                         pinputdata = DirectCast(de.Value, datQUAVOTEC_BASICINFO_OneRec)
                         Me.msk002BRIVIVEL170F010.Text = pinputdata.PATIENT_NO
@@ -994,7 +994,7 @@ Public Class BRIVIVEL170F010
                     End If
                     frmBRIVIVEL180F010 = Nothing
 
-                    If ret = Enum_FormReturn.eNext Then
+                    If ret = Enum_FormReturn.OK Then
                         '受け取れるデータがある場合
                         retBrivivel000f030 = DirectCast(de.Value, clsBRIVIVEL000F030)
                         Me.msk002BRIVIVEL170F010.Text = retBrivivel000f030.pPatientNo

@@ -103,9 +103,9 @@ Partial Public Class BRIVIVEL180F010
 
         ' C_OPEN_MODE_0 is used when there is no patient number, C_OPEN_MODE_1 when there is one.
         If String.IsNullOrEmpty(pPatientNo) Then
-            Me._openmode = C_OPEN_MODE_0
+            Me._openmode = Enum_BRIVIVEL000F030_OpenMode.NoPatientNo
         Else
-            Me._openmode = C_OPEN_MODE_1
+            Me._openmode = Enum_BRIVIVEL000F030_OpenMode.PatientNo
         End If
 
         Me._exemode = pMode
@@ -123,7 +123,7 @@ Partial Public Class BRIVIVEL180F010
     Private Sub BRIVIVEL180F010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If Not Me.DesignMode AndAlso _errloadflg = 0 Then
-            Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面ロード START")
+            Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面ロード START")
             Dim cliBmp As clsBmp = Nothing
 
             ' 描画停止
@@ -143,7 +143,7 @@ Partial Public Class BRIVIVEL180F010
 
                 '2014/01/28 同一排他対応 START
                 '「更新」または「参照」処理の場合
-                If _exemode = Enum_BRIVIVEL000F030_ExeMode.eUPD OrElse _exemode = Enum_BRIVIVEL000F030_ExeMode.eSEE Then
+                If _exemode = Enum_BRIVIVEL000F030_ExeMode.Upd OrElse _exemode = Enum_BRIVIVEL000F030_ExeMode.Ref Then
                     '起動ステータス設定
                     If _setstatus AndAlso Not String.IsNullOrEmpty(_patientno) AndAlso Not setStartStatus(_patientno) Then
                         '同一処理実行中の場合、処理終了
@@ -176,7 +176,7 @@ Partial Public Class BRIVIVEL180F010
                 End If
                 '2014/01/28 同一排他対応 　 END
                 '削除ボタンの画像定義追加
-                btn068BRIVIVEL180F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.eDel)
+                btn068BRIVIVEL180F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Delete)
 
                 Call setInitScreen()
 
@@ -198,7 +198,7 @@ Partial Public Class BRIVIVEL180F010
                 ' View mode locks every shared header field and every interview field, and hides
                 ' the delete, add and reference buttons. This is why focus later goes to txt047
                 ' instead of txt011.
-                If _exemode = Enum_BRIVIVEL000F030_ExeMode.eSEE Then
+                If _exemode = Enum_BRIVIVEL000F030_ExeMode.Ref Then
                     ' 参照モードの場合
                     Me.Text = "【参照】" & Me.Text
                     'BRIVIVEL180F010   個別問診
@@ -296,7 +296,7 @@ Partial Public Class BRIVIVEL180F010
 
                 ' In view mode txt011 cannot take input, so the patient number field gets focus
                 ' instead.
-                If _exemode = Enum_BRIVIVEL000F030_ExeMode.eSEE Then
+                If _exemode = Enum_BRIVIVEL000F030_ExeMode.Ref Then
                     Call txt047BRIVIVEL000F030.Select()
                 Else
                     Call txt011BRIVIVEL000F030.Select()
@@ -335,11 +335,11 @@ Partial Public Class BRIVIVEL180F010
         ' Skipped when the load failed, matching the Load guard.
         If Not Me.DesignMode AndAlso _errloadflg = 0 Then
             If String.IsNullOrEmpty(_patientno) Then
-                Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面表示 START")
+                Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "画面表示 START")
             Else
                 ' The patient number is logged only when one was passed. A new entry logs the
                 ' plain start message.
-                Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "患者番号：" & _patientno & " 画面表示 START")
+                Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "患者番号：" & _patientno & " 画面表示 START")
             End If
 
         End If
@@ -352,7 +352,7 @@ Partial Public Class BRIVIVEL180F010
     ''' <remarks></remarks>
     Private Sub BRIVIVEL180F010_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                                         Handles MyBase.FormClosing
-        Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "フォームクロージング START")
+        Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "フォームクロージング START")
         '戻り値の設定
         Dim objRetData As DictionaryEntry = Nothing
 
@@ -390,7 +390,7 @@ Partial Public Class BRIVIVEL180F010
                 ' Only a return flag equal to C_RET_1 reports success (True) to the calling
                 ' screen. Any other value, including one never set, reports False with the same
                 ' return data.
-                If _retFlg = CStr(C_RET_1) Then
+                If _retFlg = CStr(Enum_FormReturn.OK) Then
 
                     _frm.backForm(True, _retFlg, objRetData)
 
@@ -418,7 +418,7 @@ Partial Public Class BRIVIVEL180F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn010BRIVIVEL180F010_Click(sender As System.Object, e As System.EventArgs) Handles btn010BRIVIVEL180F010.Click
-        Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "関連患者番号ボタンクリック START")
+        Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "関連患者番号ボタンクリック START")
 
         Try
 
@@ -444,9 +444,9 @@ Partial Public Class BRIVIVEL180F010
         ' Logged at level 1 when the combo can take focus. Otherwise, for example while the screen
         ' is being filled in code, it is logged at level 2.
         If cmb015BRIVIVEL180F010.CanFocus Then
-            Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "喫煙歴有無選択変更イベント START")
+            Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "喫煙歴有無選択変更イベント START")
         Else
-            Call log(C_LOGLVL_2, System.Reflection.MethodBase.GetCurrentMethod().Name, "喫煙歴有無選択変更イベント START")
+            Call log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "喫煙歴有無選択変更イベント START")
         End If
 
         Dim canInputFlag As Boolean = False
@@ -454,12 +454,12 @@ Partial Public Class BRIVIVEL180F010
         Try
             ' In view mode nothing is re-enabled, so the smoking fields stay read-only as set in
             ' Load.
-            If _exemode <> Enum_BRIVIVEL000F030_ExeMode.eSEE Then
+            If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
 
                 ' Only C_RET_1 or C_RET_2 opens the count, years and box fields. Any other text,
                 ' including empty, locks them again.
                 Select Case cmb015BRIVIVEL180F010.Text
-                    Case CStr(C_RET_1), CStr(C_RET_2)
+                    Case CStr(clsConst.Enum_SmokingChk.Smoking), CStr(clsConst.Enum_SmokingChk.Smoked)
                         canInputFlag = True
                     Case Else
                         canInputFlag = False
@@ -491,16 +491,16 @@ Partial Public Class BRIVIVEL180F010
     Private Sub cmb034BRIVIVEL180F010_TextChanged(sender As Object, e As EventArgs) Handles cmb034BRIVIVEL180F010.TextChanged
 
         If cmb034BRIVIVEL180F010.CanFocus Then
-            Call log(C_LOGLVL_1, System.Reflection.MethodBase.GetCurrentMethod().Name, "妊娠歴有無選択変更イベント START")
+            Call log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "妊娠歴有無選択変更イベント START")
         Else
-            Call log(C_LOGLVL_2, System.Reflection.MethodBase.GetCurrentMethod().Name, "妊娠歴有無選択変更イベント START")
+            Call log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "妊娠歴有無選択変更イベント START")
         End If
 
 
         Try
             ' In view mode the pregnancy fields are left as Load set them. Otherwise the pregnancy
             ' state is applied first, then setCbChangeStatus.
-            If _exemode <> Enum_BRIVIVEL000F030_ExeMode.eSEE Then
+            If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
                 Call setPregencyChangeStatus()
                 Call setCbChangeStatus()
             End If

@@ -32,7 +32,7 @@ Partial Public Class BRIVIVEL180F010
 
         Try
             ' In search mode the birth-count field is left as it is.
-            If (_exemode <> exeMode.EXE_MODE_KENSAKU) Then
+            If (_exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref) Then
                 '出産歴変更による画面制御
                 setCbChangeStatus()
             End If
@@ -134,7 +134,7 @@ Partial Public Class BRIVIVEL180F010
                         Else
                             ' With no place entered, the disease lists are still loaded, except in
                             ' search mode.
-                            If _exemode <> exeMode.EXE_MODE_KENSAKU Then
+                            If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
                                 setResetIcd10(cmb105BRIVIVEL180F010, BRIVIVEL_DB)
                                 setResetIcd10(cmb108BRIVIVEL180F010, BRIVIVEL_DB)
                             End If
@@ -341,7 +341,7 @@ Partial Public Class BRIVIVEL180F010
             Select Case emode
                 ' Only CanNotInput and CanInput change anything here. Any other value, such as
                 ' WhenFixing or ScreenMode, leaves every CanInput flag as it was.
-                Case Enum_DeathStatus.CanNotInput
+                Case Enum_DeathStatus.ScreenMode
                     Me.cmb080BRIVIVEL180F010.CanInput = False                     '死亡場所
                     Me.txt082BRIVIVEL180F010.CanInput = False
                     Me.dte084BRIVIVEL180F010.CanInput = False                     '死亡日
@@ -359,7 +359,7 @@ Partial Public Class BRIVIVEL180F010
                     'その他・詳細
                     Me.txt111BRIVIVEL180F010.CanInput = False
                     '入力可
-                Case Enum_DeathStatus.CanInput
+                Case Enum_DeathStatus.WhenFixing
                     Me.cmb080BRIVIVEL180F010.CanInput = True                     '死亡場所
                     Me.txt082BRIVIVEL180F010.CanInput = True
                     Me.dte084BRIVIVEL180F010.CanInput = True                     '死亡日
@@ -500,7 +500,7 @@ Partial Public Class BRIVIVEL180F010
             Me.txt109BRIVIVEL180F010.Visible = True
             Me.txt111BRIVIVEL180F010.Visible = True
             '検索モードでない場合ボタン表示
-            If _exemode <> exeMode.EXE_MODE_KENSAKU Then
+            If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
                 Me.btn077BRIVIVEL180F010.Visible = True
                 Me.btn078BRIVIVEL180F010.Visible = True
             End If

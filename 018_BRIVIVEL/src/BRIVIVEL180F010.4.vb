@@ -123,7 +123,7 @@ Partial Public Class BRIVIVEL180F010
 
                     '呼元判定
                     '状況経緯入力画面
-                    If ret = Enum_FormReturn.RTN_OK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' On RTN_OK the value must be a datQUAVOTEC_BASICINFO_OneRec; any other type
                         ' makes CType throw.
                         Dim rc2 As TELREMEX.datQUAVOTEC_BASICINFO_OneRec = CType(de.Value, TELREMEX.datQUAVOTEC_BASICINFO_OneRec)
@@ -148,7 +148,7 @@ Partial Public Class BRIVIVEL180F010
                     frmBRIVIVEL090F010 = Nothing
 
                     '呼元判定
-                    If ret = Enum_FormReturn.RTN_OK Then
+                    If ret = Enum_FormReturn.OK Then
                         ' The lookup screens return an ArrayList of exactly two items, a flag and
                         ' the record; any other shape is ignored and nothing is changed.
                         If de.Value IsNot Nothing AndAlso TypeOf de.Value Is ArrayList Then
@@ -212,7 +212,7 @@ Partial Public Class BRIVIVEL180F010
                         End If
 
                         '呼元判定
-                        If ret = Enum_FormReturn.RTN_OK Then
+                        If ret = Enum_FormReturn.OK Then
                             If de.Value IsNot Nothing AndAlso TypeOf de.Value Is ArrayList Then
                                 Dim ar1 As ArrayList = CType(de.Value, ArrayList)
                                 If ar1.Count = 2 Then
@@ -246,7 +246,7 @@ Partial Public Class BRIVIVEL180F010
 
                     '呼元判定
                     '登録更新画面
-                    If ret = Enum_FormReturn.RTN_OK Then
+                    If ret = Enum_FormReturn.OK Then
                         '保存に成功していた場合
                         '引き継いだ最終診療日の内容で最終受診日、最終離脱日、診療科を更新する
                         If BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Count > 0 Then

@@ -50,10 +50,10 @@ Partial Public Class BRIVIVEL180F010
                 '   患者情報の取得結果が０件の場合
 
                 '   新規モードとする
-                _exemode = EN_EXEMODE.Add
+                _exemode = Enum_BRIVIVEL000F030_ExeMode.Ins
             Else
-                If _exemode <> EN_EXEMODE.Ref Then
-                    _exemode = EN_EXEMODE.Upd
+                If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
+                    _exemode = Enum_BRIVIVEL000F030_ExeMode.Upd
                 End If
 
                 '   データを表示する

@@ -1237,7 +1237,7 @@ Partial Class BRIVIVEL180F010
         Me.msk070BRIVIVEL180F010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk070BRIVIVEL180F010.Location = New System.Drawing.Point(62, 33)
         Me.msk070BRIVIVEL180F010.Mask = "000-0000"
-        Me.msk070BRIVIVEL180F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.IntFlg
+        Me.msk070BRIVIVEL180F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk070BRIVIVEL180F010.Name = "msk070BRIVIVEL180F010"
         Me.msk070BRIVIVEL180F010.ResetOnSpace = False
         Me.msk070BRIVIVEL180F010.Size = New System.Drawing.Size(72, 22)
@@ -1423,7 +1423,7 @@ Partial Class BRIVIVEL180F010
         Me.msk085BRIVIVEL180F010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk085BRIVIVEL180F010.Location = New System.Drawing.Point(209, 59)
         Me.msk085BRIVIVEL180F010.Mask = "99:99"
-        Me.msk085BRIVIVEL180F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DateFlg
+        Me.msk085BRIVIVEL180F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk085BRIVIVEL180F010.Name = "msk085BRIVIVEL180F010"
         Me.msk085BRIVIVEL180F010.ResetOnSpace = False
         Me.msk085BRIVIVEL180F010.Size = New System.Drawing.Size(48, 22)

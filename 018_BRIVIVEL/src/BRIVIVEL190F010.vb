@@ -375,14 +375,14 @@ Partial Public Class BRIVIVEL190F010
             Select Case True
                 ' Back gives "text%", Front gives "%text", FrontBack gives "%text%", and Match
                 ' uses the text as typed. For example, "ABC" with FrontBack becomes "%ABC%".
-                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PartialMatch_Back
+                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
                     par_back = "%"
-                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PartialMatch_Front
+                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch
                     par_front = "%"
-                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PartialMatch_FrontBack
+                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BroadMatch
                     par_front = "%"
                     par_back = "%"
-                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.Match
+                Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.ExactMatch
                     ' do nothing
             End Select
 
@@ -405,7 +405,7 @@ Partial Public Class BRIVIVEL190F010
             If ValidateChildren() Then
                 If dgv027BRIVIVEL190F010.CurrentRow Is Nothing OrElse dgv027BRIVIVEL190F010.CurrentRow.Index < 0 Then
                     ' 検索時にRowが0件の場合は値のセットは行わず、「F12閉じる」と同じ処理とする
-                    fret = Enum_FormReturn.CANCEL
+                    fret = Enum_FormReturn.CANSEL
                     Me.Close()
                 Else
 

@@ -360,7 +360,7 @@ Public Class BRIVIVEL200F010
             ' 終了フラグを上げる
             setCloseFlg()
 
-            If fret = TELREMEX.frmBase.Enum_FormReturn.eCancel Then
+            If fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL Then
                 OwnerForm.backForm(False)
             Else
                 OwnerForm.backForm(False, fret, _PathOneRec)
@@ -614,9 +614,9 @@ Public Class BRIVIVEL200F010
 
                 If _PathArray.Count = 0 Then
                     ' パスが一件も選択されていない状態
-                    fret = TELREMEX.frmBase.Enum_FormReturn.eCancel
+                    fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
                 Else
-                    fret = TELREMEX.frmBase.Enum_FormReturn.eActivityReturn
+                    fret = TELREMEX.frmBase.Enum_FormReturn.OK
 
                     ' 戻り値用クリニカルパスレコード情報の取得を行う
                     getReturnReason()
@@ -635,7 +635,7 @@ Public Class BRIVIVEL200F010
 
                 ' PK指定がある場合
 
-                fret = TELREMEX.frmBase.Enum_FormReturn.eActivityReturn
+                fret = TELREMEX.frmBase.Enum_FormReturn.OK
 
                 ' 戻り値用クリニカルパスレコード情報の取得を行う
                 getReturnReason()
@@ -711,9 +711,9 @@ Public Class BRIVIVEL200F010
 
             ' 追加されたパスがない場合は、キャンセルを返す
             If _Mode = Enum_Mode.eSel OrElse _PathArray.Count = 0 Then
-                fret = TELREMEX.frmBase.Enum_FormReturn.eCancel
+                fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
             Else
-                fret = TELREMEX.frmBase.Enum_FormReturn.eActivityReturn
+                fret = TELREMEX.frmBase.Enum_FormReturn.OK
 
                 _PathOneRec.Key = _Para
                 _PathOneRec.Value = _PathArray

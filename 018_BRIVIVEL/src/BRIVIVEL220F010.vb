@@ -385,7 +385,7 @@ Public Class BRIVIVEL220F010
                 Try
                     ' On cancel the owner is called back without a record. Otherwise it gets fret
                     ' and the Key/Value pair.
-                    If fret = frmBase.Enum_FormReturn.RET_CAN Then
+                    If fret = frmBase.Enum_FormReturn.CANSEL Then
                         OwnerForm.backForm(False)
                     Else
                         OwnerForm.backForm(False, fret, _ReasonOneRec)
@@ -441,7 +441,7 @@ Public Class BRIVIVEL220F010
             End If
             ' fret must be RET_OK before Close. FormClosing uses it to decide whether the owner
             ' gets the chosen reason.
-            fret = frmBase.Enum_FormReturn.RET_OK
+            fret = frmBase.Enum_FormReturn.OK
             getReturnReason()
             Me.Close()
         Catch ex As Exception
@@ -663,7 +663,7 @@ Public Class BRIVIVEL220F010
     Public Overrides Sub EndProc()
         log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")
         Try
-            fret = frmBase.Enum_FormReturn.RET_CAN
+            fret = frmBase.Enum_FormReturn.CANSEL
             MyBase.EndProc()
         Catch ex As Exception
             Throw

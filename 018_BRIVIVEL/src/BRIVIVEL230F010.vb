@@ -74,7 +74,7 @@ Public Class BRIVIVEL230F010
     '呼び元コントロール名
     Private _OwnerCtl As String = Nothing
     ' 閉じる時の処理区分 (0:[閉じる],1:[確定]ボタンクリック,9:[戻る]ボタンクリック)
-    Private fret As Enum_FormReturn = Enum_FormReturn.RTN_Normal
+    Private fret As Enum_FormReturn = Enum_FormReturn.NONE
     ' 呼び元フォームオブジェクト
     Private OwnerForm As TELREMEX.frmBase
 
@@ -198,7 +198,7 @@ Public Class BRIVIVEL230F010
             '検索タブの設定
             CType(Me.rdo006BRIVIVEL230F010, TELREMEX.BT_RadioButton).Checked = True           '病名コード
             ' These are the defaults. In NORMAL mode, Shown may replace them with last values.
-            Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PartialMatching   '部分一致
+            Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PrefixMatch   '部分一致
             CType(Me.rdo020BRIVIVEL230F010, TELREMEX.BT_RadioButton).Checked = True           'カナ検索
             CType(Me.rdo026BRIVIVEL230F010, TELREMEX.BT_RadioButton).Checked = True           'AND検索
 
@@ -227,7 +227,7 @@ Public Class BRIVIVEL230F010
                 Me.tab003BRIVIVEL230F010.SelectedIndex = 0
                 CType(Me.rdo006BRIVIVEL230F010, TELREMEX.BT_RadioButton).Checked = True                           '病名コード
                 Me.txt011BRIVIVEL230F010.Text = _DISEASE_CD
-                Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PartialMatching   '部分一致
+                Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PrefixMatch   '部分一致
                 CType(Me.rdo020BRIVIVEL230F010, TELREMEX.BT_RadioButton).Checked = True           'カナ検索
                 CType(Me.rdo026BRIVIVEL230F010, TELREMEX.BT_RadioButton).Checked = True           'AND検索
             End If
@@ -276,7 +276,7 @@ Public Class BRIVIVEL230F010
 
                 Try
                     ' RTN_Normal means no confirmation happened, so the owner gets no record.
-                    If fret = Enum_FormReturn.RTN_Normal Then
+                    If fret = Enum_FormReturn.NONE Then
                         OwnerForm.backForm(False)               '通常閉じる
                     Else
                         OwnerForm.backForm(False, fret, _MTM_DISEASE9OneRec)    '（確定の場合）
@@ -1037,23 +1037,23 @@ Public Class BRIVIVEL230F010
                 ' PartialMatching puts the wildcard only after the text, so "250" becomes "250%"
                 ' and matches values that start with it. Load and INPUT_SEARCH mode both set this
                 ' as the default.
-                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PartialMatching)
+                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PrefixMatch)
                     ' 前方一致
                     WILDCHAR_R = WILDCARDCHAR
                 ' BackwardMatching puts the wildcard in front, so "250" becomes "%250" and matches
                 ' values that end with it.
-                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BackwardMatching)
+                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BackwardMatch)
                     ' 後方一致
                     WILDCHAR_L = WILDCARDCHAR
                 ' ForwardMatching puts the wildcard on both sides, so "250" becomes "%250%" and
                 ' matches values that contain it anywhere.
-                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.ForwardMatching)
+                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BroadMatch)
                     '前後方一致
                     WILDCHAR_L = WILDCARDCHAR
                     WILDCHAR_R = WILDCARDCHAR
                 ' With all, no wildcard is added, so LIKE matches only values equal to the typed
                 ' text unless the text itself holds wildcards.
-                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.all)
+                Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.ExactMatch)
                     ' 全件（使わないけど一応）
             End Select
 
@@ -1198,7 +1198,7 @@ Public Class BRIVIVEL230F010
 
                 ' fret must be set before Close, because FormClosing passes the record to the
                 ' owner only when fret is not RTN_Normal.
-                fret = Enum_FormReturn.RTN_OK
+                fret = Enum_FormReturn.OK
                 getReturnDISEASE9()  '確定された病名９情報を戻り値用に取得する
                 Call Me.Close()      '画面を閉じる
             End If

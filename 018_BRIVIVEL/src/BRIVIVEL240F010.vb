@@ -21,7 +21,7 @@ Public Class BRIVIVEL240F010
     ''' <summary>
     ''' The result starts as Cancel, so closing by any route that does not set it reports a cancel.
     ''' </summary>
-    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.Cancel
+    Private fret As TELREMEX.frmBase.Enum_FormReturn = TELREMEX.frmBase.Enum_FormReturn.CANSEL
     Private _searchType As BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType = Enum_BRIVIVEL240_SearchType.eNormal
     Private _dtSelect As DataTable
     ''' <summary>
@@ -285,7 +285,7 @@ Public Class BRIVIVEL240F010
             ' Any result other than Cancel passes the code from the item grid's current row, keyed
             ' by this form's name. Only UpdProc sets Ok, and it does so after checking that this
             ' code is not empty.
-            If fret = Enum_FormReturn.Cancel Then
+            If fret = Enum_FormReturn.CANSEL Then
                 CType(Me.Owner, TELREMEX.frmBase).backForm(False)
             Else
                 CType(Me.Owner, TELREMEX.frmBase).backForm(False, fret, New DictionaryEntry(Me.Name, Me.dgv002BRIVIVEL240F010.CurrentRow.Cells(Me.c02002BRIVIVEL240F010.Name).Value.ToString))
@@ -322,7 +322,7 @@ Public Class BRIVIVEL240F010
         log(TELREMEX.clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリック Start")
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            Me.fret = Enum_FormReturn.Cancel
+            Me.fret = Enum_FormReturn.CANSEL
 
             EndProc()
 
@@ -431,11 +431,11 @@ Public Class BRIVIVEL240F010
             ' With no selected item or an empty code, the result becomes Restart and the form
             ' stays open. Only a non-empty code sets Ok and closes.
             If dgv002BRIVIVEL240F010.SelectedRows Is Nothing OrElse dgv002BRIVIVEL240F010.SelectedRows.Count <= 0 Then
-                Me.fret = frmBase.Enum_FormReturn.Restart
+                Me.fret = frmBase.Enum_FormReturn.NONE
                 showMsg("E0020", {"管理物を選択", Nothing})
             Else
                 If String.IsNullOrEmpty(dgv002BRIVIVEL240F010.CurrentRow.Cells(c02002BRIVIVEL240F010.Name).Value.ToString) Then
-                    Me.fret = frmBase.Enum_FormReturn.Restart
+                    Me.fret = frmBase.Enum_FormReturn.NONE
                     showMsg("E0020", {"管理物を選択", Nothing})
                     Exit Sub
                 End If

@@ -32,7 +32,7 @@ Public Class BRIVIVEL250F010
     ''' フォームリターン
     ''' </summary>
     ''' <remarks></remarks>
-    Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.F12
+    Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.CANSEL
 
     ''' <summary>
     ''' Chooses the table pair to read. DIV1 reads LTM_DIV1_GRP and LTM_DIV1, and DIV2 reads the
@@ -208,7 +208,7 @@ Public Class BRIVIVEL250F010
             setCloseFlg()
 
             '親rゲムﾍ戻り値を返す
-            If fret = frmBase.Enum_FormReturn.F12 Then
+            If fret = frmBase.Enum_FormReturn.CANSEL Then
                 CType(Me.Owner, frmBase).backForm(False)
             Else
                 '戻り値設定
@@ -246,7 +246,7 @@ Public Class BRIVIVEL250F010
         Try
             Me.Cursor = Cursors.WaitCursor
             ' F12 means no value is passed back to the owner on close.
-            fret = frmBase.Enum_FormReturn.F12
+            fret = frmBase.Enum_FormReturn.CANSEL
             EndProc()
         Catch ex As Exception
             '例外が発生した時の処理
@@ -362,17 +362,17 @@ Public Class BRIVIVEL250F010
             ' A category row with a non-empty code must be selected. Otherwise fret becomes F11, a
             ' message is shown and the dialog stays open.
             If dgv002BRIVIVEL250F010.SelectedRows Is Nothing OrElse dgv002BRIVIVEL250F010.SelectedRows.Count <= 0 Then
-                fret = frmBase.Enum_FormReturn.F11
+                fret = frmBase.Enum_FormReturn.NONE
                 showMsg("E0020", {"区分を選択", Nothing})
                 Exit Try
             ElseIf String.IsNullOrEmpty(dgv002BRIVIVEL250F010.CurrentRow.Cells(c02002BRIVIVEL250F010.Name).Value.ToString) Then
-                fret = frmBase.Enum_FormReturn.F11
+                fret = frmBase.Enum_FormReturn.NONE
                 showMsg("E0020", {"区分を選択", Nothing})
                 Exit Try
             End If
             ' fret must be set before Close, because FormClosing reads it to decide what to
             ' return.
-            fret = frmBase.Enum_FormReturn.Neutrality
+            fret = frmBase.Enum_FormReturn.OK
 
             Me.Close()
 

@@ -75,7 +75,7 @@ Partial Class BRIVIVEL260F010
         'cmb006BRIVIVEL260F010
         '
         Me.cmb006BRIVIVEL260F010.ColWidths = New String() {"2", "16"}
-        Me.cmb006BRIVIVEL260F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.Enum_M_Dept_Dsp
+        Me.cmb006BRIVIVEL260F010.ComboTbl = TELREMEX.BT_MultiComboBox.Enum_ComboTbl.tbl_MTM_DEPT
         Me.cmb006BRIVIVEL260F010.DisplayMember = "DEPT_CD"
         Me.cmb006BRIVIVEL260F010.DisplayMemberEx = "DEPT_NM"
         Me.cmb006BRIVIVEL260F010.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed

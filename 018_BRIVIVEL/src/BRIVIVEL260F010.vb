@@ -67,7 +67,7 @@ Partial Public Class BRIVIVEL260F010
 #Region "変数宣言"
 
     '戻り値
-    Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.RET_CANCEL
+    Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.CANSEL
 
     '親フォーム
     Private OwnerForm As frmBase
@@ -138,7 +138,7 @@ Partial Public Class BRIVIVEL260F010
 
             ' In reference mode the department and date inputs are locked, and the confirm and
             ' delete buttons are hidden.
-            If Me._Prd = BRIVIVEL000F030.Enum_BRIVIVEL000F030_PrdMode.prdS Then
+            If Me._Prd = BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Ref Then
                 Me.Text = "【参照】" + Me.Text
                 ' 参照モードの場合、下記項目以外fix
                 Me.cmb006BRIVIVEL260F010.CanInput = False
@@ -240,7 +240,7 @@ Partial Public Class BRIVIVEL260F010
                 End If
 
                 Try
-                    If fret = frmBase.Enum_FormReturn.RET_CANCEL Then
+                    If fret = frmBase.Enum_FormReturn.CANSEL Then
                         ' 親フォームに対する応答(キャンセル時)
                         OwnerForm.backForm(False)
                     Else
@@ -473,7 +473,7 @@ Partial Public Class BRIVIVEL260F010
             ' errors. Closing then hands the combo text back to the owner.
             If Me.ValidateChildren = True Then
                 'クリックされたのは確定
-                Me.fret = frmBase.Enum_FormReturn.RET_OK
+                Me.fret = frmBase.Enum_FormReturn.OK
 
                 If String.IsNullOrEmpty(cmb006BRIVIVEL260F010.Text) Then
                     Me.addErrList("E0001", "cmb006BRIVIVEL260F010", cmb006BRIVIVEL260F010.Text, Nothing)

@@ -365,7 +365,7 @@ Public Class clsAccessForm
             Form = New clsCom
             Dim clsid As New Guid("73A4C9C1-D68D-11D0-98BF-00A0C90DC8D9")
 
-            access = Activator.CreateInstance(System.Type.GetTypeFromCLSID(clsid))
+            access = CreateObject("Access.Application")
             ' The file name comes from column 2 of the row for pFormCD.
             DBpath = Form.setReportPath(AccessFormName(pFormCD, 2))
 
@@ -478,7 +478,7 @@ Public Class clsAccessForm
             Form = New clsCom
             Dim clsid As New Guid("73A4C9C1-D68D-11D0-98BF-00A0C90DC8D9")
 
-            access = Activator.CreateInstance(System.Type.GetTypeFromCLSID(clsid))
+            access = CreateObject("Access.Application")
             'データベースフルパスを設定
             DBpath = TELREMEX.clsSysMst.ctlConfigData.BtgDir
 

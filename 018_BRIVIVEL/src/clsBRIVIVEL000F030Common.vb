@@ -38,7 +38,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 .setSQL("SELECT PATIENT_NO,DEATH_DT " & _
                         "FROM LORRIRIA_DEATH " & _
                         "WHERE PATIENT_NO=@PATIENT_NO", False)
-                .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                 ' When no death row is found, the update is skipped and updDeathFlg is left
                 ' untouched.
@@ -56,12 +56,12 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                             "WHERE PATIENT_NO=@PATIENT_NO", False)
                     ' This UPDATE is keyed on PATIENT_NO alone, so each iteration writes its ages
                     ' to every LORRIRIA_DEATH row of the patient.
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                    .setParam("@DEATH_AGE", EDbType.DB_INT)
-                    .setParam("@DEATH_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@DEATH_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                    .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@DEATH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@DEATH_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@DEATH_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     ' Parameters are declared once per statement; inside the loop only their
                     ' values change.
@@ -109,7 +109,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 .setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,HSP_DT,OUT_HSP_DT " & _
                         "FROM LORRIRIA_HSP " & _
                         "WHERE PATIENT_NO=@PATIENT_NO", False)
-                .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                 .execQuery(GetType(datHsp_HspDtOutDt), dat, False)
 
@@ -128,16 +128,16 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                             "WHERE PATIENT_NO=@PATIENT_NO AND HSP_HISTORY_NO=@HSP_HISTORY_NO", False)
                     ' Each row is identified by PATIENT_NO plus the HSP_HISTORY_NO read from the
                     ' selected row.
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                    .setParam("@HSP_HISTORY_NO", EDbType.DB_INT)
-                    .setParam("@HSP_AGE", EDbType.DB_INT)
-                    .setParam("@HSP_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@HSP_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@OUT_HSP_AGE", EDbType.DB_INT)
-                    .setParam("@OUT_HSP_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@OUT_HSP_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                    .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@HSP_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@HSP_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@HSP_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OUT_HSP_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OUT_HSP_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OUT_HSP_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     For Each tmpDat As datHsp_HspDtOutDt In dat
 
@@ -188,7 +188,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 .setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,START_DT,END_DT " & _
                         "FROM LORRIRIA_CH " & _
                         "WHERE PATIENT_NO=@PATIENT_NO", False)
-                .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                 .execQuery(GetType(datCh_StrDtEndDt), dat, False)
 
@@ -197,7 +197,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 If Not (dat Is Nothing) AndAlso 0 < dat.Count Then
 
                     '更新SQL
-                    If datQUAVOTEC_BASICINFO.GENDER_CD = CStr(EGender.GENDER_MAN) Then
+                    If datQUAVOTEC_BASICINFO.GENDER_CD = CStr(clsConst.Enum_Gender.Man) Then
                         '男性
                         .setSQL("UPDATE LORRIRIA_CH SET " & _
                                 "START_AGE=@START_AGE ," & _
@@ -227,17 +227,17 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
 
                     ' Both SQL variants take the same parameters, so they are declared once after
                     ' the branch.
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                    .setParam("@HSP_HISTORY_NO", EDbType.DB_INT)
-                    .setParam("@CH_NO", EDbType.DB_INT)
-                    .setParam("@START_AGE", EDbType.DB_INT)
-                    .setParam("@START_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@START_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@END_AGE", EDbType.DB_INT)
-                    .setParam("@END_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@END_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                    .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@START_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@START_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@START_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@END_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@END_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@END_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     ' Key is PATIENT_NO, HSP_HISTORY_NO and CH_NO from the selected row.
                     For Each tmpDat As datCh_StrDtEndDt In dat
@@ -289,7 +289,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 .setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,EMERGENCY_SERIAL_NO,ENTERING_DT,LEAVING_DT " & _
                         "FROM LORRIRIA_EMERGENCY " & _
                         "WHERE PATIENT_NO=@PATIENT_NO", False)
-                .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                 .execQuery(GetType(datEmergency_InDtOutDt), dat, False)
 
@@ -308,18 +308,18 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                             "LASTUPDUSER_CD=@LASTUPDUSER_CD ," & _
                             "LASTUPD_DT=@LASTUPD_DT " & _
                             "WHERE PATIENT_NO=@PATIENT_NO AND HSP_HISTORY_NO=@HSP_HISTORY_NO AND CH_NO=@CH_NO AND EMERGENCY_SERIAL_NO=@EMERGENCY_SERIAL_NO", False)
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                    .setParam("@HSP_HISTORY_NO", EDbType.DB_INT)
-                    .setParam("@CH_NO", EDbType.DB_INT)
-                    .setParam("@EMERGENCY_SERIAL_NO", EDbType.DB_INT)
-                    .setParam("@ENTERING_AGE", EDbType.DB_INT)
-                    .setParam("@ENTERING_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@ENTERING_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@LEAVING_AGE", EDbType.DB_INT)
-                    .setParam("@LEAVING_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@LEAVING_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                    .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@ENTERING_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@ENTERING_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@ENTERING_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LEAVING_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LEAVING_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LEAVING_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     For Each tmpDat As datEmergency_InDtOutDt In dat
 
@@ -375,7 +375,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 .setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,OPE_SERIAL_NO,OPE_DT " & _
                         "FROM LORRIRIA_OPE " & _
                         "WHERE PATIENT_NO=@PATIENT_NO", False)
-                .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                 .execQuery(GetType(datOpe_OpeDt), dat, False)
 
@@ -391,15 +391,15 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                             "LASTUPDUSER_CD=@LASTUPDUSER_CD ," & _
                             "LASTUPD_DT=@LASTUPD_DT " & _
                             "WHERE PATIENT_NO=@PATIENT_NO AND HSP_HISTORY_NO=@HSP_HISTORY_NO AND CH_NO=@CH_NO AND OPE_SERIAL_NO=@OPE_SERIAL_NO", False)
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                    .setParam("@HSP_HISTORY_NO", EDbType.DB_INT)
-                    .setParam("@CH_NO", EDbType.DB_INT)
-                    .setParam("@OPE_SERIAL_NO", EDbType.DB_INT)
-                    .setParam("@OPE_AGE", EDbType.DB_INT)
-                    .setParam("@OPE_MONTH_AGE", EDbType.DB_INT)
-                    .setParam("@OPE_DAY_AGE", EDbType.DB_INT)
-                    .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                    .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OPE_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OPE_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@OPE_DAY_AGE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
 
                     For Each tmpDat As datOpe_OpeDt In dat
@@ -439,7 +439,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                 dat = Nothing : dat = New ArrayList
 
                 '女性のみ
-                If datQUAVOTEC_BASICINFO.GENDER_CD = CStr(EGender.GENDER_FEMALE) Then
+                If datQUAVOTEC_BASICINFO.GENDER_CD = CStr(clsConst.Enum_Gender.Woman) Then
 
                     ' Only reached for GENDER_FEMALE. Male breast-check rows are removed by
                     ' UpdProc_GenderMan instead, and any other gender code leaves LORRIRIA_CB
@@ -447,7 +447,7 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                     .setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,CB_DT " & _
                             "FROM LORRIRIA_CB " & _
                             "WHERE PATIENT_NO=@PATIENT_NO", False)
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                     .execQuery(GetType(datCb_CbDt), dat, False)
 
@@ -462,13 +462,13 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                                 "WHERE PATIENT_NO=@PATIENT_NO AND HSP_HISTORY_NO=@HSP_HISTORY_NO AND CH_NO=@CH_NO", False)
                         ' LORRIRIA_CB stores only year and month ages. dtmp is still filled by
                         ' setCalcNenGetuNiti but never written here.
-                        .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                        .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
-                        .setParam("@CB_AGE", EDbType.DB_INT)
-                        .setParam("@CB_MONTH_AGE", EDbType.DB_INT)
-                        .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                        .setParam("@HSP_HISTORY_NO", EDbType.DB_INT)
-                        .setParam("@CH_NO", EDbType.DB_INT)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
+                        .setParam("@CB_AGE", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CB_MONTH_AGE", clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                         For Each tmpDat As datCb_CbDt In dat
 
@@ -536,13 +536,13 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
 
             With db
                 '性別が１の時
-                If datQUAVOTEC_BASICINFO.GENDER_CD = CStr(EGender.GENDER_MAN) Then
+                If datQUAVOTEC_BASICINFO.GENDER_CD = CStr(clsConst.Enum_Gender.Man) Then
 
                     '乳房チェック情報
                     .setSQL("DELETE FROM LORRIRIA_CB WHERE PATIENT_NO=@PATIENT_NO", False)
                     ' The gender is compared as a string against CStr of the enum, so GENDER_CD
                     ' must hold the enum's numeric text.
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                     .execNonQuery(False)
 
@@ -550,13 +550,13 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                     .setSQL("DELETE FROM LORRIRIA_CB_CHILD WHERE PATIENT_NO=@PATIENT_NO", False)
                     ' Child and baby breast-check rows are keyed by PATIENT_NO too, so all of them
                     ' go regardless of history or period.
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                     .execNonQuery(False)
 
                     '乳房チェック情報-- Baby
                     .setSQL("DELETE FROM LORRIRIA_CB_SB WHERE PATIENT_NO=@PATIENT_NO", False)
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                     .execNonQuery(False)
 
@@ -568,9 +568,9 @@ Public NotInheritable Class clsBRIVIVEL000F030Common
                             "WHERE PATIENT_NO=@PATIENT_NO", False)
                     ' A single UPDATE covers every treatment period of the patient, unlike the
                     ' per-row updates in UpdProc_BirthDt.
-                    .setParam("@PATIENT_NO", EDbType.DB_CHAR)
-                    .setParam("@LASTUPDUSER_CD", EDbType.DB_CHAR)
-                    .setParam("@LASTUPD_DT", EDbType.DB_DATETIME)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     .setVal("@PATIENT_NO", datQUAVOTEC_BASICINFO.PATIENT_NO)
                     .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)

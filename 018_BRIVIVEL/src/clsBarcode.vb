@@ -54,12 +54,12 @@ Public NotInheritable Class clsBarcode
             Dim strZero_flg As Integer = 0
             Dim intLenPatientNo As Integer = 0
             'ENV160:区分設定
-            Dim strEnv_kbn As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BarcodeItemOrder)
+            Dim strEnv_kbn As String = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00160)
             Dim datBarcode As New datBARCODE
             Dim intIdx As Integer = 0
             ' A patient number length that is not numeric or lies outside 1 to 10 falls back to
             ' 10.
-            If Integer.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BarcodeItemPatientNoLength), intLenPatientNo) = False _
+            If Integer.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00121), intLenPatientNo) = False _
                 OrElse intLenPatientNo < 1 _
                 OrElse intLenPatientNo > C_PATIENT_NO_LENGTH Then
                 intLenPatientNo = C_PATIENT_NO_LENGTH
@@ -81,7 +81,7 @@ Public NotInheritable Class clsBarcode
             If strValue.Length = C_PATIENT_NO_LENGTH Then
                 '患者番号10桁の場合
 
-                If Integer.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.BarcodePatientNoIgnoreByoreki), strZero_flg) = True AndAlso _
+                If Integer.TryParse(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00161), strZero_flg) = True AndAlso _
                     strZero_flg = 1 Then
                     'ENV161:補完区分（患者番号先頭ゼロ削除）
 
@@ -176,9 +176,9 @@ Public NotInheritable Class clsBarcode
             Dim strPatientNoLeftValue As String
             Dim strPatientNoRightValue As String
 
-            strSearchMngitemCd = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LendBarcodeItemOrder)
-            intPatientNoLength = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LendBarcodePatientNoLength))
-            intSearchPatientNoPlace = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LendBarcodeItemPlace))
+            strSearchMngitemCd = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00105)
+            intPatientNoLength = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00106))
+            intSearchPatientNoPlace = CInt(clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00107))
             intMngItemCdLength = 2
             intExtendPatientNo = 0
             intDiv1CdLength = 0

@@ -75,7 +75,7 @@ Public Class clsCSV
         Dim wRtnPath As String = String.Empty
 
         Try
-            wRtnPath = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.Brasavo_ENV_CSV_FILE_PATH)
+            wRtnPath = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00131)
 
             ' The configured folder is used only if it is set and exists.
             If String.IsNullOrEmpty(wRtnPath) OrElse Directory.Exists(wRtnPath) = False Then

@@ -837,12 +837,12 @@ Public NotInheritable Class clsComboCom
 
         Try
 
-            If TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_NotStarted Then
+            If TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_None Then
                 getICD10ComboAll(db)
 
-            ElseIf TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Active Then
+            ElseIf TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Executing Then
                 'ロード中だった場合、待機する
-                Do While TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Active
+                Do While TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Executing
                     System.Threading.Thread.Sleep(100)
                     start += 1
 
@@ -942,12 +942,12 @@ Public NotInheritable Class clsComboCom
 
         Try
 
-            If TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_NotStarted Then
+            If TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_None Then
                 getICD9CMComboAll(db)
 
-            ElseIf TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Active Then
+            ElseIf TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Executing Then
                 'ロード中だった場合、待機する
-                Do While TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Active
+                Do While TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Executing
                     System.Threading.Thread.Sleep(100)
                     start += 1
 
@@ -1038,7 +1038,7 @@ Public NotInheritable Class clsComboCom
         Dim db As TELREMEX.clsDB = Nothing
 
         Try
-            TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Active
+            TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Executing
             TELREMEX.clsSysMst.dtICD10 = New DataTable
 
             If cdb Is Nothing Then
@@ -1063,7 +1063,7 @@ Public NotInheritable Class clsComboCom
                 .execQueryDa(TELREMEX.clsSysMst.dtICD10)
             End With
 
-            TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Compleated
+            TELREMEX.clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.Enum_Completed
         Catch ex As Exception
             Throw
         Finally
@@ -1084,7 +1084,7 @@ Public NotInheritable Class clsComboCom
         Dim db As TELREMEX.clsDB = Nothing
 
         Try
-            TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Active
+            TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Executing
             TELREMEX.clsSysMst.dtICD9CM = New DataTable
 
             If cdb Is Nothing Then
@@ -1109,7 +1109,7 @@ Public NotInheritable Class clsComboCom
                 .execQueryDa(TELREMEX.clsSysMst.dtICD9CM)
             End With
 
-            TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Compleated
+            TELREMEX.clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.Enum_Completed
         Catch ex As Exception
             Throw
         Finally

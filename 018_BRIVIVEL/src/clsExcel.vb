@@ -205,7 +205,7 @@ Public Class clsExcel
                     End If
                 Finally
                     'COM開放
-                    Do While Runtime.InteropServices.Marshal.ReleaseComObject(xlApp) >= 1
+                    Do While If(Runtime.InteropServices.Marshal.IsComObject(xlApp), Runtime.InteropServices.Marshal.ReleaseComObject(xlApp), 0) >= 1
                     Loop
                     'オブジェクト開放
                     xlApp = Nothing

@@ -34,7 +34,7 @@ Partial Public Class clsExcelShape
                 Do
                     ' ReleaseComObject returns the wrapper's remaining reference count, so this
                     ' loops until it reaches zero and the wrapper no longer holds the Excel shape.
-                    ret = Marshal.ReleaseComObject(Me.xlShape)
+                    ret = If(Marshal.IsComObject(Me.xlShape), Marshal.ReleaseComObject(Me.xlShape), 0)
                 Loop While ret >= 1
 
                 'Following line are important!!

@@ -151,8 +151,8 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                         " ORDER BY CH_NO DESC", False)
 
-            db.setParam("@PATIENT_NO", dbUtil.dbString)
-            db.setParam("@HSP_HISTORY_NO", dbUtil.dbNumeric)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -225,10 +225,10 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                         " ORDER BY CH_NO DESC", False)
 
             'SQL パラメータ
-            db.setParamDa("@PATIENT_NO", dbUtil.dbString)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' This uses the Da variants of the parameter calls, which are kept separate from
             ' setParam and setVal, so both query styles can be prepared on the same clsDB.
-            db.setParamDa("@HSP_HISTORY_NO", dbUtil.dbNumeric)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
 
             'SQL バリュー
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -313,9 +313,9 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                         " AND CH_NO = @CH_NO", False)
 
             'SQL パラメータ
-            db.setParam("@PATIENT_NO", dbUtil.dbString)
-            db.setParam("@HSP_HISTORY_NO", dbUtil.dbNumeric)
-            db.setParam("@CH_NO", dbUtil.dbNumeric)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
             'SQL バリュー
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -404,9 +404,9 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                         " AND CH_NO = @CH_NO", False)
 
             'SQL パラメータ
-            db.setParamDa("@PATIENT_NO", dbUtil.dbString)
-            db.setParamDa("@HSP_HISTORY_NO", dbUtil.dbNumeric)
-            db.setParamDa("@CH_NO", dbUtil.dbNumeric)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
             'SQL バリュー
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -456,7 +456,7 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                       " WHERE PATIENT_NO = @PATIENT_NO", False)
 
             'SQL パラメータ
-            db.setParam("@PATIENT_NO", dbUtil.dbString)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             'SQLバリュー
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -500,10 +500,10 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                       " AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
             'SQL パラメータ
-            db.setParam("@PATIENT_NO", dbUtil.dbString)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Only rows for this one admission are removed. Other admissions of the same patient
             ' stay.
-            db.setParam("@HSP_HISTORY_NO", dbUtil.dbNumeric)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
 
             'SQLバリュー
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -550,10 +550,10 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                       " AND CH_NO = @CH_NO", False)
 
             'SQL パラメータ
-            db.setParam("@PATIENT_NO", dbUtil.dbString)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Together with PATIENT_NO, these two parameters narrow the delete to a single record.
-            db.setParam("@HSP_HISTORY_NO", dbUtil.dbNumeric)
-            db.setParam("@CH_NO", dbUtil.dbNumeric)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
             'SQLバリュー
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -974,40 +974,40 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                       ")", False)
 
             'SQL パラメータ
-            db.setParam("@PATIENT_NO", dbUtil.dbString)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Each parameter is declared and given its value in the same pair. The names must
             ' match the placeholders in the INSERT text exactly, and one missing pair leaves a
             ' placeholder unbound.
             db.setVal("@PATIENT_NO", pAsst2Rec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", dbUtil.dbNumeric)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
             db.setVal("@HSP_HISTORY_NO", pAsst2Rec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", dbUtil.dbNumeric)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
             db.setVal("@CH_NO", pAsst2Rec.CH_NO, False)
-            db.setParam("@TEXT1", dbUtil.dbString)
+            db.setParam("@TEXT1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT1", pAsst2Rec.TEXT1)
-            db.setParam("@TEXT2", dbUtil.dbString)
+            db.setParam("@TEXT2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT2", pAsst2Rec.TEXT2)
-            db.setParam("@TEXT3", dbUtil.dbString)
+            db.setParam("@TEXT3", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT3", pAsst2Rec.TEXT3)
-            db.setParam("@TEXT4", dbUtil.dbString)
+            db.setParam("@TEXT4", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT4", pAsst2Rec.TEXT4)
-            db.setParam("@TEXT5", dbUtil.dbString)
+            db.setParam("@TEXT5", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT5", pAsst2Rec.TEXT5)
-            db.setParam("@TEXT6", dbUtil.dbString)
+            db.setParam("@TEXT6", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT6", pAsst2Rec.TEXT6)
-            db.setParam("@TEXT7", dbUtil.dbString)
+            db.setParam("@TEXT7", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT7", pAsst2Rec.TEXT7)
-            db.setParam("@TEXT8", dbUtil.dbString)
+            db.setParam("@TEXT8", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT8", pAsst2Rec.TEXT8)
-            db.setParam("@TEXT9", dbUtil.dbString)
+            db.setParam("@TEXT9", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT9", pAsst2Rec.TEXT9)
-            db.setParam("@TEXT10", dbUtil.dbString)
+            db.setParam("@TEXT10", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT10", pAsst2Rec.TEXT10)
-            db.setParam("@TEXT11", dbUtil.dbString)
+            db.setParam("@TEXT11", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT11", pAsst2Rec.TEXT11)
-            db.setParam("@TEXT12", dbUtil.dbString)
+            db.setParam("@TEXT12", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT12", pAsst2Rec.TEXT12)
-            db.setParam("@NUMBER1", dbUtil.dbNumeric)
+            db.setParam("@NUMBER1", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER1.HasValue Then
                 db.setVal("@NUMBER1", pAsst2Rec.NUMBER1.Value, False)
             Else
@@ -1016,31 +1016,31 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                 ' NUMBER field below.
                 db.setVal("@NUMBER1", 0)
             End If
-            db.setParam("@NUMBER2", dbUtil.dbNumeric)
+            db.setParam("@NUMBER2", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER2.HasValue Then
                 db.setVal("@NUMBER2", pAsst2Rec.NUMBER2.Value, False)
             Else
                 db.setVal("@NUMBER2", 0)
             End If
-            db.setParam("@NUMBER3", dbUtil.dbNumeric)
+            db.setParam("@NUMBER3", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER3.HasValue Then
                 db.setVal("@NUMBER3", pAsst2Rec.NUMBER3.Value, False)
             Else
                 db.setVal("@NUMBER3", 0)
             End If
-            db.setParam("@NUMBER4", dbUtil.dbNumeric)
+            db.setParam("@NUMBER4", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER4.HasValue Then
                 db.setVal("@NUMBER4", pAsst2Rec.NUMBER4.Value, False)
             Else
                 db.setVal("@NUMBER4", 0)
             End If
-            db.setParam("@NUMBER5", dbUtil.dbNumeric)
+            db.setParam("@NUMBER5", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER5.HasValue Then
                 db.setVal("@NUMBER5", pAsst2Rec.NUMBER5.Value, False)
             Else
                 db.setVal("@NUMBER5", 0)
             End If
-            db.setParam("@NUMBER6", dbUtil.dbNumeric)
+            db.setParam("@NUMBER6", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER6.HasValue Then
                 db.setVal("@NUMBER6", pAsst2Rec.NUMBER6.Value, False)
             Else
@@ -1048,43 +1048,43 @@ Public NotInheritable Class clsLORRIRIA_ASST2
             End If
             ' NUMBER7 through NUMBER12 are bound as dbNumeric3, unlike NUMBER1 through NUMBER6.
             ' Keep each parameter type matched to its column when changing these.
-            db.setParam("@NUMBER7", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER7", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER7.HasValue Then
                 db.setVal("@NUMBER7", pAsst2Rec.NUMBER7.Value, False)
             Else
                 db.setVal("@NUMBER7", 0)
             End If
-            db.setParam("@NUMBER8", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER8", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER8.HasValue Then
                 db.setVal("@NUMBER8", pAsst2Rec.NUMBER8.Value, False)
             Else
                 db.setVal("@NUMBER8", 0)
             End If
-            db.setParam("@NUMBER9", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER9", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER9.HasValue Then
                 db.setVal("@NUMBER9", pAsst2Rec.NUMBER9.Value, False)
             Else
                 db.setVal("@NUMBER9", 0)
             End If
-            db.setParam("@NUMBER10", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER10", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER10.HasValue Then
                 db.setVal("@NUMBER10", pAsst2Rec.NUMBER10.Value, False)
             Else
                 db.setVal("@NUMBER10", 0)
             End If
-            db.setParam("@NUMBER11", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER11", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER11.HasValue Then
                 db.setVal("@NUMBER11", pAsst2Rec.NUMBER11.Value, False)
             Else
                 db.setVal("@NUMBER11", 0)
             End If
-            db.setParam("@NUMBER12", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER12", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER12.HasValue Then
                 db.setVal("@NUMBER12", pAsst2Rec.NUMBER12.Value, False)
             Else
                 db.setVal("@NUMBER12", 0)
             End If
-            db.setParam("@DATE1", dbUtil.dbDatetime)
+            db.setParam("@DATE1", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE1.HasValue Then
                 db.setVal("@DATE1", pAsst2Rec.DATE1.Value)
             Else
@@ -1093,183 +1093,183 @@ Public NotInheritable Class clsLORRIRIA_ASST2
                 ' applies to DATE2 through DATE12.
                 db.setVal("@DATE1", Date.MinValue)
             End If
-            db.setParam("@DATE2", dbUtil.dbDatetime)
+            db.setParam("@DATE2", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE2.HasValue Then
                 db.setVal("@DATE2", pAsst2Rec.DATE2.Value)
             Else
                 db.setVal("@DATE2", Date.MinValue)
             End If
-            db.setParam("@DATE3", dbUtil.dbDatetime)
+            db.setParam("@DATE3", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE3.HasValue Then
                 db.setVal("@DATE3", pAsst2Rec.DATE3.Value)
             Else
                 db.setVal("@DATE3", Date.MinValue)
             End If
-            db.setParam("@DATE4", dbUtil.dbDatetime)
+            db.setParam("@DATE4", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE4.HasValue Then
                 db.setVal("@DATE4", pAsst2Rec.DATE4.Value)
             Else
                 db.setVal("@DATE4", Date.MinValue)
             End If
-            db.setParam("@DATE5", dbUtil.dbDatetime)
+            db.setParam("@DATE5", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE5.HasValue Then
                 db.setVal("@DATE5", pAsst2Rec.DATE5.Value)
             Else
                 db.setVal("@DATE5", Date.MinValue)
             End If
-            db.setParam("@DATE6", dbUtil.dbDatetime)
+            db.setParam("@DATE6", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE6.HasValue Then
                 db.setVal("@DATE6", pAsst2Rec.DATE6.Value)
             Else
                 db.setVal("@DATE6", Date.MinValue)
             End If
-            db.setParam("@DATE7", dbUtil.dbDatetime)
+            db.setParam("@DATE7", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE7.HasValue Then
                 db.setVal("@DATE7", pAsst2Rec.DATE7.Value)
             Else
                 db.setVal("@DATE7", Date.MinValue)
             End If
-            db.setParam("@DATE8", dbUtil.dbDatetime)
+            db.setParam("@DATE8", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE8.HasValue Then
                 db.setVal("@DATE8", pAsst2Rec.DATE8.Value)
             Else
                 db.setVal("@DATE8", Date.MinValue)
             End If
-            db.setParam("@DATE9", dbUtil.dbDatetime)
+            db.setParam("@DATE9", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE9.HasValue Then
                 db.setVal("@DATE9", pAsst2Rec.DATE9.Value)
             Else
                 db.setVal("@DATE9", Date.MinValue)
             End If
-            db.setParam("@DATE10", dbUtil.dbDatetime)
+            db.setParam("@DATE10", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE10.HasValue Then
                 db.setVal("@DATE10", pAsst2Rec.DATE10.Value)
             Else
                 db.setVal("@DATE10", Date.MinValue)
             End If
-            db.setParam("@DATE11", dbUtil.dbDatetime)
+            db.setParam("@DATE11", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE11.HasValue Then
                 db.setVal("@DATE11", pAsst2Rec.DATE11.Value)
             Else
                 db.setVal("@DATE11", Date.MinValue)
             End If
-            db.setParam("@DATE12", dbUtil.dbDatetime)
+            db.setParam("@DATE12", clsDB.Enum_dbType.dbDateTime)
             If pAsst2Rec.DATE12.HasValue Then
                 db.setVal("@DATE12", pAsst2Rec.DATE12.Value)
             Else
                 db.setVal("@DATE12", Date.MinValue)
             End If
-            db.setParam("@COMBO1", dbUtil.dbString)
+            db.setParam("@COMBO1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO1", pAsst2Rec.COMBO1)
-            db.setParam("@COMBO2", dbUtil.dbString)
+            db.setParam("@COMBO2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO2", pAsst2Rec.COMBO2)
-            db.setParam("@COMBO3", dbUtil.dbString)
+            db.setParam("@COMBO3", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO3", pAsst2Rec.COMBO3)
-            db.setParam("@COMBO4", dbUtil.dbString)
+            db.setParam("@COMBO4", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO4", pAsst2Rec.COMBO4)
-            db.setParam("@COMBO5", dbUtil.dbString)
+            db.setParam("@COMBO5", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO5", pAsst2Rec.COMBO5)
-            db.setParam("@COMBO6", dbUtil.dbString)
+            db.setParam("@COMBO6", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO6", pAsst2Rec.COMBO6)
-            db.setParam("@COMBO7", dbUtil.dbString)
+            db.setParam("@COMBO7", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO7", pAsst2Rec.COMBO7)
-            db.setParam("@COMBO8", dbUtil.dbString)
+            db.setParam("@COMBO8", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO8", pAsst2Rec.COMBO8)
-            db.setParam("@COMBO9", dbUtil.dbString)
+            db.setParam("@COMBO9", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO9", pAsst2Rec.COMBO9)
-            db.setParam("@COMBO10", dbUtil.dbString)
+            db.setParam("@COMBO10", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO10", pAsst2Rec.COMBO10)
-            db.setParam("@COMBO11", dbUtil.dbString)
+            db.setParam("@COMBO11", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO11", pAsst2Rec.COMBO11)
-            db.setParam("@COMBO12", dbUtil.dbString)
+            db.setParam("@COMBO12", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO12", pAsst2Rec.COMBO12)
-            db.setParam("@TEXT13", dbUtil.dbString)
+            db.setParam("@TEXT13", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT13", pAsst2Rec.TEXT13)
-            db.setParam("@TEXT14", dbUtil.dbString)
+            db.setParam("@TEXT14", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT14", pAsst2Rec.TEXT14)
-            db.setParam("@TEXT15", dbUtil.dbString)
+            db.setParam("@TEXT15", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT15", pAsst2Rec.TEXT15)
-            db.setParam("@TEXT16", dbUtil.dbString)
+            db.setParam("@TEXT16", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT16", pAsst2Rec.TEXT16)
-            db.setParam("@TEXT17", dbUtil.dbString)
+            db.setParam("@TEXT17", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT17", pAsst2Rec.TEXT17)
-            db.setParam("@TEXT18", dbUtil.dbString)
+            db.setParam("@TEXT18", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT18", pAsst2Rec.TEXT18)
-            db.setParam("@TEXT19", dbUtil.dbString)
+            db.setParam("@TEXT19", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT19", pAsst2Rec.TEXT19)
-            db.setParam("@TEXT20", dbUtil.dbString)
+            db.setParam("@TEXT20", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT20", pAsst2Rec.TEXT20)
-            db.setParam("@TEXT21", dbUtil.dbString)
+            db.setParam("@TEXT21", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT21", pAsst2Rec.TEXT21)
-            db.setParam("@TEXT22", dbUtil.dbString)
+            db.setParam("@TEXT22", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT22", pAsst2Rec.TEXT22)
-            db.setParam("@TEXT23", dbUtil.dbString)
+            db.setParam("@TEXT23", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT23", pAsst2Rec.TEXT23)
-            db.setParam("@TEXT24", dbUtil.dbString)
+            db.setParam("@TEXT24", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT24", pAsst2Rec.TEXT24)
-            db.setParam("@TEXT25", dbUtil.dbString)
+            db.setParam("@TEXT25", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT25", pAsst2Rec.TEXT25)
-            db.setParam("@TEXT26", dbUtil.dbString)
+            db.setParam("@TEXT26", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT26", pAsst2Rec.TEXT26)
-            db.setParam("@TEXT27", dbUtil.dbString)
+            db.setParam("@TEXT27", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT27", pAsst2Rec.TEXT27)
-            db.setParam("@TEXT28", dbUtil.dbString)
+            db.setParam("@TEXT28", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT28", pAsst2Rec.TEXT28)
-            db.setParam("@TEXT29", dbUtil.dbString)
+            db.setParam("@TEXT29", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT29", pAsst2Rec.TEXT29)
-            db.setParam("@TEXT30", dbUtil.dbString)
+            db.setParam("@TEXT30", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TEXT30", pAsst2Rec.TEXT30)
             ' NUMBER13 through NUMBER21 use the plain numeric type, matching NUMBER1 through
             ' NUMBER6.
-            db.setParam("@NUMBER13", dbUtil.dbNumeric)
+            db.setParam("@NUMBER13", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER13.HasValue Then
                 db.setVal("@NUMBER13", pAsst2Rec.NUMBER13.Value, False)
             Else
                 db.setVal("@NUMBER13", 0)
             End If
-            db.setParam("@NUMBER14", dbUtil.dbNumeric)
+            db.setParam("@NUMBER14", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER14.HasValue Then
                 db.setVal("@NUMBER14", pAsst2Rec.NUMBER14.Value, False)
             Else
                 db.setVal("@NUMBER14", 0)
             End If
-            db.setParam("@NUMBER15", dbUtil.dbNumeric)
+            db.setParam("@NUMBER15", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER15.HasValue Then
                 db.setVal("@NUMBER15", pAsst2Rec.NUMBER15.Value, False)
             Else
                 db.setVal("@NUMBER15", 0)
             End If
-            db.setParam("@NUMBER16", dbUtil.dbNumeric)
+            db.setParam("@NUMBER16", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER16.HasValue Then
                 db.setVal("@NUMBER16", pAsst2Rec.NUMBER16.Value, False)
             Else
                 db.setVal("@NUMBER16", 0)
             End If
-            db.setParam("@NUMBER17", dbUtil.dbNumeric)
+            db.setParam("@NUMBER17", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER17.HasValue Then
                 db.setVal("@NUMBER17", pAsst2Rec.NUMBER17.Value, False)
             Else
                 db.setVal("@NUMBER17", 0)
             End If
-            db.setParam("@NUMBER18", dbUtil.dbNumeric)
+            db.setParam("@NUMBER18", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER18.HasValue Then
                 db.setVal("@NUMBER18", pAsst2Rec.NUMBER18.Value, False)
             Else
                 db.setVal("@NUMBER18", 0)
             End If
-            db.setParam("@NUMBER19", dbUtil.dbNumeric)
+            db.setParam("@NUMBER19", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER19.HasValue Then
                 db.setVal("@NUMBER19", pAsst2Rec.NUMBER19.Value, False)
             Else
                 db.setVal("@NUMBER19", 0)
             End If
-            db.setParam("@NUMBER20", dbUtil.dbNumeric)
+            db.setParam("@NUMBER20", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER20.HasValue Then
                 db.setVal("@NUMBER20", pAsst2Rec.NUMBER20.Value, False)
             Else
                 db.setVal("@NUMBER20", 0)
             End If
-            db.setParam("@NUMBER21", dbUtil.dbNumeric)
+            db.setParam("@NUMBER21", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER21.HasValue Then
                 db.setVal("@NUMBER21", pAsst2Rec.NUMBER21.Value, False)
             Else
@@ -1277,109 +1277,109 @@ Public NotInheritable Class clsLORRIRIA_ASST2
             End If
             ' NUMBER22 through NUMBER30 are bound as dbNumeric3, like NUMBER7 through NUMBER12.
             ' NUMBER13 through NUMBER21 above use dbNumeric.
-            db.setParam("@NUMBER22", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER22", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER22.HasValue Then
                 db.setVal("@NUMBER22", pAsst2Rec.NUMBER22.Value, False)
             Else
                 db.setVal("@NUMBER22", 0)
             End If
-            db.setParam("@NUMBER23", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER23", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER23.HasValue Then
                 db.setVal("@NUMBER23", pAsst2Rec.NUMBER23.Value, False)
             Else
                 db.setVal("@NUMBER23", 0)
             End If
-            db.setParam("@NUMBER24", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER24", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER24.HasValue Then
                 db.setVal("@NUMBER24", pAsst2Rec.NUMBER24.Value, False)
             Else
                 db.setVal("@NUMBER24", 0)
             End If
-            db.setParam("@NUMBER25", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER25", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER25.HasValue Then
                 db.setVal("@NUMBER25", pAsst2Rec.NUMBER25.Value, False)
             Else
                 db.setVal("@NUMBER25", 0)
             End If
-            db.setParam("@NUMBER26", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER26", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER26.HasValue Then
                 db.setVal("@NUMBER26", pAsst2Rec.NUMBER26.Value, False)
             Else
                 db.setVal("@NUMBER26", 0)
             End If
-            db.setParam("@NUMBER27", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER27", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER27.HasValue Then
                 db.setVal("@NUMBER27", pAsst2Rec.NUMBER27.Value, False)
             Else
                 db.setVal("@NUMBER27", 0)
             End If
-            db.setParam("@NUMBER28", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER28", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER28.HasValue Then
                 db.setVal("@NUMBER28", pAsst2Rec.NUMBER28.Value, False)
             Else
                 db.setVal("@NUMBER28", 0)
             End If
-            db.setParam("@NUMBER29", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER29", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER29.HasValue Then
                 db.setVal("@NUMBER29", pAsst2Rec.NUMBER29.Value, False)
             Else
                 db.setVal("@NUMBER29", 0)
             End If
-            db.setParam("@NUMBER30", dbUtil.dbNumeric3)
+            db.setParam("@NUMBER30", clsDB.Enum_dbType.dbNumeric)
             If pAsst2Rec.NUMBER30.HasValue Then
                 db.setVal("@NUMBER30", pAsst2Rec.NUMBER30.Value, False)
             Else
                 db.setVal("@NUMBER30", 0)
             End If
-            db.setParam("@COMBO13", dbUtil.dbString)
+            db.setParam("@COMBO13", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO13", pAsst2Rec.COMBO13)
-            db.setParam("@COMBO14", dbUtil.dbString)
+            db.setParam("@COMBO14", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO14", pAsst2Rec.COMBO14)
-            db.setParam("@COMBO15", dbUtil.dbString)
+            db.setParam("@COMBO15", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO15", pAsst2Rec.COMBO15)
-            db.setParam("@COMBO16", dbUtil.dbString)
+            db.setParam("@COMBO16", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO16", pAsst2Rec.COMBO16)
-            db.setParam("@COMBO17", dbUtil.dbString)
+            db.setParam("@COMBO17", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO17", pAsst2Rec.COMBO17)
-            db.setParam("@COMBO18", dbUtil.dbString)
+            db.setParam("@COMBO18", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO18", pAsst2Rec.COMBO18)
-            db.setParam("@COMBO19", dbUtil.dbString)
+            db.setParam("@COMBO19", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO19", pAsst2Rec.COMBO19)
-            db.setParam("@COMBO20", dbUtil.dbString)
+            db.setParam("@COMBO20", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO20", pAsst2Rec.COMBO20)
-            db.setParam("@COMBO21", dbUtil.dbString)
+            db.setParam("@COMBO21", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO21", pAsst2Rec.COMBO21)
-            db.setParam("@COMBO22", dbUtil.dbString)
+            db.setParam("@COMBO22", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO22", pAsst2Rec.COMBO22)
-            db.setParam("@COMBO23", dbUtil.dbString)
+            db.setParam("@COMBO23", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO23", pAsst2Rec.COMBO23)
-            db.setParam("@COMBO24", dbUtil.dbString)
+            db.setParam("@COMBO24", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO24", pAsst2Rec.COMBO24)
-            db.setParam("@COMBO25", dbUtil.dbString)
+            db.setParam("@COMBO25", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO25", pAsst2Rec.COMBO25)
-            db.setParam("@COMBO26", dbUtil.dbString)
+            db.setParam("@COMBO26", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO26", pAsst2Rec.COMBO26)
-            db.setParam("@COMBO27", dbUtil.dbString)
+            db.setParam("@COMBO27", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO27", pAsst2Rec.COMBO27)
-            db.setParam("@COMBO28", dbUtil.dbString)
+            db.setParam("@COMBO28", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO28", pAsst2Rec.COMBO28)
-            db.setParam("@COMBO29", dbUtil.dbString)
+            db.setParam("@COMBO29", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO29", pAsst2Rec.COMBO29)
-            db.setParam("@COMBO30", dbUtil.dbString)
+            db.setParam("@COMBO30", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO30", pAsst2Rec.COMBO30)
-            db.setParam("@COMBO31", dbUtil.dbString)
+            db.setParam("@COMBO31", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO31", pAsst2Rec.COMBO31)
-            db.setParam("@COMBO32", dbUtil.dbString)
+            db.setParam("@COMBO32", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO32", pAsst2Rec.COMBO32)
-            db.setParam("@COMBO33", dbUtil.dbString)
+            db.setParam("@COMBO33", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO33", pAsst2Rec.COMBO33)
-            db.setParam("@COMBO34", dbUtil.dbString)
+            db.setParam("@COMBO34", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO34", pAsst2Rec.COMBO34)
-            db.setParam("@COMBO35", dbUtil.dbString)
+            db.setParam("@COMBO35", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO35", pAsst2Rec.COMBO35)
-            db.setParam("@COMBO36", dbUtil.dbString)
+            db.setParam("@COMBO36", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@COMBO36", pAsst2Rec.COMBO36)
-            db.setParam("@LASTUPDUSER_CD", dbUtil.dbString)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' With bLastUpdate True the login id always replaces the record's user. With False the
             ' record's own user is kept, and the login id is used only when that user is null or
             ' empty. This lets a caller copy rows while keeping their original audit user.
@@ -1392,7 +1392,7 @@ Public NotInheritable Class clsLORRIRIA_ASST2
 
             ' The timestamp is bound as a datetime parameter, whichever branch below supplies the
             ' value.
-            db.setParam("@LASTUPD_DT", dbUtil.dbDatetime)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Date.MinValue marks "not set" here. With bLastUpdate False, a record carrying a real
             ' timestamp keeps it, and only an unset one falls back to the current time.
             If bLastUpdate = False AndAlso _

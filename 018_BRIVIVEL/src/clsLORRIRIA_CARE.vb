@@ -60,15 +60,15 @@ Public NotInheritable Class clsLORRIRIA_CARE
         ' Case then overwrites it only for the three listed values.
         Me.New()
         Select Case pSort
-            Case Enum_SortCare.ControlNo
+            Case Enum_SortCare.NoSort
                 strOrderBy = "A.CARE_SERIAL_NO"
-            Case Enum_SortCare.DtDivOrder
+            Case Enum_SortCare.Sort
                 ' Sorts by care date, then the division's display order from MTM_CARE_DIV
                 ' (alias B), then division code, with CARE_SERIAL_NO last to break ties.
                 ' Because this text names B, every query that goes through getSQL must keep
                 ' the join to MTM_CARE_DIV as B, even queries that select no B columns.
                 strOrderBy = "A.CARE_DT, B.DSPORDER, A.CARE_DIV, A.CARE_SERIAL_NO"
-            Case Enum_SortCare.DivOrderDt
+            Case Enum_SortCare.SortDivDt
                 ' Same keys as the date-first sort, with the division order placed before the
                 ' date, so all rows of one division stay together.
                 strOrderBy = "B.DSPORDER, A.CARE_DIV, A.CARE_DT, A.CARE_SERIAL_NO"
@@ -300,7 +300,7 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 & " WHERE" & _
                 " A.PATIENT_NO = @PATIENT_NO" & _
                 " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
             lngRtn = db.execQuery(GetType(datLORRIRIA_CARE_OneRec), al, True)
         Catch ex As Exception
@@ -346,7 +346,7 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 & " WHERE" & _
                 " A.PATIENT_NO = @PATIENT_NO" & _
                 " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.execQueryDa(dt)
 
@@ -397,8 +397,8 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.PATIENT_NO = @PATIENT_NO AND" & _
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                 " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             lngRtn = db.execQuery(GetType(datLORRIRIA_CARE_OneRec), al, True)
@@ -445,8 +445,8 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.PATIENT_NO = @PATIENT_NO AND" & _
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                 " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
-            db.setParamDa("@HSP_HISTORY_NO", enmDBType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execQueryDa(dt)
@@ -501,9 +501,9 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                 " A.CH_NO = @CH_NO" & _
                 " ORDER BY /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParam("@CH_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -554,9 +554,9 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                 " A.CH_NO = @CH_NO" & _
                 " ORDER BY /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
-            db.setParamDa("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParamDa("@CH_NO", enmDBType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -617,10 +617,10 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                 " A.CH_NO = @CH_NO AND" & _
                 " A.CARE_SERIAL_NO = @CARE_SERIAL_NO"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParam("@CH_NO", enmDBType.Int)
-            db.setParam("@CARE_SERIAL_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CARE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -687,10 +687,10 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                 " A.CH_NO = @CH_NO AND" & _
                 " A.CARE_SERIAL_NO = @CARE_SERIAL_NO"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
-            db.setParamDa("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParamDa("@CH_NO", enmDBType.Int)
-            db.setParamDa("@CARE_SERIAL_NO", enmDBType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CARE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -748,7 +748,7 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " WHERE" & _
                 " A.PATIENT_NO = @PATIENT_NO" & _
                 " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
             lngRtn = db.execQuery(GetType(datLORRIRIA_CARE_PLUS_OneRec), al, True)
         Catch ex As Exception
@@ -793,7 +793,7 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " WHERE" & _
                 " A.PATIENT_NO = @PATIENT_NO" & _
                 " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.execQueryDa(dt)
 
@@ -842,8 +842,8 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.PATIENT_NO = @PATIENT_NO AND" & _
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                 " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             lngRtn = db.execQuery(GetType(datLORRIRIA_CARE_PLUS_OneRec), al, True)
@@ -889,8 +889,8 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.PATIENT_NO = @PATIENT_NO AND" & _
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                 " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
-            db.setParamDa("@HSP_HISTORY_NO", enmDBType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execQueryDa(dt)
@@ -944,9 +944,9 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                 " A.CH_NO = @CH_NO" & _
                 " ORDER BY /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParam("@CH_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -997,9 +997,9 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                 " A.CH_NO = @CH_NO" & _
                 " ORDER BY /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
-            db.setParamDa("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParamDa("@CH_NO", enmDBType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -1059,10 +1059,10 @@ Public NotInheritable Class clsLORRIRIA_CARE
             " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
             " A.CH_NO = @CH_NO AND" & _
             " A.CARE_SERIAL_NO = @CARE_SERIAL_NO"), False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParam("@CH_NO", enmDBType.Int)
-            db.setParam("@CARE_SERIAL_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CARE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -1127,10 +1127,10 @@ Public NotInheritable Class clsLORRIRIA_CARE
             " A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
             " A.CH_NO = @CH_NO AND" & _
             " A.CARE_SERIAL_NO = @CARE_SERIAL_NO"), False)
-            db.setParamDa("@PATIENT_NO", enmDBType.Chr)
-            db.setParamDa("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParamDa("@CH_NO", enmDBType.Int)
-            db.setParamDa("@CARE_SERIAL_NO", enmDBType.Int)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CARE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -1163,7 +1163,7 @@ Public NotInheritable Class clsLORRIRIA_CARE
             db.setSQL("DELETE FROM LORRIRIA_CARE" & _
                       " WHERE" & _
                       " PATIENT_NO = @PATIENT_NO", False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.execNonQuery(False)
         Catch ex As Exception
@@ -1189,8 +1189,8 @@ Public NotInheritable Class clsLORRIRIA_CARE
                       " PATIENT_NO = @PATIENT_NO AND" & _
                       " HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execNonQuery(False)
@@ -1218,9 +1218,9 @@ Public NotInheritable Class clsLORRIRIA_CARE
                       " PATIENT_NO = @PATIENT_NO AND" & _
                       " HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                       " CH_NO = @CH_NO", False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParam("@CH_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -1252,10 +1252,10 @@ Public NotInheritable Class clsLORRIRIA_CARE
                       " HSP_HISTORY_NO = @HSP_HISTORY_NO AND" & _
                       " CH_NO = @CH_NO AND" & _
                       " CARE_SERIAL_NO = @CARE_SERIAL_NO", False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
-            db.setParam("@CH_NO", enmDBType.Int)
-            db.setParam("@CARE_SERIAL_NO", enmDBType.Int)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CARE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -1377,27 +1377,27 @@ Public NotInheritable Class clsLORRIRIA_CARE
                 " VALUES" & _
                 " (@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@CARE_SERIAL_NO,@CARE_DIV,@CARE_NM,@CARE_DT,@ASST_DIV,@REMARKS1,@REMARKS2,@ICD9CM_CD" & _
                 ",@L_GRP_CD,@M_GRP_CD,@DIGS3_GRP_CD,@MNG_DIV,@MNG_NO,@SCORE_CD,@HSP_OPE_CD,@DATA_CAPTURE_DT,@NEW_REG_DT,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-            db.setParam("@PATIENT_NO", enmDBType.Chr)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Every value comes from the record as given. Only REMARKS2 and the last-update
             ' pair below are filled in when missing.
             db.setVal("@PATIENT_NO", pCareRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", enmDBType.Int)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pCareRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", enmDBType.Int)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pCareRec.CH_NO, False)
-            db.setParam("@CARE_SERIAL_NO", enmDBType.Int)
+            db.setParam("@CARE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CARE_SERIAL_NO", pCareRec.CARE_SERIAL_NO, False)
-            db.setParam("@CARE_DIV", enmDBType.Chr)
+            db.setParam("@CARE_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CARE_DIV", pCareRec.CARE_DIV)
-            db.setParam("@CARE_NM", enmDBType.Chr)
+            db.setParam("@CARE_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CARE_NM", pCareRec.CARE_NM)
-            db.setParam("@CARE_DT", enmDBType.Date)
+            db.setParam("@CARE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@CARE_DT", pCareRec.CARE_DT)
-            db.setParam("@ASST_DIV", enmDBType.Chr)
+            db.setParam("@ASST_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ASST_DIV", pCareRec.ASST_DIV)
-            db.setParam("@REMARKS1", enmDBType.Chr)
+            db.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS1", pCareRec.REMARKS1)
-            db.setParam("@REMARKS2", enmDBType.Dec)
+            db.setParam("@REMARKS2", clsDB.Enum_dbType.dbNumeric)
             ' A missing REMARKS2 is stored as 0, not as NULL. Reading the row back gives 0
             ' where the record had no value.
             If pCareRec.REMARKS2.HasValue Then
@@ -1405,27 +1405,27 @@ Public NotInheritable Class clsLORRIRIA_CARE
             Else
                 db.setVal("@REMARKS2", 0)
             End If
-            db.setParam("@ICD9CM_CD", enmDBType.Chr)
+            db.setParam("@ICD9CM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9CM_CD", pCareRec.ICD9CM_CD)
-            db.setParam("@L_GRP_CD", enmDBType.Chr)
+            db.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@L_GRP_CD", pCareRec.L_GRP_CD)
-            db.setParam("@M_GRP_CD", enmDBType.Chr)
+            db.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@M_GRP_CD", pCareRec.M_GRP_CD)
-            db.setParam("@DIGS3_GRP_CD", enmDBType.Chr)
+            db.setParam("@DIGS3_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DIGS3_GRP_CD", pCareRec.DIGS3_GRP_CD)
-            db.setParam("@MNG_DIV", enmDBType.Chr)
+            db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNG_DIV", pCareRec.MNG_DIV)
-            db.setParam("@MNG_NO", enmDBType.Int)
+            db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@MNG_NO", pCareRec.MNG_NO, False)
-            db.setParam("@SCORE_CD", enmDBType.Chr)
+            db.setParam("@SCORE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SCORE_CD", pCareRec.SCORE_CD)
-            db.setParam("@HSP_OPE_CD", enmDBType.Chr)
+            db.setParam("@HSP_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@HSP_OPE_CD", pCareRec.HSP_OPE_CD)
-            db.setParam("@DATA_CAPTURE_DT", enmDBType.Date)
+            db.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DATA_CAPTURE_DT", pCareRec.DATA_CAPTURE_DT)
-            db.setParam("@NEW_REG_DT", enmDBType.Date)
+            db.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@NEW_REG_DT", pCareRec.NEW_REG_DT)
-            db.setParam("@LASTUPDUSER_CD", enmDBType.Chr)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' With bLastUpdate True the login ID from getLoginId is always stored. With False
             ' the record's LASTUPDUSER_CD is kept, unless it is Nothing or empty, in which
             ' case the login ID fills in.
@@ -1434,7 +1434,7 @@ Public NotInheritable Class clsLORRIRIA_CARE
             Else
                 db.setVal("@LASTUPDUSER_CD", getLoginId)
             End If
-            db.setParam("@LASTUPD_DT", enmDBType.Date)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Date.MinValue counts as "not set". With bLastUpdate False, a set LASTUPD_DT is
             ' kept. Otherwise, and always with True, the local current time from Now is
             ' stored.

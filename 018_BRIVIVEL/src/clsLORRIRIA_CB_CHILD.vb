@@ -341,9 +341,9 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
 
             ' The column list is repeated in every read and in the insert, so a column added to
             ' LORRIRIA_CB_CHILD must be added to each copy. Rows come back ordered by CB_SERIAL_NO.
-            db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParam("@CH_NO", DB_TYPE.INTEGER)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -426,9 +426,9 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                         & "AND CH_NO = @CH_NO " _
                     & "ORDER BY CB_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParamDa("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@CH_NO", DB_TYPE.INTEGER)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -515,10 +515,10 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                         & "AND CH_NO = @CH_NO " _
                         & "AND CB_SERIAL_NO = @CB_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParam("@CH_NO", DB_TYPE.INTEGER)
-            db.setParam("@CB_SERIAL_NO", DB_TYPE.INTEGER)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -614,10 +614,10 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                         & "AND CH_NO = @CH_NO " _
                         & "AND CB_SERIAL_NO = @CB_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParamDa("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@CH_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@CB_SERIAL_NO", DB_TYPE.INTEGER)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -738,19 +738,19 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
             ' under. A code with no match leaves that CB_PTN_NM null but still returns the record,
             ' as with every LEFT JOIN here. A lookup table holding more than one row for the same
             ' code would repeat the record once per match.
-            db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParam("@CH_NO", DB_TYPE.INTEGER)
-            db.setParam("@ITEM_CD1", DB_TYPE.VARCHAR)
-            db.setParam("@ITEM_CD2", DB_TYPE.VARCHAR)
-            db.setParam("@ITEM_CD3", DB_TYPE.VARCHAR)
-            db.setParam("@ITEM_CD4", DB_TYPE.VARCHAR)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@ITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@ITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@ITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@ITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
             ' @CheckOff doubles as the ISNULL default, so a NULL flag column shows the off text.
             ' Any stored value other than CheckOn also shows the off text.
-            db.setParam("@CheckOff", DB_TYPE.INTEGER)
-            db.setParam("@CheckOn", DB_TYPE.INTEGER)
-            db.setParam("@CheckOffDisp", DB_TYPE.VARCHAR)
-            db.setParam("@CheckOnDisp", DB_TYPE.VARCHAR)
+            db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -869,17 +869,17 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                     & "AND A.CH_NO = @CH_NO " _
                 & "ORDER BY A.CB_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParamDa("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@CH_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@ITEM_CD1", DB_TYPE.VARCHAR)
-            db.setParamDa("@ITEM_CD2", DB_TYPE.VARCHAR)
-            db.setParamDa("@ITEM_CD3", DB_TYPE.VARCHAR)
-            db.setParamDa("@ITEM_CD4", DB_TYPE.VARCHAR)
-            db.setParamDa("@CheckOff", DB_TYPE.INTEGER)
-            db.setParamDa("@CheckOn", DB_TYPE.INTEGER)
-            db.setParamDa("@CheckOffDisp", DB_TYPE.VARCHAR)
-            db.setParamDa("@CheckOnDisp", DB_TYPE.VARCHAR)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@ITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -1000,18 +1000,18 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                     & "AND A.CH_NO = @CH_NO " _
                     & "AND A.CB_SERIAL_NO = @CB_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParam("@CH_NO", DB_TYPE.INTEGER)
-            db.setParam("@CB_SERIAL_NO", DB_TYPE.INTEGER)
-            db.setParam("@ITEM_CD1", DB_TYPE.VARCHAR)
-            db.setParam("@ITEM_CD2", DB_TYPE.VARCHAR)
-            db.setParam("@ITEM_CD3", DB_TYPE.VARCHAR)
-            db.setParam("@ITEM_CD4", DB_TYPE.VARCHAR)
-            db.setParam("@CheckOff", DB_TYPE.INTEGER)
-            db.setParam("@CheckOn", DB_TYPE.INTEGER)
-            db.setParam("@CheckOffDisp", DB_TYPE.VARCHAR)
-            db.setParam("@CheckOnDisp", DB_TYPE.VARCHAR)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@ITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@ITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@ITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@ITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -1139,18 +1139,18 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                     & "AND A.CH_NO = @CH_NO " _
                     & "AND A.CB_SERIAL_NO = @CB_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", DB_TYPE.VARCHAR)
-            db.setParamDa("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@CH_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@CB_SERIAL_NO", DB_TYPE.INTEGER)
-            db.setParamDa("@ITEM_CD1", DB_TYPE.VARCHAR)
-            db.setParamDa("@ITEM_CD2", DB_TYPE.VARCHAR)
-            db.setParamDa("@ITEM_CD3", DB_TYPE.VARCHAR)
-            db.setParamDa("@ITEM_CD4", DB_TYPE.VARCHAR)
-            db.setParamDa("@CheckOff", DB_TYPE.INTEGER)
-            db.setParamDa("@CheckOn", DB_TYPE.INTEGER)
-            db.setParamDa("@CheckOffDisp", DB_TYPE.VARCHAR)
-            db.setParamDa("@CheckOnDisp", DB_TYPE.VARCHAR)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@ITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -1197,7 +1197,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                 db.setSQL("DELETE FROM LORRIRIA_CB_CHILD " _
                     & "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -1230,8 +1230,8 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                     & "WHERE PATIENT_NO = @PATIENT_NO " _
                     & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
-                db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-                db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -1267,9 +1267,9 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                         & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " _
                         & "AND CH_NO = @CH_NO", False)
 
-                db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-                db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-                db.setParam("@CH_NO", DB_TYPE.INTEGER)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -1307,10 +1307,10 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                         & "AND CH_NO = @CH_NO " _
                         & "AND CB_SERIAL_NO = @CB_SERIAL_NO", False)
 
-                db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
-                db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
-                db.setParam("@CH_NO", DB_TYPE.INTEGER)
-                db.setParam("@CB_SERIAL_NO", DB_TYPE.INTEGER)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
@@ -1521,17 +1521,17 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
                     & "@LASTUPD_DT" _
                 & ")", False)
 
-            db.setParam("@PATIENT_NO", DB_TYPE.VARCHAR)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pCbChildRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", DB_TYPE.INTEGER)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pCbChildRec.HSP_HISTORY_NO)
-            db.setParam("@CH_NO", DB_TYPE.INTEGER)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pCbChildRec.CH_NO)
-            db.setParam("@CB_SERIAL_NO", DB_TYPE.INTEGER)
+            db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_SERIAL_NO", pCbChildRec.CB_SERIAL_NO)
-            db.setParam("@GENDER_CD", DB_TYPE.VARCHAR)
+            db.setParam("@GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@GENDER_CD", pCbChildRec.GENDER_CD)
-            db.setParam("@NEWBORN_STATURE", DB_TYPE.NUMERIC)
+            db.setParam("@NEWBORN_STATURE", clsDB.Enum_dbType.dbNumeric)
             ' A missing stature is written as 0, not as NULL, so an unknown stature and a stored 0
             ' read back the same. Weight below follows the same rule.
             If pCbChildRec.NEWBORN_STATURE.HasValue = True Then
@@ -1539,55 +1539,55 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
             Else
                 db.setVal("@NEWBORN_STATURE", 0)
             End If
-            db.setParam("@NEWBORN_WEIGHT", DB_TYPE.INTEGER)
+            db.setParam("@NEWBORN_WEIGHT", clsDB.Enum_dbType.dbInt)
             If pCbChildRec.NEWBORN_WEIGHT.HasValue = True Then
                 db.setVal("@NEWBORN_WEIGHT", pCbChildRec.NEWBORN_WEIGHT.Value)
             Else
                 db.setVal("@NEWBORN_WEIGHT", 0)
             End If
-            db.setParam("@APGARSCORE_1MIN", DB_TYPE.VARCHAR)
+            db.setParam("@APGARSCORE_1MIN", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@APGARSCORE_1MIN", pCbChildRec.APGARSCORE_1MIN)
-            db.setParam("@APGARSCORE_5MIN", DB_TYPE.VARCHAR)
+            db.setParam("@APGARSCORE_5MIN", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@APGARSCORE_5MIN", pCbChildRec.APGARSCORE_5MIN)
-            db.setParam("@IMMATURE", DB_TYPE.INTEGER)
+            db.setParam("@IMMATURE", clsDB.Enum_dbType.dbInt)
             db.setVal("@IMMATURE", pCbChildRec.IMMATURE)
-            db.setParam("@DEFORMITY", DB_TYPE.INTEGER)
+            db.setParam("@DEFORMITY", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEFORMITY", pCbChildRec.DEFORMITY)
-            db.setParam("@STILLBIRTH", DB_TYPE.INTEGER)
+            db.setParam("@STILLBIRTH", clsDB.Enum_dbType.dbInt)
             db.setVal("@STILLBIRTH", pCbChildRec.STILLBIRTH)
-            db.setParam("@CB_PTN1", DB_TYPE.VARCHAR)
+            db.setParam("@CB_PTN1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_PTN1", pCbChildRec.CB_PTN1)
-            db.setParam("@CB_PTN2", DB_TYPE.VARCHAR)
+            db.setParam("@CB_PTN2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_PTN2", pCbChildRec.CB_PTN2)
-            db.setParam("@CB_PTN3", DB_TYPE.VARCHAR)
+            db.setParam("@CB_PTN3", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_PTN3", pCbChildRec.CB_PTN3)
-            db.setParam("@CB_PTN4", DB_TYPE.VARCHAR)
+            db.setParam("@CB_PTN4", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_PTN4", pCbChildRec.CB_PTN4)
-            db.setParam("@NEWBORN_NO", DB_TYPE.VARCHAR)
+            db.setParam("@NEWBORN_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@NEWBORN_NO", pCbChildRec.NEWBORN_NO)
-            db.setParam("@CHD_CB_DT", DB_TYPE.DATETIME)
+            db.setParam("@CHD_CB_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@CHD_CB_DT", pCbChildRec.CHD_CB_DT)
-            db.setParam("@CHD_CB_TIME", DB_TYPE.VARCHAR)
+            db.setParam("@CHD_CB_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHD_CB_TIME", pCbChildRec.CHD_CB_TIME)
-            db.setParam("@CHD_BLOODTYPE_CD", DB_TYPE.VARCHAR)
+            db.setParam("@CHD_BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHD_BLOODTYPE_CD", pCbChildRec.CHD_BLOODTYPE_CD)
-            db.setParam("@CHD_RH_CD", DB_TYPE.VARCHAR)
+            db.setParam("@CHD_RH_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHD_RH_CD", pCbChildRec.CHD_RH_CD)
-            db.setParam("@CHD_PATIENT_NO", DB_TYPE.VARCHAR)
+            db.setParam("@CHD_PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHD_PATIENT_NO", pCbChildRec.CHD_PATIENT_NO)
-            db.setParam("@CHD_REMARKS", DB_TYPE.VARCHAR)
+            db.setParam("@CHD_REMARKS", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHD_REMARKS", pCbChildRec.CHD_REMARKS)
-            db.setParam("@CHD_CB_CHK1", DB_TYPE.INTEGER)
+            db.setParam("@CHD_CB_CHK1", clsDB.Enum_dbType.dbInt)
             db.setVal("@CHD_CB_CHK1", pCbChildRec.CHD_CB_CHK1)
-            db.setParam("@CHD_CB_CHK2", DB_TYPE.INTEGER)
+            db.setParam("@CHD_CB_CHK2", clsDB.Enum_dbType.dbInt)
             db.setVal("@CHD_CB_CHK2", pCbChildRec.CHD_CB_CHK2)
-            db.setParam("@CHD_CB_CHK3", DB_TYPE.INTEGER)
+            db.setParam("@CHD_CB_CHK3", clsDB.Enum_dbType.dbInt)
             db.setVal("@CHD_CB_CHK3", pCbChildRec.CHD_CB_CHK3)
-            db.setParam("@CHD_CB_CHK4", DB_TYPE.INTEGER)
+            db.setParam("@CHD_CB_CHK4", clsDB.Enum_dbType.dbInt)
             db.setVal("@CHD_CB_CHK4", pCbChildRec.CHD_CB_CHK4)
-            db.setParam("@CHD_CB_CHK5", DB_TYPE.INTEGER)
+            db.setParam("@CHD_CB_CHK5", clsDB.Enum_dbType.dbInt)
             db.setVal("@CHD_CB_CHK5", pCbChildRec.CHD_CB_CHK5)
-            db.setParam("@LASTUPDUSER_CD", DB_TYPE.VARCHAR)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' With bLastUpdate True the login id is always stored, whatever the record holds. With
             ' False, the record's own user code is kept unless it is null or empty, in which case
             ' the login id is used.
@@ -1596,7 +1596,7 @@ Public NotInheritable Class clsLORRIRIA_CB_CHILD
             Else
                 db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
             End If
-            db.setParam("@LASTUPD_DT", DB_TYPE.DATETIME)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' The time follows the same rule as the user code. DateTime.MinValue marks an unset
             ' LASTUPD_DT, so with bLastUpdate False a record with no time still gets Now(). The
             ' two fields fall back independently, so one row can carry the caller's user code

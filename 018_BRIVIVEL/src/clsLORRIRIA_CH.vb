@@ -240,13 +240,13 @@ Public NotInheritable Class clsLORRIRIA_CH
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Hsp,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_OneRec,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelMaxChNo_Hsp
-                    db.setParam("@PATIENT_NO", clsConst.DB_STRING)
+                    db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@PATIENT_NO", pPatientNo)
 
                 Case sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Patient_Da,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Hsp_Da,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_OneRec_Da
-                    db.setParamDa("@PATIENT_NO", clsConst.DB_STRING)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@PATIENT_NO", pPatientNo)
 
                 Case sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_Patient,
@@ -256,19 +256,19 @@ Public NotInheritable Class clsLORRIRIA_CH
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OutHspFlg,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_MainDpmFlg
 
-                    db.setParam("@CheckOff", clsConst.DB_INT)
-                    db.setParam("@CheckOn", clsConst.DB_INT)
-                    db.setParam("@CheckOffDisp", clsConst.DB_STRING)
-                    db.setParam("@CheckOnDisp", clsConst.DB_STRING)
-                    db.setParam("@PATIENT_NO", clsConst.DB_STRING)
+                    db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
+                    db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     ' The on and off values are bound as integers taken from Enum_CheckBox_Flg
                     ' and compared with the flag columns. The display labels come from
                     ' getCheckFlgDisp, so each Plus query calls clsConst.getCheckBox twice
                     ' before it runs.
-                    db.setVal("@CheckOff", CInt(clsConst.Enum_CheckBox_Flg.off), False)
-                    db.setVal("@CheckOn", CInt(clsConst.Enum_CheckBox_Flg.on), False)
-                    db.setVal("@CheckOffDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.off))
-                    db.setVal("@CheckOnDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.on))
+                    db.setVal("@CheckOff", CInt(clsConst.Enum_CheckBox_Flg.CheckOff), False)
+                    db.setVal("@CheckOn", CInt(clsConst.Enum_CheckBox_Flg.CheckOn), False)
+                    db.setVal("@CheckOffDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.CheckOff))
+                    db.setVal("@CheckOnDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.CheckOn))
                     db.setVal("@PATIENT_NO", pPatientNo)
 
                 Case sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_Patient_Da,
@@ -278,16 +278,16 @@ Public NotInheritable Class clsLORRIRIA_CH
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OutHspFlg_Da,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_MainDpmFlg_Da
 
-                    db.setParamDa("@CheckOff", clsConst.DB_INT)
-                    db.setParamDa("@CheckOn", clsConst.DB_INT)
-                    db.setParamDa("@CheckOffDisp", clsConst.DB_STRING)
-                    db.setParamDa("@CheckOnDisp", clsConst.DB_STRING)
-                    db.setParamDa("@PATIENT_NO", clsConst.DB_STRING)
+                    db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+                    db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
+                    db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
-                    db.setValDa("@CheckOff", CInt(clsConst.Enum_CheckBox_Flg.off), False)
-                    db.setValDa("@CheckOn", CInt(clsConst.Enum_CheckBox_Flg.on), False)
-                    db.setValDa("@CheckOffDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.off))
-                    db.setValDa("@CheckOnDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.on))
+                    db.setValDa("@CheckOff", CInt(clsConst.Enum_CheckBox_Flg.CheckOff), False)
+                    db.setValDa("@CheckOn", CInt(clsConst.Enum_CheckBox_Flg.CheckOn), False)
+                    db.setValDa("@CheckOffDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.CheckOff))
+                    db.setValDa("@CheckOnDisp", getCheckFlgDisp(clsConst.Enum_CheckBox_Flg.CheckOn))
                     db.setValDa("@PATIENT_NO", pPatientNo)
 
                 Case Else
@@ -305,7 +305,7 @@ Public NotInheritable Class clsLORRIRIA_CH
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_HspFlg,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OutHspFlg,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_MainDpmFlg
-                    db.setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                    db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
                 Case sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Hsp_Da,
@@ -315,7 +315,7 @@ Public NotInheritable Class clsLORRIRIA_CH
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_HspFlg_Da,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OutHspFlg_Da,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_MainDpmFlg_Da
-                    db.setParamDa("@HSP_HISTORY_NO", clsConst.DB_INT)
+                    db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
                 Case Else
@@ -329,12 +329,12 @@ Public NotInheritable Class clsLORRIRIA_CH
             Select Case ptnNo
                 Case sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_OneRec,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OneRec
-                    db.setParam("@CH_NO", clsConst.DB_INT)
+                    db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     db.setVal("@CH_NO", pChNo, False)
 
                 Case sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_OneRec_Da,
                      sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OneRec_Da
-                    db.setParamDa("@CH_NO", clsConst.DB_INT)
+                    db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                     db.setValDa("@CH_NO", pChNo, False)
 
                 Case Else
@@ -870,7 +870,7 @@ Public NotInheritable Class clsLORRIRIA_CH
                           "WHERE A.PATIENT_NO=@PATIENT_NO " &
                           "ORDER BY A.PATIENT_NO,A.HSP_HISTORY_NO DESC,A.CH_NO DESC", False)
 
-                .setParamDa("@PATIENT_NO", clsConst.DB_STRING)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@PATIENT_NO", pPatientNo)
                 .execQueryDa(dt)
 
@@ -957,8 +957,8 @@ Public NotInheritable Class clsLORRIRIA_CH
                           "AND (A.START_DT>@DEATH_DT OR A.END_DT>@DEATH_DT) " &
                           "ORDER BY A.PATIENT_NO,A.HSP_HISTORY_NO DESC,A.CH_NO DESC", False)
 
-                .setParamDa("@PATIENT_NO", clsConst.DB_STRING)
-                .setParamDa("@DEATH_DT", clsConst.DB_STRING)
+                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@DEATH_DT", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@PATIENT_NO", pPatientNo)
                 .setValDa("@DEATH_DT", deathdt)
                 .execQueryDa(dt)
@@ -1109,14 +1109,14 @@ Public NotInheritable Class clsLORRIRIA_CH
 
                 '入/退院抽出条件
                 If DateTime.TryParse(.Hsp_Dt, dtHsp) Then
-                    strEnvData = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.envBarCodeInDt)
+                    strEnvData = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00125)
 
                     '入/退院条件=入院日
-                    If strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.byNyuInDt) Then
+                    If strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.HspDt) Then
                         aryQry.Add("AND START_DT = @START_DT")
 
                         '入/退院条件=退院日
-                    ElseIf strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.byNyuOutDt) Then
+                    ElseIf strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt) Then
                         aryQry.Add("AND END_DT = @END_DT")
 
                     Else
@@ -1138,18 +1138,18 @@ Public NotInheritable Class clsLORRIRIA_CH
             With datIn
 
                 '患者番号
-                db.setParam("@PATIENT_NO", clsConst.DB_STRING)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", .Patient_No)
 
                 '病歴番号
                 If Not .Byoreki_No Is Nothing Then
-                    db.setParam("@BYOREKI_NO", clsConst.DB_STRING)
+                    db.setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@BYOREKI_NO", .Byoreki_No)
                 End If
 
                 '診療科
                 If Not .Dept_Cd Is Nothing Then
-                    db.setParam("@DEPT_CD", clsConst.DB_STRING)
+                    db.setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@DEPT_CD", .Dept_Cd)
                 End If
 
@@ -1158,16 +1158,16 @@ Public NotInheritable Class clsLORRIRIA_CH
                     ' The setting is read and Hsp_Dt parsed a second time here. The result
                     ' must match the first pass so that @START_DT or @END_DT is bound exactly
                     ' when the SQL text contains it.
-                    strEnvData = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.envBarCodeInDt)
+                    strEnvData = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00125)
 
                     '入/退院条件=入院日
-                    If strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.byNyuInDt) Then
-                        db.setParam("@START_DT", clsConst.DB_DATE)
+                    If strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.HspDt) Then
+                        db.setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
                         db.setVal("@START_DT", dtHsp)
 
                         '入/退院条件=退院日
-                    ElseIf strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.byNyuOutDt) Then
-                        db.setParam("@END_DT", clsConst.DB_DATE)
+                    ElseIf strEnvData = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt) Then
+                        db.setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
                         db.setVal("@END_DT", dtHsp)
 
                     Else
@@ -1235,11 +1235,11 @@ Public NotInheritable Class clsLORRIRIA_CH
             ' There is no Case Else. For any other flag, getSqlPtn keeps its sqlNull start
             ' value, which setSqlParam rejects.
             Select Case pFlg
-                Case sqlLORRIRIA_CH.Enum_Flg.hspFlg
+                Case sqlLORRIRIA_CH.Enum_Flg.HSP_FLG
                     getSqlPtn = sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_HspFlg
-                Case sqlLORRIRIA_CH.Enum_Flg.outHspFlg
+                Case sqlLORRIRIA_CH.Enum_Flg.OUT_HSP_FLG
                     getSqlPtn = sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OutHspFlg
-                Case sqlLORRIRIA_CH.Enum_Flg.mainDpmFlg
+                Case sqlLORRIRIA_CH.Enum_Flg.MAIN_DPM_FLG
                     getSqlPtn = sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_MainDpmFlg
             End Select
 
@@ -1294,11 +1294,11 @@ Public NotInheritable Class clsLORRIRIA_CH
             dt = New DataTable
 
             Select Case pFlg
-                Case sqlLORRIRIA_CH.Enum_Flg.hspFlg
+                Case sqlLORRIRIA_CH.Enum_Flg.HSP_FLG
                     getSqlPtn = sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_HspFlg_Da
-                Case sqlLORRIRIA_CH.Enum_Flg.outHspFlg
+                Case sqlLORRIRIA_CH.Enum_Flg.OUT_HSP_FLG
                     getSqlPtn = sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_OutHspFlg_Da
-                Case sqlLORRIRIA_CH.Enum_Flg.mainDpmFlg
+                Case sqlLORRIRIA_CH.Enum_Flg.MAIN_DPM_FLG
                     getSqlPtn = sqlLORRIRIA_CH.Enum_SqlNo.sqlSelCh_Plus_MainDpmFlg_Da
             End Select
 
@@ -1344,7 +1344,7 @@ Public NotInheritable Class clsLORRIRIA_CH
                 .setSQL("DELETE FROM LORRIRIA_CH " &
                         "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 .setVal("@PATIENT_NO", pPatientNo)
 
@@ -1385,8 +1385,8 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                 .setVal("@PATIENT_NO", pPatientNo)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1430,9 +1430,9 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 .setVal("@PATIENT_NO", pPatientNo)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1554,313 +1554,313 @@ Public NotInheritable Class clsLORRIRIA_CH
                 .setSQL("INSERT INTO LORRIRIA_CH ( PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, DOCTOR_CD, HSP_FLG, OUT_HSP_FLG, MAIN_DPM_FLG, ZIP_CD, AREA_CD, ADDRESS_NM, TELNUMBER, READMISSION_FLG, HSP_AIM_CD, HSP_FORM_CD, INTRODUCED_CD, INTRODUCED_NM, INTRODUCED_DOCTOR_NM, INTRODUCED_REMARKS, REFERENCE_CD, REFERENCE_NM, REFERENCE_DOCTOR_NM, REFERENCE_REMARKS, START_CNL_CD, START_DT, START_TIME, START_AGE, START_MONTH_AGE, START_DAY_AGE, END_DT, END_TIME, END_AGE, END_MONTH_AGE, END_DAY_AGE, HSP_DAYS, END_CNL_CD, END_OUTCOME_CD, STATURE, WEIGHT, INSURANCE_CD1, INSURANCE_CD2, INSURANCE_CD3, CURRENT_JOB_CD, FIRST_DIAGNOSIS_DT, OTHER_DEPT_CHK, BLOOD_TRAN_CHK, OPE_CHK, DPC_CD, TOTAL_MED_COST, INFECTION1, INFECTION2, INFECTION3, INFECTION4, INFECTION5, INFECTION6, OTHER_INFECTION, ALLERGY1, ALLERGY2, ALLERGY3, ALLERGY4, ALLERGY5, ALLERGY6, OTHER_ALLERGY, LAST_OUT_HSP_DT, LAST_SELF_OTHER_HSP_DIV, COMMENT, EXCLUDE_STATISTICS_FLG, REG_STATUS_CD, REG_FINISHED_DT, REG_PERSON_CD, DISEASE_COUNT, OPE_COUNT, CARE_COUNT, TEST_COUNT, ASST_ITM1_COUNT, ASST_ITM2_COUNT, CB_COUNT, EMERGENCY_COUNT, OTHER_DEPT_COUNT, MED_COST_COUNT, HOUSEHOLDER_NM, RELATION_CD, TAKE_AMBULANCE_CHK, PLAN_EMERGENCY_CD, CLINICAL_TRIAL_CHK, CNR_REG_COUNT, CNR_REG_EXPECTED_COUNT, SAME_DISEASE_LAST_HSP_DT, REMARKS, HSP_INFECTION_CHK, DISEASE_READMISSION_FLG, PATH_COUNT, PAST_JOB_CD, LIVE_TOGETHER_STATE_CD, INTRODUCTION_CHK, TIME_OUT_FLG, DATA_CAPTURE_DT, NEW_REG_DT, LASTUPDUSER_CD, LASTUPD_DT) " &
                         "VALUES (@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@BYOREKI_NO,@DEPT_CD,@WARD_CD,@DOCTOR_CD,@HSP_FLG,@OUT_HSP_FLG,@MAIN_DPM_FLG,@ZIP_CD,@AREA_CD,@ADDRESS_NM,@TELNUMBER,@READMISSION_FLG,@HSP_AIM_CD,@HSP_FORM_CD,@INTRODUCED_CD,@INTRODUCED_NM,@INTRODUCED_DOCTOR_NM,@INTRODUCED_REMARKS,@REFERENCE_CD,@REFERENCE_NM,@REFERENCE_DOCTOR_NM,@REFERENCE_REMARKS,@START_CNL_CD,@START_DT,@START_TIME,@START_AGE,@START_MONTH_AGE,@START_DAY_AGE,@END_DT,@END_TIME,@END_AGE,@END_MONTH_AGE,@END_DAY_AGE,@HSP_DAYS,@END_CNL_CD,@END_OUTCOME_CD,@STATURE,@WEIGHT,@INSURANCE_CD1,@INSURANCE_CD2,@INSURANCE_CD3,@CURRENT_JOB_CD,@FIRST_DIAGNOSIS_DT,@OTHER_DEPT_CHK,@BLOOD_TRAN_CHK,@OPE_CHK,@DPC_CD,@TOTAL_MED_COST,@INFECTION1,@INFECTION2,@INFECTION3,@INFECTION4,@INFECTION5,@INFECTION6,@OTHER_INFECTION,@ALLERGY1,@ALLERGY2,@ALLERGY3,@ALLERGY4,@ALLERGY5,@ALLERGY6,@OTHER_ALLERGY,@LAST_OUT_HSP_DT,@LAST_SELF_OTHER_HSP_DIV,@COMMENT,@EXCLUDE_STATISTICS_FLG,@REG_STATUS_CD,@REG_FINISHED_DT,@REG_PERSON_CD,@DISEASE_COUNT,@OPE_COUNT,@CARE_COUNT,@TEST_COUNT,@ASST_ITM1_COUNT,@ASST_ITM2_COUNT,@CB_COUNT,@EMERGENCY_COUNT,@OTHER_DEPT_COUNT,@MED_COST_COUNT,@HOUSEHOLDER_NM,@RELATION_CD,@TAKE_AMBULANCE_CHK,@PLAN_EMERGENCY_CD,@CLINICAL_TRIAL_CHK,@CNR_REG_COUNT,@CNR_REG_EXPECTED_COUNT,@SAME_DISEASE_LAST_HSP_DT,@REMARKS,@HSP_INFECTION_CHK,@DISEASE_READMISSION_FLG,@PATH_COUNT,@PAST_JOB_CD,@LIVE_TOGETHER_STATE_CD,@INTRODUCTION_CHK,@TIME_OUT_FLG,@DATA_CAPTURE_DT,@NEW_REG_DT,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 ' Every column in the INSERT list needs its own setParam and setVal pair in
                 ' this block. Adding a column means changing the column list, the VALUES list
                 ' and this block together.
                 .setVal("@PATIENT_NO", pChRec.PATIENT_NO)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pChRec.HSP_HISTORY_NO, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChRec.CH_NO, False)
 
-                .setParam("@BYOREKI_NO", clsConst.DB_STRING)
+                .setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@BYOREKI_NO", pChRec.BYOREKI_NO)
 
-                .setParam("@DEPT_CD", clsConst.DB_STRING)
+                .setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DEPT_CD", pChRec.DEPT_CD)
 
-                .setParam("@WARD_CD", clsConst.DB_STRING)
+                .setParam("@WARD_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@WARD_CD", pChRec.WARD_CD)
 
-                .setParam("@DOCTOR_CD", clsConst.DB_STRING)
+                .setParam("@DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_CD", pChRec.DOCTOR_CD)
 
-                .setParam("@HSP_FLG", clsConst.DB_INT)
+                .setParam("@HSP_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_FLG", pChRec.HSP_FLG, False)
 
-                .setParam("@OUT_HSP_FLG", clsConst.DB_INT)
+                .setParam("@OUT_HSP_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@OUT_HSP_FLG", pChRec.OUT_HSP_FLG, False)
 
-                .setParam("@MAIN_DPM_FLG", clsConst.DB_INT)
+                .setParam("@MAIN_DPM_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@MAIN_DPM_FLG", pChRec.MAIN_DPM_FLG, False)
 
-                .setParam("@ZIP_CD", clsConst.DB_STRING)
+                .setParam("@ZIP_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ZIP_CD", pChRec.ZIP_CD)
 
-                .setParam("@AREA_CD", clsConst.DB_STRING)
+                .setParam("@AREA_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@AREA_CD", pChRec.AREA_CD)
 
-                .setParam("@ADDRESS_NM", clsConst.DB_STRING)
+                .setParam("@ADDRESS_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ADDRESS_NM", pChRec.ADDRESS_NM)
 
-                .setParam("@TELNUMBER", clsConst.DB_STRING)
+                .setParam("@TELNUMBER", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@TELNUMBER", pChRec.TELNUMBER)
 
-                .setParam("@READMISSION_FLG", clsConst.DB_INT)
+                .setParam("@READMISSION_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@READMISSION_FLG", pChRec.READMISSION_FLG, False)
 
-                .setParam("@HSP_AIM_CD", clsConst.DB_STRING)
+                .setParam("@HSP_AIM_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_AIM_CD", pChRec.HSP_AIM_CD)
 
-                .setParam("@HSP_FORM_CD", clsConst.DB_STRING)
+                .setParam("@HSP_FORM_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_FORM_CD", pChRec.HSP_FORM_CD)
 
-                .setParam("@INTRODUCED_CD", clsConst.DB_STRING)
+                .setParam("@INTRODUCED_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_CD", pChRec.INTRODUCED_CD)
 
-                .setParam("@INTRODUCED_NM", clsConst.DB_STRING)
+                .setParam("@INTRODUCED_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_NM", pChRec.INTRODUCED_NM)
 
-                .setParam("@INTRODUCED_DOCTOR_NM", clsConst.DB_STRING)
+                .setParam("@INTRODUCED_DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_DOCTOR_NM", pChRec.INTRODUCED_DOCTOR_NM)
 
-                .setParam("@INTRODUCED_REMARKS", clsConst.DB_STRING)
+                .setParam("@INTRODUCED_REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCED_REMARKS", pChRec.INTRODUCED_REMARKS)
 
-                .setParam("@REFERENCE_CD", clsConst.DB_STRING)
+                .setParam("@REFERENCE_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_CD", pChRec.REFERENCE_CD)
 
-                .setParam("@REFERENCE_NM", clsConst.DB_STRING)
+                .setParam("@REFERENCE_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_NM", pChRec.REFERENCE_NM)
 
-                .setParam("@REFERENCE_DOCTOR_NM", clsConst.DB_STRING)
+                .setParam("@REFERENCE_DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_DOCTOR_NM", pChRec.REFERENCE_DOCTOR_NM)
 
-                .setParam("@REFERENCE_REMARKS", clsConst.DB_STRING)
+                .setParam("@REFERENCE_REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REFERENCE_REMARKS", pChRec.REFERENCE_REMARKS)
 
-                .setParam("@START_CNL_CD", clsConst.DB_STRING)
+                .setParam("@START_CNL_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@START_CNL_CD", pChRec.START_CNL_CD)
 
-                .setParam("@START_DT", clsConst.DB_DATE)
+                .setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@START_DT", pChRec.START_DT)
 
-                .setParam("@START_TIME", clsConst.DB_STRING)
+                .setParam("@START_TIME", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@START_TIME", pChRec.START_TIME)
 
-                .setParam("@START_AGE", clsConst.DB_INT)
+                .setParam("@START_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@START_AGE", pChRec.START_AGE, False)
 
-                .setParam("@START_MONTH_AGE", clsConst.DB_INT)
+                .setParam("@START_MONTH_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@START_MONTH_AGE", pChRec.START_MONTH_AGE, False)
 
-                .setParam("@START_DAY_AGE", clsConst.DB_INT)
+                .setParam("@START_DAY_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@START_DAY_AGE", pChRec.START_DAY_AGE, False)
 
-                .setParam("@END_DT", clsConst.DB_DATE)
+                .setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@END_DT", pChRec.END_DT)
 
-                .setParam("@END_TIME", clsConst.DB_STRING)
+                .setParam("@END_TIME", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@END_TIME", pChRec.END_TIME)
 
-                .setParam("@END_AGE", clsConst.DB_INT)
+                .setParam("@END_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@END_AGE", pChRec.END_AGE, False)
 
-                .setParam("@END_MONTH_AGE", clsConst.DB_INT)
+                .setParam("@END_MONTH_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@END_MONTH_AGE", pChRec.END_MONTH_AGE, False)
 
-                .setParam("@END_DAY_AGE", clsConst.DB_INT)
+                .setParam("@END_DAY_AGE", clsDB.Enum_dbType.dbInt)
                 .setVal("@END_DAY_AGE", pChRec.END_DAY_AGE, False)
 
-                .setParam("@HSP_DAYS", clsConst.DB_INT)
+                .setParam("@HSP_DAYS", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_DAYS", pChRec.HSP_DAYS, False)
 
-                .setParam("@END_CNL_CD", clsConst.DB_STRING)
+                .setParam("@END_CNL_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@END_CNL_CD", pChRec.END_CNL_CD)
 
-                .setParam("@END_OUTCOME_CD", clsConst.DB_STRING)
+                .setParam("@END_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@END_OUTCOME_CD", pChRec.END_OUTCOME_CD)
 
-                .setParam("@STATURE", clsConst.DB_SINGLE)
+                .setParam("@STATURE", clsDB.Enum_dbType.dbFloat)
                 .setVal("@STATURE", pChRec.STATURE, False)
 
-                .setParam("@WEIGHT", clsConst.DB_SINGLE)
+                .setParam("@WEIGHT", clsDB.Enum_dbType.dbFloat)
                 .setVal("@WEIGHT", pChRec.WEIGHT, False)
 
-                .setParam("@INSURANCE_CD1", clsConst.DB_STRING)
+                .setParam("@INSURANCE_CD1", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INSURANCE_CD1", pChRec.INSURANCE_CD1)
 
-                .setParam("@INSURANCE_CD2", clsConst.DB_STRING)
+                .setParam("@INSURANCE_CD2", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INSURANCE_CD2", pChRec.INSURANCE_CD2)
 
-                .setParam("@INSURANCE_CD3", clsConst.DB_STRING)
+                .setParam("@INSURANCE_CD3", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INSURANCE_CD3", pChRec.INSURANCE_CD3)
 
-                .setParam("@CURRENT_JOB_CD", clsConst.DB_STRING)
+                .setParam("@CURRENT_JOB_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@CURRENT_JOB_CD", pChRec.CURRENT_JOB_CD)
 
-                .setParam("@FIRST_DIAGNOSIS_DT", clsConst.DB_DATE)
+                .setParam("@FIRST_DIAGNOSIS_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@FIRST_DIAGNOSIS_DT", pChRec.FIRST_DIAGNOSIS_DT)
 
-                .setParam("@OTHER_DEPT_CHK", clsConst.DB_STRING)
+                .setParam("@OTHER_DEPT_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER_DEPT_CHK", pChRec.OTHER_DEPT_CHK)
 
-                .setParam("@BLOOD_TRAN_CHK", clsConst.DB_STRING)
+                .setParam("@BLOOD_TRAN_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@BLOOD_TRAN_CHK", pChRec.BLOOD_TRAN_CHK)
 
-                .setParam("@OPE_CHK", clsConst.DB_STRING)
+                .setParam("@OPE_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OPE_CHK", pChRec.OPE_CHK)
 
-                .setParam("@DPC_CD", clsConst.DB_STRING)
+                .setParam("@DPC_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DPC_CD", pChRec.DPC_CD)
 
-                .setParam("@TOTAL_MED_COST", clsConst.DB_INT)
+                .setParam("@TOTAL_MED_COST", clsDB.Enum_dbType.dbInt)
                 .setVal("@TOTAL_MED_COST", pChRec.TOTAL_MED_COST, False)
 
-                .setParam("@INFECTION1", clsConst.DB_STRING)
+                .setParam("@INFECTION1", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INFECTION1", pChRec.INFECTION1)
 
-                .setParam("@INFECTION2", clsConst.DB_STRING)
+                .setParam("@INFECTION2", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INFECTION2", pChRec.INFECTION2)
 
-                .setParam("@INFECTION3", clsConst.DB_STRING)
+                .setParam("@INFECTION3", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INFECTION3", pChRec.INFECTION3)
 
-                .setParam("@INFECTION4", clsConst.DB_STRING)
+                .setParam("@INFECTION4", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INFECTION4", pChRec.INFECTION4)
 
-                .setParam("@INFECTION5", clsConst.DB_STRING)
+                .setParam("@INFECTION5", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INFECTION5", pChRec.INFECTION5)
 
-                .setParam("@INFECTION6", clsConst.DB_STRING)
+                .setParam("@INFECTION6", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INFECTION6", pChRec.INFECTION6)
 
-                .setParam("@OTHER_INFECTION", clsConst.DB_STRING)
+                .setParam("@OTHER_INFECTION", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER_INFECTION", pChRec.OTHER_INFECTION)
 
-                .setParam("@ALLERGY1", clsConst.DB_STRING)
+                .setParam("@ALLERGY1", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ALLERGY1", pChRec.ALLERGY1)
 
-                .setParam("@ALLERGY2", clsConst.DB_STRING)
+                .setParam("@ALLERGY2", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ALLERGY2", pChRec.ALLERGY2)
 
-                .setParam("@ALLERGY3", clsConst.DB_STRING)
+                .setParam("@ALLERGY3", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ALLERGY3", pChRec.ALLERGY3)
 
-                .setParam("@ALLERGY4", clsConst.DB_STRING)
+                .setParam("@ALLERGY4", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ALLERGY4", pChRec.ALLERGY4)
 
-                .setParam("@ALLERGY5", clsConst.DB_STRING)
+                .setParam("@ALLERGY5", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ALLERGY5", pChRec.ALLERGY5)
 
-                .setParam("@ALLERGY6", clsConst.DB_STRING)
+                .setParam("@ALLERGY6", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@ALLERGY6", pChRec.ALLERGY6)
 
-                .setParam("@OTHER_ALLERGY", clsConst.DB_STRING)
+                .setParam("@OTHER_ALLERGY", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER_ALLERGY", pChRec.OTHER_ALLERGY)
 
-                .setParam("@LAST_OUT_HSP_DT", clsConst.DB_DATE)
+                .setParam("@LAST_OUT_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LAST_OUT_HSP_DT", pChRec.LAST_OUT_HSP_DT)
 
-                .setParam("@LAST_SELF_OTHER_HSP_DIV", clsConst.DB_STRING)
+                .setParam("@LAST_SELF_OTHER_HSP_DIV", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LAST_SELF_OTHER_HSP_DIV", pChRec.LAST_SELF_OTHER_HSP_DIV)
 
-                .setParam("@COMMENT", clsConst.DB_STRING)
+                .setParam("@COMMENT", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@COMMENT", pChRec.COMMENT)
 
-                .setParam("@EXCLUDE_STATISTICS_FLG", clsConst.DB_INT)
+                .setParam("@EXCLUDE_STATISTICS_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@EXCLUDE_STATISTICS_FLG", pChRec.EXCLUDE_STATISTICS_FLG, False)
 
-                .setParam("@REG_STATUS_CD", clsConst.DB_STRING)
+                .setParam("@REG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REG_STATUS_CD", pChRec.REG_STATUS_CD)
 
-                .setParam("@REG_FINISHED_DT", clsConst.DB_DATE)
+                .setParam("@REG_FINISHED_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@REG_FINISHED_DT", pChRec.REG_FINISHED_DT)
 
-                .setParam("@REG_PERSON_CD", clsConst.DB_STRING)
+                .setParam("@REG_PERSON_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REG_PERSON_CD", pChRec.REG_PERSON_CD)
 
-                .setParam("@DISEASE_COUNT", clsConst.DB_INT)
+                .setParam("@DISEASE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@DISEASE_COUNT", pChRec.DISEASE_COUNT, False)
 
-                .setParam("@OPE_COUNT", clsConst.DB_INT)
+                .setParam("@OPE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@OPE_COUNT", pChRec.OPE_COUNT, False)
 
-                .setParam("@CARE_COUNT", clsConst.DB_INT)
+                .setParam("@CARE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CARE_COUNT", pChRec.CARE_COUNT, False)
 
-                .setParam("@TEST_COUNT", clsConst.DB_INT)
+                .setParam("@TEST_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@TEST_COUNT", pChRec.TEST_COUNT, False)
 
-                .setParam("@ASST_ITM1_COUNT", clsConst.DB_INT)
+                .setParam("@ASST_ITM1_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@ASST_ITM1_COUNT", pChRec.ASST_ITM1_COUNT, False)
 
-                .setParam("@ASST_ITM2_COUNT", clsConst.DB_INT)
+                .setParam("@ASST_ITM2_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@ASST_ITM2_COUNT", pChRec.ASST_ITM2_COUNT, False)
 
-                .setParam("@CB_COUNT", clsConst.DB_INT)
+                .setParam("@CB_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CB_COUNT", pChRec.CB_COUNT, False)
 
-                .setParam("@EMERGENCY_COUNT", clsConst.DB_INT)
+                .setParam("@EMERGENCY_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@EMERGENCY_COUNT", pChRec.EMERGENCY_COUNT, False)
 
-                .setParam("@OTHER_DEPT_COUNT", clsConst.DB_INT)
+                .setParam("@OTHER_DEPT_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@OTHER_DEPT_COUNT", pChRec.OTHER_DEPT_COUNT, False)
 
-                .setParam("@MED_COST_COUNT", clsConst.DB_INT)
+                .setParam("@MED_COST_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@MED_COST_COUNT", pChRec.MED_COST_COUNT, False)
 
-                .setParam("@HOUSEHOLDER_NM", clsConst.DB_STRING)
+                .setParam("@HOUSEHOLDER_NM", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOUSEHOLDER_NM", pChRec.HOUSEHOLDER_NM)
 
-                .setParam("@RELATION_CD", clsConst.DB_STRING)
+                .setParam("@RELATION_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@RELATION_CD", pChRec.RELATION_CD)
 
-                .setParam("@TAKE_AMBULANCE_CHK", clsConst.DB_STRING)
+                .setParam("@TAKE_AMBULANCE_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@TAKE_AMBULANCE_CHK", pChRec.TAKE_AMBULANCE_CHK)
 
-                .setParam("@PLAN_EMERGENCY_CD", clsConst.DB_STRING)
+                .setParam("@PLAN_EMERGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PLAN_EMERGENCY_CD", pChRec.PLAN_EMERGENCY_CD)
 
-                .setParam("@CLINICAL_TRIAL_CHK", clsConst.DB_STRING)
+                .setParam("@CLINICAL_TRIAL_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@CLINICAL_TRIAL_CHK", pChRec.CLINICAL_TRIAL_CHK)
 
-                .setParam("@CNR_REG_COUNT", clsConst.DB_INT)
+                .setParam("@CNR_REG_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CNR_REG_COUNT", pChRec.CNR_REG_COUNT, False)
 
-                .setParam("@CNR_REG_EXPECTED_COUNT", clsConst.DB_INT)
+                .setParam("@CNR_REG_EXPECTED_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CNR_REG_EXPECTED_COUNT", pChRec.CNR_REG_EXPECTED_COUNT, False)
 
-                .setParam("@SAME_DISEASE_LAST_HSP_DT", clsConst.DB_DATE)
+                .setParam("@SAME_DISEASE_LAST_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@SAME_DISEASE_LAST_HSP_DT", pChRec.SAME_DISEASE_LAST_HSP_DT)
 
-                .setParam("@REMARKS", clsConst.DB_STRING)
+                .setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REMARKS", pChRec.REMARKS)
 
-                .setParam("@HSP_INFECTION_CHK", clsConst.DB_STRING)
+                .setParam("@HSP_INFECTION_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HSP_INFECTION_CHK", pChRec.HSP_INFECTION_CHK)
 
-                .setParam("@DISEASE_READMISSION_FLG", clsConst.DB_INT)
+                .setParam("@DISEASE_READMISSION_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@DISEASE_READMISSION_FLG", pChRec.DISEASE_READMISSION_FLG, False)
 
-                .setParam("@PATH_COUNT", clsConst.DB_INT)
+                .setParam("@PATH_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@PATH_COUNT", pChRec.PATH_COUNT, False)
 
-                .setParam("@PAST_JOB_CD", clsConst.DB_STRING)
+                .setParam("@PAST_JOB_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PAST_JOB_CD", pChRec.PAST_JOB_CD)
 
-                .setParam("@LIVE_TOGETHER_STATE_CD", clsConst.DB_STRING)
+                .setParam("@LIVE_TOGETHER_STATE_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LIVE_TOGETHER_STATE_CD", pChRec.LIVE_TOGETHER_STATE_CD)
 
-                .setParam("@INTRODUCTION_CHK", clsConst.DB_STRING)
+                .setParam("@INTRODUCTION_CHK", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@INTRODUCTION_CHK", pChRec.INTRODUCTION_CHK)
 
-                .setParam("@TIME_OUT_FLG", clsConst.DB_INT)
+                .setParam("@TIME_OUT_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@TIME_OUT_FLG", pChRec.TIME_OUT_FLG, False)
 
-                .setParam("@DATA_CAPTURE_DT", clsConst.DB_DATE)
+                .setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@DATA_CAPTURE_DT", pChRec.DATA_CAPTURE_DT)
 
-                .setParam("@NEW_REG_DT", clsConst.DB_DATE)
+                .setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@NEW_REG_DT", pChRec.NEW_REG_DT)
 
                 ' When bLastUpdate is False, the two stamp columns fall back independently. A
                 ' record with a user code but LASTUPD_DT still at DateTime.MinValue keeps its
                 ' user code and gets the current time.
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 If Not bLastUpdate AndAlso
                    Not String.IsNullOrEmpty(pChRec.LASTUPDUSER_CD) Then
 
@@ -1871,7 +1871,7 @@ Public NotInheritable Class clsLORRIRIA_CH
                     .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
                 End If
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' DateTime.MinValue is the value of a Date field that was never set, so it is
                 ' treated as "no time given".
                 If Not bLastUpdate AndAlso
@@ -1943,25 +1943,25 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND CH_NO <> @CH_NO " &
                         "AND REG_STATUS_CD = @REG_STATUS_CD_HSP", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@REG_STATUS_CD_HSP", clsConst.DB_STRING)
+                .setParam("@REG_STATUS_CD_HSP", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REG_STATUS_CD_HSP", pRegStatusHsp)
 
-                .setParam("@REG_STATUS_CD_OUT_HSP", clsConst.DB_STRING)
+                .setParam("@REG_STATUS_CD_OUT_HSP", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@REG_STATUS_CD_OUT_HSP", pRegStatusOutHsp)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2010,22 +2010,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@DISEASE_COUNT", clsConst.DB_INT)
+                .setParam("@DISEASE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@DISEASE_COUNT", pDiseaseCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2081,28 +2081,28 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@DISEASE_COUNT", clsConst.DB_INT)
+                .setParam("@DISEASE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@DISEASE_COUNT", pDiseaseCount, False)
 
-                .setParam("@CNR_REG_COUNT", clsConst.DB_INT)
+                .setParam("@CNR_REG_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CNR_REG_COUNT", pCnrRegCount, False)
 
-                .setParam("@CNR_REG_EXPECTED_COUNT", clsConst.DB_INT)
+                .setParam("@CNR_REG_EXPECTED_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CNR_REG_EXPECTED_COUNT", pCnrRegExpectedCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2149,22 +2149,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@OPE_COUNT", clsConst.DB_INT)
+                .setParam("@OPE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@OPE_COUNT", pOpeCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2218,27 +2218,27 @@ Public NotInheritable Class clsLORRIRIA_CH
                             "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                             "AND CH_NO = @CH_NO", False)
 
-                    .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", pPatientNo)
 
-                    .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                    .setParam("@CH_NO", clsConst.DB_INT)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO", pChNo, False)
 
-                    .setParam("@OPE_COUNT", clsConst.DB_INT)
+                    .setParam("@OPE_COUNT", clsDB.Enum_dbType.dbInt)
                     .setVal("@OPE_COUNT", pOpeCount, False)
 
-                    .setParam("@OPE_CHK", clsConst.DB_STRING)
+                    .setParam("@OPE_CHK", clsDB.Enum_dbType.dbNVarChar)
                     ' OPE_CHK is bound as a string column, so the stored value is the text
                     ' "1".
                     .setVal("@OPE_CHK", CStr(1))
 
-                    .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                    .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@LASTUPD_DT", Now)
 
                     '戻り値に登録データ件数を設定する
@@ -2287,22 +2287,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@CARE_COUNT", clsConst.DB_INT)
+                .setParam("@CARE_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CARE_COUNT", pCareCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2349,22 +2349,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@TEST_COUNT", clsConst.DB_INT)
+                .setParam("@TEST_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@TEST_COUNT", pTestCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2411,22 +2411,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@ASST_ITM1_COUNT", clsConst.DB_INT)
+                .setParam("@ASST_ITM1_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@ASST_ITM1_COUNT", pAsstItm1Count, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2473,22 +2473,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@ASST_ITM2_COUNT", clsConst.DB_INT)
+                .setParam("@ASST_ITM2_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@ASST_ITM2_COUNT", pAsstItm2Count, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2535,22 +2535,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@CB_COUNT", clsConst.DB_INT)
+                .setParam("@CB_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@CB_COUNT", pCbCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2597,22 +2597,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@EMERGENCY_COUNT", clsConst.DB_INT)
+                .setParam("@EMERGENCY_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@EMERGENCY_COUNT", pEmergencyCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する
@@ -2669,22 +2669,22 @@ Public NotInheritable Class clsLORRIRIA_CH
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
 
-                .setParam("@PATIENT_NO", clsConst.DB_STRING)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pPatientNo)
 
-                .setParam("@HSP_HISTORY_NO", clsConst.DB_INT)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
-                .setParam("@CH_NO", clsConst.DB_INT)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pChNo, False)
 
-                .setParam("@PATH_COUNT", clsConst.DB_INT)
+                .setParam("@PATH_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@PATH_COUNT", pPathCount, False)
 
-                .setParam("@LASTUPDUSER_CD", clsConst.DB_STRING)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
 
-                .setParam("@LASTUPD_DT", clsConst.DB_DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
 
                 '戻り値に登録データ件数を設定する

@@ -71,12 +71,12 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
         ' That matters because it is pasted into the SQL text and not passed as a parameter. Any
         ' enum value other than Ctg and Seq keeps the default of division, then serial number.
         Select Case pSort
-            Case Enum_SortDisease.Ctg
+            Case Enum_SortDisease.Sort
                 ' B is the division master, LEFT JOINed in every query that carries the
                 ' placeholder, so B.DSPORDER is always in scope. Rows whose DISEASE_DIV has no
                 ' master entry get NULL here, and SQL Server sorts NULLs first in ascending order.
                 strOrderBy = "B.DSPORDER, A.DISEASE_DIV, A.DISEASE_SERIAL_NO"
-            Case Enum_SortDisease.Seq
+            Case Enum_SortDisease.NoSort
                 ' Serial number only. Within a patient or admission query the fixed leading keys
                 ' still group rows by admission and department stay first.
                 strOrderBy = "A.DISEASE_SERIAL_NO"
@@ -938,13 +938,13 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             ' Each flag column is compared with these values through CASE ISNULL(flag, @CheckOff)
             ' WHEN @CheckOn. A NULL flag counts as off, and any value other than ON also shows the
             ' off text. For example, NULL becomes OFF, does not equal ON, and shows @CheckOffDisp.
-            db.setVal("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setVal("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setVal("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setVal("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
             ' Both display texts are read from the check-box table on every call. If a code has no
             ' entry, its text is an empty string.
-            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             ' Rows are read into datLORRIRIA_DISEASE_PLUS_OneRec, which carries the joined names and
             ' the _DSP texts.
@@ -1018,11 +1018,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
-            db.setValDa("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setValDa("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setValDa("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setValDa("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             ' The table created above is returned even when no row matches, so this method does
             ' not return Nothing.
@@ -1111,11 +1111,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             ' The admission number is checked to be 1 or more before this point, by chkParam
             ' above.
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
-            db.setVal("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setVal("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setVal("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setVal("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             ' Rows are read into datLORRIRIA_DISEASE_PLUS_OneRec objects, which carry the joined names
             ' as well as the table columns.
@@ -1195,11 +1195,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
-            db.setValDa("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setValDa("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setValDa("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setValDa("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             '実行
             db.execQueryDa(dt)
@@ -1290,11 +1290,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
-            db.setVal("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setVal("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setVal("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setVal("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             recCount = db.execQuery(GetType(datLORRIRIA_DISEASE_PLUS_OneRec), recs, True)
 
@@ -1376,11 +1376,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
-            db.setValDa("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setValDa("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setValDa("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setValDa("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             db.execQueryDa(dt)
         Catch ex As Exception
@@ -1477,11 +1477,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
             db.setVal("@DISEASE_SERIAL_NO", pDiseaseSerialNo, False)
-            db.setVal("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setVal("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setVal("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setVal("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setVal("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setVal("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             recCount = db.execQuery(GetType(datLORRIRIA_DISEASE_PLUS_OneRec), recs, True)
 
@@ -1580,11 +1580,11 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
             db.setValDa("@DISEASE_SERIAL_NO", pDiseaseSerialNo, False)
-            db.setValDa("@CheckOff", Enum_CheckBox_Flg.OFF, False)
-            db.setValDa("@CheckOn", Enum_CheckBox_Flg.ON, False)
+            db.setValDa("@CheckOff", Enum_CheckBox_Flg.CheckOff, False)
+            db.setValDa("@CheckOn", Enum_CheckBox_Flg.CheckOn, False)
 
-            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.OFF))
-            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.ON))
+            db.setValDa("@CheckOffDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOff))
+            db.setValDa("@CheckOnDisp", getCheckFlgDisp(Enum_CheckBox_Flg.CheckOn))
 
             db.execQueryDa(dt)
         Catch ex As Exception

@@ -85,7 +85,7 @@ Public NotInheritable Class clsLORRIRIA_DPC : Implements IDisposable
                     ' The LEFT JOIN keeps items without an ASST row, with INPUT_FLG NULL for them.
                     ' An S_ITM_CD with several ASST rows appears once per ASST row. Rows come
                     ' sorted by S_ITM_CD.
-                    Case sqlLORRIRIA_DPC.Enum_SqlNo.DPC2006
+                    Case sqlLORRIRIA_DPC.Enum_SqlNo.sqlSelDPCItemInfo2006
                         ' DPC項目情報(2006年)抽出SQL発行
                         .setSQL("SELECT " & _
                                 "MTM_DPC2006_ITM.L_ITM_CD, " & _
@@ -98,7 +98,7 @@ Public NotInheritable Class clsLORRIRIA_DPC : Implements IDisposable
                                 "ON MTM_DPC2006_ITM.S_ITM_CD = MTM_DPC2006_ASST.S_ITM_CD " & _
                                 "ORDER BY MTM_DPC2006_ITM.S_ITM_CD", False)
 
-                    Case sqlLORRIRIA_DPC.Enum_SqlNo.DPC2008
+                    Case sqlLORRIRIA_DPC.Enum_SqlNo.sqlSelDPCItemInfo2008
                         ' DPC項目情報(2008年)抽出SQL発行
                         .setSQL("SELECT " & _
                                 "MTM_DPC2008_ITM.L_ITM_CD, " & _
@@ -111,7 +111,7 @@ Public NotInheritable Class clsLORRIRIA_DPC : Implements IDisposable
                                 "ON MTM_DPC2008_ITM.S_ITM_CD = MTM_DPC2008_ASST.S_ITM_CD " & _
                                 "ORDER BY MTM_DPC2008_ITM.S_ITM_CD", False)
 
-                    Case sqlLORRIRIA_DPC.Enum_SqlNo.DPC2010
+                    Case sqlLORRIRIA_DPC.Enum_SqlNo.sqlSelDPCItemInfo2010
                         ' DPC項目情報(2010年)抽出SQL発行
                         .setSQL("SELECT " & _
                                 "MTM_DPC2010_ITM.L_ITM_CD, " & _
@@ -124,7 +124,7 @@ Public NotInheritable Class clsLORRIRIA_DPC : Implements IDisposable
                                 "ON MTM_DPC2010_ITM.S_ITM_CD = MTM_DPC2010_ASST.S_ITM_CD " & _
                                 "ORDER BY MTM_DPC2010_ITM.S_ITM_CD", False)
 
-                    Case sqlLORRIRIA_DPC.Enum_SqlNo.DPC2012
+                    Case sqlLORRIRIA_DPC.Enum_SqlNo.sqlSelDPCItemInfo2012
                         ' DPC項目情報(2012年)抽出SQL発行
                         .setSQL("SELECT " & _
                                 "MTM_DPC2012_ITM.L_ITM_CD, " & _
@@ -137,7 +137,7 @@ Public NotInheritable Class clsLORRIRIA_DPC : Implements IDisposable
                                 "ON MTM_DPC2012_ITM.S_ITM_CD = MTM_DPC2012_ASST.S_ITM_CD " & _
                                 "ORDER BY MTM_DPC2012_ITM.S_ITM_CD", False)
 
-                    Case sqlLORRIRIA_DPC.Enum_SqlNo.DPC2014
+                    Case sqlLORRIRIA_DPC.Enum_SqlNo.sqlSelDPCItemInfo2014
                         ' DPC項目情報(2014年)抽出SQL発行
                         .setSQL("SELECT " & _
                                 "MTM_DPC2014_ITM.L_ITM_CD, " & _

@@ -786,11 +786,11 @@ Public NotInheritable Class clsLORRIRIA_HSP
                     ' The barcode date is matched against the admission date or the discharge
                     ' date, as the eBarCodeInDt environment setting says. With any other
                     ' setting value the date is ignored and no date filter is added.
-                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eBarCodeInDt)
-                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.In)
+                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00125)
+                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.HspDt)
                             aryWhere.Add("AND HSP_DT = @HSP_DT")
 
-                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.Out)
+                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt)
                             aryWhere.Add("AND OUT_HSP_DT = @OUT_HSP_DT")
 
                         Case Else
@@ -835,12 +835,12 @@ Public NotInheritable Class clsLORRIRIA_HSP
                     ' The environment setting is read a second time and must give the same
                     ' answer as above. Otherwise the date fragment and its parameter name
                     ' (@HSP_DT or @OUT_HSP_DT) no longer match.
-                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.eBarCodeInDt)
-                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.In)
+                    Select Case clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00125)
+                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.HspDt)
                             .setParam("@HSP_DT", clsDB.Enum_dbType.dbDateTime)
                             .setVal("@HSP_DT", dtTmp)
 
-                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.Out)
+                        Case clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt)
                             .setParam("@OUT_HSP_DT", clsDB.Enum_dbType.dbDateTime)
                             .setVal("@OUT_HSP_DT", dtTmp)
 

@@ -246,33 +246,33 @@ Public Class clsLORRIRIA_LENDITM
                     ' lookup over arLendItem, with the passed numbers as input. The values can
                     ' differ between kinds, which is why every branch has separately named
                     ' parameters instead of one shared pair.
-                    .setVal("@HSP_HISTORY_NO1", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.CARETWO, iHsp_History_No).ToString)
+                    .setVal("@HSP_HISTORY_NO1", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.MedicalRecord, iHsp_History_No).ToString)
                     .setParam("@CH_NO1", 0)
-                    .setVal("@CH_NO1", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.CARETWO, iCh_No).ToString)
+                    .setVal("@CH_NO1", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.MedicalRecord, iCh_No).ToString)
                     .setParam("@LENDITEM_CD2", 5)
                     .setVal("@LENDITEM_CD2", 2)
                     .setParam("@HSP_HISTORY_NO2", 0)
-                    .setVal("@HSP_HISTORY_NO2", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.MEDICIN, iHsp_History_No).ToString)
+                    .setVal("@HSP_HISTORY_NO2", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.Summary, iHsp_History_No).ToString)
                     .setParam("@CH_NO2", 0)
-                    .setVal("@CH_NO2", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.MEDICIN, iCh_No).ToString)
+                    .setVal("@CH_NO2", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.Summary, iCh_No).ToString)
                     .setParam("@LENDITEM_CD3", 5)
                     .setVal("@LENDITEM_CD3", 3)
                     .setParam("@HSP_HISTORY_NO3", 0)
-                    .setVal("@HSP_HISTORY_NO3", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.ANEST, iHsp_History_No).ToString)
+                    .setVal("@HSP_HISTORY_NO3", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.LendItem3, iHsp_History_No).ToString)
                     .setParam("@CH_NO3", 0)
-                    .setVal("@CH_NO3", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.ANEST, iCh_No).ToString)
+                    .setVal("@CH_NO3", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.LendItem3, iCh_No).ToString)
                     .setParam("@LENDITEM_CD4", 5)
                     .setVal("@LENDITEM_CD4", 4)
                     .setParam("@HSP_HISTORY_NO4", 0)
-                    .setVal("@HSP_HISTORY_NO4", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.TRANSFUS, iHsp_History_No).ToString)
+                    .setVal("@HSP_HISTORY_NO4", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.LendItem4, iHsp_History_No).ToString)
                     .setParam("@CH_NO4", 0)
-                    .setVal("@CH_NO4", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.TRANSFUS, iCh_No).ToString)
+                    .setVal("@CH_NO4", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.LendItem4, iCh_No).ToString)
                     .setParam("@LENDITEM_CD5", 5)
                     .setVal("@LENDITEM_CD5", 5)
                     .setParam("@HSP_HISTORY_NO5", 0)
-                    .setVal("@HSP_HISTORY_NO5", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.OTHER, iHsp_History_No).ToString)
+                    .setVal("@HSP_HISTORY_NO5", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.LendItem5, iHsp_History_No).ToString)
                     .setParam("@CH_NO5", 0)
-                    .setVal("@CH_NO5", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.OTHER, iCh_No).ToString)
+                    .setVal("@CH_NO5", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.LendItem5, iCh_No).ToString)
 
                     ' The INNER JOIN to MTM_LENDITEM and the LENDITEM_NM IS NOT NULL test drop any
                     ' kind whose code has no named master row. The LEFT JOINs keep the row and
@@ -476,7 +476,7 @@ Public Class clsLORRIRIA_LENDITM
                 ' four kinds keep their status. The kind-to-column mapping matches the pairing
                 ' getLendItem uses when it numbers the kinds.
                 Select Case dat.LENDITEM_CD
-                    Case clsConst.Enum_Lenditem.CARETWO
+                    Case clsConst.Enum_Lenditem.MedicalRecord
                         .setSQL("UPDATE LORRIRIA_LENDITM SET " & vbCrLf & _
                                    " RECORD_MNGSTATUS_CD = @MNGSTATUS_CD, " & vbCrLf & _
                                    " LASTUPDUSER_CD = @LASTUPDUSER_CD, " & vbCrLf & _
@@ -485,7 +485,7 @@ Public Class clsLORRIRIA_LENDITM
                                 " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                                 " AND CH_NO = @CH_NO", False)
 
-                    Case clsConst.Enum_Lenditem.MEDICIN
+                    Case clsConst.Enum_Lenditem.Summary
                         .setSQL("UPDATE LORRIRIA_LENDITM SET " & vbCrLf & _
                                     " SUMMARY_MNGSTATUS_CD = @MNGSTATUS_CD, " & vbCrLf & _
                                     " LASTUPDUSER_CD = @LASTUPDUSER_CD, " & vbCrLf & _
@@ -493,7 +493,7 @@ Public Class clsLORRIRIA_LENDITM
                                 " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                                 " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                                 " AND CH_NO = @CH_NO", False)
-                    Case clsConst.Enum_Lenditem.ANEST
+                    Case clsConst.Enum_Lenditem.LendItem3
                         .setSQL("UPDATE LORRIRIA_LENDITM SET " & vbCrLf & _
                                     " OTHER1_MNGSTATUS_CD = @MNGSTATUS_CD, " & vbCrLf & _
                                     " LASTUPDUSER_CD = @LASTUPDUSER_CD, " & vbCrLf & _
@@ -501,7 +501,7 @@ Public Class clsLORRIRIA_LENDITM
                                 " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                                 " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                                 " AND CH_NO = @CH_NO", False)
-                    Case clsConst.Enum_Lenditem.TRANSFUS
+                    Case clsConst.Enum_Lenditem.LendItem4
                         .setSQL("UPDATE LORRIRIA_LENDITM SET " & vbCrLf & _
                                     " OTHER2_MNGSTATUS_CD = @MNGSTATUS_CD, " & vbCrLf & _
                                     " LASTUPDUSER_CD = @LASTUPDUSER_CD, " & vbCrLf & _
@@ -509,7 +509,7 @@ Public Class clsLORRIRIA_LENDITM
                                 " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                                 " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                                 " AND CH_NO = @CH_NO", False)
-                    Case clsConst.Enum_Lenditem.OTHER
+                    Case clsConst.Enum_Lenditem.LendItem5
                         .setSQL("UPDATE LORRIRIA_LENDITM SET " & vbCrLf & _
                                     " OTHER3_MNGSTATUS_CD = @MNGSTATUS_CD, " & vbCrLf & _
                                     " LASTUPDUSER_CD = @LASTUPDUSER_CD, " & vbCrLf & _

@@ -46,16 +46,16 @@ Public NotInheritable Class clsLORRIRIA_OPE
     Public Sub New(ByVal pSort As TELREMEX.clsConst.Enum_SortOpe)
         Me.New()
         Select Case pSort
-            Case TELREMEX.clsConst.Enum_SortOpe.OrderBySerialNo
+            Case TELREMEX.clsConst.Enum_SortOpe.NoSort
                 strOrderBy = "A.OPE_SERIAL_NO"
-            Case TELREMEX.clsConst.Enum_SortOpe.OrderByTypeDay
+            Case TELREMEX.clsConst.Enum_SortOpe.Sort
                 ' Every choice ends in A.OPE_SERIAL_NO, so rows with equal dates and divisions
                 ' still come back in a fixed order. In the patient query this text follows the
                 ' fixed keys. For example, OrderByTypeDay gives ORDER BY A.HSP_HISTORY_NO DESC,
                 ' A.CH_NO DESC, A.OPE_DT, B.DSPORDER, A.OPE_DIV, A.OPE_SERIAL_NO, so the date
                 ' order applies only within one department history.
                 strOrderBy = "A.OPE_DT, B.DSPORDER, A.OPE_DIV, A.OPE_SERIAL_NO"
-            Case TELREMEX.clsConst.Enum_SortOpe.OrderByTypeClass
+            Case TELREMEX.clsConst.Enum_SortOpe.SortDivDt
                 ' Sorts by division first, using the master's display order, then by date.
                 ' B.DSPORDER is NULL for operations with no MTM_OPE_DIV row, and where NULLs sort
                 ' is left to the database.

@@ -70,7 +70,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
         ' An Enum_SortTest value not listed below leaves strOrderBy at its initializer,
         ' A.TEST_SERIAL_NO, the same order as Test_SerialNo_Asc.
         Select Case pSort
-            Case Enum_SortTest.Test_SerialNo_Asc
+            Case Enum_SortTest.NoSort
                 strOrderBy = "A.TEST_SERIAL_NO"
 
             ' Sorts by test date first, then by the category display order from MTM_TEST_DIV.
@@ -78,14 +78,14 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
             ' with the DSPORDER 1 test first, and TEST_DIV and then TEST_SERIAL_NO break any
             ' remaining ties. SQL Server puts NULL before any value in ascending order, so on a
             ' given date, tests whose TEST_DIV has no master row come first.
-            Case Enum_SortTest.Ymd_DspOrder_Asc
+            Case Enum_SortTest.Sort
                 strOrderBy = "A.TEST_DT, B.DSPORDER, A.TEST_DIV, A.TEST_SERIAL_NO"
 
             ' Sorts by category display order first and date second, so all tests of one category
             ' stay together across dates. Example: a DSPORDER 1 test dated later still comes
             ' before a DSPORDER 2 test dated earlier. Tests with no master row (NULL DSPORDER)
             ' sort ahead of all categories.
-            Case Enum_SortTest.DspOrder_Ymd_Asc
+            Case Enum_SortTest.SortDivDt
                 strOrderBy = "B.DSPORDER, A.TEST_DIV, A.TEST_DT, A.TEST_SERIAL_NO"
         End Select
 
@@ -2837,7 +2837,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
                 db.setVal("@REMARKS2", pTestRec.REMARKS2.Value, False)
             Else
                 ' Nothing is passed when the record has no REMARKS2 value.
-                db.setVal("@REMARKS2", Nothing)
+                db.setVal("@REMARKS2", 0, True)
             End If
             db.setParam("@ICD9CM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9CM_CD", pTestRec.ICD9CM_CD)

@@ -26,7 +26,7 @@ Public Class clsLTM_MNGITEMKEEPLCT
           db.setValDa("@MNGITEM_CD", mngitem)
           db.setValDa("@KEEPLCT_CD", keeplct)
           ' CStr on an enum yields its number, not its name, which the Double parameter needs.
-          db.setValDa("@FIXED_CD1", CStr(TELREMEX.clsConst.Enum_MngItemKeepLct_Fix1.FIXED_E01))
+          db.setValDa("@FIXED_CD1", CStr(TELREMEX.clsConst.Enum_MngItemKeepLct_Fix1.InitDisplay))
           db.execQueryDa(dt)
         End With
       End Using
@@ -150,13 +150,13 @@ Public Class clsLTM_MNGITEMKEEPLCT
 
       ' For 仮置き場 a temporary place wins. Without one, the search falls through to ウェブ発生場所, which
       ' every other value uses directly.
-      If MngItemKeepLct_Fix2 = TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.仮置き場 Then
+      If MngItemKeepLct_Fix2 = TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Receiving Then
         '' 仮置き場を優先してチェック
         For Each dr As DataRow In dtMngItemKeepLct_All.Rows
           ' Codes are compared as text, so strMngItem_Cd must match the column's string form
           ' exactly.
           If dr("MNGITEM_CD").ToString() = strMngItem_Cd Then
-            If dr("FIXED_CD2").ToString() = CStr(TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.仮置き場) Then
+            If dr("FIXED_CD2").ToString() = CStr(TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Receiving) Then
               Return dr("KEEPLCT_CD").ToString()
             End If
           End If
@@ -166,7 +166,7 @@ Public Class clsLTM_MNGITEMKEEPLCT
       ' When several rows match, the first in DSPORDER, KEEPLCT_CD order wins.
       For Each dr As DataRow In dtMngItemKeepLct_All.Rows
         If dr("MNGITEM_CD").ToString() = strMngItem_Cd Then
-          If dr("FIXED_CD2").ToString() = CStr(TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.ウェブ発生場所) Then
+          If dr("FIXED_CD2").ToString() = CStr(TELREMEX.clsConst.Enum_MngItemKeepLct_Fix2.Imp) Then
             Return dr("KEEPLCT_CD").ToString()
           End If
         End If

@@ -237,7 +237,7 @@ Public Class clsLTM_MNGITEMMNGSTATUS
 
             If dtMngItemMngStatus_All Is Nothing Then Return String.Empty
 
-            If MngItemStat_Fix3 = clsConst.Enum_MngItemStat_Fix3.eDefaultSetting Then
+            If MngItemStat_Fix3 = clsConst.Enum_MngItemStat_Fix3.Receiving Then
 
                 ' The cached rows are in DSPORDER, MNGSTATUS_CD order. If several statuses of the
                 ' item carry the same FIXED_CD3 value, the first in display order wins.
@@ -246,7 +246,7 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                         ' CStr of an enum gives its numeric value as text, so FIXED_CD3 must hold
                         ' exactly that digit string. A DBNull reads as an empty string and never
                         ' matches.
-                        If objRow("FIXED_CD3").ToString = CStr(clsConst.Enum_MngItemStat_Fix3.eDefaultSetting) Then
+                        If objRow("FIXED_CD3").ToString = CStr(clsConst.Enum_MngItemStat_Fix3.Receiving) Then
                             Return objRow("MNGSTATUS_CD").ToString
                         End If
                     End If
@@ -254,11 +254,11 @@ Public Class clsLTM_MNGITEMMNGSTATUS
 
             Else
 
-                If MngItemStat_Fix3 = clsConst.Enum_MngItemStat_Fix3.eDefaultClear Then
+                If MngItemStat_Fix3 = clsConst.Enum_MngItemStat_Fix3.NotReciving Then
 
                     For Each objRow As DataRow In dtMngItemMngStatus_All.Rows
                         If objRow("MNGITEM_CD").ToString = strMngItem_Cd Then
-                            If objRow("FIXED_CD3").ToString = CStr(clsConst.Enum_MngItemStat_Fix3.eDefaultClear) Then
+                            If objRow("FIXED_CD3").ToString = CStr(clsConst.Enum_MngItemStat_Fix3.NotReciving) Then
                                 Return objRow("MNGSTATUS_CD").ToString
                             End If
                         End If
@@ -269,11 +269,11 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                 ' eDefaultClear only gets here when no eDefaultClear row was found above, so it
                 ' falls back to the item's eDefault status.
                 Select Case MngItemStat_Fix3
-                    Case clsConst.Enum_MngItemStat_Fix3.eDefaultClear, clsConst.Enum_MngItemStat_Fix3.eDefault
+                    Case clsConst.Enum_MngItemStat_Fix3.NotReciving, clsConst.Enum_MngItemStat_Fix3.Imp
 
                         For Each objRow As DataRow In dtMngItemMngStatus_All.Rows
                             If objRow("MNGITEM_CD").ToString = strMngItem_Cd Then
-                                If objRow("FIXED_CD3").ToString = CStr(clsConst.Enum_MngItemStat_Fix3.eDefault) Then
+                                If objRow("FIXED_CD3").ToString = CStr(clsConst.Enum_MngItemStat_Fix3.Imp) Then
                                     Return objRow("MNGSTATUS_CD").ToString
                                 End If
                             End If

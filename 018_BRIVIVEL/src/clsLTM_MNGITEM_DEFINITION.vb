@@ -538,7 +538,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                       " FROM LTM_MNGITEM_DEFINITION " & _
                       " WHERE MNGITEM_CD = @MNGITEM_CD" _
                       , False)
-            Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.TYPE_STR)
+            Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             Call db.setValDa("@MNGITEM_CD", mngitemcd)
 
@@ -574,7 +574,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             dtLTI_MNGITEMINFO_IMP = New datLTI_MNGITEMINFO_IMP()
 
-            dtLTI_MNGITEMINFO_IMP.Item("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Settings("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
 
             For Each cliItems As clsItems In Me.LTI_MngItem
                 Me.CurrentItems = cliItems
@@ -586,9 +586,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     Continue For
                 End If
                 If cliItems.DefNextFunc Is Nothing Then
-                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
+                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
                 Else
-                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
+                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
                 End If
             Next
 
@@ -646,8 +646,8 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             dtLTI_MNGITEMINFO_IMP = New datLTI_MNGITEMINFO_IMP()
 
-            dtLTI_MNGITEMINFO_IMP.Item("PATIENT_NO") = strPatient_No
-            dtLTI_MNGITEMINFO_IMP.Item("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Settings("PATIENT_NO") = strPatient_No
+            dtLTI_MNGITEMINFO_IMP.Settings("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
             ' Errors are reported through cliError, which starts cleared. A Nothing return
             ' with ERR_FLG 9 means the definition row cannot be resolved. A returned object
             ' with ERR_FLG 1 means the values failed a check. Each check returns at once, so
@@ -663,9 +663,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     OrElse rowMngItem_Definition.Item(cliItems.DefFlagName).ToString = CStr(0) _
                     OrElse String.IsNullOrEmpty(rowMngItem_Definition.Item(cliItems.DefFlagName).ToString) Then
                     If cliItems.DefNextFunc Is Nothing Then
-                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
+                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
                     Else
-                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
+                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
                     End If
                 Else
                     Dim blnCsvSetting As Boolean = False
@@ -688,7 +688,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 ' CSV cell does not count as set and the item falls back to
                                 ' the row below.
                                 If Not String.IsNullOrEmpty(CStr(htCsvFileRec.Item(strCsvItemName))) Then
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
                                     blnCsvSetting = True
                                 End If
                             End If
@@ -712,15 +712,15 @@ Public Class clsLTM_MNGITEM_DEFINITION
                             ' no error here. The required-field checks further down decide
                             ' whether that is accepted.
                             If rowHSP_CH Is Nothing Then
-                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = Nothing
+                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = Nothing
                             Else
                                 ' Date text is normalised through CDate to yyyy/MM/dd so the
                                 ' later text comparison of dates sees one shape. Non-date
                                 ' values such as codes are copied as they are.
                                 If IsDate(rowHSP_CH.Item(strCsvItemName).ToString) Then
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = CDate(rowHSP_CH.Item(strCsvItemName).ToString).ToString("yyyy/MM/dd")
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = CDate(rowHSP_CH.Item(strCsvItemName).ToString).ToString("yyyy/MM/dd")
                                 Else
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowHSP_CH.Item(strCsvItemName).ToString
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowHSP_CH.Item(strCsvItemName).ToString
                                 End If
                             End If
 
@@ -762,12 +762,12 @@ Public Class clsLTM_MNGITEM_DEFINITION
                             End If
 
                             If rowHSP_CH Is Nothing Then
-                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = Nothing
+                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = Nothing
                             Else
                                 ' String.Empty is the terminal for a division without a title,
                                 ' so the item is left Nothing rather than read from the row.
                                 If String.IsNullOrEmpty(cliNextFunc.ItemName) Then
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = Nothing
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = Nothing
                                 Else
                                     ' The row must contain the chosen column. HSP_DT and
                                     ' OUT_HSP_DT exist only in rows from the getHsp methods,
@@ -776,9 +776,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                     ' missing column, so UNIT_CD 1 or 2 needs an admission row
                                     ' and UNIT_CD 0 a department-stay row.
                                     If IsDate(rowHSP_CH.Item(cliNextFunc.ItemName).ToString) Then
-                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = CDate(rowHSP_CH.Item(cliNextFunc.ItemName).ToString).ToString("yyyy/MM/dd")
+                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = CDate(rowHSP_CH.Item(cliNextFunc.ItemName).ToString).ToString("yyyy/MM/dd")
                                     Else
-                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowHSP_CH.Item(cliNextFunc.ItemName).ToString
+                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowHSP_CH.Item(cliNextFunc.ItemName).ToString
                                     End If
                                 End If
 
@@ -811,7 +811,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
             ''区分１
             If Not String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TITLE").ToString) Then
-                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date) _
+                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) _
                     Then
                     ' Only date-type divisions are checked, and only when they hold a value.
                     ' The bound test compares text, not dates, so it orders correctly only for
@@ -828,7 +828,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
             ''区分２
             If Not String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TITLE").ToString) Then
-                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date) _
+                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) _
                     Then
                     If Not String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DIV2_CD) AndAlso (Not IsDate(dtLTI_MNGITEMINFO_IMP.DIV2_CD) Or dtLTI_MNGITEMINFO_IMP.DIV2_CD <= "1868/10/22") Then
                         cliError.ERR_FLG = "1"
@@ -841,7 +841,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
 
             ''日付１必須チェック
-            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE1NEED_FLG").ToString) = TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg Then
+            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE1NEED_FLG").ToString) = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DATE1) Then
                     cliError.ERR_FLG = "1"
                     cliError.ERR_CD = "E0001"
@@ -851,7 +851,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
 
             ''日付２必須チェック
-            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE2NEED_FLG").ToString) = TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg Then
+            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE2NEED_FLG").ToString) = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DATE2) Then
                     cliError.ERR_FLG = "1"
                     cliError.ERR_CD = "E0001"
@@ -861,7 +861,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
 
             ''物番号必須チェック
-            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("BYOREKINONEED_FLG").ToString) = TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg Then
+            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("BYOREKINONEED_FLG").ToString) = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.BYOREKI_NO) Then
                     cliError.ERR_FLG = "1"
                     cliError.ERR_CD = "E0001"
@@ -882,7 +882,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.FIRSTRECEIVING_DT) Then
                     Dim rowLTM_MNGITEM_MNGSTATUS As DataRow = cliLTM_MNGITEMMNGSTATUS.getDataRowFromMngStatus_Cd(dtLTI_MNGITEMINFO_IMP.MNGITEM_CD, dtLTI_MNGITEMINFO_IMP.MNGSTATUS_CD)
                     If rowLTM_MNGITEM_MNGSTATUS Is Nothing OrElse _
-                        Not (rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD2").ToString = CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix1.OutOfLendable_Flg) AndAlso rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD1").ToString <> CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix2.WillBeAvailable_Flg)) _
+                        Not (rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD2").ToString = CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix2.NotLendable) AndAlso rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD1").ToString <> CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix1.WhenLending)) _
                         Then
                         cliError.ERR_FLG = "1"
                         cliError.ERR_CD = "E0003"
@@ -894,7 +894,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                 Else
                     'デフォルトが指定されている場合かつ管理状況の値が、デフォルトの場合
                     'デフォルトの管理状況コードを取得
-                    pstrMngStatus_CdDef = cliLTM_MNGITEMMNGSTATUS.getDefaultMngStatus_Cd(dtLTI_MNGITEMINFO_IMP.MNGITEM_CD, TELREMEX.clsConst.Enum_MngItemStat_Fix3.DefaultCheck_Flg)
+                    pstrMngStatus_CdDef = cliLTM_MNGITEMMNGSTATUS.getDefaultMngStatus_Cd(dtLTI_MNGITEMINFO_IMP.MNGITEM_CD, TELREMEX.clsConst.Enum_MngItemStat_Fix3.NotReciving)
                     ' This clearing comes after the empty-date check, so a date blanked here
                     ' is never rejected by it.
                     If dtLTI_MNGITEMINFO_IMP.MNGSTATUS_CD = pstrMngStatus_CdDef Then
@@ -925,22 +925,22 @@ Public Class clsLTM_MNGITEM_DEFINITION
     ''' </summary>
     Public Function checkAvailableItem(ByVal strItemName As String, ByVal strEnv_00013 As String, ByVal strDATA_TYPE As String, ByVal strHSP_FLG As String, ByVal strOUT_HSP_FLG As String) As Boolean
         Try
-            If Me.rowLTM_MNGITEM_DEFINITION.Item("UNIT_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngItem_Unit.Unit_Date) _
+            If Me.rowLTM_MNGITEM_DEFINITION.Item("UNIT_CD").ToString = CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp) _
                 OrElse _
-            Me.rowLTM_MNGITEM_DEFINITION.Item("UNIT_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngItem_Unit.Unit_Dayspan) Then
+            Me.rowLTM_MNGITEM_DEFINITION.Item("UNIT_CD").ToString = CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient) Then
                 Select Case strEnv_00013
-                    Case CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_3.KBN1)
+                    Case CStr(TELREMEX.clsConst.Enum_ImpMethod.HspOut)
                         ' A match on the A list returns True at once. Otherwise, the B list
                         ' decides when OUT_HSP_FLG is set, and False is returned when it is
                         ' not.
                         If strDATA_TYPE = CST_DATA_TYPE_A Then
-                            If strHSP_FLG <> CStr(TELREMEX.clsConst.Enum_truefalse_Flg.False_Flg) Then
+                            If strHSP_FLG <> CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff) Then
                                 If Me.lstAvailableItem_A.IndexOf(strItemName) < 0 Then
                                 Else
                                     Return True
                                 End If
                             End If
-                            If strOUT_HSP_FLG <> CStr(TELREMEX.clsConst.Enum_truefalse_Flg.False_Flg) Then
+                            If strOUT_HSP_FLG <> CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff) Then
                                 If Me.lstAvailableItem_B.IndexOf(strItemName) >= 0 Then
                                     Return True
                                 Else
@@ -948,13 +948,13 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 End If
                             End If
                         ElseIf strDATA_TYPE = CST_DATA_TYPE_B Then
-                            If strOUT_HSP_FLG <> CStr(TELREMEX.clsConst.Enum_truefalse_Flg.False_Flg) Then
+                            If strOUT_HSP_FLG <> CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff) Then
                                 If Me.lstAvailableItem_B.IndexOf(strItemName) < 0 Then
                                 Else
                                     Return True
                                 End If
                             End If
-                            If strHSP_FLG <> CStr(TELREMEX.clsConst.Enum_truefalse_Flg.False_Flg) Then
+                            If strHSP_FLG <> CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff) Then
                                 If Me.lstAvailableItem_A.IndexOf(strItemName) >= 0 Then
                                     Return True
                                 Else
@@ -965,15 +965,15 @@ Public Class clsLTM_MNGITEM_DEFINITION
                         End If
 
                     ' The data type is not consulted under KBN2.
-                    Case CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_3.KBN2)
+                    Case CStr(TELREMEX.clsConst.Enum_ImpMethod.Out)
                         Dim pblnKBN2 As Boolean = False
-                        If strOUT_HSP_FLG <> CStr(TELREMEX.clsConst.Enum_truefalse_Flg.False_Flg) Then
+                        If strOUT_HSP_FLG <> CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff) Then
                             If Me.lstAvailableItem_B.IndexOf(strItemName) < 0 Then
                             Else
                                 pblnKBN2 = True
                             End If
                         End If
-                        If strHSP_FLG <> CStr(TELREMEX.clsConst.Enum_truefalse_Flg.False_Flg) Then
+                        If strHSP_FLG <> CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff) Then
                             If Me.lstAvailableItem_A.IndexOf(strItemName) < 0 Then
                                 If pblnKBN2 Then
                                     Return True
@@ -987,7 +987,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                         Else
                             Return False
                         End If
-                    Case CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_3.KBN3)
+                    Case CStr(TELREMEX.clsConst.Enum_ImpMethod.HspOutMove)
                         If strDATA_TYPE = CST_DATA_TYPE_A Then
                             If Me.lstAvailableItem_A.IndexOf(strItemName) >= 0 Then
                                 Return True
@@ -1006,9 +1006,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                 End Select
 
 
-            ElseIf Me.rowLTM_MNGITEM_DEFINITION.Item("UNIT_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngItem_Unit.Unit_Other) Then
+            ElseIf Me.rowLTM_MNGITEM_DEFINITION.Item("UNIT_CD").ToString = CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept) Then
                 Select Case strEnv_00013
-                    Case CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_3.KBN1), CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_3.KBN2)
+                    Case CStr(TELREMEX.clsConst.Enum_ImpMethod.HspOut), CStr(TELREMEX.clsConst.Enum_ImpMethod.Out)
                         If strDATA_TYPE = CST_DATA_TYPE_A Then
                             If Me.lstAvailableItem_A.IndexOf(strItemName) >= 0 Then
                                 Return True
@@ -1025,7 +1025,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
                     ' Under KBN3 with unit other, type B has no list and gives False; type C
                     ' uses lstAvailableItem_3C.
-                    Case CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_3.KBN3)
+                    Case CStr(TELREMEX.clsConst.Enum_ImpMethod.HspOutMove)
                         If strDATA_TYPE = CST_DATA_TYPE_A Then
                             If Me.lstAvailableItem_3A.IndexOf(strItemName) >= 0 Then
                                 Return True
@@ -1095,8 +1095,8 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             dtLTI_MNGITEMINFO_IMP = New datLTI_MNGITEMINFO_IMP()
 
-            dtLTI_MNGITEMINFO_IMP.Item("PATIENT_NO") = strPatient_No
-            dtLTI_MNGITEMINFO_IMP.Item("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Settings("PATIENT_NO") = strPatient_No
+            dtLTI_MNGITEMINFO_IMP.Settings("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
             cliError.clear()
 
             'Nextの指定がある場合、テキストまたは実行文の値が編集されている場合は
@@ -1107,9 +1107,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     OrElse rowMngItem_Definition.Item(cliItems.DefFlagName).ToString = CStr(0) _
                     OrElse String.IsNullOrEmpty(rowMngItem_Definition.Item(cliItems.DefFlagName).ToString) Then
                     If cliItems.DefNextFunc Is Nothing Then
-                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
+                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
                     Else
-                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
+                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
                     End If
                 Else
                     Dim blnCsvSetting As Boolean = False
@@ -1118,7 +1118,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                         If Not (strCsvItemName Is Nothing) Then
                             If strCsvItemName <> String.Empty Then
                                 If Not String.IsNullOrEmpty(CStr(htCsvFileRec.Item(strCsvItemName))) Then
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
                                     blnCsvSetting = True
                                 End If
 
@@ -1132,77 +1132,77 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 ' When DIVxTEXT_FLG matches one of the cases below, the Select
                                 ' overwrites the empty value set here.
                                 If String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TITLE").ToString) Then
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                 End If
                                 Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG")
-                                    Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_fromOther
+                                    Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
                                         ' Only a stored code equal to Enum_En_ENV_KBN_4.ke
                                         ' takes the value from basic info; other codes give an
                                         ' empty value.
-                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
 
                                             If Not (rowdtBasicinfo Is Nothing) Then
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                         End If
-                                    Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Other
-                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
-                                    Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date
-                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                                    Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type
+                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                    Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type
+                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) Then
                                             If Not (rowdtBasicinfo Is Nothing) Then
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                         End If
                                 End Select
                             Case "DIV2_CD"
                                 If String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TITLE").ToString) Then
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                 End If
                                 Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG")
-                                    Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_fromOther
-                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                                    Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
+                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
                                             If Not rowdtBasicinfo Is Nothing Then
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                         End If
-                                    Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Other
-                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
-                                    Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date
-                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                                    Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type
+                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                    Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type
+                                        If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) Then
                                             If Not rowdtBasicinfo Is Nothing Then
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                         End If
                                 End Select
 
                             ' LASTHSPVST_DT is used only when the stored first-receiving value
                             ' equals Enum_FirstRecDt.FirstRecDt.
                             Case "FIRSTRECEIVING_DT"
-                                If Me.rowLTM_MNGITEM_DEFINITION.Item("FIRSTRECEIVING_DT").ToString = CStr(TELREMEX.clsConst.Enum_FirstRecDt.FirstRecDt) _
+                                If Me.rowLTM_MNGITEM_DEFINITION.Item("FIRSTRECEIVING_DT").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) _
                                     Then
                                     If Not rowdtBasicinfo Is Nothing Then
-                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
+                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
                                     Else
-                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
                                     End If
                                 Else
-                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
+                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
 
                                 End If
                             ' Any other item whose flag is set and that the CSV record left
@@ -1220,11 +1220,11 @@ Public Class clsLTM_MNGITEM_DEFINITION
             ' Replaces the status the loop derived, so the default lookup in
             ' FuncGetMngStatusCd does not carry over here. An empty definition value fails the
             ' status check below.
-            dtLTI_MNGITEMINFO_IMP.Item("MNGSTATUS_CD") = rowMngItem_Definition.Item("MNGSTATUS_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Settings("MNGSTATUS_CD") = rowMngItem_Definition.Item("MNGSTATUS_CD").ToString
 
             ''区分１
             If Not String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TITLE").ToString) Then
-                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date) _
+                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) _
                     Then
                     If Not String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DIV1_CD) AndAlso (Not IsDate(dtLTI_MNGITEMINFO_IMP.DIV1_CD) Or dtLTI_MNGITEMINFO_IMP.DIV1_CD <= "1868/10/22") Then
                         cliError.ERR_FLG = "1"
@@ -1236,7 +1236,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
             ''区分２
             If Not String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TITLE").ToString) Then
-                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date) _
+                If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) _
                     Then
                     If Not String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DIV2_CD) AndAlso (Not IsDate(dtLTI_MNGITEMINFO_IMP.DIV2_CD) Or dtLTI_MNGITEMINFO_IMP.DIV2_CD <= "1868/10/22") Then
                         cliError.ERR_FLG = "1"
@@ -1249,7 +1249,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
 
             ''日付１必須チェック
-            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE1NEED_FLG").ToString) = TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg Then
+            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE1NEED_FLG").ToString) = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DATE1) Then
                     cliError.ERR_FLG = "1"
                     cliError.ERR_CD = "E0001"
@@ -1259,7 +1259,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
 
             ''日付２必須チェック
-            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE2NEED_FLG").ToString) = TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg Then
+            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("DATE2NEED_FLG").ToString) = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.DATE2) Then
                     cliError.ERR_FLG = "1"
                     cliError.ERR_CD = "E0001"
@@ -1269,7 +1269,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             End If
 
             ''物番号必須チェック
-            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("BYOREKINONEED_FLG").ToString) = TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg Then
+            If CDbl(Me.rowLTM_MNGITEM_DEFINITION.Item("BYOREKINONEED_FLG").ToString) = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.BYOREKI_NO) Then
                     cliError.ERR_FLG = "1"
                     cliError.ERR_CD = "E0001"
@@ -1290,7 +1290,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                 If String.IsNullOrEmpty(dtLTI_MNGITEMINFO_IMP.FIRSTRECEIVING_DT) Then
                     Dim rowLTM_MNGITEM_MNGSTATUS As DataRow = cliLTM_MNGITEMMNGSTATUS.getDataRowFromMngStatus_Cd(dtLTI_MNGITEMINFO_IMP.MNGITEM_CD, dtLTI_MNGITEMINFO_IMP.MNGSTATUS_CD)
                     If rowLTM_MNGITEM_MNGSTATUS Is Nothing OrElse _
-                        Not (rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD2").ToString = CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix1.OutOfLendable_Flg) AndAlso rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD1").ToString <> CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix2.WillBeAvailable_Flg)) _
+                        Not (rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD2").ToString = CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix2.NotLendable) AndAlso rowLTM_MNGITEM_MNGSTATUS.Item("FIXED_CD1").ToString <> CStr(TELREMEX.clsConst.Enum_MngItemStat_Fix1.WhenLending)) _
                         Then
                         cliError.ERR_FLG = "1"
                         cliError.ERR_CD = "E0003"
@@ -1302,7 +1302,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                 Else
                     'デフォルトが指定されている場合かつ管理状況の値が、デフォルトの場合
                     'デフォルトの管理状況コードを取得
-                    pstrMngStatus_CdDef = cliLTM_MNGITEMMNGSTATUS.getDefaultMngStatus_Cd(dtLTI_MNGITEMINFO_IMP.MNGITEM_CD, TELREMEX.clsConst.Enum_MngItemStat_Fix3.DefaultCheck_Flg)
+                    pstrMngStatus_CdDef = cliLTM_MNGITEMMNGSTATUS.getDefaultMngStatus_Cd(dtLTI_MNGITEMINFO_IMP.MNGITEM_CD, TELREMEX.clsConst.Enum_MngItemStat_Fix3.NotReciving)
                     If dtLTI_MNGITEMINFO_IMP.MNGSTATUS_CD = pstrMngStatus_CdDef Then
                         dtLTI_MNGITEMINFO_IMP.FIRSTRECEIVING_DT = String.Empty
                     End If
@@ -1352,7 +1352,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     ' tested here must equal the numbers in that list. If only one side
                     ' changes, these cases stop matching and the item gets String.Empty.
                     Select Case cliNextFunc.SelValue
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_fromOther ''初期値
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type ''初期値
                             cliNextFunc = FuncSelCmb()
                             If cliNextFunc Is Nothing Then
                                 Return String.Empty
@@ -1364,13 +1364,13 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                     Return String.Empty
                             End Select
 
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date ''日付
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type ''日付
                             ' The recursive call passes "DATE1" only to reach the date branch.
                             ' FuncSelHspDate there still reads the column of CurrentItems,
                             ' which is the division item. So the division's own stored value
                             ' picks HSP_DT or OUT_HSP_DT: a DIV1_CD of "1" gives OUT_HSP_DT.
                             Return GetCsvItemName("DATE1")
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Other ''実行文
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type ''実行文
                             cliNextFunc = FuncSelText()
                             If cliNextFunc Is Nothing Then
                                 Return String.Empty
@@ -1430,16 +1430,16 @@ Public Class clsLTM_MNGITEM_DEFINITION
                         Return String.Empty
                     End If
                     Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG")
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_fromOther
-                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
+                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
                                 Return "LASTHSPVST_DT"
                             Else
                                 Return String.Empty
                             End If
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Other
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type
                             Return String.Empty
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date
-                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type
+                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) Then
                                 Return "LASTHSPVST_DT"
                             Else
                                 Return String.Empty
@@ -1451,16 +1451,16 @@ Public Class clsLTM_MNGITEM_DEFINITION
                         Return String.Empty
                     End If
                     Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG")
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_fromOther
-                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
+                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
                                 Return "LASTHSPVST_DT"
                             Else
                                 Return String.Empty
                             End If
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Other
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type
                             Return String.Empty
-                        Case TELREMEX.clsConst.Enum_DivType_Flg.DivType_Date
-                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_En_ENV_KBN_4.ke) Then
+                        Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type
+                            If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) Then
                                 Return "LASTHSPVST_DT"
                             Else
                                 Return String.Empty
@@ -1468,7 +1468,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     End Select
 
                 Case "FIRSTRECEIVING_DT"
-                    If Me.rowLTM_MNGITEM_DEFINITION.Item("FIRSTRECEIVING_DT").ToString = CStr(TELREMEX.clsConst.Enum_FirstRecDt.FirstRecDt) _
+                    If Me.rowLTM_MNGITEM_DEFINITION.Item("FIRSTRECEIVING_DT").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) _
                         Then
                         Return "LASTHSPVST_DT"
                     Else
@@ -1582,23 +1582,23 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.TYPE_STR)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
 
             If Not String.IsNullOrEmpty(strDept_Cd) Then
-                pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.TYPE_STR)
+                pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DEPT_CD", strDept_Cd)
             End If
             If Not String.IsNullOrEmpty(strHsp_Dt) Then
-                pDb.setParamDa("@HSP_DT", TELREMEX.clsDB.TYPE_STR)
+                pDb.setParamDa("@HSP_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@HSP_DT", strHsp_Dt)
             End If
             If Not String.IsNullOrEmpty(strOut_Hsp_Dt) Then
-                pDb.setParamDa("@OUT_HSP_DT", TELREMEX.clsDB.TYPE_STR)
+                pDb.setParamDa("@OUT_HSP_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@OUT_HSP_DT", strOut_Hsp_Dt)
             End If
             If Not iHsp_History_no = -1 Then
-                pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.TYPE_NUM)
+                pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 pDb.setValDa("@HSP_HISTORY_NO", iHsp_History_no, False)
             End If
             pDb.execQueryDa(tmpTbl)
@@ -1701,36 +1701,36 @@ Public Class clsLTM_MNGITEM_DEFINITION
             strSQL &= " ORDER BY PATIENT_NO, HSP_HISTORY_NO, CH_NO"
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.TYPE_STR)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
 
             If Not String.IsNullOrEmpty(strDept_Cd) Then
-                pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.TYPE_STR)
+                pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DEPT_CD", strDept_Cd)
             End If
             If Not String.IsNullOrEmpty(strStart_Dt) Then
-                pDb.setParamDa("@START_DT", TELREMEX.clsDB.TYPE_STR)
+                pDb.setParamDa("@START_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@START_DT", strStart_Dt)
             End If
             If Not String.IsNullOrEmpty(strEnd_Dt) Then
-                pDb.setParamDa("@END_DT", TELREMEX.clsDB.TYPE_STR)
+                pDb.setParamDa("@END_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@END_DT", strEnd_Dt)
             End If
             If Not iHsp_History_no = -1 Then
-                pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.TYPE_NUM)
+                pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 pDb.setValDa("@HSP_HISTORY_NO", iHsp_History_no, False)
             End If
             If Not iCh_No = -1 Then
-                pDb.setParamDa("@CH_NO", TELREMEX.clsDB.TYPE_NUM)
+                pDb.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 pDb.setValDa("@CH_NO", iCh_No, False)
             End If
             If bHsp_Flg Then
-                pDb.setParamDa("@HSP_FLG", TELREMEX.clsDB.TYPE_NUM)
-                pDb.setValDa("@HSP_FLG", TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg)
+                pDb.setParamDa("@HSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+                pDb.setValDa("@HSP_FLG", TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn)
             End If
             If bOut_Hsp_Flg Then
-                pDb.setParamDa("@OUT_HSP_FLG", TELREMEX.clsDB.TYPE_NUM)
-                pDb.setValDa("@OUT_HSP_FLG", TELREMEX.clsConst.Enum_truefalse_Flg.True_Flg)
+                pDb.setParamDa("@OUT_HSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+                pDb.setValDa("@OUT_HSP_FLG", TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn)
             End If
             pDb.execQueryDa(tmpTbl)
 
@@ -1767,7 +1767,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             pDb.setSQLDa(strSQL, False)
 
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.TYPE_STR)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
 
             pDb.execQueryDa(tmpTbl)

@@ -136,11 +136,11 @@ Public NotInheritable Class clsMTM_LENDITEM
         Try
             ' An unknown unit gives Color.Empty rather than an exception.
             Select Case unit_cd
-                Case Enum_LendUnit.uPHY
+                Case Enum_LendUnit.Each_Patient
                     Return CST_PATIENT_COLOR
-                Case Enum_LendUnit.uHOSP
+                Case Enum_LendUnit.Each_Hosp
                     Return CST_HOSP_COLOR
-                Case Enum_LendUnit.uDEPT
+                Case Enum_LendUnit.Each_Dept
                     Return CST_DEPT_COLOR
                 Case Else
                     Return System.Drawing.Color.Empty
@@ -182,11 +182,11 @@ Public NotInheritable Class clsMTM_LENDITEM
                 ' units, unknown units and missing items all give 0. For example, iHsp_History_No
                 ' 5 returns 5 for a hospital item and 0 for a patient item.
                 Select Case rec.UNIT_CD
-                    Case CStr(Enum_LendUnit.uPHY)
+                    Case CStr(Enum_LendUnit.Each_Patient)
                         Return 0
-                    Case CStr(Enum_LendUnit.uHOSP)
+                    Case CStr(Enum_LendUnit.Each_Hosp)
                         Return iHsp_History_No
-                    Case CStr(Enum_LendUnit.uDEPT)
+                    Case CStr(Enum_LendUnit.Each_Dept)
                         Return iHsp_History_No
                     Case Else
                         Return 0
@@ -212,11 +212,11 @@ Public NotInheritable Class clsMTM_LENDITEM
                 ' 0. For example, iCh_No 4 returns 4 for a department item and 0 for a hospital
                 ' item.
                 Select Case rec.UNIT_CD
-                    Case CStr(Enum_LendUnit.uPHY)
+                    Case CStr(Enum_LendUnit.Each_Patient)
                         Return 0
-                    Case CStr(Enum_LendUnit.uHOSP)
+                    Case CStr(Enum_LendUnit.Each_Hosp)
                         Return 0
-                    Case CStr(Enum_LendUnit.uDEPT)
+                    Case CStr(Enum_LendUnit.Each_Dept)
                         Return iCh_No
                     Case Else
                         Return 0
@@ -256,7 +256,7 @@ Public NotInheritable Class clsMTM_LENDITEM
                 Return True
             End If
             '組織所属でなければ、チェックしない
-            If strWORK = CStr(Enum_LendUnit.uDEPT) Then
+            If strWORK = CStr(Enum_LendUnit.Each_Dept) Then
                 Return False
             Else
                 Return True

@@ -34,7 +34,7 @@ Public Class clsExcelBooks
                 ' The loop repeats until the reference count reaches 0, so every reference this
                 ' wrapper holds on the collection is dropped.
                 Do While ReleaseValue >= CRC_OBJ_FREE_ENABLE
-                    ReleaseValue = Marshal.ReleaseComObject(xlBooks)
+                    ReleaseValue = If(Marshal.IsComObject(xlBooks), Marshal.ReleaseComObject(xlBooks), 0)
                 Loop
                 xlBooks = Nothing
                 If disposing = True Then
@@ -121,7 +121,7 @@ Public Class clsExcelBook
                     ' loop repeats until it reaches 0 and the workbook is fully released. For
                     ' example, returns of 2, 1 and 0 mean three calls.
                     Do While ReleaseValue >= CRC_OBJ_FREE_ENABLE
-                        ReleaseValue = Marshal.ReleaseComObject(xlBook)
+                        ReleaseValue = If(Marshal.IsComObject(xlBook), Marshal.ReleaseComObject(xlBook), 0)
                     Loop
                     xlBook = Nothing
                     If disposing Then
@@ -194,7 +194,7 @@ Public Class clsExcelBook
                 Finally
                     Dim ReleaseValue As Integer = CRC_OBJ_FREE_ENABLE
                     Do While ReleaseValue >= CRC_OBJ_FREE_ENABLE
-                        ReleaseValue = Marshal.ReleaseComObject(xlBook)
+                        ReleaseValue = If(Marshal.IsComObject(xlBook), Marshal.ReleaseComObject(xlBook), 0)
                     Loop
                     xlBook = Nothing
                     hWndBook.Target = Nothing
@@ -232,7 +232,7 @@ Public Class clsExcelSheets
         If hWndSheets.IsAllocated = True Then
             If hWndSheets.Target IsNot Nothing Then
                 Do While ReleaseValue >= CRC_OBJ_FREE_ENABLE
-                    ReleaseValue = Marshal.ReleaseComObject(xlSheets)
+                    ReleaseValue = If(Marshal.IsComObject(xlSheets), Marshal.ReleaseComObject(xlSheets), 0)
                 Loop
                 xlSheets = Nothing
                 If disposing = True Then

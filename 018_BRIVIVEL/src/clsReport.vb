@@ -46,7 +46,7 @@ Public Class clsReport
                         ' ReleaseComObject returns the remaining reference count, so looping until
                         ' it reaches 0 drops every reference this wrapper holds and lets the
                         ' Access process exit.
-                        rc = Marshal.ReleaseComObject(Me.oleAccess)
+                        rc = If(Marshal.IsComObject(Me.oleAccess), Marshal.ReleaseComObject(Me.oleAccess), 0)
                     Loop While rc >= 1
                     Me.oleAccess = Nothing
                     If disposing Then
@@ -78,7 +78,7 @@ Public Class clsReport
 
     Public Sub New(ByVal pfinarizeflg As Boolean)
         Dim oGuid As New Guid("73A4C9C1-D68D-11D0-98BF-00A0C90DC8D9")
-        Me.oleAccess = DirectCast(Activator.CreateInstance(Type.GetTypeFromCLSID(oGuid)), Access.Application)
+        Me.oleAccess = DirectCast(CreateObject("Access.Application"), Access.Application)
         ' The handle keeps the automation object reachable, and its allocation marks the instance
         ' as still open.
         Me.hWndApp = GCHandle.Alloc(Me.oleAccess)

@@ -419,7 +419,7 @@ Public Class clsReportFunc
 
                 ' A missing name record sends DPM_NM to the null branch even when
                 ' LINE_QR_PRINT_MODE is 1.
-                If Not dHspName Is Nothing AndAlso clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.LINE_QR_PRINT_MODE) = 1 Then           'ﾗｲﾝのみ("1")のとき、変数にDPM_NMを設定
+                If Not dHspName Is Nothing AndAlso clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00136) = 1 Then           'ﾗｲﾝのみ("1")のとき、変数にDPM_NMを設定
                     .setVal("@DPM_NM", dHspName.DPM_NM)
                 Else                                                                                                                'それ以外("0")はNULLを設定
                     .setVal("@DPM_NM")

@@ -801,7 +801,7 @@ Public Class clsSearch
                         Select Case True
                             Case .DateValue.Equals(Date.MinValue)                              'Null
                                 Return Nothing
-                            Case (.DateStyle = BT_Date.Enum_DateStyle.MonthDay)   '年月日(月日のみ)
+                            Case (.DateStyle = BT_Date.Enum_DateStyle.Mon_Style)   '年月日(月日のみ)
                                 ' In a custom format, "/" is the current culture's date separator,
                                 ' not a literal slash.
                                 Return .DateValue.ToString("MM/dd")

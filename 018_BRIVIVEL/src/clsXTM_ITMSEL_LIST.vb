@@ -298,7 +298,7 @@ Public Class clsXTM_ITMSEL_LIST
                         If .Name = strClmNm Then
 
                             '表示非表示設定
-                            .Visible = IIf(iChkState = TELREMEX.clsConst.Enum_CheckBox_Flg.eOn_Flg, True, False)
+                            .Visible = IIf(iChkState = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, True, False)
                             '列の順番をセット
                             .DisplayIndex = iDisOrder
                             iDisOrder = iDisOrder + 1
@@ -344,7 +344,7 @@ Public Class clsXTM_ITMSEL_LIST
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData)
                 With db
                     Try
-                        .ctlTran(TELREMEX.clsConst.CONTROL_BEGIN)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
                         .setSQL("DELETE FROM XTM_SELECTLIST " _
                               & "WHERE USER_CD=@USER_CD " _
@@ -401,7 +401,7 @@ Public Class clsXTM_ITMSEL_LIST
                                     db.setVal("@KEY_NO", oColumn.Name)
                                     ' Visible is stored as eOn_Flg and hidden as 0, which
                                     ' setDispClm reads back as visible and hidden.
-                                    db.setVal("@CHKSTATE", IIf(oColumn.Visible, TELREMEX.clsConst.Enum_CheckBox_Flg.eOn_Flg, 0), False)
+                                    db.setVal("@CHKSTATE", IIf(oColumn.Visible, TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, 0), False)
                                     ' Stores the grid's zero-based DisplayIndex; reading back
                                     ' sorts by DSPORDER, so the saved order is reproduced.
                                     db.setVal("@DSPORDER", oColumn.DisplayIndex, False)
@@ -419,12 +419,12 @@ Public Class clsXTM_ITMSEL_LIST
 
                         End If
 
-                        .ctlTran(TELREMEX.clsConst.CONTROL_COMMIT)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
 
                     Catch ex As Exception
                         ' Rolls back only while a transaction is open, so a failure in BEGIN
                         ' itself is rethrown without a rollback.
-                        If .statTran() Then .ctlTran(TELREMEX.clsConst.CONTROL_ROLLBACK)
+                        If .statTran() Then .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                         Throw
                     End Try
 

@@ -183,7 +183,7 @@ Public Class clsXTM_LEDGERSHEET_TITLE
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData)
                 With db
                     ' BEGIN runs before the inner Try, so if it fails, no rollback is attempted.
-                    .ctlTran(TELREMEX.clsConst.CONTROL_BEGIN)
+                    .ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
                     Try
                         .setSQL("INSERT INTO XTM_LEDGERSHEET_TITLE(" _
@@ -206,10 +206,10 @@ Public Class clsXTM_LEDGERSHEET_TITLE
                         '実行
                         .execNonQuery(False)
 
-                        .ctlTran(TELREMEX.clsConst.CONTROL_COMMIT)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
 
                     Catch ex As Exception
-                        .ctlTran(TELREMEX.clsConst.CONTROL_ROLLBACK)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                         Throw
                     End Try
 
@@ -284,14 +284,14 @@ Public Class clsXTM_LEDGERSHEET_TITLE
 
                         Else
                             '存在しない場合エラー
-                            If .statTran() Then .ctlTran(TELREMEX.clsConst.CONTROL_ROLLBACK)
+                            If .statTran() Then .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             Return False
                         End If
-                        .ctlTran(TELREMEX.clsConst.CONTROL_COMMIT)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
                         Return True
 
                     Catch ex As Exception
-                        If .statTran() Then .ctlTran(TELREMEX.clsConst.CONTROL_ROLLBACK)
+                        If .statTran() Then .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                         Throw
                     End Try
                 End With
@@ -359,10 +359,10 @@ Public Class clsXTM_LEDGERSHEET_TITLE
                         .execNonQuery(False)
 
                         'コミット
-                        If .statTran Then .ctlTran(TELREMEX.clsConst.CONTROL_COMMIT)
+                        If .statTran Then .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
 
                     Catch ex As Exception
-                        If .statTran Then .ctlTran(TELREMEX.clsConst.CONTROL_ROLLBACK)
+                        If .statTran Then .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                         Throw
                     End Try
                 End With

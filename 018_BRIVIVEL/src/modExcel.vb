@@ -49,7 +49,7 @@ Public Class clsExcelSheet
                     ' until the count reaches zero. After that, every .NET reference to this
                     ' worksheet is unusable, including any value a caller got earlier from the
                     ' Worksheet property.
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlSheet)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlSheet), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlSheet), 0)
                 Loop While i >= 1
                 xlSheet = Nothing
                 If disposing Then
@@ -241,7 +241,7 @@ Public Class clsExcelSheet
         Try
             ' The footer is handled only when this environment setting equals 1. For any other
             ' value the name is cleared, so the footer is never written.
-            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.iENV_Dfriend) = 1 Then
+            If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00174) = 1 Then
                 ' A name passed in by the caller takes priority over the stored department head's
                 ' name.
                 If String.IsNullOrEmpty(strDpmNm) = True Then
@@ -298,7 +298,7 @@ Public Class clsExcelRange
             If Not (hWndRange.Target Is Nothing) Then
                 Dim i As Integer
                 Do
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlRange)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlRange), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlRange), 0)
                 Loop While i >= 1
                 xlRange = Nothing
                 If disposing Then
@@ -442,8 +442,8 @@ Public Class clsExcelRange
         Dim ends As Object = xlSheet.Cells(row2, col2)
         Try
             xlSheet.Range(start, ends) = arrValue
-            Marshal.ReleaseComObject(start)
-            Marshal.ReleaseComObject(ends)
+            If Marshal.IsComObject(start) Then Marshal.ReleaseComObject(start)
+            If Marshal.IsComObject(ends) Then Marshal.ReleaseComObject(ends)
         Catch ex As Exception
             Throw
         Finally
@@ -497,7 +497,7 @@ Public MustInherit Class clsExcelRows
             If Not (hWndRows.Target Is Nothing) Then
                 Dim i As Integer
                 Do
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlRows)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlRows), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlRows), 0)
                 Loop While i >= 1
                 xlRows = Nothing
                 If disposing Then
@@ -548,7 +548,7 @@ Public Class clsExcelRow
             If Not (hWndRow.Target Is Nothing) Then
                 Dim i As Integer
                 Do
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlRow)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlRow), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlRow), 0)
                 Loop While i >= 1
                 xlRow = Nothing
                 If disposing Then
@@ -633,7 +633,7 @@ Public MustInherit Class clsExcelBorders
             If Not (hWndBorders.Target Is Nothing) Then
                 Dim i As Integer
                 Do
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBorders)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlBorders), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBorders), 0)
                 Loop While i >= 1
                 xlBorders = Nothing
                 If disposing Then
@@ -722,7 +722,7 @@ Public Class clsExcelBorder
             If Not (hWndBorder.Target Is Nothing) Then
                 Dim i As Integer
                 Do
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBorder)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlBorder), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBorder), 0)
                 Loop While i >= 1
                 xlBorder = Nothing
                 If disposing Then
@@ -804,7 +804,7 @@ Public MustInherit Class clsExcelShapes
             If Not (hWndShapes.Target Is Nothing) Then
                 Dim i As Integer
                 Do
-                    i = System.Runtime.InteropServices.Marshal.ReleaseComObject(xlShapes)
+                    i = If(System.Runtime.InteropServices.Marshal.IsComObject(xlShapes), System.Runtime.InteropServices.Marshal.ReleaseComObject(xlShapes), 0)
                 Loop While i >= 1
                 xlShapes = Nothing
                 If disposing Then

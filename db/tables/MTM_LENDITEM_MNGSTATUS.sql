@@ -7,6 +7,7 @@ CREATE TABLE [dbo].[MTM_LENDITEM_MNGSTATUS](
 	[MNGSTATUS2_RNM] [nvarchar](2) NULL,
 	[FIXED_CD1] [nvarchar](1) NULL,
 	[FIXED_CD2] [nvarchar](1) NULL,
+	[FIXED_CD3] [nvarchar](1) NULL,
 	[DSPORDER] [int] NULL,
 	[COLOR_CD_R] [int] NULL,
 	[COLOR_CD_G] [int] NULL,

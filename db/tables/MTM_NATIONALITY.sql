@@ -2,6 +2,7 @@
 CREATE TABLE [dbo].[MTM_NATIONALITY](
 	[NATIONALITY_CD] [nvarchar](2) NOT NULL,
 	[NATIONALITY_NM] [nvarchar](20) NULL,
+	[NATIONALITY_RNM] [nvarchar](20) NULL,
 	[DSPORDER] [int] NULL,
 	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
 	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate()),

@@ -24,6 +24,7 @@ Public Class Executor
     Public InTran As Boolean
     Public TranId As Long
     Private cur As NpgsqlCommand
+    Private Shared TypeOids As New Concurrent.ConcurrentDictionary(Of String, Long)
 
     ' ATTENTION from the client: cancels the running statement
     Public Sub Cancel()
@@ -42,6 +43,12 @@ Public Class Executor
         Catch ex As PostgresException When ex.SqlState = "3D000"
             Throw New SqlError(4060, 11, $"Cannot open database ""{dbName}"" requested by the login. The login failed.")
         End Try
+        ' db/create.sh may have made the database anew while the stand-in runs: Npgsql's cached types (citext) are then stale
+        Using c As New NpgsqlCommand("SELECT oid FROM pg_type WHERE typname = 'citext'", Conn)
+            Dim oid = Convert.ToInt64(If(c.ExecuteScalar(), 0L)), old As Long
+            If TypeOids.TryGetValue(dbName, old) AndAlso old <> oid Then Conn.ReloadTypes()
+            TypeOids(dbName) = oid
+        End Using
     End Sub
 
     Public Sub Close()
@@ -161,8 +168,8 @@ Public Class Executor
             If mode = 0 AndAlso ex.SqlState = "0A000" AndAlso pg.SqlNoLock IsNot Nothing Then
                 Exec(pg, prms, w, True, scalarCb, 3) : Return
             End If
-            If mode = 0 AndAlso pg.ParamOrder.Count > 0 AndAlso (ex.SqlState = "42P18" OrElse ex.SqlState = "42P08" OrElse ex.SqlState = "42883" OrElse ex.SqlState = "42804") Then
-                Exec(pg, prms, w, True, scalarCb, If(ex.SqlState.StartsWith("42P"), 1, 2)) : Return
+            If mode = 0 AndAlso pg.ParamOrder.Count > 0 AndAlso (ex.SqlState = "42P18" OrElse ex.SqlState = "42P08" OrElse ex.SqlState = "42883" OrElse ex.SqlState = "42804" OrElse ex.SqlState = "22P02") Then
+                Exec(pg, prms, w, True, scalarCb, If(ex.SqlState.StartsWith("42P") OrElse ex.SqlState = "22P02", 1, 2)) : Return
             End If
             Throw MapError(ex)
         End Try

@@ -342,6 +342,11 @@ Public Module Translator
             If idx < 0 Then r.ParamOrder.Add(nm) : idx = r.ParamOrder.Count - 1
             x.T = "$" & (idx + 1)
         Next
+        ' '' compared with a number or datetime column: typed text, so that pg_init.sql's operators convert it as T-SQL does (0, 1900-01-01)
+        Dim cmpOps = {"=", "<>", "!=", "<", ">", "<=", ">="}
+        For k = 0 To t.Count - 1
+            If t(k).K = "s"c AndAlso t(k).T.Trim("'"c, " "c) = "" AndAlso (cmpOps.Contains(If(k > 0, t(k - 1).T, "")) OrElse cmpOps.Contains(If(k + 1 < t.Count, t(k + 1).T, ""))) Then t(k).T &= "::text"
+        Next
         ' functions (right to left, so nested calls are done first)
         For k = t.Count - 2 To 0 Step -1
             If t(k + 1).T <> "(" OrElse t(k).K <> "w"c Then Continue For
@@ -595,6 +600,35 @@ Public Module Translator
         Next
         If hit < 0 Then Return
         Dim h = items(hit)
+        ' outer joins, or joins whose ON names the target: PostgreSQL's UPDATE ... FROM can't take the target into the
+        ' join, so the whole FROM list (as written) is a derived table joined to the target by ctid
+        Dim outerJoin = False
+        d = 0
+        For k = fIdx + 1 To fEnd - 2
+            If t(k).T = "(" Then d += 1
+            If t(k).T = ")" Then d -= 1
+            If d = 0 AndAlso {"LEFT", "RIGHT", "FULL"}.Contains(t(k).U) AndAlso {"JOIN", "OUTER"}.Contains(t(k + 1).U) Then outerJoin = True
+        Next
+        If outerJoin OrElse items.Count > 2 Then
+            Dim hr = t.GetRange(h(1), h(2) - h(1)).Where(Function(x) x.T <> "" AndAlso x.U <> "AS").ToList()
+            Dim cols As New List(Of String), exprs As New List(Of String), a = sIdx + 1
+            d = 0
+            For k = sIdx + 1 To setEnd
+                If k < setEnd AndAlso t(k).T = "(" Then d += 1
+                If k < setEnd AndAlso t(k).T = ")" Then d -= 1
+                If k = setEnd OrElse (d = 0 AndAlso t(k).T = ",") Then
+                    Dim eq = t.FindIndex(a, Function(x) x.T = "=")
+                    cols.Add(Text(t, a, eq - 1)) : exprs.Add(Text(t, eq + 1, k - 1)) : a = k + 1
+                End If
+            Next
+            Dim fromText = Text(t, fIdx + 1, fEnd - 1), whereText = If(wIdx > 0, Text(t, wIdx + 1), "")
+            Dim sql = "UPDATE " & hr(0).T & " AS tsql_u SET " & String.Join(", ", cols.Select(Function(c, i) c & " = tsql_s.c" & i)) &
+                " FROM (SELECT " & hr.Last().T & ".ctid AS tsql_ctid, " & String.Join(", ", exprs.Select(Function(e, i) e & " AS c" & i)) &
+                " FROM " & fromText & If(wIdx > 0, " WHERE " & whereText, "") & ") AS tsql_s WHERE tsql_u.ctid = tsql_s.tsql_ctid"
+            For Each x In t : x.T = "" : x.Post = "" : Next
+            t(0).T = sql
+            Return
+        End If
         Dim refText = Text(t, h(1), h(2) - 1)
         Dim conds As New List(Of String)
         If h(3) > 0 Then conds.Add("(" & Text(t, h(3) + 1, h(4) - 1) & ")")

@@ -79,8 +79,10 @@ CREATE OR REPLACE VIEW sys.views AS SELECT * FROM sys.objects WHERE type = 'V';
 CREATE OR REPLACE VIEW public.sysobjects AS SELECT object_id AS id, name, type AS xtype FROM sys.objects;
 CREATE OR REPLACE VIEW sys.databases AS SELECT datname::citext AS name, oid::int AS database_id FROM pg_database WHERE NOT datistemplate;
 -- nvarchar compared with a number (e.g. a code passed as a Decimal parameter): SQL Server converts the string to the number
+CREATE OR REPLACE FUNCTION tsql_cmpnum(text) RETURNS numeric LANGUAGE sql IMMUTABLE AS
+  $$ SELECT CASE WHEN btrim($1) = '' THEN 0 WHEN $1 ~ '^\s*[-+]?(\d+\.?\d*|\.\d+)\s*$' THEN btrim($1)::numeric END $$;
 CREATE OR REPLACE FUNCTION tsql_eqn(citext, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE AS
-  $$ SELECT CASE WHEN $1 ~ '^\s*[-+]?(\d+\.?\d*|\.\d+)\s*$' THEN $1::text::numeric = $2 END $$;
+  $$ SELECT tsql_cmpnum($1) = $2 $$;
 CREATE OR REPLACE FUNCTION tsql_eqn(numeric, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT tsql_eqn($2, $1) $$;
 DO $$ BEGIN
   IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname = '=' AND oprleft = 'citext'::regtype AND oprright = 'numeric'::regtype) THEN
@@ -96,4 +98,68 @@ DO $$ BEGIN
     CREATE AGGREGATE tsql_sum(numeric) (SFUNC = numeric_add, STYPE = numeric);
     CREATE AGGREGATE tsql_sum(double precision) (SFUNC = float8pl, STYPE = double precision);
   END IF;
+END $$;
+-- Implicit conversions of T-SQL between strings and numbers/datetimes (the type of higher precedence wins):
+-- nvarchar + int is arithmetic, int = '' compares with 0, datetime = '' with 1900-01-01. citext + citext stays
+-- concatenation (so that citext + an untyped literal finds it before the numeric forms).
+CREATE OR REPLACE FUNCTION tsql_cat(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT ($1::text || $2::text)::citext $$;
+CREATE OR REPLACE FUNCTION tsql_dt(text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS
+  $$ SELECT CASE WHEN btrim($1) = '' THEN timestamp '1900-01-01' ELSE $1::timestamp END $$;
+DO $$ DECLARE s text; n text; o text; f text; BEGIN
+  IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname = '+' AND oprleft = 'citext'::regtype AND oprright = 'citext'::regtype) THEN
+    CREATE OPERATOR + (LEFTARG = citext, RIGHTARG = citext, FUNCTION = tsql_cat);
+  END IF;
+  FOREACH s IN ARRAY ARRAY['citext', 'text'] LOOP
+    FOREACH n IN ARRAY ARRAY['smallint', 'integer', 'bigint', 'numeric', 'double precision'] LOOP
+      FOREACH o IN ARRAY ARRAY['+', '-', '*', '/', '=', '<>', '<', '>', '<=', '>='] LOOP
+        CONTINUE WHEN EXISTS (SELECT 1 FROM pg_operator WHERE oprname = o AND oprleft = s::regtype AND oprright = n::regtype);
+        f := 'tsql_op' || (SELECT count(*) FROM pg_proc WHERE proname LIKE 'tsql_op%');
+        IF o IN ('+', '-', '*', '/') THEN
+          EXECUTE format('CREATE FUNCTION %s(%s, %s) RETURNS %s LANGUAGE sql IMMUTABLE AS $f$ SELECT CASE WHEN btrim($1) = %L THEN 0 ELSE btrim($1)::%s END %s $2 $f$',
+            f, s, n, n, '', n, o);
+          EXECUTE format('CREATE FUNCTION %s(%s, %s) RETURNS %s LANGUAGE sql IMMUTABLE AS $f$ SELECT $1 %s CASE WHEN btrim($2) = %L THEN 0 ELSE btrim($2)::%s END $f$',
+            f || 'r', n, s, n, o, '', n);
+        ELSE
+          EXECUTE format('CREATE FUNCTION %s(%s, %s) RETURNS boolean LANGUAGE sql IMMUTABLE AS $f$ SELECT tsql_cmpnum($1) %s $2::numeric $f$', f, s, n, o);
+          EXECUTE format('CREATE FUNCTION %s(%s, %s) RETURNS boolean LANGUAGE sql IMMUTABLE AS $f$ SELECT $1::numeric %s tsql_cmpnum($2) $f$', f || 'r', n, s, o);
+        END IF;
+        EXECUTE format('CREATE OPERATOR %s (LEFTARG = %s, RIGHTARG = %s, FUNCTION = %s)', o, s, n, f);
+        EXECUTE format('CREATE OPERATOR %s (LEFTARG = %s, RIGHTARG = %s, FUNCTION = %s)', o, n, s, f || 'r');
+      END LOOP;
+    END LOOP;
+    FOREACH o IN ARRAY ARRAY['=', '<>', '<', '>', '<=', '>='] LOOP
+      CONTINUE WHEN EXISTS (SELECT 1 FROM pg_operator WHERE oprname = o AND oprleft = s::regtype AND oprright = 'timestamp'::regtype);
+      f := 'tsql_op' || (SELECT count(*) FROM pg_proc WHERE proname LIKE 'tsql_op%');
+      EXECUTE format('CREATE FUNCTION %s(%s, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $f$ SELECT tsql_dt($1) %s $2 $f$', f, s, o);
+      EXECUTE format('CREATE FUNCTION %s(timestamp, %s) RETURNS boolean LANGUAGE sql IMMUTABLE AS $f$ SELECT $1 %s tsql_dt($2) $f$', f || 'r', s, o);
+      EXECUTE format('CREATE OPERATOR %s (LEFTARG = %s, RIGHTARG = timestamp, FUNCTION = %s)', o, s, f);
+      EXECUTE format('CREATE OPERATOR %s (LEFTARG = timestamp, RIGHTARG = %s, FUNCTION = %s)', o, s, f || 'r');
+    END LOOP;
+  END LOOP;
+END $$;
+-- DATEADD/DATEDIFF/DATEPART with a string date (a varchar column or parameter): T-SQL converts it to datetime
+CREATE OR REPLACE FUNCTION dateadd(text, numeric, text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT dateadd($1, $2, tsql_dt($3)) $$;
+CREATE OR REPLACE FUNCTION datediff(text, text, timestamp) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, tsql_dt($2), $3) $$;
+CREATE OR REPLACE FUNCTION datediff(text, timestamp, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, $2, tsql_dt($3)) $$;
+CREATE OR REPLACE FUNCTION datediff(text, text, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, tsql_dt($2), tsql_dt($3)) $$;
+CREATE OR REPLACE FUNCTION datepart(text, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datepart($1, tsql_dt($2)) $$;
+-- STR(x [, length [, decimals]]): right-aligned in length (10) characters; '*' * length when the integer part does not fit
+CREATE OR REPLACE FUNCTION str(double precision, int DEFAULT 10, int DEFAULT 0) RETURNS text LANGUAGE sql IMMUTABLE AS $$
+  SELECT CASE WHEN $1 IS NULL THEN NULL WHEN length(round($1::numeric)::text) > $2 THEN repeat('*', $2)
+    ELSE lpad(round($1::numeric, greatest(0, least($3, 16, $2 - length(round($1::numeric)::text) - 1)))::text, $2) END $$;
+-- Strings stored into number/datetime columns (INSERT, UPDATE SET, a string parameter): T-SQL converts them ('' = 0 / 1900-01-01)
+DO $$ DECLARE s text; n text; f text; BEGIN
+  FOREACH n IN ARRAY ARRAY['smallint', 'integer', 'bigint', 'numeric', 'real', 'double precision', 'timestamp', 'date'] LOOP
+    f := 'tsql_to_' || replace(n, ' ', '_');
+    EXECUTE format('CREATE OR REPLACE FUNCTION %s(text) RETURNS %s LANGUAGE sql IMMUTABLE AS $f$ SELECT CASE WHEN btrim($1) = %L THEN %s ELSE %s END $f$',
+      f, n, '', CASE WHEN n IN ('timestamp', 'date') THEN '''1900-01-01''' ELSE '0' END,
+      CASE n WHEN 'smallint' THEN 'int2in(btrim($1)::cstring)' WHEN 'integer' THEN 'int4in(btrim($1)::cstring)'
+        WHEN 'bigint' THEN 'int8in(btrim($1)::cstring)' WHEN 'numeric' THEN 'numeric_in(btrim($1)::cstring, 0, -1)'
+        WHEN 'real' THEN 'float4in(btrim($1)::cstring)' WHEN 'double precision' THEN 'float8in(btrim($1)::cstring)'
+        WHEN 'timestamp' THEN 'timestamp_in(btrim($1)::cstring, 0, -1)' ELSE 'date_in(btrim($1)::cstring)' END);
+    FOREACH s IN ARRAY ARRAY['text', 'citext', 'varchar'] LOOP
+      CONTINUE WHEN EXISTS (SELECT 1 FROM pg_cast WHERE castsource = s::regtype AND casttarget = n::regtype);
+      EXECUTE format('CREATE CAST (%s AS %s) WITH FUNCTION %s(text) AS ASSIGNMENT', s, n, f);
+    END LOOP;
+  END LOOP;
 END $$;
