@@ -468,7 +468,7 @@ Public Class BT_Date
 
             ' If the form's active control has CausesValidation off, no check runs and the stored
             ' value is left as it was.
-            If Not DirectCast(TopLevelControl, frmBase).ActiveControl.CausesValidation Then
+            If DirectCast(TopLevelControl, frmBase).ActiveControl Is Nothing OrElse Not DirectCast(TopLevelControl, frmBase).ActiveControl.CausesValidation Then
                 Return
             End If
 

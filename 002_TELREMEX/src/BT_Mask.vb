@@ -184,6 +184,7 @@ Public Class BT_Mask
             End Select
         End Get
         Set(ByVal value As String)
+            If value Is Nothing Then value = String.Empty    'Mono の MaskedTextBox は Nothing を受け付けない
             Select Case Me.MaskMode
                 ' Hours are padded with spaces, not zeros, so they fill the right-hand digit
                 ' positions. For example, "9:5" is stored as " 9:05".
@@ -224,7 +225,7 @@ Public Class BT_Mask
         End If
         Try
             'バリデートするといっているのにしないときは型検証を行わない（画面アクション時）
-            If Not CType(Me.TopLevelControl, frmBase).ActiveControl.CausesValidation Then
+            If CType(Me.TopLevelControl, frmBase).ActiveControl Is Nothing OrElse Not CType(Me.TopLevelControl, frmBase).ActiveControl.CausesValidation Then
                 'CausesValidationに合わせた時の対応
                 Exit Sub
             End If

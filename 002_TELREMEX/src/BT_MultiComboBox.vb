@@ -756,7 +756,7 @@ Public Class BT_MultiComboBox
             MyBase.OnValidating(e)
             If Me.DesignMode Then Exit Sub
             'Cancelの場合終了
-            If Not CType(Me.TopLevelControl, frmBase).ActiveControl.CausesValidation Then
+            If CType(Me.TopLevelControl, frmBase).ActiveControl Is Nothing OrElse Not CType(Me.TopLevelControl, frmBase).ActiveControl.CausesValidation Then
                 Exit Sub
             End If
 

@@ -425,7 +425,7 @@ Public Class BT_Number
 
             ' If the form's active control has CausesValidation set to False, no check or
             ' formatting runs and the text stays as typed.
-            If DirectCast(Me.TopLevelControl, TELREMEX.frmBase).ActiveControl.CausesValidation = False Then Exit Sub
+            If DirectCast(Me.TopLevelControl, TELREMEX.frmBase).ActiveControl Is Nothing OrElse DirectCast(Me.TopLevelControl, TELREMEX.frmBase).ActiveControl.CausesValidation = False Then Exit Sub
 
             If String.IsNullOrEmpty(MyBase.Text) = False Then
                 Dim bool As Boolean

@@ -722,7 +722,7 @@ Public Class clsDB
             If (sqlCmd.CommandText.IndexOf(forupdate) > 0) Then
                 forUpd = True
             End If
-            If (forUpd AndAlso autoTran) Then
+            If (forUpd AndAlso autoTran AndAlso Not statTran()) Then
                 sqlCmd.Transaction = con.BeginTransaction
                 forUpdTran = True
             End If
@@ -809,7 +809,7 @@ Public Class clsDB
             Try
                 ' The transaction is begun only on the first try, so retries after error 1222 run
                 ' inside the same transaction.
-                If (iCnt = 1 AndAlso forUpd AndAlso autoTran) Then
+                If (iCnt = 1 AndAlso forUpd AndAlso autoTran AndAlso Not statTran()) Then
                     sqlCmd.Transaction = con.BeginTransaction
                     forUpdTran = True
                 End If
@@ -887,13 +887,15 @@ Public Class clsDB
         'タイムアウト時間
         Dim STO As Integer
         Dim wCnt As Integer = 0
+        Dim joinTran As Boolean = False     'ctlTran で開始済みのトランザクションに参加する（確定・取消は ctlTran 側）
         Try
             If (con Is Nothing OrElse sqlCmd Is Nothing) Then
                 Throw New Exception(NOTCONNECT)
             End If
             ' If execQuery left a FOR UPDATE transaction open, it is committed here together with
             ' this statement. Otherwise a new transaction wraps this one statement.
-            If (Not forUpdTran) Then
+            joinTran = (Not forUpdTran) AndAlso statTran() AndAlso sqlCmd.Transaction.Connection IsNot Nothing
+            If (Not forUpdTran AndAlso Not joinTran) Then
                 sqlCmd.Transaction = con.BeginTransaction
             End If
             'タイムアウト時間設定
@@ -903,10 +905,10 @@ Public Class clsDB
             End If
             eTime = Now
             wCnt = sqlCmd.ExecuteNonQuery
-            sqlCmd.Transaction.Commit()
+            If Not joinTran Then sqlCmd.Transaction.Commit()
         Catch ex As Exception
             wCnt = -1
-            If (Not sqlCmd.Transaction Is Nothing) Then
+            If (Not sqlCmd.Transaction Is Nothing AndAlso Not joinTran) Then
                 sqlCmd.Transaction.Rollback()
             End If
             putLog()

@@ -1227,6 +1227,11 @@ Public Class frmBase
         End Try
 
     End Function
+
+    '   エラーリストのクリア（列は残し、行だけ消す）
+    Public Sub clearErrList()
+        _dtErrMsg.Clear()
+    End Sub
     '*******************************************************************************
     '*  機能   : ErrorProc
     '*  処理内容　: 例外が発生した場合の共通処理
@@ -3456,7 +3461,7 @@ Public Class frmBase
             ' SQLを登録
             pDb.setSQLDa(sql, False)
 
-            pDb.setParamDa("@FNC_CD", SqlDbType.Decimal)
+            pDb.setParamDa("@FNC_CD", SqlDbType.NVarChar)
 
             pDb.setValDa("@FNC_CD", strfnc_cd)
 
