@@ -525,7 +525,7 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 
                 '項目書式設定
 
-                setFormat(xlApp, xlRange, xlOSheet, posHome, BRIVIVEL.clsExcelFunc.Enum_PosX.Home, dt.Columns.Count, 1, "@")
+                setFormat(xlApp, xlRange, xlOSheet, posHome, BRIVIVEL.clsExcelFunc.Enum_PosX.pA, dt.Columns.Count, 1, "@")
 
                 '項目以外書式設定
                 setSheetFormat(xlApp, xlRange, xlOSheet, posHome, dt)

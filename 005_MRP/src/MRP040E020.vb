@@ -49,6 +49,7 @@ Public Class MRP040E020
     End Enum
     '-----ADD STRAT 2014/12/15 ------------------
     Private Header_Dpc() As String
+    Private BranchName() As String
     '-----ADD END   2014/12/15 ------------------
 #End Region
 
@@ -107,7 +108,7 @@ Public Class MRP040E020
 
             Dim tableM As String
             Select Case ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00185)
-                Case datEnv.PAREA.A, datEnv.PAREA.B
+                Case "A", "B"
                     ' For areas A and B, costs are summed over every LORRIRIA_MED_COST row of the
                     ' admission whatever its CH_NO, and the result is labelled CH_NO 0 so the
                     ' outer "AND 0 = m.CH_NO" join still matches. For example, CH_NO 1 and 2 rows
@@ -174,9 +175,9 @@ Public Class MRP040E020
                             & ")"
                 ' For H, C and S the table is joined directly, so only the admission's CH_NO 0 row
                 ' is exported. Costs held on other CH_NO rows do not appear.
-                Case datEnv.PAREA.H, datEnv.PAREA.C
+                Case "H", "C"
                     tableM = "LORRIRIA_MED_COST"
-                Case datEnv.PAREA.S
+                Case "S"
                     tableM = "LORRIRIA_MED_COST"
                 Case Else
                     tableM = Nothing
@@ -776,7 +777,7 @@ Public Class MRP040E020
                 ' The text format "@" is applied before any value is written. Excel keeps codes
                 ' and numbers such as patient numbers as entered only if the cell is text at entry
                 ' time.
-                setFormat(xlApp, xlRng, xlOSheet, posHome, BRIVIVEL.clsExcelFunc.Enum_PosX.HEADER, CType(180, BRIVIVEL.clsExcelFunc.Enum_PosX), 1, "@")
+                setFormat(xlApp, xlRng, xlOSheet, posHome, BRIVIVEL.clsExcelFunc.Enum_PosX.pA, CType(180, BRIVIVEL.clsExcelFunc.Enum_PosX), 1, "@")
                 setSheetFormat(xlApp, xlRng, xlOSheet, posHome, dt, 0, 180)
                 xlRng.SetAreaValue(xlOSheet.Worksheet, 1, 1, 180, 1, getHeaderAry(0, 180))
                 ' Row 1 holds the header, and data fills rows 2 to 1 + Rows.Count over the same
@@ -790,7 +791,7 @@ Public Class MRP040E020
                 ' The second sheet's width is everything after the first 180 columns. With the
                 ' full query that is 427 - 180 = 247: the two repeated keys, 100 ASST/ASST_RNM
                 ' pairs and 45 cost columns.
-                setFormat(xlApp, xlRng, xlOSheet, posHome, BRIVIVEL.clsExcelFunc.Enum_PosX.HEADER, CType(dt.Columns.Count - 180, BRIVIVEL.clsExcelFunc.Enum_PosX), 1, "@")
+                setFormat(xlApp, xlRng, xlOSheet, posHome, BRIVIVEL.clsExcelFunc.Enum_PosX.pA, CType(dt.Columns.Count - 180, BRIVIVEL.clsExcelFunc.Enum_PosX), 1, "@")
                 setSheetFormat(xlApp, xlRng, xlOSheet, posHome, dt, 180, -1)
                 xlRng.SetAreaValue(xlOSheet.Worksheet, 1, 1, dt.Columns.Count - 180, 1, getHeaderAry(180, -1))
                 xlRng.SetAreaValue(xlOSheet.Worksheet, 1, 2, dt.Columns.Count - 180, 1 + dt.Rows.Count, cnvDt2Ary(dt, 180, -1))

@@ -1249,27 +1249,27 @@ Public Class MRP050E010
                     dtData(itm) = New DataTable()
 
                     '文字列の場合
-                    .setParamDa("@HOST_NM", clsMRPCOMMON.Enum_TP_DB.STR)
+                    .setParamDa("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                     ' Every query filters MTW_SEARCH_WORK by HOST_NM. This value limits the export
                     ' to the work rows built for this host, and rows of other hosts are never
                     ' read.
                     .setValDa("@HOST_NM", clsConst.CST_HOST_NM)
-                    .setParamDa("@FLG_ON", clsMRPCOMMON.Enum_TP_DB.NUM)
+                    .setParamDa("@FLG_ON", clsDB.Enum_dbType.dbInt)
                     ' Flag columns count as on only at -1. The CASE expressions have no ELSE, so a
                     ' flag with any other value, 0 included, comes out NULL and shows as a blank
                     ' cell.
                     .setValDa("@FLG_ON", -1, False)
 
-                    .setParamDa("@CHK_CD_ON", clsMRPCOMMON.Enum_TP_DB.NUM)
-                    .setParamDa("@CHK_CD_OFF", clsMRPCOMMON.Enum_TP_DB.NUM)
+                    .setParamDa("@CHK_CD_ON", clsDB.Enum_dbType.dbInt)
+                    .setParamDa("@CHK_CD_OFF", clsDB.Enum_dbType.dbInt)
                     ' Check columns show @CHK_NM_ON at 1 and @CHK_NM_OFF at 0. A NULL or any other
                     ' value matches neither branch and comes out NULL.
                     .setValDa("@CHK_CD_ON", 1, False)
                     .setValDa("@CHK_CD_OFF", 0, False)
 
 
-                    .setParamDa("@CHK_NM_ON", clsMRPCOMMON.Enum_TP_DB.STR)
-                    .setParamDa("@CHK_NM_OFF", clsMRPCOMMON.Enum_TP_DB.STR)
+                    .setParamDa("@CHK_NM_ON", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@CHK_NM_OFF", clsDB.Enum_dbType.dbNVarChar)
 
                     DtWk = clsConst.getExist()
                     ' The display texts for check on and off come from clsConst.getExist(). The
@@ -1277,9 +1277,9 @@ Public Class MRP050E010
                     .setValDa("@CHK_NM_ON", clsMRPCOMMON.getDtItem(DtWk, clsConst.Enum_Chk.ChkOn))
                     .setValDa("@CHK_NM_OFF", clsMRPCOMMON.getDtItem(DtWk, clsConst.Enum_Chk.ChkOff))
 
-                    .setParamDa("@FLG_CD_ON", clsMRPCOMMON.Enum_TP_DB.NUM)
+                    .setParamDa("@FLG_CD_ON", clsDB.Enum_dbType.dbInt)
                     .setValDa("@FLG_CD_ON", -1, False)
-                    .setParamDa("@FLG_NM_ON", clsMRPCOMMON.Enum_TP_DB.STR)
+                    .setParamDa("@FLG_NM_ON", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(clsConst.getCheckBox(), clsConst.Enum_CheckBox_Flg.CheckOn))
 
 
@@ -1287,9 +1287,9 @@ Public Class MRP050E010
                         ' @FIXED_DEPT_CHANGE_HSP and @FIXED_DEPT_CHANGE_OUT appear only in the HSP
                         ' and CH queries, so they are bound only for those two sheets, both to 1.
                         Case ENUM_SHEET.HSP, ENUM_SHEET.CH
-                            .setParamDa("@FIXED_DEPT_CHANGE_HSP", clsMRPCOMMON.Enum_TP_DB.STR)
+                            .setParamDa("@FIXED_DEPT_CHANGE_HSP", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@FIXED_DEPT_CHANGE_HSP", 1, False)
-                            .setParamDa("@FIXED_DEPT_CHANGE_OUT", clsMRPCOMMON.Enum_TP_DB.STR)
+                            .setParamDa("@FIXED_DEPT_CHANGE_OUT", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@FIXED_DEPT_CHANGE_OUT", 1, False)
 
                     End Select
@@ -1297,7 +1297,7 @@ Public Class MRP050E010
                         ' @FIXED_CD appears only in the CH query, in the main-disease lookup da,
                         ' and is bound to 1.
                         Case ENUM_SHEET.CH
-                            .setParamDa("@FIXED_CD", clsMRPCOMMON.Enum_TP_DB.STR)
+                            .setParamDa("@FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@FIXED_CD", 1, False)
                     End Select
 
@@ -1405,7 +1405,7 @@ Public Class MRP050E010
                     xlOS.ClearContents()
                     ' Excel's text format "@" is passed for dt.Columns.Count columns from column
                     ' 1, before any value is written to the sheet.
-                    Call setFormat(xlApp, xlFS, xlOS, posHome, clsExcelFunc.Enum_PosX.Col1, dt.Columns.Count, 1, "@")
+                    Call setFormat(xlApp, xlFS, xlOS, posHome, clsExcelFunc.Enum_PosX.pA, dt.Columns.Count, 1, "@")
                     'シートの内容を設定
                     Call setSheetFormat(xlApp, xlFS, xlOS, posHome, dt)
                     ' Row 1 holds the headers and data starts in row 2, so the data range ends at

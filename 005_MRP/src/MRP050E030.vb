@@ -205,7 +205,7 @@ Public Class MRP050E030
                     ' or CSV upstream. Every other kind outputs the 45 columns empty, so the first
                     ' sub sheet keeps its 232 columns either way.
                     Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(Enum_ENV.ENV_00012)
-                        Case TELREMEX.clsConst.Enum_ENV__UPSTREAM_SYS_KIND.POACS, TELREMEX.clsConst.Enum_ENV__UPSTREAM_SYS_KIND.CSV   'POACS or CSV
+                        Case clsConst.Enum_MedCostInput.HspNoDetail, clsConst.Enum_MedCostInput.HspDetail, clsConst.Enum_MedCostInput.HspDeptNoDetail, clsConst.Enum_MedCostInput.HspDeptDetail   'POACS or CSV
 
                             db.setSQLDa(
                                  "SELECT MED_COST_CD AS ITEM_CD" & _

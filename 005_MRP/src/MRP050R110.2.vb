@@ -44,7 +44,7 @@ Partial Public Class MRP050R110
                     ' on PATIENT_NO alone. Its second alias fetches the name of the patient whose
                     ' number is in RELATION_PATIENT_NO, and that name is NULL when there is no
                     ' such patient. There is no ORDER BY, so row order is not fixed.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.CH
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_BASIC
                         '診療情報管理
                         .setSQLDa( _
                                   " SELECT " & _
@@ -96,7 +96,7 @@ Partial Public Class MRP050R110
                     ' six allergy slots each use their own alias of the same master table. A NULL
                     ' or unmatched code in one slot leaves only that slot NULL. LORRIRIA_CH is matched
                     ' on all three case keys. There is no ORDER BY.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.ONSET
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_CH
                         '発症
                         .setSQLDa( _
                                   " SELECT " & _
@@ -211,7 +211,7 @@ Partial Public Class MRP050R110
                     ' patient's death row. A patient with several LORRIRIA_DEATH rows produces one
                     ' output row per death row. A case with no death row is kept, with the death
                     ' columns NULL.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.DEATH
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_DEATH
                         '死亡退院
                         .setSQLDa( _
                                   " SELECT " & _
@@ -254,7 +254,7 @@ Partial Public Class MRP050R110
                     ' returns no ward lines at all. Three ward rows give COUNT 3 and all three are
                     ' returned, ordered by case key then WARD_SERIAL_NO. The tab characters inside
                     ' the subquery text are only whitespace to SQL Server.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.WARD
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_WARD
                         '病棟
                         '棟数が１よりも大きい患者に絞る　複数棟の患者の棟を記載
                         .setSQLDa( _
@@ -281,7 +281,7 @@ Partial Public Class MRP050R110
                     ' This uses the same HAVING COUNT(*) > 1 pattern over LORRIRIA_DOCTOR, so a case
                     ' with exactly one doctor row yields nothing here. A case with two or more
                     ' returns every doctor row, ordered by DOCTOR_SERIAL_NO within the case.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.DOCTOR
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_DOCTOR
                         '主治医・担当医
                         '人数が１よりも大きい患者に絞る　複数人の患者の記載
                         .setSQLDa( _
@@ -309,7 +309,7 @@ Partial Public Class MRP050R110
                     ' The four variance reason slots each use their own alias of
                     ' MTM_VARIANCE_REASON, so an unmatched code blanks only its own slot. STAFF_NM
                     ' here resolves DOCTOR_CD. Rows are ordered by PATH_SERIAL_NO.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.PATH
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_PATH
                         'クリニカルパス
                         .setSQLDa( _
                                   " SELECT " & _
@@ -346,7 +346,7 @@ Partial Public Class MRP050R110
                     ' comma, so the list follows h.CH_NO directly through {0}. Values are mapped
                     ' with the FLG parameters: -1 gives the ON label, 0 gives a full-width space,
                     ' and anything else gives NULL.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.RISK_DEPT
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_OTHER_DEPT
                         'リスクその他科
                         Dim sqlFld As String
                         ' Under &, Nothing acts as an empty string, so the first &= leaves just
@@ -375,7 +375,7 @@ Partial Public Class MRP050R110
                                   " WHERE h.HOST_NM                     =@HOST_NM", sqlFld), False)
                     ' The 45 columns are padded to two digits: i = 3 gives m.MED_COST03. They are
                     ' returned unconverted, and this query uses none of the CHK or FLG parameters.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.RISK_TEST_RES
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_MED_COST
                         'リスク検査結果
                         Dim sqlFld As String
                         sqlFld = Nothing
@@ -394,7 +394,7 @@ Partial Public Class MRP050R110
 
                     ' The *_FLG columns in this section are returned raw, not mapped to labels.
                     ' Rows are ordered by DISEASE_SERIAL_NO within each case.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.DISEASE
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_DISEASE
                         '傷病名
                         .setSQLDa( _
                                   " SELECT " & _
@@ -432,7 +432,7 @@ Partial Public Class MRP050R110
                     ' HSP_HISTORY_NO, CH_NO and SERIAL_NO. TIME_OUT_FLG is returned raw here,
                     ' unlike in the onset section. The two assistance joins put the master column
                     ' on the left of =, which does not change the match.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.OPE
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_OPE
                         '手術
                         .setSQLDa( _
                                   " SELECT " & _
@@ -476,7 +476,7 @@ Partial Public Class MRP050R110
 
                     ' Rows are ordered by operation serial and then OPE_DOCTOR_SERIAL_NO, so the
                     ' doctors of one operation come out together and in entry order.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.OPE_DOCTOR
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_OPE_DOCTOR
                         '手術担当医
                         .setSQLDa( _
                                   " SELECT " & _
@@ -494,7 +494,7 @@ Partial Public Class MRP050R110
 
                     ' Rows are ordered by CARE_SERIAL_NO within each case, and an unmatched
                     ' division code leaves its name NULL.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.CARE
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_CARE
                         '処置
                         .setSQLDa( _
                                   " SELECT " & _
@@ -514,7 +514,7 @@ Partial Public Class MRP050R110
 
                     ' Rows are ordered by TEST_SERIAL_NO within each case, and an unmatched
                     ' division code leaves its name NULL.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.TEST
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_TEST
                         '検査
                         .setSQLDa( _
                                   " SELECT " & _
@@ -542,7 +542,7 @@ Partial Public Class MRP050R110
                     ' clause rather than in WHERE, so a missing master row leaves CNT_NMn NULL
                     ' instead of dropping the birth row. PREMATURE_BIRTH and MISCARRIAGE have only
                     ' an ON branch, so any other value comes back NULL.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.CB
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_CB
                         '出生児
                         .setSQLDa( _
                                   " SELECT " & _
@@ -591,7 +591,7 @@ Partial Public Class MRP050R110
                     ' one row. CHD_CB_CHK1 to CHD_CB_CHK5 have only an ON branch. c.STILLBIRTH is
                     ' returned raw alongside STILLBIRTH_NM. Rows are ordered by CB_SERIAL_NO
                     ' within each case.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.NEWBORN
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_CB_CHILD
                         '新生児出生届
                         .setSQLDa( _
                                   " SELECT " & _
@@ -672,7 +672,7 @@ Partial Public Class MRP050R110
 
                     ' Rows are ordered by EMERGENCY_SERIAL_NO within each case, and an unmatched
                     ' method or severity code leaves its name NULL.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.EMERGENCY
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_EMERGENCY
                         '救急搬送時
                         .setSQLDa( _
                                   " SELECT " & _
@@ -696,7 +696,7 @@ Partial Public Class MRP050R110
                                   " ORDER BY e.PATIENT_NO,e.HSP_HISTORY_NO,e.CH_NO,e.EMERGENCY_SERIAL_NO" _
                                   , False)
 
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.ASST1
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_ASST1
                         '入力支援
                         Dim sqlFld As String
                         sqlFld = Nothing
@@ -725,7 +725,7 @@ Partial Public Class MRP050R110
                     ' NUMBER30, DATE1 to DATE12 and COMBO1 to COMBO36. That is 108 columns after
                     ' the three keys, in that order. TEXT, NUMBER and COMBO values are returned
                     ' raw, with no master lookup.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.ASST2
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_ASST2
                         '入力支援２
                         Dim sqlFld As String
                         sqlFld = Nothing
@@ -760,7 +760,7 @@ Partial Public Class MRP050R110
                     ' INSPECT012_1_NM and DOCTOR012_CD. Forty iterations add 160 columns after the
                     ' fixed ones. XTM_STAFF here resolves AUDITOR_CD, so STAFF_NM means the
                     ' auditor.
-                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.INSPECT1
+                    Case MRP050R110.ENUM_DPC_DETAIL_SQL.UPD_INSPECT
                         '点検1ページ
                         Dim sqlFld As String
                         sqlFld = Nothing

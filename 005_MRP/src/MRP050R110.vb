@@ -670,19 +670,19 @@ Partial Public Class MRP050R110
                 Select Case SqlType
                     ' Rows with an empty name are left out. Rows with a NULL name are left out
                     ' as well, since NULL <> '' is not true in SQL.
-                    Case ENUM_DPC_DETAIL_SQL.INFECTION
+                    Case ENUM_DPC_DETAIL_SQL.UPD_CH
                         '感染症
                         .setSQLDa("SELECT INFECTION_CD,INFECTION_NM  FROM MTM_INFECTION WHERE INFECTION_NM <> '' ORDER BY INFECTION_CD", False)
-                    Case ENUM_DPC_DETAIL_SQL.OTHER_DEPT
+                    Case ENUM_DPC_DETAIL_SQL.UPD_OTHER_DEPT
                         '対診科
                         .setSQLDa(" SELECT  MTM_OTHER_DEPT.OTHER_DEPT_CD, MTM_OTHER_DEPT.OTHER_DEPT_NM FROM MTM_OTHER_DEPT ORDER BY MTM_OTHER_DEPT.OTHER_DEPT_CD", False)
-                    Case ENUM_DPC_DETAIL_SQL.MED_COST_MST
+                    Case ENUM_DPC_DETAIL_SQL.UPD_MED_COST
                         '医療費情報
                         .setSQLDa(" SELECT MED_COST_CD,MED_COST_NM  FROM MTM_MED_COST_ITM WHERE MED_COST_NM<> '' ORDER BY MED_COST_CD", False)
-                    Case ENUM_DPC_DETAIL_SQL.ASST1
+                    Case ENUM_DPC_DETAIL_SQL.UPD_ASST1
                         '補足項目１情報
                         .setSQLDa(" SELECT  MTM_ASST1_ITM.ITEM_CD, MTM_ASST1_ITM.ITEM_NM, MTM_ASST1_ITM.GRP_CD  FROM MTM_ASST1_ITM WHERE MTM_ASST1_ITM.ITEM_NM<> '' ORDER BY  MTM_ASST1_ITM.DSPORDER, MTM_ASST1_ITM.ITEM_CD", False)
-                    Case ENUM_DPC_DETAIL_SQL.ASST2
+                    Case ENUM_DPC_DETAIL_SQL.UPD_ASST2
                         ' ItemFlg only matters for ASST2 and INSPECT. False reads the content
                         ' or staff table, True reads the item table. Other types ignore it.
                         If ItemFlg = False Then
@@ -690,7 +690,7 @@ Partial Public Class MRP050R110
                         ElseIf ItemFlg = True Then
                             .setSQLDa(" SELECT  MTM_ASST2_ITM.ITEM_CD, MTM_ASST2_ITM.ITEM_NM, MTM_ASST2_ITM.ITEM_TYPE, MTM_ASST2_ITM.SPT_FIELD_NM FROM MTM_ASST2_ITM WHERE MTM_ASST2_ITM.ITEM_NM<> '' ORDER BY  MTM_ASST2_ITM.DSPORDER, MTM_ASST2_ITM.ITEM_CD", False)
                         End If
-                    Case ENUM_DPC_DETAIL_SQL.INSPECT
+                    Case ENUM_DPC_DETAIL_SQL.UPD_INSPECT
                         If ItemFlg = False Then
                             ' Neither filtered nor ordered, so row order is whatever the
                             ' database returns.

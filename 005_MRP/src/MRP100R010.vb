@@ -198,7 +198,7 @@ Public Class MRP100R010
                     ' Each grid row must be bound to a DataRowView; any other DataBoundItem makes
                     ' this line throw.
                     row = CType(xrow.DataBoundItem, DataRowView).Row
-                    If row("SELECTED") = CStr(ENUM_CHECKED.VALUE_ON) Then
+                    If row("SELECTED") = CStr(clsConst.Enum_Chk.ChkOn) Then
                         ' DSPORDER numbers the checked rows 1, 2, 3 in the order the grid holds
                         ' them, skipping unchecked rows.
                         intOrder += 1

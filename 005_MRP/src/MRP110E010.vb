@@ -66,7 +66,7 @@ Public Class MRP110E010
                         ' titles. Date and other items add one title and one column. Breaking this
                         ' count shifts every title after it.
                         For Each row As DataRow In dt.Rows
-                            If row("ITEM_TYPE").ToString = ENUM_ITEM_TYPE.Word Then
+                            If row("ITEM_TYPE").ToString = clsConst.Enum_Asst2Type.cmb_type Then
                                 '種別が「語句マスタ」の時
                                 If Not String.IsNullOrEmpty(row("ITEM_RNM").ToString) Then
                                     '対象項目の項目略称が入力されている場合（Nothingをfalseとして考えて）
@@ -84,7 +84,7 @@ Public Class MRP110E010
                                 ' joins MTM_ASST2_CNT separately. ITEM_CD and SPT_FIELD_NM enter
                                 ' the SQL text as is and must form valid names.
                                 ItemNM &= String.Format(", At2_CNT{0}.CNT_NM, At2_CNT{0}.CNT_RNM", row("ITEM_CD").ToString)
-                            ElseIf row("ITEM_TYPE").ToString = ENUM_ITEM_TYPE.Date Then
+                            ElseIf row("ITEM_TYPE").ToString = clsConst.Enum_Asst2Type.date_type Then
                                 '種別が日付の場合
                                 Header = Header & ","
                                 If Not String.IsNullOrEmpty(row("ITEM_RNM").ToString) Then

@@ -378,10 +378,10 @@ Public Class MRP110R010
                               ",@LASTUPD_DT" + _
                           ")", False)
 
-                        .setParam("@DSPORDER", enmDBType.INTEGER)
-                        .setParam("@PATIENT_NO", enmDBType.CHARACTER)
-                        .setParam("@HSP_HISTORY_NO", enmDBType.INTEGER)
-                        .setParam("@CH_NO", enmDBType.CHARACTER)
+                        .setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", clsDB.Enum_dbType.dbNVarChar)
 
                     Case ENUM_SQLTYPE.UPD '更新
                         ' Every fragment starts with a comma because the whole string is placed
@@ -477,7 +477,7 @@ Public Class MRP110R010
                           " WHERE" + _
                                " w.HOST_NM=@HOST_NM", UpdStr), False)                             '抽出条件
                         '(レポートワーク）
-                        .setParam("@ENV_AGE", enmDBType.Character)
+                        .setParam("@ENV_AGE", clsDB.Enum_dbType.dbNVarChar)
                         ' An age rule of '1' takes the age columns at the case start. Any other
                         ' value takes the ages at the case end.
                         .setVal("@ENV_AGE", ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))                '年齢算出ルール
@@ -488,15 +488,15 @@ Public Class MRP110R010
                         Return
                 End Select
 
-                .setParam("@HOST_NM", enmDBType.CHARACTER)                              'レポートワーク用キー
+                .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)                              'レポートワーク用キー
 
                 ' HOST_NM keys the work table by workstation, so parallel runs on different hosts
                 ' do not overwrite each other's rows.
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", enmDBType.CHARACTER)                                   '最終更新ユーザーID
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)                                   '最終更新ユーザーID
                 .setVal("@LASTUPDUSER_CD", getLoginId)
                 '更新処理日時
-                .setParam("@LASTUPD_DT", enmDBType.DATE)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", DateTime.Now)
             End With
 

@@ -139,7 +139,7 @@ Public Class MRP120R010
                 Using db As New clsDB(clsSysMst.ctlConfigData)
 
                     'ヘッダー、ワークデータ削除
-                    clsPrt.exeHeaderDel(db, Me.GetType.Name)
+                    clsPrt.exeHeaderDel(db, Me.GetType.Name, True)
                     ' The delete is limited to this terminal's HOST_NM, so work rows from
                     ' other terminals survive. It must run before setWorkData, or rows from an
                     ' earlier run on this host would be printed again.
@@ -148,7 +148,7 @@ Public Class MRP120R010
                                       "@HOST_NM")
 
                     'ヘッダー情報をセット
-                    clsPrt.exeHeaderIns(db, getHeaderData())
+                    clsPrt.exeHeaderIns(db, getHeaderData(), True)
 
                     'ワークデータ作成
                     setWorkData(db)

@@ -364,7 +364,7 @@ Public Class MRP160E020
         TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "addParam", "診療情報管理", CST_LOG_CLASS, "追加 START")
         Try
             With db
-                .setParamDa("@LENDITEM_CD", ConstDbType.dbtString)
+                .setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' An open lending matches only when its LENDITEM_CD equals this value. Otherwise
                 ' the lending columns come back NULL, but the admission row is still output.
                 .setValDa("@LENDITEM_CD", pLendItem, False)

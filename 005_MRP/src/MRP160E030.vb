@@ -1,5 +1,5 @@
 Imports TELREMEX.clsSysMst
-Imports BRIVIVEL.clsConst
+Imports TELREMEX.clsConst
 Imports BRIVIVEL.clsConst.DB
 
 ''' <summary>
@@ -344,7 +344,7 @@ Public Class MRP160E030
             With db
                 ' Registers the item code that the loan join in getSelectSql compares with
                 ' l.LENDITEM_CD.
-                Call .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.DbType.gyoujishubetu)
+                Call .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' pLendItem is passed as given. Whatever it holds decides which loan rows can
                 ' match.
                 Call .setValDa("@LENDITEM_CD", pLendItem, False)

@@ -33,7 +33,7 @@ Public Class MRP180E010
     ''' -----------------------------------------------------------------------
     Protected Overrides Function getSelectSql() As String
 
-        TELREMEX.clsSysMst.logEx(xcm.clsSysMst.logLevel.DBG _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                         , Me.GetType().Assembly.GetName().Name _
                         , Me.GetType().Name _
                         , "getSelectSql" _
@@ -404,7 +404,7 @@ Public Class MRP180E010
         Dim dt As DataTable
         Dim list() As String
         Dim item As String
-        TELREMEX.clsSysMst.logEx(xcm.clsSysMst.logLevel.DBG _
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG _
                         , Me.GetType().Assembly.GetName().Name _
                         , Me.GetType().Name _
                         , "getHeader" _
@@ -414,7 +414,7 @@ Public Class MRP180E010
         Try
             ' Both Using blocks end before the header text is built, so nothing after the loop
             ' needs the connection or the table.
-            db = New TELREMEX.clsDB(xcm.clsSysMst.ctlConfigData, False)
+            db = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
             Using db
                 ' MTM_INSPECT
                 dt = New DataTable

@@ -8,7 +8,7 @@ CREATE TABLE [dbo].[MTW_DPC_HSP_PRINT_OPE](
 	[OPE_DT] [datetime] NULL,
 	[ANESTHESIA_NM] [nvarchar](20) NULL,
 	[ICD9CM_CD] [nvarchar](5) NULL,
-	[OPE_COUNT] [int] NULL,
+	[OPE_COUNT] [nvarchar](30) NULL,
 	[OPE_PART] [nvarchar](30) NULL,
 	[SCORE_CD] [nvarchar](13) NULL,
 	[AFTER_OPE_DAYS] [int] NULL,

@@ -1,0 +1,65 @@
+Imports System.IO
+Imports Xunit
+Imports TELREMEX
+Imports Microsoft.Office.Interop.Excel
+
+''' <summary>Each Excel output as its MSR output dialog runs it (MSR000F030.exeExcel: template from the print-setting row,
+''' the output name and folder), read back through the Excel stand-in.</summary>
+<Collection("MRP")>
+Public Class ExcelTests
+    Public Shared ReadOnly Outputs As TheoryData(Of String, String) = New TheoryData(Of String, String) From {
+        {"MSR030F020", "MRP030E010"}, {"MSR040F020", "MRP040E010"}, {"MSR040F020", "MRP040E020"}, {"MSR050F020", "MRP050E020"},
+        {"MSR050F020", "MRP050E030"}, {"MSR060F020", "MRP060E010"}, {"MSR070F020", "MRP070E010"}, {"MSR080F020", "MRP080E010"},
+        {"MSR090F020", "MRP090E010"}, {"MSR100F020", "MRP100E010"}, {"MSR110F020", "MRP110E010"}, {"MSR120F020", "MRP120E010"},
+        {"MSR130F020", "MRP130E010"}, {"MSR140F020", "MRP140E010"}, {"MSR150F020", "MRP150E010"}, {"MSR160F020", "MRP160E010"},
+        {"MSR160F020", "MRP160E020"}, {"MSR160F020", "MRP160E030"}, {"MSR170F020", "MRP170E010"}, {"MSR170F020", "MRP170E020"},
+        {"MSR170F020", "MRP170E030"}, {"MSR180F020", "MRP180E010"}}
+
+    <Theory, MemberData(NameOf(Outputs))>
+    Public Sub WritesWorkbook(screenCd As String, cls As String)
+        MrpTest.StartUp()
+        Dim outDir = Path.Combine(Path.GetTempPath(), "mrp-tests")
+        Directory.CreateDirectory(outDir)
+        File.Delete(Path.Combine(outDir, cls & ".xls"))
+        Dim ok As Boolean
+        Dim msgs = MrpTest.RunSta(
+            Sub()
+                Dim dgv As DataGridView = Nothing
+                Using frm = MrpTest.NewForm(screenCd, dgv)
+                    Dim t = GetType(MRP.MRP000E010).Assembly.GetType("MRP." & cls, True)
+                    Dim args As New List(Of Object) From {frm, dgv, Path.Combine(clsSysMst.getTemplatePath(), cls & ".xls"), cls, outDir, False}
+                    If t.GetConstructors()(0).GetParameters().Length = 7 Then args.Add("1")
+                    Using e = CType(Activator.CreateInstance(t, args.ToArray()), IDisposable)
+                        ok = CBool(t.GetMethod("exeExcel").Invoke(e, Nothing))
+                    End Using
+                End Using
+            End Sub)
+        Assert.True(ok, String.Join(" / ", msgs))
+        Dim book = New Application().Workbooks.Open(Path.Combine(outDir, cls & ".xls"))
+        Dim data = CType(book.Worksheets("データ"), Worksheet)
+        Assert.Equal(cls, CStr(CType(book.Worksheets("パラメータ"), Worksheet).Cells(1, 2).Value))
+        Assert.False(String.IsNullOrEmpty(CStr(data.Cells(1, 1).Value)))     'header row
+        Dim row2 = Enumerable.Range(1, 30).Select(Function(c) CStr(data.Cells(2, c).Value)).ToList()
+        Assert.Contains(MrpTest.PNO, row2)                                    'the ticked patient's row
+    End Sub
+
+    ''' <summary>MRP050E010 (department-stay information, the print button): a 20-sheet workbook per stay, printed.</summary>
+    <Fact>
+    Public Sub PrintsStayWorkbook()
+        MrpTest.StartUp()
+        Dim ok As Boolean
+        Application.Printed.Clear()
+        Dim msgs = MrpTest.RunSta(
+            Sub()
+                Dim dgv As DataGridView = Nothing
+                Using frm = MrpTest.NewForm("MSR050F020", dgv), e As New MRP.MRP050E010(frm, True, dgv, "科歴情報", False, True)
+                    ok = e.exeExcel()
+                End Using
+            End Sub)
+        Assert.True(ok, String.Join(" / ", msgs))
+        Dim sheet = Assert.Single(Application.Printed)
+        Assert.Equal("基本情報", sheet.Name)
+        Assert.Contains(MrpTest.PNO, Enumerable.Range(1, 30).Select(Function(c) CStr(sheet.Cells(2, c).Value)))
+        Assert.Equal(20, sheet.Parent.Worksheets.Count)
+    End Sub
+End Class
