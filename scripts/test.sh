@@ -8,4 +8,4 @@ bash stubs/SqlServer/start.sh
 bash db/create.sh
 [ -f stubs/Native/Makefile ] && make -s -C stubs/Native
 dotnet build BT4.slnx -v q -nologo
-xvfb-run -a dotnet test BT4.slnx --no-build -nologo
+xvfb-run -a dotnet test BT4.slnx --no-build -nologo -m:1

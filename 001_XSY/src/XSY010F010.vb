@@ -237,32 +237,32 @@ Public Class XSY010F010
             ' Each key is a column's DataPropertyName. A header click looks up the clicked
             ' column's DataPropertyName, so every column with Programmatic sort mode needs an
             ' entry here.
-            cliCriteria.Add(New DictionaryEntry("HOST_NM", clsGridSort.Enum_SortType.Asc))
+            cliCriteria.Add(New DictionaryEntry("HOST_NM", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("HOST_NM", cliCriteria)
 
             cliCriteria = New ArrayList
-            cliCriteria.Add(New DictionaryEntry("START_DT", clsGridSort.Enum_SortType.Asc))
+            cliCriteria.Add(New DictionaryEntry("START_DT", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("START_DT", cliCriteria)
 
             cliCriteria = New ArrayList
             ' The product name column sorts by PRD_NO first and then by PRD_NM, so rows are
             ' grouped by code even when names are the same.
-            cliCriteria.Add(New DictionaryEntry("PRD_NO", clsGridSort.Enum_SortType.Asc))
-            cliCriteria.Add(New DictionaryEntry("PRD_NM", clsGridSort.Enum_SortType.Asc))
+            cliCriteria.Add(New DictionaryEntry("PRD_NO", clsGridSort.Enum_SortType.SortAsc))
+            cliCriteria.Add(New DictionaryEntry("PRD_NM", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("PRD_NM", cliCriteria)
 
             cliCriteria = New ArrayList
-            cliCriteria.Add(New DictionaryEntry("FNC_CD", clsGridSort.Enum_SortType.Asc))
-            cliCriteria.Add(New DictionaryEntry("FNC_NM", clsGridSort.Enum_SortType.Asc))
+            cliCriteria.Add(New DictionaryEntry("FNC_CD", clsGridSort.Enum_SortType.SortAsc))
+            cliCriteria.Add(New DictionaryEntry("FNC_NM", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("FNC_NM", cliCriteria)
 
             cliCriteria = New ArrayList
             ' The user name column sorts by USER_CD, not by STAFF_NM.
-            cliCriteria.Add(New DictionaryEntry("USER_CD", clsGridSort.Enum_SortType.Asc))
+            cliCriteria.Add(New DictionaryEntry("USER_CD", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("STAFF_NM", cliCriteria)
 
             cliCriteria = New ArrayList
-            cliCriteria.Add(New DictionaryEntry("PATIENT_NO", clsGridSort.Enum_SortType.Asc))
+            cliCriteria.Add(New DictionaryEntry("PATIENT_NO", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("PATIENT_NO", cliCriteria)
 
         Catch ex As Exception
@@ -337,7 +337,7 @@ Public Class XSY010F010
                                 " ORDER BY HOST_NM,START_DT,FNC_CD", False)
 
                 'パラメータ設定
-                cliDB.setParamDa("@HOST_NM", enmDBType.VarChar)
+                cliDB.setParamDa("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
 
                 ' Rows whose HOST_NM equals CST_STARTSTATUS_MANEGEMENT are excluded, so they never
                 ' appear in the list and can never be deleted from this screen.
@@ -378,12 +378,12 @@ Public Class XSY010F010
                                  "AND START_DT=@START_DT AND FNC_CD=@FNC_CD", False)
 
                     'パラメータ設定
-                    cliDB.setParam("@HOST_NM", enmDBType.VarChar)
+                    cliDB.setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                     ' START_DT is bound as DateTime. The delete matches the stored start time
                     ' exactly, together with HOST_NM and FNC_CD, which together pick out a single
                     ' status record.
-                    cliDB.setParam("@START_DT", enmDBType.DateTime)
-                    cliDB.setParam("@FNC_CD", enmDBType.VarChar)
+                    cliDB.setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
+                    cliDB.setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
 
                     'パラメータ設定
                     For Each row As DataGridViewColumn In Me.dgv003XSY010F010.Columns

@@ -458,7 +458,7 @@ Public Class XSY030F020
             Dim ls As ArrayList
 
             ls = New ArrayList
-            ls.Add(New DictionaryEntry("HOST_NM", clsGridSort.Enum_SortType.ASC))
+            ls.Add(New DictionaryEntry("HOST_NM", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("HOST_NM", ls)
 
             ' This must run after arPrdChkAndLbl is filled. The keys have to match the columns'
@@ -466,7 +466,7 @@ Public Class XSY030F020
             ' SortRow.
             For i As Integer = 0 To arPrdChkAndLbl.Count - 1
                 ls = New ArrayList
-                ls.Add(New DictionaryEntry(String.Format("PRD{0}_FLG", i), clsGridSort.Enum_SortType.ASC))
+                ls.Add(New DictionaryEntry(String.Format("PRD{0}_FLG", i), clsGridSort.Enum_SortType.SortAsc))
                 cliGridSort.Add(String.Format("PRD{0}_FLG", i), ls)
 
             Next
@@ -536,7 +536,7 @@ Public Class XSY030F020
                         ' コンボボックス設定
                         '-----------------------------------------------------------------
                         With cliComboCom
-                            cmb004XSY030F020.DataSource = .getCombo(db, clsComboCom.Enum_ComboType._64)
+                            cmb004XSY030F020.DataSource = .getCombo(db, clsComboCom.Enum_ComboType.Enum_X_Activation)
                             cmb004XSY030F020.SelectedValue = ""
                             cmb004XSY030F020.Text = ""
                             cmb004XSY030F020.FirstValue = ""

@@ -530,14 +530,14 @@ Partial Public Class ZALROREN010F010
     ''' <summary>
     ''' 処理    ：DBバージョン取得処理
     ''' </summary>
-    Private Function getDbVersion() As clsZALRORENVersion
+    Private Function getDbVersion() As clsVersion
         ' The version is read from the XTM_VERSION row with ID '1'. With no row, the object is
         ' returned with its default values. A null or non-numeric column makes CInt throw.
         Dim sqlStr As System.Text.StringBuilder
-        Dim cliZALRORENVer As clsZALRORENVersion = Nothing
+        Dim cliZALRORENVer As clsVersion = Nothing
         Try
             ' メモリ確保
-            cliZALRORENVer = New clsZALRORENVersion
+            cliZALRORENVer = New clsVersion
             Using cliDb As New clsDB(datConfig, False)
 
                 Using dtVersion As New DataTable
