@@ -979,6 +979,8 @@ Public Class clsDB
                 sqlDa.SelectCommand.CommandTimeout = STO
             End If
             eTime = Now
+            ' A read between ctlTran(Begin) and its end runs in that transaction.
+            If statTran() AndAlso sqlCmd.Transaction.Connection IsNot Nothing Then sqlDa.SelectCommand.Transaction = sqlCmd.Transaction
             ' Fill adds rows to tbl without clearing it first.
             sqlDa.Fill(tbl)
         Catch ex As Exception

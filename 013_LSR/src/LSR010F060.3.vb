@@ -212,9 +212,9 @@ Partial Public Class LSR010F060
             ' Clearing first keeps a single sort key. A birth date column is sorted on the
             ' BIRTH_DT_WST field instead of its own DataPropertyName.
             If dgv001LSR010F060.Columns.Item(e.ColumnIndex).DataPropertyName = "BIRTH_DT" Then
-                sortList.Add(New DictionaryEntry("BIRTH_DT_WST", BRIVIVEL.clsGridSort.Enum_SortType.AUTO))
+                sortList.Add(New DictionaryEntry("BIRTH_DT_WST", BRIVIVEL.clsGridSort.Enum_SortType.SortNone))
             Else
-                sortList.Add(New DictionaryEntry(dgv001LSR010F060.Columns.Item(e.ColumnIndex).DataPropertyName, BRIVIVEL.clsGridSort.Enum_SortType.AUTO))
+                sortList.Add(New DictionaryEntry(dgv001LSR010F060.Columns.Item(e.ColumnIndex).DataPropertyName, BRIVIVEL.clsGridSort.Enum_SortType.SortNone))
             End If
 
             cliGridSort.Add(dgv001LSR010F060.Columns.Item(e.ColumnIndex).Name, sortList)

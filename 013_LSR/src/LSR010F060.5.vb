@@ -33,7 +33,7 @@ Partial Public Class LSR010F060
         ' Columns are removed from the collection, not hidden. Later code that looks one up by
         ' name must check its flgDisp_ flag first: Columns(name) gives Nothing and Cells(name)
         ' throws.
-        log(LV2, "setColumns", "表示列の制御 START")
+        log(DBG, "setColumns", "表示列の制御 START")
         Dim oMngItem As BRIVIVEL.clsLTM_MNGITEM = Nothing
         Dim oLendFreeItem As BRIVIVEL.clsLTM_LENDFREEITEM = Nothing
         Dim dt As DataTable = Nothing
@@ -354,7 +354,7 @@ Partial Public Class LSR010F060
 
         ' BIRTH_DT is rewritten in place in datData, so after this call callers see display text
         ' in that column, not a date.
-        log(LV2, "setBirthDayFormat", "生年月日の再設定 START")
+        log(DBG, "setBirthDayFormat", "生年月日の再設定 START")
         Dim oCalender As BRIVIVEL.clsCalender = Nothing
         Dim JC As System.Globalization.JapaneseCalendar = Nothing
         Dim dtNow As Date = Now()
@@ -378,7 +378,7 @@ Partial Public Class LSR010F060
                         ' year is 1, padded to "01". Dates before the earliest era
                         ' JapaneseCalendar supports throw ArgumentOutOfRangeException. The result
                         ' is text, so BIRTH_DT must be a column that accepts a string.
-                        row("BIRTH_DT") = (oCalender.getGengoHalf(CDate(row("BIRTH_DT").ToString)) & JC.GetYear(CDate(row("BIRTH_DT").ToString)).ToString("00") & "/" & Format(CDate(row("BIRTH_DT").ToString), "MM/dd"))
+                        row("BIRTH_DT") = (oCalender.getGengoHalf(CDate(row("BIRTH_DT").ToString)) & JC.GetYear(CDate(row("BIRTH_DT").ToString)).ToString("00") & "/" & Strings.Format(CDate(row("BIRTH_DT").ToString), "MM/dd"))
                     End If
                 End If
             Next
@@ -404,7 +404,7 @@ Partial Public Class LSR010F060
     ''' </summary>
     Private Sub setMngStatusGridColor(ByVal pRow As DataGridViewRow, ByVal pColor As Color)
         '管理状況の色設定
-        log(LV2, "setMngStatusGridColor", "管理状況の色設定 START")
+        log(DBG, "setMngStatusGridColor", "管理状況の色設定 START")
         Try
             With pRow
                 ' All four management status columns must be in the row, or Cells(name) throws

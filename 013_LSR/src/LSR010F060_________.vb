@@ -299,10 +299,10 @@ Partial Public Class LSR010F060
 
             With db
                 'パラメータセット
-                .setParamDa("@USER_CD", Enum_DbType.VarChar)
+                .setParamDa("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' @USER_CD and @SEARCH_NO are needed by both queries. Each parameter is declared
                 ' before its value is set.
-                .setParamDa("@SEARCH_NO", Enum_DbType.Numeric)
+                .setParamDa("@SEARCH_NO", clsDB.Enum_dbType.dbNumeric)
                 .setValDa("@USER_CD", _userID)
                 .setValDa("@SEARCH_NO", pValueSearchNo, False)
 
@@ -310,17 +310,17 @@ Partial Public Class LSR010F060
                 ' The remaining parameters appear only in the grid query, so the count query binds
                 ' just the two keys.
                 If pType = Enum_SqlParam.sqlSelMain_All Then
-                    .setParamDa("@CHK", Enum_DbType.Numeric)
-                    .setParamDa("@LENDCMB1", Enum_DbType.VarChar)
-                    .setParamDa("@LENDCMB2", Enum_DbType.VarChar)
-                    .setParamDa("@LENDCMB3", Enum_DbType.VarChar)
-                    .setParamDa("@LENDCMB4", Enum_DbType.VarChar)
-                    .setParamDa("@DivText", Enum_DbType.VarChar)
-                    .setParamDa("@DivTextDate", Enum_DbType.VarChar)
-                    .setParamDa("@VolumeParent", Enum_DbType.VarChar)
-                    .setParamDa("@VolumeChildren", Enum_DbType.VarChar)
+                    .setParamDa("@CHK", clsDB.Enum_dbType.dbNumeric)
+                    .setParamDa("@LENDCMB1", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@LENDCMB2", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@LENDCMB3", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@LENDCMB4", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@DivText", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@DivTextDate", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@VolumeParent", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@VolumeChildren", clsDB.Enum_dbType.dbNVarChar)
 
-                    .setValDa("@CHK", True, False)
+                    .setValDa("@CHK", CInt(True), False)
                     .setValDa("@LENDCMB1", CStr(Enum_Div.LendCmb1))
                     .setValDa("@LENDCMB2", CStr(Enum_Div.LendCmb2))
                     .setValDa("@LENDCMB3", CStr(Enum_Div.LendCmb3))

@@ -308,7 +308,7 @@ Partial Public Class LSR010F080
             fBRIVIVEL020F010 = Nothing
 
             'フォームオブジェクトの生成
-            fBRIVIVEL020F010 = New BRIVIVEL.BRIVIVEL020F010(dgv001LSR010F080, Nothing)
+            fBRIVIVEL020F010 = New BRIVIVEL.BRIVIVEL020F010(dgv001LSR010F080, CType(Nothing, BRIVIVEL.clsGridSort))
             ' The grid is handed to the sort dialog, which works directly on the grid.
             nextForm(fBRIVIVEL020F010)
         Catch ex As Exception

@@ -286,9 +286,9 @@ Partial Public Class LSR010F080
             If dgv001LSR010F080.Columns.Item(e.ColumnIndex).DataPropertyName = "BIRTH_DT" Then
                 ' For the birth date column, the sort key is BIRTH_DT_WST instead of the column's
                 ' own data property.
-                arSortKeyList.Add(New DictionaryEntry("BIRTH_DT_WST", BRIVIVEL.clsGridSort.Enum_SortType.ASC))
+                arSortKeyList.Add(New DictionaryEntry("BIRTH_DT_WST", BRIVIVEL.clsGridSort.Enum_SortType.SortAsc))
             Else
-                arSortKeyList.Add(New DictionaryEntry(dgv001LSR010F080.Columns.Item(e.ColumnIndex).DataPropertyName, BRIVIVEL.clsGridSort.Enum_SortType.ASC))
+                arSortKeyList.Add(New DictionaryEntry(dgv001LSR010F080.Columns.Item(e.ColumnIndex).DataPropertyName, BRIVIVEL.clsGridSort.Enum_SortType.SortAsc))
             End If
             cliGridSort.Add(dgv001LSR010F080.Columns.Item(e.ColumnIndex).Name, arSortKeyList)
             ' Rows are reordered here, so the grid colours are set again straight after.
@@ -361,6 +361,8 @@ Partial Public Class LSR010F080
 
             ' The header cell's own style object is changed in place. Setting SetColor to Nothing
             ' afterwards only drops this local reference.
+            ' Load removes the subletting columns when subletting is not used (XTM_ENV 00170).
+            If dgv001LSR010F080.Columns(ClmNm) Is Nothing Then Exit Sub
             SetColor = dgv001LSR010F080.Columns(ClmNm).HeaderCell.Style
             'ヘッダー背景色
             SetColor.BackColor = backColor_LendHedderClm

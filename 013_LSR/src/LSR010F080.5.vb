@@ -395,7 +395,7 @@ Partial Public Class LSR010F080
                 If String.IsNullOrEmpty(datRow.Item("BIRTH_DT").ToString) = False AndAlso IsDate(datRow.Item("BIRTH_DT").ToString) = True Then
                     ' The setting is read on every row. Only value 1 switches to the era form; any
                     ' other value leaves dates unchanged.
-                    Select Case getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00030)
+                    Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00030)
                         Case 1
                             ' The value becomes the era prefix from getGengoHalf, then the
                             ' two-digit era year, then "/MM/dd". For example, 1993-03-12 has

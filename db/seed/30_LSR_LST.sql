@@ -1,0 +1,6 @@
+-- 013_LSR: the lending search screen LSR010F010 (menu icon TELREMEX clsBmp l_LSR010F010 = 24), product 3 (貸出管理); it opens
+-- the result lists LSR010F060 / LSR010F080. LST010F010 (statistics) is already in 04_XTM_FUNCTION.sql.
+IF NOT EXISTS (SELECT * FROM [dbo].[XTM_FUNCTION] WHERE [FNC_CD] = 'LSR010F010') INSERT INTO [dbo].[XTM_FUNCTION] ([FNC_NO],[FNC_CD],[FNC_NM],[PRD_NO],[ICON_ID],[DLL_CD],[DSPORDER],[LASTUPDUSER_CD]) VALUES (32,'LSR010F010','検索''CRLF''（貸出管理）',3,24,'LSR',32,'ZZZZ')
+-- LTM_LENDFREEITEM holds the one row of lending free-item titles (012_LMS LMS100 only updates it); the lending list
+-- LSR010F080 reads it at start.
+IF NOT EXISTS (SELECT * FROM [dbo].[LTM_LENDFREEITEM]) INSERT INTO [dbo].[LTM_LENDFREEITEM] ([LASTUPDUSER_CD]) VALUES ('ZZZZ')
