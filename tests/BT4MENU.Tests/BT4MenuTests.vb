@@ -19,13 +19,10 @@ Public Class BT4MenuTests
         Assert.NotEmpty(rows.Select("FNC_CD='XSY040F010'"))
         Assert.Empty(rows.Select("PRD_NO IN (7,8)"))           'activation filter (no activation rows)
         Assert.ThrowsAny(Of Exception)(Function() clsBT4Menu.openFunction(rows.Select("FNC_CD='BCP020F010'")(0), -1, -1, Nothing))
-        'a frmBase screen by reflection (TELREMEX's XCM000F010 stands in until a part's screen is built), and the menu's start-status row
-        Dim row As DataRow = rows.NewRow()
-        row.ItemArray = rows.Rows(0).ItemArray
-        row("DLL_CD") = "TELREMEX"
-        row("FNC_CD") = "XCM000F010"
-        Using frm As frmBase = clsBT4Menu.openFunction(row, -1, -1, Nothing)
-            Assert.IsType(Of XCM000F010)(frm)
+        'a built part's screen by reflection (XSY040F010, password change), and the menu's start-status row
+        Using frm As frmBase = clsBT4Menu.openFunction(rows.Select("FNC_CD='XSY040F010'")(0), -1, -1, Nothing)
+            Assert.Equal("XSY.XSY040F010", frm.GetType().FullName)
+            Assert.True(frm.Visible)
         End Using
         Dim st As New DataTable
         Using db As New clsDB(clsSysMst.ctlConfigData)
