@@ -3,7 +3,7 @@
 # (stubs/SqlServer/start.sh) on a fresh database (db/create.sh).
 set -e
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all
+export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/scripts/fonts.conf"
 bash stubs/SqlServer/start.sh
 bash db/create.sh
 [ -f stubs/Native/Makefile ] && make -s -C stubs/Native
