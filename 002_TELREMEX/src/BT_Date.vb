@@ -537,6 +537,7 @@ Public Class BT_Date
     ''' 編集開始時処理
     ''' </summary>
     ''' <remarks></remarks>
+    Private _inEnter As Boolean
     Protected Overrides Sub OnEnter(ByVal e As System.EventArgs)
         If (Not DesignMode AndAlso Not TopLevelControl Is Nothing) Then
             DirectCast(TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "編集開始時処理 START")
@@ -546,10 +547,12 @@ Public Class BT_Date
             MyBase.OnEnter(e)
 
             ' All text is selected on entry, so typing replaces the current date.
-            If Not DesignMode AndAlso _caninput Then
+            If Not DesignMode AndAlso _caninput AndAlso Not _inEnter Then
+                _inEnter = True     'Mono: Select on the inner box raises Enter again
                 mst001BT_Date.BackColor = clsConst.CST_ACTIVE_BACK_COLOR
                 mst001BT_Date.Select()
                 mst001BT_Date.SelectAll()
+                _inEnter = False
             End If
 
         Catch ex As Exception

@@ -50,7 +50,7 @@ Partial Public Class ZALVANO010F010
 
             ' Control names are passed instead of the controls themselves, together with the
             ' combo's DoctorFlg.
-            cliStaff.dspStaffForm(Me, cmb310ZALVANO010F010.Name, lbl311ZALVANO010F010.Name, clsStaff.Enum_DspMode.DSP_MGR, cmb310ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb310ZALVANO010F010.Name, lbl311ZALVANO010F010.Name, clsStaff.Enum_DspMode.eIns, cmb310ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -70,7 +70,7 @@ Partial Public Class ZALVANO010F010
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            cliStaff.dspStaffForm(Me, cmb326ZALVANO010F010.Name, lbl327ZALVANO010F010.Name, clsStaff.Enum_DspMode.DSP_MGR, cmb326ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb326ZALVANO010F010.Name, lbl327ZALVANO010F010.Name, clsStaff.Enum_DspMode.eIns, cmb326ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -111,7 +111,7 @@ Partial Public Class ZALVANO010F010
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            nextForm(New BRIVIVEL050F010(BRIVIVEL050F010.Enum_ExeMode.MAINTE, 4))
+            nextForm(New BRIVIVEL050F010(BRIVIVEL050F010.Enum_ExeMode.eRegister_Rent, 4))
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -426,7 +426,7 @@ Partial Public Class ZALVANO010F010
             Select Case dgv397ZALVANO010F010.Columns(e.ColumnIndex).Name
                 Case C_COL_LENDUPDATE_MNGSTATUS
                     'ステータス
-                    nextForm(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.UPDATE, BRIVIVEL080F010.Enum_ExecMode.LND, _
+                    nextForm(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                                     dgv397ZALVANO010F010.CurrentRow.Cells(C_COL_LENDUPDATE_PATIENT_NO).Value.ToString, _
                                     getRowData(dgv397ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString, _
                                     getRowData(dgv397ZALVANO010F010.CurrentRow, "CH_NO").ToString))
@@ -615,7 +615,7 @@ Partial Public Class ZALVANO010F010
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            cliStaff.dspStaffForm(Me, cmb404ZALVANO010F010.Name, txt405ZALVANO010F010.Name, clsStaff.Enum_DspMode.DSP_MGR, cmb404ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb404ZALVANO010F010.Name, txt405ZALVANO010F010.Name, clsStaff.Enum_DspMode.eIns, cmb404ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -634,7 +634,7 @@ Partial Public Class ZALVANO010F010
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            cliStaff.dspStaffForm(Me, cmb415ZALVANO010F010.Name, txt416ZALVANO010F010.Name, clsStaff.Enum_DspMode.DSP_MGR, cmb415ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb415ZALVANO010F010.Name, txt416ZALVANO010F010.Name, clsStaff.Enum_DspMode.eIns, cmb415ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             ErrorProc(ex, True)

@@ -145,7 +145,7 @@ Partial Public Class ZALVANO010F010
 
             cliStaff.dspStaffForm(
                 Me, cmb423ZALVANO010F010.Name, lbl424ZALVANO010F010.Name,
-                BRIVIVEL.clsStaff.Enum_DspMode.eContinuous, cmb423ZALVANO010F010.DoctorFlg)
+                BRIVIVEL.clsStaff.Enum_DspMode.eIns, cmb423ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -286,7 +286,7 @@ Partial Public Class ZALVANO010F010
         Try
 
             Me.Cursor = Cursors.WaitCursor
-            Call nextForm(New BRIVIVEL050F010(BRIVIVEL050F010.Enum_ExeMode.eInsert, 5))
+            Call nextForm(New BRIVIVEL050F010(BRIVIVEL050F010.Enum_ExeMode.eRegister_Rent, 5))
 
         Catch ex As Exception
             ErrorProc(ex, True)

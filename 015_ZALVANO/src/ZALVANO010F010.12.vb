@@ -47,8 +47,8 @@ Partial Public Class ZALVANO010F010
 
                     '診療記録管理ボタン押下時制御機能処理へ遷移
                     nextForm(New BRIVIVEL.BRIVIVEL080F010( _
-                        BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.Update, _
-                        BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.Display, _
+                        BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, _
+                        BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                         dgv474ZALVANO010F010.CurrentRow.Cells(C_COL_INSPECT_PATIENT_NO).Value.ToString(), _
                         CInt(getRowData(dgv474ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString()), _
                         CInt(getRowData(dgv474ZALVANO010F010.CurrentRow, "CH_NO").ToString())))

@@ -42,6 +42,7 @@ Partial Public Class ZALVANO010F010
                         If TypeOf colGrid Is DataGridViewCheckBoxColumn OrElse _
                             TypeOf colGrid Is DataGridViewButtonColumn OrElse _
                             TypeOf colGrid Is TELREMEX.BT_DataGridView.DataGridViewImageButtonColumn Then
+                            colGrid.ReadOnly = False    '.NET は グリッドが ReadOnly の間の列の ReadOnly 設定を無視する（Mono は残す）
                             Continue For
                         End If
 
@@ -359,7 +360,7 @@ Partial Public Class ZALVANO010F010
 
                 If peBarcode_Recipt_Print = Enum_YesNo.Yes Then
                     '利用者管理権限によるバーコード印刷の制御（有りの場合は権限チェックする）
-                    Dim chkAuth As Boolean = cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.Barcode_Print)
+                    Dim chkAuth As Boolean = cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD6_Print)
                     If chkAuth Then
                         'グループボックスを表示
                         grp476ZALVANO010F010.Visible = True

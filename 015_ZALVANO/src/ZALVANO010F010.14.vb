@@ -151,7 +151,7 @@ Partial Public Class ZALVANO010F010
                 Dim drowLendItem As datMTM_LENDITEM
 
                 '使用部署
-                pdtDept_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_Ok_Dept)
+                pdtDept_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_Dept)
                 cmb013ZALVANO010F010.DataSource = pdtDept_Receipt
                 cmb013ZALVANO010F010.setDropDownWidth()
                 ' Every pair of receipt and update combos binds its own Copy of the table. Windows
@@ -175,14 +175,14 @@ Partial Public Class ZALVANO010F010
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
-                    pdtMngStatus1_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_MngStatus1)
+                    pdtMngStatus1_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_1)
                     cmb047ZALVANO010F010.DataSource = pdtMngStatus1_Receipt
                     cmb047ZALVANO010F010.setDropDownWidth()
                     pdtMngStatus1_Update = pdtMngStatus1_Receipt.Copy
                     cmb301ZALVANO010F010.DataSource = pdtMngStatus1_Update
                     cmb301ZALVANO010F010.setDropDownWidth()
                     '保管場所
-                    pdtKeepLct1_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_KeepLct1)
+                    pdtKeepLct1_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_1)
                     cmb050ZALVANO010F010.DataSource = pdtKeepLct1_Receipt
                     cmb050ZALVANO010F010.setDropDownWidth()
                     pdtKeepLct1_Update = pdtKeepLct1_Receipt.Copy
@@ -196,14 +196,14 @@ Partial Public Class ZALVANO010F010
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
-                    pdtMngStatus2_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_MngStatus2)
+                    pdtMngStatus2_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_2)
                     cmb064ZALVANO010F010.DataSource = pdtMngStatus2_Receipt
                     cmb064ZALVANO010F010.setDropDownWidth()
                     pdtMngStatus2_Update = pdtMngStatus2_Receipt.Copy
                     cmb318ZALVANO010F010.DataSource = pdtMngStatus2_Update
                     cmb318ZALVANO010F010.setDropDownWidth()
                     '保管場所
-                    pdtKeepLct2_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_KeepLct2)
+                    pdtKeepLct2_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_2)
                     cmb066ZALVANO010F010.DataSource = pdtKeepLct2_Receipt
                     cmb066ZALVANO010F010.setDropDownWidth()
                     pdtKeepLct2_Update = pdtKeepLct2_Receipt.Copy
@@ -216,14 +216,14 @@ Partial Public Class ZALVANO010F010
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
-                    pdtMngStatus3_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_MngStatus3)
+                    pdtMngStatus3_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_3)
                     cmb083ZALVANO010F010.DataSource = pdtMngStatus3_Receipt
                     cmb083ZALVANO010F010.setDropDownWidth()
                     pdtMngStatus3_Update = pdtMngStatus3_Receipt.Copy
                     cmb337ZALVANO010F010.DataSource = pdtMngStatus3_Update
                     cmb337ZALVANO010F010.setDropDownWidth()
                     '保管場所
-                    pdtKeepLct3_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_KeepLct3)
+                    pdtKeepLct3_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_3)
                     cmb085ZALVANO010F010.DataSource = pdtKeepLct3_Receipt
                     cmb085ZALVANO010F010.setDropDownWidth()
                     pdtKeepLct3_Update = pdtKeepLct3_Receipt.Copy
@@ -236,14 +236,14 @@ Partial Public Class ZALVANO010F010
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
-                    pdtMngStatus4_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_MngStatus4)
+                    pdtMngStatus4_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_4)
                     cmb094ZALVANO010F010.DataSource = pdtMngStatus4_Receipt
                     cmb094ZALVANO010F010.setDropDownWidth()
                     pdtMngStatus4_Update = pdtMngStatus4_Receipt.Copy
                     cmb348ZALVANO010F010.DataSource = pdtMngStatus4_Update
                     cmb348ZALVANO010F010.setDropDownWidth()
                     '保管場所
-                    pdtKeepLct4_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_KeepLct4)
+                    pdtKeepLct4_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_4)
                     cmb096ZALVANO010F010.DataSource = pdtKeepLct4_Receipt
                     cmb096ZALVANO010F010.setDropDownWidth()
                     pdtKeepLct4_Update = pdtKeepLct4_Receipt.Copy
@@ -256,14 +256,14 @@ Partial Public Class ZALVANO010F010
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
                     '管理状態
-                    pdtMngStatus5_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_MngStatus5)
+                    pdtMngStatus5_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_5)
                     cmb105ZALVANO010F010.DataSource = pdtMngStatus5_Receipt
                     cmb105ZALVANO010F010.setDropDownWidth()
                     pdtMngStatus5_Update = pdtMngStatus5_Receipt.Copy
                     cmb359ZALVANO010F010.DataSource = pdtMngStatus5_Update
                     cmb359ZALVANO010F010.setDropDownWidth()
                     '保管場所
-                    pdtKeepLct5_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Compounding_amp_Shelf_KeepLct5)
+                    pdtKeepLct5_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_5)
                     cmb107ZALVANO010F010.DataSource = pdtKeepLct5_Receipt
                     cmb107ZALVANO010F010.setDropDownWidth()
                     pdtKeepLct5_Update = pdtKeepLct5_Receipt.Copy
@@ -272,7 +272,7 @@ Partial Public Class ZALVANO010F010
                 End If
 
                 '払出状態 
-                pdtArg_Status_Receipt = cliComboCom.getCombo(db, Enum_ComboType.CompoundingArgStatus)
+                pdtArg_Status_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemArgStatus_1)
                 ' The payout status list is not tied to any item record and is always filled,
                 ' unlike the per-item lists above.
                 cmb053ZALVANO010F010.DataSource = pdtArg_Status_Receipt
@@ -282,7 +282,7 @@ Partial Public Class ZALVANO010F010
                 cmb307ZALVANO010F010.setDropDownWidth()
 
                 '貸出先
-                pdtLendAim_Lend = cliComboCom.getCombo(db, Enum_ComboType.CompoundingLendAim)
+                pdtLendAim_Lend = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendAimXDays)
                 ' The lending target and department lists follow the same rule: one query, then a
                 ' separate copy for the update combo.
                 cmb164ZALVANO010F010.DataSource = pdtLendAim_Lend
@@ -292,7 +292,7 @@ Partial Public Class ZALVANO010F010
                 cmb399ZALVANO010F010.setDropDownWidth()
 
                 '部署(入力者を移動させようとする部署) 
-                pdtLct_Lend = cliComboCom.getCombo(db, Enum_ComboType.CompoundingLenditemKeepLct)
+                pdtLct_Lend = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemLct)
                 cmb176ZALVANO010F010.DataSource = pdtLct_Lend
                 cmb176ZALVANO010F010.setDropDownWidth()
                 pdtLct_LendUpdate = pdtLct_Lend.Copy
@@ -300,7 +300,7 @@ Partial Public Class ZALVANO010F010
                 cmb410ZALVANO010F010.setDropDownWidth()
 
                 '職員
-                pdtStaff = cliComboCom.getCombo(db, Enum_ComboType.CompoundingStaff)
+                pdtStaff = cliComboCom.getCombo(db, Enum_ComboType.Enum_X_StaffXDiv_Dsp)
                 '受領者
                 pdtStaff_Recipient_Receipt = pdtStaff.Copy
                 ' All staff-role combos (recipient, payout, returner, lender, handler, borrower)
@@ -312,7 +312,7 @@ Partial Public Class ZALVANO010F010
                 cmb310ZALVANO010F010.DataSource = pdtStaff_Recipient_Update
                 cmb310ZALVANO010F010.setDropDownWidth()
                 '作成者
-                pdtDoctor_Maker_Receipt = cliComboCom.getCombo(db, Enum_ComboType.CompoundingDoctor)
+                pdtDoctor_Maker_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_X_StaffXOpk_Dsp)
                 cmb072ZALVANO010F010.DataSource = pdtDoctor_Maker_Receipt
                 cmb072ZALVANO010F010.setDropDownWidth()
                 pdtDoctor_Maker_Update = pdtDoctor_Maker_Receipt.Copy
@@ -349,7 +349,7 @@ Partial Public Class ZALVANO010F010
                 cmb404ZALVANO010F010.setDropDownWidth()
 
                 ' 職員区分
-                pdtStaffDiv = cliComboCom.getCombo(db, Enum_ComboType.CompoundingStaffDiv)
+                pdtStaffDiv = cliComboCom.getCombo(db, Enum_ComboType.Enum_X_StaffDiv)
                 ' 職員区分（取扱者）
                 pdtStaffDiv_Taker_Lend = pdtStaffDiv.Copy
                 ' The staff type lists for handler and borrower are copies of one query, kept
@@ -372,7 +372,7 @@ Partial Public Class ZALVANO010F010
                 ' authority, so without it cmb478 gets no DataSource here.
                 If peBarcode_Use = Enum_YesNo.Yes Then
                     peBarcode_Recipt_Print = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00104)
-                    If cliXTM_User.getAuthority(clsXTM_USER.Enum_Authority.No_xxx006) Then
+                    If cliXTM_User.getAuthority(clsXTM_USER.Enum_Authority.PRD6_Print) Then
                         ' パラメータの品名マスタはブランク行を日ないため、ダミーを追加する
                         Dim dtTable As DataTable
                         dtTable = New DataTable

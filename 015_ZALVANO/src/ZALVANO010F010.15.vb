@@ -267,7 +267,7 @@ Partial Public Class ZALVANO010F010
                 '非選択状態の書式設定
                 If Not bnotUpdate Then
                     r.Cells(strSelectedCName).ReadOnly = True
-                    DirectCast(r.Cells(strSelectedCName), DataGridViewCheckBoxCell).FlatStyle = FlatStyle.Popup
+                    DirectCast(r.Cells(strSelectedCName), DataGridViewCheckBoxCell).FlatStyle = FlatStyle.Flat    'Mono の DataGridViewCheckBoxCell は Popup を受け付けない
                     ' Binary If uses the configured disabled colour when it is set. Otherwise it
                     ' falls back to strDefColor, which is never assigned and so is Color.Empty.
                     DirectCast(r.Cells(strSelectedCName), DataGridViewCheckBoxCell).Style.ForeColor = _

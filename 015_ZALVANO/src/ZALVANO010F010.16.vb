@@ -249,7 +249,7 @@ Partial Public Class ZALVANO010F010
                 tmpGridSortCriteria = New ArrayList
                 ' Newest search first, then the shared tie-breakers appended by
                 ' setGridSortCriteriaCommon.
-                tmpGridSortCriteria.Add(New DictionaryEntry("SEARCH_NO", clsGridSort.Enum_SortType.DESC))
+                tmpGridSortCriteria.Add(New DictionaryEntry("SEARCH_NO", clsGridSort.Enum_SortType.SortDesc))
                 tmpGridSortCriteria = setGridSortCriteriaCommon(tmpGridSortCriteria)
 
                 cliGridSortInit.Add(_dgv.Name, tmpGridSortCriteria)
@@ -283,7 +283,7 @@ Partial Public Class ZALVANO010F010
 
             '伝票区分の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("SLIP_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("SLIP_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             ' Each key is a grid column name and each value the sort columns used when that column
             ' is sorted. Several name columns below sort by their code instead of their text, so
@@ -292,15 +292,15 @@ Partial Public Class ZALVANO010F010
 
             '患者番号の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("PATIENT_NO", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("PATIENT_NO", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("PATIENT_NO", ar)
 
 
             '履歴の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("CH_NO", clsGridSort.Enum_SortType.ASC))
-            ar.Add(New DictionaryEntry("HSP_HISTORY_NO", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("CH_NO", clsGridSort.Enum_SortType.SortAsc))
+            ar.Add(New DictionaryEntry("HSP_HISTORY_NO", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             ' The history column is registered under C_SORT_HISTORY_NO_SRC and sorts by department
             ' history number before admission number.
@@ -308,33 +308,33 @@ Partial Public Class ZALVANO010F010
 
             '病歴名の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("BYOREKI_NO", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("BYOREKI_NO", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("BYOREKI_NO", ar)
 
             '患者名の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("PATIENT_NM", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("PATIENT_NM", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("PATIENT_NM", ar)
 
 
             '診療科コードの配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("DEPT_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("DEPT_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             ' The department name column sorts by DEPT_CD, not by the shown abbreviation.
             cliGridSort.Add("DEPT_RNM", ar)
 
             '開始日時の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("START_DT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("START_DT", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("START_DT", ar)
 
             '終了日時の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("END_DT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("END_DT", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("END_DT", ar)
 
@@ -343,80 +343,80 @@ Partial Public Class ZALVANO010F010
             ar = New ArrayList
             ' Doctors sort by their display order first, with DOCTOR_CD breaking ties between
             ' equal orders.
-            ar.Add(New DictionaryEntry("DOCTOR_DSPORDER", clsGridSort.Enum_SortType.ASC))
-            ar.Add(New DictionaryEntry("DOCTOR_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("DOCTOR_DSPORDER", clsGridSort.Enum_SortType.SortAsc))
+            ar.Add(New DictionaryEntry("DOCTOR_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("DOCTOR_NM", ar)
 
             '集計の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("CNT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("CNT", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("CNT", ar)
 
             '貸出物の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("LENDITEM_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("LENDITEM_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("LENDITEM_RNM", ar)
 
             '管理状態の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("MNGSTATUS_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("MNGSTATUS_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("MNGSTATUS1_RNM", ar)
 
             '保管場所の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("KEEPLCT_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("KEEPLCT_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("KEEPLCT_RNM", ar)
 
             '貸出目的の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("LENDAIM_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("LENDAIM_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("LENDAIM_RNM", ar)
 
             '期日の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("EXPECTBACK_DT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("EXPECTBACK_DT", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("EXPECTBACK_DT", ar)
 
             '監査の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("AUDIT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("AUDIT", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("AUDIT", ar)
 
             '終了の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("FINISH", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("FINISH", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("FINISH", ar)
 
             ''検品完了日時の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("INSPECT_FINISHING_DT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("INSPECT_FINISHING_DT", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("INSPECT_FINISHING_DT", ar)
 
             ''診療録状態の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("RECORD_ARG_STATUS_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("RECORD_ARG_STATUS_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("RECORD_ARG_STATUS_RNM", ar)
 
             ''サマリ状態の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("SUMMARY_MNGSTATUS_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("SUMMARY_MNGSTATUS_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("SUMMARY_MNGSTATUS_RNM", ar)
 
             ''記録状態の配列作成
             ar = New ArrayList
-            ar.Add(New DictionaryEntry("RECORD_MNGSTATUS_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("RECORD_MNGSTATUS_CD", clsGridSort.Enum_SortType.SortAsc))
             ar = setGridSortCriteriaCommon(ar)
             cliGridSort.Add("RECORD_MNGSTATUS_RNM", ar)
 
@@ -440,14 +440,14 @@ Partial Public Class ZALVANO010F010
         Try
 
             '共通ソート条件の配列作成
-            ar.Add(New DictionaryEntry("PATIENT_NO", clsGridSort.Enum_SortType.NON))
+            ar.Add(New DictionaryEntry("PATIENT_NO", clsGridSort.Enum_SortType.SortNone))
             ' With the PATIENT_NO entry above, these four entries follow the column order of
             ' C_SORT_INIT, with HSP_HISTORY_NO and CH_NO descending as there. Any column sort
             ' therefore falls back to the default order for ties. The list passed in is changed in
             ' place and returned.
-            ar.Add(New DictionaryEntry("HSP_HISTORY_NO", clsGridSort.Enum_SortType.DESC))
-            ar.Add(New DictionaryEntry("LENDITEM_CD", clsGridSort.Enum_SortType.NON))
-            ar.Add(New DictionaryEntry("CH_NO", clsGridSort.Enum_SortType.DESC))
+            ar.Add(New DictionaryEntry("HSP_HISTORY_NO", clsGridSort.Enum_SortType.SortDesc))
+            ar.Add(New DictionaryEntry("LENDITEM_CD", clsGridSort.Enum_SortType.SortNone))
+            ar.Add(New DictionaryEntry("CH_NO", clsGridSort.Enum_SortType.SortDesc))
             Return ar
 
         Catch ex As Exception

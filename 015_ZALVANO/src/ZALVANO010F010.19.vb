@@ -629,7 +629,7 @@ Partial Public Class ZALVANO010F010
             ' next. It then focuses msk023 with the caret at position 0. If no button is checked,
             ' nothing changes.
             If Me.rdo019ZALVANO010F010.Checked = True Then
-                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MASK_DATE
+                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID
                 msk023ZALVANO010F010.Text = Nothing
                 num024ZALVANO010F010.Text = Nothing
                 ' Date and other masks use width 86; only the string mode in the last branch
@@ -642,7 +642,7 @@ Partial Public Class ZALVANO010F010
             ElseIf Me.rdo020ZALVANO010F010.Checked = True Then
                 msk023ZALVANO010F010.Text = Nothing
                 num024ZALVANO010F010.Text = Nothing
-                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MASK_ETC
+                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
                 msk023ZALVANO010F010.Width = 86
                 num024ZALVANO010F010.Visible = False
                 msk023ZALVANO010F010.Focus()
@@ -651,7 +651,7 @@ Partial Public Class ZALVANO010F010
             ElseIf Me.rdo021ZALVANO010F010.Checked = True Then
                 msk023ZALVANO010F010.Text = Nothing
                 num024ZALVANO010F010.Text = Nothing
-                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MASK_DATE
+                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID
                 msk023ZALVANO010F010.Width = 86
                 ' Only this choice shows num024, next to a date entered in msk023.
                 num024ZALVANO010F010.Visible = True
@@ -663,7 +663,7 @@ Partial Public Class ZALVANO010F010
                 num024ZALVANO010F010.Text = Nothing
                 ' String mode is the only one that needs the wider field, so it alone uses the
                 ' constant instead of 86.
-                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MASK_STRING
+                msk023ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BARCODE
                 msk023ZALVANO010F010.Width = C_WIDTH_BARCODE
                 num024ZALVANO010F010.Visible = False
                 msk023ZALVANO010F010.Focus()

@@ -483,7 +483,7 @@ Partial Public Class ZALVANO010F010
 
                 msk147ZALVANO010F010.Text = Nothing
                 num148ZALVANO010F010.Text = Nothing
-                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.Invalid
+                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 num148ZALVANO010F010.Visible = False
                 msk147ZALVANO010F010.Focus()
                 msk147ZALVANO010F010.Select(0, 0)
@@ -493,7 +493,7 @@ Partial Public Class ZALVANO010F010
 
                 msk147ZALVANO010F010.Text = Nothing
                 num148ZALVANO010F010.Text = Nothing
-                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PatientNo
+                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.BYOREKI
                 num148ZALVANO010F010.Visible = False
                 msk147ZALVANO010F010.Focus()
                 msk147ZALVANO010F010.Select(0, 0)
@@ -502,7 +502,7 @@ Partial Public Class ZALVANO010F010
 
                 msk147ZALVANO010F010.Text = Nothing
                 num148ZALVANO010F010.Text = Nothing
-                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.Invalid
+                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 ' Only this mode shows num148, so the second value can be entered beside the main
                 ' input.
                 num148ZALVANO010F010.Visible = True
@@ -515,7 +515,7 @@ Partial Public Class ZALVANO010F010
                 ' 管理単位の場合
                 msk147ZALVANO010F010.Text = Nothing
                 num148ZALVANO010F010.Text = Nothing
-                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.UnitCode
+                msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.ESLIP
                 num148ZALVANO010F010.Visible = False
                 msk147ZALVANO010F010.Focus()
                 msk147ZALVANO010F010.Select(0, 0)

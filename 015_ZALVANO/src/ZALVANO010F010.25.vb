@@ -9,12 +9,14 @@ Partial Public Class ZALVANO010F010
     '------------------------------------------------------------
 
     '貸出実行モード
+#If False Then ' 重複定義（別ピースのものを使う）
     Private Enum Enum_ExecStatusLend
         eNone
         eLend
         eLendPrepare
 
     End Enum
+#End If
 
 
     'Gridカラム（具体的なカラム名、キーNoに依存する共通処理で使用）
@@ -51,7 +53,7 @@ Partial Public Class ZALVANO010F010
             If Not drList Is Nothing AndAlso drList.Length > 0 Then
                 ' 検索されたバーコードの行を選択する
                 For Each dr In drList
-                    dr("SELECTED") = CStr(Enum_Selected.Selected)
+                    dr("SELECTED") = CStr(clsConst.Enum_CheckBox_Flg.CheckOn)
                 Next
                 ' Accepting the changes leaves the rows Unchanged, so marking them selected is not
                 ' kept as a pending edit.
@@ -107,7 +109,7 @@ Partial Public Class ZALVANO010F010
                     If Not drList Is Nothing AndAlso drList.Length > 0 Then
                         ' バーコード内容を一覧からSELECT
                         For Each dr In drList
-                            dr("SELECTED") = CStr(Enum_Selected.Selected)
+                            dr("SELECTED") = CStr(clsConst.Enum_CheckBox_Flg.CheckOn)
                         Next
                         dtList.AcceptChanges()
                     End If
@@ -237,8 +239,8 @@ Partial Public Class ZALVANO010F010
                 For Each dr In Me.pdtLend.Rows
 
                     '       選択行で登録済み・削除の場合
-                    If dr("SELECTED").ToString = CStr(Enum_Selected.Selected) AndAlso _
-                       (dr("UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) OrElse dr("UPDATED").ToString = CStr(Enum_UpdateFlag.Registred) OrElse _
+                    If dr("SELECTED").ToString = CStr(clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso _
+                       (dr("UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) OrElse dr("UPDATED").ToString = CStr(Enum_UpdateFlag.AlreadyUpdated) OrElse _
                         dr("UPDATED").ToString = CStr(Enum_UpdateFlag.Delete)) Then
                         ' Only selected rows whose flag is Updated, Registred or Delete are
                         ' dropped here. Selected rows with any other flag stay in the list.

@@ -50,7 +50,7 @@ Partial Public Class ZALVANO010F010
                 updControl = New BRIVIVEL.clsQUAVOTEC_UPDMNG
                 ' If another terminal holds the lending numbering, the run stops before any slip
                 ' number is drawn.
-                If updControl.chkUpdMng(db, clsQUAVOTEC_UPDMNG.Enum_UpdMngCd.Lend) = False Then
+                If updControl.chkUpdMng(db, clsQUAVOTEC_UPDMNG.Enum_UpdMngCd.SLIP_CD) = False Then
                     Call showMsg("E0003", {"他の端末で実行中の", C_MSG_LEND, "しばらくしてから再度実行して下さい。"})
                     Return False
                 End If
@@ -525,21 +525,21 @@ Partial Public Class ZALVANO010F010
             If rdo223ZALVANO010F010.Checked = True Then
                 msk228ZALVANO010F010.Text = Nothing
                 num229ZALVANO010F010.Text = Nothing
-                msk228ZALVANO010F010.MaskMode = clsMaskModes.Mode_AnyChar
+                msk228ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 num229ZALVANO010F010.Visible = False
                 msk228ZALVANO010F010.Focus()
                 msk228ZALVANO010F010.Select(0, 0)
             ElseIf rdo224ZALVANO010F010.Checked = True Then
                 msk228ZALVANO010F010.Text = Nothing
                 num229ZALVANO010F010.Text = Nothing
-                msk228ZALVANO010F010.MaskMode = clsMaskModes.Mode_AlphaNumeric
+                msk228ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.BYOREKI
                 num229ZALVANO010F010.Visible = False
                 msk228ZALVANO010F010.Focus()
                 msk228ZALVANO010F010.Select(0, 0)
             ElseIf rdo225ZALVANO010F010.Checked = True Then
                 msk228ZALVANO010F010.Text = Nothing
                 num229ZALVANO010F010.Text = Nothing
-                msk228ZALVANO010F010.MaskMode = clsMaskModes.Mode_NumHyphen              '半角英数字、ハイフンのみ入力可能
+                msk228ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.ESLIP              '半角英数字、ハイフンのみ入力可能
                 num229ZALVANO010F010.Visible = False
                 msk228ZALVANO010F010.Focus()
                 ' In this mode the caret starts at position 1 instead of 0.
@@ -547,14 +547,14 @@ Partial Public Class ZALVANO010F010
             ElseIf rdo226ZALVANO010F010.Checked = True Then
                 msk228ZALVANO010F010.Text = Nothing
                 num229ZALVANO010F010.Text = Nothing
-                msk228ZALVANO010F010.MaskMode = clsMaskModes.Mode_Alpha
+                msk228ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.BARCODE
                 num229ZALVANO010F010.Visible = False
                 msk228ZALVANO010F010.Focus()
                 msk228ZALVANO010F010.Select(0, 0)
             ElseIf rdo227ZALVANO010F010.Checked = True Then
                 msk228ZALVANO010F010.Text = Nothing
                 num229ZALVANO010F010.Text = Nothing
-                msk228ZALVANO010F010.MaskMode = clsMaskModes.Mode_AnyChar
+                msk228ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 ' Only this mode shows the numeric box. Every other branch hides it.
                 num229ZALVANO010F010.Visible = True
                 msk228ZALVANO010F010.Focus()

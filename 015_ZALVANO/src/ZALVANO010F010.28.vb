@@ -216,27 +216,27 @@ Partial Public Class ZALVANO010F010
                         '院内IDの場合は患者IDに事前変換しておく
 
                         strSQL = strSQL & " AND LI.PATIENT_NO = @PATIENT_NO"
-                        lstParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.S, msk228ZALVANO010F010.Text))
+                        lstParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.dbNVarChar, msk228ZALVANO010F010.Text))
 
                     ElseIf rdo224ZALVANO010F010.Checked = True Then
 
                         '病歴の場合は退院計画レコードに事前変換しておく
 
                         strSQL = strSQL & " AND BYOREKI_NO = @BYOREKI_NO"
-                        lstParam.Add(New clsDBparam("@BYOREKI_NO", Enum_dbType.S, msk228ZALVANO010F010.Text))
+                        lstParam.Add(New clsDBparam("@BYOREKI_NO", Enum_dbType.dbNVarChar, msk228ZALVANO010F010.Text))
 
                     ElseIf rdo225ZALVANO010F010.Checked = True Then
 
                         strSQL = strSQL & " AND SLIP_CD = @SLIP_CD"
-                        lstParam.Add(New clsDBparam("@SLIP_CD", Enum_dbType.S, msk228ZALVANO010F010.Text))
+                        lstParam.Add(New clsDBparam("@SLIP_CD", Enum_dbType.dbNVarChar, msk228ZALVANO010F010.Text))
 
                     ElseIf rdo227ZALVANO010F010.Checked = True Then
 
                         strSQL = strSQL & " AND LI.PATIENT_NO = @PATIENT_NO"
-                        lstParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.S, msk228ZALVANO010F010.Text))
+                        lstParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.dbNVarChar, msk228ZALVANO010F010.Text))
 
                         strSQL = strSQL & " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
-                        lstParam.Add(New clsDBparam("@HSP_HISTORY_NO", Enum_dbType.I, num229ZALVANO010F010.Text))
+                        lstParam.Add(New clsDBparam("@HSP_HISTORY_NO", Enum_dbType.dbInt, num229ZALVANO010F010.Text))
 
                     End If
                 Else
@@ -247,7 +247,7 @@ Partial Public Class ZALVANO010F010
                     ' the filter without it. The saved text also has no ORDER BY yet, which is why
                     ' the second pass appends its own.
                     strSQL = strSQL & " AND LI.BARCODE = @BARCODE"
-                    lstParam.Add(New clsDBparam("@BARCODE", Enum_dbType.S, msk228ZALVANO010F010.Text))
+                    lstParam.Add(New clsDBparam("@BARCODE", Enum_dbType.dbNVarChar, msk228ZALVANO010F010.Text))
                 End If
 
             ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect Then
@@ -341,7 +341,7 @@ Partial Public Class ZALVANO010F010
 
                                     ElseIf eSearchMode = clsZALVANO020F020.Enum_SelType.SearchSelect Then
 
-                                        .setParamDa("@USER_CD", Enum_dbType.S)
+                                        .setParamDa("@USER_CD", Enum_dbType.dbNVarChar)
                                         .setValDa("@USER_CD", _userID)
 
                                         .setParamDa("@SEARCH_NO", 0)
@@ -393,13 +393,13 @@ Partial Public Class ZALVANO010F010
                                                     '患者IDが取得できた場合
                                                     If barcode.Patient_No IsNot Nothing Then
                                                         strSQL = strSQL & " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                        lstParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.S, barcode.Patient_No))
+                                                        lstParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.dbNVarChar, barcode.Patient_No))
                                                     End If
 
                                                     '診療科コードが取得できた場合
                                                     If barcode.Dept_Cd IsNot Nothing Then
                                                         strSQL = strSQL & " AND LI.DEPT_CD = @DEPT_CD"
-                                                        lstParam.Add(New clsDBparam("@DEPT_CD", Enum_dbType.S, barcode.Dept_Cd))
+                                                        lstParam.Add(New clsDBparam("@DEPT_CD", Enum_dbType.dbNVarChar, barcode.Dept_Cd))
                                                     End If
 
                                                     '入院日が取得できた場合
@@ -414,17 +414,17 @@ Partial Public Class ZALVANO010F010
                                                             '入退院期間の入院日
                                                             strSQL = strSQL & " AND START_DT = @DATE_FROM"
                                                         End If
-                                                        lstParam.Add(New clsDBparam("@DATE_FROM", Enum_dbType.DT, barcode.Hsp_Dt))
+                                                        lstParam.Add(New clsDBparam("@DATE_FROM", Enum_dbType.dbDateTime, barcode.Hsp_Dt))
                                                     End If
 
                                                     '病歴Noが取得できた場合
                                                     If barcode.Byoreki_No IsNot Nothing Then
                                                         strSQL = strSQL & " AND BYOREKI_NO = @BYOREKI_NO"
-                                                        lstParam.Add(New clsDBparam("@BYOREKI_NO", Enum_dbType.S, barcode.Byoreki_No))
+                                                        lstParam.Add(New clsDBparam("@BYOREKI_NO", Enum_dbType.dbNVarChar, barcode.Byoreki_No))
                                                     End If
                                                     '並び順の変更
                                                     strSQL = strSQL & " ORDER BY LI.PATIENT_NO, HSP_HISTORY_NO DESC, LI.LENDITEM_CD, CH_NO DESC"
-                                                    lstParam.Add(New clsDBparam("@RSLIP_CD", Enum_dbType.S, String.Empty))
+                                                    lstParam.Add(New clsDBparam("@RSLIP_CD", Enum_dbType.dbNVarChar, String.Empty))
                                                     ' Continue For starts the second pass with the
                                                     ' rewritten SQL and parameters; the loop bound
                                                     ' allows only one such pass.
@@ -520,7 +520,7 @@ Partial Public Class ZALVANO010F010
             End If
 
             '確認メッセージの表示
-            If confMsg("Q0005", 4, C_MSG_BACK, Nothing) = MsgBoxResult.No Then
+            If confMsg("Q0005", MsgBoxStyle.YesNo, C_MSG_BACK, Nothing) = MsgBoxResult.No Then
                 Exit Sub
             End If
 

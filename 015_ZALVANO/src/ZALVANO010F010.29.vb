@@ -215,7 +215,7 @@ Partial Public Class ZALVANO010F010
             If rdo274ZALVANO010F010.Checked Then
                 msk278ZALVANO010F010.Text = Nothing
                 num279ZALVANO010F010.Text = Nothing
-                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.MODE_NO_OF_PATIENT
+                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 num279ZALVANO010F010.Visible = False
                 msk278ZALVANO010F010.Focus()
                 ' Puts the caret at the start of the masked field.
@@ -223,21 +223,21 @@ Partial Public Class ZALVANO010F010
             ElseIf rdo275ZALVANO010F010.Checked Then
                 msk278ZALVANO010F010.Text = Nothing
                 num279ZALVANO010F010.Text = Nothing
-                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.MODE_ICHIBOU_KENSIN
+                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.BYOREKI
                 num279ZALVANO010F010.Visible = False
                 msk278ZALVANO010F010.Focus()
                 msk278ZALVANO010F010.Select(0, 0)
             ElseIf rdo276ZALVANO010F010.Checked Then
                 msk278ZALVANO010F010.Text = Nothing
                 num279ZALVANO010F010.Text = Nothing
-                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.MODE_NO_OF_PATIENT
+                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 num279ZALVANO010F010.Visible = True
                 msk278ZALVANO010F010.Focus()
                 msk278ZALVANO010F010.Select(0, 0)
             ElseIf rdo277ZALVANO010F010.Checked Then
                 msk278ZALVANO010F010.Text = Nothing
                 num279ZALVANO010F010.Text = Nothing
-                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.MODE_HSP_HISTORY_NO
+                msk278ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.BARCODE
                 num279ZALVANO010F010.Visible = False
                 msk278ZALVANO010F010.Focus()
                 msk278ZALVANO010F010.Select(0, 0)

@@ -325,21 +325,21 @@ Partial Public Class ZALVANO010F010
             If rdo383ZALVANO010F010.Checked = True Then
                 '2015/03/31 要望管理対応 #18266 start
                 msk386ZALVANO010F010.Text = Nothing
-                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Car    '英数字マスク
+                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID    '英数字マスク
                 msk386ZALVANO010F010.Width = 86
                 msk386ZALVANO010F010.Focus()
                 msk386ZALVANO010F010.Select(0, 0)
                 '2015/03/31 要望管理対応 #18266 end
             ElseIf rdo384ZALVANO010F010.Checked = True Then
                 msk386ZALVANO010F010.Text = Nothing
-                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Eroe '日付
+                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ESLIP '日付
                 msk386ZALVANO010F010.Width = 86
                 msk386ZALVANO010F010.Focus()
                 ' Only the date mode puts the caret at index 1; the other modes start at 0.
                 msk386ZALVANO010F010.Select(1, 0)
             ElseIf rdo385ZALVANO010F010.Checked = True Then
                 msk386ZALVANO010F010.Text = Nothing
-                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Ni
+                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BARCODE
                 ' This mode uses C_WIDTH_BARCODE instead of the fixed width of 86 used by the
                 ' other two modes.
                 msk386ZALVANO010F010.Width = C_WIDTH_BARCODE

@@ -11,7 +11,6 @@ Imports TELREMEX.clsDB
 Imports XCM.clsReportManager
 Imports TELREMEX.clsSysMst
 Imports XCM.clsStrUtil
-Imports BRIVIVEL.clsCom
 Imports BRIVIVEL.clsLORRIRIA_LEND
 Imports ZALVANO.ZALVANO010F010.Enum_UpdateFlag
 
@@ -202,12 +201,12 @@ Partial Public Class ZALVANO010F010
                 '発行済・患者ID
                 If rdo383ZALVANO010F010.Checked Then
                     strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                    SelecParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.NVarChar, msk386ZALVANO010F010.Text))
+                    SelecParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.dbNVarChar, msk386ZALVANO010F010.Text))
 
                 '発行済・票番
                 ElseIf rdo384ZALVANO010F010.Checked Then
                     strSql &= " AND SLIP_CD = @SLIP_CD"
-                    SelecParam.Add(New clsDBparam("@SLIP_CD", Enum_dbType.NVarChar, msk386ZALVANO010F010.Text))
+                    SelecParam.Add(New clsDBparam("@SLIP_CD", Enum_dbType.dbNVarChar, msk386ZALVANO010F010.Text))
                 End If
 
             Else
@@ -218,7 +217,7 @@ Partial Public Class ZALVANO010F010
 
                 'バーコード
                 strSql &= " AND LI.BARCODE = @BARCODE"
-                SelecParam.Add(New clsDBparam("@BARCODE", Enum_dbType.NVarChar, msk386ZALVANO010F010.Text))
+                SelecParam.Add(New clsDBparam("@BARCODE", Enum_dbType.dbNVarChar, msk386ZALVANO010F010.Text))
             End If
 
             ' Within each patient and item, the newest hospital history and chart numbers come
@@ -243,7 +242,7 @@ Partial Public Class ZALVANO010F010
 
                                 '画面上の抽出条件のセット
                                 .setSQLDa(strSql)
-                                .setParamDa("@SELECTED", Enum_dbType.Int)
+                                .setParamDa("@SELECTED", Enum_dbType.dbInt)
                                 ' -1 is the Boolean True value in VB. updLendUpdate picks rows
                                 ' whose SELECTED text is "-1", so when chk387 is checked, every
                                 ' row found is preselected.
@@ -253,23 +252,23 @@ Partial Public Class ZALVANO010F010
                                 ' Each row carries the count as SEARCH_NO, so rows can be matched
                                 ' to the search that returned them.
                                 piSearch_Seq_LendUpdate += 1
-                                .setParamDa("@SEARCH_SEQ", Enum_dbType.Int)
+                                .setParamDa("@SEARCH_SEQ", Enum_dbType.dbInt)
                                 .setValDa("@SEARCH_SEQ", piSearch_Seq_LendUpdate.ToString)
 
                                 '定数管理TBLで定義するLENDITEM_CD件数×取得値を追加にする。（現在｛1,2,3,4,5｝）
-                                .setParamDa("@LENDITEM_CD1", Enum_dbType.Int)
+                                .setParamDa("@LENDITEM_CD1", Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD1", CStr(1))
 
-                                .setParamDa("@LENDITEM_CD2", Enum_dbType.Int)
+                                .setParamDa("@LENDITEM_CD2", Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD2", CStr(2))
 
-                                .setParamDa("@LENDITEM_CD3", Enum_dbType.Int)
+                                .setParamDa("@LENDITEM_CD3", Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD3", CStr(3))
 
-                                .setParamDa("@LENDITEM_CD4", Enum_dbType.Int)
+                                .setParamDa("@LENDITEM_CD4", Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD4", CStr(4))
 
-                                .setParamDa("@LENDITEM_CD5", Enum_dbType.Int)
+                                .setParamDa("@LENDITEM_CD5", Enum_dbType.dbInt)
                                 .setValDa("@LENDITEM_CD5", CStr(5))
 
                                 '追加パラメータの設定（バーコード）
@@ -309,12 +308,12 @@ Partial Public Class ZALVANO010F010
 
                                             If objBarcode.Patient_No IsNot Nothing Then
                                                 strSql &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                SelecParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.NVarChar, objBarcode.Patient_No))
+                                                SelecParam.Add(New clsDBparam("@PATIENT_NO", Enum_dbType.dbNVarChar, objBarcode.Patient_No))
                                             End If
 
                                             If objBarcode.Dept_Cd IsNot Nothing Then
                                                 strSql &= " AND LI.DEPT_CD = @DEPT_CD"
-                                                SelecParam.Add(New clsDBparam("@DEPT_CD", Enum_dbType.NVarChar, objBarcode.Dept_Cd))
+                                                SelecParam.Add(New clsDBparam("@DEPT_CD", Enum_dbType.dbNVarChar, objBarcode.Dept_Cd))
                                             End If
 
                                             If objBarcode.Hsp_Dt IsNot Nothing Then
@@ -323,19 +322,19 @@ Partial Public Class ZALVANO010F010
                                                 Else
                                                     strSql &= " AND START_DT = @DATE_FROM"
                                                 End If
-                                                SelecParam.Add(New clsDBparam("@DATE_FROM", Enum_dbType.Date, objBarcode.Hsp_Dt))
+                                                SelecParam.Add(New clsDBparam("@DATE_FROM", Enum_dbType.dbDateTime, objBarcode.Hsp_Dt))
                                             End If
 
                                             If objBarcode.Byoreki_No IsNot Nothing Then
                                                 strSql &= " AND BYOREKI_NO = @BYOREKI_NO"
-                                                SelecParam.Add(New clsDBparam("@BYOREKI_NO", Enum_dbType.NVarChar, objBarcode.Byoreki_No))
+                                                SelecParam.Add(New clsDBparam("@BYOREKI_NO", Enum_dbType.dbNVarChar, objBarcode.Byoreki_No))
                                             End If
 
                                             ' The ORDER BY was appended after strBeforeBarCodeSql
                                             ' was saved, so it has to be added again here.
                                             strSql &= " ORDER BY LI.PATIENT_NO, HSP_HISTORY_NO DESC, LI.LENDITEM_CD, CH_NO DESC"
 
-                                            SelecParam.Add(New clsDBparam("@RSLIP_CD", Enum_dbType.NVarChar, String.Empty))
+                                            SelecParam.Add(New clsDBparam("@RSLIP_CD", Enum_dbType.dbNVarChar, String.Empty))
 
                                             Continue For
                                         Else

@@ -26,7 +26,7 @@ Partial Public Class ZALVANO010F010
                 'テキストクリア
                 num462ZALVANO010F010.Text = Nothing
                 '数値モードの変更
-                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.HankakuOnly
+                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID
                 '入番非表示
                 num462ZALVANO010F010.Visible = False
                 'テキストフォーカス
@@ -41,7 +41,7 @@ Partial Public Class ZALVANO010F010
                 'テキストクリア
                 num462ZALVANO010F010.Text = Nothing
                 '数値モードの変更
-                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumericOnly
+                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
                 '入番非表示
                 num462ZALVANO010F010.Visible = False
                 'テキストフォーカス
@@ -55,7 +55,7 @@ Partial Public Class ZALVANO010F010
                 'テキストクリア
                 num462ZALVANO010F010.Text = Nothing
                 '数値モードの変更
-                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.HankakuOnly
+                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID
                 '入番表示
                 num462ZALVANO010F010.Visible = True
                 'テキストフォーカス
@@ -69,7 +69,7 @@ Partial Public Class ZALVANO010F010
                 'テキストクリア
                 num462ZALVANO010F010.Text = Nothing
                 '数値モードの変更
-                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ByteFullMode
+                msk461ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BARCODE
                 '入番非表示
                 num462ZALVANO010F010.Visible = False
                 'テキストフォーカス

@@ -181,7 +181,7 @@ Partial Public Class ZALVANO010F010
                             ' same hospitalization. For Course it is the row with the same
                             ' patient, hospitalization and course.
                             Select Case datLendItem.UNIT_CD
-                                Case CStr(Enum_Unit.Chart)
+                                Case CStr(Enum_LendUnit.Each_Patient)
                                     strSQL = strSQL & _
                                         "  LEFT JOIN " & _
                                         " ( " & _
@@ -197,7 +197,7 @@ Partial Public Class ZALVANO010F010
                                         "    AND CH_NO = 0 " & _
                                         " ) LIR " & _
                                         " ON LIR.PATIENT_NO = SRH_CH.PATIENT_NO"
-                                Case CStr(Enum_Unit.Hospitalize)
+                                Case CStr(Enum_LendUnit.Each_Hosp)
                                     strSQL = strSQL & _
                                         "  LEFT JOIN " & _
                                         " ( " & _
@@ -213,7 +213,7 @@ Partial Public Class ZALVANO010F010
                                         " ) LIR " & _
                                         " ON LIR.PATIENT_NO = SRH_CH.PATIENT_NO " & _
                                         " AND LIR.HSP_HISTORY_NO = SRH_CH.HSP_HISTORY_NO"
-                                Case CStr(Enum_Unit.Course)
+                                Case CStr(Enum_LendUnit.Each_Dept)
                                     strSQL = strSQL & _
                                         "  LEFT JOIN " & _
                                         " ( " & _
@@ -254,15 +254,15 @@ Partial Public Class ZALVANO010F010
                             ' here needs a matching setParamDa and setValDa in the Select Case at
                             ' the parameter step below.
                             Select Case datLendItem.UNIT_CD
-                                Case CStr(Enum_Unit.Chart)
+                                Case CStr(Enum_LendUnit.Each_Patient)
                                     strSQL = strSQL & _
                                         " AND LI.PATIENT_NO = @PATIENT_NO"
-                                Case CStr(Enum_Unit.Hospitalize)
+                                Case CStr(Enum_LendUnit.Each_Hosp)
                                     strSQL = strSQL & _
                                         " AND LI.PATIENT_NO = @PATIENT_NO"
                                     strSQL = strSQL & _
                                         " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
-                                Case CStr(Enum_Unit.Course)
+                                Case CStr(Enum_LendUnit.Each_Dept)
                                     strSQL = strSQL & _
                                         " AND LI.PATIENT_NO = @PATIENT_NO"
                                     strSQL = strSQL & _
@@ -289,7 +289,7 @@ Partial Public Class ZALVANO010F010
                             ' Every returned row starts with SELECTED set from chk464 at search
                             ' time. exeInspect later reads this column to decide which rows to
                             ' send to the audit screen.
-                            clsCurDb.setValDa("@SELECTED", IIf(chk464ZALVANO010F010.Checked, CStr(Enum_Boolean.Boolean_True), CStr(Enum_Boolean.Boolean_False)))
+                            clsCurDb.setValDa("@SELECTED", IIf(chk464ZALVANO010F010.Checked, CStr(Enum_CheckBox_Flg.CheckOn), CStr(Enum_CheckBox_Flg.CheckOff)))
 
                             ' The field is never reset here, so SEARCH_NO keeps increasing across
                             ' calls and across deadlock retries. Every row from one entry shares
@@ -314,20 +314,20 @@ Partial Public Class ZALVANO010F010
                             ' FINISH is ○ only when FINISHING_FLG equals Boolean_True. A missing
                             ' LORRIRIA_INSPECT row gives NULL, which shows ×. AUDIT is ○ whenever
                             ' INSPECT1_DT has a value.
-                            clsCurDb.setValDa("@FINISHING_FLG", CStr(Enum_Boolean.Boolean_True))
+                            clsCurDb.setValDa("@FINISHING_FLG", CStr(Enum_CheckBox_Flg.CheckOn))
 
                             ' The parameters set here must match the placeholders added for the
                             ' same UNIT_CD when the WHERE clause was built.
                             Select Case datLendItem.UNIT_CD
-                                Case CStr(Enum_Unit.Chart)
+                                Case CStr(Enum_LendUnit.Each_Patient)
                                     clsCurDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                     clsCurDb.setValDa("@PATIENT_NO", clsCurInspect.strPatient_No)
-                                Case CStr(Enum_Unit.Hospitalize)
+                                Case CStr(Enum_LendUnit.Each_Hosp)
                                     clsCurDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                     clsCurDb.setValDa("@PATIENT_NO", clsCurInspect.strPatient_No)
                                     clsCurDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
                                     clsCurDb.setValDa("@HSP_HISTORY_NO", CStr(clsCurInspect.iHsp_History_No))
-                                Case CStr(Enum_Unit.Course)
+                                Case CStr(Enum_LendUnit.Each_Dept)
                                     clsCurDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                     clsCurDb.setValDa("@PATIENT_NO", clsCurInspect.strPatient_No)
                                     clsCurDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
@@ -421,7 +421,7 @@ Partial Public Class ZALVANO010F010
                 For i As Integer = 0 To dtb.DefaultView.Count - 1
                     ' SELECTED is compared in string form because the column was filled from a
                     ' string parameter value.
-                    If dtb.DefaultView.Item(i)("SELECTED").ToString = CStr(Enum_Boolean.Boolean_True) Then
+                    If dtb.DefaultView.Item(i)("SELECTED").ToString = CStr(Enum_CheckBox_Flg.CheckOn) Then
                         isChecked = False
 
                         Dim obj As New BRIVIVEL.clsIN_Inspect(dtb.DefaultView.Item(i)("PATIENT_NO").ToString, _
@@ -446,7 +446,7 @@ Partial Public Class ZALVANO010F010
             Else
                 ' The selected patient, hospitalization and course keys are passed to the audit
                 ' screen in LENDITEM update mode and EXE mode.
-                nextForm(New BRIVIVEL.BRIVIVEL160F010(BRIVIVEL.BRIVIVEL160F010.Enum_UpdateMode.LENDITEM, BRIVIVEL.BRIVIVEL160F010.Enum_ExecMode.EXE, datList))
+                nextForm(New BRIVIVEL.BRIVIVEL160F010(BRIVIVEL.BRIVIVEL160F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL.BRIVIVEL160F010.Enum_ExecMode.ZALVANOMode, datList))
             End If
         Catch ex As Exception
             Throw

@@ -390,23 +390,23 @@ Partial Public Class ZALVANO010F010
                             ' Modes not listed in the Select are ignored.
                             For Each clsData As datLENDITM In CType(de.Value, System.Collections.IEnumerable)
                                 Select Case clsData.enumMode
-                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.eReceiptUpdate,
-                                          BRIVIVEL.BRIVIVEL080F010.Enum_Mode.eReceipt
+                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.UPDATE,
+                                          BRIVIVEL.BRIVIVEL080F010.Enum_Mode.RECEIPT
                                         ' (受入更新)------------------------------------------------------------
                                         updGrdData_ReceiptUpdate(clsData)                           ' 一覧へ反映 
 
-                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.eBack
+                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.BACK
                                         ' (返却更新)------------------------------------------------------------
                                         updGrdData_Back(clsData)
 
 
-                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.eLendUpdate
+                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.LENDUPD
                                         ' (貸出更新)------------------------------------------------------------
                                         updGrdData_LendUpdate(clsData)
 
                                     ' Items in eBriPrnt_Lend mode are routed to
                                     ' updGrdData_CancelBack.
-                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.eBriPrnt_Lend
+                                    Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.LEND
                                         ' (貸出簡易票発行)------------------------------------------------------------
                                         updGrdData_CancelBack(clsData)
                                 End Select
@@ -642,6 +642,7 @@ Partial Public Class ZALVANO010F010
         UnUpdate = 0                            ' 未更新 
         Updated = 1                             ' 更新済（新規時はかくにんメッセージを表示するフラグ） 
         AlreadyUpdated = 8                      ' 更新済（新規時はかくにんメッセージを表示しない） 
+        Delete = 7                              ' 削除（論理削除済み）
         UpdatedError = 9                        ' 更新エラー 
     End Enum
 

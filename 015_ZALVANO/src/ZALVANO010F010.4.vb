@@ -79,11 +79,11 @@ Partial Public Class ZALVANO010F010
             pstrLct_Cd_Require = CStr(ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00028))
 
             '--- 権限の取得 ---
-            If cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.ZALVANO000F010) = True Then
+            If cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Touroku) = True Then
                 pbWrite = True
                 pbRead = True
             Else
-                If cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.KRN000F020) = True Then
+                If cliXTM_User.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Sansyou) = True Then
                     pbRead = True
                 End If
             End If
@@ -96,7 +96,7 @@ Partial Public Class ZALVANO010F010
             For Each datLendItem As BRIVIVEL.datMTM_LENDITEM In parLendItem
                 ' CStr on an enum gives its numeric value as text, not its name, so UNIT_CD is
                 ' compared against that number. Only clinic items count as linked to a patient.
-                If datLendItem.UNIT_CD = CStr(BRIVIVEL.clsMTM_LENDITEM.Enum_WARDCLINIC.CLINIC) Then
+                If datLendItem.UNIT_CD = CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient) Then
                     parLendItem_Cd_Patient.Add(datLendItem.LENDITEM_CD)
                 End If
             Next

@@ -125,7 +125,7 @@ Partial Public Class ZALVANO010F010
                 ' Only rows that are checked and carry MngStatusUpdate or MngStatusMaxUpdate go to
                 ' auditing. Other checked rows are dropped without a message.
                 If dr("SELECTED").ToString() = CStr(Enum_CheckBox_Flg.CheckOn) _
-                    AndAlso (dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.MngStatusUpdate) OrElse dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.MngStatusMaxUpdate)) Then
+                    AndAlso (dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.Updated) OrElse dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.AlreadyUpdated)) Then
                     iList.Add(New clsInspect(dr("PATIENT_NO").ToString(), _
                                              dr("HSP_HISTORY_NO").ToString(), _
                                              dr("CH_NO").ToString(), _
@@ -206,15 +206,15 @@ Partial Public Class ZALVANO010F010
                     ' 降順でループ
                     For lCunt As Integer = pdtLend.Rows.Count - 1 To 0 Step -1
                         '↓QF対応 20100204
-                        If pdtLend.Rows(lCunt)("UPDATED").ToString <> CStr(Enum_UpdateFlag.MngStatusUpdate) _
-                            AndAlso pdtLend.Rows(lCunt)("UPDATED").ToString <> CStr(Enum_UpdateFlag.MngStatusMaxUpdate) Then
+                        If pdtLend.Rows(lCunt)("UPDATED").ToString <> CStr(Enum_UpdateFlag.Updated) _
+                            AndAlso pdtLend.Rows(lCunt)("UPDATED").ToString <> CStr(Enum_UpdateFlag.AlreadyUpdated) Then
                             ' When a row is still in the Added state, Delete removes it from Rows
                             ' at once and shifts the later indexes. Running the loop backward
                             ' keeps the indexes that are still to be visited valid.
                             pdtLend.Rows(lCunt).Delete()
                         Else
                             '↑QF対応 20100204
-                            If pdtLend.Rows(lCunt)("LENDCAP").ToString = CStr(Enum_Cap_Flg.On) Then
+                            If pdtLend.Rows(lCunt)("LENDCAP").ToString = CStr(Enum_LendCap.Lendable) Then
                                 '帽子がある場合は選択状態を未選択に戻し、更新対象とする。
                                 '新規 未更新
                                 pdtLend.Rows(lCunt)("SELECTED") = Enum_CheckBox_Flg.CheckOn
@@ -462,7 +462,7 @@ Partial Public Class ZALVANO010F010
 
             Dim colName As String = Me.dgv038ZALVANO010F010.Columns(e.ColumnIndex).Name
             If colName = C_COL_RECEIPT_MNGSTATUS Then
-                Call nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.eUpdInTran, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.eReceipt, _
+                Call nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                                                  dgv038ZALVANO010F010.CurrentRow.Cells(C_COL_RECEIPT_PATIENT_NO).Value.ToString, _
                                                  getRowData(dgv038ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString(), _
                                                  getRowData(dgv038ZALVANO010F010.CurrentRow, "CH_NO").ToString()))

@@ -89,7 +89,7 @@ Partial Public Class ZALVANO010F010
 
             ' Only the names of the combo box and label are passed, along with the combo's
             ' DoctorFlg. The staff form works with those names.
-            cliStaff.dspStaffForm(Me, cmb056ZALVANO010F010.Name, lbl057ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eZALVANOMode, cmb056ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb056ZALVANO010F010.Name, lbl057ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, cmb056ZALVANO010F010.DoctorFlg)
 
         Catch ex As System.Exception
             ErrorProc(ex, True)
@@ -110,7 +110,7 @@ Partial Public Class ZALVANO010F010
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            cliStaff.dspStaffForm(Me, cmb072ZALVANO010F010.Name, lbl073ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eZALVANOMode, cmb072ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb072ZALVANO010F010.Name, lbl073ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, cmb072ZALVANO010F010.DoctorFlg)
 
         Catch ex As System.Exception
             ErrorProc(ex, True)
@@ -155,7 +155,7 @@ Partial Public Class ZALVANO010F010
             '***********************************************
             '次画面=頭書設定画面（受領）
             '***********************************************
-            Call nextForm(New BRIVIVEL.BRIVIVEL050F010(BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.eZALVANOMode, 1))
+            Call nextForm(New BRIVIVEL.BRIVIVEL050F010(BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.eRegister_Rent, 1))
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -284,8 +284,8 @@ Partial Public Class ZALVANO010F010
                 ' against the enum's integer value, so the test works whether the column holds a
                 ' number or a string.
                 For Each dRow As DataRow In pdtLend.Rows
-                    If dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.eAdd).ToString() _
-                    OrElse dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.eUpdated).ToString() Then
+                    If dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.Updated).ToString() _
+                    OrElse dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.AlreadyUpdated).ToString() Then
                         ' The flags are changed on the source row before ImportRow, so the copy
                         ' arrives checked and unchanged. pdtLend's own rows are altered as well,
                         ' but they are cleared further down.
@@ -361,8 +361,8 @@ Partial Public Class ZALVANO010F010
                 ' imported, checked and reset to unchanged. The lend list is emptied only
                 ' afterwards.
                 For Each dRow As DataRow In pdtLend.Rows
-                    If dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.eAdd).ToString() _
-                    OrElse dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.eUpdated).ToString() Then
+                    If dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.Updated).ToString() _
+                    OrElse dRow.Item("UPDATED").ToString() = CInt(Enum_UpdateFlag.AlreadyUpdated).ToString() Then
                         dRow.Item("SELECTED") = Enum_CheckBox_Flg.CheckOn
                         dRow.Item("UPDATED") = Enum_UpdateFlag.UnUpdate
                         pdtLendUpdate.ImportRow(dRow)

@@ -44,7 +44,7 @@ Partial Public Class ZALVANO010F010
                 Case C_COL_LEND_MNGSTATUS
                     ' Opens the status screen in create/new mode for the clicked patient, history
                     ' number and CH_NO.
-                    nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.sakusei, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.sinki, _
+                    nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                                                 dgv162ZALVANO010F010.CurrentRow.Cells(C_COL_LEND_PATIENT_NO).Value.ToString(), CInt(getRowData(dgv162ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString), _
                                                 CInt(getRowData(dgv162ZALVANO010F010.CurrentRow, "CH_NO").ToString)))
 
@@ -343,7 +343,7 @@ Partial Public Class ZALVANO010F010
 
             ' The picker writes its result back into the controls named here: code into cmb169 and
             ' name into txt170.
-            cliStaff.dspStaffForm(Me, cmb169ZALVANO010F010.Name, txt170ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eBorrower, cmb169ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb169ZALVANO010F010.Name, txt170ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, cmb169ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             '例外発生
@@ -503,7 +503,7 @@ Partial Public Class ZALVANO010F010
 
             ' Uses the same eBorrower picker mode as the borrower button; only the target control
             ' names differ.
-            cliStaff.dspStaffForm(Me, cmb181ZALVANO010F010.Name, txt182ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eBorrower, cmb181ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb181ZALVANO010F010.Name, txt182ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, cmb181ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             '例外発生
@@ -554,7 +554,7 @@ Partial Public Class ZALVANO010F010
             Me.Cursor = Cursors.WaitCursor
 
             ' The picked name is written into a label, not a text box.
-            cliStaff.dspStaffForm(Me, cmb189ZALVANO010F010.Name, lbl190ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eBorrower, cmb189ZALVANO010F010.DoctorFlg)
+            cliStaff.dspStaffForm(Me, cmb189ZALVANO010F010.Name, lbl190ZALVANO010F010.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, cmb189ZALVANO010F010.DoctorFlg)
 
         Catch ex As Exception
             '例外発生
@@ -740,7 +740,7 @@ Partial Public Class ZALVANO010F010
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            nextForm(New BRIVIVEL.BRIVIVEL050F010(BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.eLend, 2))
+            nextForm(New BRIVIVEL.BRIVIVEL050F010(BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.eRegister_Rent, 2))
 
         Catch ex As Exception
             '例外発生

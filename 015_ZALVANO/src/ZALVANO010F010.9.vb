@@ -35,8 +35,8 @@ Partial Public Class ZALVANO010F010
                     ' A-2：運用状況照会
 
                     nextForm(New BRIVIVEL.BRIVIVEL080F010( _
-                              BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.Direct, _
-                              BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.eResources, _
+                              BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, _
+                              BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                               dgv241ZALVANO010F010.CurrentRow.Cells(C_COL_BACK_PATIENT_NO).Value.ToString, _
                               CInt(getRowData(dgv241ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString), _
                               CInt(getRowData(dgv241ZALVANO010F010.CurrentRow, "CH_NO").ToString) _
@@ -220,7 +220,7 @@ Partial Public Class ZALVANO010F010
             cliStaff.dspStaffForm(Me, _
                                   cmb245ZALVANO010F010.Name, _
                                   lbl246ZALVANO010F010.Name, _
-                                  BRIVIVEL.clsStaff.Enum_DspMode.Resources, _
+                                  BRIVIVEL.clsStaff.Enum_DspMode.eIns, _
                                   cmb245ZALVANO010F010.DoctorFlg _
                                   )
 
@@ -273,7 +273,7 @@ Partial Public Class ZALVANO010F010
 
             ' 頭書き
             nextForm(New BRIVIVEL.BRIVIVEL050F010( _
-                             BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.Resources, _
+                             BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.eRegister_Rent, _
                              3 _
                              ))
 
@@ -749,8 +749,8 @@ Partial Public Class ZALVANO010F010
                     ' A-1：運用状況照会
 
                     nextForm(New BRIVIVEL.BRIVIVEL080F010( _
-                              BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.Direct, _
-                              BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.eResources, _
+                              BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, _
+                              BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                               dgv292ZALVANO010F010.CurrentRow.Cells(C_COL_UPDATE_PATIENT_NO).Value.ToString, _
                               CInt(getRowData(dgv292ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString), _
                               CInt(getRowData(dgv292ZALVANO010F010.CurrentRow, "CH_NO").ToString) _

@@ -238,7 +238,9 @@ Partial Public Class ZALVANO010F010
     Private pstrLENDUPDATE_LENDAIM_CD As String
     Private pstrLEND_ISSUE_DT As String
     Private pstrLENDUPDATE_ISSUE_DT As String
+#If False Then ' 重複定義（別ピースのものを使う）
     Private ReadOnly C_GRID_NAME_COL()() As String
+#End If
     ''' <summary>
     ''' Two title sets for the same start and end grid columns. The _KONZAI pair uses admission and
     ''' discharge wording with the generic word in brackets. The plain pair uses start and end only.

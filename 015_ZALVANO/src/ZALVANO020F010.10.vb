@@ -106,7 +106,7 @@ Partial Public Class ZALVANO020F010
                         Select Case eLendItem
                             Case Enum_Lenditem.MedicalRecord
                                 Select Case pReturnBaseDay_Medical
-                                    Case CInt(Enum_RET_BASEDAY_MEDICAL.INOUT_DT).ToString
+                                    Case CInt(Enum_LendItemReturnDt.LendItemRetDtOut).ToString
                                         '入退院日
                                         eTitleDsp = Enum_LblTitle_LimitDay_DspMode.EndDay
                                     Case Else
@@ -119,12 +119,12 @@ Partial Public Class ZALVANO020F010
                                 ' and lending-start settings add the ALL text, and any other
                                 ' setting adds the MAIN text.
                                 Select Case pReturnBaseDay_Summary
-                                    Case CInt(Enum_RET_BASEDAY_SUMMARY.INOUT_DT).ToString
+                                    Case CInt(Enum_SummaryMakeRetDt.AllDpmOut).ToString
                                         '入退院日
                                         eTitleDsp = Enum_LblTitle_LimitDay_DspMode.EndDay
                                         strReturnLimitDays _
                                             &= C_LBL_T_LIMITDAY_END_ALL
-                                    Case CInt(Enum_RET_BASEDAY_SUMMARY.LENDDATE_LEND).ToString
+                                    Case CInt(Enum_SummaryMakeRetDt.AllDpmEnd).ToString
                                         '貸出起算日
                                         eTitleDsp = Enum_LblTitle_LimitDay_DspMode.LeftDay
                                         strReturnLimitDays _
@@ -644,23 +644,23 @@ Partial Public Class ZALVANO020F010
                         ' parameter unbound.
                         key = "@OUT_HSP_DT_END_DTFROM"
                         If hst.Contains(key) Then
-                            db.setParamDa(key, SqlFugaHogeLN.SqlDbType.Date)
+                            db.setParamDa(key, SqlDbType.Date)
                             db.setValDa(key, hst.Item(key).ToString)
                         End If
                         key = "@OUT_HSP_DT_END_DTTO"
                         If hst.Contains(key) Then
-                            db.setParamDa(key, SqlFugaHogeLN.SqlDbType.Date)
+                            db.setParamDa(key, SqlDbType.Date)
                             db.setValDa(key, hst.Item(key).ToString)
                         End If
 
                         key = "@DEPT_CD"
                         If hst.Contains(key) Then
-                            db.setParamDa(key, SqlFugaHogeLN.SqlDbType.Char)
+                            db.setParamDa(key, SqlDbType.Char)
                             db.setValDa(key, hst.Item(key).ToString)
                         End If
                         key = "@WARD_CD"
                         If hst.Contains(key) Then
-                            db.setParamDa(key, SqlFugaHogeLN.SqlDbType.Char)
+                            db.setParamDa(key, SqlDbType.Char)
                             db.setValDa(key, hst.Item(key).ToString)
                         End If
 
@@ -755,12 +755,12 @@ Partial Public Class ZALVANO020F010
                         ' department and ward filters of the normal search are never bound here.
                         key = "@USER_CD"
                         If hst.Contains(key) Then
-                            db.setParamDa(key, SqlFugaHogeLN.SqlDbType.Char)
+                            db.setParamDa(key, SqlDbType.Char)
                             db.setValDa(key, hst.Item(key).ToString)
                         End If
                         key = "@SEARCH_NO"
                         If hst.Contains(key) Then
-                            db.setParamDa(key, SqlFugaHogeLN.SqlDbType.Int)
+                            db.setParamDa(key, SqlDbType.Int)
                             db.setValDa(key, hst.Item(key).ToString)
                         End If
 
@@ -814,26 +814,26 @@ Partial Public Class ZALVANO020F010
 
         Try
             'パラメータ設定(共通)
-            db.setParamDa("@RET_BASEDAY_SUMMARY", SqlFugaHogeLN.SqlDbType.Char)
+            db.setParamDa("@RET_BASEDAY_SUMMARY", SqlDbType.Char)
             db.setValDa("@RET_BASEDAY_SUMMARY", pReturnBaseDay_Summary)
 
-            db.setParamDa("@RET_BASEDAY_MEDICAL", SqlFugaHogeLN.SqlDbType.Char)
+            db.setParamDa("@RET_BASEDAY_MEDICAL", SqlDbType.Char)
             db.setValDa("@RET_BASEDAY_MEDICAL", pReturnBaseDay_Medical)
 
-            db.setParamDa("@RETURN_LIMIT_DAYS", SqlFugaHogeLN.SqlDbType.Int)
+            db.setParamDa("@RETURN_LIMIT_DAYS", SqlDbType.Int)
             db.setValDa("@RETURN_LIMIT_DAYS", pReturnLimitDays)
 
-            db.setParamDa("@PASSED_DAYS", SqlFugaHogeLN.SqlDbType.Int)
+            db.setParamDa("@PASSED_DAYS", SqlDbType.Int)
             ' This is the raw text of nud014, which ChkConditionReturn requires to be non-empty
             ' before a search.
             db.setValDa("@PASSED_DAYS", nud014ZALVANO020F010.Text)
 
-            db.setParamDa("@NOW_DT", SqlFugaHogeLN.SqlDbType.Date)
+            db.setParamDa("@NOW_DT", SqlDbType.Date)
             ' The date comes from the local clock with the time dropped, so the value is the same
             ' for the whole day.
             db.setValDa("@NOW_DT", Now.ToString("yyyy/MM/dd"))
 
-            db.setParamDa("@DEMAND_ITM_CD", SqlFugaHogeLN.SqlDbType.Int)
+            db.setParamDa("@DEMAND_ITM_CD", SqlDbType.Int)
             ' The string code from GetDemandItemCd is bound as an Int, for example "6" becomes 6.
             db.setValDa("@DEMAND_ITM_CD", GetDemandItemCd())
 

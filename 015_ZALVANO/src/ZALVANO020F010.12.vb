@@ -346,18 +346,18 @@ Partial Public Class ZALVANO020F010
                 Dim eSortType As BRIVIVEL.clsGridSort.Enum_SortType
                 Dim strItem As String
                 If strSQLOrders(i).EndsWith(CST_SORT_DESC) Then
-                    eSortType = BRIVIVEL.clsGridSort.Enum_SortType.Desc
+                    eSortType = BRIVIVEL.clsGridSort.Enum_SortType.SortDesc
                     strItem = strSQLOrders(i).Replace(CST_SORT_DESC, String.Empty)
                 Else
-                    eSortType = BRIVIVEL.clsGridSort.Enum_SortType.Asc
+                    eSortType = BRIVIVEL.clsGridSort.Enum_SortType.SortAsc
                     strItem = strSQLOrders(i)
                 End If
                 '対象がコード項目の場合
                 If strItem = "PATIENT_NO" Then
                     '依存度優先項目使用時該当項目を最初に追加
-                    If Not String.IsNullOrEmpty(cSortKeyItem.Item_DspOrder) Then alOrder.Add(New DictionaryEntry(cSortKeyItem.Item_DspOrder, BRIVIVEL.clsGridSort.Enum_SortType.Asc))
+                    If Not String.IsNullOrEmpty(cSortKeyItem.Item_DspOrder) Then alOrder.Add(New DictionaryEntry(cSortKeyItem.Item_DspOrder, BRIVIVEL.clsGridSort.Enum_SortType.SortAsc))
                     '処理対象のコードを追加
-                    alOrder.Add(New DictionaryEntry(cSortKeyItem.Item_Cd, BRIVIVEL.clsGridSort.Enum_SortType.Asc))
+                    alOrder.Add(New DictionaryEntry(cSortKeyItem.Item_Cd, BRIVIVEL.clsGridSort.Enum_SortType.SortAsc))
                 End If
                 '処理対象を追加する（項目名とSortType）
                 If strItem <> cSortKeyItem.Item_DspOrder AndAlso strItem <> cSortKeyItem.Item_Cd Then alOrder.Add(New DictionaryEntry(strItem, eSortType))
@@ -457,13 +457,13 @@ Partial Public Class ZALVANO020F010
                 For Each cMTM_LENDITEM As BRIVIVEL.datMTM_LENDITEM In lstItemSet
                     With cMTM_LENDITEM
                         Select Case .LENDITEM_CD
-                            Case CStr(Enum_LendGrp.Hsp)
+                            Case CStr(Enum_Lenditem.MedicalRecord)
                                 If chk084ZALVANO020F010.Visible AndAlso chk084ZALVANO020F010.Checked Then lstItem.Add(cMTM_LENDITEM)
-                            Case CStr(Enum_LendGrp.Ch)
+                            Case CStr(Enum_Lenditem.Summary)
                                 If chk085ZALVANO020F010.Visible AndAlso chk085ZALVANO020F010.Checked Then lstItem.Add(cMTM_LENDITEM)
-                            Case CStr(Enum_LendGrp.Summary)
+                            Case CStr(Enum_Lenditem.LendItem3)
                                 If chk086ZALVANO020F010.Visible AndAlso chk086ZALVANO020F010.Checked Then lstItem.Add(cMTM_LENDITEM)
-                            Case CStr(Enum_LendGrp.SummarySheet)
+                            Case CStr(Enum_Lenditem.LendItem4)
                                 If chk087ZALVANO020F010.Visible AndAlso chk087ZALVANO020F010.Checked Then lstItem.Add(cMTM_LENDITEM)
                             Case Else
                                 If chk088ZALVANO020F010.Visible AndAlso chk088ZALVANO020F010.Checked Then lstItem.Add(cMTM_LENDITEM)

@@ -82,7 +82,7 @@ Partial Public Class ZALVANO020F010
                     ' Created inside the loop, so each retry starts with an empty table. Only keys
                     ' placed here by CreateSqlGetDataBack are bound below.
                     Dim htSearchInfo As New Hashtable
-                    Using db As New clsDB(ctlConfigData, False)
+                    Using db As New clsDB(clsSysMst.ctlConfigData, False)
 
                         'SQL文の生成
                         db.setSQLDa(CreateSqlGetDataBack(htSearchInfo, Enum_SearchModeBack.FromSearchBtn), False)
@@ -201,7 +201,7 @@ Partial Public Class ZALVANO020F010
             '排他４：トランザクション制御を開始
             Do
                 Try
-                    Using db As New clsDB(ctlConfigData, False)
+                    Using db As New clsDB(clsSysMst.ctlConfigData, False)
 
                         'SQL文の生成
                         db.setSQLDa(CreateSqlGetDataBack(htSearchInfo, Enum_SearchModeBack.FromMSR), False)
@@ -335,7 +335,7 @@ Partial Public Class ZALVANO020F010
             '排他４：トランザクション制御を開始
             Do
                 Try
-                    Using db As New clsDB(ctlConfigData, False)
+                    Using db As New clsDB(clsSysMst.ctlConfigData, False)
 
                         'SQL文の生成
                         db.setSQLDa(CreateSqlGetDataBack(htSearchInfo, Enum_SearchModeBack.FromNumber), False)
@@ -445,7 +445,7 @@ Partial Public Class ZALVANO020F010
             '排他４：トランザクション制御を開始
             Do
                 Try
-                    Using db As New clsDB(ctlConfigData, False)
+                    Using db As New clsDB(clsSysMst.ctlConfigData, False)
 
                         'SQL文の生成
                         db.setSQLDa(CreateSqlGetDataBack(htSearchInfo, Enum_SearchModeBack.FromDetail), False)

@@ -41,7 +41,7 @@ Partial Public Class ZALVANO020F010
                 ' repeated in full in each branch. A column, alias or join changed in one branch
                 ' has to be changed the same way in the other three, or the modes stop returning
                 ' the same columns.
-                Case Enum_SearchModeBack.eDefault          'デフォルト検索結果呼出
+                Case Enum_SearchModeBack.FromMSR          'デフォルト検索結果呼出
 
                     '--------------------------------------
                     ' SELECT句の作成
@@ -632,7 +632,7 @@ Partial Public Class ZALVANO020F010
                 ' saved-search restriction. It then applies up to two optional filters from this
                 ' screen. If neither check box is ticked, no WHERE is written and every open loan
                 ' is listed.
-                Case Enum_SearchModeBack.eSearch           '検索結果を検索
+                Case Enum_SearchModeBack.FromSearchBtn           '検索結果を検索
 
                     '--------------------------------------
                     ' SELECT句の作成
@@ -1267,7 +1267,7 @@ Partial Public Class ZALVANO020F010
                 ' This mode reads open loans of all patients and keeps those where one typed value
                 ' matches one chosen column. The rows are not narrowed by the saved search or by
                 ' the overdue and issue-date filters.
-                Case Enum_SearchModeBack.eSearchedByOther  '他画面検索結果呼出
+                Case Enum_SearchModeBack.FromNumber  '他画面検索結果呼出
 
                     '--------------------------------------
                     ' SELECT句の作成
@@ -1868,7 +1868,7 @@ Partial Public Class ZALVANO020F010
                 ' htParm in this branch. Any placeholder inside those fragments therefore has to
                 ' be bound by whoever executes the SQL, together with @NOW_DT and the five
                 ' @LENDITEM_CD_CHK values.
-                Case Enum_SearchModeBack.eUrgedBack        '督促する(遷移)
+                Case Enum_SearchModeBack.FromDetail        '督促する(遷移)
                     '--------------------------------------
                     ' SELECT句の作成
                     '--------------------------------------

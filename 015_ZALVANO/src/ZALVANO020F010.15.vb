@@ -158,15 +158,15 @@ Partial Public Class ZALVANO020F010
 
             ' Grouping keys for the chosen order go first; any other mode adds none here.
             Select Case pSortMode
-                Case Enum_BackOrder.Owned
+                Case Enum_BackOrder.BorrowerDiv
                     al.Add("BORROWERDIV_DSPORDER")
                     al.Add("BORROWER_DIV")
-                Case Enum_BackOrder.Address
+                Case Enum_BackOrder.Borrower
                     al.Add("BORROWER_DSPORDER")
                     al.Add("BORROWER_CD")
                     al.Add("BORROWERDIV_DSPORDER")
                     al.Add("BORROWER_DIV")
-                Case Enum_BackOrder.Locker
+                Case Enum_BackOrder.LendLct
                     al.Add("LCT_DSPORDER")
                     al.Add("LCT_CD")
             End Select
@@ -249,11 +249,11 @@ Partial Public Class ZALVANO020F010
                 ' treated as ascending.
                 If qSortSource(iCt).EndsWith(CST_SORT_DESC) Then
                     '降順
-                    st = BRIVIVEL.clsGridSort.Enum_SortType.Desc
+                    st = BRIVIVEL.clsGridSort.Enum_SortType.SortDesc
                     displayField = qSortSource(iCt).Replace(CST_SORT_DESC, String.Empty)
                 Else
                     '昇順
-                    st = BRIVIVEL.clsGridSort.Enum_SortType.Asc
+                    st = BRIVIVEL.clsGridSort.Enum_SortType.SortAsc
                     displayField = qSortSource(iCt)
                 End If
 
@@ -261,11 +261,11 @@ Partial Public Class ZALVANO020F010
                 ' one) and its code key are inserted ascending, whatever direction PATIENT_NO had.
                 If displayField = "PATIENT_NO" Then
                     If Not String.IsNullOrEmpty(objSortKeyItem.Item_DspOrder) Then
-                        al.Add(New DictionaryEntry(objSortKeyItem.Item_DspOrder, BRIVIVEL.clsGridSort.Enum_SortType.Asc)) 'Add
+                        al.Add(New DictionaryEntry(objSortKeyItem.Item_DspOrder, BRIVIVEL.clsGridSort.Enum_SortType.SortAsc)) 'Add
                     End If
                     'DSPORDERと同じソート順で昇降試行
                     '検索で "PATIENT_NO" と "LCT_DSPORDER" のように昇降が異なる場合を想定
-                    al.Add(New DictionaryEntry(objSortKeyItem.Item_Cd, BRIVIVEL.clsGridSort.Enum_SortType.Asc)) 'Add
+                    al.Add(New DictionaryEntry(objSortKeyItem.Item_Cd, BRIVIVEL.clsGridSort.Enum_SortType.SortAsc)) 'Add
                 End If
 
                 ' Entries equal to those two keys are skipped so they are not listed twice.

@@ -500,20 +500,20 @@ Partial Public Class ZALVANO020F010
             'ソート項目
             'つづき項目
             If String.IsNullOrEmpty(stSortKeyItem.Item_DspOrder) = False Then
-                listHTSortKeyItem.Add(New DictionaryEntry(stSortKeyItem.Item_DspOrder, clsGridSort.Enum_SortType.Asc))
+                listHTSortKeyItem.Add(New DictionaryEntry(stSortKeyItem.Item_DspOrder, clsGridSort.Enum_SortType.SortAsc))
             End If
             'コード
-            listHTSortKeyItem.Add(New DictionaryEntry(stSortKeyItem.Item_Cd, clsGridSort.Enum_SortType.Asc))
+            listHTSortKeyItem.Add(New DictionaryEntry(stSortKeyItem.Item_Cd, clsGridSort.Enum_SortType.SortAsc))
 
             'クリックした項目以外をListに追加
             Dim stype As clsGridSort.Enum_SortType
             Dim col As String
             For index As Integer = 0 To strSort.GetUpperBound(0)
                 If strSort(index).EndsWith(CST_SORT_DESC) = True Then
-                    stype = clsGridSort.Enum_SortType.Desc
+                    stype = clsGridSort.Enum_SortType.SortDesc
                     col = strSort(index).Replace(CST_SORT_DESC, String.Empty)
                 Else
-                    stype = clsGridSort.Enum_SortType.Asc
+                    stype = clsGridSort.Enum_SortType.SortAsc
                     col = strSort(index)
                 End If
                 ' Default keys equal to a key already added are skipped, so no column appears

@@ -72,6 +72,7 @@ Partial Public Class ZALVANO020F010
         InspectDoctor038
         InspectDoctor039
         InspectDoctor040
+        Period_No = 100                         ' 期間別件数（FROM_INTERVAL～TO_INTERVAL）
     End Enum
 
     ''' <summary>

@@ -7,11 +7,13 @@ Partial Public Class ZALVANO020F010
 
 #Region " グリッド関連 "
 
+#If False Then ' 重複定義（別ピースのものを使う）
     ''' <summary>選択時のスタイル</summary>
     Private csSelected(2) As DataGridViewCellStyle
 
     ''' <summary>状態列</summary>
     Private csTextColStatus(2) As DataGridViewColumn
+#End If
 
 #End Region
 
@@ -19,6 +21,7 @@ Partial Public Class ZALVANO020F010
 
 #Region " 定数 "
 
+#If False Then ' 重複定義（別ピースのものを使う）
     '[ADD]2013/12/17 棚管理機能向上No.31 START
     '[ADD]2013/12/17 棚管理機能向上No.31 END
 
@@ -259,6 +262,7 @@ Partial Public Class ZALVANO020F010
                                                     " LCT_DSPORDER,LCT_CD,PATIENT_NO,HSP_HISTORY_NO DESC,CH_NO DESC,LENDITEM_CD", _
                                                     " PATIENT_NO,HSP_HISTORY_NO DESC,CH_NO DESC,LENDITEM_CD"}
 
+#End If
 
 #End Region
 

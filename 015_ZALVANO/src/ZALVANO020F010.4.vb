@@ -56,11 +56,11 @@ Partial Public Class ZALVANO020F010
             Using cliDB As New clsDB(clsSysMst.ctlConfigData, False)
                 '******************
                 '発行者
-                cmb021ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.CMB035)
+                cmb021ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_M_Dept)
                 '検診種類
-                cmb025ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.CMB006)
+                cmb025ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_M_Ward)
                 '最新診療行為
-                cmb042ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.CMB071)
+                cmb042ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_M_Inspect)
             End Using
 
             '******************
@@ -292,7 +292,7 @@ Partial Public Class ZALVANO020F010
             If pSearch_No > 0 Then
 
                 Select Case peExeMode
-                    Case ZALVANO000F010.Enum_ExeMode.RETUTN
+                    Case ZALVANO000F010.Enum_ExeMode.eUrgedReturn
                         'タブ設定
                         tab001ZALVANO020F010.SelectedTab = tpg002ZALVANO020F010
 
@@ -316,7 +316,7 @@ Partial Public Class ZALVANO020F010
                         '件数設定
                         SetCount(pdtReturn, lbl049ZALVANO020F010, lbl051ZALVANO020F010)
 
-                    Case ZALVANO000F010.Enum_ExeMode.BACK
+                    Case ZALVANO000F010.Enum_ExeMode.eUrgedBack
                         'タブ設定
                         tab001ZALVANO020F010.SelectedTab = tpg083ZALVANO020F010
 
@@ -759,7 +759,7 @@ Partial Public Class ZALVANO020F010
                     dr = DirectCast(row.DataBoundItem, DataRowView).Row
                     '==============================
                     '貸出テーブルの表示
-                    nextForm(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.Disp, BRIVIVEL080F010.Enum_ExecMode.zalvanoType, _
+                    nextForm(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.ReadOnlyMode, BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode, _
                                             dgv053ZALVANO020F010.CurrentRow.Cells.Item(c02053ZALVANO020F010.Name).Value.ToString, _
                                                 CInt(dr.Item("HSP_HISTORY_NO").ToString), _
                                                 CInt(dr.Item("CH_NO").ToString)))

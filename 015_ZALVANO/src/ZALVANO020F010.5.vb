@@ -21,7 +21,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/25　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub dgv053ZALVANO020F010_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv053ZALVANO020F010_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv053ZALVANO020F010.CellContentClick
         log(TELREMEX.clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_CellContentClick", "（返納督促）一覧セル内容クリック時 Start")
 
         Try
@@ -58,7 +58,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/25　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub dgv053ZALVANO020F010_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv053ZALVANO020F010_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv053ZALVANO020F010.CellContentDoubleClick
         ' A fast second click on a checkbox arrives as this event rather than as another
         ' CellContentClick. The same commit, reformat and recount are repeated here so the grid
         ' and the counts follow every toggle.
@@ -95,7 +95,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/25　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub dgv053ZALVANO020F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dgv053ZALVANO020F010_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgv053ZALVANO020F010.ColumnHeaderMouseClick
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_ColumnHeaderMouseClick", "（返納督促）カラムヘッダクリック時 Start")
 
@@ -140,7 +140,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2010/06/20　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn044ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn044ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn044ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn044ZALVANO020F010_Click", "（返納督促）全選択クリック時 Start")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -168,7 +168,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2010/06/20　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn045ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn045ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn045ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn045ZALVANO020F010_Click", "（返納督促）全解除クリック時 Start")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -196,7 +196,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2010/06/20　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn046ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn046ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn046ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn046ZALVANO020F010_Click", "（返納督促）並べ替えクリック時 Start")
 
@@ -210,17 +210,17 @@ Partial Public Class ZALVANO020F010
 
             ' Each descending variant uses the same column list as its ascending counterpart.
             Select Case GetReturnOrder()
-                Case Enum_ReturnOrder.DateHp, Enum_ReturnOrder.DateHpDesc  '時系列-病区
+                Case Enum_ReturnOrder.MainChRepresentativeDoctor_UnitCh, Enum_ReturnOrder.EachChRepresentativeDoctor_UnitCh  '時系列-病区
                     pHtOrder.Add(c06053ZALVANO020F010.DataPropertyName, c06053ZALVANO020F010.HeaderText)
                     pHtOrder.Add(c12053ZALVANO020F010.DataPropertyName, c12053ZALVANO020F010.HeaderText)
-                Case Enum_ReturnOrder.HpDate, Enum_ReturnOrder.HpDateDesc  '病区-時系列
+                Case Enum_ReturnOrder.MainChRepresentativeDoctor_UnitDoctor, Enum_ReturnOrder.EachChRepresentativeDoctor_UnitDoctor  '病区-時系列
                     pHtOrder.Add(c12053ZALVANO020F010.DataPropertyName, c12053ZALVANO020F010.HeaderText)
                     pHtOrder.Add(c06053ZALVANO020F010.DataPropertyName, c06053ZALVANO020F010.HeaderText)
-                Case Enum_ReturnOrder.PatIDDate, Enum_ReturnOrder.PatIDDateDesc  '患者番号-時系列
+                Case Enum_ReturnOrder.MainChDept, Enum_ReturnOrder.EachDept  '患者番号-時系列
                     pHtOrder.Add(c06053ZALVANO020F010.DataPropertyName, c06053ZALVANO020F010.HeaderText)
-                Case Enum_ReturnOrder.NameDate, Enum_ReturnOrder.NameDateDesc  '患者氏名-時系列
+                Case Enum_ReturnOrder.MainChMainWard, Enum_ReturnOrder.EachChMainWard  '患者氏名-時系列
                     pHtOrder.Add(c07053ZALVANO020F010.DataPropertyName, c07053ZALVANO020F010.HeaderText)
-                Case Enum_ReturnOrder.DocHpDateNameDesc  '医師-病区-時系列-患者氏名
+                Case Enum_ReturnOrder.SummaryMaker  '医師-病区-時系列-患者氏名
                     pHtOrder.Add(c16053ZALVANO020F010.DataPropertyName, c16053ZALVANO020F010.HeaderText)
                 ' For any other order value, Nothing is passed instead of a column list.
                 Case Else
@@ -248,7 +248,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/25　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn047ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn047ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn047ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn047ZALVANO020F010_Click", "（返納督促）選択外クリアクリック時 Start")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -292,7 +292,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/25　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn048ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn048ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn048ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn048ZALVANO020F010_Click", "（返納督促）全クリアクリック時 Start")
 
@@ -320,7 +320,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn057ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn057ZALVANO020F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn057ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn057ZALVANO020F010_Click", "（返納督促）返納督促件数集計票クリック時 Start")
 
@@ -334,7 +334,7 @@ Partial Public Class ZALVANO020F010
             ' Only the two date/ward orders use ZALVANO020E020. Every other order value, including any
             ' that may be added later, goes to ZALVANO020E030.
             Select Case GetReturnOrder()
-                Case Enum_ReturnOrder.DateHp, Enum_ReturnOrder.DateHpDesc  '時系列-病区
+                Case Enum_ReturnOrder.MainChRepresentativeDoctor_UnitCh, Enum_ReturnOrder.EachChRepresentativeDoctor_UnitCh  '時系列-病区
                     Using objZALVANO020E020 As ZALVANO020E020 = New ZALVANO020E020(Me)
                         If objZALVANO020E020.exePutCount() = True Then
                             '登録処理が正しく行われた場合はDBコミットを行う
@@ -364,7 +364,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn061ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn061ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn061ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn061ZALVANO020F010_Click", "（返納督促）返納督促件数医師別集計票プレビュークリック時 Start")
 
@@ -396,7 +396,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn062ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn062ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn062ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn062ZALVANO020F010_Click", "（返納督促）返納督促件数医師別集計票印刷クリック時 Start")
 
@@ -429,7 +429,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub rdo066ZALVANO020F010_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub rdo066ZALVANO020F010_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rdo066ZALVANO020F010.CheckedChanged
 
         ' CheckedChanged can fire while the form is still being built, before its window handle
         ' exists. Those early calls are skipped.
@@ -466,7 +466,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn068ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn068ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn068ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn068ZALVANO020F010_Click", "（返納督促）一覧頭書きクリック時 Start")
 
@@ -490,7 +490,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn069ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn069ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn069ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn069ZALVANO020F010_Click", "（返納督促）一覧プレビュークリック時 Start")
 
@@ -537,7 +537,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn070ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn070ZALVANO020F010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn070ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn070ZALVANO020F010_Click", "（返納督促）一覧印刷クリック時 Start")
 
@@ -585,7 +585,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn104ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn104ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn104ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "rdo011ZALVANO020F010_CheckedChanged", "（返却督促）条件検索クリック時 Start")
 
@@ -625,7 +625,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub btn098ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn098ZALVANO020F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn098ZALVANO020F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.DBG, "btn098ZALVANO020F010_Click", "（返却督促）検索ボタンクリック時 Start")
 
@@ -678,7 +678,7 @@ Partial Public Class ZALVANO020F010
     ' Member of     : 
     ' History       : 2014/06/10　[Develop]　新規作成
     '-----------------------------------------------------------------------------------------------
-    Private Sub rdo100ZALVANO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdo100ZALVANO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo100ZALVANO020F010.CheckedChanged
 
         ' Changes raised before the window handle exists are skipped.
         If Not Me.IsHandleCreated Then Exit Sub
@@ -704,11 +704,11 @@ Partial Public Class ZALVANO020F010
                 ' rdo101, and if neither is checked the mask accepts all input.
                 Select Case True
                     Case rdo102ZALVANO020F010.Checked
-                        msk103ZALVANO020F010.MaskMode = BT_Mask.Enm_MaskMode.amIDNumber
+                        msk103ZALVANO020F010.MaskMode = BT_Mask.Enm_MaskMode.ESLIP
                     Case rdo101ZALVANO020F010.Checked
-                        msk103ZALVANO020F010.MaskMode = BT_Mask.Enm_MaskMode.amNumber
+                        msk103ZALVANO020F010.MaskMode = BT_Mask.Enm_MaskMode.BYOREKI
                     Case Else
-                        msk103ZALVANO020F010.MaskMode = BT_Mask.Enm_MaskMode.amAll
+                        msk103ZALVANO020F010.MaskMode = BT_Mask.Enm_MaskMode.PID
                 End Select
 
                 msk103ZALVANO020F010.Focus()
@@ -729,7 +729,7 @@ Partial Public Class ZALVANO020F010
     ' History       : 2011/04/28　督促先選択変更の場合のソート処理追加
     '               : 
     '***********************************************************************************************
-    Private Sub rdo107ZALVANO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdo107ZALVANO020F010_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo107ZALVANO020F010.CheckedChanged
 
         ' Changes raised before the window handle exists are skipped.
         If Not Me.IsHandleCreated Then Exit Sub

@@ -55,7 +55,7 @@ Partial Public Class ZALVANO020F010
                         drv = (DirectCast(objRow.DataBoundItem, DataRowView))
                         dtr = drv.Row
 
-                        Me.nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UPDATE, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.LEND,
+                        Me.nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode,
                                                         Me.dgv120ZALVANO020F010.CurrentRow().Cells(c02120ZALVANO020F010.Name).Value.ToString(),
                                                         CType(dtr.Item("HSP_HISTORY_NO").ToString, Integer), CType(dtr.Item("CH_NO").ToString, Integer)))
                     End If
@@ -205,13 +205,13 @@ Partial Public Class ZALVANO020F010
             objEnumBackOrder = Me.GetBackOrder()
 
             Select Case objEnumBackOrder
-                Case Enum_BackOrder.BorrowedDate
+                Case Enum_BackOrder.BorrowerDiv
                     lstSort.Add(c09120ZALVANO020F010.DataPropertyName, c09120ZALVANO020F010.HeaderText)
 
-                Case Enum_BackOrder.ReturnPlannedDate
+                Case Enum_BackOrder.Borrower
                     lstSort.Add(c10120ZALVANO020F010.DataPropertyName, c10120ZALVANO020F010.HeaderText)
 
-                Case Enum_BackOrder.NoBack
+                Case Enum_BackOrder.LendLct
                     lstSort.Add(c11120ZALVANO020F010.DataPropertyName, c11120ZALVANO020F010.HeaderText)
 
                 Case Else
@@ -479,7 +479,7 @@ Partial Public Class ZALVANO020F010
                         drv = (DirectCast(objRow.DataBoundItem, DataRowView))
                         dtr = drv.Row
 
-                        Me.nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UPDATE, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.LEND,
+                        Me.nextForm(New BRIVIVEL.BRIVIVEL080F010(BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.ZALVANOMode,
                                                         Me.dgv156ZALVANO020F010.CurrentRow().Cells(c02156ZALVANO020F010.Name).Value.ToString(),
                                                         CType(dtr.Item("HSP_HISTORY_NO").ToString, Integer), CType(dtr.Item("CH_NO").ToString, Integer)))
                     End If

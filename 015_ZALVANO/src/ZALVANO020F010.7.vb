@@ -136,7 +136,7 @@ Partial Public Class ZALVANO020F010
             ' The sort dialog is given the grid itself, so its ordering is applied straight to
             ' dgv156ZALVANO020F010.
             Call nextForm(New BRIVIVEL.BRIVIVEL020F010(
-                          dgv156ZALVANO020F010, Nothing))
+                          dgv156ZALVANO020F010, CType(Nothing, BRIVIVEL.clsGridSort)))
 
         Catch ex As Exception
             ErrorProc(ex)
@@ -335,7 +335,7 @@ Partial Public Class ZALVANO020F010
                 Using _disposer As New ZALVANO020E090(Me)
                     ' prtn:=False previews without printing. Using disposes the output object even
                     ' when it throws.
-                    _disposer.exePrint(prtn:=False)
+                    _disposer.exePrint(pPrintFlg:=False)
                 End Using
 
 
@@ -344,7 +344,7 @@ Partial Public Class ZALVANO020F010
                 ' 帳票(PDF)出力　【一覧】貸出依頼印刷
                 ' ---------------------------------------------------------
                 Using _disposer As New ZALVANO020R090(Me)
-                    _disposer.exeReport(prtn:=False)
+                    _disposer.exeReport(pValuePrint:=False)
                 End Using
 
             End If
@@ -377,7 +377,7 @@ Partial Public Class ZALVANO020F010
                 ' ---------------------------------------------------------
                 Using _disposer As New ZALVANO020E090(Me)
                     ' prtn:=True sends the Excel output to the printer instead of previewing it.
-                    _disposer.exePrint(prtn:=True)
+                    _disposer.exePrint(pPrintFlg:=True)
                 End Using
 
 
@@ -388,7 +388,7 @@ Partial Public Class ZALVANO020F010
                 ' ---------------------------------------------------------
                 Using _disposer As New ZALVANO020R090(Me)
                     ' prtn:=True prints the PDF report instead of previewing it.
-                    _disposer.exeReport(prtn:=True)
+                    _disposer.exeReport(pValuePrint:=True)
                 End Using
 
             End If

@@ -440,7 +440,7 @@ Partial Public Class ZALVANO020F010
                         '更新区分による管理状況の更新
                         Select Case pDatLend.enumMode
 
-                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.ReportSummary_Cli, BRIVIVEL.BRIVIVEL080F010.Enum_Mode.ReportSummary_Cmptd
+                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.RECEIPT, BRIVIVEL.BRIVIVEL080F010.Enum_Mode.UPDATE
 
                                 '更新済データと判定された場合、関連項目のクリアを行わない。
                                 If pDatLend.SELECTUPDATE Then
@@ -500,7 +500,7 @@ Partial Public Class ZALVANO020F010
 
                                 End Select
 
-                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.SelectRerutned
+                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.BACK
 
 
                                 ' The status goes to every matched row, but BACK_DT below goes
@@ -521,7 +521,7 @@ Partial Public Class ZALVANO020F010
                                 End If
 
 
-                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.SelectIssuing
+                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.LEND
 
 
                                 Select Case pTabPageNm
@@ -621,7 +621,7 @@ Partial Public Class ZALVANO020F010
 
 
                             ' Cancelling a loan changes only the status columns.
-                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.LendCancel
+                            Case BRIVIVEL.BRIVIVEL080F010.Enum_Mode.DELLENDHISTORY
 
                                 .Item("MNGSTATUS_CD") = pDatLend.MNGSTATUS_CD
                                 .Item("MNGSTATUS1_RNM") = pDatLend.MNGSTATUS_RNM

@@ -307,7 +307,7 @@ Partial Public Class ZALVANO020F010
                         'チェックボックスを使用不可に
                         aRow.Cells(strSELECTED).ReadOnly = True
                         chkCell = CType(aRow.Cells(strSELECTED), DataGridViewCheckBoxCell)
-                        chkCell.FlatStyle = FlatStyle.Popup
+                        chkCell.FlatStyle = FlatStyle.Flat    'Mono の DataGridViewCheckBoxCell は Popup を受け付けない
                         chkCell.Style.ForeColor = CR_CHKDISABLEDFORECOLOR
                         If (strStatus = "1") Then
                             aRow.Cells(strSELECTED).Style = csSelected(0)
@@ -359,7 +359,7 @@ Partial Public Class ZALVANO020F010
 
         Dim fccBRIVIVEL050F010 As BRIVIVEL.BRIVIVEL050F010 = Nothing
         Try
-            fccBRIVIVEL050F010 = New BRIVIVEL.BRIVIVEL050F010(BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.GeneralUse, eIdentificationNo)
+            fccBRIVIVEL050F010 = New BRIVIVEL.BRIVIVEL050F010(BRIVIVEL.BRIVIVEL050F010.Enum_ExeMode.eDunning, eIdentificationNo)
 
             nextForm(fccBRIVIVEL050F010)
 
@@ -388,8 +388,8 @@ Partial Public Class ZALVANO020F010
 
             ' If the first lookup fails, neither flag is changed by this call. If only the second
             ' fails, just the lend flag is updated.
-            Me.pAuthorized_M_Lend = fccXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.M_Lend)
-            Me.pAuthorized_M_Append = fccXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.M_Append)
+            Me.pAuthorized_M_Lend = fccXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Zyuryou_Kasidasi)
+            Me.pAuthorized_M_Append = fccXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Touroku)
 
         Catch ex As Exception
             ErrorProc(ex, True)

@@ -175,7 +175,9 @@ Partial Public Class ZALVANO020F010
     ''' This is a jagged array. Each element is a separate String array, and the inner arrays may
     ''' differ in length, so check the bounds of each one on its own.
     ''' </summary>
+#If False Then ' 重複定義（別ピースのものを使う）
     Private ReadOnly C_GRID_NAME_COL()() As String
+#End If
 
 
     '歴番号、開始日、終了日、終経路、終転帰の列名をタブ毎に定数化する
@@ -282,8 +284,8 @@ Partial Public Class ZALVANO020F010
     ''' members of BRIVIVEL.clsXTM_USER.Enum_Authority are renumbered, this form must be rebuilt to pick
     ''' up the new values.
     ''' </summary>
-    Private Const C_AUTHORITY_M_LEND As BRIVIVEL.clsXTM_USER.Enum_Authority = BRIVIVEL.clsXTM_USER.Enum_Authority.M_LEND
-    Private Const C_AUTHORITY_M_APPEND As BRIVIVEL.clsXTM_USER.Enum_Authority = BRIVIVEL.clsXTM_USER.Enum_Authority.M_APPEND
+    Private Const C_AUTHORITY_M_LEND As BRIVIVEL.clsXTM_USER.Enum_Authority = BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Zyuryou_Kasidasi
+    Private Const C_AUTHORITY_M_APPEND As BRIVIVEL.clsXTM_USER.Enum_Authority = BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Touroku
 
     '返却 
 

@@ -51,7 +51,7 @@ Partial Public Class ZALVANO020F020
 
             '20220513 UPD START
             Select Case pExeMode
-                Case Enum_SrchExeMode.Reception
+                Case Enum_SrchExeMode.eReceipt
                     ' Lending unit 2 removes both tpg028 and tpg045, unit 1 removes only tpg045,
                     ' and any other value keeps both tab pages.
                     If pLendUnitTab = 2 Then
@@ -67,7 +67,7 @@ Partial Public Class ZALVANO020F020
                     lbl001ZALVANO020F020.Visible = True
                     pnl002ZALVANO020F020.Visible = False
                     lbl001ZALVANO020F020.Text = C_RECIPT
-                Case Enum_SrchExeMode.SearchUse
+                Case Enum_SrchExeMode.eLend
 
                     If pLendUnitTab = 2 Then
                         tab006ZALVANO020F020.TabPages.Remove(tpg028ZALVANO020F020)
@@ -80,7 +80,7 @@ Partial Public Class ZALVANO020F020
                     tab006ZALVANO020F020.TabPages.Remove(tpg066ZALVANO020F020)
                     lbl001ZALVANO020F020.Visible = False
                     pnl002ZALVANO020F020.Visible = False
-                Case Enum_SrchExeMode.Back
+                Case Enum_SrchExeMode.eBack
                     If pLendUnitTab = 2 Then
                         tab006ZALVANO020F020.TabPages.Remove(tpg028ZALVANO020F020)
                         tab006ZALVANO020F020.TabPages.Remove(tpg045ZALVANO020F020)
@@ -103,7 +103,7 @@ Partial Public Class ZALVANO020F020
                     lbl001ZALVANO020F020.Visible = True
                     pnl002ZALVANO020F020.Visible = False
                     lbl001ZALVANO020F020.Text = C_BACK
-                Case Enum_SrchExeMode.SearchRet
+                Case Enum_SrchExeMode.eUpdate
                     If pLendUnitTab = 2 Then
                         tab006ZALVANO020F020.TabPages.Remove(tpg028ZALVANO020F020)
                         tab006ZALVANO020F020.TabPages.Remove(tpg045ZALVANO020F020)
@@ -114,13 +114,13 @@ Partial Public Class ZALVANO020F020
                     tab006ZALVANO020F020.TabPages.Remove(tpg066ZALVANO020F020)
                     lbl001ZALVANO020F020.Visible = False
                     pnl002ZALVANO020F020.Visible = False
-                Case Enum_SrchExeMode.ListPrint
+                Case Enum_SrchExeMode.eInspect
                     ' ListPrint never removes tpg028 or tpg045, whatever the lending unit is.
                     tab006ZALVANO020F020.TabPages.Remove(tpg062ZALVANO020F020)
                     tab006ZALVANO020F020.TabPages.Remove(tpg066ZALVANO020F020)
                     lbl001ZALVANO020F020.Visible = False
                     pnl002ZALVANO020F020.Visible = False
-                Case Enum_SrchExeMode.NonReturn
+                Case Enum_SrchExeMode.eUrgedBack
                     If pLendUnitTab = 2 Then
                         tab006ZALVANO020F020.TabPages.Remove(tpg028ZALVANO020F020)
                         tab006ZALVANO020F020.TabPages.Remove(tpg045ZALVANO020F020)
@@ -148,10 +148,10 @@ Partial Public Class ZALVANO020F020
             Using DB As TELREMEX.clsDB = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
                 ' "依頼部門の設定
-                cmb014ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_LENDSRCH_ASKDEPT)
+                cmb014ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Gender)
 
                 ' "対応者部門・氏名の設定
-                Using tblDept As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_STAFF_DEPT)
+                Using tblDept As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Ward)
                     ' Each combo gets its own copy. Two combos bound to the same table would share
                     ' one binding position, so a choice in one would change the other. The copies
                     ' also stay valid after the source table is disposed.
@@ -159,12 +159,12 @@ Partial Public Class ZALVANO020F020
                     cmb049ZALVANO020F020.DataSource = tblDept.Copy
                 End Using
 
-                Using tblName As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_STAFF_NAME)
+                Using tblName As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Dept)
                     cmb035ZALVANO020F020.DataSource = tblName.Copy
                     cmb052ZALVANO020F020.DataSource = tblName.Copy
                 End Using
 
-                Using tblDrName As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_DRNAME)
+                Using tblDrName As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_StaffXOpk_Dsp)
                     ' "代表医師の設定
                     cmb039ZALVANO020F020.DataSource = tblDrName.Copy
                     ' "副代表医師の設定
@@ -172,10 +172,10 @@ Partial Public Class ZALVANO020F020
                 End Using
 
                 ' "学生区分の設定
-                cmb068ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_STU_MST_KBN)
+                cmb068ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItem)
 
                 ' "作業
-                cmb077ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_LENDSRCH_WORK)
+                cmb077ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_StaffDiv)
 
                 ' "（貸出条件）一致条件の設定
                 Using tbl As DataTable = TELREMEX.clsConst.getNotMatch()
@@ -187,13 +187,13 @@ Partial Public Class ZALVANO020F020
                 End Using
 
                 ' "ラベルタイトル
-                cmb081ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_LENDSRCH_DRNAME)
+                cmb081ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendAim)
 
                 ' "貸出場所
-                cmb085ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_LENDSRCH_PLACE)
+                cmb085ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemLct)
 
                 ' "借用者の氏名
-                cmb094ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.CT_LENDSRCAH_NAME)
+                cmb094ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Staff)
             End Using
 
             ' This runs only after every DataSource has been assigned.
@@ -414,7 +414,7 @@ Partial Public Class ZALVANO020F020
 
             ' The last argument is True here and False for the borrower button, although both use
             ' the Drname mode.
-            cliStaff.dspStaffForm(Me, cmb039ZALVANO020F020.Name, lbl040ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.Drname, True)
+            cliStaff.dspStaffForm(Me, cmb039ZALVANO020F020.Name, lbl040ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, True)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -436,7 +436,7 @@ Partial Public Class ZALVANO020F020
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            cliStaff.dspStaffForm(Me, cmb056ZALVANO020F020.Name, lbl057ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.Drname, True)
+            cliStaff.dspStaffForm(Me, cmb056ZALVANO020F020.Name, lbl057ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, True)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
@@ -460,7 +460,7 @@ Partial Public Class ZALVANO020F020
             Me.Cursor = Cursors.WaitCursor
             ' The borrower name and its label are filled through the same staff form as the doctor
             ' buttons.
-            cliStaff.dspStaffForm(Me, cmb094ZALVANO020F020.Name, lbl095ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.Drname, False)
+            cliStaff.dspStaffForm(Me, cmb094ZALVANO020F020.Name, lbl095ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, False)
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally

@@ -460,7 +460,7 @@ Partial Class ZALVANO020F020
         Me.msk030ZALVANO020F020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk030ZALVANO020F020.Location = New System.Drawing.Point(129, 11)
         Me.msk030ZALVANO020F020.Mask = "CCCCCCCCCC"
-        Me.msk030ZALVANO020F020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.msk0ImeMode
+        Me.msk030ZALVANO020F020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk030ZALVANO020F020.Name = "msk030ZALVANO020F020"
         Me.msk030ZALVANO020F020.Size = New System.Drawing.Size(87, 22)
         Me.msk030ZALVANO020F020.TabIndex = 1
@@ -686,7 +686,7 @@ Partial Class ZALVANO020F020
         Me.msk047ZALVANO020F020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk047ZALVANO020F020.Location = New System.Drawing.Point(129, 11)
         Me.msk047ZALVANO020F020.Mask = "CCCCCCCCCC"
-        Me.msk047ZALVANO020F020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.msk0ImeMode
+        Me.msk047ZALVANO020F020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk047ZALVANO020F020.Name = "msk047ZALVANO020F020"
         Me.msk047ZALVANO020F020.Size = New System.Drawing.Size(87, 22)
         Me.msk047ZALVANO020F020.TabIndex = 1
@@ -1057,7 +1057,7 @@ Partial Class ZALVANO020F020
         Me.msk071ZALVANO020F020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk071ZALVANO020F020.Location = New System.Drawing.Point(129, 39)
         Me.msk071ZALVANO020F020.Mask = "D0000-0000"
-        Me.msk071ZALVANO020F020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.msk0NoMask
+        Me.msk071ZALVANO020F020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ESLIP
         Me.msk071ZALVANO020F020.Name = "msk071ZALVANO020F020"
         Me.msk071ZALVANO020F020.ResetOnSpace = False
         Me.msk071ZALVANO020F020.Size = New System.Drawing.Size(87, 22)

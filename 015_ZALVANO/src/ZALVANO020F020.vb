@@ -70,6 +70,7 @@ Partial Public Class ZALVANO020F020
     '======================================================================
     '列挙体宣言
     '======================================================================
+#If False Then ' 重複定義（別ピースのものを使う）
     Private Enum Enum_SrchExeMode
         ''' <summary>
         ''' stExecSelect is the first member and so has the value 0, which makes it the value
@@ -78,6 +79,7 @@ Partial Public Class ZALVANO020F020
         stExecSelect 'メニューからの呼出フォーム検索
         stSelect     '選択ボタン押下時検索
     End Enum
+#End If
 
     '======================================================================
     'Privateフィールド

@@ -991,7 +991,7 @@ Public NotInheritable Class clsZALVANO010F010
             If Not pNonPutFlg Then
                 'チェックが付いた行の情報のみをエクセルに出力する(受領のみでOK
                 For i As Integer = dt.Rows.Count - 1 To 0 Step -1
-                    If dt.Rows(i).Item("SELECTED").ToString = CStr(Enum_CheckboxFlg.ON) AndAlso dt.Rows(i).Item("UPDATED").ToString = CStr(1) Then
+                    If dt.Rows(i).Item("SELECTED").ToString = CStr(Enum_CheckBox_Flg.CheckOn) AndAlso dt.Rows(i).Item("UPDATED").ToString = CStr(1) Then
                     Else
                         dt.Rows(i).Delete()
                     End If
@@ -2843,7 +2843,7 @@ Public NotInheritable Class clsZALVANO010F010
                     Try
                         ' All four deletes run in one transaction, so a failure rolls back every
                         ' one of them. statTran limits the rollback to when a transaction is open.
-                        .ctlTran(enumTran.BEGIN_, False)
+                        .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                         ' Only rows for this host and the three Excel print ids are removed. Rows
                         ' under the online E ids are left.
@@ -2871,10 +2871,10 @@ Public NotInheritable Class clsZALVANO010F010
                             .execNonQuery(False)
                         Next i
 
-                        .ctlTran(enumTran.COMMIT_, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Catch ex As Exception
                         If .statTran() Then
-                            .ctlTran(enumTran.RollBack_, False)
+                            .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try
@@ -2957,7 +2957,7 @@ Public NotInheritable Class clsZALVANO010F010
                     .setValDa("@LENDITEM_CD2", Enum_Lenditem.Summary)
                     If clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00172) = Enum_DisableMode.Disabled Then
                         .setParamDa("@CHECKBOX_FLG_ON", clsDB.Enum_dbType.dbInt)
-                        .setValDa("@CHECKBOX_FLG_ON", Enum_CheckboxFlg.ON)
+                        .setValDa("@CHECKBOX_FLG_ON", Enum_CheckBox_Flg.CheckOn)
                     End If
                     .execQueryDa(dt)
                     Return dt

@@ -574,7 +574,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintDataReturn(ByVal pFrm As ZALVANO020F010) As ArrayList
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：出力用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：出力用データ取得 Start")
 
         Dim dtFromDGV As DataTable = Nothing
 
@@ -706,7 +706,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetColInfoReturn(ByRef pFrm As ZALVANO020F010)
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：共通列情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：共通列情報設定 Start")
 
         Dim StrOrder() As String
 
@@ -759,7 +759,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             StrOrder = pOrderStatement.Split(CST_CHR_COMMA)
 
             Select Case pReturnOrder
-                Case ZALVANO020F010.Enum_ReturnOrder._01RepresentativeDoctor
+                Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitCh
                     ' Only the uppercase text "DESC" is removed before trimming, so "X DESC"
                     ' gives "X". "ASC" or a lower-case "desc" would stay in the column name.
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
@@ -769,7 +769,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "HSP_DEPT_NM"
                     pColInfReturn.ColDestination2 = "HSP_DOCTOR_NM"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._02RepresentativeDoctor
+                Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitDoctor
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     ' Nothing and String.Empty both count as "no group" to the IsNullOrEmpty
@@ -780,7 +780,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "HSP_DEPT_NM"
                     pColInfReturn.ColDestination2 = "HSP_DOCTOR_NM"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._03Dept
+                Case ZALVANO020F010.Enum_ReturnOrder.MainChDept
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp2_DspOrder = String.Empty
@@ -788,7 +788,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "HSP_DEPT_NM"
                     pColInfReturn.ColDestination2 = "HSP_DEPT_RESPONSIBLE_PERSON"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._04MainWard
+                Case ZALVANO020F010.Enum_ReturnOrder.MainChMainWard
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp2_DspOrder = String.Empty
@@ -796,7 +796,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "HSP_WARD_NM"
                     pColInfReturn.ColDestination2 = "HSP_WARD_RESPONSIBLE_PERSON"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._08Dept
+                Case ZALVANO020F010.Enum_ReturnOrder.EachChRepresentativeDoctor_UnitCh
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp2_DspOrder = StrOrder(2).Replace(CST_SORT_DESC, String.Empty).Trim
@@ -804,7 +804,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "CH_DEPT_NM"
                     pColInfReturn.ColDestination2 = "CH_DOCTOR_NM"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._08Dept_Doctor
+                Case ZALVANO020F010.Enum_ReturnOrder.EachChRepresentativeDoctor_UnitDoctor
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp2_DspOrder = Nothing
@@ -812,7 +812,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "CH_STAFFDIV_NM"
                     pColInfReturn.ColDestination2 = "CH_DOCTOR_NM"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._09Dept
+                Case ZALVANO020F010.Enum_ReturnOrder.EachDept
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp2_DspOrder = String.Empty
@@ -820,7 +820,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfReturn.ColDestination1 = "CH_DEPT_NM"
                     pColInfReturn.ColDestination2 = "CH_DEPT_RESPONSIBLE_PERSON"
 
-                Case ZALVANO020F010.Enum_ReturnOrder._10Dept
+                Case ZALVANO020F010.Enum_ReturnOrder.EachChMainWard
                     pColInfReturn.ColGrp1_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp1_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfReturn.ColGrp2_DspOrder = String.Empty
@@ -831,7 +831,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                 ' No sort parts are used here. The group codes point at the FROM_INTERVAL and
                 ' TO_INTERVAL columns, and no display-order column is set, so both
                 ' GROUP*_DSPORDER values become 0 and no destination is printed.
-                Case ZALVANO020F010.Enum_ReturnOrder._20Period_No
+                Case ZALVANO020F010.Enum_ReturnOrder.Period_No
 
                     pColInfReturn.ColGrp1_DspOrder = String.Empty
                     pColInfReturn.ColGrp1_Cd = "FROM_INTERVAL"
@@ -873,7 +873,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
         ' Returns the managed status of one chart. It needs cliLORRIRIA_LENDITM created by the
         ' public entry point and dtStatus loaded by SetColInfoReturn.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：共通情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：共通情報設定 Start")
 
         Dim TblLORRIRIA_LendItm As Hashtable = Nothing
 
@@ -918,7 +918,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' Works on a copy of dtFrom and returns that copy. It fills the group, destination,
         ' interval, status, transfer and comment columns for each row, leaving the input table
         ' unchanged.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：入退院科歴情報付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：入退院科歴情報付与 Start")
 
         Dim st As SummaryStatus
         Dim dtDep As DataTable = Nothing
@@ -1191,7 +1191,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' Uses the same group, destination, interval, status and name handling as
         ' SetInfoReturnHspCh. It differs by filling up to five transfer slots and the
         ' introduced and reference names at admission level.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：入退院情報のみ付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：入退院情報のみ付与 Start")
 
         Dim st As SummaryStatus
 
@@ -1522,7 +1522,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' Counts the selected rows per group key and returns the count table plus the
         ' conditions. The keys come from the raw grid columns, not from the columns the
         ' SetInfo methods add.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：集計用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：集計用データ取得 Start")
 
         Dim dtSel As DataTable = Nothing
         Dim dtToReport As DataTable = Nothing
@@ -1575,40 +1575,40 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     grpKeyInfo = Nothing
                     Select Case pReturnOrder
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._01RepresentativeDoctor
+                        Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitCh
 
                             grpKeyInfo = GRP_KEY_MainChRepresentativeDoctor_UnitCh
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._02RepresentativeDoctor
+                        Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitDoctor
 
                             grpKeyInfo = GRP_KEY_MainChRepresentativeDoctor_UnitDoctor
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._08Dept
+                        Case ZALVANO020F010.Enum_ReturnOrder.EachChRepresentativeDoctor_UnitCh
 
                             grpKeyInfo = GRP_KEY_EachChRepresentativeDoctor_UnitCh
 
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._08Dept_Doctor
+                        Case ZALVANO020F010.Enum_ReturnOrder.EachChRepresentativeDoctor_UnitDoctor
 
                             grpKeyInfo = GRP_KEY_EachChRepresentativeDoctor_UnitDoctor
 
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._03Dept
+                        Case ZALVANO020F010.Enum_ReturnOrder.MainChDept
 
                             grpKeyInfo = GRP_KEY_MainChDept
 
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._09Dept
+                        Case ZALVANO020F010.Enum_ReturnOrder.EachDept
 
                             grpKeyInfo = GRP_KEY_EachDept
 
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._04MainWard
+                        Case ZALVANO020F010.Enum_ReturnOrder.MainChMainWard
 
                             grpKeyInfo = GRP_KEY_MainChMainWard
 
 
-                        Case ZALVANO020F010.Enum_ReturnOrder._10Dept
+                        Case ZALVANO020F010.Enum_ReturnOrder.EachChMainWard
 
                             grpKeyInfo = GRP_KEY_EachChMainWard
 
@@ -1747,16 +1747,16 @@ Partial Public NotInheritable Class clsZALVANO020F010
             Else
                 Select Case pReturnOrder
 
-                    Case ZALVANO020F010.Enum_ReturnOrder._01RepresentativeDoctor, ZALVANO020F010.Enum_ReturnOrder._08Dept
+                    Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitCh, ZALVANO020F010.Enum_ReturnOrder.EachChRepresentativeDoctor_UnitCh
                         CountInfo.PrtId_Excel = PRT_ID_ZALVANO020E020
 
-                    Case ZALVANO020F010.Enum_ReturnOrder._02RepresentativeDoctor, ZALVANO020F010.Enum_ReturnOrder._08Dept_Doctor
+                    Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitDoctor, ZALVANO020F010.Enum_ReturnOrder.EachChRepresentativeDoctor_UnitDoctor
                         CountInfo.PrtId_Excel = PRT_ID_ZALVANO020E060
 
-                    Case ZALVANO020F010.Enum_ReturnOrder._03Dept, ZALVANO020F010.Enum_ReturnOrder._09Dept
+                    Case ZALVANO020F010.Enum_ReturnOrder.MainChDept, ZALVANO020F010.Enum_ReturnOrder.EachDept
                         CountInfo.PrtId_Excel = PRT_ID_ZALVANO020E030
 
-                    Case ZALVANO020F010.Enum_ReturnOrder._04MainWard, ZALVANO020F010.Enum_ReturnOrder._10Dept
+                    Case ZALVANO020F010.Enum_ReturnOrder.MainChMainWard, ZALVANO020F010.Enum_ReturnOrder.EachChMainWard
                         CountInfo.PrtId_Excel = PRT_ID_ZALVANO020E040
 
                     Case Else
@@ -1805,7 +1805,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Public Function exePutCountCommon(ByVal pFrm As ZALVANO020F010) As Boolean
         ' Builds the count table and writes it to the Excel template. It returns False only
         ' when no print setting exists for the chosen template.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返納督促：件数集計表共通出力処理 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：件数集計表共通出力処理 Start")
 
         Dim CountData As ArrayList = Nothing
         Dim excelFunc As BRIVIVEL.clsExcelFunc = Nothing
@@ -1906,7 +1906,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintDataBack(ByVal pFrm As ZALVANO020F010) As ArrayList
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：出力用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促：出力用データ取得 Start")
 
         Dim dtFromDGV As DataTable = Nothing
 
@@ -2003,7 +2003,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </summary>
     Private Function setChange_Dept_History(ByVal pFrm As ZALVANO020F010, ByVal dt As DataTable) As DataTable
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "転科歴情報設定処理")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "転科歴情報設定処理")
 
         Dim chRow As DataRow
         Dim deptCd As String
@@ -2084,7 +2084,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetColInfoBack(ByRef pFrm As ZALVANO020F010)
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：共通列情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促：共通列情報設定 Start")
 
         Dim StrOrder() As String
 
@@ -2109,7 +2109,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             StrOrder = pOrderStatement.Split(CST_CHR_COMMA)
 
             Select Case pBackOrder
-                Case ZALVANO020F010.Enum_BackOrder._01Hsp
+                Case ZALVANO020F010.Enum_BackOrder.BorrowerDiv
                     pColInfBack.ColGrp1_Cd = String.Empty
                     pColInfBack.ColGrp2_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfBack.ColGrp2_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
@@ -2118,7 +2118,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfBack.ColDestination1 = "BORROWERDIV_RNM"
                     pColInfBack.ColDestination2 = String.Empty
 
-                Case ZALVANO020F010.Enum_BackOrder._02Hsp
+                Case ZALVANO020F010.Enum_BackOrder.Borrower
                     pColInfBack.ColGrp1_Cd = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfBack.ColGrp2_DspOrder = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfBack.ColGrp2_Cd = StrOrder(2).Replace(CST_SORT_DESC, String.Empty).Trim
@@ -2127,7 +2127,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     pColInfBack.ColDestination1 = "BORROWERDIV_RNM"
                     pColInfBack.ColDestination2 = "BORROWER_NM"
 
-                Case ZALVANO020F010.Enum_BackOrder._03Hsp
+                Case ZALVANO020F010.Enum_BackOrder.LendLct
                     pColInfBack.ColGrp1_Cd = String.Empty
                     pColInfBack.ColGrp2_DspOrder = StrOrder(0).Replace(CST_SORT_DESC, String.Empty).Trim
                     pColInfBack.ColGrp2_Cd = StrOrder(1).Replace(CST_SORT_DESC, String.Empty).Trim
@@ -2160,6 +2160,68 @@ Partial Public NotInheritable Class clsZALVANO020F010
     End Sub
 
     ''' <summary>
+    ''' 返納督促:画面等の条件情報取得（一覧・件数表のヘッダに出す条件）
+    ''' </summary>
+    Private Function GetConditionInfoReturn(ByRef pFrm As ZALVANO020F010,
+                                            ByRef dtSelect As DataTable) As ConditionInfo_Return
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：画面等の条件情報取得 Start")
+
+        Dim info As New ConditionInfo_Return
+        '督促物（選択された貸出物）
+        Dim rdoItems As RadioButton() = {pFrm.rdo006ZALVANO020F010, pFrm.rdo007ZALVANO020F010, pFrm.rdo008ZALVANO020F010,
+                                         pFrm.rdo009ZALVANO020F010, pFrm.rdo010ZALVANO020F010, pFrm.rdo011ZALVANO020F010}
+        Dim itemCds As Enum_Lenditem() = {Enum_Lenditem.MedicalRecord, Enum_Lenditem.Summary, Enum_Lenditem.Summary,
+                                          Enum_Lenditem.LendItem3, Enum_Lenditem.LendItem4, Enum_Lenditem.LendItem5}
+        For i As Integer = 0 To rdoItems.Length - 1
+            If rdoItems(i).Checked Then
+                info.LendItemCd = CInt(itemCds(i)).ToString
+                info.UB_Item = New ExcelDspCdInfo(info.LendItemCd, rdoItems(i).Text)
+            End If
+        Next
+        '貸出単位（対象）
+        Dim cliLendItem As New BRIVIVEL.clsMTM_LENDITEM
+        Dim datItem As BRIVIVEL.datMTM_LENDITEM = Nothing
+        If info.LendItemCd IsNot Nothing Then datItem = cliLendItem.getLendItem_Rec(cliLendItem.getAll(), CType(CInt(info.LendItemCd), Enum_Lenditem))
+        info.UnitCd = If(datItem Is Nothing, String.Empty, datItem.UNIT_CD)
+        Select Case info.UnitCd
+            Case CInt(Enum_LendUnit.Each_Patient).ToString : info.UB_Target = Unit_PatientNo
+            Case CInt(Enum_LendUnit.Each_Hosp).ToString : info.UB_Target = Unit_Hsp
+            Case Else : info.UB_Target = Unit_Ch
+        End Select
+        '宛先・病歴番号・氏名の有無と帳票ID
+        info.DspDestination = pFrm.rdo073ZALVANO020F010.Checked
+        info.DspByoreki = pFrm.rdo077ZALVANO020F010.Checked
+        info.DspName = pFrm.rdo081ZALVANO020F010.Checked
+        If info.DspByoreki Then
+            info.PrtId_Report = If(info.DspName, PRT_ID_ZALVANO020R010, PRT_ID_ZALVANO020R011)
+            info.PrtId_Excel = PRT_ID_ZALVANO020E010
+        Else
+            info.PrtId_Report = If(info.DspName, PRT_ID_ZALVANO020R012, PRT_ID_ZALVANO020R013)
+            info.PrtId_Excel = PRT_ID_ZALVANO020E011
+        End If
+        info.Dpm_Nm = GetDpmNm(pFrm)
+        info.ByorekiNoTitle = pFrm.pByorekiNoTitle
+        '期間・診療科・病棟
+        info.UB_Interval_From = pColInfReturn.Interval_From
+        info.UB_Interval_To = pColInfReturn.Interval_To
+        info.UB_Dept = If(pFrm.chk020ZALVANO020F010.Checked, New ExcelDspCdInfo(pFrm.cmb021ZALVANO020F010.Text, pFrm.lbl022ZALVANO020F010.Text), New ExcelDspCdInfo(String.Empty, String.Empty))
+        info.UB_Not = If(pFrm.chk024ZALVANO020F010.Checked, New ExcelDspCdInfo(pFrm.cmb025ZALVANO020F010.Text, pFrm.lbl026ZALVANO020F010.Text), New ExcelDspCdInfo(String.Empty, String.Empty))
+        '並び順（督促先）
+        Dim strOrderNm As String = String.Empty
+        For Each r As RadioButton In {pFrm.rdo031ZALVANO020F010, pFrm.rdo032ZALVANO020F010, pFrm.rdo033ZALVANO020F010, pFrm.rdo034ZALVANO020F010,
+                                      pFrm.rdo035ZALVANO020F010, pFrm.rdo036ZALVANO020F010, pFrm.rdo037ZALVANO020F010, pFrm.rdo038ZALVANO020F010,
+                                      pFrm.rdo039ZALVANO020F010, pFrm.rdo040ZALVANO020F010, pFrm.rdo041ZALVANO020F010}
+            If r.Checked Then strOrderNm = r.Text
+        Next
+        info.UB_Order = New ExcelDspCdInfo(CInt(pReturnOrder).ToString, strOrderNm)
+        '日数・出力件数
+        info.UB_Days = pFrm.nud014ZALVANO020F010.Text
+        info.UB_PutCount = If(dtSelect Is Nothing, CST_INT_ZERO, dtSelect.Rows.Count)
+        Return info
+    End Function
+
+
+    ''' <summary>
     ''' 返却督促:画面等の条件情報取得
     ''' </summary>
     ''' <param name="pFrm">呼び出し元フォーム</param>
@@ -2167,7 +2229,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Function GetConditionInfoBack(ByRef pFrm As ZALVANO020F010,
                                           ByRef dtSelect As DataTable) As ConditionInfo_Back
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：画面等の条件情報取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促：画面等の条件情報取得 Start")
 
         Dim strSplitCol As String()
 
@@ -2208,15 +2270,15 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
             '並び順
             Select Case pBackOrder
-                Case ZALVANO020F010.Enum_BackOrder._01Hsp
+                Case ZALVANO020F010.Enum_BackOrder.BorrowerDiv
                     GetConditionInfoBack.UB_Order_Cd = BackOrder_01.Cd
                     strSplitCol = BackOrder_01.Nm.Split(CST_CHR_COMMA)
 
-                Case ZALVANO020F010.Enum_BackOrder._02Hsp
+                Case ZALVANO020F010.Enum_BackOrder.Borrower
                     GetConditionInfoBack.UB_Order_Cd = BackOrder_02.Cd
                     strSplitCol = BackOrder_02.Nm.Split(CST_CHR_COMMA)
 
-                Case ZALVANO020F010.Enum_BackOrder._03Hsp
+                Case ZALVANO020F010.Enum_BackOrder.LendLct
                     GetConditionInfoBack.UB_Order_Cd = BackOrder_03.Cd
                     strSplitCol = BackOrder_03.Nm.Split(CST_CHR_COMMA)
 
@@ -2270,7 +2332,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
         ' Works on a copy of dtFrom. Group 1 has a code only, while groups 2 and 3 each have a
         ' display order and a code.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促：追加列情報付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促：追加列情報付与 Start")
 
         Dim dtToReport As DataTable = Nothing
 
@@ -2396,7 +2458,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintDataPrepare(ByVal pFrm As ZALVANO020F010) As ArrayList
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：出力用データ取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促準備：出力用データ取得 Start")
 
         Dim dtFromDGV As DataTable = Nothing
 
@@ -2496,7 +2558,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Sub SetColInfoPrepare(ByRef pFrm As ZALVANO020F010)
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：共通列情報設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促準備：共通列情報設定 Start")
 
         Try
             pColInfPrepare = New ColInfo_Prepare
@@ -2521,7 +2583,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <remarks></remarks>
     Private Function GetConditionInfoPrepare(ByRef pFrm As ZALVANO020F010,
                                           ByRef dtSelect As DataTable) As ConditionInfo_Prepare
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：画面等の条件情報取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促準備：画面等の条件情報取得 Start")
 
         'ローカル変数初期化
         GetConditionInfoPrepare = New ConditionInfo_Prepare
@@ -2580,7 +2642,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Private Function SetInfoPrepare(ByRef pFrm As ZALVANO020F010,
                                     ByVal dtFrom As DataTable) As DataTable
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "返却督促準備：追加列情報付与 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返却督促準備：追加列情報付与 Start")
 
         Dim dtToReport As DataTable = Nothing
 
@@ -2645,7 +2707,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Public Sub DelWorkTbl(pFrm As ZALVANO020F010)
         Dim cliDB As clsDB                       'DBクライアント
 
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "ワークテーブル削除 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "ワークテーブル削除 Start")
 
         Try
 
@@ -2737,7 +2799,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <returns>ソート済みデータテーブル</returns>
     ''' <remarks></remarks>
     Private Function GetSortedData(ByRef pFrm As ZALVANO020F010, pDtFrom As DataTable, pSort As String) As DataTable
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "データテーブルのソート Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "データテーブルのソート Start")
 
         Dim dv As DataView
         Dim recvRow As DataRowView
@@ -2775,7 +2837,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <param name="pFrm">呼び出し元画面オブジェクト</param>
     ''' <remarks></remarks>
     Public Function GetDpmNm(ByVal pFrm As ZALVANO020F010) As String
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "部署名取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "部署名取得 Start")
 
         Dim clsHspName As BRIVIVEL.clsXTM_HSPNAME
 
@@ -2807,7 +2869,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' </remarks>
     Public Function GetPrintSettingExcel(ByVal pFrm As ZALVANO020F010, ByVal pPrtId As String, ByRef pFilePath As String,
                                          Optional pChkAddShtNm As String = Nothing) As BRIVIVEL.datXTM_PRINTSETTING_EXCEL_OneRec
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "Excel用印刷設定情報の取得 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "Excel用印刷設定情報の取得 Start")
 
         Dim clsSetExcel As BRIVIVEL.clsXTM_PRINTSETTING_EXCEL        'EXCELF印刷設定マスタデータクラスのクラス変数宣言
         Dim excelFunc As BRIVIVEL.clsExcelFunc = Nothing             'EXCELF関連処理クラス変数宣言
@@ -2872,7 +2934,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
         ' pDtData. It then runs the macro and prints or shows the book, depending on
         ' pRunMacroMode and pPrintFlg. It returns True whenever it returns; failures arrive as
         ' exceptions.
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "Excel出力 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "Excel出力 Start")
 
         exePutExcel = False
 
@@ -3185,7 +3247,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                           ByVal To_Y As Integer,
                           ByVal pPutStartRow As Integer,
                           ByVal strFormat As String)
-        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, , "Excel書式設定 Start")
+        pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "Excel書式設定 Start")
 
         Dim retStr As String = Nothing
 

@@ -1,0 +1,302 @@
+' 015_ZALVANO: receipt / lend / return screens (ZALVANO010F010) and reminders (ZALVANO020F010) opened as the menu
+' opens them, driven through their own buttons, read back from the tables; the MEN and BCP screens they open.
+Imports Xunit
+Imports TELREMEX
+
+Public Class ZalvanoTests
+
+    Public Const PNO As String = "9000000901"
+
+    ''' <summary>Lend-item masters (item 1 診療録 per stay, item 2 サマリ) and one discharged patient whose record was received.</summary>
+    Public Shared Sub SeedData()
+        StartUp()
+        For Each t In {"MTM_LENDITEM", "MTM_LENDITEM_MNGSTATUS", "MTM_LENDITEM_KEEPLCT", "MTM_LENDITEM_ARG_STATUS"}
+            Exec("DELETE FROM " & t & " WHERE LENDITEM_CD IN ('1','2','3','4','5')")
+        Next
+        Exec("DELETE FROM MTM_LENDAIM WHERE LENDAIM_CD='01'")
+        Exec("DELETE FROM MTM_LENDITEM_LCT WHERE LCT_CD='001'")
+        For Each t In {"QUAVOTEC_BASICINFO", "LORRIRIA_HSP", "LORRIRIA_CH", "LORRIRIA_LENDITM", "LORRIRIA_LEND", "LORRIRIA_LENDPREPARE"}
+            Exec("DELETE FROM " & t & " WHERE PATIENT_NO='" & PNO & "'")
+        Next
+        Exec("INSERT INTO MTM_LENDITEM (LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,COLOR_CD_R,COLOR_CD_G,COLOR_CD_B,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','診療録','診療録','1',255,255,255,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO MTM_LENDITEM (LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,COLOR_CD_R,COLOR_CD_G,COLOR_CD_B,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('2','サマリ','サマリ','1',255,255,200,'ZZZZ',GETDATE())")
+        For Each it In {"3", "4", "5"}
+            Exec("INSERT INTO MTM_LENDITEM (LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,COLOR_CD_R,COLOR_CD_G,COLOR_CD_B,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & it & "','貸出物" & it & "','物" & it & "','1',230,230,230,'ZZZZ',GETDATE())")
+        Next
+        For Each it In {"1", "2", "3", "4", "5"}
+            Dim st = {"入院中", "退院", "所内", "貸出中", "返却"}
+            For i As Integer = 1 To 5
+                Exec("INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,MNGSTATUS1_RNM,MNGSTATUS2_RNM,FIXED_CD1,FIXED_CD2,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+                     it & "','0" & i & "','" & st(i - 1) & "','" & st(i - 1) & "','" & i & "','" & i & "',NULL," & i & ",'ZZZZ',GETDATE())")
+            Next
+            Exec("INSERT INTO MTM_LENDITEM_KEEPLCT (LENDITEM_CD,KEEPLCT_CD,KEEPLCT_NM,KEEPLCT_RNM,FIXED_CD,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & it & "','001','カルテ庫','カルテ庫','1',1,'ZZZZ',GETDATE())")
+            Exec("INSERT INTO MTM_LENDITEM_ARG_STATUS (LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & it & "','01','整理済','整理済','3',1,'ZZZZ',GETDATE())")
+        Next
+        'settings the screens read that the seed lacks (XTM_ENV), read again as the start reads them
+        For Each kv In {"00055=一覧の最大表示件数=1000", "00191=サマリの返却基準日=1", "00192=診療録の返却基準日=1", "00193=返却期限日数=14"}
+            Dim v = kv.Split("="c)
+            Exec("DELETE FROM XTM_ENV WHERE OPERATING_SET_CD='" & v(0) & "'")
+            Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD,SET_NM,SET_VAL,LASTUPDUSER_CD) VALUES ('" & v(0) & "','" & v(1) & "','" & v(2) & "','ZZZZ')")
+        Next
+        Using db As New clsDB(clsSysMst.ctlConfigData, True)
+            clsSysMst.ctlEnvData = New clsEnv().getEnv(db)
+        End Using
+        Exec("DELETE FROM XTM_STAFFDIV WHERE STAFFDIV_CD='1'")
+        Exec("INSERT INTO XTM_STAFFDIV (STAFFDIV_CD,STAFFDIV_NM,STAFFDIV_RNM,NONDSP_FLG,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','医事課','医事課',0,1,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO MTM_LENDAIM (LENDAIM_CD,LENDAIM_NM,LENDAIM_RNM,LENDDAYS,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('01','診療','診療',14,1,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO MTM_LENDITEM_LCT (LCT_CD,LCT_NM,LCT_RNM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('001','外来','外来',1,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO QUAVOTEC_BASICINFO (PATIENT_NO,PATIENT_NM,PATIENT_KNM,GENDER_CD,BIRTH_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "','試験　花子','ｼｹﾝ ﾊﾅｺ','2','1970-04-01','ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO,HSP_HISTORY_NO,BYOREKI_NO,DEPT_CD,HSP_DT,OUT_HSP_DT,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',1,'B901','01','2026-10-01','2026-10-20','試験','ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO,HSP_HISTORY_NO,CH_NO,BYOREKI_NO,DEPT_CD,HSP_FLG,OUT_HSP_FLG,MAIN_DPM_FLG,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',1,1,'B901','01',1,1,1,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,RECORD_COUNT,RECORD_RECEIPT_DT,RECORD_RECIPIENT_CD,RECORD_KEEPLCT_CD,RECORD_ARG_STATUS_CD,RECORD_MNGSTATUS_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',1,0,1,'2026-10-25','0001','001','01','03','ZZZZ',GETDATE())")
+    End Sub
+
+    <Fact>
+    Public Sub MenuOpensReceiptLendScreen()
+        SeedData()
+        Run(Sub(msgs)
+
+                Dim frm = OpenMenu("ZALVANO010F010")
+                Assert.IsType(Of ZALVANO.ZALVANO010F010)(frm)
+                Assert.True(frm.Visible AndAlso Not frm.IsDisposed, "closed: " & String.Join(" / ", msgs))
+                Assert.Empty(msgs)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>Types into a search field and presses Enter there, as the screen's EnterProc expects.</summary>
+    Private Shared Sub EnterIn(frm As ZALVANO.ZALVANO010F010, tabName As String, mskName As String, value As String)
+        Dim tab = Ctl(Of TabControl)(frm, "tab001ZALVANO010F010")
+        tab.SelectedTab = Ctl(Of TabPage)(frm, tabName)
+        Pump()
+        Dim m = Ctl(Of Control)(frm, mskName)
+        m.Text = value
+        m.Focus()
+        frm.ActiveControl = m
+        frm.EnterProc()
+        Pump()
+    End Sub
+
+    Private Shared Function Dbg(msgs As List(Of String)) As String
+        Return String.Join(" / ", msgs)
+    End Function
+
+    <Fact>
+    Public Sub LendsAndReturnsARecord()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                '貸出: search by patient number, rows selected on display, then lend
+                Ctl(Of CheckBox)(frm, "chk128ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk152ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg127ZALVANO010F010", "msk147ZALVANO010F010", PNO)
+                Dim g = Ctl(Of DataGridView)(frm, "dgv162ZALVANO010F010")
+                Assert.True(g.Rows.Count > 0, "no lend rows: " & Dbg(msgs))
+                Ctl(Of Control)(frm, "cmb164ZALVANO010F010").Text = "01"
+                Ctl(Of Control)(frm, "dte167ZALVANO010F010").Text = "2026/11/01"
+                Ctl(Of Control)(frm, "dte179ZALVANO010F010").Text = "2026/11/15"
+                Ctl(Of Control)(frm, "cmb169ZALVANO010F010").Text = "0001"
+                Ctl(Of Control)(frm, "cmb172ZALVANO010F010").Text = "1"
+                Ctl(Of Control)(frm, "cmb189ZALVANO010F010").Text = "0001"
+                Click(frm, "btn192ZALVANO010F010")
+                Dim lend = Rows("SELECT LENDAIM_CD, ISSUE_DT, BACK_DT FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True(lend.Rows.Count = 1, "not lent: " & Dbg(msgs))
+                Assert.Equal("01", lend.Rows(0)("LENDAIM_CD").ToString())
+                Assert.True(IsDBNull(lend.Rows(0)("BACK_DT")))
+                '返却: the lent list cleared (全クリア), the lent record found by patient number, selected on display, returned
+                Click(frm, "btn157ZALVANO010F010")
+                Ctl(Of CheckBox)(frm, "chk215ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk231ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg214ZALVANO010F010", "msk228ZALVANO010F010", PNO)
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv241ZALVANO010F010").Rows.Count = 1, "no return rows: " & Dbg(msgs))
+                Ctl(Of Control)(frm, "dte243ZALVANO010F010").Text = Today.ToString("yyyy/MM/dd")
+                Ctl(Of Control)(frm, "cmb245ZALVANO010F010").Text = "0001"
+                Click(frm, "btn247ZALVANO010F010")
+                Dim back = Rows("SELECT CONVERT(varchar, BACK_DT, 111), BACKCLERK_CD FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True(Today.ToString("yyyy/MM/dd") = back.Rows(0)(0).ToString(), "not returned: " & Dbg(msgs))
+                Assert.Equal("0001", back.Rows(0)(1).ToString())
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MenScreensShowAndRegisterTheAdmissionRecord()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO010F010")
+                '登録 (MEN010F010), opened as the grid's patient cell opens it
+                frm.nextForm(New MEN.MEN010F010(PNO, 1, 1))
+                Dim men = Child(Of MEN.MEN010F010)(frm)
+                Assert.Equal(1, men.HspTable.Rows.Count)
+                Dim g = Ctl(Of DataGridView)(men, "dgv002MEN010F010")
+                Dim r = g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = "REMARKS")
+                Assert.Equal("試験", CStr(r.Cells(1).Value))
+                r.Cells(1).Value = "登録済"
+                Click(men, "btn003MEN010F010")
+                Assert.Equal("登録済", Rows("SELECT REMARKS FROM LORRIRIA_HSP WHERE PATIENT_NO='" & PNO & "'").Rows(0)(0).ToString())
+                men.Close()
+                Pump()
+                '参照 (MEN140F010): the same record, read only; the latest stay when no number is given (as ZALVANO020F010 calls it)
+                frm.nextForm(New MEN.MEN140F010(PNO, 1, 1))
+                Dim ref = Child(Of MEN.MEN140F010)(frm)
+                Assert.False(Ctl(Of Button)(ref, "btn003MEN010F010").Visible)
+                Assert.True(Ctl(Of DataGridView)(ref, "dgv002MEN010F010").Rows.Cast(Of DataGridViewRow).All(Function(x) x.ReadOnly))
+                ref.Close()
+                Pump()
+                frm.nextForm(New MEN.MEN010F010(PNO))
+                Assert.Equal(1, CInt(Child(Of MEN.MEN010F010)(frm).HspTable.Rows(0)("HSP_HISTORY_NO")))
+                Assert.DoesNotContain(msgs, Function(m) m.Contains("エラー"))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BcpScreenMakesTheBarcodeLabelsOfTheSelectedRecords()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO010F010")
+                Dim pdt As New DataTable
+                pdt.Columns.Add("PATIENT_NO", GetType(String))
+                pdt.Columns.Add("HSP_HISTORY_NO", GetType(Integer))
+                pdt.Columns.Add("CH_NO", GetType(Integer))
+                pdt.Rows.Add(PNO, 1, 1)
+                '貸出単位 1 (per stay), as the receipt tab's barcode button hands it over
+                frm.nextForm(New BCP.BCP010F010("1", pdt))
+                Dim bcp = Child(Of BCP.BCP010F010)(frm)
+                Assert.Equal(1, bcp.Labels.Rows.Count)
+                Dim code = bcp.Labels.Rows(0)("BARCODE").ToString()
+                'patient number, department, admission date: the order BRIVIVEL.clsBarcode reads (XTM_ENV 160, default IKD)
+                Assert.Equal(PNO & "01" & "20261001", code)
+                bcp.Close()
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MenuOpensReminderScreen()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                Assert.IsType(Of ZALVANO.ZALVANO020F010)(frm)
+                Assert.True(frm.Visible AndAlso Not frm.IsDisposed, "closed: " & Dbg(msgs))
+                Assert.Empty(msgs)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ErrorListShowsTheRowsAndClearsOnReturn()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO000F010)
+                frm.addZALVANO_ErrList("E0012", PNO, 1, 0, 1, "貸出", Nothing)
+                frm.addZALVANO_NoneLentItem_ErrList("E0003", PNO, 1, 0, "貸出", "表示", Nothing)
+                Assert.Equal(2, frm.getZALVANO_ErrCount())
+                frm.nextZALVANO_ErrForm(False)
+                Dim lst = Child(Of ZALVANO.ZALVANO010F100)(frm)
+                Dim g = Ctl(Of DataGridView)(lst, "dgv001ZALVANO010F100")
+                Assert.Equal(2, g.Rows.Count)
+                Assert.Equal("診療録", CStr(g.Rows(0).Cells("c04001ZALVANO010F100").Value))
+                Assert.Equal("E0012", CStr(g.Rows(0).Cells("c06001ZALVANO010F100").Value))
+                lst.Close()
+                Pump()
+                Assert.True(frm.getZALVANO_ErrCount() = 0, Dbg(msgs))
+                Assert.True(frm.Enabled)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateAndLendUpdateTabsHaveTheirControls()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO010F010")
+                Dim tab = Ctl(Of TabControl)(frm, "tab001ZALVANO010F010")
+                For Each pg In {"tpg260ZALVANO010F010", "tpg381ZALVANO010F010"}
+                    tab.SelectedTab = Ctl(Of TabPage)(frm, pg)
+                    Pump()
+                Next
+                Dim upd = Ctl(Of DataGridView)(frm, "dgv292ZALVANO010F010")
+                Assert.Equal(14, upd.Columns.Count)
+                Assert.Equal("PATIENT_NO", upd.Columns("c02292ZALVANO010F010").DataPropertyName)
+                Assert.Same(Ctl(Of TabPage)(frm, "tpg260ZALVANO010F010"), Ctl(Of Control)(frm, "grp266ZALVANO010F010").Parent)
+                Assert.Same(Ctl(Of Control)(frm, "grp266ZALVANO010F010"), Ctl(Of Control)(frm, "msk278ZALVANO010F010").Parent)
+                Assert.Same(Ctl(Of TabPage)(frm, "tpg381ZALVANO010F010"), Ctl(Of Control)(frm, "dgv397ZALVANO010F010").Parent)
+                Assert.Same(Ctl(Of TabPage)(frm, "tpg381ZALVANO010F010"), Ctl(Of Control)(frm, "btn426ZALVANO010F010").Parent)
+                Assert.Same(Ctl(Of Control)(frm, "pnl434ZALVANO010F010"), Ctl(Of Control)(frm, "btn438ZALVANO010F010").Parent)
+                Assert.Empty(msgs)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdatesAReceivedRecordOnTheRebuiltUpdateTab()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                Ctl(Of CheckBox)(frm, "chk261ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk282ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg260ZALVANO010F010", "msk278ZALVANO010F010", PNO)
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv292ZALVANO010F010").Rows.Count = 1, "no update rows: " & Dbg(msgs))
+                Ctl(Of Control)(frm, "cmb301ZALVANO010F010").Text = "05"
+                Click(frm, "btn368ZALVANO010F010")
+                Dim r = Rows("SELECT RECORD_MNGSTATUS_CD FROM LORRIRIA_LENDITM WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True("05" = r.Rows(0)(0).ToString(), "not updated: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangesALoanOnTheRebuiltLendUpdateTab()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_MNGSTATUS_CD='04' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,EXPECTBACK_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',1,0,'1',1,'D2612-0901','01','001','" & Today.ToString("yyyy/MM/dd") & "','" & Today.AddDays(14).ToString("yyyy/MM/dd") & "','1','0001','0001','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                Ctl(Of CheckBox)(frm, "chk387ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg381ZALVANO010F010", "msk386ZALVANO010F010", PNO)
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv397ZALVANO010F010").Rows.Count = 1, "no lend-update rows: " & Dbg(msgs))
+                Ctl(Of Control)(frm, "txt421ZALVANO010F010").Text = "期限延長"
+                Click(frm, "btn426ZALVANO010F010")
+                Dim r = Rows("SELECT REMARKS FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True("期限延長" = r.Rows(0)(0).ToString(), "not changed: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReminderListsARecordNotHandedIn()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返納督促 検索: the record discharged on 2026/10/20 and not handed in is listed
+                Click(frm, "btn028ZALVANO020F010")
+                Dim g = Ctl(Of DataGridView)(frm, "dgv053ZALVANO020F010")
+                Assert.True(g.Rows.Count = 1, "no reminder rows: " & Dbg(msgs))
+                Assert.Equal(PNO, CType(g.DataSource, DataTable).Rows(0)("PATIENT_NO").ToString())
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OverdueLoanReminderListsTheLoan()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_MNGSTATUS_CD='04' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,EXPECTBACK_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',1,0,'1',1,'D2611-0901','01','001','2026/11/01','2026/11/15','1','0001','0001','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返却督促 検索 (予定日を 1 日以上過ぎているもの): the loan due on 2026/11/15 and not returned is listed
+                Ctl(Of CheckBox)(frm, "chk091ZALVANO020F010").Checked = True
+                Ctl(Of Control)(frm, "nud092ZALVANO020F010").Text = "1"
+                Click(frm, "btn098ZALVANO020F010")
+                Dim g = Ctl(Of DataGridView)(frm, "dgv120ZALVANO020F010")
+                Assert.True(g.Rows.Count = 1, "no overdue rows: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+End Class
