@@ -238,10 +238,9 @@ Public Class clsMRPCOMMON
                 With db
                     '2014/01/06 数値項目パフォーマンス改修
                     .setSQL(val, False)
-                    ' The parameter is bound as Decimal, so CST_HOST_NM must convert to a number.
                     ' Each delete matches only rows for this workstation, and rows written by
                     ' other hosts stay in place.
-                    .setParam("@HOST_NM", SqlDbType.Decimal)
+                    .setParam("@HOST_NM", SqlDbType.NVarChar)
                     .setVal("@HOST_NM", CST_HOST_NM)
                     ' The same AutoTran value is passed to every statement in the group.
                     .execNonQuery(AutoTran)

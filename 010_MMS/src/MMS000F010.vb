@@ -86,7 +86,7 @@ Public Class MMS000F010
     ''' </summary>
     Private Sub btn007MMS000F010_Click(sender As Object, e As System.EventArgs) Handles btn007MMS000F010.Click
         Dim myName As String = "btn007MMS000F010_Click"
-        Const LogMsg As Integer = logHIGH
+        Const LogMsg As Integer = TELREMEX.clsSysMst.logLevel.ERR
         log(LogMsg, myName, "終了ボタンクリック START")
         Try
             EndProc()
@@ -149,7 +149,7 @@ Public Class MMS000F010
     ''' </summary>
     Protected Sub EndProc()
         Dim myName As String = "EndProc"
-        Const LogMsg As Integer = logMID
+        Const LogMsg As Integer = TELREMEX.clsSysMst.logLevel.NRM
         log(LogMsg, myName, "画面クロース START")
         Try
             ' Turning off auto-validation first keeps a failing Validating handler from cancelling
@@ -169,7 +169,7 @@ Public Class MMS000F010
     ''' <remarks>閉じる</remarks>
     Public Overrides Function F12KeyProc() As Boolean
         Dim myName As String = "F12KeyProc"
-        Const LogMsg As Integer = logHIGH
+        Const LogMsg As Integer = TELREMEX.clsSysMst.logLevel.ERR
         log(LogMsg, myName, "Ｆ１２キー押下 Start")
         Try
             ' Runs the base F12 handling before the screen closes.

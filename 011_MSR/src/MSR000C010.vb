@@ -764,15 +764,15 @@ Public Class MSR000C010
                 ' even for the lending tables that add their own parameter below.
                 If Not sqlwhere Is Nothing Then
                     Select Case tbl
-                        Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP           '1
+                        Case clsMSRCOMMON.Enum_Tbl_CD.QUAVOTEC_BASICINFO           '1
 
                             '基本構造データテーブルの状態に合わせて退院後または入院中
                             sqlstr(2) += sqlwhere
 
-                        Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH            '2
+                        Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP            '2
                             '基本構造データテーブルの状態に合わせて入院中のみ
                             sqlstr(2) += " AND LORRIRIA_HSP.PATIENT_NO IS NOT NULL" & sqlwhere
-                        Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CHCR          '3
+                        Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH          '3
                             ' This requires a chart row, so admissions without a chart are
                             ' dropped.
                             sqlstr(2) += " AND LORRIRIA_CH.PATIENT_NO IS NOT NULL" & sqlwhere
@@ -940,7 +940,7 @@ Public Class MSR000C010
                                               "	AND LORRIRIA_CH.CH_NO          = INSPECT_SP.CH_NO"
                                     sqlstr(2) &= " AND INSPECT_SP.PATIENT_NO IS NULL"
 
-                                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM_CH    '20
+                                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM    '20
                                     sqlfrom = " INNER JOIN (SELECT DISTINCT PATIENT_NO,HSP_HISTORY_NO,CH_NO " & _
                                               " FROM LORRIRIA_LENDITM" & _
                                               " WHERE {0} " & _
@@ -1004,7 +1004,7 @@ Public Class MSR000C010
                                             sqlfrom = Nothing
                                     End Select
 
-                                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_CH    '21
+                                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND    '21
                                     sqlfrom = " INNER JOIN (SELECT DISTINCT PATIENT_NO,HSP_HISTORY_NO,CH_NO " & _
                                               " FROM LORRIRIA_LEND" & _
                                               " WHERE {0} " & _
@@ -1447,7 +1447,7 @@ Public Class MSR000C010
                 With DirectCast(Me.TopLevelControl, TELREMEX.frmBase)
                     ' The staff search form gets the combo name and its link control. False is
                     ' still returned, so the key is not reported handled.
-                    .nextForm(New BRIVIVEL.BRIVIVEL030F010(ctl.Name, ctl.LinkControl, BRIVIVEL.BRIVIVEL030F010.Enum_ExeMode.Normal, ctl.DoctorFlg))
+                    .nextForm(New BRIVIVEL.BRIVIVEL030F010(ctl.Name, ctl.LinkControl, BRIVIVEL.BRIVIVEL030F010.Enum_ExeMode.eIns, ctl.DoctorFlg))
                 End With
 
                 Return False

@@ -150,49 +150,49 @@ Partial Public Class MSR000C030
                 ' throws.
                 Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
                     'データソース設定
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.指示_単位)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_X_Gender)
                     cmb013MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.診療科)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Dept)
                     cmb025MSR000C030.DataSource = dt.Copy
                     cmb081MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.医師)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Ward)
                     cmb029MSR000C030.DataSource = dt.Copy
                     cmb087MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.担当者)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_X_Staff)
                     cmb033MSR000C030.DataSource = dt.Copy
                     cmb096MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.部屋)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_HspCnl)
                     cmb036MSR000C030.DataSource = dt.Copy
                     cmb099MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.施設_名称)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OutHspCnl)
                     cmb058MSR000C030.DataSource = dt.Copy
                     cmb121MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.対応表_表)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OutHspOutcome)
                     cmb062MSR000C030.DataSource = dt.Copy
                     cmb125MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.移動_コード)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_DoctorDiv)
                     cmb092MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.用途)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_RegStatus)
                     cmb133MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.ケアマネ_ケアマネ)
+                    dt = clsCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_X_Staff)
                     cmb141MSR000C030.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing

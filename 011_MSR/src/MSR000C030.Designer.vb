@@ -974,7 +974,7 @@ Partial Class MSR000C030
         Me.msk023MSR000C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk023MSR000C030.Location = New System.Drawing.Point(274, 8)
         Me.msk023MSR000C030.Mask = "CCCCCCCCCC"
-        Me.msk023MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MaskMode_AllBigChara
+        Me.msk023MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk023MSR000C030.Name = "msk023MSR000C030"
         Me.msk023MSR000C030.Size = New System.Drawing.Size(87, 22)
         Me.msk023MSR000C030.TabIndex = 3
@@ -986,7 +986,7 @@ Partial Class MSR000C030
         Me.msk021MSR000C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk021MSR000C030.Location = New System.Drawing.Point(160, 8)
         Me.msk021MSR000C030.Mask = "CCCCCCCCCC"
-        Me.msk021MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MaskMode_AllBigChara
+        Me.msk021MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk021MSR000C030.Name = "msk021MSR000C030"
         Me.msk021MSR000C030.Size = New System.Drawing.Size(87, 22)
         Me.msk021MSR000C030.TabIndex = 1
@@ -1865,7 +1865,7 @@ Partial Class MSR000C030
         Me.msk079MSR000C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk079MSR000C030.Location = New System.Drawing.Point(274, 89)
         Me.msk079MSR000C030.Mask = "CCCCCCCCCC"
-        Me.msk079MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MaskMode_AllBigChara
+        Me.msk079MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk079MSR000C030.Name = "msk079MSR000C030"
         Me.msk079MSR000C030.Size = New System.Drawing.Size(87, 22)
         Me.msk079MSR000C030.TabIndex = 9
@@ -1877,7 +1877,7 @@ Partial Class MSR000C030
         Me.msk077MSR000C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk077MSR000C030.Location = New System.Drawing.Point(160, 89)
         Me.msk077MSR000C030.Mask = "CCCCCCCCCC"
-        Me.msk077MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MaskMode_AllBigChara
+        Me.msk077MSR000C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk077MSR000C030.Name = "msk077MSR000C030"
         Me.msk077MSR000C030.Size = New System.Drawing.Size(87, 22)
         Me.msk077MSR000C030.TabIndex = 7

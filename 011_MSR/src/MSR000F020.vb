@@ -160,7 +160,7 @@ Public Class MSR000F020
                 Try
                     ' Without registration authority, the register option is disabled and the view
                     ' option is preselected.
-                    If Not .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.btn014MSR300F010) Then '登録許可しない
+                    If Not .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Touroku) Then '登録許可しない
                         Me.rdo018MSR000F020.Enabled = False
                         Me.rdo019MSR000F020.Checked = True
                     End If
@@ -170,9 +170,9 @@ Public Class MSR000F020
                     ' three leaves the view option as set above. Only users with none of them are
                     ' forced to register and have the view option disabled.
                     Select Case True
-                        Case .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.btn013MSR300F010) 'アクセス留保・コメント登録（情シス）
-                        Case .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.btn015MSR300F010)
-                        Case .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.btn016MSR300F010)
+                        Case .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Sansyou) 'アクセス留保・コメント登録（情シス）
+                        Case .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Syoukai)
+                        Case .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Hojyo)
                         Case Else
                             '通常使用者
                             Me.rdo018MSR000F020.Checked = True
@@ -223,7 +223,7 @@ Public Class MSR000F020
                             '「統計へ」を表示していない場合、遷移をＮＧ
                         Case Not Me.btn008MSR000F020.Text = CST_BTN_NAME_MST
                             '名称が「統計へ」でない場合は遷移をＮＧ
-                        Case Not .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.BRIVIVEL040F010)
+                        Case Not .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Toukei)
                             '統計画面開設権限無しの場合、統計遷移をＮＧ
                             Me.btn008MSR000F020.Visible = False
                         Case Else
@@ -231,7 +231,7 @@ Public Class MSR000F020
                     End Select
 
                     ' The output button is shown only with MSR010S020 authority.
-                    Me.btn006MSR000F020.Visible = .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.MSR010S020) 'Result出力プログラムコード
+                    Me.btn006MSR000F020.Visible = .getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Kensaku) 'Result出力プログラムコード
 
                 Catch ex As Exception
                     Throw
@@ -601,13 +601,13 @@ Public Class MSR000F020
                     Next
 
                 Else
-                    ar.Add(New DictionaryEntry(Dgv.Columns(e.ColumnIndex).DataPropertyName, clsGridSort.Enum_SortType.ASC))
+                    ar.Add(New DictionaryEntry(Dgv.Columns(e.ColumnIndex).DataPropertyName, clsGridSort.Enum_SortType.SortAsc))
                 End If
 
                 ' SORT_SEQ is appended as the last key when present, so rows that tie keep the
                 ' order from the search.
                 If DirectCast(Dgv.DataSource, DataTable).Columns.Contains("SORT_SEQ") Then
-                    ar.Add(New DictionaryEntry("SORT_SEQ", clsGridSort.Enum_SortType.ASC))
+                    ar.Add(New DictionaryEntry("SORT_SEQ", clsGridSort.Enum_SortType.SortAsc))
                 End If
 
                 Sort = New BRIVIVEL.clsGridSort
@@ -1631,24 +1631,24 @@ Public Class MSR000F020
             ar = New ArrayList
 
             ' Era-formatted birth dates are text, so they sort by the underlying date instead.
-            ar.Add(New DictionaryEntry("BIRTH_DT", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("BIRTH_DT", clsGridSort.Enum_SortType.SortAsc))
             ' Clone gives each entry its own list, because ar is cleared and reused for the next
             ' column.
             cliGridSort.Add("BIRTH_DT_JP", ar.Clone)
 
             ar.Clear()
-            ar.Add(New DictionaryEntry("C_STAFF_DSPORDER", clsGridSort.Enum_SortType.ASC))
-            ar.Add(New DictionaryEntry("C_STAFF_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("C_STAFF_DSPORDER", clsGridSort.Enum_SortType.SortAsc))
+            ar.Add(New DictionaryEntry("C_STAFF_CD", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("C_STAFF_NM", ar.Clone)
 
             ar.Clear()
-            ar.Add(New DictionaryEntry("WARD_DSPORDER", clsGridSort.Enum_SortType.ASC))
-            ar.Add(New DictionaryEntry("WARD_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("WARD_DSPORDER", clsGridSort.Enum_SortType.SortAsc))
+            ar.Add(New DictionaryEntry("WARD_CD", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("WARD_RNM", ar.Clone)
 
             ar.Clear()
-            ar.Add(New DictionaryEntry("DEPT_DSPORDER", clsGridSort.Enum_SortType.ASC))
-            ar.Add(New DictionaryEntry("DEPT_CD", clsGridSort.Enum_SortType.ASC))
+            ar.Add(New DictionaryEntry("DEPT_DSPORDER", clsGridSort.Enum_SortType.SortAsc))
+            ar.Add(New DictionaryEntry("DEPT_CD", clsGridSort.Enum_SortType.SortAsc))
             cliGridSort.Add("DEPT_RNM", ar.Clone)
 
         Catch ex As Exception

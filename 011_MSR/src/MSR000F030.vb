@@ -271,7 +271,7 @@ Public Class MSR000F030
             sc = New BRIVIVEL.clsCom
             With sc
                 '書式ファイル指定ダイアログを表示
-                .setFileDialog(Me, targetCtl, {BRIVIVEL.clsCom.Enum_FileDialogType.EXCEL})
+                .setFileDialog(Me, targetCtl, {BRIVIVEL.clsCom.Enum_FileDialogType.eExcel})
             End With
 
             targetCtl.Select()

@@ -371,7 +371,7 @@ Partial Class MSR000F040
         Me.msk007MSR000F040.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk007MSR000F040.Location = New System.Drawing.Point(138, 16)
         Me.msk007MSR000F040.Mask = "00000000"
-        Me.msk007MSR000F040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk007MSR000F040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk007MSR000F040.Name = "msk007MSR000F040"
         Me.msk007MSR000F040.ResetOnSpace = False
         Me.msk007MSR000F040.Size = New System.Drawing.Size(72, 22)

@@ -669,7 +669,7 @@ Partial Public Class MSR010C010
         Me.msk027MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk027MSR010C010.Location = New System.Drawing.Point(274, 8)
         Me.msk027MSR010C010.Mask = "CCCCCCCCCC"
-        Me.msk027MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.半角
+        Me.msk027MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk027MSR010C010.Name = "msk027MSR010C010"
         Me.msk027MSR010C010.Size = New System.Drawing.Size(87, 22)
         Me.msk027MSR010C010.TabIndex = 4
@@ -681,7 +681,7 @@ Partial Public Class MSR010C010
         Me.msk025MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk025MSR010C010.Location = New System.Drawing.Point(160, 8)
         Me.msk025MSR010C010.Mask = "CCCCCCCCCC"
-        Me.msk025MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.半角
+        Me.msk025MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk025MSR010C010.Name = "msk025MSR010C010"
         Me.msk025MSR010C010.Size = New System.Drawing.Size(87, 22)
         Me.msk025MSR010C010.TabIndex = 2

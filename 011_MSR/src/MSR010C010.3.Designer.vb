@@ -342,7 +342,7 @@ Partial Public Class MSR010C010
         Me.msk117MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk117MSR010C010.Location = New System.Drawing.Point(261, 278)
         Me.msk117MSR010C010.Mask = "000-0000"
-        Me.msk117MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ZipCode
+        Me.msk117MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk117MSR010C010.Name = "msk117MSR010C010"
         Me.msk117MSR010C010.ResetOnSpace = False
         Me.msk117MSR010C010.Size = New System.Drawing.Size(72, 22)
@@ -355,7 +355,7 @@ Partial Public Class MSR010C010
         Me.msk115MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk115MSR010C010.Location = New System.Drawing.Point(160, 278)
         Me.msk115MSR010C010.Mask = "000-0000"
-        Me.msk115MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ZipCode
+        Me.msk115MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk115MSR010C010.Name = "msk115MSR010C010"
         Me.msk115MSR010C010.ResetOnSpace = False
         Me.msk115MSR010C010.Size = New System.Drawing.Size(72, 22)

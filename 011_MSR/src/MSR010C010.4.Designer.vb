@@ -298,7 +298,7 @@ Partial Public Class MSR010C010
         Me.msk095MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk095MSR010C010.Location = New System.Drawing.Point(274, 89)
         Me.msk095MSR010C010.Mask = "CCCCCCCCCC"
-        Me.msk095MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk095MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk095MSR010C010.Name = "msk095MSR010C010"
         Me.msk095MSR010C010.Size = New System.Drawing.Size(87, 22)
         Me.msk095MSR010C010.TabIndex = 10
@@ -310,7 +310,7 @@ Partial Public Class MSR010C010
         Me.msk093MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk093MSR010C010.Location = New System.Drawing.Point(160, 89)
         Me.msk093MSR010C010.Mask = "CCCCCCCCCC"
-        Me.msk093MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk093MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk093MSR010C010.Name = "msk093MSR010C010"
         Me.msk093MSR010C010.Size = New System.Drawing.Size(87, 22)
         Me.msk093MSR010C010.TabIndex = 8

@@ -186,7 +186,7 @@ Partial Public Class MSR010C010
                 Using wkConfigDB As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
                     wk_dt = wkCom.getCombo(wkConfigDB _
-                                           , BRIVIVEL.clsComboCom.Enum_ComboType.ADL_Diet)
+                                           , BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Gender)
 
                     '患者状態
                     cmb013MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '1.主訴--食経口摂取の方法
@@ -196,7 +196,7 @@ Partial Public Class MSR010C010
                     wk_dt = Nothing
 
                     wk_dt = wkCom.getCombo(wkConfigDB _
-                                           , BRIVIVEL.clsComboCom.Enum_ComboType.JUDGE_VALUES)
+                                           , BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Dept)
 
                     '患者状態
                     cmb029MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '1.主訴--判断値
@@ -207,7 +207,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.JUDGMENT_VALUE)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Ward)
 
                     '患者状態
                     cmb033MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '2.意識レベル--意識３段階目
@@ -218,7 +218,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.X_ray_result)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Staff)
                     '患者状態
                     cmb037MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) ' 1.主訴--口X線所見
 
@@ -230,7 +230,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.result)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Staff)
                     '患者状態
                     cmb173MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '3.脳・神経--所見
                     '検体検査
@@ -242,7 +242,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.judgment)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_HspCnl)
                     '患者状態
                     cmb040MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '1.主訴--判断
                     cmb127MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '呼吸機能の状態--呼吸音
@@ -250,7 +250,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.difficulty)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_OutHspCnl)
                     '患者状態
                     cmb062MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '4.眼・副眼--難がある
                     cmb149MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '4.因果関係--難
@@ -258,7 +258,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.always)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_OutHspOutcome)
                     '患者状態
                     cmb066MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '4.眼・副眼--常時
                     cmb153MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '5.頭部・顔面--常時
@@ -266,21 +266,21 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.CT)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DoctorDiv)
                     '患者状態
                     cmb108MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '6.耳--CT
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.NAIS)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Area)
                     '総括
                     cmb119MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) 'NAIS(特定番号の確認)--CT
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.n_ed)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_RegStatus)
                     '患者状態
                     cmb165MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '17.リンパ管--ABC
 
@@ -289,131 +289,131 @@ Partial Public Class MSR010C010
 
                     ' cmb185 is the combo that later receives the default death location. Its list
                     ' has to contain that code for the selection to show.
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.exist)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DeceaseLct)
                     '患者状態
                     cmb185MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '19.腹部及び腰部--有
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.some_reason)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DeathDiv)
                     '移乗タブ
                     cmb192MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '4.なんらかの理由 --有無
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.recurrence)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_PostperativeDeceaseDiv)
                     '健康保険タブ
                     cmb195MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '1-18.代開再発の恐れ--有無
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.meal)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DiseaseDiv)
                     cmb200MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '食事に対して--有無
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.nasal_feeding)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DiseaseOutcome)
                     cmb215MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '鼻からの食事--有無
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.plus_minus)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_CnrRegStatus)
                     '患者状態
                     cmb246MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '24.尾骨・仙骨部--+，-
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.csf_type)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_OpeDiv)
                     '病変の種類
                     cmb254MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '13.髄液--種類3
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.slight)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Anesthesia)
                     '患者状態
                     cmb277MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '18.脊柱・背面--僅か
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.rescue)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_OpeDoctorDiv)
                     '患者状態
                     cmb288MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '21.脈拍異常--脈拍に対する措置(脈/分)
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.plus_minus_semicolon)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_CareDiv)
                     '患者状態
                     cmb303MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '26.生殖器（会陰部を含む）--+,-;
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.poor_and_good)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_TestDiv)
                     '患者状態
                     cmb323MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '28.四肢・その他--悪,良
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.no_resistant)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_CaesareanOperation)
                     '患者状態
                     cmb371MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '33.精神状態--抵抗しない
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.mouth_open1)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_EmergencyInMethod)
                     '患者状態
                     cmb393MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '35.その他--状態
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.mouth_open2)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_EmergencyOutMethod)
                     '患者状態
                     cmb400MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '36.その他--状態
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.pinch)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_EmergencySevereDiv)
                     '患者状態
                     cmb417MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '37.その他--状態
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.pause)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_1)
                     '患者状態
                     cmb429MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '39.身長--一時
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.original)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_1)
                     '患者状態
                     cmb433MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '40.調査票--独自
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.result_of)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemArgStatus_1)
                     '患者状態
                     cmb437MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '41.検体・生体--結果
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.pregnancy)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendAim)
                     '患者状態
                     cmb446MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '45.五感--妊娠
                     '透析
@@ -422,7 +422,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.phy_status)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemLct)
                     '患者状態
                     cmb450MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '47.出血傾向--病的状態
                     '透析
@@ -431,7 +431,7 @@ Partial Public Class MSR010C010
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.close)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_StaffDiv)
                     '患者状態
                     cmb465MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '51.空間的の接近--有無
                     '透析
@@ -441,14 +441,14 @@ Partial Public Class MSR010C010
                     wk_dt = Nothing
 
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.AC_ON_OFF)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_2)
                     '生体計測
                     cmb484MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '10.血圧--AC ON-OFF
 
                     wk_dt.Dispose()
                     wk_dt = Nothing
 
-                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.LV)
+                    wk_dt = wkCom.getCombo(wkConfigDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_2)
                     '生体計測
                     cmb488MSR010C010.DataSource = CType(wk_dt.Copy, DataTable) '11.LV--LV
 

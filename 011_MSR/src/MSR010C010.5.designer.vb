@@ -155,7 +155,7 @@ Partial Class MSR010C010
         Me.msk232MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk232MSR010C010.Location = New System.Drawing.Point(818, 62)
         Me.msk232MSR010C010.Mask = "MCCCCCCCCC"
-        Me.msk232MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumericOnly
+        Me.msk232MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ICD_O_M
         Me.msk232MSR010C010.Name = "msk232MSR010C010"
         Me.msk232MSR010C010.ResetOnSpace = False
         Me.msk232MSR010C010.Size = New System.Drawing.Size(87, 22)
@@ -168,7 +168,7 @@ Partial Class MSR010C010
         Me.msk230MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk230MSR010C010.Location = New System.Drawing.Point(706, 62)
         Me.msk230MSR010C010.Mask = "MCCCCCCCCC"
-        Me.msk230MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumericOnly
+        Me.msk230MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ICD_O_M
         Me.msk230MSR010C010.Name = "msk230MSR010C010"
         Me.msk230MSR010C010.ResetOnSpace = False
         Me.msk230MSR010C010.Size = New System.Drawing.Size(87, 22)

@@ -276,7 +276,7 @@ Partial Class MSR010C010
         Me.msk477MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk477MSR010C010.Location = New System.Drawing.Point(820, 251)
         Me.msk477MSR010C010.Mask = "D0000-0000"
-        Me.msk477MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DefaultKeep
+        Me.msk477MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk477MSR010C010.Name = "msk477MSR010C010"
         Me.msk477MSR010C010.ResetOnSpace = False
         Me.msk477MSR010C010.Size = New System.Drawing.Size(87, 22)
@@ -289,7 +289,7 @@ Partial Class MSR010C010
         Me.msk475MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk475MSR010C010.Location = New System.Drawing.Point(706, 251)
         Me.msk475MSR010C010.Mask = "D0000-0000"
-        Me.msk475MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DefaultKeep
+        Me.msk475MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk475MSR010C010.Name = "msk475MSR010C010"
         Me.msk475MSR010C010.ResetOnSpace = False
         Me.msk475MSR010C010.Size = New System.Drawing.Size(87, 22)

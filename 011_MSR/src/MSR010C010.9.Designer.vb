@@ -233,7 +233,7 @@ Partial Class MSR010C010
         Me.msk532MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk532MSR010C010.Location = New System.Drawing.Point(820, 251)
         Me.msk532MSR010C010.Mask = "D0000-0000"
-        Me.msk532MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode._半角
+        Me.msk532MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk532MSR010C010.Name = "msk532MSR010C010"
         Me.msk532MSR010C010.ResetOnSpace = False
         Me.msk532MSR010C010.Size = New System.Drawing.Size(87, 22)
@@ -246,7 +246,7 @@ Partial Class MSR010C010
         Me.msk530MSR010C010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk530MSR010C010.Location = New System.Drawing.Point(706, 251)
         Me.msk530MSR010C010.Mask = "D0000-0000"
-        Me.msk530MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode._半角
+        Me.msk530MSR010C010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk530MSR010C010.Name = "msk530MSR010C010"
         Me.msk530MSR010C010.ResetOnSpace = False
         Me.msk530MSR010C010.Size = New System.Drawing.Size(87, 22)

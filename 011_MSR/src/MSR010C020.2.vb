@@ -273,7 +273,7 @@ Partial Public Class MSR010C020
         Me.msk089MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk089MSR010C020.Location = New System.Drawing.Point(274, 35)
         Me.msk089MSR010C020.Mask = "CCCCCCCCCC"
-        Me.msk089MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.AlphaAndNumeric
+        Me.msk089MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk089MSR010C020.Name = "msk089MSR010C020"
         Me.msk089MSR010C020.Size = New System.Drawing.Size(87, 22)
         Me.msk089MSR010C020.TabIndex = 8
@@ -285,7 +285,7 @@ Partial Public Class MSR010C020
         Me.msk087MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk087MSR010C020.Location = New System.Drawing.Point(160, 35)
         Me.msk087MSR010C020.Mask = "CCCCCCCCCC"
-        Me.msk087MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.AlphaAndNumeric
+        Me.msk087MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk087MSR010C020.Name = "msk087MSR010C020"
         Me.msk087MSR010C020.Size = New System.Drawing.Size(87, 22)
         Me.msk087MSR010C020.TabIndex = 6

@@ -143,4 +143,61 @@ Partial Public Class MSR010C020
         End Try
     End Sub
 
+    ''' <summary>
+    ''' コントロールロード（検索条件入力コントロールの登録）
+    ''' </summary>
+    Private Sub MSR010C020_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If DesignMode Then Exit Sub
+        DirectCast(TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.NRM, "MSR010C020_Load", "コントロールロード START")
+        Try
+            setSearchList()
+            For Each ctls As clsMSRSearchInp() In {CONTROLS_001, CONTROLS_002, CONTROLS_003, CONTROLS_004, CONTROLS_005, CONTROLS_006, CONTROLS_007, CONTROLS_008}
+                setSearchList(ctls)
+            Next
+        Catch ex As Exception
+            DirectCast(TopLevelControl, TELREMEX.frmBase).ErrorProc(ex, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 患者検索子画面呼び出し処理（関連患者）
+    ''' </summary>
+    Private Sub BasicFromProc()
+        fBRIVIVEL010F010 = New BRIVIVEL.BRIVIVEL010F010(msk029MSR010C020.Name, msk029MSR010C020.Name, BRIVIVEL.BRIVIVEL010F010.Enum_BRIVIVEL010F010_Prd.prdM)
+        DirectCast(TopLevelControl, TELREMEX.frmBase).nextForm(fBRIVIVEL010F010)
+    End Sub
+
+    ''' <summary>
+    ''' 検索ボタン（関連患者・職員・医療機関）
+    ''' </summary>
+    Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btn028MSR010C020.Click, btn098MSR010C020.Click, btn278MSR010C020.Click, btn536MSR010C020.Click, btn425MSR010C020.Click, btn438MSR010C020.Click, btn563MSR010C020.Click, btn576MSR010C020.Click
+        Try
+            Select Case DirectCast(sender, Control).Name
+                Case btn028MSR010C020.Name : BasicFromProc()
+                Case btn098MSR010C020.Name : StaffFormProc(cmb099MSR010C020)
+                Case btn278MSR010C020.Name : StaffFormProc(cmb279MSR010C020)
+                Case btn536MSR010C020.Name : StaffFormProc(cmb537MSR010C020)
+                Case btn425MSR010C020.Name : MedAgencyFromProc(cmb426MSR010C020.Name)
+                Case btn438MSR010C020.Name : MedAgencyFromProc(cmb439MSR010C020.Name)
+                Case btn563MSR010C020.Name : MedAgencyFromProc(cmb564MSR010C020.Name)
+                Case btn576MSR010C020.Name : MedAgencyFromProc(cmb577MSR010C020.Name)
+            End Select
+        Catch ex As Exception
+            DirectCast(TopLevelControl, TELREMEX.frmBase).ErrorProc(ex, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 関連患者番号入力終了（患者名を表示）
+    ''' </summary>
+    Private Sub msk029MSR010C020_Validated(sender As Object, e As EventArgs) Handles msk029MSR010C020.Validated
+        Try
+            Dim nm As String = Nothing
+            Call New TELREMEX.clsQUAVOTEC_BASICINFO().isExist(msk029MSR010C020.Text.Trim, nm)
+            lbl030MSR010C020.Text = nm
+        Catch ex As Exception
+            DirectCast(TopLevelControl, TELREMEX.frmBase).ErrorProc(ex, True)
+        End Try
+    End Sub
+
 End Class

@@ -189,7 +189,7 @@ Partial Class MSR010C020
         Me.msk317MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk317MSR010C020.Location = New System.Drawing.Point(777, 170)
         Me.msk317MSR010C020.Mask = "99:99"
-        Me.msk317MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Disable
+        Me.msk317MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk317MSR010C020.Name = "msk317MSR010C020"
         Me.msk317MSR010C020.ResetOnSpace = False
         Me.msk317MSR010C020.Size = New System.Drawing.Size(48, 22)
@@ -211,7 +211,7 @@ Partial Class MSR010C020
         Me.msk315MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk315MSR010C020.Location = New System.Drawing.Point(706, 170)
         Me.msk315MSR010C020.Mask = "99:99"
-        Me.msk315MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Disable
+        Me.msk315MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk315MSR010C020.Name = "msk315MSR010C020"
         Me.msk315MSR010C020.ResetOnSpace = False
         Me.msk315MSR010C020.Size = New System.Drawing.Size(48, 22)
@@ -426,7 +426,7 @@ Partial Class MSR010C020
         Me.msk295MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk295MSR010C020.Location = New System.Drawing.Point(777, 62)
         Me.msk295MSR010C020.Mask = "99:99"
-        Me.msk295MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Disable
+        Me.msk295MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk295MSR010C020.Name = "msk295MSR010C020"
         Me.msk295MSR010C020.ResetOnSpace = False
         Me.msk295MSR010C020.Size = New System.Drawing.Size(48, 22)
@@ -448,7 +448,7 @@ Partial Class MSR010C020
         Me.msk293MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk293MSR010C020.Location = New System.Drawing.Point(706, 62)
         Me.msk293MSR010C020.Mask = "99:99"
-        Me.msk293MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Disable
+        Me.msk293MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk293MSR010C020.Name = "msk293MSR010C020"
         Me.msk293MSR010C020.ResetOnSpace = False
         Me.msk293MSR010C020.Size = New System.Drawing.Size(48, 22)

@@ -139,7 +139,7 @@ Partial Class MSR010C020
         Me.msk255MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk255MSR010C020.Location = New System.Drawing.Point(274, 116)
         Me.msk255MSR010C020.Mask = "CCCCCCCCCC"
-        Me.msk255MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.AllSizeCno
+        Me.msk255MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk255MSR010C020.Name = "msk255MSR010C020"
         Me.msk255MSR010C020.Size = New System.Drawing.Size(87, 22)
         Me.msk255MSR010C020.TabIndex = 14
@@ -159,7 +159,7 @@ Partial Class MSR010C020
         Me.msk253MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk253MSR010C020.Location = New System.Drawing.Point(160, 116)
         Me.msk253MSR010C020.Mask = "CCCCCCCCCC"
-        Me.msk253MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.AllSizeCno
+        Me.msk253MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.BYOREKI
         Me.msk253MSR010C020.Name = "msk253MSR010C020"
         Me.msk253MSR010C020.Size = New System.Drawing.Size(87, 22)
         Me.msk253MSR010C020.TabIndex = 12
@@ -530,7 +530,7 @@ Partial Class MSR010C020
         Me.msk402MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk402MSR010C020.Location = New System.Drawing.Point(805, 170)
         Me.msk402MSR010C020.Mask = "000-0000"
-        Me.msk402MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Date
+        Me.msk402MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk402MSR010C020.Name = "msk402MSR010C020"
         Me.msk402MSR010C020.ResetOnSpace = False
         Me.msk402MSR010C020.Size = New System.Drawing.Size(72, 22)
@@ -543,7 +543,7 @@ Partial Class MSR010C020
         Me.msk400MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk400MSR010C020.Location = New System.Drawing.Point(706, 170)
         Me.msk400MSR010C020.Mask = "000-0000"
-        Me.msk400MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Date
+        Me.msk400MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk400MSR010C020.Name = "msk400MSR010C020"
         Me.msk400MSR010C020.ResetOnSpace = False
         Me.msk400MSR010C020.Size = New System.Drawing.Size(72, 22)

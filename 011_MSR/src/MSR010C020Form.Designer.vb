@@ -399,7 +399,7 @@ Partial Class MSR010C020
         Me.msk144MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk144MSR010C020.Location = New System.Drawing.Point(777, 116)
         Me.msk144MSR010C020.Mask = "99:99"
-        Me.msk144MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumberNeedLess0
+        Me.msk144MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk144MSR010C020.Name = "msk144MSR010C020"
         Me.msk144MSR010C020.ResetOnSpace = False
         Me.msk144MSR010C020.Size = New System.Drawing.Size(48, 22)
@@ -421,7 +421,7 @@ Partial Class MSR010C020
         Me.msk142MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk142MSR010C020.Location = New System.Drawing.Point(706, 116)
         Me.msk142MSR010C020.Mask = "99:99"
-        Me.msk142MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumberNeedLess0
+        Me.msk142MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk142MSR010C020.Name = "msk142MSR010C020"
         Me.msk142MSR010C020.ResetOnSpace = False
         Me.msk142MSR010C020.Size = New System.Drawing.Size(48, 22)
@@ -588,7 +588,7 @@ Partial Class MSR010C020
         Me.msk126MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk126MSR010C020.Location = New System.Drawing.Point(777, 35)
         Me.msk126MSR010C020.Mask = "99:99"
-        Me.msk126MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumberNeedLess0
+        Me.msk126MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk126MSR010C020.Name = "msk126MSR010C020"
         Me.msk126MSR010C020.ResetOnSpace = False
         Me.msk126MSR010C020.Size = New System.Drawing.Size(48, 22)
@@ -610,7 +610,7 @@ Partial Class MSR010C020
         Me.msk124MSR010C020.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk124MSR010C020.Location = New System.Drawing.Point(706, 35)
         Me.msk124MSR010C020.Mask = "99:99"
-        Me.msk124MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.NumberNeedLess0
+        Me.msk124MSR010C020.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.TIME
         Me.msk124MSR010C020.Name = "msk124MSR010C020"
         Me.msk124MSR010C020.ResetOnSpace = False
         Me.msk124MSR010C020.Size = New System.Drawing.Size(48, 22)

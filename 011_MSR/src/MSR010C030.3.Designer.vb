@@ -44,7 +44,7 @@ Partial Class MSR010C030
         Me.msk065MSR010C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk065MSR010C030.Location = New System.Drawing.Point(259, 170)
         Me.msk065MSR010C030.Mask = "00000000"
-        Me.msk065MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DATE_YYYYMMDD
+        Me.msk065MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk065MSR010C030.Name = "msk065MSR010C030"
         Me.msk065MSR010C030.ResetOnSpace = False
         Me.msk065MSR010C030.Size = New System.Drawing.Size(72, 22)
@@ -58,7 +58,7 @@ Partial Class MSR010C030
         Me.msk063MSR010C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk063MSR010C030.Location = New System.Drawing.Point(160, 170)
         Me.msk063MSR010C030.Mask = "00000000"
-        Me.msk063MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DATE_YYYYMMDD
+        Me.msk063MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk063MSR010C030.Name = "msk063MSR010C030"
         Me.msk063MSR010C030.ResetOnSpace = False
         Me.msk063MSR010C030.Size = New System.Drawing.Size(72, 22)
@@ -310,7 +310,7 @@ Partial Class MSR010C030
         Me.msk101MSR010C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk101MSR010C030.Location = New System.Drawing.Point(820, 62)
         Me.msk101MSR010C030.Mask = "MCCCCCCCCC"
-        Me.msk101MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Mask_9
+        Me.msk101MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ICD_O_M
         Me.msk101MSR010C030.Name = "msk101MSR010C030"
         Me.msk101MSR010C030.ResetOnSpace = False
         Me.msk101MSR010C030.Size = New System.Drawing.Size(87, 22)
@@ -323,7 +323,7 @@ Partial Class MSR010C030
         Me.msk099MSR010C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk099MSR010C030.Location = New System.Drawing.Point(706, 62)
         Me.msk099MSR010C030.Mask = "MCCCCCCCCC"
-        Me.msk099MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Mask_9
+        Me.msk099MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ICD_O_M
         Me.msk099MSR010C030.Name = "msk099MSR010C030"
         Me.msk099MSR010C030.ResetOnSpace = False
         Me.msk099MSR010C030.Size = New System.Drawing.Size(87, 22)

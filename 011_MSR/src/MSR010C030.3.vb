@@ -88,42 +88,42 @@ Partial Public Class MSR010C030
                 ' One connection serves all the master lookups. Using closes it even if a lookup
                 ' throws.
                 Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_023_LCT)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_DeceaseLct)
                     cmb003MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_104_DISEASE_ONSET_STATUS)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_DeathDiv)
                     cmb020MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_022_DISEASE_RESULT)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_PostperativeDeceaseDiv)
                     cmb023MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_035_DEATH_WTH)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_DiseaseDiv)
                     cmb045MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_073_DOCTOR)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_DiseaseOutcome)
                     cmb060MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_034_OPERATION_STATUS)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_CnrRegStatus)
                     cmb123MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_051_OPERATION_ANESTHESIA_METHOD)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpeDiv)
                     cmb163MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_052_OPE_INCISION_MTHD_CD)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpePlanEmrgency)
                     cmb167MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
@@ -135,42 +135,42 @@ Partial Public Class MSR010C030
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_053_MICROSCOPE_USE_STATUS)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_AsaPsGrp)
                     cmb218MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_054_ROBOT_USE_STATUS)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Anesthesia)
                     cmb221MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_071_ASSIGN_SECTION)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpeDoctorDiv)
                     cmb235MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.LORRIRIA_026_OPERATION_ASSIGN_OCCU_SECTION)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_X_Staff)
                     cmb239MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_055_ASSIGN_SPONSER)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpeCnt)
                     cmb270MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_056_MANAGEMENT_CLS)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpePartCnt)
                     cmb273MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_057_INTERVENTION_FLG)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpeAsstDiv)
                     cmb276MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
 
-                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST_058_INVASIONG_STATUS)
+                    Dt = clsComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_OpeAsstDiv2)
                     cmb279MSR010C030.DataSource = Dt.Copy()
                     Dt.Dispose()
                     Dt = Nothing
@@ -215,7 +215,7 @@ Partial Public Class MSR010C030
             Call setControl(Me, ENUM_SET_CONTROL.ENUM_LOAD)
 
             'コードマスタの設定
-            If _SearchTableCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_BASE Then
+            If _SearchTableCd = clsMSRCOMMON.Enum_Tbl_CD.cELSE Then
 
                 ' DeathLctCd is read only for the LORRIRIA_BASE target. For other targets it stays
                 ' Nothing, and Clear then sets no default location.

@@ -627,7 +627,7 @@ Partial Public Class MSR010C030
         Me.msk188MSR010C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk188MSR010C030.Location = New System.Drawing.Point(259, 224)
         Me.msk188MSR010C030.Mask = "00000000"
-        Me.msk188MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk188MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk188MSR010C030.Name = "msk188MSR010C030"
         Me.msk188MSR010C030.ResetOnSpace = False
         Me.msk188MSR010C030.Size = New System.Drawing.Size(72, 22)
@@ -641,7 +641,7 @@ Partial Public Class MSR010C030
         Me.msk186MSR010C030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk186MSR010C030.Location = New System.Drawing.Point(160, 224)
         Me.msk186MSR010C030.Mask = "00000000"
-        Me.msk186MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk186MSR010C030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk186MSR010C030.Name = "msk186MSR010C030"
         Me.msk186MSR010C030.ResetOnSpace = False
         Me.msk186MSR010C030.Size = New System.Drawing.Size(72, 22)

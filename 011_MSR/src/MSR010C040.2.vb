@@ -144,7 +144,7 @@ Partial Public Class MSR010C040
              New clsMSRSearchInp.clsLinkControls("num133MSR010C040", clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, clsDB.Enum_dbType.dbNumeric),
              New clsMSRSearchInp.clsLinkControls("num136MSR010C040", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbNumeric),
              New clsMSRSearchInp.clsLinkControls("num138MSR010C040", clsMSRSearch.ENUM_SQL_CTYPE.cTO2, clsDB.Enum_dbType.dbNumeric)}),
-        New clsMSRSearchInp("chk140MSR010C040", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB, Nothing, "LORRIRIA_CB.GESTATIONAL_WEEK_COUNT/SEPARATOR/LORRIRIA_CB.GESTATIONAL_DAY_COUNT", "Search_Range2", clsMSRSearch.ENUM_RANGE2_TYPE.Type2, _
+        New clsMSRSearchInp("chk140MSR010C040", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB, Nothing, "LORRIRIA_CB.GESTATIONAL_WEEK_COUNT/SEPARATOR/LORRIRIA_CB.GESTATIONAL_DAY_COUNT", "Search_Range2", clsMSRSearch.ENUM_RANGE2_TYPE.WEEK, _
             {New clsMSRSearchInp.clsLinkControls("num141MSR010C040", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbNumeric),
              New clsMSRSearchInp.clsLinkControls("num143MSR010C040", clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, clsDB.Enum_dbType.dbNumeric),
              New clsMSRSearchInp.clsLinkControls("num146MSR010C040", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbNumeric),

@@ -335,7 +335,7 @@ Partial Public Class MSR010C040
         Me.msk085MSR010C040.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk085MSR010C040.Location = New System.Drawing.Point(259, 170)
         Me.msk085MSR010C040.Mask = "00000000"
-        Me.msk085MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.数値
+        Me.msk085MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk085MSR010C040.Name = "msk085MSR010C040"
         Me.msk085MSR010C040.ResetOnSpace = False
         Me.msk085MSR010C040.Size = New System.Drawing.Size(72, 22)
@@ -349,7 +349,7 @@ Partial Public Class MSR010C040
         Me.msk083MSR010C040.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk083MSR010C040.Location = New System.Drawing.Point(160, 170)
         Me.msk083MSR010C040.Mask = "00000000"
-        Me.msk083MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.数値
+        Me.msk083MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk083MSR010C040.Name = "msk083MSR010C040"
         Me.msk083MSR010C040.ResetOnSpace = False
         Me.msk083MSR010C040.Size = New System.Drawing.Size(72, 22)

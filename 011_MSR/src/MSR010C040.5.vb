@@ -72,7 +72,7 @@ Partial Public Class MSR010C040
                 ' One connection serves every list and master read below. Using closes it even
                 ' when a read throws.
                 Using dc As New clsDB(clsSysMst.ctlConfigData, False)
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmCkMark)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CareDiv)
                     cmb003MSR010C040.DataSource = dt.Copy
 
                     dt.Dispose()
@@ -85,15 +85,15 @@ Partial Public Class MSR010C040
                     '20120910 Ⅰ.2 END
                     dt.Dispose()
                     dt = Nothing
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmClassification)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CareAsstDiv)
                     cmb041MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmIccard)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_TestDiv)
                     cmb065MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmInspectionEnd)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_TestAsstDiv)
                     cmb103MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
@@ -101,13 +101,13 @@ Partial Public Class MSR010C040
 
                     '☆Phase2☆ ADD START ▽
                     '2群設定
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmSeniorCitizenCard)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CaesareanOperation)
                     cmb169MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '1群リスト内容設定
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmMedicalType)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CbDivCnt)
                     ' Only master rows with a non-empty ITEM_NM come back, so an unnamed item is
                     ' never made visible by this code. Codes not listed in the Select Case are
                     ' ignored.
@@ -144,22 +144,22 @@ Partial Public Class MSR010C040
                     End Using
 
                     '保険設定
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmMedicalTyp1)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CbGender)
                     cmb195MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmMedicalTyp2)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_BloodType)
                     cmb202MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmOfficeTyp)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_Rh)
                     cmb205MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmRoutenumber)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CbApgarscore)
                     cmb222MSR010C040.DataSource = dt.Copy
                     ' Both route number combos take separate copies of one fetched list.
                     cmb225MSR010C040.DataSource = dt.Copy
@@ -185,7 +185,7 @@ Partial Public Class MSR010C040
                         Next
                     End Using
 
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmMedicalType)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CbDivCnt)
                     ' The same master is read again for codes 3 to 6. The medical type list is
                     ' fetched again because the earlier table was disposed.
                     Using dtItem As DataTable = getDatatable(dc, "SELECT ITEM_CD,ITEM_NM FROM MTM_CB_DIV_ITM WHERE ITEM_NM <> ''")
@@ -207,49 +207,49 @@ Partial Public Class MSR010C040
 
                     '検査設定
                     '心電図検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmEcg)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_EmergencyInMethod)
                     cmb265MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '腹部超音波検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmAbdominalUltrasonography)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_EmergencyOutMethod)
                     cmb286MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '上部消化管内視鏡検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmUpperInternalEndoscopy)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_EmergencySevereDiv)
                     cmb307MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '骨密度検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmBoneDensity)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_Path)
                     cmb319MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '血中脂質検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmBloodLipid)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_X_Staff)
                     cmb331MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '動脈硬化度検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmArteriosclerosis)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_VarianceChk)
                     cmb338MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     '体成分検査
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmBodyComponent)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_VarianceType)
                     cmb341MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
 
                     'レントゲン
-                    dt = cmb.getCombo(dc, Enum_ComboType.enmRoentgen)
+                    dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_VarianceReason)
                     cmb344MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing

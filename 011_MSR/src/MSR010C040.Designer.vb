@@ -452,7 +452,7 @@ Partial Class MSR010C040
         Me.msk023MSR010C040.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk023MSR010C040.Location = New System.Drawing.Point(259, 170)
         Me.msk023MSR010C040.Mask = "00000000"
-        Me.msk023MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk023MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk023MSR010C040.Name = "msk023MSR010C040"
         Me.msk023MSR010C040.ResetOnSpace = False
         Me.msk023MSR010C040.Size = New System.Drawing.Size(72, 22)
@@ -464,7 +464,7 @@ Partial Class MSR010C040
         Me.msk021MSR010C040.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk021MSR010C040.Location = New System.Drawing.Point(160, 170)
         Me.msk021MSR010C040.Mask = "00000000"
-        Me.msk021MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk021MSR010C040.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk021MSR010C040.Name = "msk021MSR010C040"
         Me.msk021MSR010C040.ResetOnSpace = False
         Me.msk021MSR010C040.Size = New System.Drawing.Size(72, 22)

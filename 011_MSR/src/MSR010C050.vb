@@ -27,7 +27,7 @@ Partial Public Class MSR010C050
             Try
                 Using clsCtlDB As New clsDB(clsSysMst.ctlConfigData, False)
                     'コンボボックス編集区分
-                    dt1 = clsCombo.getCombo(clsCtlDB, clsComboCom.Enum_ComboType.TMP_Content)
+                    dt1 = clsCombo.getCombo(clsCtlDB, clsComboCom.Enum_ComboType.Enum_M_MedCostItm)
                     ' Each list gets its own copy, so no two lists share one table, and dt1 can be
                     ' disposed below without emptying any list.
                     cmb003MSR010C050.DataSource = dt1.Copy

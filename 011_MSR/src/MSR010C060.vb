@@ -18,7 +18,7 @@ Public Class MSR010C060
     ''' <remarks></remarks>
     Private ReadOnly CONTROLS_001() As clsMSRSearchInp = { _
                 New clsMSRSearchInp("chk002MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -34,7 +34,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk006MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -50,7 +50,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk010MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -66,7 +66,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk014MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -82,7 +82,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk018MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -98,7 +98,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk022MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -114,7 +114,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk026MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -130,7 +130,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk030MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -146,7 +146,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk034MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -162,7 +162,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk038MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.ASST_ITM{0}", _
                                     "Search_Normal", _
@@ -178,7 +178,7 @@ Public Class MSR010C060
                                         } _
                                     ), _
                 New clsMSRSearchInp("chk042MSR010C060", _
-                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST_ITM, _
+                                    clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ASST1, _
                                     Nothing, _
                                     "LORRIRIA_ASST1.LASTUPD_DT", _
                                     "Search_Range", _
@@ -256,7 +256,7 @@ Public Class MSR010C060
                 Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                     ' The item combos bind ValueMember ITEM_CD, and the search table reads it as
                     ' STRING. The designer limits typed input to 3 characters.
-                    dt = cmbcom.getCombo(db, clsComboCom.Enum_ComboType.asstItem)
+                    dt = cmbcom.getCombo(db, clsComboCom.Enum_ComboType.Enum_M_Asst1Itm)
                     ' Copied per combo for the same reason as the yes/no lists, so the ten item
                     ' code selections stay independent.
                     cmb003MSR010C060.DataSource = dt.Copy

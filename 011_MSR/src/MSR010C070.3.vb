@@ -41,7 +41,7 @@ Partial Public Class MSR010C070
                 ' One connection serves all five queries. Using closes it even when a query fails.
                 Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
 
-                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST032)
+                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Asst2Itm1)
                     ' Each dropdown gets its own copy of the table. Controls bound to the same
                     ' DataTable share one position through the form's BindingContext, so picking
                     ' in one would change the other nine.
@@ -61,7 +61,7 @@ Partial Public Class MSR010C070
                     ComboDt = Nothing
 
 
-                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST033)
+                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Asst2Itm2)
                     cmb044MSR010C070.DataSource = ComboDt.Copy
                     cmb049MSR010C070.DataSource = ComboDt.Copy
                     cmb054MSR010C070.DataSource = ComboDt.Copy
@@ -75,7 +75,7 @@ Partial Public Class MSR010C070
                     ComboDt.Dispose()
                     ComboDt = Nothing
 
-                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST034)
+                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Asst2Itm4)
 
                     cmb095MSR010C070.DataSource = ComboDt.Copy
                     cmb100MSR010C070.DataSource = ComboDt.Copy
@@ -91,7 +91,7 @@ Partial Public Class MSR010C070
                     ComboDt = Nothing
 
                     '### 2016.03.16 ITサポート覧追加 ####
-                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST035)
+                    ComboDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Asst2Itm5)
 
                     cmb146MSR010C070.DataSource = ComboDt.Copy
                     cmb149MSR010C070.DataSource = ComboDt.Copy
@@ -107,7 +107,7 @@ Partial Public Class MSR010C070
                     ComboDt = Nothing
 
                     'DBから情報の取得(全て)
-                    cmbDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.MST047)
+                    cmbDt = cComboCom.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Asst2Cnt)
 
                 End Using
 

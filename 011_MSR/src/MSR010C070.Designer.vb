@@ -27,7 +27,7 @@ Partial Public Class MSR010C070
             iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("txt004MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("lik005MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl1)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl1)
 
             ix += 1
 
@@ -39,7 +39,7 @@ Partial Public Class MSR010C070
             iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("txt008MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("lik009MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl2)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl2)
 
             ix += 1
 
@@ -51,7 +51,7 @@ Partial Public Class MSR010C070
             iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("txt012MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("lik013MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl3)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl3)
 
             ix += 1
 
@@ -63,7 +63,7 @@ Partial Public Class MSR010C070
             iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("txt016MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("lik017MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl4)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl4)
 
             ix += 1
 
@@ -75,7 +75,7 @@ Partial Public Class MSR010C070
             iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("txt020MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("lik021MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl5)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl5)
 
             ix += 1
 
@@ -87,7 +87,7 @@ Partial Public Class MSR010C070
             iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("txt024MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("lik025MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl6)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl6)
 
             ix += 1
 
@@ -99,7 +99,7 @@ Partial Public Class MSR010C070
             iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("txt028MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("lik029MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl7)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl7)
 
             ix += 1
 
@@ -111,7 +111,7 @@ Partial Public Class MSR010C070
             iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("txt032MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("lik033MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl8)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl8)
 
             ix += 1
 
@@ -123,7 +123,7 @@ Partial Public Class MSR010C070
             iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("txt036MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("lik037MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl9)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl9)
 
             ix += 1
 
@@ -135,7 +135,7 @@ Partial Public Class MSR010C070
             iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("txt040MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("lik041MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl10)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Like", iLinkControl10)
         End With
 
         CONTROLS_001 = iSearchIP
@@ -153,7 +153,7 @@ Partial Public Class MSR010C070
             iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("num045MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("num047MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl1)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl1)
 
             ix += 1
 
@@ -165,7 +165,7 @@ Partial Public Class MSR010C070
             iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("num050MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("num052MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl2)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl2)
 
             ix += 1
 
@@ -177,7 +177,7 @@ Partial Public Class MSR010C070
             iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("num055MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("num057MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl3)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl3)
 
             ix += 1
 
@@ -189,7 +189,7 @@ Partial Public Class MSR010C070
             iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("num060MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("num062MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl4)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl4)
 
             ix += 1
 
@@ -201,7 +201,7 @@ Partial Public Class MSR010C070
             iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("num065MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("num067MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl5)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl5)
 
             ix += 1
 
@@ -213,7 +213,7 @@ Partial Public Class MSR010C070
             iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("num070MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("num072MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl6)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl6)
 
             ix += 1
 
@@ -225,7 +225,7 @@ Partial Public Class MSR010C070
             iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("num075MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("num077MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl7)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl7)
 
             ix += 1
 
@@ -237,7 +237,7 @@ Partial Public Class MSR010C070
             iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("num080MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("num082MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl8)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl8)
 
             ix += 1
 
@@ -249,7 +249,7 @@ Partial Public Class MSR010C070
             iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("num085MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("num087MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl9)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl9)
 
             ix += 1
 
@@ -261,7 +261,7 @@ Partial Public Class MSR010C070
             iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("num090MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric)
             iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("num092MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl10)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl10)
 
         End With
 
@@ -280,7 +280,7 @@ Partial Public Class MSR010C070
             iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("dte096MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl1(2) = New clsMSRSearchInp.clsLinkControls("dte098MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl1)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl1)
 
             ix += 1
 
@@ -292,7 +292,7 @@ Partial Public Class MSR010C070
             iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("dte101MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl2(2) = New clsMSRSearchInp.clsLinkControls("dte103MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl2)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl2)
 
             ix += 1
 
@@ -304,7 +304,7 @@ Partial Public Class MSR010C070
             iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("dte106MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl3(2) = New clsMSRSearchInp.clsLinkControls("dte108MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl3)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl3)
 
             ix += 1
 
@@ -316,7 +316,7 @@ Partial Public Class MSR010C070
             iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("dte111MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl4(2) = New clsMSRSearchInp.clsLinkControls("dte113MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl4)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl4)
 
             ix += 1
 
@@ -328,7 +328,7 @@ Partial Public Class MSR010C070
             iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("dte116MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl5(2) = New clsMSRSearchInp.clsLinkControls("dte118MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl5)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl5)
 
             ix += 1
 
@@ -340,7 +340,7 @@ Partial Public Class MSR010C070
             iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("dte121MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl6(2) = New clsMSRSearchInp.clsLinkControls("dte123MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl6)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl6)
 
             ix += 1
 
@@ -352,7 +352,7 @@ Partial Public Class MSR010C070
             iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("dte126MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl7(2) = New clsMSRSearchInp.clsLinkControls("dte128MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl7)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl7)
 
             ix += 1
 
@@ -364,7 +364,7 @@ Partial Public Class MSR010C070
             iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("dte131MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl8(2) = New clsMSRSearchInp.clsLinkControls("dte133MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl8)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl8)
 
             ix += 1
 
@@ -377,7 +377,7 @@ Partial Public Class MSR010C070
             iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("dte136MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl9(2) = New clsMSRSearchInp.clsLinkControls("dte138MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl9)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl9)
 
             ix += 1
 
@@ -389,7 +389,7 @@ Partial Public Class MSR010C070
             iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("dte141MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl10(2) = New clsMSRSearchInp.clsLinkControls("dte143MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl10)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Range", iLinkControl10)
 
         End With
 
@@ -407,7 +407,7 @@ Partial Public Class MSR010C070
             iLinkControl1(0) = New clsMSRSearchInp.clsLinkControls("cmb146MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl1(1) = New clsMSRSearchInp.clsLinkControls("cmb147MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl1)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl1)
 
             ix += 1
 
@@ -418,7 +418,7 @@ Partial Public Class MSR010C070
             iLinkControl2(0) = New clsMSRSearchInp.clsLinkControls("cmb149MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl2(1) = New clsMSRSearchInp.clsLinkControls("cmb150MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl2)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD1, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl2)
 
             ix += 1
 
@@ -429,7 +429,7 @@ Partial Public Class MSR010C070
             iLinkControl3(0) = New clsMSRSearchInp.clsLinkControls("cmb152MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl3(1) = New clsMSRSearchInp.clsLinkControls("cmb153MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl3)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD2, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl3)
 
             ix += 1
 
@@ -440,7 +440,7 @@ Partial Public Class MSR010C070
             iLinkControl4(0) = New clsMSRSearchInp.clsLinkControls("cmb155MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl4(1) = New clsMSRSearchInp.clsLinkControls("cmb156MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl4)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD3, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl4)
 
             ix += 1
 
@@ -451,7 +451,7 @@ Partial Public Class MSR010C070
             iLinkControl5(0) = New clsMSRSearchInp.clsLinkControls("cmb158MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl5(1) = New clsMSRSearchInp.clsLinkControls("cmb159MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl5)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD4, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl5)
 
             ix += 1
 
@@ -462,7 +462,7 @@ Partial Public Class MSR010C070
             iLinkControl6(0) = New clsMSRSearchInp.clsLinkControls("cmb161MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl6(1) = New clsMSRSearchInp.clsLinkControls("cmb162MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl6)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD5, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl6)
 
             ix += 1
 
@@ -473,7 +473,7 @@ Partial Public Class MSR010C070
             iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("cmb164MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("cmb165MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl7)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD6, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl7)
 
             ix += 1
 
@@ -484,7 +484,7 @@ Partial Public Class MSR010C070
             iLinkControl8(0) = New clsMSRSearchInp.clsLinkControls("cmb167MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl8(1) = New clsMSRSearchInp.clsLinkControls("cmb168MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl8)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD7, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl8)
 
             ix += 1
 
@@ -495,7 +495,7 @@ Partial Public Class MSR010C070
             iLinkControl9(0) = New clsMSRSearchInp.clsLinkControls("cmb170MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl9(1) = New clsMSRSearchInp.clsLinkControls("cmb171MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl9)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD8, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl9)
 
             ix += 1
 
@@ -506,7 +506,7 @@ Partial Public Class MSR010C070
             iLinkControl10(0) = New clsMSRSearchInp.clsLinkControls("cmb173MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cITEM, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             iLinkControl10(1) = New clsMSRSearchInp.clsLinkControls("cmb174MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl10)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD9, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.{0}", "Search_Normal", iLinkControl10)
 
             ix += 1
 
@@ -517,7 +517,7 @@ Partial Public Class MSR010C070
             iLinkControl7(0) = New clsMSRSearchInp.clsLinkControls("dte176MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime)
             iLinkControl7(1) = New clsMSRSearchInp.clsLinkControls("dte178MSR010C070", clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
-            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD10, clsMSRCommon.Enum_Tbl_CD.UOM, Nothing, "LORRIRIA_ASST2.LASTUPD_DT", "Search_Range", iLinkControl7)
+            iSearchIP(ix) = New clsMSRSearchInp(iJoinCD10, clsMSRCommon.Enum_Tbl_CD.LORRIRIA_ASST2, Nothing, "LORRIRIA_ASST2.LASTUPD_DT", "Search_Range", iLinkControl7)
         End With
 
         CONTROLS_004 = iSearchIP

@@ -78,22 +78,22 @@ Partial Public Class MSR010C080
                 dtb = Nothing
                 '主治医設定
                 Using ctlMed As New clsDB(clsSysMst.ctlConfigData, False)
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.CODE)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_1)
                     cmb011MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
                     '主治医科設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.DEPARTMENT)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_1)
                     cmb015MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
                     '病棟設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.WARD)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendItemArgStatus_1)
                     cmb019MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
                     '保険種別設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.INSURANCE_TYPE)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_X_Staff)
                     ' The one insurance-type list is shared by all eleven combos that the staff
                     ' buttons fill.
                     cmb024MSR010C080.DataSource = dtb.Copy
@@ -110,7 +110,7 @@ Partial Public Class MSR010C080
                     dtb.Dispose()
                     dtb = Nothing
                     ' 組織機関設定コンボボックスマスタを参照
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.HEALTH_INSURANCE_CERTIFICATE)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_X_Staff)
                     cmb210MSR010C080.DataSource = dtb.Copy
                     cmb224MSR010C080.DataSource = dtb.Copy
                     cmb238MSR010C080.DataSource = dtb.Copy
@@ -120,20 +120,20 @@ Partial Public Class MSR010C080
                     dtb = Nothing
 
                     '診療科設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.SHINRYOKA)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendAim)
                     cmb029MSR010C080.DataSource = dtb.Copy
                     cmb118MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
                     '診療内容コンボボックス設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.DIAGNOSIS_TG)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendItemLct)
                     cmb033MSR010C080.DataSource = dtb.Copy
                     cmb122MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
 
                     '状態コンボボックス設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.RET_STATE)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_X_StaffDiv)
                     cmb052MSR010C080.DataSource = dtb.Copy
                     cmb062MSR010C080.DataSource = dtb.Copy
                     cmb141MSR010C080.DataSource = dtb.Copy
@@ -142,13 +142,13 @@ Partial Public Class MSR010C080
                     dtb = Nothing
 
                     '請求先設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.BILLTO)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_2)
                     cmb100MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
 
                     'カルテ倉庫設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.KART_SOK)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_2)
                     cmb104MSR010C080.DataSource = dtb.Copy
                     dtb.Dispose()
                     dtb = Nothing
@@ -160,7 +160,7 @@ Partial Public Class MSR010C080
                     dtb = Nothing
 
                     '現在回数状態設定
-                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.CUR_STATE)
+                    dtb = cmb.getCombo(ctlMed, clsComboCom.Enum_ComboType.Enum_M_Inspect)
                     cmb199MSR010C080.DataSource = dtb.Copy
                     cmb213MSR010C080.DataSource = dtb.Copy
                     cmb227MSR010C080.DataSource = dtb.Copy

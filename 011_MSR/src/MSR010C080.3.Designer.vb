@@ -74,7 +74,7 @@ Partial Class MSR010C080
         Me.msk163MSR010C080.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk163MSR010C080.Location = New System.Drawing.Point(820, 224)
         Me.msk163MSR010C080.Mask = "D0000-0000"
-        Me.msk163MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Define
+        Me.msk163MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk163MSR010C080.Name = "msk163MSR010C080"
         Me.msk163MSR010C080.ResetOnSpace = False
         Me.msk163MSR010C080.Size = New System.Drawing.Size(87, 22)
@@ -84,7 +84,7 @@ Partial Class MSR010C080
         Me.msk161MSR010C080.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk161MSR010C080.Location = New System.Drawing.Point(706, 224)
         Me.msk161MSR010C080.Mask = "D0000-0000"
-        Me.msk161MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Define
+        Me.msk161MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk161MSR010C080.Name = "msk161MSR010C080"
         Me.msk161MSR010C080.ResetOnSpace = False
         Me.msk161MSR010C080.Size = New System.Drawing.Size(87, 22)

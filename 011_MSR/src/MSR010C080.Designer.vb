@@ -560,7 +560,7 @@ Partial Class MSR010C080
         Me.msk074MSR010C080.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk074MSR010C080.Location = New System.Drawing.Point(820, 224)
         Me.msk074MSR010C080.Mask = "D0000-0000"
-        Me.msk074MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Overwrite
+        Me.msk074MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk074MSR010C080.Name = "msk074MSR010C080"
         Me.msk074MSR010C080.ResetOnSpace = False
         Me.msk074MSR010C080.Size = New System.Drawing.Size(87, 22)
@@ -573,7 +573,7 @@ Partial Class MSR010C080
         Me.msk072MSR010C080.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk072MSR010C080.Location = New System.Drawing.Point(706, 224)
         Me.msk072MSR010C080.Mask = "D0000-0000"
-        Me.msk072MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Overwrite
+        Me.msk072MSR010C080.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk072MSR010C080.Name = "msk072MSR010C080"
         Me.msk072MSR010C080.ResetOnSpace = False
         Me.msk072MSR010C080.Size = New System.Drawing.Size(87, 22)

@@ -699,7 +699,7 @@ Partial Class MSR010C090
         Me.msk147MSR010C090.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk147MSR010C090.Location = New System.Drawing.Point(820, 224)
         Me.msk147MSR010C090.Mask = "D0000-0000"
-        Me.msk147MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DailyNumber
+        Me.msk147MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk147MSR010C090.Name = "msk147MSR010C090"
         Me.msk147MSR010C090.ResetOnSpace = False
         Me.msk147MSR010C090.Size = New System.Drawing.Size(87, 22)
@@ -712,7 +712,7 @@ Partial Class MSR010C090
         Me.msk145MSR010C090.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk145MSR010C090.Location = New System.Drawing.Point(706, 224)
         Me.msk145MSR010C090.Mask = "D0000-0000"
-        Me.msk145MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DailyNumber
+        Me.msk145MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk145MSR010C090.Name = "msk145MSR010C090"
         Me.msk145MSR010C090.ResetOnSpace = False
         Me.msk145MSR010C090.Size = New System.Drawing.Size(87, 22)

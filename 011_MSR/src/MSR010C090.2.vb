@@ -6,60 +6,60 @@ Partial Public Class MSR010C090
 #Region "コントロール定義(検索条件)"
     'チェックボックス,コントロール,テーブルID,項目ID,オーダー,型
     ReadOnly CONTROLS_001 As clsMSRSearchInp() = {
-         New clsMSRSearchInp("chk002MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM, Nothing, "LORRIRIA_LENDITM.OTHER1_RECEIPT_DT", "Search_Range",
+         New clsMSRSearchInp("chk002MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3, Nothing, "LORRIRIA_LENDITM.OTHER1_RECEIPT_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte003MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte005MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}),
-         New clsMSRSearchInp("chk006MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM, Nothing, "LORRIRIA_LENDITM.OTHER1_COUNT", "Search_Range",
+         New clsMSRSearchInp("chk006MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3, Nothing, "LORRIRIA_LENDITM.OTHER1_COUNT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("num007MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbInt),
                               New clsMSRSearchInp.clsLinkControls("num009MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbInt)}),
-         New clsMSRSearchInp("chk010MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM, Nothing, "LORRIRIA_LENDITM.OTHER1_MNGSTATUS_CD", "Search_Normal",
+         New clsMSRSearchInp("chk010MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3, Nothing, "LORRIRIA_LENDITM.OTHER1_MNGSTATUS_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb011MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb013MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}),
-         New clsMSRSearchInp("chk014MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM, Nothing, "LORRIRIA_LENDITM.OTHER1_KEEPLCT_CD", "Search_Normal",
+         New clsMSRSearchInp("chk014MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3, Nothing, "LORRIRIA_LENDITM.OTHER1_KEEPLCT_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb015MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb017MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk020MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.LENDAIM_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk020MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.LENDAIM_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb021MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb023MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk024MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.LCT_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk024MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.LCT_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb025MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk027MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.ISSUE_DT", "Search_Range",
+         , New clsMSRSearchInp("chk027MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.ISSUE_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte028MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte030MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk031MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.EXPECTBACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk031MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.EXPECTBACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte032MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte034MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk035MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.URGEDBACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk035MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.URGEDBACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte036MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte038MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk039MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.BACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk039MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.BACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte040MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte042MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk043MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.BORROWER_DIV", "Search_Normal",
+         , New clsMSRSearchInp("chk043MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.BORROWER_DIV", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb044MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk046MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, "借用者氏名", "LORRIRIA_LEND.BORROWER_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk046MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, "借用者氏名", "LORRIRIA_LEND.BORROWER_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb048MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk050MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.BORROWER_NM", "Search_Like",
+         , New clsMSRSearchInp("chk050MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.BORROWER_NM", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt051MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik052MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk053MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.TAKER_DIV", "Search_Normal",
+         , New clsMSRSearchInp("chk053MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.TAKER_DIV", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb054MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk056MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, "帯出者氏名", "LORRIRIA_LEND.TAKER_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk056MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, "帯出者氏名", "LORRIRIA_LEND.TAKER_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb058MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk060MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.TAKER_NM", "Search_Like",
+         , New clsMSRSearchInp("chk060MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.TAKER_NM", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt061MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik062MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk063MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.SLIP_CD", "Search_Range",
+         , New clsMSRSearchInp("chk063MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.SLIP_CD", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("msk064MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("msk066MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk067MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, "貸出取扱者", "LORRIRIA_LEND.LENDCLERK_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk067MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, "貸出取扱者", "LORRIRIA_LEND.LENDCLERK_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb069MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk071MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, "返却取扱者", "LORRIRIA_LEND.BACKCLERK_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk071MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, "返却取扱者", "LORRIRIA_LEND.BACKCLERK_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb073MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk075MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.REMARKS", "Search_Like",
+         , New clsMSRSearchInp("chk075MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.REMARKS", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt076MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik077MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk078MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND, Nothing, "LORRIRIA_LEND.LASTUPD_DT", "Search_Range",
+         , New clsMSRSearchInp("chk078MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C, Nothing, "LORRIRIA_LEND.LASTUPD_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte079MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte081MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)})}
 
@@ -77,60 +77,60 @@ Partial Public Class MSR010C090
     ''' the count range.
     ''' </summary>
     ReadOnly CONTROLS_002 As clsMSRSearchInp() = {
-         New clsMSRSearchInp("chk083MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM2, Nothing, "LORRIRIA_LENDITM.OTHER2_RECEIPT_DT", "Search_Range",
+         New clsMSRSearchInp("chk083MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4, Nothing, "LORRIRIA_LENDITM.OTHER2_RECEIPT_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte084MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte086MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}),
-         New clsMSRSearchInp("chk087MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM2, Nothing, "LORRIRIA_LENDITM.OTHER2_COUNT", "Search_Range",
+         New clsMSRSearchInp("chk087MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4, Nothing, "LORRIRIA_LENDITM.OTHER2_COUNT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("num088MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbInt),
                               New clsMSRSearchInp.clsLinkControls("num090MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbInt)}),
-         New clsMSRSearchInp("chk091MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM2, Nothing, "LORRIRIA_LENDITM.OTHER2_MNGSTATUS_CD", "Search_Normal",
+         New clsMSRSearchInp("chk091MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4, Nothing, "LORRIRIA_LENDITM.OTHER2_MNGSTATUS_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb092MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb094MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}),
-         New clsMSRSearchInp("chk095MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM2, Nothing, "LORRIRIA_LENDITM.OTHER2_KEEPLCT_CD", "Search_Normal",
+         New clsMSRSearchInp("chk095MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4, Nothing, "LORRIRIA_LENDITM.OTHER2_KEEPLCT_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb096MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb098MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk101MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.LENDAIM_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk101MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.LENDAIM_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb102MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb104MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk105MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.LCT_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk105MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.LCT_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb106MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk108MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.ISSUE_DT", "Search_Range",
+         , New clsMSRSearchInp("chk108MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.ISSUE_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte109MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte111MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk112MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.EXPECTBACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk112MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.EXPECTBACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte113MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte115MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk116MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.URGEDBACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk116MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.URGEDBACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte117MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte119MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk120MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.BACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk120MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.BACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte121MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte123MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk124MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.BORROWER_DIV", "Search_Normal",
+         , New clsMSRSearchInp("chk124MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.BORROWER_DIV", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb125MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk127MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, "借用者氏名", "LORRIRIA_LEND.BORROWER_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk127MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, "借用者氏名", "LORRIRIA_LEND.BORROWER_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb129MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk131MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.BORROWER_NM", "Search_Like",
+         , New clsMSRSearchInp("chk131MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.BORROWER_NM", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt132MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik133MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk134MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.TAKER_DIV", "Search_Normal",
+         , New clsMSRSearchInp("chk134MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.TAKER_DIV", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb135MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk137MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, "帯出者氏名", "LORRIRIA_LEND.TAKER_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk137MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, "帯出者氏名", "LORRIRIA_LEND.TAKER_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb139MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk141MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.TAKER_NM", "Search_Like",
+         , New clsMSRSearchInp("chk141MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.TAKER_NM", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt142MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik143MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk144MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.SLIP_CD", "Search_Range",
+         , New clsMSRSearchInp("chk144MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.SLIP_CD", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("msk145MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("msk147MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk148MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, "貸出取扱者", "LORRIRIA_LEND.LENDCLERK_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk148MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, "貸出取扱者", "LORRIRIA_LEND.LENDCLERK_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb150MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk152MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, "返却取扱者", "LORRIRIA_LEND.BACKCLERK_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk152MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, "返却取扱者", "LORRIRIA_LEND.BACKCLERK_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb154MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk156MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.REMARKS", "Search_Like",
+         , New clsMSRSearchInp("chk156MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.REMARKS", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt157MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik158MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk159MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND2, Nothing, "LORRIRIA_LEND.LASTUPD_DT", "Search_Range",
+         , New clsMSRSearchInp("chk159MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C, Nothing, "LORRIRIA_LEND.LASTUPD_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte160MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte162MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)})}
 
@@ -144,60 +144,60 @@ Partial Public Class MSR010C090
     ''' follow whichever of those two patterns applies.
     ''' </summary>
     ReadOnly CONTROLS_003 As clsMSRSearchInp() = {
-        New clsMSRSearchInp("chk164MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM3, Nothing, "LORRIRIA_LENDITM.OTHER3_RECEIPT_DT", "Search_Range",
+        New clsMSRSearchInp("chk164MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5, Nothing, "LORRIRIA_LENDITM.OTHER3_RECEIPT_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte165MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte167MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}),
-         New clsMSRSearchInp("chk168MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM3, Nothing, "LORRIRIA_LENDITM.OTHER3_COUNT", "Search_Range",
+         New clsMSRSearchInp("chk168MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5, Nothing, "LORRIRIA_LENDITM.OTHER3_COUNT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("num169MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbInt),
                               New clsMSRSearchInp.clsLinkControls("num171MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbInt)}),
-         New clsMSRSearchInp("chk172MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM3, Nothing, "LORRIRIA_LENDITM.OTHER3_MNGSTATUS_CD", "Search_Normal",
+         New clsMSRSearchInp("chk172MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5, Nothing, "LORRIRIA_LENDITM.OTHER3_MNGSTATUS_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb173MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb175MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}),
-         New clsMSRSearchInp("chk176MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM3, Nothing, "LORRIRIA_LENDITM.OTHER3_KEEPLCT_CD", "Search_Normal",
+         New clsMSRSearchInp("chk176MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5, Nothing, "LORRIRIA_LENDITM.OTHER3_KEEPLCT_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb177MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb179MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk182MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.LENDAIM_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk182MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.LENDAIM_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb183MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("cmb185MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNOT, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk186MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.LCT_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk186MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.LCT_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb187MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk189MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.ISSUE_DT", "Search_Range",
+         , New clsMSRSearchInp("chk189MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.ISSUE_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte190MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte192MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk193MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.EXPECTBACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk193MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.EXPECTBACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte194MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte196MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk197MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.URGEDBACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk197MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.URGEDBACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte198MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte200MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk201MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.BACK_DT", "Search_Range",
+         , New clsMSRSearchInp("chk201MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.BACK_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte202MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte204MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)}) _
-         , New clsMSRSearchInp("chk205MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.BORROWER_DIV", "Search_Normal",
+         , New clsMSRSearchInp("chk205MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.BORROWER_DIV", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb206MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk208MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, "借用者氏名", "LORRIRIA_LEND.BORROWER_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk208MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, "借用者氏名", "LORRIRIA_LEND.BORROWER_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb210MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk212MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.BORROWER_NM", "Search_Like",
+         , New clsMSRSearchInp("chk212MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.BORROWER_NM", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt213MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik214MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk215MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.TAKER_DIV", "Search_Normal",
+         , New clsMSRSearchInp("chk215MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.TAKER_DIV", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb216MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk218MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, "帯出者氏名", "LORRIRIA_LEND.TAKER_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk218MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, "帯出者氏名", "LORRIRIA_LEND.TAKER_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb220MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk222MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.TAKER_NM", "Search_Like",
+         , New clsMSRSearchInp("chk222MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.TAKER_NM", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt223MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik224MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk225MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.SLIP_CD", "Search_Range",
+         , New clsMSRSearchInp("chk225MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.SLIP_CD", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("msk226MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("msk228MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk229MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, "貸出取扱者", "LORRIRIA_LEND.LENDCLERK_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk229MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, "貸出取扱者", "LORRIRIA_LEND.LENDCLERK_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb231MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk233MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, "返却取扱者", "LORRIRIA_LEND.BACKCLERK_CD", "Search_Normal",
+         , New clsMSRSearchInp("chk233MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, "返却取扱者", "LORRIRIA_LEND.BACKCLERK_CD", "Search_Normal",
                              {New clsMSRSearchInp.clsLinkControls("cmb235MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk237MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.REMARKS", "Search_Like",
+         , New clsMSRSearchInp("chk237MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.REMARKS", "Search_Like",
                              {New clsMSRSearchInp.clsLinkControls("txt238MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar),
                               New clsMSRSearchInp.clsLinkControls("lik239MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cLIKE, clsDB.Enum_dbType.dbNVarChar)}) _
-         , New clsMSRSearchInp("chk240MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND3, Nothing, "LORRIRIA_LEND.LASTUPD_DT", "Search_Range",
+         , New clsMSRSearchInp("chk240MSR010C090", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C, Nothing, "LORRIRIA_LEND.LASTUPD_DT", "Search_Range",
                              {New clsMSRSearchInp.clsLinkControls("dte241MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, clsDB.Enum_dbType.dbDateTime),
                               New clsMSRSearchInp.clsLinkControls("dte243MSR010C090", clsMSRSearch.ENUM_SQL_CTYPE.cTO, clsDB.Enum_dbType.dbDateTime)})}
 

@@ -57,37 +57,37 @@ Partial Public Class MSR010C090
         ' マスタテーブルから取得
         Using db As New clsDB(ctlConfigData, False)
           ' -- 科目
-          dtData = comCom.getCombo(db, Enum_ComboType.KMOK)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_3)
           CType(cmb011MSR010C090, ComboBox).DataSource = dtData.Copy
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 子科目
-          dtData = comCom.getCombo(db, Enum_ComboType.KMOK_SUB)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_3)
           CType(cmb015MSR010C090, ComboBox).DataSource = dtData.Copy
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 工事
-          dtData = comCom.getCombo(db, Enum_ComboType.KOJI)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_4)
           CType(cmb092MSR010C090, ComboBox).DataSource = dtData.Copy
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 子工事
-          dtData = comCom.getCombo(db, Enum_ComboType.KOJI_SUB)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_4)
           CType(cmb096MSR010C090, ComboBox).DataSource = dtData.Copy
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 補助科目
-          dtData = comCom.getCombo(db, Enum_ComboType.HJO_KMOK)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemMngStatus_5)
           CType(cmb173MSR010C090, ComboBox).DataSource = dtData.Copy
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 子補助科目
-          dtData = comCom.getCombo(db, Enum_ComboType.HJO_KMOK_SUB)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemKeepLct_5)
           CType(cmb177MSR010C090, ComboBox).DataSource = dtData.Copy
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 事業区分
-          dtData = comCom.getCombo(db, Enum_ComboType.BMN)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendAim)
           ' The same division list feeds one list on each of the three tabs.
           CType(cmb021MSR010C090, ComboBox).DataSource = dtData.Copy
           CType(cmb102MSR010C090, ComboBox).DataSource = dtData.Copy
@@ -95,7 +95,7 @@ Partial Public Class MSR010C090
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 入力連番１
-          dtData = comCom.getCombo(db, Enum_ComboType.RNO1)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_M_LendItemLct)
           ' Entry-number lists, one per tab, share one lookup result.
           CType(cmb025MSR010C090, ComboBox).DataSource = dtData.Copy
           CType(cmb106MSR010C090, ComboBox).DataSource = dtData.Copy
@@ -103,7 +103,7 @@ Partial Public Class MSR010C090
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 貸方科目コード／借方科目コード
-          dtData = comCom.getCombo(db, Enum_ComboType.KAMOK_KD)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_X_StaffDiv)
           ' The credit and debit account-code lists on all three tabs are filled from one lookup.
           CType(cmb044MSR010C090, ComboBox).DataSource = dtData.Copy
           CType(cmb054MSR010C090, ComboBox).DataSource = dtData.Copy
@@ -114,7 +114,7 @@ Partial Public Class MSR010C090
           ' 使用後破棄
           dtData.Dispose() : dtData = Nothing
           ' -- 職員
-          dtData = comCom.getCombo(db, Enum_ComboType.STAFF)
+          dtData = comCom.getCombo(db, Enum_ComboType.Enum_X_Staff)
           ' The twelve staff lists are filled from one lookup. Each is paired with a picker button
           ' in btnStaff_Click.
           CType(cmb048MSR010C090, ComboBox).DataSource = dtData.Copy

@@ -197,7 +197,7 @@ Partial Class MSR010C090
         Me.msk228MSR010C090.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk228MSR010C090.Location = New System.Drawing.Point(820, 224)
         Me.msk228MSR010C090.Mask = "D0000-0000"
-        Me.msk228MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Detail
+        Me.msk228MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk228MSR010C090.Name = "msk228MSR010C090"
         Me.msk228MSR010C090.ResetOnSpace = False
         Me.msk228MSR010C090.Size = New System.Drawing.Size(87, 22)
@@ -210,7 +210,7 @@ Partial Class MSR010C090
         Me.msk226MSR010C090.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk226MSR010C090.Location = New System.Drawing.Point(706, 224)
         Me.msk226MSR010C090.Mask = "D0000-0000"
-        Me.msk226MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Detail
+        Me.msk226MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk226MSR010C090.Name = "msk226MSR010C090"
         Me.msk226MSR010C090.ResetOnSpace = False
         Me.msk226MSR010C090.Size = New System.Drawing.Size(87, 22)

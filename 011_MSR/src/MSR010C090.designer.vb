@@ -522,7 +522,7 @@ Partial Class MSR010C090
         Me.msk066MSR010C090.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk066MSR010C090.Location = New System.Drawing.Point(820, 224)
         Me.msk066MSR010C090.Mask = "D0000-0000"
-        Me.msk066MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Custom
+        Me.msk066MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk066MSR010C090.Name = "msk066MSR010C090"
         Me.msk066MSR010C090.ResetOnSpace = False
         Me.msk066MSR010C090.Size = New System.Drawing.Size(87, 22)
@@ -535,7 +535,7 @@ Partial Class MSR010C090
         Me.msk064MSR010C090.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk064MSR010C090.Location = New System.Drawing.Point(706, 224)
         Me.msk064MSR010C090.Mask = "D0000-0000"
-        Me.msk064MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Custom
+        Me.msk064MSR010C090.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.DSLIP
         Me.msk064MSR010C090.Name = "msk064MSR010C090"
         Me.msk064MSR010C090.ResetOnSpace = False
         Me.msk064MSR010C090.Size = New System.Drawing.Size(87, 22)

@@ -106,7 +106,7 @@ Partial Public Class MSR010C100
                     dr = CType(.DataSource, DataTable).Rows(.SelectedIndex)
                     ' Both keys are passed as strings. The parameter types set in getMstData
                     ' (Decimal and BigInt) decide how they are converted.
-                    Me.CndDt = getMstData(ENUM_SQL.SEL_CND, dr.Item("MNG_DIV").ToString, dr.Item("MNG_NO").ToString)
+                    Me.CndDt = getMstData(ENUM_SQL.SEL_ITEM, dr.Item("MNG_DIV").ToString, dr.Item("MNG_NO").ToString)
                     dr = Nothing
 
                     '初期化
@@ -179,7 +179,7 @@ Partial Public Class MSR010C100
                                 .setSQLDa("SELECT MNG_DIV,MNG_NO,SEARCH_CND_TITLE FROM MTM_SEARCH_CND_TITLE ORDER BY MNG_DIV,MNG_NO", False)
                                 .execQueryDa(dt) : Return dt
 
-                            Case ENUM_SQL.SEL_CND
+                            Case ENUM_SQL.SEL_ITEM
                                 ' TOP 12 matches the twelve condition control slots. Ordering by
                                 ' SEARCH_CND_SERIAL_NO fixes which row fills which slot. Because
                                 ' of the LEFT JOINs, the table and field columns come back null

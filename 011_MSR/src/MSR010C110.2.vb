@@ -14,7 +14,7 @@ Partial Public Class MSR010C110
         '---------------------
         '[TAB] 患者タブ内の検索条件
         TAB_1_2 = New clsMSRSearchInp() {
-            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, "LORRIRIA_WARD.WARD_CD", "Search_Normal_Null_All",
+            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.NONE, Nothing, "LORRIRIA_WARD.WARD_CD", "Search_Normal_Null_All",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(cmb010MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
@@ -22,7 +22,7 @@ Partial Public Class MSR010C110
         ' Like TAB_1_2, this entry passes Nothing as its first argument, so no checkbox gates it.
         ' The department column LORRIRIA_CH.DEPT_CD is used again by the chk118 entry in TAB_4_3.
         TAB_1_3 = New clsMSRSearchInp() {
-            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, "LORRIRIA_CH.DEPT_CD", "Search_Normal_Null_All",
+            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.NONE, Nothing, "LORRIRIA_CH.DEPT_CD", "Search_Normal_Null_All",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(cmb024MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 })
@@ -32,21 +32,21 @@ Partial Public Class MSR010C110
         ' cTO2, and pass Nothing as the column. Keep both the count and the order of the
         ' ENUM_SQL_CTYPE values if a control is swapped.
         TAB_4_1 = New clsMSRSearchInp() {
-            New clsMSRSearchInp(NameOf(chk055MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Range2",
+            New clsMSRSearchInp(NameOf(chk055MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.NONE, Nothing, Nothing, "Search_Range2",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num056MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num058MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num061MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num063MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO2, TELREMEX.clsDB.Enum_dbType.dbNumeric)
                                 }),
-            New clsMSRSearchInp(NameOf(chk065MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Range2",
+            New clsMSRSearchInp(NameOf(chk065MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.NONE, Nothing, Nothing, "Search_Range2",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num066MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num068MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM2, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num071MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num073MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO2, TELREMEX.clsDB.Enum_dbType.dbNumeric)
                                 }),
-            New clsMSRSearchInp(NameOf(chk075MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Or",
+            New clsMSRSearchInp(NameOf(chk075MSR010C110), clsMSRCOMMON.Enum_Tbl_CD.NONE, Nothing, Nothing, "Search_Or",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(cmb076MSR010C110) & "," & NameOf(cmb079MSR010C110) & "," & NameOf(cmb082MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(cmb084MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cNOT, TELREMEX.clsDB.Enum_dbType.dbNVarChar)
@@ -127,7 +127,7 @@ Partial Public Class MSR010C110
         ' This range has neither a checkbox nor a column name, unlike TAB_7_2, which names its
         ' column.
         TAB_6 = New clsMSRSearchInp() {
-            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, Nothing, Nothing, "Search_Range",
+            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.NONE, Nothing, Nothing, "Search_Range",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num256MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNumeric),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(num258MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbNumeric)
@@ -137,7 +137,7 @@ Partial Public Class MSR010C110
         ' Last discharge date is the only date-typed range on the panel. Its from and to controls
         ' are BT_Date, typed cDate, and the range runs on LORRIRIA_HSP.OUT_HSP_DT.
         TAB_7_2 = New clsMSRSearchInp() {
-            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.cNONE, "最終退院日", "LORRIRIA_HSP.OUT_HSP_DT", "Search_Range",
+            New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.NONE, "最終退院日", "LORRIRIA_HSP.OUT_HSP_DT", "Search_Range",
                                 New clsMSRSearchInp.clsLinkControls() {
                                     New clsMSRSearchInp.clsLinkControls(NameOf(dte271MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbDateTime),
                                     New clsMSRSearchInp.clsLinkControls(NameOf(dte273MSR010C110), clsMSRSearch.ENUM_SQL_CTYPE.cTO, TELREMEX.clsDB.Enum_dbType.dbDateTime)

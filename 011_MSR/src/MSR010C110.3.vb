@@ -71,7 +71,7 @@ Partial Public Class MSR010C110
                 'データベースオブジェクト生成
                 Using clsDB As New TELREMEX.clsDB(ctlConfigData, False)
                     '組織(小)
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Small_Organizational)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Dept)
                     cmb024MSR010C110.DataSource = dt.Copy()
                     cmb048MSR010C110.DataSource = dt.Copy()
                     cmb119MSR010C110.DataSource = dt.Copy()
@@ -80,7 +80,7 @@ Partial Public Class MSR010C110
                     dt.Dispose()
                     dt = Nothing
                     '診療科
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Medical_Department)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Ward)
                     cmb010MSR010C110.DataSource = dt.Copy()
                     cmb045MSR010C110.DataSource = dt.Copy()
                     cmb105MSR010C110.DataSource = dt.Copy()
@@ -90,40 +90,40 @@ Partial Public Class MSR010C110
                     dt.Dispose()
                     dt = Nothing
                     '病棟マスタ
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.ward)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_HspCnl)
                     cmb076MSR010C110.DataSource = dt.Copy()
                     cmb079MSR010C110.DataSource = dt.Copy()
                     cmb082MSR010C110.DataSource = dt.Copy()
                     dt.Dispose()
                     dt = Nothing
                     '診療科単位群
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Medical_Department_Unit_Group)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DiseaseDiv)
                     cmb086MSR010C110.DataSource = dt.Copy()
                     cmb092MSR010C110.DataSource = dt.Copy()
                     cmb098MSR010C110.DataSource = dt.Copy()
                     dt.Dispose()
                     dt = Nothing
                     '性別
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Sex)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_WardGrp)
                     cmb115MSR010C110.DataSource = dt.Copy()
                     dt.Dispose()
                     dt = Nothing
                     '死亡
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Death)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Insurance)
                     cmb129MSR010C110.DataSource = dt.Copy()
                     cmb132MSR010C110.DataSource = dt.Copy()
                     cmb135MSR010C110.DataSource = dt.Copy()
                     dt.Dispose()
                     dt = Nothing
                     '診療区分
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Clinic)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_1)
                     cmb139MSR010C110.DataSource = dt.Copy()
                     cmb142MSR010C110.DataSource = dt.Copy()
                     cmb145MSR010C110.DataSource = dt.Copy()
                     dt.Dispose()
                     dt = Nothing
                     '手術一覧
-                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Surgery)
+                    dt = clsCom.getCombo(clsDB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_2)
                     cmb149MSR010C110.DataSource = dt.Copy()
                     cmb152MSR010C110.DataSource = dt.Copy()
                     cmb155MSR010C110.DataSource = dt.Copy()
@@ -264,7 +264,7 @@ Partial Public Class MSR010C110
             clsCom = New BRIVIVEL.clsCom()
             'ファイルオープンダイアログ
             With clsCom
-                .setFileDialog(CType(Me.TopLevelControl, TELREMEX.frmBase), Me.txt229MSR010C110, BRIVIVEL.clsCom.Enum_FileDialogType.Excel)
+                .setFileDialog(CType(Me.TopLevelControl, TELREMEX.frmBase), Me.txt229MSR010C110, BRIVIVEL.clsCom.Enum_FileDialogType.eExcel)
             End With
 
             ' Focus returns to the path box after the dialog, whether or not a file was chosen.

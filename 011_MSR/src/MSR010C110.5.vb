@@ -40,12 +40,12 @@ Partial Public Class MSR010C110
                             cliMSR.getValue(dte041MSR010C110))
 
             'パラメータをセット
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NON, Nothing, "@DATE_FR", BT_STRING, _
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NONE, Nothing, "@DATE_FR", clsDB.Enum_dbType.dbNVarChar, _
                 ArrayDayForm(0)))
             ' Index 0 is the From value and index 1 is the To value.
-            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NON, Nothing, "@DATE_TO", BT_STRING, _
+            cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NONE, Nothing, "@DATE_TO", clsDB.Enum_dbType.dbNVarChar, _
                 ArrayDayForm(1)))
-            cliRet.AddCondition(New clsMSRSearchOut.clsCondition(Enum_Tbl_CD.NON, Nothing, Nothing, _
+            cliRet.AddCondition(New clsMSRSearchOut.clsCondition(Enum_Tbl_CD.NONE, Nothing, Nothing, _
                 lbl038MSR010C110.Text, cliMSR.getCndText(dte039MSR010C110, False, Nothing) & " ～ " & cliMSR.getCndText(dte041MSR010C110, False, Nothing), Nothing))
 
             ' The first checked radio wins. If none is checked, strSql stays Nothing,
@@ -62,16 +62,16 @@ Partial Public Class MSR010C110
                     ' GROUP BY collapses several ward rows of one stay into one, so each stay is
                     ' inserted at most once. INNER JOIN drops stays with no ward row in the range.
                     strSql = " INNER JOIN (SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO FROM LORRIRIA_WARD WHERE WARD_CD = @WARD_CD   AND (       WARD_START_DT BETWEEN @DATE_FR AND @DATE_TO    OR WARD_END_DT   BETWEEN @DATE_FR AND @DATE_TO    OR ( WARD_START_DT < @DATE_FR AND WARD_END_DT > @DATE_TO )    OR ( WARD_START_DT < @DATE_FR AND WARD_END_DT Is NULL )      ) GROUP BY PATIENT_NO,HSP_HISTORY_NO,CH_NO) AS w1         ON LORRIRIA_CH.PATIENT_NO     = w1.PATIENT_NO        AND LORRIRIA_CH.HSP_HISTORY_NO = w1.HSP_HISTORY_NO        AND LORRIRIA_CH.CH_NO          = w1.CH_NO"
-                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NON, Nothing, "@WARD_CD", BT_CHAR, _
+                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NONE, Nothing, "@WARD_CD", clsDB.Enum_dbType.dbNVarChar, _
                         cliMSR.getValue(cmb045MSR010C110)))
-                    cliRet.AddCondition(New clsMSRSearchOut.clsCondition(Enum_Tbl_CD.NON, Nothing, Nothing, _
+                    cliRet.AddCondition(New clsMSRSearchOut.clsCondition(Enum_Tbl_CD.NONE, Nothing, Nothing, _
                         rdo044MSR010C110.Text, cliMSR.getCndText(cmb045MSR010C110, False, Nothing), Nothing))
 
                 Case rdo047MSR010C110.Checked               '退院科
                     strSql = " WHERE (    LORRIRIA_CH.START_DT BETWEEN @DATE_FR AND @DATE_TO OR LORRIRIA_CH.END_DT   BETWEEN @DATE_FR AND @DATE_TO OR ( LORRIRIA_CH.START_DT < @DATE_FR AND LORRIRIA_CH.END_DT > @DATE_TO ) OR ( LORRIRIA_CH.START_DT < @DATE_FR AND LORRIRIA_CH.END_DT Is NULL )) AND LORRIRIA_CH.DEPT_CD = @DEPT_CD"
-                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NON, Nothing, "@DEPT_CD", BT_CHAR, _
+                    cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(Enum_Tbl_CD.NONE, Nothing, "@DEPT_CD", clsDB.Enum_dbType.dbNVarChar, _
                         cliMSR.getValue(cmb048MSR010C110)))
-                    cliRet.AddCondition(New clsMSRSearchOut.clsCondition(Enum_Tbl_CD.NON, Nothing, Nothing, _
+                    cliRet.AddCondition(New clsMSRSearchOut.clsCondition(Enum_Tbl_CD.NONE, Nothing, Nothing, _
                         rdo047MSR010C110.Text, cliMSR.getCndText(cmb048MSR010C110, False, Nothing), Nothing))
 
             End Select

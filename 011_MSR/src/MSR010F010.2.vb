@@ -37,7 +37,7 @@ Partial Public Class MSR010F010
     '　　戻り値：なし
     '-------------------------------------------------------------------------------
     Private Sub MSR010F010_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        log(MSB, "MSR010F010_Load", "フォームロード　START")
+        log(clsSysMst.logLevel.NRM, "MSR010F010_Load", "フォームロード　START")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -53,7 +53,7 @@ Partial Public Class MSR010F010
             '-----------------------------------------------------------------------
             ' データベースの操作処理
             '-----------------------------------------------------------------------
-            If New BRIVIVEL.clsXTM_USER().getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.ADMIN) Then
+            If New BRIVIVEL.clsXTM_USER().getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Toukei) Then
                 btn025MSR010F010.Enabled = True
                 btn035MSR010F010.Enabled = True
                 btn045MSR010F010.Enabled = True
@@ -84,7 +84,7 @@ Partial Public Class MSR010F010
     '　　戻り値：なし
     '-------------------------------------------------------------------------------
     Private Sub MSR010F010_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
-        log(MSB, "MSR010F010_Shown", "フォーム表示 START")
+        log(clsSysMst.logLevel.NRM, "MSR010F010_Shown", "フォーム表示 START")
         Me.Cursor = Cursors.WaitCursor
         Try
             ' This runs in Shown, after the form is visible. An error here is reported but does
@@ -104,7 +104,7 @@ Partial Public Class MSR010F010
     '-------------------------------------------------------------------------------
     Private Sub MSR010F010_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        log(MSB, "MSR010F010_FormClosing", "フォームクローズ START")
+        log(clsSysMst.logLevel.NRM, "MSR010F010_FormClosing", "フォームクローズ START")
 
         Try
             '-----------------------------------------------------------------------
@@ -139,7 +139,7 @@ Partial Public Class MSR010F010
 
         ' sender is an Object, so .text and .name are late-bound. A renamed or non-control sender
         ' fails at run time, not at compile time.
-        log(MSB, "btnSearchChang_Click", String.Format("検索条件切り替えボタンクリック({0}) START", sender.text))
+        log(clsSysMst.logLevel.NRM, "btnSearchChang_Click", String.Format("検索条件切り替えボタンクリック({0}) START", sender.text))
         Me.Cursor = Cursors.WaitCursor
         Try
             '状態を最新
@@ -163,7 +163,7 @@ Partial Public Class MSR010F010
     '-------------------------------------------------------------------------------
     Private Sub btnList_Click(sender As Object, e As System.EventArgs) Handles btn044MSR010F010.Click, btn024MSR010F010.Click, btn034MSR010F010.Click, btn054MSR010F010.Click, btn064MSR010F010.Click
 
-        log(MSB, "btnList_Click", "一覧ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btnList_Click", "一覧ボタンクリック START")
         Me.Cursor = Cursors.WaitCursor
         Try
             'タグの番号を取得
@@ -202,7 +202,7 @@ Partial Public Class MSR010F010
     '-------------------------------------------------------------------------------
     Private Sub btnMst_Click(sender As Object, e As System.EventArgs) Handles btn045MSR010F010.Click, btn025MSR010F010.Click, btn035MSR010F010.Click, btn055MSR010F010.Click, btn065MSR010F010.Click
 
-        log(MSB, "btnMst_Click", "統計ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btnMst_Click", "統計ボタンクリック START")
         Me.Cursor = Cursors.WaitCursor
         Try
             'タグの番号を取得
@@ -241,7 +241,7 @@ Partial Public Class MSR010F010
     '-------------------------------------------------------------------------------
     Private Sub btnCnd_Click(sender As Object, e As System.EventArgs) Handles btn036MSR010F010.Click, btn026MSR010F010.Click, btn056MSR010F010.Click, btn046MSR010F010.Click, btn066MSR010F010.Click
 
-        log(MSB, "btnCnd_Click", "条件ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btnCnd_Click", "条件ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -314,7 +314,7 @@ Partial Public Class MSR010F010
     '-------------------------------------------------------------------------------
     Private Sub btnClear_Click(sender As Object, e As System.EventArgs) Handles btn047MSR010F010.Click, btn037MSR010F010.Click, btn027MSR010F010.Click, btn057MSR010F010.Click, btn067MSR010F010.Click
 
-        log(MSB, "btnClear_Click", sender.text & "クリアボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btnClear_Click", sender.text & "クリアボタンクリック START")
         Me.Cursor = Cursors.WaitCursor
         Try
             'タグの番号を取得
@@ -339,7 +339,7 @@ Partial Public Class MSR010F010
 
     Private Sub btn069MSR010F010_Click(sender As System.Object, e As System.EventArgs) Handles btn069MSR010F010.Click
 
-        log(MSB, "btn069MSR010F010_Click", "条件ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btn069MSR010F010_Click", "条件ボタンクリック START")
 
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -392,7 +392,7 @@ Partial Public Class MSR010F010
     '-------------------------------------------------------------------------------
     Private Sub btnSearch_Click(sender As Object, e As System.EventArgs) Handles btn073MSR010F010.Click, btn076MSR010F010.Click, btn079MSR010F010.Click, btn070MSR010F010.Click, btn082MSR010F010.Click
 
-        log(MSB, "btnSearch_Click", "検索ボタンクリック START")
+        log(clsSysMst.logLevel.NRM, "btnSearch_Click", "検索ボタンクリック START")
         Me.Cursor = Cursors.WaitCursor
         Try
             'タグの番号を取得

@@ -80,7 +80,7 @@ Partial Public Class MSR010F010
 
                     ' This query uses the Da setters, which match execQueryDa in setDispResult.
                     ' BETWEEN includes both ends of the range.
-                    Case ENUM_SQL.GET_NO_RANGE
+                    Case ENUM_SQL.SEL_INFO
                         'SQL(取得開始№と終了№の取得)作成
                         .setSQLDa("SELECT SEARCH_NO,START_DT,PATIENT_NUM,HSP_HISTORY_NUM,CH_NUM,MAIN_TABLE_CD,CTRL_CD " & _
                                   " FROM MTT_SEARCH_INFO" & _
@@ -89,9 +89,9 @@ Partial Public Class MSR010F010
                         'パラメータ設定
                         .setParamDa("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@USER_CD", _userID)
-                        .setParamDa("@SEARCH_NO_FROM")
+                        .setParamDa("@SEARCH_NO_FROM", clsDB.Enum_dbType.dbInt)
                         .setValDa("@SEARCH_NO_FROM", values(0))
-                        .setParamDa("@SEARCH_NO_TO")
+                        .setParamDa("@SEARCH_NO_TO", clsDB.Enum_dbType.dbInt)
                         .setValDa("@SEARCH_NO_TO", values(1))
 
                     ' This query always returns exactly three rows, ordered by IDX: 1 is patients,
@@ -100,7 +100,7 @@ Partial Public Class MSR010F010
                     ' Example: result rows (P1,H1,C1), (P1,H1,C2), (P1,H2,0) and (P2,0,0) give 2
                     ' patients, 2 admissions and 2 stays. An empty result still gives three rows,
                     ' each with CNT 0.
-                    Case ENUM_SQL.GET_TOTAL_NUM
+                    Case ENUM_SQL.SEL_CNT
                         'SQL(患者数、入院歴数、CH数の件数情報取得SQL)作成
                         .setSQL("SELECT 1        AS IDX,COUNT(*) AS CNT  FROM ( SELECT PATIENT_NO  " & _
                                 "FROM MTT_SEARCH_RESULT WHERE USER_CD    = @USER_CD " & _
@@ -125,7 +125,7 @@ Partial Public Class MSR010F010
                         'パラメータ設定
                         .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@USER_CD", _userID)
-                        .setParam("@SEARCH_NO")
+                        .setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@SEARCH_NO", values(0))
 
                     Case Else
@@ -133,11 +133,11 @@ Partial Public Class MSR010F010
 
                             ' This type sets no SQL text of its own. It only adds @SEARCH_NO_MST
                             ' with 0, plus the common parameters below.
-                            Case ENUM_SQL.SET_CNT_SEL_FROM_INFO
-                                .setParam("@SEARCH_NO_MST")
+                            Case ENUM_SQL.COPY_MST
+                                .setParam("@SEARCH_NO_MST", clsDB.Enum_dbType.dbInt)
                                 .setVal("@SEARCH_NO_MST", 0, False)
 
-                            Case ENUM_SQL.INS_SEARCH_CTRL
+                            Case ENUM_SQL.INS_CTRL
                                 'SQL(検索制御テーブル登録SQL)作成
                                 .setSQL("INSERT INTO MTT_SEARCH_CTRL( " & _
                                         "USER_CD,SEARCH_NO,SERIAL_NO,CTRL_CD,CTRL_VAL," & _
@@ -145,13 +145,13 @@ Partial Public Class MSR010F010
                                         "( @USER_CD,@SEARCH_NO,@SERIAL_NO,@CTRL_CD,@CTRL_VAL," & _
                                         "@USER_CD,@LASTUPD_DT)", False)
                                 'パラメータ設定
-                                .setParam("@SERIAL_NO")
+                                .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
                                 ' These parameters are only declared here. This method sets no
                                 ' value for @SERIAL_NO, @CTRL_CD or @CTRL_VAL.
                                 .setParam("@CTRL_CD", clsDB.Enum_dbType.dbNVarChar)
                                 .setParam("@CTRL_VAL", clsDB.Enum_dbType.dbNVarChar)
 
-                            Case ENUM_SQL.INS_SEARCH_CND
+                            Case ENUM_SQL.INS_CND
                                 'SQL(検索条件テーブル登録)作成
                                 .setSQL("INSERT INTO MTT_SEARCH_CND(" & _
                                         " USER_CD,SEARCH_NO,SERIAL_NO,TABLE_CD,SQL_SNT,TAB_NM,ITEM_NM," & _
@@ -160,7 +160,7 @@ Partial Public Class MSR010F010
                                         "@ITEM_NM,@SQL_NM,@SQL_PLUS_NM,@USER_CD," & _
                                         "@LASTUPD_DT)", False)
                                 'パラメータ設定
-                                .setParam("@SERIAL_NO")
+                                .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
                                 .setParam("@TABLE_CD", clsDB.Enum_dbType.dbNVarChar)
                                 .setParam("@SQL_SNT", clsDB.Enum_dbType.dbNVarChar)
                                 .setParam("@TAB_NM", clsDB.Enum_dbType.dbNVarChar)
@@ -168,7 +168,7 @@ Partial Public Class MSR010F010
                                 .setParam("@SQL_NM", clsDB.Enum_dbType.dbNVarChar)
                                 .setParam("@SQL_PLUS_NM", clsDB.Enum_dbType.dbNVarChar)
 
-                            Case ENUM_SQL.INS_SEARCH_INFO
+                            Case ENUM_SQL.INS_INFO
                                 'SQL(検索情報テーブル登録)作成
                                 .setSQL("INSERT INTO MTT_SEARCH_INFO (" & _
                                         " USER_CD,SEARCH_NO,START_DT,END_DT," & _
@@ -180,11 +180,11 @@ Partial Public Class MSR010F010
                                 'パラメータ設定
                                 .setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
                                 .setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
-                                .setParam("@PATIENT_NUM")
+                                .setParam("@PATIENT_NUM", clsDB.Enum_dbType.dbInt)
                                 ' @HSP_NUM is bound to the HSP_HISTORY_NUM column.
-                                .setParam("@HSP_NUM")
-                                .setParam("@CH_NUM")
-                                .setParam("@MAIN_TABLE_CD")
+                                .setParam("@HSP_NUM", clsDB.Enum_dbType.dbInt)
+                                .setParam("@CH_NUM", clsDB.Enum_dbType.dbInt)
+                                .setParam("@MAIN_TABLE_CD", clsDB.Enum_dbType.dbInt)
                                 .setParam("@CND_NM", clsDB.Enum_dbType.dbNVarChar)
                                 .setParam("@CTRL_CD", clsDB.Enum_dbType.dbNVarChar)
 
@@ -194,7 +194,7 @@ Partial Public Class MSR010F010
                         .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@USER_CD", _userID)
 
-                        .setParam("@SEARCH_NO")
+                        .setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@SEARCH_NO", values(0), False)
 
                         .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
@@ -229,7 +229,7 @@ Partial Public Class MSR010F010
                 End If
 
                 'SQL設定
-                setSql(db, ENUM_SQL.GET_NO_RANGE, fIdx, tIdx)
+                setSql(db, ENUM_SQL.SEL_INFO, fIdx, tIdx)
 
                 Using dt As New DataTable
                     db.execQueryDa(dt)
@@ -335,11 +335,11 @@ Partial Public Class MSR010F010
                         TELREMEX.clsConst.CST_INACTIVE_BACK_COLOR}
                     If Not IsDBNull(value) Then
                         Select Case value
-                            Case clsMSRCOMMON.Enum_Search_Main.QUAVOTEC_BASICINFO
+                            Case clsMSRCOMMON.Enum_Tbl_CD.QUAVOTEC_BASICINFO
                                 colors(0) = TELREMEX.clsConst.CST_SEARCH_ACTIVE_COLOR
-                            Case clsMSRCOMMON.Enum_Search_Main.LORRIRIA_HSP
+                            Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP
                                 colors(1) = TELREMEX.clsConst.CST_SEARCH_ACTIVE_COLOR
-                            Case clsMSRCOMMON.Enum_Search_Main.LORRIRIA_CH
+                            Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH
                                 colors(2) = TELREMEX.clsConst.CST_SEARCH_ACTIVE_COLOR
                         End Select
                     End If

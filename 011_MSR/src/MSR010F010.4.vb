@@ -8,27 +8,27 @@ Partial Public Class MSR010F010
     ''' This holds the current condition-input control. It stays Nothing until one is set, and
     ''' chkSearchControl and SearchProc treat Nothing as "no control loaded yet".
     ''' </summary>
-    Private ctlMSR000C010 As MSR000C010
+    'Private ctlMSR000C010 As MSR000C010
 
     ''' <summary>
     ''' Slot n, from 1 to 5, uses button btn0n4 and labels lbl0n1 and lbl0n9. chkExist and
     ''' SearchProc choose among them by slot number.
     ''' </summary>
-    Friend WithEvents btn024MSR010F010 As System.Windows.Forms.Button
-    Friend WithEvents lbl021MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents lbl019MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents btn034MSR010F010 As System.Windows.Forms.Button
-    Friend WithEvents lbl031MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents lbl029MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents btn054MSR010F010 As System.Windows.Forms.Button
-    Friend WithEvents lbl051MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents lbl049MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents btn044MSR010F010 As System.Windows.Forms.Button
-    Friend WithEvents lbl041MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents lbl039MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents btn064MSR010F010 As System.Windows.Forms.Button
-    Friend WithEvents lbl061MSR010F010 As System.Windows.Forms.Label
-    Friend WithEvents lbl059MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents btn024MSR010F010 As System.Windows.Forms.Button
+    'Friend WithEvents lbl021MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents lbl019MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents btn034MSR010F010 As System.Windows.Forms.Button
+    'Friend WithEvents lbl031MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents lbl029MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents btn054MSR010F010 As System.Windows.Forms.Button
+    'Friend WithEvents lbl051MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents lbl049MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents btn044MSR010F010 As System.Windows.Forms.Button
+    'Friend WithEvents lbl041MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents lbl039MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents btn064MSR010F010 As System.Windows.Forms.Button
+    'Friend WithEvents lbl061MSR010F010 As System.Windows.Forms.Label
+    'Friend WithEvents lbl059MSR010F010 As System.Windows.Forms.Label
 
     '******************************************************************************
     '* 機能概要 * 検索条件入力操作の際にコントロールが変わるためのライン処理.
@@ -237,13 +237,13 @@ Partial Public Class MSR010F010
                                                 & "   AND SEARCH_NO = @SEARCH_NO"
                                             }
 
-                For Each Sql In SqlList
+                For Each Sql As String In SqlList
 
                     db.setSQL(Sql)
                     ' Each statement is set afresh and then bound with the slot parameters through
                     ' Sel_000 before it runs.
-                    setSql(db, ENUM_SQL.Sel_000, SearchNo)
-                    db.execNonQuery()
+                    setSql(db, ENUM_SQL.PARAM_ONLY, SearchNo)
+                    db.execNonQuery(False)
 
                 Next Sql
 
@@ -260,11 +260,11 @@ Partial Public Class MSR010F010
                                                 & "   AND SEARCH_NO = @SEARCH_NO"
                                             }
 
-                For Each Sql In SqlTypeList
+                For Each Sql As String In SqlTypeList
 
                     db.setSQL(Sql)
-                    setSql(db, ENUM_SQL.Sel_000, SearchNo)
-                    db.execNonQuery()
+                    setSql(db, ENUM_SQL.PARAM_ONLY, SearchNo)
+                    db.execNonQuery(False)
 
                 Next Sql
 
@@ -380,11 +380,11 @@ Partial Public Class MSR010F010
                                                 & "   AND SEARCH_NO =@SEARCH_NO"
                                                 }
 
-                    For Each sql In SqlList
+                    For Each sql As String In SqlList
 
                         db.setSQL(sql)
-                        setSql(db, ENUM_SQL.Sel_020, searchNo)
-                        db.execNonQuery()
+                        setSql(db, ENUM_SQL.COPY_MST, searchNo)
+                        db.execNonQuery(False)
 
                     Next sql
 
@@ -421,7 +421,7 @@ Partial Public Class MSR010F010
 
                 ' The slot number is passed twice to Sel_010. Only the first row's CTRL_CD is
                 ' used.
-                setSql(db, ENUM_SQL.Sel_010, searchNo, searchNo)
+                setSql(db, ENUM_SQL.SEL_INFO, searchNo, searchNo)
 
                 Using dt = New DataTable
 
@@ -495,11 +495,11 @@ Partial Public Class MSR010F010
                     ' inside the same transaction.
                     Select Case local.MakeWork
 
-                        Case clsMSRSearchOut.ENUM_MAKE_WORK.Non
+                        Case clsMSRSearchOut.ENUM_MAKE_WORK.NONE
 
                             '処理なし
 
-                        Case clsMSRSearchOut.ENUM_MAKE_WORK.INERT
+                        Case clsMSRSearchOut.ENUM_MAKE_WORK.MSR010C0110_WARD
 
                             setWork_MSR010C0110_WARD(db, local.WorkSql, local.WorkParam)
 
@@ -515,7 +515,7 @@ Partial Public Class MSR010F010
                     db.setSQL(local.Sql)
                     ' Sel_000 binds the slot parameters first. Each extra parameter with an empty
                     ' name is then skipped.
-                    setSql(db, ENUM_SQL.Sel_000, SearchNo)
+                    setSql(db, ENUM_SQL.PARAM_ONLY, SearchNo)
                     For Each dbParam In local.DbParam
                         If String.IsNullOrEmpty(dbParam.ParamNm) = False Then
                             db.setParam(dbParam.ParamNm, dbParam.DbType)
@@ -523,7 +523,7 @@ Partial Public Class MSR010F010
                         End If
                     Next
 
-                    Dim iRet = db.execNonQuery()
+                    Dim iRet = db.execNonQuery(False)
 
                     ' CInt throws if the configured value is missing or not numeric, and the open
                     ' transaction is then rolled back in Finally.
@@ -549,7 +549,7 @@ Partial Public Class MSR010F010
                     setDataContorl(db, SearchNo, local.Control)
                     setDataCondition(db, SearchNo, local.Condition)
 
-                    setSql(db, ENUM_SQL.Sel_060, SearchNo) '該当件数取得
+                    setSql(db, ENUM_SQL.SEL_CNT, SearchNo) '該当件数取得
 
                     'HITレコードが複数存在するかもしれない
                     Dim dbCntList = New ArrayList()
@@ -589,7 +589,7 @@ Partial Public Class MSR010F010
                         End If
 
                         'メインテーブルのレコード件数の取得
-                        setSql(db, ENUM_SQL.Sel_050, SearchNo)
+                        setSql(db, ENUM_SQL.INS_INFO, SearchNo)
                         With db
                             .setVal("@START_DT", dtStartDt) '開始日時
                             .setVal("@END_DT", DateTime.Now) '終了日時
@@ -603,7 +603,7 @@ Partial Public Class MSR010F010
                             .setVal("@MAIN_TABLE_CD", CInt(local.Info.TableCd)) 'MAIN_TABLE_CD
                             .setVal("@CND_NM", local.Info.Title) '検索情報名
                             .setVal("@CTRL_CD", ctlMSR000C010.Name) 'コントロール名
-                            .execNonQuery()
+                            .execNonQuery(False)
                         End With
 
                     Finally
@@ -667,7 +667,7 @@ Partial Public Class MSR010F010
 
             ' The insert statement is prepared once, then only the values are rebound and executed
             ' for each row.
-            setSql(db, ENUM_SQL.Sel_030, SearchNo)
+            setSql(db, ENUM_SQL.INS_CTRL, SearchNo)
             With db
                 For Each Ctrl As clsMSRSearchOut.clsControl In list
 
@@ -677,7 +677,7 @@ Partial Public Class MSR010F010
                     .setVal("@SERIAL_NO", Serial)
                     .setVal("@CTRL_CD", Ctrl.Ctrl_Cd)
                     .setVal("@CTRL_VAL", Ctrl.Ctrl_Val)
-                    .execNonQuery()
+                    .execNonQuery(False)
 
                 Next
             End With
@@ -704,7 +704,7 @@ Partial Public Class MSR010F010
 
         Try
 
-            setSql(db, ENUM_SQL.Sel_040, SearchNo)
+            setSql(db, ENUM_SQL.INS_CND, SearchNo)
 
             With db
 
@@ -722,7 +722,7 @@ Partial Public Class MSR010F010
                     .setVal("@ITEM_NM", Con.ItemName)
                     .setVal("@SQL_NM", Con.SqlCnd)
                     .setVal("@SQL_PLUS_NM", Con.SqlPlus)
-                    .execNonQuery()
+                    .execNonQuery(False)
 
                 Next
             End With

@@ -390,13 +390,13 @@ Public Class MSR010F020
                             ' that number as text.
                             Select Case .Item("MAIN_TABLE_CD").ToString
 
-                                Case CStr(ENUM_MAIN_TABLE_CD.PTI)  '患者テーブル
+                                Case CStr(clsMSRCOMMON.Enum_Tbl_CD.QUAVOTEC_BASICINFO)  '患者テーブル
                                     cArr(0) = clsConst.CST_SEARCH_ACTIVE_COLOR
 
-                                Case CStr(ENUM_MAIN_TABLE_CD.HSP)   '入退院テーブル
+                                Case CStr(clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP)   '入退院テーブル
                                     cArr(1) = clsConst.CST_SEARCH_ACTIVE_COLOR
 
-                                Case CStr(ENUM_MAIN_TABLE_CD.CH)  '科テーブル
+                                Case CStr(clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH)  '科テーブル
                                     cArr(2) = clsConst.CST_SEARCH_ACTIVE_COLOR
 
                             End Select
@@ -502,31 +502,31 @@ Public Class MSR010F020
                                 " FROM MTT_SEARCH_INFO" & _
                                 " WHERE USER_CD   = @USER_CD" & _
                                 "   AND SEARCH_NO = @SEARCH_NO", False)
-                        .setParam("@TITLE", clsDataConvert.DbType.Varchar)
+                        .setParam("@TITLE", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@TITLE", val(1))
-                        .setParam("@EXPLANATION", clsDataConvert.DbType.Varchar)
+                        .setParam("@EXPLANATION", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@EXPLANATION", val(2))
-                        .setParam("@USER_CD", clsDataConvert.DbType.Varchar)
+                        .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                         ' The same @USER_CD is both the updater and the WHERE key, so only the
                         ' user's own row changes.
                         .setVal("@USER_CD", _userID)
-                        .setParam("@SEARCH_NO", clsDataConvert.DbType.Bigint)
+                        .setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                         .setVal("@SEARCH_NO", val(0))
-                        .setParam("@LASTUPD_DT", clsDataConvert.DbType.Timestamp)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                         .setVal("@LASTUPD_DT", Date.Now)
                         Exit Sub
 
                     Case ENUM_SQL.DEL_WORK
                         .setSQL("DELETE FROM MTW_SEARCH_CND_WORK WHERE HOST_NM=@HOST_NM", False)
-                        .setParam("@HOST_NM", clsDataConvert.DbType.Varchar)
+                        .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@HOST_NM", clsConst.CST_HOST_NM)
                         Exit Sub
 
                 End Select
 
-                .setParamDa("@USER_CD", clsDataConvert.DbType.Varchar)
+                .setParamDa("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@USER_CD", _userID)
-                .setParamDa("@SEARCH_NO", clsDataConvert.DbType.Bigint)
+                .setParamDa("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                 .setValDa("@SEARCH_NO", val(0))
 
             End With

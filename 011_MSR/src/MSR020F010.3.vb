@@ -171,22 +171,22 @@ Partial Public Class MSR020F010
                                             ' These billing-item tables enable the same button as
                                             ' the emergency condition.
                                             Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM_MR,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM_SM,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM_I3,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM_I4,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LENDITM_I5
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SU,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5
                                                 btn054MSR020F010.Enabled = True
 
                                             Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_PATH
                                                 btn043MSR020F010.Enabled = True
 
                                             Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SM,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4,
-                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR_C,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SU_C,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C,
+                                                 clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C
                                                 ' btn063 opens the list with cmb061's SelectedValue.
                                                 ' It is enabled only when that combo was filled at
                                                 ' load.
@@ -207,8 +207,8 @@ Partial Public Class MSR020F010
             ' The whole billing-item panel is hidden if the user has neither authority, or if none
             ' of the five checkboxes is visible. In that case the saved conditions are not
             ' restored, and the closing handler does not save them either.
-            If (Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.XTMApr03B) AndAlso
-                Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.XTMApr03C)) OrElse
+            If (Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Zyuryou_Kasidasi) AndAlso
+                Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Tokusoku)) OrElse
                Not (chk078MSR020F010.Visible OrElse
                     chk079MSR020F010.Visible OrElse
                     chk080MSR020F010.Visible OrElse
@@ -231,13 +231,13 @@ Partial Public Class MSR020F010
             Else
                 ' With only one of the two authorities, only the other authority's controls are
                 ' hidden. The checkboxes stay visible.
-                If Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.XTMApr03B) Then
+                If Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Zyuryou_Kasidasi) Then
                     btn083MSR020F010.Visible = False
                     btn084MSR020F010.Visible = False
                     btn085MSR020F010.Visible = False
                     btn086MSR020F010.Visible = False
                 End If
-                If Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.XTMApr03C) Then
+                If Not clsXTM_USER.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Tokusoku) Then
                     btn087MSR020F010.Visible = False
                     btn088MSR020F010.Visible = False
                     chk089MSR020F010.Visible = False

@@ -22,7 +22,7 @@ Public Class MSR030F010
     '-------------------------------------------------------------------------------
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
 
-        log(deb, "btn006MSR000F020_Click", "出力ボタンクリック START")
+        log(clsSysMst.logLevel.DBG, "btn006MSR000F020_Click", "出力ボタンクリック START")
 
         '処理中はマウスカーソルと砂時計にする
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor

@@ -34,7 +34,7 @@ Public Class MSR030F020
 
         Me.ExcelID(0) = "MRP030E010"
         Me.CsvFile = "BT4KJ0.CSV"
-        Me.DelWorkKey = MRP030F005
+        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP030
 
     End Sub
 #End Region

@@ -32,7 +32,7 @@ Public Class MSR040F020
         ExcelID(1) = "MRP040E020"
         CsvFile = "BT4NY0.CSV"
 
-        DelWorkKey = ENUM_SQL_DEL_WORK.MST_MRP040
+        DelWorkKey = ENUM_SQL_DEL_WORK.MRP040
 
     End Sub
 
@@ -102,19 +102,19 @@ Public Class MSR040F020
                             ' The "per patient" checkbox only matters for the plain detailed
                             ' variant; the ward, department and doctor variants ignore it.
                             If chk001MSR040F020.Checked Then
-                                wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.Patient
+                                wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.PATIENT_NO
                             Else
                                 wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.none
                             End If
                         Case rdo017MSR000F030.Checked
                             wTitle = rdo017MSR000F030.Text
-                            wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.Kasitu
+                            wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.DEPT_CD
                         Case rdo018MSR000F030.Checked
                             wTitle = rdo018MSR000F030.Text
-                            wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.Byoutou
+                            wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.WARD_CD
                         Case rdo019MSR000F030.Checked
                             wTitle = rdo019MSR000F030.Text
-                            wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.Doctor
+                            wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.DOCTOR_CD
                     End Select
 
                     Using rpt As New MRP.MRP040R020(Me, bPreview, pDgvList _

@@ -82,7 +82,7 @@ Partial Public Class MSR050F020
                     End Using
                 Case rdo015MSR000F030.Checked
                     If chk001MSR050F020.Checked Then
-                        breakEnum = MRP050R020.ENUM_REPORT_BREAK.ID
+                        breakEnum = MRP050R020.ENUM_REPORT_BREAK.PATIENT_NO
                     End If
                     Using oMRP050R020 As New MRP050R020(Me, previewFlg, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, breakEnum)
                         If oMRP050R020.exeReport Then

@@ -94,28 +94,28 @@ Public Class MSR050F030
         dt = Nothing
 
         '登録状況
-        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.登録状況)
+        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.Enum_M_RegStatus)
         cmb002MSR050F030.DataSource = dt.Copy
         cmb002MSR050F030.setDropDownWidth()
         dt.Dispose()
         dt = Nothing
 
         '医師区分
-        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.医師区分)
+        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.Enum_M_DoctorDiv)
         cmb014MSR050F030.DataSource = dt.Copy
         cmb014MSR050F030.setDropDownWidth()
         dt.Dispose()
         dt = Nothing
 
         '職員
-        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.職員)
+        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.Enum_X_Staff)
         cmb016MSR050F030.DataSource = dt.Copy
         cmb016MSR050F030.setDropDownWidth()
         dt.Dispose()
         dt = Nothing
 
         '医療機関コンボセット
-        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.医療機関)
+        dt = cmpCode.getCombo(db, clsComboCom.Enum_ComboType.Enum_M_MedAgency)
         cmb019MSR050F030.DataSource = dt.Copy
         cmb019MSR050F030.setDropDownWidth()
 

@@ -476,7 +476,7 @@ Partial Public Class MSR060F010
                             ' It also needs the @FIXED_CD value that setDbParam supplies.
                             Me.SqlPlus = " AND MTM_DISEASE_DIV.FIXED_CD = @FIXED_CD"
 
-                        Case MSR000F020.ENUM_SEARCHTYPE.USER
+                        Case MSR000F020.ENUM_SEARCHTYPE.WHERE
                             Me.SqlPlus = Me.getSchWhere(db, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_DISEASE, "LORRIRIA_DISEASE", "i", False)
 
                     End Select

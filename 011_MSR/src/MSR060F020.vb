@@ -29,7 +29,7 @@ Public Class MSR060F020
         '自フォームに関係するEXCEL_IDの設定
         ExcelID(0) = "MRP060E010"
         CsvFile = "BT4BM0.CSV"
-        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.BT4BM0
+        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP060
     End Sub
 
     '''******************************************************************************

@@ -149,7 +149,7 @@ Partial Class MSR060F030
         Me.msk006MSR060F030.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk006MSR060F030.Location = New System.Drawing.Point(138, 21)
         Me.msk006MSR060F030.Mask = "00000000"
-        Me.msk006MSR060F030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.Number
+        Me.msk006MSR060F030.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.MEDIS_NO
         Me.msk006MSR060F030.Name = "msk006MSR060F030"
         Me.msk006MSR060F030.ResetOnSpace = False
         Me.msk006MSR060F030.Size = New System.Drawing.Size(72, 22)

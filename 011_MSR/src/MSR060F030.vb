@@ -479,14 +479,14 @@ Partial Public Class MSR060F030
 
                 ' がん登録状況
                 With cmb042MSR060F030
-                    .DataSource = clsCmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.RegStatus)
+                    .DataSource = clsCmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_CnrRegStatus)
 
                     'ドロップダウンリストの幅を指定
                     .setDropDownWidth()
                 End With
                 ' 転帰
                 With cmb048MSR060F030
-                    .DataSource = clsCmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.DiseaseOutcome)
+                    .DataSource = clsCmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DiseaseOutcome)
 
                     'ドロップダウンリストの幅を指定
                     .setDropDownWidth()

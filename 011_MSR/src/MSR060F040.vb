@@ -83,9 +83,9 @@ Public Class MSR060F040
         Try
             ' Any other mode keeps the designer default of "ＡＮＤ".
             Select Case SchFlg
-                Case MSR060F010.Enum_Scarch_Mode.ENUM_AND
+                Case MSR060F010.Enum_Scarch_Mode.S_AND
                     lbl003MSR060F040.Text = "ＡＮＤ"
-                Case MSR060F010.Enum_Scarch_Mode.ENUM_OR
+                Case MSR060F010.Enum_Scarch_Mode.S_OR
                     lbl003MSR060F040.Text = "ＯＲ"
             End Select
 

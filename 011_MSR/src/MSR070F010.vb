@@ -420,7 +420,7 @@ Public Class MSR070F010
                     ' A pSearchType without a branch, such as the initial ALL, leaves sql as
                     ' Nothing. String.Format then throws ArgumentNullException.
                     Select Case pSearchType
-                        Case ENUM_SEARCHTYPE.MAIN
+                        Case ENUM_SEARCHTYPE.ALL
                             ' MAIN clears both fragments so that narrowing from an earlier run
                             ' does not leak into the count or into getGridData.
                             SqlPlus = Nothing
@@ -436,7 +436,7 @@ Public Class MSR070F010
                                   "   ON i.OPE_DIV        = MTM_OPE_DIV.OPE_DIV_CD " & _
                                   "WHERE s.USER_CD   = @USER_CD " & _
                                   "  AND s.SEARCH_NO = @SEARCH_NO {0}"
-                        Case ENUM_SEARCHTYPE.ADD_NON_OTHER
+                        Case ENUM_SEARCHTYPE.MAIN
                             ' Keeps only surgeries whose MTM_OPE_DIV.FIXED_CD equals @FIXED_CD.
                             ' MTM_OPE_DIV is LEFT JOINed, so surgeries with no division row have a
                             ' NULL FIXED_CD and drop out under this condition.
@@ -452,7 +452,7 @@ Public Class MSR070F010
                                   "   ON i.OPE_DIV        = MTM_OPE_DIV.OPE_DIV_CD " & _
                                   "WHERE s.USER_CD   = @USER_CD " & _
                                   "  AND s.SEARCH_NO = @SEARCH_NO {0}"
-                        Case ENUM_SEARCHTYPE.AND_SQL
+                        Case ENUM_SEARCHTYPE.WHERE
 
                             ' Both fragments are built from the narrowing conditions for this
                             ' search. The LORRIRIA_OPE fragment is written against alias i and the
@@ -561,7 +561,7 @@ Public Class MSR070F010
                 'マスタテーブル取得
                 Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
                     Select Case pSearchType
-                        Case ENUM_SEARCHTYPE.MAIN
+                        Case ENUM_SEARCHTYPE.ALL
 
                             ' All four branches repeat this column list. A new column must be
                             ' added to every copy, and shown through a grid column with the same
@@ -711,7 +711,7 @@ Public Class MSR070F010
                                   "  AND s.SEARCH_NO = @SEARCH_NO {0} ORDER BY i.PATIENT_NO,i.HSP_HISTORY_NO,i.CH_NO,i.OPE_SERIAL_NO"
                         ' This SQL is the same as MAIN. The difference lies only in the {0}
                         ' fragment that getDataCnt set for this type.
-                        Case ENUM_SEARCHTYPE.ADD_NON_OTHER
+                        Case ENUM_SEARCHTYPE.MAIN
                             sql = "SELECT @SELECTED AS SELECTED," & _
                                   "s.PATIENT_NO," & _
                                   "s.HSP_HISTORY_NO," & _
@@ -849,7 +849,7 @@ Public Class MSR070F010
                                   "  AND s.SEARCH_NO = @SEARCH_NO {0} ORDER BY i.PATIENT_NO,i.HSP_HISTORY_NO,i.CH_NO,i.OPE_SERIAL_NO"
                         ' Same column list as MAIN. The narrowing comes from the fragments
                         ' getDataCnt built from getSchWhere.
-                        Case ENUM_SEARCHTYPE.AND_SQL
+                        Case ENUM_SEARCHTYPE.WHERE
 
                             ' This must make the same choice as getDataCnt, so that the row count
                             ' and the rows agree.

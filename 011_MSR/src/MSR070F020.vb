@@ -27,7 +27,7 @@ Partial Public Class MSR070F020
         '' EXCEL 出力ID
         Me.ExcelID(0) = "MRP070E010"
         Me.CsvFile = "BT4SJ0.CSV"
-        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP070R020
+        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP070
 
     End Sub
 

@@ -140,12 +140,12 @@ Public Class MSR070F030
 
                 ''手術医師
                 With cmb016MSR070F030
-                    .DataSource = cmbComCls.getCombo(db, Enum_ComboType.eOpeDoctorDiv)
+                    .DataSource = cmbComCls.getCombo(db, Enum_ComboType.Enum_M_OpeDoctorDiv)
                     .setDropDownWidth()
                 End With
                 ''職員コード
                 With cmb019MSR070F030
-                    .DataSource = cmbComCls.getCombo(db, Enum_ComboType.eDOCTOR_CD)
+                    .DataSource = cmbComCls.getCombo(db, Enum_ComboType.Enum_X_Staff)
                     .setDropDownWidth()
                 End With
             End Using
@@ -702,7 +702,7 @@ Public Class MSR070F030
             Dim Staff As New clsStaff
             ' The combo's name and its linked label's name are passed so the staff search can fill
             ' in the code and the name.
-            Staff.dspStaffForm(Me, BtnText.Name, BtnText.LinkControl, clsStaff.Enum_DspMode.StaffSearch, BtnText.DoctorFlg)
+            Staff.dspStaffForm(Me, BtnText.Name, BtnText.LinkControl, clsStaff.Enum_DspMode.eIns, BtnText.DoctorFlg)
         Catch ex As Exception
             Throw
         End Try

@@ -45,9 +45,9 @@ Public Class MSR070F040
         Try
             ' Any other mode leaves the designer text "ＡＮＤ" on the label.
             Select Case SchFlg
-                Case MSR070F010.Enum_Scarch_Mode.AND_MODE
+                Case MSR070F010.Enum_Scarch_Mode.S_AND
                     lbl003MSR070F040.Text = "ＡＮＤ"
-                Case MSR070F010.Enum_Scarch_Mode.OR_MODE
+                Case MSR070F010.Enum_Scarch_Mode.S_OR
                     lbl003MSR070F040.Text = "ＯＲ"
             End Select
 

@@ -160,7 +160,7 @@ Public Class MSR080F010
                     Select Case pSearchType
                         Case ENUM_SEARCHTYPE.ALL
                             SqlPlus = Nothing
-                        Case ENUM_SEARCHTYPE.RELATION
+                        Case ENUM_SEARCHTYPE.WHERE
                             ' The text returned here is spliced into the SQL as-is, not bound as a
                             ' parameter. It is reused by getGridData.
                             SqlPlus = Me.getSchWhere(db, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CARE, "LORRIRIA_CARE", "i", False)

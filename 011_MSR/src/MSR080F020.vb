@@ -33,7 +33,7 @@ Partial Public Class MSR080F020
         MyBase.ExcelID(0) = "MRP080E010"
         MyBase.CsvFile = "BT4CS0.CSV"
         '追加
-        MyBase.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.EDIT
+        MyBase.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP080
 
     End Sub
 

@@ -55,7 +55,7 @@ Public Class MSR080F030
             With db
                 ' Only LORRIRIA_CARE rows matched in MTW_SEARCH_WORK for this host are updated. Records
                 ' searched on other machines are left alone.
-                .setSQL(" UPDATE c SET" _
+                .setSQL((" UPDATE c SET" _
                                      & "    c.ICD9CM_CD                         = @ICD9CM_CD" _
                                      & "   ,c.L_GRP_CD                          = @L_GRP_CD" _
                                      & "   ,c.M_GRP_CD                          = @M_GRP_CD" _
@@ -69,7 +69,7 @@ Public Class MSR080F030
                                      & "   AND MTW_SEARCH_WORK.HSP_HISTORY_NO   = c.HSP_HISTORY_NO" _
                                      & "   AND MTW_SEARCH_WORK.CH_NO            = c.CH_NO" _
                                      & "   AND MTW_SEARCH_WORK.SERIAL_NO        = c.CARE_SERIAL_NO" _
-                                     & " WHERE MTW_SEARCH_WORK.HOST_NM          = @HOST_NM". _
+                                     & " WHERE MTW_SEARCH_WORK.HOST_NM          = @HOST_NM"). _
                                       Replace("@@SQL_REPSET@@", strUpdSql), False)
 
                 ' The statement also uses @HOST_NM, @LASTUPD_DT and @LASTUPDUSER_CD. None of them

@@ -165,7 +165,7 @@ Partial Public Class MSR090F010
                     Select Case pSearchType
                         Case ENUM_SEARCHTYPE.ALL    '全件
                             SqlPlus = Nothing
-                        Case ENUM_SEARCHTYPE.KENSA  '検査
+                        Case ENUM_SEARCHTYPE.WHERE  '検査
                             ' The alias "i" must match the LORRIRIA_TEST alias used in both the count
                             ' and grid queries.
                             SqlPlus = getSchWhere(db, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_TEST, "LORRIRIA_TEST", "i", False)

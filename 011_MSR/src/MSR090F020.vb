@@ -20,7 +20,7 @@ Partial Public Class MSR090F020
         pDgvList = pDgv
         ExcelID(0) = "MRP090E010"
         CsvFile = "BT4KS0.CSV"
-        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.SEARCH
+        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP090
     End Sub
 #End Region
 

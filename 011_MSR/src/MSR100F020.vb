@@ -35,7 +35,7 @@ Public Class MSR100F020
         CsvFile = "BT4HSK1.CSV"
 
         '削除キー設定
-        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.BT_SKY
+        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP100
 
     End Sub
 

@@ -203,7 +203,7 @@ Partial Public Class MSR100F030
 
 
                 'SQLの実行
-                Using table As DataTable = clsCombo.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.ITEM_NM)
+                Using table As DataTable = clsCombo.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Asst1Itm)
                     'コンボボックス設定
                     With cmb004MSR100F030
                         ' Each combo box gets its own copy of the table. The copies outlive the

@@ -53,7 +53,7 @@ Public Class MSR110F020
         ' exeExcel exports only for this ID.
         ExcelID(0) = "MRP110E010"
         CsvFile = "BT4HSK2.CSV"
-        DelWorkKey = SQL_DEL_WORK_MSR110_F020
+        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP110
 
     End Sub
 

@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports DS = BRIVIVEL.BrivivelDataSource
-Imports BRIVIVEL = BRIVIVEL.BrivivelCommon.ErrorValueType
+'Imports BRIVIVEL = BRIVIVEL.BrivivelCommon.ErrorValueType
 Imports MSG = BRIVIVEL.BrivivelCommon.MsgID
 Imports WRD = BRIVIVEL.brivivelConstStr
 Imports XRD = BRIVIVEL.brivivelConstDic
@@ -38,7 +38,7 @@ Public Class MSR120F020
         Me.CsvFile = "BT4BB0.CSV"
 
         '削除ワークテーブル区分
-        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.BT4BB0
+        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP120
 
     End Sub
 #End Region

@@ -232,7 +232,7 @@ Public Class MSR130F010
                     Select Case Me.pSearchType
                         Case ENUM_SEARCHTYPE.ALL
                             Me.SqlPlus = Nothing
-                        Case ENUM_SEARCHTYPE.CONDITION
+                        Case ENUM_SEARCHTYPE.WHERE
                             ' The fragment is built against alias "i", so both queries must keep
                             ' LORRIRIA_CB_CHILD aliased as i.
                             Me.SqlPlus = Me.getSchWhere(db, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB_CHILD, "LORRIRIA_CB_CHILD", "i", False)

@@ -21,7 +21,7 @@ Public Class MSR130F020
 
         Me.ExcelID(0) = "MRP130E010"
         Me.CsvFile = "BT4BBC0.CSV"
-        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP130_SOTEI
+        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP130
     End Sub
 
     Private Sub MSR180F020_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -186,7 +186,7 @@ Public Class MSR140F010
                             ' String.Format turns a Nothing argument into an empty string, so ALL
                             ' adds no condition after @SEARCH_NO.
                             SqlPlus = Nothing
-                        Case ENUM_SEARCHTYPE.CASH_BLANK
+                        Case ENUM_SEARCHTYPE.WHERE
                             ' The fragment is built against alias "i" because both queries join
                             ' LORRIRIA_EMERGENCY as i. It is appended right after the @SEARCH_NO test,
                             ' so it must bring its own leading connector.

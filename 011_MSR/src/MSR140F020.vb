@@ -36,7 +36,7 @@ Public Class MSR140F020
         CsvFile = "BT4ICU0.CSV"
 
         '削除条件を設定
-        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.ICU
+        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP140
     End Sub
 
 #Region " イベント処理 "

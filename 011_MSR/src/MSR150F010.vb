@@ -142,13 +142,13 @@ Public Class MSR150F010
             ReDim NonExecClm(rtnNonExecClm.Length + 1)
             clmCnt = 0
             For Each target In MyBase.NonExecClm()
-                NonExecClm(clmCnt) = target
+                NonExecClm.SetValue(target, clmCnt)
                 clmCnt = clmCnt + 1
             Next
 
             ' The hidden kana column is appended after the base names so that it is left out of
             ' printing.
-            NonExecClm(clmCnt) = Me.c44001MSR150F010.Name
+            NonExecClm.SetValue(Me.c44001MSR150F010.Name, clmCnt)
             Return NonExecClm
         Catch ex As Exception
             Throw
@@ -177,7 +177,7 @@ Public Class MSR150F010
                 Select Case pSearchType
                     Case Enum_SearchType.ALL
                         SqlPlus = Nothing
-                    Case Enum_SearchType.PATH
+                    Case Enum_SearchType.WHERE
                         ' The condition is appended after the WHERE clause of both queries and
                         ' refers to LORRIRIA_PATH by alias "i", so that alias must stay the same in
                         ' both SQL strings.

@@ -24,7 +24,7 @@ Partial Public Class MSR150F020
 
         Me.ExcelID(0) = "MRP150E010"
         Me.CsvFile = "BT4PT0.CSV"
-        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.F15
+        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP150
     End Sub
 
     ''' <summary>

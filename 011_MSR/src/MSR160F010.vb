@@ -230,7 +230,7 @@ Public Class MSR160F010
                     ' found in five search rows is counted once. The patient is counted only if it
                     ' has the patient-level item row, the one with HSP_HISTORY_NO = 0 and CH_NO =
                     ' 0.
-                    Case ENUM_TABLE.情報
+                    Case clsConst.Enum_LendUnit.Each_Patient
                         strSQL = "SELECT " & _
                                     "COUNT(*) " & _
                                     "AS CNT " & _
@@ -253,7 +253,7 @@ Public Class MSR160F010
                     ' rest are grouped by patient and admission. Each admission counts once, and
                     ' only if it has an item row with CH_NO = 0. For search rows (P,1,1), (P,1,2)
                     ' and (P,2,1), the two admissions give a count of 2.
-                    Case ENUM_TABLE.入院
+                    Case clsConst.Enum_LendUnit.Each_Hosp
                         strSQL = "SELECT " & _
                                     "COUNT(*) " & _
                                     "AS CNT " & _
@@ -279,7 +279,7 @@ Public Class MSR160F010
                     ' numbers above 0 that has an item row for the same stay counts. A stay listed
                     ' twice in the search result counts twice. With the example rows above this
                     ' gives 3, matching the row count of the department-level grid query.
-                    Case ENUM_TABLE.科
+                    Case clsConst.Enum_LendUnit.Each_Dept
                         strSQL = "SELECT " & _
                                     "COUNT(*) " & _
                                "AS CNT " & _
@@ -353,7 +353,7 @@ Public Class MSR160F010
                     ' 0. At this level, only a kind whose master unit is per patient
                     ' (@LENDUNIT_VALB) shows its count, dates, status and place. A kind kept per
                     ' admission or department gets NULL in all of those columns.
-                    Case ENUM_TABLE.情報
+                    Case clsConst.Enum_LendUnit.Each_Patient
                         strSQL = "SELECT" & " " & _
                                       "@SELECTED AS SELECTED" & "," & _
                                       "s.PATIENT_NO" & "," & _
@@ -636,7 +636,7 @@ Public Class MSR160F010
                     ' the LORRIRIA_CH row whose MAIN_DPM_FLG equals @FLG_CD_ON. If more than one stay
                     ' of an admission carries that flag, the admission appears once per such stay.
                     ' Chart and other kinds kept per department show NULL at this level.
-                    Case ENUM_TABLE.入院
+                    Case clsConst.Enum_LendUnit.Each_Hosp
                         ' HSP_DT, OUT_HSP_DT, BYOREKI_NO and the department come from LORRIRIA_HSP for
                         ' the admission. Ward, doctor and stay columns are NULL at this level.
                         ' CH_NO comes from the admission item row, so it always shows 0.
@@ -969,7 +969,7 @@ Public Class MSR160F010
                     ' the department, admission or patient item row to match that kind's unit. The
                     ' admission and patient rows are left joins, so a kind kept at a level that
                     ' has no item row shows NULL.
-                    Case ENUM_TABLE.科
+                    Case clsConst.Enum_LendUnit.Each_Dept
                         ' Department, ward, doctor, stay dates, routes, outcome and days come from
                         ' the LORRIRIA_CH stay of the row itself. The admission and discharge dates
                         ' still come from LORRIRIA_HSP for the admission. Unlike the admission level,
@@ -1325,40 +1325,40 @@ Public Class MSR160F010
                 Call setSearchDbParam(objDb, True)
                 ' Limits the loan join to the item this screen was opened for. Open loans of other
                 ' items never add rows.
-                objDb.setParamDa("@LENDITEM_CD", enumVarType.BigInt)
+                objDb.setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbInt)
                 objDb.setValDa("@LENDITEM_CD", pLendItem)
                 '管理物
-                objDb.setParamDa("@LENDITEM_M", enumVarType.BigInt)
+                objDb.setParamDa("@LENDITEM_M", clsDB.Enum_dbType.dbInt)
                 ' These fixed item codes select the rows of MTM_LENDITEM_MNGSTATUS,
                 ' MTM_LENDITEM_KEEPLCT and MTM_LENDITEM_ARG_STATUS for each kind. Each one must
                 ' equal the LENDITEM_CD those masters use for that kind.
-                objDb.setParamDa("@LENDITEM_S", enumVarType.BigInt)
-                objDb.setParamDa("@LENDITEM_1", enumVarType.BigInt)
-                objDb.setParamDa("@LENDITEM_2", enumVarType.BigInt)
-                objDb.setParamDa("@LENDITEM_3", enumVarType.BigInt)
+                objDb.setParamDa("@LENDITEM_S", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDITEM_1", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDITEM_2", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDITEM_3", clsDB.Enum_dbType.dbInt)
                 objDb.setValDa("@LENDITEM_M", CInt(Enum_Lenditem.MedicalRecord), False)
                 objDb.setValDa("@LENDITEM_S", CInt(Enum_Lenditem.Summary), False)
                 objDb.setValDa("@LENDITEM_1", CInt(Enum_Lenditem.LendItem3), False)
                 objDb.setValDa("@LENDITEM_2", CInt(Enum_Lenditem.LendItem4), False)
                 objDb.setValDa("@LENDITEM_3", CInt(Enum_Lenditem.LendItem5), False)
                 '単位
-                objDb.setParamDa("@LENDUNIT_VALB", enumVarType.BigInt)
+                objDb.setParamDa("@LENDUNIT_VALB", clsDB.Enum_dbType.dbInt)
                 ' These three codes are compared in the CASE expressions with each kind's UNIT_CD
                 ' from the item master. The master's UNIT_CD values must therefore use the same
                 ' numbers as ENUM_TABLE, or no WHEN matches and every value of that kind shows
                 ' NULL.
-                objDb.setParamDa("@LENDUNIT_VALH", enumVarType.BigInt)
-                objDb.setParamDa("@LENDUNIT_VALC", enumVarType.BigInt)
-                objDb.setValDa("@LENDUNIT_VALB", CInt(ENUM_TABLE.情報), False)
-                objDb.setValDa("@LENDUNIT_VALH", CInt(ENUM_TABLE.入院), False)
-                objDb.setValDa("@LENDUNIT_VALC", CInt(ENUM_TABLE.科), False)
+                objDb.setParamDa("@LENDUNIT_VALH", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDUNIT_VALC", clsDB.Enum_dbType.dbInt)
+                objDb.setValDa("@LENDUNIT_VALB", CInt(clsConst.Enum_LendUnit.Each_Patient), False)
+                objDb.setValDa("@LENDUNIT_VALH", CInt(clsConst.Enum_LendUnit.Each_Hosp), False)
+                objDb.setValDa("@LENDUNIT_VALC", CInt(clsConst.Enum_LendUnit.Each_Dept), False)
                 ' Units of the five kinds (chart, summary, other 1 to 3), taken from the item
                 ' master below.
-                objDb.setParamDa("@LENDUNIT_M", enumVarType.BigInt)
-                objDb.setParamDa("@LENDUNIT_S", enumVarType.BigInt)
-                objDb.setParamDa("@LENDUNIT_1", enumVarType.BigInt)
-                objDb.setParamDa("@LENDUNIT_2", enumVarType.BigInt)
-                objDb.setParamDa("@LENDUNIT_3", enumVarType.BigInt)
+                objDb.setParamDa("@LENDUNIT_M", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDUNIT_S", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDUNIT_1", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDUNIT_2", clsDB.Enum_dbType.dbInt)
+                objDb.setParamDa("@LENDUNIT_3", clsDB.Enum_dbType.dbInt)
                 ' Each kind's unit gets a value before the master loop. Every declared parameter
                 ' then has a value even when the master has no row for that kind.
                 objDb.setValDa("@LENDUNIT_M", String.Empty)

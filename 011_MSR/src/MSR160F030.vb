@@ -61,24 +61,24 @@ Public Class MSR160F030
                 Select Case pLendItem
 
                     Case clsConst.Enum_Lenditem.MedicalRecord
-                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.BLD_MNGSTATUS
-                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_BLD_KEEPLCT
+                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_1
+                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_1
 
                     Case clsConst.Enum_Lenditem.Summary
-                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.ALBUMIN_MNGSTATUS
-                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_ALBUMIN_KEEPLCT
+                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_2
+                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_2
 
                     Case clsConst.Enum_Lenditem.LendItem3
-                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.GLOBULIN_MNGSTATUS
-                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_GLOBULIN_KEEPLCT
+                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_3
+                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_3
 
                     Case clsConst.Enum_Lenditem.LendItem4
-                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.OTHER1_MNGSTATUS
-                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_OTHER1_KEEPLCT
+                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_4
+                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_4
 
                     Case clsConst.Enum_Lenditem.LendItem5
-                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.OTHER2_MNGSTATUS
-                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.PATIENT_OTHER2_KEEPLCT
+                        cbo01Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemMngStatus_5
+                        cbo02Type = BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItemKeepLct_5
 
                 End Select
 
@@ -326,21 +326,21 @@ Public Class MSR160F030
                Not chk011MSR160F030.Checked Then
 
                 ' Errors are collected and shown together by nextErrForm below.
-                addErrList(CST_MSGCD_E0014, chk002MSR160F030.Name, "更新対象", {"更新対象", Nothing})
+                addErrList("E0014", chk002MSR160F030.Name, "更新対象", {"更新対象", Nothing})
             End If
 
             '管理状況が未入力の場合
             If chk002MSR160F030.Checked AndAlso
                String.IsNullOrEmpty(Me.cmb003MSR160F030.Text) Then
 
-                addErrList(CST_MSGCD_E0001, cmb003MSR160F030.Name, chk002MSR160F030.Text, Nothing)
+                addErrList("E0001", cmb003MSR160F030.Name, chk002MSR160F030.Text, Nothing)
             End If
 
             '保管場所が未入力の場合
             If chk011MSR160F030.Checked AndAlso
                String.IsNullOrEmpty(Me.cmb012MSR160F030.Text) Then
 
-                addErrList(CST_MSGCD_E0001, cmb012MSR160F030.Name, chk011MSR160F030.Text, Nothing)
+                addErrList("E0001", cmb012MSR160F030.Name, chk011MSR160F030.Text, Nothing)
             End If
 
             'エラーメッセージの表示
@@ -488,7 +488,7 @@ Public Class MSR160F030
             End If
 
             '更新対象の項目を表示
-            showMsgBar(CST_MSGCD_I0022, TELREMEX.frmBase.Enum_MsgIcon.None, {msgUpd.Substring("・".Length), Nothing})
+            showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, {msgUpd.Substring("・".Length), Nothing})
             ' msgUpd always starts with "・", so the first separator is dropped, e.g. "・管理状況・受領日"
             ' becomes "管理状況・受領日". ChkData ensures at least one box is checked; with none, msgUpd
             ' would be Nothing and Substring would throw.
@@ -553,7 +553,7 @@ Public Class MSR160F030
             End If
 
             Call ErrorProc(ex, False)
-            Call showMsg(CST_MSGCD_E0013, {msgUpd, ex.Message})
+            Call showMsg("E0013", {msgUpd, ex.Message})
 
             Return False
 

@@ -184,7 +184,7 @@ Public Class MSR170F010
                 Select Case pSearchType
                     Case ENUM_SEARCHTYPE.ALL
                         SqlPlus = Nothing
-                    Case ENUM_SEARCHTYPE.RECENT
+                    Case ENUM_SEARCHTYPE.MAIN
                         ' Keeps only the loan with the highest LENDSERIAL_NO for the same patient,
                         ' admission, stay and item. For example, with loans 3, 7 and 9 on one
                         ' patient file, only 9 is counted and listed. The text starts with AND
@@ -198,21 +198,21 @@ Public Class MSR170F010
                     ' Two filters are joined: first the conditions for the common loan table, then
                     ' those for the chosen item's own table. Both are written against alias i.
                     ' bTblCd starts as LORRIRIA_LEND, so the first call uses the common table code.
-                    Case ENUM_SEARCHTYPE.LEND
+                    Case ENUM_SEARCHTYPE.WHERE
                         Dim bTblCd As clsMSRCOMMON.Enum_Tbl_CD = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND
                         Try
                             SqlPlus = getSchWhere(xDB, bTblCd, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND.ToString, "i", False)
                             Select Case pLendItem
                                 Case CStr(Enum_Lenditem.MedicalRecord)
-                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR
+                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_MR_C
                                 Case CStr(Enum_Lenditem.Summary)
-                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SM
+                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_SU_C
                                 Case CStr(Enum_Lenditem.LendItem3)
-                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3
+                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I3_C
                                 Case CStr(Enum_Lenditem.LendItem4)
-                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4
+                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I4_C
                                 Case CStr(Enum_Lenditem.LendItem5)
-                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5
+                                    bTblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND_I5_C
                                 Case Else
                                     ' This return comes after SqlPlus already holds the common
                                     ' part and before LendUnitCd is set. LendUnitCd keeps whatever
@@ -290,11 +290,11 @@ Public Class MSR170F010
                 ' follow. Any literal brace added to these texts must be doubled, because
                 ' String.Format parses them. An owner type other than ALL or KNR counts 0.
                 Select Case pOwnerType
-                    Case ENUM_OWNERTYPE.ALL
+                    Case ENUM_OWNERTYPE.MSR
                         ' A Nothing argument formats as empty text, so with ALL every slot
                         ' vanishes. The join then matches every loan of the item for the key.
                         sSql = String.Format(sSql, SqlPlus, Nothing, Nothing, Nothing)
-                    Case ENUM_OWNERTYPE.KNR
+                    Case ENUM_OWNERTYPE.MSS
                         ' Same slot filling as in getGridData, but the count texts have no {3}, so
                         ' the fourth argument is not used here. The count and the list must get
                         ' the same filters, or the number shown and the rows listed disagree.
@@ -870,9 +870,9 @@ Public Class MSR170F010
 
                 ' Same owner-type slots as the count. An unknown type returns the empty table.
                 Select Case pOwnerType
-                    Case ENUM_OWNERTYPE.ALL
+                    Case ENUM_OWNERTYPE.MSR
                         sSql = String.Format(sSql, SqlPlus, Nothing, Nothing, Nothing)
-                    Case ENUM_OWNERTYPE.KNR
+                    Case ENUM_OWNERTYPE.MSS
                         ' For KNR the four arguments fill the slots this way. {0} is the extra
                         ' filter. {1} ties the search row's SERIAL_NO to the loan's LENDSERIAL_NO.
                         ' {2} adds SERIAL_NO to the grouped search rows. {3} carries r.SERIAL_NO

@@ -60,7 +60,7 @@ Public Class MSR170F020
         End Select
 
         ' The same work-deletion key is used for every lending unit.
-        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.KEY_MRP_170E010
+        Me.DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP170
     End Sub
 
     ''' <summary>
@@ -208,7 +208,7 @@ Public Class MSR170F020
                     '-----------------------------------------------------------
                     Select Case pLendUnit
                         '部門→病棟へ移動
-                        Case clsMRPCOMMON.LEND_UNIT.BUMON_TO_BYOTOU
+                        Case clsConst.Enum_LendUnit.Each_Patient
                             ' The constructor picks ExcelID(0) by the literals 2, 1 and 0, while
                             ' this picks the class by LEND_UNIT. The two must stay paired, e.g.
                             ' MRP170E010 for 部門→病棟. If pLendUnit matches no case, the function
@@ -225,7 +225,7 @@ Public Class MSR170F020
                                 If (oExcel IsNot Nothing) Then oExcel.Dispose()
                             End Try
                             '外来→部門へ移動
-                        Case clsMRPCOMMON.LEND_UNIT.GAIRAI_TO_BUMON
+                        Case clsConst.Enum_LendUnit.Each_Hosp
                             Dim oExcel As New MRP170E020(Me, Me.pDgvList, template, sheet, path,
                                                          rdo006MSR000F030.Checked,
                                                          Me.pLendItem)          '貸出管理項目
@@ -235,7 +235,7 @@ Public Class MSR170F020
                                 If (oExcel IsNot Nothing) Then oExcel.Dispose()
                             End Try
                             '委託業者→外来へ移動
-                        Case clsMRPCOMMON.LEND_UNIT.ITAKU_TO_GAIRAI
+                        Case clsConst.Enum_LendUnit.Each_Dept
                             Dim oExcel As New MRP170E030(Me, Me.pDgvList, template, sheet, path,
                                                          rdo006MSR000F030.Checked,
                                                          Me.pLendItem)          '貸出管理項目

@@ -25,7 +25,7 @@ Public Class MSR180F020
         ExcelID(0) = "MRP180E010"
         CsvFile = "BT4KANSA.CSV"
         ' Work data is deleted by screen ID.
-        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.GAMEN_ID
+        DelWorkKey = MRP.clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP180
     End Sub
 #End Region
 

@@ -99,7 +99,7 @@ Public Class MSR190F010
             cls = New clsCom()
 
             'ファイルダイアログ設定
-            cls.setFileDialog(Me, txt002MSR190F010, clsCom.Enum_FileDialogType.O)
+            cls.setFileDialog(Me, txt002MSR190F010, clsCom.Enum_FileDialogType.eExcelBookOrTemplate)
 
             txt002MSR190F010.Select()
 

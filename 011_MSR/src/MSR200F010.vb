@@ -955,8 +955,8 @@ Public Class MSR200F010
                                     Using cUnit As New clsMSRCsvOut
                                         Select Case cUnit.getProcUnit(Me.Owner.Name, pLendUnit)
                                             Case clsMSRCsvOut.ENUM_PROC_UNIT.HSP, _
-                                                 clsMSRCsvOut.ENUM_PROC_UNIT.PHR, _
-                                                 clsMSRCsvOut.ENUM_PROC_UNIT.PHD
+                                                 clsMSRCsvOut.ENUM_PROC_UNIT.CH, _
+                                                 clsMSRCsvOut.ENUM_PROC_UNIT.SERIAL
                                             Case Else
                                                 dr.Delete()
                                                 Continue For
@@ -1620,11 +1620,11 @@ Public Class MSR200F010
                 Else
                     Using conCm As New clsMSRCsvOut
                         Select Case conCm.getProcUnit(Me.Owner.Name, pLendUnit)
-                            Case clsMSRCsvOut.ENUM_PROC_UNIT.LSP
+                            Case clsMSRCsvOut.ENUM_PROC_UNIT.PATIENT
                                 CheckCnt -= 1
                             Case clsMSRCsvOut.ENUM_PROC_UNIT.HSP
                                 CheckCnt -= 2
-                            Case clsMSRCsvOut.ENUM_PROC_UNIT.PHR, clsMSRCsvOut.ENUM_PROC_UNIT.PHD
+                            Case clsMSRCsvOut.ENUM_PROC_UNIT.CH, clsMSRCsvOut.ENUM_PROC_UNIT.SERIAL
                                 CheckCnt -= 3
                         End Select
                     End Using

@@ -290,7 +290,7 @@ Partial Public Class clsMSRCsvOut
                     Try
                         ' The dialog comes first, so cancelling it (Nothing) returns False before
                         ' setSearchWork or any query runs.
-                        OutFile = proSaveFile.setSaveFileDialog(pCsvFile, getCSVPath, BRIVIVEL.clsCom.Enum_FileDialogType.CSV)
+                        OutFile = proSaveFile.setSaveFileDialog(pCsvFile, getCSVPath, BRIVIVEL.clsCom.Enum_FileDialogType.eCSV)
                         If OutFile Is Nothing Then
                             Return False
                         End If
@@ -301,7 +301,7 @@ Partial Public Class clsMSRCsvOut
                     End Try
 
                     'データ取得
-                    If Not cliMakeWork.setSearchWork(db, pDgv, MRP.clsMakeWork.ENUM_SEARCH_WORK_KEY.SEL_BOTH) Then
+                    If Not cliMakeWork.setSearchWork(db, pDgv, MRP.clsMakeWork.ENUM_SEARCH_WORK_KEY.AUTO) Then
                         Return False
                     End If
                     'ＤＰＣの作成等
@@ -454,13 +454,13 @@ Partial Public Class clsMSRCsvOut
                     ' Lending forms take their unit from the lending unit value. Any value not
                     ' listed falls through to NONE.
                     Select Case LendUnit
-                        Case ENUM_LENDITEM_UNIT.LENDUNIT_BASIC
+                        Case clsConst.Enum_LendUnit.Each_Patient
                             Return ENUM_PROC_UNIT.PATIENT
 
-                        Case ENUM_LENDITEM_UNIT.LENDUNIT_HOSPITAL
+                        Case clsConst.Enum_LendUnit.Each_Hosp
                             Return ENUM_PROC_UNIT.HSP
 
-                        Case ENUM_LENDITEM_UNIT.LENDUNIT_CH
+                        Case clsConst.Enum_LendUnit.Each_Dept
                             Return ENUM_PROC_UNIT.CH
                     End Select
 
@@ -1331,14 +1331,14 @@ LoopEnd:
                                     ' When the table is the form's own main table, each work row
                                     ' already stands for one record. The join then adds the work
                                     ' row's SERIAL_NO, and no numbering is needed.
-                                    Case pFormId = CST_FORM_DISEASE AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_MAIN_DISEASE _
+                                    Case pFormId = CST_FORM_DISEASE AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_DISEASE _
                                         , pFormId = CST_FORM_OPE AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_OPE _
                                         , pFormId = CST_FORM_TEST AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_INSPECT _
-                                        , pFormId = CST_FORM_CARE AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_NUR _
+                                        , pFormId = CST_FORM_CARE AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CARE _
                                         , pFormId = CST_FORM_CB_CHI AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB_CHILD _
                                         , pFormId = CST_FORM_CB_CHI AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB _
-                                        , pFormId = CST_FORM_EMERGENCY AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_EMER _
-                                        , pFormId = CST_FORM_PATH AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_DPATH _
+                                        , pFormId = CST_FORM_EMERGENCY AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_EMERGENCY _
+                                        , pFormId = CST_FORM_PATH AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_PATH _
                                         , pFormId = CST_FORM_LEND AndAlso TblCd = 21
                                         oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO = {1}.PATIENT_NO AND w.HSP_HISTORY_NO = {1}.HSP_HISTORY_NO AND w.CH_NO = {1}.CH_NO AND w.SERIAL_NO = {1}.{2}SERIAL_NO", tbl, TblNm, KbnNm)
                                     Case Else
@@ -1431,7 +1431,7 @@ LoopEnd:
         Dim unit As ENUM_PROC_UNIT
         Try
             Select Case TblCd
-                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_BASIC, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_FML_INFO
+                Case clsMSRCOMMON.Enum_Tbl_CD.QUAVOTEC_BASICINFO, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_FML_INFO
                     unit = ENUM_PROC_UNIT.PATIENT
 
                 Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP_DEPT
@@ -1447,7 +1447,7 @@ LoopEnd:
                             ' MED_COST01 to MED_COST45 over cases with CH_NO > 0, with MAX for the
                             ' date and user columns. It is given CH_NO 0 and aliased LORRIRIA_MED_COST,
                             ' so the caller's join at CH_NO 0 still resolves.
-                            Case clsConst.Enum_Med_cost_Unit.HSP, clsConst.Enum_Med_cost_Unit.HSP_MED_DEPT
+                            Case clsConst.Enum_MedCostInput.HspNoDetail, clsConst.Enum_MedCostInput.HspDeptNoDetail
                                 '入院単位でのCSV出力時は診療科情報を合算する
                                 Tbl = "(SELECT m.PATIENT_NO,m.HSP_HISTORY_NO,0 AS CH_NO,SUM(m.MED_COST01) AS MED_COST01,SUM(m.MED_COST02) AS MED_COST02,SUM(m.MED_COST03) AS MED_COST03,SUM(m.MED_COST04) AS MED_COST04,SUM(m.MED_COST05) AS MED_COST05,SUM(m.MED_COST06) AS MED_COST06,SUM(m.MED_COST07) AS MED_COST07,SUM(m.MED_COST08) AS MED_COST08,SUM(m.MED_COST09) AS MED_COST09,SUM(m.MED_COST10) AS MED_COST10,SUM(m.MED_COST11) AS MED_COST11,SUM(m.MED_COST12) AS MED_COST12,SUM(m.MED_COST13) AS MED_COST13,SUM(m.MED_COST14) AS MED_COST14,SUM(m.MED_COST15) AS MED_COST15,SUM(m.MED_COST16) AS MED_COST16,SUM(m.MED_COST17) AS MED_COST17,SUM(m.MED_COST18) AS MED_COST18,SUM(m.MED_COST19) AS MED_COST19,SUM(m.MED_COST20) AS MED_COST20,SUM(m.MED_COST21) AS MED_COST21,SUM(m.MED_COST22) AS MED_COST22,SUM(m.MED_COST23) AS MED_COST23,SUM(m.MED_COST24) AS MED_COST24,SUM(m.MED_COST25) AS MED_COST25,SUM(m.MED_COST26) AS MED_COST26,SUM(m.MED_COST27) AS MED_COST27,SUM(m.MED_COST28) AS MED_COST28,SUM(m.MED_COST29) AS MED_COST29,SUM(m.MED_COST30) AS MED_COST30,SUM(m.MED_COST31) AS MED_COST31,SUM(m.MED_COST32) AS MED_COST32,SUM(m.MED_COST33) AS MED_COST33,SUM(m.MED_COST34) AS MED_COST34,SUM(m.MED_COST35) AS MED_COST35,SUM(m.MED_COST36) AS MED_COST36,SUM(m.MED_COST37) AS MED_COST37,SUM(m.MED_COST38) AS MED_COST38,SUM(m.MED_COST39) AS MED_COST39,SUM(m.MED_COST40) AS MED_COST40,SUM(m.MED_COST41) AS MED_COST41,SUM(m.MED_COST42) AS MED_COST42,SUM(m.MED_COST43) AS MED_COST43,SUM(m.MED_COST44) AS MED_COST44,SUM(m.MED_COST45) AS MED_COST45,MAX(m.DATA_CAPTURE_DT) AS DATA_CAPTURE_DT,MAX(m.NEW_REG_DT) AS NEW_REG_DT,MAX(m.LASTUPDUSER_CD) AS LASTUPDUSER_CD,MAX(m.LASTUPD_DT) AS LASTUPD_DT " _
                                         & " FROM MTW_SEARCH_WORK AS w INNER JOIN LORRIRIA_MED_COST	AS m	 ON w.PATIENT_NO	 = m.PATIENT_NO" _
@@ -1466,11 +1466,11 @@ LoopEnd:
 
                     unit = ENUM_PROC_UNIT.CH
 
-                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ACCDT, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_MAIN_DISEASE _
+                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_ACCDT, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_DISEASE _
                    , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_OPE, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_OPE_DOCTOR _
-                   , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_NUR, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_INSPECT _
+                   , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CARE, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_INSPECT _
                    , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB_CHILD _
-                   , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_EMER, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_DPATH _
+                   , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_EMERGENCY, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_PATH _
                    , clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_TUMOR_DATA                                    '症例連番
                     unit = ENUM_PROC_UNIT.SERIAL
 
@@ -1773,20 +1773,20 @@ LoopEnd:
                 .setParamDa("@LENDITEM_2", 5)
                 .setParamDa("@LENDITEM_3", 5)
 
-                .setValDa("@LENDITEM_M", ENUM_LENDITEM_CD.LENDUNIT_MED_COST, False)
-                .setValDa("@LENDITEM_S", ENUM_LENDITEM_CD.LENDUNIT_DP_PROCEDURE, False)
-                .setValDa("@LENDITEM_1", ENUM_LENDITEM_CD.LENDUNIT_EMERGENCY, False)
-                .setValDa("@LENDITEM_2", ENUM_LENDITEM_CD.LENDUNIT_HOSPITAL, False)
-                .setValDa("@LENDITEM_3", ENUM_LENDITEM_CD.LENDUNIT_BASIC, False)
+                .setValDa("@LENDITEM_M", clsConst.Enum_Lenditem.MedicalRecord, False)
+                .setValDa("@LENDITEM_S", clsConst.Enum_Lenditem.Summary, False)
+                .setValDa("@LENDITEM_1", clsConst.Enum_Lenditem.LendItem3, False)
+                .setValDa("@LENDITEM_2", clsConst.Enum_Lenditem.LendItem4, False)
+                .setValDa("@LENDITEM_3", clsConst.Enum_Lenditem.LendItem5, False)
 
 
                 .setParamDa("@LENDUNIT_VALB", 5)
                 .setParamDa("@LENDUNIT_VALH", 5)
                 .setParamDa("@LENDUNIT_VALC", 5)
 
-                .setValDa("@LENDUNIT_VALB", ENUM_LENDITEM_UNIT.LENDUNIT_BASIC, False)
-                .setValDa("@LENDUNIT_VALH", ENUM_LENDITEM_UNIT.LENDUNIT_HOSPITAL, False)
-                .setValDa("@LENDUNIT_VALC", ENUM_LENDITEM_UNIT.LENDUNIT_CH, False)
+                .setValDa("@LENDUNIT_VALB", clsConst.Enum_LendUnit.Each_Patient, False)
+                .setValDa("@LENDUNIT_VALH", clsConst.Enum_LendUnit.Each_Hosp, False)
+                .setValDa("@LENDUNIT_VALC", clsConst.Enum_LendUnit.Each_Dept, False)
 
 
                 .setParamDa("@LENDUNIT_M", 5)
@@ -1808,19 +1808,19 @@ LoopEnd:
                 For Each dr As DataRow In getLendItemAll.Rows
                     lenditmKey = dr.Item("LENDITEM_CD").ToString
                     Select Case lenditmKey
-                        Case ENUM_LENDITEM_CD.LENDUNIT_MED_COST         '診療費用
+                        Case clsConst.Enum_Lenditem.MedicalRecord         '診療費用
                             .setValDa("@LENDUNIT_M", dr.Item("UNIT_CD").ToString, False)
 
-                        Case ENUM_LENDITEM_CD.LENDUNIT_DP_PROCEDURE     'DPC等(上位項目)
+                        Case clsConst.Enum_Lenditem.Summary     'DPC等(上位項目)
                             .setValDa("@LENDUNIT_S", dr.Item("UNIT_CD").ToString, False)
 
-                        Case ENUM_LENDITEM_CD.LENDUNIT_EMERGENCY        '緊急搬送等
+                        Case clsConst.Enum_Lenditem.LendItem3        '緊急搬送等
                             .setValDa("@LENDUNIT_1", dr.Item("UNIT_CD").ToString, False)
 
-                        Case ENUM_LENDITEM_CD.LENDUNIT_HOSPITAL
+                        Case clsConst.Enum_Lenditem.LendItem4
                             .setValDa("@LENDUNIT_2", dr.Item("UNIT_CD").ToString, False)
 
-                        Case ENUM_LENDITEM_CD.LENDUNIT_BASIC
+                        Case clsConst.Enum_Lenditem.LendItem5
                             .setValDa("@LENDUNIT_3", dr.Item("UNIT_CD").ToString, False)
                     End Select
                 Next

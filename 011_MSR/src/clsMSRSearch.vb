@@ -1484,7 +1484,7 @@ Public Class clsMSRSearch
                                 Rtn = Nothing
                             Case Else
                                 Select Case ctlMsk.MaskMode
-                                    Case BT_Mask.Enm_MaskMode.YYYY
+                                    Case BT_Mask.Enm_MaskMode.LONGTIME
                                         Select Case ctlMsk.Text.Length > 3
                                             Case True
                                                 Rtn = ctlInput.Text

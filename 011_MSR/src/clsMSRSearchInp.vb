@@ -96,7 +96,7 @@ Public NotInheritable Class clsMSRSearchInp
             pDispName As String, _
             pItemName As String, _
             pFunc As String, _
-            pLinkControl() As clsLinkControls)
+            ParamArray pLinkControl() As clsLinkControls)
 
         Me.CheckBoxControl = pCheckBoxControl
         Me.TableCd = pTableCd
@@ -115,7 +115,7 @@ Public NotInheritable Class clsMSRSearchInp
             pItemName As String, _
             pFunc As String, _
             pSql As String, _
-            pLinkControl() As clsLinkControls)
+            ParamArray pLinkControl() As clsLinkControls)
 
         Me.CheckBoxControl = pCheckBoxControl
         Me.TableCd = pTableCd
@@ -134,7 +134,7 @@ Public NotInheritable Class clsMSRSearchInp
             pItemName As String, _
             pFunc As String, _
             pRange2Type As clsMSRSearch.ENUM_RANGE2_TYPE, _
-            pLinkControl() As clsLinkControls)
+            ParamArray pLinkControl() As clsLinkControls)
 
         Me.CheckBoxControl = pCheckBoxControl
         Me.TableCd = pTableCd

@@ -40,7 +40,7 @@ Public NotInheritable Class clsMSRSearchOut
         ''' <summary>
         ''' デフォルトコンストラクタ
         ''' </summary>
-        Public Sub New(pTableCd As Enum_Tbl_CD, pWhere As String, pParamNm As String, pDbType As Enum_dbType, pValue As String)
+        Public Sub New(Optional pTableCd As Enum_Tbl_CD = Enum_Tbl_CD.NONE, Optional pWhere As String = Nothing, Optional pParamNm As String = Nothing, Optional pDbType As Enum_dbType = Enum_dbType.dbNVarChar, Optional pValue As String = Nothing)
             Me.Where = pWhere
             Me.TableCd = pTableCd
             Me.ParamNm = pParamNm
@@ -81,7 +81,7 @@ Public NotInheritable Class clsMSRSearchOut
         ''' <summary>
         ''' デフォルトコンストラクタ
         ''' </summary>
-        Public Sub New(pTableCd As Enum_Tbl_CD, pSqlSnt As String, pTabName As String, pItemName As String, pSqlCnd As String, pSqlPlus As String)
+        Public Sub New(Optional pTableCd As Enum_Tbl_CD = Enum_Tbl_CD.NONE, Optional pSqlSnt As String = Nothing, Optional pTabName As String = Nothing, Optional pItemName As String = Nothing, Optional pSqlCnd As String = Nothing, Optional pSqlPlus As String = Nothing)
             Me.TableCd = pTableCd
             Me.SqlSnt = pSqlSnt
             Me.TabName = pTabName

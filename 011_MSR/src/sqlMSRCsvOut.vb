@@ -184,7 +184,7 @@ Public Class sqlMSRCsvOut
     Public Const selBASIC As String =
                       "SELECT w.PATIENT_NO {0} " _
                     & " FROM MTW_SEARCH_WORK AS w {1}" _
-                    & " WHERE w.HOST_NM = " + sqlCommon.prmHostNm + " {2} {3}"
+                    & " WHERE w.HOST_NM = " + sqlMSRCOMMON.prmHOST_NM + " {2} {3}"
 
     ' 抽出SELECT文：入退院歴単位
     ' prmHostNm
@@ -193,7 +193,7 @@ Public Class sqlMSRCsvOut
     Public Const selHSP As String =
 					  "SELECT w.PATIENT_NO,w.HSP_HISTORY_NO {0} " _
 					& " FROM MTW_SEARCH_WORK AS w {1}" _
-					& " WHERE w.HOST_NM = " + sqlCommon.prmHostNm + "{2}{3}"
+					& " WHERE w.HOST_NM = " + sqlMSRCOMMON.prmHOST_NM + "{2}{3}"
 
 	' 抽出SELECT文：科歴単位
 	' prmHostNm
@@ -202,7 +202,7 @@ Public Class sqlMSRCsvOut
     Public Const selCH As String =
                       "SELECT w.PATIENT_NO,w.HSP_HISTORY_NO,w.CH_NO {0} " _
     				& " FROM MTW_SEARCH_WORK AS w {1}" _
-                    & " WHERE w.HOST_NM = " + sqlCommon.prmHostNm + "{2}{3}"
+                    & " WHERE w.HOST_NM = " + sqlMSRCOMMON.prmHOST_NM + "{2}{3}"
 
     ' 抽出SELECT文：入退院歴科歴枝番単位（科歴単位補完用）
     ' prmHostNm
@@ -212,7 +212,7 @@ Public Class sqlMSRCsvOut
                       "SELECT w.PATIENT_NO,w.HSP_HISTORY_NO,w.CH_NO {0} " _
                     & " FROM (SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO " _
                     & " FROM MTW_SEARCH_WORK" _
-                    & " WHERE HOST_NM = " + sqlCommon.prmHostNm _
+                    & " WHERE HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
                     & " GROUP BY PATIENT_NO,HSP_HISTORY_NO,CH_NO) AS w {1}" _
                     & " WHERE w.PATIENT_NO IS NOT NULL{2}{3}"
 
@@ -223,7 +223,7 @@ Public Class sqlMSRCsvOut
     Public Const selSERIAL As String =
                       "SELECT w.PATIENT_NO,w.HSP_HISTORY_NO,w.CH_NO,w.SERIAL_NO {0} " _
     				& " FROM MTW_SEARCH_WORK AS w {1}" _
-                    & " WHERE w.HOST_NM = " + sqlCommon.prmHostNm + "{2}{3}"
+                    & " WHERE w.HOST_NM = " + sqlMSRCOMMON.prmHOST_NM + "{2}{3}"
 
     ' SELECTのORDER BY
     ' 患者単位：患者番号
@@ -264,15 +264,15 @@ Public Class sqlMSRCsvOut
       & " ORDER BY {0}.{1}SERIAL_NO) AS ROWNUM"
 
 	' チェックボックス用（0:OFF 1:ON to 0:無 1:有）
-    Public Const colConvCHK As String = "CASE {0} WHEN " + sqlCommon.prmCHK_CD_ON _
-                                                        + " THEN " + sqlCommon.prmCHK_NM_ON _
-                                                      + " WHEN " + sqlCommon.prmCHK_CD_OFF _
-                                                        + " THEN " + sqlCommon.prmCHK_NM_OFF _
+    Public Const colConvCHK As String = "CASE {0} WHEN " + sqlMSRCOMMON.prmCHK_CD_ON _
+                                                        + " THEN " + sqlMSRCOMMON.prmCHK_NM_ON _
+                                                      + " WHEN " + sqlMSRCOMMON.prmCHK_CD_OFF _
+                                                        + " THEN " + sqlMSRCOMMON.prmCHK_NM_OFF _
                                                       + " END"
 
     ' フラグ用（1だけ出力可 get NULL）
-    Public Const colConvFLG As String = "CASE {0} WHEN " + sqlCommon.prmFLG_CD_ON _
-                                                        + " THEN " + sqlCommon.prmFLG_NM_ON _
+    Public Const colConvFLG As String = "CASE {0} WHEN " + sqlMSRCOMMON.prmFLG_CD_ON _
+                                                        + " THEN " + sqlMSRCOMMON.prmFLG_NM_ON _
                                                       + " END"
 	' 日付用 CONVERT(VARCHAR,"&日付列&" 
 	Public Const colConvDT As String = "CONVERT(VARCHAR,{0},111)"
@@ -388,7 +388,7 @@ Public Class sqlMSRCsvOut
                       & "              ON LORRIRIA_CH.START_CNL_CD				= MTM_HSP_CNL.HSP_CNL_CD " _
                       & " LEFT JOIN MTM_OUT_HSP_CNL" _
                       & "          ON LORRIRIA_CH.END_CNL_CD				= MTM_OUT_HSP_CNL.OUT_HSP_CNL_CD" _
-                      & " WHERE MTW_SEARCH_WORK.HOST_NM		= " + sqlCommon.prmHostNm _
+                      & " WHERE MTW_SEARCH_WORK.HOST_NM		= " + sqlMSRCOMMON.prmHOST_NM _
                       & "   AND ( MTM_HSP_CNL.FIXED_CD		= " + prmFIXED_DEPT_CHANGE_HSP _
                       & "		 OR MTM_OUT_HSP_CNL.FIXED_CD	= " + prmFIXED_DEPT_CHANGE_OUT _
                       & "		  )"
@@ -408,7 +408,7 @@ Public Class sqlMSRCsvOut
                                 & ",START_DT " _
                       & " FROM ( SELECT PATIENT_NO,HSP_HISTORY_NO " _
                       & " FROM MTW_SEARCH_WORK" _
-                      & " WHERE HOST_NM = " + sqlCommon.prmHostNm _
+                      & " WHERE HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
                       & " GROUP BY  PATIENT_NO,HSP_HISTORY_NO ) AS MTW_SEARCH_WORK" _
                       & " INNER JOIN LORRIRIA_CH" _
                       & "                   ON MTW_SEARCH_WORK.PATIENT_NO		= LORRIRIA_CH.PATIENT_NO" _
@@ -522,7 +522,7 @@ Public Class sqlMSRCsvOut
 	Public Const joinDeathDisease As String = _
 		" LEFT JOIN LORRIRIA_DISEASE AS DEATH_DISEASE " _
 			 + " ON {0}.PATIENT_NO		= DEATH_DISEASE.PATIENT_NO" _
-			+ " AND " + sqlCommon.prmFLG_CD_ON + " = DEATH_DISEASE.DEATH_DISEASE_FLG"
+			+ " AND " + sqlMSRCOMMON.prmFLG_CD_ON + " = DEATH_DISEASE.DEATH_DISEASE_FLG"
 
 	' 直接原因用
 	Public Const tblDeathDiseaseDirect As String = "DEATH_DISEASE_DIRECT"
@@ -534,7 +534,7 @@ Public Class sqlMSRCsvOut
 	Public Const joinDeathDiseaseDirect As String = _
 		" LEFT JOIN LORRIRIA_DISEASE AS DEATH_DISEASE_DIRECT " _
 			 + " ON {0}.PATIENT_NO		= DEATH_DISEASE_DIRECT.PATIENT_NO" _
-			+ " AND " + sqlCommon.prmFLG_CD_ON + " = DEATH_DISEASE_DIRECT.DIRECT_DEATH_DISEASE_FLG"
+			+ " AND " + sqlMSRCOMMON.prmFLG_CD_ON + " = DEATH_DISEASE_DIRECT.DIRECT_DEATH_DISEASE_FLG"
 
 	' 手術名マスタ用
 	Public Const tblOpeDisease As String = "OPE_DISEASE"
@@ -562,7 +562,7 @@ Public Class sqlMSRCsvOut
             + " ORDER BY LORRIRIA_OPE.OPE_SERIAL_NO) AS ROWNUM" _
             + "  FROM (SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO " _
             + " FROM MTW_SEARCH_WORK" _
-            + " WHERE HOST_NM = " + sqlCommon.prmHostNm _
+            + " WHERE HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
             + " GROUP BY PATIENT_NO,HSP_HISTORY_NO,CH_NO ) AS w2" _
             + " INNER JOIN LORRIRIA_OPE" _
             + "    ON w2.PATIENT_NO			= LORRIRIA_OPE.PATIENT_NO" _
@@ -817,7 +817,7 @@ Public Class sqlMSRCsvOut
         & "  FROM " _
         & "(SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO " _
         & " FROM MTW_SEARCH_WORK" _
-        & " WHERE HOST_NM = " + sqlCommon.prmHostNm _
+        & " WHERE HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
         & "   AND HSP_HISTORY_NO	> 0" _
         & "   AND CH_NO				> 0" _
         & " GROUP BY PATIENT_NO,HSP_HISTORY_NO,CH_NO ) AS r" _
@@ -966,7 +966,7 @@ Public Class sqlMSRCsvOut
           & " FROM" _
           & " (SELECT PATIENT_NO,HSP_HISTORY_NO " _
           & " FROM MTW_SEARCH_WORK" _
-          & " WHERE HOST_NM = " + sqlCommon.prmHostNm _
+          & " WHERE HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
           & "   AND HSP_HISTORY_NO	> 0" _
           & " GROUP BY PATIENT_NO,HSP_HISTORY_NO ) AS r" _
           & " INNER JOIN LORRIRIA_LENDITM  AS ih	" _
@@ -980,7 +980,7 @@ Public Class sqlMSRCsvOut
           & "  LEFT JOIN LORRIRIA_CH                " _
           & "ON r.PATIENT_NO		    = LORRIRIA_CH.PATIENT_NO" _
           & "									AND r.HSP_HISTORY_NO	    = LORRIRIA_CH.HSP_HISTORY_NO" _
-          & "									AND " + sqlCommon.prmFLG_CD_ON + " = LORRIRIA_CH.MAIN_DPM_FLG" _
+          & "									AND " + sqlMSRCOMMON.prmFLG_CD_ON + " = LORRIRIA_CH.MAIN_DPM_FLG" _
           & "  LEFT JOIN LORRIRIA_LENDITM  AS ic    " _
           & "ON LORRIRIA_CH.PATIENT_NO		= ic.PATIENT_NO" _
           & "									AND LORRIRIA_CH.HSP_HISTORY_NO	= ic.HSP_HISTORY_NO" _
@@ -1088,7 +1088,7 @@ Public Class sqlMSRCsvOut
         & " FROM" _
         & " (SELECT PATIENT_NO " _
         & " FROM MTW_SEARCH_WORK" _
-        & " WHERE HOST_NM = " + sqlCommon.prmHostNm _
+        & " WHERE HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
         & " GROUP BY PATIENT_NO ) AS r" _
         & " INNER JOIN LORRIRIA_LENDITM	AS ib	" _
         & " ON r.PATIENT_NO		    = ib.PATIENT_NO" _
@@ -1116,7 +1116,7 @@ Public Class sqlMSRCsvOut
       & " INNER JOIN LORRIRIA_MED_COST	AS m	" _
       & " ON w.PATIENT_NO	 = m.PATIENT_NO" _
       & "									AND w.HSP_HISTORY_NO = m.HSP_HISTORY_NO" _
-      & " WHERE w.HOST_NM = " + sqlCommon.prmHostNm _
+      & " WHERE w.HOST_NM = " + sqlMSRCOMMON.prmHOST_NM _
       & "   AND m.CH_NO   > 0" _
       & " GROUP BY m.PATIENT_NO,m.HSP_HISTORY_NO) AS LORRIRIA_MED_COST"
 

@@ -107,7 +107,7 @@ Partial Public Class LMS020F010
             Div1_Nm_tmp = String.Empty
             Div2_Nm_tmp = String.Empty
 
-            pRepId = clsReportMastFunc.Enum_ReportId.LA5000033
+            pRepId = clsReportMastFunc.Enum_ReportId.eLMS020R010
         Catch ex As Exception
             ' A failure during setup is reported and the form is then cancelled, so a
             ' half-initialised screen is not left open.
@@ -202,7 +202,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub dgv090LMS020F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv090LMS020F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv101LMS020F010.CellDoubleClick
 
         log(clsSysMst.logLevel.DBG, "dgv090LMS020F010_CellDoubleClick", "管理物一覧データグリッドダブルクリック Start")
 
@@ -231,7 +231,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btn083LMS020F010_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn083LMS020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn093LMS020F010.Click
 
         log(clsSysMst.logLevel.DBG, "btn083LMS020F010_Click", "色コードボタンクリック Start")
 
@@ -385,7 +385,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender">Object型：オブジェクト自身</param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub txt004LMS020F010_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub txt004LMS020F010_GotFocus(sender As System.Object, e As System.EventArgs) Handles txt004LMS020F010.GotFocus
         log(clsSysMst.logLevel.DBG, "txt004LMS020F010_GotFocus", "管理物コードフォーカス Start")
 
         Try
@@ -404,7 +404,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender">Object型：オブジェクト自身</param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub txt004LMS020F010_Validated(sender As System.Object, e As System.EventArgs)
+    Private Sub txt004LMS020F010_Validated(sender As System.Object, e As System.EventArgs) Handles txt004LMS020F010.Validated
         log(clsSysMst.logLevel.DBG, "txt004LMS020F010_Validated", "管理物コード入力 Start")
 
         Try
@@ -440,7 +440,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender">Object型：オブジェクト自身</param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub txt006LMS020F010_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txt006LMS020F010_TextChanged(sender As Object, e As EventArgs) Handles txt006LMS020F010.TextChanged
 
         log(clsSysMst.logLevel.DBG, "txt004LMS020F010_TextChanged", "管理物名入力 Start")
         Try
@@ -463,7 +463,7 @@ Partial Public Class LMS020F010
     ''' <param name="e"></param>
     ''' <remarks>
     ''' </remarks>
-    Private Sub dgv101LMS020F010_Sorted(sender As System.Object, e As System.EventArgs)
+    Private Sub dgv101LMS020F010_Sorted(sender As System.Object, e As System.EventArgs) Handles dgv101LMS020F010.Sorted
 
         log(clsSysMst.logLevel.DBG, "dgv101LMS020F010_Sorted", "データグリッドヘッダークリック時(ソート時)" _
             & " Start")

@@ -24,7 +24,7 @@ Partial Public Class LMS020F010
 
         ' Empties every input and resets the stored settings, so nothing from the previously shown
         ' item carries over. It does not change enabled states or the grid selection.
-        log(xCom.CONST_LOG_LEVEL_INFO, "delInput", "各入力項目クリア処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "delInput", "各入力項目クリア処理 Start")
 
         Try
             Me.txt004LMS020F010.Text = Nothing
@@ -75,10 +75,10 @@ Partial Public Class LMS020F010
 
             ' These reset together with the inputs so that the next item shown never inherits the
             ' previous item's patient-number or duplication settings.
-            Me.rPatinetNoSetFlg = CONST_FLAG_DISABLED
+            Me.rPatinetNoSetFlg = CStr(TELREMEX.clsConst.Enum_Chk.ChkOff)
             Me.rPatinetNoStaPos = 0
             Me.rPatinetNoDigits = 0
-            Me.rDupliCationChkFlg = CONST_FLAG_DISABLED
+            Me.rDupliCationChkFlg = CStr(TELREMEX.clsConst.Enum_Chk.ChkOff)
 
             Me.cmb122LMS020F010.Text = Nothing
 
@@ -99,7 +99,7 @@ Partial Public Class LMS020F010
         ' Fills the inputs from the grid's DataTable. With initialflg False it looks up the code
         ' typed in txt004. With initialflg True it looks up the copy-source code in cmb119 and
         ' leaves the code, name, group and division fields alone.
-        log(xCom.CONST_LOG_LEVEL_INFO, "setInput", "各入力項目表示 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setInput", "各入力項目表示 Start")
 
         Try
             ' With no DataSource the method changes nothing at all, not even clearing.
@@ -144,7 +144,7 @@ Partial Public Class LMS020F010
                     Me.txt035LMS020F010.Text = dr101(0)("DATE1TITLE_RNM").ToString
                     ' The column must hold numeric text, since CDbl throws on empty text. Any
                     ' value other than CONST_FLAG_DISABLED ticks the box.
-                    If CDbl(dr101(0)("DATE1NEED_FLG").ToString) = CInt(CONST_FLAG_DISABLED) Then
+                    If CDbl(dr101(0)("DATE1NEED_FLG").ToString) = CInt(TELREMEX.clsConst.Enum_Chk.ChkOff) Then
                         Me.chk037LMS020F010.Checked = False
                     Else
                         Me.chk037LMS020F010.Checked = True
@@ -152,7 +152,7 @@ Partial Public Class LMS020F010
 
                     Me.txt057LMS020F010.Text = dr101(0)("DATE2TITLE").ToString
                     Me.txt059LMS020F010.Text = dr101(0)("DATE2TITLE_RNM").ToString
-                    If CDbl(dr101(0)("DATE2NEED_FLG").ToString) = CInt(CONST_FLAG_DISABLED) Then
+                    If CDbl(dr101(0)("DATE2NEED_FLG").ToString) = CInt(TELREMEX.clsConst.Enum_Chk.ChkOff) Then
                         Me.chk061LMS020F010.Checked = False
                     Else
                         Me.chk061LMS020F010.Checked = True
@@ -238,10 +238,10 @@ Partial Public Class LMS020F010
                     Me.txt013LMS020F010.Text = ""
                     ' The division format combos are reset to CONST_FLAG_DISABLED here, whereas
                     ' delInput blanks them to Nothing.
-                    Me.cmb102LMS020F010.Text = CONST_FLAG_DISABLED
+                    Me.cmb102LMS020F010.Text = CStr(TELREMEX.clsConst.Enum_Chk.ChkOff)
                     Me.txt020LMS020F010.Text = ""
                     Me.txt022LMS020F010.Text = ""
-                    Me.cmb104LMS020F010.Text = CONST_FLAG_DISABLED
+                    Me.cmb104LMS020F010.Text = CStr(TELREMEX.clsConst.Enum_Chk.ChkOff)
                     Me.txt033LMS020F010.Text = ""
                     Me.txt035LMS020F010.Text = ""
                     Me.chk037LMS020F010.Checked = False
@@ -281,12 +281,12 @@ Partial Public Class LMS020F010
                     cliCom.setComboValue(Me.cmb122LMS020F010, "")
 
                     'PATIENT_NO設定
-                    Me.rPatinetNoSetFlg = CONST_FLAG_DISABLED
+                    Me.rPatinetNoSetFlg = CStr(TELREMEX.clsConst.Enum_Chk.ChkOff)
                     Me.rPatinetNoStaPos = 0
                     Me.rPatinetNoDigits = 0
 
                     '重複チェック
-                    Me.rDupliCationChkFlg = CONST_FLAG_DISABLED
+                    Me.rDupliCationChkFlg = CStr(TELREMEX.clsConst.Enum_Chk.ChkOff)
 
 
                     setDetailBtnEnabled()
@@ -294,7 +294,7 @@ Partial Public Class LMS020F010
                     If initialflg = False Then
                         ' This value must convert to 0 or 1, because setDivTipe_Enable ignores any
                         ' other number and leaves the enabled states as they were.
-                        setDivTipe_Enable(CInt(CONST_FLAG_DISABLED))
+                        setDivTipe_Enable(CInt(TELREMEX.clsConst.Enum_Chk.ChkOff))
 
                         '新規モード時、複写元選択クリア時の再描画処理
                         If Me.cmb119LMS020F010.SelectedIndex > 0 Then
@@ -323,7 +323,7 @@ Partial Public Class LMS020F010
 
         ' Returns True only when exactly one grid row has the code in txt004. It returns False for
         ' zero or duplicate matches and when the grid has no DataSource.
-        log(xCom.CONST_LOG_LEVEL_INFO, "chkDataCount", "データの有無チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chkDataCount", "データの有無チェック Start")
 
         Try
             If Me.dgv101LMS020F010.DataSource IsNot Nothing Then
@@ -355,7 +355,7 @@ Partial Public Class LMS020F010
         ' Returns the index of the last row whose first cell equals txt004, ignoring case, kana
         ' type and width, so "abc" matches "ＡＢＣ". No match also returns 0, which cannot be told
         ' apart from a match on row 0.
-        log(xCom.CONST_LOG_LEVEL_INFO, "getGridCount", "グリッドの選択レコード取得 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "getGridCount", "グリッドの選択レコード取得 Start")
 
         Try
             getGridCount = 0
@@ -389,7 +389,7 @@ Partial Public Class LMS020F010
         ' also gives 0, both cases select row 0. With Prc 1, selectNo is a row index: 0 or
         ' anything above RowCount does nothing, and selectNo equal to RowCount selects the last
         ' row (RowCount 5 selects row 4). Other Prc values do nothing.
-        log(xCom.CONST_LOG_LEVEL_INFO, "selGridRecord", "グリッドのレコード選択処理 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "selGridRecord", "グリッドのレコード選択処理 Start")
 
         Try
             Dim selectCount As Integer
@@ -450,7 +450,7 @@ Partial Public Class LMS020F010
 
         ' Colours cells 0 to 2 of every row from that row's RGB columns. The grid needs at least
         ' three columns plus the three named colour columns.
-        log(xCom.CONST_LOG_LEVEL_INFO, "ColorSet", "データグリッドを色コードの選択色に設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "ColorSet", "データグリッドを色コードの選択色に設定 Start")
 
         Try
             Dim rowIdx As Integer
@@ -497,7 +497,7 @@ Partial Public Class LMS020F010
         ' Enable_FLG 0 enables all division format and title inputs. Enable_FLG 1 always disables
         ' the format combos and labels, and disables each division's title boxes only when its
         ' title is empty. Any other value changes nothing.
-        log(xCom.CONST_LOG_LEVEL_INFO, "setDivTipe_Enable", "区分入力形式選択の使用可・不可を設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setDivTipe_Enable", "区分入力形式選択の使用可・不可を設定 Start")
 
         Try
             Select Case Enable_FLG
@@ -550,7 +550,7 @@ Partial Public Class LMS020F010
     Private Sub setCopySourceMngItemCmb_Enabled()
 
         '複写元（管理物）コンボボックスの設定処理
-        log(xCom.CONST_LOG_LEVEL_INFO, "setCopySourceMngItemCmb_Enabled", "複写元（管理物）選択の使用可・不可を設定 Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "setCopySourceMngItemCmb_Enabled", "複写元（管理物）選択の使用可・不可を設定 Start")
 
         Dim rDatLTM_MNGITEM_OneRec As BRIVIVEL.datLTM_MNGITEM_OneRec = Nothing
         Try
@@ -581,7 +581,7 @@ Partial Public Class LMS020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function chkLTMCopy() As Boolean
-        log(xCom.CONST_LOG_LEVEL_INFO, "chkLTMCopy", "関連マスタ複写チェック Start")
+        log(TELREMEX.clsSysMst.logLevel.NRM, "chkLTMCopy", "関連マスタ複写チェック Start")
         Dim rDatLTM_MNGITEM_OneRec As BRIVIVEL.datLTM_MNGITEM_OneRec = Nothing
 
         ' Returns True only when a copy source is chosen, the code in txt004 is not yet stored,

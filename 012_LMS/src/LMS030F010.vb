@@ -94,7 +94,7 @@ Public Class LMS030F010
             ' before ColorSet paints it.
             MngItem_ColerCode = getColorCode()
             Call ColorSet()
-            pRepId = BRIVIVEL.clsReportMastFunc.Enum_ReportId.LMS030R010
+            pRepId = BRIVIVEL.clsReportMastFunc.Enum_ReportId.eLMS030R010
 
 
         Catch ex As Exception
@@ -386,7 +386,7 @@ Public Class LMS030F010
             ' A new search form is created on every call. Its result comes back through rcvData
             ' under the key C_BRIVIVEL240F010_ID.
             frmBRIVIVEL240F010 = Nothing
-            frmBRIVIVEL240F010 = New BRIVIVEL.BRIVIVEL240F010(BRIVIVEL.BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.MngItem)
+            frmBRIVIVEL240F010 = New BRIVIVEL.BRIVIVEL240F010(BRIVIVEL.BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.eNormal)
             nextForm(frmBRIVIVEL240F010)
 
         Catch ex As Exception
@@ -471,7 +471,7 @@ Public Class LMS030F010
             End If
 
             '存在チェック
-            data = CType(cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb016LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.Fixed1), DataTable)
+            data = CType(cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb016LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.eFixedCd1), DataTable)
             If (data IsNot Nothing) AndAlso (data.Rows.Count > 0) Then
                 '変更が必要
                 If cmb016LMS030F010.Text = "1" OrElse cmb016LMS030F010.Text = "2" OrElse cmb016LMS030F010.Text = "3" Then
@@ -479,7 +479,7 @@ Public Class LMS030F010
                 End If
             End If
             '存在チェック
-            data = CType(cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb026LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.Fixed3), DataTable)
+            data = CType(cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb026LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.eFixedCd3), DataTable)
             If (data IsNot Nothing) AndAlso (data.Rows.Count > 0) Then
                 '変更が必要
                 If cmb026LMS030F010.Text = "1" OrElse cmb026LMS030F010.Text = "2" OrElse cmb026LMS030F010.Text = "3" Then
@@ -541,8 +541,8 @@ Public Class LMS030F010
             cliDB.setSQL("SELECT MNGITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,MNGSTATUS_RNM,COLOR_CD_R,COLOR_CD_G,COLOR_CD_B,DSPORDER,FIXED_CD1,FIXED_CD2,FIXED_CD3 FROM LTM_MNGITEMMNGSTATUS WITH(UPDLOCK,ROWLOCK,NOWAIT) " _
                         & " WHERE MNGITEM_CD=@MNGITEM_CD AND MNGSTATUS_CD=@MNGSTATUS_CD")
 
-            cliDB.setParam("@MNGITEM_CD", Enum_DB.Char)
-            cliDB.setParam("@MNGSTATUS_CD", Enum_DB.Char)
+            cliDB.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             cliDB.setVal("@MNGITEM_CD", cmb002LMS030F010.Text)
             cliDB.setVal("@MNGSTATUS_CD", txt005LMS030F010.Text)
@@ -582,19 +582,19 @@ Public Class LMS030F010
 
             ' The write statement declares its full parameter set, including the key pair that the
             ' lookup already used.
-            cliDB.setParam("@MNGITEM_CD", Enum_DB.Char)
-            cliDB.setParam("@MNGSTATUS_CD", Enum_DB.Char)
-            cliDB.setParam("@MNGSTATUS_NM", Enum_DB.Char)
-            cliDB.setParam("@MNGSTATUS_RNM", Enum_DB.Char)
-            cliDB.setParam("@COLOR_CD_R", Enum_DB.Int)
-            cliDB.setParam("@COLOR_CD_G", Enum_DB.Int)
-            cliDB.setParam("@COLOR_CD_B", Enum_DB.Int)
-            cliDB.setParam("@DSPORDER", Enum_DB.Int)
-            cliDB.setParam("@FIXED_CD1", Enum_DB.Int)
-            cliDB.setParam("@FIXED_CD2", Enum_DB.Int)
-            cliDB.setParam("@FIXED_CD3", Enum_DB.Int)
-            cliDB.setParam("@LASTUPDUSER_CD", Enum_DB.Char)
-            cliDB.setParam("@LASTUPD_DT", Enum_DB.DateTime)
+            cliDB.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@MNGSTATUS_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@MNGSTATUS_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@COLOR_CD_R", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@COLOR_CD_G", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@COLOR_CD_B", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@FIXED_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@FIXED_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDB.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             cliDB.setVal("@MNGITEM_CD", cmb002LMS030F010.Text)
             cliDB.setVal("@MNGSTATUS_CD", txt005LMS030F010.Text)
@@ -711,8 +711,8 @@ Public Class LMS030F010
             'データ削除
             cliDB.setSQL("DELETE FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD AND MNGSTATUS_CD=@MNGSTATUS_CD")
 
-            cliDB.setParam("@MNGITEM_CD", Enum_DB.Char)
-            cliDB.setParam("@MNGSTATUS_CD", Enum_DB.Char)
+            cliDB.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDB.setParam("@MNGSTATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             cliDB.setVal("@MNGITEM_CD", cmb002LMS030F010.Text)
             cliDB.setVal("@MNGSTATUS_CD", txt005LMS030F010.Text)
             intcnt = cliDB.execNonQuery(False)
@@ -1246,7 +1246,7 @@ Public Class LMS030F010
 
                 'LTM_MNGITEMMNGSTATUSから対象管理物コード分を削除
                 .setSQL("DELETE FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD =@MNGITEM_CD")
-                .setParam("@MNGITEM_CD", Enum_DB.Char)
+                .setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@MNGITEM_CD", cmb002LMS030F010.Text)
                 ' Every status of the target item is removed before the insert. Both statements
                 ' share one transaction, so a failed insert rolls back and leaves the old set in
@@ -1262,16 +1262,16 @@ Public Class LMS030F010
                 ' The insert cuts the name to 10 characters and the abbreviation to 5, the same
                 ' limits as txt007 and txt009. Item code, user and time come from parameters, and
                 ' every other column comes from the lending status rows.
-                .setParam("@MNGITEM_CD", Enum_DB.Char)
-                .setParam("@LASTUPDUSER_CD", Enum_DB.Char)
-                .setParam("@LASTUPD_DT", Enum_DB.DateTime)
-                .setParam("@MTMFIXED_CD1_4", Enum_DB.Char)
-                .setParam("@LTMFIXED_CD1_2", Enum_DB.Char)
-                .setParam("@MTMFIXED_CD1_5", Enum_DB.Char)
-                .setParam("@LTMFIXED_CD1_3", Enum_DB.Char)
-                .setParam("@MTMFIXED_CD1_3", Enum_DB.Char)
-                .setParam("@LTMFIXED_CD3_1", Enum_DB.Char)
-                .setParam("@LENDITEM_CD", Enum_DB.Char)
+                .setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                .setParam("@MTMFIXED_CD1_4", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LTMFIXED_CD1_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MTMFIXED_CD1_5", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LTMFIXED_CD1_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@MTMFIXED_CD1_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LTMFIXED_CD3_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@MNGITEM_CD", cmb002LMS030F010.Text)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
                 .setVal("@LASTUPD_DT", Date.Now)

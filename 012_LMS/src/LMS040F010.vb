@@ -89,7 +89,7 @@ Public Class LMS040F010
             cmb024LMS040F010.ValueMember = "LENDITEM_CD"
             ' The connection is opened only to fill the lending-item combo.
             Using db As New clsDB(clsSysMst.ctlConfigData)
-                cmb024LMS040F010.DataSource = cliComboCom.getCombo(db, clsComboCom.Enum_ComboType.EN_ComboType021)
+                cmb024LMS040F010.DataSource = cliComboCom.getCombo(db, clsComboCom.Enum_ComboType.Enum_M_LendItem)
             End Using
             '桁数の異なるコンボボックスはコンテンツに合わせてドロップダウン幅を変更
             cmb024LMS040F010.setDropDownWidth()
@@ -111,7 +111,7 @@ Public Class LMS040F010
                 btn027LMS040F010.Visible = c
             End Using
 
-            pRepId = clsReportMastFunc.Enum_ReportId.EN_ReportId008
+            pRepId = clsReportMastFunc.Enum_ReportId.eLMS040R010
         Catch ex As Exception
             ' Any load error is reported and CancelProc is called.
             ErrorProc(ex)
@@ -132,7 +132,7 @@ Public Class LMS040F010
             'クローズ中フラグON
             setCloseFlg()
             '親フォーム制御解除
-            pFrm.backForm()
+            pFrm.backForm(False)
 
             ' The search form is disposed if still held. The Finally clears the references
             ' whatever happens.
@@ -399,7 +399,7 @@ Public Class LMS040F010
             '初期化
             frmBRIVIVEL240F010 = Nothing
             '遷移先フォームロード 
-            frmBRIVIVEL240F010 = New BRIVIVEL240F010(BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.EN_BRIVIVEL240_MNGITEM_GRP)
+            frmBRIVIVEL240F010 = New BRIVIVEL240F010(BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.eNormal)
 
             nextForm(frmBRIVIVEL240F010)
 

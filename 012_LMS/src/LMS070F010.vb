@@ -90,7 +90,7 @@ Public Class LMS070F010
             rdo002LMS070F010.Checked = True
 
             'レポートＩＤの設定
-            pRepId = clsReportMastFunc.Enum_ReportId.ENM_LMS070F010RPTA11
+            pRepId = clsReportMastFunc.Enum_ReportId.eLMS070R010
 
 
             '↓2013/01/09 追加 ----------------------------------------------------------
@@ -108,7 +108,7 @@ Public Class LMS070F010
             End If
 
             'ライセンス認証(診療科・部門連携)
-            Dim flg As Boolean = cliXTM_PRODUCT.chkLicense(clsXTM_PRODUCT.Enum_Product_No.診療科部門連携)
+            Dim flg As Boolean = cliXTM_PRODUCT.chkLicense(clsXTM_PRODUCT.Enum_Product_No.MEDICAL)
             'ラベル表示切替
             lbl020LMS070F010.Visible = flg
             ' Without the department-link licence, all copy controls are hidden.
@@ -849,7 +849,7 @@ Public Class LMS070F010
             ' fixed.
             If rdo002LMS070F010.Checked Then
                 cliBRIVIVEL240F010 = Nothing
-                cliBRIVIVEL240F010 = New BRIVIVEL240F010(BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.管理物グループ検索)
+                cliBRIVIVEL240F010 = New BRIVIVEL240F010(BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.eNormal)
                 nextForm(cliBRIVIVEL240F010)
             End If
 

@@ -115,7 +115,7 @@ Public Class LMS080F010
             cmb014LMS080F010.setDropDownWidth()
 
             'ReportIdセット
-            pRepId = clsReportMastFunc.Enum_ReportId.LMS080R010
+            pRepId = clsReportMastFunc.Enum_ReportId.eLMS080R010
 
             '複写ソースのコンボボックスを設定
             cmb023LMS080F010.DisplayMember = "MNGITEMCMB_CD"
@@ -126,7 +126,7 @@ Public Class LMS080F010
             cmb023LMS080F010.setDropDownWidth()
 
             '診療情報管理オプションがあるかをチェック
-            If cliXTM_PRODUCT.chkLicense(clsXTM_PRODUCT.Enum_Product_No.Medi) Then
+            If cliXTM_PRODUCT.chkLicense(clsXTM_PRODUCT.Enum_Product_No.MEDICAL) Then
                 '診療科の複写を許可
                 lbl022LMS080F010.Visible = True
                 cmb023LMS080F010.Visible = True
@@ -1433,7 +1433,7 @@ Public Class LMS080F010
 
             '検索画面表示
             cliBRIVIVEL240F010 = Nothing
-            cliBRIVIVEL240F010 = New BRIVIVEL240F010(BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.LTM_MNGITEM)
+            cliBRIVIVEL240F010 = New BRIVIVEL240F010(BRIVIVEL240F010.Enum_BRIVIVEL240_SearchType.eNormal)
 
             '画面遷移
             Me.nextForm(cliBRIVIVEL240F010)

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Public Class XMS000F010
+Partial Public Class XMS000F010
     Inherits TELREMEX.frmBase
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。

@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Public Class XMS000F010
+Partial Public Class XMS000F010
 
     Inherits TELREMEX.frmBase
 

@@ -479,7 +479,7 @@ Public Class XMS000F020
             End If
 
             ' Answering No cancels with no database access.
-            If confMsg("Q0005", , "削除", Nothing) = MsgBoxResult.No Then
+            If confMsg("Q0005", MsgBoxStyle.YesNo, "削除", Nothing) = MsgBoxResult.No Then
                 Return False
             End If
 
@@ -496,23 +496,23 @@ Public Class XMS000F020
                     Try
                         ' modifyDataExDelete runs inside the same transaction, so extra work in a
                         ' subclass commits or rolls back together with the delete.
-                        db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_BEGIN, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
                         mst.deleteData(db)
                         modifyDataExDelete(db)
 
-                        db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_COMMIT, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     Catch sQLException As System.Data.SqlClient.SqlException
                         ' Rollback happens only while a transaction is still open. The exception
                         ' is rethrown to the outer handler, so the grid is not refreshed and the
                         ' delete button stays enabled.
                         If db.statTran() Then
-                            db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_ROLLBACK, False)
+                            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     Catch ex As Exception
                         If db.statTran() Then
-                            db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_ROLLBACK, False)
+                            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try
@@ -595,20 +595,20 @@ Public Class XMS000F020
 
                 Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                     Try
-                        db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_BEGIN, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
                         mst.modifyData(db)
                         modifyDataExUpdate(db)
 
-                        db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_COMMIT, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     Catch sQLException As System.Data.SqlClient.SqlException
                         If db.statTran() Then
-                            db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_ROLLBACK, False)
+                            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     Catch ex As Exception
                         If db.statTran() Then
-                            db.ctlTran(TELREMEX.clsFncMst.TranMode.TRN_ROLLBACK, False)
+                            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try

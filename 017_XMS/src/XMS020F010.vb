@@ -1193,7 +1193,7 @@ Partial Public Class XMS020F010
             PutPath = clsCSV.getCSVPath()
 
             'ダイアログOKボタンクリック
-            pPath = pCom.setSaveFileDialog(PutFlNm, PutPath, BRIVIVEL.clsCom.Enum_FileDialogType.CSV)
+            pPath = pCom.setSaveFileDialog(PutFlNm, PutPath, BRIVIVEL.clsCom.Enum_FileDialogType.eCSV)
 
             ' Nothing is written when no path comes back from the save dialog.
             If String.IsNullOrEmpty(pPath) Then
@@ -1540,9 +1540,9 @@ Partial Public Class XMS020F010
             ' The report ID passed in is replaced by the one for the radio choice: 職員 gives
             ' XMS020R010 and 医師 gives XMS020R020. With neither checked, nothing prints.
             If chk = rdo021XMS020F010.Checked Then
-                prRepid = Enum_ReportId.XMS020R010
+                prRepid = Enum_ReportId.eXMS020R010
             ElseIf chk = rdo022XMS020F010.Checked Then
-                prRepid = Enum_ReportId.XMS020R020
+                prRepid = Enum_ReportId.eXMS020R020
             Else
                 Return False
             End If
@@ -1635,7 +1635,7 @@ Partial Public Class XMS020F010
                 ' The first visible row is saved and restored so refreshing names does not scroll
                 ' the list. Column 0 is used because a first displayed cell must be visible, and
                 ' the code columns 3 and 5 are hidden.
-                wRow = dgvList.FirstDisplayedCell.RowIndex
+                wRow = dgvList.FirstDisplayedScrollingRowIndex
                 .AcceptChanges()
                 dgvList.FirstDisplayedCell = dgvList(0, wRow)
 

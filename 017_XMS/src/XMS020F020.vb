@@ -56,7 +56,7 @@ Public Class XMS020F020
             dgv011XMS020F020.AutoGenerateColumns = False
 
             dgv011XMS020F020.DataSource = getAllStaffDiv()
-            pRepId = BRIVIVEL.clsReportMastFunc.Enum_ReportId.XTM_STAFFDIV
+            pRepId = BRIVIVEL.clsReportMastFunc.Enum_ReportId.eXMS020R011
         Catch ex As Exception
             ErrorProc(ex, True)
             ' A failed load closes the screen instead of leaving an empty grid open.

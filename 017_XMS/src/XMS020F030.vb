@@ -62,7 +62,7 @@ Public Class XMS020F030
             dgv013XMS020F030.DataSource = getAllStaffOpk()
 
             '帳票IDの設定
-            pRepId = clsReportMastFunc.Enum_ReportId.DocStaffOpcMast
+            pRepId = clsReportMastFunc.Enum_ReportId.eXMS020R030
 
         Catch ex As Exception
             ErrorProc(ex, True)

@@ -43,7 +43,7 @@ Partial Public Class XMS030F010
             '-----------------------------------------------
             'システム名設定
             setTabProduct()  '20120208
-            Me.pRepId = clsReportMastFunc.Enum_ReportId.XMS030R010
+            Me.pRepId = clsReportMastFunc.Enum_ReportId.eXMS030R010
             ' Focusing the combo raises GotFocus, which stores the starting text in BackKeyCd for
             ' the first Validated comparison.
             cmb002XMS030F010.Select()
@@ -102,7 +102,7 @@ Partial Public Class XMS030F010
     ''' </summary>
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
-    Private Sub btn006XMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn006XMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn006XMS000F010.Click
         log(clsSysMst.logLevel.NRM, "btn006XMS000F010_Click", "保存ボタンクリック Start")
 
         Try
@@ -117,7 +117,7 @@ Partial Public Class XMS030F010
     ''' </summary>
     ''' <param name="sender">     日付発生元オブジェクト	</param>
     ''' <param name="e">         イベント発生時のデータ　	</param>
-    Private Sub btn007XMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn007XMS000F010_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn007XMS000F010.Click
         log(clsSysMst.logLevel.NRM, "btn007XMS000F010_Click", "削除ボタンクリック Start")
 
         Try
@@ -138,7 +138,7 @@ Partial Public Class XMS030F010
         Try
             staNyusi = New clsStaff
             With cmb002XMS030F010
-                staNyusi.dspStaffForm(Me, .Name, .LinkControl, clsStaff.Enum_DspMode.Entry, .DoctorFlg)
+                staNyusi.dspStaffForm(Me, .Name, .LinkControl, clsStaff.Enum_DspMode.eIns, .DoctorFlg)
             End With
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -375,7 +375,7 @@ Partial Public Class XMS030F010
                     ' leaves the choice of page here, and tpg264 is added directly below. The
                     ' licence list must be passed, because the SystemAuthority branch calls
                     ' IndexOf on it.
-                    setTabPageFnc(CType(clsXTM_PRODUCT.Enum_Product_No.SystemAuthority, clsXTM_PRODUCT.Enum_Product_No), Nothing, Nothing, aryLicence)
+                    setTabPageFnc(CType(clsXTM_PRODUCT.Enum_Product_No.DETAIL, clsXTM_PRODUCT.Enum_Product_No), Nothing, Nothing, aryLicence)
                     .TabPages.Add(tpg264XMS030F010)
                 End If
                 If .TabPages.Count > 0 Then
@@ -412,7 +412,7 @@ Partial Public Class XMS030F010
                 ' Each product fills one fixed designer tab page. Each setControl call hands the
                 ' helper one label and its pair of radio buttons.
                 Select Case ProductNo
-                    Case clsXTM_PRODUCT.Enum_Product_No.Staff '1
+                    Case clsXTM_PRODUCT.Enum_Product_No.MEDICAL '1
                         tpgProduct = tpg009XMS030F010
                         .setControl(lbl014XMS030F010 _
                                     , rdo016XMS030F010 _
@@ -450,7 +450,7 @@ Partial Public Class XMS030F010
                         .setControl(lbl219XMS030F010 _
                                     , rdo221XMS030F010 _
                                     , rdo222XMS030F010)
-                    Case clsXTM_PRODUCT.Enum_Product_No.ApplicationInfo '2
+                    Case clsXTM_PRODUCT.Enum_Product_No.CANCER '2
                         tpgProduct = tpg010XMS030F010
                         .setControl(lbl054XMS030F010 _
                                     , rdo056XMS030F010 _
@@ -482,7 +482,7 @@ Partial Public Class XMS030F010
                         .setControl(lbl090XMS030F010 _
                                     , rdo092XMS030F010 _
                                     , rdo093XMS030F010)
-                    Case clsXTM_PRODUCT.Enum_Product_No.ResourceManagement '3
+                    Case clsXTM_PRODUCT.Enum_Product_No.LEND '3
                         tpgProduct = tpg011XMS030F010
                         .setControl(lbl094XMS030F010 _
                                     , rdo096XMS030F010 _
@@ -537,7 +537,7 @@ Partial Public Class XMS030F010
                         .setControl(lbl130XMS030F010 _
                                     , rdo132XMS030F010 _
                                     , rdo133XMS030F010)
-                    Case clsXTM_PRODUCT.Enum_Product_No.InventoryManagement '4
+                    Case clsXTM_PRODUCT.Enum_Product_No.CASEFINDER '4
                         tpgProduct = tpg012XMS030F010
                         .setControl(lbl134XMS030F010 _
                                     , rdo136XMS030F010 _
@@ -569,7 +569,7 @@ Partial Public Class XMS030F010
                         .setControl(lbl170XMS030F010 _
                                     , rdo172XMS030F010 _
                                     , rdo173XMS030F010)
-                    Case clsXTM_PRODUCT.Enum_Product_No.ProductionManagement '5
+                    Case clsXTM_PRODUCT.Enum_Product_No.SYSTEM '5
                         tpgProduct = tpg013XMS030F010
                         .setControl(lbl174XMS030F010 _
                                     , rdo176XMS030F010 _
@@ -601,7 +601,7 @@ Partial Public Class XMS030F010
                         .setControl(lbl210XMS030F010 _
                                     , rdo212XMS030F010 _
                                     , rdo213XMS030F010)
-                    Case clsXTM_PRODUCT.Enum_Product_No.MedicalDivision '6
+                    Case clsXTM_PRODUCT.Enum_Product_No.BARCODE '6
                         tpgProduct = tpg223XMS030F010
                         .setControl(lbl224XMS030F010 _
                                     , rdo226XMS030F010 _
@@ -635,7 +635,7 @@ Partial Public Class XMS030F010
                                     , rdo263XMS030F010)
                     ' This branch sets no tpgProduct, because setTabProduct adds tpg264 itself. If
                     ' aryLicence is left as Nothing, the IndexOf calls below throw.
-                    Case clsXTM_PRODUCT.Enum_Product_No.SystemAuthority '21
+                    Case clsXTM_PRODUCT.Enum_Product_No.DETAIL '21
                         If aryLicence.IndexOf(1) > -1 Then
                             .setControl(Nothing _
                                         , Nothing _
@@ -687,7 +687,7 @@ Partial Public Class XMS030F010
                 If dt IsNot Nothing Then .setDispCtl(dt)
 
                 Select Case ProductNo
-                    Case clsXTM_PRODUCT.Enum_Product_No.Staff '1
+                    Case clsXTM_PRODUCT.Enum_Product_No.MEDICAL '1
                         With clsDPC
                             Dim ctl As Control = Nothing
                             Try
@@ -702,7 +702,7 @@ Partial Public Class XMS030F010
                                 ctl = Nothing
                             End Try
                         End With
-                    Case clsXTM_PRODUCT.Enum_Product_No.ResourceManagement '3
+                    Case clsXTM_PRODUCT.Enum_Product_No.LEND '3
                         With clsDPC
                             Dim ctl As Control = Nothing
                             Try

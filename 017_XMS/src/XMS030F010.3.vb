@@ -673,7 +673,7 @@ Partial Public Class XMS030F010
                     'データ条件設定
                     dr = CType(.Rows(.CurrentRow.Index).DataBoundItem, DataRowView).Row
 
-                ElseIf argTrigger = ENUM_DISP_TRIGGER.CODE Then
+                ElseIf argTrigger = ENUM_DISP_TRIGGER.CD Then
                     '使用者コードイベント用
                     If Not .DataSource Is Nothing Then
 

@@ -185,7 +185,7 @@ Partial Public Class XMS030F010
             ' This is only valid while focus is on a BT_MultiComboBox. Any other active control
             ' makes DirectCast throw.
             With DirectCast(Me.ActiveControl, TELREMEX.BT_MultiComboBox)
-                clsStaff.dspStaffForm(Me, .Name, .LinkControl, BRIVIVEL.clsStaff.Enum_DspMode.XTMCTL, .DoctorFlg)
+                clsStaff.dspStaffForm(Me, .Name, .LinkControl, BRIVIVEL.clsStaff.Enum_DspMode.eIns, .DoctorFlg)
             End With
         Catch ex As Exception
             Throw
@@ -346,6 +346,11 @@ Partial Public Class XMS030F010
             Return New String(CST_FLG_OFF, getLength(argProductNo))
         End Function
 #Region " 使用法区分No "
+        ''' <summary>機能No（XTM_FUNCTION.FNC_NO）</summary>
+        Public Enum RCNO
+            MedicalReferencePermission = 2     '参照（診療情報）
+            TourokuPermission = 41              '登録／貸出（貸出管理）
+        End Enum
 #End Region
 #End Region
 

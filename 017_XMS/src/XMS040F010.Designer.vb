@@ -203,7 +203,7 @@ Partial Class XMS040F010
         Me.msk006XMS040F010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk006XMS040F010.Location = New System.Drawing.Point(147, 141)
         Me.msk006XMS040F010.Mask = "000-0000"
-        Me.msk006XMS040F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.桁一致
+        Me.msk006XMS040F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk006XMS040F010.Name = "msk006XMS040F010"
         Me.msk006XMS040F010.ResetOnSpace = False
         Me.msk006XMS040F010.Size = New System.Drawing.Size(72, 22)

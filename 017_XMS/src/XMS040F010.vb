@@ -54,7 +54,7 @@ Public Class XMS040F010
             pFrm = DirectCast(Me.Owner, TELREMEX.frmBase)
 
             '帳票ID設定
-            pRepId = Enum_ReportId.XMS040P
+            pRepId = Enum_ReportId.eXMS040R010
 
             Call SelXTM_HSPNAME()
 

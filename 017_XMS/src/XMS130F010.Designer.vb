@@ -220,7 +220,7 @@ Partial Class XMS130F010
         Me.msk010XMS130F010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk010XMS130F010.Location = New System.Drawing.Point(178, 211)
         Me.msk010XMS130F010.Mask = "000-0000"
-        Me.msk010XMS130F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ZipCodePartition
+        Me.msk010XMS130F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.POST
         Me.msk010XMS130F010.Name = "msk010XMS130F010"
         Me.msk010XMS130F010.ResetOnSpace = False
         Me.msk010XMS130F010.Size = New System.Drawing.Size(72, 22)

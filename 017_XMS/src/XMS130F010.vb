@@ -192,8 +192,8 @@ Public Class XMS130F010
 
             'コンボ初期設定
             Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
-                cmb007XMS130F010.DataSource = cliCombo.getCombo(clsDB, clsComboCom.Enum_ComboType.MED_AGENCY_GRP)
-                cmb012XMS130F010.DataSource = cliCombo.getCombo(clsDB, clsComboCom.Enum_ComboType.AREA)
+                cmb007XMS130F010.DataSource = cliCombo.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_MedAgencyGrp)
+                cmb012XMS130F010.DataSource = cliCombo.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_Area)
             End Using
             'コンボボックス幅調整
             cmb007XMS130F010.setDropDownWidth()
@@ -634,35 +634,35 @@ Public Class XMS130F010
             alCriteria = New ArrayList
             ' Each key equals a column's DataPropertyName; a column missing here has no sort
             ' criteria for SortRow.
-            alCriteria.Add(New DictionaryEntry("MED_AGENCY_CD", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("MED_AGENCY_CD", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("MED_AGENCY_CD", alCriteria)
             '医療機関名
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("MED_AGENCY_NM", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("MED_AGENCY_NM", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("MED_AGENCY_NM", alCriteria)
             '医療機関グループ名
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("MED_AGENCY_GRP_NM", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("MED_AGENCY_GRP_NM", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("MED_AGENCY_GRP_NM", alCriteria)
             '郵便番号
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("ZIP_CD", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("ZIP_CD", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("ZIP_CD", alCriteria)
             '診療圏名
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("AREA_NM", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("AREA_NM", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("AREA_NM", alCriteria)
             '住所
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("ADDRESS_NM", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("ADDRESS_NM", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("ADDRESS_NM", alCriteria)
             '電話番号
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("TELNUMBER", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("TELNUMBER", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("TELNUMBER", alCriteria)
             '表示順
             alCriteria = New ArrayList
-            alCriteria.Add(New DictionaryEntry("AG_DSPORDER", clsGridSort.Enum_SortType.eNone))
+            alCriteria.Add(New DictionaryEntry("AG_DSPORDER", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("AG_DSPORDER", alCriteria)
 
         Catch ex As Exception
@@ -1425,7 +1425,7 @@ Public Class XMS130F010
                         Using clsDB As New clsDB(clsSysMst.ctlConfigData, False)
                             ' Reloaded so the list reflects the group table after the group screen
                             ' closes. The prior selection is restored below.
-                            cmb007XMS130F010.DataSource = cliCombo.getCombo(clsDB, clsComboCom.Enum_ComboType.MED_AGENCY_GRP)
+                            cmb007XMS130F010.DataSource = cliCombo.getCombo(clsDB, clsComboCom.Enum_ComboType.Enum_M_MedAgencyGrp)
                         End Using
                         'コンボボックス幅調整
                         cmb007XMS130F010.setDropDownWidth()

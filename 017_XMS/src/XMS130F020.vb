@@ -412,15 +412,15 @@ Partial Public Class XMS130F020
 
             ahList = New ArrayList
             ' Each key is the DataPropertyName of one grid column.
-            ahList.Add(New DictionaryEntry("MED_AGENCY_GRP_CD", clsGridSort.Enum_SortType.Text))
+            ahList.Add(New DictionaryEntry("MED_AGENCY_GRP_CD", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("MED_AGENCY_GRP_CD", ahList)
 
             ahList = New ArrayList
-            ahList.Add(New DictionaryEntry("MED_AGENCY_GRP_NM", clsGridSort.Enum_SortType.Text))
+            ahList.Add(New DictionaryEntry("MED_AGENCY_GRP_NM", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("MED_AGENCY_GRP_NM", ahList)
 
             ahList = New ArrayList
-            ahList.Add(New DictionaryEntry("DSPORDER", clsGridSort.Enum_SortType.Text))
+            ahList.Add(New DictionaryEntry("DSPORDER", clsGridSort.Enum_SortType.SortNone))
             cliGridSort.Add("DSPORDER", ahList)
 
         Catch ex As Exception
@@ -638,17 +638,17 @@ Partial Public Class XMS130F020
                         ' Both calls to execInsUpdMTM_MED_AGENCY_GRP_OneRec run inside this one
                         ' transaction. The call with True runs first, and the call with False runs
                         ' only when it returns 0. A failure in either call rolls back both.
-                        cliDB.ctlTran(Enum_DB_Mode.Trn_Start, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         ' insert or updateを実行（update時にupdateとならない為）
                         If cliMTM_MED_AGENCY_GRP.execInsUpdMTM_MED_AGENCY_GRP_OneRec(cliDB, _MedGrp, True) = 0 Then
                             ' insert or updateの結果、insert実行の場合
                             Call cliMTM_MED_AGENCY_GRP.execInsUpdMTM_MED_AGENCY_GRP_OneRec(cliDB, _MedGrp, False)
 
                         End If
-                        cliDB.ctlTran(Enum_DB_Mode.Trn_End, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
                     Catch ex As Exception
 
-                        cliDB.ctlTran(Enum_DB_Mode.Trn_RollBack, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         Throw
 
                     End Try
@@ -698,14 +698,14 @@ Partial Public Class XMS130F020
 
                     Try
 
-                        cliDB.ctlTran(Enum_DB_Mode.Trn_Start, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         ' 削除を実行
                         cliMTM_MED_AGENCY_GRP.execDelMED_AGENCY_GRP_Patient(cliDB, txt002XMS130F020.Text)
-                        cliDB.ctlTran(Enum_DB_Mode.Trn_End, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     Catch ex As Exception
 
-                        cliDB.ctlTran(Enum_DB_Mode.Trn_RollBack, False)
+                        cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         Throw
 
                     End Try

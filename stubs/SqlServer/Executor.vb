@@ -1,6 +1,7 @@
 ' SQL Server stand-in: runs one T-SQL batch on PostgreSQL (statement by statement, IF/BEGIN..END evaluated here),
 ' keeps SQL Server's transaction behaviour (a failed statement does not end the transaction: savepoints) and maps
-' PostgreSQL errors to the SQL Server numbers the code checks.
+' PostgreSQL errors to the SQL Server numbers the code checks. A blank string literal PostgreSQL cannot read as a number
+' or datetime is rewritten as T-SQL converts it (BlankLiteral) and the statement run again.
 Imports Npgsql
 Imports NpgsqlTypes
 
@@ -97,6 +98,7 @@ Public Class Executor
                     Case "commit", "rollback" : EndTran(pg.Special = "commit") : If w IsNot Nothing Then w.Done(0, False, False)
                     Case "updatestats"
                         Raw("ANALYZE") : If w IsNot Nothing Then w.Done(0, False, False)
+                    Case "shrink" : Raw(If(InTran, "ANALYZE", "VACUUM")) : If w IsNot Nothing Then w.Done(0, False, False)
                     Case "backup" : Backup(pg.Arg) : If w IsNot Nothing Then w.Done(0, False, False)
                     Case "noop" : If w IsNot Nothing Then w.Done(0, False, False)
                     Case Else : Throw New SqlError(2812, 16, $"Could not find stored procedure '{pg.Arg}'.")
@@ -156,6 +158,7 @@ Public Class Executor
             End Using
             cur = Nothing
             If InTran Then Raw("RELEASE SAVEPOINT tds_sp")
+            If LostViews.ContainsKey(Db) AndAlso Text.RegularExpressions.Regex.IsMatch(pg.Sql, "^\s*(CREATE|ALTER|SELECT\b.*\bINTO)\b", Text.RegularExpressions.RegexOptions.IgnoreCase) Then RemakeViews()
         Catch ex As PostgresException
             cur = Nothing
             If InTran Then Raw("ROLLBACK TO SAVEPOINT tds_sp") : Raw("RELEASE SAVEPOINT tds_sp")
@@ -165,20 +168,89 @@ Public Class Executor
                 If w IsNot Nothing Then w.Done(0, False, False)
                 Return
             End If
+            ' SQL Server drops a table or view that views read and keeps those views (they work again once it is made again)
+            If ex.SqlState = "2BP01" AndAlso Text.RegularExpressions.Regex.IsMatch(pg.Sql, "^\s*DROP (TABLE|VIEW) ", Text.RegularExpressions.RegexOptions.IgnoreCase) AndAlso Not pg.Sql.EndsWith(" CASCADE") Then
+                Dim before = ViewDefs()
+                pg.Sql &= " CASCADE"
+                Exec(pg, prms, w, retry, scalarCb, mode)
+                Dim lost = LostViews.GetOrAdd(Db, Function(k) New Concurrent.ConcurrentDictionary(Of String, String))
+                Dim after = ViewDefs()
+                For Each kv In before.Where(Function(x) Not after.ContainsKey(x.Key) AndAlso Not Text.RegularExpressions.Regex.IsMatch(pg.Sql, "(^|\W)""?" & Text.RegularExpressions.Regex.Escape(x.Key) & """?(\W|$)", Text.RegularExpressions.RegexOptions.IgnoreCase))
+                    lost(kv.Key) = kv.Value
+                Next
+                Return
+            End If
+            Dim fixedSql = BlankLiteral(If(mode = 3, pg.SqlNoLock, pg.Sql), ex, 0)
+            If fixedSql IsNot Nothing Then
+                If mode = 3 Then pg.SqlNoLock = fixedSql Else pg.Sql = fixedSql
+                Exec(pg, prms, w, retry, scalarCb, mode) : Return
+            End If
             If mode = 0 AndAlso ex.SqlState = "0A000" AndAlso pg.SqlNoLock IsNot Nothing Then
                 Exec(pg, prms, w, True, scalarCb, 3) : Return
             End If
-            If mode = 0 AndAlso pg.ParamOrder.Count > 0 AndAlso (ex.SqlState = "42P18" OrElse ex.SqlState = "42P08" OrElse ex.SqlState = "42883" OrElse ex.SqlState = "42804" OrElse ex.SqlState = "22P02") Then
-                Exec(pg, prms, w, True, scalarCb, If(ex.SqlState.StartsWith("42P") OrElse ex.SqlState = "22P02", 1, 2)) : Return
+            If mode = 0 AndAlso pg.ParamOrder.Count > 0 AndAlso (ex.SqlState = "42P18" OrElse ex.SqlState = "42P08" OrElse ex.SqlState = "42883" OrElse ex.SqlState = "42804" OrElse ex.SqlState = "22P02" OrElse ex.SqlState = "22007") Then
+                Exec(pg, prms, w, True, scalarCb, If(ex.SqlState.StartsWith("42P") OrElse ex.SqlState.StartsWith("22"), 1, 2)) : Return
+            End If
+            If (mode = 1 OrElse mode = 2) AndAlso (ex.SqlState = "42804" OrElse ex.SqlState = "42883") Then
+                Exec(pg, prms, w, True, scalarCb, mode + If(mode = 1, 1, 2)) : Return
             End If
             Throw MapError(ex)
         End Try
     End Sub
 
-    ' mode 0: strings as unknown (PostgreSQL infers the column's type), others typed; 1: strings as text; 2: all as unknown text
+    ' Views dropped with a table (per database: name → definition), made again after a later CREATE/ALTER/SELECT INTO.
+    Private Shared LostViews As New Concurrent.ConcurrentDictionary(Of String, Concurrent.ConcurrentDictionary(Of String, String))
+
+    Private Function ViewDefs() As Dictionary(Of String, String)
+        Dim r As New Dictionary(Of String, String)
+        Using c As New NpgsqlCommand("SELECT viewname::text, definition FROM pg_views WHERE schemaname = 'public'", Conn)
+            Using rd = c.ExecuteReader()
+                While rd.Read() : r(rd.GetString(0)) = rd.GetString(1) : End While
+            End Using
+        End Using
+        Return r
+    End Function
+
+    Private Sub RemakeViews()
+        Dim lost = LostViews(Db), again = True
+        While again
+            again = False
+            For Each kv In lost.ToArray()
+                If InTran Then Raw("SAVEPOINT tds_vw")
+                Try
+                    Raw("CREATE VIEW " & Translator.Q(kv.Key) & " AS " & kv.Value)
+                    again = True : lost.TryRemove(kv.Key, Nothing)
+                    If InTran Then Raw("RELEASE SAVEPOINT tds_vw")
+                Catch ex As PostgresException
+                    If InTran Then Raw("ROLLBACK TO SAVEPOINT tds_vw") : Raw("RELEASE SAVEPOINT tds_vw")
+                    If ex.SqlState = "42P07" Then lost.TryRemove(kv.Key, Nothing)
+                End Try
+            Next
+        End While
+    End Sub
+
+    ' A string of blanks that PostgreSQL had to read as a number or datetime (COALESCE(dt, ''), CASE ... THEN '' ELSE
+    ' intcol END, a UNION column, CAST('' AS int)): T-SQL converts it to 0 / 1900-01-01; the statement text with that
+    ' literal written so, or Nothing. off: characters sent before sql (--check's PREPARE).
+    Public Shared Function BlankLiteral(sql As String, ex As PostgresException, off As Integer) As String
+        If (ex.SqlState <> "22007" AndAlso ex.SqlState <> "22P02") OrElse ex.Position <= off OrElse sql Is Nothing Then Return Nothing
+        Dim m = Text.RegularExpressions.Regex.Match(ex.MessageText, "^invalid input syntax for type ([a-z ]+): ""\s*""$")
+        Dim i = ex.Position - 1 - off, j = If(i < sql.Length AndAlso sql(i) = "'"c, sql.IndexOf("'"c, i + 1), -1)
+        If Not m.Success OrElse j < 0 OrElse sql.Substring(i + 1, j - i - 1).Trim() <> "" OrElse (j + 1 < sql.Length AndAlso sql(j + 1) = "'"c) Then Return Nothing
+        Dim ty = m.Groups(1).Value
+        Dim v = If(ty.StartsWith("timestamp") OrElse ty = "date", "'1900-01-01'", If(ty.StartsWith("time"), "'00:00:00'",
+                If({"smallint", "integer", "bigint", "numeric", "real", "double precision"}.Contains(ty), "'0'", Nothing)))
+        Return If(v Is Nothing, Nothing, sql.Substring(0, i) & v & sql.Substring(j + 1))
+    End Function
+
+    ' mode 0: strings as unknown (PostgreSQL infers the column's type), others typed; 1: strings as text; 2: all as unknown text;
+    ' 4: strings that are whole numbers as int (CASE @s WHEN 2 THEN 1 ELSE @s END: T-SQL's result is int), others as in 0
     Private Shared Function MakeParam(p As RpcParam, mode As Integer) As NpgsqlParameter
         Dim np As New NpgsqlParameter()
-        Dim v = p.Value
+        Dim v = p.Value, n As Integer
+        If mode = 4 AndAlso p.IsString AndAlso Integer.TryParse(Convert.ToString(v), n) Then
+            np.NpgsqlDbType = NpgsqlDbType.Integer : np.Value = n : Return np
+        End If
         If mode = 2 AndAlso v IsNot DBNull.Value Then
             If TypeOf v Is DateTime Then v = CDate(v).ToString("yyyy-MM-dd HH:mm:ss.fff")
             If TypeOf v Is Byte() Then

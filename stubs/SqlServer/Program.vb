@@ -71,7 +71,14 @@ Module Program
                     Dim p = Translator.Translate(If(s.Kind = "if", s.Cond, s.Toks))
                     If p.Special <> "" Then Continue While
                     Try
-                        Using cmd As New NpgsqlCommand("PREPARE tds_chk AS " & p.Sql, c) : cmd.ExecuteNonQuery() : End Using
+                        Do
+                            Try
+                                Using cmd As New NpgsqlCommand("PREPARE tds_chk AS " & p.Sql, c) : cmd.ExecuteNonQuery() : End Using
+                                Exit Do
+                            Catch e As PostgresException When Executor.BlankLiteral(p.Sql, e, 19) IsNot Nothing
+                                p.Sql = Executor.BlankLiteral(p.Sql, e, 19)
+                            End Try
+                        Loop
                         Using cmd As New NpgsqlCommand("DEALLOCATE tds_chk", c) : cmd.ExecuteNonQuery() : End Using
                     Catch e As PostgresException
                         bad += 1

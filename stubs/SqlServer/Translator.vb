@@ -1,9 +1,9 @@
 ' SQL Server stand-in: T-SQL to PostgreSQL. A tokenizer (strings, [names], comments, @params) and rewrites of the
 ' forms the code uses: CONVERT/CAST types and styles, ISNULL, TOP, DATEADD/DATEDIFF/DATEPART, dbo., table hints
 ' (UPDLOCK → FOR UPDATE [NOWAIT]), UPDATE alias ... FROM, DELETE without FROM, CREATE/ALTER TABLE types and options,
-' IF/BEGIN..END (run by Executor), transactions, EXEC sp_updatestats, BACKUP DATABASE. Functions such as GETDATE, LEN,
-' DATEADD and the string '+' live in PostgreSQL (pg_init.sql). Names fold to lower case in PostgreSQL; result columns
-' come back as the statement spelled them, otherwise in upper case (the schema's spelling).
+' IF/BEGIN..END (run by Executor), transactions, EXEC sp_updatestats, DBCC SHRINKDATABASE, BACKUP DATABASE. Functions
+' such as GETDATE, LEN, DATEADD and the string '+' live in PostgreSQL (pg_init.sql). Names fold to lower case in
+' PostgreSQL; result columns come back as the statement spelled them, otherwise in upper case (the schema's spelling).
 Imports System.Text
 
 Public Class Tok
@@ -198,7 +198,7 @@ Public Module Translator
     Private Function StartsStmt(toks As List(Of Tok), k As Integer, first As String, sawSource As Boolean) As Boolean
         Dim w = toks(k).U, prev = U(toks, k - 1), nxt = U(toks, k + 1)
         Select Case w
-            Case "ELSE", "END", "INSERT", "TRUNCATE", "DECLARE", "BACKUP", "USE", "PRINT", "EXEC", "EXECUTE", "GRANT", "RETURN", "IF", "BEGIN", "COMMIT", "ROLLBACK", "CREATE", "SAVE"
+            Case "ELSE", "END", "INSERT", "TRUNCATE", "DECLARE", "BACKUP", "USE", "PRINT", "EXEC", "EXECUTE", "GRANT", "RETURN", "IF", "BEGIN", "COMMIT", "ROLLBACK", "CREATE", "SAVE", "DBCC"
                 Return Not (w = "INSERT" AndAlso prev = "BULK")
             Case "UPDATE", "DELETE" : Return prev <> "ON" AndAlso prev <> "FOR"
             Case "ALTER" : Return nxt <> "COLUMN"
@@ -324,6 +324,7 @@ Public Module Translator
                 Dim p = t.Skip(1).FirstOrDefault(Function(x) (x.K = "w"c OrElse x.K = "q"c) AndAlso x.Orig.ToLowerInvariant() <> "dbo")
                 Dim nm = If(p Is Nothing, "", p.Orig.ToLowerInvariant())
                 r.Special = If(nm = "sp_updatestats", "updatestats", "exec") : r.Arg = nm : Return r
+            Case "DBCC" : r.Special = If(second = "SHRINKDATABASE" OrElse second = "SHRINKFILE", "shrink", "noop") : Return r
             Case "BACKUP"
                 Dim s = t.FirstOrDefault(Function(x) x.K = "s"c)
                 r.Special = "backup" : r.Arg = If(s Is Nothing, "", s.T.Substring(1, s.T.Length - 2).Replace("''", "'")) : Return r

@@ -139,6 +139,9 @@ DO $$ DECLARE s text; n text; o text; f text; BEGIN
 END $$;
 -- DATEADD/DATEDIFF/DATEPART with a string date (a varchar column or parameter): T-SQL converts it to datetime
 CREATE OR REPLACE FUNCTION dateadd(text, numeric, text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT dateadd($1, $2, tsql_dt($3)) $$;
+-- ... and a number sent as a string (an nvarchar parameter, '14', nvarchar + nvarchar)
+CREATE OR REPLACE FUNCTION dateadd(text, text, timestamp) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT dateadd($1, tsql_cmpnum($2), $3) $$;
+CREATE OR REPLACE FUNCTION dateadd(text, text, text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT dateadd($1, tsql_cmpnum($2), tsql_dt($3)) $$;
 CREATE OR REPLACE FUNCTION datediff(text, text, timestamp) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, tsql_dt($2), $3) $$;
 CREATE OR REPLACE FUNCTION datediff(text, timestamp, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, $2, tsql_dt($3)) $$;
 CREATE OR REPLACE FUNCTION datediff(text, text, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, tsql_dt($2), tsql_dt($3)) $$;

@@ -59,8 +59,9 @@ Public Module Ui
                 End Try
             End Sub)
         th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
         th.Start()
-        th.Join()
+        If Not th.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("the screen did not finish within 2 minutes")
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
     End Sub
 

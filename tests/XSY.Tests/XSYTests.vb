@@ -241,7 +241,7 @@ Public Class XSYTests
         Assert.Equal("テスト設定", CStr(Exec("SELECT SET_NM FROM XTW_ENV_WORK WHERE PRT_ID='XSY050R010' AND OPERATING_SET_CD='C1001' AND SET_VAL='B'")))
     End Sub
 
-    <Fact(Skip:="the SQL Server stand-in does not take DBCC SHRINKDATABASE yet (the shrink step); passes with it")>
+    <Fact>
     Public Sub XSY020F010_BacksUpDatabaseTemplatesAndConfig()
         ' BT4.config and BT4Backup.config stand beside the program (Application.StartupPath: here the test host's
         ' folder, so the files put there are removed after the test), as the Zip32j stand-in.

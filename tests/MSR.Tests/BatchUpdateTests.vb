@@ -1,0 +1,80 @@
+Imports TELREMEX
+Imports Xunit
+
+''' <summary>Batch updates: list → select all → 更新 → the update dialog's run (F7) writes the selected rows' table.</summary>
+Public Class BatchUpdateTests
+    Private Shared Function RunUpdate(menuButton As String, fill As Action(Of Form)) As List(Of String)
+        StartUp()
+        PutPatients()
+        Return ListTests.WithList(menuButton,
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn007MSR000F020").PerformClick()      '更新
+                Dim dlg As Form = list.OwnedForms.Single()
+                fill(dlg)
+                Ctl(Of Button)(dlg, "btn005MSR000F010").PerformClick()       '実行
+            End Sub)
+    End Function
+
+    Private Shared Sub CodeAndName(dlg As Form)
+        Ctl(Of RadioButton)(dlg, "rdo004MSR000F040").Checked = True
+        Ctl(Of Control)(dlg, "txt009MSR000F040").Text = "88.01"
+        Ctl(Of RadioButton)(dlg, "rdo015MSR000F040").Checked = True
+        Ctl(Of Control)(dlg, "txt011MSR000F040").Text = "一括名称"
+    End Sub
+
+    <Theory>
+    <InlineData("btn024MSR020F010", "LORRIRIA_OPE", "OPE_NM", "chk001MSR070F030")>
+    <InlineData("btn028MSR020F010", "LORRIRIA_CARE", "CARE_NM", Nothing)>
+    <InlineData("btn032MSR020F010", "LORRIRIA_TEST", "TEST_NM", Nothing)>
+    Public Sub CodeAndNameAreOverwritten(menuButton As String, table As String, nameColumn As String, target As String)
+        Dim msgs = RunUpdate(menuButton, Sub(dlg)
+                                             If target IsNot Nothing Then Ctl(Of CheckBox)(dlg, target).Checked = True
+                                             CodeAndName(dlg)
+                                         End Sub)
+        Dim dt = Query(String.Format("SELECT {0} FROM {1} WHERE PATIENT_NO LIKE '90000000%' AND ICD9CM_CD='88.01'", nameColumn, table))
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Select(nameColumn & "='一括名称'").Length = 2, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
+    Public Sub ManagedItemsReceiptDateIsSet()
+        Dim msgs = RunUpdate("btn058MSR020F010",
+            Sub(dlg)
+                Ctl(Of CheckBox)(dlg, "chk005MSR160F030").Checked = True
+                Ctl(Of RadioButton)(dlg, "rdo007MSR160F030").Checked = True
+                Ctl(Of BT_Date)(dlg, "dte008MSR160F030").DateValue = New Date(2021, 1, 2)
+            End Sub)
+        Dim dt = Query("SELECT RECORD_RECEIPT_DT FROM LORRIRIA_LENDITM WHERE PATIENT_NO LIKE '90000000%'")
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2021, 1, 2)), String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
+    Public Sub AdmissionDaysAreRecomputed()
+        Dim msgs = RunUpdate("btn011MSR020F010", Sub(dlg) Ctl(Of CheckBox)(dlg, "chk003MSR040F030").Checked = True)
+        Dim dt = Query("SELECT HSP_DAYS FROM LORRIRIA_HSP WHERE PATIENT_NO LIKE '90000000%'")
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CInt(r(0)) > 0), String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
+    Public Sub ChartsRegistrationFinishedDateIsSet()
+        Dim msgs = RunUpdate("btn015MSR020F010",
+            Sub(dlg)
+                Ctl(Of CheckBox)(dlg, "chk004MSR050F030").Checked = True
+                Ctl(Of RadioButton)(dlg, "rdo005MSR050F030").Checked = True
+                Ctl(Of BT_Date)(dlg, "dte008MSR050F030").DateValue = New Date(2021, 3, 4)
+            End Sub)
+        Dim dt = Query("SELECT REG_FINISHED_DT FROM LORRIRIA_CH WHERE PATIENT_NO LIKE '90000000%'")
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2021, 3, 4)), String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
+    Public Sub DiagnosesCancerRegistryDateIsSet()
+        Dim msgs = RunUpdate("btn019MSR020F010",
+            Sub(dlg)
+                Ctl(Of CheckBox)(dlg, "chk044MSR060F030").Checked = True
+                Ctl(Of BT_Date)(dlg, "dte045MSR060F030").DateValue = New Date(2021, 5, 6)
+            End Sub)
+        Dim dt = Query("SELECT CNR_REG_EXTRACT_DT FROM LORRIRIA_DISEASE WHERE PATIENT_NO LIKE '90000000%'")
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2021, 5, 6)), String.Join(" | ", msgs))
+    End Sub
+End Class

@@ -1,0 +1,36 @@
+Imports TELREMEX
+Imports Xunit
+
+''' <summary>CSV output with a saved pattern (MTM_SEARCH_CSV_*) from the patients list's output dialog.</summary>
+Public Class CsvTests
+    <Fact>
+    Public Sub PatternOutputWritesTheSelectedPatients()
+        StartUp()
+        PutPatients()
+        Exec("DELETE FROM MTM_SEARCH_CSV_PTN_FIELD WHERE SCREEN_CD='MSR030F020'", "DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020'",
+             "DELETE FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD='1'", "DELETE FROM MTM_SEARCH_CSV_TBL WHERE TABLE_CD='1'",
+             "INSERT INTO MTM_SEARCH_CSV_TBL (TABLE_NM,TABLE_CD,DSPORDER,TABLE_DSP_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('QUAVOTEC_BASICINFO','1',1,N'患者基本',  '0001',GETDATE())",
+             "INSERT INTO MTM_SEARCH_CSV_FIELD (DSP_FIELD_NM,FIELD_NM,NONDSP_FLG,TABLE_CD,FIELD_CD,HSP_SPT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (N'患者氏名','PATIENT_NM',0,'1','1',0,'0001',GETDATE())",
+             "INSERT INTO MTM_SEARCH_CSV_PATTERN (SCREEN_CD,UNIT_CD,PTN_NO,OPT1_FLG,OPT2_FLG,OPT3_FLG,PTN_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MSR030F020','0',1,0,0,0,N'氏名','0001',GETDATE())",
+             "INSERT INTO MTM_SEARCH_CSV_PTN_FIELD (TABLE_CD,FIELD_CD,SCREEN_CD,UNIT_CD,PTN_NO,CSV_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1','MSR030F020','0',1,1,'0001',GETDATE())")
+        Dim msgs = ListTests.WithList("btn007MSR020F010",
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                Dim dlg As Form = list.OwnedForms.Single()
+                Ctl(Of ComboBox)(dlg, "cmb049MSR000F030").SelectedValue = 1
+                Ctl(Of Button)(dlg, "btn051MSR000F030").Enabled = True        'as leaving the pattern combo does
+                Ctl(Of Button)(dlg, "btn051MSR000F030").PerformClick()       'ＣＳＶ出力
+            End Sub)
+        ' the output's folder is in the program's completion message (出力場所：folder)
+        Dim done = msgs.FirstOrDefault(Function(m) m.Contains("出力場所："))
+        Assert.True(done IsNot Nothing, String.Join(" | ", msgs))
+        Dim csv = IO.Path.Combine(done.Substring(done.IndexOf("出力場所：") + 5).Split({vbCr, vbLf, " "}, StringSplitOptions.RemoveEmptyEntries)(0), "BT4KJ0.CSV")
+        Assert.True(IO.File.Exists(csv), csv)
+        Dim lines = IO.File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift-JIS"))
+        Assert.Equal(3, lines.Length)
+        Assert.Equal("患者番号,患者氏名", lines(0))
+        Assert.Equal("9000000001,検索　一郎", lines(1))
+        IO.File.Delete(csv)
+    End Sub
+End Class

@@ -1,0 +1,27 @@
+Imports TELREMEX
+Imports Xunit
+
+''' <summary>Excel output of a list through MRP (the patients list's output dialog, template and sheet from the print setting).</summary>
+Public Class OutputTests
+    <Fact>
+    Public Sub ExcelOutputOfThePatientsList()
+        StartUp()
+        PutPatients()
+        Dim tpl As String = Nothing
+        ' the program writes Excel outputs to <parent of its folder>\Excel, which must exist
+        Dim outDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "Excel")).FullName
+        For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
+        Dim msgs = ListTests.WithList("btn007MSR020F010",
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                Dim dlg As Form = list.OwnedForms.Single()
+                tpl = Ctl(Of Control)(dlg, "txt033MSR000F030").Text
+                Ctl(Of Button)(dlg, "btn037MSR000F030").PerformClick()       'ＥＸＣＥＬ実行
+            End Sub)
+        Assert.True(tpl.EndsWith("MRP030E010.xls"), tpl)
+        Dim xls = IO.Directory.GetFiles(outDir, "*.xls")
+        Assert.True(xls.Length = 1, outDir & ": " & String.Join(" | ", msgs))
+        IO.File.Delete(xls(0))
+    End Sub
+End Class
