@@ -99,7 +99,7 @@ Partial Public Class RALMEVO010F010
             userData = New BRIVIVEL.clsXTM_USER
 
             '上部マスタメンテナンス権限チェック
-            If userData.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.eMstControlAuthority) Then
+            If userData.getAuthority(BRIVIVEL.clsXTM_USER.Enum_Authority.PRD1_Masta) Then
                 Me.chk092RALMEVO010F010.Visible = True
                 Me.txt093RALMEVO010F010.Visible = True
                 Me.btn094RALMEVO010F010.Visible = True

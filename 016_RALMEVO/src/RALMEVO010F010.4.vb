@@ -260,7 +260,7 @@ Partial Public Class RALMEVO010F010
             ' The dialog offers the CSV filter first and then all files.
             Me.cliCom.setFileDialog(Me, txtBox, New BRIVIVEL.clsCom.Enum_FileDialogType() _
              {BRIVIVEL.clsCom.Enum_FileDialogType.eCSV, _
-              BRIVIVEL.clsCom.Enum_FileDialogType.eAllFile})
+              BRIVIVEL.clsCom.Enum_FileDialogType.eALL})
         Catch ex As Exception
             ' Errors go up to the click handler, which reports them through ErrorProc.
             Throw

@@ -278,7 +278,7 @@ Partial Public Class RALMEVO010F010
             'カウンター更新
             Select Case pSMode
 
-                Case Enum_RENKEI_SYORI.renkei_SYORI_NORMAL
+                Case Enum_RENKEI_SYORI.eBASIC_HSP
                     'なんまる
                     lbl035RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl036RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -296,7 +296,7 @@ Partial Public Class RALMEVO010F010
                     End If
 
                     '「作成済」対象者項目
-                Case Enum_RENKEI_SYORI.renkei_SAKUSEI_NEXTYEAR
+                Case Enum_RENKEI_SYORI.eDISEASE
                     lbl047RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl048RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
                     lbl049RALMEVO010F010.Text = pErrCnt.ToString("#,##0")
@@ -306,7 +306,7 @@ Partial Public Class RALMEVO010F010
                         lbl049RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_TAIGAISHA
+                Case Enum_RENKEI_SYORI.eOPE
                     '対象者情報取込
                     lbl055RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl056RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -317,7 +317,7 @@ Partial Public Class RALMEVO010F010
                         lbl057RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_SAKUSEI_IKKATU
+                Case Enum_RENKEI_SYORI.eASST
                     '	&YYYY年度作成
                     lbl063RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl064RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -328,7 +328,7 @@ Partial Public Class RALMEVO010F010
                         lbl065RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_KESSEKI
+                Case Enum_RENKEI_SYORI.eEMERGENCY
                     '	欠席情報取込
                     lbl071RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl072RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -339,7 +339,7 @@ Partial Public Class RALMEVO010F010
                         lbl073RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_IKKATU
+                Case Enum_RENKEI_SYORI.eCB
                     '年令対象者情報取込
                     lbl079RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl080RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -350,7 +350,7 @@ Partial Public Class RALMEVO010F010
                         lbl081RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_SAKUSEITAISYO_IKKATSU
+                Case Enum_RENKEI_SYORI.eHSP_ASST
                     'すべての作成済み対象者情報取込
                     lbl087RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl088RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -361,7 +361,7 @@ Partial Public Class RALMEVO010F010
                         lbl089RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_JYUKENHAN_ICHIRAN_KESSEKI
+                Case Enum_RENKEI_SYORI.eBASICINFO
                     '受診券問診票一覧
                     lbl095RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl096RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -376,7 +376,7 @@ Partial Public Class RALMEVO010F010
                         lbl101RALMEVO010F010.Refresh()
                     End If
 
-                Case Enum_RENKEI_SYORI.renkei_COST_IRYOU
+                Case Enum_RENKEI_SYORI.eMED_COST
                     '医療費取込
                     lbl123RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl124RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
@@ -388,7 +388,7 @@ Partial Public Class RALMEVO010F010
                     End If
 
                     '貸出取込
-                Case Enum_RENKEI_SYORI.renkei_COST_KASHIDASHI
+                Case Enum_RENKEI_SYORI.eLENDITEM
                     lbl133RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl134RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
                     lbl135RALMEVO010F010.Text = pErrCnt.ToString("#,##0")
@@ -399,7 +399,7 @@ Partial Public Class RALMEVO010F010
                     End If
 
                     '返却取込
-                Case Enum_RENKEI_SYORI.renkei_COST_HENKYAKU
+                Case Enum_RENKEI_SYORI.eLEND
                     lbl141RALMEVO010F010.Text = pAllCnt.ToString("#,##0")
                     lbl142RALMEVO010F010.Text = pOkCnt.ToString("#,##0")
                     lbl143RALMEVO010F010.Text = pErrCnt.ToString("#,##0")

@@ -155,7 +155,7 @@ Partial Class RALMEVO020F010
         Me.msk008RALMEVO020F010.InsertKeyMode = System.Windows.Forms.InsertKeyMode.Overwrite
         Me.msk008RALMEVO020F010.Location = New System.Drawing.Point(224, 166)
         Me.msk008RALMEVO020F010.Mask = "9999999999"
-        Me.msk008RALMEVO020F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ZeroSupplyBefore
+        Me.msk008RALMEVO020F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID
         Me.msk008RALMEVO020F010.Name = "msk008RALMEVO020F010"
         Me.msk008RALMEVO020F010.ResetOnSpace = False
         Me.msk008RALMEVO020F010.Size = New System.Drawing.Size(87, 22)

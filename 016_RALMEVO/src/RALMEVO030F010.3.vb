@@ -6,7 +6,7 @@ Imports XCM.clsDefine
 Imports TELREMEX.clsSysMst
 Imports BRIVIVEL.clsCom
 
-Imports BRIVIVEL.clsCom
+' Imports BRIVIVEL.clsCom
 
 Partial Public Class RALMEVO030F010
     Inherits RALMEVO000F010
@@ -477,7 +477,7 @@ Partial Public Class RALMEVO030F010
                             Else
 
                                 '使用不可能に設定された場合
-                                CType(.Cells(lendInfo.strSelected), DataGridViewCheckBoxCell).FlatStyle = FlatStyle.Popup
+                                CType(.Cells(lendInfo.strSelected), DataGridViewCheckBoxCell).FlatStyle = FlatStyle.Flat  ' Popup: Mono's DataGridViewCheckBoxCell throws for it
 
                                 ' A disabled grid turns both buttons off in every row, whatever
                                 ' the selection.

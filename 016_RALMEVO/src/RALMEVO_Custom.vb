@@ -274,56 +274,56 @@ Public Class clsThread
             ' If enumExecType matches no case, cliThreadRALMEVO stays Nothing when the counts below
             ' are read.
             Select Case enumExecType
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_KJNY1
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBASIC_HSP
 
                     '基準価額一覧（帯タイプ１）連携
                     Using cliRALMEVO_BT4KJNY1 As New clsRALMEVO_BT4KJNY1(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileNames)
                         cliThreadRALMEVO = cliRALMEVO_BT4KJNY1.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_BM
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eDISEASE
 
                     'ベンチマーク＝二重帯等(ベンチマーク)
                     Using cliRALMEVO_BT4BM As New clsRALMEVO_BT4BM(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4BM.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_SJKT
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eOPE
 
                     '資産配分状況 連携
                     Using cliRALMEVO_BT4SJKT As New clsRALMEVO_BT4SJKT(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4SJKT.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_HSK
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eASST
 
                     '過去３年累積分配額実績 連携
                     Using cliRALMEVO_BT4HSK As New clsRALMEVO_BT4HSK(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4HSK.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_ICU
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eEMERGENCY
 
                     '内訳情報（カーブアウト）連携
                     Using cliRALMEVO_BT4ICU As New clsRALMEVO_BT4ICU(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4ICU.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_BB
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eCB
 
                     '帯タイプ２連携
                     Using cliRALMEVO_BT4BB As New clsRALMEVO_BT4BB(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4BB.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_KJNY2
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eHSP_ASST
 
                     '基準価額連携（帯タイプ2連携に含まれないグラフ)連携
                     Using cliRALMEVO_BT4KJNY2 As New clsRALMEVO_BT4KJNY2(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4KJNY2.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_KJ
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBASICINFO
 
                     '基準価額データ連携
                     If srcForm.Name = "RALMEVO010F010" Then
@@ -338,21 +338,21 @@ Public Class clsThread
                         End Using
                     End If
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_HIYO
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eMED_COST
 
                     '費用一覧
                     Using cliRALMEVO_BT4HIYO As New clsRALMEVO_BT4HIYO(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4HIYO.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_KSDS0
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eLENDITEM
 
                     '基準価額データ（時系列）PATTERN0
                     Using cliRALMEVO_BT4KSDS0 As New clsRALMEVO_BT4KSDS0(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4KSDS0.runProc()
                     End Using
 
-                Case RALMEVO010F010.Enum_RENKEI_SYORI.eBT4_KSDS1
+                Case RALMEVO010F010.Enum_RENKEI_SYORI.eLEND
 
                     '基準価額データ（時系列）PATTERN1
                     Using cliRALMEVO_BT4KSDS1 As New clsRALMEVO_BT4KSDS1(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
@@ -416,7 +416,7 @@ Public Class clsThread
             ' dtLTM_MNGITEM_ALL must be set before ExecuteL for the jobs that take them.
             Select Case enumExecTypeL
 
-                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBT4_KSDS0
+                Case RALMEVO030F010.Enum_RENKEI_SYORI.eMNGITEM
 
                     ' 基準価額データ（時系列）連携
                     '    PATTERN0(更新日時を判断して基準価額データ連携を行う)
@@ -432,7 +432,7 @@ Public Class clsThread
                     Me.NameChangeCount = cliThreadRALMEVO.NameChangeCount
                     Me.ProcessCount = cliThreadRALMEVO.ProcessCount
 
-                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBT4_KJNY1
+                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBASIC_HSP
                     ' 基準価額一覧（帯タイプ１）連携
 
                     Using cliRALMEVO_BT4LKJNY1 As New clsRALMEVO_BT4LKJNY1(CType(srcForm, RALMEVO.RALMEVO030F010), Me.fileNames, Me.cliLendInfo, Me.Index, Me.dtLTM_MNGITEM_ALL)
@@ -448,7 +448,7 @@ Public Class clsThread
 
                     Me.NameChangeCount = cliThreadRALMEVO.NameChangeCount
 
-                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBT4_KJ
+                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBASIC_PATIENT
 
                     '基準価額データ連携
                     If srcForm.Name = "RALMEVO010F010" Then
@@ -469,7 +469,7 @@ Public Class clsThread
                     Me.NameChangeCount = cliThreadRALMEVO.NameChangeCount
                     Me.ProcessCount = cliThreadRALMEVO.ProcessCount
 
-                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBT4_KSDS1
+                Case RALMEVO030F010.Enum_RENKEI_SYORI.eLENDINFO
 
                     ' 基準価額データ（時系列）連携
                     '    PATTERN1(更新日時を判断しない)
@@ -483,7 +483,7 @@ Public Class clsThread
                     Me.NameChangeCount = cliThreadRALMEVO.NameChangeCount
                     Me.ProcessCount = cliThreadRALMEVO.ProcessCount
 
-                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBT4_LKJ
+                Case RALMEVO030F010.Enum_RENKEI_SYORI.eBASIC_FROM
 
                     ' 基準価額一覧連携
                     Using cliRALMEVO_BT4LKJ As New clsRALMEVO_BT4LKJ(CType(srcForm, RALMEVO.RALMEVO030F010), Me.fileNames, Me.cliLendInfo, Me.Index, Me.dtLTM_MNGITEM_ALL)

@@ -424,7 +424,7 @@ Partial Public Class clsRALMEVO_BT4
 			alLORRIRIA_LENDITM = New ArrayList
 			' The query fills the list created just above. When no row matches, an empty list is
 			' returned rather than Nothing.
-			db.execQuery(GetType(BRIVIVEL.datLendItm), alLORRIRIA_LENDITM, True)
+			db.execQuery(GetType(datLendItm), alLORRIRIA_LENDITM, True)
 
 			Return alLORRIRIA_LENDITM
 

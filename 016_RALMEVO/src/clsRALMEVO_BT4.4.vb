@@ -340,7 +340,7 @@ Partial Public Class clsRALMEVO_BT4
             ' keeps the stored value.
             Select Case eUpd
 
-                Case Enum_Upd.eUpdPression
+                Case Enum_Upd.eNomal
                     ' Full-overwrite mode: every column takes its parameter as given, so a NULL
                     ' parameter clears the stored value instead of keeping it. DATA_CAPTURE_DT is
                     ' not in this SET list, so this mode never changes the capture date, whatever
@@ -409,7 +409,7 @@ Partial Public Class clsRALMEVO_BT4
                 ' setup, which receives bCaptureDateUpd, gives it a non-NULL value. The vbTab
                 ' pieces in the TIME_OUT_FLG line only pad the text. Whitespace must stay between
                 ' @TIME_OUT_FLG and IS NULL, or the parameter name runs into the keyword.
-                Case Enum_Upd.eUpdOpen
+                Case Enum_Upd.eChange
                     pDb.setSQL(" UPDATE LORRIRIA_HSP SET " _
                                 & " BYOREKI_NO                   = CASE WHEN @BYOREKI_NO                IS NULL THEN BYOREKI_NO                 ELSE @BYOREKI_NO                   END " _
                                 & ",DEPT_CD                      = CASE WHEN @DEPT_CD                   IS NULL THEN DEPT_CD                    ELSE @DEPT_CD                      END " _

@@ -38,14 +38,14 @@ Partial Public Class clsRALMEVO_BT4
         ' Covers statement selection, binding and execution. Any failure in those steps is passed
         ' up unchanged.
         Try
-            ' Only Enum_Upd.Update and Enum_Upd.Update_Case set a statement here, and new rows are
+            ' Only Enum_Upd.eNomal and Enum_Upd.eChange set a statement here, and new rows are
             ' written by setInsSql_LORRIRIA_CH instead. The parameter binding and execution below run
             ' after the Select for every eUpd value, including values with no Case branch. Callers
             ' should therefore pass only one of these two values.
             Select Case eUpd
                 ' Overwrites the whole row identified by the three-part key with the values in
                 ' cliCh.
-                Case Enum_Upd.Update
+                Case Enum_Upd.eNomal
                     ' Full overwrite. Every one of the 97 listed columns (95 data columns plus
                     ' LASTUPDUSER_CD and LASTUPD_DT) takes its parameter as bound, so a NULL
                     ' parameter writes NULL over the stored value. DATA_CAPTURE_DT and NEW_REG_DT
@@ -158,7 +158,7 @@ Partial Public Class clsRALMEVO_BT4
 
                 ' Applies only the supplied fields and keeps stored values where a parameter is
                 ' NULL. The WHERE clause uses the same three-part key as the Update branch.
-                Case Enum_Upd.Update_Case
+                Case Enum_Upd.eChange
                     ' Partial update. A NULL parameter keeps the stored value and any non-NULL
                     ' parameter replaces it. For example, a stored WARD_CD of 'A' stays 'A' when
                     ' @WARD_CD is NULL and becomes 'B' when @WARD_CD is 'B'. Because of this, no

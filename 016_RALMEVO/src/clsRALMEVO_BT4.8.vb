@@ -228,7 +228,7 @@ Partial Public Class clsRALMEVO_BT4
 
             'LORRIRIA_DEATH---------------------------------------------------------------
             pDb.setSQL("SELECT PATIENT_NO,DEATH_DT FROM LORRIRIA_DEATH WHERE PATIENT_NO=@PATIENT_NO", False)
-            pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@PATIENT_NO", patientNo)
             Try
@@ -251,12 +251,12 @@ Partial Public Class clsRALMEVO_BT4
 
                     ' Parameters are declared after each setSQL and before any setVal. A new
                     ' statement in this method needs the same order.
-                    pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
-                    pDb.setParam("@DEATH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@DEATH_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@DEATH_DAY_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@LASTUPDUSER_CD", DataTypeCode.Char)
-                    pDb.setParam("@LASTUPD_DT", DataTypeCode.Datetime)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@DEATH_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@DEATH_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     '更新SQLの実行
                     For Each dda1 As BRIVIVEL.datDeath_NenTukiNiti In alData
@@ -291,7 +291,7 @@ Partial Public Class clsRALMEVO_BT4
             'LORRIRIA_HSP.HSP_DT 入院日
             'LORRIRIA_HSP.OUT_HSP_DT 退院日
             pDb.setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,HSP_DT,OUT_HSP_DT FROM LORRIRIA_HSP WHERE PATIENT_NO=@PATIENT_NO", False)
-            pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@PATIENT_NO", patientNo)
             Try
@@ -312,18 +312,18 @@ Partial Public Class clsRALMEVO_BT4
                                 & " ,LASTUPD_DT=@LASTUPD_DT" _
                                 & " WHERE PATIENT_NO=@PATIENT_NO" _
                                 & " AND HSP_HISTORY_NO=@HSP_HISTORY_NO", False)
-                    pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
-                    pDb.setParam("@HSP_HISTORY_NO", DataTypeCode.Decimal)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
 
-                    pDb.setParam("@HSP_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@HSP_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@HSP_DAY_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@OUT_HSP_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@OUT_HSP_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@OUT_HSP_DAY_AGE", DataTypeCode.Decimal)
+                    pDb.setParam("@HSP_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@HSP_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@HSP_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OUT_HSP_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OUT_HSP_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OUT_HSP_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
 
-                    pDb.setParam("@LASTUPDUSER_CD", DataTypeCode.Char)
-                    pDb.setParam("@LASTUPD_DT", DataTypeCode.Datetime)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                     '更新SQLの実行
                     For Each dda1 As BRIVIVEL.datHsp_HspDtOutDt In alData
                         pDb.setVal("@PATIENT_NO", patientNo)
@@ -363,7 +363,7 @@ Partial Public Class clsRALMEVO_BT4
             'LORRIRIA_CH--------------------------------------------------------------------------------------
 
             pDb.setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,START_DT,END_DT FROM LORRIRIA_CH WHERE PATIENT_NO=@PATIENT_NO", False)
-            pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@PATIENT_NO", patientNo)
             Try
@@ -401,19 +401,19 @@ Partial Public Class clsRALMEVO_BT4
                                     & " AND HSP_HISTORY_NO=@HSP_HISTORY_NO" _
                                     & " AND CH_NO=@CH_NO", False)
                     End If
-                    pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
-                    pDb.setParam("@HSP_HISTORY_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@CH_NO", DataTypeCode.Decimal)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
-                    pDb.setParam("@START_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@START_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@START_DAY_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@END_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@END_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@END_DAY_AGE", DataTypeCode.Decimal)
+                    pDb.setParam("@START_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@START_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@START_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@END_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@END_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@END_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
 
-                    pDb.setParam("@LASTUPDUSER_CD", DataTypeCode.Char)
-                    pDb.setParam("@LASTUPD_DT", DataTypeCode.Datetime)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                     '更新SQLの実行
                     For Each dda1 As BRIVIVEL.datCh_StrDtEndDt In alData
                         ' HSP_HISTORY_NO and CH_NO come from the selected row, and only PATIENT_NO
@@ -453,7 +453,7 @@ Partial Public Class clsRALMEVO_BT4
             'LORRIRIA_EMERGENCY.ENTERING_DT
             'LORRIRIA_EMERGENCY.LEAVING_DT
             pDb.setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,EMERGENCY_SERIAL_NO,ENTERING_DT,LEAVING_DT FROM LORRIRIA_EMERGENCY WHERE PATIENT_NO=@PATIENT_NO", False)
-            pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@PATIENT_NO", patientNo)
             Try
@@ -473,18 +473,18 @@ Partial Public Class clsRALMEVO_BT4
                                 & " AND HSP_HISTORY_NO=@HSP_HISTORY_NO" _
                                 & " AND CH_NO=@CH_NO" _
                                 & " AND EMERGENCY_SERIAL_NO=@EMERGENCY_SERIAL_NO", False)
-                    pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
-                    pDb.setParam("@HSP_HISTORY_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@CH_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@EMERGENCY_SERIAL_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@ENTERING_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@ENTERING_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@ENTERING_DAY_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@LEAVING_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@LEAVING_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@LEAVING_DAY_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@LASTUPDUSER_CD", DataTypeCode.Char)
-                    pDb.setParam("@LASTUPD_DT", DataTypeCode.Datetime)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@ENTERING_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@ENTERING_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@ENTERING_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@LEAVING_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@LEAVING_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@LEAVING_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                     '更新SQLの実行
                     For Each dda1 As BRIVIVEL.datEmergency_InDtOutDt In alData
                         ' All four key values must match the selected row, or the update touches
@@ -527,23 +527,23 @@ Partial Public Class clsRALMEVO_BT4
             'LORRIRIA_CB クリア---------------------------------------------------------------
             If gender = "1" Then
                 pDb.setSQL("DELETE FROM LORRIRIA_CB WHERE PATIENT_NO=@PATIENT_NO", False)
-                pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@PATIENT_NO", patientNo)
                 pDb.execNonQuery(tran)
 
                 pDb.setSQL("DELETE FROM LORRIRIA_CB_CHILD WHERE PATIENT_NO=@PATIENT_NO", False)
-                pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@PATIENT_NO", patientNo)
                 pDb.execNonQuery(tran)
 
                 pDb.setSQL("DELETE FROM LORRIRIA_CB_SB WHERE PATIENT_NO=@PATIENT_NO", False)
-                pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@PATIENT_NO", patientNo)
                 pDb.execNonQuery(tran)
             Else
                 'LORRIRIA_CB-------------------------------------------------------------------------
                 pDb.setSQL("SELECT PATIENT_NO,HSP_HISTORY_NO,CH_NO,CB_DT FROM LORRIRIA_CB WHERE PATIENT_NO=@PATIENT_NO", False)
-                pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+                pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 pDb.setVal("@PATIENT_NO", patientNo)
                 Try
@@ -558,15 +558,15 @@ Partial Public Class clsRALMEVO_BT4
                                     & " WHERE PATIENT_NO=@PATIENT_NO" _
                                     & " AND HSP_HISTORY_NO=@HSP_HISTORY_NO" _
                                     & " AND CH_NO=@CH_NO", False)
-                        pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
-                        pDb.setParam("@HSP_HISTORY_NO", DataTypeCode.Decimal)
-                        pDb.setParam("@CH_NO", DataTypeCode.Decimal)
+                        pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                        pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
 
-                        pDb.setParam("@CB_AGE", DataTypeCode.Decimal)
-                        pDb.setParam("@CB_MONTH_AGE", DataTypeCode.Decimal)
+                        pDb.setParam("@CB_AGE", clsDB.Enum_dbType.dbNumeric)
+                        pDb.setParam("@CB_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
 
-                        pDb.setParam("@LASTUPDUSER_CD", DataTypeCode.Char)
-                        pDb.setParam("@LASTUPD_DT", DataTypeCode.Datetime)
+                        pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                         '更新SQLの実行
                         For Each dda1 As BRIVIVEL.datCb_CbDt In alData
                             pDb.setVal("@PATIENT_NO", patientNo)
@@ -607,7 +607,7 @@ Partial Public Class clsRALMEVO_BT4
                        & " WHERE " _
                        & "     PATIENT_NO      = @PATIENT_NO", False)
 
-            pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@PATIENT_NO", patientNo)
             Try
@@ -627,15 +627,15 @@ Partial Public Class clsRALMEVO_BT4
                                & " AND CH_NO           = @CH_NO" _
                                & " AND OPE_SERIAL_NO   = @OPE_SERIAL_NO", False)
 
-                    pDb.setParam("@PATIENT_NO", DataTypeCode.Char)
-                    pDb.setParam("@HSP_HISTORY_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@CH_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@OPE_SERIAL_NO", DataTypeCode.Decimal)
-                    pDb.setParam("@OPE_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@OPE_MONTH_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@OPE_DAY_AGE", DataTypeCode.Decimal)
-                    pDb.setParam("@LASTUPDUSER_CD", DataTypeCode.Char)
-                    pDb.setParam("@LASTUPD_DT", DataTypeCode.Datetime)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_MONTH_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@OPE_DAY_AGE", clsDB.Enum_dbType.dbNumeric)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                     '更新SQLの実行
 
                     For Each dda1 As datOpeStartEndDt In alData

@@ -63,7 +63,7 @@ Partial Public Class clsRALMEVO_BT4
                          " PATIENT_NO" &
                          " FROM QUAVOTEC_BASICINFO" &
                          " WHERE PATIENT_NO = @PATIENT_NO", False)
-            pDb.setParamDa("@PATIENT_NO", DBType.eString)
+            pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", strPatient_No)
             pDb.execQueryDa(dt)
             ' Any returned row counts as existing, so duplicate patient rows still give True.
@@ -173,13 +173,13 @@ Partial Public Class clsRALMEVO_BT4
                                    " WHERE      PATIENT_NO      = @PATIENT_NO", False)
 
                     End If
-                    pDb.setParam("@PATIENT_NO", DBType.eString)
-                    pDb.setParam("@DEPT_CD", DBType.eString)
-                    pDb.setParam("@FIRSTHSPVST_DT", DBType.eDate)
-                    pDb.setParam("@SECOND_LASTHSPVST_DT", DBType.eDate)
-                    pDb.setParam("@LASTHSPVST_DT", DBType.eDate)
-                    pDb.setParam("@LASTUPDUSER_CD", DBType.eString)
-                    pDb.setParam("@LASTUPD_DT", DBType.eDate)
+                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@FIRSTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@SECOND_LASTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTHSPVST_DT", clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@PATIENT_NO", cliSubjectConsultation.PATIENT_NO)
                     pDb.setVal("@DEPT_CD", cliSubjectConsultation.DEPT_CD)

@@ -381,7 +381,7 @@ Public Class clsRALMEVO_BT4BB
 
                         ' 生年月日を取得（ｸﾘｱ成功なら以後の処理に続く）
                         ' BUG#5873 生年月日CHK(2015/02/13)
-                        If Not dt.Rows(0)("GENDER_CD").ToString() = CStr(clsRALMEVO_BT4w.Enum_GenCgr.eFemale) Then
+                        If Not dt.Rows(0)("GENDER_CD").ToString() = CStr(clsConst.Enum_Gender.Woman) Then
 
                             ' 性別が女性でない場合はエラー
                             cliOneCsvData.ERR_FLG = "1"
@@ -590,9 +590,9 @@ Public Class clsRALMEVO_BT4BB
                     If cliOneCsvData.CHD1_GENDER_CD = "1" Then
                         ' Only the code "1" maps to male. Any other non-empty value, including
                         ' one that is not a known code, is stored as female.
-                        wkChild.GENDER_CD = clsRALMEVO_BT4w.Enum_GenCgr.eMale
+                        wkChild.GENDER_CD = clsConst.Enum_Gender.Man
                     Else
-                        wkChild.GENDER_CD = clsRALMEVO_BT4w.Enum_GenCgr.eFemale
+                        wkChild.GENDER_CD = clsConst.Enum_Gender.Woman
                     End If
 
                     ' CHD1　新生児身長
@@ -678,7 +678,7 @@ Public Class clsRALMEVO_BT4BB
 
 
                     ' CHD1　流死産がある
-                    If wkChild.STILLBIRTH = CStr(clsRALMEVO_BT4w.Enum_USE_FLAG.eON) AndAlso Not String.IsNullOrEmpty(cliOneCsvData.CHD1_SB_DT) Then
+                    If wkChild.STILLBIRTH = CStr(Enum_FLG.eON) AndAlso Not String.IsNullOrEmpty(cliOneCsvData.CHD1_SB_DT) Then
 
                         ' A stillbirth row is built only when the converted STILLBIRTH flag
                         ' equals the eON text and a stillbirth date is given. The flag without
@@ -752,9 +752,9 @@ Public Class clsRALMEVO_BT4BB
 
                     ' CHD2　性別コード
                     If cliOneCsvData.CHD2_GENDER_CD = "1" Then
-                        wkChild.GENDER_CD = clsRALMEVO_BT4w.Enum_GenCgr.eMale
+                        wkChild.GENDER_CD = clsConst.Enum_Gender.Man
                     Else
-                        wkChild.GENDER_CD = clsRALMEVO_BT4w.Enum_GenCgr.eFemale
+                        wkChild.GENDER_CD = clsConst.Enum_Gender.Woman
                     End If
 
                     ' CHD2　新生児身長
@@ -835,7 +835,7 @@ Public Class clsRALMEVO_BT4BB
                     wkChild.CHD_CB_CHK5 = changeFlg(cliOneCsvData.CHD2_CHK5)
 
                     ' CHD2　流死産がある
-                    If wkChild.STILLBIRTH = CStr(clsRALMEVO_BT4w.Enum_USE_FLAG.eON) AndAlso Not String.IsNullOrEmpty(cliOneCsvData.CHD2_SB_DT) Then
+                    If wkChild.STILLBIRTH = CStr(Enum_FLG.eON) AndAlso Not String.IsNullOrEmpty(cliOneCsvData.CHD2_SB_DT) Then
                         wkSb = New clsRALMEVO_LORRIRIA_CB_SB
 
                         wkSb.PATIENT_NO = cliOneCsvData.PATIENT_NO
@@ -873,9 +873,9 @@ Public Class clsRALMEVO_BT4BB
 
                     ' CHD3　性別コード
                     If cliOneCsvData.CHD3_GENDER_CD = "1" Then
-                        wkChild.GENDER_CD = clsRALMEVO_BT4w.Enum_GenCgr.eMale
+                        wkChild.GENDER_CD = clsConst.Enum_Gender.Man
                     Else
-                        wkChild.GENDER_CD = clsRALMEVO_BT4w.Enum_GenCgr.eFemale
+                        wkChild.GENDER_CD = clsConst.Enum_Gender.Woman
                     End If
 
                     ' CHD3　新生児身長
@@ -956,7 +956,7 @@ Public Class clsRALMEVO_BT4BB
                     wkChild.CHD_CB_CHK5 = changeFlg(cliOneCsvData.CHD3_CHK5)
 
                     ' CHD3　流死産がある
-                    If wkChild.STILLBIRTH = CStr(clsRALMEVO_BT4w.Enum_USE_FLAG.eON) AndAlso Not String.IsNullOrEmpty(cliOneCsvData.CHD3_SB_DT) Then
+                    If wkChild.STILLBIRTH = CStr(Enum_FLG.eON) AndAlso Not String.IsNullOrEmpty(cliOneCsvData.CHD3_SB_DT) Then
 
                         wkSb = New clsRALMEVO_LORRIRIA_CB_SB
 
@@ -2806,7 +2806,7 @@ Public Class clsRALMEVO_BT4BB
             ' 環境設定2.0対応 2014/02/13
             'get Lorriria_ch or Lorriria_hsp
 
-            If (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00022) = CStr(datEnv.Enum_EnvVal22.LorririaCh)) Then
+            If (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00022) = CStr(Enum_EnvVal22.LorririaCh)) Then
 
                 ' Env22_LorririaSystemVer decides which table holds the stay dates. One choice is
                 ' LORRIRIA_CH, matched down to CH_NO and using START_DT and END_DT. The other is
@@ -2950,7 +2950,7 @@ Public Class clsRALMEVO_BT4BB
                     End Using
                 End With
 
-            ElseIf (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00022) = CStr(datEnv.Enum_EnvVal22.LorririaHsp)) Then
+            ElseIf (clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00022) = CStr(Enum_EnvVal22.LorririaHsp)) Then
 
                 ' LORRIRIA_HSP has no CH_NO. Every department history within the same stay is
                 ' therefore checked against the same admission and discharge dates.
@@ -3190,7 +3190,7 @@ Public Class clsRALMEVO_BT4BB
             End Using
 
             ' トランザクション終了
-            pDb.ctlTran(Enum_CTL_TRAN.eCTL_COMMIT, False)
+            pDb.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
             ' Each record commits on its own. Records that succeeded before a later failure,
             ' or before an exception that ended the run, stay in the database.
@@ -3203,7 +3203,7 @@ Public Class clsRALMEVO_BT4BB
             If pDb.statTran Then
                 ' statTran is tested first so that no rollback is attempted without an open
                 ' transaction.
-                pDb.ctlTran(Enum_CTL_TRAN.eCTL_ROLLBACK, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
             cliRALMEVO010F010.ErrorProc(Sqlex, True)
@@ -3227,7 +3227,7 @@ Public Class clsRALMEVO_BT4BB
             If pDb.statTran Then
                 ' Non-SQL failures are rolled back too and then rethrown. runProc has no
                 ' handler for them, so the whole import stops after this record.
-                pDb.ctlTran(Enum_CTL_TRAN.eCTL_ROLLBACK, False)
+                pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
             End If
 
             Throw

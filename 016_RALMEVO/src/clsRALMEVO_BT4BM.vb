@@ -1457,7 +1457,7 @@ Public Class clsRALMEVO_BT4BM
             ' Everything for one record runs in one transaction: the type B delete, the insert
             ' or update, the renumbering and the LORRIRIA_CH counters. A failure therefore leaves
             ' the history as it was before this record.
-            pDb.ctlTran(TELREMEX.clsDB.CstTran_Start, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
             ' A type B record first removes every disease row of the history. The insert below
             ' then adds this record as serial 1.
@@ -1652,7 +1652,7 @@ Public Class clsRALMEVO_BT4BM
 
             ' The commit comes only after the counters are written, so the counts on LORRIRIA_CH
             ' never disagree with the committed disease rows of this history.
-            pDb.ctlTran(TELREMEX.clsDB.CstTran_End, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Return Enum_ExeReturnFlg.eExecute
 
@@ -1661,7 +1661,7 @@ Public Class clsRALMEVO_BT4BM
             ' logs the record and moves on to the next. SQL Server error 2627 is a primary key
             ' or unique constraint violation and is reported as eSqlError.
             If pDb.statTran = True Then
-                Call pDb.ctlTran(TELREMEX.clsDB.CstTran_Cancel, False)
+                Call pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             Call cliRALMEVO010F010.ErrorProc(ex, True)
@@ -1676,7 +1676,7 @@ Public Class clsRALMEVO_BT4BM
             ' Any other exception is rolled back and rethrown, and in runProc that ends the
             ' whole import.
             If pDb.statTran = True Then
-                Call pDb.ctlTran(TELREMEX.clsDB.CstTran_Cancel, False)
+                Call pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
             Throw
         End Try

@@ -250,7 +250,7 @@ Public Class clsRALMEVO_BT4HIYO
                                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                                         cliMTT_IMP_LOG_MED_COST.ERR_FLG = "1"
                                         cliMTT_IMP_LOG_MED_COST.ERR_CD = "E0035"
-                                        cliMTT_IMP_LOG_MED_COST.MESSAGE = cliClsMsg.getMessage(cliMTT_IMP_LOG_MED_COST.ERR_CD, "データの形式")
+                                        cliMTT_IMP_LOG_MED_COST.MESSAGE = cliClsMsg.getMessage(cliMTT_IMP_LOG_MED_COST.ERR_CD, New String() {"データの形式"})
 
                                     End Try
 
@@ -430,7 +430,7 @@ Public Class clsRALMEVO_BT4HIYO
                                     'E0015=対象の{0}が存在しません。
                                     cliOneCsvData.ERR_FLG = "1"
                                     cliOneCsvData.ERR_CD = "E0015"
-                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の入退院情報", Nothing)
+                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の入退院情報", Nothing})
                                     Return (False)
 
                                 End If
@@ -449,7 +449,7 @@ Public Class clsRALMEVO_BT4HIYO
                                     'E0015=対象の{0}が存在しません。
                                     cliOneCsvData.ERR_FLG = "1"
                                     cliOneCsvData.ERR_CD = "E0015"
-                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                                     Return (False)
                                 End If
                                 ' In layouts 3 and 4 the cost row is keyed by the
@@ -658,7 +658,7 @@ Public Class clsRALMEVO_BT4HIYO
                             'E0015=対象の{0}が存在しません。
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0015"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                             Return (False)
                         End If
                         '対診科マスタ更新用
@@ -964,7 +964,7 @@ Public Class clsRALMEVO_BT4HIYO
                                     ' E0035.
                                     cliOneCsvData.ERR_FLG = "1"
                                     cliOneCsvData.ERR_CD = "E0035"  'データの形式
-                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対診科情報の桁数", Nothing)
+                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対診科情報の桁数", Nothing})
                                     Return (False) '不正なデータ
                                 End If
 

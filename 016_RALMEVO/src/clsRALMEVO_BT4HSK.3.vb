@@ -230,7 +230,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                             ' blocks, so the message tells them apart.
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0035"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "補足項目１情報の桁数", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"補足項目１情報の桁数", Nothing})
                             Return False
                         End If
                         strMsg = strDataFormat(intIdx)
@@ -255,7 +255,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                         ElseIf (strDataFormat(intIdx).Length <> 68) Then
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0035"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "補足項目１情報２の桁数", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"補足項目１情報２の桁数", Nothing})
                             Return False
                         End If
                         strMsg = strDataFormat(intIdx)

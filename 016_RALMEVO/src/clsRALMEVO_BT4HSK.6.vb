@@ -569,7 +569,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                     ' This must be bound on every call, because both statements compare every
                     ' field with @ASST2NotUpdVal. One named parameter referenced many times in a
                     ' statement is allowed by SQL Server, so it is bound once.
-                    pDb.setVal("@ASST2NotUpdVal", clsRALMEVO_BT4.ASST2_NONINPUT)
+                    pDb.setVal("@ASST2NotUpdVal", ASST2_NONINPUT)
 
                 Case Else
 

@@ -89,7 +89,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                   sqlParam.ERR_FLG = "1"
                   sqlParam.ERR_CD = "E0035"
-                  sqlParam.MESSAGE = cliClsMsg.getMessage(sqlParam.ERR_CD, "データの形式")
+                  sqlParam.MESSAGE = cliClsMsg.getMessage(sqlParam.ERR_CD, New String() {"データの形式"})
                 End Try
 
                 ' The serial number is the 1-based row position. Error rows are counted too.

@@ -97,7 +97,7 @@ Public Class clsRALMEVO_BT4ICU
                                         ' 1行を配列にすることが出来ない場合
                                         MTT_IMP_LOG_EMERGENCY.ERR_FLG = "1"
                                         MTT_IMP_LOG_EMERGENCY.ERR_CD = "E0035"
-                                        MTT_IMP_LOG_EMERGENCY.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG_EMERGENCY.ERR_CD, "データの形式")
+                                        MTT_IMP_LOG_EMERGENCY.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG_EMERGENCY.ERR_CD, New String() {"データの形式"})
                                     End Try
 
                                     'CSVデータ退避
@@ -261,14 +261,14 @@ Public Class clsRALMEVO_BT4ICU
                 If dateCompare(strPreMonthAge, cliOneCsvData.ENTERING_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入室日", "生年月日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入室日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
 
                 If dateCompare(strPreMonthAge, cliOneCsvData.LEAVING_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "退室日", "生年月日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退室日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
             End If
@@ -281,7 +281,7 @@ Public Class clsRALMEVO_BT4ICU
                     '対象のレコードが存在しない場合
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
                 End If
 
@@ -291,7 +291,7 @@ Public Class clsRALMEVO_BT4ICU
                     '完成済みの場合、更新不可
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0003"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
                 End If
                 '院内で繰り返すKEY値を記憶
@@ -307,7 +307,7 @@ Public Class clsRALMEVO_BT4ICU
             If chkEnteringDate(cliOneCsvData.PATIENT_NO, cliLORRIRIA_EMERGENCY.HSP_HISTORY_NO, cliLORRIRIA_EMERGENCY.CH_NO, cliOneCsvData.ENTERING_DT) = False Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0022"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入室日が登録可能", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入室日が登録可能", Nothing})
                 Return False
             End If
 

@@ -643,7 +643,7 @@ Public Class clsRALMEVO_BT4KJ
                     ' birth date. The same code is used for all four dates.
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "初回来院日", "生年月日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"初回来院日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
             End If
@@ -655,7 +655,7 @@ Public Class clsRALMEVO_BT4KJ
                 If dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.LASTHSPVST_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "最終来院日", "生年月日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最終来院日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
             End If
@@ -667,7 +667,7 @@ Public Class clsRALMEVO_BT4KJ
                 If dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.LASTLEFTHSP_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "最終退院日", "生年月日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最終退院日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
             End If
@@ -679,7 +679,7 @@ Public Class clsRALMEVO_BT4KJ
                 If dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.OUT_HSP_DEATH_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "院外死亡日", "生年月日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"院外死亡日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
             End If
@@ -1043,6 +1043,107 @@ Public Class clsRALMEVO_BT4KJ
         Finally
         End Try
     End Sub
+#End Region
+
+
+#Region "連携処理メイン"
+    ''' <summary>
+    ''' 連携処理メイン(患者基本情報): CSV を1行ずつ読み、チェックして QUAVOTEC_BASICINFO に登録し、
+    ''' 全行を MTT_IMP_LOG_BASIC に、氏名変更を MTT_IMP_LOG_PATIENT_NM に記録する。
+    ''' RALMEVO010F010 から呼ばれたときは件数を画面へ通知する。
+    ''' </summary>
+    Public Function runProc() As clsThread
+        clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name,
+                        "システム連携", "基本情報連携", "【基本情報】連携処理 Start")
+
+        Dim allCnt As Long = 0
+        Dim normalCnt As Long = 0
+        Dim errCnt As Long = 0
+        Dim slightCnt As Long = 0
+        Dim nameCnt As Long = 0
+        Dim procCnt As Integer = 0
+        Dim oneCsv As String()
+        Dim thrData As New clsThread '戻り値
+        Dim cntAdd As RALMEVO010F010.CntSet_Ex_Delegate = Nothing
+
+        If cliRALMEVO010F010 IsNot Nothing Then
+            allCnt = CInt(cliRALMEVO010F010.lbl095RALMEVO010F010.Text)
+            Me.CST_MOD_CNT = getModCount(allCnt)
+            cntAdd = New RALMEVO010F010.CntSet_Ex_Delegate(AddressOf cliRALMEVO010F010.CntSet)
+        End If
+
+        Using cliXCM_DB As New clsDB(clsSysMst.ctlConfigData, False)
+            Using cliImpLogData As New clsRALMEVO_MTT_IMP_LOG_BASIC
+                Using cliLOG_PATIENT_NM As New clsRALMEVO_MTT_IMP_LOG_PATIENT_NM
+                    Using cliCSV As New clsCSV(Me.csvFileName)
+                        Using txtFP As TextFieldParser = cliCSV.getCSV()
+                            While Not txtFP.EndOfData
+                                procCnt += 1
+                                cliImpLogData.clear()
+                                cliLOG_PATIENT_NM.clear()
+                                Try
+                                    oneCsv = txtFP.ReadFields()
+                                    Select Case oneCsv.Length
+                                        Case ENUM_CSV_CNT.V323, ENUM_CSV_CNT.V3
+                                            setV3Cls(oneCsv, cliImpLogData)
+                                        Case ENUM_CSV_CNT.V4
+                                            setV4Cls(oneCsv, cliImpLogData)
+                                        Case Else
+                                            cliImpLogData.ERR_FLG = "1"
+                                            cliImpLogData.ERR_CD = "E0026"
+                                            cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
+                                    End Select
+                                Catch txtEx As MalformedLineException
+                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_CD = "E0035"
+                                    cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
+                                End Try
+                                cliImpLogData.SERIAL_NO = procCnt.ToString
+
+                                If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCSV(cliImpLogData) Then
+                                    Me.setData(cliXCM_DB, cliImpLogData, cliLOG_PATIENT_NM)
+                                End If
+
+                                Select Case cliImpLogData.ERR_FLG
+                                    Case "0"
+                                        normalCnt += 1
+                                    Case "2"
+                                        slightCnt += 1
+                                    Case Else
+                                        errCnt += 1
+                                        cliImpLogData.MODULE_CD = If(cliRALMEVO010F010 IsNot Nothing, GetType(RALMEVO010F010).Name, GetType(RALMEVO030F010).Name)
+                                End Select
+
+                                'DB取込ログ登録処理
+                                Me.setSqlParam_MTT_IMP_LOG(cliXCM_DB, cliImpLogData)
+
+                                '氏名変更ログ登録処理
+                                If Not String.IsNullOrEmpty(cliLOG_PATIENT_NM.PATIENT_NO) Then
+                                    nameCnt += 1
+                                    cliLOG_PATIENT_NM.SERIAL_NO = nameCnt.ToString
+                                    Me.setSqlParam_MTT_IMP_LOG_PATIENT_NM(cliXCM_DB, cliLOG_PATIENT_NM, CStr(CInt(RALMEVO010F010.Enum_BASICINFO_CHANGE_DERIMI.eBASICINFO)))
+                                End If
+
+                                If cntAdd IsNot Nothing AndAlso (procCnt Mod Me.CST_MOD_CNT = 0 OrElse procCnt = allCnt) Then
+                                    Me.cliRALMEVO010F010.BeginInvoke(cntAdd, RALMEVO010F010.Enum_RENKEI_SYORI.eBASICINFO, False, allCnt, normalCnt, errCnt, procCnt, slightCnt, nameCnt)
+                                End If
+                            End While
+                        End Using
+                    End Using
+                End Using
+            End Using
+        End Using
+
+        clsSysMst.logEx(clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name,
+                        "ｼｽﾃﾑ管理", "ｼｽﾃﾑ連携", String.Format("基本情報，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2}) 軽微件数({3})", procCnt, normalCnt, errCnt, slightCnt))
+
+        thrData.NormalCount = normalCnt
+        thrData.ErrorCount = errCnt
+        thrData.SlightErrorCount = slightCnt
+        thrData.NameChangeCount = nameCnt
+        thrData.ProcessCount = procCnt
+        Return thrData
+    End Function
 #End Region
 
 End Class

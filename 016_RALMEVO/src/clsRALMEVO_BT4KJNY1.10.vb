@@ -244,13 +244,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                                                        " AND CH_NO          <> @CH_NO" & _
                                                        " AND REG_STATUS_CD   = @prmWhereREG_STATUS_CD", False)
-                                            pDb.setParam("@PATIENT_NO", TELREMEX.datGrid.Enum_DB_TYPE.DB_STRING)
-                                            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.datGrid.Enum_DB_TYPE.DB_INTEGER)
-                                            pDb.setParam("@CH_NO", TELREMEX.datGrid.Enum_DB_TYPE.DB_INTEGER)
-                                            pDb.setParam("@REG_STATUS_CD", TELREMEX.datGrid.Enum_DB_TYPE.DB_STRING)
-                                            pDb.setParam("@prmWhereREG_STATUS_CD", TELREMEX.datGrid.Enum_DB_TYPE.DB_STRING)
-                                            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.datGrid.Enum_DB_TYPE.DB_STRING)
-                                            pDb.setParam("@LASTUPD_DT", TELREMEX.datGrid.Enum_DB_TYPE.DB_DATETIME)
+                                            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                                            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                                            pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                                            pDb.setParam("@REG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                                            pDb.setParam("@prmWhereREG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                                            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                                            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                                             pDb.setVal("@PATIENT_NO", _Ch_NEW.PATIENT_NO)
                                             pDb.setVal("@HSP_HISTORY_NO", _Ch_NEW.HSP_HISTORY_NO)
                                             pDb.setVal("@CH_NO", _Ch_NEW.CH_NO)
@@ -432,7 +432,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                 Return False
             End If
 
@@ -440,7 +440,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If String.IsNullOrEmpty(cliCh_DB.START_DT) Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0015"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "終了させる科歴", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了させる科歴", Nothing})
                 Return False
             End If
 
@@ -448,14 +448,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If String.IsNullOrEmpty(cliCh_DB.END_DT) = False Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "既に退院（終了）済みの", "退院（終了）", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に退院（終了）済みの", "退院（終了）", Nothing})
                 Return False
             End If
             '診療科が一致しない場合はエラー
             If cliCh_DB.DEPT_CD <> cliOneCsvData.DEPT_CD Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "診療科が不一致の", "退院", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"診療科が不一致の", "退院", Nothing})
                 Return False
             End If
 
@@ -463,7 +463,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If dateCompare(cliCh_DB.START_DT, cliOneCsvData.OUT_HSP_DT) > 0 Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0031"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "退院日", "入院日より過去の日付", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院日", "入院日より過去の日付", Nothing})
                 Return False
             End If
 
@@ -476,10 +476,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                          " AND DEPT_CD             = @DEPT_CD" & _
                          " AND OUT_HSP_FLG         = @OUT_HSP_FLG" & _
                          " AND END_DT              = @END_DT", False)
-            pDb.setParamDa("@PATIENT_NO", TELREMEX.datGrid.Enum_DB_TYPE.DB_STRING)
-            pDb.setParamDa("@DEPT_CD", TELREMEX.datGrid.Enum_DB_TYPE.DB_STRING)
-            pDb.setParamDa("@OUT_HSP_FLG", TELREMEX.datGrid.Enum_DB_TYPE.DB_INTEGER)
-            pDb.setParamDa("@END_DT", TELREMEX.datGrid.Enum_DB_TYPE.DB_DATETIME)
+            pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParamDa("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParamDa("@OUT_HSP_FLG", clsDB.Enum_dbType.dbInt)
+            pDb.setParamDa("@END_DT", clsDB.Enum_dbType.dbDateTime)
             pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
             pDb.setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)
             ' Matches the -1 discharge flag written when a stay is closed.
@@ -491,7 +491,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 If dTable.Rows.Count > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0033"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "同一退院日、同一診療科の退院歴", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一退院日、同一診療科の退院歴", Nothing})
                     Return False
                 End If
             End Using

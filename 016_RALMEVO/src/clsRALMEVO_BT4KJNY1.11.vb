@@ -83,9 +83,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                 ' The query sorts by WARD_SERIAL_NO descending, so Rows(0) is the ward row with
                 ' the highest serial number. The checks below read only that row.
-                pDb.setParamDa("@PATIENT_NO", BindType.Text)
-                pDb.setParamDa("@HSP_HISTORY_NO", BindType.Number)
-                pDb.setParamDa("@CH_NO", BindType.Number)
+                pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                pDb.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                 pDb.setValDa("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)

@@ -311,7 +311,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                 Return False
             End If
 
@@ -326,14 +326,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     '科歴が退院など終わっていたら
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0003"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "既に終了済みの", "取消", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に終了済みの", "取消", Nothing})
                     Return False
                 End If
                 '科歴があっても開始を取り消されている場合があります
                 If cliCh_DB.START_CNL_CD <> cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴", Nothing})
                     Return False
                 End If
             Else
@@ -361,7 +361,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         '科歴、移動履歴に条件にあったレコードがなければエラーとする
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0015"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "病棟情報", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"病棟情報", Nothing})
                         Return False
                     End If
 
@@ -383,7 +383,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         'すでに移動が取り消されています
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "既に終了済みの", "移動", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に終了済みの", "移動", Nothing})
                         Return False
                     End If
                     ' At least two ward rows are needed: one to remove and an earlier one to
@@ -393,7 +393,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         '20090507追加
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "転科・転棟していない", "移動取消", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"転科・転棟していない", "移動取消", Nothing})
                         Return False
                     End If
                 Finally

@@ -423,7 +423,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 '科歴が存在しない場合
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0015"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "終了させる科歴", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了させる科歴", Nothing})
 
                 '整合性チェックエラー用    戻り値設定
                 Return False
@@ -433,7 +433,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"                              '一般エラー
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
 
                 '整合性チェックエラー用    戻り値設定
                 Return False
@@ -444,7 +444,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' A department history with END_DT already set cannot be discharged again.
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"                              '一般エラー
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "既に退院（終了）済みの", "退院（終了）", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に退院（終了）済みの", "退院（終了）", Nothing})
 
                 '整合性チェックエラー用    戻り値設定
                 Return False
@@ -456,7 +456,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' missing on both sides passes this check.
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"                              '一般エラー
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "診療科が不一致の", "退院", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"診療科が不一致の", "退院", Nothing})
 
                 '整合性チェックエラー用    戻り値設定
                 Return False
@@ -468,7 +468,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' rejected.
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0031"                              '一般エラー
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "退院日", "入院日より過去の日付", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院日", "入院日より過去の日付", Nothing})
 
                 '整合性チェックエラー用    戻り値設定
                 Return False
@@ -511,7 +511,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     If dt.Rows.Count > 0 Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0033"                              '一般エラー
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "同一退院日、同一診療科の退院歴", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一退院日、同一診療科の退院歴", Nothing})
                         '整合性チェックエラー用    戻り値設定
                         Return False
                     End If

@@ -150,8 +150,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                 & " ORDER BY CH_NO DESC", False)
 
-            pDb.setParam("@PATIENT_NO", DB_TYPE.CHAR)
-            pDb.setParam("@HSP_HISTORY_NO", DB_TYPE.INT)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             pDb.setVal("@PATIENT_NO", cliHsp.PATIENT_NO)
 
@@ -397,14 +397,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                     " AND CH_NO           <> @CH_NO", False)
 
-            pDb.setParam("@MAIN_DPM_FLG", DB_TYPE.INT)
+            pDb.setParam("@MAIN_DPM_FLG", clsDB.Enum_dbType.dbInt)
 
-            pDb.setParam("@PATIENT_NO", DB_TYPE.CHAR)
-            pDb.setParam("@HSP_HISTORY_NO", DB_TYPE.INT)
-            pDb.setParam("@CH_NO", DB_TYPE.INT)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
-            pDb.setParam("@LASTUPDUSER_CD", DB_TYPE.CHAR)
-            pDb.setParam("@LASTUPD_DT", DB_TYPE.DATE)
+            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
 
             ' "0" means off, matching the -1 that the read above treats as on.

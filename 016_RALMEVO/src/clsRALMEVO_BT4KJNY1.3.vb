@@ -58,7 +58,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 Using cliCh_WKDB As New clsRALMEVO_LORRIRIA_CH   'DB用
                                     Using cliHsp_WKDB As New clsRALMEVO_LORRIRIA_HSP
                                         'dbコネクションを作成
-                                        pDb.ctlTran(enumTrans.eBegin)
+                                        pDb.ctlTran(clsDB.Enum_TranMode.Begin)
 
                                         '患者基本情報をセット（INSERT or UPDATEは処理内で判断）
                                         setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM, cliBasicInfo_DB, cliBasicInfo_WKDB)
@@ -338,7 +338,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         End If
 
                                         'dbコネクションを完了
-                                        pDb.ctlTran(enumTrans.eCommit)
+                                        pDb.ctlTran(clsDB.Enum_TranMode.Commit)
 
                                     End Using
                                 End Using
@@ -346,7 +346,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Catch ex As SqlException
                             'DBエラー
                             '上位に返すとロールバックアウトされてしまうので、ここでロールバックを行う
-                            If pDb.statTran = True Then pDb.ctlTran(enumTrans.eRollback)
+                            If pDb.statTran = True Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack)
 
                             'クラス内でエラーがあった場合でも、クラス外に返さない
                             Call cliRALMEVO010F010.ErrorProc(ex, True)
@@ -357,7 +357,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Catch ex As Exception
                             'その他エラー
                             '上位に返すとロールバックアウトされてしまうので、ここでロールバックを行う
-                            If pDb.statTran = True Then pDb.ctlTran(enumTrans.eRollback)
+                            If pDb.statTran = True Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack)
                             ' Any other error, including CInt or CLng failing on a non-numeric
                             ' stored course or history number, is rethrown after the rollback.
                             Throw
@@ -414,7 +414,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' A transfer needs a stored stay with an admission date to attach to.
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入院中でない", "「転科」「兼科」を開始", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
                     End If
                     '入院日より年月日が古い場合
@@ -423,7 +423,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' stored admission date compares after the CSV start date.
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0031"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "終了日", "開始日より過去の日付", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了日", "開始日より過去の日付", Nothing})
                         Return False
                     End If
 
@@ -439,7 +439,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' past stay.
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0003"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入院フラグのたってない入力データの開始日が、対象科歴の終了日より未来の", "歴追加", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院フラグのたってない入力データの開始日が、対象科歴の終了日より未来の", "歴追加", Nothing})
                             Return False
                         End If
                     End If
@@ -453,8 +453,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' The duplicate check covers every stay of the patient, not only the current
                     ' one. Any course in the same department with no END_DT, under any history
                     ' number, rejects the record.
-                    pDb.setParamDa("@PATIENT_NO", enumDBtype.DBString)
-                    pDb.setParamDa("@DEPT_CD", enumDBtype.DBString)
+                    pDb.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParamDa("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
 
                     pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                     pDb.setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)
@@ -480,7 +480,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' This blocks a new admission when the latest course ended with any of the
                         ' death outcome codes, in addition to the death-table check above.
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "退院経路が「死亡」になっている", "入院", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院経路が「死亡」になっている", "入院", Nothing})
                         Return False
                     End If
 
@@ -492,7 +492,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             '退院していない場合
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0003"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "「退院」していない", "入院", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"「退院」していない", "入院", Nothing})
                             Return False
                         Else
                             '入院期間内の日付かどうか
@@ -503,7 +503,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' inside or before the previous stay.
                                 cliOneCsvData.ERR_FLG = "1"
                                 cliOneCsvData.ERR_CD = "E0037"
-                                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入院期間", Nothing)
+                                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院期間", Nothing})
                                 Return False
                             End If
                         End If

@@ -459,9 +459,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                     ' transaction. Any other baseMode leaves HSP_DAYS
                                                     ' unassigned.
                                                     Select Case wBaseMode
-                                                        Case CStr(RALMEVO0022.cPatternNo1)   'パターン1
+                                                        Case CStr(cPatternNo1)   'パターン1
                                                             .HSP_DAYS = getDiffHspDays(_LORRIRIA_HSP.HSP_DT, cliOneCsvData.OUT_HSP_DT, _LORRIRIA_CH_UPD.OUT_HSP_FLG = CStr(clnHspFlg.outHspChnag)).ToString
-                                                        Case CStr(RALMEVO0022.cPatternNo2) 'パターン2
+                                                        Case CStr(cPatternNo2) 'パターン2
                                                             .HSP_DAYS = getHspDays(.PATIENT_NO, .HSP_HISTORY_NO, pDb).ToString
                                                     End Select
                                             End Select

@@ -104,7 +104,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                     pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                     pDb.setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)
-                    pDb.setValDa("@OUT_HSP_FLG", TELREMEX.Enum_FLG.eON)
+                    pDb.setValDa("@OUT_HSP_FLG", Enum_FLG.eON)
                     pDb.setValDa("@END_DT", cliOneCsvData.OUT_HSP_DT)
 
                     Using tExistDb = New DataTable
@@ -200,7 +200,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             '入院情報削除
-                            If cliCh_DB.HSP_FLG = CStr(TELREMEX.Enum_FLG.eON) Then
+                            If cliCh_DB.HSP_FLG = CStr(Enum_FLG.eON) Then
                                 '削除
                                 Call delHsp(pDb, False, cliCh_DB.PATIENT_NO, cliCh_DB.HSP_HISTORY_NO)
                             Else
@@ -212,7 +212,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 Using cliHspUpd As clsRALMEVO_LORRIRIA_HSP = cliHsp_DB.Clone
                                     '(入院情報)文字列型以外の項目(数値型、日付型、時刻型など)が空の場合、"0"として設定
                                     '退院日
-                                    If cliCh_DB.OUT_HSP_FLG = CStr(TELREMEX.Enum_FLG.eON) Then
+                                    If cliCh_DB.OUT_HSP_FLG = CStr(Enum_FLG.eON) Then
                                         ' The admission's discharge fields are cleared only when
                                         ' the cancelled history was the discharge one. Non-string
                                         ' fields get "0" instead of empty, as the rule above
@@ -460,7 +460,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             End If
 
             '取消対象の科歴情報に入院フラグがたっている場合
-            If cliCh_DB.HSP_FLG = CStr(TELREMEX.Enum_FLG.eON) Then
+            If cliCh_DB.HSP_FLG = CStr(Enum_FLG.eON) Then
                 'SQL文作成
                 pDb.setSQLDa(" SELECT PATIENT_NO" _
                            & " FROM LORRIRIA_CH" _
@@ -493,9 +493,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             End If
 
             '取消対象の科歴情報が主科であるにもかかわらず入退院フラグがたっていないデータ
-            If (cliCh_DB.MAIN_DPM_FLG = CStr(TELREMEX.Enum_FLG.eON) AndAlso
-                cliCh_DB.HSP_FLG = CStr(TELREMEX.Enum_FLG.eOFF) AndAlso
-                cliCh_DB.OUT_HSP_FLG = CStr(TELREMEX.Enum_FLG.eOFF)) Then
+            If (cliCh_DB.MAIN_DPM_FLG = CStr(Enum_FLG.eON) AndAlso
+                cliCh_DB.HSP_FLG = CStr(Enum_FLG.eOFF) AndAlso
+                cliCh_DB.OUT_HSP_FLG = CStr(Enum_FLG.eOFF)) Then
                 ' A main-department history with neither the admission nor the discharge flag is
                 ' inconsistent, so the cancellation is rejected instead of choosing which record
                 ' to correct.
@@ -552,16 +552,16 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             Select Case cliRALMEVO010F010.lendItmUnit(1)
                 ' Lending rows are keyed by the lending unit. The record unit uses history and
                 ' department-history numbers.
-                Case Enum_LEND_UNIT.record
+                Case clsConst.Enum_LendUnit.Each_Dept
                     pDb.setValDa("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)
                     pDb.setValDa("@CH_NO", cliCh_DB.CH_NO)
                 ' The admission unit stores CH_NO as 0.
-                Case Enum_LEND_UNIT.hsp
+                Case clsConst.Enum_LendUnit.Each_Hosp
                     pDb.setValDa("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)
                     pDb.setValDa("@CH_NO", "0")
                 ' The patient unit stores both numbers as 0, so one row covers all of the
                 ' patient's admissions.
-                Case Enum_LEND_UNIT.pt
+                Case clsConst.Enum_LendUnit.Each_Patient
                     pDb.setValDa("@HSP_HISTORY_NO", "0")
                     pDb.setValDa("@CH_NO", "0")
             End Select

@@ -41,7 +41,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeOutcomeDecease_ALL, cliCh_DB.END_OUTCOME_CD) = True Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "退院経路が「死亡」になっている", "入院", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院経路が「死亡」になっている", "入院", Nothing})
                 Return False
             End If
 
@@ -54,14 +54,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 If String.IsNullOrEmpty(cliCh_DB.END_DT) = True Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0003"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "終了していない科歴がある", "退院（終了）", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了していない科歴がある", "退院（終了）", Nothing})
                     Return False
                 End If
                 ' The history must end on or before HSP_DT. An equal date passes.
                 If dateCompare(cliCh_DB.END_DT, cliOneCsvData.HSP_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "開始日", "終了日より過去の日付", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"開始日", "終了日より過去の日付", Nothing})
                     Return False
                 End If
             End If
@@ -79,20 +79,20 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     If String.IsNullOrEmpty(cliHsp_DB.HSP_DT) = True Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入院中でない", "「転科」「兼科」を開始", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
                     End If
                     If String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) = False Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入院中でない", "「転科」「兼科」を開始", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
                     End If
 
                     If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeCannelChangeDept_ALL, cliCh_DB.END_CNL_CD) = False Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0003"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "最新の科歴が終了していない", "「転科」", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最新の科歴が終了していない", "「転科」", Nothing})
                         Return False
                     End If
                     '---------------
@@ -105,9 +105,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     Dim tmpidx As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00187)
                     Dim tmpdt_CHEND As Date
                     Select Case tmpidx
-                        Case RALMEVO010F030.Enum_RALMEVO_DATE_DEF.START2END
+                        Case Enum_RALMEVO_DATE_DEF.START2END
                             Date.TryParse(cliCh_DB.END_DT, tmpdt_CHEND)
-                        Case RALMEVO010F030.Enum_RALMEVO_DATE_DEF.START2END_one
+                        Case Enum_RALMEVO_DATE_DEF.START2END_one
                             Date.TryParse(cliCh_DB.END_DT, tmpdt_CHEND)
                             tmpdt_CHEND = tmpdt_CHEND.AddDays(1)
                     End Select
@@ -120,7 +120,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' under either setting.
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0037"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "転科入院期間", Nothing)
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"転科入院期間", Nothing})
                         Return False
                     End If
                     sval = Nothing
@@ -134,7 +134,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         If String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) = True Then
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0003"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "まだ退院していない", "入院", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"まだ退院していない", "入院", Nothing})
                             Return False
                         End If
                         'チェック2-2-2
@@ -153,9 +153,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 "ORDER BY " & _
                                 " HSP_TIME DESC", False _
                                 )
-                            .setParamDa("@PATIENT_NO", TELREMEX.Enum_SqlDbType.VarChar)
-                            .setParamDa("@DEPT_CD", TELREMEX.Enum_SqlDbType.VarChar)
-                            .setParamDa("@HSP_DT", TELREMEX.Enum_SqlDbType.Date)
+                            .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                            .setParamDa("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+                            .setParamDa("@HSP_DT", clsDB.Enum_dbType.dbDateTime)
                             .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                             .setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)
                             .setValDa("@HSP_DT", cliOneCsvData.HSP_DT)
@@ -171,13 +171,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         If dateCompare(cliOneCsvData.HSP_DT, dt.Rows(0).Item("HSP_TIME").ToString(), cliOneCsvData.HSP_DT, cliOneCsvData.HSP_TIME) >= 0 Then
                                             cliOneCsvData.ERR_FLG = "1"
                                             cliOneCsvData.ERR_CD = "E0037"
-                                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "入院期間", Nothing)
+                                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院期間", Nothing})
                                             Return False
                                         End If
                                     Else
                                         cliOneCsvData.ERR_FLG = "1"
                                         cliOneCsvData.ERR_CD = "E0033"
-                                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "同一入院日、同一診療科の入院歴", Nothing)
+                                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一入院日、同一診療科の入院歴", Nothing})
                                         Return False
                                     End If
                                 End If

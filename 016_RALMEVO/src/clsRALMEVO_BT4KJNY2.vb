@@ -162,7 +162,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                                                 'エラーコードのセット
                                                 TLog.ERR_CD = "E0035"
                                                 'エラーメッセージのセット
-                                                TLog.MESSAGE = cliClsMsg.getMessage(TLog.ERR_CD, "データの形式")
+                                                TLog.MESSAGE = cliClsMsg.getMessage(TLog.ERR_CD, New String() {"データの形式"})
 
                                             End Try
                                             'シリアルNoをSet
@@ -305,7 +305,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 ' E0015.
                 cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0015"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                 Return False
             End If
 
@@ -316,7 +316,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 ' status is tested, not the file's, so a row cannot move a stay out of that set.
                 cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                 Return False
             End If
 
@@ -332,7 +332,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     'エラーコードのセット
                     cliOneCsvData.ERR_CD = "E0003"
                     'エラーメッセージのセット
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録済データの入院経路が転科だが連携データが転科でない", "更新", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録済データの入院経路が転科だが連携データが転科でない", "更新", Nothing})
                     ' The admission channel must keep its class. A stored transfer channel with a
                     ' non-transfer channel in the file is rejected here, and the opposite case in
                     ' the branch below. The check runs only when the file carries a channel. An
@@ -345,7 +345,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     'エラーコードのセット
                     cliOneCsvData.ERR_CD = "E0003"
                     'エラーメッセージのセット
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録済データの入院経路が転科ではないが連携データが転科の", "更新", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録済データの入院経路が転科ではないが連携データが転科の", "更新", Nothing})
                     Return False
                 End If
 
@@ -376,7 +376,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     'エラーコードのセット
                     cliOneCsvData.ERR_CD = "E0003"
                     'エラーメッセージのセット
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録済データの退院経路が転科だが連携データが転科でない", "更新", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録済データの退院経路が転科だが連携データが転科でない", "更新", Nothing})
                     ' Only one direction is rejected for the discharge channel: a stored transfer
                     ' channel replaced by a non-transfer one. A stored non-transfer channel
                     ' replaced by a transfer channel passes here. chkCSV has already rejected a
@@ -629,7 +629,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 ' outcome together with a transfer discharge channel is rejected as E0003.
                 cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "連携データの退院転帰が死亡だが連携データの退院経路が転科の", "更新", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"連携データの退院転帰が死亡だが連携データの退院経路が転科の", "更新", Nothing})
                 Return False
             End If
 
@@ -1493,14 +1493,14 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
                     'mainDoctorがセットされていない、かつ主担当フラグがON
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG1) = CStr(clsDB.CST_FLG_ON) Then
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_ON           'text型
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG1) = CStr(CST_FLG_ON) Then
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON           'text型
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
                         ' Only the first slot, in order 1 to 6, whose main flag converts to
                         ' CST_FLG_ON is stored as main. Any later slot with the flag on is stored
                         ' with it off, so a stay gets at most one main doctor from this import.
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_OFF          'text型
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_OFF          'text型
                     End If
 
                     cliDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV1               'vachar型
@@ -1521,11 +1521,11 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "2"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG2) = CStr(clsDB.CST_FLG_ON) Then
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_ON
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG2) = CStr(CST_FLG_ON) Then
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_OFF
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_OFF
                     End If
 
                     cliDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV2        'vachar型
@@ -1546,11 +1546,11 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "3"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG3) = CStr(clsDB.CST_FLG_ON) Then
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_ON
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG3) = CStr(CST_FLG_ON) Then
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_OFF
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_OFF
                     End If
 
                     cliDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV3        'vachar型
@@ -1572,11 +1572,11 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "4"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG4) = CStr(clsDB.CST_FLG_ON) Then
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_ON
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG4) = CStr(CST_FLG_ON) Then
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_OFF
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_OFF
                     End If
 
                     cliDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV4        'vachar型
@@ -1597,11 +1597,11 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "5"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG5) = CStr(clsDB.CST_FLG_ON) Then
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_ON
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG5) = CStr(CST_FLG_ON) Then
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_OFF
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_OFF
                     End If
 
                     cliDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV5        'vachar型
@@ -1622,11 +1622,11 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "6"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG6) = CStr(clsDB.CST_FLG_ON) Then
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_ON
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG6) = CStr(CST_FLG_ON) Then
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
-                        cliDoctor.MAIN_DOCTOR_FLG = clsDB.CST_FLG_OFF
+                        cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_OFF
                     End If
 
                     cliDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV6        'vachar型
@@ -1681,7 +1681,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 ' assigned above only when this row changes it. So the last-admission date and
                 ' previous-hospital division are updated only in a row that turns the readmission
                 ' flag on.
-                If clsCh.READMISSION_FLG = CStr(clsDB.CST_FLG_ON) Then
+                If clsCh.READMISSION_FLG = CStr(CST_FLG_ON) Then
                     If String.IsNullOrEmpty(cliOneCsvData.LAST_OUT_HSP_DT) Then
                     Else
                         '読込データと異なる場合更新
@@ -1713,7 +1713,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 End If
 
                 '同一疾患、合併症再入院チェックフラグがONの場合更新
-                If clsCh.DISEASE_READMISSION_FLG = CStr(clsDB.CST_FLG_ON) Then
+                If clsCh.DISEASE_READMISSION_FLG = CStr(CST_FLG_ON) Then
 
                     ' As with the readmission flag, clsCh.DISEASE_READMISSION_FLG is filled only
                     ' when this row changes it. The same-disease previous admission date is
@@ -2177,7 +2177,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         Try
             Using clsHsp As New clsRALMEVO_LORRIRIA_HSP
                 '入科フラグがONならば
-                If cliCh_DB.HSP_FLG = CStr(clsDB.CST_FLG_ON) Then
+                If cliCh_DB.HSP_FLG = CStr(CST_FLG_ON) Then
 
                     '環境設定による初期項目
                     If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173) = "2" Then
@@ -2199,7 +2199,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                         ' The dependent items are copied, empty included, only when this row has
                         ' just changed the flag to on. They get saved because that change already
                         ' set isSaveHsp.
-                        If clsHsp.READMISSION_FLG = CStr(clsDB.CST_FLG_ON) Then
+                        If clsHsp.READMISSION_FLG = CStr(CST_FLG_ON) Then
                             clsHsp.LAST_OUT_HSP_DT = cliOneCsvData.LAST_OUT_HSP_DT
                             clsHsp.LAST_SELF_OTHER_HSP_DIV = cliOneCsvData.SELF_OTHER_HSP_DIV
                         End If
@@ -2211,7 +2211,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                                 isSaveHsp = True
                             End If
                         End If
-                        If clsHsp.DISEASE_READMISSION_FLG = CStr(clsDB.CST_FLG_ON) Then
+                        If clsHsp.DISEASE_READMISSION_FLG = CStr(CST_FLG_ON) Then
                             clsHsp.SAME_DISEASE_LAST_HSP_DT = cliOneCsvData.SAME_DISEASE_LAST_HSP_DT
                         End If
                     End If
@@ -2290,7 +2290,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 End If
 
                 '退科フラグがONならば
-                If cliCh_DB.OUT_HSP_FLG = CStr(clsDB.CST_FLG_ON) Then
+                If cliCh_DB.OUT_HSP_FLG = CStr(CST_FLG_ON) Then
                     ' After setData, a stored death keeps its discharge channel and outcome,
                     ' because both items are empty by now.
                     If String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_CNL_CD) Then
@@ -2314,7 +2314,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 End If
 
                 '主科がONならば
-                If cliCh_DB.MAIN_DPM_FLG = CStr(clsDB.CST_FLG_ON) Then
+                If cliCh_DB.MAIN_DPM_FLG = CStr(CST_FLG_ON) Then
 
                     '環境設定による
                     If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173) = "1" Then
@@ -2330,7 +2330,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                         ' Same rule as in the HSP_FLG branch. Only one of the two branches can run
                         ' for a given HSP_READMISS_SYNCRO value, so the items are never written
                         ' twice from one row.
-                        If clsHsp.READMISSION_FLG = CStr(clsDB.CST_FLG_ON) Then
+                        If clsHsp.READMISSION_FLG = CStr(CST_FLG_ON) Then
                             clsHsp.LAST_OUT_HSP_DT = cliOneCsvData.LAST_OUT_HSP_DT
                             clsHsp.LAST_SELF_OTHER_HSP_DIV = cliOneCsvData.SELF_OTHER_HSP_DIV
                         End If
@@ -2342,7 +2342,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                                 isSaveHsp = True
                             End If
                         End If
-                        If clsHsp.DISEASE_READMISSION_FLG = CStr(clsDB.CST_FLG_ON) Then
+                        If clsHsp.DISEASE_READMISSION_FLG = CStr(CST_FLG_ON) Then
                             clsHsp.SAME_DISEASE_LAST_HSP_DT = cliOneCsvData.SAME_DISEASE_LAST_HSP_DT
                         End If
 
@@ -2975,39 +2975,39 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" &
 " AND CH_NO           = @CH_NO", False)
 
-            pDb.setParam("@PATIENT_NO", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_HISTORY_NO", clsDB.DB_DTYP_INT)
-            pDb.setParam("@CH_NO", clsDB.DB_DTYP_INT)
-            pDb.setParam("@RECORD_COUNT", clsDB.DB_DTYP_INT)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@RECORD_COUNT", clsDB.Enum_dbType.dbInt)
             ' The dates are passed as strings rather than DATETIME. 9999/99/99 is not a valid
             ' date, and it has to reach the CASE expressions above unchanged to clear the column.
-            pDb.setParam("@RECORD_RECEIPT_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_RECIPIENT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_ARG_STATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_COUNT", clsDB.DB_DTYP_INT)
-            pDb.setParam("@SUMMARY_RECEIPT_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_MAKER_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER1_COUNT", clsDB.DB_DTYP_INT)
-            pDb.setParam("@OTHER1_RECEIPT_DT", clsDB.DB_DTYP_DATETIME)
-            pDb.setParam("@OTHER1_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER1_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER2_COUNT", clsDB.DB_DTYP_INT)
-            pDb.setParam("@OTHER2_RECEIPT_DT", clsDB.DB_DTYP_DATETIME)
-            pDb.setParam("@OTHER2_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER2_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER3_COUNT", clsDB.DB_DTYP_INT)
-            pDb.setParam("@OTHER3_RECEIPT_DT", clsDB.DB_DTYP_DATETIME)
-            pDb.setParam("@OTHER3_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER3_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_APPROVAL_DT", clsDB.DB_DTYP_STR)
+            pDb.setParam("@RECORD_RECEIPT_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@SUMMARY_RECEIPT_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_MAKER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER1_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER1_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@OTHER1_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER1_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER2_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER2_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@OTHER2_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER2_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER3_COUNT", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@OTHER3_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@OTHER3_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER3_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_APPROVAL_DT", clsDB.Enum_dbType.dbNVarChar)
 
 
-            pDb.setParam("@LASTUPDUSER_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@LASTUPD_DT", clsDB.DB_DTYP_DATETIME)
+            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@PATIENT_NO", cliLORRIRIA_LENDITM.PATIENT_NO)
             pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_LENDITM.HSP_HISTORY_NO)
@@ -3540,154 +3540,154 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
             ",@SPARE06" &
             ",@SPARE07)", False)
 
-            pDb.setParam("@REG_DT", clsDB.DB_DTYP_DATETIME)
-            pDb.setParam("@SERIAL_NO", clsDB.DB_DTYP_INT)
-            pDb.setParam("@ERR_FLG", clsDB.DB_DTYP_INT)
-            pDb.setParam("@DATA_TYPE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@PATIENT_NO", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DEPT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@READMISSION_FLG", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_AIM_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FORM_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INTRODUCED_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INTRODUCED_NM", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INTRODUCED_DOCTOR_NM", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REFERENCE_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REFERENCE_NM", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REFERENCE_DOCTOR_NM", clsDB.DB_DTYP_STR)
-            pDb.setParam("@STATURE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@WEIGHT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CURRENT_JOB_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER_DEPT_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@BLOOD_TRAN_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OPE_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DPC_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INFECTION1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INFECTION2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INFECTION3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INFECTION4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INFECTION5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INFECTION6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER_INFECTION", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ALLERGY1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ALLERGY2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ALLERGY3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ALLERGY4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ALLERGY5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ALLERGY6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OTHER_ALLERGY", clsDB.DB_DTYP_STR)
-            pDb.setParam("@LAST_OUT_HSP_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@LAST_SELF_OTHER_HSP_DIV", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REMARKS", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_CD1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MAIN_DOCTOR_FLG1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_DIV1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_START_DT1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_END_DT1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_CD2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MAIN_DOCTOR_FLG2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_DIV2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_START_DT2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_END_DT2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_CD3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MAIN_DOCTOR_FLG3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_DIV3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_START_DT3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_END_DT3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_CD4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MAIN_DOCTOR_FLG4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_DIV4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_START_DT4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_END_DT4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_CD5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MAIN_DOCTOR_FLG5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_DIV5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_START_DT5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_END_DT5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_CD6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MAIN_DOCTOR_FLG6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DOCTOR_DIV6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_START_DT6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ATTEND_END_DT6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DEATH_TIME", clsDB.DB_DTYP_STR)
-            pDb.setParam("@AUTOPSY_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@AUTOPSY_NO", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DEATH_DIV", clsDB.DB_DTYP_STR)
-            pDb.setParam("@AFTER_OPE_DEATH_DIV", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DEATH_LCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_RECEIPT_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_MAKER_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REG_STATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REG_FINISHED_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REG_PERSON_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@PLAN_EMERGENCY_DIV", clsDB.DB_DTYP_STR)
-            pDb.setParam("@TAKE_AMBULANCE_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CLINICAL_TRIAL_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_CNL_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OUT_HSP_CNL_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@OUT_HSP_OUTCOME_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@BLOODTYPE_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RH_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_RECEIPT_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@FIRST_DIAGNOSIS_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DEATH_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_INFECTION_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REMARKS_CH", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SAME_DISEASE_LAST_HSP_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DISEASE_READMISSION_FLG", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_APPROVAL_DT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CONTACT_PATIENT_NM", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CONTACT_ZIP_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CONTACT_ADDRESS", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CONTACT_TELNUMBER", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CONTACT_RELATION", clsDB.DB_DTYP_STR)
-            pDb.setParam("@REMARKS_HSP", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DPC_HSP", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FREEITEM1", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FREEITEM2", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FREEITEM3", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FREEITEM4", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FREEITEM5", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HSP_FREEITEM6", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_RECIPIENT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RECORD_ARG_STATUS_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SUMMARY_KEEPLCT_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE01", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MODULE_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@ERR_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MESSAGE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@LASTUPDUSER_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@LASTUPD_DT", clsDB.DB_DTYP_DATETIME)
-            pDb.setParam("@TIME_OUT_FLG", clsDB.DB_DTYP_STR)
-            pDb.setParam("@INTRODUCTION_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@PAST_JOB_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@HOUSEHOLDER_NM", clsDB.DB_DTYP_STR)
-            pDb.setParam("@RELATION_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@LIVE_TOGETHER_STATE_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@BLOOD_TRAN_CHK_CD", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DRINKING_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SMOKING_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SMOKING_COUNT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SMOKING_START_AGE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SMOKING_END_AGE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SMOKING_AGE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@PREGNANCY_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@PREGNANCY_COUNT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CB_CHK", clsDB.DB_DTYP_STR)
-            pDb.setParam("@CB_COUNT", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MENARCHE_AGE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@MENOPAUSE_AGE", clsDB.DB_DTYP_STR)
-            pDb.setParam("@DEATH_REMARKS", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE02", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE03", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE04", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE05", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE06", clsDB.DB_DTYP_STR)
-            pDb.setParam("@SPARE07", clsDB.DB_DTYP_STR)
+            pDb.setParam("@REG_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@ERR_FLG", clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@DATA_TYPE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@READMISSION_FLG", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_AIM_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FORM_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INTRODUCED_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INTRODUCED_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INTRODUCED_DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REFERENCE_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REFERENCE_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REFERENCE_DOCTOR_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@STATURE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@WEIGHT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CURRENT_JOB_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER_DEPT_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BLOOD_TRAN_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OPE_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DPC_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INFECTION1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INFECTION2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INFECTION3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INFECTION4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INFECTION5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INFECTION6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER_INFECTION", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ALLERGY1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ALLERGY2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ALLERGY3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ALLERGY4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ALLERGY5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ALLERGY6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OTHER_ALLERGY", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LAST_OUT_HSP_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LAST_SELF_OTHER_HSP_DIV", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MAIN_DOCTOR_FLG1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_DIV1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_START_DT1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_END_DT1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MAIN_DOCTOR_FLG2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_DIV2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_START_DT2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_END_DT2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MAIN_DOCTOR_FLG3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_DIV3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_START_DT3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_END_DT3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MAIN_DOCTOR_FLG4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_DIV4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_START_DT4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_END_DT4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MAIN_DOCTOR_FLG5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_DIV5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_START_DT5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_END_DT5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_CD6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MAIN_DOCTOR_FLG6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DOCTOR_DIV6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_START_DT6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ATTEND_END_DT6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEATH_TIME", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@AFTER_OPE_DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEATH_LCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_RECEIPT_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_MAKER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REG_FINISHED_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REG_PERSON_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PLAN_EMERGENCY_DIV", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@TAKE_AMBULANCE_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CLINICAL_TRIAL_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OUT_HSP_CNL_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OUT_HSP_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BLOODTYPE_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RH_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_RECEIPT_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@FIRST_DIAGNOSIS_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEATH_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_INFECTION_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REMARKS_CH", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SAME_DISEASE_LAST_HSP_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DISEASE_READMISSION_FLG", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_APPROVAL_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_PATIENT_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_ZIP_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_ADDRESS", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_TELNUMBER", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CONTACT_RELATION", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@REMARKS_HSP", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DPC_HSP", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FREEITEM1", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FREEITEM2", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FREEITEM3", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FREEITEM4", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FREEITEM5", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_FREEITEM6", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RECORD_ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SUMMARY_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE01", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MODULE_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@ERR_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MESSAGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@TIME_OUT_FLG", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@INTRODUCTION_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PAST_JOB_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HOUSEHOLDER_NM", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@RELATION_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LIVE_TOGETHER_STATE_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BLOOD_TRAN_CHK_CD", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DRINKING_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SMOKING_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SMOKING_COUNT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SMOKING_START_AGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SMOKING_END_AGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SMOKING_AGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREGNANCY_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREGNANCY_COUNT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CB_CHK", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@CB_COUNT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MENARCHE_AGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@MENOPAUSE_AGE", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEATH_REMARKS", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE02", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE03", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE04", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE05", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE06", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SPARE07", clsDB.Enum_dbType.dbNVarChar)
 
 
             pDb.setVal("@REG_DT", Date.Now)

@@ -353,7 +353,7 @@ Public Class clsRALMEVO_BT4KSDS0
         If result.Rows.Count = 0 Then
           cliOneCsvData.ERR_FLG = "1"
           cliOneCsvData.ERR_CD = "E0015"
-          cliOneCsvData.MESSAGE = Me.cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+          cliOneCsvData.MESSAGE = Me.cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
           Return False
         Else
 

@@ -97,7 +97,7 @@ Public Class clsRALMEVO_BT4KSDS1
                                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                                         MTT_IMP_LOG.ERR_FLG = "1"
                                         MTT_IMP_LOG.ERR_CD = "E0035"
-                                        MTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG.ERR_CD, "データの形式")
+                                        MTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG.ERR_CD, New String() {"データの形式"})
                                     End Try
 
                                     ''CSVの行数を設定
@@ -221,7 +221,7 @@ CheckError:
                 If dt.Rows.Count = 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
                 Else
                     Select Case cliOneCsvData.DATA_TYPE
@@ -271,7 +271,7 @@ CheckError:
                 If dt.Rows.Count > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0033"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "返却されていない貸出物情報", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"返却されていない貸出物情報", Nothing})
                     Return False
                 End If
             End Using

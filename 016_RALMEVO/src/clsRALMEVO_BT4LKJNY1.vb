@@ -994,4 +994,109 @@ Public Class clsRALMEVO_BT4LKJNY1
 		End Try
 	End Function
 
+
+	''' <summary>
+	''' 連携処理メイン(患者入退院歴から管理物を一括作成): csvFileNames(Index) を1行ずつ読み、チェックして
+	''' 患者基本情報を登録し、一覧で選択された管理物ごとに LTI_MNGITEMINFO を作成して LTT_IMP_LOG_BASIC_HSP に記録する。
+	''' 件数は管理物(一覧の行)ごとに返す。
+	''' </summary>
+	Public Function runProc() As clsThread
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】連携処理 Start")
+
+		Dim thrData As New clsThread(cliLendInfo) '戻り値(管理物別件数)
+		Dim nameCnt As Long = 0
+		Dim procCnt As Integer = 0
+		Dim oneCsv As String()
+
+		cliLTM_MNGITEMMNGSTATUS = New BRIVIVEL.clsLTM_MNGITEMMNGSTATUS
+		cliLTM_MNGITEMKEEPLCT = New BRIVIVEL.clsLTM_MNGITEMKEEPLCT
+
+		Using cliXCM_DB As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
+			Using cliImpLogData As New clsRALMEVO_LTT_IMP_LOG_BASIC_HSP
+				Using cliLOG_PATIENT_NM As New clsRALMEVO_MTT_IMP_LOG_PATIENT_NM
+					Using cliCSV As New clsCSV(Me.csvFileNames(Index))
+						Using txtFP As TextFieldParser = cliCSV.getCSV()
+							While Not txtFP.EndOfData
+								procCnt += 1
+								cliImpLogData.clear()
+								cliLOG_PATIENT_NM.clear()
+								Try
+									oneCsv = txtFP.ReadFields()
+									Select Case oneCsv.Length
+										Case ENUM_CSV_CNT.V3
+											setV3Cls(oneCsv, cliImpLogData)
+										Case ENUM_CSV_CNT.V4
+											setV4Cls(oneCsv, cliImpLogData)
+										Case Else
+											cliImpLogData.ERR_FLG = "1"
+											cliImpLogData.ERR_CD = "E0026"
+											cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD)
+									End Select
+								Catch txtEx As MalformedLineException
+									cliImpLogData.ERR_FLG = "1"
+									cliImpLogData.ERR_CD = "E0035"
+									cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
+								End Try
+								cliImpLogData.SERIAL_NO = procCnt.ToString
+
+								'患者基本情報の登録
+								If cliImpLogData.ERR_FLG = "0" AndAlso chkCsv(cliImpLogData) Then
+									Using cliBasicInfo_DB As New clsRALMEVO_QUAVOTEC_BASICINFO
+										Using cliBasicInfo As New clsRALMEVO_QUAVOTEC_BASICINFO
+											getBasicInfo(cliXCM_DB, cliImpLogData, cliBasicInfo_DB)
+											getBasicInfo(cliXCM_DB, cliImpLogData, cliBasicInfo)
+											cliXCM_DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
+											Try
+												setBasicInfo(cliXCM_DB, cliImpLogData, cliLOG_PATIENT_NM, cliBasicInfo_DB, cliBasicInfo)
+												cliXCM_DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
+											Catch ex As Exception
+												If cliXCM_DB.statTran() Then cliXCM_DB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
+												Throw
+											End Try
+										End Using
+									End Using
+									If Not String.IsNullOrEmpty(cliLOG_PATIENT_NM.PATIENT_NO) Then
+										nameCnt += 1
+										cliLOG_PATIENT_NM.SERIAL_NO = nameCnt.ToString
+										setSqlParam_MTT_IMP_LOG_PATIENT_NM(cliXCM_DB, cliLOG_PATIENT_NM, CStr(CInt(RALMEVO010F010.Enum_BASICINFO_CHANGE_DERIMI.eHSP)))
+									End If
+								End If
+
+								'選択された管理物ごとに作成
+								Dim rowErrFlg As String = cliImpLogData.ERR_FLG
+								Dim rowErrCd As String = cliImpLogData.ERR_CD
+								Dim rowMessage As String = cliImpLogData.MESSAGE
+								For iIdx As Integer = 0 To dtLTM_MNGITEM_DEFINITION_HSP.Rows.Count - 1
+									If dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx)("SELECTED").ToString <> CStr(-1) Then Continue For
+									cliImpLogData.ERR_FLG = rowErrFlg
+									cliImpLogData.ERR_CD = rowErrCd
+									cliImpLogData.MESSAGE = rowMessage
+									cliImpLogData.MODULE_CD = String.Empty
+									cliImpLogData.MNGITEM_CD = dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx)("MNGITEM_CD").ToString
+									If rowErrFlg = "0" Then setData(cliXCM_DB, iIdx, cliImpLogData, cliLOG_PATIENT_NM)
+									Select Case cliImpLogData.ERR_FLG
+										Case "0"
+											thrData.aryNormalCount(iIdx) += 1
+										Case "2"
+											thrData.arySlightCount(iIdx) += 1
+										Case Else
+											thrData.aryErrorCount(iIdx) += 1
+											cliImpLogData.MODULE_CD = GetType(RALMEVO030F010).Name
+									End Select
+									setSqlParam_MTT_IMP_LOG(cliXCM_DB, cliImpLogData)
+								Next
+							End While
+						End Using
+					End Using
+				End Using
+			End Using
+		End Using
+
+		TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, Reflection.MethodInfo.GetCurrentMethod.Name, CST_PRD_NM, CST_FNC_NM, String.Format("患者入退院歴から，読込件数({0})", procCnt))
+
+		thrData.NameChangeCount = nameCnt
+		thrData.ProcessCount = procCnt
+		Return thrData
+	End Function
+
 End Class

@@ -414,7 +414,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                             Case Else
                                 cliOneCsvData.ERR_FLG = "1"
                                 cliOneCsvData.ERR_CD = "E0030"
-                                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "チェック項目", "対象外のデータ", Nothing) & "[" & lst(i) & "]"
+                                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"チェック項目", "対象外のデータ", Nothing}) & "[" & lst(i) & "]"
                                 Return False
                         End Select
 
@@ -437,7 +437,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                     If Not String.IsNullOrEmpty(cliOneCsvData.DIV1_CD) AndAlso (Not IsDate(cliOneCsvData.DIV1_CD) Or cliOneCsvData.DIV1_CD <= "1868/10/22") Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0030"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "日付項目", "日付以外のデータ", Nothing) & "[" & cliOneCsvData.DIV1_CD & "]"
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"日付項目", "日付以外のデータ", Nothing}) & "[" & cliOneCsvData.DIV1_CD & "]"
                         Return False
                     End If
                 End If
@@ -449,7 +449,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                     If Not String.IsNullOrEmpty(cliOneCsvData.DIV2_CD) AndAlso (Not IsDate(cliOneCsvData.DIV2_CD) Or cliOneCsvData.DIV2_CD <= "1868/10/22") Then
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0030"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "日付項目", "日付以外のデータ", Nothing) & "[" & cliOneCsvData.DIV2_CD & "]"
+                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"日付項目", "日付以外のデータ", Nothing}) & "[" & cliOneCsvData.DIV2_CD & "]"
                         Return False
                     End If
                 End If
@@ -461,7 +461,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                 ' gets E0015.
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0015"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "基本情報", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"基本情報", Nothing})
                 Return False
             End If
 
@@ -506,7 +506,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                 If dateCompare(cliOneCsvData.FIRSTRECEIVING_DT, cliOneCsvData.LASTRECEIVING_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0035"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "初回受領日と最終受領日の大小関係", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"初回受領日と最終受領日の大小関係", Nothing})
                     Return False
                 End If
             End If
@@ -519,7 +519,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                 If Not existMngItemInfo_Vol_Null(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.MNGITEM_CD, cliOneCsvData.DIV1_CD, cliOneCsvData.DIV2_CD) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "管理物情報に親データ", Nothing) & "[" & cliOneCsvData.VOLUMEKEY & "]"
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"管理物情報に親データ", Nothing}) & "[" & cliOneCsvData.VOLUMEKEY & "]"
                     Return False
                 End If
             End If
@@ -965,4 +965,77 @@ Public Class clsRALMEVO_BT4LKSDS0
             pDa = Nothing
         End Try
     End Function
+
+    ''' <summary>
+    ''' 連携処理メイン(管理物明細情報): csvFileNames(Index) を1行ずつ読み、チェックして LTI_MNGITEMINFO に登録し、
+    ''' 全行を LTT_IMP_LOG_MNGITEMINFO に記録する。正常・エラー・軽微の件数を返す。
+    ''' </summary>
+    Public Function runProc() As clsThread
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        CST_PRD_NM, CST_FNC_NM, "【管理物明細情報】連携処理 Start")
+
+        Dim thrData As New clsThread '戻り値
+        Dim normalCnt As Long = 0
+        Dim errCnt As Long = 0
+        Dim slightCnt As Long = 0
+        Dim procCnt As Integer = 0
+        Dim oneCsv As String()
+
+        cliLTM_MNGITEMMNGSTATUS = New BRIVIVEL.clsLTM_MNGITEMMNGSTATUS
+
+        Using cliXCM_DB As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
+            Using cliImpLogData As New clsRALMEVO_MTT_IMP_LOG_L_MNGITEMINFO
+                Using cliCSV As New clsCSV(Me.csvFileNames(Index))
+                    Using txtFP As TextFieldParser = cliCSV.getCSV()
+                        While Not txtFP.EndOfData
+                            procCnt += 1
+                            cliImpLogData.clear()
+                            Try
+                                oneCsv = txtFP.ReadFields()
+                                If oneCsv.Length = ENUM_CSV_CNT.V4 Then
+                                    setV4Cls(oneCsv, cliImpLogData)
+                                Else
+                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_CD = "E0026"
+                                    cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
+                                End If
+                            Catch txtEx As MalformedLineException
+                                cliImpLogData.ERR_FLG = "1"
+                                cliImpLogData.ERR_CD = "E0035"
+                                cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
+                            End Try
+                            cliImpLogData.SERIAL_NO = procCnt.ToString
+
+                            If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCSV(cliImpLogData, cliXCM_DB) Then
+                                Me.setData(cliXCM_DB, cliImpLogData)
+                            End If
+
+                            Select Case cliImpLogData.ERR_FLG
+                                Case "0"
+                                    normalCnt += 1
+                                Case "2"
+                                    slightCnt += 1
+                                Case Else
+                                    errCnt += 1
+                                    cliImpLogData.MODULE_CD = GetType(RALMEVO030F010).Name
+                            End Select
+
+                            'DB取込ログ登録処理
+                            Me.setSqlParam_MTT_IMP_LOG(cliXCM_DB, cliImpLogData)
+                        End While
+                    End Using
+                End Using
+            End Using
+        End Using
+
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        CST_PRD_NM, CST_FNC_NM, String.Format("管理物明細情報，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2}) 軽微件数({3})", procCnt, normalCnt, errCnt, slightCnt))
+
+        thrData.NormalCount = normalCnt
+        thrData.ErrorCount = errCnt
+        thrData.SlightErrorCount = slightCnt
+        thrData.ProcessCount = procCnt
+        Return thrData
+    End Function
+
 End Class

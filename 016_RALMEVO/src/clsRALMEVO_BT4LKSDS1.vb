@@ -1279,4 +1279,82 @@ Public Class clsRALMEVO_BT4LKSDS1
     End Sub
 
 
+
+    ''' <summary>
+    ''' 連携処理メイン(貸出予約情報): csvFileNames(Index) を1行ずつ読み、チェックして LTI_LENDINFO・LTI_LENDPREPARE に登録し、
+    ''' 全行を LTT_IMP_LOG_LENDINFO に記録する。正常・エラー・軽微の件数を返す。
+    ''' </summary>
+    Public Function runProc() As clsThread
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        CST_PRD_NM, CST_FNC_NM, "【貸出予約情報】連携処理 Start")
+
+        Dim thrData As New clsThread '戻り値
+        Dim normalCnt As Long = 0
+        Dim errCnt As Long = 0
+        Dim slightCnt As Long = 0
+        Dim procCnt As Integer = 0
+        Dim oneCsv As String()
+
+        cliLTM_MNGITEMMNGSTATUS = New clsLTM_MNGITEMMNGSTATUS
+
+        Using cliXCM_DB As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
+            Using cliImpLogData As New clsRALMEVO_LTT_IMP_LOG_LENDINFO
+                Using cliCSV As New clsCSV(Me.csvFileNames(Index))
+                    Using txtFP As TextFieldParser = cliCSV.getCSV()
+                        While Not txtFP.EndOfData
+                            procCnt += 1
+                            cliImpLogData.clear()
+                            Try
+                                oneCsv = txtFP.ReadFields()
+                                If oneCsv.Length = ENUM_CSV_CNT.V4 Then
+                                    setV4Cls(oneCsv, cliImpLogData)
+                                Else
+                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_CD = "E0026"
+                                    cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
+                                End If
+                            Catch txtEx As MalformedLineException
+                                cliImpLogData.ERR_FLG = "1"
+                                cliImpLogData.ERR_CD = "E0035"
+                                cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
+                            End Try
+                            cliImpLogData.SERIAL_NO = procCnt.ToString
+
+                            If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCSV(cliImpLogData, cliXCM_DB) Then
+                                'データ種別 A:貸出 B:貸出予約
+                                If cliImpLogData.DATATYPE = "A" Then
+                                    Me.setData_A(cliXCM_DB, cliImpLogData)
+                                Else
+                                    Me.setData_B(cliXCM_DB, cliImpLogData)
+                                End If
+                            End If
+
+                            Select Case cliImpLogData.ERR_FLG
+                                Case "0"
+                                    normalCnt += 1
+                                Case "2"
+                                    slightCnt += 1
+                                Case Else
+                                    errCnt += 1
+                                    cliImpLogData.MODULE_CD = GetType(RALMEVO030F010).Name
+                            End Select
+
+                            'DB取込ログ登録処理
+                            Me.setSqlParam_MTT_IMP_LOG(cliXCM_DB, cliImpLogData)
+                        End While
+                    End Using
+                End Using
+            End Using
+        End Using
+
+        TELREMEX.clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.NRM, "RALMEVO", Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name, _
+        CST_PRD_NM, CST_FNC_NM, String.Format("貸出予約情報，読込件数({0}) 正常件数({1}) ｴﾗｰ件数({2}) 軽微件数({3})", procCnt, normalCnt, errCnt, slightCnt))
+
+        thrData.NormalCount = normalCnt
+        thrData.ErrorCount = errCnt
+        thrData.SlightErrorCount = slightCnt
+        thrData.ProcessCount = procCnt
+        Return thrData
+    End Function
+
 End Class

@@ -89,12 +89,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 If dt.Rows.Count = 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
                 ElseIf cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, dt.Rows(0).Item("REG_STATUS_CD").ToString) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0003"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
                 Else
                     ' These keys are needed by the duplicate-date check, the serial numbering and
@@ -108,7 +108,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             If Not chkStartDate_TEST(cliOneCsvData.PATIENT_NO, cliLORRIRIA_TEST.HSP_HISTORY_NO, cliLORRIRIA_TEST.CH_NO, cliOneCsvData.OPE_DT) Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0022"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "検査実施日が登録可能", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"検査実施日が登録可能", Nothing})
                 Return False
             End If
 
@@ -164,7 +164,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                 Case 2 '' "エラー扱い(登録不可)"
                                     cliOneCsvData.ERR_FLG = "1"
                                     cliOneCsvData.ERR_CD = "E0037"
-                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "検査情報のＩＣＤ9ＣＭコード", Nothing)
+                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"検査情報のＩＣＤ9ＣＭコード", Nothing})
                                     Return False
                             End Select
 
@@ -212,7 +212,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         Else
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0036"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対応する手術が手術マスタ", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対応する手術が手術マスタ", Nothing})
                             Return False
                         End If
                     End Using
@@ -369,12 +369,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 If dt.Rows.Count = 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対象の科歴情報", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
                 ElseIf cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, dt.Rows(0).Item("REG_STATUS_CD").ToString) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0003"
-                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "登録状況が「完成」の", "更新", Nothing)
+                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
                 Else
                     cliLORRIRIA_CARE.HSP_HISTORY_NO = dt.Rows(0).Item("HSP_HISTORY_NO").ToString
@@ -386,7 +386,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             If Not chkStartDate_CARE(cliOneCsvData.PATIENT_NO, cliLORRIRIA_CARE.HSP_HISTORY_NO, cliLORRIRIA_CARE.CH_NO, cliOneCsvData.OPE_DT) Then
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0022"
-                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "治療処置実施日が登録可能", Nothing)
+                cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"治療処置実施日が登録可能", Nothing})
                 Return False
             End If
 
@@ -436,7 +436,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                 Case 2 '' "エラー扱い(登録不可)"
                                     cliOneCsvData.ERR_FLG = "1"
                                     cliOneCsvData.ERR_CD = "E0037"
-                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "治療処置のＩＣＤ9ＣＭコード", Nothing)
+                                    cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"治療処置のＩＣＤ9ＣＭコード", Nothing})
                                     Return False
                             End Select
 
@@ -479,7 +479,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         Else
                             cliOneCsvData.ERR_FLG = "1"
                             cliOneCsvData.ERR_CD = "E0036"
-                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "対応する手術が手術マスタ", Nothing)
+                            cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対応する手術が手術マスタ", Nothing})
                             Return False
                         End If
                     End Using

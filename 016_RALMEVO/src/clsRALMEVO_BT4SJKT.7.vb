@@ -312,7 +312,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)        'LASTUPDUSER_CD
                     pDb.setVal("@LASTUPD_DT", System.DateTime.Now)              'LASTUPD_DT
 
-                Case Enum_SqlIdx.eDelete
+                Case Enum_SqlIdx.eDel
                     ' This delete matches only PATIENT_NO, HSP_HISTORY_NO and CH_NO. It has no
                     ' OPE_SERIAL_NO condition, so it removes every operation row under that key,
                     ' not one operation. The HISTORY_DEL branch of setSqlDelParam_LORRIRIA_OPE_DOCTOR

@@ -19,6 +19,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
     Public Enum Enum_OPE_DOCTOR_Del_Kbn
         CH_DEL = 1
         SERIAL_DEL = 2
+        HISTORY_DEL = 3
     End Enum
 #End Region
 

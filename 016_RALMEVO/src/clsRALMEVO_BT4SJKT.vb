@@ -21,7 +21,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
     ''' </summary>
     ''' <returns>処理状況</returns>
     ''' <remarks></remarks>
-    Public Function runProc() As TELREMEX.clsThread
+    Public Function runProc() As clsThread
 
         logEx(logLevel.NRM, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod().Name,
                               "システム連携", "手術連携",
@@ -48,7 +48,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
             'Delegate設定
             Dim cntSET_Delegate As New RALMEVO010F010.CntSet_Delegate(AddressOf cliRALMEVO010F010.CntSet)
 
-            Dim ctlThread As New TELREMEX.clsThread()
+            Dim ctlThread As New clsThread()
 
             ' The Using blocks dispose in reverse order: parser, CSV, import log object, then
             ' DB.
@@ -97,7 +97,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
                                     ' reading continues with the next line.
                                     cliClsMTT_IMP_LOG.ERR_FLG = "1"
                                     cliClsMTT_IMP_LOG.ERR_CD = "E0035"
-                                    cliClsMTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(cliClsMTT_IMP_LOG.ERR_CD, "データの形式")
+                                    cliClsMTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(cliClsMTT_IMP_LOG.ERR_CD, New String() {"データの形式"})
 
                                 End Try
 

@@ -1,0 +1,280 @@
+' 016_RALMEVO: the CSV imports, opened as the menu opens them (clsBT4Menu.openFunction, DLL_CD RALMEVO), driven through
+' their buttons with a CSV file the test writes; then the rows they land, the import log and the result report's work table.
+Imports System.IO
+Imports System.Reflection
+Imports System.Text
+Imports System.Threading
+Imports TELREMEX
+Imports BT4MENU
+Imports Xunit
+
+Public Class RalmevoTests
+
+    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "ralmevo-tests")
+    Private Shared ReadOnly SJIS As Encoding = Encoding.GetEncoding("Shift_JIS")
+    Private Shared ReadOnly Lock As New Object
+
+    Shared Sub New()
+        Directory.CreateDirectory(Dir)
+        Using fs As Stream = File.OpenRead(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, clsConfig.CST_CONF_NM))
+            clsSysMst.ctlConfigData = CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig)
+        End Using
+        If Environment.GetEnvironmentVariable("SQLSS_PORT") IsNot Nothing Then
+            clsSysMst.ctlConfigData.DS = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSS_PORT")
+        End If
+        ' the site's settings for these tests (link mode 1, one row per stay), before the start reads XTM_ENV
+        Exec("DELETE FROM XTM_ENV WHERE OPERATING_SET_CD IN ('00137','00138')")
+        Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD, GRP_CD, PRD_CD, GRP2_NM, SET_NM, SET_VAL, DSPORDER, LASTUPDUSER_CD) VALUES ('00137',1,1,'ｼｽﾃﾑ連携','連携方式','1',137,'ZZZZ')")
+        Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD, GRP_CD, PRD_CD, GRP2_NM, SET_NM, SET_VAL, DSPORDER, LASTUPDUSER_CD) VALUES ('00138',1,1,'ｼｽﾃﾑ連携','繰り返し','1',138,'ZZZZ')")
+        ' the paths that show the lending rows of RALMEVO010F010 and are the lending screen's default files
+        Exec("UPDATE XTM_ENV SET SET_VAL = '" & Path.Combine(Dir, "BT4LKSDS0.CSV") & "' WHERE OPERATING_SET_CD = '00108'")
+        Exec("UPDATE XTM_ENV SET SET_VAL = '" & Path.Combine(Dir, "BT4KJNY1L.CSV") & "' WHERE OPERATING_SET_CD = '00109'")
+        Assert.Equal(0, clsBT4Menu.startUp(clsSysMst.ctlConfigData))
+        Assert.Null(clsBT4Menu.login("0001", "admin"))
+    End Sub
+
+    Private Shared Sub Exec(sql As String)
+        Using db As New clsDB(clsSysMst.ctlConfigData, False)
+            db.setSQL(sql, False)
+            db.execNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Query(sql As String) As DataTable
+        Dim dt As New DataTable
+        Using db As New clsDB(clsSysMst.ctlConfigData, False)
+            db.setSQLDa(sql, False)
+            db.execQueryDa(dt)
+        End Using
+        Return dt
+    End Function
+
+    Private Shared Function WriteCsv(name As String, ParamArray rows() As String) As String
+        Dim p As String = Path.Combine(Dir, name)
+        File.WriteAllText(p, String.Join(vbCrLf, rows) & vbCrLf, SJIS)
+        Return p
+    End Function
+
+    ''' <summary>A row of n fields: the given ones first, the rest empty.</summary>
+    Private Shared Function Row(n As Integer, ParamArray fields() As String) As String
+        Dim a(n - 1) As String
+        For i As Integer = 0 To n - 1
+            a(i) = If(i < fields.Length, fields(i), "")
+        Next
+        Return String.Join(",", a)
+    End Function
+
+    ''' <summary>
+    ''' Opens FNC_CD as the menu does and runs body on an STA thread; every message box is answered Yes/OK and its text kept.
+    ''' </summary>
+    Private Shared Function RunScreen(fncCd As String, body As Action(Of frmBase)) As List(Of String)
+        Dim msgs As New List(Of String), err As Exception = Nothing
+        SyncLock Lock
+            Dim th As New Thread(
+                Sub()
+                    Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+                    AddHandler tm.Tick,
+                        Sub()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                If fi IsNot Nothing AndAlso f.Visible Then
+                                    SyncLock msgs
+                                        msgs.Add(CStr(fi.GetValue(f)))
+                                    End SyncLock
+                                    f.DialogResult = DialogResult.Yes
+                                End If
+                            Next
+                        End Sub
+                    tm.Start()
+                    Try
+                        clsBT4Menu.startMenu()
+                        Dim menu As DataTable = clsBT4Menu.getMenuRows()
+                        Dim found() As DataRow = menu.Select("FNC_CD='" & fncCd & "'")
+                        Dim r As DataRow
+                        If found.Length > 0 Then
+                            r = found(0)
+                        Else
+                            r = menu.NewRow()
+                            r.ItemArray = menu.Rows(0).ItemArray
+                            r("DLL_CD") = "RALMEVO"
+                            r("FNC_CD") = fncCd
+                        End If
+                        Using frm As frmBase = clsBT4Menu.openFunction(r, -1, -1, Nothing)
+                            Application.DoEvents()
+                            body(frm)
+                            frm.Close()
+                        End Using
+                    Catch ex As Exception
+                        err = ex
+                    Finally
+                        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+                            Try
+                                f.Close()
+                            Catch
+                            End Try
+                        Next
+                        tm.Stop()
+                    End Try
+                End Sub)
+            th.SetApartmentState(ApartmentState.STA)
+            th.Start()
+            th.Join()
+        End SyncLock
+        If err IsNot Nothing Then Throw New Exception(err.Message & " | " & String.Join(" | ", msgs), err)
+        Return msgs
+    End Function
+
+    Private Shared Function Ctl(Of T As Control)(frm As Form, name As String) As T
+        Return CType(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Ticks only chkName among the screen's import check boxes and points its path box at csv.</summary>
+    Private Shared Sub Pick(frm As Form, chkName As String, txtName As String, csv As String)
+        For Each n As String In {"032", "044", "052", "060", "068", "076", "084", "092", "120", "130", "138", "022", "039", "050", "072", "080"}
+            For Each c As Control In frm.Controls.Find("chk" & n & frm.Name, True)
+                CType(c, CheckBox).Checked = False
+            Next
+        Next
+        Ctl(Of CheckBox)(frm, chkName).Checked = True
+        Ctl(Of TextBox)(frm, txtName).Text = csv
+    End Sub
+
+    ''' <summary>The Access stand-in's calls, once one contains what (a preview runs on its own thread).</summary>
+    Private Shared Function AccessCalls(what As String) As String
+        Dim calls As String = ""
+        For i As Integer = 1 To 200
+            SyncLock Microsoft.Office.Interop.Access.Application.Calls
+                calls = String.Join(vbLf, Microsoft.Office.Interop.Access.Application.Calls)
+            End SyncLock
+            If calls.Contains(what) Then Exit For
+            Application.DoEvents()
+            Thread.Sleep(50)
+        Next
+        Return calls
+    End Function
+
+    ''' <summary>Clicks a preview button and waits (pumping) until the Access thread has quit; returns its calls.</summary>
+    Private Shared Function Preview(frm As Form, btnName As String) As String
+        SyncLock Microsoft.Office.Interop.Access.Application.Calls
+            Microsoft.Office.Interop.Access.Application.Calls.Clear()
+        End SyncLock
+        Click(frm, btnName)
+        Dim calls As String = AccessCalls("Quit")
+        For i As Integer = 1 To 10
+            Application.DoEvents()
+            Thread.Sleep(50)
+        Next
+        Return calls
+    End Function
+
+    Private Shared Sub Click(frm As Form, btnName As String)
+        Ctl(Of Button)(frm, btnName).PerformClick()
+    End Sub
+
+    ''' <summary>The print setting row for the report, and the report in the Access stand-in's database file.</summary>
+    Private Shared Sub PrintSetting(screen As String, report As String)
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
+        Directory.CreateDirectory(Path.GetDirectoryName(mde))
+        If Not File.Exists(mde) OrElse Not File.ReadAllLines(mde).Contains(report) Then File.AppendAllText(mde, report & vbLf)
+        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD = '" & screen & "' AND LEDGERSHEET_CD = '" & report & "'")
+        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('" & screen & "','" & report & "','BT4mdb.mde','" & report & "',1,'ZZZZ')")
+    End Sub
+
+    ' 患者基本情報 (BT4KJ.CSV): one good row lands in QUAVOTEC_BASICINFO, a bad patient number is logged as an error;
+    ' the preview of the result list (R080) writes its header work row.
+    <Fact>
+    Public Sub PatientMasterImport()
+        Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'")
+        PrintSetting("RALMEVO010F010", "RALMEVO010R080")
+        Dim csv = WriteCsv("BT4KJ.CSV",
+                           Row(25, "A", "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23"),
+                           Row(25, "A", "12X", "山田　花子", "ﾔﾏﾀﾞ ﾊﾅｺ", "2", "1981/02/03"))
+        Dim msgs = RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Pick(frm, "chk092RALMEVO010F010", "txt093RALMEVO010F010", csv)
+                frm.F7KeyProc()
+                Assert.Equal("2", Ctl(Of Label)(frm, "lbl095RALMEVO010F010").Text)
+                Assert.Equal("1", Ctl(Of Label)(frm, "lbl096RALMEVO010F010").Text)
+                Assert.Equal("1", Ctl(Of Label)(frm, "lbl097RALMEVO010F010").Text)
+                Ctl(Of CheckBox)(frm, "chk012RALMEVO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk013RALMEVO010F010").Checked = True
+                Assert.Matches("OpenForm F_Dummy acDialog .*,RALMEVO010R080", Preview(frm, "btn100RALMEVO010F010"))
+            End Sub)
+        Dim p = Query("SELECT PATIENT_NM, GENDER_CD FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'")
+        Assert.Equal(1, p.Rows.Count)
+        Assert.Equal("山田　太郎", p.Rows(0)(0).ToString)
+        Dim lg = Query("SELECT SERIAL_NO, ERR_FLG, ERR_CD FROM MTT_IMP_LOG_BASIC ORDER BY SERIAL_NO")
+        Assert.Equal(2, lg.Rows.Count)
+        Assert.Equal("0", lg.Rows(0)("ERR_FLG").ToString)
+        Assert.Equal("1", lg.Rows(1)("ERR_FLG").ToString)
+        Assert.Equal(1, Query("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = 'RALMEVO010R080'").Rows.Count)
+    End Sub
+
+
+    ' Every import of RALMEVO010F010 (check box, path box, count label, run button, log table, file, fields, preview button,
+    ' report): one row for the test patient; the import logs it and counts it, and the preview writes the report's work row.
+    <Theory>
+    <InlineData("032", "033", "035", "", "MTT_IMP_LOG_BASIC_HSP", "BT4KJNY1.CSV", 50, "040", "RALMEVO010R010", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23|||01|1||2024/04/01|1")>
+    <InlineData("044", "045", "047", "", "MTT_IMP_LOG_DISEASE", "BT4BM.CSV", 45, "051", "RALMEVO010R020", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
+    <InlineData("052", "053", "055", "", "MTT_IMP_LOG_OPE", "BT4SJKT.CSV", 60, "059", "RALMEVO010R030", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
+    <InlineData("060", "061", "063", "", "MTT_IMP_LOG_ASST", "BT4HSK.CSV", 115, "067", "RALMEVO010R040", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
+    <InlineData("068", "069", "071", "", "MTT_IMP_LOG_EMERGENCY", "BT4ICU.CSV", 15, "075", "RALMEVO010R050", "A|0000012345|01|2024/04/01|2024/04/01|10:00|2024/04/02|11:00")>
+    <InlineData("076", "077", "079", "", "MTT_IMP_LOG_CB", "BT4BB.CSV", 125, "083", "RALMEVO010R060", "A|0000012345|01|2024/04/01|2024/04/02|39|0|1")>
+    <InlineData("084", "085", "087", "", "MTT_IMP_LOG_HSP_ASST", "BT4KJNY2.CSV", 140, "091", "RALMEVO010R070", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
+    <InlineData("130", "131", "133", "btn001", "MTT_IMP_LOG_LENDITM", "BT4KSDS0.CSV", 30, "137", "RALMEVO010R110", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
+    <InlineData("138", "139", "141", "btn001", "MTT_IMP_LOG_LEND", "BT4KSDS1.CSV", 25, "145", "RALMEVO010R120", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
+    Public Sub EachImportLogsItsRowsAndPreviews(chk As String, txt As String, lbl As String, btn As String, logTable As String,
+                                                fileName As String, fields As Integer, prevBtn As String, report As String, head As String)
+        PrintSetting("RALMEVO010F010", report)
+        Dim csv = WriteCsv(fileName, Row(fields, head.Split("|"c)))
+        Dim msgs = RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Pick(frm, "chk" & chk & "RALMEVO010F010", "txt" & txt & "RALMEVO010F010", csv)
+                If btn = "" Then frm.F7KeyProc() Else Click(frm, btn & "RALMEVO010F010")
+                Assert.Equal("1", Ctl(Of Label)(frm, "lbl" & lbl & "RALMEVO010F010").Text)
+                Ctl(Of CheckBox)(frm, "chk012RALMEVO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk013RALMEVO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk014RALMEVO010F010").Checked = True
+                Assert.Contains("," & report, Preview(frm, "btn" & prevBtn & "RALMEVO010F010"))
+            End Sub)
+        Assert.Equal(1, Query("SELECT SERIAL_NO FROM " & logTable).Rows.Count)
+        Assert.Equal(1, Query("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = '" & report & "'").Rows.Count)
+    End Sub
+
+    ' The imports for chart lending (RALMEVO030F010): a managed item for the patient master and one for the admission
+    ' history in the item masters; each import reads one row for the test patient and logs it (per selected item in the
+    ' grids), and the screen shows the counts.
+    <Theory>
+    <InlineData("050", "051", "053", "", "MTT_IMP_LOG_BASIC", "BT4KJ.CSV", 25)>
+    <InlineData("022", "023", "026", "", "LTT_IMP_LOG_MNGITEMINFO", "BT4LKSDS0.CSV", 30)>
+    <InlineData("072", "073", "075", "", "LTT_IMP_LOG_LENDINFO", "BT4LKSDS1.CSV", 35)>
+    <InlineData("080", "081", "", "dgv086RALMEVO030F010", "LTT_IMP_LOG_BASIC", "BT4KJL.CSV", 23)>
+    <InlineData("039", "040", "", "dgv044RALMEVO030F010", "LTT_IMP_LOG_BASIC_HSP", "BT4KJNY1L.CSV", 50)>
+    Public Sub EachLendingImportLogsItsRows(chk As String, txt As String, lbl As String, grid As String, logTable As String,
+                                            fileName As String, fields As Integer)
+        Exec("DELETE FROM LTM_MNGITEM_DEFINITION WHERE MNGITEM_CD IN ('901','902')")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD IN ('901','902')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DSPORDER, LASTUPDUSER_CD) VALUES ('901','外来カルテ','外来',901,'ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DSPORDER, LASTUPDUSER_CD) VALUES ('902','入院カルテ','入院',902,'ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM_DEFINITION (MNGITEM_CD, PRE_CD, UNIT_CD, DATATYPE_CD, LASTUPDUSER_CD) VALUES ('901','2','0','0','ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM_DEFINITION (MNGITEM_CD, PRE_CD, UNIT_CD, DATATYPE_CD, LASTUPDUSER_CD) VALUES ('902','1','1','0','ZZZZ')")
+        Dim csv = WriteCsv(fileName, Row(fields, "A", "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23"))
+        RunScreen("RALMEVO030F010",
+            Sub(frm)
+                Pick(frm, "chk" & chk & "RALMEVO030F010", "txt" & txt & "RALMEVO030F010", csv)
+                If grid <> "" Then
+                    Dim dt = CType(Ctl(Of DataGridView)(frm, grid).DataSource, DataTable)
+                    Assert.Equal(1, dt.Rows.Count)
+                    dt.Rows(0)("SELECTED") = -1
+                End If
+                Click(frm, "btn005RALMEVO000F010")
+                If grid = "" Then
+                    Assert.Equal("1", Ctl(Of Label)(frm, "lbl" & lbl & "RALMEVO030F010").Text)
+                Else
+                    Assert.Equal("1", CType(Ctl(Of DataGridView)(frm, grid).DataSource, DataTable).Rows(0)("ALL_COUNT").ToString)
+                End If
+            End Sub)
+        Assert.Equal(1, Query("SELECT SERIAL_NO FROM " & logTable).Rows.Count)
+    End Sub
+
+End Class
