@@ -58,7 +58,6 @@ Partial Public Class LMS000F010
         Me.btn004LMS000F010.TabStop = False
         Me.btn004LMS000F010.Text = "ﾌﾟﾚﾋﾞｭｰ" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(&L)"
         Me.btn004LMS000F010.UseVisualStyleBackColor = True
-        Me.btn004LMS000F010.Visible = False
         '
         'btn005LMS000F010
         '
@@ -70,7 +69,6 @@ Partial Public Class LMS000F010
         Me.btn005LMS000F010.TabStop = False
         Me.btn005LMS000F010.Text = "印刷" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(&P)"
         Me.btn005LMS000F010.UseVisualStyleBackColor = True
-        Me.btn005LMS000F010.Visible = False
         '
         'lbl002LMS000F010
         '

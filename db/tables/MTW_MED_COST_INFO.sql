@@ -1,11 +1,11 @@
 -- MTW_MED_COST_INFO: from the SQL text of 016_RALMEVO (RALMEVO020F010.vb, sqlRALMEVO020F010.vb): UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTW_MED_COST_INFO](
-	[PATIENT_NO] [nvarchar](10) NULL,
-	[MED_COST_DATE] [datetime] NULL,
-	[SERIAL_NO] [int] NULL,
-	[HOST_NM] [nvarchar](64) NULL,
-	[HSP_HISTORY_NO] [int] NULL,
-	[CH_NO] [int] NULL,
+	[HOST_NM] [nvarchar](50) NOT NULL,
+	[PATIENT_NO] [nvarchar](10) NOT NULL,
+	[MED_COST_DATE] [datetime] NOT NULL,
+	[SERIAL_NO] [int] NOT NULL,
+	[DEPT_CD] [nvarchar](2) NULL,
+	[MNG_NO] [int] NULL,
 	[MED_COST01] [int] NULL,
 	[MED_COST02] [int] NULL,
 	[MED_COST03] [int] NULL,
@@ -51,7 +51,12 @@ CREATE TABLE [dbo].[MTW_MED_COST_INFO](
 	[MED_COST43] [int] NULL,
 	[MED_COST44] [int] NULL,
 	[MED_COST45] [int] NULL,
-	[OBJECT_FLG] [nvarchar](255) NULL,
-	[LASTUPDUSER_CD] [nvarchar](8) NULL,
-	[LASTUPD_DT] [datetime] NOT NULL DEFAULT (getdate())
+	[OTHER_DEPT_INFO] [nvarchar](52) NULL,
+	[DATA_CAPTURE_DT] [datetime] NULL,
+	[NEW_REG_DT] [datetime] NULL,
+	[HSP_HISTORY_NO] [int] NULL,
+	[CH_NO] [int] NULL,
+	[OBJECT_FLG] [nvarchar](1) NULL,
+	[LASTUPDUSER_CD] [nvarchar](8) NOT NULL,
+	[LASTUPD_DT] [datetime] NOT NULL
 ) ON [PRIMARY]

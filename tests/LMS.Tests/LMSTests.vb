@@ -150,4 +150,35 @@ Public Class LMSTests
             Exec("DELETE FROM " & t & " WHERE MNGITEM_CD IN ('T6','T7')")
         Next
     End Sub
+    ' 保管場所 (LMS040F010) preview: the header work row is written and the report opened through the Access stand-in.
+    <Fact>
+    Public Sub StorageLocationsPreviewWritesHeaderAndOpensReport()
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
+        If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("LMS040R010") Then IO.File.AppendAllText(mde, "LMS040R010" & vbLf)
+        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD = 'LMS040F010'")
+        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('LMS040F010','LMS040R010','BT4mdb.mde','LMS040R010',1,'ZZZZ')")
+        Exec("DELETE FROM XTW_HEADER_WORK WHERE PRT_ID = 'LMS040R010'")
+        SyncLock Microsoft.Office.Interop.Access.Application.Calls
+            Microsoft.Office.Interop.Access.Application.Calls.Clear()
+        End SyncLock
+        Dim calls As String = ""
+        Run(Sub(msgs)
+                Dim lms = OpenMenu("LMS", "LMS010F010")
+                Click(lms, "btn013LMS010F010")
+                Dim loc = Child(Of LMS.LMS040F010)(lms)
+                Click(loc, "btn004LMS000F010")
+                For i As Integer = 1 To 100
+                    SyncLock Microsoft.Office.Interop.Access.Application.Calls
+                        calls = String.Join(vbLf, Microsoft.Office.Interop.Access.Application.Calls)
+                    End SyncLock
+                    If calls.Contains("Quit") Then Exit For
+                    Pump()
+                Next
+                Assert.Empty(msgs)
+            End Sub)
+        Assert.Contains(",LMS040R010", calls)
+        Assert.Equal(1, Rows("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = 'LMS040R010'").Rows.Count)
+    End Sub
+
 End Class

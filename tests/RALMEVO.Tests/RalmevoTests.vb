@@ -277,4 +277,44 @@ Public Class RalmevoTests
         Assert.Equal(1, Query("SELECT SERIAL_NO FROM " & logTable).Rows.Count)
     End Sub
 
+    ' 医療費 (BT4HIYO.CSV, 55 fields): a type C row lands in LORRIRIA_MED_COST_DETAILS, a short row is logged as an error;
+    ' the preview of the result list (R100) writes its header work row. The import then opens the cost totals
+    ' (RALMEVO020F010): by patient number it sums the details (the items counted in the total) into the admission.
+    <Fact>
+    Public Sub MedicalCostImportAndTotals()
+        Exec("DELETE FROM LORRIRIA_MED_COST_DETAILS WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LORRIRIA_MED_COST WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
+        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, OUT_HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', '2024-04-10', 'ZZZZ', '2024-04-10')")
+        Exec("DELETE FROM MTM_MED_COST_ITM WHERE MED_COST_CD = '01'")
+        Exec("INSERT INTO MTM_MED_COST_ITM (MED_COST_CD, MED_COST_NM, TOTAL_OBJECT_FLG, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('01', '入院料', -1, 'ZZZZ', '2024-04-01')")
+        PrintSetting("RALMEVO010F010", "RALMEVO010R100")
+        Dim costs() As String = Enumerable.Repeat("0", 45).ToArray()
+        costs(0) = "1200"
+        Dim csv = WriteCsv("BT4HIYO.CSV", Row(55, {"C", "0000012345", "01", "2024/04/05"}.Concat(costs).ToArray()), Row(5, "C", "0000012345"))
+        Dim msgs = RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Ctl(Of CheckBox)(frm, "chk120RALMEVO010F010").Checked = True
+                Ctl(Of TextBox)(frm, "txt121RALMEVO010F010").Text = csv
+                Click(frm, "btn128RALMEVO010F010")
+                Assert.Equal("2", Ctl(Of Label)(frm, "lbl123RALMEVO010F010").Text)
+                Dim tot = Application.OpenForms.OfType(Of RALMEVO.RALMEVO020F010)().Single()
+                Ctl(Of RadioButton)(tot, "rdo007RALMEVO020F010").Checked = True
+                Ctl(Of Control)(tot, "msk008RALMEVO020F010").Text = "0000012345"
+                Click(tot, "btn005RALMEVO000F010")
+                tot.Close()
+                Application.DoEvents()
+                Ctl(Of CheckBox)(frm, "chk012RALMEVO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk013RALMEVO010F010").Checked = True
+                Assert.Contains(",RALMEVO010R100", Preview(frm, "btn127RALMEVO010F010"))
+            End Sub)
+        Assert.Equal("1200", Query("SELECT MED_COST01 FROM LORRIRIA_MED_COST_DETAILS WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString)
+        Dim lg = Query("SELECT ERR_FLG FROM MTT_IMP_LOG_MED_COST ORDER BY SERIAL_NO")
+        Assert.Equal(2, lg.Rows.Count)
+        Assert.Equal("0", lg.Rows(0)(0).ToString)
+        Assert.Equal("1", lg.Rows(1)(0).ToString)
+        Assert.Equal(1, Query("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = 'RALMEVO010R100'").Rows.Count)
+        Assert.True("1200" = Query("SELECT TOTAL_MED_COST FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString, String.Join(" | ", msgs))
+    End Sub
+
 End Class

@@ -182,4 +182,47 @@ Public Class XMSTests
         Dim calls = String.Join(vbLf, Microsoft.Office.Interop.Access.Application.Calls)
         Assert.Matches("OpenForm F_Dummy \S+ \S*R_XMS020R010", calls)            'preview: the .mde's dummy form shows the report
     End Sub
+    ' 職員 CSV output: the save dialog is given a path in the temp folder and saved; the file has the title line and the staff.
+    <Fact>
+    Public Sub StaffCsvOutputWritesTheListedStaff()
+        Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "xms-staff.csv")
+        IO.File.Delete(csv)
+        Dim seen As String = ""
+        Run(Sub(msgs)
+                Dim mms = OpenMenu("MMS", "MMS010F010")
+                Click(mms, "btn011MMS010F010")
+                Dim stf = Child(Of XMS.XMS020F010)(mms)
+                Dim n = Ctl(Of DataGridView)(stf, "dgv019XMS020F010").Rows.Count
+                Dim tm As New System.Windows.Forms.Timer With {.Interval = 200}
+                AddHandler tm.Tick,
+                    Sub()
+                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()     'the save dialog: the path typed into its name box, then its save button
+                            Dim all = AllControls(f)
+                            Dim box = all.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text = "職員.CSV")
+                            If box Is Nothing Then Continue For
+                            seen = String.Join(",", all.OfType(Of Button)().Select(Function(b) b.Text))
+                            box.Text = csv
+                            all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "").StartsWith("Save") OrElse b.Text.Contains("保存")).PerformClick()
+                        Next
+                    End Sub
+                tm.Start()
+                Click(stf, "btn020XMS020F010")
+                tm.Stop()
+                Assert.True(IO.File.Exists(csv), "buttons: " & seen & " / messages: " & String.Join(" / ", msgs))
+                Dim lines = IO.File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift_JIS"))
+                Assert.StartsWith("""職員コード"",""職員名""", lines(0))
+                Assert.Equal(n + 1, lines.Length)
+                stf.Close()
+                mms.Close()
+            End Sub)
+    End Sub
+
+    Private Function AllControls(c As Control) As List(Of Control)
+        Dim l As New List(Of Control)
+        For Each x As Control In c.Controls
+            l.Add(x)
+            l.AddRange(AllControls(x))
+        Next
+        Return l
+    End Function
 End Class
