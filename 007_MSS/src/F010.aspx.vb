@@ -214,7 +214,7 @@ Partial Public Class MSS010F010
 
             ' CStr turns the enum member into its numeric text, which is what the NVarChar
             ' parameter is compared against.
-            pDb.setVal("@LENDITEM_CD", CStr(clsDat.Enum_LENDITEM_CD.CH_NO))
+            pDb.setVal("@LENDITEM_CD", CStr(clsConst.Enum_Lenditem.MedicalRecord))
             pDb.setVal("@USER_CD", _userID)
             pDb.setVal("@SEARCH_NO", 16)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
@@ -245,7 +245,7 @@ Partial Public Class MSS010F010
 
             pDb.setSQLDa(" SELECT UNIT_CD FROM MTM_LENDITEM WHERE LENDITEM_CD = @LENDITEM_CD", False)
             pDb.setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
-            pDb.setValDa("@LENDITEM_CD", CStr(clsDat.Enum_LENDITEM_CD.CH_NO))
+            pDb.setValDa("@LENDITEM_CD", CStr(clsConst.Enum_Lenditem.MedicalRecord))
             dt = New DataTable()
             Try
                 pDb.execQueryDa(dt)
@@ -265,7 +265,7 @@ Partial Public Class MSS010F010
                 ' Count unit: only patient-level items with HSP_HISTORY_NO 0 and CH_NO 0 qualify.
                 ' They are dated by the discharge of the patient's stay number 1. The inserted
                 ' HSP_HISTORY_NO is the item's own 0, not the stay's 1.
-                Case CStr(clsDat.Enum_LENDITEM_UNIT_CD.COUNT)
+                Case CStr(clsConst.Enum_LendUnit.Each_Patient)
 
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                "USER_CD," & _
@@ -293,7 +293,7 @@ Partial Public Class MSS010F010
 
                 ' Stay unit: items are matched to their own stay by patient and stay number. Only
                 ' CH_NO 0 items qualify, and each is dated by that stay's discharge.
-                Case CStr(clsDat.Enum_LENDITEM_UNIT_CD.HSP_HISTORY_NO)
+                Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
 
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                "USER_CD," & _
@@ -321,14 +321,14 @@ Partial Public Class MSS010F010
                 ' Order unit: the item is matched to its department history row as well. An
                 ' environment setting decides whether the stay's discharge date or END_DT is
                 ' checked against the range.
-                Case CStr(clsDat.Enum_LENDITEM_UNIT_CD.ORDER_NO)
+                Case CStr(clsConst.Enum_LendUnit.Each_Dept)
                     Dim trkFlg As String
 
                     ' Any setting other than the two cases below returns 0 with nothing inserted.
                     trkFlg = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00026)
 
                     Select Case trkFlg
-                        Case clsDat.Enum_KLT_RIREKI_BASIS.OUT_HSP_DDTTMM
+                        Case MSSCommonConst.COMMON_ENV_26_1
                             pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                        "USER_CD," & _
                                        "SEARCH_NO," & _
@@ -355,7 +355,7 @@ Partial Public Class MSS010F010
                                        " WHERE     OUT_HSP_DT                  BETWEEN @BASIC_DT3_FROM AND @BASIC_DT3_TO" & _
                                        " AND RECORD_RECEIPT_DT           IS NULL", False)
 
-                        Case clsDat.Enum_KLT_RIREKI_BASIS.END_DDTTMM
+                        Case MSSCommonConst.COMMON_ENV_26_2
                             pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                        "USER_CD," & _
                                        "SEARCH_NO," & _
@@ -434,7 +434,7 @@ Partial Public Class MSS010F010
             trkFlg = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00027)
 
             Select Case trkFlg
-                Case clsDat.Enum_NG_RIREKI_BASIS.OUT_HSP_DDTTMM
+                Case CStr(clsConst.Enum_SummaryMakeRetDt.AllDpmOut)
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                "USER_CD," & _
                                "SEARCH_NO," & _
@@ -462,7 +462,7 @@ Partial Public Class MSS010F010
                                " AND SUMMARY_RECEIPT_DT          IS NULL" & _
                                " AND LORRIRIA_LENDITM.CH_NO           <> 0", False)
 
-                Case clsDat.Enum_NG_RIREKI_BASIS.END_DDTTMM
+                Case CStr(clsConst.Enum_SummaryMakeRetDt.AllDpmEnd)
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                "USER_CD," & _
                                "SEARCH_NO," & _
@@ -492,7 +492,7 @@ Partial Public Class MSS010F010
 
                 ' This case uses the discharge date like the first one, but it also keeps only
                 ' rows whose MAIN_DPM_FLG equals -1.
-                Case clsDat.Enum_NG_RIREKI_BASIS.OUT_END_DDTTMM
+                Case CStr(clsConst.Enum_SummaryMakeRetDt.MainDpmEnd)
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
                                "USER_CD," & _
                                "SEARCH_NO," & _
@@ -598,8 +598,8 @@ Partial Public Class MSS010F010
 
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
-            pDb.setVal("@FIXED_CD1", CStr(clsDat.Enum_MTM_REG_STATUS_FIXED_CD1.REG_CMP))
-            pDb.setVal("@FIXED_CD1_2", CStr(clsDat.Enum_MTM_REG_STATUS_FIXED_CD1.SKIP))
+            pDb.setVal("@FIXED_CD1", CStr(clsConst.Enum_RegStatus_Fix1.Hsp))
+            pDb.setVal("@FIXED_CD1_2", CStr(clsConst.Enum_RegStatus_Fix1.RegFinish))
             pDb.setVal("@USER_CD", _userID)
             pDb.setVal("@SEARCH_NO", 19)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
@@ -657,7 +657,7 @@ Partial Public Class MSS010F010
 
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
-            pDb.setVal("@FIXED_CD1", CStr(clsDat.Enum_MTM_REG_STATUS_FIXED_CD1.REG_CMP))
+            pDb.setVal("@FIXED_CD1", CStr(clsConst.Enum_RegStatus_Fix1.Hsp))
             pDb.setVal("@USER_CD", _userID)
             pDb.setVal("@SEARCH_NO", 20)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
@@ -711,7 +711,7 @@ Partial Public Class MSS010F010
             pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@BASIC_DT4", basicDt)
-            pDb.setVal("@FIXED_CD1", CStr(clsDat.Enum_MTM_REG_STATUS_FIXED_CD1.SKIP))
+            pDb.setVal("@FIXED_CD1", CStr(clsConst.Enum_RegStatus_Fix1.RegFinish))
             pDb.setVal("@USER_CD", _userID)
             pDb.setVal("@SEARCH_NO", 21)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
@@ -740,7 +740,7 @@ Partial Public Class MSS010F010
 
             pDb.setSQLDa(" SELECT UNIT_CD FROM MTM_LENDITEM WHERE LENDITEM_CD = @LENDITEM_CD", False)
             pDb.setParamDa("@LENDITEM_CD", clsDB.Enum_dbType.dbNVarChar)
-            pDb.setValDa("@LENDITEM_CD", CStr(clsDat.Enum_LENDITEM_CD.CH_NO))
+            pDb.setValDa("@LENDITEM_CD", CStr(clsConst.Enum_Lenditem.MedicalRecord))
             dt = New DataTable()
             Try
                 pDb.execQueryDa(dt)
@@ -756,7 +756,7 @@ Partial Public Class MSS010F010
             ' Unlike sqlIns_MinouRecordCnt, these queries read LORRIRIA_LENDITM alone, with no join to
             ' stays or department histories.
             Select Case unitCd
-                Case CStr(clsDat.Enum_LENDITEM_UNIT_CD.COUNT)
+                Case CStr(clsConst.Enum_LendUnit.Each_Patient)
 
                     ' Count unit: only patient-level items with HSP_HISTORY_NO 0 qualify.
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
@@ -779,7 +779,7 @@ Partial Public Class MSS010F010
                                " AND HSP_HISTORY_NO      = 0", False)
 
 
-                Case CStr(clsDat.Enum_LENDITEM_UNIT_CD.HSP_HISTORY_NO)
+                Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
 
                     ' Stay unit: items tied to a stay but not to a department history qualify.
                     pDb.setSQL(" INSERT INTO MTT_SEARCH_RESULT( " & _
@@ -802,7 +802,7 @@ Partial Public Class MSS010F010
                                " AND HSP_HISTORY_NO  > 0" & _
                                " AND CH_NO      = 0", False)
 
-                Case CStr(clsDat.Enum_LENDITEM_UNIT_CD.ORDER_NO)
+                Case CStr(clsConst.Enum_LendUnit.Each_Dept)
 
                     ' Order unit: any item with a department history number qualifies, whatever
                     ' its stay number.

@@ -26,7 +26,7 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT1", basicDt)
@@ -82,14 +82,14 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             pDb.setParamDa("@FIXED_CD" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_INTEGER)
+                         , clsDB.Enum_dbType.dbInt)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT1", basicDt)
-            pDb.setValDa("@FIXED_CD", MitMst.MTM_OUT_HSP_OUTCOME.Enum_fixed_CD.Death, False)
+            pDb.setValDa("@FIXED_CD", clsConst.Enum_DiscchargeOutcome_Fix1.Decease, False)
 
             Dim cnt As Integer
 
@@ -182,7 +182,7 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT2" _
-                          , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                          , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT2", basicDt)
@@ -235,10 +235,10 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@LENDITEM_CD" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
 
             ' バインド変数設定
-            pDb.setValDa("@LENDITEM_CD", MitMst.MTM_LENDITEM.Enum_LENDITEM_CD.RecordLend)
+            pDb.setValDa("@LENDITEM_CD", clsConst.Enum_Lenditem.MedicalRecord)
 
             Dim cnt As Integer
 
@@ -289,10 +289,10 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@LENDITEM_CD" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
 
             ' バインド変数設定
-            pDb.setValDa("@LENDITEM_CD", MitMst.MTM_LENDITEM.Enum_LENDITEM_CD.RecordLend)
+            pDb.setValDa("@LENDITEM_CD", clsConst.Enum_Lenditem.MedicalRecord)
 
             ' SQL実行し管理単位CDを取得する
             Using dt As New DataTable
@@ -310,7 +310,7 @@ Partial Public Class MSS010F010
             ' 0 without running any count.
             Select Case unitCd
 
-                Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Kanja
+                Case CStr(clsConst.Enum_LendUnit.Each_Patient)
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(LORRIRIA_LENDITM.PATIENT_NO) AS CNT" & _
@@ -323,7 +323,7 @@ Partial Public Class MSS010F010
                                  " LORRIRIA_HSP.HSP_HISTORY_NO      = 1 AND" & _
                                  " CH_NO                       = 0", False)
 
-                Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Nyuin
+                Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(LORRIRIA_LENDITM.PATIENT_NO) AS CNT" & _
@@ -335,7 +335,7 @@ Partial Public Class MSS010F010
                                  " RECORD_RECEIPT_DT           IS NULL AND" & _
                                  " CH_NO                       = 0", False)
 
-                Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Ka
+                Case CStr(clsConst.Enum_LendUnit.Each_Dept)
 
                     ' 環境データ取得
                     env = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00026)
@@ -383,9 +383,9 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT3_FROM" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@BASIC_DT3_TO" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT3_FROM", basicDtFrom)
@@ -443,7 +443,7 @@ Partial Public Class MSS010F010
             ' querying.
             Select Case env
 
-                Case MSS.MSSCommonConst.COMMON_ENV_27_1 ' 入力基準
+                Case CStr(clsConst.Enum_SummaryMakeRetDt.AllDpmOut) ' 入力基準
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(LORRIRIA_LENDITM.PATIENT_NO) AS CNT" & _
@@ -458,7 +458,7 @@ Partial Public Class MSS010F010
                                  " SUMMARY_RECEIPT_DT          IS NULL AND" & _
                                  " LORRIRIA_LENDITM.CH_NO           <> 0", False)
 
-                Case MSS.MSSCommonConst.COMMON_ENV_27_2
+                Case CStr(clsConst.Enum_SummaryMakeRetDt.AllDpmEnd)
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(LORRIRIA_LENDITM.PATIENT_NO) AS CNT" & _
@@ -473,7 +473,7 @@ Partial Public Class MSS010F010
                                  " SUMMARY_RECEIPT_DT          IS NULL AND" & _
                                  " LORRIRIA_LENDITM.CH_NO           <> 0", False)
 
-                Case MSS.MSSCommonConst.COMMON_ENV_27_3  ' 主科基準
+                Case CStr(clsConst.Enum_SummaryMakeRetDt.MainDpmEnd)  ' 主科基準
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(LORRIRIA_LENDITM.PATIENT_NO) AS CNT" & _
@@ -491,11 +491,11 @@ Partial Public Class MSS010F010
 
                     ' パラメーター設定
                     pDb.setParamDa("@MAIN_DPM_FLG" _
-                                 , datDb.Enum_DB_TYPE.DB_TYPE_INTEGER)
+                                 , clsDB.Enum_dbType.dbInt)
 
                     ' バインド変数設定
                     pDb.setValDa("@MAIN_DPM_FLG" _
-                               , datMst.LORRIRIA_CH.Enum_MAIN_DPM_FLG.MainDpm _
+                               , clsConst.Enum_CheckBox_Flg.CheckOn _
                                , False)
 
                 Case Else
@@ -506,9 +506,9 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT3_FROM" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@BASIC_DT3_TO" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT3_FROM", basicDtFrom)
@@ -564,19 +564,19 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT3_FROM" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@BASIC_DT3_TO" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@FIXED_CD1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
             pDb.setParamDa("@FIXED_CD1_2" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setValDa("@BASIC_DT3_TO", basicDtTo)
-            pDb.setValDa("@FIXED_CD1", MitMst.MTM_REG_STATUS.Enum_fixed_CD1.Miman)
-            pDb.setValDa("@FIXED_CD1_2", MitMst.MTM_REG_STATUS.Enum_fixed_CD1.Kanryo)
+            pDb.setValDa("@FIXED_CD1", clsConst.Enum_RegStatus_Fix1.Hsp)
+            pDb.setValDa("@FIXED_CD1_2", clsConst.Enum_RegStatus_Fix1.RegFinish)
 
             Dim cnt As Integer
 
@@ -633,16 +633,16 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT3_FROM" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@BASIC_DT3_TO" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@FIXED_CD1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setValDa("@BASIC_DT3_TO", basicDtTo)
-            pDb.setValDa("@FIXED_CD1", MitMst.MTM_REG_STATUS.Enum_fixed_CD1.Miman)
+            pDb.setValDa("@FIXED_CD1", clsConst.Enum_RegStatus_Fix1.Hsp)
 
             Dim cnt As Integer
 
@@ -691,13 +691,13 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT4" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParamDa("@FIXED_CD1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT4", basicDt)
-            pDb.setValDa("@FIXED_CD1", MitMst.MTM_REG_STATUS.Enum_fixed_CD1.Kanryo)
+            pDb.setValDa("@FIXED_CD1", clsConst.Enum_RegStatus_Fix1.RegFinish)
 
             Dim cnt As Integer
 
@@ -748,10 +748,10 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@LENDITEM_CD" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
 
             ' バインド変数設定
-            pDb.setValDa("@LENDITEM_CD", MitMst.MTM_LENDITEM.Enum_LENDITEM_CD.RecordLend)
+            pDb.setValDa("@LENDITEM_CD", clsConst.Enum_Lenditem.MedicalRecord)
 
             ' SQL実行し管理単位CDを取得する
             Using dt As New DataTable
@@ -769,7 +769,7 @@ Partial Public Class MSS010F010
             ' means CH_NO > 0. An unknown or missing unit code returns 0.
             Select Case unitCd
 
-                Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Kanja
+                Case CStr(clsConst.Enum_LendUnit.Each_Patient)
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(PATIENT_NO) AS CNT" & _
@@ -778,7 +778,7 @@ Partial Public Class MSS010F010
                                  "     RECORD_RECEIPT_DT   = @BASIC_DT4 AND" & _
                                  " HSP_HISTORY_NO      = 0", False)
 
-                Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Nyuin
+                Case CStr(clsConst.Enum_LendUnit.Each_Hosp)
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(PATIENT_NO) AS CNT" & _
@@ -788,7 +788,7 @@ Partial Public Class MSS010F010
                                  " HSP_HISTORY_NO  > 0 AND" & _
                                  " CH_NO      = 0", False)
 
-                Case MitMst.MTM_LENDITEM.Enum_UNIT_CD.Ka
+                Case CStr(clsConst.Enum_LendUnit.Each_Dept)
 
                     ' SQL作成 
                     pDb.setSQLDa(" SELECT COUNT(PATIENT_NO) AS CNT" & _
@@ -804,7 +804,7 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT4" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT4", basicDt)
@@ -857,7 +857,7 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@BASIC_DT4" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setValDa("@BASIC_DT4", basicDt)
@@ -912,12 +912,12 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@LENDITEM_CD" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
             pDb.setParamDa("@BASIC_DT4" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
-            pDb.setValDa("@LENDITEM_CD", MitMst.MTM_LENDITEM.Enum_LENDITEM_CD.RecordLend)
+            pDb.setValDa("@LENDITEM_CD", clsConst.Enum_Lenditem.MedicalRecord)
             pDb.setValDa("@BASIC_DT4", basicDt)
 
             Dim cnt As Integer
@@ -966,12 +966,12 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParamDa("@LENDITEM_CD" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                         , clsDB.Enum_dbType.dbNVarChar)
             pDb.setParamDa("@BASIC_DT4" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
-            pDb.setValDa("@LENDITEM_CD", MitMst.MTM_LENDITEM.Enum_LENDITEM_CD.RecordLend)
+            pDb.setValDa("@LENDITEM_CD", clsConst.Enum_Lenditem.MedicalRecord)
             pDb.setValDa("@BASIC_DT4", basicDt)
 
             Dim cnt As Integer
@@ -1036,13 +1036,13 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParam("@BASIC_DT1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParam("@USER_CD" _
-                          , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                          , clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@SEARCH_NO" _
-                          , datDb.Enum_DB_TYPE.DB_TYPE_INTEGER)
+                          , clsDB.Enum_dbType.dbInt)
             pDb.setParam("@LASTUPD_DT" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setVal("@BASIC_DT1" _
@@ -1110,13 +1110,13 @@ Partial Public Class MSS010F010
 
             ' パラメーター設定
             pDb.setParam("@BASIC_DT1" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
             pDb.setParam("@USER_CD" _
-                          , datDb.Enum_DB_TYPE.DB_TYPE_STRING)
+                          , clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@SEARCH_NO" _
-                          , datDb.Enum_DB_TYPE.DB_TYPE_INTEGER)
+                          , clsDB.Enum_dbType.dbInt)
             pDb.setParam("@LASTUPD_DT" _
-                         , datDb.Enum_DB_TYPE.DB_TYPE_DATE)
+                         , clsDB.Enum_dbType.dbDateTime)
 
             ' バインド変数設定
             pDb.setVal("@BASIC_DT1" _

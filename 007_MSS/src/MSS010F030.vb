@@ -268,9 +268,9 @@ Public Class MSS010F030
                 ' in January this gives the last day of December of the year before.
                 db.setValDa("@OUT_HSP_DT_TO", DateSerial(Date.Now.Year, Date.Now.Month, 0))
                 '主診療科している
-                db.setValDa("@MAIN_DPM_FLG", clsDB.Enum_DBBoolean.True, False)
+                db.setValDa("@MAIN_DPM_FLG", clsConst.Enum_CheckBox_Flg.CheckOn, False)
                 '疾病区分は疾病とする
-                db.setValDa("@FIXED_CD", clsDB.Enum_DB_MTM_DISEASE_DIV.Disease)
+                db.setValDa("@FIXED_CD", clsConst.Enum_Disease_Div_Fix1.MainDisease)
 
                 dt = New DataTable
                 db.execQueryDa(dt)
@@ -341,7 +341,7 @@ Public Class MSS010F030
                 ' disease query.
                 db.setValDa("@OUT_HSP_DT_TO", DateSerial(Date.Now.Year, Date.Now.Month, 0))
                 'ICD9CM手術である
-                db.setValDa("@FIXED_CD", clsDB.Enum_DB_MTM_OPE_DIV.ICD9CM)
+                db.setValDa("@FIXED_CD", clsConst.Enum_Ope_Div_Fix1.MainOpe)
 
                 dt = New DataTable
                 db.execQueryDa(dt)

@@ -54,3 +54,8 @@ INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('W', '0001',
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('W', '0003', N'%0%絞り込んでください。', 'ZZZZ')
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('W', '0004', N'一部のデータは取り込まれませんでした。', 'ZZZZ')
 IF NOT EXISTS (SELECT * FROM [dbo].[XTM_SYSMSG] WHERE [MSGKND] = 'I' AND [MSGNO] = '0023') INSERT INTO [dbo].[XTM_SYSMSG] ([MSGKND],[MSGNO],[MSG],[LASTUPDUSER_CD]) VALUES ('I','0023','出力件数が%0%件を超えています。出力されたEXCELは%0%件まで表示されています。%1%件目以降を表示させるには、データの最終行をコピーし、必要な行数分貼り付けてください。','ZZZZ')
+-- frmBase.ErrorProc's own codes: SQL error, row locked by another terminal, COM (Excel/Access) error, any other error.
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0001', N'データベースでエラーが発生しました。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0002', N'他の端末で使用中のため処理できません。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0023', N'%0%でエラーが発生しました。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0007', N'システムエラーが発生しました。', 'ZZZZ')
