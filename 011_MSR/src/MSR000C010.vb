@@ -455,7 +455,7 @@ Public Class MSR000C010
                     Case Else
                         ' Containers such as panels also land here after their children, so their
                         ' Text is cleared too.
-                        c.Text = Nothing
+                        c.Text = ""                 'Mono's MaskedTextBox throws on Nothing
                 End Select
             Next c
 

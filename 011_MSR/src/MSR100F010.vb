@@ -31,7 +31,7 @@ Partial Public Class MSR100F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn006MSR000F020_Click(ByVal sender As System.Object,
-                                       ByVal e As System.EventArgs)
+                                       ByVal e As System.EventArgs) Handles btn006MSR000F020.Click
         log(logLevel.NRM, "btn006MSR000F020_Click",
                            "出力ボタンクリック START")
         Dim objForm As MSR100F020
@@ -64,7 +64,7 @@ Partial Public Class MSR100F010
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn007MSR000F020_Click(ByVal sender As System.Object,
-                                       ByVal e As System.EventArgs)
+                                       ByVal e As System.EventArgs) Handles btn007MSR000F020.Click
         log(logLevel.NRM, "btn007MSR000F020_Click",
                            "更新ボタンクリック START")
         Dim objForm As MSR100F030

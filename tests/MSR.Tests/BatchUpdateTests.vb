@@ -77,4 +77,21 @@ Public Class BatchUpdateTests
         Dim dt = Query("SELECT CNR_REG_EXTRACT_DT FROM LORRIRIA_DISEASE WHERE PATIENT_NO LIKE '90000000%'")
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2021, 5, 6)), String.Join(" | ", msgs))
     End Sub
+
+    <Fact>
+    Public Sub SupplementaryItemIsMoved()
+        StartUp()
+        Exec("DELETE FROM MTM_ASST1_ITM WHERE ITEM_CD IN ('002','005')",
+             "INSERT INTO MTM_ASST1_ITM (ITEM_CD,GRP_CD,ITEM_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('002',N'群',N'項目二',2,'0001',GETDATE())",
+             "INSERT INTO MTM_ASST1_ITM (ITEM_CD,GRP_CD,ITEM_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('005',N'群',N'項目五',5,'0001',GETDATE())")
+        Dim msgs = RunUpdate("btn036MSR020F010",
+            Sub(dlg)
+                Exec("UPDATE LORRIRIA_ASST1 SET ASST_ITM002=0, ASST_ITM005=-1 WHERE PATIENT_NO LIKE '90000000%'")
+                Ctl(Of RadioButton)(dlg, "rdo003MSR100F030").Checked = True
+                Ctl(Of Control)(dlg, "cmb004MSR100F030").Text = "005"      '移動元
+                Ctl(Of Control)(dlg, "cmb009MSR100F030").Text = "002"      '移動先
+            End Sub)
+        Dim dt = Query("SELECT ASST_ITM002, ASST_ITM005 FROM LORRIRIA_ASST1 WHERE PATIENT_NO LIKE '90000000%'")
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) CInt(r(0)) = -1 AndAlso CInt(r(1)) = 0), String.Join(" | ", msgs))
+    End Sub
 End Class

@@ -29,9 +29,11 @@ Public Module MsrTest
         If clsBT4Menu.startUp(cfg) <> 0 Then Throw New Exception("startUp")
         If clsBT4Menu.login("0001", "admin") IsNot Nothing Then Throw New Exception("login")
         clsBT4Menu.startMenu()
-        For Each t In GetType(MSR.MSR000F020).Assembly.GetTypes().Where(Function(x) x.IsSubclassOf(GetType(MSR.MSR000F020)))
-            PutItemList(t)
-        Next
+        'the lists' XTM_ITEMLIST rows come from db/seed (loaded here when the database predates that seed file)
+        If CInt(Query("SELECT COUNT(*) FROM XTM_ITEMLIST WHERE SCREEN_CD LIKE 'MSR%'").Rows(0)(0)) = 0 Then
+            Dim seed = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "db", "seed", "40_XTM_ITEMLIST.sql")).Where(Function(l) Not l.StartsWith("--"))
+            Exec(String.Join(vbLf, seed).Split({";" & vbLf}, StringSplitOptions.RemoveEmptyEntries))
+        End If
         started = True
     End Sub
 
@@ -131,27 +133,6 @@ Public Module MsrTest
         Dim rows As DataTable = clsBT4Menu.getMenuRows()
         Return clsBT4Menu.openFunction(rows.Select("FNC_CD='" & fncCd & "'")(0), -1, -1, Nothing)
     End Function
-
-    ''' <summary>
-    ''' The XTM_ITEMLIST rows (grid columns shown) of a result list, made from the list's own grid columns:
-    ''' key = grid name, or the lend item code (1) for the lending lists.
-    ''' </summary>
-    Public Sub PutItemList(t As Type)
-        Dim ctor = t.GetConstructors().OrderBy(Function(c) c.GetParameters().Length).First()
-        Dim args = ctor.GetParameters().Select(Function(p) If(p.ParameterType Is GetType(Integer), CObj(1), If(p.ParameterType.IsEnum, [Enum].ToObject(p.ParameterType, 0), CObj("1")))).ToArray()
-        RunSta(Sub()
-                   Using f = CType(ctor.Invoke(args), Form)
-                       Dim dgv = CType(GetType(MSR.MSR000F020).GetField("dgvList", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), DataGridView)
-                       Exec(String.Format("DELETE FROM XTM_ITEMLIST WHERE SCREEN_CD='{0}'", t.Name))
-                       For Each key In {dgv.Name, "1"}
-                           For Each c As DataGridViewColumn In dgv.Columns
-                               Exec(String.Format("INSERT INTO XTM_ITEMLIST (DSP_NM,SCREEN_CD,GRID_CD,KEY_NO,CHKSTATE,DSPORDER,LASTUPDUSER_CD) VALUES (N'{0}','{1}','{2}','{3}',-1,{4},'ZZZZ')",
-                                                  c.HeaderText.Replace("'", "''"), t.Name, key, c.Name, c.Index + 1))
-                           Next
-                       Next
-                   End Using
-               End Sub)
-    End Sub
 
     Public Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
