@@ -40,7 +40,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Implements IDisposable
 
     ''' <summary>com</summary>
-    Private cliCom As BRIVIVEL.clsCom
+    Private cliCom As New BRIVIVEL.clsCom
 
     ''' <summary>
     ''' Recreated at the start of each public entry point. GetSummaryStatus reads chart status
@@ -626,11 +626,11 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
                     'nullを入れるとエラーになってしまうため、あらかじめIntの列を作っておきます。
                     For i As Integer = CST_INT_ZERO To AddCol_Return_Int.GetUpperBound(0)
-                        dtFromDGV.Columns.Add(AddCol_Return_Int(i), GetType(Integer))
+                        If Not dtFromDGV.Columns.Contains(AddCol_Return_Int(i)) Then dtFromDGV.Columns.Add(AddCol_Return_Int(i), GetType(Integer))
                     Next
 
                     For i As Integer = CST_INT_ZERO To AddCol_Return_Str.GetUpperBound(0)
-                        dtFromDGV.Columns.Add(AddCol_Return_Str(i), GetType(String))
+                        If Not dtFromDGV.Columns.Contains(AddCol_Return_Str(i)) Then dtFromDGV.Columns.Add(AddCol_Return_Str(i), GetType(String))
                     Next
 
                     '貸出物品CD
@@ -1948,11 +1948,11 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
                     'nullを入れるとエラーになってしまうため、あらかじめIntの列を作っておきます。
                     For i As Integer = CST_INT_ZERO To AddCol_Back_Int.GetUpperBound(0)
-                        dtFromDGV.Columns.Add(AddCol_Back_Int(i), GetType(Integer))
+                        If Not dtFromDGV.Columns.Contains(AddCol_Back_Int(i)) Then dtFromDGV.Columns.Add(AddCol_Back_Int(i), GetType(Integer))
                     Next
 
                     For i As Integer = CST_INT_ZERO To AddCol_Back_Str.GetUpperBound(0)
-                        dtFromDGV.Columns.Add(AddCol_Back_Str(i), GetType(String))
+                        If Not dtFromDGV.Columns.Contains(AddCol_Back_Str(i)) Then dtFromDGV.Columns.Add(AddCol_Back_Str(i), GetType(String))
                     Next
 
                     '列情報設定
@@ -2508,7 +2508,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     For i As Integer = CST_INT_ZERO To AddCol_Prepare_Int.GetUpperBound(0)
                         ' Only Integer columns are added in this flow; no string columns are
                         ' added as in the other two.
-                        dtFromDGV.Columns.Add(AddCol_Prepare_Int(i), GetType(Integer))
+                        If Not dtFromDGV.Columns.Contains(AddCol_Prepare_Int(i)) Then dtFromDGV.Columns.Add(AddCol_Prepare_Int(i), GetType(Integer))
                     Next
 
 

@@ -167,7 +167,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
                                                                    "@LASTUPDUSER_CD," &
                                                                    "@LASTUPD_DT" &
                                                                    ")", False)
-                            .setParam("@HOST_NM", SqlDbType.Decimal)
+                            .setParam("@HOST_NM", SqlDbType.NVarChar)
                             .setParam("@SERIAL_NO", SqlDbType.BigInt)
                             .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
                             .setVal("@SERIAL_NO", cnt, False)
@@ -250,7 +250,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
                             dtmDate = Now
                             .setVal(strParm(intCnt), dtmDate)
                         Case Else
-                            .setParam(strParm(intCnt), SqlDbType.Decimal)
+                            .setParam(strParm(intCnt), SqlDbType.NVarChar)
                             Select Case strParm(intCnt)
                                 Case "@LASTUPDUSER_CD"
                                     ' The last-update user is the current login, not the value in

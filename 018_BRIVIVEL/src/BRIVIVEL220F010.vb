@@ -217,7 +217,7 @@ Public Class BRIVIVEL220F010
         log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "大分類フォーカス取得 Start")
         Try
             If fLGrpFlg = True Then
-                dgv003BRIVIVEL220F010.FirstDisplayedCell = Nothing
+                ' .NET ignores Nothing here (Mono throws): dgv003BRIVIVEL220F010.FirstDisplayedCell = Nothing
                 dgv003BRIVIVEL220F010.CurrentCell = Nothing
             End If
         Catch ex As Exception
@@ -240,7 +240,7 @@ Public Class BRIVIVEL220F010
             ' While fLGrpFlg is True no large group has been chosen yet. Clearing the current cell
             ' stops focus or binding from quietly picking row 0 and filtering on it.
             If fLGrpFlg = True Then
-                dgv003BRIVIVEL220F010.FirstDisplayedCell = Nothing
+                ' .NET ignores Nothing here (Mono throws): dgv003BRIVIVEL220F010.FirstDisplayedCell = Nothing
                 dgv003BRIVIVEL220F010.CurrentCell = Nothing
                 Exit Sub
             End If
@@ -283,7 +283,7 @@ Public Class BRIVIVEL220F010
         log(clsSysMst.logLevel.NRM, Reflection.MethodBase.GetCurrentMethod.Name, "中分類フォーカス取得 Start")
         Try
             If fMGrpFlg = True Then
-                dgv004BRIVIVEL220F010.FirstDisplayedCell = Nothing
+                ' .NET ignores Nothing here (Mono throws): dgv004BRIVIVEL220F010.FirstDisplayedCell = Nothing
                 dgv004BRIVIVEL220F010.CurrentCell = Nothing
             End If
         Catch ex As Exception
@@ -302,7 +302,7 @@ Public Class BRIVIVEL220F010
             If Not dgv004BRIVIVEL220F010.Focused Then Exit Sub
             If dgv004BRIVIVEL220F010.CurrentCell Is Nothing Then Exit Sub
             If fMGrpFlg = True Then
-                dgv004BRIVIVEL220F010.FirstDisplayedCell = Nothing
+                ' .NET ignores Nothing here (Mono throws): dgv004BRIVIVEL220F010.FirstDisplayedCell = Nothing
                 dgv004BRIVIVEL220F010.CurrentCell = Nothing
                 Exit Sub
             End If

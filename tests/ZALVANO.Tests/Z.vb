@@ -16,6 +16,8 @@ Public Module Z
             cfg = CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig)
         End Using
         If Environment.GetEnvironmentVariable("SQLSS_PORT") IsNot Nothing Then cfg.DS = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSS_PORT")
+        'the templates ZALVANO.vbproj copies to <parent of the output>\Template
+        cfg.TemplateDir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "Template"))
         Assert.Equal(0, BT4MENU.clsBT4Menu.startUp(cfg))
         Assert.Null(BT4MENU.clsBT4Menu.login("0001", "admin"))
         started = True
@@ -125,6 +127,37 @@ Public Module Z
         End Using
         Return dt
     End Function
+
+    ''' <summary>The print-setting rows of db/seed/50_ZALVANO_PRINTSETTING.sql, and the report file they name (BT4mdb.mde in
+    ''' the mdb folder beside the program: for the Access stand-in its lines are the reports in it).</summary>
+    Public Sub PutOutputs()
+        StartUp()
+        Exec("DELETE FROM XTM_PRINTSETTING_EXCEL WHERE SCREEN_CD LIKE 'ZALVANO%'")
+        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD LIKE 'ZALVANO%'")
+        For Each l In IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "50_ZALVANO_PRINTSETTING.sql")).Where(Function(x) x.StartsWith("INSERT"))
+            Exec(l)
+        Next
+        Dim mdb = IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "mdb")
+        IO.Directory.CreateDirectory(mdb)
+        Dim mde = IO.Path.Combine(mdb, "BT4mdb.mde")
+        Dim have = If(IO.File.Exists(mde), IO.File.ReadAllText(mde), "")
+        Dim add = {"ZALVANO010R010", "ZALVANO010R020", "ZALVANO010R030", "ZALVANO020R010", "ZALVANO020R080", "ZALVANO020R090"}.Except(have.Split({vbCr(0), vbLf(0)})).ToArray()
+        If add.Length > 0 Then IO.File.AppendAllText(mde, If(have = "" OrElse have.EndsWith(vbLf), "", vbLf) & String.Join(vbLf, add) & vbLf)
+    End Sub
+
+    ''' <summary>Prints through the screen's print button, once as report (Access) and once as Excel: the report opened
+    ''' and printed, the Excel template's print sheet printed.</summary>
+    Public Sub PrintBoth(frm As Form, rdoReport As String, rdoExcel As String, btn As String, rpt As String, sheet As String, msgs As List(Of String))
+        Microsoft.Office.Interop.Access.Application.Calls.Clear()
+        Ctl(Of RadioButton)(frm, rdoReport).Checked = True
+        Click(frm, btn)
+        Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport " & rpt & " ")), rpt & " not opened: " & String.Join(" / ", msgs))
+        Assert.Contains("PrintOut 1", Microsoft.Office.Interop.Access.Application.Calls)
+        Microsoft.Office.Interop.Excel.Application.Printed.Clear()
+        Ctl(Of RadioButton)(frm, rdoExcel).Checked = True
+        Click(frm, btn)
+        Assert.True(Microsoft.Office.Interop.Excel.Application.Printed.Any(Function(w) w.Name = sheet), sheet & " not printed: " & String.Join(" / ", msgs))
+    End Sub
 
     Public Sub Exec(sql As String)
         StartUp()

@@ -8,7 +8,7 @@ Public Class ZalvanoTests
     Public Const PNO As String = "9000000901"
 
     ''' <summary>Lend-item masters (item 1 診療録 per stay, item 2 サマリ) and one discharged patient whose record was received.</summary>
-    Public Shared Sub SeedData()
+    Public Shared Sub SeedData(Optional lendPrepare As String = "0")
         StartUp()
         For Each t In {"MTM_LENDITEM", "MTM_LENDITEM_MNGSTATUS", "MTM_LENDITEM_KEEPLCT", "MTM_LENDITEM_ARG_STATUS"}
             Exec("DELETE FROM " & t & " WHERE LENDITEM_CD IN ('1','2','3','4','5')")
@@ -33,10 +33,10 @@ Public Class ZalvanoTests
             Exec("INSERT INTO MTM_LENDITEM_ARG_STATUS (LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & it & "','01','整理済','整理済','3',1,'ZZZZ',GETDATE())")
         Next
         'settings the screens read that the seed lacks (XTM_ENV), read again as the start reads them
-        For Each kv In {"00055=一覧の最大表示件数=1000", "00191=サマリの返却基準日=1", "00192=診療録の返却基準日=1", "00193=返却期限日数=14"}
+        For Each kv In {"00055=一覧の最大表示件数=1000", "00191=サマリの返却基準日=1", "00192=診療録の返却基準日=1", "00193=返却期限日数=14", "00102=貸出準備の使用=" & lendPrepare}
             Dim v = kv.Split("="c)
-            Exec("DELETE FROM XTM_ENV WHERE OPERATING_SET_CD='" & v(0) & "'")
-            Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD,SET_NM,SET_VAL,LASTUPDUSER_CD) VALUES ('" & v(0) & "','" & v(1) & "','" & v(2) & "','ZZZZ')")
+            Exec("IF NOT EXISTS (SELECT * FROM XTM_ENV WHERE OPERATING_SET_CD='" & v(0) & "') INSERT INTO XTM_ENV (OPERATING_SET_CD,SET_NM,SET_VAL,LASTUPDUSER_CD) VALUES ('" & v(0) & "','" & v(1) & "','" & v(2) & "','ZZZZ')")
+            Exec("UPDATE XTM_ENV SET SET_VAL='" & v(2) & "' WHERE OPERATING_SET_CD='" & v(0) & "'")
         Next
         Using db As New clsDB(clsSysMst.ctlConfigData, True)
             clsSysMst.ctlEnvData = New clsEnv().getEnv(db)
@@ -82,37 +82,45 @@ Public Class ZalvanoTests
         Return String.Join(" / ", msgs)
     End Function
 
+    Private Shared Sub LendIt(frm As ZALVANO.ZALVANO010F010, msgs As List(Of String), Optional btn As String = "btn192ZALVANO010F010")
+        '貸出: search by patient number, rows selected on display, then lend
+        Ctl(Of CheckBox)(frm, "chk128ZALVANO010F010").Checked = True
+        Ctl(Of CheckBox)(frm, "chk152ZALVANO010F010").Checked = True
+        EnterIn(frm, "tpg127ZALVANO010F010", "msk147ZALVANO010F010", PNO)
+        Dim g = Ctl(Of DataGridView)(frm, "dgv162ZALVANO010F010")
+        Assert.True(g.Rows.Count > 0, "no lend rows: " & Dbg(msgs))
+        Ctl(Of Control)(frm, "cmb164ZALVANO010F010").Text = "01"
+        Ctl(Of Control)(frm, "dte167ZALVANO010F010").Text = "2026/11/01"
+        Ctl(Of Control)(frm, "dte179ZALVANO010F010").Text = "2026/11/15"
+        Ctl(Of Control)(frm, "cmb169ZALVANO010F010").Text = "0001"
+        Ctl(Of Control)(frm, "cmb172ZALVANO010F010").Text = "1"
+        Ctl(Of Control)(frm, "cmb189ZALVANO010F010").Text = "0001"
+        Click(frm, btn)
+    End Sub
+
+    Private Shared Sub GiveBack(frm As ZALVANO.ZALVANO010F010, msgs As List(Of String))
+        '返却: the lent list cleared (全クリア), the lent record found by patient number, selected on display, returned
+        Click(frm, "btn157ZALVANO010F010")
+        Ctl(Of CheckBox)(frm, "chk215ZALVANO010F010").Checked = True
+        Ctl(Of CheckBox)(frm, "chk231ZALVANO010F010").Checked = True
+        EnterIn(frm, "tpg214ZALVANO010F010", "msk228ZALVANO010F010", PNO)
+        Assert.True(Ctl(Of DataGridView)(frm, "dgv241ZALVANO010F010").Rows.Count = 1, "no return rows: " & Dbg(msgs))
+        Ctl(Of Control)(frm, "dte243ZALVANO010F010").Text = Today.ToString("yyyy/MM/dd")
+        Ctl(Of Control)(frm, "cmb245ZALVANO010F010").Text = "0001"
+        Click(frm, "btn247ZALVANO010F010")
+    End Sub
+
     <Fact>
     Public Sub LendsAndReturnsARecord()
         SeedData()
         Run(Sub(msgs)
                 Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
-                '貸出: search by patient number, rows selected on display, then lend
-                Ctl(Of CheckBox)(frm, "chk128ZALVANO010F010").Checked = True
-                Ctl(Of CheckBox)(frm, "chk152ZALVANO010F010").Checked = True
-                EnterIn(frm, "tpg127ZALVANO010F010", "msk147ZALVANO010F010", PNO)
-                Dim g = Ctl(Of DataGridView)(frm, "dgv162ZALVANO010F010")
-                Assert.True(g.Rows.Count > 0, "no lend rows: " & Dbg(msgs))
-                Ctl(Of Control)(frm, "cmb164ZALVANO010F010").Text = "01"
-                Ctl(Of Control)(frm, "dte167ZALVANO010F010").Text = "2026/11/01"
-                Ctl(Of Control)(frm, "dte179ZALVANO010F010").Text = "2026/11/15"
-                Ctl(Of Control)(frm, "cmb169ZALVANO010F010").Text = "0001"
-                Ctl(Of Control)(frm, "cmb172ZALVANO010F010").Text = "1"
-                Ctl(Of Control)(frm, "cmb189ZALVANO010F010").Text = "0001"
-                Click(frm, "btn192ZALVANO010F010")
+                LendIt(frm, msgs)
                 Dim lend = Rows("SELECT LENDAIM_CD, ISSUE_DT, BACK_DT FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'")
                 Assert.True(lend.Rows.Count = 1, "not lent: " & Dbg(msgs))
                 Assert.Equal("01", lend.Rows(0)("LENDAIM_CD").ToString())
                 Assert.True(IsDBNull(lend.Rows(0)("BACK_DT")))
-                '返却: the lent list cleared (全クリア), the lent record found by patient number, selected on display, returned
-                Click(frm, "btn157ZALVANO010F010")
-                Ctl(Of CheckBox)(frm, "chk215ZALVANO010F010").Checked = True
-                Ctl(Of CheckBox)(frm, "chk231ZALVANO010F010").Checked = True
-                EnterIn(frm, "tpg214ZALVANO010F010", "msk228ZALVANO010F010", PNO)
-                Assert.True(Ctl(Of DataGridView)(frm, "dgv241ZALVANO010F010").Rows.Count = 1, "no return rows: " & Dbg(msgs))
-                Ctl(Of Control)(frm, "dte243ZALVANO010F010").Text = Today.ToString("yyyy/MM/dd")
-                Ctl(Of Control)(frm, "cmb245ZALVANO010F010").Text = "0001"
-                Click(frm, "btn247ZALVANO010F010")
+                GiveBack(frm, msgs)
                 Dim back = Rows("SELECT CONVERT(varchar, BACK_DT, 111), BACKCLERK_CD FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'")
                 Assert.True(Today.ToString("yyyy/MM/dd") = back.Rows(0)(0).ToString(), "not returned: " & Dbg(msgs))
                 Assert.Equal("0001", back.Rows(0)(1).ToString())
@@ -295,6 +303,131 @@ Public Class ZalvanoTests
                 Click(frm, "btn098ZALVANO020F010")
                 Dim g = Ctl(Of DataGridView)(frm, "dgv120ZALVANO020F010")
                 Assert.True(g.Rows.Count = 1, "no overdue rows: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>受領: the discharged record found by patient number, selected on display, receiver and dates, received.</summary>
+    Private Shared Sub Receive(frm As ZALVANO.ZALVANO010F010, msgs As List(Of String))
+        Ctl(Of CheckBox)(frm, "chk003ZALVANO010F010").Checked = True
+        Ctl(Of CheckBox)(frm, "chk028ZALVANO010F010").Checked = True
+        EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO)
+        Assert.True(Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010").Rows.Count = 1, "no receipt rows: " & Dbg(msgs))
+        Ctl(Of Control)(frm, "cmb056ZALVANO010F010").Text = "0001"
+        For Each d In {"043", "061", "080", "091", "102"}
+            Ctl(Of BT_Date)(frm, "dte" & d & "ZALVANO010F010").DateValue = #10/25/2026#
+        Next
+        Click(frm, "btn114ZALVANO010F010")
+    End Sub
+
+    <Fact>
+    Public Sub ReceivesADischargedRecord()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_RECIPIENT_CD=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                Receive(frm, msgs)
+                Dim r = Rows("SELECT CONVERT(varchar, RECORD_RECEIPT_DT, 111), RECORD_RECIPIENT_CD FROM LORRIRIA_LENDITM WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True("2026/10/25" = r.Rows(0)(0).ToString(), "not received: " & Dbg(msgs))
+                Assert.Equal("0001", r.Rows(0)(1).ToString())
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptListPrintsAsReportAndExcel()
+        PutOutputs()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_RECIPIENT_CD=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                '受領一覧: the rows just received
+                Receive(frm, msgs)
+                'the received row ticked again, as the clerk ticks the rows to print
+                Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010").Rows(0).Cells(0).Value = -1
+                PrintBoth(frm, "rdo118ZALVANO010F010", "rdo119ZALVANO010F010", "btn122ZALVANO010F010", "ZALVANO010R010", "受領更新一覧", msgs)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LendAndReturnListsPrintAsReportAndExcel()
+        PutOutputs()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                '貸出一覧, 返却一覧: the rows just lent / returned, ticked again to print
+                LendIt(frm, msgs)
+                Ctl(Of DataGridView)(frm, "dgv162ZALVANO010F010").Rows(0).Cells(0).Value = -1
+                PrintBoth(frm, "rdo201ZALVANO010F010", "rdo202ZALVANO010F010", "btn205ZALVANO010F010", "ZALVANO010R020", "貸出一覧", msgs)
+                GiveBack(frm, msgs)
+                Ctl(Of DataGridView)(frm, "dgv241ZALVANO010F010").Rows(0).Cells(0).Value = -1
+                PrintBoth(frm, "rdo251ZALVANO010F010", "rdo252ZALVANO010F010", "btn255ZALVANO010F010", "ZALVANO010R030", "返却一覧", msgs)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>A loan of the test record issued and due on the given dates, not returned.</summary>
+    Private Shared Sub PutLoan(issue As Date, due As Date)
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_MNGSTATUS_CD='04' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,EXPECTBACK_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',1,0,'1',1,'D2611-0901','01','001','" & issue.ToString("yyyy/MM/dd") & "','" & due.ToString("yyyy/MM/dd") & "','1','0001','0001','ZZZZ',GETDATE())")
+    End Sub
+
+    <Fact>
+    Public Sub OverdueLoanGetsTheReminderDate()
+        PutOutputs()
+        SeedData()
+        PutLoan(#11/1/2026#, #11/15/2026#)
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返却督促: searched, all selected, the reminder date written
+                Ctl(Of CheckBox)(frm, "chk091ZALVANO020F010").Checked = True
+                Ctl(Of Control)(frm, "nud092ZALVANO020F010").Text = "1"
+                Click(frm, "btn098ZALVANO020F010")
+                Click(frm, "btn111ZALVANO020F010")
+                Ctl(Of BT_Date)(frm, "dte122ZALVANO020F010").DateValue = Today
+                Click(frm, "btn123ZALVANO020F010")
+                Dim r = Rows("SELECT CONVERT(varchar, URGEDBACK_DT, 111) FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True(Today.ToString("yyyy/MM/dd") = r.Rows(0)(0).ToString(), "reminder date not set: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreparesALoan()
+        SeedData("1")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                '貸出準備: the lend tab filled as for a loan, then 貸出準備 instead of 貸出
+                LendIt(frm, msgs, "btn492ZALVANO010F010")
+                Dim r = Rows("SELECT LENDAIM_CD FROM LORRIRIA_LENDPREPARE WHERE PATIENT_NO='" & PNO & "'")
+                Assert.True(r.Rows.Count = 1, "not prepared: " & Dbg(msgs))
+                Assert.Equal("01", r.Rows(0)(0).ToString())
+                Assert.Equal(0, Rows("SELECT * FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "'").Rows.Count)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AuditOpensTheAuditScreenForTheSelectedRecord()
+        SeedData()
+        'the course's own row (audit lists courses: CH_NO > 0) and one audit item
+        Exec("DELETE FROM MTM_INSPECT WHERE INSPECT_CD='901'")
+        Exec("INSERT INTO MTM_INSPECT (INSPECT_CD,GRP_NM,ITEM_NM,ITEM_RNM,DOCTOR_NM,NEED_FLG,CHKCOUNT,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('901','記載','退院時要約','要約','主治医',1,'1',901,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,SUMMARY_MNGSTATUS_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',1,1,'03','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                '監査: the record found by patient number, selected on display, handed to BRIVIVEL160F010
+                Ctl(Of CheckBox)(frm, "chk464ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg448ZALVANO010F010", "msk461ZALVANO010F010", PNO)
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv474ZALVANO010F010").Rows.Count = 1, "no audit rows: " & Dbg(msgs))
+                Click(frm, "btn475ZALVANO010F010")
+                Pump(3000)
+                Dim aud = Application.OpenForms.OfType(Of BRIVIVEL.BRIVIVEL160F010)().FirstOrDefault()
+                Assert.True(aud IsNot Nothing AndAlso aud.Visible, "audit screen not shown: " & Dbg(msgs) & " " & If(aud Is Nothing, "none", aud.Owner?.Name & " " & aud.WindowState.ToString()))
+                aud.Close()
+                Pump()
                 frm.Close()
             End Sub)
     End Sub

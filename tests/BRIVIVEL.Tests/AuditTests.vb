@@ -1,0 +1,35 @@
+' 018_BRIVIVEL chart audit 160F010, opened as 015_ZALVANO opens it (a list of admissions), one result entered and saved on close.
+Imports BRIVIVEL
+Imports TELREMEX
+Imports Xunit
+
+Public Class AuditTests
+    <Fact>
+    Public Sub AuditResultIsSavedAndReturned()
+        Dim undo = LendTests.Seed()
+        undo.Add(Ensure("MTM_INSPECT_TAB", "TAB_CD='1'", "TAB_CD,TAB_NM", "'1','基本'"))
+        undo.Add(Ensure("MTM_INSPECT", "INSPECT_CD='001'", "INSPECT_CD,GRP_NM,ITEM_NM,ITEM_RNM,NEED_FLG,CHKCOUNT,DSPORDER", "'001','記載','主訴','主訴',0,'1',1"))
+        Exec("DELETE FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+        Try
+            Run(Sub(msgs)
+                    Dim o As New Owner
+                    Dim f = o.Open(New BRIVIVEL160F010(BRIVIVEL160F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL160F010.Enum_ExecMode.ZALVANOMode,
+                                                       New List(Of clsIN_Inspect) From {New clsIN_Inspect(LendTests.PNO, 1, 1)}))
+                    Assert.True(f.Visible, String.Join(" / ", msgs))
+                    Dim c = Ctl(Of ComboBox)(f, "cmb091BRIVIVEL160F010")
+                    c.SelectedIndex = 1
+                    Dim v = CStr(c.SelectedValue)
+                    Assert.False(String.IsNullOrEmpty(v))
+                    Click(f, "btn005BRIVIVEL000F010")
+                    Assert.Equal(v, Rows("SELECT INSPECT001_1 FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO).Rows(0)(0).ToString())
+                    Dim got = o.Got.Single()
+                    Assert.Equal(frmBase.Enum_FormReturn.OK, got.Key)
+                    Assert.Equal(LendTests.PNO, CType(got.Value.Value, List(Of clsOUT_Inspect)).Single().PATIENT_NO)
+                End Sub)
+        Finally
+            Exec("DELETE FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+            LendTests.Clean()
+            B.Undo(undo)
+        End Try
+    End Sub
+End Class
