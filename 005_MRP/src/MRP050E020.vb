@@ -567,17 +567,17 @@ Public Class MRP050E020
         Try
             With db
                 '固定CD
-                .setParamDa("@FIXED_CD", SqlDbType.Decimal)
+                .setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Filters MTM_DISEASE_DIV in the da subquery, so only diseases whose division has
                 ' FIXED_CD 1 fill the 主病名 columns.
                 .setValDa("@FIXED_CD", 1, False)
                 '固定CD(転科先)
-                .setParamDa("@FIXED_DEPT_CHANGE_HSP", SqlDbType.Decimal)
+                .setParamDa("@FIXED_DEPT_CHANGE_HSP", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Compared with FIXED_CD of MTM_HSP_CNL, the start routes. It is used both for
                 ' this stay's start route (FDC) and for the later stay's start route (TDC).
                 .setValDa("@FIXED_DEPT_CHANGE_HSP", 1, False)
                 '固定CD(転科元)
-                .setParamDa("@FIXED_DEPT_CHANGE_OUT", SqlDbType.Decimal)
+                .setParamDa("@FIXED_DEPT_CHANGE_OUT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Compared with FIXED_CD of MTM_OUT_HSP_CNL, the end routes. It is used both for
                 ' this stay's end route (TDC) and for the earlier stay's end route (FDC). This 1
                 ' and the one above refer to rows in different tables.

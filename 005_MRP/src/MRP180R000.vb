@@ -340,9 +340,9 @@ Public Class MRP180R000
 
                         ' PATIENT_NO and CH_NO are bound as Char and receive string values.
                         ' DSPORDER and HSP_HISTORY_NO are bound as BigInt.
-                        .setParam("@DSPORDER", SqlDbType.BigInt)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setParam("@PATIENT_NO", SqlDbType.Char)
-                        .setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setParam("@CH_NO", SqlDbType.Char)
 
                     Case ENUM_SQLTYPE.UPD

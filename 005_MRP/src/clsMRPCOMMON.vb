@@ -280,7 +280,7 @@ Public Class clsMRPCOMMON
                     With db
                         '2014/01/06 数値項目パフォーマンス改修
                         .setSQLDa("SELECT TOP 1 UNIT_CD FROM MTM_LENDITEM WHERE LENDITEM_CD = @LENDITEM_CD", False)
-                        .setParamDa("@LENDITEM_CD", SqlDbType.Decimal)
+                        .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' The enum is sent by its numeric value, so LENDITEM_CD is matched against
                         ' the enum's number, not its name.
                         .setValDa("@LENDITEM_CD", LendItemCd)

@@ -197,9 +197,9 @@ Partial Public Class MSR010C100
                                           "ORDER BY c.SEARCH_CND_SERIAL_NO", False)
                                 ' The declared types must match the MNG_DIV and MNG_NO columns of
                                 ' MTM_SEARCH_DISPOSAL_CND.
-                                .setParamDa("@MNG_DIV", SqlDbType.Decimal)
+                                .setParamDa("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@MNG_DIV", val(0))
-                                .setParamDa("@MNG_NO", SqlDbType.BigInt)
+                                .setParamDa("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@MNG_NO", val(1), False)
                                 .execQueryDa(dt) : Return dt
 

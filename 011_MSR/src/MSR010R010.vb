@@ -237,16 +237,16 @@ Public Class MSR010R010
                 Select Case type
                     Case ENUM_SQLTYPE.INS
                         .setSQL("INSERT INTO MTW_SEARCH_CND_WORK ( HOST_NM,SERIAL_NO,SEARCH_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ( @HOST_NM,@SERIAL_NO,@SEARCH_NO,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                        .setParam("@SERIAL_NO", SqlDbType.BigInt)
-                        .setParam("@SEARCH_NO", SqlDbType.BigInt)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     Case Else
                         Exit Sub
                 End Select
-                .setParam("@HOST_NM", SqlDbType.Decimal)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", SqlDbType.Decimal)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", SqlDbType.Bit)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' The time is taken once here, so every row from one run has the same update time.
                 .setVal("@LASTUPD_DT", Date.Now)
 

@@ -145,8 +145,8 @@ Public Class MSR070F040
                             oBean.setDbParamDa(oDB)
                             ' The fixed user and search-number parameters are added after the
                             ' detail-condition ones.
-                            .setParamDa("@USER_CD", SqlDbType.Decimal)
-                            .setParamDa("@SEARCH_NO", SqlDbType.BigInt)
+                            .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                            .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                             .setValDa("@USER_CD", getLoginId())
                             ' The Integer search number widens to BigInt without loss.
                             .setValDa("@SEARCH_NO", SchNo)

@@ -292,8 +292,8 @@ Partial Public Class clsRALMEVO_BT4HSK
                     ' HSP_HISTORY_NO and CH_NO as Decimal. A parameter added to the SQL must also
                     ' be declared here and given a value below.
                     pDb.setParam("@PATIENT_NO", SqlDbType.NVarChar)
-                    pDb.setParam("@HSP_HISTORY_NO", SqlDbType.Decimal)
-                    pDb.setParam("@CH_NO", SqlDbType.Decimal)
+                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     ' Every field parameter is declared NVarChar, whatever the column type: text,
                     ' number, date or choice. The type conversion happens in the SQL CASTs, not in

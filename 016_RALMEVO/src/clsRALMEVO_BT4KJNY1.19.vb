@@ -30,8 +30,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -41,8 +41,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -52,8 +52,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         " WHERE" & _
                         "     PATIENT_NO      = @PATIENT_NO" & _
                         " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -63,8 +63,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -74,8 +74,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         " WHERE" & _
                         "     PATIENT_NO      = @PATIENT_NO" & _
                         " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -85,8 +85,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       " WHERE" & _
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -96,8 +96,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -107,8 +107,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       " WHERE" & _
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -118,8 +118,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -129,8 +129,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -140,8 +140,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -151,8 +151,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -162,8 +162,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         " WHERE" & _
                         "     PATIENT_NO      = @PATIENT_NO" & _
                         " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -173,8 +173,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -184,8 +184,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -195,8 +195,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -206,8 +206,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -217,8 +217,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      =@PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -228,8 +228,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -239,8 +239,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -250,8 +250,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        " WHERE" & _
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.execNonQuery(tran)
@@ -289,9 +289,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -303,9 +303,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -316,9 +316,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -332,9 +332,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -346,9 +346,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -361,9 +361,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -375,9 +375,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                    "     PATIENT_NO      = @PATIENT_NO" & _
                    " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                    " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -388,9 +388,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -401,9 +401,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -415,9 +415,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -428,9 +428,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -441,9 +441,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -455,9 +455,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -469,9 +469,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -484,9 +484,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -498,9 +498,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       "     PATIENT_NO      = @PATIENT_NO" & _
                       " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                       " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -512,9 +512,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -526,9 +526,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -540,9 +540,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -554,9 +554,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        "     PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDb.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            pDb.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            pDb.setParam("@CH_NO", SqlDbType.BigInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDb.setVal("@PATIENT_NO", patientNo)
             pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDb.setVal("@CH_NO", chNo)
@@ -609,10 +609,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       " AND HSP_HISTORY_NO   = @HSP_HISTORY_NO" & _
                       " AND MAIN_DPM_FLG     = @MAIN_DPM_FLG", False)
 
-            db.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            db.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            db.setParam("@CH_NO", SqlDbType.BigInt)
-            db.setParam("@MAIN_DPM_FLG", SqlDbType.BigInt)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@MAIN_DPM_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", patientNo)
             db.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             db.setVal("@CH_NO", SqlDbType.BigInt)
@@ -686,9 +686,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                       " AND (" & _
                       "     MTM_HSP_CNL.FIXED_CD2  <> @FIXED_CD2" & _
                       " OR   MTM_HSP_CNL.FIXED_CD2  IS NULL)", False)
-            db.setParam("@PATIENT_NO", SqlDbType.Decimal)
-            db.setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
-            db.setParam("@FIXED_CD2", SqlDbType.Decimal)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@FIXED_CD2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", patientNo)
             db.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             ' The value 9 is bound as Decimal to match FIXED_CD2. Changing it changes which
@@ -763,7 +763,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                 ' zipCd is bound as Decimal, so it must be digits only; separators must be removed
                 ' before the call.
-                cmDB.setParamDa("@ZIP_CD", SqlDbType.Decimal)
+                cmDB.setParamDa("@ZIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cmDB.setValDa("@ZIP_CD", zipCd)
 
                 Using dt As New DataTable()

@@ -49,7 +49,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             With pDb
                 .setSQLDa(" SELECT  PATIENT_NO,PATIENT_NM,PATIENT_KNM,PREVIOUS1_NM,PREVIOUS1_KNM,PREVIOUS2_NM,PREVIOUS2_KNM,GENDER_CD,BIRTH_DT,BLOODTYPE_CD,RH_CD,BLOOD_TRAN_CHK,RELATION_PATIENT_NO,SMOKING_CHK,SMOKING_START_AGE,SMOKING_END_AGE,SMOKING_COUNT,SMOKING_AGE,DRINKING_CHK,PREGNANCY_CHK,PREGNANCY_COUNT,CB_CHK,CB_COUNT,MENARCHE_AGE,MENOPAUSE_AGE,REMARKS,FIRSTHSPVST_DT,LASTHSPVST_DT,LASTDEPT_CD,LASTLEFTHSP_DT,NATIONALITY_CD,DOMICILE_ADDRESS_CD,DOMICILE_ADDRESS,CONTACT_PATIENT_NM,CONTACT_RELATION,CONTACT_ZIP_CD,CONTACT_TELNUMBER,CONTACT_ADDRESS,NEW_REG_DT,DATA_CAPTURE_DT,LASTUPDUSER_CD,LASTUPD_DT FROM  QUAVOTEC_BASICINFO  WHERE      PATIENT_NO      = @PATIENT_NO", _
                                 false)
-                .setParamDa("@PATIENT_NO", SqlDbType.Decimal)
+                .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
@@ -123,9 +123,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         ' 0 and gives 1. With an existing maximum of 3 it gives 4.
                         .setSQLDa(" SELECT  ISNULL(MAX(TEST_SERIAL_NO),0) +1  FROM  LORRIRIA_TEST  WHERE     PATIENT_NO      = @PATIENT_NO AND HSP_HISTORY_NO  = @HSP_HISTORY_NO AND CH_NO           = @CH_NO", _
                                   False)
-                        .setParamDa("@PATIENT_NO", SqlDbType.Decimal)
-                        .setParamDa("@HSP_HISTORY_NO", SqlDbType.BigInt)
-                        .setParamDa("@CH_NO", SqlDbType.BigInt)
+                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                         .setValDa("@HSP_HISTORY_NO", cliLORRIRIA_TEST.HSP_HISTORY_NO)
                         .setValDa("@CH_NO", cliLORRIRIA_TEST.CH_NO)
@@ -196,7 +196,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     ' 0 the one with the lowest division.
                     .setSQLDa(" SELECT  ICD9CM1_CD,MNG_DIV ,MNG_NO ,L_GRP_CD ,M_GRP_CD ,DIGS3_GRP_CD ,K_CD  FROM MTM_OPE_NM  WHERE  MNG_NO = @MNG_NO ORDER BY MNG_DIV", _
                               False)
-                    .setParamDa("@MNG_NO", SqlDbType.BigInt)
+                    .setParamDa("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@MNG_NO", cliOneCsvData.MNG_NO)
                     Using da As DataTable = New DataTable
                         ''【SELECT実行】
@@ -242,7 +242,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 With pDb
                     .setSQLDa(" SELECT  L_GRP_CD ,M_GRP_CD  FROM  MTM_OPE_3DIG_GRP_NM  WHERE  M_GRP_CD    = @M_GRP_CD", _
                               False)
-                    .setParamDa("@M_GRP_CD", SqlDbType.Decimal)
+                    .setParamDa("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     '' cliOneCsvData.ICD9CM_CD先頭2文字（DBは数値項目）
 
                     .setValDa("@M_GRP_CD", cliOneCsvData.ICD9CM_CD.PadRight(2).Substring(0, 2).Trim())
@@ -334,7 +334,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             With pDb
                 .setSQLDa(" SELECT  PATIENT_NO,PATIENT_NM,PATIENT_KNM,PREVIOUS1_NM,PREVIOUS1_KNM,PREVIOUS2_NM,PREVIOUS2_KNM,GENDER_CD,BIRTH_DT,BLOODTYPE_CD,RH_CD,BLOOD_TRAN_CHK,RELATION_PATIENT_NO,SMOKING_CHK,SMOKING_START_AGE,SMOKING_END_AGE,SMOKING_COUNT,SMOKING_AGE,DRINKING_CHK,PREGNANCY_CHK,PREGNANCY_COUNT,CB_CHK,CB_COUNT,MENARCHE_AGE,MENOPAUSE_AGE,REMARKS,FIRSTHSPVST_DT,LASTHSPVST_DT,LASTDEPT_CD,LASTLEFTHSP_DT,NATIONALITY_CD,DOMICILE_ADDRESS_CD,DOMICILE_ADDRESS,CONTACT_PATIENT_NM,CONTACT_RELATION,CONTACT_ZIP_CD,CONTACT_TELNUMBER,CONTACT_ADDRESS,NEW_REG_DT,DATA_CAPTURE_DT,LASTUPDUSER_CD,LASTUPD_DT FROM  QUAVOTEC_BASICINFO  WHERE      PATIENT_NO      = @PATIENT_NO", _
                                 false)
-                .setParamDa("@PATIENT_NO", SqlDbType.Decimal)
+                .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
@@ -400,9 +400,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         ' giving 1 and a maximum of 3 giving 4.
                         .setSQLDa(" SELECT  ISNULL(MAX(CARE_SERIAL_NO),0) +1  FROM  LORRIRIA_CARE  WHERE      PATIENT_NO      = @PATIENT_NO AND HSP_HISTORY_NO  = @HSP_HISTORY_NO AND CH_NO           = @CH_NO", _
                                   False)
-                        .setParamDa("@PATIENT_NO", SqlDbType.Decimal)
-                        .setParamDa("@HSP_HISTORY_NO", SqlDbType.BigInt)
-                        .setParamDa("@CH_NO", SqlDbType.BigInt)
+                        .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                         .setValDa("@HSP_HISTORY_NO", cliLORRIRIA_CARE.HSP_HISTORY_NO)
                         .setValDa("@CH_NO", cliLORRIRIA_CARE.CH_NO)
@@ -463,7 +463,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 With pDb
                     .setSQLDa(" SELECT  ICD9CM1_CD,MNG_DIV ,MNG_NO ,L_GRP_CD ,M_GRP_CD ,DIGS3_GRP_CD ,K_CD  FROM MTM_OPE_NM  WHERE  MNG_NO = @MNG_NO ORDER BY MNG_DIV", _
                               False)
-                    .setParamDa("@MNG_NO", SqlDbType.BigInt)
+                    .setParamDa("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@MNG_NO", cliOneCsvData.MNG_NO)
                     Using da As DataTable = New DataTable
                         ''【SELECT実行】
@@ -505,7 +505,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 With pDb
                     .setSQLDa(" SELECT  L_GRP_CD ,M_GRP_CD  FROM  MTM_OPE_3DIG_GRP_NM  WHERE  M_GRP_CD    = @M_GRP_CD", _
                               False)
-                    .setParamDa("@M_GRP_CD", SqlDbType.Decimal)
+                    .setParamDa("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     '' cliOneCsvData.ICD9CM_CD先頭2文字（DBは数値項目）
 
                     .setValDa("@M_GRP_CD", cliOneCsvData.ICD9CM_CD.PadRight(2).Substring(0, 2).Trim())

@@ -153,7 +153,7 @@ Public Class BRIVIVEL000F020
                                       "  WHERE BI.PATIENT_NO = @PATIENT_NO", False)
                             ' The patient number is passed as a string but bound as Decimal. Text
                             ' that is not a number fails when the query runs.
-                            .setParamDa("@PATIENT_NO", System.Data.SqlDbType.Decimal)
+                            .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@PATIENT_NO", strPatient_No)
                         Else
                             ' With an admission number and a transfer number of 0, the admission
@@ -195,10 +195,10 @@ Public Class BRIVIVEL000F020
                                           "  LEFT JOIN XTM_STAFF SF" & _
                                           "  ON HSP.DOCTOR_CD = SF.STAFF_CD" & _
                                           "  WHERE BI.PATIENT_NO = @PATIENT_NO", False)
-                                .setParamDa("@PATIENT_NO", System.Data.SqlDbType.Decimal)
+                                .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", strPatient_No)
 
-                                .setParamDa("@HSP_HISTORY_NO", System.Data.SqlDbType.BigInt)
+                                .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
                             Else
                                 ' All three queries return the same column names. setPatientData
@@ -240,13 +240,13 @@ Public Class BRIVIVEL000F020
                                           "  LEFT JOIN XTM_STAFF SF" & _
                                           "  ON CH.DOCTOR_CD = SF.STAFF_CD" & _
                                           "  WHERE BI.PATIENT_NO = @PATIENT_NO", False)
-                                .setParamDa("@PATIENT_NO", System.Data.SqlDbType.Decimal)
+                                .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", strPatient_No)
 
-                                .setParamDa("@HSP_HISTORY_NO", System.Data.SqlDbType.BigInt)
+                                .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", iHsp_History_No.ToString)
 
-                                .setParamDa("@CH_NO", System.Data.SqlDbType.BigInt)
+                                .setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@CH_NO", iCH_No.ToString)
                             End If
                         End If

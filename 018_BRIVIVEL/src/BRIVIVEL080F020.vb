@@ -756,18 +756,18 @@ Partial Public Class BRIVIVEL080F020
 
                         .setSQL(strSQL, False)
 
-                        .setParam("@PATIENT_NO", SqlDbType.Decimal)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", pstrPatient_No) '患者番号
 
                         ' The stay and department-history numbers are mapped through the lend item
                         ' master for this item code. The mapped values are also stored in the data
                         ' class, so the select and the update use the same key.
                         intHsp_History_No = cliMtm_LendItem.getHsp_History_No(parLendItem, penumLendItem_Cd, piHsp_History_No)
-                        .setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@HSP_HISTORY_NO", intHsp_History_No.ToString()) '入退院歴番号
 
                         intCh_No = cliMtm_LendItem.getCh_No(parLendItem, penumLendItem_Cd, piCh_No)
-                        .setParam("@CH_NO", SqlDbType.BigInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@CH_NO", intCh_No.ToString) '科歴番号
 
                         Dim retCnt As Integer = .execQuery(GetType(datLORRIRIA_LENDITM_CHK), cliPARAMLIST, True)
@@ -1014,15 +1014,15 @@ Partial Public Class BRIVIVEL080F020
 
                         .setSQL(strSQL, False)
 
-                        .setParam("@PATIENT_NO", SqlDbType.Decimal)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PATIENT_NO", pstrPatient_No) '患者番号
 
                         intHsp_History_No = cliMtm_LendItem.getHsp_History_No(parLendItem, penumLendItem_Cd, piHsp_History_No)
-                        .setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@HSP_HISTORY_NO", intHsp_History_No.ToString()) '入退院歴番号
 
                         intCh_No = cliMtm_LendItem.getCh_No(parLendItem, penumLendItem_Cd, piCh_No)
-                        .setParam("@CH_NO", SqlDbType.BigInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@CH_NO", intCh_No.ToString) '科歴番号
 
                         Dim retCnt As Integer = .execQuery(GetType(datLORRIRIA_LENDITM_CHK), cliPARAMLIST, True)

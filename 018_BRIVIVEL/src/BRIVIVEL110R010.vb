@@ -168,7 +168,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
                                                                    "@LASTUPD_DT" &
                                                                    ")", False)
                             .setParam("@HOST_NM", SqlDbType.NVarChar)
-                            .setParam("@SERIAL_NO", SqlDbType.BigInt)
+                            .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                             .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
                             .setVal("@SERIAL_NO", cnt, False)
                             ' Binds the remaining columns, taking each value by its position in
@@ -239,7 +239,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
                 With db
                     Select Case strParm(intCnt)
                         Case "@MNG_NO", "@DSP_GRP1_FLG", "@DSP_GRP2_FLG", "@DSP_GRP3_FLG", "@DSP_GRP4_FLG", "@DSP_GRP5_FLG", "@NONDSP_FLG"
-                            .setParam(strParm(intCnt), SqlDbType.BigInt)
+                            .setParam(strParm(intCnt), TELREMEX.clsDB.Enum_dbType.dbInt)
                             ' DBNull or empty text becomes "", and CInt("") throws. A blank number
                             ' or flag cell aborts the whole print.
                             .setVal(strParm(intCnt), CInt(pRow(intCnt).ToString), False)

@@ -205,15 +205,15 @@ Partial Public Class BRIVIVEL160F010
                         " WHERE PATIENT_NO = @PATIENT_NO " & _
                         "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                         "  AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", SqlDbType.Decimal)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pstrPatient_No)
-                .setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' The row key is resolved separately for Record here and for APSummary below,
                 ' which is why the same query is issued twice.
                 .setVal("@HSP_HISTORY_NO", cliMTM_LENDITEM.getHsp_History_No(parLendItem, _
                                                                           Enum_Lenditem.MedicalRecord, _
                                                                           piHsp_History_No).ToString)
-                .setParam("@CH_NO", SqlDbType.BigInt)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", cliMTM_LENDITEM.getCh_No(parLendItem, _
                                                            Enum_Lenditem.MedicalRecord, _
                                                           piCh_No).ToString)
@@ -301,13 +301,13 @@ Partial Public Class BRIVIVEL160F010
                         " WHERE PATIENT_NO = @PATIENT_NO " & _
                         "  AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                         "  AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", SqlDbType.Decimal)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", pstrPatient_No)
-                .setParam("@HSP_HISTORY_NO", SqlDbType.BigInt)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", cliMTM_LENDITEM.getHsp_History_No(parLendItem, _
                                                                           Enum_Lenditem.Summary, _
                                                                           piHsp_History_No).ToString)
-                .setParam("@CH_NO", SqlDbType.BigInt)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", cliMTM_LENDITEM.getCh_No(parLendItem, _
                                                            Enum_Lenditem.Summary, _
                                                           piCh_No).ToString)

@@ -427,7 +427,7 @@ Public Class BRIVIVEL250F010
             End If
 
             ' The managed item code is bound as a parameter, not concatenated into the SQL.
-            db.setParamDa("MNGITEM_CD", SqlDbType.Decimal)
+            db.setParamDa("MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             db.setValDa("MNGITEM_CD", Me._MngItem_Cd)
 
@@ -485,7 +485,7 @@ Public Class BRIVIVEL250F010
                 Return Nothing
             End If
 
-            db.setParamDa("MNGITEM_CD", SqlDbType.Decimal)
+            db.setParamDa("MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             db.setValDa("MNGITEM_CD", Me._MngItem_Cd)
 

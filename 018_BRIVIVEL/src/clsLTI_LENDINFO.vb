@@ -63,7 +63,7 @@ Public NotInheritable Class clsLTI_LENDINFO
 
                 db.setSQL("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO =@PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", SqlDbType.Decimal)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 'パラメータセット
                 db.setVal("@PATIENT_NO", pNo)
 
@@ -104,7 +104,7 @@ Public NotInheritable Class clsLTI_LENDINFO
 
                 db.setSQLDa("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO =@PATIENT_NO", False)
 
-                db.setParamDa("@PATIENT_NO", SqlDbType.Decimal)
+                db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 'パラメータセット
                 db.setValDa("@PATIENT_NO", pNo)
 
@@ -140,8 +140,8 @@ Public NotInheritable Class clsLTI_LENDINFO
 
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                 db.setSQLDa(" SELECT LDINFO.PATIENT_NO,LDINFO.MNGITEM_CD,LDINFO.SERIAL_NO,LDINFO.LENDSERIAL_NO, LDINFO.SLIP_CD,LDINFO.LENDAIM_CD,LDINFO.LCT_CD,LDINFO.LCT_NM, LDINFO.ISSUE_DT,LDINFO.EXPECTBACK_DT,LDINFO.URGEDBACK_DT,LDINFO.BACK_DT, LDINFO.BORROWER_CD,LDINFO.BORROWER_NM, LDINFO.TAKER_CD,LDINFO.TAKER_NM, LDINFO.LENDCLERK_CD,LDINFO.PERSONOFBACK_CD,LDINFO.PERSONOFBACK_NM,LDINFO.BACKCLERK_CD, LDINFO.REMARKS, LDINFO.LENDCMB1,LDINFO.LENDCMB2, LDINFO.LENDTEXT1,LDINFO.LENDTEXT2,LDINFO.LENDCHK1,LDINFO.LENDCHK2, LDINFO.APPOINTMENT_DT,LDINFO.APPOINTMENT_TIME,LDINFO.SUBLETTING_FLG, LDINFO.LASTUPDUSER_CD,LDINFO.LASTUPD_DT, LDAIM.LENDAIM_NM,LDAIM.LENDAIM_RNM,LDAIM.DSPORDER LDAIM_DSPORDER, LCT.DSPORDER LCT_DSPORDER, LDCMB1.CMBCNT_NM LDCMB1_CMBCNT_NM,LDCMB1.CMBCNT_RNM LDCMB1_CMBCNT_RNM,LDCMB1.DSPORDER LDCMB1_DSPORDER, LDCMB2.CMBCNT_NM LDCMB2_CMBCNT_NM,LDCMB2.CMBCNT_RNM LDCMB2_CMBCNT_RNM,LDCMB2.DSPORDER LDCMB2_DSPORDER, ST_LDC.STAFF_NM ST_LDC_STAFF_NM, ST_LDC.STAFFDIV_CD ST_LDC_STAFFDIV_CD,ST_LDC.STAFFOPK_CD ST_LDC_STAFFOPK_CD,ST_LDC.DSPORDER ST_LDC_DSPORDER, ST_BOR.STAFFDIV_CD ST_BOR_STAFFDIV_CD,ST_BOR.STAFFOPK_CD ST_BOR_STAFFOPK_CD,ST_BOR.DSPORDER ST_BOR_DSPORDER, STD_BOR.STAFFDIV_NM STD_BOR_STAFFDIV_NM,STD_BOR.STAFFDIV_RNM STD_BOR_STAFFDIV_RNM,STD_BOR.DSPORDER STD_BOR_DSPORDER, ST_TAK.STAFFDIV_CD ST_TAK_STAFFDIV_CD,ST_TAK.STAFFOPK_CD ST_TAK_STAFFOPK_CD,ST_TAK.DSPORDER ST_TAK_DSPORDER, STD_TAK.STAFFDIV_NM STD_TAK_STAFFDIV_NM,STD_TAK.STAFFDIV_RNM STD_TAK_STAFFDIV_RNM,STD_TAK.DSPORDER STD_TAK_DSPORDER FROM LTI_LENDINFO LDINFO LEFT JOIN LTM_LENDAIM LDAIM ON LDINFO.LENDAIM_CD=LDAIM.LENDAIM_CD LEFT JOIN LTM_MNGITEMLCT LCT ON LDINFO.LCT_CD=LCT.LCT_CD LEFT JOIN LTM_LENDCMB LDCMB1 ON LDCMB1.MNGITEM_CD='XX' AND LDCMB1.DIV_CD=@LENDCMB1 AND LDINFO.LENDCMB1=LDCMB1.CMB_CD LEFT JOIN LTM_LENDCMB LDCMB2 ON LDCMB2.MNGITEM_CD='XX' AND LDCMB2.DIV_CD=@LENDCMB2 AND LDINFO.LENDCMB2=LDCMB2.CMB_CD LEFT JOIN XTM_STAFF ST_BOR ON LDINFO.BORROWER_CD=ST_BOR.STAFF_CD LEFT JOIN XTM_STAFF ST_TAK ON LDINFO.TAKER_CD=ST_TAK.STAFF_CD LEFT JOIN XTM_STAFF ST_LDC ON LDINFO.LENDCLERK_CD=ST_LDC.STAFF_CD LEFT JOIN XTM_STAFFDIV STD_BOR ON ST_BOR.STAFFDIV_CD=STD_BOR.STAFFDIV_CD LEFT JOIN XTM_STAFFDIV STD_TAK ON ST_TAK.STAFFDIV_CD=STD_TAK.STAFFDIV_CD #JOUKEN# ".Replace("#JOUKEN#", strWhere), False)
-                db.setParamDa("@LENDCMB1", SqlDbType.Decimal)
-                db.setParamDa("@LENDCMB2", SqlDbType.Decimal)
+                db.setParamDa("@LENDCMB1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@LENDCMB2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 db.setValDa("@LENDCMB1", CStr(3))
                 db.setValDa("@LENDCMB2", CStr(4))
                 db.execQueryDa(retDt)
@@ -174,8 +174,8 @@ Public NotInheritable Class clsLTI_LENDINFO
 
                 db.setSQL("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO =@PATIENT_NO AND MNGITEM_CD =@MNGITEM_CD", False)
 
-                db.setParam("@PATIENT_NO", SqlDbType.Decimal)
-                db.setParam("@MNGITEM_CD", SqlDbType.Decimal)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 'パラメータセット
                 db.setVal("@PATIENT_NO", pNo)
                 db.setVal("@MNGITEM_CD", pLend)
@@ -210,8 +210,8 @@ Public NotInheritable Class clsLTI_LENDINFO
 
                 db.setSQLDa("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO =@PATIENT_NO AND MNGITEM_CD =@MNGITEM_CD", False)
 
-                db.setParamDa("@PATIENT_NO", SqlDbType.Decimal)
-                db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+                db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 'パラメータセット
                 db.setValDa("@PATIENT_NO", pNo)
                 db.setValDa("@MNGITEM_CD", pLend)
@@ -256,10 +256,10 @@ Public NotInheritable Class clsLTI_LENDINFO
                 db.setSQL("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO=@PATIENT_NO AND MNGITEM_CD=@MNGITEM_CD AND SERIAL_NO=@SERIALNO ORDER BY LENDSERIAL_NO DESC ", False)
 
 
-                db.setParam("@PATIENT_NO", SqlDbType.Decimal)
-                db.setParam("@MNGITEM_CD", SqlDbType.Decimal)
-                db.setParam("@SERIALNO", SqlDbType.Decimal)
-                db.setParam("@LENDSERIAL_NO", SqlDbType.Decimal)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@SERIALNO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@LENDSERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 'パラメータセット
                 db.setVal("@PATIENT_NO", pNo)
                 db.setVal("@MNGITEM_CD", pMng)
@@ -306,9 +306,9 @@ Public NotInheritable Class clsLTI_LENDINFO
                 With db
                     .setSQL("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO=@PATIENT_NO AND MNGITEM_CD=@MNGITEM_CD AND SERIAL_NO=@SERIALNO AND BACK_DT IS NULL ORDER BY LENDSERIAL_NO DESC", False)
 
-                    .setParam("@PATIENT_NO", SqlDbType.Decimal)
-                    .setParam("@MNGITEM_CD", SqlDbType.Decimal)
-                    .setParam("@SERIALNO", SqlDbType.Decimal)
+                    .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@SERIALNO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     'パラメータセット
                     .setVal("@PATIENT_NO", pNo)
@@ -386,11 +386,11 @@ Public NotInheritable Class clsLTI_LENDINFO
                             " WHERE A.PATIENT_NO=@PATIENT_NO AND A.MNGITEM_CD=@MNGITEM_CD AND A.SERIAL_NO=@SERIALNO AND A.BACK_DT IS NULL" & _
                             " ORDER BY A.LENDSERIAL_NO DESC", False)
 
-                    .setParam("@PATIENT_NO", SqlDbType.Decimal)
-                    .setParam("@MNGITEM_CD", SqlDbType.Decimal)
-                    .setParam("@SERIALNO", SqlDbType.Decimal)
-                    .setParam("@LENDCMB1", SqlDbType.Decimal)
-                    .setParam("@LENDCMB2", SqlDbType.Decimal)
+                    .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@SERIALNO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LENDCMB1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LENDCMB2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     'パラメータセット
                     .setVal("@PATIENT_NO", pNo)
@@ -442,10 +442,10 @@ Public NotInheritable Class clsLTI_LENDINFO
             Using db As TELREMEX.clsDB = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
                 db.setSQL("SELECT PATIENT_NO , MNGITEM_CD , SERIAL_NO , LENDSERIAL_NO , SLIP_CD , LENDAIM_CD , LCT_CD , ISSUE_DT , EXPECTBACK_DT , URGEDBACK_DT , BACK_DT , BORROWER_CD , BORROWER_NM , TAKER_CD , TAKER_NM , LENDCLERK_CD , PERSONOFBACK_CD , BACKCLERK_CD , REMARKS , LENDCMB1 , LENDCMB2 , LENDTEXT1 , LENDTEXT2 , LENDCHK1 , LENDCHK2 , LASTUPDUSER_CD , LASTUPD_DT  FROM LTI_LENDINFO WHERE PATIENT_NO=@PATIENT_NO AND MNGITEM_CD=@MNGITEM_CD AND SERIAL_NO=@SERIALNO ORDER BY LENDSERIAL_NO DESC ", False)
-                db.setParam("@PATIENT_NO", SqlDbType.Decimal)
-                db.setParam("@MNGITEM_CD", SqlDbType.Decimal)
-                db.setParam("@SERIALNO", SqlDbType.Decimal)
-                db.setParam("@LENDSERIAL_NO", SqlDbType.Decimal)
+                db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@SERIALNO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@LENDSERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 'パラメータセット
                 db.setVal("@PATIENT_NO", pNo)
                 db.setVal("@MNGITEM_CD", pMng)

@@ -29,9 +29,9 @@ Public Class clsLTM_DIV1
                             & "AND FIXED_CD1=@FIXED_CD1", False)
                     ' All three parameters are declared Decimal, so mngitem and div1 are expected
                     ' to hold numeric text.
-                    .setParamDa("@FIXED_CD1", SqlDbType.Decimal)
-                    .setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
-                    .setParamDa("@DIV1_CD", SqlDbType.Decimal)
+                    .setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@DIV1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     ' The lookup is always for FIXED_CD1 equal to 1, whatever the caller passes.
                     .setValDa("@FIXED_CD1", CStr(1))
                     .setValDa("@MNGITEM_CD", mngitem)
@@ -66,7 +66,7 @@ Public Class clsLTM_DIV1
                       & "WHERE MNGITEM_CD = @MNGITEM_CD  " _
                       & "ORDER BY DSPORDER, DIV1_CD", False _
                         )
-                Call db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
 
                 Call db.execQueryDa(dt)
@@ -155,7 +155,7 @@ Public Class clsLTM_DIV1
                       & "FROM LTM_DIV1 " _
                       & "WHERE MNGITEM_CD = @MNGITEM_CD ", False _
                         )
-                Call db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
 
 

@@ -28,9 +28,9 @@ Public Class clsLTM_DIV2
                             & "AND DIV2_CD<>@DIV2_CD " _
                             & "AND FIXED_CD1=@FIXED_CD1", False)
                     ' Declared Decimal, so mngitem and div2 should contain numeric text.
-                    .setParamDa("@FIXED_CD1", SqlDbType.Decimal)
-                    .setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
-                    .setParamDa("@DIV2_CD", SqlDbType.Decimal)
+                    .setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@DIV2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     ' Always looks for FIXED_CD1 equal to 1.
                     .setValDa("@FIXED_CD1", CStr(1))
                     .setValDa("@MNGITEM_CD", mngitem)
@@ -65,7 +65,7 @@ Public Class clsLTM_DIV2
                       & "WHERE MNGITEM_CD = @MNGITEM_CD  " _
                       & "ORDER BY DSPORDER, DIV2_CD", False _
                         )
-                Call db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
 
                 Call db.execQueryDa(dt)
@@ -154,7 +154,7 @@ Public Class clsLTM_DIV2
                       & "FROM LTM_DIV2 " _
                       & "WHERE MNGITEM_CD = @MNGITEM_CD ", False _
                         )
-                Call db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
 
 

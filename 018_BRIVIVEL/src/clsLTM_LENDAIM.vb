@@ -75,7 +75,7 @@ Public Class clsLTM_LENDAIM
                                & " FROM LTM_LENDAIM" _
                                & " WHERE LENDAIM_CD =@LENDAIM_CD" _
                                & " ORDER BY DSPORDER, LENDAIM_CD", False)
-                Call db.setParamDa("@LENDAIM_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@LENDAIM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@LENDAIM_CD", pLendAim)
 
                 Call db.execQueryDa(dt)

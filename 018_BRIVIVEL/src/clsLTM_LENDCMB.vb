@@ -28,9 +28,9 @@ Public Class clsLTM_LENDCMB
                         )
                 ' Each parameter is declared before its value is set; every call site in these
                 ' classes keeps that order.
-                Call db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
-                Call db.setParamDa("@DIV_CD", SqlDbType.Decimal)
+                Call db.setParamDa("@DIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 Call db.setValDa("@DIV_CD", strDIV_CD)
 
                 Call db.execQueryDa(dt)
@@ -63,9 +63,9 @@ Public Class clsLTM_LENDCMB
                   & "   AND DIV_CD = @DIV_CD " _
                   & "ORDER BY DSPORDER, CMB_CD", False _
                     )
-            Call db.setParamDa("@MNGITEM_CD", SqlDbType.Decimal)
+            Call db.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             Call db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
-            Call db.setParamDa("@DIV_CD", SqlDbType.Decimal)
+            Call db.setParamDa("@DIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             Call db.setValDa("@DIV_CD", strDIV_CD)
 
             Call db.execQueryDa(dt)

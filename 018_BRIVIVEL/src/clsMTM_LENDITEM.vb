@@ -283,7 +283,7 @@ Public NotInheritable Class clsMTM_LENDITEM
                               " MTM_LENDITEM WHERE LENDITEM_CD=@LENDITEM_CD", False)
                     ' The parameter is declared Decimal and is given the enum's numeric text, so
                     ' value 3 is passed as "3".
-                    .setParamDa("@LENDITEM_CD", SqlDbType.Decimal)
+                    .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@LENDITEM_CD", CStr(elenditemcd))
                     .execQueryDa(zdtretrec)
                     ' An empty result returns Nothing rather than an empty table, so callers must

@@ -71,7 +71,7 @@ Public Class clsXTM_SUBJECT_CONSULTATION
                                         "FROM XTM_SUBJECT_CONSULTATION " &
                                         "WHERE PATIENT_NO = @PATIENT_NO " &
                                         "ORDER BY FINALHSPVST_DT DESC, DEPT_CD ASC", False)
-                    .setParamDa("@PATIENT_NO", SqlDbType.Decimal)
+                    .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", patientcd)
                     .execQueryDa(wDt)
                     Return wDt
@@ -105,7 +105,7 @@ Public Class clsXTM_SUBJECT_CONSULTATION
                                         "FROM XTM_SUBJECT_CONSULTATION " &
                                         "WHERE PATIENT_NO = @PATIENT_NO " &
                                         "ORDER BY FINALHSPVST_DT DESC, DEPT_CD ASC", False)
-                    .setParam("@PATIENT_NO", SqlDbType.Decimal)
+                    .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", pGridcd)
                     .execQuery(GetType(datXTM_SUBJECT_CONSULTATION), wArray, True)
                     If wArray.Count > 0 Then

@@ -165,7 +165,7 @@ Public Class clsXTM_USER
                                 ",DETAIL_FLG " &
                                 "FROM XTM_USER " &
                                 "WHERE USER_CD=@USER_CD", False)
-                    .setParamDa("@USER_CD", SqlDbType.Decimal)
+                    .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@USER_CD", TELREMEX.clsSysMst.getLoginId())
                     .execQueryDa(dt)
                     If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
@@ -262,7 +262,7 @@ Public Class clsXTM_USER
                 .setSQL("SELECT USER_CD,PASSWORD,ENABLED_FLG,ENABLED_FLG2,ENABLED_FLG3,ENABLED_FLG4,ENABLED_FLG5,LASTPASSWDUPD_DT FROM XTM_USER " &
                         " WITH(UPDLOCK,ROWLOCK,NOWAIT) " &
                         " WHERE USER_CD=@USER_CD", False)
-                .setParam("@USER_CD", SqlDbType.Decimal)
+                .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@USER_CD", usercd)
                 ' The list is empty when the user code has no row.
                 .execQuery(GetType(datXTM_USER_REC), wArray, False)
@@ -291,7 +291,7 @@ Public Class clsXTM_USER
                 With db
                     .setSQL("SELECT PASSWORD, LASTPASSWDUPD_DT FROM XTM_USER " &
                             "WHERE USER_CD=@USER_CD", False)
-                    .setParam("@USER_CD", SqlDbType.Decimal)
+                    .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@USER_CD", usercd)
                     .execQuery(GetType(datXTM_USER_PASS), wlist, True)
 
@@ -351,8 +351,8 @@ Public Class clsXTM_USER
                                 "USER_CD, FNC_NO, ENABLED_FLG " &
                                 "FROM XTM_USER_DETAIL " &
                                 " WHERE USER_CD=@USER_CD AND FNC_NO=@FNC_NO", False)
-                    .setParamDa("@USER_CD", SqlDbType.Decimal)
-                    .setParamDa("@FNC_NO", SqlDbType.BigInt)
+                    .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@FNC_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@USER_CD", TELREMEX.clsSysMst.getLoginId())
                     ' For example, PRD3_Kensaku is FNC_NO 43.
                     .setValDa("@FNC_NO", CInt(eAuthority))
