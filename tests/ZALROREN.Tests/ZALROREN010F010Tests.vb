@@ -132,6 +132,7 @@ Public Class ZALROREN010F010Tests
     <Fact>
     Public Sub LevelUpFromOlderVersion_RunsScriptsAndCopiesShare()
         NewDb(11) ' every script of the run list: 4.12 ... 4.22
+        Dim items0 = CInt(Exec("SELECT COUNT(*) FROM XTM_ITEMLIST WHERE SCREEN_CD = 'MSR040F010'"))    'the seed's rows for the list
         RunForm(
             Sub(frm, msgs)
                 Assert.Equal("4.11.0.0", Ctl(Of TextBox)(frm, "txt012ZALROREN010F010").Text)
@@ -141,7 +142,7 @@ Public Class ZALROREN010F010Tests
             End Sub)
         Assert.Equal("4.22.0.0", DbVersion())
         Assert.Equal(8, CInt(Exec("SELECT COUNT(*) FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD = '2' AND FIELD_CD BETWEEN '100' AND '107'")))
-        Assert.Equal(8, CInt(Exec("SELECT COUNT(*) FROM XTM_ITEMLIST WHERE SCREEN_CD = 'MSR040F010'")))
+        Assert.Equal(items0 + 8, CInt(Exec("SELECT COUNT(*) FROM XTM_ITEMLIST WHERE SCREEN_CD = 'MSR040F010'")))
         Assert.Equal(0, CInt(Exec("SELECT COUNT(*) FROM LORRIRIA_HSP WHERE INTRODUCED_CD IS NOT NULL")))
         Assert.True(IsDBNull(Exec("SELECT OBJECT_ID(N'[dbo].[LORRIRIA_HSP_TEMP]')")))
         Assert.Equal("4.22", File.ReadAllText(Path.Combine(SvDir, "Template", "t.txt")))
