@@ -395,6 +395,29 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
+    Public Sub OverdueLoanReminderPrintsAsReport()
+        PutOutputs()
+        SeedData()
+        PutLoan(#11/1/2026#, #11/15/2026#)
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返却督促一覧 (ZALVANO020R080: report, 病歴番号 shown): searched, all selected, reminder date written (print is enabled then), printed
+                Ctl(Of CheckBox)(frm, "chk091ZALVANO020F010").Checked = True
+                Ctl(Of Control)(frm, "nud092ZALVANO020F010").Text = "1"
+                Click(frm, "btn098ZALVANO020F010")
+                Click(frm, "btn111ZALVANO020F010")
+                Ctl(Of BT_Date)(frm, "dte122ZALVANO020F010").DateValue = Today
+                Click(frm, "btn123ZALVANO020F010")
+                Microsoft.Office.Interop.Access.Application.Calls.Clear()
+                Ctl(Of RadioButton)(frm, "rdo127ZALVANO020F010").Checked = True
+                Ctl(Of RadioButton)(frm, "rdo138ZALVANO020F010").Checked = True
+                Click(frm, "btn131ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport ZALVANO020R080 ")), "R080 not opened: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PreparesALoan()
         SeedData("1")
         Run(Sub(msgs)
