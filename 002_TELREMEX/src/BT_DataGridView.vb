@@ -186,6 +186,34 @@ Public Class BT_DataGridView
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The bound source. Mono's DataGridView does not map its columns again when the bound table gains
+    ''' columns (a table bound empty, then filled); there, setting the same table again binds it anew.
+    ''' </summary>
+    Public Shadows Property DataSource As Object
+        Get
+            Return MyBase.DataSource
+        End Get
+        Set(value As Object)
+            If value IsNot Nothing AndAlso value Is MyBase.DataSource AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then MyBase.DataSource = Nothing
+            MyBase.DataSource = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The grid's default cell style. A style given without a font takes the grid's font, as .NET's grid
+    ''' fills it in when it reads the style; Mono's leaves it empty and then fails to paint the cells.
+    ''' </summary>
+    Public Shadows Property DefaultCellStyle As DataGridViewCellStyle
+        Get
+            Return MyBase.DefaultCellStyle
+        End Get
+        Set(value As DataGridViewCellStyle)
+            If value IsNot Nothing AndAlso value.Font Is Nothing Then value.Font = Font
+            MyBase.DefaultCellStyle = value
+        End Set
+    End Property
+
     Protected Overrides Sub OnDataSourceChanged(ByVal e As System.EventArgs)
         MyBase.OnDataSourceChanged(e)
         Try

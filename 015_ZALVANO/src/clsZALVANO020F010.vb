@@ -416,7 +416,11 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
 #Region "エクセル 列情報定義"
     ''' <summary>Excel件数集計表出力用DataTableの列情報</summary>
-    Private ReadOnly ColInfo_CountReturn() As ExcelDataColInfo
+    Private ReadOnly ColInfo_CountReturn() As ExcelDataColInfo = {New ExcelDataColInfo("GRP1", "@"),
+                                                                  New ExcelDataColInfo("GRP2", "@"),
+                                                                  New ExcelDataColInfo("GRP3", "@"),
+                                                                  New ExcelDataColInfo("GRP4", "@"),
+                                                                  New ExcelDataColInfo("NOT_RETURN_COUNT", "General")}
 #End Region
 
 #Region "固定列定義"
@@ -1451,8 +1455,8 @@ Partial Public NotInheritable Class clsZALVANO020F010
     Public Function GetCountDataReturn(ByVal pFrm As ZALVANO020F010, ByVal pbGroupByDoctor As Boolean) As ArrayList
 
         ' Counts the selected rows per group key and returns the count table plus the
-        ' conditions. The keys come from the raw grid columns, not from the columns the
-        ' SetInfo methods add.
+        ' conditions. The keys come from the grid columns; the columns the SetInfo methods
+        ' add (SORTKEY1, the GRP5 key) are added empty, so GRP5 is 0.
         pFrm.log(TELREMEX.clsSysMst.logLevel.DBG, Nothing, "返納督促：集計用データ取得 Start")
 
         Dim dtSel As DataTable = Nothing
@@ -1490,6 +1494,9 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     dtSel = dt.Clone
                     ' Rows stay in grid order; sorting happens only after counting.
                     dtSel = cliCom.getTableFromRows(dtSel, dt.Select("SELECTED = '1' "))
+                    For i As Integer = CST_INT_ZERO To AddCol_Return_Int.GetUpperBound(0)
+                        If Not dtSel.Columns.Contains(AddCol_Return_Int(i)) Then dtSel.Columns.Add(AddCol_Return_Int(i), GetType(Integer))
+                    Next
 
                     'カラム追加
                     With dtSel

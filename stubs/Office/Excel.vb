@@ -1,8 +1,8 @@
 ' Stand-in for Microsoft.Office.Interop.Excel, which can't be had here (no Excel, no COM). Plain classes
 ' with the members the parts call, for typed and late-bound code alike: CreateObject("Excel.Application")
 ' finds Application through its ProgId. Workbooks are really opened, filled and saved through NPOI (.xls
-' and .xlsx). Template macros (Run) do nothing; PrintOut prints nothing and keeps the sheet in
-' Application.Printed so that a test can read what would have been printed.
+' and .xlsx). Template macros (Run) do nothing but are named in Application.Ran; PrintOut prints nothing and
+' keeps the sheet in Application.Printed so that a test can read what would have been printed.
 Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
@@ -28,6 +28,8 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         ''' <summary>Every sheet PrintOut was called on, in order (nothing is printed here).</summary>
         Public Shared ReadOnly Printed As New List(Of Worksheet)
+        ''' <summary>Every macro Run was asked for, in order (none runs here).</summary>
+        Public Shared ReadOnly Ran As New List(Of String)
 
         Public Sub New()
             Workbooks = New Workbooks()
@@ -46,6 +48,9 @@ Namespace Microsoft.Office.Interop.Excel
 
         ''' <summary>Runs a template's VBA macro in Excel; there is none here.</summary>
         Public Function Run(Macro As Object, ParamArray Args() As Object) As Object
+            SyncLock Ran
+                Ran.Add(CStr(Macro))
+            End SyncLock
             Return Nothing
         End Function
 

@@ -85,4 +85,47 @@ Public Class ListTests
             Assert.True(seen(kv.Value.Key) = kv.Value.Value, kv.Value.Key & " rows " & seen(kv.Value.Key) & ": " & String.Join(" | ", msgs))
         Next
     End Sub
+
+    ''' <summary>The list menu's 返却 button opens ZALVANO010F010 on its return tab with the loans of the searched patients;
+    ''' 返納督促 (one lending item) opens ZALVANO020F010 on its tab with their records not handed in.</summary>
+    <Fact>
+    Public Sub LendingButtonsOpenTheReturnAndReminderScreensOnTheSearch()
+        StartUp()
+        PutPatients()
+        'the loans lent, the records not handed in
+        Exec("UPDATE LORRIRIA_LEND SET ISSUE_DT='2020-05-01' WHERE PATIENT_NO LIKE '90000000%'")
+        Dim rows As Integer = -1, reminderRows As Integer = -1
+        Dim msgs = RunSta(
+            Sub()
+                Using frm As frmBase = OpenFromMenu("MSR010F010")
+                    RunSearch(frm)
+                    Ctl(Of Button)(frm, "btn024MSR010F010").PerformClick()
+                    Dim menu As Form = frm.OwnedForms.Single()
+                    Ctl(Of CheckBox)(menu, "chk078MSR020F010").Checked = True
+                    Dim btn = Ctl(Of Button)(menu, "btn085MSR020F010")
+                    btn.Enabled = True
+                    btn.PerformClick()
+                    Application.DoEvents()
+                    Dim z As Form = menu.OwnedForms.SingleOrDefault(Function(f) f.Name = "ZALVANO010F010")
+                    If z IsNot Nothing Then
+                        If Ctl(Of TabControl)(z, "tab001ZALVANO010F010").SelectedTab.Name = "tpg214ZALVANO010F010" Then rows = Ctl(Of DataGridView)(z, "dgv241ZALVANO010F010").Rows.Count
+                        z.Close()
+                    End If
+                    For Each c In {"chk079MSR020F010", "chk080MSR020F010", "chk081MSR020F010", "chk082MSR020F010"} : Ctl(Of CheckBox)(menu, c).Checked = False : Next
+                    btn = Ctl(Of Button)(menu, "btn087MSR020F010")
+                    btn.Enabled = True
+                    btn.PerformClick()
+                    Application.DoEvents()
+                    z = menu.OwnedForms.SingleOrDefault(Function(f) f.Name = "ZALVANO020F010" AndAlso Not f.IsDisposed)
+                    If z IsNot Nothing Then
+                        If Ctl(Of TabControl)(z, "tab001ZALVANO020F010").SelectedTab.Name = "tpg002ZALVANO020F010" Then reminderRows = Ctl(Of DataGridView)(z, "dgv053ZALVANO020F010").Rows.Count
+                        z.Close()
+                    End If
+                    menu.Close()
+                    frm.Close()
+                End Using
+            End Sub)
+        Assert.True(rows = 2, "return tab rows " & rows & ": " & String.Join(" | ", msgs))
+        Assert.True(reminderRows = 2, "reminder tab rows " & reminderRows & ": " & String.Join(" | ", msgs))
+    End Sub
 End Class

@@ -290,6 +290,38 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
+    Public Sub ReminderListAndCountSheetsPrint()
+        PutOutputs()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                Click(frm, "btn028ZALVANO020F010")
+                Dim ran = Microsoft.Office.Interop.Excel.Application.Ran
+                '返納督促一覧: report ZALVANO020R010, Excel ZALVANO020E010 (printed by its own macro)
+                Microsoft.Office.Interop.Access.Application.Calls.Clear()
+                Ctl(Of RadioButton)(frm, "rdo066ZALVANO020F010").Checked = True
+                Click(frm, "btn070ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport ZALVANO020R010 ")), "R010 not opened: " & Dbg(msgs))
+                ran.Clear()
+                Ctl(Of RadioButton)(frm, "rdo067ZALVANO020F010").Checked = True
+                Click(frm, "btn070ZALVANO020F010")
+                Assert.True(ran.Any(Function(m) m.EndsWith("!パラメータ.Run_Print")), "E010 not printed: " & String.Join(",", ran) & " " & Dbg(msgs))
+                '件数集計票 (shown in Excel after its macro): by the default order, then by the main course's doctor per course
+                ran.Clear()
+                Click(frm, "btn057ZALVANO020F010")
+                Ctl(Of RadioButton)(frm, "rdo031ZALVANO020F010").Checked = True
+                Click(frm, "btn057ZALVANO020F010")
+                Assert.True(ran.Count = 2 AndAlso ran.All(Function(m) m.EndsWith("!パラメータ.Run_PageSet")), "count sheets: " & String.Join(",", ran) & " " & Dbg(msgs))
+                '医師別集計票 ZALVANO020E070
+                Microsoft.Office.Interop.Excel.Application.Printed.Clear()
+                Click(frm, "btn062ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Excel.Application.Printed.Any(Function(w) w.Name = "医師別返納督促表印刷用"), "E070 not printed: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OverdueLoanReminderListsTheLoan()
         SeedData()
         Exec("UPDATE LORRIRIA_LENDITM SET RECORD_MNGSTATUS_CD='04' WHERE PATIENT_NO='" & PNO & "'")
@@ -395,13 +427,14 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
-    Public Sub OverdueLoanReminderPrintsAsReport()
+    Public Sub OverdueLoanReminderPrintsAsReportAndExcel()
         PutOutputs()
         SeedData()
         PutLoan(#11/1/2026#, #11/15/2026#)
         Run(Sub(msgs)
                 Dim frm = OpenMenu("ZALVANO020F010")
-                '返却督促一覧 (ZALVANO020R080: report, 病歴番号 shown): searched, all selected, reminder date written (print is enabled then), printed
+                '返却督促一覧 (ZALVANO020R080: report, 病歴番号 shown; ZALVANO020E080: Excel, printed by its macro): searched, all
+                'selected, reminder date written (print is enabled then), printed
                 Ctl(Of CheckBox)(frm, "chk091ZALVANO020F010").Checked = True
                 Ctl(Of Control)(frm, "nud092ZALVANO020F010").Text = "1"
                 Click(frm, "btn098ZALVANO020F010")
@@ -413,6 +446,44 @@ Public Class ZalvanoTests
                 Ctl(Of RadioButton)(frm, "rdo138ZALVANO020F010").Checked = True
                 Click(frm, "btn131ZALVANO020F010")
                 Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport ZALVANO020R080 ")), "R080 not opened: " & Dbg(msgs))
+                Microsoft.Office.Interop.Excel.Application.Ran.Clear()
+                Ctl(Of RadioButton)(frm, "rdo128ZALVANO020F010").Checked = True
+                Click(frm, "btn131ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Excel.Application.Ran.Any(Function(m) m.EndsWith("!パラメータ.Run_Print")), "E080 not printed: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SetsTheDueDateOfALoanForAReadmission()
+        PutOutputs()
+        SeedData()
+        'an earlier stay (discharged 2026/05/10) whose record was lent for the readmission (lend aim fixed code 1) on
+        '2026/06/01 without a due date, before the last discharge (2026/10/20)
+        Exec("UPDATE MTM_LENDAIM SET FIXED_CD='1' WHERE LENDAIM_CD='01'")
+        Exec("UPDATE QUAVOTEC_BASICINFO SET LASTLEFTHSP_DT='2026-10-20' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO,HSP_HISTORY_NO,BYOREKI_NO,DEPT_CD,HSP_DT,OUT_HSP_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',2,'B902','01','2026-05-01','2026-05-10','ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO,HSP_HISTORY_NO,CH_NO,BYOREKI_NO,DEPT_CD,HSP_FLG,OUT_HSP_FLG,MAIN_DPM_FLG,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',2,1,'B902','01',1,1,1,'ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,RECORD_MNGSTATUS_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',2,0,'04','ZZZZ',GETDATE())")
+        Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',2,0,'1',1,'D2606-0902','01','001','2026/06/01','1','0001','0001','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返却督促準備: the loan is found, its due date set (last discharge + 14 days), then listed as report and Excel
+                Click(frm, "btn147ZALVANO020F010")
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv156ZALVANO020F010").Rows.Count = 1, "no loan to prepare: " & Dbg(msgs))
+                Ctl(Of Control)(frm, "nud160ZALVANO020F010").Text = "14"
+                Click(frm, "btn168ZALVANO020F010")
+                Dim r = Rows("SELECT CONVERT(varchar, EXPECTBACK_DT, 111) FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "' AND HSP_HISTORY_NO=2")
+                Assert.True("2026/11/03" = r.Rows(0)(0).ToString(), "due date not 14 days after the last discharge: " & r.Rows(0)(0).ToString() & " " & Dbg(msgs))
+                Microsoft.Office.Interop.Access.Application.Calls.Clear()
+                Ctl(Of RadioButton)(frm, "rdo172ZALVANO020F010").Checked = True
+                Click(frm, "btn176ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport ZALVANO020R090 ")), "R090 not opened: " & Dbg(msgs))
+                Microsoft.Office.Interop.Excel.Application.Ran.Clear()
+                Ctl(Of RadioButton)(frm, "rdo173ZALVANO020F010").Checked = True
+                Click(frm, "btn176ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Excel.Application.Ran.Any(Function(m) m.EndsWith("!パラメータ.Run_PageSet")), "E090 not printed: " & Dbg(msgs))
                 frm.Close()
             End Sub)
     End Sub
