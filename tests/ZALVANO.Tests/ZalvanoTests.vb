@@ -476,14 +476,7 @@ Public Class ZalvanoTests
                 Click(frm, "btn168ZALVANO020F010")
                 Dim r = Rows("SELECT CONVERT(varchar, EXPECTBACK_DT, 111) FROM LORRIRIA_LEND WHERE PATIENT_NO='" & PNO & "' AND HSP_HISTORY_NO=2")
                 Assert.True("2026/11/03" = r.Rows(0)(0).ToString(), "due date not 14 days after the last discharge: " & r.Rows(0)(0).ToString() & " " & Dbg(msgs))
-                Microsoft.Office.Interop.Access.Application.Calls.Clear()
-                Ctl(Of RadioButton)(frm, "rdo172ZALVANO020F010").Checked = True
-                Click(frm, "btn176ZALVANO020F010")
-                Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport ZALVANO020R090 ")), "R090 not opened: " & Dbg(msgs))
-                Microsoft.Office.Interop.Excel.Application.Ran.Clear()
-                Ctl(Of RadioButton)(frm, "rdo173ZALVANO020F010").Checked = True
-                Click(frm, "btn176ZALVANO020F010")
-                Assert.True(Microsoft.Office.Interop.Excel.Application.Ran.Any(Function(m) m.EndsWith("!パラメータ.Run_PageSet")), "E090 not printed: " & Dbg(msgs))
+                PrintBoth(frm, "rdo172ZALVANO020F010", "rdo173ZALVANO020F010", "btn176ZALVANO020F010", "ZALVANO020R090", "返却予定一覧印刷用", msgs)
                 frm.Close()
             End Sub)
     End Sub
