@@ -162,7 +162,7 @@ Public NotInheritable Class clsBT4Menu
 
     '*******************************************************************************
     '*  機能   : openFunction
-    '*  処理内容　: 起動状況（メニューの行）を登録し、画面を DLL_CD.FNC_CD としてリフレクションで生成、
+    '*  処理内容　: 起動状況（メニューの行）を登録し、画面をアセンブリ DLL_CD の（FNC_CD の英字）.FNC_CD としてリフレクションで生成、
     '*             setParam（ログ・閉じるデリゲート、行・列、製品名、機能名、製品No）して表示する
     '*  @param  : r, c - frmBase が閉じる時に closePtr(r, c) を呼ぶ（-1 で呼ばない）
     '*  備考   : 組み込まれていない部品は例外（呼び出し側で S0007 を表示）
@@ -198,7 +198,7 @@ Public NotInheritable Class clsBT4Menu
             End If
         End Using
 
-        Dim t As Type = Reflection.Assembly.Load(dllCd).GetType(dllCd & "." & row("FNC_CD").ToString, True)
+        Dim t As Type = Reflection.Assembly.Load(dllCd).GetType(Text.RegularExpressions.Regex.Match(row("FNC_CD").ToString, "^[A-Z]+").Value & "." & row("FNC_CD").ToString, True)
         Dim frm As frmBase = CType(Activator.CreateInstance(t), frmBase)
         frm.setParam(ctlLog.getLogPtr(), closePtr, r, c, row("PRD_NM").ToString, fncNm, Convert.ToInt32(row("PRD_NO")), row("PRD_NM").ToString)
         frm.Show()

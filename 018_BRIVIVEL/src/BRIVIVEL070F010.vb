@@ -20,6 +20,13 @@ Public Class BRIVIVEL070F010
 
 #Region "イベント定義"
     ''' <summary>
+    ''' メニュー（貸出登録）から：患者番号なしの新規（患者番号入力 BRIVIVEL170F010 から始まる）
+    ''' </summary>
+    Public Sub New()
+        Me.New(Enum_BRIVIVEL000F030_ExeMode.Ins, Nothing)
+    End Sub
+
+    ''' <summary>
     ''' コンストラクタ
     ''' </summary>
     ''' <param name="pMode"></param>

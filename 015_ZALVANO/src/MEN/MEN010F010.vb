@@ -21,8 +21,14 @@ Namespace Global.MEN
         Protected WithEvents dgv002MEN010F010 As New DataGridView
         Protected WithEvents btn003MEN010F010 As New Button
         Protected WithEvents btn004MEN010F010 As New Button
+        Protected WithEvents btn005MEN010F010 As New Button
 
         Private Shared ReadOnly C_KEY_COLS As String() = {"PATIENT_NO", "HSP_HISTORY_NO", "LASTUPDUSER_CD", "LASTUPD_DT"}
+
+        'メニューから（患者なし）：表示すると患者番号入力（BRIVIVEL170F010）で患者を選ぶ
+        Public Sub New()
+            Me.New(Nothing, 0, 0, False)
+        End Sub
 
         '入院歴番号を省くと（0）その患者の最新の入院歴を開く
         Public Sub New(ByVal pPatient_No As String, Optional ByVal pHsp_History_No As Integer = 0, Optional ByVal pCh_No As Integer = 0)
@@ -42,6 +48,7 @@ Namespace Global.MEN
             dgv002MEN010F010.Name = "dgv002MEN010F010"
             btn003MEN010F010.Name = "btn003MEN010F010"
             btn004MEN010F010.Name = "btn004MEN010F010"
+            btn005MEN010F010.Name = "btn005MEN010F010"
             lbl001MEN010F010.SetBounds(8, 8, 620, 20)
             dgv002MEN010F010.SetBounds(8, 32, 620, 470)
             dgv002MEN010F010.AllowUserToAddRows = False
@@ -58,13 +65,15 @@ Namespace Global.MEN
             btn004MEN010F010.SetBounds(538, 510, 90, 40)
             btn004MEN010F010.Text = "閉じる" & vbCrLf & "(F12)"
             btn004MEN010F010.CausesValidation = False
-            Me.Controls.AddRange(New Control() {lbl001MEN010F010, dgv002MEN010F010, btn003MEN010F010, btn004MEN010F010})
+            btn005MEN010F010.SetBounds(8, 510, 90, 40)
+            btn005MEN010F010.Text = "管理状況"
+            Me.Controls.AddRange(New Control() {lbl001MEN010F010, dgv002MEN010F010, btn003MEN010F010, btn004MEN010F010, btn005MEN010F010})
         End Sub
 
         Private Sub MEN010F010_Load(sender As Object, e As EventArgs) Handles MyBase.Load
             log(TELREMEX.clsSysMst.logLevel.NRM, "MEN010F010_Load", "入院歴表示 START")
+            If pPatientNo Is Nothing Then Return
             Try
-                lbl001MEN010F010.Text = "患者番号 " & pPatientNo & "　入院歴 " & pHspHistoryNo & "　診療科歴 " & pChNo
                 HspTable.Clear()
                 Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                     db.setSQLDa("SELECT * FROM LORRIRIA_HSP WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = " &
@@ -78,11 +87,27 @@ Namespace Global.MEN
                     db.execQueryDa(HspTable)
                 End Using
                 dgv002MEN010F010.Rows.Clear()
+                If HspTable.Rows.Count = 0 AndAlso pHspHistoryNo > 0 AndAlso Not pReadOnly Then
+                    '患者登録（BRIVIVEL180F010）から戻った新しい入院歴：その番号の行を作る
+                    Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
+                        db.setSQL("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, LASTUPDUSER_CD, LASTUPD_DT) VALUES (@PATIENT_NO, @HSP_HISTORY_NO, @LASTUPDUSER_CD, GETDATE())")
+                        db.setParam("@PATIENT_NO", SqlDbType.NVarChar)
+                        db.setParam("@HSP_HISTORY_NO", SqlDbType.Int)
+                        db.setParam("@LASTUPDUSER_CD", SqlDbType.NVarChar)
+                        db.setVal("@PATIENT_NO", pPatientNo)
+                        db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
+                        db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
+                        db.execNonQuery()
+                    End Using
+                    MEN010F010_Load(sender, e)
+                    Return
+                End If
                 If HspTable.Rows.Count = 0 Then
                     showMsg("E0004")
                     Return
                 End If
                 pHspHistoryNo = CInt(HspTable.Rows(0)("HSP_HISTORY_NO"))
+                lbl001MEN010F010.Text = "患者番号 " & pPatientNo & "　入院歴 " & pHspHistoryNo & "　診療科歴 " & pChNo
                 For Each col As DataColumn In HspTable.Columns
                     Dim v As Object = HspTable.Rows(0)(col)
                     Dim i As Integer = dgv002MEN010F010.Rows.Add(col.ColumnName, If(IsDBNull(v), "", If(TypeOf v Is Date, CDate(v).ToString("yyyy/MM/dd"), v.ToString)))
@@ -153,6 +178,32 @@ Namespace Global.MEN
             F12KeyProc()
         End Sub
 
+        '管理状況（BRIVIVEL080F010、MEN から開くモード）
+        Private Sub btn005MEN010F010_Click(sender As Object, e As EventArgs) Handles btn005MEN010F010.Click
+            nextForm(New BRIVIVEL.BRIVIVEL080F010(If(pReadOnly, BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.ReadOnlyMode, BRIVIVEL.BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode),
+                                                  BRIVIVEL.BRIVIVEL080F010.Enum_ExecMode.MENMode, pPatientNo, pHspHistoryNo, pChNo))
+        End Sub
+
+        Private Sub MEN010F010_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+            If pPatientNo Is Nothing Then
+                nextForm(New BRIVIVEL.BRIVIVEL170F010(If(pReadOnly, BRIVIVEL.BRIVIVEL170F010.Enum_ExeMode.eMedicalReference, BRIVIVEL.BRIVIVEL170F010.Enum_ExeMode.eMedicalIns)))
+            End If
+        End Sub
+
+        '患者番号入力（BRIVIVEL170F010）から：{患者, 入院歴番号, 診療科歴番号, 表示区分}。閉じたら終わる
+        Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
+            If de.Key.ToString <> "BRIVIVEL170F010" Then Return
+            If ret <> Enum_FormReturn.OK Then
+                F12KeyProc()
+                Return
+            End If
+            Dim ar As ArrayList = CType(de.Value, ArrayList)
+            pPatientNo = CType(ar(0), TELREMEX.datQUAVOTEC_BASICINFO_PLUS_OneRec).PATIENT_NO
+            pHspHistoryNo = CInt(ar(1))
+            pChNo = CInt(ar(2))
+            MEN010F010_Load(Me, EventArgs.Empty)
+        End Sub
+
         '登録
         Public Overrides Function F7KeyProc() As Boolean
             If pReadOnly Then Return True
@@ -189,6 +240,10 @@ Namespace Global.MEN
 
         Public Sub New(ByVal pPatient_No As String, ByVal pHsp_History_No As Integer, ByVal pCh_No As Integer)
             MyBase.New(pPatient_No, pHsp_History_No, pCh_No, True)
+        End Sub
+
+        Public Sub New()
+            MyBase.New(Nothing, 0, 0, True)
         End Sub
 
     End Class
