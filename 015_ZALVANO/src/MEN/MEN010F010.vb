@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Namespace Global.MEN
 
     ''' <summary>
-    ''' 入院歴登録（MEN010F010）。呼出元（受領貸出・督促・一覧）から患者番号・入院歴番号・診療科歴番号を受け取り、
+    ''' 入院歴登録（MEN010F010）。呼出元（受領貸出・督促・一覧）から患者番号・入院歴番号・診療科歴番号を受け取り（メニューからは患者番号入力 BRIVIVEL170F010 で選び）、
     ''' LORRIRIA_HSP の該当行を項目／値の一覧で表示し、変更した項目を登録する。
     ''' </summary>
     Public Class MEN010F010
@@ -192,7 +192,7 @@ Namespace Global.MEN
 
         '患者番号入力（BRIVIVEL170F010）から：{患者, 入院歴番号, 診療科歴番号, 表示区分}。閉じたら終わる
         Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
-            If de.Key.ToString <> "BRIVIVEL170F010" Then Return
+            If Not "BRIVIVEL170F010".Equals(de.Key) Then Return
             If ret <> Enum_FormReturn.OK Then
                 F12KeyProc()
                 Return
