@@ -2,7 +2,9 @@
 ' and form files are not in the repo). A plain class with the members the parts call: it opens no window,
 ' prints nothing and runs no macro. The database file stands for itself: each line of it is taken as the
 ' name of a report (or macro) in it. Each call is written to Application.Calls so that a test can see
-' what was asked for ("OpenReport name view openArgs", "OpenForm ...", "PrintOut copies", ...).
+' what was asked for ("OpenReport name view openArgs", "OpenForm ...", "PrintOut copies", ...); each
+' OpenReport, OpenForm and PrintOut is also written as one line to Access.txt in the output folder
+' (BT4_OFFICE_OUT, else Output beside the exe), so that a run shows which report printed.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports Microsoft.Office.Core
@@ -96,9 +98,10 @@ Namespace Microsoft.Office.Interop.Access
             Record("Quit")
         End Sub
 
-        Friend Shared Sub Record(s As String)
+        Friend Shared Sub Record(s As String, Optional toFile As Boolean = False)
             SyncLock Calls
                 Calls.Add(s)
+                If toFile Then File.AppendAllText(Path.Combine(PrintOutput.Folder(), "Access.txt"), s & vbLf)
             End SyncLock
         End Sub
     End Class
@@ -138,13 +141,13 @@ Namespace Microsoft.Office.Interop.Access
         Public Sub OpenReport(ReportName As Object, Optional View As AcView = AcView.acViewNormal, Optional FilterName As Object = Nothing,
                               Optional WhereCondition As Object = Nothing, Optional WindowMode As AcWindowMode = AcWindowMode.acWindowNormal,
                               Optional OpenArgs As Object = Nothing)
-            Application.Record("OpenReport " & CStr(ReportName) & " " & View.ToString() & " " & CStr(OpenArgs))
+            Application.Record("OpenReport " & CStr(ReportName) & " " & View.ToString() & " " & CStr(OpenArgs), True)
         End Sub
 
         Public Sub OpenForm(FormName As Object, Optional View As AcFormView = AcFormView.acNormal, Optional FilterName As Object = Nothing,
                             Optional WhereCondition As Object = Nothing, Optional DataMode As AcFormOpenDataMode = AcFormOpenDataMode.acFormPropertySettings,
                             Optional WindowMode As AcWindowMode = AcWindowMode.acWindowNormal, Optional OpenArgs As Object = Nothing)
-            Application.Record("OpenForm " & CStr(FormName) & " " & WindowMode.ToString() & " " & CStr(OpenArgs))
+            Application.Record("OpenForm " & CStr(FormName) & " " & WindowMode.ToString() & " " & CStr(OpenArgs), True)
         End Sub
 
         Public Sub RunMacro(MacroName As Object, Optional RepeatCount As Object = Nothing, Optional RepeatExpression As Object = Nothing)
@@ -154,7 +157,7 @@ Namespace Microsoft.Office.Interop.Access
         Public Sub PrintOut(Optional PrintRange As AcPrintRange = AcPrintRange.acPrintAll, Optional PageFrom As Object = Nothing,
                             Optional PageTo As Object = Nothing, Optional PrintQuality As AcPrintQuality = AcPrintQuality.acHigh,
                             Optional Copies As Object = Nothing, Optional CollateCopies As Object = Nothing)
-            Application.Record("PrintOut " & CStr(Copies))
+            Application.Record("PrintOut " & CStr(Copies), True)
         End Sub
 
         Public Sub SetWarnings(WarningsOn As Object)

@@ -1,5 +1,18 @@
-' Stand-in for Microsoft.Office.Core (office.dll), which can't be had here: the members the parts call.
+' Stand-in for Microsoft.Office.Core (office.dll), which can't be had here: the members the parts call; and the
+' output folder where the Excel and Access stand-ins put what they are asked to print.
+Imports System.IO
+
 Namespace Microsoft.Office.Core
+
+    ''' <summary>The folder printed output goes to: the BT4_OFFICE_OUT environment variable, else Output beside the exe.</summary>
+    Friend Module PrintOutput
+        Friend Function Folder() As String
+            Dim d As String = Environment.GetEnvironmentVariable("BT4_OFFICE_OUT")
+            If String.IsNullOrEmpty(d) Then d = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output")
+            Directory.CreateDirectory(d)
+            Return d
+        End Function
+    End Module
 
     Public Enum MsoTriState
         msoTrue = -1

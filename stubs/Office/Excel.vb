@@ -2,7 +2,8 @@
 ' with the members the parts call, for typed and late-bound code alike: CreateObject("Excel.Application")
 ' finds Application through its ProgId. Workbooks are really opened, filled and saved through NPOI (.xls
 ' and .xlsx). Template macros (Run) do nothing but are named in Application.Ran; PrintOut prints nothing and
-' keeps the sheet in Application.Printed so that a test can read what would have been printed.
+' keeps the sheet in Application.Printed. Both write the workbook as filled at that moment to the output folder
+' (BT4_OFFICE_OUT, else Output beside the exe) as <time>_<n>_<book>, so that the printed list can be opened.
 Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
@@ -51,6 +52,9 @@ Namespace Microsoft.Office.Interop.Excel
             SyncLock Ran
                 Ran.Add(CStr(Macro))
             End SyncLock
+            For Each wb As Workbook In Workbooks.List
+                If CStr(Macro).StartsWith(wb.Name & "!") Then wb.WriteOutput()
+            Next
             Return Nothing
         End Function
 
@@ -122,6 +126,19 @@ Namespace Microsoft.Office.Interop.Excel
                 Book.Write(fs)
             End Using
             FilePath = file
+        End Sub
+
+        Private Shared outputs As Integer
+
+        ''' <summary>Writes the workbook as it is now to the output folder (the file it was opened from is left as it is).</summary>
+        Friend Sub WriteOutput()
+            If Book.ActiveSheetIndex >= Book.NumberOfSheets Then Book.SetActiveSheet(0)
+            Dim n As Integer = Threading.Interlocked.Increment(outputs)
+            Dim file As String = Path.Combine(Global.Microsoft.Office.Core.PrintOutput.Folder(), Now.ToString("yyyyMMdd-HHmmss") & "_" & n & "_" &
+                                              Path.GetFileNameWithoutExtension(Name) & If(TypeOf Book Is XSSFWorkbook, ".xlsx", ".xls"))
+            Using fs As New FileStream(file, FileMode.Create, FileAccess.Write)
+                Book.Write(fs)
+            End Using
         End Sub
 
         Public Sub Close(Optional SaveChanges As Object = Nothing, Optional Filename As Object = Nothing, Optional RouteWorkbook As Object = Nothing)
@@ -375,6 +392,7 @@ Namespace Microsoft.Office.Interop.Excel
             SyncLock Application.Printed
                 Application.Printed.Add(Me)
             End SyncLock
+            Wb.WriteOutput()
         End Sub
 
         Public Sub Copy(Optional Before As Object = Nothing, Optional After As Object = Nothing)

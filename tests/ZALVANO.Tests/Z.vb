@@ -1,6 +1,8 @@
 ' Helpers for the 015_ZALVANO screen tests: the start-up state the launcher sets (BT4.config beside the tests, with
-' SQLSS_PORT when set), screens opened from the menu rows as BT4MENU opens them, an STA thread whose message boxes are
-' answered Yes (their texts kept), ZALVANO's own error list (ZALVANO010F100) read and closed.
+' SQLSS_PORT when set), screens opened from their menu rows through the launcher's openFunction (the row read from
+' XTM_FUNCTION/XTM_PRODUCT with the launcher's own SQL, behind the activation check), an STA thread whose message boxes
+' are answered Yes (their texts kept), ZALVANO's own error list (ZALVANO010F100) read and closed; the printed output
+' the Office stand-ins write (Output beside the tests) and the temp folder (Temp beside the tests).
 Imports System.Reflection
 Imports System.Threading
 Imports TELREMEX
@@ -18,6 +20,7 @@ Public Module Z
         If Environment.GetEnvironmentVariable("SQLSS_PORT") IsNot Nothing Then cfg.DS = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSS_PORT")
         'the templates ZALVANO.vbproj copies to <parent of the output>\Template
         cfg.TemplateDir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "Template"))
+        cfg.TempDir = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Temp")
         Assert.Equal(0, BT4MENU.clsBT4Menu.startUp(cfg))
         Assert.Null(BT4MENU.clsBT4Menu.login("0001", "admin"))
         started = True
@@ -72,10 +75,10 @@ Public Module Z
         If err IsNot Nothing Then Throw err
     End Sub
 
-    ''' <summary>Opens a function as the menu does (BT4MENU openFunction).</summary>
+    ''' <summary>Opens a function from its XTM_FUNCTION row as the menu does (BT4MENU openFunction), behind the activation check.</summary>
     Public Function OpenMenu(fnc As String) As frmBase
         BT4MENU.clsBT4Menu.startMenu()
-        Dim row As DataRow = BT4MENU.clsBT4Menu.getMenuRows().Select("FNC_CD='" & fnc & "'")(0)
+        Dim row As DataRow = Rows(BT4MENU.sqlBT4MenuMenu.selMenu2).Select("FNC_CD='" & fnc & "'")(0)
         Dim frm As frmBase = BT4MENU.clsBT4Menu.openFunction(row, -1, -1, Nothing)
         Pump()
         Return frm
@@ -146,18 +149,45 @@ Public Module Z
     End Sub
 
     ''' <summary>Prints through the screen's print button, once as report (Access) and once as Excel: the report opened
-    ''' and printed, the Excel template's print sheet printed.</summary>
+    ''' and printed (its line in the Access stand-in's file), the Excel template's print sheet printed (the workbook written
+    ''' to the output folder holds the test patient).</summary>
     Public Sub PrintBoth(frm As Form, rdoReport As String, rdoExcel As String, btn As String, rpt As String, sheet As String, msgs As List(Of String))
+        Output(True)
         Microsoft.Office.Interop.Access.Application.Calls.Clear()
         Ctl(Of RadioButton)(frm, rdoReport).Checked = True
         Click(frm, btn)
         Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport " & rpt & " ")), rpt & " not opened: " & String.Join(" / ", msgs))
         Assert.Contains("PrintOut 1", Microsoft.Office.Interop.Access.Application.Calls)
+        Assert.Contains(IO.File.ReadAllLines(IO.Path.Combine(Output(), "Access.txt")), Function(l) l.StartsWith("OpenReport " & rpt & " "))
         Microsoft.Office.Interop.Excel.Application.Printed.Clear()
         Ctl(Of RadioButton)(frm, rdoExcel).Checked = True
         Click(frm, btn)
         Assert.True(Microsoft.Office.Interop.Excel.Application.Printed.Any(Function(w) w.Name = sheet), sheet & " not printed: " & String.Join(" / ", msgs))
+        Assert.Contains(PrintedCells("*"), Function(c) c.Contains(ZalvanoTests.PNO))
     End Sub
+
+    ''' <summary>The Office stand-ins' output folder (Output beside the tests), emptied.</summary>
+    Public Function Output(Optional clear As Boolean = False) As String
+        Dim d = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output")
+        If clear AndAlso IO.Directory.Exists(d) Then IO.Directory.Delete(d, True)
+        Return d
+    End Function
+
+    ''' <summary>The texts of every cell of the workbooks the Excel stand-in wrote for the template (by file name).</summary>
+    Public Function PrintedCells(template As String) As List(Of String)
+        Dim cells As New List(Of String)
+        For Each f In IO.Directory.GetFiles(Output(), "*_" & template & ".xls*")
+            Using fs = IO.File.OpenRead(f)
+                Dim wb = NPOI.SS.UserModel.WorkbookFactory.Create(fs)
+                For i = 0 To wb.NumberOfSheets - 1
+                    For Each r As NPOI.SS.UserModel.IRow In wb.GetSheetAt(i)
+                        cells.AddRange(r.Cells.Select(Function(c) c.ToString()))
+                    Next
+                Next
+            End Using
+        Next
+        Return cells
+    End Function
 
     Public Sub Exec(sql As String)
         StartUp()

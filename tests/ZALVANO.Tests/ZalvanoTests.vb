@@ -182,6 +182,59 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
+    Public Sub BcpMenuPrintsTheLabelsOfPickedPatients()
+        SeedData()
+        Run(Sub(msgs)
+                '印刷（診療情報）from its menu row: the patient picked by number, per stay, printed (no printer here: the pages as images)
+                Dim bcp = CType(OpenMenu("BCP010F010"), BCP.BCP010F010)
+                Ctl(Of TextBox)(bcp, "txt005BCP010F010").Text = PNO
+                Click(bcp, "btn006BCP010F010")
+                Assert.True(bcp.Labels.Rows.Count = 1, "no labels: " & Dbg(msgs))
+                Assert.Equal(PNO & "01" & "20261001", bcp.Labels.Rows(0)("BARCODE").ToString())
+                Dim png = IO.Path.Combine(clsSysMst.getTempPath(), "BCP010F010_1.png")
+                IO.File.Delete(png)
+                Click(bcp, "btn002BCP010F010")
+                Assert.True(IO.File.Exists(png), "no label page: " & Dbg(msgs))
+                Using bmp As New Bitmap(png)
+                    Assert.True(Enumerable.Range(50, 30).Any(Function(y) Enumerable.Range(50, 300).Any(Function(x) bmp.GetPixel(x * 2, y * 2).R < 128)), "blank label page")
+                End Using
+                bcp.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BcpLendingLabelsPrintThroughTheirThreeReports()
+        SeedData()
+        '管理物 91 of the test patient, the print settings sqlVer4_14_0_0 adds and the reports in BT4bcpr.mdb
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO='" & PNO & "'")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD='91'")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD,MNGITEM_NM,MNGITEM_RNM) VALUES ('91','フィルム','フィルム')")
+        Exec("INSERT INTO LTI_MNGITEMINFO (PATIENT_NO,MNGITEM_CD,SERIAL_NO,LASTUPDUSER_CD) VALUES ('" & PNO & "','91',1,'ZZZZ')")
+        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD='BCP020F010'")
+        Dim mdb = New BRIVIVEL.clsCom().setReportPath("BT4bcpr.mdb")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mdb))
+        IO.File.WriteAllText(mdb, "BCP020R010" & vbLf & "BCP020R020" & vbLf & "BCP020R030" & vbLf)
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("BCP020F010")
+                Ctl(Of TextBox)(frm, "txt005BCP020F010").Text = PNO
+                Click(frm, "btn006BCP020F010")
+                For Each n In {"7", "8", "9"}
+                    Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD,LEDGERSHEET_CD,FILE_NM,REPORT_NM,NUMBERPRINTED,LASTUPDUSER_CD) VALUES ('BCP020F010','BCP020R0" & (CInt(n) - 6) & "0','BT4bcpr.mdb','BCP020R0" & (CInt(n) - 6) & "0',1,'ZZZZ')")
+                    Ctl(Of RadioButton)(frm, "rdo00" & n & "BCP020F010").Checked = True
+                    Output(True)
+                    Click(frm, "btn002BCP020F010")
+                    Dim rpt = "BCP020R0" & (CInt(n) - 6) & "0"
+                    Assert.True(IO.File.Exists(IO.Path.Combine(Output(), "Access.txt")) AndAlso IO.File.ReadAllLines(IO.Path.Combine(Output(), "Access.txt")).Any(Function(l) l.StartsWith("OpenReport " & rpt & " ")), rpt & " not printed: " & Dbg(msgs))
+                    'the work row (settings 00105 MI, 00106 1, 00107 10: item code, then the ten digits) and the header
+                    Dim w = Rows("SELECT MNGITEM_CD, BARCODE FROM LTW_PRINT_TABLE WHERE HOST_NM='" & clsConst.CST_HOST_NM & "'")
+                    Assert.Equal("91" & PNO, Assert.Single(w.Rows)("BARCODE").ToString())
+                    Assert.Equal(1, Rows("SELECT * FROM XTW_HEADER_WORK WHERE PRT_ID='" & rpt & "'").Rows.Count)
+                Next
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MenuOpensReminderScreen()
         SeedData()
         Run(Sub(msgs)
@@ -304,15 +357,18 @@ Public Class ZalvanoTests
                 Click(frm, "btn070ZALVANO020F010")
                 Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.StartsWith("OpenReport ZALVANO020R010 ")), "R010 not opened: " & Dbg(msgs))
                 ran.Clear()
+                Output(True)
                 Ctl(Of RadioButton)(frm, "rdo067ZALVANO020F010").Checked = True
                 Click(frm, "btn070ZALVANO020F010")
                 Assert.True(ran.Any(Function(m) m.EndsWith("!パラメータ.Run_Print")), "E010 not printed: " & String.Join(",", ran) & " " & Dbg(msgs))
+                Assert.Contains(PrintedCells("ZALVANO020E010"), Function(c) c.Contains(PNO))
                 '件数集計票 (shown in Excel after its macro): by the default order, then by the main course's doctor per course
                 ran.Clear()
                 Click(frm, "btn057ZALVANO020F010")
                 Ctl(Of RadioButton)(frm, "rdo031ZALVANO020F010").Checked = True
                 Click(frm, "btn057ZALVANO020F010")
                 Assert.True(ran.Count = 2 AndAlso ran.All(Function(m) m.EndsWith("!パラメータ.Run_PageSet")), "count sheets: " & String.Join(",", ran) & " " & Dbg(msgs))
+                Assert.Contains(PrintedCells("ZALVANO020E020"), Function(c) c.Contains(PNO))
                 '医師別集計票 ZALVANO020E070
                 Microsoft.Office.Interop.Excel.Application.Printed.Clear()
                 Click(frm, "btn062ZALVANO020F010")

@@ -3,7 +3,8 @@ Imports System.Drawing.Printing
 Namespace Global.BCP
 
     ''' <summary>
-    ''' バーコードラベル印刷（BCP010F010）。受領タブから貸出単位と選択行（PATIENT_NO, HSP_HISTORY_NO, CH_NO）を受け取り、
+    ''' バーコードラベル印刷（BCP010F010）。受領タブから貸出単位と選択行（PATIENT_NO, HSP_HISTORY_NO, CH_NO）を受け取り
+    ''' （メニューからは行なし：入院単位で、患者番号を入力して追加した患者の入院歴）、
     ''' BRIVIVEL.clsBarcode が読む並び（XTM_ENV 160: I 患者番号 / K 診療科 / D 入院日）のラベルを一覧し、印刷する。
     ''' </summary>
     Public Class BCP010F010
@@ -20,6 +21,13 @@ Namespace Global.BCP
         Protected WithEvents btn002BCP010F010 As New Button
         Protected WithEvents btn003BCP010F010 As New Button
         Protected WithEvents pdc004BCP010F010 As New PrintDocument
+        Protected WithEvents txt005BCP010F010 As New TextBox
+        Protected WithEvents btn006BCP010F010 As New Button
+
+        'メニューから（選択行なし）
+        Public Sub New()
+            Me.New(CInt(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp).ToString, Nothing)
+        End Sub
 
         Public Sub New(ByVal pUnit_Cd As String, ByVal pDt As DataTable)
             MyBase.New()
@@ -41,6 +49,18 @@ Namespace Global.BCP
             btn003BCP010F010.Text = "閉じる" & vbCrLf & "(F12)"
             btn003BCP010F010.CausesValidation = False
             Me.Controls.AddRange(New Control() {dgv001BCP010F010, btn002BCP010F010, btn003BCP010F010})
+            If pPatients Is Nothing Then
+                pPatients = New DataTable
+                pPatients.Columns.Add("PATIENT_NO", GetType(String))
+                pPatients.Columns.Add("HSP_HISTORY_NO", GetType(Integer))
+                pPatients.Columns.Add("CH_NO", GetType(Integer))
+                txt005BCP010F010.Name = "txt005BCP010F010"
+                btn006BCP010F010.Name = "btn006BCP010F010"
+                txt005BCP010F010.SetBounds(8, 378, 120, 24)
+                btn006BCP010F010.SetBounds(136, 368, 90, 40)
+                btn006BCP010F010.Text = "追加"
+                Me.Controls.AddRange(New Control() {txt005BCP010F010, btn006BCP010F010})
+            End If
         End Sub
 
         Private Sub BCP010F010_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -98,6 +118,29 @@ Namespace Global.BCP
             End Using
         End Sub
 
+        '追加：入力した患者番号の入院歴（入院単位）を一覧に加える
+        Private Sub btn006BCP010F010_Click(sender As Object, e As EventArgs) Handles btn006BCP010F010.Click
+            Try
+                Dim dt As New DataTable
+                Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
+                    db.setSQLDa("SELECT PATIENT_NO, HSP_HISTORY_NO, 0 AS CH_NO FROM LORRIRIA_HSP WHERE PATIENT_NO = @PATIENT_NO ORDER BY HSP_HISTORY_NO")
+                    db.setParamDa("@PATIENT_NO", SqlDbType.NVarChar)
+                    db.setValDa("@PATIENT_NO", txt005BCP010F010.Text.Trim)
+                    db.execQueryDa(dt)
+                End Using
+                If dt.Rows.Count = 0 Then
+                    showMsg("I0001")
+                    Return
+                End If
+                For Each r As DataRow In dt.Rows
+                    pPatients.Rows.Add(r("PATIENT_NO"), r("HSP_HISTORY_NO"), r("CH_NO"))
+                Next
+                makeLabels()
+            Catch ex As Exception
+                ErrorProc(ex, True)
+            End Try
+        End Sub
+
         Private Sub btn002BCP010F010_Click(sender As Object, e As EventArgs) Handles btn002BCP010F010.Click
             F7KeyProc()
         End Sub
@@ -112,13 +155,35 @@ Namespace Global.BCP
             Try
                 If Labels.Rows.Count = 0 Then Return True
                 pPrintIdx = 0
-                pdc004BCP010F010.PrintController = New StandardPrintController
-                pdc004BCP010F010.Print()
+                If PrinterSettings.InstalledPrinters.Count = 0 Then
+                    printToFile()
+                Else
+                    pdc004BCP010F010.PrintController = New StandardPrintController
+                    pdc004BCP010F010.Print()
+                End If
             Catch ex As Exception
                 ErrorProc(ex, True)
             End Try
             Return True
         End Function
+
+        'プリンタが無い時：PrintPage が描くページを A4（100dpi）の画像にして一時フォルダ（BCP010F010_1.png, _2.png ...）へ書く
+        Private Sub printToFile()
+            Dim dir As String = TELREMEX.clsSysMst.getTempPath()
+            IO.Directory.CreateDirectory(dir)
+            Dim page As Integer = 0
+            Dim more As Boolean = True
+            While more
+                page += 1
+                Using bmp As New Bitmap(827, 1169), g As Graphics = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    Dim e As New PrintPageEventArgs(g, New Rectangle(100, 100, 627, 969), New Rectangle(0, 0, 827, 1169), Nothing)
+                    pdc004BCP010F010_PrintPage(pdc004BCP010F010, e)
+                    bmp.Save(IO.Path.Combine(dir, Me.Name & "_" & page & ".png"), Imaging.ImageFormat.Png)
+                    more = e.HasMorePages
+                End Using
+            End While
+        End Sub
 
         '1ページに収まるだけラベル（バーコード文字列を *...* で囲んだ行と患者番号）を描く
         Private Sub pdc004BCP010F010_PrintPage(sender As Object, e As PrintPageEventArgs) Handles pdc004BCP010F010.PrintPage
