@@ -163,7 +163,7 @@ Public Module Z
         Ctl(Of RadioButton)(frm, rdoExcel).Checked = True
         Click(frm, btn)
         Assert.True(Microsoft.Office.Interop.Excel.Application.Printed.Any(Function(w) w.Name = sheet), sheet & " not printed: " & String.Join(" / ", msgs))
-        Assert.Contains(PrintedCells("*"), Function(c) c.Contains(ZalvanoTests.PNO))
+        Assert.Contains(PrintedCells(), Function(c) c.Contains(ZalvanoTests.PNO))
     End Sub
 
     ''' <summary>The Office stand-ins' output folder (Output beside the tests), emptied.</summary>
@@ -173,15 +173,15 @@ Public Module Z
         Return d
     End Function
 
-    ''' <summary>The texts of every cell of the workbooks the Excel stand-in wrote for the template (by file name).</summary>
-    Public Function PrintedCells(template As String) As List(Of String)
+    ''' <summary>The rows (cell texts joined by |) of the workbooks the Excel stand-in wrote to the output folder.</summary>
+    Public Function PrintedCells() As List(Of String)
         Dim cells As New List(Of String)
-        For Each f In IO.Directory.GetFiles(Output(), "*_" & template & ".xls*")
+        For Each f In IO.Directory.GetFiles(Output(), "*.xls*")
             Using fs = IO.File.OpenRead(f)
                 Dim wb = NPOI.SS.UserModel.WorkbookFactory.Create(fs)
                 For i = 0 To wb.NumberOfSheets - 1
                     For Each r As NPOI.SS.UserModel.IRow In wb.GetSheetAt(i)
-                        cells.AddRange(r.Cells.Select(Function(c) c.ToString()))
+                        cells.Add(String.Join("|", r.Cells.Select(Function(c) c.ToString())))
                     Next
                 Next
             End Using

@@ -361,14 +361,16 @@ Public Class ZalvanoTests
                 Ctl(Of RadioButton)(frm, "rdo067ZALVANO020F010").Checked = True
                 Click(frm, "btn070ZALVANO020F010")
                 Assert.True(ran.Any(Function(m) m.EndsWith("!パラメータ.Run_Print")), "E010 not printed: " & String.Join(",", ran) & " " & Dbg(msgs))
-                Assert.Contains(PrintedCells("ZALVANO020E010"), Function(c) c.Contains(PNO))
+                Assert.Contains(PrintedCells(), Function(c) c.Contains(PNO))
                 '件数集計票 (shown in Excel after its macro): by the default order, then by the main course's doctor per course
                 ran.Clear()
+                Output(True)
                 Click(frm, "btn057ZALVANO020F010")
                 Ctl(Of RadioButton)(frm, "rdo031ZALVANO020F010").Checked = True
                 Click(frm, "btn057ZALVANO020F010")
                 Assert.True(ran.Count = 2 AndAlso ran.All(Function(m) m.EndsWith("!パラメータ.Run_PageSet")), "count sheets: " & String.Join(",", ran) & " " & Dbg(msgs))
-                Assert.Contains(PrintedCells("ZALVANO020E020"), Function(c) c.Contains(PNO))
+                'the data sheet: the test patient's department 01 counted once
+                Assert.Contains("01||||1", PrintedCells())
                 '医師別集計票 ZALVANO020E070
                 Microsoft.Office.Interop.Excel.Application.Printed.Clear()
                 Click(frm, "btn062ZALVANO020F010")
