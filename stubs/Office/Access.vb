@@ -1,7 +1,8 @@
 ' Stand-in for Microsoft.Office.Interop.Access, which can't be had here (no Access; the .mdb/.mde report
 ' and form files are not in the repo). A plain class with the members the parts call: it opens no window,
 ' prints nothing and runs no macro. The database file stands for itself: each line of it is taken as the
-' name of a report (or macro) in it. Each call is written to Application.Calls so that a test can see
+' name of a report (or macro) in it (stubs/Office/mdb holds such files; BT4MENU's build puts them in mdb beside
+' the exe's folder). Each call is written to Application.Calls so that a test can see
 ' what was asked for ("OpenReport name view openArgs", "OpenForm ...", "PrintOut copies", ...); each
 ' OpenReport, OpenForm and PrintOut is also written as one line to Access.txt in the output folder
 ' (BT4_OFFICE_OUT, else Output beside the exe), so that a run shows which report printed.
