@@ -587,23 +587,23 @@ Partial Class ZALVANO010F010
         Me.txt416ZALVANO010F010.TabIndex = 42
         Me.tpg381ZALVANO010F010.Controls.Add(Me.txt416ZALVANO010F010)
         Me.pnl432ZALVANO010F010.BorderStyle = BorderStyle.Fixed3D
-        Me.pnl432ZALVANO010F010.Location = New Point(923, 510)
+        Me.pnl432ZALVANO010F010.Location = New Point(976, 510)
         Me.pnl432ZALVANO010F010.Name = "pnl432ZALVANO010F010"
-        Me.pnl432ZALVANO010F010.Size = New Size(214, 22)
+        Me.pnl432ZALVANO010F010.Size = New Size(161, 22)
         Me.pnl432ZALVANO010F010.TabIndex = 55
         Me.tpg381ZALVANO010F010.Controls.Add(Me.pnl432ZALVANO010F010)
         Me.lbl433ZALVANO010F010.Dock = DockStyle.Fill
         Me.lbl433ZALVANO010F010.Location = New System.Drawing.Point(0, 0)
         Me.lbl433ZALVANO010F010.Name = "lbl433ZALVANO010F010"
-        Me.lbl433ZALVANO010F010.Size = New System.Drawing.Size(210, 18)
+        Me.lbl433ZALVANO010F010.Size = New System.Drawing.Size(157, 18)
         Me.lbl433ZALVANO010F010.TabIndex = 0
         Me.lbl433ZALVANO010F010.Text = "貸出一覧"
         Me.lbl433ZALVANO010F010.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.pnl432ZALVANO010F010.Controls.Add(Me.lbl433ZALVANO010F010)
         Me.pnl434ZALVANO010F010.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.pnl434ZALVANO010F010.Location = New System.Drawing.Point(923, 532)
+        Me.pnl434ZALVANO010F010.Location = New System.Drawing.Point(976, 532)
         Me.pnl434ZALVANO010F010.Name = "pnl434ZALVANO010F010"
-        Me.pnl434ZALVANO010F010.Size = New System.Drawing.Size(214, 50)
+        Me.pnl434ZALVANO010F010.Size = New System.Drawing.Size(161, 50)
         Me.pnl434ZALVANO010F010.TabIndex = 56
         Me.tpg381ZALVANO010F010.Controls.Add(Me.pnl434ZALVANO010F010)
         Me.rdo435ZALVANO010F010.Checked = True

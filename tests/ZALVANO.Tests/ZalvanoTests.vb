@@ -286,6 +286,9 @@ Public Class ZalvanoTests
                 Assert.Same(Ctl(Of TabPage)(frm, "tpg381ZALVANO010F010"), Ctl(Of Control)(frm, "dgv397ZALVANO010F010").Parent)
                 Assert.Same(Ctl(Of TabPage)(frm, "tpg381ZALVANO010F010"), Ctl(Of Control)(frm, "btn426ZALVANO010F010").Parent)
                 Assert.Same(Ctl(Of Control)(frm, "pnl434ZALVANO010F010"), Ctl(Of Control)(frm, "btn438ZALVANO010F010").Parent)
+                '貸出票, 貸出一覧, 両方 and the group beside them stand side by side
+                Dim boxes = {"pnl427", "pnl432", "pnl440", "grp445"}.Select(Function(n) Ctl(Of Control)(frm, n & "ZALVANO010F010").Bounds).ToArray()
+                Assert.All(Enumerable.Range(1, 3), Sub(i) Assert.True(boxes(i - 1).Right <= boxes(i).Left, boxes(i - 1).ToString() & " overlaps " & boxes(i).ToString()))
                 Assert.Empty(msgs)
                 frm.Close()
             End Sub)
@@ -400,9 +403,10 @@ Public Class ZalvanoTests
     ''' <summary>受領: the discharged record found by patient number, selected on display, receiver and dates, received.</summary>
     Private Shared Sub Receive(frm As ZALVANO.ZALVANO010F010, msgs As List(Of String))
         Ctl(Of CheckBox)(frm, "chk003ZALVANO010F010").Checked = True
+        Ctl(Of CheckBox)(frm, "chk004ZALVANO010F010").Checked = False    'the screen restores its last ticks (QUAVOTEC_LASTVALUE)
         Ctl(Of CheckBox)(frm, "chk028ZALVANO010F010").Checked = True
         EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO)
-        Assert.True(Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010").Rows.Count = 1, "no receipt rows: " & Dbg(msgs))
+        Assert.True(Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010").Rows.Count = 1, "receipt rows: " & Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010").Rows.Count & " " & Dbg(msgs))
         Ctl(Of Control)(frm, "cmb056ZALVANO010F010").Text = "0001"
         For Each d In {"043", "061", "080", "091", "102"}
             Ctl(Of BT_Date)(frm, "dte" & d & "ZALVANO010F010").DateValue = #10/25/2026#
@@ -420,6 +424,28 @@ Public Class ZalvanoTests
                 Dim r = Rows("SELECT CONVERT(varchar, RECORD_RECEIPT_DT, 111), RECORD_RECIPIENT_CD FROM LORRIRIA_LENDITM WHERE PATIENT_NO='" & PNO & "'")
                 Assert.True("2026/10/25" = r.Rows(0)(0).ToString(), "not received: " & Dbg(msgs))
                 Assert.Equal("0001", r.Rows(0)(1).ToString())
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptSearchFindsRecordAndSummaryTogether()
+        SeedData()
+        '診療録 per stay (course 0), サマリ per course (course 1, ended with the discharge), neither received
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("UPDATE MTM_LENDITEM SET UNIT_CD='0' WHERE LENDITEM_CD='2'")
+        Exec("UPDATE LORRIRIA_CH SET START_DT='2026-10-01', END_DT='2026-10-20' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,SUMMARY_COUNT,SUMMARY_MNGSTATUS_CD,SUMMARY_BARCODE,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',1,1,1,'02','" & PNO & "0101','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                '診療録 and サマリ both ticked: the stay's record and its summary, each not yet received, are listed
+                Ctl(Of CheckBox)(frm, "chk003ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk004ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO)
+                Dim g = Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010")
+                Dim dt = CType(g.DataSource, DataTable)
+                Assert.True(g.Rows.Count = 2, "receipt rows: " & String.Join(";", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray))) & " " & Dbg(msgs))
+                Assert.Equal("1,2", String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r("LENDITEM_CD").ToString()).OrderBy(Function(x) x)))
                 frm.Close()
             End Sub)
     End Sub
