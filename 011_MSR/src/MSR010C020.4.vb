@@ -154,9 +154,96 @@ Partial Public Class MSR010C020
             For Each ctls As clsMSRSearchInp() In {CONTROLS_001, CONTROLS_002, CONTROLS_003, CONTROLS_004, CONTROLS_005, CONTROLS_006, CONTROLS_007, CONTROLS_008}
                 setSearchList(ctls)
             Next
+
+            'コンボボックスの一覧（検索項目のマスタ、xx_CHK は有無、xx_FLG ははい・いいえ）
+            setCombo(clsConst.getNotMatch(), cmb040MSR010C020, cmb052MSR010C020, cmb064MSR010C020, cmb093MSR010C020, cmb104MSR010C020, cmb162MSR010C020, cmb166MSR010C020,
+                     cmb208MSR010C020, cmb259MSR010C020, cmb263MSR010C020, cmb287MSR010C020, cmb345MSR010C020, cmb413MSR010C020, cmb417MSR010C020, cmb486MSR010C020)
+            setCombo(clsConst.getExist(), cmb026MSR010C020, cmb044MSR010C020, cmb046MSR010C020, cmb048MSR010C020, cmb111MSR010C020, cmb188MSR010C020, cmb191MSR010C020,
+                     cmb194MSR010C020, cmb197MSR010C020, cmb353MSR010C020, cmb381MSR010C020, cmb384MSR010C020, cmb387MSR010C020, cmb390MSR010C020, cmb393MSR010C020,
+                     cmb420MSR010C020, cmb505MSR010C020, cmb507MSR010C020, cmb509MSR010C020, cmb515MSR010C020)
+            setCombo(clsConst.getOnYseNo(True), cmb109MSR010C020, cmb173MSR010C020, cmb182MSR010C020, cmb228MSR010C020, cmb247MSR010C020, cmb249MSR010C020, cmb251MSR010C020,
+                     cmb265MSR010C020, cmb273MSR010C020, cmb351MSR010C020, cmb362MSR010C020, cmb371MSR010C020, cmb540MSR010C020)
+
+            Dim cmb As New BRIVIVEL.clsComboCom
+            Using db As New clsDB(clsSysMst.ctlConfigData, False)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Gender), cmb013MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_BloodType), cmb020MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Rh), cmb023MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Nnationality), cmb032MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Prefecture), cmb035MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_SmokinChk), cmb042MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Dept), cmb062MSR010C020, cmb091MSR010C020, cmb261MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Ward), cmb095MSR010C020, cmb270MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Staff), cmb099MSR010C020, cmb279MSR010C020, cmb537MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_HspCnl), cmb102MSR010C020, cmb285MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_PlanEmergency), cmb106MSR010C020, cmb348MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_HspAim), cmb114MSR010C020, cmb356MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_HspForm), cmb117MSR010C020, cmb359MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_OutHspCnl), cmb160MSR010C020, cmb333MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_OutHspOutcome), cmb164MSR010C020, cmb336MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_SelfOtherHspDiv), cmb175MSR010C020, cmb364MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DeptGrp), cmb257MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_WardGrp), cmb267MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_DoctorDiv), cmb275MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_StaffDiv), cmb282MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_AreaGrp), cmb411MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Area), cmb415MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_MedAgencyGrp), cmb422MSR010C020, cmb435MSR010C020, cmb560MSR010C020, cmb573MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_MedAgency), cmb426MSR010C020, cmb439MSR010C020, cmb564MSR010C020, cmb577MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Insurance), cmb448MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Allergy), cmb472MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Job), cmb478MSR010C020, cmb481MSR010C020)
+                setCombo(cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_RegStatus), cmb529MSR010C020)
+
+                '院内項目（自由コンボ）と感染症：マスタにある項目の名称で表示する
+                setItemCombo(getDatatable(db, sqlMSR010C020.selMTM_HSP_ITM), cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_HspItmCnt),
+                             {chk209MSR010C020, chk212MSR010C020, chk215MSR010C020, chk218MSR010C020, chk221MSR010C020, chk224MSR010C020},
+                             {cmb210MSR010C020, cmb213MSR010C020, cmb216MSR010C020, cmb219MSR010C020, cmb222MSR010C020, cmb225MSR010C020},
+                             {lbl211MSR010C020, lbl214MSR010C020, lbl217MSR010C020, lbl220MSR010C020, lbl223MSR010C020, lbl226MSR010C020})
+                setItemCombo(getDatatable(db, sqlMSR010C020.sqlMTM_INFECTION), cmb.getCombo(db, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_InfectionFlg),
+                             {chk450MSR010C020, chk453MSR010C020, chk456MSR010C020, chk459MSR010C020, chk462MSR010C020, chk465MSR010C020},
+                             {cmb451MSR010C020, cmb454MSR010C020, cmb457MSR010C020, cmb460MSR010C020, cmb463MSR010C020, cmb466MSR010C020},
+                             {lbl452MSR010C020, lbl455MSR010C020, lbl458MSR010C020, lbl461MSR010C020, lbl464MSR010C020, lbl467MSR010C020})
+            End Using
+
+            'コントロールの表示形式の設定
+            setControl(Me, ENUM_SET_CONTROL.ENUM_LOAD)
         Catch ex As Exception
             DirectCast(TopLevelControl, TELREMEX.frmBase).ErrorProc(ex, True)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' 一覧をコンボボックスに設定（コンボボックスごとにコピー）
+    ''' </summary>
+    Private Sub setCombo(ByVal dt As DataTable, ByVal ParamArray cmbs() As BT_MultiComboBox)
+        For Each cmb As BT_MultiComboBox In cmbs
+            cmb.DataSource = dt.Copy()
+        Next
+        dt.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' 項目マスタ（ITEM_CD, ITEM_NM）の項目ｎ番を、ｎ番目のチェックボックス・コンボボックスに名称と一覧を付けて表示
+    ''' （一覧に ITEM_CD があればその項目の行だけ、コンボボックスの Comment は検索列の番号）
+    ''' </summary>
+    Private Sub setItemCombo(ByVal items As DataTable, ByVal dt As DataTable, ByVal chks() As BT_CheckBox, ByVal cmbs() As BT_MultiComboBox, ByVal lbls() As Label)
+        For Each row As DataRow In items.Rows
+            Dim i As Integer = CInt(row("ITEM_CD")) - 1
+            If i < 0 OrElse i >= chks.Length Then Continue For
+            chks(i).Text = row("ITEM_NM").ToString
+            chks(i).Visible = True
+            If dt.Columns.Contains("ITEM_CD") Then
+                cmbs(i).Comment = CStr(i + 1)
+                dt.DefaultView.RowFilter = String.Format("ITEM_CD='{0}'", row("ITEM_CD"))
+                cmbs(i).DataSource = dt.DefaultView.ToTable()
+            Else
+                cmbs(i).DataSource = dt.Copy()
+            End If
+            cmbs(i).Visible = True
+            lbls(i).Visible = True
+        Next
+        dt.Dispose()
     End Sub
 
     ''' <summary>
