@@ -347,9 +347,9 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                         .setParamDa("@LENDUNIT_VALB", 5)
                         .setParamDa("@LENDUNIT_VALH", 5)
                         .setParamDa("@LENDUNIT_VALC", 5)
-                        .setValDa("@LENDUNIT_VALB", Enum_LendUnit.Each_Patient)
-                        .setValDa("@LENDUNIT_VALH", Enum_LendUnit.Each_Hosp)
-                        .setValDa("@LENDUNIT_VALC", Enum_LendUnit.Each_Dept)
+                        .setValDa("@LENDUNIT_VALB", Enum_LendUnit.Each_Patient, False)
+                        .setValDa("@LENDUNIT_VALH", Enum_LendUnit.Each_Hosp, False)
+                        .setValDa("@LENDUNIT_VALC", Enum_LendUnit.Each_Dept, False)
 
                         .setParamDa("@LENDUNIT_M", 5)
                         .setParamDa("@LENDUNIT_S", 5)

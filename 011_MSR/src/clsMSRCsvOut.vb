@@ -73,7 +73,7 @@ Partial Public Class clsMSRCsvOut
 #End Region
 
     Private pFormId As String = Nothing                     '検索条件画面を識別する文字列
-    Private pPrivacy As String = Nothing                    '個人情報表示のチェック
+    Private pPrivacy As Boolean = False                   '個人情報表示のチェック
     Private pLendItem As String = Nothing                   '貸出項目コード
     Private pLendUnit As Integer = Nothing                  '貸出状態単位コード
     Private FieldDt As DataTable                            '項目名リスト
