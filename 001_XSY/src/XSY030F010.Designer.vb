@@ -48,6 +48,7 @@ Partial Class XSY030F010
         Me.ClientSize = New System.Drawing.Size(790, 414)
         Me.Controls.Add(Me.dgv003XSY030F010)
         Me.Name = "XSY030F010"
+        Me.Text = "使用製品一覧"
         Me.Title = "使用製品一覧"
         Me.Controls.SetChildIndex(Me.pnl001XSY000F010, 0)
         Me.pnl001XSY000F010.ResumeLayout(False)

@@ -49,6 +49,7 @@ Partial Class XSY050F010
         Me.ClientSize = New System.Drawing.Size(790, 414)
         Me.Controls.Add(Me.tab005XSY050F010)
         Me.Name = "XSY050F010"
+        Me.Text = "動作環境設定"
         Me.Title = "動作環境設定"
         Me.Controls.SetChildIndex(Me.pnl001XSY000F010, 0)
         Me.pnl001XSY000F010.ResumeLayout(False)

@@ -71,6 +71,8 @@ Namespace Global.MST
 
         Public Sub New()
             MyBase.New()
+            Name = "MST020F010"
+            Text = "検索結果統計"
             Title = "検索結果統計"
         End Sub
 
@@ -97,6 +99,8 @@ Namespace Global.MST
 
         Public Sub New()
             MyBase.New()
+            Name = "MST030F010"
+            Text = "病名統計"
             Title = "病名統計"
         End Sub
 
@@ -121,6 +125,8 @@ Namespace Global.MST
 
         Public Sub New()
             MyBase.New()
+            Name = "MST040F010"
+            Text = "手術統計"
             Title = "手術統計"
         End Sub
 
