@@ -621,11 +621,13 @@ Public Class MRP050E020
 
                         db.execQueryDa(dt)
 
-                        ' A code with no row adds nothing, so that title is left out of the header
-                        ' entirely.
+                        ' A code with no row gets a blank title, so the titles after it stay over
+                        ' their columns (the query always selects the six names).
                         If dt.Rows.Count <> 0 Then
                             '重複カラムありなので,で結ぶ
                             wInfection &= ("," & dt.Rows(0).Item(0))
+                        Else
+                            wInfection &= ","
                         End If
 
                         ' Cleared on every pass, so the row count and Rows(0) checked on the next

@@ -425,7 +425,7 @@ Partial Public Class MSR000F040
                 AndAlso String.IsNullOrEmpty(Me.txt009MSR000F040.Text) = False Then
                     'OK
                 Else
-                    Call addErrList("E0001", Me.msk007MSR000F040.Name, Me.btn004MSR000F010.Text)
+                    Call addErrList("E0001", Me.msk007MSR000F040.Name, Me.rdo003MSR000F040.Text)
                 End If
             ElseIf rdo004MSR000F040.Checked Then
                 If String.IsNullOrEmpty(Me.txt009MSR000F040.Text) Then

@@ -163,6 +163,8 @@ Public Class MSR190F010
         Try
 
             If chkInput() Then
+                '個別書式の一覧ごとの保存先フォルダ
+                My.Computer.FileSystem.CreateDirectory(lbl008MSR190F010.Text)
 
                 ' DirectCast requires the owner to be MSR000F030. Any other owner raises
                 ' InvalidCastException, which is passed to ErrorProc.
