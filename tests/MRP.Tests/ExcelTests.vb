@@ -43,6 +43,45 @@ Public Class ExcelTests
         Assert.Contains(MrpTest.PNO, row2)                                    'the ticked patient's row
     End Sub
 
+    ''' <summary>MRP160E030 (managed items, a row per chart): the カルテ count, receipt date and status are filled (its
+    ''' lend-unit CASE needs the unit values bound, per department 0 included).</summary>
+    <Fact>
+    Public Sub ManagedItemsHoldChartColumns()
+        MrpTest.StartUp()
+        MrpTest.Exec("DELETE FROM MTM_LENDITEM_MNGSTATUS WHERE LENDITEM_CD='1' AND MNGSTATUS_CD='1'",
+                     "INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1',N'保管中','0001',GETDATE())")
+        Try
+            WritesWorkbook("MSR160F020", "MRP160E030")
+        Finally
+            MrpTest.Exec("DELETE FROM MTM_LENDITEM_MNGSTATUS WHERE LENDITEM_CD='1' AND MNGSTATUS_CD='1'")
+        End Try
+        Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP160E030.xls")).Worksheets("データ"), Worksheet)
+        Dim cell = Function(title As String) CStr(data.Cells(2, Enumerable.Range(1, 200).First(Function(c) CStr(data.Cells(1, c).Value) = title)).Value)
+        Assert.Equal("1", cell("カルテ数"))
+        Assert.Equal("2020/04/01", cell("カルテ受領日"))
+        Assert.Equal("保管中", cell("カルテ管理状況"))
+    End Sub
+
+    ''' <summary>MRP050E020 (department stays): every title stands over its column, also where MTM_INFECTION lacks an
+    ''' infection name (code 3 taken out for the run): 登録完了日 holds the stay's completion date.</summary>
+    <Fact>
+    Public Sub StayTitlesStandOverTheirColumns()
+        MrpTest.StartUp()
+        Dim kept = MrpTest.Query("SELECT INFECTION_NM FROM MTM_INFECTION WHERE INFECTION_CD='3'")
+        MrpTest.Exec("DELETE FROM MTM_INFECTION WHERE INFECTION_CD='3'",
+                     "UPDATE LORRIRIA_CH SET REG_FINISHED_DT='2021-05-06' WHERE PATIENT_NO='" & MrpTest.PNO & "'")
+        Try
+            WritesWorkbook("MSR050F020", "MRP050E020")
+        Finally
+            For Each r As DataRow In kept.Rows
+                MrpTest.Exec("INSERT INTO MTM_INFECTION (INFECTION_CD,INFECTION_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('3',N'" & r(0).ToString & "','0001',GETDATE())")
+            Next
+        End Try
+        Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP050E020.xls")).Worksheets("データ"), Worksheet)
+        Dim col = Enumerable.Range(1, 300).First(Function(c) CStr(data.Cells(1, c).Value) = "登録完了日")
+        Assert.Equal("2021/05/06", CStr(data.Cells(2, col).Value))
+    End Sub
+
     ''' <summary>MRP050E010 (department-stay information, the print button): a 20-sheet workbook per stay, printed.</summary>
     <Fact>
     Public Sub PrintsStayWorkbook()

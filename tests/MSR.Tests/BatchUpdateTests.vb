@@ -36,6 +36,27 @@ Public Class BatchUpdateTests
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Select(nameColumn & "='一括名称'").Length = 2, String.Join(" | ", msgs))
     End Sub
 
+    <Theory>
+    <InlineData("btn028MSR020F010")>
+    <InlineData("btn032MSR020F010")>
+    Public Sub EmptyManagementNumberIsNamedInTheErrorList(menuButton As String)
+        StartUp()
+        PutPatients()
+        Dim shown As String = Nothing
+        Dim msgs = ListTests.WithList(menuButton,
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn007MSR000F020").PerformClick()      '更新
+                Dim dlg As Form = list.OwnedForms.Single()
+                Ctl(Of RadioButton)(dlg, "rdo003MSR000F040").Checked = True   '管理番号 (left empty)
+                Ctl(Of Control)(dlg, "txt009MSR000F040").Text = "88.01"
+                Ctl(Of Button)(dlg, "btn005MSR000F010").PerformClick()       '実行
+                Dim g = Ctl(Of DataGridView)(dlg.OwnedForms.OfType(Of XCM020F010)().Single(), "dgv002XCM020F010")
+                shown = String.Join(" ", g.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) CStr(c.FormattedValue)))
+            End Sub)
+        Assert.True(shown IsNot Nothing AndAlso shown.Contains("管理番号") AndAlso Not shown.Contains("閉じる"), shown & " | " & String.Join(" | ", msgs))
+    End Sub
+
     <Fact>
     Public Sub ManagedItemsReceiptDateIsSet()
         Dim msgs = RunUpdate("btn058MSR020F010",

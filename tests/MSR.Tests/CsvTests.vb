@@ -1,16 +1,19 @@
 Imports TELREMEX
 Imports Xunit
 
-''' <summary>CSV output with a saved pattern (MTM_SEARCH_CSV_*) from the patients list's output dialog.</summary>
+''' <summary>CSV output with a saved pattern (MTM_SEARCH_CSV_*) from the patients list's output dialog; a masked name field
+''' (CONVERTING MASK_NAME) is written masked when 個人情報 is 無し.</summary>
 Public Class CsvTests
-    <Fact>
-    Public Sub PatternOutputWritesTheSelectedPatients()
+    <Theory>
+    <InlineData(Nothing, True, "検索　一郎")>
+    <InlineData("MASK_NAME", False, "＊＊　＊＊＊")>
+    Public Sub PatternOutputWritesTheSelectedPatients(converting As String, privacy As Boolean, name As String)
         StartUp()
         PutPatients()
         Exec("DELETE FROM MTM_SEARCH_CSV_PTN_FIELD WHERE SCREEN_CD='MSR030F020'", "DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020'",
              "DELETE FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD='1'", "DELETE FROM MTM_SEARCH_CSV_TBL WHERE TABLE_CD='1'",
              "INSERT INTO MTM_SEARCH_CSV_TBL (TABLE_NM,TABLE_CD,DSPORDER,TABLE_DSP_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('QUAVOTEC_BASICINFO','1',1,N'患者基本',  '0001',GETDATE())",
-             "INSERT INTO MTM_SEARCH_CSV_FIELD (DSP_FIELD_NM,FIELD_NM,NONDSP_FLG,TABLE_CD,FIELD_CD,HSP_SPT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (N'患者氏名','PATIENT_NM',0,'1','1',0,'0001',GETDATE())",
+             "INSERT INTO MTM_SEARCH_CSV_FIELD (DSP_FIELD_NM,FIELD_NM,NONDSP_FLG,TABLE_CD,FIELD_CD,HSP_SPT,CONVERTING,LASTUPDUSER_CD,LASTUPD_DT) VALUES (N'患者氏名','PATIENT_NM',0,'1','1',0," & If(converting Is Nothing, "NULL", "'" & converting & "'") & ",'0001',GETDATE())",
              "INSERT INTO MTM_SEARCH_CSV_PATTERN (SCREEN_CD,UNIT_CD,PTN_NO,OPT1_FLG,OPT2_FLG,OPT3_FLG,PTN_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MSR030F020','0',1,0,0,0,N'氏名','0001',GETDATE())",
              "INSERT INTO MTM_SEARCH_CSV_PTN_FIELD (TABLE_CD,FIELD_CD,SCREEN_CD,UNIT_CD,PTN_NO,CSV_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1','MSR030F020','0',1,1,'0001',GETDATE())")
         Dim msgs = ListTests.WithList("btn007MSR020F010",
@@ -18,6 +21,7 @@ Public Class CsvTests
                 Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
                 Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
                 Dim dlg As Form = list.OwnedForms.Single()
+                Ctl(Of RadioButton)(dlg, If(privacy, "rdo006MSR000F030", "rdo007MSR000F030")).Checked = True   '個人情報 有り/無し
                 Ctl(Of ComboBox)(dlg, "cmb049MSR000F030").SelectedValue = 1
                 Ctl(Of Button)(dlg, "btn051MSR000F030").Enabled = True        'as leaving the pattern combo does
                 Ctl(Of Button)(dlg, "btn051MSR000F030").PerformClick()       'ＣＳＶ出力
@@ -30,7 +34,7 @@ Public Class CsvTests
         Dim lines = IO.File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift-JIS"))
         Assert.Equal(3, lines.Length)
         Assert.Equal("患者番号,患者氏名", lines(0))
-        Assert.Equal("9000000001,検索　一郎", lines(1))
+        Assert.Equal("9000000001," & name, lines(1))
         IO.File.Delete(csv)
     End Sub
 End Class

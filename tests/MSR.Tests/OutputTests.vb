@@ -24,4 +24,38 @@ Public Class OutputTests
         Assert.True(xls.Length = 1, outDir & ": " & String.Join(" | ", msgs))
         IO.File.Delete(xls(0))
     End Sub
+
+    ''' <summary>書式作成 (MSR190F010) writes the new format into the list's 個別書式 folder, and an export then uses it.</summary>
+    <Fact>
+    Public Sub NewFormatIsWrittenAndUsed()
+        StartUp()
+        PutPatients()
+        Dim outDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "Excel")).FullName
+        For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
+        Dim own = IO.Path.Combine(clsSysMst.getTemplatePath(), "個別書式")
+        If IO.Directory.Exists(own) Then IO.Directory.Delete(own, True)
+        Dim tpl As String = Nothing
+        Dim msgs = ListTests.WithList("btn007MSR020F010",
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                Dim dlg As Form = list.OwnedForms.Single()
+                Ctl(Of Button)(dlg, "btn035MSR000F030").PerformClick()       '書式作成
+                Dim fmt As Form = dlg.OwnedForms.OfType(Of MSR.MSR190F010)().Single()
+                Ctl(Of Control)(fmt, "txt006MSR190F010").Text = "myfmt"
+                Ctl(Of Button)(fmt, "btn010MSR190F010").PerformClick()       '作成
+                fmt.Close()
+                For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
+                tpl = Ctl(Of Control)(dlg, "txt033MSR000F030").Text
+                Ctl(Of Button)(dlg, "btn037MSR000F030").PerformClick()       'ＥＸＣＥＬ実行
+            End Sub)
+        Try
+            Assert.Equal(IO.Path.Combine(own, "基本", "myfmt.xls"), tpl)
+            Assert.True(IO.File.Exists(tpl), String.Join(" | ", msgs))
+            Assert.True(IO.Directory.GetFiles(outDir, "*.xls").Length = 1, String.Join(" | ", msgs))
+        Finally
+            IO.Directory.Delete(own, True)
+            For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
+        End Try
+    End Sub
 End Class

@@ -7,11 +7,16 @@ Public Class StatisticsTests
         Return CType(Ctl(Of DataGridView)(f, "dgvList").DataSource, DataTable)
     End Function
 
+    ''' <summary>the screen as the user sees it: window title and the status bar's screen name</summary>
+    Private Shared Function Shown(f As Form) As String
+        Return f.Text & "|" & AllControls(f).OfType(Of StatusStrip)().First().Items("tsl006frmBase").Text
+    End Function
+
     <Fact>
     Public Sub SearchStatisticsCountByDepartment()
         StartUp()
         PutPatients()
-        Dim rows As DataTable = Nothing
+        Dim rows As DataTable = Nothing, title As String = Nothing
         Dim msgs = RunSta(
             Sub()
                 Using frm As frmBase = OpenFromMenu("MSR010F010")
@@ -22,18 +27,20 @@ Public Class StatisticsTests
                     Dim st As Form = frm.OwnedForms.Single()
                     Assert.IsType(Of MST.MST020F010)(st)
                     rows = Grid(st)
+                    title = Shown(st)
                     st.Close()
                     frm.Close()
                 End Using
             End Sub)
         Assert.True(rows IsNot Nothing AndAlso rows.Rows.Count = 2, String.Join(" | ", msgs))
         Assert.Equal(1, CInt(rows.Rows(0)(2)))
+        Assert.Equal("検索結果統計|MST020F010", title)
     End Sub
 
     <Theory>
-    <InlineData("btn019MSR020F010", "MST030F010")>
-    <InlineData("btn024MSR020F010", "MST040F010")>
-    Public Sub ListStatisticsCountTheSelectedRows(menuButton As String, screen As String)
+    <InlineData("btn019MSR020F010", "MST030F010", "病名統計")>
+    <InlineData("btn024MSR020F010", "MST040F010", "手術統計")>
+    Public Sub ListStatisticsCountTheSelectedRows(menuButton As String, screen As String, title As String)
         StartUp()
         PutPatients()
         Dim rows As DataTable = Nothing, name As String = Nothing
@@ -44,10 +51,10 @@ Public Class StatisticsTests
                 btn.Visible = True
                 btn.PerformClick()
                 Dim st As Form = list.OwnedForms.Single()
-                name = st.GetType().Name
+                name = st.GetType().Name & "|" & Shown(st)
                 rows = Grid(st)
             End Sub)
-        Assert.Equal(screen, name)
+        Assert.Equal(screen & "|" & title & "|" & screen, name)
         Assert.True(rows IsNot Nothing AndAlso rows.Rows.Count = 1 AndAlso CInt(rows.Rows(0)(2)) = 2, String.Join(" | ", msgs))
     End Sub
 
