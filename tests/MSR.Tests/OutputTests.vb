@@ -34,6 +34,9 @@ Public Class OutputTests
         For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
         Dim own = IO.Path.Combine(clsSysMst.getTemplatePath(), "個別書式")
         If IO.Directory.Exists(own) Then IO.Directory.Delete(own, True)
+        ' the dialog keeps the last format chosen (QUAVOTEC_LASTVALUE): the test starts and ends on the default one
+        Dim last = "DELETE FROM QUAVOTEC_LASTVALUE WHERE USER_CD='0001' AND FNC_CD='MSR030F020' AND OBJECT_NM='txt033MSR000F030'"
+        Exec(last)
         Dim tpl As String = Nothing
         Dim msgs = ListTests.WithList("btn007MSR020F010",
             Sub(list)
@@ -55,6 +58,7 @@ Public Class OutputTests
             Assert.True(IO.Directory.GetFiles(outDir, "*.xls").Length = 1, String.Join(" | ", msgs))
         Finally
             IO.Directory.Delete(own, True)
+            Exec(last)
             For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
         End Try
     End Sub
