@@ -144,7 +144,7 @@ Partial Public Class MSR010C020
     End Sub
 
     ''' <summary>
-    ''' コントロールロード（検索条件入力コントロールの登録）
+    ''' コントロールロード（検索条件入力コントロールの登録、コンボボックスの一覧）
     ''' </summary>
     Private Sub MSR010C020_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If DesignMode Then Exit Sub

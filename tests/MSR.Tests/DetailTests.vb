@@ -10,11 +10,14 @@ Public Class DetailTests
         "INSERT INTO MTM_WARD (WARD_CD,WARD_NM,NONDSP_FLG,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('Y91',N'詳細病棟１',0,1,'0001',GETDATE())",
         "INSERT INTO MTM_WARD (WARD_CD,WARD_NM,NONDSP_FLG,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('Y92',N'詳細病棟２',0,2,'0001',GETDATE())",
         "INSERT INTO MTM_MED_AGENCY (MED_AGENCY_CD,MED_AGENCY_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('T9201',N'詳細病院１',1,'0001',GETDATE())",
-        "INSERT INTO MTM_MED_AGENCY (MED_AGENCY_CD,MED_AGENCY_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('T9202',N'詳細病院２',2,'0001',GETDATE())"}
+        "INSERT INTO MTM_MED_AGENCY (MED_AGENCY_CD,MED_AGENCY_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('T9202',N'詳細病院２',2,'0001',GETDATE())",
+        "INSERT INTO MTM_HSP_ITM (ITEM_CD,ITEM_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) SELECT '006',N'詳細自由６',6,'ZMSR',GETDATE() WHERE NOT EXISTS (SELECT 1 FROM MTM_HSP_ITM WHERE ITEM_CD='006')",
+        "INSERT INTO MTM_HSP_ITM_CNT (ITEM_CD,CNT_CD,CNT_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('006','Y9',N'詳細回数',1,'ZMSR',GETDATE())"}
 
     Private Shared Sub Clean()
         Exec("DELETE FROM MTM_DEPT WHERE DEPT_CD IN ('Y1','Y2')", "DELETE FROM MTM_WARD WHERE WARD_CD IN ('Y91','Y92')",
-             "DELETE FROM MTM_MED_AGENCY WHERE MED_AGENCY_CD IN ('T9201','T9202')")
+             "DELETE FROM MTM_MED_AGENCY WHERE MED_AGENCY_CD IN ('T9201','T9202')", "DELETE FROM MTM_HSP_ITM WHERE LASTUPDUSER_CD='ZMSR'",
+             "DELETE FROM MTM_HSP_ITM_CNT WHERE ITEM_CD='006' AND CNT_CD='Y9'")
     End Sub
 
     ''' <summary>the criterion's tab brought to the front and its check box ticked, as a person does</summary>
@@ -41,6 +44,7 @@ Public Class DetailTests
         For Each p In {"1", "2"}
             Exec(String.Format("UPDATE LORRIRIA_HSP SET DEPT_CD='Y{0}', WARD_CD='Y9{0}', INTRODUCED_CD='T920{0}' WHERE PATIENT_NO='900000000{0}'", p),
                  String.Format("UPDATE LORRIRIA_CH SET INTRODUCED_CD='T920{0}' WHERE PATIENT_NO='900000000{0}'", p))
+            If p = "2" Then Exec("UPDATE LORRIRIA_HSP SET HSP_FREEITEM6='Y9' WHERE PATIENT_NO='9000000002'")
         Next
         Dim got As New List(Of String), picked As New List(Of String)
         Try
@@ -59,6 +63,12 @@ Public Class DetailTests
                         Ctl(Of ComboBox)(frm, "cmb095MSR010C020").SelectedValue = "Y92"
                         got.Add(Found(frm))
                         Ctl(Of CheckBox)(frm, "chk094MSR010C020").Checked = False
+                        ' 院内項目 006: its name on the 6th free item, its counts in the list, searched in HSP_FREEITEM6
+                        got.Add(Ctl(Of CheckBox)(frm, "chk224MSR010C020").Text & ":" & String.Join(",", CType(Ctl(Of ComboBox)(frm, "cmb225MSR010C020").DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("ITEM_CD").ToString).Distinct()))
+                        Tick(frm, "chk224MSR010C020")
+                        Ctl(Of ComboBox)(frm, "cmb225MSR010C020").SelectedValue = "Y9"
+                        got.Add(Found(frm))
+                        Ctl(Of CheckBox)(frm, "chk224MSR010C020").Checked = False
                         ' each institution button: BRIVIVEL100F010, the code searched and its row taken (確定)
                         For Each b In {"424:425:426", "437:438:439", "562:563:564", "575:576:577"}
                             Dim n = b.Split(":"c)
@@ -78,9 +88,10 @@ Public Class DetailTests
                         frm.Close()
                     End Using
                 End Sub)
-            Assert.True(got.Count = 7, String.Join(" | ", got.Concat(msgs)))
+            Assert.True(got.Count = 9, String.Join(" | ", got.Concat(msgs)))
             Assert.DoesNotContain(got.Take(4), Function(s) s.EndsWith(":0"))
-            Assert.Equal({"9000000001", "9000000002", "9000000001"}, got.Skip(4))
+            Dim item = Query("SELECT ITEM_NM FROM MTM_HSP_ITM WHERE ITEM_CD='006'").Rows(0)(0).ToString
+            Assert.Equal({"9000000001", "9000000002", item & ":006", "9000000002", "9000000001"}, got.Skip(4))
             Assert.Equal({"T9201", "T9201", "T9201", "T9201"}, picked)
         Finally
             Clean()
