@@ -17,8 +17,13 @@ Public Class BT4MenuTests
         clsBT4Menu.startMenu()
         Dim rows As DataTable = clsBT4Menu.getMenuRows()
         Assert.NotEmpty(rows.Select("FNC_CD='XSY040F010'"))
-        Assert.Empty(rows.Select("PRD_NO IN (7,8)"))           'activation filter (no activation rows)
-        Assert.ThrowsAny(Of Exception)(Function() clsBT4Menu.openFunction(rows.Select("FNC_CD='BCP020F010'")(0), -1, -1, Nothing))
+        Assert.Empty(rows.Select("PRD_NO<>5"))                 'activation filter (no activation rows): only the system product
+        Dim all As New DataTable
+        Using db As New clsDB(clsSysMst.ctlConfigData)
+            db.setSQLDa(sqlBT4MenuMenu.selMenu2)
+            db.execQueryDa(all)
+        End Using
+        Assert.ThrowsAny(Of Exception)(Function() clsBT4Menu.openFunction(all.Select("FNC_CD='BCP020F010'")(0), -1, -1, Nothing))
         'a built part's screen by reflection (XSY040F010, password change), and the menu's start-status row
         Using frm As frmBase = clsBT4Menu.openFunction(rows.Select("FNC_CD='XSY040F010'")(0), -1, -1, Nothing)
             Assert.Equal("XSY.XSY040F010", frm.GetType().FullName)

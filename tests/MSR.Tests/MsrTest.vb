@@ -128,9 +128,9 @@ Public Module MsrTest
         Return msgs
     End Function
 
-    ''' <summary>Opens a screen the way the menu does (XTM_FUNCTION row, by reflection).</summary>
+    ''' <summary>Opens a screen the way the menu does (XTM_FUNCTION row read behind the activation check, by reflection).</summary>
     Public Function OpenFromMenu(fncCd As String) As frmBase
-        Dim rows As DataTable = clsBT4Menu.getMenuRows()
+        Dim rows As DataTable = Query(sqlBT4MenuMenu.selMenu2)
         Return clsBT4Menu.openFunction(rows.Select("FNC_CD='" & fncCd & "'")(0), -1, -1, Nothing)
     End Function
 

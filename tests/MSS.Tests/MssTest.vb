@@ -129,9 +129,9 @@ Public Module MssTest
         Return msgs
     End Function
 
-    ''' <summary>Opens a screen the way the menu does (its XTM_FUNCTION row, by reflection).</summary>
+    ''' <summary>Opens a screen the way the menu does (its XTM_FUNCTION row read behind the activation check, by reflection).</summary>
     Public Function OpenFromMenu(fncCd As String) As frmBase
-        Return clsBT4Menu.openFunction(clsBT4Menu.getMenuRows().Select("FNC_CD='" & fncCd & "'")(0), -1, -1, Nothing)
+        Return clsBT4Menu.openFunction(Query(sqlBT4MenuMenu.selMenu2).Select("FNC_CD='" & fncCd & "'")(0), -1, -1, Nothing)
     End Function
 
     Public Function Ctl(Of T As Control)(owner As Control, name As String) As T

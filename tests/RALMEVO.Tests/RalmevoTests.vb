@@ -88,7 +88,7 @@ Public Class RalmevoTests
                     tm.Start()
                     Try
                         clsBT4Menu.startMenu()
-                        Dim menu As DataTable = clsBT4Menu.getMenuRows()
+                        Dim menu As DataTable = Query(sqlBT4MenuMenu.selMenu2)
                         Dim found() As DataRow = menu.Select("FNC_CD='" & fncCd & "'")
                         Dim r As DataRow
                         If found.Length > 0 Then

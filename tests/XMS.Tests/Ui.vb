@@ -65,10 +65,11 @@ Public Module Ui
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
     End Sub
 
-    ''' <summary>Opens a function as the menu does (BT4MENU openFunction); a function the seed lacks is opened from a copy of a menu row.</summary>
+    ''' <summary>Opens a function as the menu does (BT4MENU openFunction) from its XTM_FUNCTION row (selMenu2: behind the
+    ''' activation check); a function the seed lacks is opened from a copy of a function row.</summary>
     Public Function OpenMenu(dll As String, fnc As String) As frmBase
         BT4MENU.clsBT4Menu.startMenu()
-        Dim rows As DataTable = BT4MENU.clsBT4Menu.getMenuRows()
+        Dim rows As DataTable = Ui.Rows(BT4MENU.sqlBT4MenuMenu.selMenu2)
         Dim found() As DataRow = rows.Select("FNC_CD='" & fnc & "'")
         Dim row As DataRow
         If found.Length > 0 Then

@@ -72,10 +72,10 @@ Public Module Z
         If err IsNot Nothing Then Throw err
     End Sub
 
-    ''' <summary>Opens a function as the menu does (BT4MENU openFunction).</summary>
+    ''' <summary>Opens a function as the menu does (BT4MENU openFunction), from its XTM_FUNCTION row read behind the activation check.</summary>
     Public Function OpenMenu(fnc As String) As frmBase
         BT4MENU.clsBT4Menu.startMenu()
-        Dim row As DataRow = BT4MENU.clsBT4Menu.getMenuRows().Select("FNC_CD='" & fnc & "'")(0)
+        Dim row As DataRow = Rows(BT4MENU.sqlBT4MenuMenu.selMenu2).Select("FNC_CD='" & fnc & "'")(0)
         Dim frm As frmBase = BT4MENU.clsBT4Menu.openFunction(row, -1, -1, Nothing)
         Pump()
         Return frm
