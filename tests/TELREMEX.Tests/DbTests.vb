@@ -83,7 +83,7 @@ Public Class DbTests
         clsSysMst.ctlConfigData = TestDb.Config()
         Dim msg As New clsMsg()
         Assert.True(msg.setData() > 0)
-        Assert.Equal("氏名を入力してください。 (E0001)", msg.getMessage("TEST", "E0001", "氏名", Nothing))
+        Assert.Equal("氏名を入力してください。 (E0014)", msg.getMessage("TEST", "E0014", "氏名", Nothing))
         Assert.StartsWith("メッセージはありません", msg.getMessage("TEST", "X9999"))
         Using db As New clsDB(TestDb.Config())
             Dim env As datEnv = New clsEnv().getEnv(db)
