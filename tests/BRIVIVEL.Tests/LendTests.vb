@@ -23,7 +23,7 @@ Public Class LendTests
             Dim st = {"入院中", "退院", "所内", "貸出中", "返却"}
             For i As Integer = 1 To 5
                 u.Add(Ensure("MTM_LENDITEM_MNGSTATUS", "LENDITEM_CD='" & it & "' AND MNGSTATUS_CD='0" & i & "'", "LENDITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,MNGSTATUS1_RNM,MNGSTATUS2_RNM,FIXED_CD1,FIXED_CD2,DSPORDER",
-                             "'" & it & "','0" & i & "','" & st(i - 1) & "','" & st(i - 1) & "','" & i & "','" & i & "',NULL," & i, True))
+                             "'" & it & "','0" & i & "','" & st(i - 1) & "','" & st(i - 1) & "','" & i & "','" & i & "',NULL," & i))
             Next
             u.Add(Ensure("MTM_LENDITEM_KEEPLCT", "LENDITEM_CD='" & it & "' AND KEEPLCT_CD='001'", "LENDITEM_CD,KEEPLCT_CD,KEEPLCT_NM,KEEPLCT_RNM,FIXED_CD,DSPORDER", "'" & it & "','001','カルテ庫','カルテ庫','1',1", True))
             u.Add(Ensure("MTM_LENDITEM_ARG_STATUS", "LENDITEM_CD='" & it & "' AND ARG_STATUS_CD='01'", "LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER", "'" & it & "','01','整理済','整理済','3',1", True))
@@ -31,8 +31,8 @@ Public Class LendTests
         For Each it In {"3", "4", "5"}   'the other three items of the master, unnamed (not used)
             u.Add(Ensure("MTM_LENDITEM", "LENDITEM_CD='" & it & "'", "LENDITEM_CD,UNIT_CD", "'" & it & "','1'", True))
         Next
-        u.Add(Ensure("MTM_LENDAIM", "LENDAIM_CD='01'", "LENDAIM_CD,LENDAIM_NM,LENDAIM_RNM,LENDDAYS,DSPORDER", "'01','診療','診療',14,1", True))
-        u.Add(Ensure("MTM_LENDITEM_LCT", "LCT_CD='001'", "LCT_CD,LCT_NM,LCT_RNM,DSPORDER", "'001','外来','外来',1", True))
+        u.Add(Ensure("MTM_LENDAIM", "LENDAIM_CD='01'", "LENDAIM_CD,LENDAIM_NM,LENDAIM_RNM,LENDDAYS,DSPORDER", "'01','診療','診療',14,1"))
+        u.Add(Ensure("MTM_LENDITEM_LCT", "LCT_CD='001'", "LCT_CD,LCT_NM,LCT_RNM,DSPORDER", "'001','外来','外来',1"))
         u.Add(Ensure("XTM_STAFFDIV", "STAFFDIV_CD='901'", "STAFFDIV_CD,STAFFDIV_NM,STAFFDIV_RNM,NONDSP_FLG", "'901','試験部','試験',0"))
         u.Add(Ensure("XTM_STAFF", "STAFF_CD='T9018'", "STAFF_CD,STAFF_NM,STAFF_KNM,STAFFDIV_CD,STAFFOPK_CD", "'T9018','試験　医師','ｼｹﾝ ｲｼ','901','01'"))
         Exec("INSERT INTO QUAVOTEC_BASICINFO (PATIENT_NO,PATIENT_NM,PATIENT_KNM,GENDER_CD,BIRTH_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (@P,@N,'ｼｹﾝ ﾊﾅｺ','2','1970-04-01','ZZZZ',GETDATE())", "@P", PNO, "@N", "試験　花子")
@@ -49,26 +49,14 @@ Public Class LendTests
 
     Private Shared ReadOnly Tmp As String = IO.Path.Combine(IO.Path.GetTempPath(), "brivivel-tests")
 
-    ''' <summary>The slip's template (sheets パラメータ, データ and the printed 貸出票) in a template folder, and its print setting.</summary>
+    ''' <summary>The seeded print settings' files: the slip's template (015_ZALVANO/Template/BRIVIVEL080E010.xls, copied to the
+    ''' Template folder beside the output) and the report file BT4mdb.mde listing BRIVIVEL080R070 for the Access stand-in.</summary>
     Private Shared Function PutTemplate() As String
-        Dim dir = IO.Path.Combine(Tmp, "Template")
-        IO.Directory.CreateDirectory(dir)
-        Dim wb As New NPOI.HSSF.UserModel.HSSFWorkbook()
-        For Each n In {"パラメータ", "データ", "貸出票"}
-            wb.CreateSheet(n)
-        Next
-        Using fs = IO.File.Create(IO.Path.Combine(dir, "BT4LEND.xls"))
-            wb.Write(fs)
-        End Using
-        clsSysMst.ctlConfigData.TemplateDir = dir
-        'the report file beside the program (<parent of Application.StartupPath>\mdb): for the Access stand-in, its lines are its reports
-        Dim mdb = IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "mdb")
-        IO.Directory.CreateDirectory(mdb)
-        IO.File.WriteAllText(IO.Path.Combine(mdb, "BT4LEND_TEST.mde"), "R_LENDING_LIST" & vbLf)
-        Ensure("XTM_PRINTSETTING_ACCESS", "SCREEN_CD='BRIVIVEL080F070' AND LEDGERSHEET_CD='BRIVIVEL080R070'", "SCREEN_CD,LEDGERSHEET_CD,FILE_NM,REPORT_NM,NUMBERPRINTED",
-               "'BRIVIVEL080F070','BRIVIVEL080R070','BT4LEND_TEST.mde','R_LENDING_LIST',1")
-        Return Ensure("XTM_PRINTSETTING_EXCEL", "SCREEN_CD='BRIVIVEL080F010' AND LEDGERSHEET_CD='BRIVIVEL080E010'", "SCREEN_CD,LEDGERSHEET_CD,FILE_NM,SHEET_NM,NUMBERPRINTED",
-                      "'BRIVIVEL080F010','BRIVIVEL080E010','BT4LEND.xls','貸出票',1")
+        clsSysMst.ctlConfigData.TemplateDir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "Template"))
+        Dim mde = New clsCom().setReportPath("BT4mdb.mde")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
+        If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("BRIVIVEL080R070") Then IO.File.AppendAllText(mde, "BRIVIVEL080R070" & vbLf)
+        Return Nothing
     End Function
 
     <Fact>
@@ -125,7 +113,7 @@ Public Class LendTests
                     Dim w = Rows("SELECT PATIENT_NO FROM MTW_LENDING_LIST WHERE HOST_NM=@H", "@H", clsConst.CST_HOST_NM)
                     Assert.Equal(PNO, CStr(w.Rows.Cast(Of DataRow).Single()(0)))
                     Assert.Equal(1, Rows("SELECT 1 FROM XTW_HEADER_WORK WHERE HOST_NM=@H AND PRT_ID='BRIVIVEL080R070'", "@H", clsConst.CST_HOST_NM).Rows.Count)
-                    Assert.Contains(Microsoft.Office.Interop.Access.Application.Calls.Skip(c0), Function(x) x.StartsWith("OpenReport R_LENDING_LIST"))
+                    Assert.Contains(Microsoft.Office.Interop.Access.Application.Calls.Skip(c0), Function(x) x.StartsWith("OpenReport BRIVIVEL080R070"))
                     Click(li, "btn005BRIVIVEL000F010")
                     '返却 (080F030 in return mode) on the selected loan
                     g.CurrentCell = g.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
@@ -143,8 +131,6 @@ Public Class LendTests
         Finally
             Clean()
             B.Undo(undo)
-            Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD='BRIVIVEL080F070' AND LEDGERSHEET_CD='BRIVIVEL080R070'")
-            IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "mdb", "BT4LEND_TEST.mde"))
         End Try
     End Sub
 End Class

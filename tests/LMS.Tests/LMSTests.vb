@@ -156,8 +156,6 @@ Public Class LMSTests
         Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
         If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("LMS040R010") Then IO.File.AppendAllText(mde, "LMS040R010" & vbLf)
-        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD = 'LMS040F010'")
-        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('LMS040F010','LMS040R010','BT4mdb.mde','LMS040R010',1,'ZZZZ')")
         Exec("DELETE FROM XTW_HEADER_WORK WHERE PRT_ID = 'LMS040R010'")
         SyncLock Microsoft.Office.Interop.Access.Application.Calls
             Microsoft.Office.Interop.Access.Application.Calls.Clear()

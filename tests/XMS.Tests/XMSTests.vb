@@ -115,8 +115,7 @@ Public Class XMSTests
 
     <Fact>
     Public Sub HospitalNameIsSaved()
-        '(the one row an installation has; the screen updates it)
-        Exec("IF NOT EXISTS (SELECT * FROM XTM_HSPNAME) INSERT INTO XTM_HSPNAME (ID, HSP_NM, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('1', N'病院', '0001', GETDATE())")
+        '(the one row an installation has, seeded; the screen updates it)
         Run(Sub(msgs)
                 Dim mms = OpenMenu("MMS", "MMS010F010")
                 Click(mms, "btn124MMS010F010")                          '病院名
@@ -158,11 +157,9 @@ Public Class XMSTests
     End Sub
     <Fact>
     Public Sub StaffListPreviewOpensItsAccessReport()
-        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD='XMS020F010'")
-        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('XMS020F010', 'XMS020R010', 'XMS_TEST.mde', 'R_XMS020R010', 1, '0001')")
-        Dim mde = New BRIVIVEL.clsCom().setReportPath("XMS_TEST.mde")
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")     'the seeded print setting's report file
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
-        IO.File.WriteAllText(mde, "R_XMS020R010" & vbLf)                 'the stand-in reads the report names from the file
+        If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("XMS020R010") Then IO.File.AppendAllText(mde, "XMS020R010" & vbLf) 'the stand-in reads the report names from the file
         Microsoft.Office.Interop.Access.Application.Calls.Clear()
         Run(Sub(msgs)
                 Dim mms = OpenMenu("MMS", "MMS010F010")
@@ -172,15 +169,14 @@ Public Class XMSTests
                 Ctl(Of Button)(stf, "btn004XMS000F010").Visible = True
                 Click(stf, "btn004XMS000F010")                                 'プレビュー
                 Dim t0 = Now
-                While Not Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.Contains("R_XMS020R010")) AndAlso (Now - t0).TotalSeconds < 20
+                While Not Microsoft.Office.Interop.Access.Application.Calls.Any(Function(c) c.Contains("XMS020R010")) AndAlso (Now - t0).TotalSeconds < 20
                     Pump()
                 End While
                 stf.Close()
                 mms.Close()
             End Sub)
-        IO.File.Delete(mde)
         Dim calls = String.Join(vbLf, Microsoft.Office.Interop.Access.Application.Calls)
-        Assert.Matches("OpenForm F_Dummy \S+ \S*R_XMS020R010", calls)            'preview: the .mde's dummy form shows the report
+        Assert.Matches("OpenForm F_Dummy \S+ \S*XMS020R010", calls)            'preview: the .mde's dummy form shows the report
     End Sub
     ' 職員 CSV output: the save dialog is given a path in the temp folder and saved; the file has the title line and the staff.
     <Fact>

@@ -212,12 +212,10 @@ Public Class XSYTests
     <Fact>
     Public Sub XSY050F010_UpdatesSettingValue()
         StartUp()
-        ' the report file beside the program (for the Access stand-in its lines are its reports; removed after the test)
-        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS(SCREEN_CD,LEDGERSHEET_CD,FILE_NM,REPORT_NM,NUMBERPRINTED,LASTUPDUSER_CD) VALUES('XSY050F010','XSY050R010','BT4XSY.mde','XSY050R010',1,'ZZZZ')")
-        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4XSY.mde")
-        Dim newDir = Not Directory.Exists(Path.GetDirectoryName(mde))
+        ' the seeded print setting's report file beside the program (for the Access stand-in its lines are its reports)
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
         Directory.CreateDirectory(Path.GetDirectoryName(mde))
-        File.WriteAllText(mde, "XSY050R010" & vbLf)
+        If Not File.Exists(mde) OrElse Not File.ReadAllLines(mde).Contains("XSY050R010") Then File.AppendAllText(mde, "XSY050R010" & vbLf)
         Exec("INSERT INTO XTM_ENV(OPERATING_SET_CD,GRP_CD,PRD_CD,GRP2_NM,SET_NM,EXPLANATION,SET_VAL,INPUT_DIV,DSPORDER,DSP_CD,LASTUPDUSER_CD) VALUES('99901',1,0,'全般','テスト設定','','A',1,1,'C1001','ZZZZ')")
         RunForm("XSY050F010",
             Sub(frm, msgs)
@@ -235,8 +233,6 @@ Public Class XSYTests
                 Pump(500)
                 Assert.Equal(2, msgs.Count)
             End Sub)
-        File.Delete(mde)
-        If newDir AndAlso Not Directory.EnumerateFileSystemEntries(Path.GetDirectoryName(mde)).Any() Then Directory.Delete(Path.GetDirectoryName(mde))
         Assert.Equal("B", CStr(Exec("SELECT SET_VAL FROM XTM_ENV WHERE OPERATING_SET_CD='99901'")))
         Assert.Equal("テスト設定", CStr(Exec("SELECT SET_NM FROM XTW_ENV_WORK WHERE PRT_ID='XSY050R010' AND OPERATING_SET_CD='C1001' AND SET_VAL='B'")))
     End Sub
