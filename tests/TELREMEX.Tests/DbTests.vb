@@ -37,7 +37,7 @@ Public Class DbTests
             db.setParam("@K", DbType.String)
             db.setParam("@N", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@K", "e")
-            db.setVal("@N", "0001")
+            db.setVal("@N", "0014")
             Assert.Equal(1, db.execQuery(GetType(MsgRow), ar))
             ' SQL Server's default collation compares without case: 'e' finds 'E'.
             Assert.Equal("E", CType(ar(0), MsgRow).MSGKND)
