@@ -12,20 +12,21 @@ Public Class SeedTests
         Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")     'the seeded setting's report file (its lines: the reports, for the Access stand-in)
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
         If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("MSR010R010") Then IO.File.AppendAllText(mde, "MSR010R010" & vbLf)
-        Exec("DELETE FROM MTW_SEARCH_CND_WORK")
+        Dim work As Integer = -1
         Dim msgs = RunSta(
             Sub()
                 Using frm As frmBase = OpenFromMenu("MSR010F010")
                     ListTests.RunSearch(frm)
                     Ctl(Of Button)(frm, "btn026MSR010F010").PerformClick()          '条件 (slot 1)
                     Dim cnd As Form = frm.OwnedForms.OfType(Of MSR.MSR010F020)().Single()
-                    Ctl(Of ComboBox)(cnd, "cmb002MSR010F020").SelectedValue = "1"
+                    Ctl(Of ComboBox)(cnd, "cmb002MSR010F020").SelectedIndex = 1           '検索１
                     Ctl(Of Button)(cnd, "btn007MSR010F020").PerformClick()          'プレビュー
+                    work = Query("SELECT SEARCH_NO FROM MTW_SEARCH_CND_WORK WHERE HOST_NM='" & clsConst.CST_HOST_NM & "'").Rows.Count
                     cnd.Close()
                 End Using
             End Sub)
         Assert.DoesNotContain(msgs, Function(m) m.Contains("(E") OrElse m.Contains("(S"))
-        Assert.Equal(1, Query("SELECT SEARCH_NO FROM MTW_SEARCH_CND_WORK WHERE HOST_NM='" & clsConst.CST_HOST_NM & "'").Rows.Count)
+        Assert.Equal(1, work)
     End Sub
 
     ' CSV項目設定 (MSR200F010) opens on pattern 0 with the seeded tables; a pattern of the seeded birth date writes it as yyyy/MM/dd.
