@@ -10,10 +10,9 @@ Public Class CsvTests
     Public Sub PatternOutputWritesTheSelectedPatients(converting As String, privacy As Boolean, name As String)
         StartUp()
         PutPatients()
-        Exec("DELETE FROM MTM_SEARCH_CSV_PTN_FIELD WHERE SCREEN_CD='MSR030F020'", "DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020'",
-             "DELETE FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD='1'", "DELETE FROM MTM_SEARCH_CSV_TBL WHERE TABLE_CD='1'",
-             "INSERT INTO MTM_SEARCH_CSV_TBL (TABLE_NM,TABLE_CD,DSPORDER,TABLE_DSP_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('QUAVOTEC_BASICINFO','1',1,N'患者基本',  '0001',GETDATE())",
-             "INSERT INTO MTM_SEARCH_CSV_FIELD (DSP_FIELD_NM,FIELD_NM,NONDSP_FLG,TABLE_CD,FIELD_CD,HSP_SPT,CONVERTING,LASTUPDUSER_CD,LASTUPD_DT) VALUES (N'患者氏名','PATIENT_NM',0,'1','1',0," & If(converting Is Nothing, "NULL", "'" & converting & "'") & ",'0001',GETDATE())",
+        'a saved pattern 1 of the seeded field 患者氏名 (table 1, field 1), masked or not
+        Exec("DELETE FROM MTM_SEARCH_CSV_PTN_FIELD WHERE SCREEN_CD='MSR030F020' AND PTN_NO=1", "DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020' AND PTN_NO=1",
+             "UPDATE MTM_SEARCH_CSV_FIELD SET CONVERTING=" & If(converting Is Nothing, "NULL", "'" & converting & "'") & " WHERE TABLE_CD='1' AND FIELD_CD='1'",
              "INSERT INTO MTM_SEARCH_CSV_PATTERN (SCREEN_CD,UNIT_CD,PTN_NO,OPT1_FLG,OPT2_FLG,OPT3_FLG,PTN_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MSR030F020','0',1,0,0,0,N'氏名','0001',GETDATE())",
              "INSERT INTO MTM_SEARCH_CSV_PTN_FIELD (TABLE_CD,FIELD_CD,SCREEN_CD,UNIT_CD,PTN_NO,CSV_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1','MSR030F020','0',1,1,'0001',GETDATE())")
         Dim msgs = ListTests.WithList("btn007MSR020F010",
@@ -36,5 +35,6 @@ Public Class CsvTests
         Assert.Equal("患者番号,患者氏名", lines(0))
         Assert.Equal("9000000001," & name, lines(1))
         IO.File.Delete(csv)
+        Exec("UPDATE MTM_SEARCH_CSV_FIELD SET CONVERTING=NULL WHERE TABLE_CD='1' AND FIELD_CD='1'")
     End Sub
 End Class

@@ -37,7 +37,7 @@ Public Class DbTests
             db.setParam("@K", DbType.String)
             db.setParam("@N", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@K", "e")
-            db.setVal("@N", "0001")
+            db.setVal("@N", "0014")
             Assert.Equal(1, db.execQuery(GetType(MsgRow), ar))
             ' SQL Server's default collation compares without case: 'e' finds 'E'.
             Assert.Equal("E", CType(ar(0), MsgRow).MSGKND)
@@ -83,7 +83,7 @@ Public Class DbTests
         clsSysMst.ctlConfigData = TestDb.Config()
         Dim msg As New clsMsg()
         Assert.True(msg.setData() > 0)
-        Assert.Equal("氏名を入力してください。 (E0001)", msg.getMessage("TEST", "E0001", "氏名", Nothing))
+        Assert.Equal("氏名を入力してください。 (E0014)", msg.getMessage("TEST", "E0014", "氏名", Nothing))
         Assert.StartsWith("メッセージはありません", msg.getMessage("TEST", "X9999"))
         Using db As New clsDB(TestDb.Config())
             Dim env As datEnv = New clsEnv().getEnv(db)

@@ -75,7 +75,7 @@ Public Module Z
         If err IsNot Nothing Then Throw err
     End Sub
 
-    ''' <summary>Opens a function from its XTM_FUNCTION row as the menu does (BT4MENU openFunction), behind the activation check.</summary>
+    ''' <summary>Opens a function as the menu does (BT4MENU openFunction), from its XTM_FUNCTION row read behind the activation check.</summary>
     Public Function OpenMenu(fnc As String) As frmBase
         BT4MENU.clsBT4Menu.startMenu()
         Dim row As DataRow = Rows(BT4MENU.sqlBT4MenuMenu.selMenu2).Select("FNC_CD='" & fnc & "'")(0)

@@ -205,12 +205,11 @@ Public Class ZalvanoTests
     <Fact>
     Public Sub BcpLendingLabelsPrintThroughTheirThreeReports()
         SeedData()
-        '管理物 91 of the test patient, the print settings sqlVer4_14_0_0 adds and the reports in BT4bcpr.mdb
+        '管理物 91 of the test patient and the reports in BT4bcpr.mdb (print settings: the seed's rows, as sqlVer4_14_0_0 adds them)
         Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO='" & PNO & "'")
         Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD='91'")
         Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD,MNGITEM_NM,MNGITEM_RNM) VALUES ('91','フィルム','フィルム')")
         Exec("INSERT INTO LTI_MNGITEMINFO (PATIENT_NO,MNGITEM_CD,SERIAL_NO,LASTUPDUSER_CD) VALUES ('" & PNO & "','91',1,'ZZZZ')")
-        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD='BCP020F010'")
         Dim mdb = New BRIVIVEL.clsCom().setReportPath("BT4bcpr.mdb")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mdb))
         IO.File.WriteAllText(mdb, "BCP020R010" & vbLf & "BCP020R020" & vbLf & "BCP020R030" & vbLf)
@@ -219,7 +218,6 @@ Public Class ZalvanoTests
                 Ctl(Of TextBox)(frm, "txt005BCP020F010").Text = PNO
                 Click(frm, "btn006BCP020F010")
                 For Each n In {"7", "8", "9"}
-                    Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD,LEDGERSHEET_CD,FILE_NM,REPORT_NM,NUMBERPRINTED,LASTUPDUSER_CD) VALUES ('BCP020F010','BCP020R0" & (CInt(n) - 6) & "0','BT4bcpr.mdb','BCP020R0" & (CInt(n) - 6) & "0',1,'ZZZZ')")
                     Ctl(Of RadioButton)(frm, "rdo00" & n & "BCP020F010").Checked = True
                     Output(True)
                     Click(frm, "btn002BCP020F010")
