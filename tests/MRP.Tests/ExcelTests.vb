@@ -49,11 +49,12 @@ Public Class ExcelTests
     Public Sub ManagedItemsHoldChartColumns()
         MrpTest.StartUp()
         MrpTest.Exec("DELETE FROM MTM_LENDITEM_MNGSTATUS WHERE LENDITEM_CD='1' AND MNGSTATUS_CD='1'",
-                     "INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1',N'保管中','0001',GETDATE())")
+                     "INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1',N'保管中','0001',GETDATE())",
+                     "UPDATE MTM_LENDITEM SET UNIT_CD='0' WHERE LENDITEM_CD='1'")     'the test's カルテ is kept per department
         Try
             WritesWorkbook("MSR160F020", "MRP160E030")
         Finally
-            MrpTest.Exec("DELETE FROM MTM_LENDITEM_MNGSTATUS WHERE LENDITEM_CD='1' AND MNGSTATUS_CD='1'")
+            MrpTest.Exec("DELETE FROM MTM_LENDITEM_MNGSTATUS WHERE LENDITEM_CD='1' AND MNGSTATUS_CD='1'", "UPDATE MTM_LENDITEM SET UNIT_CD='1' WHERE LENDITEM_CD='1'")
         End Try
         Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP160E030.xls")).Worksheets("データ"), Worksheet)
         Dim cell = Function(title As String) CStr(data.Cells(2, Enumerable.Range(1, 200).First(Function(c) CStr(data.Cells(1, c).Value) = title)).Value)

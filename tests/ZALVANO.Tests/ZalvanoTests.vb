@@ -581,9 +581,7 @@ Public Class ZalvanoTests
     <Fact>
     Public Sub AuditOpensTheAuditScreenForTheSelectedRecord()
         SeedData()
-        'the course's own row (audit lists courses: CH_NO > 0) and one audit item
-        Exec("DELETE FROM MTM_INSPECT WHERE INSPECT_CD='901'")
-        Exec("INSERT INTO MTM_INSPECT (INSPECT_CD,GRP_NM,ITEM_NM,ITEM_RNM,DOCTOR_NM,NEED_FLG,CHKCOUNT,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('901','記載','退院時要約','要約','主治医',1,'1',901,'ZZZZ',GETDATE())")
+        'the course's own row (audit lists courses: CH_NO > 0); the audit items are the seed's
         Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,SUMMARY_MNGSTATUS_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',1,1,'03','ZZZZ',GETDATE())")
         Run(Sub(msgs)
                 Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
