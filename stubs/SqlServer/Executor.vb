@@ -17,6 +17,7 @@ Public Class RpcParam
     Public Name As String      ' lower case, without @
     Public Value As Object     ' DBNull.Value for NULL
     Public IsString As Boolean
+    Public NullType As NpgsqlDbType = NpgsqlDbType.Unknown  ' a NULL's type as the request declares it
 End Class
 
 Public Class Executor
@@ -261,7 +262,7 @@ Public Class Executor
         ElseIf p.IsString OrElse mode = 2 Then
             np.NpgsqlDbType = If(mode = 1, NpgsqlDbType.Text, NpgsqlDbType.Unknown)
         ElseIf v Is DBNull.Value Then
-            np.NpgsqlDbType = NpgsqlDbType.Unknown
+            np.NpgsqlDbType = p.NullType
         Else
             Select Case True
                 Case TypeOf v Is Byte : v = CShort(CByte(v)) : np.NpgsqlDbType = NpgsqlDbType.Smallint

@@ -5,6 +5,7 @@ Imports System.Net.Sockets
 Imports System.Numerics
 Imports System.Text
 Imports Npgsql
+Imports NpgsqlTypes
 
 Public Class TdsWriter
     Public Buf As New MemoryStream()
@@ -515,7 +516,7 @@ Public Class Session
     End Sub
 
     Private Function ReadParam(r As TdsReader, name As String) As RpcParam
-        Dim p As New RpcParam With {.Name = name.TrimStart("@"c).ToLowerInvariant(), .Value = DBNull.Value}
+        Dim p As New RpcParam With {.Name = name.TrimStart("@"c).TrimEnd().ToLowerInvariant(), .Value = DBNull.Value}
         Dim t = r.B()
         Dim lenType As Integer = 0, maxLen As Integer = 0, prec As Integer = 0, scale As Integer = 0
         Select Case t
@@ -536,6 +537,17 @@ Public Class Session
         Dim isStr = (t = &HA7 OrElse t = &HAF OrElse t = &HE7 OrElse t = &HEF OrElse t = &H23 OrElse t = &H63)
         Dim uni = (t = &HE7 OrElse t = &HEF OrElse t = &H63)
         p.IsString = isStr
+        Select Case t ' the declared type, for a NULL
+            Case &H30, &H32, &H68, &H34 : p.NullType = NpgsqlDbType.Smallint
+            Case &H38 : p.NullType = NpgsqlDbType.Integer
+            Case &H7F : p.NullType = NpgsqlDbType.Bigint
+            Case &H26 : p.NullType = If(maxLen = 8, NpgsqlDbType.Bigint, If(maxLen = 4, NpgsqlDbType.Integer, NpgsqlDbType.Smallint))
+            Case &H3B, &H3E, &H6D : p.NullType = NpgsqlDbType.Double
+            Case &H3C, &H7A, &H6E, &H6A, &H6C : p.NullType = NpgsqlDbType.Numeric
+            Case &H3A, &H3D, &H6F, &H28, &H2A : p.NullType = NpgsqlDbType.Timestamp
+            Case &H24 : p.NullType = NpgsqlDbType.Uuid
+            Case &HA5, &HAD, &H22 : p.NullType = NpgsqlDbType.Bytea
+        End Select
         Dim data As Byte()
         If lenType = 2 AndAlso maxLen = &HFFFF Then
             data = r.Plp()
@@ -572,7 +584,7 @@ Public Class Session
                 If data.Length = 4 Then
                     p.Value = New DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(data, 0)).AddMinutes(BitConverter.ToUInt16(data, 2))
                 Else
-                    p.Value = New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(data, 0)).AddTicks(CLng(Math.Round(BitConverter.ToInt32(data, 4) * 10000000.0 / 300)))
+                    p.Value = New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(data, 0)).AddMilliseconds(Math.Round(BitConverter.ToInt32(data, 4) / 0.3))
                 End If
             Case &H6A, &H6C
                 Dim mag(data.Length - 1) As Byte

@@ -352,7 +352,12 @@ Public Module Translator
         For k = t.Count - 2 To 0 Step -1
             If t(k + 1).T <> "(" OrElse t(k).K <> "w"c Then Continue For
             Select Case t(k).U
-                Case "ISNULL" : t(k).T = "COALESCE"
+                Case "ISNULL"
+                    t(k).T = "COALESCE"
+                    ' ISNULL(column, ''): T-SQL converts '' to the column's type (0, 1900-01-01); tsql_blank (pg_init.sql) does so
+                    Dim c = MatchParen(t, k + 1), cs = Commas(t, k + 1, c)
+                    If cs.Count = 1 AndAlso cs(0) = c - 2 AndAlso t(c - 1).T = "''" AndAlso
+                       Enumerable.Range(k + 2, cs(0) - k - 2).All(Function(j) t(j).K = "w"c OrElse t(j).K = "q"c OrElse t(j).T = ".") Then t(c - 1).T = "tsql_blank(" & Text(t, k + 2, cs(0) - 1) & ")"
                 Case "SUM" : t(k).T = "tsql_sum"
                 Case "COUNT" ' T-SQL's COUNT is int, PostgreSQL's bigint
                     Dim c = MatchParen(t, k + 1)

@@ -146,6 +146,11 @@ CREATE OR REPLACE FUNCTION datediff(text, text, timestamp) RETURNS int LANGUAGE 
 CREATE OR REPLACE FUNCTION datediff(text, timestamp, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, $2, tsql_dt($3)) $$;
 CREATE OR REPLACE FUNCTION datediff(text, text, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datediff($1, tsql_dt($2), tsql_dt($3)) $$;
 CREATE OR REPLACE FUNCTION datepart(text, text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT datepart($1, tsql_dt($2)) $$;
+-- ISNULL(column, ''): '' as T-SQL converts it to the column's type; the translator writes COALESCE(c, tsql_blank(c))
+CREATE OR REPLACE FUNCTION tsql_blank(anyelement) RETURNS anyelement LANGUAGE plpgsql IMMUTABLE AS $$ BEGIN
+  IF pg_typeof($1) IN ('timestamp'::regtype, 'date'::regtype) THEN RETURN '1900-01-01'; END IF;
+  IF pg_typeof($1) IN ('smallint'::regtype, 'integer'::regtype, 'bigint'::regtype, 'numeric'::regtype, 'real'::regtype, 'double precision'::regtype) THEN RETURN 0; END IF;
+  RETURN ''; END $$;
 -- STR(x [, length [, decimals]]): right-aligned in length (10) characters; '*' * length when the integer part does not fit
 CREATE OR REPLACE FUNCTION str(double precision, int DEFAULT 10, int DEFAULT 0) RETURNS text LANGUAGE sql IMMUTABLE AS $$
   SELECT CASE WHEN $1 IS NULL THEN NULL WHEN length(round($1::numeric)::text) > $2 THEN repeat('*', $2)
