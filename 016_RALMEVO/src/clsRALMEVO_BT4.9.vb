@@ -81,9 +81,8 @@ Partial Public Class clsRALMEVO_BT4
     End Function
 
     ''' <summary>
-    ''' Returns -1 when the code is empty, the 0-based row index on a match, and 0 with the error
-    ''' outputs set when no row matches. A miss and a match on the first row both return 0, so
-    ''' callers must check errFlg to tell them apart.
+    ''' Returns -1 when the code is empty, the 0-based row index on a match, and -1 with the error
+    ''' outputs set when no row matches.
     ''' </summary>
     Protected Function chkCsvMNGITEM_CD(ByVal dtLTM_MNGITEM_ALL As DataTable, ByVal strMngItem_Cd As String, ByRef errFlg As String, ByRef errCode As String, ByRef errMsg As String) As Integer
         TELREMEX.clsSysMst.logEx(logLevel.NRM, "RALMEVO", Me.GetType.Name, MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "連携項目の患者番号チェック Start")
@@ -117,7 +116,7 @@ Partial Public Class clsRALMEVO_BT4
 
             End If
 
-            Return 0
+            Return -1
         Catch ex As Exception
             Throw
         End Try

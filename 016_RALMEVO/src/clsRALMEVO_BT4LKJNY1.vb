@@ -95,7 +95,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 								If sItemNm = String.Empty Then
 									cliOneCsvData.ERR_FLG = "9"
 									cliOneCsvData.ERR_CD = "E0016"
-									cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, "明細一括作成マスタ(" & dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx).Item("MNGITEM_NM").ToString & ")の" & cliItems.JItemName & "は正しい値が", Nothing)
+									cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"明細一括作成マスタ(" & dtLTM_MNGITEM_DEFINITION_HSP.Rows(iIdx).Item("MNGITEM_NM").ToString & ")の" & cliItems.JItemName & "は正しい値が", Nothing})
 									Return False
 								End If
 

@@ -1006,7 +1006,8 @@ Public Class clsRALMEVO_BT4LKSDS0
                             End Try
                             cliImpLogData.SERIAL_NO = procCnt.ToString
 
-                            If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCSV(cliImpLogData, cliXCM_DB) Then
+                            If cliImpLogData.ERR_FLG = "0" Then Me.chkCSV(cliImpLogData, cliXCM_DB)
+                            If cliImpLogData.ERR_FLG <> "1" Then
                                 Me.setData(cliXCM_DB, cliImpLogData)
                             End If
 

@@ -191,7 +191,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 pDb.setVal("@MNGITEM_CD", cliOneCsvData.MNGITEM_CD)
 
                 pDb.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
-                pDb.setVal("@SERIAL_NO", cliOneCsvData.SERIAL_NO)
+                pDb.setVal("@SERIAL_NO", CInt(OneROW_DT_MNGITEMINFO.Rows(0)("SERIAL_NO")))
 
                 pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
                 pDb.setVal("@LENDAIM_CD", cliOneCsvData.LENDAIM_CD)
@@ -1031,9 +1031,9 @@ Public Class clsRALMEVO_BT4LKSDS1
             pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@LCT_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@LCT_NM", clsDB.Enum_dbType.dbNVarChar)
-            pDb.setParam("@ISSUE_DT", clsDB.Enum_dbType.dbDateTime)
-            pDb.setParam("@EXPECTBACK_DT", clsDB.Enum_dbType.dbDateTime)
-            pDb.setParam("@BACK_DT", clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@ISSUE_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@EXPECTBACK_DT", clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@BACK_DT", clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@BORROWER_CD", clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@BORROWER_NM", clsDB.Enum_dbType.dbNVarChar)
             pDb.setParam("@TAKER_CD", clsDB.Enum_dbType.dbNVarChar)
@@ -1320,7 +1320,8 @@ Public Class clsRALMEVO_BT4LKSDS1
                             End Try
                             cliImpLogData.SERIAL_NO = procCnt.ToString
 
-                            If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCSV(cliImpLogData, cliXCM_DB) Then
+                            If cliImpLogData.ERR_FLG = "0" Then Me.chkCSV(cliImpLogData, cliXCM_DB)
+                            If cliImpLogData.ERR_FLG <> "1" Then
                                 'データ種別 A:貸出 B:貸出予約
                                 If cliImpLogData.DATATYPE = "A" Then
                                     Me.setData_A(cliXCM_DB, cliImpLogData)

@@ -124,14 +124,14 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                       "実施日", "生年月日より過去の日付", Nothing)
+                       New String() {"実施日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
                 If (String.IsNullOrEmpty(cliOneCsvData.END_DT) = False) AndAlso dateCompare(BIRTH_DT, cliOneCsvData.END_DT) > 0 Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                       "終了日", "生年月日より過去の日付", Nothing)
+                       New String() {"終了日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
 
@@ -149,7 +149,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                                                               "対象の科歴情報", Nothing)
+                                                               New String() {"対象の科歴情報", Nothing})
                     Return False
                 End If
                 '一括更新不許可ステータス存在チェック
@@ -161,7 +161,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                                                                  "登録状況が「完成」の", "更新", Nothing)
+                                                                  New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
                 End If
                 cliLORRIRIA_OPE.HSP_HISTORY_NO = tblLORRIRIA_CH.Rows(0)("HSP_HISTORY_NO").ToString
@@ -180,7 +180,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 cliOneCsvData.ERR_FLG = "1"
                 cliOneCsvData.ERR_CD = "E0022"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                                                           "実施日が登録可能", Nothing)
+                                                           New String() {"実施日が登録可能", Nothing})
                 Return False
             End If
 
@@ -247,7 +247,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                 cliOneCsvData.ERR_FLG = "1"
                                 cliOneCsvData.ERR_CD = "E0037"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                                                           "手術情報のＩＣＤ9ＣＭコード", Nothing)
+                                                           New String() {"手術情報のＩＣＤ9ＣＭコード", Nothing})
                                 Return False
                             End If
                         End If
@@ -302,7 +302,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         cliOneCsvData.ERR_FLG = "1"
                         cliOneCsvData.ERR_CD = "E0036"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
-                                                               "対応する手術が手術マスタ", Nothing)
+                                                               New String() {"対応する手術が手術マスタ", Nothing})
                         Return False
                     End If
                 Finally
