@@ -317,4 +317,60 @@ Public Class RalmevoTests
         Assert.True("1200" = Query("SELECT TOTAL_MED_COST FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString, String.Join(" | ", msgs))
     End Sub
 
+    ' 管理物明細情報 (BT4LKSDS0) then 貸出予約情報 (BT4LKSDS1) on RALMEVO030F010: two items of the patient land in
+    ' LTI_MNGITEMINFO and an unknown item is logged (E0036) and not written; a bad date is logged (E0030), a lend takes
+    ' the item's serial and a second lend of the lent item is refused (E0034); importing the items again adds volumes.
+    Private Shared Function Item(code As String, received As String) As String
+        Dim f() As String = Row(30, "A", "0000012345", code, "", "", "", received).Split(","c)
+        f(10) = "01" : f(21) = "0" : f(22) = "0" : f(23) = "0" : f(24) = "0"
+        Return String.Join(",", f)
+    End Function
+
+    Private Shared Function Lend(item As String, issue As String) As String
+        Dim f() As String = Row(35, "A", "0000012345", item).Split(","c)
+        f(10) = issue : f(25) = "0" : f(26) = "0"
+        Return String.Join(",", f)
+    End Function
+
+    <Fact>
+    Public Sub ItemAndLendImports()
+        Exec("DELETE FROM LTI_LENDINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD IN ('91','92')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DATE1NEED_FLG, DATE2NEED_FLG, DOCTORDSP_FLG, BYOREKINONEED_FLG, DSPORDER, LASTUPDUSER_CD) VALUES ('91','外来カルテ','外来',0,0,0,0,91,'ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DATE1NEED_FLG, DATE2NEED_FLG, DOCTORDSP_FLG, BYOREKINONEED_FLG, DSPORDER, LASTUPDUSER_CD) VALUES ('92','入院カルテ','入院',0,0,0,0,92,'ZZZZ')")
+        If Query("SELECT PATIENT_NO FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'").Rows.Count = 0 Then
+            Exec("INSERT INTO QUAVOTEC_BASICINFO (PATIENT_NO, PATIENT_NM, LASTUPDUSER_CD) VALUES ('0000012345', '山田　太郎', 'ZZZZ')")
+        End If
+        Dim msgs As New List(Of String)
+        For Each run In {"2024/04/01", "lend", "2024/04/03"}
+            Dim csv = If(run = "lend", WriteCsv("BT4LKSDS1.CSV", Lend("91", "2024/13/45"), Lend("92", "2024/05/01"), Lend("92", "2024/05/02")),
+                         WriteCsv("BT4LKSDS0.CSV", Item("91", run), Item("99", run), Item("92", run)))
+            msgs.AddRange(RunScreen("RALMEVO030F010",
+                Sub(frm)
+                    If run = "lend" Then Pick(frm, "chk072RALMEVO030F010", "txt073RALMEVO030F010", csv) Else Pick(frm, "chk022RALMEVO030F010", "txt023RALMEVO030F010", csv)
+                    Click(frm, "btn005RALMEVO000F010")
+                End Sub))
+            If run = "lend" Then
+                Dim ln = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM LTT_IMP_LOG_LENDINFO ORDER BY SERIAL_NO")
+                Assert.Equal(3, ln.Rows.Count)
+                Assert.Equal("E0030", ln.Rows(0)(1).ToString)
+                Assert.Equal("0", ln.Rows(1)(0).ToString)
+                Assert.Equal("E0034", ln.Rows(2)(1).ToString)
+            End If
+        Next
+        Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM LTT_IMP_LOG_MNGITEMINFO ORDER BY SERIAL_NO")
+        Assert.True(3 = lg.Rows.Count, String.Join(" | ", msgs))
+        Assert.Equal("E0036", lg.Rows(1)("ERR_CD").ToString)
+        Assert.Contains("[99]", lg.Rows(1)("MESSAGE").ToString)
+        ' this importer only adds: the second import gives each item its next volume (serial)
+        Assert.Equal("91 1 2024/04/01,91 2 2024/04/03,92 1 2024/04/01,92 2 2024/04/03", String.Join(",", Query("SELECT MNGITEM_CD, SERIAL_NO, FIRSTRECEIVING_DT FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345' ORDER BY MNGITEM_CD, SERIAL_NO").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & " " & r(1).ToString & " " & CDate(r(2)).ToString("yyyy/MM/dd"))))
+        Dim ld = Query("SELECT I.SERIAL_NO, L.SERIAL_NO FROM LTI_LENDINFO L JOIN LTI_MNGITEMINFO I ON I.PATIENT_NO = L.PATIENT_NO AND I.MNGITEM_CD = L.MNGITEM_CD AND I.SERIAL_NO = L.SERIAL_NO WHERE L.PATIENT_NO = '0000012345'")
+        Assert.Equal(1, ld.Rows.Count)
+        Assert.Equal(1, Query("SELECT SERIAL_NO FROM LTI_LENDINFO WHERE PATIENT_NO = '0000012345'").Rows.Count)
+        Exec("DELETE FROM LTI_LENDINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD IN ('91','92')")
+    End Sub
+
 End Class
