@@ -317,6 +317,40 @@ Public Class RalmevoTests
         Assert.True("1200" = Query("SELECT TOTAL_MED_COST FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString, String.Join(" | ", msgs))
     End Sub
 
+    ' 手術 (BT4SJKT.CSV, 60 fields): an operation of the patient's stay lands in LORRIRIA_OPE; one whose management number
+    ' is not in the operation master gets E0036 and its log row; importing again keeps one operation (type B overwrites).
+    <Fact>
+    Public Sub OperationImport()
+        Exec("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LORRIRIA_CH WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
+        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
+        Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, START_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
+        Dim ope = Function(type As String, mngNo As String) As String
+                      Dim f() As String = Row(60, type, "0000012345", "01", "2024/04/01", "S", "54.11", "", "1", "開腹術", "2024/04/02").Split(","c)
+                      f(51) = mngNo
+                      Return String.Join(",", f)
+                  End Function
+        Dim msgs As New List(Of String)
+        For Each type In {"A", "B"}
+            Dim csv = WriteCsv("BT4SJKT.CSV", ope(type, ""), ope(type, "99999"))
+            msgs.AddRange(RunScreen("RALMEVO010F010",
+                Sub(frm)
+                    Pick(frm, "chk052RALMEVO010F010", "txt053RALMEVO010F010", csv)
+                    frm.F7KeyProc()
+                End Sub))
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM MTT_IMP_LOG_OPE ORDER BY SERIAL_NO")
+            Assert.True(2 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.Equal("0", lg.Rows(0)(0).ToString)
+            Assert.Equal("E0036", lg.Rows(1)(1).ToString)
+            Assert.Contains("手術マスタ", lg.Rows(1)(2).ToString)
+        Next
+        Assert.Equal(1, Query("SELECT OPE_SERIAL_NO FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'").Rows.Count)
+        Exec("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LORRIRIA_CH WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
+    End Sub
+
     ' 管理物明細情報 (BT4LKSDS0) then 貸出予約情報 (BT4LKSDS1) on RALMEVO030F010: two items of the patient land in
     ' LTI_MNGITEMINFO and an unknown item is logged (E0036) and not written; a bad date is logged (E0030), a lend takes
     ' the item's serial and a second lend of the lent item is refused (E0034); importing the items again adds volumes.
