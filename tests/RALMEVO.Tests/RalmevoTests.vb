@@ -181,7 +181,7 @@ Public Class RalmevoTests
     End Sub
 
     ' 患者基本情報 (BT4KJ.CSV): one good row lands in QUAVOTEC_BASICINFO, a bad patient number is logged as an error;
-    ' the preview of the result list (R080) writes its header work row.
+    ' the preview of the result list (R080) writes its header work row; a second import updates the patient.
     <Fact>
     Public Sub PatientMasterImport()
         Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'")
@@ -208,6 +208,14 @@ Public Class RalmevoTests
         Assert.Equal("0", lg.Rows(0)("ERR_FLG").ToString)
         Assert.Equal("1", lg.Rows(1)("ERR_FLG").ToString)
         Assert.Equal(1, Query("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = 'RALMEVO010R080'").Rows.Count)
+        ' importing the patient again updates the row
+        csv = WriteCsv("BT4KJ.CSV", Row(25, "A", "0000012345", "山田　一郎", "ﾔﾏﾀﾞ ｲﾁﾛｳ", "1", "1980/01/23"))
+        RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Pick(frm, "chk092RALMEVO010F010", "txt093RALMEVO010F010", csv)
+                frm.F7KeyProc()
+            End Sub)
+        Assert.Equal("山田　一郎", Query("SELECT PATIENT_NM FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString)
     End Sub
 
 
@@ -349,6 +357,22 @@ Public Class RalmevoTests
         Exec("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LORRIRIA_CH WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
+    End Sub
+
+    ' 端末状況 (XSY010F010, opened from its menu row) deletes the start-status row it lists, one whose start time has
+    ' milliseconds as frmBase writes DateTime.Now.
+    <Fact>
+    Public Sub TerminalStatusDeletesListedRow()
+        Exec("DELETE FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM = 'RALMEVO-PC'")
+        Exec("INSERT INTO QUAVOTEC_STARTSTATUS (HOST_NM, START_DT, FNC_CD, FNC_NM, PRD_NO, USER_CD) VALUES ('RALMEVO-PC', '2026-01-02 03:04:05.123', 'RALMEVO010F010', 'システム連携', 5, '0001')")
+        RunScreen("XSY010F010",
+            Sub(frm)
+                Dim dgv = Ctl(Of DataGridView)(frm, "dgv003XSY010F010")
+                Dim r = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(x) CType(x.DataBoundItem, DataRowView)("HOST_NM").ToString() = "RALMEVO-PC")
+                dgv.CurrentCell = r.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                Click(frm, "btn001XSY010F010")
+            End Sub)
+        Assert.Equal(0, Query("SELECT HOST_NM FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM = 'RALMEVO-PC'").Rows.Count)
     End Sub
 
     ' 管理物明細情報 (BT4LKSDS0) then 貸出予約情報 (BT4LKSDS1) on RALMEVO030F010: two items of the patient land in
