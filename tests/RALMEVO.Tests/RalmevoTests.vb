@@ -180,6 +180,16 @@ Public Class RalmevoTests
         Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('" & screen & "','" & report & "','BT4mdb.mde','" & report & "',1,'ZZZZ')")
     End Sub
 
+    ''' <summary>The test patient's stay (admission 1, department 01 from 2024/04/01) and nothing written under it; again = False only clears.</summary>
+    Private Shared Sub Stay(Optional again As Boolean = True)
+        For Each t In {"LORRIRIA_OPE", "LORRIRIA_DISEASE", "LORRIRIA_CH", "LORRIRIA_HSP"}
+            Exec("DELETE FROM " & t & " WHERE PATIENT_NO = '0000012345'")
+        Next
+        If Not again Then Return
+        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
+        Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, START_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
+    End Sub
+
     ' 患者基本情報 (BT4KJ.CSV): one good row lands in QUAVOTEC_BASICINFO, a bad patient number is logged as an error;
     ' the preview of the result list (R080) writes its header work row; a second import updates the patient.
     <Fact>
@@ -325,15 +335,34 @@ Public Class RalmevoTests
         Assert.True("1200" = Query("SELECT TOTAL_MED_COST FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString, String.Join(" | ", msgs))
     End Sub
 
+    ' 病名 (BT4BM.CSV, 45 fields): a disease of the patient's stay lands in LORRIRIA_DISEASE, one with a bad diagnosis date
+    ' is logged as an error; importing again keeps one disease (type B overwrites).
+    <Fact>
+    Public Sub DiseaseImport()
+        Stay()
+        Dim dis = Function(type As String, diagnosed As String) Row(45, type, "0000012345", "01", "2024/04/01", "K358", "1", "虫垂炎", "", "", diagnosed)
+        Dim msgs As New List(Of String)
+        For Each type In {"A", "B"}
+            Dim csv = WriteCsv("BT4BM.CSV", dis(type, "2024/04/01"), dis(type, "2024/13/45"))
+            msgs.AddRange(RunScreen("RALMEVO010F010",
+                Sub(frm)
+                    Pick(frm, "chk044RALMEVO010F010", "txt045RALMEVO010F010", csv)
+                    frm.F7KeyProc()
+                End Sub))
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM MTT_IMP_LOG_DISEASE ORDER BY SERIAL_NO")
+            Assert.True(2 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.True("0" = lg.Rows(0)(0).ToString, lg.Rows(0)(2).ToString)
+            Assert.Equal("1", lg.Rows(1)(0).ToString)
+        Next
+        Assert.Equal(1, Query("SELECT PATIENT_NO FROM LORRIRIA_DISEASE WHERE PATIENT_NO = '0000012345'").Rows.Count)
+        Stay(False)
+    End Sub
+
     ' 手術 (BT4SJKT.CSV, 60 fields): an operation of the patient's stay lands in LORRIRIA_OPE; one whose management number
     ' is not in the operation master gets E0036 and its log row; importing again keeps one operation (type B overwrites).
     <Fact>
     Public Sub OperationImport()
-        Exec("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'")
-        Exec("DELETE FROM LORRIRIA_CH WHERE PATIENT_NO = '0000012345'")
-        Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
-        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
-        Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, START_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
+        Stay()
         Dim ope = Function(type As String, mngNo As String) As String
                       Dim f() As String = Row(60, type, "0000012345", "01", "2024/04/01", "S", "54.11", "", "1", "開腹術", "2024/04/02").Split(","c)
                       f(51) = mngNo
@@ -354,9 +383,7 @@ Public Class RalmevoTests
             Assert.Contains("手術マスタ", lg.Rows(1)(2).ToString)
         Next
         Assert.Equal(1, Query("SELECT OPE_SERIAL_NO FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'").Rows.Count)
-        Exec("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = '0000012345'")
-        Exec("DELETE FROM LORRIRIA_CH WHERE PATIENT_NO = '0000012345'")
-        Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
+        Stay(False)
     End Sub
 
     ' 端末状況 (XSY010F010, opened from its menu row) deletes the start-status row it lists, one whose start time has
