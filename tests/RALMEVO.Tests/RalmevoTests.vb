@@ -335,6 +335,39 @@ Public Class RalmevoTests
         Assert.True("1200" = Query("SELECT TOTAL_MED_COST FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString, String.Join(" | ", msgs))
     End Sub
 
+    ' 入退院歴 (BT4KJNY1.CSV, 50 fields): the admission lands in LORRIRIA_HSP, a bad patient number is logged as an error;
+    ' the stay imported again (type B) with its discharge updates the admission.
+    <Fact>
+    Public Sub AdmissionHistoryImport()
+        Stay(False)
+        ' the lending items 1 (chart) and 2 (summary) the import keeps the status of, unless the seed gives them
+        Dim own As Boolean = Query("SELECT LENDITEM_CD FROM MTM_LENDITEM WHERE LENDITEM_CD IN ('1','2')").Rows.Count = 0
+        If own Then Exec("INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, UNIT_CD, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('1', 'カルテ', '1', 'ZZZZ', GETDATE()), ('2', 'サマリ', '1', 'ZZZZ', GETDATE())")
+        Dim adm = Function(pno As String, outDt As String) As String
+                       Dim f() As String = Row(50, If(outDt = "", "A", "B"), pno, "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23", "", "", "", "01", "1", "", "2024/04/01", "1").Split(","c)
+                       f(15) = outDt : f(16) = If(outDt = "", "", "1")
+                       Return String.Join(",", f)
+                   End Function
+        Dim msgs As New List(Of String)
+        For Each outDt In {"", "2024/04/10"}
+            Dim csv = WriteCsv("BT4KJNY1.CSV", adm("0000012345", outDt), adm("12X", outDt))
+            msgs.AddRange(RunScreen("RALMEVO010F010",
+                Sub(frm)
+                    Pick(frm, "chk032RALMEVO010F010", "txt033RALMEVO010F010", csv)
+                    frm.F7KeyProc()
+                End Sub))
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM MTT_IMP_LOG_BASIC_HSP ORDER BY SERIAL_NO")
+            Assert.True(2 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.True("0" = lg.Rows(0)(0).ToString, lg.Rows(0)(2).ToString)
+            Assert.Equal("E0029", lg.Rows(1)(1).ToString)
+        Next
+        Dim hsp = Query("SELECT OUT_HSP_DT FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
+        Assert.Equal(1, hsp.Rows.Count)
+        Assert.Equal(New Date(2024, 4, 10), CDate(hsp.Rows(0)(0)))
+        Stay(False)
+        If own Then Exec("DELETE FROM MTM_LENDITEM WHERE LENDITEM_CD IN ('1','2')")
+    End Sub
+
     ' 病名 (BT4BM.CSV, 45 fields): a disease of the patient's stay lands in LORRIRIA_DISEASE, one with a bad diagnosis date
     ' is logged as an error; importing again keeps one disease (type B overwrites).
     <Fact>
