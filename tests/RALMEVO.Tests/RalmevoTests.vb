@@ -180,12 +180,15 @@ Public Class RalmevoTests
         Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('" & screen & "','" & report & "','BT4mdb.mde','" & report & "',1,'ZZZZ')")
     End Sub
 
-    ''' <summary>The test patient's stay (admission 1, department 01 from 2024/04/01) and nothing written under it; again = False only clears.</summary>
+    ''' <summary>The test patient (a woman) and her stay (admission 1, department 01 from 2024/04/01) with nothing written
+    ''' under it; again = False only clears the stay.</summary>
     Private Shared Sub Stay(Optional again As Boolean = True)
         For Each t In {"LORRIRIA_OPE", "LORRIRIA_DISEASE", "LORRIRIA_CH", "LORRIRIA_HSP"}
             Exec("DELETE FROM " & t & " WHERE PATIENT_NO = '0000012345'")
         Next
         If Not again Then Return
+        Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("INSERT INTO QUAVOTEC_BASICINFO (PATIENT_NO, PATIENT_NM, GENDER_CD, BIRTH_DT, LASTUPDUSER_CD) VALUES ('0000012345', '山田　花子', '2', '1980-01-23', 'ZZZZ')")
         Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
         Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, START_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
     End Sub
@@ -257,6 +260,43 @@ Public Class RalmevoTests
             End Sub)
         Assert.Equal(1, Query("SELECT SERIAL_NO FROM " & logTable).Rows.Count)
         Assert.Equal(1, Query("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = '" & report & "'").Rows.Count)
+    End Sub
+
+    ' The other imports of RALMEVO010F010 (check box, path box, log table, file, fields, table written, row of the test
+    ' patient's stay, type of the second import, rows then): the row lands in its table, the same row for a bad patient
+    ' number gets E0029 and its log row; the second import updates the row (emergency: the import only adds; items and
+    ' lends: type B writes the department's row beside the stay's).
+    <Theory>
+    <InlineData("068", "069", "MTT_IMP_LOG_EMERGENCY", "BT4ICU.CSV", 15, "LORRIRIA_EMERGENCY", "A|0000012345|01|2024/04/01|2024/04/01|10:00|2024/04/02|11:00", "A", 2)>
+    <InlineData("076", "077", "MTT_IMP_LOG_CB", "BT4BB.CSV", 125, "LORRIRIA_CB", "A|0000012345|01|2024/04/01|2024/04/02|39|0|1", "A", 1)>
+    <InlineData("060", "061", "MTT_IMP_LOG_ASST", "BT4HSK.CSV", 115, "LORRIRIA_ASST2", "A|0000012345|01|2024/04/01", "A", 1)>
+    <InlineData("084", "085", "MTT_IMP_LOG_HSP_ASST", "BT4KJNY2.CSV", 140, "LORRIRIA_HSP", "A|0000012345|01|2024/04/01", "A", 1)>
+    <InlineData("130", "131", "MTT_IMP_LOG_LENDITM", "BT4KSDS0.CSV", 30, "LORRIRIA_LENDITM", "A|0000012345|01|2024/04/01", "B", 2)>
+    <InlineData("138", "139", "MTT_IMP_LOG_LEND", "BT4KSDS1.CSV", 25, "LORRIRIA_LEND", "A|0000012345|01|2024/04/01|1|||2024/05/01||||1", "B", 2)>
+    Public Sub EachImportLandsGoodRowsAndLogsBadOnes(chk As String, txt As String, logTable As String, fileName As String,
+                                                      fields As Integer, table As String, good As String, again As String, rows As Integer)
+        Stay()
+        If table <> "LORRIRIA_HSP" Then Exec("DELETE FROM " & table & " WHERE PATIENT_NO = '0000012345'")
+        Dim msgs As New List(Of String)
+        For Each type In {"A", again}
+            Dim f() As String = good.Split("|"c)
+            f(0) = type
+            Dim bad() As String = f.ToArray()
+            bad(1) = "12X"
+            Dim csv = WriteCsv(fileName, Row(fields, f), Row(fields, bad))
+            msgs.AddRange(RunScreen("RALMEVO010F010",
+                Sub(frm)
+                    Pick(frm, "chk" & chk & "RALMEVO010F010", "txt" & txt & "RALMEVO010F010", csv)
+                    If fileName.StartsWith("BT4KSDS") Then Click(frm, "btn001RALMEVO010F010") Else frm.F7KeyProc()
+                End Sub))
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM " & logTable & " ORDER BY SERIAL_NO")
+            Assert.True(2 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.True("0" = lg.Rows(0)(0).ToString, type & ": " & lg.Rows(0)(2).ToString)
+            Assert.Equal("E0029", lg.Rows(1)(1).ToString)
+        Next
+        Assert.Equal(rows, Query("SELECT PATIENT_NO FROM " & table & " WHERE PATIENT_NO = '0000012345'").Rows.Count)
+        If table <> "LORRIRIA_HSP" Then Exec("DELETE FROM " & table & " WHERE PATIENT_NO = '0000012345'")
+        Stay(False)
     End Sub
 
     ' The imports for chart lending (RALMEVO030F010): a managed item for the patient master and one for the admission
