@@ -1299,6 +1299,7 @@ l_Next:
                                     cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
                                 End Try
                                 cliImpLogData.SERIAL_NO = procCnt.ToString
+                                If cliImpLogData.ERR_FLG = "" Then cliImpLogData.ERR_FLG = "0" ' setV4Cls clears it to empty: a row read starts without error
 
                                 '患者基本情報の登録
                                 If cliImpLogData.ERR_FLG = "0" AndAlso chkCsv(cliImpLogData) Then

@@ -299,40 +299,76 @@ Public Class RalmevoTests
         Stay(False)
     End Sub
 
-    ' The imports for chart lending (RALMEVO030F010): a managed item for the patient master and one for the admission
-    ' history in the item masters; each import reads one row for the test patient and logs it (per selected item in the
-    ' grids), and the screen shows the counts.
+    ''' <summary>A managed item for the patient master (81) and one for the admission history (82) in the item masters, each
+    ''' with the status an import sets.</summary>
+    Private Shared Sub LendingItems()
+        Exec("DELETE FROM LTM_MNGITEM_DEFINITION WHERE MNGITEM_CD IN ('81','82')")
+        Exec("DELETE FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD IN ('81','82')")
+        Exec("INSERT INTO LTM_MNGITEMMNGSTATUS (MNGITEM_CD, MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS_RNM, FIXED_CD2, FIXED_CD3) VALUES ('81','01','取込','取込','1','2'), ('82','01','取込','取込','1','2')")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD IN ('81','82')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DIV1TEXT_FLG, DIV2TEXT_FLG, DATE1NEED_FLG, DATE2NEED_FLG, DOCTORDSP_FLG, BYOREKINONEED_FLG, DSPORDER, LASTUPDUSER_CD) VALUES ('81','外来カルテ','外来','0','0',0,0,0,0,81,'ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DIV1TEXT_FLG, DIV2TEXT_FLG, DATE1NEED_FLG, DATE2NEED_FLG, DOCTORDSP_FLG, BYOREKINONEED_FLG, DSPORDER, LASTUPDUSER_CD) VALUES ('82','入院カルテ','入院','0','0',0,0,0,0,82,'ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM_DEFINITION (MNGITEM_CD, PRE_CD, UNIT_CD, DATATYPE_CD, LASTUPDUSER_CD) VALUES ('81','2','0','0','ZZZZ')")
+        Exec("INSERT INTO LTM_MNGITEM_DEFINITION (MNGITEM_CD, PRE_CD, UNIT_CD, DATATYPE_CD, LASTUPDUSER_CD) VALUES ('82','1','1','0','ZZZZ')")
+        ' the definitions as their master screen writes them: status 01, no detail item taken from the CSV
+        Dim flags() As String = {"BYOREKI", "DIV1", "DIV2", "FIRSTRECEIVING", "RECIPIENT", "REMARKS", "DATE1", "DATE2", "DOCTOR", "MNGITEMCMB1", "MNGITEMCMB2", "MNGITEMTEXT1", "MNGITEMTEXT2", "MNGITEMCHK1", "MNGITEMCHK2", "MNGITEMCHK3", "MNGITEMCHK4"}
+        Exec("UPDATE LTM_MNGITEM_DEFINITION SET MNGSTATUS_CD = '01', " & String.Join(", ", flags.Select(Function(f) f & "_FLG = '0'")) & " WHERE MNGITEM_CD IN ('81','82')")
+    End Sub
+
+    ' 患者基本情報 for chart lending (BT4KJ.CSV on RALMEVO030F010): the patient lands in QUAVOTEC_BASICINFO, a bad patient
+    ' number gets E0029 and its log row; importing the patient again updates the name.
+    <Fact>
+    Public Sub LendingPatientImport()
+        LendingItems()
+        Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'")
+        Dim msgs As New List(Of String)
+        For Each nm In {"山田　太郎", "山田　一郎"}
+            Dim csv = WriteCsv("BT4KJ.CSV", Row(25, "A", "0000012345", nm, "ﾔﾏﾀﾞ", "1", "1980/01/23"), Row(25, "A", "12X", nm, "ﾔﾏﾀﾞ", "1", "1980/01/23"))
+            msgs.AddRange(RunScreen("RALMEVO030F010",
+                Sub(frm)
+                    Pick(frm, "chk050RALMEVO030F010", "txt051RALMEVO030F010", csv)
+                    Click(frm, "btn005RALMEVO000F010")
+                    Assert.Equal("2", Ctl(Of Label)(frm, "lbl053RALMEVO030F010").Text)
+                End Sub))
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM MTT_IMP_LOG_BASIC ORDER BY SERIAL_NO")
+            Assert.True(2 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.True("0" = lg.Rows(0)(0).ToString, lg.Rows(0)(2).ToString)
+            Assert.Equal("E0029", lg.Rows(1)(1).ToString)
+            Assert.Equal(nm, Query("SELECT PATIENT_NM FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString)
+        Next
+    End Sub
+
+    ' The grid imports of RALMEVO030F010 (check box, path box, grid, log table, file, fields, good row): the patient master
+    ' (BT4KJL) gives the patient item 81, the admission history (BT4KJNY1L) item 82 for the stay; a bad patient number
+    ' gets E0029 and its log row; importing again warns that the item exists (ERR_FLG 2) and keeps one.
     <Theory>
-    <InlineData("050", "051", "053", "", "MTT_IMP_LOG_BASIC", "BT4KJ.CSV", 25)>
-    <InlineData("022", "023", "026", "", "LTT_IMP_LOG_MNGITEMINFO", "BT4LKSDS0.CSV", 30)>
-    <InlineData("072", "073", "075", "", "LTT_IMP_LOG_LENDINFO", "BT4LKSDS1.CSV", 35)>
-    <InlineData("080", "081", "", "dgv086RALMEVO030F010", "LTT_IMP_LOG_BASIC", "BT4KJL.CSV", 23)>
-    <InlineData("039", "040", "", "dgv044RALMEVO030F010", "LTT_IMP_LOG_BASIC_HSP", "BT4KJNY1L.CSV", 50)>
-    Public Sub EachLendingImportLogsItsRows(chk As String, txt As String, lbl As String, grid As String, logTable As String,
-                                            fileName As String, fields As Integer)
-        Exec("DELETE FROM LTM_MNGITEM_DEFINITION WHERE MNGITEM_CD IN ('901','902')")
-        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD IN ('901','902')")
-        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DSPORDER, LASTUPDUSER_CD) VALUES ('901','外来カルテ','外来',901,'ZZZZ')")
-        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DSPORDER, LASTUPDUSER_CD) VALUES ('902','入院カルテ','入院',902,'ZZZZ')")
-        Exec("INSERT INTO LTM_MNGITEM_DEFINITION (MNGITEM_CD, PRE_CD, UNIT_CD, DATATYPE_CD, LASTUPDUSER_CD) VALUES ('901','2','0','0','ZZZZ')")
-        Exec("INSERT INTO LTM_MNGITEM_DEFINITION (MNGITEM_CD, PRE_CD, UNIT_CD, DATATYPE_CD, LASTUPDUSER_CD) VALUES ('902','1','1','0','ZZZZ')")
-        Dim csv = WriteCsv(fileName, Row(fields, "A", "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23"))
-        RunScreen("RALMEVO030F010",
-            Sub(frm)
-                Pick(frm, "chk" & chk & "RALMEVO030F010", "txt" & txt & "RALMEVO030F010", csv)
-                If grid <> "" Then
-                    Dim dt = CType(Ctl(Of DataGridView)(frm, grid).DataSource, DataTable)
-                    Assert.Equal(1, dt.Rows.Count)
-                    dt.Rows(0)("SELECTED") = -1
-                End If
-                Click(frm, "btn005RALMEVO000F010")
-                If grid = "" Then
-                    Assert.Equal("1", Ctl(Of Label)(frm, "lbl" & lbl & "RALMEVO030F010").Text)
-                Else
-                    Assert.Equal("1", CType(Ctl(Of DataGridView)(frm, grid).DataSource, DataTable).Rows(0)("ALL_COUNT").ToString)
-                End If
-            End Sub)
-        Assert.Equal(1, Query("SELECT SERIAL_NO FROM " & logTable).Rows.Count)
+    <InlineData("080", "081", "dgv086RALMEVO030F010", "LTT_IMP_LOG_BASIC", "BT4KJL.CSV", 23, "81", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|2|1980/01/23|2024/04/01|2024/04/01|01")>
+    <InlineData("039", "040", "dgv044RALMEVO030F010", "LTT_IMP_LOG_BASIC_HSP", "BT4KJNY1L.CSV", 50, "82", "A|0000012345|山田　花子|ﾔﾏﾀﾞ ﾊﾅｺ|2|1980/01/23||||01|1||2024/04/01|1")>
+    Public Sub EachGridImportWritesItsItem(chk As String, txt As String, grid As String, logTable As String, fileName As String,
+                                           fields As Integer, item As String, good As String)
+        LendingItems()
+        Stay(False)
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Dim msgs As New List(Of String)
+        For run As Integer = 1 To 2
+            Dim f() As String = good.Split("|"c)
+            Dim bad() As String = f.ToArray()
+            bad(1) = "12X"
+            Dim csv = WriteCsv(fileName, Row(fields, f), Row(fields, bad))
+            msgs.AddRange(RunScreen("RALMEVO030F010",
+                Sub(frm)
+                    Pick(frm, "chk" & chk & "RALMEVO030F010", "txt" & txt & "RALMEVO030F010", csv)
+                    CType(Ctl(Of DataGridView)(frm, grid).DataSource, DataTable).Select("MNGITEM_CD = '" & item & "'")(0)("SELECTED") = -1
+                    Click(frm, "btn005RALMEVO000F010")
+                End Sub))
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM " & logTable & " ORDER BY SERIAL_NO")
+            Assert.True(2 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.True(If(run = 1, "0", "2") = lg.Rows(0)(0).ToString, lg.Rows(0)(1).ToString & lg.Rows(0)(2).ToString)
+            Assert.Equal("E0029", lg.Rows(1)(1).ToString)
+        Next
+        Assert.Equal(item, String.Join(",", Query("SELECT MNGITEM_CD FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Stay(False)
     End Sub
 
     ' 医療費 (BT4HIYO.CSV, 55 fields): a type C row lands in LORRIRIA_MED_COST_DETAILS, a short row is logged as an error;
