@@ -22,10 +22,12 @@ Public Class RalmevoTests
         If Environment.GetEnvironmentVariable("SQLSS_PORT") IsNot Nothing Then
             clsSysMst.ctlConfigData.DS = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSS_PORT")
         End If
-        ' the site's settings for these tests (link mode 1, one row per stay), before the start reads XTM_ENV
-        Exec("DELETE FROM XTM_ENV WHERE OPERATING_SET_CD IN ('00137','00138')")
+        ' the site's settings for these tests (link mode 1, one row per stay, medical-cost details by management number),
+        ' before the start reads XTM_ENV
+        Exec("DELETE FROM XTM_ENV WHERE OPERATING_SET_CD IN ('00137','00138','00139')")
         Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD, GRP_CD, PRD_CD, GRP2_NM, SET_NM, SET_VAL, DSPORDER, LASTUPDUSER_CD) VALUES ('00137',1,1,'ｼｽﾃﾑ連携','連携方式','1',137,'ZZZZ')")
         Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD, GRP_CD, PRD_CD, GRP2_NM, SET_NM, SET_VAL, DSPORDER, LASTUPDUSER_CD) VALUES ('00138',1,1,'ｼｽﾃﾑ連携','繰り返し','1',138,'ZZZZ')")
+        Exec("INSERT INTO XTM_ENV (OPERATING_SET_CD, GRP_CD, PRD_CD, GRP2_NM, SET_NM, SET_VAL, DSPORDER, LASTUPDUSER_CD) VALUES ('00139',1,1,'ｼｽﾃﾑ連携','医療費管理No','1',139,'ZZZZ')")
         ' the paths that show the lending rows of RALMEVO010F010 and are the lending screen's default files
         Exec("UPDATE XTM_ENV SET SET_VAL = '" & Path.Combine(Dir, "BT4LKSDS0.CSV") & "' WHERE OPERATING_SET_CD = '00108'")
         Exec("UPDATE XTM_ENV SET SET_VAL = '" & Path.Combine(Dir, "BT4KJNY1L.CSV") & "' WHERE OPERATING_SET_CD = '00109'")
@@ -385,7 +387,12 @@ Public Class RalmevoTests
         PrintSetting("RALMEVO010F010", "RALMEVO010R100")
         Dim costs() As String = Enumerable.Repeat("0", 45).ToArray()
         costs(0) = "1200"
-        Dim csv = WriteCsv("BT4HIYO.CSV", Row(55, {"C", "0000012345", "01", "2024/04/05"}.Concat(costs).ToArray()), Row(5, "C", "0000012345"))
+        Dim detail = Function() As String
+                         Dim f() As String = Row(55, {"C", "0000012345", "01", "2024/04/05"}.Concat(costs).ToArray()).Split(","c)
+                         f(51) = "1001"
+                         Return String.Join(",", f)
+                     End Function
+        Dim csv = WriteCsv("BT4HIYO.CSV", detail(), Row(5, "C", "0000012345"))
         Dim msgs = RunScreen("RALMEVO010F010",
             Sub(frm)
                 Ctl(Of CheckBox)(frm, "chk120RALMEVO010F010").Checked = True
@@ -409,6 +416,17 @@ Public Class RalmevoTests
         Assert.Equal("1", lg.Rows(1)(0).ToString)
         Assert.Equal(1, Query("SELECT PRT_ID FROM XTW_HEADER_WORK WHERE PRT_ID = 'RALMEVO010R100'").Rows.Count)
         Assert.True("1200" = Query("SELECT TOTAL_MED_COST FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'").Rows(0)(0).ToString, String.Join(" | ", msgs))
+        ' importing the detail again (same management number) replaces it
+        costs(0) = "1500"
+        csv = WriteCsv("BT4HIYO.CSV", detail())
+        RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Ctl(Of CheckBox)(frm, "chk120RALMEVO010F010").Checked = True
+                Ctl(Of TextBox)(frm, "txt121RALMEVO010F010").Text = csv
+                Click(frm, "btn128RALMEVO010F010")
+                Application.OpenForms.OfType(Of RALMEVO.RALMEVO020F010)().Single().Close()
+            End Sub)
+        Assert.Equal("1500", String.Join(",", Query("SELECT MED_COST01 FROM LORRIRIA_MED_COST_DETAILS WHERE PATIENT_NO = '0000012345'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
     End Sub
 
     ' 入退院歴 (BT4KJNY1.CSV, 50 fields): the admission lands in LORRIRIA_HSP, a bad patient number is logged as an error;
