@@ -1,6 +1,7 @@
 ' SQL Server stand-in: a small TDS 7.4 server on 127.0.0.1 that hands each statement to PostgreSQL.
 ' The code connects with System.Data.SqlClient unchanged (Data Source=127.0.0.1,PORT); Translator.vb turns its
-' T-SQL into PostgreSQL. Settings (environment): SQLSS_PORT (TDS, default 14330), SQLSS_PGPORT (default 54330),
+' T-SQL into PostgreSQL. Settings (environment): SQLSS_PORT (TDS, default 14330), SQLSS_PGPORT (default: the port of
+' the cluster in SQLSS_DIR, else 54330), SQLSS_DIR (/tmp/sqlss),
 ' SQLSS_PGHOST (127.0.0.1), SQLSS_PGUSER (postgres), SQLSS_PGBIN (pg_dump for BACKUP DATABASE), SQLSS_DEFAULTDB (bt4db).
 ' Modes: no argument = serve; --create DB = drop and create the database and run pg_init.sql;
 ' --run DB FILE... = run T-SQL files through the translator (db/create.sh uses both).
@@ -11,13 +12,21 @@ Imports Npgsql
 
 Module Program
     Public PgHost As String = Env("SQLSS_PGHOST", "127.0.0.1")
-    Public PgPort As String = Env("SQLSS_PGPORT", "54330")
+    Public PgPort As String = Env("SQLSS_PGPORT", ClusterPort())
     Public PgUser As String = Env("SQLSS_PGUSER", "postgres")
     Public DefaultDb As String = Env("SQLSS_DEFAULTDB", "bt4db")
 
     Function Env(name As String, def As String) As String
         Dim v = Environment.GetEnvironmentVariable(name)
         Return If(String.IsNullOrEmpty(v), def, v)
+    End Function
+
+    ' Without SQLSS_PGPORT: the port of the cluster start.sh runs in SQLSS_DIR (postmaster.pid's fourth line), so that
+    ' --run and --create reach the stand-in's own database and not another cluster on the default port.
+    Function ClusterPort() As String
+        Dim pid = IO.Path.Combine(Env("SQLSS_DIR", "/tmp/sqlss"), "pg", "postmaster.pid")
+        Dim lines = If(IO.File.Exists(pid), IO.File.ReadAllLines(pid), Array.Empty(Of String)())
+        Return If(lines.Length > 3, lines(3).Trim(), "54330")
     End Function
 
     Function PgConnString(db As String) As String

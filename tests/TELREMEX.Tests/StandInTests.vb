@@ -57,14 +57,22 @@ Public Class StandInTests
         End Using
     End Sub
 
-    ' A batch of INSERT statements separated by ';' inserts each row once.
+    ' A file of INSERT statements separated by ';' run through the stand-in's --run (as db/create.sh runs the seed, here
+    ' without SQLSS_PGPORT) inserts each row once into the stand-in's own database.
     <Fact>
     Public Sub MultiStatementInsertBatch()
         Using db As New clsDB(TestDb.Config())
             db.setSQL("DELETE FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM = 'STANDIN-TEST'") : db.execNonQuery(True)
-            db.setSQL("INSERT INTO QUAVOTEC_STARTSTATUS (HOST_NM, FNC_CD) VALUES ('STANDIN-TEST', 'A');" & vbCrLf &
-                      "INSERT INTO QUAVOTEC_STARTSTATUS (HOST_NM, FNC_CD) VALUES ('STANDIN-TEST', 'B');")
-            db.execNonQuery(True)
+            Dim dir = If(Environment.GetEnvironmentVariable("SQLSS_DIR"), "/tmp/sqlss")
+            Dim sql = IO.Path.Combine(IO.Path.GetTempPath(), "standin-batch.sql")
+            IO.File.WriteAllText(sql, "INSERT INTO QUAVOTEC_STARTSTATUS (HOST_NM, FNC_CD) VALUES ('STANDIN-TEST', 'A');" & vbLf &
+                                      "INSERT INTO QUAVOTEC_STARTSTATUS (HOST_NM, FNC_CD) VALUES ('STANDIN-TEST', 'B');" & vbLf)
+            Dim psi As New ProcessStartInfo("dotnet", IO.Path.Combine(dir, "bin", "SqlServerStandIn.dll") & " --run BT4DB " & sql) With {.UseShellExecute = False}
+            psi.EnvironmentVariables.Remove("SQLSS_PGPORT")
+            Using p = Process.Start(psi)
+                p.WaitForExit()
+                Assert.Equal(0, p.ExitCode)
+            End Using
             Assert.Equal(2, StartRows(db))
             db.setSQL("DELETE FROM QUAVOTEC_STARTSTATUS WHERE HOST_NM = 'STANDIN-TEST'") : db.execNonQuery(True)
         End Using
