@@ -195,6 +195,20 @@ Public Class RalmevoTests
         Exec("INSERT INTO LORRIRIA_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, START_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, 1, '01', '2024-04-01', 'ZZZZ', '2024-04-01')")
     End Sub
 
+    Private Shared ownChartItems As Boolean
+
+    ''' <summary>The lending items 1 (chart) and 2 (summary) whose status the admission imports keep, unless the seed gives
+    ''' them; add = False removes them again if this added them.</summary>
+    Private Shared Sub ChartItems(add As Boolean)
+        If add AndAlso Query("SELECT LENDITEM_CD FROM MTM_LENDITEM WHERE LENDITEM_CD IN ('1','2')").Rows.Count = 0 Then
+            Exec("INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, UNIT_CD, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('1', 'カルテ', '1', 'ZZZZ', GETDATE()), ('2', 'サマリ', '1', 'ZZZZ', GETDATE())")
+            ownChartItems = True
+        ElseIf Not add AndAlso ownChartItems Then
+            Exec("DELETE FROM MTM_LENDITEM WHERE LENDITEM_CD IN ('1','2')")
+            ownChartItems = False
+        End If
+    End Sub
+
     ' 患者基本情報 (BT4KJ.CSV): one good row lands in QUAVOTEC_BASICINFO, a bad patient number is logged as an error;
     ' the preview of the result list (R080) writes its header work row; a second import updates the patient.
     <Fact>
@@ -278,6 +292,7 @@ Public Class RalmevoTests
     Public Sub EachImportLandsGoodRowsAndLogsBadOnes(chk As String, txt As String, logTable As String, fileName As String,
                                                       fields As Integer, table As String, good As String, again As String, rows As Integer)
         Stay()
+        ChartItems(True)
         If table <> "LORRIRIA_HSP" Then Exec("DELETE FROM " & table & " WHERE PATIENT_NO = '0000012345'")
         Dim msgs As New List(Of String)
         For Each type In {"A", again}
@@ -299,6 +314,7 @@ Public Class RalmevoTests
         Assert.Equal(rows, Query("SELECT PATIENT_NO FROM " & table & " WHERE PATIENT_NO = '0000012345'").Rows.Count)
         If table <> "LORRIRIA_HSP" Then Exec("DELETE FROM " & table & " WHERE PATIENT_NO = '0000012345'")
         Stay(False)
+        ChartItems(False)
     End Sub
 
     ''' <summary>A managed item for the patient master (81) and one for the admission history (82) in the item masters, each
@@ -434,9 +450,7 @@ Public Class RalmevoTests
     <Fact>
     Public Sub AdmissionHistoryImport()
         Stay(False)
-        ' the lending items 1 (chart) and 2 (summary) the import keeps the status of, unless the seed gives them
-        Dim own As Boolean = Query("SELECT LENDITEM_CD FROM MTM_LENDITEM WHERE LENDITEM_CD IN ('1','2')").Rows.Count = 0
-        If own Then Exec("INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, UNIT_CD, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('1', 'カルテ', '1', 'ZZZZ', GETDATE()), ('2', 'サマリ', '1', 'ZZZZ', GETDATE())")
+        ChartItems(True)
         Dim adm = Function(pno As String, outDt As String) As String
                        Dim f() As String = Row(50, If(outDt = "", "A", "B"), pno, "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23", "", "", "", "01", "1", "", "2024/04/01", "1").Split(","c)
                        f(15) = outDt : f(16) = If(outDt = "", "", "1")
@@ -459,7 +473,7 @@ Public Class RalmevoTests
         Assert.Equal(1, hsp.Rows.Count)
         Assert.Equal(New Date(2024, 4, 10), CDate(hsp.Rows(0)(0)))
         Stay(False)
-        If own Then Exec("DELETE FROM MTM_LENDITEM WHERE LENDITEM_CD IN ('1','2')")
+        ChartItems(False)
     End Sub
 
     ' 病名 (BT4BM.CSV, 45 fields): a disease of the patient's stay lands in LORRIRIA_DISEASE, one with a bad diagnosis date
