@@ -483,8 +483,9 @@ Public Class frmBase
 
                 ' Show is modeless and returns at once. If a cancel was flagged on this form while
                 ' the child was shown, this form stays enabled and the flag is reset. In both
-                ' cases the lock stays taken.
-                If Not getCancelFlg() Then
+                ' cases the lock stays taken. A child already closed on opening (Mono raises its
+                ' Shown within Show) has given this form back through backForm.
+                If Not getCancelFlg() AndAlso CType(obj, Form).Visible Then
                     '他の画面をEnableを０にする
                     Me.Enabled = False
                 Else
@@ -886,7 +887,8 @@ Public Class frmBase
         '1.ログ出力
         '------------------------------
 
-        Invoke(logPtr, New Object() {level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr})
+        ' A form closed in Load (Mono still raises its Shown) or disposed has no window to Invoke on.
+        If IsHandleCreated Then Invoke(logPtr, New Object() {level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr}) Else logPtr.DynamicInvoke(level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr)
 
     End Sub
 
