@@ -196,6 +196,22 @@ Public Class frmBase
         tsl004frmBase.Text = DateTime.Now.ToString("yyyy/MM/dd")
         tsl005frmBase.Text = DateTime.Now.ToString("HH:mm:ss")
 
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then addGridCurrentCellChanged(Me)
+
+    End Sub
+
+    ' Mono keeps the currency manager's position on the row whose current cell was cleared and then refuses to hide
+    ' that row; Windows hides it. Under Mono a cleared current cell leaves the grid's currency manager on no row.
+    Private Sub addGridCurrentCellChanged(ByVal ctl As Control)
+        For Each c As Control In ctl.Controls
+            If TypeOf c Is DataGridView Then AddHandler CType(c, DataGridView).CurrentCellChanged, AddressOf grid_CurrentCellChanged
+            addGridCurrentCellChanged(c)
+        Next
+    End Sub
+
+    Private Sub grid_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim g As DataGridView = CType(sender, DataGridView)
+        If g.CurrentCell Is Nothing AndAlso g.DataSource IsNot Nothing Then GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(g.BindingContext(g.DataSource, g.DataMember), -1)
     End Sub
 
     '*******************************************************************************

@@ -1,0 +1,26 @@
+' Screens under Mono: filtering a master list to another item hides the grid's current row.
+Imports Xunit
+
+Public Class MonoScreenTests
+    <Fact>
+    Public Sub StatusListFiltersToEachItem()
+        For Each t In {"LTM_MNGITEM", "LTM_MNGITEMMNGSTATUS"}
+            Exec("DELETE FROM " & t & " WHERE MNGITEM_CD IN ('T4','T5')")
+        Next
+        For Each i In {"T4", "T5"}
+            Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, LASTUPDUSER_CD) VALUES ('" & i & "', N'物" & i & "', N'" & i & "', '0001')")
+            Exec("INSERT INTO LTM_MNGITEMMNGSTATUS (MNGITEM_CD, MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS_RNM, LASTUPDUSER_CD) VALUES ('" & i & "', '1', N'在庫', N'在', '0001')")
+        Next
+        Run(Sub(msgs)
+                Dim lms = OpenMenu("LMS", "LMS010F010")
+                Click(lms, "btn012LMS010F010")                          '管理状況
+                Dim f = Child(Of LMS.LMS030F010)(lms)
+                SetText(f, "cmb002LMS030F010", "T4", "cmb002LMS030F010", "T5")
+                Dim g = Ctl(Of DataGridView)(f, "dgv022LMS030F010")
+                Assert.Equal({"T5"}, g.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells("c01022LMS030F010").Value)).Distinct().ToArray())
+                Assert.Empty(msgs)
+                f.Close()
+                lms.Close()
+            End Sub)
+    End Sub
+End Class
