@@ -202,11 +202,47 @@ Public Class frmBase
 
     ' Mono keeps the currency manager's position on the row whose current cell was cleared and then refuses to hide
     ' that row; Windows hides it. Under Mono a cleared current cell leaves the grid's currency manager on no row.
+    ' Mono's check box cells also read only Boolean values and ignore TrueValue/FalseValue, which Windows maps: the
+    ' grid's check boxes are drawn from TrueValue, a click toggles from it and a committed tick is written as it.
     Private Sub addGridCurrentCellChanged(ByVal ctl As Control)
         For Each c As Control In ctl.Controls
-            If TypeOf c Is DataGridView Then AddHandler CType(c, DataGridView).CurrentCellChanged, AddressOf grid_CurrentCellChanged
+            If TypeOf c Is DataGridView Then
+                AddHandler CType(c, DataGridView).CurrentCellChanged, AddressOf grid_CurrentCellChanged
+                AddHandler CType(c, DataGridView).CellPainting, AddressOf grid_CellPainting
+                AddHandler CType(c, DataGridView).CellMouseDown, AddressOf grid_CellMouseDown
+                AddHandler CType(c, DataGridView).CellValueChanged, AddressOf grid_CellValueChanged
+            End If
             addGridCurrentCellChanged(c)
         Next
+    End Sub
+
+    Private Function getMappedCheck(ByVal g As DataGridView, ByVal col As Integer, ByVal row As Integer) As DataGridViewCheckBoxCell
+        If col < 0 OrElse row < 0 OrElse Not TypeOf g(col, row) Is DataGridViewCheckBoxCell Then Return Nothing
+        Dim c As DataGridViewCheckBoxCell = CType(g(col, row), DataGridViewCheckBoxCell)
+        If c.TrueValue Is Nothing OrElse TypeOf c.Value Is Boolean Then Return Nothing
+        Return c
+    End Function
+
+    Private Sub grid_CellPainting(ByVal sender As Object, ByVal e As DataGridViewCellPaintingEventArgs)
+        Dim c As DataGridViewCheckBoxCell = getMappedCheck(CType(sender, DataGridView), e.ColumnIndex, e.RowIndex)
+        If c Is Nothing Then Exit Sub
+        e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+        CheckBoxRenderer.DrawCheckBox(e.Graphics, New Point(e.CellBounds.X + (e.CellBounds.Width - 13) \ 2, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2), _
+                                      If(Not IsDBNull(c.EditedFormattedValue) AndAlso CBool(c.EditedFormattedValue), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+        e.Handled = True
+    End Sub
+
+    Private Sub grid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+        Dim c As DataGridViewCheckBoxCell = getMappedCheck(CType(sender, DataGridView), e.ColumnIndex, e.RowIndex)
+        If c Is Nothing Then Exit Sub
+        GetType(DataGridViewCheckBoxCell).GetField("editingCellFormattedValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(c, Object.Equals(c.Value.ToString(), c.TrueValue.ToString()))
+        GetType(DataGridViewCheckBoxCell).GetField("editingCellValueChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(c, True)
+    End Sub
+
+    Private Sub grid_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+        Dim c As DataGridViewCheckBoxCell = getMappedCheck(CType(sender, DataGridView), e.ColumnIndex, e.RowIndex)
+        If c Is Nothing OrElse IsDBNull(c.Value) OrElse c.Value.ToString() = c.TrueValue.ToString() OrElse c.Value.ToString() = CStr(c.FalseValue) Then Exit Sub
+        c.Value = If(CBool(c.Value), c.TrueValue, c.FalseValue)
     End Sub
 
     Private Sub grid_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)

@@ -1,4 +1,6 @@
-' Screens under Mono: captions of the 23-px buttons (Mono draws no text taller than the button's text box).
+' Screens under Mono: captions of the 23-px buttons (Mono draws no text taller than the button's text box); grid check
+' boxes whose column maps ticks to TrueValue/FalseValue (-1/0).
+Imports System.Reflection
 Imports Xunit
 
 Public Class MonoScreenTests
@@ -12,5 +14,40 @@ Public Class MonoScreenTests
                 Next
                 frm.Close()
             End Sub)
+    End Sub
+
+    ''' <summary>貸出: a click on a row's check box ticks it as -1 and counts it; a second click unticks it (0).</summary>
+    <Fact>
+    Public Sub ClickTogglesTheLendRowTick()
+        ZalvanoTests.SeedData()
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                Ctl(Of CheckBox)(frm, "chk128ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk152ZALVANO010F010").Checked = False         '表示と同時に選択 off: rows come unticked
+                Ctl(Of TabControl)(frm, "tab001ZALVANO010F010").SelectedTab = Ctl(Of TabPage)(frm, "tpg127ZALVANO010F010")
+                Pump()
+                Dim m = Ctl(Of Control)(frm, "msk147ZALVANO010F010")
+                m.Text = ZalvanoTests.PNO
+                m.Focus()
+                frm.ActiveControl = m
+                frm.EnterProc()
+                Pump()
+                Dim g = Ctl(Of DataGridView)(frm, "dgv162ZALVANO010F010")
+                Assert.True(g.Rows.Count > 0, String.Join(" / ", msgs))
+                Dim col = g.Columns.OfType(Of DataGridViewCheckBoxColumn)().First().Index
+                For Each want In {"-1", "0"}
+                    g.CurrentCell = g(col, 0)
+                    Raise(g, "OnCellMouseDown", New DataGridViewCellMouseEventArgs(col, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                    Raise(g, "OnCellContentClick", New DataGridViewCellEventArgs(col, 0))
+                    Pump()
+                    Assert.Equal(want, g(col, 0).Value.ToString())
+                Next
+                Assert.Empty(msgs)
+                frm.Close()
+            End Sub)
+    End Sub
+
+    Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
+        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 End Class
