@@ -141,6 +141,12 @@ Public Class BT_NumericUpDown
         End Set
     End Property
 
+    ' Mono lays the text box under the spin buttons, which hide right-aligned numbers; Windows ends it at the buttons.
+    Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+        MyBase.OnLayout(e)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Controls.Count > 1 Then Controls(1).Width = Controls(0).Left
+    End Sub
+
     Protected Overrides Sub OnEnter(ByVal e As EventArgs)
         If Not DesignMode AndAlso MyBase.TopLevelControl IsNot Nothing Then
             DirectCast(MyBase.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "OnEnter", String.Format("編集開始 Start"))

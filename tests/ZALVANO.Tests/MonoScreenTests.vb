@@ -47,6 +47,17 @@ Public Class MonoScreenTests
             End Sub)
     End Sub
 
+    ''' <summary>督促: the days field's right-aligned number is not under its spin buttons.</summary>
+    <Fact>
+    Public Sub ReminderDaysNumberIsBesideItsSpinButtons()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                Dim n = Ctl(Of NumericUpDown)(frm, "nud014ZALVANO020F010")
+                Assert.True(n.Controls(1).Right <= n.Controls(0).Left, n.Controls(1).Bounds.ToString())
+                frm.Close()
+            End Sub)
+    End Sub
+
     Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
         c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
