@@ -209,7 +209,8 @@ Public Class frmBase
             If TypeOf c Is DataGridView Then
                 AddHandler CType(c, DataGridView).CurrentCellChanged, AddressOf grid_CurrentCellChanged
                 AddHandler CType(c, DataGridView).CellPainting, AddressOf grid_CellPainting
-                AddHandler CType(c, DataGridView).CellMouseDown, AddressOf grid_CellMouseDown
+                AddHandler CType(c, DataGridView).CellMouseDown, Sub(g, e) seedCheck(CType(g, DataGridView), e.ColumnIndex, e.RowIndex)
+                AddHandler CType(c, DataGridView).CellBeginEdit, Sub(g, e) seedCheck(CType(g, DataGridView), e.ColumnIndex, e.RowIndex)
                 AddHandler CType(c, DataGridView).CellValueChanged, AddressOf grid_CellValueChanged
             End If
             addGridCurrentCellChanged(c)
@@ -232,8 +233,9 @@ Public Class frmBase
         e.Handled = True
     End Sub
 
-    Private Sub grid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
-        Dim c As DataGridViewCheckBoxCell = getMappedCheck(CType(sender, DataGridView), e.ColumnIndex, e.RowIndex)
+    ' A click or an edit starts from the row's tick (Mono starts an edit unticked and toggles a non-Boolean as unticked).
+    Private Sub seedCheck(ByVal g As DataGridView, ByVal col As Integer, ByVal row As Integer)
+        Dim c As DataGridViewCheckBoxCell = getMappedCheck(g, col, row)
         If c Is Nothing Then Exit Sub
         GetType(DataGridViewCheckBoxCell).GetField("editingCellFormattedValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(c, Object.Equals(c.Value.ToString(), c.TrueValue.ToString()))
         GetType(DataGridViewCheckBoxCell).GetField("editingCellValueChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(c, True)

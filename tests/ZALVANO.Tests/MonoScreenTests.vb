@@ -58,6 +58,32 @@ Public Class MonoScreenTests
             End Sub)
     End Sub
 
+    ''' <summary>受領 with 表示と同時に選択: the row ticked on display is the grid's current cell, in edit; ending the edit (as F7
+    ''' does before it writes the ticked rows) keeps its tick.</summary>
+    <Fact>
+    Public Sub CurrentTickedReceiptRowKeepsItsTick()
+        ZalvanoTests.SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL WHERE PATIENT_NO='" & ZalvanoTests.PNO & "'")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                Ctl(Of CheckBox)(frm, "chk003ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk028ZALVANO010F010").Checked = True
+                Ctl(Of TabControl)(frm, "tab001ZALVANO010F010").SelectedTab = Ctl(Of TabPage)(frm, "tpg002ZALVANO010F010")
+                Pump()
+                Dim m = Ctl(Of Control)(frm, "msk023ZALVANO010F010")
+                m.Text = ZalvanoTests.PNO
+                m.Focus()
+                frm.ActiveControl = m
+                frm.EnterProc()
+                Pump()
+                Dim g = Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010")
+                Assert.True(g.IsCurrentCellInEditMode AndAlso g.CurrentCell.ColumnIndex = 0)
+                g.EndEdit()
+                Assert.Equal("-1", g(0, 0).Value.ToString())
+                frm.Close()
+            End Sub)
+    End Sub
+
     Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
         c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
