@@ -54,10 +54,13 @@ Public Class LMS000F020
                 End If
                 db.execQueryDa(dtGrp)
             End Using
-            dgvGrp.DataSource = dtGrp
+            '一覧は表の写し（Mono の一覧は表に結ぶと新しい行へのクリックで空の行を確定する）
             Dim hdr() As String = {"コード", "名称", "略称", "表示順"}
             For i As Integer = 0 To hdr.Length - 1
-                dgvGrp.Columns(i).HeaderText = hdr(i)
+                dgvGrp.Columns.Add(dtGrp.Columns(i).ColumnName, hdr(i))
+            Next
+            For Each dr As DataRow In dtGrp.Rows
+                dgvGrp.Rows.Add(dr.ItemArray)
             Next
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -83,13 +86,13 @@ Public Class LMS000F020
         log(TELREMEX.clsSysMst.logLevel.NRM, "saveProc", "グループマスタ保存 Start")
         dgvGrp.EndEdit()
         Dim cds As New List(Of String)
-        For Each dr As DataRow In dtGrp.Rows
-            If dr.RowState = DataRowState.Deleted Then Continue For
-            Dim cd As String = dr("CD").ToString.Trim
+        For Each dr As DataGridViewRow In dgvGrp.Rows
+            If dr.IsNewRow Then Continue For
+            Dim cd As String = Convert.ToString(dr.Cells("CD").Value).Trim
             If cd.Length = 0 Then
                 showMsg("E0001", "コード")
                 Return False
-            ElseIf dr("NM").ToString.Trim.Length = 0 Then
+            ElseIf Convert.ToString(dr.Cells("NM").Value).Trim.Length = 0 Then
                 showMsg("E0001", "名称")
                 Return False
             ElseIf cds.Contains(cd) Then
@@ -117,13 +120,13 @@ Public Class LMS000F020
                 db.setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
                 db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 db.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
-                For Each dr As DataRow In dtGrp.Rows
-                    If dr.RowState = DataRowState.Deleted Then Continue For
+                For Each dr As DataGridViewRow In dgvGrp.Rows
+                    If dr.IsNewRow Then Continue For
                     If pByMngItem Then db.setVal("@MNGITEM_CD", pMngItemCd)
-                    db.setVal("@CD", dr("CD").ToString.Trim)
-                    db.setVal("@NM", dr("NM").ToString)
-                    db.setVal("@RNM", dr("RNM").ToString, True)
-                    db.setVal("@DSPORDER", If(IsNumeric(dr("DSPORDER")), CInt(dr("DSPORDER")), 0), IsNumeric(dr("DSPORDER")))
+                    db.setVal("@CD", Convert.ToString(dr.Cells("CD").Value).Trim)
+                    db.setVal("@NM", Convert.ToString(dr.Cells("NM").Value))
+                    db.setVal("@RNM", Convert.ToString(dr.Cells("RNM").Value))
+                    db.setVal("@DSPORDER", If(IsNumeric(dr.Cells("DSPORDER").Value), CInt(dr.Cells("DSPORDER").Value), 0), Not IsNumeric(dr.Cells("DSPORDER").Value))
                     db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
                     db.setVal("@LASTUPD_DT", Date.Now)
                     db.execNonQuery(False)
@@ -134,7 +137,6 @@ Public Class LMS000F020
                 Throw
             End Try
         End Using
-        dtGrp.AcceptChanges()
         showMsg("I0004")
         Return True
     End Function

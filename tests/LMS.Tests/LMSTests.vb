@@ -37,10 +37,10 @@ Public Class LMSTests
                 'グループ (LMS020F020): one new row, saved
                 Click(itm, "btn121LMS020F010")
                 Dim grp = Child(Of LMS.LMS020F020)(itm)
-                Dim dt = CType(grp.dgvGrp.DataSource, DataTable)
-                dt.Rows.Add("T9", "試験グループ", "試G", 1)
+                grp.dgvGrp.CurrentCell = grp.dgvGrp.Rows(grp.dgvGrp.NewRowIndex).Cells(0)     'a click on the new row makes no blank row
+                grp.dgvGrp.Rows.Add("T9", "試験グループ", "試G", 1)
                 Assert.True(grp.saveProc())
-                Assert.Equal("試験グループ", Rows("SELECT MNGITEM_GRP_NM FROM LTM_MNGITEM_GRP WHERE MNGITEM_GRP_CD='T9'").Rows(0)(0))
+                Assert.Equal({"試験グループ", "試G", "1"}, Rows("SELECT MNGITEM_GRP_NM, MNGITEM_GRP_RNM, DSPORDER FROM LTM_MNGITEM_GRP WHERE MNGITEM_GRP_CD='T9'").Rows(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
                 grp.Close()
                 Application.DoEvents()
                 '管理物
@@ -88,7 +88,7 @@ Public Class LMSTests
     Public Sub StatusKeepLocationDivisionAndLendingComboAreAddedAndDeleted()
         Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD='T3'")
         Exec("IF NOT EXISTS (SELECT * FROM LTM_LENDFREEITEM) INSERT INTO LTM_LENDFREEITEM (LENDCMB1TITLE_NM, LASTUPDUSER_CD) VALUES (N'貸出コンボ一', '0001')")
-        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DIV1TITLE, DIV1TITLE_RNM, DIV1TEXT_FLG, MNGITEMCMB1TITLE, MNGITEMCMB1TITLE_RNM, LASTUPDUSER_CD) VALUES ('T3', N'試験物3', N'試3', N'区分一', N'区一', '1', N'コンボ一', N'コ一', '0001')")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DIV1TITLE, DIV1TITLE_RNM, DIV1TEXT_FLG, MNGITEMCMB1TITLE, MNGITEMCMB1TITLE_RNM, LASTUPDUSER_CD) VALUES ('T3', N'試験物3', N'試3', N'区分一', N'区一', '0', N'コンボ一', N'コ一', '0001')")
         Run(Sub(msgs)
                 Dim lms = OpenMenu("LMS", "LMS010F010")
                 Click(lms, "btn012LMS010F010")                          '管理状況
@@ -119,7 +119,7 @@ Public Class LMSTests
                 Dim g1 As New LMS.LMS080F020 With {.pMngItemCd = "T2"}
                 lms.nextForm(g1)                                        'as LMS080F010 opens it (btn027, 区分1)
                 Pump()
-                CType(g1.dgvGrp.DataSource, DataTable).Rows.Add("01", "区分グループ１", "区G1", 1)
+                g1.dgvGrp.Rows.Add("01", "区分グループ１", "区G1", 1)
                 Assert.True(g1.saveProc())
                 g1.Close()
                 lms.Close()
