@@ -1114,8 +1114,8 @@ Public Class LMS080F010
                 db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
                 db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
 
-                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
-                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
+                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Cmb_Type))
+                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Cmb_Type))
                 db.execQueryDa(dt)
             End Using
         Catch ex As Exception
@@ -1238,8 +1238,8 @@ Public Class LMS080F010
                 db.setParamDa("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
                 db.setParamDa("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNVarChar)
 
-                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
-                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Txt_Type))
+                db.setValDa("@DIV1TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Cmb_Type))
+                db.setValDa("@DIV2TEXT_FLG", CStr(clsConst.Enum_DivType_Flg.Cmb_Type))
                 db.execQueryDa(dt)
             End Using
         Catch ex As Exception
