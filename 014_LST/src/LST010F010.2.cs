@@ -75,6 +75,8 @@ namespace LST
         {
             try { this.exeOutput(); }
             catch (Exception ex) { this.ErrorProc(ex, true); }
+            // Under Mono without a window manager a closed message box leaves the keys with no window: F12 would not reach the screen
+            this.ActiveControl?.Focus();
         }
 
         /// <summary>出力：選んだ集計を縦横の表にして Excel へ、指定があれば明細を CSV へ出す</summary>
@@ -142,7 +144,7 @@ namespace LST
 
             clsLST010F010.PrmShtData prm = new clsLST010F010.PrmShtData();
             prm.Title = string.IsNullOrEmpty(this.txt009LST010F010.Text) ? this.cmb007LST010F010.Text : this.txt009LST010F010.Text;
-            prm.MngItem = kind < 4 ? mngItem + " " + this.getLabel(this.getNames(sqlLST010F010.itmMNGITEM_CD), mngItem) : "全て";
+            prm.MngItem = kind < 4 ? this.getLabel(this.getNames(sqlLST010F010.itmMNGITEM_CD), mngItem) : "全て";
             prm.DateFrom = dtFrom;
             prm.DateTo = dtTo;
             bool ret;
@@ -265,6 +267,7 @@ namespace LST
             {
                 this.ErrorProc(ex, true);
             }
+            this.ActiveControl?.Focus();        // as after 出力
         }
     }
 }

@@ -107,9 +107,10 @@ Public Class LSRTests
                 Dim dtl = Child(Of LSR.LMN.LMN010F060)(list)
                 SetText(dtl, "txt002LMN010F060", "LSRT0001")
                 Click(dtl, "btn003LMN010F060")        '貸出
-                Dim sql = "SELECT L.BORROWER_CD, L.BACK_DT, M.MNGSTATUS_CD FROM LTI_LENDINFO L INNER JOIN LTI_MNGITEMINFO M ON L.PATIENT_NO=M.PATIENT_NO AND L.MNGITEM_CD=M.MNGITEM_CD AND L.SERIAL_NO=M.SERIAL_NO WHERE L.PATIENT_NO='" & PNO & "' AND L.SERIAL_NO=2"
+                Dim sql = "SELECT L.BORROWER_CD, L.BORROWER_NM, L.BACK_DT, M.MNGSTATUS_CD FROM LTI_LENDINFO L INNER JOIN LTI_MNGITEMINFO M ON L.PATIENT_NO=M.PATIENT_NO AND L.MNGITEM_CD=M.MNGITEM_CD AND L.SERIAL_NO=M.SERIAL_NO WHERE L.PATIENT_NO='" & PNO & "' AND L.SERIAL_NO=2"
                 Dim lent = Rows(sql)
                 Assert.Equal("LSRT0001", lent.Rows(0)("BORROWER_CD").ToString)
+                Assert.Equal("試験職員", lent.Rows(0)("BORROWER_NM").ToString)
                 Assert.True(IsDBNull(lent.Rows(0)("BACK_DT")))
                 Assert.Equal("02", lent.Rows(0)("MNGSTATUS_CD").ToString)
                 Click(dtl, "btn004LMN010F060")        '返却
@@ -120,6 +121,28 @@ Public Class LSRTests
                 Assert.True(dtl.IsDisposed)
                 Assert.True(list.Enabled)
                 NoErrors(msgs)
+            End Sub)
+    End Sub
+
+    ''' <summary>The control Mono's message loop hands a key to: the one holding the keyboard focus.</summary>
+    Private Shared Function Focused(c As Control) As Control
+        If c.Focused Then Return c
+        For Each ch As Control In c.Controls
+            If Focused(ch) IsNot Nothing Then Return Focused(ch)
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub StatisticsClosesOnF12AfterAMessage()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("LST", "LST010F010")
+                Click(frm, "btn012LST010F010")        '出力 with no item: E0002
+                Assert.Contains(msgs, Function(x) x.Contains("(E0002)"))
+                Dim c = Focused(frm)
+                Assert.True(c IsNot Nothing, "after the message no control of the screen has the keyboard")
+                c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
+                Assert.True(frm.IsDisposed)
             End Sub)
     End Sub
 
@@ -147,6 +170,7 @@ Public Class LSRTests
                     Dim f = IO.Directory.GetFiles(outDir, "LSRTEST" & k & "_*.xls").OrderBy(Function(x) x).Last()
                     Dim book = New Application().Workbooks.Open(f)
                     Assert.Equal("LSRTEST" & k, book.Worksheets("パラメータ").Cells(1, 1).Value)
+                    If k = 0 Then Assert.Equal("TL 試験カルテ", book.Worksheets("パラメータ").Cells(2, 2).Value)
                     Dim ws = book.Worksheets("データ")
                     Dim rowAt = Enumerable.Range(1, 50).First(Function(i) CStr(ws.Cells(i, 1).Value) = expect(k)(0))
                     Dim colAt = Enumerable.Range(1, 50).First(Function(j) CStr(ws.Cells(1, j).Value) = expect(k)(1))
