@@ -535,11 +535,12 @@ Public Class VELRAVEL010F010
             eBackgroundWorker = enumBackgroundWorker.None
             initCtl()
 
+            ' Focus is set after the message: under Mono without a window manager the closed message box
+            ' leaves the keys with no window, and F12 would not reach the form.
             If isCancel Then
-                btn026VELRAVEL010F010.Focus()
                 MessageBox.Show("病歴大将Ｖ３のデータチェックをキャンセルしました。")
+                btn026VELRAVEL010F010.Focus()
             Else
-                btn005VELRAVEL010F010.Focus()
                 '終了メッセージ
                 Dim errorDir As String
                 ' With warnings, WriteCsvFile shows its own message after saving. Without any,
@@ -559,6 +560,7 @@ Public Class VELRAVEL010F010
                 Else
                     MessageBox.Show("病歴大将Ｖ３のデータチェック終了")
                 End If
+                btn005VELRAVEL010F010.Focus()
             End If
 
         Catch ioex As IOException
@@ -585,17 +587,18 @@ Public Class VELRAVEL010F010
             eBackgroundWorker = enumBackgroundWorker.None
             initCtl()
 
+            ' Focus after the message, as in CheckDataCompleted (F12 under Mono without a window manager).
             If isCancel Then
-                btn004VELRAVEL010F010.Focus()
                 MessageBox.Show("移行をキャンセルしました。" & vbCrLf & _
                                 vbCrLf & _
                                 "注意！　データベースには実行中のデータが残されています。" & vbCrLf & _
                                 "再実行時に初期化されて再移行されます。")
+                btn004VELRAVEL010F010.Focus()
 
             Else
-                btn005VELRAVEL010F010.Focus()
                 '終了メッセージ
                 MessageBox.Show("移行が終了しました。")
+                btn005VELRAVEL010F010.Focus()
 
             End If
 

@@ -200,14 +200,24 @@ Public Class VELRAVEL010F010Tests
             cmd.Parameters.AddWithValue("@dt", DateTime.Now)
             cmd.ExecuteNonQuery()
         End Using
+        Dim form As Form = Nothing, closedByF12 As Boolean
         Dim msgs = RunForm(Sub(frm)
+                               form = frm
                                Ctl(Of TextBox)(frm, "txt008VELRAVEL010F010").Text = dir
                                Ctl(Of CheckBox)(frm, "chk024VELRAVEL010F010").Checked = True ' データ
                                Ctl(Of CheckBox)(frm, "chk025VELRAVEL010F010").Checked = True ' マスタ
                                Click(frm, "btn004VELRAVEL010F010") ' 実行
-                           End Sub, Function(m) m.Any(Function(s) s.StartsWith("移行")))
+                           End Sub, Function(m)
+                                        If Not m.Any(Function(s) s.StartsWith("移行")) Then Return False
+                                        ' F12 after the run, handed as Mono's message loop hands a key: to the control with the keyboard
+                                        Dim c = form.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                                        If c IsNot Nothing Then c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
+                                        closedByF12 = form.IsDisposed
+                                        Return True
+                                    End Function)
         Assert.Contains("よろしいですか", msgs(0))
         Assert.Equal("移行が終了しました。", msgs.Last())
+        Assert.True(closedByF12)
         Assert.Equal("W1", Scalar("SELECT WARD_CD FROM LORRIRIA_WARD WHERE PATIENT_NO = '0000000001'"))   ' patient data
         Assert.Equal("配偶者", Scalar("SELECT RELATION_NM FROM MTM_RELATION WHERE RELATION_CD = '01'"))  ' master
         Assert.Equal("カルテＶ３", Scalar("SELECT LENDITEM_NM FROM MTM_LENDITEM WHERE LENDITEM_CD = '1'")) ' UPDATE table
