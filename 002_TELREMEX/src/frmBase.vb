@@ -249,7 +249,8 @@ Public Class frmBase
 
     Private Sub grid_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim g As DataGridView = CType(sender, DataGridView)
-        If g.CurrentCell Is Nothing AndAlso g.DataSource IsNot Nothing Then GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(g.BindingContext(g.DataSource, g.DataMember), -1)
+        ' (not while Mono rebinds the grid on a list change: it then puts the current cell back on the manager's row)
+        If g.CurrentCell Is Nothing AndAlso g.DataSource IsNot Nothing AndAlso Not New StackTrace().GetFrames().Any(Function(fr) fr.GetMethod().Name.Contains("ListChanged")) Then GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(g.BindingContext(g.DataSource, g.DataMember), -1)
     End Sub
 
     '*******************************************************************************

@@ -7,17 +7,22 @@ Public Class MonoScreenTests
     Public Sub CsvItemChoiceWithoutMastersClosesWithoutError()
         StartUp()
         PutPatients()
-        Exec("DELETE FROM MTM_SEARCH_CSV_FIELD", "DELETE FROM MTM_SEARCH_CSV_TBL")
-        Dim enabled As Boolean
-        Dim msgs = ListTests.WithList("btn007MSR020F010",
-            Sub(list)
-                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
-                Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
-                Dim dlg As Form = list.OwnedForms.Single()
-                Ctl(Of Button)(dlg, "btn050MSR000F030").PerformClick()       '項目選択: MSR200F010 closes in its Load
-                For i = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-                enabled = dlg.Enabled
-            End Sub)
+        'without the list's default pattern 0 (the seed's row, put back afterwards) MSR200F010 closes in its Load
+        Exec("DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020' AND PTN_NO=0")
+        Dim enabled As Boolean, msgs As List(Of String)
+        Try
+            msgs = ListTests.WithList("btn007MSR020F010",
+                Sub(list)
+                    Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                    Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                    Dim dlg As Form = list.OwnedForms.Single()
+                    Ctl(Of Button)(dlg, "btn050MSR000F030").PerformClick()       '項目選択: MSR200F010 closes in its Load
+                    For i = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                    enabled = dlg.Enabled
+                End Sub)
+        Finally
+            Exec("INSERT INTO MTM_SEARCH_CSV_PATTERN (SCREEN_CD,UNIT_CD,PTN_NO,REPEAT_COUNT1,REPEAT_COUNT2,REPEAT_COUNT3,OPT1_FLG,OPT2_FLG,OPT3_FLG,PTN_NM,LASTUPDUSER_CD) VALUES ('MSR030F020','0',0,'0','0','0',0,0,0,N'初期値','ZZZZ')")
+        End Try
         Assert.DoesNotContain(msgs, Function(m) m.Contains("S0007"))
         Assert.True(enabled)
     End Sub
