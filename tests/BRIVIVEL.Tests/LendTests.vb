@@ -13,20 +13,20 @@ Public Class LendTests
         Next
     End Sub
 
-    ''' <summary>Lend-item masters put as this test needs them (1 診療録, 2 サマリ, 3-5 unnamed), a purpose, a place, a staff member; one discharged patient.</summary>
+    ''' <summary>Lend-item masters as this test needs them (1 診療録, 2 サマリ: the seed's rows where they stand; 3-5 unnamed), a purpose, a place, a staff member; one discharged patient.</summary>
     Friend Shared Function Seed() As List(Of String)
         StartUp()
         Clean()
         Dim u As New List(Of String)
         For Each it In {"1", "2"}
-            u.Add(Ensure("MTM_LENDITEM", "LENDITEM_CD='" & it & "'", "LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,COLOR_CD_R,COLOR_CD_G,COLOR_CD_B", "'" & it & "','" & If(it = "1", "診療録", "サマリ") & "','" & If(it = "1", "診療録", "サマリ") & "','1',255,255,255", True))
+            u.Add(Ensure("MTM_LENDITEM", "LENDITEM_CD='" & it & "'", "LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,COLOR_CD_R,COLOR_CD_G,COLOR_CD_B", "'" & it & "','" & If(it = "1", "診療録", "サマリ") & "','" & If(it = "1", "診療録", "サマリ") & "','1',255,255,255"))
             Dim st = {"入院中", "退院", "所内", "貸出中", "返却"}
             For i As Integer = 1 To 5
                 u.Add(Ensure("MTM_LENDITEM_MNGSTATUS", "LENDITEM_CD='" & it & "' AND MNGSTATUS_CD='0" & i & "'", "LENDITEM_CD,MNGSTATUS_CD,MNGSTATUS_NM,MNGSTATUS1_RNM,MNGSTATUS2_RNM,FIXED_CD1,FIXED_CD2,DSPORDER",
                              "'" & it & "','0" & i & "','" & st(i - 1) & "','" & st(i - 1) & "','" & i & "','" & i & "',NULL," & i))
             Next
-            u.Add(Ensure("MTM_LENDITEM_KEEPLCT", "LENDITEM_CD='" & it & "' AND KEEPLCT_CD='001'", "LENDITEM_CD,KEEPLCT_CD,KEEPLCT_NM,KEEPLCT_RNM,FIXED_CD,DSPORDER", "'" & it & "','001','カルテ庫','カルテ庫','1',1", True))
-            u.Add(Ensure("MTM_LENDITEM_ARG_STATUS", "LENDITEM_CD='" & it & "' AND ARG_STATUS_CD='01'", "LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER", "'" & it & "','01','整理済','整理済','3',1", True))
+            u.Add(Ensure("MTM_LENDITEM_KEEPLCT", "LENDITEM_CD='" & it & "' AND KEEPLCT_CD='001'", "LENDITEM_CD,KEEPLCT_CD,KEEPLCT_NM,KEEPLCT_RNM,FIXED_CD,DSPORDER", "'" & it & "','001','カルテ庫','カルテ庫','1',1"))
+            u.Add(Ensure("MTM_LENDITEM_ARG_STATUS", "LENDITEM_CD='" & it & "' AND ARG_STATUS_CD='01'", "LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER", "'" & it & "','01','整理済','整理済','3',1"))
         Next
         For Each it In {"3", "4", "5"}   'the other three items of the master, unnamed (not used)
             u.Add(Ensure("MTM_LENDITEM", "LENDITEM_CD='" & it & "'", "LENDITEM_CD,UNIT_CD", "'" & it & "','1'", True))
