@@ -22,7 +22,7 @@ Public Class LSR010F070
         pItemList = pItem
         Me.Name = Me.GetType().Name
         Me.Text = "出力"
-        Me.ClientSize = New Size(580, 80)
+        Me.ClientSize = New Size(580, 92)
         Me.Controls.AddRange(New Control() {New Label With {.Location = New Point(12, 15), .AutoSize = True, .Text = "出力先"}, _
                              txt001LSR010F070, btn002LSR010F070, btn003LSR010F070, btn004LSR010F070})
     End Sub

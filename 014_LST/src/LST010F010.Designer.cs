@@ -51,7 +51,7 @@ namespace LST
             this.Name = "LST010F010";
             this.Text = "貸出統計";
             this.Title = "貸 出 統 計";
-            this.ClientSize = new Size(640, 300);
+            this.ClientSize = new Size(640, 310);
         }
     }
 }
