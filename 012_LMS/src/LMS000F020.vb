@@ -11,7 +11,6 @@ Public Class LMS000F020
     Private pByMngItem As Boolean                   '管理物ごとのグループ（区分グループ）
     Public pMngItemCd As String = Nothing           '管理物コード（区分グループ：呼出し元 LMS080F010 の管理物）
     Public WithEvents dgvGrp As New DataGridView
-    Private dtGrp As DataTable
     Private pFrm As TELREMEX.frmBase
 
     Protected Sub New(ByVal title As String, ByVal table As String, ByVal prefix As String, ByVal byMngItem As Boolean)
@@ -44,7 +43,7 @@ Public Class LMS000F020
         Try
             pFrm = TryCast(Owner, TELREMEX.frmBase)
             If pByMngItem AndAlso pMngItemCd Is Nothing AndAlso TypeOf Owner Is LMS080F010 Then pMngItemCd = CType(Owner, LMS080F010).cmb002LMS080F010.Text
-            dtGrp = New DataTable
+            Dim dtGrp As New DataTable
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                 db.setSQLDa(String.Format("SELECT {0}_CD AS CD, {0}_NM AS NM, {0}_RNM AS RNM, DSPORDER FROM {1}{2} ORDER BY DSPORDER, {0}_CD", _
                                           pPrefix, pTable, whereMng()), False)
