@@ -189,12 +189,18 @@ Public Class BT_DataGridView
     ''' <summary>
     ''' The bound source. Mono's DataGridView does not map its columns again when the bound table gains
     ''' columns (a table bound empty, then filled); there, setting the same table again binds it anew.
+    ''' Mono also keeps the current cell on a row the bound table has cleared, and unbinding then leaves
+    ''' that row and fails; there, a current cell past the rows is dropped first.
     ''' </summary>
     Public Shadows Property DataSource As Object
         Get
             Return MyBase.DataSource
         End Get
         Set(value As Object)
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso CurrentCellAddress.Y >= Rows.Count Then
+                GetType(DataGridView).GetField("currentCellAddress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, New Point(-1, -1))
+                GetType(DataGridView).GetField("currentCell", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, Nothing)
+            End If
             If value IsNot Nothing AndAlso value Is MyBase.DataSource AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then MyBase.DataSource = Nothing
             MyBase.DataSource = value
         End Set

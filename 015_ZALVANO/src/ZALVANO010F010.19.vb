@@ -59,9 +59,9 @@ Partial Public Class ZALVANO010F010
                           & " RECORD_COUNT AS CNT, " _
                           & " RECORD_MNGSTATUS_CD AS MNGSTATUS_CD, " _
                           & " RECORD_KEEPLCT_CD AS KEEPLCT_CD, " _
+                          & " RECORD_BARCODE AS BARCODE, " _
                           & " RECORD_ARG_STATUS_CD AS ARG_STATUS_CD, " _
                           & " RECORD_RECIPIENT_CD AS RECIPIENT_CD, " _
-                          & " RECORD_BARCODE AS BARCODE, " _
                           & " '' AS SUMMARY_MAKER_CD, " _
                           & " '' AS SUMMARY_APPROVAL_DT, " _
                           & " TR.BYOREKI_NO, " _
@@ -271,9 +271,9 @@ Partial Public Class ZALVANO010F010
                           & " RECORD_COUNT AS CNT, " _
                           & " RECORD_MNGSTATUS_CD AS MNGSTATUS_CD, " _
                           & " RECORD_KEEPLCT_CD AS KEEPLCT_CD, " _
+                          & " RECORD_BARCODE AS BARCODE, " _
                           & " RECORD_ARG_STATUS_CD AS ARG_STATUS_CD, " _
                           & " RECORD_RECIPIENT_CD AS RECIPIENT_CD, " _
-                          & " RECORD_BARCODE AS BARCODE, " _
                           & " '' AS SUMMARY_MAKER_CD, " _
                           & " '' AS SUMMARY_APPROVAL_DT, " _
                           & " TR.BYOREKI_NO, " _

@@ -8,7 +8,7 @@ Public Class ZalvanoTests
     Public Const PNO As String = "9000000901"
 
     ''' <summary>Lend-item masters (item 1 診療録 per stay, item 2 サマリ) and one discharged patient whose record was received.</summary>
-    Public Shared Sub SeedData(Optional lendPrepare As String = "0")
+    Public Shared Sub SeedData(Optional lendPrepare As String = "0", Optional barcodeUse As String = "0")
         StartUp()
         For Each t In {"MTM_LENDITEM", "MTM_LENDITEM_MNGSTATUS", "MTM_LENDITEM_KEEPLCT", "MTM_LENDITEM_ARG_STATUS"}
             Exec("DELETE FROM " & t & " WHERE LENDITEM_CD IN ('1','2','3','4','5')")
@@ -33,7 +33,7 @@ Public Class ZalvanoTests
             Exec("INSERT INTO MTM_LENDITEM_ARG_STATUS (LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & it & "','01','整理済','整理済','3',1,'ZZZZ',GETDATE())")
         Next
         'settings the screens read that the seed lacks (XTM_ENV), read again as the start reads them
-        For Each kv In {"00055=一覧の最大表示件数=1000", "00191=サマリの返却基準日=1", "00192=診療録の返却基準日=1", "00193=返却期限日数=14", "00102=貸出準備の使用=" & lendPrepare}
+        For Each kv In {"00055=一覧の最大表示件数=1000", "00191=サマリの返却基準日=1", "00192=診療録の返却基準日=1", "00193=返却期限日数=14", "00102=貸出準備の使用=" & lendPrepare, "00103=バーコード使用=" & barcodeUse}
             Dim v = kv.Split("="c)
             Exec("IF NOT EXISTS (SELECT * FROM XTM_ENV WHERE OPERATING_SET_CD='" & v(0) & "') INSERT INTO XTM_ENV (OPERATING_SET_CD,SET_NM,SET_VAL,LASTUPDUSER_CD) VALUES ('" & v(0) & "','" & v(1) & "','" & v(2) & "','ZZZZ')")
             Exec("UPDATE XTM_ENV SET SET_VAL='" & v(2) & "' WHERE OPERATING_SET_CD='" & v(0) & "'")
@@ -428,7 +428,7 @@ Public Class ZalvanoTests
 
     <Fact>
     Public Sub ReceiptSearchFindsRecordAndSummaryTogether()
-        SeedData()
+        SeedData(barcodeUse:="1")
         '診療録 per stay (course 0), サマリ per course (course 1, ended with the discharge), neither received
         Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
         Exec("UPDATE MTM_LENDITEM SET UNIT_CD='0' WHERE LENDITEM_CD='2'")
@@ -436,14 +436,24 @@ Public Class ZalvanoTests
         Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,SUMMARY_COUNT,SUMMARY_MNGSTATUS_CD,SUMMARY_BARCODE,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',1,1,1,'02','" & PNO & "0101','ZZZZ',GETDATE())")
         Run(Sub(msgs)
                 Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
-                '診療録 and サマリ both ticked: the stay's record and its summary, each not yet received, are listed
+                Dim g = Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010")
+                Dim items = Function() String.Join(",", CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("LENDITEM_CD").ToString()).OrderBy(Function(x) x))
+                '診療録 alone finds the record; 全クリア empties the list
                 Ctl(Of CheckBox)(frm, "chk003ZALVANO010F010").Checked = True
+                Ctl(Of CheckBox)(frm, "chk004ZALVANO010F010").Checked = False
+                EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO)
+                Assert.Equal("1", items())
+                Click(frm, "btn033ZALVANO010F010")
+                Assert.True(g.Rows.Count = 0 AndAlso msgs.Count = 0, "全クリア: " & Dbg(msgs))
+                '診療録 and サマリ both ticked: the stay's record and its summary, each not yet received, are listed
                 Ctl(Of CheckBox)(frm, "chk004ZALVANO010F010").Checked = True
                 EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO)
-                Dim g = Ctl(Of DataGridView)(frm, "dgv038ZALVANO010F010")
-                Dim dt = CType(g.DataSource, DataTable)
-                Assert.True(g.Rows.Count = 2, "receipt rows: " & String.Join(";", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray))) & " " & Dbg(msgs))
-                Assert.Equal("1,2", String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r("LENDITEM_CD").ToString()).OrderBy(Function(x) x)))
+                Assert.True("1,2" = items(), "receipt rows: " & items() & " " & Dbg(msgs))
+                'both ticked, the summary's barcode finds the summary
+                Click(frm, "btn033ZALVANO010F010")
+                Ctl(Of RadioButton)(frm, "rdo022ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO & "0101")
+                Assert.True("2" = items(), "barcode rows: " & items() & " " & Dbg(msgs))
                 frm.Close()
             End Sub)
     End Sub
