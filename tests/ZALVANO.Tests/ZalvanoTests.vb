@@ -448,12 +448,12 @@ Public Class ZalvanoTests
                 '診療録 and サマリ both ticked: the stay's record and its summary, each not yet received, are listed
                 Ctl(Of CheckBox)(frm, "chk004ZALVANO010F010").Checked = True
                 EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO)
-                Assert.True("1,2" = items(), "receipt rows: " & items() & " " & Dbg(msgs))
+                Assert.True(g.Rows.Count = 2 AndAlso "1,2" = items(), "receipt rows: " & items() & " " & Dbg(msgs))
                 'both ticked, the summary's barcode finds the summary
                 Click(frm, "btn033ZALVANO010F010")
                 Ctl(Of RadioButton)(frm, "rdo022ZALVANO010F010").Checked = True
                 EnterIn(frm, "tpg002ZALVANO010F010", "msk023ZALVANO010F010", PNO & "0101")
-                Assert.True("2" = items(), "barcode rows: " & items() & " " & Dbg(msgs))
+                Assert.True(g.Rows.Count = 1 AndAlso "2" = items(), "barcode rows: " & items() & " " & Dbg(msgs))
                 frm.Close()
             End Sub)
     End Sub
