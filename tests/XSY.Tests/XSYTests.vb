@@ -10,8 +10,9 @@ Imports BT4MENU
 Public Class XSYTests
 
     ' Own database, made once per run
+    Private Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("SQLSS_PORT"), "14330")
     Private Shared ReadOnly DB As String = "XSYTEST"
-    Private Shared ReadOnly CST_CONN As String = "Data Source=127.0.0.1,14330;Initial Catalog=" & DB & ";User ID=bt4;Password=bt4p"
+    Private Shared ReadOnly CST_CONN As String = "Data Source=127.0.0.1," & Port & ";Initial Catalog=" & DB & ";User ID=bt4;Password=bt4p"
     Private Shared ready As Boolean
     Private Shared ReadOnly Work0 As String = Path.Combine(Path.GetTempPath(), "XSY_WORK")
 
@@ -46,7 +47,7 @@ Public Class XSYTests
             Directory.CreateDirectory(Path.Combine(Work0, d))
         Next
         File.WriteAllText(Path.Combine(Work0, "Template/CustomizeTemplate/t.xls"), "t")
-        Dim cfg As New datConfig With {.DS = "127.0.0.1,14330", .IC = DB, .UI = "bt4", .DBGLOG = "NRM", .LTimeOut = 15, .RTimeOut = 60,
+        Dim cfg As New datConfig With {.DS = "127.0.0.1," & Port, .IC = DB, .UI = "bt4", .DBGLOG = "NRM", .LTimeOut = 15, .RTimeOut = 60,
                                        .STimeOut = 300, .LogDate = 3, .LogDir = Path.Combine(Work0, "log"),
                                        .TempDir = Path.Combine(Work0, "temp"), .TemplateDir = Path.Combine(Work0, "Template")}
         Assert.Equal(0, clsBT4Menu.startUp(cfg))

@@ -9,8 +9,9 @@ Public Class ZALROREN010F010Tests
     Implements IDisposable
 
     ' Own database, made once per run
+    Private Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("SQLSS_PORT"), "14330")
     Private Shared ReadOnly DB As String = "ZALTEST"
-    Private Shared ReadOnly CST_CONN As String = "Data Source=127.0.0.1,14330;Initial Catalog=" & DB & ";User ID=bt4;Password=bt4p"
+    Private Shared ReadOnly CST_CONN As String = "Data Source=127.0.0.1," & Port & ";Initial Catalog=" & DB & ";User ID=bt4;Password=bt4p"
     Private Shared ReadOnly SvDir As String = Path.Combine(Path.GetTempPath(), "ZALROREN_SV")
     Private Shared ReadOnly SrcDir As String = Path.Combine(Path.GetTempPath(), "ZALROREN_CD")
     Private Shared dbReady As Boolean
@@ -51,7 +52,7 @@ Public Class ZALROREN010F010Tests
         Directory.CreateDirectory(SvDir)
         Directory.CreateDirectory(Path.Combine(SrcDir, "share", "Template"))
         File.WriteAllText(Path.Combine(SrcDir, "share", "Template", "t.txt"), "4.22")
-        Dim cfg As New TELREMEX.datConfig With {.DS = "127.0.0.1,14330", .IC = DB, .UI = "bt4", .SvDir = SvDir,
+        Dim cfg As New TELREMEX.datConfig With {.DS = "127.0.0.1," & Port, .IC = DB, .UI = "bt4", .SvDir = SvDir,
                                                 .LTimeOut = 15, .RTimeOut = 60, .STimeOut = 300}
         ' BT4.config where the program reads it (Application.StartupPath: here the test host's folder, so it is removed after the test)
         lk = TakeStartupPathLock()
