@@ -408,7 +408,7 @@ Partial Public Class RALMEVO030F010
     End Sub
 #End Region
 
-    Private Sub dgv044RALMEVO030F010_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellContentClick
+    Private Sub dgv044RALMEVO030F010_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellContentClick, dgv086RALMEVO030F010.CellContentClick
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルコンテンツクリックイベント Start")
 
         Try
@@ -423,7 +423,7 @@ Partial Public Class RALMEVO030F010
         End Try
     End Sub
 
-    Private Sub dgv044RALMEVO030F010_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellContentDoubleClick
+    Private Sub dgv044RALMEVO030F010_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellContentDoubleClick, dgv086RALMEVO030F010.CellContentDoubleClick
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルコンテンツダブルクリックイベント Start")
 
         Try
@@ -439,7 +439,7 @@ Partial Public Class RALMEVO030F010
     ''' Keeps each row's print and preview buttons in step with the grid's Enabled state and the
     ''' row's selection.
     ''' </summary>
-    Private Sub dgvRALMEVO030F010_EnabledChanged(sender As Object, e As EventArgs) Handles dgv044RALMEVO030F010.EnabledChanged
+    Private Sub dgvRALMEVO030F010_EnabledChanged(sender As Object, e As EventArgs) Handles dgv044RALMEVO030F010.EnabledChanged, dgv086RALMEVO030F010.EnabledChanged
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "使用可／不可変更イベント Start")
 
         Try
