@@ -318,6 +318,22 @@ Partial Public Class LSR010F080
         End Try
     End Sub
 
+    Public Overrides Sub rcvData(ByVal ret As TELREMEX.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
+        Select Case de.Key
+            Case CST_SHOW_BRIVIVEL020F010
+                If Not de.Value Is Nothing AndAlso TypeOf (de.Value) Is String Then
+                    If de.Value.ToString.IndexOf("BIRTH_DT") > -1 Then
+                        de.Value = de.Value.ToString.Replace("BIRTH_DT", "BIRTH_DT_WST")
+                    End If
+                    CType(dgv001LSR010F080.DataSource, DataTable).DefaultView.Sort = de.Value
+                    setGridColor()
+                    setSelRowValueLoad()
+                End If
+                If Not (fBRIVIVEL020F010 Is Nothing) Then fBRIVIVEL020F010.Dispose()
+                fBRIVIVEL020F010 = Nothing
+        End Select
+    End Sub
+
     ''' <summary>
     ''' btn007LSR000F020_Click()
     ''' </summary>
