@@ -44,6 +44,10 @@ Public Class LSR010F070
     Private Sub btn003LSR010F070_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn003LSR010F070.Click
         log(clsSysMst.logLevel.NRM, "btn003_Click", "出力 START")
         Try
+            If String.IsNullOrEmpty(txt001LSR010F070.Text) Then
+                showMsg("E0001", "出力先")
+                Exit Sub
+            End If
             Dim cols As New List(Of DataGridViewColumn)
             For Each c As DataGridViewColumn In pGrid.Columns
                 If c.Visible AndAlso Not String.IsNullOrEmpty(c.DataPropertyName) AndAlso c.DataPropertyName <> "SELECTED" Then cols.Add(c)
