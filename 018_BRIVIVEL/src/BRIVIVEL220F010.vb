@@ -202,8 +202,9 @@ Public Class BRIVIVEL220F010
             ' flag is False and SelectionChanged takes over.
             If fLGrpFlg = True AndAlso chkHitTest.RowIndex >= 0 Then
                 fLGrpFlg = False
-                ' Cell 1 is the name column, selected so the whole row highlights.
-                dgv003BRIVIVEL220F010.Rows(chkHitTest.RowIndex).Cells(1).Selected = True
+                ' Cell 1 is the name column, made current so the whole row highlights and SeldgvLGrp
+                ' reads this row (Mono raises the click's SelectionChanged after the move, which cleared it).
+                dgv003BRIVIVEL220F010.CurrentCell = dgv003BRIVIVEL220F010.Rows(chkHitTest.RowIndex).Cells(1)
                 SeldgvLGrp()
             End If
         Catch ex As Exception
@@ -263,7 +264,7 @@ Public Class BRIVIVEL220F010
             chkHitTest = dgv004BRIVIVEL220F010.HitTest(e.X, e.Y)
             If fMGrpFlg = True AndAlso chkHitTest.RowIndex >= 0 Then
                 fMGrpFlg = False
-                dgv004BRIVIVEL220F010.Rows(chkHitTest.RowIndex).Cells(1).Selected = True
+                dgv004BRIVIVEL220F010.CurrentCell = dgv004BRIVIVEL220F010.Rows(chkHitTest.RowIndex).Cells(1)
                 SeldgvMGrp()
             End If
         Catch ex As Exception
