@@ -645,7 +645,7 @@ Public Class BRIVIVEL000F030
                             Return False
                         End If
                         'オブジェクト指定先が更新されているか
-                        If bRetCompare <> Not objMemberVar1.Equals(objMemberVar2) Then
+                        If bRetCompare <> objMemberVar1.Equals(objMemberVar2) Then
                             '不一致
                             Return False
                         End If
@@ -690,7 +690,7 @@ Public Class BRIVIVEL000F030
                                 Return False
                             End If
                             'オブジェクト指定先が更新されているか
-                            If bRetCompare <> Not objMemberVar1.Equals(objMemberVar2) Then
+                            If bRetCompare <> objMemberVar1.Equals(objMemberVar2) Then
                                 '不一致
                                 Return False
                             End If

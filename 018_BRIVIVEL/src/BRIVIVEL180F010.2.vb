@@ -61,7 +61,6 @@ Partial Public Class BRIVIVEL180F010
     Private _setstatus As Boolean = False
     Private _patientno As String                    '処理対象の患者Ｎｏ
     Private _prdmode As Integer                     '処理種別(メニューでの処理種別)
-    Private _openmode As Integer                    '画面表示時の実行モード(対象のデータがある場合 1、ない場合 0)
     Private _exemode As Integer                     '処理種別(対象項目の処理種別)
     Private _general As String                      '「一般」ボタンクリックフラグ
 

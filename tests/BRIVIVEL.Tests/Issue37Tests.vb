@@ -49,4 +49,82 @@ Public Class Issue37Tests
             B.Undo(u)
         End Try
     End Sub
+
+    ''' <summary>The face sheet's required items (name, kana, gender, birth).</summary>
+    Private Shared Sub Fill(f As Form)
+        Ctl(Of Control)(f, "txt011BRIVIVEL000F030").Text = "試験　太郎"
+        Ctl(Of Control)(f, "txt017BRIVIVEL000F030").Text = "ｼｹﾝ ﾀﾛｳ"
+        CObj(Ctl(Of Control)(f, "cmb023BRIVIVEL000F030")).SelectedValue = "1"
+        CObj(Ctl(Of Control)(f, "dte026BRIVIVEL000F030")).DateValue = New Date(1970, 4, 1)
+    End Sub
+
+    ''' <summary>180F010 for an unknown number (170F010's Yes to 新規に患者登録): closed untouched, closed right after 登録,
+    ''' and closed with an edit answered いいえ (discard), it closes each time, asking only in the last case.</summary>
+    <Fact>
+    Public Sub NewPatient180ClosesAfterASaveAndWithoutOne()
+        StartUp()
+        PatientTests.Clean()
+        Dim u As New List(Of String) From {Ensure("XTM_GENDER", "GENDER_CD='1'", "GENDER_CD,GENDER_NM", "'1','男'")}
+        Try
+            Run(Sub(msgs)
+                    Dim o As New Owner
+                    Dim n = o.Open(New BRIVIVEL170F010(BRIVIVEL170F010.Enum_ExeMode.eMedicalIns))
+                    For Each save In {False, True}
+                        Ctl(Of Control)(n, "msk002BRIVIVEL170F010").Text = PatientTests.PNO
+                        Click(n, "btn004BRIVIVEL000F010")
+                        Dim f = Child(Of BRIVIVEL180F010)(msgs)
+                        If save Then
+                            Fill(f)
+                            Click(f, "btn004BRIVIVEL000F030")
+                            Assert.Equal(1, Rows("SELECT 1 FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO=@P", "@P", PatientTests.PNO).Rows.Count)
+                        End If
+                        Click(f, "btn006BRIVIVEL000F030")
+                        Assert.True(f.IsDisposed, "180F010 still open; " & String.Join(" / ", msgs))
+                        PatientTests.Clean()
+                    Next
+                    Assert.DoesNotContain(msgs, Function(m) m.StartsWith("変更箇所"))
+                End Sub)
+            Run(Sub(msgs)
+                    Dim o As New Owner
+                    Dim f = o.Open(New BRIVIVEL180F010(BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Ins, PatientTests.PNO, Nothing, True))
+                    Fill(f)
+                    Click(f, "btn006BRIVIVEL000F030")
+                    Assert.Equal("変更箇所があります。更新します。よろしいですか？ (Q0005)", msgs.Single())
+                    Assert.True(f.IsDisposed, "180F010 still open after いいえ")
+                    Assert.Equal(0, Rows("SELECT 1 FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO=@P", "@P", PatientTests.PNO).Rows.Count)
+                End Sub, DialogResult.No)
+        Finally
+            PatientTests.Clean()
+            B.Undo(u)
+        End Try
+    End Sub
+
+    ''' <summary>070F010 from the menu: a patient registered, then 閉じる asks nothing and (opened without a number) offers
+    ''' 170F010 for the next patient; closing that leaves the screen.</summary>
+    <Fact>
+    Public Sub LendingFaceSheet070ClosesAfterASaveWithoutAsking()
+        StartUp()
+        PatientTests.Clean()
+        Dim u As New List(Of String) From {Ensure("XTM_GENDER", "GENDER_CD='1'", "GENDER_CD,GENDER_NM", "'1','男'")}
+        Try
+            Run(Sub(msgs)
+                    Dim f = BT4MENU.clsBT4Menu.openFunction(Rows(BT4MENU.sqlBT4MenuMenu.selMenu2).Select("FNC_CD='BRIVIVEL070F010'")(0), -1, -1, Nothing)
+                    Pump()
+                    Dim n = Child(Of BRIVIVEL170F010)(msgs)
+                    Ctl(Of Control)(n, "msk002BRIVIVEL170F010").Text = PatientTests.PNO
+                    Click(n, "btn004BRIVIVEL000F010")
+                    Fill(f)
+                    Click(f, "btn004BRIVIVEL000F030")
+                    Assert.Equal(1, Rows("SELECT 1 FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO=@P", "@P", PatientTests.PNO).Rows.Count)
+                    Click(f, "btn006BRIVIVEL000F030")
+                    Assert.DoesNotContain(msgs, Function(m) m.StartsWith("変更箇所"))
+                    n = Child(Of BRIVIVEL170F010)(msgs)
+                    Click(n, "btn005BRIVIVEL000F010")
+                    Assert.True(f.IsDisposed, "070F010 still open; " & String.Join(" / ", msgs))
+                End Sub)
+        Finally
+            PatientTests.Clean()
+            B.Undo(u)
+        End Try
+    End Sub
 End Class
