@@ -2,7 +2,11 @@
 -- Run by the stand-in (SqlServerStandIn --init) into every database it creates; safe to run twice.
 CREATE EXTENSION IF NOT EXISTS citext;
 CREATE SCHEMA IF NOT EXISTS sys;
-CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS $$ SELECT localtimestamp(3) $$;
+-- datetime as SQL Server keeps it, on a grid of 1/300 s (.999 is the next second, .005 is .007): the clock and strings
+-- converted to datetime, so that a value read back (Tds.vb sends that grid) finds the stored one again
+CREATE OR REPLACE FUNCTION tsql_grid(timestamp) RETURNS timestamp(3) LANGUAGE sql IMMUTABLE AS
+  $$ SELECT (date_trunc('second', $1) + round(extract(microseconds FROM $1 - date_trunc('second', $1)) * 0.0003) * interval '1 second' / 300)::timestamp(3) $$;
+CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS $$ SELECT tsql_grid(localtimestamp) $$;
 CREATE OR REPLACE FUNCTION len(text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT length(rtrim($1, ' ')) $$;
 CREATE OR REPLACE FUNCTION space(int) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT repeat(' ', $1) $$;
 CREATE OR REPLACE FUNCTION replicate(text, int) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT repeat($1, $2) $$;
@@ -104,7 +108,7 @@ END $$;
 -- concatenation (so that citext + an untyped literal finds it before the numeric forms).
 CREATE OR REPLACE FUNCTION tsql_cat(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT ($1::text || $2::text)::citext $$;
 CREATE OR REPLACE FUNCTION tsql_dt(text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS
-  $$ SELECT CASE WHEN btrim($1) = '' THEN timestamp '1900-01-01' ELSE $1::timestamp END $$;
+  $$ SELECT CASE WHEN btrim($1) = '' THEN timestamp '1900-01-01' ELSE tsql_grid($1::timestamp) END $$;
 DO $$ DECLARE s text; n text; o text; f text; BEGIN
   IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname = '+' AND oprleft = 'citext'::regtype AND oprright = 'citext'::regtype) THEN
     CREATE OPERATOR + (LEFTARG = citext, RIGHTARG = citext, FUNCTION = tsql_cat);
@@ -164,7 +168,7 @@ DO $$ DECLARE s text; n text; f text; BEGIN
       CASE n WHEN 'smallint' THEN 'int2in(btrim($1)::cstring)' WHEN 'integer' THEN 'int4in(btrim($1)::cstring)'
         WHEN 'bigint' THEN 'int8in(btrim($1)::cstring)' WHEN 'numeric' THEN 'numeric_in(btrim($1)::cstring, 0, -1)'
         WHEN 'real' THEN 'float4in(btrim($1)::cstring)' WHEN 'double precision' THEN 'float8in(btrim($1)::cstring)'
-        WHEN 'timestamp' THEN 'timestamp_in(btrim($1)::cstring, 0, -1)' ELSE 'date_in(btrim($1)::cstring)' END);
+        WHEN 'timestamp' THEN 'tsql_grid(timestamp_in(btrim($1)::cstring, 0, -1))' ELSE 'date_in(btrim($1)::cstring)' END);
     FOREACH s IN ARRAY ARRAY['text', 'citext', 'varchar'] LOOP
       CONTINUE WHEN EXISTS (SELECT 1 FROM pg_cast WHERE castsource = s::regtype AND casttarget = n::regtype);
       EXECUTE format('CREATE CAST (%s AS %s) WITH FUNCTION %s(text) AS ASSIGNMENT', s, n, f);
