@@ -389,6 +389,21 @@ Public Module Translator
                     Next
             End Select
         Next
+        ' select items alias = expression → expression AS alias
+        For k = 0 To t.Count - 1
+            If t(k).U <> "SELECT" Then Continue For
+            Dim s = If(U(t, k + 1) = "DISTINCT" OrElse U(t, k + 1) = "ALL", k + 2, k + 1), d = 0, pending As String = Nothing
+            If U(t, s) = "TOP" Then s = If(P(t(s + 1)) = "(", MatchParen(t, s + 1), s + 1) + 1
+            For j = s To t.Count
+                Dim x = If(j < t.Count, t(j), Nothing)
+                If x IsNot Nothing AndAlso P(x) = "(" Then d += 1
+                If x IsNot Nothing AndAlso P(x) = ")" Then d -= 1
+                Dim ends = x Is Nothing OrElse d < 0 OrElse (d = 0 AndAlso {"FROM", "INTO", "WHERE", "GROUP", "ORDER", "HAVING", "UNION", "EXCEPT", "INTERSECT", "FOR"}.Contains(x.U))
+                If pending IsNot Nothing AndAlso (ends OrElse (d = 0 AndAlso x.Orig = ",")) Then t(j - 1).Post &= " AS " & pending : pending = Nothing
+                If ends Then Exit For
+                If d = 0 AndAlso (x.K = "w"c OrElse x.K = "q"c) AndAlso (j = s OrElse t(j - 1).Orig = ",") AndAlso j + 1 < t.Count AndAlso t(j + 1).T = "=" Then pending = x.T : x.T = "" : t(j + 1).T = ""
+            Next
+        Next
         ' TOP n → LIMIT n
         For k = 0 To t.Count - 2
             If t(k).U = "TOP" AndAlso (U(t, k - 1) = "SELECT" OrElse U(t, k - 1) = "DISTINCT") Then
