@@ -343,6 +343,18 @@ Public Module Translator
             If idx < 0 Then r.ParamOrder.Add(nm) : idx = r.ParamOrder.Count - 1
             x.T = "$" & (idx + 1)
         Next
+        ' CASE WHEN @p IS NULL THEN x ELSE @p END → COALESCE(@p, x): PostgreSQL gives @p the type of x (a string parameter
+        ' and a float column: SQL Server converts the string by type precedence), where the CASE left one use of @p untyped
+        For k = 0 To t.Count - 9
+            If Not (t(k).U = "CASE" AndAlso t(k + 1).U = "WHEN" AndAlso t(k + 2).K = "p"c AndAlso t(k + 3).U = "IS" AndAlso t(k + 4).U = "NULL" AndAlso t(k + 5).U = "THEN") Then Continue For
+            Dim e = k + 6, d = 0
+            While e < t.Count - 2 AndAlso Not (d = 0 AndAlso t(e).U = "ELSE")
+                d += If(P(t(e)) = "(" OrElse t(e).U = "CASE", 1, If(P(t(e)) = ")" OrElse t(e).U = "END", -1, 0))
+                e += 1
+            End While
+            If t(e).U <> "ELSE" OrElse t(e + 1).T <> t(k + 2).T OrElse t(e + 2).U <> "END" Then Continue For
+            t(k).T = "COALESCE(" & t(k + 2).T & "," : Blank(t, k + 1, k + 5) : Blank(t, e, e + 1) : t(e + 2).T = ")"
+        Next
         ' '' compared with a number or datetime column: typed text, so that pg_init.sql's operators convert it as T-SQL does (0, 1900-01-01)
         Dim cmpOps = {"=", "<>", "!=", "<", ">", "<=", ">="}
         For k = 0 To t.Count - 1
