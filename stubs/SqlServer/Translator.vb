@@ -353,7 +353,7 @@ Public Module Translator
                 e += 1
             End While
             If t(e).U <> "ELSE" OrElse t(e + 1).T <> t(k + 2).T OrElse t(e + 2).U <> "END" Then Continue For
-            t(k).T = "COALESCE(" & t(k + 2).T & "," : Blank(t, k + 1, k + 5) : Blank(t, e, e + 1) : t(e + 2).T = ")"
+            t(k).T = "COALESCE(" & t(k + 2).T & "," : Blank(t, k + 1, k + 5) : Blank(t, e, e + 1) : t(e + 2).T = "" : t(e + 2).Post = ")"
         Next
         ' '' compared with a number or datetime column: typed text, so that pg_init.sql's operators convert it as T-SQL does (0, 1900-01-01)
         Dim cmpOps = {"=", "<>", "!=", "<", ">", "<=", ">="}
