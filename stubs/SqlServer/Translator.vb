@@ -1,6 +1,7 @@
 ' SQL Server stand-in: T-SQL to PostgreSQL. A tokenizer (strings, [names], comments, @params) and rewrites of the
 ' forms the code uses: CONVERT/CAST types and styles, ISNULL, TOP, DATEADD/DATEDIFF/DATEPART, dbo., table hints
-' (UPDLOCK → FOR UPDATE [NOWAIT]), UPDATE alias ... FROM, DELETE without FROM, CREATE/ALTER TABLE types and options,
+' (UPDLOCK → FOR UPDATE [NOWAIT]), UPDATE alias ... FROM, DELETE without FROM, select items alias = expression,
+' CASE WHEN @p IS NULL THEN x ELSE @p END (COALESCE), CREATE/ALTER TABLE types and options,
 ' IF/BEGIN..END (run by Executor), transactions, EXEC sp_updatestats, DBCC SHRINKDATABASE, BACKUP DATABASE. Functions
 ' such as GETDATE, LEN, DATEADD and the string '+' live in PostgreSQL (pg_init.sql). Names fold to lower case in
 ' PostgreSQL; result columns come back as the statement spelled them, otherwise in upper case (the schema's spelling).

@@ -2,11 +2,23 @@
 -- Run by the stand-in (SqlServerStandIn --init) into every database it creates; safe to run twice.
 CREATE EXTENSION IF NOT EXISTS citext;
 CREATE SCHEMA IF NOT EXISTS sys;
--- datetime as SQL Server keeps it, on a grid of 1/300 s (.999 is the next second, .005 is .007): the clock and strings
--- converted to datetime, so that a value read back (Tds.vb sends that grid) finds the stored one again
+-- datetime as SQL Server keeps it, on a grid of 1/300 s (.999 is the next second, .005 is .007), so that a value read back
+-- (Tds.vb sends that grid) finds the stored one again: the clock, a string compared with a datetime
 CREATE OR REPLACE FUNCTION tsql_grid(timestamp) RETURNS timestamp(3) LANGUAGE sql IMMUTABLE AS
   $$ SELECT (date_trunc('second', $1) + round(extract(microseconds FROM $1 - date_trunc('second', $1)) * 0.0003) * interval '1 second' / 300)::timestamp(3) $$;
 CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS $$ SELECT tsql_grid(localtimestamp) $$;
+-- ... and every datetime a row brings into a table (a literal, a parameter, the clock): each table made or altered gets a
+-- trigger that puts its datetime columns on the grid
+CREATE OR REPLACE FUNCTION tsql_grid_ddl() RETURNS event_trigger LANGUAGE plpgsql AS $$ DECLARE t regclass; s text; BEGIN
+  FOR t IN SELECT DISTINCT objid::regclass FROM pg_event_trigger_ddl_commands() WHERE object_type = 'table' LOOP
+    SELECT string_agg(format('NEW.%I := tsql_grid(NEW.%I);', attname, attname), ' ') INTO s FROM pg_attribute
+      WHERE attrelid = t AND atttypid = 'timestamp'::regtype AND attnum > 0 AND NOT attisdropped;
+    IF s IS NULL THEN EXECUTE format('DROP TRIGGER IF EXISTS tsql_grid ON %s', t); CONTINUE; END IF;
+    EXECUTE format('CREATE OR REPLACE FUNCTION tsql_grid_%s() RETURNS trigger LANGUAGE plpgsql AS $f$ BEGIN %s RETURN NEW; END $f$', t::oid, s);
+    EXECUTE format('CREATE OR REPLACE TRIGGER tsql_grid BEFORE INSERT OR UPDATE ON %s FOR EACH ROW EXECUTE FUNCTION tsql_grid_%s()', t, t::oid);
+  END LOOP; END $$;
+DROP EVENT TRIGGER IF EXISTS tsql_grid;
+CREATE EVENT TRIGGER tsql_grid ON ddl_command_end WHEN TAG IN ('CREATE TABLE', 'ALTER TABLE', 'CREATE TABLE AS', 'SELECT INTO') EXECUTE FUNCTION tsql_grid_ddl();
 CREATE OR REPLACE FUNCTION len(text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT length(rtrim($1, ' ')) $$;
 CREATE OR REPLACE FUNCTION space(int) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT repeat(' ', $1) $$;
 CREATE OR REPLACE FUNCTION replicate(text, int) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT repeat($1, $2) $$;
@@ -168,7 +180,7 @@ DO $$ DECLARE s text; n text; f text; BEGIN
       CASE n WHEN 'smallint' THEN 'int2in(btrim($1)::cstring)' WHEN 'integer' THEN 'int4in(btrim($1)::cstring)'
         WHEN 'bigint' THEN 'int8in(btrim($1)::cstring)' WHEN 'numeric' THEN 'numeric_in(btrim($1)::cstring, 0, -1)'
         WHEN 'real' THEN 'float4in(btrim($1)::cstring)' WHEN 'double precision' THEN 'float8in(btrim($1)::cstring)'
-        WHEN 'timestamp' THEN 'tsql_grid(timestamp_in(btrim($1)::cstring, 0, -1))' ELSE 'date_in(btrim($1)::cstring)' END);
+        WHEN 'timestamp' THEN 'timestamp_in(btrim($1)::cstring, 0, -1)' ELSE 'date_in(btrim($1)::cstring)' END);
     FOREACH s IN ARRAY ARRAY['text', 'citext', 'varchar'] LOOP
       CONTINUE WHEN EXISTS (SELECT 1 FROM pg_cast WHERE castsource = s::regtype AND casttarget = n::regtype);
       EXECUTE format('CREATE CAST (%s AS %s) WITH FUNCTION %s(text) AS ASSIGNMENT', s, n, f);
