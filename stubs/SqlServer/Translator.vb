@@ -1,6 +1,7 @@
 ' SQL Server stand-in: T-SQL to PostgreSQL. A tokenizer (strings, [names], comments, @params) and rewrites of the
 ' forms the code uses: CONVERT/CAST types and styles, ISNULL, TOP, DATEADD/DATEDIFF/DATEPART, dbo., table hints
-' (UPDLOCK → FOR UPDATE [NOWAIT]), UPDATE alias ... FROM, DELETE without FROM, CREATE/ALTER TABLE types and options,
+' (UPDLOCK → FOR UPDATE [NOWAIT]), UPDATE alias ... FROM, DELETE without FROM, select items alias = expression,
+' CASE WHEN @p IS NULL THEN x ELSE @p END (COALESCE), CREATE/ALTER TABLE types and options,
 ' IF/BEGIN..END (run by Executor), transactions, EXEC sp_updatestats, DBCC SHRINKDATABASE, BACKUP DATABASE. Functions
 ' such as GETDATE, LEN, DATEADD and the string '+' live in PostgreSQL (pg_init.sql). Names fold to lower case in
 ' PostgreSQL; result columns come back as the statement spelled them, otherwise in upper case (the schema's spelling).
@@ -343,6 +344,18 @@ Public Module Translator
             If idx < 0 Then r.ParamOrder.Add(nm) : idx = r.ParamOrder.Count - 1
             x.T = "$" & (idx + 1)
         Next
+        ' CASE WHEN @p IS NULL THEN x ELSE @p END → COALESCE(@p, x): PostgreSQL gives @p the type of x (a string parameter
+        ' and a float column: SQL Server converts the string by type precedence), where the CASE left one use of @p untyped
+        For k = 0 To t.Count - 9
+            If Not (t(k).U = "CASE" AndAlso t(k + 1).U = "WHEN" AndAlso t(k + 2).K = "p"c AndAlso t(k + 3).U = "IS" AndAlso t(k + 4).U = "NULL" AndAlso t(k + 5).U = "THEN") Then Continue For
+            Dim e = k + 6, d = 0
+            While e < t.Count - 2 AndAlso Not (d = 0 AndAlso t(e).U = "ELSE")
+                d += If(P(t(e)) = "(" OrElse t(e).U = "CASE", 1, If(P(t(e)) = ")" OrElse t(e).U = "END", -1, 0))
+                e += 1
+            End While
+            If t(e).U <> "ELSE" OrElse t(e + 1).T <> t(k + 2).T OrElse t(e + 2).U <> "END" Then Continue For
+            t(k).T = "COALESCE(" & t(k + 2).T & "," : Blank(t, k + 1, k + 5) : Blank(t, e, e + 1) : t(e + 2).T = "" : t(e + 2).Post = ")"
+        Next
         ' '' compared with a number or datetime column: typed text, so that pg_init.sql's operators convert it as T-SQL does (0, 1900-01-01)
         Dim cmpOps = {"=", "<>", "!=", "<", ">", "<=", ">="}
         For k = 0 To t.Count - 1
@@ -388,6 +401,21 @@ Public Module Translator
                         End If
                     Next
             End Select
+        Next
+        ' select items alias = expression → expression AS alias
+        For k = 0 To t.Count - 1
+            If t(k).U <> "SELECT" Then Continue For
+            Dim s = If(U(t, k + 1) = "DISTINCT" OrElse U(t, k + 1) = "ALL", k + 2, k + 1), d = 0, pending As String = Nothing
+            If U(t, s) = "TOP" Then s = If(P(t(s + 1)) = "(", MatchParen(t, s + 1), s + 1) + 1
+            For j = s To t.Count
+                Dim x = If(j < t.Count, t(j), Nothing)
+                If x IsNot Nothing AndAlso P(x) = "(" Then d += 1
+                If x IsNot Nothing AndAlso P(x) = ")" Then d -= 1
+                Dim ends = x Is Nothing OrElse d < 0 OrElse (d = 0 AndAlso {"FROM", "INTO", "WHERE", "GROUP", "ORDER", "HAVING", "UNION", "EXCEPT", "INTERSECT", "FOR"}.Contains(x.U))
+                If pending IsNot Nothing AndAlso (ends OrElse (d = 0 AndAlso x.Orig = ",")) Then t(j - 1).Post &= " AS " & pending : pending = Nothing
+                If ends Then Exit For
+                If d = 0 AndAlso (x.K = "w"c OrElse x.K = "q"c) AndAlso (j = s OrElse t(j - 1).Orig = ",") AndAlso j + 1 < t.Count AndAlso t(j + 1).T = "=" Then pending = x.T : x.T = "" : t(j + 1).T = ""
+            Next
         Next
         ' TOP n → LIMIT n
         For k = 0 To t.Count - 2

@@ -2,7 +2,23 @@
 -- Run by the stand-in (SqlServerStandIn --init) into every database it creates; safe to run twice.
 CREATE EXTENSION IF NOT EXISTS citext;
 CREATE SCHEMA IF NOT EXISTS sys;
-CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS $$ SELECT localtimestamp(3) $$;
+-- datetime as SQL Server keeps it, on a grid of 1/300 s (.999 is the next second, .005 is .007), so that a value read back
+-- (Tds.vb sends that grid) finds the stored one again: the clock, a string compared with a datetime
+CREATE OR REPLACE FUNCTION tsql_grid(timestamp) RETURNS timestamp(3) LANGUAGE sql IMMUTABLE AS
+  $$ SELECT (date_trunc('second', $1) + round(extract(microseconds FROM $1 - date_trunc('second', $1)) * 0.0003) * interval '1 second' / 300)::timestamp(3) $$;
+CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS $$ SELECT tsql_grid(localtimestamp) $$;
+-- ... and every datetime a row brings into a table (a literal, a parameter, the clock): each table made or altered gets a
+-- trigger that puts its datetime columns on the grid
+CREATE OR REPLACE FUNCTION tsql_grid_ddl() RETURNS event_trigger LANGUAGE plpgsql AS $$ DECLARE t regclass; s text; BEGIN
+  FOR t IN SELECT DISTINCT objid::regclass FROM pg_event_trigger_ddl_commands() WHERE object_type = 'table' LOOP
+    SELECT string_agg(format('NEW.%I := tsql_grid(NEW.%I);', attname, attname), ' ') INTO s FROM pg_attribute
+      WHERE attrelid = t AND atttypid = 'timestamp'::regtype AND attnum > 0 AND NOT attisdropped;
+    IF s IS NULL THEN EXECUTE format('DROP TRIGGER IF EXISTS tsql_grid ON %s', t); CONTINUE; END IF;
+    EXECUTE format('CREATE OR REPLACE FUNCTION tsql_grid_%s() RETURNS trigger LANGUAGE plpgsql AS $f$ BEGIN %s RETURN NEW; END $f$', t::oid, s);
+    EXECUTE format('CREATE OR REPLACE TRIGGER tsql_grid BEFORE INSERT OR UPDATE ON %s FOR EACH ROW EXECUTE FUNCTION tsql_grid_%s()', t, t::oid);
+  END LOOP; END $$;
+DROP EVENT TRIGGER IF EXISTS tsql_grid;
+CREATE EVENT TRIGGER tsql_grid ON ddl_command_end WHEN TAG IN ('CREATE TABLE', 'ALTER TABLE', 'CREATE TABLE AS', 'SELECT INTO') EXECUTE FUNCTION tsql_grid_ddl();
 CREATE OR REPLACE FUNCTION len(text) RETURNS int LANGUAGE sql IMMUTABLE AS $$ SELECT length(rtrim($1, ' ')) $$;
 CREATE OR REPLACE FUNCTION space(int) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT repeat(' ', $1) $$;
 CREATE OR REPLACE FUNCTION replicate(text, int) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT repeat($1, $2) $$;
@@ -104,7 +120,7 @@ END $$;
 -- concatenation (so that citext + an untyped literal finds it before the numeric forms).
 CREATE OR REPLACE FUNCTION tsql_cat(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT ($1::text || $2::text)::citext $$;
 CREATE OR REPLACE FUNCTION tsql_dt(text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS
-  $$ SELECT CASE WHEN btrim($1) = '' THEN timestamp '1900-01-01' ELSE $1::timestamp END $$;
+  $$ SELECT CASE WHEN btrim($1) = '' THEN timestamp '1900-01-01' ELSE tsql_grid($1::timestamp) END $$;
 DO $$ DECLARE s text; n text; o text; f text; BEGIN
   IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname = '+' AND oprleft = 'citext'::regtype AND oprright = 'citext'::regtype) THEN
     CREATE OPERATOR + (LEFTARG = citext, RIGHTARG = citext, FUNCTION = tsql_cat);
