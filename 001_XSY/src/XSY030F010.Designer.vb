@@ -11,6 +11,7 @@ Partial Class XSY030F010
         '
         'btn004XSY000F010
         '
+        Me.btn004XSY000F010.Location = New System.Drawing.Point(698, 7)
         Me.btn004XSY000F010.Text = "終了(F12)"
         '
         'pnl001XSY000F010
@@ -45,6 +46,7 @@ Partial Class XSY030F010
         '
         'XSY030F010
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.ClientSize = New System.Drawing.Size(790, 414)
         Me.Controls.Add(Me.dgv003XSY030F010)
         Me.Name = "XSY030F010"

@@ -12,6 +12,7 @@ Partial Class XSY050F010
         '
         'btn004XSY000F010
         '
+        Me.btn004XSY000F010.Location = New System.Drawing.Point(698, 7)
         Me.btn004XSY000F010.Text = "終了(F12)"
         '
         'pnl001XSY000F010
@@ -46,6 +47,7 @@ Partial Class XSY050F010
         '
         'XSY050F010
         '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.ClientSize = New System.Drawing.Size(790, 414)
         Me.Controls.Add(Me.tab005XSY050F010)
         Me.Name = "XSY050F010"
