@@ -144,6 +144,11 @@ Public Class frmBase
 
     End Sub
 
+    ' A form closed in its Load gets no Shown on Windows; Mono raises it after the closing
+    Protected Overrides Sub OnShown(ByVal e As EventArgs)
+        If Not IsDisposed AndAlso IsHandleCreated Then MyBase.OnShown(e)
+    End Sub
+
     '*******************************************************************************
     '*  機能   : Form_Load
     '*  処理内容　: ロード時、システムメニューとステータスバーの表示項目を設定する
@@ -942,7 +947,7 @@ Public Class frmBase
         '1.ログ出力
         '------------------------------
 
-        ' A form closed in Load (Mono still raises its Shown) or disposed has no window to Invoke on.
+        ' A form closed or disposed has no window to Invoke on.
         If IsHandleCreated Then Invoke(logPtr, New Object() {level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr}) Else logPtr.DynamicInvoke(level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr)
 
     End Sub

@@ -57,12 +57,6 @@ Partial Public Class ZALVANO000F010
         Me.Close()
     End Sub
 
-    '読込み中に閉じた画面では Shown の処理をしない（Mono は閉じた後も Shown を起こす）
-    Protected Overrides Sub OnShown(ByVal e As EventArgs)
-        If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Return
-        MyBase.OnShown(e)
-    End Sub
-
     'Ｆ１２キー押下
     Public Overrides Function F12KeyProc() As Boolean
         EndProc()
