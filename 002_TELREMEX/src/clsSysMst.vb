@@ -357,7 +357,10 @@ Public NotInheritable Class clsSysMst
 
     Public Shared Sub showMsgEx(ByVal errNo As String, ByVal ParamArray prm() As String)
         Try
+            ' the screen that held the keys takes them back (under Mono without a window manager a closed message box leaves them with no window)
+            Dim frm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.ContainsFocus)
             MessageBox.Show(getMessage(errNo, prm), "メッセージ")
+            frm?.ActiveControl?.Focus()
         Catch ex As Exception
             Throw
         End Try

@@ -705,7 +705,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text)       '⇒
+        keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text))       '⇒
 
     End Sub
 
@@ -726,7 +726,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo))
 
     End Function
 
@@ -749,7 +749,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons))
 
     End Function
 
@@ -757,7 +757,7 @@ Public Class frmBase
     Public Function confMsg(ByVal errNo As String, _
                             ByVal style As MsgBoxStyle, _
                             ByVal ParamArray prm() As String) As MsgBoxResult
-        Return MsgBox(ctlMsg.getMessage(Me.Name, errNo, prm), MsgBoxStyle.YesNo Or style, Me.Text)
+        Return keysBack(MsgBox(ctlMsg.getMessage(Me.Name, errNo, prm), MsgBoxStyle.YesNo Or style, Me.Text))
     End Function
 
     '*******************************************************************************
@@ -779,7 +779,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.None, defaultResult)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.None, defaultResult))
 
     End Function
 
@@ -804,8 +804,14 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons, MessageBoxIcon.None, defaultResult)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons, MessageBoxIcon.None, defaultResult))
 
+    End Function
+
+    ' Under Mono without a window manager a closed message box leaves the keys with no window: the screen takes them back
+    Private Function keysBack(Of T)(ByVal ret As T) As T
+        Me.ActiveControl?.Focus()
+        Return ret
     End Function
 
     ''' <summary>

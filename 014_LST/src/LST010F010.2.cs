@@ -75,8 +75,6 @@ namespace LST
         {
             try { this.exeOutput(); }
             catch (Exception ex) { this.ErrorProc(ex, true); }
-            // Under Mono without a window manager a closed message box leaves the keys with no window: F12 would not reach the screen
-            this.ActiveControl?.Focus();
         }
 
         /// <summary>出力：選んだ集計を縦横の表にして Excel へ、指定があれば明細を CSV へ出す</summary>
@@ -267,7 +265,6 @@ namespace LST
             {
                 this.ErrorProc(ex, true);
             }
-            this.ActiveControl?.Focus();        // as after 出力
         }
     }
 }
