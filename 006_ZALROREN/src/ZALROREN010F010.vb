@@ -974,6 +974,8 @@ Partial Public Class ZALROREN010F010
             Me.btn004ZALROREN010F010.Enabled = False
             Me.btn005ZALROREN010F010.Enabled = True
             Me.txt007ZALROREN010F010.Enabled = True
+            ' Under Mono without a window manager the closed message box leaves the keys with no window: F12 would not reach the form
+            Me.btn005ZALROREN010F010.Focus()
             ' After success the package version is highlighted as the current one.
             setStyleVarsion(Enum_StyleVersion.aftExe)
             dspPgVersion()
@@ -992,6 +994,7 @@ Partial Public Class ZALROREN010F010
             Me.btn004ZALROREN010F010.Enabled = True
             Me.btn005ZALROREN010F010.Enabled = True
             Me.txt007ZALROREN010F010.Enabled = True
+            Me.btn004ZALROREN010F010.Focus()        ' as after the run's end
         Catch ex As Exception
             Throw
         End Try
