@@ -144,6 +144,11 @@ Public Class frmBase
 
     End Sub
 
+    ' A form closed in its Load gets no Shown on Windows; Mono raises it after the closing
+    Protected Overrides Sub OnShown(ByVal e As EventArgs)
+        If Not IsDisposed AndAlso IsHandleCreated Then MyBase.OnShown(e)
+    End Sub
+
     '*******************************************************************************
     '*  機能   : Form_Load
     '*  処理内容　: ロード時、システムメニューとステータスバーの表示項目を設定する
@@ -700,7 +705,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text)       '⇒
+        keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text))       '⇒
 
     End Sub
 
@@ -721,7 +726,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo))
 
     End Function
 
@@ -744,7 +749,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons))
 
     End Function
 
@@ -752,7 +757,7 @@ Public Class frmBase
     Public Function confMsg(ByVal errNo As String, _
                             ByVal style As MsgBoxStyle, _
                             ByVal ParamArray prm() As String) As MsgBoxResult
-        Return MsgBox(ctlMsg.getMessage(Me.Name, errNo, prm), MsgBoxStyle.YesNo Or style, Me.Text)
+        Return keysBack(MsgBox(ctlMsg.getMessage(Me.Name, errNo, prm), MsgBoxStyle.YesNo Or style, Me.Text))
     End Function
 
     '*******************************************************************************
@@ -774,7 +779,7 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.None, defaultResult)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.None, defaultResult))
 
     End Function
 
@@ -799,8 +804,14 @@ Public Class frmBase
         '------------------------------
         '1.メッセージ呼び出し
         '------------------------------
-        Return MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons, MessageBoxIcon.None, defaultResult)
+        Return keysBack(MessageBox.Show(ctlMsg.getMessage(Me.Name, errNo, prm), Me.Text, MsgBoxButtons, MessageBoxIcon.None, defaultResult))
 
+    End Function
+
+    ' Under Mono without a window manager a closed message box leaves the keys with no window: the screen takes them back
+    Private Function keysBack(Of T)(ByVal ret As T) As T
+        Me.ActiveControl?.Focus()
+        Return ret
     End Function
 
     ''' <summary>
@@ -942,7 +953,7 @@ Public Class frmBase
         '1.ログ出力
         '------------------------------
 
-        ' A form closed in Load (Mono still raises its Shown) or disposed has no window to Invoke on.
+        ' A form closed or disposed has no window to Invoke on.
         If IsHandleCreated Then Invoke(logPtr, New Object() {level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr}) Else logPtr.DynamicInvoke(level, _grpID, _fncID, funcPOS, _grpName, _fncName, outStr)
 
     End Sub
