@@ -233,7 +233,7 @@ Public Class frmBase
         e.Handled = True
     End Sub
 
-    ' A click or an edit starts from the row's tick (Mono starts an edit unticked and toggles a non-Boolean as unticked).
+    ' A click, an edit or a value set during the edit starts from the row's tick (Mono starts an edit unticked and toggles a non-Boolean as unticked).
     Private Sub seedCheck(ByVal g As DataGridView, ByVal col As Integer, ByVal row As Integer)
         Dim c As DataGridViewCheckBoxCell = getMappedCheck(g, col, row)
         If c Is Nothing Then Exit Sub
@@ -243,6 +243,7 @@ Public Class frmBase
 
     Private Sub grid_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         Dim c As DataGridViewCheckBoxCell = getMappedCheck(CType(sender, DataGridView), e.ColumnIndex, e.RowIndex)
+        If c IsNot Nothing AndAlso c.IsInEditMode Then seedCheck(CType(sender, DataGridView), e.ColumnIndex, e.RowIndex)
         If c Is Nothing OrElse IsDBNull(c.Value) OrElse c.Value.ToString() = c.TrueValue.ToString() OrElse c.Value.ToString() = CStr(c.FalseValue) Then Exit Sub
         c.Value = If(CBool(c.Value), c.TrueValue, c.FalseValue)
     End Sub

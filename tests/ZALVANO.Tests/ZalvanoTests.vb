@@ -66,7 +66,7 @@ Public Class ZalvanoTests
     End Sub
 
     ''' <summary>Types into a search field and presses Enter there, as the screen's EnterProc expects.</summary>
-    Private Shared Sub EnterIn(frm As ZALVANO.ZALVANO010F010, tabName As String, mskName As String, value As String)
+    Friend Shared Sub EnterIn(frm As ZALVANO.ZALVANO010F010, tabName As String, mskName As String, value As String)
         Dim tab = Ctl(Of TabControl)(frm, "tab001ZALVANO010F010")
         tab.SelectedTab = Ctl(Of TabPage)(frm, tabName)
         Pump()
