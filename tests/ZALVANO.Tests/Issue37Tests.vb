@@ -6,6 +6,34 @@ Imports TELREMEX
 Public Class Issue37Tests
     Const PNO As String = ZalvanoTests.PNO
 
+    ''' <summary>印刷（診療情報） from its menu row: each patient picked by number is listed (a number typed short is padded
+    ''' as it leaves the field), under the columns' Japanese headers; its buttons and 印刷（貸出管理）'s stand above the status strip.</summary>
+    <Fact>
+    Public Sub BcpMenuListsEachPickedPatient()
+        ZalvanoTests.SeedData()
+        Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO='0000000937'")
+        Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO,HSP_HISTORY_NO,BYOREKI_NO,DEPT_CD,HSP_DT,OUT_HSP_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('0000000937',1,'B937','02','2026-09-01','2026-09-10','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim bcp = CType(OpenMenu("BCP010F010"), BCP.BCP010F010)
+                For Each typed In {PNO, "937"}
+                    Dim m = Ctl(Of Control)(bcp, "txt005BCP010F010")
+                    m.Focus()
+                    m.Text = typed
+                    Ctl(Of Button)(bcp, "btn006BCP010F010").Focus()
+                    Click(bcp, "btn006BCP010F010")
+                Next
+                Dim g = Ctl(Of DataGridView)(bcp, "dgv001BCP010F010")
+                Assert.True(PNO & ",0000000937" = String.Join(",", g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("PATIENT_NO").Value))), "listed: " & g.Rows.Count & " " & String.Join(" / ", msgs))
+                Assert.Equal("患者番号,入番,科番,バーコード", String.Join(",", g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)))
+                For Each f As frmBase In {bcp, OpenMenu("BCP020F010")}
+                    For Each b In f.Controls.OfType(Of Button)()
+                        Assert.True(b.Bottom <= f.sst001frmBase.Top, f.Name & " " & b.Name & " " & b.Bottom & " > " & f.sst001frmBase.Top)
+                    Next
+                Next
+                Assert.Equal("患者番号,氏名,カナ,管理物コード,管理物,バーコード", String.Join(",", Ctl(Of DataGridView)(Application.OpenForms("BCP020F010"), "dgv001BCP020F010").Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)))
+            End Sub)
+    End Sub
+
     ''' <summary>受領, barcode: the stay's label (patient, department, admission date) lists its 診療録 and サマリ; 全選択, F7
     ''' receives both, and 受領一覧 lists both.</summary>
     <Fact>

@@ -187,7 +187,7 @@ Public Class ZalvanoTests
         Run(Sub(msgs)
                 '印刷（診療情報）from its menu row: the patient picked by number, per stay, printed (no printer here: the pages as images)
                 Dim bcp = CType(OpenMenu("BCP010F010"), BCP.BCP010F010)
-                Ctl(Of TextBox)(bcp, "txt005BCP010F010").Text = PNO
+                Ctl(Of Control)(bcp, "txt005BCP010F010").Text = PNO
                 Click(bcp, "btn006BCP010F010")
                 Assert.True(bcp.Labels.Rows.Count = 1, "no labels: " & Dbg(msgs))
                 Assert.Equal(PNO & "01" & "20261001", bcp.Labels.Rows(0)("BARCODE").ToString())

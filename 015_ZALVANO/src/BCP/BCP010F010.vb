@@ -21,7 +21,7 @@ Namespace Global.BCP
         Protected WithEvents btn002BCP010F010 As New Button
         Protected WithEvents btn003BCP010F010 As New Button
         Protected WithEvents pdc004BCP010F010 As New PrintDocument
-        Protected WithEvents txt005BCP010F010 As New TextBox
+        Protected WithEvents txt005BCP010F010 As New TELREMEX.BT_Mask
         Protected WithEvents btn006BCP010F010 As New Button
 
         'メニューから（選択行なし）
@@ -35,7 +35,7 @@ Namespace Global.BCP
             pPatients = pDt
             Me.Name = "BCP010F010"
             Me.Text = "バーコード印刷"
-            Me.ClientSize = New Size(520, 420)
+            Me.ClientSize = New Size(520, 432)
             dgv001BCP010F010.Name = "dgv001BCP010F010"
             btn002BCP010F010.Name = "btn002BCP010F010"
             btn003BCP010F010.Name = "btn003BCP010F010"
@@ -48,6 +48,11 @@ Namespace Global.BCP
             btn003BCP010F010.SetBounds(422, 368, 90, 40)
             btn003BCP010F010.Text = "閉じる" & vbCrLf & "(F12)"
             btn003BCP010F010.CausesValidation = False
+            AddHandler dgv001BCP010F010.ColumnAdded, Sub(g, e) e.Column.HeaderText = Labels.Columns(e.Column.DataPropertyName).Caption
+            Labels.Columns.Add("PATIENT_NO", GetType(String)).Caption = "患者番号"
+            Labels.Columns.Add("HSP_HISTORY_NO", GetType(Integer)).Caption = "入番"
+            Labels.Columns.Add("CH_NO", GetType(Integer)).Caption = "科番"
+            Labels.Columns.Add("BARCODE", GetType(String)).Caption = "バーコード"
             Me.Controls.AddRange(New Control() {dgv001BCP010F010, btn002BCP010F010, btn003BCP010F010})
             If pPatients Is Nothing Then
                 pPatients = New DataTable
@@ -75,11 +80,7 @@ Namespace Global.BCP
 
         ''' <summary>選択行ごとのバーコード文字列を作る</summary>
         Public Sub makeLabels()
-            Labels.Reset()
-            Labels.Columns.Add("PATIENT_NO", GetType(String))
-            Labels.Columns.Add("HSP_HISTORY_NO", GetType(Integer))
-            Labels.Columns.Add("CH_NO", GetType(Integer))
-            Labels.Columns.Add("BARCODE", GetType(String))
+            Labels.Clear()
             Dim order As String = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00160)
             If order Is Nothing OrElse order.Length <> 3 OrElse Not (order.Contains("I") AndAlso order.Contains("K") AndAlso order.Contains("D")) Then order = "IKD"
             Dim lenPno As Integer

@@ -25,7 +25,7 @@ Namespace Global.BCP
             MyBase.New()
             Me.Name = "BCP020F010"
             Me.Text = "バーコード印刷（貸出管理）"
-            Me.ClientSize = New Size(520, 450)
+            Me.ClientSize = New Size(520, 462)
             dgv001BCP020F010.Name = "dgv001BCP020F010"
             btn002BCP020F010.Name = "btn002BCP020F010"
             btn003BCP020F010.Name = "btn003BCP020F010"
@@ -55,12 +55,13 @@ Namespace Global.BCP
             btn003BCP020F010.CausesValidation = False
             Me.Controls.AddRange(New Control() {dgv001BCP020F010, rdo007BCP020F010, rdo008BCP020F010, rdo009BCP020F010,
                                                 txt005BCP020F010, btn006BCP020F010, btn002BCP020F010, btn003BCP020F010})
-            Labels.Columns.Add("PATIENT_NO", GetType(String))
-            Labels.Columns.Add("PATIENT_NM", GetType(String))
-            Labels.Columns.Add("PATIENT_KNM", GetType(String))
-            Labels.Columns.Add("MNGITEM_CD", GetType(String))
-            Labels.Columns.Add("MNGITEM_NM", GetType(String))
-            Labels.Columns.Add("BARCODE", GetType(String))
+            AddHandler dgv001BCP020F010.ColumnAdded, Sub(g, e) e.Column.HeaderText = Labels.Columns(e.Column.DataPropertyName).Caption
+            Labels.Columns.Add("PATIENT_NO", GetType(String)).Caption = "患者番号"
+            Labels.Columns.Add("PATIENT_NM", GetType(String)).Caption = "氏名"
+            Labels.Columns.Add("PATIENT_KNM", GetType(String)).Caption = "カナ"
+            Labels.Columns.Add("MNGITEM_CD", GetType(String)).Caption = "管理物コード"
+            Labels.Columns.Add("MNGITEM_NM", GetType(String)).Caption = "管理物"
+            Labels.Columns.Add("BARCODE", GetType(String)).Caption = "バーコード"
             dgv001BCP020F010.DataSource = Labels
         End Sub
 
