@@ -66,6 +66,8 @@ Public Class Issue37Tests
                 Click(frm, "btn122ZALVANO010F010")
                 Dim l = Rows("SELECT LENDITEM_CD FROM MTW_RECEIPT_LIST WHERE HOST_NM='" & clsConst.CST_HOST_NM & "' ORDER BY LENDITEM_CD")
                 Assert.True("1,2" = String.Join(",", l.Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString())), "受領一覧: " & l.Rows.Count & " " & String.Join(" / ", msgs))
+                '患者番号 again, the mode the screen keeps for the next opening (the other receipt tests search in it)
+                Ctl(Of RadioButton)(frm, "rdo019ZALVANO010F010").Checked = True
                 frm.Close()
             End Sub)
     End Sub
