@@ -2,8 +2,9 @@
 ' with the members the parts call, for typed and late-bound code alike: CreateObject("Excel.Application")
 ' finds Application through its ProgId. Workbooks are really opened, filled and saved through NPOI (.xls
 ' and .xlsx). Template macros (Run) do nothing but are named in Application.Ran; PrintOut prints nothing and
-' keeps the sheet in Application.Printed. Both write the workbook as filled at that moment to the output folder
-' (BT4_OFFICE_OUT, else Output beside the exe) as <time>_<n>_<book>, so that the printed list can be opened.
+' keeps the sheet in Application.Printed. Both, and showing Excel (Visible = True, a preview), write the workbook as
+' filled at that moment to the output folder (BT4_OFFICE_OUT, else Output beside the exe) as <time>_<n>_<book>, so
+' that the printed list can be opened.
 Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
@@ -37,7 +38,22 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         Public Property DisplayAlerts As Boolean = True
+        ''' <summary>Set True, Excel shows its workbooks (the preview of a list): each is written as it is then to the
+        ''' output folder, as PrintOut writes it.</summary>
         Public Property Visible As Boolean
+            Get
+                Return shown
+            End Get
+            Set(value As Boolean)
+                shown = value
+                If value Then
+                    For Each wb As Workbook In Workbooks.List
+                        wb.WriteOutput()
+                    Next
+                End If
+            End Set
+        End Property
+        Private shown As Boolean
         Public ReadOnly Property Hwnd As Integer = 1
         Public ReadOnly Property Workbooks As Workbooks
 
