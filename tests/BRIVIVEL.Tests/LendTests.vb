@@ -50,12 +50,13 @@ Public Class LendTests
     Private Shared ReadOnly Tmp As String = IO.Path.Combine(IO.Path.GetTempPath(), "brivivel-tests")
 
     ''' <summary>The seeded print settings' files: the slip's template (015_ZALVANO/Template/BRIVIVEL080E010.xls, copied to the
-    ''' Template folder beside the output) and the report file BT4mdb.mde listing BRIVIVEL080R070 for the Access stand-in.</summary>
+    ''' Template folder beside the output) and the shipped report file BT4mdb.mde (stubs/Office/mdb, which lists BRIVIVEL080R070 for
+    ''' the Access stand-in) where the program looks for it.</summary>
     Private Shared Function PutTemplate() As String
         clsSysMst.ctlConfigData.TemplateDir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "Template"))
         Dim mde = New clsCom().setReportPath("BT4mdb.mde")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
-        If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("BRIVIVEL080R070") Then IO.File.AppendAllText(mde, "BRIVIVEL080R070" & vbLf)
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), mde, True)
         Return Nothing
     End Function
 

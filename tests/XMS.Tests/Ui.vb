@@ -8,12 +8,15 @@ Imports Xunit
 Public Module Ui
     Private started As Boolean
 
-    ''' <summary>BT4.config, messages, settings, log and the login (0001/admin), as BT4MENU does before the menu.</summary>
+    ''' <summary>BT4.config (with SQLSS_PORT when set), messages, settings, log and the login (0001/admin), as BT4MENU does before the menu.</summary>
     Public Sub StartUp()
         If started Then Return
+        Dim cfg As datConfig
         Using fs As IO.Stream = IO.File.OpenRead(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, clsConfig.CST_CONF_NM))
-            Assert.Equal(0, BT4MENU.clsBT4Menu.startUp(CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig)))
+            cfg = CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig)
         End Using
+        If Environment.GetEnvironmentVariable("SQLSS_PORT") IsNot Nothing Then cfg.DS = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSS_PORT")
+        Assert.Equal(0, BT4MENU.clsBT4Menu.startUp(cfg))
         Assert.Null(BT4MENU.clsBT4Menu.login("0001", "admin"))
         started = True
     End Sub
