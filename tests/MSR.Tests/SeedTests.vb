@@ -1,17 +1,21 @@
 ' 011_MSR jobs on the seeded rows alone (db/seed): the condition view's preview (print setting MSR010F020/MSR010R010) and
-' the CSV output (MTM_SEARCH_CSV_* masters and their pattern 0); the tests put no print-setting or CSV-master rows.
+' the CSV output (MTM_SEARCH_CSV_* masters and their pattern 0); the tests put no print-setting or CSV-master rows, nor report names.
 Imports TELREMEX
 Imports Xunit
 
 Public Class SeedTests
-    ' 検索条件 (MSR010F020, opened by search slot 1's condition button): preview fills the condition work table for the report.
+    ' 検索条件 (MSR010F020, opened by search slot 1's condition button): preview fills the condition work table for the report
+    ' and shows the report (its line in the Access stand-in's Access.txt).
     <Fact>
     Public Sub ConditionViewPreviewFillsItsWorkTable()
         StartUp()
         PutPatients()
-        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")     'the seeded setting's report file (its lines: the reports, for the Access stand-in)
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")     'the seeded setting's report file, the shipped one (stubs/Office/mdb) where the program looks for it
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
-        If Not IO.File.Exists(mde) OrElse Not IO.File.ReadAllLines(mde).Contains("MSR010R010") Then IO.File.AppendAllText(mde, "MSR010R010" & vbLf)
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), mde, True)
+        Dim txt = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output", "Access.txt")      'the Access stand-in's lines
+        IO.File.Delete(txt)
+        Dim shown = Function() IO.File.Exists(txt) AndAlso IO.File.ReadAllText(txt).Contains(",MSR010R010")
         Dim work As Integer = -1
         Dim msgs = RunSta(
             Sub()
@@ -21,12 +25,18 @@ Public Class SeedTests
                     Dim cnd As Form = frm.OwnedForms.OfType(Of MSR.MSR010F020)().Single()
                     Ctl(Of ComboBox)(cnd, "cmb002MSR010F020").SelectedIndex = 1           '検索１
                     Ctl(Of Button)(cnd, "btn007MSR010F020").PerformClick()          'プレビュー
+                    Dim t0 = Now
+                    While Not (shown() AndAlso cnd.Cursor Is Cursors.Default) AndAlso (Now - t0).TotalSeconds < 20     'shown, and the Access thread done
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
                     work = Query("SELECT SEARCH_NO FROM MTW_SEARCH_CND_WORK WHERE HOST_NM='" & clsConst.CST_HOST_NM & "'").Rows.Count
                     cnd.Close()
                 End Using
             End Sub)
         Assert.DoesNotContain(msgs, Function(m) m.Contains("(E") OrElse m.Contains("(S"))
         Assert.Equal(1, work)
+        Assert.True(shown(), "MSR010R010 not shown")
     End Sub
 
     ' CSV項目設定 (MSR200F010) opens on pattern 0 with the seeded tables; a pattern of the seeded birth date writes it as yyyy/MM/dd.

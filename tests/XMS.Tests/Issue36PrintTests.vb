@@ -32,7 +32,7 @@ Public Class Issue36PrintTests
                 End If
                 Click(frm, "btn004XMS000F010")                                 'プレビュー
                 Dim t0 = Now
-                While Not shown() AndAlso Not msgs.Any(Function(m) m.Contains("(E")) AndAlso (Now - t0).TotalSeconds < 20
+                While Not (shown() AndAlso frm.Cursor Is Cursors.Default) AndAlso Not msgs.Any(Function(m) m.Contains("(E")) AndAlso (Now - t0).TotalSeconds < 20     'shown, and the Access thread done
                     Pump()
                 End While
                 Assert.True(shown(), report & " not shown: " & String.Join(" / ", msgs))
