@@ -8,7 +8,7 @@ Imports Xunit
 Public Module Ui
     Private started As Boolean
 
-    ''' <summary>BT4.config, messages, settings, log and the login (0001/admin), as BT4MENU does before the menu.</summary>
+    ''' <summary>BT4.config (with SQLSS_PORT when set), messages, settings, log and the login (0001/admin), as BT4MENU does before the menu.</summary>
     Public Sub StartUp()
         If started Then Return
         Dim cfg As datConfig
