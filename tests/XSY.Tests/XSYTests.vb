@@ -241,15 +241,26 @@ Public Class XSYTests
     <Fact>
     Public Sub XSY020F010_BacksUpDatabaseTemplatesAndConfig()
         ' BT4.config and BT4Backup.config stand beside the program (Application.StartupPath: here the test host's
-        ' folder, so the files put there are removed after the test), as the Zip32j stand-in.
+        ' folder, so the files put there are removed after the test), as the Zip32j stand-in. BT4.config is the shipped one
+        ' (beside BT4MENU.exe), read as the start reads it, on this test's database; its folders are relative to the
+        ' program's folder, where 009_BT4MENU/start.sh runs it, and the build makes them there.
         StartUp()
         Dim besideExe = Application.StartupPath
         Dim lk = TakeStartupPathLock()
         Dim added = {"BT4.config", "BT4Backup.config", "ZIP32J.DLL"}.Where(Function(f) Not File.Exists(Path.Combine(besideExe, f))).ToList()
-        Call New clsConfig().putConfig(clsSysMst.ctlConfigData)
+        Dim exeDir = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "009_BT4MENU", "src", "bin", "Debug"))
+        Dim was = clsSysMst.ctlConfigData, cwd = Environment.CurrentDirectory, t As String = Nothing
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ZIP32J.DLL"), Path.Combine(besideExe, "ZIP32J.DLL"), True)
         Exec("INSERT INTO QUAVOTEC_LOG(HOST_NM,LOG_DT,SERIAL_NO,LASTUPD_DT) VALUES('OLDPC','2000/01/01',1,'2000/01/01')")
         Try
+            File.Copy(Path.Combine(exeDir, "BT4.config"), Path.Combine(besideExe, "BT4.config"), True)
+            Dim cfg = New clsConfig().getConfig()
+            cfg.DS = was.DS
+            cfg.IC = was.IC
+            Environment.CurrentDirectory = exeDir
+            Assert.Equal(0, clsBT4Menu.startUp(cfg))
+            t = Path.Combine(clsSysMst.getCustomizeTemplatePath(), "t.xls")
+            File.WriteAllText(t, "t")
             RunForm("XSY020F010",
                 Sub(frm, msgs)
                     Ctl(Of Button)(frm, "btn001XSY020F010").PerformClick() ' バックアップ設定
@@ -275,6 +286,9 @@ Public Class XSYTests
             Assert.Contains(names, Function(n) n.EndsWith("BT4Backup.config"))
             Assert.Equal(0, CInt(Exec("SELECT COUNT(*) FROM QUAVOTEC_LOG WHERE HOST_NM='OLDPC'")))
         Finally
+            If t IsNot Nothing Then File.Delete(t)
+            Environment.CurrentDirectory = cwd
+            clsBT4Menu.startUp(was)
             For Each f In added
                 File.Delete(Path.Combine(besideExe, f))
             Next
