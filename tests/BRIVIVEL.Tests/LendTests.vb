@@ -13,7 +13,7 @@ Public Class LendTests
         Next
     End Sub
 
-    ''' <summary>Lend-item masters as this test needs them (1 診療録, 2 サマリ: the seed's rows where they stand; 3-5 unnamed), a purpose, a place, a staff member; one discharged patient.</summary>
+    ''' <summary>Lend-item masters as this test needs them (1 診療録, 2 サマリ: the seed's rows where they stand; 3-5 the seed's), a purpose, a place, a staff member; one discharged patient.</summary>
     Friend Shared Function Seed() As List(Of String)
         StartUp()
         Clean()
@@ -27,9 +27,6 @@ Public Class LendTests
             Next
             u.Add(Ensure("MTM_LENDITEM_KEEPLCT", "LENDITEM_CD='" & it & "' AND KEEPLCT_CD='001'", "LENDITEM_CD,KEEPLCT_CD,KEEPLCT_NM,KEEPLCT_RNM,FIXED_CD,DSPORDER", "'" & it & "','001','カルテ庫','カルテ庫','1',1"))
             u.Add(Ensure("MTM_LENDITEM_ARG_STATUS", "LENDITEM_CD='" & it & "' AND ARG_STATUS_CD='01'", "LENDITEM_CD,ARG_STATUS_CD,ARG_STATUS_NM,ARG_STATUS_RNM,FIXED_CD,DSPORDER", "'" & it & "','01','整理済','整理済','3',1"))
-        Next
-        For Each it In {"3", "4", "5"}   'the other three items of the master, unnamed (not used)
-            u.Add(Ensure("MTM_LENDITEM", "LENDITEM_CD='" & it & "'", "LENDITEM_CD,UNIT_CD", "'" & it & "','1'", True))
         Next
         u.Add(Ensure("MTM_LENDAIM", "LENDAIM_CD='01'", "LENDAIM_CD,LENDAIM_NM,LENDAIM_RNM,LENDDAYS,DSPORDER", "'01','診療','診療',14,1"))
         u.Add(Ensure("MTM_LENDITEM_LCT", "LCT_CD='001'", "LCT_CD,LCT_NM,LCT_RNM,DSPORDER", "'001','外来','外来',1"))

@@ -20,7 +20,7 @@ Public Class MenuTests
         Next
     End Sub
 
-    ''' <summary>The face sheet's required items (name, kana, gender, birth), then 登録.</summary>
+    ''' <summary>The face sheet's required items (name, kana, gender of the seeded XTM_GENDER, birth), then 登録.</summary>
     Private Shared Sub Register(f As Form)
         Ctl(Of Control)(f, "txt011BRIVIVEL000F030").Text = "試験　三郎"
         Ctl(Of Control)(f, "txt017BRIVIVEL000F030").Text = "ｼｹﾝ ｻﾌﾞﾛｳ"
@@ -28,10 +28,6 @@ Public Class MenuTests
         CObj(Ctl(Of Control)(f, "dte026BRIVIVEL000F030")).DateValue = New Date(1975, 5, 5)
         Click(f, "btn004BRIVIVEL000F030")
     End Sub
-
-    Private Shared Function Gender() As String
-        Return Ensure("XTM_GENDER", "GENDER_CD='1'", "GENDER_CD,GENDER_NM", "'1','男'")
-    End Function
 
     <Fact>
     Public Sub DiseaseAndOperationMasterReferenceFromTheMenu()
@@ -82,7 +78,6 @@ Public Class MenuTests
     Public Sub MenRegistersAnUnknownPatientAndItsAdmission()
         StartUp()
         Clean()
-        Dim undo As New List(Of String) From {Gender()}
         Try
             Run(Sub(msgs)
                     Dim men = Menu("MEN010F010")
@@ -98,7 +93,6 @@ Public Class MenuTests
                 End Sub)
         Finally
             Clean()
-            B.Undo(undo)
         End Try
     End Sub
 
@@ -106,7 +100,6 @@ Public Class MenuTests
     Public Sub LendingFaceSheetFromTheMenuRegistersAPatient()
         StartUp()
         Clean()
-        Dim undo As New List(Of String) From {Gender()}
         Try
             Run(Sub(msgs)
                     Dim f = Menu("BRIVIVEL070F010")
@@ -119,7 +112,6 @@ Public Class MenuTests
                 End Sub)
         Finally
             Clean()
-            B.Undo(undo)
         End Try
     End Sub
 End Class

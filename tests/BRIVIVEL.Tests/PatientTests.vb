@@ -21,9 +21,7 @@ Public Class PatientTests
     Public Sub RegisterEditViewDelete()
         StartUp()
         Clean()
-        Dim undo As New List(Of String) From {
-            Ensure("XTM_GENDER", "GENDER_CD='1'", "GENDER_CD,GENDER_NM", "'1','男'"),
-            Ensure("XTM_GENDER", "GENDER_CD='2'", "GENDER_CD,GENDER_NM", "'2','女'"),
+        Dim undo As New List(Of String) From {    'the genders are the seed's (XTM_GENDER)
             Ensure("MTM_DEPT", "DEPT_CD='91'", "DEPT_CD,DEPT_NM,DEPT_RNM,NONDSP_FLG,DSPORDER", "'91','試験科','試験',0,91")}
         SetEnv("00110", "1")   '科別情報 entered through 260F010
         Try

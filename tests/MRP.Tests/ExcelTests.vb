@@ -64,7 +64,7 @@ Public Class ExcelTests
     End Sub
 
     ''' <summary>MRP050E020 (department stays): every title stands over its column, also where MTM_INFECTION lacks an
-    ''' infection name (code 3 taken out for the run): 登録完了日 holds the stay's completion date.</summary>
+    ''' infection name (code 3 taken out for the run): 登録完了日 holds the stay's completion date; 病歴番号 has its title.</summary>
     <Fact>
     Public Sub StayTitlesStandOverTheirColumns()
         MrpTest.StartUp()
@@ -81,6 +81,8 @@ Public Class ExcelTests
         Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP050E020.xls")).Worksheets("データ"), Worksheet)
         Dim col = Enumerable.Range(1, 300).First(Function(c) CStr(data.Cells(1, c).Value) = "登録完了日")
         Assert.Equal("2021/05/06", CStr(data.Cells(2, col).Value))
+        col = Enumerable.Range(1, 300).First(Function(c) CStr(data.Cells(1, c).Value) = "剖検番号")
+        Assert.Equal("病歴番号", CStr(data.Cells(1, col + 1).Value))          'the seeded header (XTM_ENV 00178)
     End Sub
 
     ''' <summary>MRP050E010 (department-stay information, the print button): a 20-sheet workbook per stay, printed.</summary>

@@ -1,7 +1,7 @@
 Imports TELREMEX
 Imports Xunit
 
-''' <summary>MSR010F010's 詳細１ panel (MSR010C020): its dropdowns list their masters, a search on a chosen 診療科 / 病棟 /
+''' <summary>MSR010F010's 詳細１ panel (MSR010C020): its dropdowns list their masters (性別, 血液型, 国籍, 出生地 the seeded ones), a search on a chosen 診療科 / 病棟 /
 ''' 医療機関 finds the matching admissions, and an institution picked through each of the four buttons stays in its dropdown.</summary>
 Public Class DetailTests
     Private Shared ReadOnly Masters As String() = {
@@ -52,7 +52,7 @@ Public Class DetailTests
                 Sub()
                     Using frm As frmBase = OpenFromMenu("MSR010F010")
                         Ctl(Of Button)(frm, "btn002MSR010F010").PerformClick()          '詳細１
-                        For Each c In {"cmb091MSR010C020", "cmb095MSR010C020", "cmb426MSR010C020", "cmb109MSR010C020"}
+                        For Each c In {"cmb091MSR010C020", "cmb095MSR010C020", "cmb426MSR010C020", "cmb109MSR010C020", "cmb013MSR010C020", "cmb020MSR010C020", "cmb032MSR010C020", "cmb035MSR010C020"}
                             got.Add(c & ":" & CType(Ctl(Of ComboBox)(frm, c).DataSource, DataTable).Rows.Count)
                         Next
                         Tick(frm, "chk090MSR010C020")                                    '診療科(主科)
@@ -88,10 +88,10 @@ Public Class DetailTests
                         frm.Close()
                     End Using
                 End Sub)
-            Assert.True(got.Count = 9, String.Join(" | ", got.Concat(msgs)))
-            Assert.DoesNotContain(got.Take(4), Function(s) s.EndsWith(":0"))
+            Assert.True(got.Count = 13, String.Join(" | ", got.Concat(msgs)))
+            Assert.DoesNotContain(got.Take(8), Function(s) s.EndsWith(":0"))
             Dim item = Query("SELECT ITEM_NM FROM MTM_HSP_ITM WHERE ITEM_CD='006'").Rows(0)(0).ToString
-            Assert.Equal({"9000000001", "9000000002", item & ":006", "9000000002", "9000000001"}, got.Skip(4))
+            Assert.Equal({"9000000001", "9000000002", item & ":006", "9000000002", "9000000001"}, got.Skip(8))
             Assert.Equal({"T9201", "T9201", "T9201", "T9201"}, picked)
         Finally
             Clean()

@@ -391,15 +391,13 @@ Public Class RalmevoTests
 
     ' 医療費 (BT4HIYO.CSV, 55 fields): a type C row lands in LORRIRIA_MED_COST_DETAILS, a short row is logged as an error;
     ' the preview of the result list (R100) writes its header work row. The import then opens the cost totals
-    ' (RALMEVO020F010): by patient number it sums the details (the items counted in the total) into the admission.
+    ' (RALMEVO020F010): by patient number it sums the details (the items the seeded MTM_MED_COST_ITM counts in the total) into the admission.
     <Fact>
     Public Sub MedicalCostImportAndTotals()
         Exec("DELETE FROM LORRIRIA_MED_COST_DETAILS WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LORRIRIA_MED_COST WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
         Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, OUT_HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', '2024-04-10', 'ZZZZ', '2024-04-10')")
-        Exec("DELETE FROM MTM_MED_COST_ITM WHERE MED_COST_CD = '01'")
-        Exec("INSERT INTO MTM_MED_COST_ITM (MED_COST_CD, MED_COST_NM, TOTAL_OBJECT_FLG, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('01', '入院料', -1, 'ZZZZ', '2024-04-01')")
         PrintSetting("RALMEVO010F010", "RALMEVO010R100")
         Dim costs() As String = Enumerable.Repeat("0", 45).ToArray()
         costs(0) = "1200"
@@ -446,7 +444,7 @@ Public Class RalmevoTests
     End Sub
 
     ' 入退院歴 (BT4KJNY1.CSV, 50 fields): the admission lands in LORRIRIA_HSP, a bad patient number is logged as an error;
-    ' the stay imported again (type B) with its discharge updates the admission.
+    ' the stay imported again (type B) with its discharge updates the admission; a new one within it is refused (E0037).
     <Fact>
     Public Sub AdmissionHistoryImport()
         Stay(False)
@@ -472,6 +470,16 @@ Public Class RalmevoTests
         Dim hsp = Query("SELECT OUT_HSP_DT FROM LORRIRIA_HSP WHERE PATIENT_NO = '0000012345'")
         Assert.Equal(1, hsp.Rows.Count)
         Assert.Equal(New Date(2024, 4, 10), CDate(hsp.Rows(0)(0)))
+        'a new admission within the discharged stay is refused; its message reads whole (E0037)
+        Dim inside = WriteCsv("BT4KJNY1.CSV", adm("0000012345", "").Replace("2024/04/01", "2024/04/05"))
+        msgs.AddRange(RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Pick(frm, "chk032RALMEVO010F010", "txt033RALMEVO010F010", inside)
+                frm.F7KeyProc()
+            End Sub))
+        Dim e37 = Query("SELECT ERR_CD, MESSAGE FROM MTT_IMP_LOG_BASIC_HSP ORDER BY SERIAL_NO").Rows(0)
+        Assert.True("E0037" = e37(0).ToString, String.Join(" | ", msgs))
+        Assert.Equal("入院期間が重複しています。", e37(1).ToString)
         Stay(False)
         ChartItems(False)
     End Sub
@@ -583,6 +591,7 @@ Public Class RalmevoTests
                 Assert.Equal("E0030", ln.Rows(0)(1).ToString)
                 Assert.Equal("0", ln.Rows(1)(0).ToString)
                 Assert.Equal("E0034", ln.Rows(2)(1).ToString)
+                Assert.Equal(1, Split(ln.Rows(2)(2).ToString, "貸出中の為").Length - 1)     'its reason once, below the text
             End If
         Next
         Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM LTT_IMP_LOG_MNGITEMINFO ORDER BY SERIAL_NO")

@@ -12,7 +12,9 @@ Public Module Ui
     Public Sub StartUp()
         If started Then Return
         Using fs As IO.Stream = IO.File.OpenRead(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, clsConfig.CST_CONF_NM))
-            Assert.Equal(0, BT4MENU.clsBT4Menu.startUp(CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig)))
+            Dim cfg = CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig)
+            If Environment.GetEnvironmentVariable("SQLSS_PORT") IsNot Nothing Then cfg.DS = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSS_PORT")
+            Assert.Equal(0, BT4MENU.clsBT4Menu.startUp(cfg))
         End Using
         Assert.Null(BT4MENU.clsBT4Menu.login("0001", "admin"))
         started = True
