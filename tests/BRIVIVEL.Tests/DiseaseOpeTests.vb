@@ -1,5 +1,6 @@
 ' 018_BRIVIVEL disease search 110F010 (detail 110F020, lists 110R010/R020) and operation search 140F010 (detail 140F020,
-' lists 140R010/R020): search, print the list (work table + Access report), open the detail and print it, pick and confirm.
+' lists 140R010/R020): search, print the list (work table + Access report, on the shipped print settings), open the detail and
+' print it, pick and confirm.
 Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
@@ -13,6 +14,8 @@ Public Class DiseaseOpeTests
     ''' Opened for a pick (make): search, confirm.</summary>
     Private Shared Sub Drive(list As Func(Of frmBase), make As Func(Of frmBase), code As String, box As String, search As String, grid As String, printList As String,
                              rptList As String, work As String, numCol As String, Of2 As Type, print2 As String, rpt2 As String)
+        'the shipped print settings (db/seed/60_PRINTSETTING.sql) and report file (stubs/Office/mdb) where the program looks for it
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), New clsCom().setReportPath("BT4mdb.mde"), True)
         Run(Sub(msgs)
                 Dim o As Owner = Nothing, d As Form = Nothing, g As DataGridView = Nothing
                 Dim find = Sub(f As Func(Of frmBase))
@@ -53,8 +56,7 @@ Public Class DiseaseOpeTests
         StartUp()
         Dim u As New List(Of String) From {
             Ensure("MTM_DISEASE", "MNG_DIV='T' AND MNG_NO=9011", "MNG_DIV,MNG_NO,DISEASE_NM,DISEASE_KNM,ICD10_CD,NONDSP_FLG,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG",
-                   "'T',9011,'試験病名','ｼｹﾝﾋﾞｮｳﾒｲ','T901',0,0,0,0,0,0"),
-            Report("BRIVIVEL110F010", "BRIVIVEL110R010", "BRIVIVEL110R010"), Report("BRIVIVEL110F020", "BRIVIVEL110R020", "BRIVIVEL110R020")}
+                   "'T',9011,'試験病名','ｼｹﾝﾋﾞｮｳﾒｲ','T901',0,0,0,0,0,0")}
         Try
             Drive(Function() New BRIVIVEL110F010(), Function() New BRIVIVEL110F010("a", clsConst.Enum_OverWrite.OverWrite, "", ""), "T901", "txt029BRIVIVEL110F010", "btn033BRIVIVEL110F010",
                   "dgv059BRIVIVEL110F010", "btn004BRIVIVEL110F010", "BRIVIVEL110R010", "MTW_DISEASE_SEARCH", "c05059BRIVIVEL110F010", GetType(BRIVIVEL110F020), "btn002BRIVIVEL110F020", "BRIVIVEL110R020")
@@ -68,8 +70,7 @@ Public Class DiseaseOpeTests
         StartUp()
         Dim u As New List(Of String) From {
             Ensure("MTM_OPE_NM", "MNG_DIV='T' AND MNG_NO=9014", "MNG_DIV,MNG_NO,OPE_KANJI,OPE_KNM,ICD9CM1_CD,NONDSP_FLG,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG",
-                   "'T',9014,'試験術','ｼｹﾝｼﾞｭﾂ','T9014',0,0,0,0,0,0"),
-            Report("BRIVIVEL140F010", "BRIVIVEL140R010", "BRIVIVEL140R010"), Report("BRIVIVEL140F020", "BRIVIVEL140R020", "BRIVIVEL140R020")}
+                   "'T',9014,'試験術','ｼｹﾝｼﾞｭﾂ','T9014',0,0,0,0,0,0")}
         Try
             Drive(Function() New BRIVIVEL140F010(), Function() New BRIVIVEL140F010("a", clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.OverWrite, ""), "T9014", "txt031BRIVIVEL140F010", "btn035BRIVIVEL140F010",
                   "dgv051BRIVIVEL140F010", "btn006BRIVIVEL140F010", "BRIVIVEL140R010", "MTW_OPE_NM_SEARCH", "c04051BRIVIVEL140F010", GetType(BRIVIVEL140F020), "btn002BRIVIVEL140F020", "BRIVIVEL140R020")
