@@ -61,6 +61,9 @@ Partial Public Class ZalvanoTests
                 Ctl(Of TELREMEX.BT_Date)(frm, "dte122ZALVANO020F010").DateValue = Today
                 Click(frm, "btn123ZALVANO020F010")
                 print({"rdo127", "rdo139"}, "btn131ZALVANO020F010")
+                For Each r In {"rdo077", "rdo081", "rdo138"}                    'the options back to 有り (the screen keeps its last ones)
+                    Ctl(Of RadioButton)(frm, r & "ZALVANO020F010").Checked = True
+                Next
                 frm.Close()
             End Sub)
         '返却督促準備 (searched, due date set): 病歴番号 無し; an earlier stay's record lent for the readmission without a due date
@@ -82,6 +85,7 @@ Partial Public Class ZalvanoTests
                 Ctl(Of RadioButton)(frm, "rdo180ZALVANO020F010").Checked = True
                 Click(frm, "btn176ZALVANO020F010")
                 said(msgs)
+                Ctl(Of RadioButton)(frm, "rdo179ZALVANO020F010").Checked = True
                 frm.Close()
             End Sub)
         Assert.True({"ZALVANO020R011", "ZALVANO020R012", "ZALVANO020R013", "ZALVANO020R081", "ZALVANO020R091"}.SequenceEqual(printed), String.Join(" | ", printed))
