@@ -1,5 +1,5 @@
 ' Issue 36, RALMEVO030F010: each import's result list printed through its print button (or 明細一括(非標準オーダー)'s grid print
-' cell, and its 氏名変更 print) on the shipped print settings (db/seed/60_PRINTSETTING.sql) and report file
+' cell, and its 氏名変更 print); RALMEVO010F010's 氏名変更 print; on the shipped print settings (db/seed/60_PRINTSETTING.sql) and report file
 ' (stubs/Office/mdb/BT4mdb.mde).
 Imports System.IO
 Imports System.Reflection
@@ -12,7 +12,7 @@ Partial Public Class RalmevoTests
     ' RW_連携ログ氏名: each report's line in Access.txt.
     <Fact>
     Public Sub LendingImportsPrintTheirResultLists()
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde"), True)
+        ShippedReports()
         LendingItems()
         Stay()
         Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
@@ -46,6 +46,26 @@ Partial Public Class RalmevoTests
         Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LTI_LENDINFO WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD = '91'")
+        Stay(False)
+    End Sub
+
+    ' RALMEVO010F010: 患者基本情報 (BT4KJ) imported for the patient under another name, then its 氏名変更 print (btn102) →
+    ' RALMEVO010R090's report RW_連携ログ氏名 (its line in Access.txt).
+    <Fact>
+    Public Sub PatientImportPrintsTheNameChanges()
+        ShippedReports()
+        Stay()
+        Dim out = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output", "Access.txt")
+        Dim csv = WriteCsv("BT4KJ.CSV", Row(25, "A", "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23"))
+        Dim msgs = RunScreen("RALMEVO010F010",
+            Sub(frm)
+                Pick(frm, "chk092RALMEVO010F010", "txt093RALMEVO010F010", csv)
+                frm.F7KeyProc()
+                If File.Exists(out) Then File.Delete(out)
+                Click(frm, "btn102RALMEVO010F010")
+                AccessCalls("Quit")
+            End Sub)
+        Assert.True(File.Exists(out) AndAlso File.ReadAllLines(out).Any(Function(l) l.StartsWith("OpenReport RW_連携ログ氏名 ")), String.Join(" | ", msgs))
         Stay(False)
     End Sub
 

@@ -173,13 +173,10 @@ Public Class RalmevoTests
         Ctl(Of Button)(frm, btnName).PerformClick()
     End Sub
 
-    ''' <summary>The print setting row for the report, and the report in the Access stand-in's database file.</summary>
-    Private Shared Sub PrintSetting(screen As String, report As String)
-        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
-        Directory.CreateDirectory(Path.GetDirectoryName(mde))
-        If Not File.Exists(mde) OrElse Not File.ReadAllLines(mde).Contains(report) Then File.AppendAllText(mde, report & vbLf)
-        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD = '" & screen & "' AND LEDGERSHEET_CD = '" & report & "'")
-        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD, LEDGERSHEET_CD, FILE_NM, REPORT_NM, NUMBERPRINTED, LASTUPDUSER_CD) VALUES ('" & screen & "','" & report & "','BT4mdb.mde','" & report & "',1,'ZZZZ')")
+    ''' <summary>The shipped report file (stubs/Office/mdb/BT4mdb.mde) where the program looks for it, for the shipped print
+    ''' settings (db/seed/60_PRINTSETTING.sql).</summary>
+    Private Shared Sub ShippedReports()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde"), True)
     End Sub
 
     ''' <summary>The test patient (a woman) and her stay (admission 1, department 01 from 2024/04/01) with nothing written
@@ -214,7 +211,7 @@ Public Class RalmevoTests
     <Fact>
     Public Sub PatientMasterImport()
         Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012345'")
-        PrintSetting("RALMEVO010F010", "RALMEVO010R080")
+        ShippedReports()
         Dim csv = WriteCsv("BT4KJ.CSV",
                            Row(25, "A", "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23"),
                            Row(25, "A", "12X", "山田　花子", "ﾔﾏﾀﾞ ﾊﾅｺ", "2", "1981/02/03"))
@@ -262,7 +259,7 @@ Public Class RalmevoTests
     <InlineData("138", "139", "141", "btn001", "MTT_IMP_LOG_LEND", "BT4KSDS1.CSV", 25, "145", "RALMEVO010R120", "A|0000012345|山田　太郎|ﾔﾏﾀﾞ ﾀﾛｳ|1|1980/01/23")>
     Public Sub EachImportLogsItsRowsAndPreviews(chk As String, txt As String, lbl As String, btn As String, logTable As String,
                                                 fileName As String, fields As Integer, prevBtn As String, report As String, head As String)
-        PrintSetting("RALMEVO010F010", report)
+        ShippedReports()
         Dim csv = WriteCsv(fileName, Row(fields, head.Split("|"c)))
         Dim msgs = RunScreen("RALMEVO010F010",
             Sub(frm)
@@ -400,7 +397,7 @@ Public Class RalmevoTests
         Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, HSP_DT, OUT_HSP_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', 1, '01', '2024-04-01', '2024-04-10', 'ZZZZ', '2024-04-10')")
         Exec("DELETE FROM MTM_MED_COST_ITM WHERE MED_COST_CD = '01'")
         Exec("INSERT INTO MTM_MED_COST_ITM (MED_COST_CD, MED_COST_NM, TOTAL_OBJECT_FLG, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('01', '入院料', -1, 'ZZZZ', '2024-04-01')")
-        PrintSetting("RALMEVO010F010", "RALMEVO010R100")
+        ShippedReports()
         Dim costs() As String = Enumerable.Repeat("0", 45).ToArray()
         costs(0) = "1200"
         Dim detail = Function() As String
