@@ -141,18 +141,6 @@ Public Module B
         clsSysMst.ctlEnvData = New datEnv(dt)
     End Sub
 
-    ''' <summary>An Access report for a screen: its print setting, and the report file beside the program
-    ''' (<parent of Application.StartupPath>\mdb\BRVTEST.mde) whose lines are its reports for the Access stand-in.</summary>
-    Public Function Report(screen As String, ledger As String, rpt As String) As String
-        Dim mdb = IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "mdb")
-        IO.Directory.CreateDirectory(mdb)
-        IO.File.AppendAllText(IO.Path.Combine(mdb, "BRVTEST.mde"), rpt & vbLf)
-        Exec("DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD=@S AND LEDGERSHEET_CD=@L", "@S", screen, "@L", ledger)
-        Exec("INSERT INTO XTM_PRINTSETTING_ACCESS (SCREEN_CD,LEDGERSHEET_CD,FILE_NM,REPORT_NM,NUMBERPRINTED,LASTUPDUSER_CD,LASTUPD_DT) VALUES (@S,@L,'BRVTEST.mde',@R,1,'ZZZZ',GETDATE())",
-             "@S", screen, "@L", ledger, "@R", rpt)
-        Return "DELETE FROM XTM_PRINTSETTING_ACCESS WHERE SCREEN_CD='" & screen & "' AND LEDGERSHEET_CD='" & ledger & "'"
-    End Function
-
     Public Sub Undo(stmts As IEnumerable(Of String))
         For Each s In stmts.Where(Function(x) x IsNot Nothing)
             Exec(s)
