@@ -546,12 +546,9 @@ Public Class ZalvanoTests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub SetsTheDueDateOfALoanForAReadmission()
-        PutOutputs()
-        SeedData()
-        'an earlier stay (discharged 2026/05/10) whose record was lent for the readmission (lend aim fixed code 1) on
-        '2026/06/01 without a due date, before the last discharge (2026/10/20)
+    ''' <summary>An earlier stay (discharged 2026/05/10) whose record was lent for the readmission (lend aim fixed code 1)
+    ''' on 2026/06/01 without a due date, before the last discharge (2026/10/20).</summary>
+    Private Sub ReadmissionLoan()
         Exec("UPDATE MTM_LENDAIM SET FIXED_CD='1' WHERE LENDAIM_CD='01'")
         Exec("UPDATE QUAVOTEC_BASICINFO SET LASTLEFTHSP_DT='2026-10-20' WHERE PATIENT_NO='" & PNO & "'")
         Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO,HSP_HISTORY_NO,BYOREKI_NO,DEPT_CD,HSP_DT,OUT_HSP_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',2,'B902','01','2026-05-01','2026-05-10','ZZZZ',GETDATE())")
@@ -559,6 +556,13 @@ Public Class ZalvanoTests
         Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,RECORD_MNGSTATUS_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',2,0,'04','ZZZZ',GETDATE())")
         Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
              PNO & "',2,0,'1',1,'D2606-0902','01','001','2026/06/01','1','0001','0001','ZZZZ',GETDATE())")
+    End Sub
+
+    <Fact>
+    Public Sub SetsTheDueDateOfALoanForAReadmission()
+        PutOutputs()
+        SeedData()
+        ReadmissionLoan()
         Run(Sub(msgs)
                 Dim frm = OpenMenu("ZALVANO020F010")
                 '返却督促準備: the loan is found, its due date set (last discharge + 14 days), then listed as report and Excel
