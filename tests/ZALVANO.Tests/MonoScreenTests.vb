@@ -47,6 +47,19 @@ Public Class MonoScreenTests
             End Sub)
     End Sub
 
+    ''' <summary>督促 and its 条件検索 (11 pt, AutoScaleDimensions 8×15) open at their designed widths, as on Windows.</summary>
+    <Fact>
+    Public Sub ReminderAndItsSearchOpenAtTheirDesignedWidth()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                Assert.Equal(1274, frm.ClientSize.Width)
+                Ctl(Of CheckBox)(frm, "chk084ZALVANO020F010").Checked = True
+                Click(frm, "btn104ZALVANO020F010")
+                Assert.Equal(878, Child(Of ZALVANO.ZALVANO020F020)(frm).ClientSize.Width)
+                frm.Close()
+            End Sub)
+    End Sub
+
     ''' <summary>督促: the days field's right-aligned number is not under its spin buttons.</summary>
     <Fact>
     Public Sub ReminderDaysNumberIsBesideItsSpinButtons()
