@@ -630,7 +630,7 @@ Partial Class MSR010C010
         '
         'dte022MSR010C010
         '
-        Me.dte022MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
+        Me.dte022MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Mon_Style
         Me.dte022MSR010C010.DateValue = New Date(CType(0, Long))
         Me.dte022MSR010C010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte022MSR010C010.ImeMode = System.Windows.Forms.ImeMode.Disable
@@ -641,7 +641,7 @@ Partial Class MSR010C010
         '
         'dte020MSR010C010
         '
-        Me.dte020MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Wst_Style
+        Me.dte020MSR010C010.DateStyle = TELREMEX.BT_Date.Enum_DateStyle.Mon_Style
         Me.dte020MSR010C010.DateValue = New Date(CType(0, Long))
         Me.dte020MSR010C010.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dte020MSR010C010.ImeMode = System.Windows.Forms.ImeMode.Disable

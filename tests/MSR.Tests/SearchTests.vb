@@ -25,4 +25,23 @@ Public Class SearchTests
         Assert.Equal(2, CInt(info.Rows(0)("PATIENT_NUM")))
         Assert.Equal(2, CInt(info.Rows(0)("CH_NUM")))
     End Sub
+
+    ''' <summary>誕生日 (month and day of 生年月日) 03/01-03/31 on the standard panel finds 9000000002, born 1960/03/04.</summary>
+    <Fact>
+    Public Sub BirthdaySearchFindsThePatient()
+        StartUp()
+        PutPatients()
+        Dim msgs = RunSta(
+            Sub()
+                Using frm As frmBase = OpenFromMenu("MSR010F010")
+                    Ctl(Of CheckBox)(frm, "chk019MSR010C010").Checked = True
+                    Ctl(Of BT_Date)(frm, "dte020MSR010C010").DateValue = New Date(1960, 3, 1)
+                    Ctl(Of BT_Date)(frm, "dte022MSR010C010").DateValue = New Date(1960, 3, 31)
+                    ListTests.RunSearch(frm)
+                    frm.Close()
+                End Using
+            End Sub)
+        Dim res = Query("SELECT DISTINCT PATIENT_NO FROM MTT_SEARCH_RESULT WHERE USER_CD='0001' AND SEARCH_NO=1")
+        Assert.True(res.Rows.Count = 1 AndAlso res.Rows(0)(0).ToString = "9000000002", String.Join(" | ", msgs))
+    End Sub
 End Class
