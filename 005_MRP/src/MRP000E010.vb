@@ -714,21 +714,21 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                     ' columns.
                     If flgChk = IsDBNull(dr.Item(intCol)) Then
                         aryWork(intRow, intPos) = String.Empty
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "PATIENT_NM") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "PATIENT_NM") Then
                         aryWork(intRow, intPos) = "＊＊　＊＊＊"
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "PATIENT_KNM") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "PATIENT_KNM") Then
                         aryWork(intRow, intPos) = "** ***"
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "DOMICILE_ADDRESS") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "DOMICILE_ADDRESS") Then
                         aryWork(intRow, intPos) = "*****"
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "CONTACT_PATIENT_NM") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "CONTACT_PATIENT_NM") Then
                         aryWork(intRow, intPos) = "＊＊　＊＊＊"                    '緊急連絡人氏名
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "CONTACT_TELNUMBER") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "CONTACT_TELNUMBER") Then
                         aryWork(intRow, intPos) = "*****"                     '緊急連絡先TEL
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "CONTACT_ADDRESS") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "CONTACT_ADDRESS") Then
                         aryWork(intRow, intPos) = "*****"                   '緊急連絡先住所
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "ADDRESS_NM") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "ADDRESS_NM") Then
                         aryWork(intRow, intPos) = "*****"                  '送付先住所
-                    ElseIf flgChk = (pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "TELNUMBER") Then
+                    ElseIf flgChk = (Not pPrivacy AndAlso dt.Columns.Item(intCol).ColumnName = "TELNUMBER") Then
                         aryWork(intRow, intPos) = "*****"                     'TEL
                     ElseIf flgChk = (dt.Columns.Item(intCol).ColumnName Like "*ZIP_CD") Then
                         If dr.Item(intCol).ToString.Length > 3 AndAlso Not dr.Item(intCol).ToString.Contains("-") Then

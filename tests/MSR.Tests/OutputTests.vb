@@ -62,4 +62,28 @@ Public Class OutputTests
             For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
         End Try
     End Sub
+
+    ''' <summary>入退院 出力 → ＥＸＣＥＬ (MRP040E010): 個人情報 有り writes the real name, 無し the mask.</summary>
+    <Theory>
+    <InlineData("rdo006MSR000F030", "検索　一郎")>
+    <InlineData("rdo007MSR000F030", "＊＊　＊＊＊")>
+    Public Sub ExcelOutputMasksNamesWithoutPrivacy(privacy As String, name As String)
+        StartUp()
+        PutPatients()
+        Dim outDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "Excel")).FullName
+        For Each f In IO.Directory.GetFiles(outDir, "*.xls") : IO.File.Delete(f) : Next
+        Dim msgs = ListTests.WithList("btn011MSR020F010",
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                Dim dlg As Form = list.OwnedForms.Single()
+                Ctl(Of RadioButton)(dlg, privacy).Checked = True            '個人情報 有り/無し
+                Ctl(Of Button)(dlg, "btn037MSR000F030").PerformClick()       'ＥＸＣＥＬ実行
+            End Sub)
+        Dim xls = IO.Directory.GetFiles(outDir, "*.xls")
+        Assert.True(xls.Length = 1, String.Join(" | ", msgs))
+        Dim data = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(xls(0)).Worksheets("データ"), Microsoft.Office.Interop.Excel.Worksheet)
+        IO.File.Delete(xls(0))
+        Assert.Contains(name, Enumerable.Range(1, 30).Select(Function(c) CStr(data.Cells(2, c).Value)))
+    End Sub
 End Class
