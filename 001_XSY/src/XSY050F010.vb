@@ -40,6 +40,7 @@ Public Class XSY050F010
     Private Sub setScreen()
         Dim grpMax As Integer
         Dim alLicense As ArrayList = New BRIVIVEL.clsXTM_PRODUCT().getLicense()
+        btn004XSY000F010.Focus() ' Mono reads the selected tab of the emptied tab control when the focus is in it (back below)
         tab005XSY050F010.TabPages.Clear()
         dgvList.Clear()
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
@@ -84,6 +85,7 @@ Public Class XSY050F010
                 dgvList.Add(dgv)
             Next
         End Using
+        tab005XSY050F010.Focus()
     End Sub
 
     ''' <summary>変更した設定値を XTM_ENV に書く（sqlXSY050F010.sqlUpdEnv）</summary>
@@ -91,6 +93,7 @@ Public Class XSY050F010
         If Not ValidateChildren() Then Exit Sub
         For Each dgv In dgvList
             dgv.EndEdit()
+            dgv.BindingContext(dgv.DataSource).EndCurrentEdit() ' EndEdit leaves the row's DataRowView in edit (RowState Unchanged)
         Next
         If confMsg("Q0001", {"動作環境設定を更新します。", Nothing}) <> MsgBoxResult.Yes Then Exit Sub
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
