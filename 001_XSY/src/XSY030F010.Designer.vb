@@ -20,6 +20,7 @@ Partial Class XSY030F010
         '
         'btn002XSY030F010
         '
+        Me.btn002XSY030F010.BackColor = System.Drawing.SystemColors.Control
         Me.btn002XSY030F010.Location = New System.Drawing.Point(607, 7)
         Me.btn002XSY030F010.Name = "btn002XSY030F010"
         Me.btn002XSY030F010.Size = New System.Drawing.Size(85, 40)

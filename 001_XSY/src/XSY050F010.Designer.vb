@@ -22,6 +22,7 @@ Partial Class XSY050F010
         '
         'btn002XSY050F010
         '
+        Me.btn002XSY050F010.BackColor = System.Drawing.SystemColors.Control
         Me.btn002XSY050F010.Location = New System.Drawing.Point(516, 7)
         Me.btn002XSY050F010.Name = "btn002XSY050F010"
         Me.btn002XSY050F010.Size = New System.Drawing.Size(85, 40)
@@ -31,6 +32,7 @@ Partial Class XSY050F010
         '
         'btn003XSY050F010
         '
+        Me.btn003XSY050F010.BackColor = System.Drawing.SystemColors.Control
         Me.btn003XSY050F010.Location = New System.Drawing.Point(607, 7)
         Me.btn003XSY050F010.Name = "btn003XSY050F010"
         Me.btn003XSY050F010.Size = New System.Drawing.Size(85, 40)
