@@ -132,6 +132,7 @@ Partial Public Class RALMEVO030F010
             c.lblNormalCount = lbl054RALMEVO030F010
             c.lblErrorCount = lbl055RALMEVO030F010
             c.lblSlightCount = lbl056RALMEVO030F010
+            c.lblChangeNameCount = lbl060RALMEVO030F010
             c.btnPrint = btn057RALMEVO030F010
             c.btnPrintPreview = btn058RALMEVO030F010
             c.btnChangeNamePrint = btn061RALMEVO030F010

@@ -95,6 +95,15 @@ Partial Public Class RALMEVO030F010
 #End Region
 
     ''' <summary>
+    ''' F7処理(RALMEVO010F010 と同じ: 実行ボタンが使用可のときだけ連携開始)
+    ''' </summary>
+    Public Overrides Function F7KeyProc() As Boolean
+        log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod().Name, "Ｆ７キー押下処理 Start")
+        If btn005RALMEVO000F010.Enabled Then runProc()
+        Return True
+    End Function
+
+    ''' <summary>
     ''' There is no Handles clause, so this runs only if attached with AddHandler. The same holds
     ''' for the print handlers below.
     ''' </summary>
