@@ -56,7 +56,7 @@ Partial Public Class LMS000F010
         Me.btn004LMS000F010.Size = New System.Drawing.Size(112, 30)
         Me.btn004LMS000F010.TabIndex = 1
         Me.btn004LMS000F010.TabStop = False
-        Me.btn004LMS000F010.Text = "ﾌﾟﾚﾋﾞｭｰ" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(&L)"
+        Me.btn004LMS000F010.Text = "ﾌﾟﾚﾋﾞｭｰ(&L)"
         Me.btn004LMS000F010.UseVisualStyleBackColor = True
         '
         'btn005LMS000F010
@@ -67,7 +67,7 @@ Partial Public Class LMS000F010
         Me.btn005LMS000F010.Size = New System.Drawing.Size(112, 30)
         Me.btn005LMS000F010.TabIndex = 2
         Me.btn005LMS000F010.TabStop = False
-        Me.btn005LMS000F010.Text = "印刷" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(&P)"
+        Me.btn005LMS000F010.Text = "印刷(&P)"
         Me.btn005LMS000F010.UseVisualStyleBackColor = True
         '
         'lbl002LMS000F010
@@ -100,7 +100,7 @@ Partial Public Class LMS000F010
         Me.btn007LMS000F010.Size = New System.Drawing.Size(112, 30)
         Me.btn007LMS000F010.TabIndex = 4
         Me.btn007LMS000F010.TabStop = False
-        Me.btn007LMS000F010.Text = "削除" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(F5)"
+        Me.btn007LMS000F010.Text = "削除(F5)"
         Me.btn007LMS000F010.UseVisualStyleBackColor = True
         '
         'btn006LMS000F010
@@ -111,7 +111,7 @@ Partial Public Class LMS000F010
         Me.btn006LMS000F010.Size = New System.Drawing.Size(112, 30)
         Me.btn006LMS000F010.TabIndex = 3
         Me.btn006LMS000F010.TabStop = False
-        Me.btn006LMS000F010.Text = "保存" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(F7)"
+        Me.btn006LMS000F010.Text = "保存(F7)"
         Me.btn006LMS000F010.UseVisualStyleBackColor = True
         '
         'btn008LMS000F010
@@ -124,7 +124,7 @@ Partial Public Class LMS000F010
         Me.btn008LMS000F010.Size = New System.Drawing.Size(112, 30)
         Me.btn008LMS000F010.TabIndex = 5
         Me.btn008LMS000F010.TabStop = False
-        Me.btn008LMS000F010.Text = "閉じる" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(F12)"
+        Me.btn008LMS000F010.Text = "閉じる(F12)"
         Me.btn008LMS000F010.UseVisualStyleBackColor = True
         '
         'LMS000F010

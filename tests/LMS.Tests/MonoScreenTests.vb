@@ -1,7 +1,28 @@
-' Screens under Mono: filtering a master list to another item hides the grid's current row.
+' Screens under Mono: filtering a master list to another item hides the grid's current row; the header buttons' captions
+' fit their 30-px buttons (Mono draws no line taller than the button's text box).
 Imports Xunit
 
 Public Class MonoScreenTests
+    <Fact>
+    Public Sub HeaderButtonCaptionsFitTheirButtons()
+        Run(Sub(msgs)
+                Dim fits = Sub(f As Form)
+                               For Each b In Ctl(Of Panel)(f, "pnl001LMS000F010").Controls.OfType(Of Button)().Where(Function(x) x.Visible)
+                                   Dim sz = TextRenderer.MeasureText(b.Text, b.Font)
+                                   Assert.True(sz.Height <= b.Height - 8 AndAlso sz.Width <= b.Width - 8, f.Name & " " & b.Name & " " & sz.ToString())
+                               Next
+                           End Sub
+                Dim lms = OpenMenu("LMS", "LMS010F010")
+                fits(lms)
+                For Each n In {"btn011LMS010F010", "btn012LMS010F010", "btn013LMS010F010", "btn014LMS010F010", "btn015LMS010F010"}
+                    Click(lms, n)
+                    Dim f = Child(Of Form)(lms)
+                    fits(f)
+                    f.Close()
+                Next
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub StatusListFiltersToEachItem()
         For Each t In {"LTM_MNGITEM", "LTM_MNGITEMMNGSTATUS"}
