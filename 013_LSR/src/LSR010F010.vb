@@ -20,7 +20,7 @@ Public Class LSR010F010
         MyBase.New()
         Me.Name = "LSR010F010"
         Me.Text = "検索（貸出管理）"
-        Me.ClientSize = New Size(340, 180)
+        Me.ClientSize = New Size(400, 180)
         cmb004LSR010F010.Items.AddRange(New Object() {"管理物一覧", "貸出一覧（全て）", "貸出一覧（条件の貸出）", "貸出一覧（最新）"})
         cmb004LSR010F010.SelectedIndex = 0
         Me.Controls.AddRange(New Control() {New Label With {.Location = New Point(12, 15), .AutoSize = True, .Text = "患者番号"}, _
