@@ -202,6 +202,8 @@ Namespace Global.MEN
             pHspHistoryNo = CInt(ar(1))
             pChNo = CInt(ar(2))
             MEN010F010_Load(Me, EventArgs.Empty)
+            'Shown が先に 170F010 を開くため一覧は選ばれておらず、Mono では一覧をクリックしてもキー（F7/F12）が届かない：一覧に渡す
+            dgv002MEN010F010.Focus()
         End Sub
 
         '登録
