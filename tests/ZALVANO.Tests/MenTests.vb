@@ -1,4 +1,4 @@
-' 登録／参照（診療情報） (MEN010F010 / MEN140F010) opened from their menu rows: keys after the patient is picked.
+' 登録／参照（診療情報） (MEN010F010 / MEN140F010) opened from their menu rows: keys after the patient is picked, layout.
 Imports Xunit
 Imports TELREMEX
 
@@ -30,6 +30,19 @@ Public Class MenTests
                 c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero))
                 Pump()
                 Assert.Equal("F7で登録", Rows("SELECT REMARKS FROM LORRIRIA_HSP WHERE PATIENT_NO='" & PNO & "'").Rows(0)(0).ToString())
+            End Sub)
+    End Sub
+
+    ''' <summary>登録 and 参照 from the menu: 管理状況, 登録 and 閉じる stand above the status strip.</summary>
+    <Fact>
+    Public Sub ButtonsStandAboveTheStatusStrip()
+        Run(Sub(msgs)
+                For Each fnc In {"MEN010F010", "MEN140F010"}
+                    Dim f = OpenMenu(fnc)
+                    For Each b In f.Controls.OfType(Of Button)()
+                        Assert.True(b.Bottom <= f.sst001frmBase.Top, fnc & " " & b.Name & " " & b.Bottom & " > " & f.sst001frmBase.Top)
+                    Next
+                Next
             End Sub)
     End Sub
 End Class

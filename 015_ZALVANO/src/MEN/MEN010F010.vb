@@ -43,7 +43,7 @@ Namespace Global.MEN
             pReadOnly = pRead
             Me.Name = If(pRead, "MEN140F010", "MEN010F010")
             Me.Text = If(pRead, "入院歴参照", "入院歴登録")
-            Me.ClientSize = New Size(640, 560)
+            Me.ClientSize = New Size(640, 574)
             lbl001MEN010F010.Name = "lbl001MEN010F010"
             dgv002MEN010F010.Name = "dgv002MEN010F010"
             btn003MEN010F010.Name = "btn003MEN010F010"
