@@ -217,6 +217,9 @@ Partial Public Class MELTANIA010F010
         Try
 
             'タイトルラベル設定
+            ' The program's Main (VB application framework) turns compatible text rendering off; Mono then measures this
+            ' bordered label as tall as its text and draws none of it. Setting the text below measures it again.
+            lbl002MELTANIA010F010.UseCompatibleTextRendering = True
             lbl002MELTANIA010F010.Text = Me.Text
             lbl002MELTANIA010F010.Invalidate()
 

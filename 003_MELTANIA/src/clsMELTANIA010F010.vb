@@ -27,6 +27,8 @@ Public Class clsMELTANIA010F010
     Public Sub setCtl(ByVal chk As CheckBox, ByVal nud As NumericUpDown, ByVal mskstr As MaskedTextBox, ByVal mskend As MaskedTextBox)
         Try
             nudctlhash.Add(chk.Name, nud)
+            ' Mono docks the text box before the spin buttons, which then hide its right-aligned number: dock them first.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then nud.Controls(1).BringToFront()
             stdtctlhash.Add(chk.Name, mskstr)
             eddtctlhash.Add(chk.Name, mskend)
         Catch ex As Exception

@@ -685,6 +685,12 @@ Public Class VELRAVEL010F010
     Private Sub setTitle()
 
         Try
+            ' The program's Main (VB application framework) turns compatible text rendering off; Mono then measures this
+            ' bordered label as tall as its text and draws none of it. The text set below is already the designer's, so
+            ' AutoSize measures the label again.
+            lbl002VELRAVEL010F010.UseCompatibleTextRendering = True
+            lbl002VELRAVEL010F010.AutoSize = False
+            lbl002VELRAVEL010F010.AutoSize = True
             lbl002VELRAVEL010F010.Text = Me.Text
             lbl002VELRAVEL010F010.Invalidate()
             ' The black picture box takes the title label's size and sits 3 pixels right and down

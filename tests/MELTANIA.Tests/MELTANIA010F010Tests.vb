@@ -6,12 +6,14 @@ Imports Xunit
 
 Public Class MELTANIA010F010Tests
 
-    ' Opens the form on its own STA thread; each message box it shows is answered OK and its text recorded.
+    ' Opens the form on its own STA thread as the program's Main (VB application framework) does: compatible text
+    ' rendering off. Each message box it shows is answered OK and its text recorded.
     Private Shared Sub RunForm(body As Action(Of MELTANIA.MELTANIA010F010, List(Of String)))
         Dim err As Exception = Nothing
         Dim th As New Thread(
             Sub()
                 Dim msgs As New List(Of String)
+                Application.SetCompatibleTextRenderingDefault(False)
                 Dim frm As New MELTANIA.MELTANIA010F010
                 Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler tm.Tick,
@@ -94,6 +96,31 @@ Public Class MELTANIA010F010Tests
             End Sub)
         Assert.Empty(Directory.GetFiles(dir))
         Directory.Delete(dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub Load_TitleLabelHoldsItsText()
+        RunForm(Sub(frm, msgs)
+                    Dim lbl = Ctl(Of Label)(frm, "lbl002MELTANIA010F010")
+                    Assert.True(lbl.UseCompatibleTextRendering)
+                    Using g = lbl.CreateGraphics() ' Mono draws no line taller than the label's inside
+                        Assert.True(g.MeasureString(lbl.Text, lbl.Font).Height <= lbl.ClientSize.Height, lbl.ClientSize.ToString())
+                    End Using
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Load_CountFieldsShowTheirNumberBesideTheSpinButtons()
+        RunForm(
+            Sub(frm, msgs)
+                Dim nums = frm.Controls.OfType(Of NumericUpDown).ToList() ' 台数
+                Assert.Equal(20, nums.Count)
+                For Each num In nums
+                    Dim box = num.Controls.OfType(Of TextBox).Single()
+                    Dim spin = num.Controls.Cast(Of Control).Single(Function(c) c IsNot box)
+                    Assert.True(box.Right <= spin.Left, num.Name & ": text box " & box.Bounds.ToString() & ", spin buttons " & spin.Bounds.ToString())
+                Next
+            End Sub)
     End Sub
 
 End Class

@@ -95,6 +95,7 @@ Public Class VELRAVEL010F010Tests
                 Try
                     ' The log writer is one per process, made with the first form: each test's form makes its own.
                     GetType(VELRAVEL.Common.Logger).GetField("instrance", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+                    Application.SetCompatibleTextRenderingDefault(False) ' as the program's Main (VB application framework) does
                     frm = New VELRAVEL.VELRAVEL010F010
                     frm.Show()
                     Application.DoEvents()
@@ -166,6 +167,17 @@ Public Class VELRAVEL010F010Tests
             Return New SqlCommand(sql, c).ExecuteScalar()
         End Using
     End Function
+
+    <Fact>
+    Public Sub Load_TitleLabelHoldsItsText()
+        RunForm(Sub(frm)
+                    Dim lbl = Ctl(Of Label)(frm, "lbl002VELRAVEL010F010")
+                    Assert.True(lbl.UseCompatibleTextRendering)
+                    Using g = lbl.CreateGraphics() ' Mono draws no line taller than the label's inside
+                        Assert.True(g.MeasureString(lbl.Text, lbl.Font).Height <= lbl.ClientSize.Height, lbl.ClientSize.ToString())
+                    End Using
+                End Sub, Function(m) True)
+    End Sub
 
     <Fact>
     Public Sub Migrate_RefusesFolderWithoutV3File()
