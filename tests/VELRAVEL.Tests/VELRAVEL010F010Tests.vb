@@ -47,14 +47,19 @@ Public Class VELRAVEL010F010Tests
         GetType(VELRAVEL.VELRAVEL010F010).GetMethod("initCtl", NF).Invoke(frm, Nothing)
     End Sub
 
+    ' The checkout's root (the folder holding db/create.sh).
+    Private Shared Function Root() As String
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(dir, "db", "create.sh"))
+            dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
+        Loop
+        Return dir
+    End Function
+
     ' A fresh V4 database from db/ (db/create.sh through the running stand-in), once.
     Private Shared Sub CreateDb()
         If dbReady Then Return
-        Dim root = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(root, "db", "create.sh"))
-            root = Path.GetDirectoryName(root.TrimEnd("/"c))
-        Loop
-        Using p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(root, "db", "create.sh") & """ " & DB) With {
+        Using p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Root(), "db", "create.sh") & """ " & DB) With {
                                 .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
             Dim out = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
             p.WaitForExit()
@@ -235,6 +240,36 @@ Public Class VELRAVEL010F010Tests
         Assert.Equal("カルテＶ３", Scalar("SELECT LENDITEM_NM FROM MTM_LENDITEM WHERE LENDITEM_CD = '1'")) ' UPDATE table
         Assert.Equal("ZZZZ", Scalar("SELECT LASTUPDUSER_CD FROM MTM_LENDITEM WHERE LENDITEM_CD = '1'"))
         Assert.Equal(12, Convert.ToInt32(Scalar("SELECT 病棟日数 FROM TI_病棟情報 WHERE 患者番号 = '0000000001'"))) ' its view
+        Directory.Delete(dir, True)
+    End Sub
+
+    ' As the README starts it: from the exe's folder, with the shipped BT4.config's LogDir (..\log), which the build makes.
+    <Fact>
+    Public Sub Migrate_LogsIntoTheBuildsLogFolder()
+        CreateDb()
+        Dim dir = NewV3()
+        Dim exeDir = Path.Combine(Root(), "004_VELRAVEL", "src", "bin", "Debug")
+        Dim logDir = Path.Combine(exeDir, "..", "log")
+        Assert.True(Directory.Exists(logDir), logDir & " is not made by the build")
+        Dim before = Directory.GetFiles(logDir)
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = exeDir
+        Try
+            Dim msgs = RunForm(Sub(frm)
+                                   Dim mgr = GetType(VELRAVEL.VELRAVEL010F010).GetField("manager", NF).GetValue(frm)
+                                   mgr.BT4Config.LogDir = XElement.Load(Path.Combine(Root(), "009_BT4MENU", "src", "BT4.config")).Element("LogDir").Value
+                                   Ctl(Of TextBox)(frm, "txt008VELRAVEL010F010").Text = dir
+                                   Ctl(Of CheckBox)(frm, "chk024VELRAVEL010F010").Checked = True ' データ
+                                   Click(frm, "btn004VELRAVEL010F010") ' 実行
+                               End Sub, Function(m) m.Any(Function(s) s.StartsWith("移行")))
+            Assert.Equal("移行が終了しました。", msgs.Last())
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Dim logs = Directory.GetFiles(logDir, "exchange*.log").Except(before).ToArray()
+        Assert.Single(logs)
+        Assert.Contains("データ移行開始", File.ReadAllText(logs(0), Text.Encoding.Default))
+        File.Delete(logs(0))
         Directory.Delete(dir, True)
     End Sub
 
