@@ -185,20 +185,33 @@ Public Class ZalvanoTests
     Public Sub BcpMenuPrintsTheLabelsOfPickedPatients()
         SeedData()
         Run(Sub(msgs)
-                '印刷（診療情報）from its menu row: the patient picked by number, per stay, printed (no printer here: the pages as images)
-                Dim bcp = CType(OpenMenu("BCP010F010"), BCP.BCP010F010)
-                Ctl(Of Control)(bcp, "txt005BCP010F010").Text = PNO
-                Click(bcp, "btn006BCP010F010")
-                Assert.True(bcp.Labels.Rows.Count = 1, "no labels: " & Dbg(msgs))
-                Assert.Equal(PNO & "01" & "20261001", bcp.Labels.Rows(0)("BARCODE").ToString())
-                Dim png = IO.Path.Combine(clsSysMst.getTempPath(), "BCP010F010_1.png")
-                IO.File.Delete(png)
-                Click(bcp, "btn002BCP010F010")
-                Assert.True(IO.File.Exists(png), "no label page: " & Dbg(msgs))
-                Using bmp As New Bitmap(png)
-                    Assert.True(Enumerable.Range(50, 30).Any(Function(y) Enumerable.Range(50, 300).Any(Function(x) bmp.GetPixel(x * 2, y * 2).R < 128)), "blank label page")
+                '印刷（診療情報）from its menu row: the patient picked by number, per stay, printed (no printer here: the pages as images),
+                'with the shipped BT4.config's TempDir (..\Temp) from the program's folder, as 009_BT4MENU/start.sh runs it
+                Dim cfg = clsSysMst.ctlConfigData, tmp = cfg.TempDir, cwd = Environment.CurrentDirectory
+                Dim exeDir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "009_BT4MENU", "src", "bin", "Debug"))
+                Using fs As IO.Stream = IO.File.OpenRead(IO.Path.Combine(exeDir, clsConfig.CST_CONF_NM))
+                    cfg.TempDir = CType(New Xml.Serialization.XmlSerializer(GetType(datConfig)).Deserialize(fs), datConfig).TempDir
                 End Using
-                bcp.Close()
+                Environment.CurrentDirectory = exeDir
+                Try
+                    Dim bcp = CType(OpenMenu("BCP010F010"), BCP.BCP010F010)
+                    Ctl(Of Control)(bcp, "txt005BCP010F010").Text = PNO
+                    Click(bcp, "btn006BCP010F010")
+                    Assert.True(bcp.Labels.Rows.Count = 1, "no labels: " & Dbg(msgs))
+                    Assert.Equal(PNO & "01" & "20261001", bcp.Labels.Rows(0)("BARCODE").ToString())
+                    Dim png = IO.Path.Combine(exeDir, "..", "Temp", "BCP010F010_1.png")
+                    IO.File.Delete(png)
+                    Click(bcp, "btn002BCP010F010")
+                    Assert.True(IO.File.Exists(png), "no label page: " & Dbg(msgs))
+                    Using bmp As New Bitmap(png)
+                        Assert.True(Enumerable.Range(50, 30).Any(Function(y) Enumerable.Range(50, 300).Any(Function(x) bmp.GetPixel(x * 2, y * 2).R < 128)), "blank label page")
+                    End Using
+                    IO.File.Delete(png)
+                    bcp.Close()
+                Finally
+                    cfg.TempDir = tmp
+                    Environment.CurrentDirectory = cwd
+                End Try
             End Sub)
     End Sub
 

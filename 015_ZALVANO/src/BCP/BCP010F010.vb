@@ -169,6 +169,7 @@ Namespace Global.BCP
         End Function
 
         'プリンタが無い時：PrintPage が描くページを A4（100dpi）の画像にして一時フォルダ（BCP010F010_1.png, _2.png ...）へ書く
+        '（ファイルは .NET の FileStream で開く：libgdiplus はパスを自分で開き、MONO_IOMAP は BT4.config の ..\Temp の \ を読み替えない）
         Private Sub printToFile()
             Dim dir As String = TELREMEX.clsSysMst.getTempPath()
             IO.Directory.CreateDirectory(dir)
@@ -180,7 +181,9 @@ Namespace Global.BCP
                     g.Clear(Color.White)
                     Dim e As New PrintPageEventArgs(g, New Rectangle(100, 100, 627, 969), New Rectangle(0, 0, 827, 1169), Nothing)
                     pdc004BCP010F010_PrintPage(pdc004BCP010F010, e)
-                    bmp.Save(IO.Path.Combine(dir, Me.Name & "_" & page & ".png"), Imaging.ImageFormat.Png)
+                    Using fs As IO.Stream = IO.File.Create(IO.Path.Combine(dir, Me.Name & "_" & page & ".png"))
+                        bmp.Save(fs, Imaging.ImageFormat.Png)
+                    End Using
                     more = e.HasMorePages
                 End Using
             End While
