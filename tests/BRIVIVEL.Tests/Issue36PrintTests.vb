@@ -25,10 +25,16 @@ Public Class Issue36PrintTests
                 End Sub)
             Dim files = If(IO.Directory.Exists(out), IO.Directory.GetFiles(out, "*.xls"), {})
             Assert.True(files.Length = 1, "no slip shown: " & said)
-            Dim ws = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(files(0)).Worksheets("貸出票"), Microsoft.Office.Interop.Excel.Worksheet)
-            '伝票番号, 貸出日, 返却予定日, 貸出目的, 借用者, 患者番号
-            Assert.Equal({"D9018-0001", "2026/11/02", "2026/11/16", "診療", "試験　医師", LendTests.PNO},
-                         {3, 4, 5, 6, 8, 13}.Select(Function(r) CStr(ws.Cells(r, 2).Value)).ToArray())
+            'the slip sheet's formulas as the written book holds their results, shown in each cell's format, as Excel shows them
+            Dim ws = NPOI.SS.UserModel.WorkbookFactory.Create(files(0)).GetSheet("貸出票")
+            Dim shown = Function(r As Integer)
+                            Dim c = ws.GetRow(r - 1).GetCell(1)
+                            Return If(c.CachedFormulaResultType = NPOI.SS.UserModel.CellType.String, c.StringCellValue,
+                                      New NPOI.SS.UserModel.DataFormatter().FormatRawCellContents(c.NumericCellValue, c.CellStyle.DataFormat, c.CellStyle.GetDataFormatString()))
+                        End Function
+            '伝票番号, 貸出日, 返却予定日, 貸出目的, 借用者, 帯出者, 貸出コメント (none), 患者番号, 生年月日, 入院日, 退院日
+            Assert.Equal({"D9018-0001", "2026/11/02", "2026/11/16", "診療", "試験　医師", "", "", LendTests.PNO, "1970/04/01", "2026/10/01", "2026/10/20"},
+                         {3, 4, 5, 6, 8, 9, 11, 13, 16, 19, 20}.Select(shown).ToArray())
         Finally
             LendTests.Clean()
             B.Undo(undo)
