@@ -1,7 +1,7 @@
 ' The lend slip (BRIVIVEL080E010) printed from 受領貸出's 貸出 tab on the shipped print setting and template
 ' (015_ZALVANO/Template/BRIVIVEL080E010.xls): the slip sheet of the printed workbook shows the loan's values; 返納督促's,
-' 返却督促's and 返却督促準備's reports printed without 病歴番号 or 氏名 (ZALVANO020R011-R013, R081, R091) on the shipped print
-' settings. A part of ZalvanoTests, whose helpers it uses.
+' 返却督促's and 返却督促準備's reports printed without 病歴番号 or 氏名 (ZALVANO020R011-R013, R081, R091; 返納督促's Excel list
+' ZALVANO020E011) on the shipped print settings. A part of ZalvanoTests, whose helpers it uses.
 Imports Xunit
 
 Partial Public Class ZalvanoTests
@@ -52,6 +52,12 @@ Partial Public Class ZalvanoTests
                 print({"rdo066", "rdo077", "rdo082"}, "btn070ZALVANO020F010")
                 print({"rdo078", "rdo081"}, "btn070ZALVANO020F010")
                 print({"rdo078", "rdo082"}, "btn070ZALVANO020F010")
+                Output(True)                                                    '... as Excel: ZALVANO020E011, printed by its macro
+                Microsoft.Office.Interop.Excel.Application.Ran.Clear()
+                Ctl(Of RadioButton)(frm, "rdo067ZALVANO020F010").Checked = True
+                Click(frm, "btn070ZALVANO020F010")
+                Assert.True(Microsoft.Office.Interop.Excel.Application.Ran.Any(Function(m) m.EndsWith("!パラメータ.Run_Print")), "E011 not printed: " & Dbg(msgs))
+                Assert.Contains(PrintedCells(), Function(c) c.Contains(PNO))
                 '返却督促 (an overdue loan searched, selected, reminder date written): 病歴番号 無し
                 PutLoan(#11/1/2026#, #11/15/2026#)
                 Ctl(Of CheckBox)(frm, "chk091ZALVANO020F010").Checked = True
@@ -61,7 +67,7 @@ Partial Public Class ZalvanoTests
                 Ctl(Of TELREMEX.BT_Date)(frm, "dte122ZALVANO020F010").DateValue = Today
                 Click(frm, "btn123ZALVANO020F010")
                 print({"rdo127", "rdo139"}, "btn131ZALVANO020F010")
-                For Each r In {"rdo077", "rdo081", "rdo138"}                    'the options back to 有り (the screen keeps its last ones)
+                For Each r In {"rdo066", "rdo077", "rdo081", "rdo138"}          'the options back to report and 有り (the screen keeps its last ones)
                     Ctl(Of RadioButton)(frm, r & "ZALVANO020F010").Checked = True
                 Next
                 frm.Close()
