@@ -63,3 +63,15 @@ INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0023',
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0007', N'システムエラーが発生しました。', 'ZZZZ')
 -- BT_MultiComboBox's own code: the text typed in a combo is none of its list's items.
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0008', N'一覧にない値が入力されています。', 'ZZZZ')
+-- The input controls' own codes (BT_Date: a date that is none, before clsConst.DATE_MIN, after DATE_MAX; BT_MultiComboBox: a
+-- required combo left empty; BT_Mask: a time or duration that is none; BT_Number: out of its minimum-maximum, below its
+-- minimum, above its maximum (the bounds given as %0%, %1%), not half-width digits).
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0009', N'日付の入力が正しくありません。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0010', N'必須項目です。値を選択してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0011', N'1900/01/01以降の日付を入力してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0012', N'9999/12/31以前の日付を入力してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0016', N'時間の入力が正しくありません。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0019', N'%0%～%1%の範囲で入力してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0020', N'%0%以上の値を入力してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0021', N'%0%以下の値を入力してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('S', '0022', N'半角数字で入力してください。', 'ZZZZ')
