@@ -360,7 +360,7 @@ Public NotInheritable Class clsSysMst
             ' the screen that held the keys takes them back (under Mono without a window manager a closed message box leaves them with no window)
             Dim frm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.ContainsFocus)
             MessageBox.Show(getMessage(errNo, prm), "メッセージ")
-            frm?.ActiveControl?.Focus()
+            frmBase.takeKeys(frm)
         Catch ex As Exception
             Throw
         End Try

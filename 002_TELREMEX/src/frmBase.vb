@@ -580,6 +580,7 @@ Public Class frmBase
         ' Order matters here. The form is enabled before repaint, and the lock is released before
         ' rcvData, so an rcvData override may open the next child through nextForm.
         Me.Enabled = True
+        takeKeys(Me)
         If repaintFlg Then
             '再描画
             repaint()
@@ -605,6 +606,7 @@ Public Class frmBase
     Public Sub backForm(ByVal repaintFlg As Boolean, ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
 
         Me.Enabled = True
+        takeKeys(Me)
         If repaintFlg Then
             '再描画
             repaint()
@@ -635,6 +637,7 @@ Public Class frmBase
         Try
             nxtFormFlg = True
             Me.Enabled = True
+            takeKeys(Me)
         Catch ex As Exception
             Throw
         End Try
@@ -811,9 +814,15 @@ Public Class frmBase
 
     ' Under Mono without a window manager a closed message box leaves the keys with no window: the screen takes them back
     Private Function keysBack(Of T)(ByVal ret As T) As T
-        Me.ActiveControl?.Focus()
+        takeKeys(Me)
         Return ret
     End Function
+
+    ' (so too after a closed child screen: backForm, backCalendar) once the caller has re-enabled the controls it disabled
+    ' for its run (a disabled control takes no focus), unless another box or dialog has the keys by then
+    Friend Shared Sub takeKeys(ByVal frm As Form)
+        If frm IsNot Nothing AndAlso frm.IsHandleCreated Then frm.BeginInvoke(New MethodInvoker(Sub() If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f IsNot frm) Then frm.ActiveControl?.Focus()))
+    End Sub
 
     ''' <summary>
     ''' Err and Alert choose an icon in showMsgBar; None, 999, or any other value shows text only.

@@ -274,9 +274,13 @@ Public Class XSYTests
                     WaitFor(Function() dlg.IsDisposed)
                     Assert.True(File.Exists(Path.Combine(besideExe, "BT4Backup.config")))
                     Ctl(Of TextBox)(frm, "txt028XSY020F010").Text = Path.Combine(Work0, "target")
-                    Ctl(Of Button)(frm, "btn002XSY020F010").PerformClick() ' 実行
+                    Ctl(Of TextBox)(frm, "txt028XSY020F010").Focus()
+                    PressKey(frm, Keys.F7) ' 実行, from the folder box, which the run disables until its I0006 has closed
                     WaitFor(Function() Ctl(Of Button)(frm, "btn002XSY020F010").Enabled AndAlso msgs.Count >= 3)
                     Assert.Contains("(I0006)", msgs.Last())
+                    Pump(300)
+                    PressKey(frm, Keys.F12) ' the screen has the keys back
+                    Assert.True(frm.IsDisposed)
                 End Sub)
             Dim outDir = Directory.GetDirectories(Path.Combine(Work0, "target")).Single()
             Dim zip = Directory.GetFiles(outDir, "*.zip").Single()
