@@ -3397,6 +3397,9 @@ Public Class frmBase
     '*******************************************************************************
     Public Overrides Function ValidateChildren() As Boolean
 
+        ' Mono's close (Form.WmClose) validates every child; on Windows a close with AutoValidate Disable validates none
+        If AutoValidate = Windows.Forms.AutoValidate.Disable AndAlso New StackFrame(1).GetMethod().Name = "WmClose" Then Return True
+
         ' _validateFlg tells Validating handlers that a full check is running. A handler must
         ' store the failing control in _validateCtl for focus to move to it. Both are reset in
         ' Finally, so neither value outlives this call.

@@ -52,13 +52,13 @@ Public Module Ui
                 Catch ex As Exception
                     err = ex
                 Finally
-                    tm.Stop()
-                    For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()    'their boxes answered too
                         Try
                             f.Close()
                         Catch
                         End Try
                     Next
+                    tm.Stop()
                 End Try
             End Sub)
         th.SetApartmentState(ApartmentState.STA)
