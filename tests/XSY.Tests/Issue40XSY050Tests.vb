@@ -17,8 +17,7 @@ Partial Public Class XSYTests
                     dgv.CurrentCell = dgv.Rows(0).Cells("SET_VAL")
                     dgv.BeginEdit(True)
                     dgv.EditingControl.Text = "B"
-                    Dim c = Focused(frm)
-                    c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero))
+                    PressKey(frm, Keys.F7)
                     WaitFor(Function() msgs.Count >= 2)
                     Assert.Equal(2, msgs.Count)
                     Assert.Contains("(I0006)", msgs(1))
