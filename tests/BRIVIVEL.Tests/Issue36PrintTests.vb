@@ -32,9 +32,9 @@ Public Class Issue36PrintTests
                             Return If(c.CachedFormulaResultType = NPOI.SS.UserModel.CellType.String, c.StringCellValue,
                                       New NPOI.SS.UserModel.DataFormatter().FormatRawCellContents(c.NumericCellValue, c.CellStyle.DataFormat, c.CellStyle.GetDataFormatString()))
                         End Function
-            '伝票番号, 貸出日, 返却予定日, 貸出目的, 借用者, 帯出者, 貸出コメント (none), 患者番号, 生年月日, 入院日, 退院日
-            Assert.Equal({"D9018-0001", "2026/11/02", "2026/11/16", "診療", "試験　医師", "", "", LendTests.PNO, "1970/04/01", "2026/10/01", "2026/10/20"},
-                         {3, 4, 5, 6, 8, 9, 11, 13, 16, 19, 20}.Select(shown).ToArray())
+            '伝票番号, 貸出日, 返却予定日, 貸出目的, 借用者, 帯出者, 貸出コメント (none), 患者番号, 生年月日, 入院日, 退院日, 保管場所 (none)
+            Assert.Equal({"D9018-0001", "2026/11/02", "2026/11/16", "診療", "試験　医師", "", "", LendTests.PNO, "1970/04/01", "2026/10/01", "2026/10/20", ""},
+                         {3, 4, 5, 6, 8, 9, 11, 13, 16, 19, 20, 22}.Select(shown).ToArray())
         Finally
             LendTests.Clean()
             B.Undo(undo)
