@@ -3,7 +3,7 @@
 # (stubs/SqlServer/start.sh) on a fresh database (db/create.sh).
 set -e
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/scripts/fonts.conf"
+export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/scripts/fonts.conf" LANG=${LANG:-C.UTF-8}  # Mono's Encoding.Default (VELRAVEL's log) follows the locale
 bash stubs/SqlServer/start.sh
 bash db/create.sh
 [ -f stubs/Native/Makefile ] && make -s -C stubs/Native
