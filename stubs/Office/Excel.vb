@@ -126,7 +126,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         ''' <summary>Writes the workbook: FileFormat xlWorkbookNormal as .xls, xlOpenXMLWorkbook as
-        ''' .xlsx, none by the file's extension. Its formulas are worked out first, as Excel keeps them up to date.</summary>
+        ''' .xlsx, none by the file's extension.</summary>
         Public Sub SaveAs(Optional Filename As Object = Nothing, Optional FileFormat As Object = Nothing)
             Dim file As String = If(IsGiven(Filename), CStr(Filename), FilePath)
             Dim xlsx As Boolean
@@ -137,12 +137,17 @@ Namespace Microsoft.Office.Interop.Excel
                 xlsx = ext = ".xlsx" OrElse ext = ".xlsm"
             End If
             If xlsx <> (TypeOf Book Is XSSFWorkbook) Then Convert(xlsx)
+            WriteTo(file)
+            FilePath = file
+        End Sub
+
+        ''' <summary>Writes the book to the file, its formulas worked out first, as Excel keeps them up to date.</summary>
+        Private Sub WriteTo(file As String)
             If Book.ActiveSheetIndex >= Book.NumberOfSheets Then Book.SetActiveSheet(0)
             Book.GetCreationHelper().CreateFormulaEvaluator().EvaluateAll()
             Using fs As New FileStream(file, FileMode.Create, FileAccess.Write)
                 Book.Write(fs)
             End Using
-            FilePath = file
         End Sub
 
         Private Shared outputs As Integer
@@ -150,14 +155,9 @@ Namespace Microsoft.Office.Interop.Excel
         ''' <summary>Writes the workbook as it is now, its formulas worked out (as Excel recalculates before it prints or shows),
         ''' to the output folder (the file it was opened from is left as it is).</summary>
         Friend Sub WriteOutput()
-            If Book.ActiveSheetIndex >= Book.NumberOfSheets Then Book.SetActiveSheet(0)
             Dim n As Integer = Threading.Interlocked.Increment(outputs)
-            Dim file As String = Path.Combine(Global.Microsoft.Office.Core.PrintOutput.Folder(), Now.ToString("yyyyMMdd-HHmmss") & "_" & n & "_" &
-                                              Path.GetFileNameWithoutExtension(Name) & If(TypeOf Book Is XSSFWorkbook, ".xlsx", ".xls"))
-            Book.GetCreationHelper().CreateFormulaEvaluator().EvaluateAll()
-            Using fs As New FileStream(file, FileMode.Create, FileAccess.Write)
-                Book.Write(fs)
-            End Using
+            WriteTo(Path.Combine(Global.Microsoft.Office.Core.PrintOutput.Folder(), Now.ToString("yyyyMMdd-HHmmss") & "_" & n & "_" &
+                                 Path.GetFileNameWithoutExtension(Name) & If(TypeOf Book Is XSSFWorkbook, ".xlsx", ".xls")))
         End Sub
 
         Public Sub Close(Optional SaveChanges As Object = Nothing, Optional Filename As Object = Nothing, Optional RouteWorkbook As Object = Nothing)
