@@ -70,6 +70,12 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Public ReadOnly Property Shapes As ShapeCollection
 
+        ' behind the form's other controls, as PowerPacks draws its shapes, wherever the designer put it
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            SendToBack()
+        End Sub
+
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             For Each s As Shape In Shapes
