@@ -161,6 +161,7 @@ Public Class MSR000C020
                     ' of 49,34.
                     gra.TranslateTransform(e.Bounds.X + e.Bounds.Width \ 2, e.Bounds.Y + e.Bounds.Height \ 2)
                     gra.DrawString(tpg.Text, e.Font, bs, 0, 0, sf)
+                    gra.ResetTransform()
 
                 End Using
 
