@@ -15,7 +15,7 @@ Namespace Global.MST
 
         Public Sub New()
             MyBase.New()
-            dgvList = New DataGridView With {.Name = "dgvList", .Location = New Point(8, 62), .Size = New Size(776, 400),
+            dgvList = New DataGridView With {.Name = "dgvList", .Location = New Point(8, 62), .Size = New Size(776, 388),
                                              .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
                                              .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
             Controls.Add(dgvList)
