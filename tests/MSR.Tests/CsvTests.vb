@@ -1,20 +1,20 @@
 Imports TELREMEX
 Imports Xunit
 
-''' <summary>CSV output with a saved pattern (MTM_SEARCH_CSV_*) from the patients list's output dialog; a masked name field
-''' (CONVERTING MASK_NAME) is written masked when 個人情報 is 無し.</summary>
+''' <summary>CSV output with a saved pattern (MTM_SEARCH_CSV_*) from the patients list's output dialog; the seeded name fields
+''' (CONVERTING MASK_NAME, MASK_KNAME) are written masked when 個人情報 is 無し.</summary>
 Public Class CsvTests
     <Theory>
-    <InlineData(Nothing, True, "検索　一郎")>
-    <InlineData("MASK_NAME", False, "＊＊　＊＊＊")>
-    Public Sub PatternOutputWritesTheSelectedPatients(converting As String, privacy As Boolean, name As String)
+    <InlineData(True, "検索　一郎,ｹﾝｻｸ ｲﾁﾛｳ")>
+    <InlineData(False, "＊＊　＊＊＊,** ***")>
+    Public Sub PatternOutputWritesTheSelectedPatients(privacy As Boolean, names As String)
         StartUp()
         PutPatients()
-        'a saved pattern 1 of the seeded field 患者氏名 (table 1, field 1), masked or not
+        'a saved pattern 1 of the seeded fields 患者氏名 and カナ氏名 (table 1, fields 1 and 2)
         Exec("DELETE FROM MTM_SEARCH_CSV_PTN_FIELD WHERE SCREEN_CD='MSR030F020' AND PTN_NO=1", "DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020' AND PTN_NO=1",
-             "UPDATE MTM_SEARCH_CSV_FIELD SET CONVERTING=" & If(converting Is Nothing, "NULL", "'" & converting & "'") & " WHERE TABLE_CD='1' AND FIELD_CD='1'",
              "INSERT INTO MTM_SEARCH_CSV_PATTERN (SCREEN_CD,UNIT_CD,PTN_NO,OPT1_FLG,OPT2_FLG,OPT3_FLG,PTN_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MSR030F020','0',1,0,0,0,N'氏名','0001',GETDATE())",
-             "INSERT INTO MTM_SEARCH_CSV_PTN_FIELD (TABLE_CD,FIELD_CD,SCREEN_CD,UNIT_CD,PTN_NO,CSV_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1','MSR030F020','0',1,1,'0001',GETDATE())")
+             "INSERT INTO MTM_SEARCH_CSV_PTN_FIELD (TABLE_CD,FIELD_CD,SCREEN_CD,UNIT_CD,PTN_NO,CSV_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','1','MSR030F020','0',1,1,'0001',GETDATE())",
+             "INSERT INTO MTM_SEARCH_CSV_PTN_FIELD (TABLE_CD,FIELD_CD,SCREEN_CD,UNIT_CD,PTN_NO,CSV_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1','2','MSR030F020','0',1,2,'0001',GETDATE())")
         Dim msgs = ListTests.WithList("btn007MSR020F010",
             Sub(list)
                 Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
@@ -32,9 +32,8 @@ Public Class CsvTests
         Assert.True(IO.File.Exists(csv), csv)
         Dim lines = IO.File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift-JIS"))
         Assert.Equal(3, lines.Length)
-        Assert.Equal("患者番号,患者氏名", lines(0))
-        Assert.Equal("9000000001," & name, lines(1))
+        Assert.Equal("患者番号,患者氏名,カナ氏名", lines(0))
+        Assert.Equal("9000000001," & names, lines(1))
         IO.File.Delete(csv)
-        Exec("UPDATE MTM_SEARCH_CSV_FIELD SET CONVERTING=NULL WHERE TABLE_CD='1' AND FIELD_CD='1'")
     End Sub
 End Class
