@@ -9,7 +9,7 @@ Partial Public Class RalmevoTests
 
     ' 管理物 (BT4LKSDS0) → RALMEVO030R030, 明細一括(貸出情報) (BT4LKSDS1) → RALMEVO030R040, 明細一括(非標準オーダー) (BT4KJNY1L)
     ' item 82's print cell → RALMEVO030R010 and its 氏名変更 print (the patient's name changed) → RALMEVO010R090's report
-    ' RW_連携ログ氏名: each report's line in Access.txt.
+    ' RW_連携ログ氏名, 患者基本情報 (BT4KJ) → RALMEVO010R080: each report's line in Access.txt.
     <Fact>
     Public Sub LendingImportsPrintTheirResultLists()
         ShippedReports()
@@ -41,8 +41,9 @@ Partial Public Class RalmevoTests
                           GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.Columns("c08044RALMEVO030F010").Index, r)})
                           Click(frm, "btn048RALMEVO030F010")
                       End Sub)
+                print("050", WriteCsv("BT4KJ.CSV", Row(25, "A", "0000012345", "山田　花子", "ﾔﾏﾀﾞ ﾊﾅｺ", "2", "1980/01/23")), Sub() Click(frm, "btn057RALMEVO030F010"))
             End Sub)
-        Assert.True({"RALMEVO030R030", "RALMEVO030R040", "RALMEVO030R010 RW_連携ログ氏名"}.SequenceEqual(printed), String.Join(" , ", printed) & " | " & String.Join(" | ", msgs))
+        Assert.True({"RALMEVO030R030", "RALMEVO030R040", "RALMEVO030R010 RW_連携ログ氏名", "RALMEVO010R080"}.SequenceEqual(printed), String.Join(" , ", printed) & " | " & String.Join(" | ", msgs))
         Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LTI_LENDINFO WHERE PATIENT_NO = '0000012345'")
         Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD = '91'")
