@@ -3,7 +3,7 @@
 -- replacing at the first Nothing argument and adds the last argument, when there is one, below the text: so a code that
 -- callers show with no argument (E0001, E0005) has none, and no text ends in the detail placeholder the callers pass last.
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('E', '0001', N'必須項目が入力されていません。', 'ZZZZ')
-INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('E', '0002', N'%0%を選択してください。', 'ZZZZ')
+INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('E', '0002', N'%0%選択できません。', 'ZZZZ')
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('E', '0003', N'%0%ため、%1%できません。', 'ZZZZ')
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('E', '0004', N'出力するデータがありません。', 'ZZZZ')
 INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('E', '0005', N'選択されていません。', 'ZZZZ')
