@@ -510,7 +510,7 @@ Partial Class ZALVANO020F010
         Me.pnl054ZALVANO020F010.Controls.Add(Me.lbl055ZALVANO020F010)
         Me.pnl054ZALVANO020F010.Location = New System.Drawing.Point(671, 498)
         Me.pnl054ZALVANO020F010.Name = "pnl054ZALVANO020F010"
-        Me.pnl054ZALVANO020F010.Size = New System.Drawing.Size(92, 33)
+        Me.pnl054ZALVANO020F010.Size = New System.Drawing.Size(92, 34)
         Me.pnl054ZALVANO020F010.TabIndex = 15
         '
         'lbl055ZALVANO020F010
@@ -518,7 +518,7 @@ Partial Class ZALVANO020F010
         Me.lbl055ZALVANO020F010.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lbl055ZALVANO020F010.Location = New System.Drawing.Point(0, 0)
         Me.lbl055ZALVANO020F010.Name = "lbl055ZALVANO020F010"
-        Me.lbl055ZALVANO020F010.Size = New System.Drawing.Size(88, 29)
+        Me.lbl055ZALVANO020F010.Size = New System.Drawing.Size(88, 30)
         Me.lbl055ZALVANO020F010.TabIndex = 0
         Me.lbl055ZALVANO020F010.Text = "返納督促" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "件数集計票"
         Me.lbl055ZALVANO020F010.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
