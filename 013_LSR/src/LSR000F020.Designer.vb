@@ -61,13 +61,13 @@ Partial Class LSR000F020
         Me.grp008LSR000F020.Name = "grp008LSR000F020"
         Me.grp008LSR000F020.Size = New System.Drawing.Size(180, 34)
         Me.grp008LSR000F020.Text = "詳細画面後"
-        Me.rdo019LSR000F020.Location = New System.Drawing.Point(6, 12)
+        Me.rdo019LSR000F020.Location = New System.Drawing.Point(6, 15)
         Me.rdo019LSR000F020.Name = "rdo019LSR000F020"
-        Me.rdo019LSR000F020.Size = New System.Drawing.Size(80, 18)
+        Me.rdo019LSR000F020.Size = New System.Drawing.Size(84, 18)
         Me.rdo019LSR000F020.Text = "一覧更新"
-        Me.rdo020LSR000F020.Location = New System.Drawing.Point(90, 12)
+        Me.rdo020LSR000F020.Location = New System.Drawing.Point(90, 15)
         Me.rdo020LSR000F020.Name = "rdo020LSR000F020"
-        Me.rdo020LSR000F020.Size = New System.Drawing.Size(80, 18)
+        Me.rdo020LSR000F020.Size = New System.Drawing.Size(84, 18)
         Me.rdo020LSR000F020.Text = "更新なし"
         Me.rdo020LSR000F020.Checked = True
         Me.lbl017LSR000F020.AutoSize = True
@@ -93,6 +93,7 @@ Partial Class LSR000F020
     Private Sub setButton(ByVal btn As Button, ByVal nm As String, ByVal txt As String, ByVal x As Integer, ByVal y As Integer)
         btn.Name = nm
         btn.Text = txt
+        btn.BackColor = System.Drawing.SystemColors.Control
         btn.Location = New System.Drawing.Point(x, y)
         btn.Size = New System.Drawing.Size(85, 23)
         btn.UseVisualStyleBackColor = True
