@@ -39,7 +39,7 @@ Partial Class XSY030F010
         Me.dgv003XSY030F010.ReadOnly = True
         Me.dgv003XSY030F010.RowHeadersVisible = False
         Me.dgv003XSY030F010.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgv003XSY030F010.Size = New System.Drawing.Size(766, 336)
+        Me.dgv003XSY030F010.Size = New System.Drawing.Size(766, 322)
         Me.dgv003XSY030F010.TabIndex = 0
         For Each c As String() In {({"PRD_NO", "製品No"}), ({"PRD_NM", "製品名"}), ({"REQ_ACTIVATION", "要アクティベーション"}), ({"LIC_NUM", "ライセンス数"})}
             Me.dgv003XSY030F010.Columns.Add(New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = c(0), .DataPropertyName = c(0), .HeaderText = c(1), .Width = If(c(0) = "PRD_NM", 300, 140)})

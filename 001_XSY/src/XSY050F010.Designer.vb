@@ -44,7 +44,7 @@ Partial Class XSY050F010
         '
         Me.tab005XSY050F010.Location = New System.Drawing.Point(12, 66)
         Me.tab005XSY050F010.Name = "tab005XSY050F010"
-        Me.tab005XSY050F010.Size = New System.Drawing.Size(766, 336)
+        Me.tab005XSY050F010.Size = New System.Drawing.Size(766, 322)
         Me.tab005XSY050F010.TabIndex = 0
         '
         'XSY050F010

@@ -27,7 +27,7 @@ Public Class LMS000F020
         btn006LMS000F010.Location = New Point(270, 3)
         btn007LMS000F010.Location = New Point(385, 3)
         btn008LMS000F010.Location = New Point(500, 3)
-        dgvGrp.SetBounds(8, pnl001LMS000F010.Height + 8, Me.ClientSize.Width - 16, Me.ClientSize.Height - pnl001LMS000F010.Height - 16)
+        dgvGrp.SetBounds(8, pnl001LMS000F010.Height + 8, Me.ClientSize.Width - 16, Me.ClientSize.Height - pnl001LMS000F010.Height - sst001frmBase.Height - 16)
         dgvGrp.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
         dgvGrp.Name = "dgv009" & Me.Name
         Me.Controls.Add(dgvGrp)
