@@ -59,7 +59,7 @@ Public Class clsMELTANIA010F010
     Public Function getCnt(ByVal chk As CheckBox) As Integer
         Try
             If nudctlhash.ContainsKey(chk.Name) Then
-                Return CInt(CType(nudctlhash.Item(chk.Name), NumericUpDown).Value)
+                Return CInt(Val(CType(nudctlhash.Item(chk.Name), NumericUpDown).Text))
             Else
                 Return -1
             End If

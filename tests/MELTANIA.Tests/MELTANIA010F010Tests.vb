@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports System.Threading
 Imports Xunit
 
-Public Class MELTANIA010F010Tests
+Partial Public Class MELTANIA010F010Tests
 
     ' Opens the form on its own STA thread as the program's Main (VB application framework) does: compatible text
     ' rendering off. Each message box it shows is answered OK and its text recorded.
