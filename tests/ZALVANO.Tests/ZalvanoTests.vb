@@ -228,7 +228,7 @@ Public Class ZalvanoTests
         IO.File.WriteAllText(mdb, "BCP020R010" & vbLf & "BCP020R020" & vbLf & "BCP020R030" & vbLf)
         Run(Sub(msgs)
                 Dim frm = OpenMenu("BCP020F010")
-                Ctl(Of TextBox)(frm, "txt005BCP020F010").Text = PNO
+                Ctl(Of Control)(frm, "txt005BCP020F010").Text = PNO
                 Click(frm, "btn006BCP020F010")
                 For Each n In {"7", "8", "9"}
                     Ctl(Of RadioButton)(frm, "rdo00" & n & "BCP020F010").Checked = True

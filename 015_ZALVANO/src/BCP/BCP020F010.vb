@@ -15,7 +15,7 @@ Namespace Global.BCP
         Protected WithEvents dgv001BCP020F010 As New DataGridView
         Protected WithEvents btn002BCP020F010 As New Button
         Protected WithEvents btn003BCP020F010 As New Button
-        Protected WithEvents txt005BCP020F010 As New TextBox
+        Protected WithEvents txt005BCP020F010 As New TELREMEX.BT_Mask
         Protected WithEvents btn006BCP020F010 As New Button
         Protected WithEvents rdo007BCP020F010 As New RadioButton
         Protected WithEvents rdo008BCP020F010 As New RadioButton
