@@ -2053,6 +2053,8 @@ Public Class frmBase
         '2.カーソル移動
         '------------------------------
         Dim ctlcur As Control = Me.ActiveControl
+        ' In a grid cell's editing box the edit ends first: under Mono the box, torn down while the focus moves, left it nowhere.
+        If TypeOf ctlcur Is IDataGridViewEditingControl Then CType(ctlcur, IDataGridViewEditingControl).EditingControlDataGridView.EndEdit()
         ' ActiveControl must be set; with no active control, ctlcur.Parent fails.
         Dim ctlparent As Control = ctlcur.Parent
 

@@ -6,7 +6,7 @@ Public Class MenTests
     Const PNO As String = ZalvanoTests.PNO
 
     ''' <summary>The control Mono's message loop hands a key to: the one holding the keyboard focus.</summary>
-    Private Shared Function Focused(c As Control) As Control
+    Friend Shared Function Focused(c As Control) As Control
         If c.Focused Then Return c
         For Each ch As Control In c.Controls
             If Focused(ch) IsNot Nothing Then Return Focused(ch)
