@@ -328,6 +328,13 @@ Public Class BT_Mask
                 Case Enm_MaskMode.PID                           '患者ID
                     ' Only PID is zero-padded on leaving.
                     Text = execZeroSuppress(Text)
+                Case Enm_MaskMode.TIME
+                    ' Mono's MaskedTextBox raises no TypeValidationCompleted (its ValidateText is not implemented): the check runs here.
+                    If Type.GetType("Mono.Runtime") IsNot Nothing Then
+                        Dim te As New TypeValidationEventArgs(ValidatingType, IsDate(MyBase.Text), Nothing, Nothing)
+                        BT_Mask_TypeValidationCompleted(Me, te)
+                        If te.Cancel Then e.Cancel = True
+                    End If
                 Case Enm_MaskMode.LONGTIME, Enm_MaskMode.SHORTTIME
                     ' An empty duration skips the checks, so a blank LONGTIME or SHORTTIME box is
                     ' accepted.

@@ -21,7 +21,7 @@ Public Class DetailTests
     End Sub
 
     ''' <summary>the criterion's tab brought to the front and its check box ticked, as a person does</summary>
-    Private Shared Sub Tick(frm As Form, chk As String)
+    Friend Shared Sub Tick(frm As Form, chk As String)
         Dim c = Ctl(Of CheckBox)(frm, chk), p As Control = c.Parent
         While p IsNot Nothing
             If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
