@@ -188,7 +188,8 @@ Public Class BRIVIVEL080F010
                 showMsg("E0004")
                 'キャンセルフラグON
                 CType(Me.Owner, TELREMEX.frmBase).setCancelFlg(True)
-                '画面クローズ
+                '画面クローズ（Mono は無効な画面を閉じない：Close の前に戻す）
+                Me.Enabled = True
                 Call EndProc()
                 Exit Sub
             End If
