@@ -187,7 +187,7 @@ Partial Class XCM010F010
         Me.lbl006XCM010F010.Location = New System.Drawing.Point(615, 19)
         Me.lbl006XCM010F010.Margin = New System.Windows.Forms.Padding(0)
         Me.lbl006XCM010F010.Name = "lbl006XCM010F010"
-        Me.lbl006XCM010F010.Size = New System.Drawing.Size(29, 19)
+        Me.lbl006XCM010F010.Size = New System.Drawing.Size(29, 20)
         Me.lbl006XCM010F010.TabIndex = 0
         Me.lbl006XCM010F010.Text = "年"
         '
@@ -234,7 +234,7 @@ Partial Class XCM010F010
         Me.lbl010XCM010F010.Location = New System.Drawing.Point(749, 19)
         Me.lbl010XCM010F010.Margin = New System.Windows.Forms.Padding(0)
         Me.lbl010XCM010F010.Name = "lbl010XCM010F010"
-        Me.lbl010XCM010F010.Size = New System.Drawing.Size(29, 19)
+        Me.lbl010XCM010F010.Size = New System.Drawing.Size(29, 20)
         Me.lbl010XCM010F010.TabIndex = 0
         Me.lbl010XCM010F010.Text = "月"
         '
@@ -244,7 +244,7 @@ Partial Class XCM010F010
         Me.lbl002XCM010F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl002XCM010F010.Location = New System.Drawing.Point(16, 19)
         Me.lbl002XCM010F010.Name = "lbl002XCM010F010"
-        Me.lbl002XCM010F010.Size = New System.Drawing.Size(362, 19)
+        Me.lbl002XCM010F010.Size = New System.Drawing.Size(362, 20)
         Me.lbl002XCM010F010.TabIndex = 0
         Me.lbl002XCM010F010.Text = "200x(平成xx)年xx月"
         Me.lbl002XCM010F010.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

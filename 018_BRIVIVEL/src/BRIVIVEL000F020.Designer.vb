@@ -206,7 +206,7 @@ Partial Class BRIVIVEL000F020
         Me.lbl019BRIVIVEL000F020.ForeColor = System.Drawing.Color.Navy
         Me.lbl019BRIVIVEL000F020.Location = New System.Drawing.Point(5, 29)
         Me.lbl019BRIVIVEL000F020.Name = "lbl019BRIVIVEL000F020"
-        Me.lbl019BRIVIVEL000F020.Size = New System.Drawing.Size(177, 19)
+        Me.lbl019BRIVIVEL000F020.Size = New System.Drawing.Size(177, 20)
         Me.lbl019BRIVIVEL000F020.TabIndex = 12
         Me.lbl019BRIVIVEL000F020.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

@@ -163,7 +163,7 @@ Partial Class BRIVIVEL080F010
         Me.lbl058BRIVIVEL080F010.ForeColor = System.Drawing.Color.Green
         Me.lbl058BRIVIVEL080F010.Location = New System.Drawing.Point(11, 283)
         Me.lbl058BRIVIVEL080F010.Name = "lbl058BRIVIVEL080F010"
-        Me.lbl058BRIVIVEL080F010.Size = New System.Drawing.Size(118, 21)
+        Me.lbl058BRIVIVEL080F010.Size = New System.Drawing.Size(118, 22)
         Me.lbl058BRIVIVEL080F010.TabIndex = 35
         Me.lbl058BRIVIVEL080F010.Text = "貸出中一覧"
         Me.lbl058BRIVIVEL080F010.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -175,7 +175,7 @@ Partial Class BRIVIVEL080F010
         Me.lbl001BRIVIVEL080F010.ForeColor = System.Drawing.Color.Green
         Me.lbl001BRIVIVEL080F010.Location = New System.Drawing.Point(11, 120)
         Me.lbl001BRIVIVEL080F010.Name = "lbl001BRIVIVEL080F010"
-        Me.lbl001BRIVIVEL080F010.Size = New System.Drawing.Size(118, 21)
+        Me.lbl001BRIVIVEL080F010.Size = New System.Drawing.Size(118, 22)
         Me.lbl001BRIVIVEL080F010.TabIndex = 2
         Me.lbl001BRIVIVEL080F010.Text = "貸出物"
         Me.lbl001BRIVIVEL080F010.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
