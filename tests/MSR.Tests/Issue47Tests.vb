@@ -43,27 +43,4 @@ Public Class Issue47Tests
             End Sub)
         Assert.True(moved.IsIdentity, String.Join(",", moved.Elements))
     End Sub
-
-    ''' <summary>統計 MST020F010 from search slot 1: its grid ends above frmBase's status strip.</summary>
-    <Fact>
-    Public Sub StatisticsGridEndsAboveTheStatusStrip()
-        StartUp()
-        PutPatients()
-        Dim bottom, top As Integer
-        RunSta(
-            Sub()
-                Using frm As frmBase = OpenFromMenu("MSR010F010")
-                    ListTests.RunSearch(frm)
-                    Dim btn = Ctl(Of Button)(frm, "btn025MSR010F010")        '統計 (slot 1)
-                    btn.Enabled = True
-                    btn.PerformClick()
-                    Dim st = CType(frm.OwnedForms.Single(), frmBase)
-                    bottom = Ctl(Of DataGridView)(st, "dgvList").Bottom
-                    top = st.sst001frmBase.Top
-                    st.Close()
-                    frm.Close()
-                End Using
-            End Sub)
-        Assert.True(bottom <= top, bottom & " > " & top)
-    End Sub
 End Class

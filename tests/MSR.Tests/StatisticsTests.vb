@@ -16,7 +16,7 @@ Public Class StatisticsTests
     Public Sub SearchStatisticsCountByDepartment()
         StartUp()
         PutPatients()
-        Dim rows As DataTable = Nothing, title As String = Nothing
+        Dim rows As DataTable = Nothing, title As String = Nothing, bottom, top As Integer
         Dim msgs = RunSta(
             Sub()
                 Using frm As frmBase = OpenFromMenu("MSR010F010")
@@ -28,6 +28,8 @@ Public Class StatisticsTests
                     Assert.IsType(Of MST.MST020F010)(st)
                     rows = Grid(st)
                     title = Shown(st)
+                    bottom = Ctl(Of DataGridView)(st, "dgvList").Bottom       'its grid ends above frmBase's status strip (issue 47)
+                    top = CType(st, frmBase).sst001frmBase.Top
                     st.Close()
                     frm.Close()
                 End Using
@@ -35,6 +37,7 @@ Public Class StatisticsTests
         Assert.True(rows IsNot Nothing AndAlso rows.Rows.Count = 2, String.Join(" | ", msgs))
         Assert.Equal(1, CInt(rows.Rows(0)(2)))
         Assert.Equal("検索結果統計|MST020F010", title)
+        Assert.True(bottom <= top, bottom & " > " & top)
     End Sub
 
     <Theory>
