@@ -8,4 +8,20 @@ bash stubs/SqlServer/start.sh
 bash db/create.sh
 [ -f stubs/Native/Makefile ] && make -s -C stubs/Native
 dotnet build BT4.slnx -v q -nologo
-xvfb-run -a dotnet test BT4.slnx --no-build -nologo -m:1
+# Each test project in turn. Mono's drawing library (libgdiplus) is not thread-safe and its finalizers run on their own
+# thread, so a test host can, rarely, abort in native code (seen once: "malloc_consolidate(): invalid chunk size" in
+# MSR.Tests with no test failing); a project whose host crashed runs once more on a fresh database, a failed test fails
+# at once.
+fail=0
+for p in $(grep -o 'tests/[^"]*proj' BT4.slnx); do
+  log=$(mktemp); rc=0
+  xvfb-run -a dotnet test "$p" --no-build -nologo > "$log" 2>&1 || rc=$?
+  cat "$log"
+  if [ "$rc" != 0 ] && grep -q "Test host process crashed" "$log"; then
+    echo "test host crashed: $p runs once more"; rc=0
+    bash db/create.sh
+    xvfb-run -a dotnet test "$p" --no-build -nologo || rc=$?
+  fi
+  rm -f "$log"; [ "$rc" = 0 ] || fail=1
+done
+exit $fail
