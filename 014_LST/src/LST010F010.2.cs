@@ -85,7 +85,7 @@ namespace LST
             string mngItem = Convert.ToString(this.cmb003LST010F010.SelectedValue);
             if (kind < 4 && string.IsNullOrEmpty(mngItem))
             {
-                this.showMsg("E0022", "管理物");
+                this.showMsg("E0022", "管理物", null);
                 return false;
             }
             DateTime dtFrom = this.dte005LST010F010.Value.Date;

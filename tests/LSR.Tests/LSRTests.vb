@@ -138,7 +138,7 @@ Public Class LSRTests
         Run(Sub(msgs)
                 Dim frm = OpenMenu("LST", "LST010F010")
                 Click(frm, "btn012LST010F010")        '出力 with no item: E0022
-                Assert.Contains(msgs, Function(x) x.Contains("管理物を選択してください。 (E0022)"))
+                Assert.Contains("管理物を選択してください。 (E0022)", msgs)    'the whole text: no argument added below it
                 Dim c = Focused(frm)
                 Assert.True(c IsNot Nothing, "after the message no control of the screen has the keyboard")
                 c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
