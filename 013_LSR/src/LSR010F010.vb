@@ -9,7 +9,7 @@ Imports TELREMEX
 Public Class LSR010F010
     Inherits frmBase
 
-    Friend WithEvents txt001LSR010F010 As New TextBox With {.Location = New Point(110, 12), .Size = New Size(120, 20), .Name = "txt001LSR010F010"}
+    Friend WithEvents txt001LSR010F010 As New BT_Mask With {.Mask = "9999999999", .Location = New Point(110, 12), .Size = New Size(120, 20), .Name = "txt001LSR010F010"}
     Friend WithEvents txt002LSR010F010 As New TextBox With {.Location = New Point(110, 40), .Size = New Size(60, 20), .Name = "txt002LSR010F010"}
     Friend WithEvents chk003LSR010F010 As New CheckBox With {.Location = New Point(110, 68), .Size = New Size(200, 20), .Text = "貸出中のみ", .Name = "chk003LSR010F010"}
     Friend WithEvents cmb004LSR010F010 As New ComboBox With {.Location = New Point(110, 96), .Size = New Size(200, 20), .DropDownStyle = ComboBoxStyle.DropDownList, .Name = "cmb004LSR010F010"}

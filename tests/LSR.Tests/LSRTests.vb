@@ -7,7 +7,7 @@ Imports TELREMEX
 Imports Microsoft.Office.Interop.Excel
 
 Public Class LSRTests
-    Private Const PNO As String = "LSR0000001"
+    Private Const PNO As String = "0000004001"
 
     Public Sub New()
         For Each s In {"DELETE FROM LTI_LENDINFO WHERE PATIENT_NO='" & PNO & "'", "DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO='" & PNO & "'",
@@ -29,8 +29,8 @@ Public Class LSRTests
     End Sub
 
     ''' <summary>Searches from LSR010F010 (menu) and returns the list it opened.</summary>
-    Private Function Search(Of T As Form)(msgs As List(Of String), srch As frmBase, mode As Integer, Optional lendingOnly As Boolean = False) As T
-        SetText(srch, "txt001LSR010F010", PNO)
+    Private Function Search(Of T As Form)(msgs As List(Of String), srch As frmBase, mode As Integer, Optional lendingOnly As Boolean = False, Optional typed As String = PNO) As T
+        SetText(srch, "txt001LSR010F010", typed)
         Ctl(Of ComboBox)(srch, "cmb004LSR010F010").SelectedIndex = mode
         Ctl(Of CheckBox)(srch, "chk003LSR010F010").Checked = lendingOnly
         Click(srch, "btn005LSR010F010")
@@ -71,6 +71,15 @@ Public Class LSRTests
                 Assert.True(list.IsDisposed)
                 Assert.False(srch.IsDisposed)
                 NoErrors(msgs)
+            End Sub)
+    End Sub
+
+    ' Issue 50 item 2: the patient number typed short is padded as it leaves the box.
+    <Fact>
+    Public Sub SearchFindsAShortPatientNumber()
+        Run(Sub(msgs)
+                Dim list = Search(Of LSR.LSR010F060)(msgs, OpenMenu("LSR", "LSR010F010"), 0, typed:="4001")
+                Assert.Equal(2, Ctl(Of DataGridView)(list, "dgv001LSR010F060").Rows.Count)
             End Sub)
     End Sub
 

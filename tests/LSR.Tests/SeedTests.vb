@@ -10,7 +10,7 @@ Public Class SeedTests
         Dim seeded = Rows("SELECT CHKSTATE FROM XTM_ITEMLIST WHERE SCREEN_CD='LSR010F060' AND GRID_CD='dgv001LSR010F060'").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList()
         Run(Sub(msgs)
                 Dim srch = OpenMenu("LSR", "LSR010F010")
-                SetText(srch, "txt001LSR010F010", "LSR0000001")
+                SetText(srch, "txt001LSR010F010", "0000004001")
                 Ctl(Of ComboBox)(srch, "cmb004LSR010F010").SelectedIndex = 0
                 Click(srch, "btn005LSR010F010")
                 Dim list = Child(Of LSR.LSR010F060)(srch)
