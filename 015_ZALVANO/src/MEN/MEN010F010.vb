@@ -98,6 +98,10 @@ Namespace Global.MEN
                         db.setVal("@HSP_HISTORY_NO", pHspHistoryNo)
                         db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
                         db.execNonQuery()
+                        'and its 科歴 row (CH_NO from 170F010): 管理状況 and システム連携 find the stay through LORRIRIA_CH
+                        Using ch As New BRIVIVEL.clsLORRIRIA_CH
+                            ch.execInsChOneRec(db, New BRIVIVEL.datLORRIRIA_CH_OneRec With {.PATIENT_NO = pPatientNo, .HSP_HISTORY_NO = pHspHistoryNo, .CH_NO = pChNo})
+                        End Using
                     End Using
                     MEN010F010_Load(sender, e)
                     Return
