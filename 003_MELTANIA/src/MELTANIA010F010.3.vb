@@ -382,6 +382,9 @@ Partial Public Class MELTANIA010F010
 
                 End If
 
+            Else
+                ' Under Mono without a window manager the closed message box leaves the keys with no window
+                Me.ActiveControl?.Focus()
             End If
 
         Catch ex As Exception

@@ -720,6 +720,8 @@ Public Class VELRAVEL010F010
                 ' Reset so that a later Cancel or close does not act on a check that never
                 ' started.
                 eBackgroundWorker = enumBackgroundWorker.None
+                ' Focus after the check's message, as in CheckDataCompleted (F12 under Mono without a window manager).
+                Me.ActiveControl?.Focus()
                 Exit Sub
             End If
 
@@ -753,6 +755,7 @@ Public Class VELRAVEL010F010
             eBackgroundWorker = enumBackgroundWorker.Convert
             If ChkData() = False Then
                 eBackgroundWorker = enumBackgroundWorker.None
+                Me.ActiveControl?.Focus() ' as in checkProc
                 Exit Sub
             End If
 

@@ -243,6 +243,8 @@ Partial Public Class LMS020F010
                 If dialog.ShowDialog() = DialogResult.OK Then
                     lbl094LMS020F010.BackColor = dialog.Color
                 End If
+                ' Under Mono without a window manager the closed dialog leaves the keys with no window
+                Me.ActiveControl?.Focus()
             End Using
 
         Catch ex As Exception

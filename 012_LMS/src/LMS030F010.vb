@@ -293,6 +293,7 @@ Public Class LMS030F010
                 If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                     lbl011LMS030F010.ForeColor = dlg.Color
                 End If
+                Me.ActiveControl?.Focus() ' the keys back after the dialog (Mono without a window manager)
             End Using
 
         Catch ex As Exception

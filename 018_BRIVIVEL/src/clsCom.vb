@@ -782,6 +782,8 @@ Public Class clsCom
                         Exit Do
                     End If
                 Loop
+                ' Under Mono without a window manager the closed dialog leaves the keys with no window
+                pFrm.ActiveControl?.Focus()
 
             End With
 

@@ -91,8 +91,15 @@ Partial Public Class MELTANIA010F010Tests
                 Ctl(Of CheckBox)(frm, "chk014MELTANIA010F010").Checked = True
                 Dim chkData = GetType(MELTANIA.MELTANIA010F010).GetMethod("ChkData", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Assert.False(CBool(chkData.Invoke(frm, Nothing)))
-                Ctl(Of Button)(frm, "btn004MELTANIA010F010").PerformClick()
+                Dim box = Ctl(Of TextBox)(frm, "txt007MELTANIA010F010")
+                box.Focus()
+                box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero)) ' F7 作成
                 Assert.Equal({"顧客名を入力してください", "顧客名を入力してください"}, msgs.ToArray())
+                ' F12 after the message, handed as Mono's message loop hands a key: to the control with the keyboard (issue 50)
+                Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                Assert.True(c IsNot Nothing, "no control has the keyboard")
+                c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
+                Assert.True(frm.IsDisposed)
             End Sub)
         Assert.Empty(Directory.GetFiles(dir))
         Directory.Delete(dir, True)

@@ -188,13 +188,21 @@ Public Class VELRAVEL010F010Tests
     Public Sub Migrate_RefusesFolderWithoutV3File()
         Dim dir = NewV3()
         File.Delete(Path.Combine(dir, "BT3DKSDS.mdb"))
+        Dim closedByF12 As Boolean
         Dim msgs = RunForm(Sub(frm)
-                               Ctl(Of TextBox)(frm, "txt008VELRAVEL010F010").Text = dir
+                               Dim box = Ctl(Of TextBox)(frm, "txt008VELRAVEL010F010")
+                               box.Text = dir
                                Ctl(Of CheckBox)(frm, "chk024VELRAVEL010F010").Checked = True
-                               Click(frm, "btn004VELRAVEL010F010") ' 実行
+                               box.Focus()
+                               box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero)) ' 実行
+                               ' then F12, to the control with the keyboard (issue 50)
+                               Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                               If c IsNot Nothing Then c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
+                               closedByF12 = frm.IsDisposed
                            End Sub, Function(m) m.Count > 0)
         Assert.True(msgs.Count = 1, String.Join(vbLf, msgs))
         Assert.StartsWith("Ｖ３データ格納先に必要なファイルが存在しません", msgs(0))
+        Assert.True(closedByF12)
         Directory.Delete(dir, True)
     End Sub
 
