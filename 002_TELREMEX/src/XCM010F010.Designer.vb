@@ -150,7 +150,7 @@ Partial Class XCM010F010
         Me.btn003XCM010F010.Location = New System.Drawing.Point(405, 15)
         Me.btn003XCM010F010.Margin = New System.Windows.Forms.Padding(0)
         Me.btn003XCM010F010.Name = "btn003XCM010F010"
-        Me.btn003XCM010F010.Size = New System.Drawing.Size(30, 27)
+        Me.btn003XCM010F010.Size = New System.Drawing.Size(30, 28)
         Me.btn003XCM010F010.TabIndex = 0
         Me.btn003XCM010F010.TabStop = False
         Me.btn003XCM010F010.Text = "＜"
@@ -162,7 +162,7 @@ Partial Class XCM010F010
         Me.btn005XCM010F010.Location = New System.Drawing.Point(585, 15)
         Me.btn005XCM010F010.Margin = New System.Windows.Forms.Padding(0)
         Me.btn005XCM010F010.Name = "btn005XCM010F010"
-        Me.btn005XCM010F010.Size = New System.Drawing.Size(30, 27)
+        Me.btn005XCM010F010.Size = New System.Drawing.Size(30, 28)
         Me.btn005XCM010F010.TabIndex = 0
         Me.btn005XCM010F010.TabStop = False
         Me.btn005XCM010F010.Text = "＞"
@@ -197,7 +197,7 @@ Partial Class XCM010F010
         Me.btn007XCM010F010.Location = New System.Drawing.Point(644, 15)
         Me.btn007XCM010F010.Margin = New System.Windows.Forms.Padding(0)
         Me.btn007XCM010F010.Name = "btn007XCM010F010"
-        Me.btn007XCM010F010.Size = New System.Drawing.Size(30, 27)
+        Me.btn007XCM010F010.Size = New System.Drawing.Size(30, 28)
         Me.btn007XCM010F010.TabIndex = 0
         Me.btn007XCM010F010.TabStop = False
         Me.btn007XCM010F010.Text = "＜"
@@ -222,7 +222,7 @@ Partial Class XCM010F010
         Me.btn009XCM010F010.Location = New System.Drawing.Point(719, 15)
         Me.btn009XCM010F010.Margin = New System.Windows.Forms.Padding(0)
         Me.btn009XCM010F010.Name = "btn009XCM010F010"
-        Me.btn009XCM010F010.Size = New System.Drawing.Size(30, 27)
+        Me.btn009XCM010F010.Size = New System.Drawing.Size(30, 28)
         Me.btn009XCM010F010.TabIndex = 0
         Me.btn009XCM010F010.TabStop = False
         Me.btn009XCM010F010.Text = "＞"

@@ -144,7 +144,7 @@ Partial Class BRIVIVEL080F020
         Me.lbl005BRIVIVEL080F020.ForeColor = System.Drawing.Color.Green
         Me.lbl005BRIVIVEL080F020.Location = New System.Drawing.Point(11, 60)
         Me.lbl005BRIVIVEL080F020.Name = "lbl005BRIVIVEL080F020"
-        Me.lbl005BRIVIVEL080F020.Size = New System.Drawing.Size(118, 21)
+        Me.lbl005BRIVIVEL080F020.Size = New System.Drawing.Size(118, 22)
         Me.lbl005BRIVIVEL080F020.TabIndex = 1
         Me.lbl005BRIVIVEL080F020.Text = "貸出物"
         Me.lbl005BRIVIVEL080F020.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
