@@ -818,8 +818,9 @@ Public Class frmBase
         Return ret
     End Function
 
-    ' (so too after a closed child screen: backForm, backCalendar) once the caller has re-enabled the controls it disabled
-    ' for its run (a disabled control takes no focus), unless another box or dialog has the keys by then
+    ' (so too after a closed child screen: backForm, backCalendar, and a closed error list: backErr) once the caller has
+    ' re-enabled the controls it disabled for its run (a disabled control takes no focus), unless another box or dialog has
+    ' the keys by then
     Friend Shared Sub takeKeys(ByVal frm As Form)
         If frm IsNot Nothing AndAlso frm.IsHandleCreated Then frm.BeginInvoke(New MethodInvoker(Sub() If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f IsNot frm) Then frm.ActiveControl?.Focus()))
     End Sub
@@ -1152,6 +1153,7 @@ Public Class frmBase
             nxtFormFlg = True
             'フォームのEnabledをTrue
             Me.Enabled = True
+            takeKeys(Me)
 
             ' An empty control name skips focusing. The lock release, clearing of the list and
             ' rcvData still run.
@@ -1165,8 +1167,12 @@ Public Class frmBase
                     ' This runs before Focus, which does nothing for a control that is not
                     ' visible.
                     Call clsMisc.setParentTabSel(ctrList(0))
-                    ctrList(0).Focus()
-                    ctrList(0).Select()
+                    ' A control that cannot take the focus (disabled) is not selected: the form keeps its own focus, as
+                    ' on Windows, where Mono would make it the ActiveControl with no control holding the keys.
+                    If ctrList(0).CanSelect Then
+                        ctrList(0).Focus()
+                        ctrList(0).Select()
+                    End If
 
                     ' Select Case True takes the first TypeOf that holds. Selecting all the text
                     ' lets the user type over the faulty value.
@@ -1201,6 +1207,7 @@ Public Class frmBase
             nxtFormFlg = True
             'フォームのEnabledをTrue
             Me.Enabled = True
+            takeKeys(Me)
 
             If Not String.IsNullOrEmpty(pCtlName) Then
 
@@ -1212,8 +1219,11 @@ Public Class frmBase
                     Dim ctrList2() As Control = ctrList(0).Controls.Find(pCtlName, True)
                     If ctrList2.Length > 0 Then
                         Call clsMisc.setParentTabSel(ctrList2(0))
-                        ctrList2(0).Focus()
-                        ctrList2(0).Select()
+                        ' As above: a control that cannot take the focus is not selected.
+                        If ctrList2(0).CanSelect Then
+                            ctrList2(0).Focus()
+                            ctrList2(0).Select()
+                        End If
 
                         Select Case True
                             Case TypeOf ctrList2(0) Is TextBox

@@ -187,9 +187,7 @@ Public Class XSYTests
                 Assert.True(prd.Rows.Count >= 7)
                 ' no product has a valid licence (no HASH_CD anywhere): every row is red
                 Assert.All(prd.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal(Color.Red, r.DefaultCellStyle.BackColor))
-                Ctl(Of Button)(frm, "btn002XSY030F010").PerformClick() ' 端末登録
-                Pump(500)
-                Dim dlg = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Name = "XSY030F020")
+                Dim dlg = OpenTerminalRegistration(frm)
                 ' so no product can be chosen for a terminal
                 Assert.All({"chk006XSY030F020", "chk010XSY030F020", "chk014XSY030F020", "chk026XSY030F020", "chk030XSY030F020"},
                            Sub(n) Assert.False(Ctl(Of CheckBox)(dlg, n).Enabled))
