@@ -147,6 +147,15 @@ Public Class BT_NumericUpDown
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Controls.Count > 1 Then Controls(1).Width = Controls(0).Left
     End Sub
 
+    ' Mono's text box can leave the caret one past the text after a click just right of it, and its next edit throws:
+    ' the caret and selection end at the text's end
+    Protected Overrides Sub OnMouseUp(ByVal mevent As MouseEventArgs)
+        MyBase.OnMouseUp(mevent)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Controls.Count < 2 Then Return
+        Dim t = DirectCast(Controls(1), TextBox)
+        If t.SelectionStart + t.SelectionLength > t.TextLength Then t.Select(Math.Min(t.SelectionStart, t.TextLength), Math.Max(0, t.TextLength - t.SelectionStart))
+    End Sub
+
     Protected Overrides Sub OnEnter(ByVal e As EventArgs)
         If Not DesignMode AndAlso MyBase.TopLevelControl IsNot Nothing Then
             DirectCast(MyBase.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "OnEnter", String.Format("編集開始 Start"))

@@ -261,9 +261,7 @@ Public Class XSYTests
             File.WriteAllText(t, "t")
             RunForm("XSY020F010",
                 Sub(frm, msgs)
-                    Ctl(Of Button)(frm, "btn001XSY020F010").PerformClick() ' バックアップ設定
-                    Pump(300)
-                    Dim dlg = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Name = "XSY020F020")
+                    Dim dlg = OpenBackupSettings(frm)
                     Ctl(Of NumericUpDown)(dlg, "nud003XSY020F020").Value = 2
                     Ctl(Of TextBox)(dlg, "txt005XSY020F020").Text = Path.Combine(Work0, "target")
                     Ctl(Of TextBox)(dlg, "txt009XSY020F020").Text = Path.Combine(Work0, "dbwork")
