@@ -820,9 +820,10 @@ Public Class frmBase
 
     ' (so too after a closed child screen: backForm, backCalendar, and a closed error list: backErr) once the caller has
     ' re-enabled the controls it disabled for its run (a disabled control takes no focus), unless another box or dialog has
-    ' the keys by then
+    ' the keys by then; where the active control can't take them (the run hid or disabled it), the next control that can
+    ' takes them, as on Windows, where the form keeps the keys
     Friend Shared Sub takeKeys(ByVal frm As Form)
-        If frm IsNot Nothing AndAlso frm.IsHandleCreated Then frm.BeginInvoke(New MethodInvoker(Sub() If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f IsNot frm) Then frm.ActiveControl?.Focus()))
+        If frm IsNot Nothing AndAlso frm.IsHandleCreated Then frm.BeginInvoke(New MethodInvoker(Sub() If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f IsNot frm) AndAlso (frm.ActiveControl?.CanFocus OrElse frm.SelectNextControl(frm.ActiveControl, True, True, True, True)) Then frm.ActiveControl.Focus()))
     End Sub
 
     ''' <summary>

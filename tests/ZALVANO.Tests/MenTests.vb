@@ -1,4 +1,4 @@
-' 登録／参照（診療情報） (MEN010F010 / MEN140F010) opened from their menu rows: keys after the patient is picked, layout.
+' 登録／参照（診療情報） (MEN010F010 / MEN140F010) opened from their menu rows: keys after the patient is picked and after 管理状況's 受領, layout.
 Imports Xunit
 Imports TELREMEX
 
@@ -56,6 +56,30 @@ Public Class MenTests
                 c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero))
                 Pump()
                 Assert.Equal("Enterの後", Rows("SELECT REMARKS FROM LORRIRIA_HSP WHERE PATIENT_NO='" & PNO & "'").Rows(0)(0).ToString())
+            End Sub)
+    End Sub
+
+    ''' <summary>Issue 54 item 1: 管理状況 from 登録 on a stay whose 診療録 is not yet received, its 受領 clicked (the button
+    ''' has the keys), 保管場所 001 and F7 on 080F020: back on 080F010, which has hidden that button, F12 closes it.</summary>
+    <Fact>
+    Public Sub StatusTakesF12AfterAReceipt()
+        ZalvanoTests.SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_RECIPIENT_CD=NULL, RECORD_KEEPLCT_CD=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Run(Sub(msgs)
+                Dim men = PatientPicked()
+                Click(men, "btn005MEN010F010")                                 '管理状況
+                Dim st = Child(Of BRIVIVEL.BRIVIVEL080F010)(men)
+                Ctl(Of Button)(st, "btn002BRIVIVEL080F010").Focus()            'a click gives the button the keys
+                Click(st, "btn002BRIVIVEL080F010")                             '受領
+                Dim r = Child(Of BRIVIVEL.BRIVIVEL080F020)(st)
+                CObj(Ctl(Of Control)(r, "cmb014BRIVIVEL080F020")).SelectedValue = "001"
+                For Each f As Form In {r, st}
+                    Dim c = Focused(f)
+                    Assert.True(c IsNot Nothing, f.Name & ": no control has the keyboard; " & String.Join(" / ", msgs))
+                    c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(If(f Is r, Keys.F7, Keys.F12)), IntPtr.Zero))
+                    Pump()
+                    Assert.True(f.IsDisposed, f.Name & " still open: " & String.Join(" / ", msgs))
+                Next
             End Sub)
     End Sub
 
