@@ -29,6 +29,7 @@ Public Class clsMELTANIACom
                 If result = DialogResult.OK Then
                     pControl.Text = fbDialog.SelectedPath
                 End If
+                pControl.Focus()
                 Return result
             End Using
         Catch ex As Exception
