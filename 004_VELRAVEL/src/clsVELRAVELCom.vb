@@ -15,6 +15,7 @@ Public Class clsVELRAVELCom
             If Not String.IsNullOrEmpty(pControl.Text) Then fbDialog.SelectedPath = pControl.Text
             Dim result As DialogResult = fbDialog.ShowDialog()
             If result = DialogResult.OK Then pControl.Text = fbDialog.SelectedPath
+            pControl.Focus()
             Return result
         End Using
     End Function

@@ -207,6 +207,24 @@ Public Class VELRAVEL010F010Tests
     End Sub
 
     <Fact>
+    Public Sub FolderButton_TakesF12AfterTheFolderDialogIsCancelled()
+        Dim closedByF12 As Boolean
+        RunForm(Sub(frm)
+                    Dim tm As New System.Windows.Forms.Timer With {.Interval = 100} ' the folder dialog, cancelled (issue 54)
+                    AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm").ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
+                    tm.Start()
+                    Ctl(Of Button)(frm, "btn009VELRAVEL010F010").Focus()
+                    Click(frm, "btn009VELRAVEL010F010") ' 「…」
+                    tm.Stop()
+                    Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                    Assert.True(c IsNot Nothing, "no control has the keyboard")
+                    c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
+                    closedByF12 = frm.IsDisposed
+                End Sub, Function(m) True)
+        Assert.True(closedByF12)
+    End Sub
+
+    <Fact>
     Public Sub Migrate_WritesPatientMasterUpdateTablesAndView()
         CreateDb()
         Dim dir = NewV3()
