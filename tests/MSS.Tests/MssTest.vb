@@ -55,7 +55,7 @@ Public Module MssTest
     ''' stay status 02 (fixed 2, discharged), no diagnosis, chart and summary not handed in, chart lent today;
     ''' 9100000003 discharged D-5, stay status 09 (fixed 9) finished today, chart and summary received today, chart returned today;
     ''' 9100000004 discharged on the 1st of last month: diagnoses A00 ×2, B01 ×1 and operation 0101 (top-3 pop-up).
-    ''' Lending items 1 (chart) and 2 (summary) are kept per department stay (UNIT_CD 0).
+    ''' Lending items 1 (chart) and 2 (summary) are kept per department stay (UNIT_CD 0). Disease and operation division 1 (main) is the seed's.
     ''' </summary>
     Public Sub PutRows()
         Dim t As Date = Date.Today, d As Date = t.AddDays(-1), lm As New Date(t.AddMonths(-1).Year, t.AddMonths(-1).Month, 1)
@@ -63,8 +63,7 @@ Public Module MssTest
             Exec("DELETE FROM " & tb)               'the dashboard counts the whole hospital
         Next
         Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO LIKE '91000000%'", "DELETE FROM MTT_SEARCH_RESULT WHERE USER_CD = '0001'", "DELETE FROM QUAVOTEC_STARTSTATUS", "DELETE FROM MTM_LENDITEM",
-             "DELETE FROM MTM_OUT_HSP_OUTCOME", "DELETE FROM MTM_REG_STATUS", "DELETE FROM MTM_DISEASE_DIV", "DELETE FROM MTM_DISEASE_GRP",
-             "DELETE FROM MTM_OPE_DIV", "DELETE FROM MTM_OPE_GRP",
+             "DELETE FROM MTM_OUT_HSP_OUTCOME", "DELETE FROM MTM_REG_STATUS", "DELETE FROM MTM_DISEASE_GRP", "DELETE FROM MTM_OPE_GRP",
              "INSERT INTO MTM_LENDITEM (LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1',N'診療録',N'録','0','0001',GETDATE())",
              "INSERT INTO MTM_LENDITEM (LENDITEM_CD,LENDITEM_NM,LENDITEM_RNM,UNIT_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('2',N'サマリ',N'サ','0','0001',GETDATE())",
              "INSERT INTO MTM_OUT_HSP_OUTCOME (OUT_HSP_OUTCOME_CD,OUT_HSP_OUTCOME_NM,FIXED_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('01',N'軽快','1','0001',GETDATE())",
@@ -72,9 +71,7 @@ Public Module MssTest
              "INSERT INTO MTM_REG_STATUS (REG_STATUS_CD,REG_STATUS_NM,FIXED_CD1,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('01',N'入院','1','0001',GETDATE())",
              "INSERT INTO MTM_REG_STATUS (REG_STATUS_CD,REG_STATUS_NM,FIXED_CD1,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('02',N'退院','2','0001',GETDATE())",
              "INSERT INTO MTM_REG_STATUS (REG_STATUS_CD,REG_STATUS_NM,FIXED_CD1,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('09',N'登録完了','9','0001',GETDATE())",
-             "INSERT INTO MTM_DISEASE_DIV (DISEASE_DIV_CD,DISEASE_DIV_NM,FIXED_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1',N'主病名','1','0001',GETDATE())",
              "INSERT INTO MTM_DISEASE_GRP (DISEASE_GRP_CD,DISEASE_GRP_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('A00',N'コレラ','0001',GETDATE())",
-             "INSERT INTO MTM_OPE_DIV (OPE_DIV_CD,OPE_DIV_NM,FIXED_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('1',N'主手術','1','0001',GETDATE())",
              "INSERT INTO MTM_OPE_GRP (OPE_CD,OPE_GRP_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('0101',N'頭蓋手術','0001',GETDATE())")
         Dim p As String = "INSERT INTO QUAVOTEC_BASICINFO (PATIENT_NO,PATIENT_NM,GENDER_CD,BIRTH_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('91000000{0}',N'照会　{0}','1',{1},'0001',GETDATE())"
         Dim h As String = "INSERT INTO LORRIRIA_HSP (PATIENT_NO,HSP_HISTORY_NO,HSP_DT,OUT_HSP_DT,OUT_HSP_OUTCOME_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('91000000{0}',1,{1},{2},{3},'0001',GETDATE())"
