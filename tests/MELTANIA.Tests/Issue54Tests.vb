@@ -13,7 +13,7 @@ Partial Public Class MELTANIA010F010Tests
                 Ctl(Of Button)(frm, "btn010MELTANIA010F010").Focus()
                 Ctl(Of Button)(frm, "btn010MELTANIA010F010").PerformClick()  '…
                 tm.Stop()
-                Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                Dim c = Focused(frm)
                 Assert.True(c IsNot Nothing, "no control has the keyboard")
                 c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
                 Assert.True(frm.IsDisposed)

@@ -49,6 +49,11 @@ Partial Public Class MELTANIA010F010Tests
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>The control with the keyboard, where Mono's message loop hands a key.</summary>
+    Private Shared Function Focused(frm As Form) As Control
+        Return frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+    End Function
+
     Private Shared Function NewDir() As String
         Dim d = Path.Combine(Path.GetTempPath(), "MELTANIA_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(d)
@@ -96,7 +101,7 @@ Partial Public Class MELTANIA010F010Tests
                 box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero)) ' F7 作成
                 Assert.Equal({"顧客名を入力してください", "顧客名を入力してください"}, msgs.ToArray())
                 ' F12 after the message, handed as Mono's message loop hands a key: to the control with the keyboard (issue 50)
-                Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                Dim c = Focused(frm)
                 Assert.True(c IsNot Nothing, "no control has the keyboard")
                 c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
                 Assert.True(frm.IsDisposed)

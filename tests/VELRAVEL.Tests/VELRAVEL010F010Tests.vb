@@ -130,6 +130,11 @@ Public Class VELRAVEL010F010Tests
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>The control with the keyboard, where Mono's message loop hands a key.</summary>
+    Private Shared Function Focused(frm As Form) As Control
+        Return frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+    End Function
+
     Private Shared Sub Click(frm As Form, name As String)
         frm.GetType().GetMethod(name & "_Click", NF).Invoke(frm, {frm, EventArgs.Empty})
     End Sub
@@ -196,7 +201,7 @@ Public Class VELRAVEL010F010Tests
                                box.Focus()
                                box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero)) ' 実行
                                ' then F12, to the control with the keyboard (issue 50)
-                               Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                               Dim c = Focused(frm)
                                If c IsNot Nothing Then c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
                                closedByF12 = frm.IsDisposed
                            End Sub, Function(m) m.Count > 0)
@@ -216,7 +221,7 @@ Public Class VELRAVEL010F010Tests
                     Ctl(Of Button)(frm, "btn009VELRAVEL010F010").Focus()
                     Click(frm, "btn009VELRAVEL010F010") ' 「…」
                     tm.Stop()
-                    Dim c = frm.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                    Dim c = Focused(frm)
                     Assert.True(c IsNot Nothing, "no control has the keyboard")
                     c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
                     closedByF12 = frm.IsDisposed
@@ -253,7 +258,7 @@ Public Class VELRAVEL010F010Tests
                            End Sub, Function(m)
                                         If Not m.Any(Function(s) s.StartsWith("移行")) Then Return False
                                         ' F12 after the run, handed as Mono's message loop hands a key: to the control with the keyboard
-                                        Dim c = form.Controls.Cast(Of Control).SelectMany(Function(x) x.Controls.Cast(Of Control).Concat({x})).FirstOrDefault(Function(x) x.Focused)
+                                        Dim c = Focused(form)
                                         If c IsNot Nothing Then c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
                                         closedByF12 = form.IsDisposed
                                         Return True
