@@ -176,7 +176,9 @@ Public Class RalmevoTests
     ''' <summary>The shipped report file (stubs/Office/mdb/BT4mdb.mde) where the program looks for it, for the shipped print
     ''' settings (db/seed/60_PRINTSETTING.sql).</summary>
     Private Shared Sub ShippedReports()
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde"), True)
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
+        Directory.CreateDirectory(Path.GetDirectoryName(mde))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), mde, True)
     End Sub
 
     ''' <summary>The test patient (a woman) and her stay (admission 1, department 01 from 2024/04/01) with nothing written

@@ -131,8 +131,8 @@ Public Module Z
         Return dt
     End Function
 
-    ''' <summary>The print-setting rows of db/seed/50_ZALVANO_PRINTSETTING.sql, and the report file they name (BT4mdb.mde in
-    ''' the mdb folder beside the program: for the Access stand-in its lines are the reports in it).</summary>
+    ''' <summary>The print-setting rows of db/seed/50_ZALVANO_PRINTSETTING.sql, and the report file they name (the shipped
+    ''' BT4mdb.mde, stubs/Office/mdb, in the mdb folder beside the program: for the Access stand-in its lines are the reports in it).</summary>
     Public Sub PutOutputs()
         StartUp()
         Exec("DELETE FROM XTM_PRINTSETTING_EXCEL WHERE SCREEN_CD LIKE 'ZALVANO%'")
@@ -142,10 +142,7 @@ Public Module Z
         Next
         Dim mdb = IO.Path.Combine(IO.Path.GetDirectoryName(Application.StartupPath), "mdb")
         IO.Directory.CreateDirectory(mdb)
-        Dim mde = IO.Path.Combine(mdb, "BT4mdb.mde")
-        Dim have = If(IO.File.Exists(mde), IO.File.ReadAllText(mde), "")
-        Dim add = {"ZALVANO010R010", "ZALVANO010R020", "ZALVANO010R030", "ZALVANO020R010", "ZALVANO020R080", "ZALVANO020R090"}.Except(have.Split({vbCr(0), vbLf(0)})).ToArray()
-        If add.Length > 0 Then IO.File.AppendAllText(mde, If(have = "" OrElse have.EndsWith(vbLf), "", vbLf) & String.Join(vbLf, add) & vbLf)
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), IO.Path.Combine(mdb, "BT4mdb.mde"), True)
     End Sub
 
     ''' <summary>Prints through the screen's print button, once as report (Access) and once as Excel: the report opened
