@@ -175,6 +175,14 @@ Public Module B
             db.execNonQuery()
         End Using
     End Sub
+
+    ''' <summary>The shipped report file BT4mdb.mde (stubs/Office/mdb, copied beside the tests' output) where the program looks
+    ''' for it, its folder made first.</summary>
+    Public Sub ShippedReports()
+        Dim mde = New BRIVIVEL.clsCom().setReportPath("BT4mdb.mde")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), mde, True)
+    End Sub
 End Module
 
 ''' <summary>A screen of a calling part: opens a BRIVIVEL dialog with nextForm and keeps what comes back through backForm.</summary>

@@ -15,9 +15,7 @@ Public Class DiseaseOpeTests
     Private Shared Sub Drive(list As Func(Of frmBase), make As Func(Of frmBase), code As String, box As String, search As String, grid As String, printList As String,
                              rptList As String, work As String, numCol As String, Of2 As Type, print2 As String, rpt2 As String)
         'the shipped print settings (db/seed/60_PRINTSETTING.sql) and report file (stubs/Office/mdb) where the program looks for it
-        Dim mde = New clsCom().setReportPath("BT4mdb.mde")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), mde, True)
+        ShippedReports()
         Run(Sub(msgs)
                 Dim o As Owner = Nothing, d As Form = Nothing, g As DataGridView = Nothing
                 Dim find = Sub(f As Func(Of frmBase))

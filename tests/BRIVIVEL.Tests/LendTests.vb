@@ -51,9 +51,7 @@ Public Class LendTests
     ''' the Access stand-in) where the program looks for it.</summary>
     Private Shared Function PutTemplate() As String
         clsSysMst.ctlConfigData.TemplateDir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "Template"))
-        Dim mde = New clsCom().setReportPath("BT4mdb.mde")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mde))
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "mdb", "BT4mdb.mde"), mde, True)
+        ShippedReports()
         Return Nothing
     End Function
 
