@@ -413,7 +413,7 @@ Public Class XSY010F010
                     intRet = cliDB.execNonQuery(False)
                     '更新結果判定（登録結果:1以外の値が返ってきたらエラー）
                     If intRet <> 1 Then
-                        Exit Sub
+                        Throw New Exception("起動状況管理データの削除に失敗しました。")
                     End If
 
                 Catch ex As Exception
