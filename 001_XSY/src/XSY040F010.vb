@@ -221,7 +221,7 @@ Public Class XSY040F010
             ' ■現行パスワード
             If Not String.IsNullOrEmpty(txt003XSY040F010.Text) Then
                 prmXTM_USER_PASS = cliXTM_USER.getOneUser_Pass(_userID)
-                If Not (TELREMEX.clsMisc.getSha1Hash(TELREMEX.clsConst.CST_PASSWORD_CHAR & txt003XSY040F010.Text) = prmXTM_USER_PASS.PASSWORD) Then
+                If prmXTM_USER_PASS Is Nothing OrElse Not (TELREMEX.clsMisc.getSha1Hash(TELREMEX.clsConst.CST_PASSWORD_CHAR & txt003XSY040F010.Text) = prmXTM_USER_PASS.PASSWORD) Then
                     addErrList("E0032", txt003XSY040F010.Name, _
                                lbl002XSY040F010.Text, {"現行パスワードが", Nothing})
                 End If
