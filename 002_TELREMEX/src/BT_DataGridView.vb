@@ -101,6 +101,7 @@ Public Class BT_DataGridView
             Try
                 Dim dataCopy As DataGridViewImageButtonCell = CType(MyBase.Clone, DataGridViewImageButtonCell)
                 dataCopy.ImageIdx = Me._imageidx
+                dataCopy._Enabled = Me._Enabled
                 Return dataCopy
             Catch ex As Exception
             End Try
@@ -122,14 +123,17 @@ Public Class BT_DataGridView
                 rButton.Inflate(CInt(Int((CST_BUTTON_LENGTH - cellBounds.Width) / 2)), CInt(Int((CST_BUTTON_LENGTH - cellBounds.Height) / 2)))
 
                 ' The base Paint is not called, so background and border are drawn here.
-                graphics.FillRectangle(New SolidBrush(cellStyle.BackColor), cellBounds)
+                Using backBrush As New SolidBrush(cellStyle.BackColor)
+                    graphics.FillRectangle(backBrush, cellBounds)
+                End Using
                 PaintBorder(graphics, clipBounds, cellBounds, cellStyle, advancedBorderStyle)
                 If _Enabled = False Then
                     ButtonRenderer.DrawButton(graphics, rButton, CType(TELREMEX.clsSysMst.haIcon(Me.ImageIdx), Image), rImage, False, VisualStyles.PushButtonState.Disabled)
                 Else
                     ' Pressed only while the left button is held and this is the current cell;
-                    ' CurrentCell must be set whenever an enabled cell paints.
+                    ' with no current cell the button paints as normal.
                     If Control.MouseButtons = Windows.Forms.MouseButtons.Left AndAlso _
+                           Me.DataGridView.CurrentCell IsNot Nothing AndAlso _
                            Me.RowIndex = Me.DataGridView.CurrentCell.RowIndex AndAlso _
                            Me.ColumnIndex = Me.DataGridView.CurrentCell.ColumnIndex Then
                         ButtonRenderer.DrawButton(graphics, rButton, CType(TELREMEX.clsSysMst.haIcon(Me.ImageIdx), Image), rImage, False, VisualStyles.PushButtonState.Pressed)
