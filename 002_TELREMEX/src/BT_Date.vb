@@ -401,17 +401,17 @@ Public Class BT_Date
                 Select Case True
                     ' Equals on KeyData matches the bare key only, so a modified key such as
                     ' Shift+F1 falls through to the base handling.
-                    Case KeyData.Equals(Keys.F1)
+                    Case _caninput AndAlso KeyData.Equals(Keys.F1)
                         If (Not DesignMode AndAlso Not TopLevelControl Is Nothing) Then
                             DirectCast(TopLevelControl, frmBase).log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod().Name, "MaskedTextBoxキー入力イベント START")
                         End If
 
                         dspCalendarForm()
                         flg = True
-                        ' Returning True marks the key as handled, so the text box never sees F1
-                        ' or the arrows.
+                        ' Returning True marks the key as handled, so the text box never sees a
+                        ' handled F1 or arrow.
                         Return flg
-                    Case KeyData.Equals(Keys.Up), KeyData.Equals(Keys.Down)
+                    Case _caninput AndAlso (KeyData.Equals(Keys.Up) OrElse KeyData.Equals(Keys.Down))
                         Dim positionTemp As Date = DateValue
                         Dim selectionStartTemp As Integer = mst001BT_Date.SelectionStart
                         ' Up adds one day and Down subtracts one.
