@@ -342,7 +342,7 @@ Public Class BT_Mask
                         regex = New Regex("^(\d{1,4})\:(\d{1,2})")
                         Dim match As Match = regex.Match(Text.Replace(Space(1), ""))
                         If match.Success Then
-                            If IsNumeric(match.Groups(2).Value) AndAlso CInt(match.Groups(2).Value) <= 99 Then
+                            If IsNumeric(match.Groups(2).Value) AndAlso CInt(match.Groups(2).Value) <= 59 Then
                             Else
                                 CType(TopLevelControl, frmBase).showMsgBar("S0016", frmBase.Enum_MsgIcon.Err)
                                 CType(TopLevelControl, frmBase)._validateCtl = Me
