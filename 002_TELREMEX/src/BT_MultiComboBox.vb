@@ -151,7 +151,9 @@ Public Class BT_MultiComboBox
                 If IsNumeric(_colwidths(i)) Then
                     ' Each width is the rendered size of that many '#' characters in the current
                     ' font, e.g. "5" measures "#####".
-                    haba(i) = Me.CreateGraphics.MeasureString(StrDup(Integer.Parse(_colwidths(i)), "#"), Me.Font)
+                    Using g As Graphics = Me.CreateGraphics
+                        haba(i) = g.MeasureString(StrDup(Integer.Parse(_colwidths(i)), "#"), Me.Font)
+                    End Using
                 End If
             Next
             intDropDownWidth = 0
@@ -424,7 +426,9 @@ Public Class BT_MultiComboBox
         Try
             For i = 0 To Me.ColWidths.GetUpperBound(0)
                 If IsNumeric(_colwidths(i)) Then
-                    haba(i) = Me.CreateGraphics.MeasureString(StrDup(Integer.Parse(_colwidths(i)), "#"), Me.Font)
+                    Using g As Graphics = Me.CreateGraphics
+                        haba(i) = g.MeasureString(StrDup(Integer.Parse(_colwidths(i)), "#"), Me.Font)
+                    End Using
                 End If
             Next
             intDropDownWidth = 0
@@ -514,7 +518,7 @@ Public Class BT_MultiComboBox
                         ' With a row selected, the linked control takes the DisplayMemberEx column
                         ' of that DataTable row, and DBNull clears it. Without a DataTable or
                         ' DisplayMemberEx, nothing is written.
-                        If DataSource.GetType Is GetType(DataTable) AndAlso _
+                        If TypeOf DataSource Is DataTable AndAlso _
                             Not String.IsNullOrEmpty(_displaymemberex) Then
                             dt = CType(DataSource, DataTable)
                             If IsDBNull(dt.Rows(SelectedIndex)(_displaymemberex)) Then
@@ -539,7 +543,7 @@ Public Class BT_MultiComboBox
                         ctls = Me.TopLevelControl.Controls.Find(LinkControl, True)
                         If ctls.Length > 0 Then
                             If SelectedIndex >= 0 Then
-                                If DataSource.GetType Is GetType(DataTable) AndAlso _
+                                If TypeOf DataSource Is DataTable AndAlso _
                                     Not String.IsNullOrEmpty(_displaymemberex) Then
                                     dt2 = CType(DataSource, DataTable)
                                     If IsDBNull(dt2.Rows(SelectedIndex)(_displaymemberex)) Then
@@ -621,9 +625,8 @@ Public Class BT_MultiComboBox
                                 ctl.Text = Nothing
                             End If
                         Catch ex As Exception
-                            ' A failed query does not propagate. Its message is shown in the
-                            ' linked control instead.
-                            ctl.Text = ex.Message
+                            ' A failed query propagates to the caller.
+                            Throw
                         Finally
                             If dt IsNot Nothing Then
                                 dt.Dispose()
@@ -680,20 +683,20 @@ Public Class BT_MultiComboBox
             Dim rect2all As Rectangle = New Rectangle(e.Bounds.X, e.Bounds.Y, DropDownWidth, e.Bounds.Height)
             If Me.Enabled Then
                 If (e.State And DrawItemState.Selected) <> 0 Then
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Highlight), rect2all)
+                    e.Graphics.FillRectangle(SystemBrushes.Highlight, rect2all)
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Window), rect2all)
+                    e.Graphics.FillRectangle(SystemBrushes.Window, rect2all)
                 End If
             Else
                 ' When disabled, only the control's own text is drawn, in grey, in the first
                 ' column, and the row contents are not drawn.
-                e.Graphics.FillRectangle(New SolidBrush(SystemColors.Control), rect2all)
-                e.Graphics.DrawString(Me.Text, e.Font, New SolidBrush(SystemColors.ControlDark), _
+                e.Graphics.FillRectangle(SystemBrushes.Control, rect2all)
+                e.Graphics.DrawString(Me.Text, e.Font, SystemBrushes.ControlDark, _
                                       New Rectangle(0, e.Bounds.Y, haba(0).Width, e.Bounds.Height))
                 Exit Sub
             End If
             If e.Index > -1 Then
-                If Me.DataSource.GetType Is GetType(DataTable) Then
+                If TypeOf Me.DataSource Is DataTable Then
                     Dim dt As DataTable = CType(Me.DataSource, DataTable)
                     For j = 0 To 6
                         ' Columns are drawn by position in the DataTable, not by DisplayMember,
@@ -709,20 +712,20 @@ Public Class BT_MultiComboBox
                             ' item order must match the table's row order.
                             Dim s As String = dt.Rows(e.Index)(j).ToString
                             If (e.State And DrawItemState.Selected) <> 0 Then
-                                e.Graphics.DrawString(s, e.Font, New SolidBrush(SystemColors.HighlightText), rect)
+                                e.Graphics.DrawString(s, e.Font, SystemBrushes.HighlightText, rect)
                             Else
-                                e.Graphics.DrawString(s, e.Font, New SolidBrush(SystemColors.ControlText), rect)
+                                e.Graphics.DrawString(s, e.Font, SystemBrushes.ControlText, rect)
                             End If
                             If j > 0 Then
                                 ' A separator is drawn at the left edge of every drawn column
                                 ' after the first.
-                                e.Graphics.DrawLine(New Pen(SystemColors.ControlDark), hao(j - 1), e.Bounds.Top, hao(j - 1), e.Bounds.Bottom)
+                                e.Graphics.DrawLine(SystemPens.ControlDark, hao(j - 1), e.Bounds.Top, hao(j - 1), e.Bounds.Bottom)
                             End If
                         End If
                     Next
                 End If
             Else
-                e.Graphics.DrawString("", e.Font, New SolidBrush(SystemColors.ControlText), rect2all)
+                e.Graphics.DrawString("", e.Font, SystemBrushes.ControlText, rect2all)
             End If
             e.DrawFocusRectangle()
         Catch ex As Exception
