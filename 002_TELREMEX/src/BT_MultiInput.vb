@@ -22,6 +22,7 @@ Public Class BT_MultiInput
             _ControlType = value
             ' Visibility follows at once, so the switch also shows in the designer.
             setControlVisible()
+            CanInput = _CanInput
         End Set
         Get
             Return _ControlType
@@ -106,7 +107,7 @@ Public Class BT_MultiInput
         Set(ByVal value As Boolean)
             _CanInput = value
             ' Only the editor chosen at this moment receives the value; changing ControlType later
-            ' does not pass CanInput on to the newly shown editor.
+            ' passes CanInput on to the newly shown editor.
             Select Case _ControlType
                 Case Enum_ControlType.BT_TextBox
                     BT_InputTextBox.CanInput = _CanInput
