@@ -164,8 +164,8 @@ Public Class BT_MultiRowDetail
                 pMinIndex = C_MAX_INDEX
                 selControl = GetMinControl(Me)
             Else
-                ' Seeded with the lowest key so that any higher key replaces it.
-                pMaxIndex = C_MIN_INDEX
+                ' Seeded with an empty string, which sorts below every key, so that any key replaces it.
+                pMaxIndex = String.Empty
                 selControl = GetMaxControl(Me)
             End If
             If selControl IsNot Nothing Then
