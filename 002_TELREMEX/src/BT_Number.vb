@@ -73,11 +73,10 @@ Public Class BT_Number
     End Property
 
     ''' <summary>
-    ''' The initializer converts 0 to the string "0", so unless a limit is set in the designer or in
-    ''' code it is numeric, and with both left at "0" only zero passes the range check. A limit that
-    ''' is empty or not numeric means no limit on that side.
+    ''' Both limits start as Nothing, so unless a limit is set in the designer or in code there is
+    ''' no limit. A limit that is empty or not numeric means no limit on that side.
     ''' </summary>
-    Private _maximum As String = 0
+    Private _maximum As String = Nothing
     <System.ComponentModel.Browsable(True)> _
     <System.ComponentModel.Category("カスタムプロパティ")> _
     <System.ComponentModel.DefaultValue(CStr(Nothing))> _
@@ -91,7 +90,7 @@ Public Class BT_Number
         End Set
     End Property
 
-    Private _minimum As String = 0
+    Private _minimum As String = Nothing
     <System.ComponentModel.Browsable(True)> _
     <System.ComponentModel.Category("カスタムプロパティ")> _
     <System.ComponentModel.DefaultValue(CStr(Nothing))> _
@@ -457,7 +456,7 @@ Public Class BT_Number
                 End If
 
                 '入力文字種が数字形式では無い場合抜ける
-                If IsNumeric(MyBase.Text) = False Then
+                If Double.TryParse(MyBase.Text, reg_double) = False Then
                     DirectCast(Me.TopLevelControl, TELREMEX.frmBase).showMsgBar("S0022", TELREMEX.frmBase.Enum_MsgIcon.Err)
                     DirectCast(Me.TopLevelControl, TELREMEX.frmBase)._validateCtl = Me
                     DirectCast(e, System.ComponentModel.CancelEventArgs).Cancel = True
