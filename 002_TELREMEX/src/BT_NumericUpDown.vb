@@ -84,21 +84,22 @@ Public Class BT_NumericUpDown
             Return _caninput
         End Get
         Set(ByVal value As Boolean)
+            Dim wasLocked As Boolean = Not _caninput
             _caninput = value
             ' In the designer only the flag is stored, so the locked look and the saved settings
             ' apply only at run time.
             If Not MyBase.DesignMode Then
                 If _caninput = True Then  'プロパティの入力可かを有効（編集可、ボタン押下有／キーUP/DOWN変化有）にする
-                    MyBase.ReadOnly = Me.oldReadOnly
-                    MyBase.Increment = Me.oldIncrement
+                    If wasLocked Then MyBase.ReadOnly = Me.oldReadOnly
+                    If wasLocked Then MyBase.Increment = Me.oldIncrement
                     TabStop = True
                     BackColor = SystemColors.Window
                 Else
                     ' ReadOnly and Increment must be saved before they are overwritten, so that
                     ' setting CanInput back to True can restore them.
-                    Me.oldReadOnly = MyBase.ReadOnly
+                    If Not wasLocked Then Me.oldReadOnly = MyBase.ReadOnly
                     MyBase.ReadOnly = True
-                    Me.oldIncrement = CInt(MyBase.Increment)
+                    If Not wasLocked Then Me.oldIncrement = MyBase.Increment
                     ' ReadOnly only blocks typing, and the spin buttons and arrow keys would still
                     ' step the value, so Increment is set to 0 too.
                     MyBase.Increment = 0
@@ -112,7 +113,7 @@ Public Class BT_NumericUpDown
     ''' These hold the ReadOnly and Increment values from before the box was locked.
     ''' </summary>
     Dim oldReadOnly As Boolean
-    Dim oldIncrement As Integer
+    Dim oldIncrement As Decimal
 
     '項目説明（ToolTipで使用する）
     <Browsable(True)> _
