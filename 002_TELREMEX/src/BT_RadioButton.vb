@@ -168,7 +168,7 @@ Public Class BT_RadioButton
             DirectCast(MyBase.TopLevelControl, frmBase).log(clsSysMst.logLevel.DBG, "OnDoubleClick", String.Format("ダブルクリック処理 Start"))
         End If
         Try
-            If (kevent.KeyCode And Keys.Alt) <> Keys.Alt Then
+            If (kevent.Modifiers And Keys.Alt) <> Keys.Alt Then
                 Select Case kevent.KeyCode And Keys.KeyCode  'ここはコード中に含まれている
                     Case Keys.Up, Keys.Down, Keys.Left, Keys.Right
                         ' Arrow keys without Alt raise OnAllowKeyDown before the base handler and
