@@ -467,7 +467,7 @@ Public Class BT_TextBox
                 Exit Sub
             End If
 
-            Dim byteCnt_actual As Integer = clsMisc.getByteCnt(Me.Text)
+            Dim byteCnt_actual As Integer = clsMisc.getByteCnt(MyBase.Text)
             Dim byteCnt_append As Integer = clsMisc.getByteCnt(e.KeyChar.ToString)
             Dim byteCnt_selected As Integer = clsMisc.getByteCnt(SelectedText) '@@@20140114
 
@@ -560,12 +560,14 @@ Public Class BT_TextBox
             If afsz_byte <= 0 Then
                 Select Case _texttype
                     Case Enum_TextType.Nomarl
+                        '最大バイト超える場合は，貼り付けしない
+                        Return True
                     Case Enum_TextType.ScoreCode
                         ' For ScoreCode the room is counted in characters against MaxLength
                         ' instead. E.g. MaxLength 6, text of 5 with 1 selected allows 2
                         ' characters. Returning True then skips the default paste.
                         If Me.MaxLength - ((Me.Text.Length) - (SelectedText.Length)) <= 0 Then
-                            SelectedText = sz
+                            '入力可能な文字数がない場合は，貼り付けしない
                         ElseIf Me.MaxLength - ((Me.Text.Length) - (SelectedText.Length)) >= sz.Length Then
                             SelectedText = sz
                         Else
