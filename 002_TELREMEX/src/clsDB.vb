@@ -847,6 +847,8 @@ Public Class clsDB
                 If (sex.Number() = 1222) Then
                     'アクセスエラー時リトライ
                     If (iCnt <> rtyCnt AndAlso pRetry = Enum_Retry.Retry) Then
+                        ar.RemoveRange(ar.Count - wCount, wCount)
+                        wCount = 0
                         System.Threading.Thread.Sleep(rtyTime)
                     Else
                         If (forUpdTran = True) Then
