@@ -179,6 +179,7 @@ Public Class clsLog
     ''' </summary>
     Private Function logFunc() As Integer
         Dim logCount As Integer
+        Dim stopping As Boolean = False
         Dim i As Integer
         Dim value As datLog
         Dim errMsg As String = Nothing
@@ -189,6 +190,7 @@ Public Class clsLog
         Do
             ev.WaitOne(sleepTime, False)
             ev.Reset()
+            stopping = Not runFlg
 
             ' Entries are moved under the lock so that logOut callers are only blocked for the
             ' copy and not for the database write. Taking item 0 each time keeps the entries
@@ -208,7 +210,7 @@ Public Class clsLog
 
             ' The exit test comes after putLogDB, so entries queued before logStop are still
             ' attempted.
-            If runFlg = False Then
+            If stopping Then
                 Exit Do
             End If
         Loop
@@ -322,7 +324,7 @@ Public Class clsLog
                         ' One PUTGRP_NO per flush. Every row written in this batch shares it.
                         putGrpNo += 1
                         For idx2 = 0 To idx1
-                            value = logPutList.Item(0)
+                            value = logPutList.Item(idx2)
                             .setVal("@HOST_NM", value.HOST_NM)
                             .setVal("@LOG_DT", value.LOG_DT)
                             .setVal("@SERIAL_NO", value.SERIAL_NO)
@@ -346,7 +348,6 @@ Public Class clsLog
                             .setVal("@ACTION_NM", value.ACTION_NM)
 
                             .execNonQuery(False)
-                            logPutList.RemoveAt(0)
                         Next
 
                         result = True
@@ -420,6 +421,7 @@ Public Class clsLog
             If logPutList.Count > 0 Then
                 ' Opened in append mode with the system ANSI code page.
                 writer = New StreamWriter(fullPath, True, Encoding.Default)
+                Using writer
                 Dim val As datLog
 
                 ' A file write takes its own group number, separate from any database batch.
@@ -451,6 +453,7 @@ Public Class clsLog
                     writer.WriteLine(buf)
                 Next
                 writer.Close()
+                End Using
             End If
 
             result = True
