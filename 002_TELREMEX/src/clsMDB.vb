@@ -195,7 +195,7 @@ Public Class clsMDB
                 strb.Append(CStr(oleCmd.Parameters(i).ParameterName & "="))
                 ' A DBNull value prints as empty, giving for example "@a=1,@b=" once the trailing
                 ' comma is removed.
-                strb.Append(oleCmd.Parameters(i).Value.ToString & ",")
+                strb.Append(Convert.ToString(oleCmd.Parameters(i).Value) & ",")
 
             Next
 
@@ -976,6 +976,12 @@ Public Class clsMDB
         Catch ex As Exception
 
             Call putLog()
+
+            If cntRow > 0 Then
+
+                ar.RemoveRange(ar.Count - cntRow, cntRow)
+
+            End If
 
             Throw
 
