@@ -169,13 +169,21 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                 ctlKey = ""
                 ' The control name is found by matching the stored key against the SpecialItems
                 ' keys, and the first match is used.
+                Dim storedKey As String = ValueSet.Key.ToString()
+                If TypeOf (ValueSet.Key) Is DictionaryEntry Then
+                    storedKey = CType(ValueSet.Key, DictionaryEntry).Value.ToString
+                End If
                 For Each CtrlValue In SpecialItems
-                    If ValueSet.Key.ToString() = CtrlValue.Key.ToString() Then
+                    If storedKey = CtrlValue.Key.ToString() Then
                         ctlKey = CtrlValue.Value.ToString
                         Exit For
                     End If
                 Next
-                ctlControl = MyForm.Controls.Find(ctlKey, True)
+                If ctlKey <> "" Then
+                    ctlControl = MyForm.Controls.Find(ctlKey, True)
+                Else
+                    ctlControl = New Control() {}
+                End If
 
                 If ctlControl.Length > 0 Then
                     ' The per-type rules match the fields overload: -1 checks, out-of-range tabs
