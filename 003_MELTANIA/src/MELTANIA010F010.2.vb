@@ -167,7 +167,7 @@ Partial Public Class MELTANIA010F010
             btn010MELTANIA010F010.Image = clsMELTANIABmp.getBmp(clsMELTANIABmp.Enum_BmpType.OpenFolder)
 
             setTitle()
-            txt007MELTANIA010F010.Focus()
+            txt007MELTANIA010F010.Select()
 
         Catch ex As Exception
             ' Any exception above stops the remaining setup. Pairings and map entries made before
