@@ -408,6 +408,7 @@ Public Class CheckFunction
                                  ByVal strUserCD As String) As Boolean
         Dim dbCMD As OleDb.OleDbCommand = dbaseConn.CreateCommand()
         Dim bRet As Boolean = False
+        Dim drRead As OleDb.OleDbDataReader = Nothing
         Try
             Dim dbparam As New OleDb.OleDbParameter(CST_PRM_STAFF_CD, strUserCD)
             dbCMD.CommandText = String.Format(CST_SELECT_STAFF, CST_PRM_STAFF_CD)
@@ -415,7 +416,7 @@ Public Class CheckFunction
             dbCMD.Parameters.Clear()
             dbCMD.Parameters.Add(dbparam)
 
-            Dim drRead As OleDb.OleDbDataReader = dbCMD.ExecuteReader()
+            drRead = dbCMD.ExecuteReader()
             ' Any returned row means the code exists; duplicate rows make no difference.
             If drRead.Read() Then
                 bRet = True
@@ -426,6 +427,11 @@ Public Class CheckFunction
             Return bRet
         Catch ex As Exception
             Throw
+        Finally
+            If drRead IsNot Nothing Then
+                drRead.Close()
+            End If
+            dbCMD.Dispose()
         End Try
     End Function
 
