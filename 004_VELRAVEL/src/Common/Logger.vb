@@ -75,9 +75,9 @@ Public Class Logger
                                 "\exchange" & _
                                 DateTime.Now.ToString("yyyyMMddHHmm") & _
                                 ".log"
-        ' False overwrites an existing file. The name only goes down to the minute, so two runs
+        ' True appends to an existing file. The name only goes down to the minute, so two runs
         ' started in the same minute share one file.
-        writer = New System.IO.StreamWriter(logFile, False, System.Text.Encoding.Default)
+        writer = New System.IO.StreamWriter(logFile, True, System.Text.Encoding.Default)
         My.Application.Log.WriteEntry("ログ開始：" & logFile)
     End Sub
 
