@@ -244,6 +244,10 @@ Public Class Manager
             If thraedCnt > tableList.count Then
                 thraedCnt = tableList.count
             End If
+            If thraedCnt = 0 Then
+                convertCompleted()
+                Return True
+            End If
 
             ' スレッド生成
             workerList.Clear()
@@ -362,6 +366,7 @@ Public Class Manager
             ' Errors in completion are logged, not rethrown. Finally always closes the log and
             ' notifies the form, even on failure.
             Logger.getInstance.Write(ex.Message & vbCrLf & ex.StackTrace)
+            isCancel = True
 
         Finally
 
