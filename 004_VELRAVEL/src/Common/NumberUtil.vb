@@ -17,13 +17,13 @@ Public Class NumberUtil
             Return 0
         ElseIf value > 0 Then
             '正の数
-            Return Int(value * digits + 0.5) / digits
+            Return Int(CDec(value) * digits + 0.5D) / digits
         Else
             '負の数
 
             '値の絶対値をとって、四捨五入を行った後
             '符号を元に戻してから返す
-            Return - (Int(-value * digits + 0.5) / digits)
+            Return - (Int(-CDec(value) * digits + 0.5D) / digits)
         End If
 
     End Function
