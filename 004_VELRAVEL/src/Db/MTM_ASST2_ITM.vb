@@ -130,8 +130,7 @@ Namespace Db
             ' Rebuilt on every call. convertDataRow reads this map, and when it is Nothing, no
             ' display order is written.
             hadsporder = New Hashtable
-            ' Any exception ends the loop. Codes mapped so far keep their order; the rest get
-            ' none.
+            ' Any exception ends the loop and is passed on to the caller.
             Try
                 For sqlIndex As Integer = 0 To selectSQLs.Length - 1
                     Using dap As New OleDbDataAdapter(selectSQLs(sqlIndex), dbaseConn)
@@ -162,7 +161,7 @@ Namespace Db
                     End Using
                 Next
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
 
