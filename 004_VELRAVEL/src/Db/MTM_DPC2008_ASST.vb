@@ -180,8 +180,13 @@ Public Class MTM_DPC2008_ASST
         Else
 
             ' The lookup uses the exact source text. Hashtable.Item returns Nothing for a name not
-            ' in the map, and that Nothing is what reaches setColumnData.
-            setColumnData(haAsstSpt.Item(reader("テーブルフィールド名").ToString), row, dtTo.TABLE_FIELD_NMColumn)
+            ' in the map, and that Nothing is what reaches setColumnData. A map that was never
+            ' filled is treated the same way.
+            If haAsstSpt Is Nothing Then
+                setColumnData(Nothing, row, dtTo.TABLE_FIELD_NMColumn)
+            Else
+                setColumnData(haAsstSpt.Item(reader("テーブルフィールド名").ToString), row, dtTo.TABLE_FIELD_NMColumn)
+            End If
 
         End If
 
