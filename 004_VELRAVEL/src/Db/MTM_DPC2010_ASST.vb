@@ -38,10 +38,10 @@ Public Class MTM_DPC2010_ASST
     Dim primaryKeys() As String = {"大項目コード", "小項目コード"}
 
     ''' <summary>
-    ''' This maps FIELD_JPNM to TABLE_FIELD_NM from MTM_ASST_SPT. It stays Nothing until
-    ''' doPreProcess reads a row with a non-empty FIELD_JPNM.
+    ''' This maps FIELD_JPNM to TABLE_FIELD_NM from MTM_ASST_SPT. It starts empty, and
+    ''' doPreProcess adds each row with a non-empty FIELD_JPNM.
     ''' </summary>
-    Private haAsstSpt As System.Collections.Hashtable = Nothing
+    Private haAsstSpt As System.Collections.Hashtable = New System.Collections.Hashtable()
 
 #End Region
 
