@@ -84,11 +84,11 @@ Public Class MTM_EXTRACT_ITM
 	#End Region
 
     'テーブルとフィールド
-    Private haTbl As System.Collections.Hashtable = Nothing
+    Private haTbl As System.Collections.Hashtable = New System.Collections.Hashtable
     ''' <summary>
-    ''' Both tables stay Nothing until doPreProcess finds a row with non-blank codes.
+    ''' Both tables start empty, and doPreProcess adds only rows with non-blank codes.
     ''' </summary>
-    Private haField As System.Collections.Hashtable = Nothing
+    Private haField As System.Collections.Hashtable = New System.Collections.Hashtable
     ''' <summary>
     ''' Loads both lookups from SQL Server before any row is converted. convertDataRow reads them
     ''' without checking for Nothing.
@@ -127,10 +127,10 @@ Public Class MTM_EXTRACT_ITM
                     If haField Is Nothing Then
                         haField = New System.Collections.Hashtable
                     End If
-                    ' The key has no separator. Table "1" with field "23" and table "12" with
-                    ' field "3" both give "123", and only the first one read survives.
-                    If haField.ContainsKey(dr("TABLE_CD").ToString + dr("FIELD_CD").ToString) = False Then
-                        haField.Add(dr("TABLE_CD").ToString + dr("FIELD_CD").ToString, dr("FIELD_NM").ToString)
+                    ' The key joins the two codes with a tab, so table "1" with field "23" and
+                    ' table "12" with field "3" stay distinct.
+                    If haField.ContainsKey(dr("TABLE_CD").ToString + vbTab + dr("FIELD_CD").ToString) = False Then
+                        haField.Add(dr("TABLE_CD").ToString + vbTab + dr("FIELD_CD").ToString, dr("FIELD_NM").ToString)
                     Else
                     End If
                 End If
@@ -175,7 +175,7 @@ Public Class MTM_EXTRACT_ITM
         If String.IsNullOrEmpty(reader("テーブルコード").ToString) = False _
             AndAlso String.IsNullOrEmpty(reader("フィールドコード").ToString) = False Then
             setColumnData(haField.Item(reader("テーブルコード").ToString _
-                                       + reader("フィールドコード").ToString), _
+                                       + vbTab + reader("フィールドコード").ToString), _
                                       toRow1, toTable.FIELD_NMColumn)
         Else
             toRow1.SetFIELD_NMNull()
