@@ -130,8 +130,8 @@ Public Class QUAVOTEC_BASICINFO
   End Function
 
   ''' <summary>
-  ''' Returns the 退院日 as a string, DBNull.Value when the patient has no non-null 退院日, and an empty
-  ''' string when the query throws.
+  ''' Returns the 退院日 as a string, or DBNull.Value when the patient has no non-null 退院日. The
+  ''' exception is passed to the caller when the query throws.
   ''' </summary>
   Private Function getNewHspOutDt(ByVal patientno As String, ByVal conn As System.Data.OleDb.OleDbConnection) As Object
     Dim colName As String = "退院日"
@@ -166,8 +166,8 @@ Public Class QUAVOTEC_BASICINFO
         Return DBNull.Value
       End Using
     Catch ex As Exception
-      '戻り値を確定
-      Return ""
+      '例外は呼び出し元へ通知
+      Throw
     End Try
   End Function
 
