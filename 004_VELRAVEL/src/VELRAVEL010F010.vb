@@ -97,9 +97,14 @@ Public Class VELRAVEL010F010
                     eBackgroundWorker = enumBackgroundWorker.CheckData AndAlso manager.isCWorkerBusy Then
                     If MessageBox.Show("処理中です。キャンセルして、画面を閉じます。よろしいですか？", "確認メッセージ", MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.Cancel Then
                         e.Cancel = True
-                        ' Cancelling the dialog keeps the form open. On OK the form closes without
-                        ' calling convertCancel or CheckDataCancel here.
+                        ' Cancelling the dialog keeps the form open. On OK the running job is
+                        ' told to cancel and the form closes.
                         Return
+                    End If
+                    If eBackgroundWorker = enumBackgroundWorker.Convert Then
+                        manager.convertCancel()
+                    ElseIf eBackgroundWorker = enumBackgroundWorker.CheckData Then
+                        manager.CheckDataCancel()
                     End If
                 End If
             End If
@@ -276,7 +281,8 @@ Public Class VELRAVEL010F010
 
         Try
             'キャンセル実行
-            If MessageBox.Show("処理中です。キャンセルしますか？", "確認メッセージ", MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK Then
+            If MessageBox.Show("処理中です。キャンセルしますか？", "確認メッセージ", MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK AndAlso _
+                eBackgroundWorker <> enumBackgroundWorker.None Then
                 ' Controls are locked before the cancel request, so the job cannot be started
                 ' again while it winds down.
                 cancelCtl()
@@ -884,10 +890,10 @@ Public Class VELRAVEL010F010
                         ' Embedded quotes are doubled for CSV, so a value a"b is written as
                         ' "a""b".
                         dbItemData = drTar.Item(CST_ERRORITEM(i)).ToString.Replace("""", """""")
-                        ' Any value that parses as a date with a time of exactly 00:00:00 is
-                        ' written with the date part only. Values with a time part keep their
-                        ' text.
-                        If DateTime.TryParse(dbItemData, dbDate) Then
+                        ' Any value that parses as a date, with its year written out, and a time
+                        ' of exactly 00:00:00 is written with the date part only. Values with a
+                        ' time part keep their text.
+                        If DateTime.TryParse(dbItemData, dbDate) AndAlso dbItemData.Contains(dbDate.Year.ToString()) Then
                             If dbDate.Hour = 0 AndAlso dbDate.Minute = 0 AndAlso dbDate.Second = 0 Then
                                 dbItemData = dbDate.ToString("yyyy/MM/dd")
                             End If
@@ -1055,6 +1061,10 @@ Public Class VELRAVEL010F010
     Private Function F7KeyProc() As Boolean
 
         Try
+
+            If eBackgroundWorker <> enumBackgroundWorker.None Then
+                Return True
+            End If
 
             ExecProc()
 
