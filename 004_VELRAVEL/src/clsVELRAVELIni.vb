@@ -29,7 +29,7 @@ Public NotInheritable Class clsVELRAVELIni
                                                     ByVal lpFileName As String) As Integer
     End Function
 
-    <DllImport("KERNEL32.DLL")> _
+    <DllImport("KERNEL32.DLL", CharSet:=CharSet.Auto)> _
     Private Shared Function WritePrivateProfileString(ByVal lpAppName As String, _
                                                       ByVal lpKeyName As String, _
                                                       ByVal lpString As String, _
