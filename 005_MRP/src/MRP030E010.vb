@@ -194,7 +194,7 @@ Public Class MRP030E010
 				"WHEN @LENDUNIT_VALB THEN l.SUMMARY_COUNT " + _
 				"ELSE NULL " + _
 				"END" + _
-				",CASE @LENDUNIT_M " + _
+				",CASE @LENDUNIT_S " + _
 				"WHEN @LENDUNIT_VALB THEN  RTRIM(CONVERT(char, l.SUMMARY_RECEIPT_DT , 111))  " + _
 				"ELSE NULL " + _
 				"END" + _
@@ -218,7 +218,7 @@ Public Class MRP030E010
 				"WHEN @LENDUNIT_VALB THEN L2_STAFF.STAFF_NM " + _
 				"ELSE NULL " + _
 				"END" + _
-				",CASE @LENDUNIT_M " + _
+				",CASE @LENDUNIT_S " + _
 				"WHEN @LENDUNIT_VALB THEN  RTRIM(CONVERT(char, l.SUMMARY_APPROVAL_DT , 111))  " + _
 				"ELSE NULL " + _
 				"END" + _
@@ -226,7 +226,7 @@ Public Class MRP030E010
 				"WHEN @LENDUNIT_VALB THEN l.OTHER1_COUNT " + _
 				"ELSE NULL " + _
 				"END" + _
-				",CASE @LENDUNIT_M " + _
+				",CASE @LENDUNIT_1 " + _
 				"WHEN @LENDUNIT_VALB THEN  RTRIM(CONVERT(char, l.OTHER1_RECEIPT_DT , 111))  " + _
 				"ELSE NULL " + _
 				"END" + _
@@ -250,7 +250,7 @@ Public Class MRP030E010
 				"WHEN @LENDUNIT_VALB THEN l.OTHER2_COUNT " + _
 				"ELSE NULL " + _
 				"END" + _
-				",CASE @LENDUNIT_M " + _
+				",CASE @LENDUNIT_2 " + _
 				"WHEN @LENDUNIT_VALB THEN  RTRIM(CONVERT(char, l.OTHER2_RECEIPT_DT , 111))  " + _
 				"ELSE NULL " + _
 				"END" + _
@@ -274,7 +274,7 @@ Public Class MRP030E010
 				"WHEN @LENDUNIT_VALB THEN l.OTHER3_COUNT " + _
 				"ELSE NULL " + _
 				"END" + _
-				",CASE @LENDUNIT_M " + _
+				",CASE @LENDUNIT_3 " + _
 				"WHEN @LENDUNIT_VALB THEN  RTRIM(CONVERT(char, l.OTHER3_RECEIPT_DT , 111))  " + _
 				"ELSE NULL " + _
 				"END" + _
