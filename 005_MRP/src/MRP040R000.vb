@@ -134,8 +134,8 @@ Public Class MRP040R000
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overridable Function exeReport() As Boolean
-        ' Returns False when no settings row exists or AcPrint fails. Any exception is passed
-        ' on to the caller.
+        ' Returns False when no settings row exists, no work row is written or AcPrint fails.
+        ' Any exception is passed on to the caller.
         clsSysMst.logEx(clsSysMst.logLevel.DBG, _
                         Me.GetType.Assembly.GetName.Name, Me.GetType.Name, "exeReport", _
                         "診療情報管理", CST_LOG_CLASS, _
@@ -181,7 +181,7 @@ Public Class MRP040R000
                     cReportFnc.exeHeaderIns(db, getHeaderData(), True)
 
                     '' ワークデータ作成
-                    setWorkData(db)
+                    If Not setWorkData(db) Then Return False
 
                 End Using
 
