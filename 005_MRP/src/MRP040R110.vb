@@ -309,12 +309,14 @@ Public Class MRP040R110
                                       " INNER JOIN LORRIRIA_ASST1       AS a " &
                                       " ON c.PATIENT_NO      = a.PATIENT_NO" &
                                       "                                 AND c.HSP_HISTORY_NO  = a.HSP_HISTORY_NO" &
+                                      "                                 AND c.CH_NO           = a.CH_NO" &
                                       " WHERE w.HOST_NM                = @HOST_NM  " &
                                       " AND w.ASST_SERIAL_NO         = @SERIAL_NO  " &
                                       " AND c.MAIN_DPM_FLG           = @FLG_ON"
 
                             Case Else
                                 sql = Nothing
+                                Continue For
                         End Select
                         ' Both table-14 texts are formatted here in one place. {0} becomes the
                         ' cell column 1 to 3, and {1} becomes the master's FIELD_NM. A column name
