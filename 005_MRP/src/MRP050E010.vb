@@ -1345,7 +1345,7 @@ Public Class MRP050E010
 
                     Dim dt As New DataTable
                     Dim Rw() As DataRow = Nothing
-                    Dim xlOS As New clsExcelSheet
+                    Using xlOS As New clsExcelSheet
 
                     Select Case itm
                         Case ENUM_SHEET.BASIC
@@ -1415,6 +1415,7 @@ Public Class MRP050E010
                     xlFS.SetAreaValue(xlOS.Worksheet, 1, 1, dt.Columns.Count, 1, getAllHeaderAry(itm, 0)) '1行目にタイトルを作成
                     xlFS.SetAreaValue(xlOS.Worksheet, 1, 2, dt.Columns.Count, dt.Rows.Count + 1, cnvDt2Ary(dt, 0))
                     dt = Nothing
+                    End Using
                 Next
             End Using
 
