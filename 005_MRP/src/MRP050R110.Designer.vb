@@ -210,8 +210,9 @@ Partial Public Class MRP050R110 : Inherits MRP050R000
                                 '直前使用位置からバイト指定で文字列を切り取る(5/21障害対応)
                                 prvPosi = prvPosi + byteWide92
 
-                                'MAXバイト数を超えている場合1文字減らして調整
-                                If encSjis.GetByteCount(retChar) > byteWide92 Then
+                                'MAXバイト数を超えている場合、または末尾が2バイト文字の途中の場合1文字減らして調整
+                                Dim retBytes As Byte() = encSjis.GetBytes(retChar)
+                                If retBytes.Length > byteWide92 OrElse retBytes(retBytes.Length - 1) <> bytesDetailBuffer(Math.Min(prvPosi, bytesDetailBuffer.Length) - 1) Then
                                     retChar = retChar.Substring(0, retChar.Length - 1)
                                     prvPosi = prvPosi - 1 'オーバー時は1文字分戻す(5/21障害対応)
                                 End If
@@ -293,8 +294,10 @@ Partial Public Class MRP050R110 : Inherits MRP050R000
 
                     Case Is > Length
                         'サイズが足りない場合、Byte配列からをサイズ分（半角スペースを追加サイズ）取得して、それを文字列に戻す
-                        RetString = encSjis.GetString(encSjis.GetBytes(Buffer), 0, Length)
-                        If encSjis.GetByteCount(RetString) > Length Then
+                        Dim srcBytes As Byte() = encSjis.GetBytes(Buffer)
+                        RetString = encSjis.GetString(srcBytes, 0, Length)
+                        Dim retBytes As Byte() = encSjis.GetBytes(RetString)
+                        If retBytes.Length > Length OrElse retBytes(retBytes.Length - 1) <> srcBytes(Length - 1) Then
                             RetString = RetString.Substring(0, RetString.Length - 1) & Space(1)
                         End If
                 End Select
