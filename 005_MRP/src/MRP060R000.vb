@@ -73,7 +73,7 @@ Public Class MRP060R000
                     frX.exeHeaderDel(db, Me.GetType().Name, True)
                     frX.exeWorkDel(db, getDelSql(), "@HOST_NM", True)
                     frX.exeHeaderIns(db, getHeaderData(), True)
-                    setWorkData(db)
+                    If setWorkData(db) = False Then Return False
                 End Using
                 ' Printing runs only after the database block has ended, so all work rows are
                 ' written by then.
