@@ -199,6 +199,7 @@ Public Class MRP070E010
                   & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                   & "   AND w.CH_NO             =  i.CH_NO " _
                   & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+                  & "   AND w.HOST_NM           =  @HOST_NM  " _
                   & "  LEFT JOIN MTM_OPE_DOCTOR_DIV " _
                   & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
                   & " LEFT JOIN XTM_STAFF " _
@@ -234,6 +235,7 @@ Public Class MRP070E010
                   & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                   & "   AND w.CH_NO             =  i.CH_NO " _
                   & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+                  & "   AND w.HOST_NM           =  @HOST_NM  " _
                   & "  LEFT JOIN MTM_OPE_DOCTOR_DIV " _
                   & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
                   & " LEFT JOIN XTM_STAFF " _
@@ -269,6 +271,7 @@ Public Class MRP070E010
                   & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                   & "   AND w.CH_NO             =  i.CH_NO " _
                   & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+                  & "   AND w.HOST_NM           =  @HOST_NM  " _
                   & "  LEFT JOIN MTM_OPE_DOCTOR_DIV " _
                   & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
                   & " LEFT JOIN XTM_STAFF " _
@@ -304,6 +307,7 @@ Public Class MRP070E010
                   & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                   & "   AND w.CH_NO             =  i.CH_NO " _
                   & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+                  & "   AND w.HOST_NM           =  @HOST_NM  " _
                   & "  LEFT JOIN MTM_OPE_DOCTOR_DIV " _
                   & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
                   & " LEFT JOIN XTM_STAFF " _
@@ -339,6 +343,7 @@ Public Class MRP070E010
                   & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                   & "   AND w.CH_NO             =  i.CH_NO " _
                   & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+                  & "   AND w.HOST_NM           =  @HOST_NM  " _
                   & "  LEFT JOIN MTM_OPE_DOCTOR_DIV " _
                   & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
                   & " LEFT JOIN XTM_STAFF " _
