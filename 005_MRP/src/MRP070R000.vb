@@ -113,7 +113,7 @@ Public Class MRP070R000
                     Call brivivelReport.exeHeaderIns(db, Me.getHeaderData, True)                   'ヘッダワーク作成SQL/パラメータ設定&SQL実行
                     ' Runs after the deletes, so when pMakeWork is True the UPD in setWorkData
                     ' only meets rows inserted in this run.
-                    Call Me.setWorkData(db)                                                   'ワークデータ作成
+                    If Not Me.setWorkData(db) Then Return False                               'ワークデータ作成
                 End Using
 
                 'プレビューの表示有無をチェックする
