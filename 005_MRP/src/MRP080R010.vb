@@ -121,7 +121,9 @@ Public Class MRP080R010
                     'ヘッダ情報登録
                     ReportClass.exeHeaderIns(db, getHeaderData(), True)
                     'ワークデータを作成
-                    setWorkData(db)
+                    If Not setWorkData(db) Then
+                        Return False
+                    End If
                 End Using
 
                 'プリンタ設定呼び出し、印刷処理
