@@ -378,9 +378,9 @@ Public Class MRP100R010
                                 strSelectItemAs &= String.Format(",ASST_ITM{0}        =  a.ASST_ITM{1}", roop.ToString("000"), row("ITEM_CD").ToString)
                                 roop = roop + 1
                             Next
-                            ' Slots after the last item, up to ASST_ITM043, are set to Null so
+                            ' Slots after the last item, up to ASST_ITM044, are set to Null so
                             ' values left by another item set do not remain.
-                            For introop As Integer = roop To 43
+                            For introop As Integer = roop To CST_PAGE_ROW_CNT
                                 strSelectItemAs &= String.Format(",ASST_ITM{0}        =  Null", introop.ToString("000"))
                             Next
                         End Using
