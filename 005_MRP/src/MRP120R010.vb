@@ -151,7 +151,7 @@ Public Class MRP120R010
                     clsPrt.exeHeaderIns(db, getHeaderData(), True)
 
                     'ワークデータ作成
-                    setWorkData(db)
+                    If Not setWorkData(db) Then Return False
 
                 End Using
 
