@@ -131,7 +131,7 @@ Public Class MRP140R010
                     'ヘッダ情報用Insert
                     pFunc.exeHeaderIns(pDb, getHeaderData(), True)
                     'ワーク登録
-                    setWorkData(pDb)
+                    If setWorkData(pDb) = False Then Return False
 
                 End Using
 
