@@ -72,7 +72,7 @@ Public Class MRP160R000
     End Sub
 
     ''' <summary>
-    ''' Returns False when no print settings row exists or printing reports failure. Database errors
+    ''' Returns False when no print settings row exists, no detail row is filled, or printing reports failure. Database errors
     ''' are rethrown after the transaction is ended.
     ''' </summary>
     Public Overridable Function exeReport() As Boolean
@@ -119,7 +119,10 @@ Public Class MRP160R000
                         rptObj.exeHeaderIns(db, getHeaderData(), False)
 
                         '明細部を作成
-                        setWorkData(db)
+                        If Not setWorkData(db) Then
+                            db.ctlTran(2, False)
+                            Return False
+                        End If
 
                         ' Closed with 1 only after header and detail rows are all written.
                         db.ctlTran(1, False)
