@@ -734,6 +734,7 @@ Public NotInheritable Class sqlMRP040R110
         & " INNER JOIN LORRIRIA_ASST1       AS a " _
         & " ON c.PATIENT_NO      = a.PATIENT_NO" _
         & "                                 AND c.HSP_HISTORY_NO  = a.HSP_HISTORY_NO" _
+        & "                                 AND c.CH_NO           = a.CH_NO" _
         & " WHERE w.HOST_NM                = @HOST_NM " _
         & "  AND w.ASST_SERIAL_NO         = @SERIAL_NO " _
         & "  AND c.MAIN_DPM_FLG           = @FLG_ON"
