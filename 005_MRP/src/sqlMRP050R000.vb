@@ -251,7 +251,7 @@ Public NotInheritable Class sqlMRP050R000
             + " FROM MTW_SEARCH_CH AS W " _
             + "     INNER JOIN " _
             + "	    (SELECT W1.PATIENT_NO,W1.HSP_HISTORY_NO,W1.CH_NO,C1.DEPT_CD," _
-            + "            ROW_NUMBER() OVER(PARTITION BY W1.PATIENT_NO,W1.HSP_HISTORY_NO,W1.CH_NO ORDER BY W1.CH_NO) AS CNT" _
+            + "            ROW_NUMBER() OVER(PARTITION BY W1.PATIENT_NO,W1.HSP_HISTORY_NO,W1.CH_NO ORDER BY C1.CH_NO) AS CNT" _
             + "           FROM MTW_SEARCH_CH AS W1" _
             + "                INNER JOIN  LORRIRIA_CH AS C1" _
             + "                   ON W1.PATIENT_NO     = C1.PATIENT_NO" _
