@@ -192,7 +192,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -228,7 +228,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -264,7 +264,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -300,7 +300,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -336,7 +336,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -594,7 +594,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -630,7 +630,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -666,7 +666,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -702,7 +702,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -738,7 +738,7 @@ Public NotInheritable Class sqlMRP070E010
       & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
       & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
       & "   AND w.CH_NO             =  i.CH_NO " _
-      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+      & "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
       & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
       & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
       & "LEFT JOIN XTM_STAFF " _
@@ -790,7 +790,7 @@ Public NotInheritable Class sqlMRP070E010
 & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
 & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
 & "   AND w.CH_NO             =  i.CH_NO " _
-& "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  " _
+& "   AND w.SERIAL_NO         =  i.OPE_SERIAL_NO  AND w.HOST_NM = @HOST_NM " _
 & "LEFT JOIN MTM_OPE_DOCTOR_DIV " _
 & "    ON i.OPE_DOCTOR_DIV    =  MTM_OPE_DOCTOR_DIV.OPE_DOCTOR_DIV_CD  " _
 & "LEFT JOIN XTM_STAFF " _
