@@ -26,7 +26,7 @@ Public NotInheritable Class sqlMRP160R040
          ",l.BACK_DT,l.BORROWER_DIV,l.BORROWER_CD,l.BORROWER_NM,l.TAKER_DIV,l.TAKER_CD" & _
          ",l.TAKER_NM,@LASTUPDUSER_CD,@LASTUPD_DT " & _
          " FROM MTW_SEARCH_LENDITM AS w " & _
-         " LEFT JOIN LORRIRIA_LEND		 AS l	 ON w.PATIENT_NO		= l.PATIENT_NO" & _
+         " INNER JOIN LORRIRIA_LEND		 AS l	 ON w.PATIENT_NO		= l.PATIENT_NO" & _
          "									AND w.HSP_HISTORY_NO	= l.HSP_HISTORY_NO" & _
          "									AND w.CH_NO				= l.CH_NO" & _
          "									AND w.LENDITEM_CD		= l.LENDITEM_CD" & _
