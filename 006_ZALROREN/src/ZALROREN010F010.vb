@@ -357,6 +357,7 @@ Partial Public Class ZALROREN010F010
 
             ' データ確認
             If ChkData() = True Then
+                Me.btn004ZALROREN010F010.Enabled = False
                 Dim th As System.Threading.Thread
                 th = New System.Threading.Thread( _
                     New System.Threading.ThreadStart(AddressOf execUpdThread))
@@ -812,10 +813,10 @@ Partial Public Class ZALROREN010F010
         Dim strAllLng As Long ' SQL全件数
         Dim vObjct As Object = Nothing  'Object
         Dim conDic As SortedList = Nothing
-        strAllLng = getSqlAllCnt()
         Dim logBol As Boolean = False
         Dim erBol As Boolean = False
         Try
+            strAllLng = getSqlAllCnt()
 
             ' Invoke is synchronous, so the buttons are disabled before the first script runs.
             Me.Invoke(New strUpdDelegate(AddressOf strUpdInvoker))
