@@ -64,7 +64,7 @@ Public Class sqlVer4_12_0_0
         "IF EXISTS (SELECT ID FROM XTM_VERSION ) DELETE FROM XTM_VERSION" & vbCrLf & vbCrLf _
         & "INSERT INTO " _
         & "XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) " _
-        & "VALUES('1',4,12,0,0,NULL,'" & TELREMEX.clsConst.CST_ADMIN_USER & "','" & Now.ToString & _
+        & "VALUES('1',4,12,0,0,NULL,'" & TELREMEX.clsConst.CST_ADMIN_USER & "','" & Now.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
         "')"
 
     '================================================================================
