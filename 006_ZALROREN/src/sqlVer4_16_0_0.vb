@@ -4,7 +4,7 @@ Option Explicit On
 ''' <summary>
 ''' Every statement is a shared read-only string, built once when the class is first used.
 ''' CST_ADMIN_USER is embedded at that moment. The version row's LASTUPD_DT is Now at that first
-''' use, formatted in the client's culture, not the time the statement runs. The numbered statements
+''' use, formatted as culture-invariant ISO 8601 text, not the time the statement runs. The numbered statements
 ''' depend on their order: each temp copy precedes the drop of its table, each copy back precedes
 ''' the drop of the temp, and sql044 precedes the grid inserts.
 ''' </summary>
@@ -17,7 +17,7 @@ Public Class sqlVer4_16_0_0
     "IF EXISTS (SELECT ID FROM XTM_VERSION ) DELETE FROM XTM_VERSION" & vbCrLf & _
     "" & vbCrLf & _
     "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) " & _
-    "VALUES('1',4,16,0,0,NULL,'" & TELREMEX.clsConst.CST_ADMIN_USER & "','" & Now.ToString & "')"
+    "VALUES('1',4,16,0,0,NULL,'" & TELREMEX.clsConst.CST_ADMIN_USER & "','" & Now.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
 
     '2009/08/05 時限暫定 ↓
     '----------------------------------------------------------------------
