@@ -10,7 +10,7 @@ Public Class MSS000F010
     ''' ヘッダータイトル
     ''' </summary>
     ''' <remarks></remarks>
-    Private _Title As String = "処 理 名 称"
+    Private _Title As String = "処理名称"
 
 #End Region
 
