@@ -714,11 +714,10 @@ Public Class MSR000C010
     Protected Function getDatatable(ByRef db As TELREMEX.clsDB, ByVal sql As String) As DataTable
 
         Try
-            Using dt As New DataTable
-                db.setSQLDa(sql, False)
-                db.execQueryDa(dt)
-                Return dt
-            End Using
+            Dim dt As New DataTable
+            db.setSQLDa(sql, False)
+            db.execQueryDa(dt)
+            Return dt
         Catch ex As Exception
             Throw
         End Try
