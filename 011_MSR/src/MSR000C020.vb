@@ -291,13 +291,16 @@ Public Class MSR000C020
             If idx = -1 Then Exit Sub
 
             With ctl
+                ' A leading one-character prefix, the mark or the blank, is dropped if present,
+                ' and the new one is put in.
+                Dim txt As String = .Text
+                If txt.StartsWith(CST_TABPAGE_MARK, StringComparison.Ordinal) OrElse txt.StartsWith(CST_TABPAGE_BLANK, StringComparison.Ordinal) Then
+                    txt = txt.Substring(CST_TABPAGE_MARK.Length)
+                End If
                 If chk = True Then
-                    ' The title must already start with a one-character prefix, the mark or the
-                    ' blank; Substring drops it and puts the new one in. An empty title makes
-                    ' Substring throw.
-                    .Text = CST_TABPAGE_MARK + .Text.Substring(CST_TABPAGE_MARK.Length)
+                    .Text = CST_TABPAGE_MARK + txt
                 Else
-                    .Text = CST_TABPAGE_BLANK + .Text.Substring(CST_TABPAGE_MARK.Length)
+                    .Text = CST_TABPAGE_BLANK + txt
                 End If
             End With
         Catch ex As Exception
