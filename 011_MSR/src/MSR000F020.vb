@@ -202,7 +202,7 @@ Public Class MSR000F020
                                 End With
                                 ' Both positions are captured before Remove, because removing the
                                 ' column shifts the indexes of later columns.
-                                Dim Ordinal As Integer = clm.DisplayIndex
+                                Dim Ordinal As Integer = clm.Index
                                 Dim DisOrdinal As Integer = clm.DisplayIndex
                                 With dgvList
                                     .Columns.Remove(hdrDgv.Name)
