@@ -594,9 +594,8 @@ Partial Public Class MSR010C010
     Public Overrides Sub Clear(Optional ByVal Focus As Boolean = True)
         CType(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "Clear", "検索条件をすべてクリア START")
         Try
-            ' The Focus argument is not passed on, so the base clear always runs with its own
-            ' default.
-            MyBase.Clear()
+            ' The Focus argument is passed on, so the base clear follows the caller's request.
+            MyBase.Clear(Focus)
 
             'デフォルト場所が設定されている場合、それを表示
             If Not DeathLctCd Is Nothing Then
