@@ -123,7 +123,7 @@ Partial Class MSR010C020
         '
         'chk256MSR010C020
         '
-        Me.chk256MSR010C020.Comment = "診療圏グループコード"
+        Me.chk256MSR010C020.Comment = "診療科グループコード"
         Me.chk256MSR010C020.LinkControls = New String() {"cmb257MSR010C020", "cmb259MSR010C020"}
         Me.chk256MSR010C020.Location = New System.Drawing.Point(20, 145)
         Me.chk256MSR010C020.Name = "chk256MSR010C020"
