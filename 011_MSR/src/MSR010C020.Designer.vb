@@ -820,7 +820,7 @@ Partial Public Class MSR010C020
            ) _
            ,New clsMSRSearchInp("chk421MSR010C020", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH,Nothing,"MED_AGENCY_GRP_CD" _
                                  ,"Search_Normal" _
-                                 ,"LORRIRIA_CH.INTRODUCED_CD IN (SELECT LORRIRIA_CH.INTRODUCED_CD FROM MTM_MED_AGENCY WHERE {0})" _
+                                 ,"LORRIRIA_CH.INTRODUCED_CD IN (SELECT MED_AGENCY_CD FROM MTM_MED_AGENCY WHERE {0})" _
                                  ,New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb422MSR010C020",clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar) _
                                     } _
@@ -847,7 +847,7 @@ Partial Public Class MSR010C020
            ) _
            ,New clsMSRSearchInp("chk434MSR010C020", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH,Nothing,"MED_AGENCY_GRP_CD" _
                                  ,"Search_Normal" _
-                                 ,"LORRIRIA_CH.REFERENCE_CD IN (SELECT LORRIRIA_CH.REFERENCE_CD FROM MTM_MED_AGENCY WHERE {0})" _
+                                 ,"LORRIRIA_CH.REFERENCE_CD IN (SELECT MED_AGENCY_CD FROM MTM_MED_AGENCY WHERE {0})" _
                                  ,New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb435MSR010C020",clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar) _
                                     } _
@@ -1090,7 +1090,7 @@ Partial Public Class MSR010C020
     {
             New clsMSRSearchInp("chk559MSR010C020", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP,Nothing,"MED_AGENCY_GRP_CD" _
                                  ,"Search_Normal" _
-                                 ,"LORRIRIA_HSP.INTRODUCED_CD IN (SELECT LORRIRIA_HSP.INTRODUCED_CD FROM MTM_MED_AGENCY WHERE {0})" _
+                                 ,"LORRIRIA_HSP.INTRODUCED_CD IN (SELECT MED_AGENCY_CD FROM MTM_MED_AGENCY WHERE {0})" _
                                  ,New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb560MSR010C020",clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar) _
                                     } _
@@ -1117,7 +1117,7 @@ Partial Public Class MSR010C020
            ) _
            ,New clsMSRSearchInp("chk572MSR010C020", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP,Nothing,"MED_AGENCY_GRP_CD" _
                                  ,"Search_Normal" _
-                                 ,"LORRIRIA_HSP.REFERENCE_CD IN (SELECT LORRIRIA_HSP.REFERENCE_CD FROM MTM_MED_AGENCY WHERE {0})" _
+                                 ,"LORRIRIA_HSP.REFERENCE_CD IN (SELECT MED_AGENCY_CD FROM MTM_MED_AGENCY WHERE {0})" _
                                  ,New clsMSRSearchInp.clsLinkControls() { _
                                         New clsMSRSearchInp.clsLinkControls("cmb573MSR010C020",clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, clsDB.Enum_dbType.dbNVarChar) _
                                     } _
