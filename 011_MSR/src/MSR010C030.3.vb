@@ -515,7 +515,7 @@ Partial Public Class MSR010C030
         Try
             ' The base clear runs first, and the death location default is put back afterwards so
             ' it survives the reset.
-            MyBase.Clear(True)
+            MyBase.Clear(Focus)
 
             '死亡時所在地のデフォルト値設定
             If DeathLctCd IsNot Nothing Then
