@@ -371,9 +371,8 @@ Partial Public Class MSR010C040
             Else
                 sdt = dt.Copy
             End If
-            ' This tests the unfiltered list, not sdt. An item whose code matches no rows is still
-            ' shown, with an empty list that keeps the same columns.
-            If dt.Rows.Count > 0 Then
+            ' This tests the filtered list. An item whose code matches no rows stays hidden.
+            If sdt.Rows.Count > 0 Then
                 With chkCtl
                     .Text = row("ITEM_NM").ToString
                     ' When the check box's right edge passes the combo's left edge, auto size is
