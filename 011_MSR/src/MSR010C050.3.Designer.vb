@@ -274,7 +274,7 @@ Partial Class MSR010C050
         Me.cmb048MSR010C050.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb048MSR010C050.FormattingEnabled = True
         Me.cmb048MSR010C050.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb048MSR010C050.LinkControl = "lbl066MSR010C040"
+        Me.cmb048MSR010C050.LinkControl = ""
         Me.cmb048MSR010C050.Location = New System.Drawing.Point(583, 116)
         Me.cmb048MSR010C050.MaxLength = 24
         Me.cmb048MSR010C050.Name = "cmb048MSR010C050"
