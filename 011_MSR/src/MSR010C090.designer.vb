@@ -399,7 +399,7 @@ Partial Class MSR010C090
         'txt076MSR010C090
         '
         Me.txt076MSR010C090.ImeMode = System.Windows.Forms.ImeMode.Hiragana
-        Me.txt076MSR010C090.LinkFuriControl = "txt076MSR010C090"
+        Me.txt076MSR010C090.LinkFuriControl = ""
         Me.txt076MSR010C090.Location = New System.Drawing.Point(706, 305)
         Me.txt076MSR010C090.MaxLength = 100
         Me.txt076MSR010C090.Name = "txt076MSR010C090"
