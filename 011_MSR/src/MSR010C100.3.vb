@@ -293,7 +293,7 @@ Partial Public Class MSR010C100
                                         chk.Text = Nothing
                                         lbl.Visible = True
                                     End If
-                                    chk.LinkControls = {.Name, lbl.Name}
+                                    chk.LinkControls = If(lbl IsNot Nothing, {.Name, lbl.Name}, {.Name})
                                 Case Else
                                     chk.LinkControls = {.Name}
                             End Select
