@@ -118,6 +118,7 @@ Partial Public Class MSR010C110
                 Case Else
                     Exit Sub
             End Select
+            If strItemName Is Nothing Then Exit Sub
 
             ' The result is recorded at patient level (QUAVOTEC_BASICINFO), while the rows still carry
             ' each admission and treatment of the matched patients.
