@@ -227,6 +227,7 @@ Partial Public Class MSR010C110
                                 Else
                                     Dim sr As System.IO.StreamReader
                                     Dim line As String
+                                    Dim num As Long
                                     ' The list is rebuilt on every check, so running the check
                                     ' again does not add the file's numbers twice. PatientNo must
                                     ' already be created before this runs.
@@ -241,24 +242,22 @@ Partial Public Class MSR010C110
                                         Do While sr.Peek() > -1
                                             line = sr.ReadLine()
                                             '1行ずつ読み込む 数値である場合PatientNoリストにADD
-                                            If IsNumeric(line) Then
+                                            If Long.TryParse(line, num) Then
                                                 ' The number is re-formatted with zeros on the left
                                                 ' to the length of msk178's mask, so the file
                                                 ' entries match the typed patient numbers: with a
                                                 ' 7-character mask, "123" and "00123" both become
-                                                ' "0000123". Duplicate lines are kept. A numeric
-                                                ' line outside the Integer range makes Integer.Parse
-                                                ' throw, and the exception leaves chkInput after the
-                                                ' reader is closed.
-                                                PatientNo.Add(Integer.Parse(line).ToString(New String("0"c, msk178MSR010C110.Mask.Length)))
+                                                ' "0000123". Duplicate lines are kept. A line that
+                                                ' is not a whole number is skipped.
+                                                PatientNo.Add(num.ToString(New String("0"c, msk178MSR010C110.Mask.Length)))
                                             End If
                                         Loop
                                     Catch ex As Exception
                                         Throw
                                     Finally
                                         line = Nothing
-                                        ' Close is in Finally so the file is released even when a
-                                        ' line fails to parse.
+                                        ' Close is in Finally so the file is released even when
+                                        ' reading a line fails.
                                         sr.Close()
                                         sr = Nothing
                                     End Try
