@@ -554,7 +554,7 @@ Partial Class MSR010C110
         'chk017MSR010C110
         '
         Me.chk017MSR010C110.Enabled = False
-        Me.chk017MSR010C110.LinkControls = New String() {"chk017MSR010C110"}
+        Me.chk017MSR010C110.LinkControls = New String(-1) {}
         Me.chk017MSR010C110.Location = New System.Drawing.Point(61, 169)
         Me.chk017MSR010C110.Name = "chk017MSR010C110"
         Me.chk017MSR010C110.Size = New System.Drawing.Size(186, 19)
