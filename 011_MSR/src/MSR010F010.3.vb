@@ -607,8 +607,10 @@ Partial Public Class MSR010F010
             Throw
         Finally
             ' Finally also runs on every early Return False, so it resumes layout on whichever
-            ' panel is current at that point.
-            Me.ctlMSR000C010.ResumeLayout()
+            ' panel is current at that point, if there is one.
+            If Not Me.ctlMSR000C010 Is Nothing Then
+                Me.ctlMSR000C010.ResumeLayout()
+            End If
             Me.pnl085MSR010F010.ResumeLayout()
             ctlBtn = Nothing
             ctlMSR000C010 = Nothing
