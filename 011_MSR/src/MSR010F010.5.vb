@@ -485,7 +485,7 @@ Partial Public Class MSR010F010
 						searchConditionName = getSearchCtlName(CType(de.Value, Integer))
 						' If that control is already shown, it is cleared and reused. Otherwise
 						' the condition is applied only when setSearchControl reports success.
-						If ctlMSR000C010.Name = searchConditionName Then
+						If ctlMSR000C010 IsNot Nothing AndAlso ctlMSR000C010.Name = searchConditionName Then
 							ctlMSR000C010.Clear(True)
 							ctlMSR000C010.setCondition(CType(de.Value, Integer))
 						Else
