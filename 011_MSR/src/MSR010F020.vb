@@ -305,7 +305,7 @@ Public Class MSR010F020
             ' タブ－項目－条件　上罫線なし
 
             '1行目の場合抜ける
-            If e.RowIndex = 0 Then Exit Try
+            If e.RowIndex < 1 Then Exit Try
 
             If chkCellValue(e.ColumnIndex, e.RowIndex) Then
                 ' Only the displayed text is blanked; the bound value in the DataTable is
