@@ -120,9 +120,9 @@ Partial Public Class MSR020F010
                                 btn011MSR020F010.Enabled = False
                             End If
 
-                            ' With no admissions, every admission-based list button is disabled
+                            ' With a zero third count, every list button based on it is disabled
                             ' and the per-condition query is skipped.
-                            If .Item("HSP_HISTORY_NUM") = 0 Then
+                            If .Item("CH_NUM") = 0 Then
                                 btn015MSR020F010.Enabled = False
                                 btn018MSR020F010.Enabled = False
                                 btn019MSR020F010.Enabled = False
