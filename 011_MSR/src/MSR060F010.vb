@@ -425,7 +425,7 @@ Partial Public Class MSR060F010
     Public Overrides Function NonExecClm() As String()
         Try
             Dim tmp As String() = MyBase.NonExecClm()
-            Dim ary(tmp.Length + 1) As String
+            Dim ary(tmp.Length) As String
             Dim i As Integer = 0
 
             For Each s As String In MyBase.NonExecClm()
