@@ -871,7 +871,7 @@ Partial Public Class MSR060F030
                         & " AND i.PATIENT_NO                     = MTW_SEARCH_WORK.PATIENT_NO  " _
                         & " AND i.HSP_HISTORY_NO                 = MTW_SEARCH_WORK.HSP_HISTORY_NO  " _
                         & " AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO   " _
-                        & " AND i.DISEASE_SERIAL_NO              = MTW_SEARCH_WORK.SERIAL_NO)       " _
+                        & " )       " _
                         & " , c.LASTUPD_DT                   =@LASTUPD_DT      " _
                         & " , c.LASTUPDUSER_CD               =@LASTUPDUSER_CD  " _
                         & " FROM MTW_SEARCH_WORK " _
@@ -885,8 +885,8 @@ Partial Public Class MSR060F030
                 Call setParamater(db)
 
                 ' CNR_REG_EXPECTED_COUNT counts the disease rows whose status maps to FIXED_CD =
-                ' NonFixed in MTM_CNR_REG_STATUS. The subquery is limited to the disease row named
-                ' by the work row's SERIAL_NO. A status code with no row in MTM_CNR_REG_STATUS is
+                ' NonFixed in MTM_CNR_REG_STATUS. The subquery counts every disease row of the
+                ' case (PATIENT_NO, HSP_HISTORY_NO, CH_NO). A status code with no row in MTM_CNR_REG_STATUS is
                 ' counted in neither total.
                 .setParam("@FIX_CD", clsDB.Enum_dbType.dbInt)
 
@@ -904,7 +904,7 @@ Partial Public Class MSR060F030
                         & " AND i.PATIENT_NO                     = MTW_SEARCH_WORK.PATIENT_NO  " _
                         & " AND i.HSP_HISTORY_NO                 = MTW_SEARCH_WORK.HSP_HISTORY_NO  " _
                         & " AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO   " _
-                        & " AND i.DISEASE_SERIAL_NO              = MTW_SEARCH_WORK.SERIAL_NO)      " _
+                        & " )      " _
                         & " , c.LASTUPD_DT                    =@LASTUPD_DT      " _
                         & " , c.LASTUPDUSER_CD                =@LASTUPDUSER_CD  " _
                         & " FROM MTW_SEARCH_WORK " _
