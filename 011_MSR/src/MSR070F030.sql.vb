@@ -115,7 +115,7 @@ Public NotInheritable Class sqlMSR070F030
                                           "FROM LORRIRIA_OPE_DOCTOR WHERE " & _
                                           "PATIENT_NO = MTW_SEARCH_WORK.PATIENT_NO  " & _
                                           " AND HSP_HISTORY_NO = MTW_SEARCH_WORK.HSP_HISTORY_NO  " & _
-                                          " AND CH_NO = MTW_SEARCH_WORK.CH_NO  ),0) + 1 ) AS MAXNO,@OPE_DOCTOR_DIV,@DOCTOR_CD,@LASTUPD_DT,@LASTUPDUSER_CD " & _
+                                          " AND CH_NO = MTW_SEARCH_WORK.CH_NO  ),0) + ROW_NUMBER() OVER (PARTITION BY MTW_SEARCH_WORK.PATIENT_NO, MTW_SEARCH_WORK.HSP_HISTORY_NO, MTW_SEARCH_WORK.CH_NO ORDER BY MTW_SEARCH_WORK.SERIAL_NO) ) AS MAXNO,@OPE_DOCTOR_DIV,@DOCTOR_CD,@LASTUPD_DT,@LASTUPDUSER_CD " & _
                                            " FROM MTW_SEARCH_WORK" & _
                                            " INNER JOIN LORRIRIA_OPE AS i   " & _
                                            " ON MTW_SEARCH_WORK.PATIENT_NO       = i.PATIENT_NO  " & _
@@ -124,7 +124,7 @@ Public NotInheritable Class sqlMSR070F030
                                            " AND MTW_SEARCH_WORK.SERIAL_NO        = i.OPE_SERIAL_NO" & _
                                            " WHERE MTW_SEARCH_WORK.HOST_NM          = @HOST_NM"
     ''' <summary>
-    ''' This is the same expression written inside sqlInsOpeDoc. The next OPE_DOCTOR_SERIAL_NO
+    ''' sqlInsOpeDoc writes this expression with a row number per CH in place of the final 1. The next OPE_DOCTOR_SERIAL_NO
     ''' is the highest number for the patient, history and CH_NO plus one, or 1 when none exist.
     ''' Numbering runs across all operations of that CH, not per OPE_SERIAL_NO; with 1 and 2
     ''' present the next is 3. The maximum is read before the statement inserts anything, so
