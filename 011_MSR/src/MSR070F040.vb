@@ -99,6 +99,7 @@ Public Class MSR070F040
         Dim oBean As clsMSRSearchOut
 
         oBean = ctl002MSR070F040.getDetailSearchInfo()
+        If oBean IsNot Nothing Then oBean.Dispose()
 
         Try
             Me.Cursor = Cursors.WaitCursor
