@@ -133,7 +133,7 @@ Public Class MSR080F010
             Dim parentRtn As String() = MyBase.NonExecClm
             ' Parent names keep their order and this form's column goes right after them. For
             ' example, with 3 parent names it lands at index 3.
-            ReDim rtn(parentRtn.Length + 1)
+            ReDim rtn(parentRtn.Length)
             For Each Clm As String In MyBase.NonExecClm()
                 rtn(cnt) = Clm
                 cnt = cnt + 1
