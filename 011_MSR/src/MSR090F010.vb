@@ -72,6 +72,7 @@ Partial Public Class MSR090F010
             ErrorProc(ex, True)
         Finally
             nextFrom = Nothing
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
