@@ -614,6 +614,8 @@ Partial Public Class MSR100F030
                 'ロールバック処理
                 db.ctlTran(2, False)
 
+                Return False
+
             End If
 
             Return True
