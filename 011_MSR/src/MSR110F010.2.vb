@@ -167,7 +167,7 @@ Partial Public Class MSR110F010
         Dim aryItemNonExecLst As String()
         Try
             With MyBase.NonExecClm
-                ReDim aryItemNonExecLst(.Length + 1)
+                ReDim aryItemNonExecLst(.Length)
                 ' Base entries are copied first and in their original order, so every column the
                 ' parent screen excludes stays excluded here.
                 For Each sItem As String In MyBase.NonExecClm
