@@ -232,9 +232,11 @@ Public Class MSR110F020
                     End If
                     ' The first index picks the type column: 0 text, 1 number, 2 date, 3 choice.
                     ' The second index is the slot within that column.
-                    datOutput(itemTxtPage - 1).ITM_RNM(0, itemTxtCnt) = dr("ITEM_RNM").ToString
-                    datOutput(itemTxtPage - 1).SPT_FIELD_NM(0, itemTxtCnt) = dr("SPT_FIELD_NM").ToString
-                    datOutput(itemTxtPage - 1).ITEM_CD(0, itemTxtCnt) = dr("ITEM_CD").ToString
+                    If itemTxtPage <= datOutput.Length Then
+                        datOutput(itemTxtPage - 1).ITM_RNM(0, itemTxtCnt) = dr("ITEM_RNM").ToString
+                        datOutput(itemTxtPage - 1).SPT_FIELD_NM(0, itemTxtCnt) = dr("SPT_FIELD_NM").ToString
+                        datOutput(itemTxtPage - 1).ITEM_CD(0, itemTxtCnt) = dr("ITEM_CD").ToString
+                    End If
                     itemTxtCnt = itemTxtCnt + 1
                     '数字の場合
                 ElseIf itemType = CStr(2) OrElse itemType = CStr(3) Then
@@ -243,9 +245,11 @@ Public Class MSR110F020
                         itemNumCnt = 0
                         itemNumPage = itemNumPage + 1
                     End If
-                    datOutput(itemNumPage - 1).ITM_RNM(1, itemNumCnt) = dr("ITEM_RNM").ToString
-                    datOutput(itemNumPage - 1).SPT_FIELD_NM(1, itemNumCnt) = dr("SPT_FIELD_NM").ToString
-                    datOutput(itemNumPage - 1).ITEM_CD(1, itemNumCnt) = dr("ITEM_CD").ToString
+                    If itemNumPage <= datOutput.Length Then
+                        datOutput(itemNumPage - 1).ITM_RNM(1, itemNumCnt) = dr("ITEM_RNM").ToString
+                        datOutput(itemNumPage - 1).SPT_FIELD_NM(1, itemNumCnt) = dr("SPT_FIELD_NM").ToString
+                        datOutput(itemNumPage - 1).ITEM_CD(1, itemNumCnt) = dr("ITEM_CD").ToString
+                    End If
                     itemNumCnt = itemNumCnt + 1
                 ElseIf itemType = CStr(4) Then
                     '4件ごとに改ページ判定
@@ -253,9 +257,11 @@ Public Class MSR110F020
                         itemDatCnt = 0
                         itemDatPage = itemDatPage + 1
                     End If
-                    datOutput(itemDatPage - 1).ITM_RNM(2, itemDatCnt) = dr("ITEM_RNM").ToString
-                    datOutput(itemDatPage - 1).SPT_FIELD_NM(2, itemDatCnt) = dr("SPT_FIELD_NM").ToString
-                    datOutput(itemDatPage - 1).ITEM_CD(2, itemDatCnt) = dr("ITEM_CD").ToString
+                    If itemDatPage <= datOutput.Length Then
+                        datOutput(itemDatPage - 1).ITM_RNM(2, itemDatCnt) = dr("ITEM_RNM").ToString
+                        datOutput(itemDatPage - 1).SPT_FIELD_NM(2, itemDatCnt) = dr("SPT_FIELD_NM").ToString
+                        datOutput(itemDatPage - 1).ITEM_CD(2, itemDatCnt) = dr("ITEM_CD").ToString
+                    End If
                     itemDatCnt = itemDatCnt + 1
                 ElseIf itemType = CStr(5) Then
                     '12件ごとに改ページ判定
@@ -263,9 +269,11 @@ Public Class MSR110F020
                         itemCmbCnt = 0
                         itemCmbPage = itemCmbPage + 1
                     End If
-                    datOutput(itemCmbPage - 1).ITM_RNM(3, itemCmbCnt) = dr("ITEM_RNM").ToString
-                    datOutput(itemCmbPage - 1).SPT_FIELD_NM(3, itemCmbCnt) = dr("SPT_FIELD_NM").ToString
-                    datOutput(itemCmbPage - 1).ITEM_CD(3, itemCmbCnt) = dr("ITEM_CD").ToString
+                    If itemCmbPage <= datOutput.Length Then
+                        datOutput(itemCmbPage - 1).ITM_RNM(3, itemCmbCnt) = dr("ITEM_RNM").ToString
+                        datOutput(itemCmbPage - 1).SPT_FIELD_NM(3, itemCmbCnt) = dr("SPT_FIELD_NM").ToString
+                        datOutput(itemCmbPage - 1).ITEM_CD(3, itemCmbCnt) = dr("ITEM_CD").ToString
+                    End If
                     itemCmbCnt = itemCmbCnt + 1
                 Else
                     ' Item types other than 1 to 5 take no slot and add to no page.
