@@ -121,7 +121,7 @@ Public Class MSR120F010
             tmpns = MyBase.NonExecClm
 
             '非表示列作成
-            Dim ns(tmpns.Length + 1) As String
+            Dim ns(tmpns.Length) As String
             Dim cnt As Integer = 0
 
             '前処理
