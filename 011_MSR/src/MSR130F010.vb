@@ -193,7 +193,7 @@ Public Class MSR130F010
             ary2 = MyBase.NonExecClm()
 
             ' Sized from the base list so the copied names and the kana column fit.
-            ReDim ary(ary2.Length + 1)
+            ReDim ary(ary2.Length)
             idx = 0
 
             '共通の不要カラムをコピーし、最後にカナを追加
