@@ -132,9 +132,9 @@ Public Class MSR140F010
         Try
 
             Dim ret As String() = MyBase.NonExecClm()
-            ' In VB the bound is the upper index, so this array has ret.Length + 2 slots. For
-            ' example, 3 base names give 5 slots.
-            Dim strArray(ret.Length + 1) As String
+            ' In VB the bound is the upper index, so this array has ret.Length + 1 slots. For
+            ' example, 3 base names give 4 slots.
+            Dim strArray(ret.Length) As String
             Dim i As Integer = 0
             For Each str As String In MyBase.NonExecClm()
                 strArray(i) = str
