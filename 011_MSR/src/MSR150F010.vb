@@ -100,6 +100,7 @@ Public Class MSR150F010
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
+            Me.Cursor = Cursors.Default
             oForm = Nothing
         End Try
     End Sub
@@ -139,7 +140,7 @@ Public Class MSR150F010
         Try
             rtnNonExecClm = MyBase.NonExecClm()
             ' The copy holds every name from the base list with one more name appended after them.
-            ReDim NonExecClm(rtnNonExecClm.Length + 1)
+            ReDim NonExecClm(rtnNonExecClm.Length)
             clmCnt = 0
             For Each target In MyBase.NonExecClm()
                 NonExecClm.SetValue(target, clmCnt)
