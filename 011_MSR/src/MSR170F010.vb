@@ -142,9 +142,9 @@ Public Class MSR170F010
         Try
             Dim as1 As String() = MyBase.NonExecClm
 
-            ' The size works out to one more than the base list, since 1 + 1 - 1 = 1. For example,
+            ' The upper bound is the base length, so the size is one more than the base list. For example,
             ' 4 base names give 5 slots: indices 0 to 3 are copied and 4 takes the kana column.
-            Dim as2 As String() = New String(CInt(as1.Length) + 1 + 1 - 1) {}
+            Dim as2 As String() = New String(CInt(as1.Length) + 1 - 1) {}
 
             'onExecClmをループ
             Dim i_arr As Integer = 0
