@@ -332,7 +332,9 @@ Public Class MSR200F010
             dr = DirectCast(lsb.Items(e.Index), DataRowView)
 
             '文字列の表示
-            e.Graphics.DrawString(dr(lsb.DisplayMember).ToString, e.Font, New SolidBrush(e.ForeColor), e.Bounds.X, e.Bounds.Y + ((lsb.ItemHeight - 15) / 2))
+            Using br As New SolidBrush(e.ForeColor)
+                e.Graphics.DrawString(dr(lsb.DisplayMember).ToString, e.Font, br, e.Bounds.X, e.Bounds.Y + ((lsb.ItemHeight - 15) / 2))
+            End Using
             lsb = Nothing
             e.DrawFocusRectangle()
         Catch ex As Exception
@@ -698,6 +700,7 @@ Public Class MSR200F010
                                                 ",REPEAT_COUNT21" & _
                                                 ",REPEAT_COUNT22" & _
                                                 ",REPEAT_COUNT23" & _
+                                                ",REPEAT_COUNT31" & _
                                                 ",OPT1_FLG" & _
                                                 ",OPT2_FLG" & _
                                                 ",OPT3_FLG" & _
@@ -731,6 +734,7 @@ Public Class MSR200F010
                                                 ",@REPEAT_COUNT21" & _
                                                 ",@REPEAT_COUNT22" & _
                                                 ",@REPEAT_COUNT23" & _
+                                                ",@REPEAT_COUNT31" & _
                                                 ",@OPT1_FLG" & _
                                                 ",@OPT2_FLG" & _
                                                 ",@OPT3_FLG" & _
@@ -780,13 +784,13 @@ Public Class MSR200F010
                                 Try
                                     ' Declares @REPEAT_COUNT1 to @REPEAT_COUNT23, from 24 boxes
                                     ' minus one, indices 0 to 22. The remaining repeat parameter
-                                    ' is named with the numeric LORRIRIA_CBCOMMENT table code.
+                                    ' is @REPEAT_COUNT31, the column the statements above name.
                                     For i = 0 To CtlNum.Length - 2
                                         Param = String.Format("@REPEAT_COUNT{0}", i + 1)
                                         .setParam(Param, clsDB.Enum_dbType.dbInt)
                                         .setVal(Param, String.Empty)
                                     Next
-                                    Param = String.Format("@REPEAT_COUNT{0}", Integer.Parse(CStr(clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CBCOMMENT)))
+                                    Param = String.Format("@REPEAT_COUNT{0}", 31)
                                     .setParam(Param, clsDB.Enum_dbType.dbInt)
                                     .setVal(Param, String.Empty)
 
@@ -1715,7 +1719,7 @@ Public Class MSR200F010
                                         End If
                                         If i < .Count Then
                                             CurrentTbl = drTarget("SEL_TABLE_CD")
-                                            ItemCnt = 1
+                                            ItemCnt = If(chk040MSR200F010.Checked AndAlso drTarget("MASTER_NM").ToString <> String.Empty, 2, 1)
                                         End If
                                     End If
                                 Next
