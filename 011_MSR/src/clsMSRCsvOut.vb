@@ -1291,11 +1291,11 @@ LoopEnd:
                             Case ENUM_PROC_UNIT.PATIENT
                                 oSql = "SELECT w.PATIENT_NO {0}  FROM MTW_SEARCH_WORK AS w {1} WHERE w.HOST_NM = @HOST_NM {2} {3}"
                                 oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO = {1}.PATIENT_NO", tbl, TblNm)
-                                oRowNum = String.Format(",ROW_NUMBER() OVER(PARTITION BY {0}.PATIENT_NO ORDER BY {0}.HSP_HISTORY_NO,{0}.CH_NO{1}) AS ROWNUM", TblNm, String.Format(" ORDER BY w.OUT_ORDER,w.PATIENT_NO,w.HSP_HISTORY_NO,w.CH_NO,w.SERIAL_NO", TblNm, KbnNm))
+                                oRowNum = String.Format(",ROW_NUMBER() OVER(PARTITION BY {0}.PATIENT_NO ORDER BY {0}.HSP_HISTORY_NO,{0}.CH_NO{1}) AS ROWNUM", TblNm, String.Format(",{0}.{1}SERIAL_NO", TblNm, KbnNm))
                             Case ENUM_PROC_UNIT.HSP
                                 oSql = "SELECT w.PATIENT_NO,w.HSP_HISTORY_NO {0}  FROM MTW_SEARCH_WORK AS w {1} WHERE w.HOST_NM = @HOST_NM{2}{3}"
                                 oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO = {1}.PATIENT_NO AND w.HSP_HISTORY_NO = {1}.HSP_HISTORY_NO", tbl, TblNm)
-                                oRowNum = String.Format(",ROW_NUMBER() OVER(PARTITION BY {0}.PATIENT_NO,{0}.HSP_HISTORY_NO ORDER BY {0}.CH_NO{1}) AS ROWNUM", TblNm, String.Format(" ORDER BY w.OUT_ORDER,w.PATIENT_NO,w.HSP_HISTORY_NO,w.CH_NO,w.SERIAL_NO", TblNm, KbnNm))
+                                oRowNum = String.Format(",ROW_NUMBER() OVER(PARTITION BY {0}.PATIENT_NO,{0}.HSP_HISTORY_NO ORDER BY {0}.CH_NO{1}) AS ROWNUM", TblNm, String.Format(",{0}.{1}SERIAL_NO", TblNm, KbnNm))
                             Case ENUM_PROC_UNIT.CH
                                 oSql = "SELECT w.PATIENT_NO,w.HSP_HISTORY_NO,w.CH_NO {0}  FROM MTW_SEARCH_WORK AS w {1} WHERE w.HOST_NM = @HOST_NM{2}{3}"
                                 Select Case TblCd
