@@ -601,6 +601,7 @@ Public Class clsMSRSearch
                         sql = sql.Replace(cliLinkCtl(1).getParamNm, getSqlSanitizing(cliLinkCtl(1).DbType, strVal(1)))
                         cndTxt = String.Format(CST_CNT_BETWEEN, getCndText(ctlChk(0)), getCndText(ctlChk(1)))
                     Catch ex As Exception
+                        Throw
                     Finally
                         cmn = Nothing
                     End Try
@@ -926,9 +927,6 @@ Public Class clsMSRSearch
 
                 If Not chkCtlEmpty(ctlChk) Then
                     val = getValue(ctlChk)
-                    If Not cliInp.Sql Is Nothing Then
-                        sql = String.Format(cliInp.Sql, sql)
-                    End If
                     ' 0 and 4 both give equality. 1 matches the start ("ABC" → "ABC%"), 2 the end
                     ' ("%ABC"), and 3 anywhere ("%ABC%").
                     Select Case getValue(ctlTyp)
@@ -950,6 +948,9 @@ Public Class clsMSRSearch
                     ' NOT wraps the whole condition, including every OR-joined column.
                     If Not ctlNot Is Nothing AndAlso CDbl(getValue(ctlNot)) = 1 Then
                         sql = String.Format(CST_WHERE_NOT, sql)
+                    End If
+                    If Not cliInp.Sql Is Nothing Then
+                        sql = String.Format(cliInp.Sql, sql)
                     End If
                     cliRet.AddDBParam(New clsMSRSearchOut.clsDbParam(cliInp.TableCd, sql, cliLinkCtl.getParamNm, cliLinkCtl.DbType, val))
                     sql = sql.Replace(cliLinkCtl.getParamNm, getSqlSanitizing(cliLinkCtl.DbType, val))
