@@ -28,6 +28,7 @@ Public Class sqlMSR010F010
     Public Const sqlSel_Info As String = _
                         "SELECT SEARCH_NO," & _
                                "START_DT," & _
+                               "END_DT," & _
                                "PATIENT_NUM," & _
                                "HSP_HISTORY_NUM," & _
                                "CH_NUM," & _
