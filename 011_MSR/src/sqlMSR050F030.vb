@@ -342,7 +342,7 @@ Public NotInheritable Class sqlMSR050F030
          " c.LASTUPD_DT                     =@LASTUPD_DT     " & _
          ",c.LASTUPDUSER_CD                 =@LASTUPDUSER_CD" & _
          ",c.LAST_OUT_HSP_DT                = (CASE WHEN @FLG_ON = '0' " & _
-         "  THEN NULL WHEN c.LAST_OUT_HSP_DT IS NULL THEN h.HSP_DT ELSE c.LAST_OUT_HSP_DT END) " & _
+         "  THEN NULL WHEN c.LAST_OUT_HSP_DT IS NULL THEN h.OUT_HSP_DT ELSE c.LAST_OUT_HSP_DT END) " & _
          " FROM MTW_SEARCH_WORK      " & _
          " INNER JOIN LORRIRIA_CH AS c   " & _
          " ON MTW_SEARCH_WORK.PATIENT_NO       = c.PATIENT_NO  " & _
