@@ -370,8 +370,8 @@ Public Class sqlMSRCsvOut
     ''' Numbers, per patient and admission in CH_NO order, the department rows that either started
     ''' with a transfer-in code or ended with a transfer-out code. The admission is taken from
     ''' w.NEW_HSP_NO, not w.HSP_HISTORY_NO. The parentheses keep the host filter applied to both
-    ''' halves of the OR. Because work rows are joined ungrouped, each department row appears once
-    ''' per matching work row, and ROW_NO counts every copy.
+    ''' halves of the OR. Work rows are first grouped to one per patient and new admission, so each
+    ''' department row is numbered once.
     ''' </summary>
     Public Const sqlSubDeptChangeB As String =
                                  "SELECT  LORRIRIA_CH.PATIENT_NO" _
@@ -380,7 +380,7 @@ Public Class sqlMSRCsvOut
                                 & " ORDER BY LORRIRIA_CH.CH_NO ) AS ROW_NO" _
                                 & ",DEPT_CD" _
                                 & ",START_DT " _
-                      & " FROM MTW_SEARCH_WORK" _
+                      & " FROM ( SELECT PATIENT_NO,NEW_HSP_NO,HOST_NM FROM MTW_SEARCH_WORK GROUP BY PATIENT_NO,NEW_HSP_NO,HOST_NM ) AS MTW_SEARCH_WORK" _
                       & " INNER JOIN LORRIRIA_CH" _
                       & "                   ON MTW_SEARCH_WORK.PATIENT_NO		= LORRIRIA_CH.PATIENT_NO" _
                       & "                                     AND MTW_SEARCH_WORK.NEW_HSP_NO		= LORRIRIA_CH.HSP_HISTORY_NO" _
@@ -1112,7 +1112,7 @@ Public Class sqlMSRCsvOut
       & ",MAX(m.NEW_REG_DT) AS NEW_REG_DT" _
       & ",MAX(m.LASTUPDUSER_CD) AS LASTUPDUSER_CD" _
       & ",MAX(m.LASTUPD_DT) AS LASTUPD_DT " _
-      & " FROM MTW_SEARCH_WORK AS w" _
+      & " FROM (SELECT PATIENT_NO,HSP_HISTORY_NO,HOST_NM FROM MTW_SEARCH_WORK GROUP BY PATIENT_NO,HSP_HISTORY_NO,HOST_NM) AS w" _
       & " INNER JOIN LORRIRIA_MED_COST	AS m	" _
       & " ON w.PATIENT_NO	 = m.PATIENT_NO" _
       & "									AND w.HSP_HISTORY_NO = m.HSP_HISTORY_NO" _
