@@ -413,6 +413,8 @@ Partial Public Class LMS020F010
                         ' input area.
                         setDivTipe_Enable(0)
 
+                        DelProc = True
+
                     End If
 
                 End If
