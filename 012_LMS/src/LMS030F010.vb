@@ -289,7 +289,7 @@ Public Class LMS030F010
             ' The colour chosen in the dialog becomes the preview's text colour, which is what the
             ' save stores as COLOR_CD_R, COLOR_CD_G and COLOR_CD_B.
             Using dlg As New ColorDialog
-                dlg.Color = lbl011LMS030F010.BackColor
+                dlg.Color = lbl011LMS030F010.ForeColor
                 If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                     lbl011LMS030F010.ForeColor = dlg.Color
                 End If
