@@ -554,7 +554,7 @@ Public Class LMS070F010
 
             '必須チェック
             If String.IsNullOrEmpty(cmb003LMS070F010.Text) Then
-                addErrList("E0001", cmb003LMS070F010.Name, btn024LMS070F010.Text, Nothing)
+                addErrList("E0001", cmb003LMS070F010.Name, "管理物", Nothing)
             End If
 
             If String.IsNullOrEmpty(cmb007LMS070F010.Text) Then
@@ -1242,12 +1242,13 @@ Public Class LMS070F010
                 End With
 
                 ' Stored values are loaded only when the three keys match exactly one grid row.
-                ' Otherwise the content fields are emptied, ready for a new entry.
+                ' Otherwise the content fields are emptied, ready for a new entry, unless the save
+                ' button is active, in which case the typed input is kept.
                 If selDataRows.Length = 1 And Not Me.ActiveControl.Name = btn006LMS000F010.Name Then
                     txt012LMS070F010.Text = selDataRows(0).Item("CMBCNT_NM").ToString     'コンボ内容
                     txt014LMS070F010.Text = selDataRows(0).Item("CMBCNT_RNM").ToString    'コンボ内容(略称)
                     num016LMS070F010.Text = selDataRows(0).Item("DSPORDER").ToString      '表示順
-                Else
+                ElseIf Not Me.ActiveControl.Name = btn006LMS000F010.Name Then
 
                     txt012LMS070F010.Text = ""     'コンボ内容
                     txt014LMS070F010.Text = ""     'コンボ内容(略称)
