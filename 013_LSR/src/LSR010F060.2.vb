@@ -168,13 +168,18 @@ Partial Public Class LSR010F060
                 Call ErrorProc(excp, True)
             Finally
                 '呼び元画面に帰る
-                mFrm.setCloseFlg()
-                'Me.Name:呼び元コントロール名称、pReturnValue：キー項目
-                toResult = New DictionaryEntry(Me.Name, pReturnValue)
-                ' The calling screen is marked for close and given focus before backForm receives
-                ' the key. The result pairs this form's name with pReturnValue.
-                mFrm.Select()
-                mFrm.backForm(False, pReturnValue, toResult)
+                If mFrm Is Nothing Then
+                    mFrm = TryCast(Me.Owner, TELREMEX.frmBase)
+                End If
+                If Not mFrm Is Nothing Then
+                    mFrm.setCloseFlg()
+                    'Me.Name:呼び元コントロール名称、pReturnValue：キー項目
+                    toResult = New DictionaryEntry(Me.Name, pReturnValue)
+                    ' The calling screen is marked for close and given focus before backForm receives
+                    ' the key. The result pairs this form's name with pReturnValue.
+                    mFrm.Select()
+                    mFrm.backForm(False, pReturnValue, toResult)
+                End If
             End Try
 
         Catch excp As Exception
