@@ -141,7 +141,7 @@ Partial Public Class LSR010F060
         log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_CellContentClick", "チェックボックス編集 START")
 
         Try
-            If dgv001LSR010F060.Columns(e.ColumnIndex).Name = CST_CLM_SELECTED Then
+            If e.ColumnIndex > -1 AndAlso dgv001LSR010F060.Columns(e.ColumnIndex).Name = CST_CLM_SELECTED Then
                 ' Commits the checkbox edit at once so the grid value changes on the click itself
                 ' rather than when the cell leaves edit mode. chkListCheck then sees the current
                 ' check state when output is pressed.
@@ -376,12 +376,30 @@ Partial Public Class LSR010F060
         Try
             With dgv001LSR010F060
 
-                ' Always moves to the first cell of the first row and scrolls to the top; nothing
-                ' is done when the grid is empty.
+                ' Moves to the row matching the saved values; when none matches, moves to the first
+                ' row and scrolls to the top. Nothing is done when the grid is empty.
                 If .Rows.Count() > 0 Then
                     'グリッド内の対象行を検索
-                    .CurrentCell = .Rows(0).Cells(0)
-                    .FirstDisplayedScrollingRowIndex = 0
+                    Dim found As Boolean = False
+                    For Each row As DataGridViewRow In .Rows
+                        Dim drv As System.Data.DataRowView = TryCast(row.DataBoundItem, System.Data.DataRowView)
+                        If drv Is Nothing Then
+                            Continue For
+                        End If
+                        dr = drv.Row
+                        If dr.Item("PATIENT_NO").ToString() = pSelValuePatientNo _
+                            AndAlso dr.Item("MNGITEM_CD").ToString() = pSelValueMngCd _
+                            AndAlso dr.Item("SERIAL_NO").ToString() = pSelValueSerialNo.ToString() Then
+                            .CurrentCell = row.Cells(0)
+                            .FirstDisplayedScrollingRowIndex = row.Index
+                            found = True
+                            Exit For
+                        End If
+                    Next
+                    If Not found Then
+                        .CurrentCell = .Rows(0).Cells(0)
+                        .FirstDisplayedScrollingRowIndex = 0
+                    End If
                 End If
 
             End With
