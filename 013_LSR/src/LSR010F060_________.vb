@@ -354,7 +354,7 @@ Partial Public Class LSR010F060
                     If (row("PATIENT_NO").ToString <> pPatientNo) OrElse _
                         (Not String.IsNullOrEmpty(pMngitem) AndAlso row("MNGITEM_CD").ToString <> pMngitem) OrElse _
                         (Not pSerial.Equals(0) AndAlso CDbl(row("SERIAL_NO").ToString) <> pSerial) OrElse _
-                        (Not pLednSerial.Equals(0) AndAlso CDbl(row("LENDSERIAL_NO").ToString) <> pLednSerial) Then
+                        (Not pLednSerial.Equals(0) AndAlso (IsDBNull(row("LENDSERIAL_NO")) OrElse CDbl(row("LENDSERIAL_NO").ToString) <> pLednSerial)) Then
                     Else
                         row.Delete()
                     End If
@@ -379,7 +379,7 @@ Partial Public Class LSR010F060
 
             ' A value that is not a date, such as DBNull, or that equals Date.MinValue, leaves
             ' pFrom as Nothing.
-            If Not pSetValue.Equals(Nothing) _
+            If pSetValue IsNot Nothing _
                 AndAlso IsDate(pSetValue) _
                 AndAlso Not CDate(pSetValue).Equals(Date.MinValue) Then
 
