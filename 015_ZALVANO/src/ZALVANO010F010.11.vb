@@ -76,7 +76,7 @@ Partial Public Class ZALVANO010F010
                                            "STAFF_CD", cmb415ZALVANO010F010.Text)
             If intRtn > -1 Then
 
-                intRtn = cliCom.getIndexFromDataTable(pdtStaffDiv_Taker_Lend,
+                intRtn = cliCom.getIndexFromDataTable(pdtStaffDiv_Taker_LendUpdate,
                                                "STAFFDIV_CD", pdtStaff_Taker_LendUpdate.Rows(intRtn)("STAFFDIV_CD").ToString)
 
                 If intRtn > -1 Then
