@@ -28,7 +28,7 @@ Partial Public Class ZALVANO010F010
 
         Try
             '行が見えないセルだった場合処理を抜ける
-            If e.RowIndex <= -1 Then
+            If e.RowIndex <= -1 OrElse e.ColumnIndex <= -1 Then
                 Exit Sub
             End If
 
