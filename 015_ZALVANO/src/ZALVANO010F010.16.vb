@@ -202,6 +202,7 @@ Partial Public Class ZALVANO010F010
                     Next
 
                     dt = dtReturnTable
+                    dtReturnTable = Nothing
                     dt.AcceptChanges()
                     dt.DefaultView.Sort = sortString
                 Else
