@@ -86,17 +86,15 @@ Partial Public Class ZALVANO010F010
                         'PrimaryKey作成
                         If String.IsNullOrEmpty(dtFrom.Rows(ii)("LENDITEM_CD").ToString) = False Then
 
-                            ' The key is chosen per row because rows with and without a lend item
-                            ' code match on different columns. It is cleared after every row so
-                            ' the next row can switch keys. Setting a key requires that no two
-                            ' rows of dtRet are equal on its columns.
-                            dtRet = setPrimaryKeyLendItm(dtRet)
+                            ' The match is chosen per row because rows with and without a lend item
+                            ' code match on different columns. A filter is used, so rows of dtRet
+                            ' need not be unique or non-null on those columns.
 
                             '同タブの貸出物に患者No.、履歴No.、科歴No.、貸出物コードが
                             'マッチングするレコードが存在しない場合
-                            If dtRet.Rows.Find(New Object() _
-                                     {dtFrom.Rows(ii)("PATIENT_NO"), dtFrom.Rows(ii)("HSP_HISTORY_NO"), dtFrom.Rows(ii)("CH_NO"), dtFrom.Rows(ii)("LENDITEM_CD")}) _
-                                         Is Nothing Then
+                            If dtRet.Select(getWhereSearchData(dtFrom.Rows(ii)("PATIENT_NO").ToString,
+                                     CInt(dtFrom.Rows(ii)("HSP_HISTORY_NO").ToString), CInt(dtFrom.Rows(ii)("CH_NO").ToString),
+                                     dtFrom.Rows(ii)("LENDITEM_CD").ToString)).Length = 0 Then
 
                                 '新規行作成
                                 Dim row As DataRow = dtRet.NewRow
@@ -115,13 +113,12 @@ Partial Public Class ZALVANO010F010
                             ' Rows without a lend item code match on patient, history and chart
                             ' only. Any existing row for that chart, whatever its lend item,
                             ' therefore blocks the insert.
-                            dtRet = setPrimaryKeyCh(dtRet)
 
                             '同タブの貸出物に患者No.、履歴No.、科歴No.が
                             'マッチングするレコードが存在しない場合
-                            If dtRet.Rows.Find(New Object() _
-                                     {dtFrom.Rows(ii)("PATIENT_NO"), dtFrom.Rows(ii)("HSP_HISTORY_NO"), dtFrom.Rows(ii)("CH_NO")}) _
-                                         Is Nothing Then
+                            If dtRet.Select(getWhereSearchData(dtFrom.Rows(ii)("PATIENT_NO").ToString,
+                                     CInt(dtFrom.Rows(ii)("HSP_HISTORY_NO").ToString), CInt(dtFrom.Rows(ii)("CH_NO").ToString),
+                                     String.Empty)).Length = 0 Then
 
                                 '新規行作成
                                 Dim row As DataRow = dtRet.NewRow
