@@ -406,7 +406,7 @@ Partial Public Class ZALVANO010F010
 
                                         If eSearchMode <> Enum_SelType.DetailSelect Then
 
-                                            If rdo022ZALVANO010F010.Checked Then
+                                            If rdo022ZALVANO010F010.Checked AndAlso eSearchMode = Enum_SelType.NormalSelect Then
                                                 If i = 0 Then
                                                     ''保存したqueryに戻し、バーコードの内容で再検索する
                                                     strQuery = strSaveStore_Query
