@@ -481,6 +481,7 @@ Partial Public Class ZALVANO010F010
                                         ' callers must check for Nothing.
                                         Return Nothing
                                     End If
+                                    Exit For
                                 Next
 
                                 '抽出矛盾チェック処理
@@ -499,7 +500,7 @@ Partial Public Class ZALVANO010F010
                         End Using
                     End Using
 
-                    ' Reached only when every pass returned rows; this ends the retry loop.
+                    ' Reached only when a pass returned rows; this ends the retry loop.
                     bRetry = False
                 Catch ex As SqlClient.SqlException
 
