@@ -444,6 +444,7 @@ Partial Public Class ZALVANO010F010
                                         Return Nothing
 
                                     End If
+                                    Exit For
                                 Next
 
                                 '20170615 
