@@ -125,6 +125,7 @@ Partial Public Class ZALVANO010F010
                                     If db.statTran() Then
                                         db.ctlTran(2, False)
                                     End If
+                                    dt.RejectChanges()
 
                                     Return False
                                 End If
@@ -147,6 +148,7 @@ Partial Public Class ZALVANO010F010
                                     If db.statTran() Then
                                         db.ctlTran(2, False)
                                     End If
+                                    dt.RejectChanges()
 
                                     Return False
                                 Else
