@@ -249,9 +249,9 @@ Partial Public Class ZALVANO010F010
                     Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData)
                         Using dt As New DataTable()
                             With db
-                                ' In barcode mode the loop runs twice: pass 0 tries the exact
-                                ' LI.BARCODE match and pass 1 the parsed-parts query. Every other
-                                ' mode runs a single pass, 0 to 0.
+                                ' In barcode mode the loop runs up to twice: pass 0 tries the exact
+                                ' LI.BARCODE match and, when it finds nothing, pass 1 the
+                                ' parsed-parts query. Every other mode runs a single pass, 0 to 0.
                                 If rdo277ZALVANO010F010.Checked Then
                                     intSeqEnd = 1
                                 End If
@@ -331,7 +331,7 @@ Partial Public Class ZALVANO010F010
                                     ' barcode mode the fallback or E0015.
                                     If ret Is Nothing OrElse ret.Rows.Count <= 0 Then
                                         If Not eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect Then
-                                            If rdo277ZALVANO010F010.Checked Then
+                                            If rdo277ZALVANO010F010.Checked AndAlso eSearchMode = clsZALVANO020F020.Enum_SelType.NormalSelect Then
                                                 ' Only an empty first pass falls back to the parsed
                                                 ' barcode. If the second pass is also empty, E0015
                                                 ' is shown and Nothing is returned.
@@ -399,6 +399,7 @@ Partial Public Class ZALVANO010F010
 
                                         Return Nothing
                                     End If
+                                    Exit For
                                 Next
 
                                 ' The input is cleared only after a non-empty result, because
