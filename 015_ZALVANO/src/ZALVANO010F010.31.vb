@@ -486,14 +486,16 @@ Partial Public Class ZALVANO010F010
                 pdtStaff_Borrower_LendUpdate = cliCom.getTableFromRows(pdtStaff_Borrower_LendUpdate, wDRs)
             End If
 
-            '2015/09/18 #26271対応 start
-            '借用者コードの値が存在する時
-            If String.IsNullOrEmpty(cmb404ZALVANO010F010.Text) = False Then
-                Call cliCom.setComboValue(cmb404ZALVANO010F010, cmb404ZALVANO010F010.Text)
-            End If
-            '2015/09/18 #26271対応 end
+            Dim strBorrowerCd As String = cmb404ZALVANO010F010.Text
 
             cmb404ZALVANO010F010.DataSource = pdtStaff_Borrower_LendUpdate
+
+            '2015/09/18 #26271対応 start
+            '借用者コードの値が存在する時
+            If String.IsNullOrEmpty(strBorrowerCd) = False Then
+                Call cliCom.setComboValue(cmb404ZALVANO010F010, strBorrowerCd)
+            End If
+            '2015/09/18 #26271対応 end
 
         Catch ex As Exception
             Throw
