@@ -60,6 +60,7 @@ Partial Public Class ZALVANO010F010
             Dim res As DataTable = Nothing
             Do
                 Try
+                    res = Nothing
                     ' One connection serves all the entries of one attempt. Using closes it when
                     ' the attempt ends, including before a deadlock retry.
                     Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
