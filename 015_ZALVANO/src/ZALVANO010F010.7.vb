@@ -408,6 +408,8 @@ Partial Public Class ZALVANO010F010
         Catch ex As Exception
             '例外発生
             ErrorProc(ex, True)
+        Finally
+            pbStaff_Borrower_Lend_Bind = False
         End Try
 
     End Sub
@@ -484,6 +486,8 @@ Partial Public Class ZALVANO010F010
         Catch ex As Exception
             '例外発生
             ErrorProc(ex, True)
+        Finally
+            pbStaff_Taker_Lend_Bind = False
         End Try
 
     End Sub
