@@ -621,7 +621,7 @@ Partial Public Class ZALVANO010F010
 
             ' At least one item kind must be ticked before searching; otherwise message E0014 is
             ' shown and no search form opens.
-            If chk215ZALVANO010F010.Checked = False AndAlso chk216ZALVANO010F010.Checked = False AndAlso chk217ZALVANO010F010.Checked = False AndAlso chk217ZALVANO010F010.Checked = False AndAlso chk219ZALVANO010F010.Checked = False Then
+            If chk215ZALVANO010F010.Checked = False AndAlso chk216ZALVANO010F010.Checked = False AndAlso chk217ZALVANO010F010.Checked = False AndAlso chk218ZALVANO010F010.Checked = False AndAlso chk219ZALVANO010F010.Checked = False Then
 
                 showMsg("E0014", "貸出物", Nothing) : Exit Sub
 
