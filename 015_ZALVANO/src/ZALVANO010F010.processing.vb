@@ -242,6 +242,7 @@ Partial Public Class ZALVANO010F010
                 ' Each attempt, including each deadlock retry, opens its own connection, and the
                 ' Using closes it when the attempt ends.
                 Try
+                    ret = Nothing
                     '■データベース接続
                     Using cnt As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
