@@ -165,10 +165,11 @@ Public NotInheritable Class ZALVANO020E070
                 '成功メッセージ出力
                 cliExcelFunc.putCompleateMsg(pPrintFlg)
 
+            Else
+                Return False
             End If
 
-            ' Reached whether or not exePutExcel succeeded; only the completion message depends on
-            ' that result.
+            ' Reached only when exePutExcel succeeded, after the completion message.
             Return True
 
         Catch ex As Exception
