@@ -213,10 +213,11 @@ Public NotInheritable Class ZALVANO020E080
                 '成功メッセージ出力
                 cliExcelFunc.putCompleateMsg(pPrintFlg)
 
+            Else
+                Return False
             End If
 
-            ' Reached whether or not exePutExcel succeeded; only the completion message depends on
-            ' that result.
+            ' Reached only when exePutExcel succeeded.
             Return True
 
         Catch ex As Exception
