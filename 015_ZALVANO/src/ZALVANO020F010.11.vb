@@ -1399,7 +1399,7 @@ Partial Public Class ZALVANO020F010
                     If String.IsNullOrEmpty(dte017ZALVANO020F010.Text) AndAlso _
                         String.IsNullOrEmpty(dte019ZALVANO020F010.Text) Then
 
-                        rtStr.AppendLine(" AND (MHC.SRCH_OUT_HSP_DT_END_DT = '' OR MHC.SRCH_OUT_HSP_DT_END_DT IS NULL) ")
+                        rtStr.AppendLine(" AND MHC.SRCH_OUT_HSP_DT_END_DT > '' ")
                     Else
                         If String.IsNullOrEmpty(dte019ZALVANO020F010.Text) Then
                             ' A from date alone gives an inclusive lower bound. '' and NULL
