@@ -611,7 +611,7 @@ Partial Public Class ZALVANO020F010
                 addErrList("E0016", chk091ZALVANO020F010.Name, "予定日、貸出日", New String() {"条件", Nothing})
             End If
             '予定チェックの場合
-            ChkFromToDate(chk094ZALVANO020F010.Text, dte095ZALVANO020F010, dte097ZALVANO020F010)
+            If chk094ZALVANO020F010.Checked Then ChkFromToDate(chk094ZALVANO020F010.Text, dte095ZALVANO020F010, dte097ZALVANO020F010)
 
             If (getErrCount > 0) Then
                 nextErrForm()
