@@ -375,7 +375,9 @@ Partial Public Class ZALVANO020F010
 
                     End Using
                     'グリッドに検索結果を表示
-                    pdtBack.AcceptChanges()
+                    If pdtBack IsNot Nothing Then
+                        pdtBack.AcceptChanges()
+                    End If
                     dgv120ZALVANO020F010.DataSource = pdtBack
 
                     '一覧表の項目を整形
