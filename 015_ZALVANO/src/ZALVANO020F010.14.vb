@@ -616,7 +616,7 @@ Partial Public Class ZALVANO020F010
                                    " LEFT JOIN XTM_STAFF STAFF_DOCTOR " & _
                                    " ON MHC_M.DOCTOR_CD = STAFF_DOCTOR.STAFF_CD " & _
                                    " LEFT JOIN MTM_HSP_CNL " & _
-                                   " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
+                                   " ON MHC_M.HSP_START_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_CNL " & _
                                    " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_OUT_HSP_CNL.OUT_HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_OUTCOME " & _
@@ -1184,7 +1184,7 @@ Partial Public Class ZALVANO020F010
                                    " LEFT JOIN XTM_STAFF STAFF_DOCTOR " & _
                                    " ON MHC_M.DOCTOR_CD = STAFF_DOCTOR.STAFF_CD " & _
                                    " LEFT JOIN MTM_HSP_CNL " & _
-                                   " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
+                                   " ON MHC_M.HSP_START_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_CNL " & _
                                    " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_OUT_HSP_CNL.OUT_HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_OUTCOME " & _
@@ -1229,7 +1229,7 @@ Partial Public Class ZALVANO020F010
                         If String.IsNullOrEmpty(dte095ZALVANO020F010.Text) AndAlso String.IsNullOrEmpty(dte097ZALVANO020F010.Text) Then
                             ' Both boxes empty still writes a condition, so that the keyword
                             ' written above is always followed by one.
-                            sql.AppendLine(" MHC_M.ISSUE_DT IS NULL ")
+                            sql.AppendLine(" MHC_M.ISSUE_DT = '' ")
 
                         Else
                             If String.IsNullOrEmpty(dte097ZALVANO020F010.Text) Then
@@ -1814,7 +1814,7 @@ Partial Public Class ZALVANO020F010
                                    " LEFT JOIN XTM_STAFF STAFF_DOCTOR " & _
                                    " ON MHC_M.DOCTOR_CD = STAFF_DOCTOR.STAFF_CD " & _
                                    " LEFT JOIN MTM_HSP_CNL " & _
-                                   " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
+                                   " ON MHC_M.HSP_START_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_CNL " & _
                                    " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_OUT_HSP_CNL.OUT_HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_OUTCOME " & _
@@ -2431,7 +2431,7 @@ Partial Public Class ZALVANO020F010
                                    " LEFT JOIN XTM_STAFF STAFF_DOCTOR " & _
                                    " ON MHC_M.DOCTOR_CD = STAFF_DOCTOR.STAFF_CD " & _
                                    " LEFT JOIN MTM_HSP_CNL " & _
-                                   " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
+                                   " ON MHC_M.HSP_START_CNL_CD = MTM_HSP_CNL.HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_CNL " & _
                                    " ON MHC_M.OUT_HSP_END_CNL_CD = MTM_OUT_HSP_CNL.OUT_HSP_CNL_CD" & _
                                    " LEFT JOIN MTM_OUT_HSP_OUTCOME " & _
