@@ -28,7 +28,7 @@ Partial Public Class ZALVANO020F010
             End If
 
             '対象データ無しの場合は処理対象外
-            If Not (pdtBack Is Nothing) AndAlso pdtBack.Rows.Count > 0 AndAlso pdtBack.Select("LENDITEM_CD = '2' AND MAIN_DPM_FLG = 0").Length = 0 Then
+            If pdtBack Is Nothing OrElse pdtBack.Rows.Count = 0 OrElse pdtBack.Select("LENDITEM_CD = '2' AND MAIN_DPM_FLG = 0").Length = 0 Then
                 Exit Sub
             End If
 
