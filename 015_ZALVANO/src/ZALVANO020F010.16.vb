@@ -389,7 +389,7 @@ Partial Public Class ZALVANO020F010
                                " WHERE OUT_HSP_DT IS NULL " & _
                                " ) HSP_NOT_OUT " & _
                                " ON HSP.PATIENT_NO = HSP_NOT_OUT.PATIENT_NO " & _
-                               " AND HSP_NOT_OUT.PATIENT_NO IS NULL " & _
+                               " WHERE HSP_NOT_OUT.PATIENT_NO IS NULL " & _
                                " )HSP_DT GROUP BY HSP_DT.PATIENT_NO " & _
                   " ) HSP_MAX " & _
                   " ON HSP_SEL.PATIENT_NO = HSP_MAX.PATIENT_NO AND HSP_SEL.OUT_HSP_DT < HSP_MAX.OUT_HSP_DT " & _
