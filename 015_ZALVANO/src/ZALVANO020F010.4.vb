@@ -715,7 +715,7 @@ Partial Public Class ZALVANO020F010
         log(clsSysMst.logLevel.DBG, "dgv053ZALVANO020F010_CellClick", "（返納督促）一覧セルクリック時 Start")
         Try
             ' A header click gives RowIndex -1, and there is no row to act on.
-            If e.RowIndex <= -1 Then Return
+            If e.RowIndex <= -1 OrElse e.ColumnIndex <= -1 Then Return
             Cursor = Cursors.WaitCursor
 
             '********************************************************************
