@@ -485,7 +485,7 @@ Partial Public Class ZALVANO020F010
 
 
                                         If pTabPageNm = tpg002ZALVANO020F010.Name Then
-                                            .Item("SUMMARY_MAKER_CD_SAVE") = dtApp.SUMMARY_MAKER_CD
+                                            If htApp.Contains(pDatLend.LENDITEM_CD) Then .Item("SUMMARY_MAKER_CD_SAVE") = dtApp.SUMMARY_MAKER_CD
 
                                             ' A receipt date set while pSettingReceiptDt is False
                                             ' asks the caller to remove rows that now have a
@@ -706,15 +706,14 @@ Partial Public Class ZALVANO020F010
                     If pTabPageNm = tpg144ZALVANO020F010.Name Then
                         Dim datAim As datMTM_LENDAIM = Nothing
                         ' Only rows whose lend reason has FIXED_CD "1" and no expected return date
-                        ' are kept; every other row is deleted. Every remaining row's LENDAIM_CD
-                        ' must be a key in phtLendAim, because a missing key gives Nothing and the
-                        ' FIXED_CD read then throws.
+                        ' are kept; every other row is deleted, including a row whose LENDAIM_CD
+                        ' is empty or not a key in phtLendAim.
                         For i As Integer = pDtUpd.Rows.Count - 1 To 0 Step -1
                             '貸出事由マスタ・データクラス生成
                             datAim = CType(phtLendAim.Item(pDtUpd.Rows(i)("LENDAIM_CD").ToString()), datMTM_LENDAIM)
 
                             '確定区分が'1'かつ返却予定日が未設定の場合は削除しない
-                            If datAim.FIXED_CD = "1" AndAlso _
+                            If datAim IsNot Nothing AndAlso datAim.FIXED_CD = "1" AndAlso _
                                String.IsNullOrEmpty(pDtUpd.Rows(i)("EXPECTBACK_DT").ToString()) Then
                                 Continue For
                             End If
