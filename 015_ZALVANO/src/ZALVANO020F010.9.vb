@@ -285,7 +285,9 @@ Partial Public Class ZALVANO020F010
                     nIdx = csRowIndex.IndexOf(strKey)
                     ' csRowIndex, csRowEnabled and csRowDisabled are parallel lists, so the index
                     ' found in one selects the matching style in the others.
-                    dgv.DefaultCellStyle = CType(csRowEnabled(nIdx), DataGridViewCellStyle)
+                    If nIdx > -1 Then
+                        dgv.DefaultCellStyle = CType(csRowEnabled(nIdx), DataGridViewCellStyle)
+                    End If
 
                     '無理やり　選択なし
                     For Each aRow In dgv.Rows
@@ -522,7 +524,9 @@ Partial Public Class ZALVANO020F010
             End If
             ' This commits all pending row changes in the caller's table: deleted rows are removed
             ' and added or modified rows become Unchanged.
-            dt.AcceptChanges()
+            If Not dt Is Nothing Then
+                dt.AcceptChanges()
+            End If
 
             Return dt
 
