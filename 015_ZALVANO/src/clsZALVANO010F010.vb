@@ -387,7 +387,7 @@ Public NotInheritable Class clsZALVANO010F010
                         udtDataRow.SUMMARY_MAKER_CD = String.Empty
                         udtDataRow.SUMMARY_MAKER_NM = pFrm.rdo069ZALVANO010F010.Text
                     Else
-                        udtDataRow.SUMMARY_MAKER_CD = pFrm.cmb066ZALVANO010F010.Text
+                        udtDataRow.SUMMARY_MAKER_CD = pFrm.cmb072ZALVANO010F010.Text
                         udtDataRow.SUMMARY_MAKER_NM = pFrm.lbl073ZALVANO010F010.Text
                     End If
                     '2014/06/01 () Add Start -----
@@ -1012,7 +1012,7 @@ Public NotInheritable Class clsZALVANO010F010
                 ' chart history for the row's CH_NO, "1" reads the hospitalization history, and
                 ' "2" reads it only to blank the routes. Any other value leaves the row as the
                 ' grid gave it.
-                Select Case dtrDefaultRow("UNIT_CD").ToString
+                Select Case If(dtrDefaultRow Is Nothing, String.Empty, dtrDefaultRow("UNIT_CD").ToString)
                     Case "0"
                         '科歴情報取得
                         Dim _tblCh As DataTable
@@ -1065,8 +1065,8 @@ Public NotInheritable Class clsZALVANO010F010
                             dtrRow("OUT_HSP_OUTCOME_CD") = System.DBNull.Value
                             '入院経路
                             dtrRow("HSP_CNL_CD") = System.DBNull.Value
-                            '性別
-                            dtrRow("GENDER_CD") = _tblHsp.Rows(0)("HSP_DAYS")
+                            '入院日数
+                            dtrRow("HSP_DAYS") = _tblHsp.Rows(0)("HSP_DAYS")
                         End If
                     Case Else
                 End Select
