@@ -537,8 +537,8 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     If Not String.IsNullOrEmpty(dt.DefaultView.Sort) Then
                         ' A sort chosen on screen takes precedence over the order set for
                         ' pReturnOrder, so the output follows the on-screen order.
-                        ' SetColInfoReturn then takes its group columns from the first fields
-                        ' of this string.
+                        ' SetColInfoReturn takes its group columns from the order setting
+                        ' instead.
                         pOrderStatement = dt.DefaultView.Sort
                     Else
                         pOrderStatement = pFrm.GetSqlOrderReturn(pReturnOrder).Trim
@@ -648,8 +648,8 @@ Partial Public NotInheritable Class clsZALVANO020F010
         Try
 
             ' dtStatus is loaded here and read by GetSummaryStatus, so this method must run
-            ' before SetInfoReturnHsp or SetInfoReturnHspCh. It also needs pOrderStatement to
-            ' be set already, because it splits that string below.
+            ' before SetInfoReturnHsp or SetInfoReturnHspCh. It splits the order string of the
+            ' order setting below.
             dtStatus = cliMTM_LENDITEM_MNGSTATUS.getAll()
 
             pColInfReturn = New ColInfo_Return
@@ -691,7 +691,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             ' _01RepresentativeDoctor and _08Dept read parts 0 to 3, _20Period_No reads none,
             ' and every other case reads parts 0 and 1. An order string with fewer
             ' comma-separated parts throws IndexOutOfRangeException.
-            StrOrder = pOrderStatement.Split(CST_CHR_COMMA)
+            StrOrder = pFrm.GetSqlOrderReturn(pReturnOrder).Trim.Split(CST_CHR_COMMA)
 
             Select Case pReturnOrder
                 Case ZALVANO020F010.Enum_ReturnOrder.MainChRepresentativeDoctor_UnitCh
@@ -824,7 +824,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             ' The status name is looked up only when a status code was found; otherwise
             ' StatusRnm1 stays Nothing and is written as such.
             If Not String.IsNullOrEmpty(st.StatusCd) Then
-                dMngStatus = dtStatus.Select("MNGSTATUS_CD = '2'")
+                dMngStatus = dtStatus.Select("LENDITEM_CD = '" & CST_INT_TWO.ToString & "' AND MNGSTATUS_CD = '" & st.StatusCd.Replace("'", "''") & "'")
                 If dMngStatus.Length > 0 Then
                     st.StatusRnm1 = dMngStatus(0)("MNGSTATUS1_RNM").ToString
                 End If
