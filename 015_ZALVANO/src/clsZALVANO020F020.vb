@@ -783,7 +783,7 @@ Public NotInheritable Class clsZALVANO020F020
                 Dim hspSelValue As String
 
                 '「① 基本情報」の条件取得
-                If .pnl002ZALVANO020F020.Visible = True Then
+                If CheckPageList.Contains(.pnl002ZALVANO020F020.Name) Then
 
                     '滞納者を除く
                     If .pnl002ZALVANO020F020.Visible = True AndAlso
