@@ -1098,9 +1098,9 @@ Public NotInheritable Class sqlZALVANO010F010
         " RECORD_COUNT AS CNT, " &
         " RECORD_MNGSTATUS_CD AS MNGSTATUS_CD, " &
         " RECORD_KEEPLCT_CD AS KEEPLCT_CD, " &
+        " RECORD_BARCODE AS BARCODE, " &
         " RECORD_ARG_STATUS_CD AS ARG_STATUS_CD, " &
         " RECORD_RECIPIENT_CD AS RECIPIENT_CD, " &
-        " RECORD_BARCODE AS BARCODE, " &
         " '' AS SUMMARY_MAKER_CD, " &
         " '' AS SUMMARY_APPROVAL_DT, " &
         " TR.BYOREKI_NO, " &
