@@ -141,23 +141,23 @@ Public Const strSqlDetailSel_GENDER_CD As String = " AND BI.GENDER_CD = @B_GENDE
 Public Const strSqlDetailSel_GENDER_CD_NULL As String = " AND BI.GENDER_CD IS NULL "
 
 ''' <summary>
-''' BETWEEN includes both ends, but the one-sided FROM and TO forms use strict &gt; and &lt;. A
-''' row dated exactly on the bound is returned when both ends are given and dropped when only
+''' BETWEEN includes both ends, and the one-sided FROM and TO forms use &gt;= and &lt;= to match. A
+''' row dated exactly on the bound is returned whether both ends are given or only
 ''' one is given. The same holds for every date filter below.
 ''' </summary>
 Public Const strSqlDetailSel_FIRSTHSPVST_DT_BETWEEN As String = " AND BI.FIRSTHSPVST_DT BETWEEN @B_FIRSTHSPVST_DTFROM AND @B_FIRSTHSPVST_DTTO"
-Public Const strSqlDetailSel_FIRSTHSPVST_DT_FROM As String = " AND BI.FIRSTHSPVST_DT > @B_FIRSTHSPVST_DTFROM"
-Public Const strSqlDetailSel_FIRSTHSPVST_DT_TO As String = " AND BI.FIRSTHSPVST_DT < @B_FIRSTHSPVST_DTTO"
+Public Const strSqlDetailSel_FIRSTHSPVST_DT_FROM As String = " AND BI.FIRSTHSPVST_DT >= @B_FIRSTHSPVST_DTFROM"
+Public Const strSqlDetailSel_FIRSTHSPVST_DT_TO As String = " AND BI.FIRSTHSPVST_DT <= @B_FIRSTHSPVST_DTTO"
 Public Const strSqlDetailSel_FIRSTHSPVST_DT_NULL As String = " AND BI.FIRSTHSPVST_DT IS NULL "
 
 Public Const strSqlDetailSel_LASTLEFTHSP_DT_BETWEEN As String = " AND BI.LASTLEFTHSP_DT BETWEEN @B_LASTLEFTHSP_DTFROM AND @B_LASTLEFTHSP_DTTO"
-Public Const strSqlDetailSel_LASTLEFTHSP_DT_FROM As String = " AND BI.LASTLEFTHSP_DT > @B_LASTLEFTHSP_DTFROM"
-Public Const strSqlDetailSel_LASTLEFTHSP_DT_TO As String = " AND BI.LASTLEFTHSP_DT < @B_LASTLEFTHSP_DTTO"
+Public Const strSqlDetailSel_LASTLEFTHSP_DT_FROM As String = " AND BI.LASTLEFTHSP_DT >= @B_LASTLEFTHSP_DTFROM"
+Public Const strSqlDetailSel_LASTLEFTHSP_DT_TO As String = " AND BI.LASTLEFTHSP_DT <= @B_LASTLEFTHSP_DTTO"
 Public Const strSqlDetailSel_LASTLEFTHSP_DT_NULL As String = " AND BI.LASTLEFTHSP_DT IS NULL "
 
 Public Const strSqlDetailSel_LASTHSPVST_DT_BETWEEN As String = " AND BI.LASTHSPVST_DT BETWEEN @B_LASTHSPVST_DTFROM AND @B_LASTHSPVST_DTTO"
-Public Const strSqlDetailSel_LASTHSPVST_DT_FROM As String = " AND BI.LASTHSPVST_DT > @B_LASTHSPVST_DTFROM"
-Public Const strSqlDetailSel_LASTHSPVST_DT_TO As String = " AND BI.LASTHSPVST_DT < @B_LASTHSPVST_DTTO"
+Public Const strSqlDetailSel_LASTHSPVST_DT_FROM As String = " AND BI.LASTHSPVST_DT >= @B_LASTHSPVST_DTFROM"
+Public Const strSqlDetailSel_LASTHSPVST_DT_TO As String = " AND BI.LASTHSPVST_DT <= @B_LASTHSPVST_DTTO"
 Public Const strSqlDetailSel_LASTHSPVST_DT_NULL As String = " AND BI.LASTHSPVST_DT IS NULL "
 
 Public Const strSqlDetailSel_HSP_BYOREKI_NO As String = " AND SRH_HSP.BYOREKI_NO = @HSP_BYOREKI_NO"
@@ -173,8 +173,8 @@ Public Const strSqlDetailSel_HSP_DOCTOR_CD As String = " AND SRH_HSP.DOCTOR_CD =
 Public Const strSqlDetailSel_HSP_DOCTOR_CD_NULL As String = " AND SRH_HSP.DOCTOR_CD IS NULL "
 
 Public Const strSqlDetailSel_HSP_OUT_HSP_DT_BETWEEN As String = " AND SRH_HSP.OUT_HSP_DT BETWEEN @HSP_OUT_HSP_DTFROM AND @HSP_OUT_HSP_DTTO"
-Public Const strSqlDetailSel_HSP_OUT_HSP_DT_FROM As String = " AND SRH_HSP.OUT_HSP_DT > @HSP_OUT_HSP_DTFROM"
-Public Const strSqlDetailSel_HSP_OUT_HSP_DT_TO As String = " AND SRH_HSP.OUT_HSP_DT < @HSP_OUT_HSP_DTTO"
+Public Const strSqlDetailSel_HSP_OUT_HSP_DT_FROM As String = " AND SRH_HSP.OUT_HSP_DT >= @HSP_OUT_HSP_DTFROM"
+Public Const strSqlDetailSel_HSP_OUT_HSP_DT_TO As String = " AND SRH_HSP.OUT_HSP_DT <= @HSP_OUT_HSP_DTTO"
 Public Const strSqlDetailSel_HSP_OUT_HSP_DT_NULL As String = " AND SRH_HSP.OUT_HSP_DT IS NULL "
 
 Public Const strSqlDetailSel_CH_BYOREKI_NO As String = " AND SRH_CH.BYOREKI_NO = @CH_BYOREKI_NO"
@@ -194,8 +194,8 @@ Public Const strSqlDetailSel_CH_DOCTOR_CD_NULL As String = " AND SRH_CH.DOCTOR_C
 ''' their names suggests.
 ''' </summary>
 Public Const strSqlDetailSel_CH_OUT_HSP_DT_BETWEEN As String = " AND SRH_CH.END_DT BETWEEN @CH_END_DTFROM AND @CH_END_DTTO"
-Public Const strSqlDetailSel_CH_OUT_HSP_DT_FROM As String = " AND SRH_CH.END_DT > @CH_END_DTFROM"
-Public Const strSqlDetailSel_CH_OUT_HSP_DT_TO As String = " AND SRH_CH.END_DT < @CH_END_DTTO"
+Public Const strSqlDetailSel_CH_OUT_HSP_DT_FROM As String = " AND SRH_CH.END_DT >= @CH_END_DTFROM"
+Public Const strSqlDetailSel_CH_OUT_HSP_DT_TO As String = " AND SRH_CH.END_DT <= @CH_END_DTTO"
 Public Const strSqlDetailSel_CH_OUT_HSP_DT_NULL As String = " AND SRH_CH.END_DT IS NULL "
 
 Public Const strSqlDetailSel_Special As String = " INNER JOIN" &
@@ -214,8 +214,8 @@ Public Const strSqlDetailSel_L_SLIP_CD As String = " AND SRH_LI.SLIP_CD = @L_SLI
 Public Const strSqlDetailSel_L_SLIP_CD_NULL As String = " AND SRH_LI.SLIP_CD IS NULL "
 
 Public Const strSqlDetailSel_L_ISSUE_DT_BETWEEN As String = " AND SRH_LI.ISSUE_DT BETWEEN @L_ISSUE_DTFROM AND @L_ISSUE_DTTO"
-Public Const strSqlDetailSel_L_ISSUE_DT_FROM As String = " AND SRH_LI.ISSUE_DT > @L_ISSUE_DTFROM"
-Public Const strSqlDetailSel_L_ISSUE_DT_TO As String = " AND SRH_LI.ISSUE_DT < @L_ISSUE_DTTO"
+Public Const strSqlDetailSel_L_ISSUE_DT_FROM As String = " AND SRH_LI.ISSUE_DT >= @L_ISSUE_DTFROM"
+Public Const strSqlDetailSel_L_ISSUE_DT_TO As String = " AND SRH_LI.ISSUE_DT <= @L_ISSUE_DTTO"
 Public Const strSqlDetailSel_L_ISSUE_DT_NULL As String = " AND SRH_LI.ISSUE_DT IS NULL "
 
 ''' <summary>
@@ -239,8 +239,8 @@ Public Const strSqlDetailSel_L_LCT_CD_NOT_NULL As String = " AND SRH_LI.LCT_CD I
 Public Const strSqlDetailSel_L_LCT_CD_NULL As String = " AND SRH_LI.LCT_CD IS NULL "
 
 Public Const strSqlDetailSel_L_EXPECTBACK_DT_BETWEEN As String = " AND SRH_LI.EXPECTBACK_DT BETWEEN @L_EXPECTBACK_DTFROM AND @L_EXPECTBACK_DTTO"
-Public Const strSqlDetailSel_L_EXPECTBACK_DT_FROM As String = " AND SRH_LI.EXPECTBACK_DT > @L_EXPECTBACK_DTFROM"
-Public Const strSqlDetailSel_L_EXPECTBACK_DT_TO As String = " AND SRH_LI.EXPECTBACK_DT < @L_EXPECTBACK_DTTO"
+Public Const strSqlDetailSel_L_EXPECTBACK_DT_FROM As String = " AND SRH_LI.EXPECTBACK_DT >= @L_EXPECTBACK_DTFROM"
+Public Const strSqlDetailSel_L_EXPECTBACK_DT_TO As String = " AND SRH_LI.EXPECTBACK_DT <= @L_EXPECTBACK_DTTO"
 Public Const strSqlDetailSel_L_EXPECTBACK_DT_NULL As String = " AND SRH_LI.EXPECTBACK_DT IS NULL "
 
 
