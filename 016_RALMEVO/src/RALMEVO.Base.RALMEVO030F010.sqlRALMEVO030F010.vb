@@ -24,8 +24,8 @@ Public Class sqlRALMEVO030F010
     Public Const itmPRE_CD As String = "PRE_CD" '準備コード
     Public Const itmUNIT_CD As String = "UNIT_CD" '準備単位コード
     Public Const itmSERIAL_NO As String = "SERIAL_NO" '連番
-    Public Const itmPATIENT_NO As String = "SLIP_CD" '伝票コード
-    Public Const itmSLIP_CD As String = "PATIENT_NO" '患者番号
+    Public Const itmPATIENT_NO As String = "PATIENT_NO" '患者番号
+    Public Const itmSLIP_CD As String = "SLIP_CD" '伝票コード
     Public Const itmRESULT_DT As String = "RESULT_DT" '結果日付
     Public Const itmRESULTUSER_CD As String = "RESULTUSER_CD" '結果担当者コード
     Public Const itmPREPARE_GRP_CD As String = "PREPARE_GRP_CD" '準備グループコード
@@ -1216,7 +1216,8 @@ Public Class sqlRALMEVO030F010
         ",LASTUPDUSER_CD       = @LASTUPDUSER_CD" &
         ",LASTUPD_DT           = @LASTUPD_DT" &
         " WHERE " &
-        "     PATIENT_NO      = @PATIENT_NO"
+        "     PATIENT_NO      = @PATIENT_NO" &
+        " AND (@DEPT_CD IS NULL OR DEPT_CD = @DEPT_CD)"
 
 
 End Class
