@@ -11,7 +11,7 @@ Public Class RALMEVO000F010
     ''' </summary>
     Private _Title As String = "処 理 名 称"
 
-    <DefaultValue("処理名称")> _
+    <DefaultValue("処 理 名 称")> _
     <Category("病歴大将")> _
     <Browsable(True)> _
     <Description("ヘッダーのタイトルを設定します。")>
