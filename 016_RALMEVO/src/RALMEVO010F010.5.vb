@@ -100,10 +100,10 @@ Partial Public Class RALMEVO010F010
                         ' at least one file in its folder.
                         Dim w_FileName As String = System.IO.Path.GetFileName(txts(i).Text)
 
-                        ' A null or empty folder part or file part fails without searching. A
-                        ' folder that does not exist makes GetFiles throw, and the Catch rethrows
-                        ' it instead of adding an error to the list.
+                        ' A null or empty folder part or file part, or a folder that does not
+                        ' exist, fails without searching and adds an error to the list.
                         If (String.IsNullOrEmpty(w_DirectoryPath) = True OrElse String.IsNullOrEmpty(w_FileName) = True OrElse _
+                            System.IO.Directory.Exists(w_DirectoryPath) = False OrElse _
                             System.IO.Directory.GetFiles(w_DirectoryPath, w_FileName).Length = 0) Then
 
                             addErrList("E0015", txts(i).Name, chks(i).Text,
@@ -553,7 +553,8 @@ Partial Public Class RALMEVO010F010
             ' Only direct subfolders whose names start with this kind's prefix are counted, so
             ' each kind is pruned on its own. The folder just created is among them.
             Dim w_FullPath As String() = System.IO.Directory.GetDirectories(w_backUpDirectoryName, w_backUpName & "*")
-            If w_FullPath.Length > w_SaveFileCostCnt Then
+            ' A count of 0 or less (missing or not a number) keeps every folder.
+            If w_SaveFileCostCnt > 0 AndAlso w_FullPath.Length > w_SaveFileCostCnt Then
                 Array.Sort(w_FullPath)
                 ' After sorting ascending, the oldest folders come first. With 7 folders and a
                 ' count of 5, indexes 0 and 1 are deleted, leaving the newest 5. Passing True to
