@@ -13,6 +13,8 @@ Partial Public Class RALMEVO010F010
             ' Without this Clear, a second load would throw ArgumentException on the first
             ' fixCode.Add, because Dictionary.Add rejects an existing key.
             fixCode.Clear()
+            Me.lendItmUnit.Clear()
+            Me.lendItmHsp1Rec1StartDt.Clear()
             Using clsDB As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
 
                 ' The _ALL entries join every matching code as "@code@" with nothing between them.
