@@ -358,7 +358,10 @@ Partial Public Class RALMEVO020F010
                     Me.sst001frmBase.Refresh()
 
                     '医療費情報ワーク作成
-                    setMTW_MED_COST_INFO(db)
+                    If Not setMTW_MED_COST_INFO(db) Then
+                        Me.clearMsgBar()
+                        Return
+                    End If
 
                     Try
 
