@@ -189,6 +189,8 @@ Partial Public Class clsRALMEVO_BT4
                 wk_Diff = DateDiff(DateInterval.DayOfYear, hspDateTime, deathtDateTime)
                 If wk_Diff = 0 Then
                     wk_Rtn = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.DeceaseDivWithIn24)
+                ElseIf wk_Diff = 1 OrElse wk_Diff = 2 Then
+                    wk_Rtn = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.DeceaseDivWithIn48)
                 ElseIf wk_Diff >= 3 Then
                     wk_Rtn = String.Empty
                 End If
