@@ -277,7 +277,7 @@ Partial Public Class clsRALMEVO_BT4
                 Return False
             End If
 
-            If Not IsNumeric(patientNo) Then
+            If patientNo.TrimStart("0123456789".ToCharArray()).Length <> 0 Then
                 errFlg = "1"
                 errCode = "E0030"
                 errMsg = cliClsMsg.getMessage(errCode, New String() {"患者番号", "数字以外", Nothing}) & "[" & patientNo & "]"
@@ -373,10 +373,9 @@ Partial Public Class clsRALMEVO_BT4
               "連携項目の日付チェック Start")
 
         Try
-            ' This is a string comparison, not a date comparison, so it orders correctly only
-            ' for text written as yyyy/MM/dd. The boundary day itself fails because of <=. For
-            ' example, "1868/10/23" passes and "1868/10/22" is rejected.
-            If Not String.IsNullOrEmpty(dateItem) AndAlso (Not IsDate(dateItem) Or dateItem <= "1868/10/22") Then
+            ' The text is converted to a date before comparing, so the boundary day itself
+            ' passes. For example, "1868/10/22" passes and "1868/10/21" is rejected.
+            If Not String.IsNullOrEmpty(dateItem) AndAlso (Not IsDate(dateItem) OrElse CDate(dateItem) < New Date(1868, 10, 22)) Then
                 errFlg = "1"
                 errCode = "E0030"
                 errMsg = cliClsMsg.getMessage(errCode, New String() {"日付項目", "日付以外のデータ", Nothing}) & "[" & dateItem & "]"
