@@ -943,7 +943,17 @@ Public Class clsRALMEVO_BT4BM
                                                            & ",FORM_NM " _
                                                            & ",FORM_ENGLISHNM " _
                                                            & " FROM " _
-                                                           & " MTM_DISEASE_FORM ", False)
+                                                           & " MTM_DISEASE_FORM " _
+                                                           & " WHERE " _
+                                                           & "     MNG_DIV  = @MNG_DIV" _
+                                                           & " AND MNG_NO   = @MNG_NO" _
+                                                           & " AND FORM_CD  = @FORM_CD", False)
+                    Call pDb.setParamDa("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setParamDa("@MNG_NO", clsDB.Enum_dbType.dbInt)
+                    Call pDb.setParamDa("@FORM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    Call pDb.setValDa("@MNG_DIV", cliLORRIRIA_DISEASE.DISEASE_MNG_DIV)
+                    Call pDb.setValDa("@MNG_NO", cliLORRIRIA_DISEASE.DISEASE_MNG_NO)
+                    Call pDb.setValDa("@FORM_CD", cliLORRIRIA_DISEASE.ICDO_FORM_CD)
 
                     Using dt_Form As New DataTable
 #Enable Warning BC42105 ' 関数からすべてのパスで値を返すわけではありません
