@@ -204,7 +204,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         pDb.setParam("@WARD_SERIAL_NO", SqlDbType.Int)
                                         ' The reopened row takes over the deleted row's main-ward
                                         ' role. It gets -1 when the deleted row had MAIN_WARD_FLG
-                                        ' = -1, otherwise it is written as 0.
+                                        ' = -1, otherwise it keeps its stored value.
                                         pDb.setParam("@MAIN_WARD_FLG", SqlDbType.Int) 'New
 
                                         pDb.setParam("@LASTUPDUSER_CD", SqlDbType.VarChar)
@@ -219,7 +219,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         If cliWarDb0.MAIN_WARD_FLG = -1 Then
                                             pDb.setVal("@MAIN_WARD_FLG", CStr(-1))
                                         Else
-                                            pDb.setVal("@MAIN_WARD_FLG", CStr(0)) 'マスタのままでよい
+                                            pDb.setVal("@MAIN_WARD_FLG", CStr(cliWarDb1.MAIN_WARD_FLG)) 'マスタのままでよい
                                         End If
 
                                         pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)
