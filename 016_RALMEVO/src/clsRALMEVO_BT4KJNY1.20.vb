@@ -295,7 +295,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 End If
 
                                 '前回退院時の医療機関区分
-                                cliHsp.LAST_SELF_OTHER_HSP_DIV = CH.LAST_SELF_OTHER_HSP_DIV.ToString
+                                If String.IsNullOrEmpty(CH.LAST_SELF_OTHER_HSP_DIV) Then
+                                    cliHsp.LAST_SELF_OTHER_HSP_DIV = String.Empty
+                                Else
+                                    cliHsp.LAST_SELF_OTHER_HSP_DIV = CH.LAST_SELF_OTHER_HSP_DIV.ToString
+                                End If
                             End If
 
                             '疾患再入院フラグ
