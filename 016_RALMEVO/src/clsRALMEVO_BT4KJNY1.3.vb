@@ -206,7 +206,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         ' A new course always starts open: no discharge flag, zero
                                         ' end ages, zero stay days and zero counters.
                                         cliCh_WKDB.OUT_HSP_FLG = enumFlg.Invalid
-                                        cliCh_WKDB.MAIN_DPM_FLG = enumFlg.Invalid
+                                        cliCh_WKDB.MAIN_DPM_FLG = changeFlg(cliOneCsvData.MAIN_DPM_FLG)
                                         cliCh_WKDB.READMISSION_FLG = enumReadmissionFlg.Invalid
                                         cliCh_WKDB.END_AGE = "0"
                                         cliCh_WKDB.END_MONTH_AGE = "0"
