@@ -146,8 +146,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             'DPC病棟コード
                                             .WARD_CD = cliOneCsvData.WARD_CD
                                             '転科前の病棟に対して、退院日を設定する
-                                            If String.IsNullOrEmpty(.WARD_CD) Then
-                                                ' With no ward code in the record, the serial-1 main
+                                            If String.IsNullOrEmpty(.WARD_CD) = False Then
+                                                ' When the record carries a ward code, the serial-1 main
                                                 ' ward row of this change is deleted and then
                                                 ' inserted again, so it is replaced rather than
                                                 ' duplicated. It spans the change's start date to
