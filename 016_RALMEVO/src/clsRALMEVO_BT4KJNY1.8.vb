@@ -378,10 +378,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 cliLORRIRIA_DEATH.DEATH_DAY_AGE = cliTmpCH.END_DAY_AGE
                                 cliLORRIRIA_DEATH.DEATH_LCT_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.DeceaseLctHsp)   '死亡場所区分
 
-                                ' For a discharged course, the death division counts from this
-                                ' course's start. Otherwise it counts from the stored stay's
-                                ' admission date and time.
-                                If cliTmpCH.OUT_HSP_FLG = CStr(Enum_HSP_DAT_FLG.OutHsp) Then
+                                ' For a new stay, the death division counts from this course's
+                                ' start, which is the stay's admission. Otherwise it counts from
+                                ' the stored stay's admission date and time.
+                                If cliTmpCH.HSP_FLG = CStr(Enum_Hsp_Flg.Hsp) Then
                                     cliLORRIRIA_DEATH.DEATH_DIV = getDeathDiv(cliTmpCH.START_DT, cliTmpCH.START_TIME, cliLORRIRIA_DEATH.DEATH_DT, cliLORRIRIA_DEATH.DEATH_TIME)
                                 Else
                                     cliLORRIRIA_DEATH.DEATH_DIV = getDeathDiv(cliLORRIRIA_HSP.HSP_DT, cliLORRIRIA_HSP.HSP_TIME, cliLORRIRIA_DEATH.DEATH_DT, cliLORRIRIA_DEATH.DEATH_TIME)
@@ -493,7 +493,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' When lendItmUnit(1) is 0, the outHsp pattern is always used, whatever
                         ' the discharge flag.
                         If cliRALMEVO010F010.lendItmUnit(1) = 0 Then
-                            setLendMngPattern1(pDb, enum_HspIndex.outHsp, cliTmpCH.PATIENT_NO, cliTmpCH.HSP_HISTORY_NO, cliTmpCH.CH_NO, cliLORRIRIA_HSP.HSP_DT, cliTmpLORRIRIA_HSP.OUT_HSP_DT, cliTmpCH.END_DT, cliTmpCH.OUT_HSP_FLG)
+                            setLendMngPattern1(pDb, enum_HspIndex.outHsp, cliTmpCH.PATIENT_NO, cliTmpCH.HSP_HISTORY_NO, cliTmpCH.CH_NO, strHspDt, cliTmpLORRIRIA_HSP.OUT_HSP_DT, cliTmpCH.END_DT, cliTmpCH.OUT_HSP_FLG)
                         Else
                             Select Case cliOneCsvData.OUT_HSP_FLG
                                 Case "0"
