@@ -51,7 +51,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"終了していない科歴がある", "退院（終了）", Nothing})
                     Return (False)
-                ElseIf 0 < dateCompare(cliHsp_DB.HSP_DT, cliOneCsvData.HSP_DT) Then
+                ElseIf String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_DT) = False AndAlso 0 < dateCompare(cliHsp_DB.HSP_DT, cliOneCsvData.OUT_HSP_DT) Then
                     cliOneCsvData.ERR_FLG = "1"
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"退院日", "入院日より過去の日付", Nothing})
