@@ -86,7 +86,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 							' A Nothing item name means the item is not taken from the CSV and is
 							' skipped below. An empty name means the flagged item has no CSV
 							' column, which is reported as error E0016.
-							If Not sItemNm Is Nothing AndAlso sItemNm = String.Empty AndAlso Not .checkAvailableItem(cliItems.ItemName, cliLendInfo.strENV_00013, cliOneCsvData.DATA_TYPE, cliOneCsvData.HSP_FLG, cliOneCsvData.OUT_HSP_FLG) Then
+							If Not sItemNm Is Nothing AndAlso sItemNm <> String.Empty AndAlso Not .checkAvailableItem(sItemNm, cliLendInfo.strENV_00013, cliOneCsvData.DATA_TYPE, cliOneCsvData.HSP_FLG, cliOneCsvData.OUT_HSP_FLG) Then
 								'CSVフォーマットに無い項目がセットされていたら
 								sItemNm = String.Empty
 							End If
