@@ -17,7 +17,7 @@ Public Class DetailTests
     Private Shared Sub Clean()
         Exec("DELETE FROM MTM_DEPT WHERE DEPT_CD IN ('Y1','Y2')", "DELETE FROM MTM_WARD WHERE WARD_CD IN ('Y91','Y92')",
              "DELETE FROM MTM_MED_AGENCY WHERE MED_AGENCY_CD IN ('T9201','T9202')", "DELETE FROM MTM_HSP_ITM WHERE LASTUPDUSER_CD='ZMSR'",
-             "DELETE FROM MTM_HSP_ITM_CNT WHERE ITEM_CD='006' AND CNT_CD='Y9'")
+             "DELETE FROM MTM_HSP_ITM_CNT WHERE ITEM_CD='006' AND CNT_CD='Y9'", "DELETE FROM MTM_MED_AGENCY_GRP WHERE MED_AGENCY_GRP_CD IN ('YG1','YG2')")
     End Sub
 
     ''' <summary>the criterion's tab brought to the front and its check box ticked, as a person does</summary>
@@ -93,6 +93,41 @@ Public Class DetailTests
             Dim item = Query("SELECT ITEM_NM FROM MTM_HSP_ITM WHERE ITEM_CD='006'").Rows(0)(0).ToString
             Assert.Equal({"9000000001", "9000000002", item & ":006", "9000000002", "9000000001"}, got.Skip(8))
             Assert.Equal({"T9201", "T9201", "T9201", "T9201"}, picked)
+        Finally
+            Clean()
+        End Try
+    End Sub
+
+    ''' <summary>医療機関グループ: 紹介元 (科歴) group YG1 finds only the chart referred by its institution T9201, 紹介先 (入退院) group YG2 only the admission sent to T9202.</summary>
+    <Fact>
+    Public Sub InstitutionGroupSearchFindsOnlyItsInstitutions()
+        StartUp()
+        PutPatients()
+        Clean()
+        Exec(Masters)
+        For Each p In {"1", "2"}
+            Exec(String.Format("INSERT INTO MTM_MED_AGENCY_GRP (MED_AGENCY_GRP_CD,MED_AGENCY_GRP_NM,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('YG{0}',N'詳細グループ{0}',{0},'0001',GETDATE())", p),
+                 String.Format("UPDATE MTM_MED_AGENCY SET MED_AGENCY_GRP_CD='YG{0}' WHERE MED_AGENCY_CD='T920{0}'", p),
+                 String.Format("UPDATE LORRIRIA_CH SET INTRODUCED_CD='T920{0}' WHERE PATIENT_NO='900000000{0}'", p),
+                 String.Format("UPDATE LORRIRIA_HSP SET REFERENCE_CD='T920{0}' WHERE PATIENT_NO='900000000{0}'", p))
+        Next
+        Dim got As New List(Of String)
+        Try
+            Dim msgs = RunSta(
+                Sub()
+                    Using frm As frmBase = OpenFromMenu("MSR010F010")
+                        Ctl(Of Button)(frm, "btn002MSR010F010").PerformClick()          '詳細１
+                        Tick(frm, "chk421MSR010C020")                                    '紹介元医療機関グループ (科歴)
+                        Ctl(Of ComboBox)(frm, "cmb422MSR010C020").SelectedValue = "YG1"
+                        got.Add(Found(frm))
+                        Ctl(Of CheckBox)(frm, "chk421MSR010C020").Checked = False
+                        Tick(frm, "chk572MSR010C020")                                    '紹介先医療機関グループ (入退院)
+                        Ctl(Of ComboBox)(frm, "cmb573MSR010C020").SelectedValue = "YG2"
+                        got.Add(Found(frm))
+                        frm.Close()
+                    End Using
+                End Sub)
+            Assert.True(got.SequenceEqual({"9000000001", "9000000002"}), String.Join(" | ", got.Concat(msgs)))
         Finally
             Clean()
         End Try
