@@ -44,4 +44,32 @@ Public Class SearchTests
         Dim res = Query("SELECT DISTINCT PATIENT_NO FROM MTT_SEARCH_RESULT WHERE USER_CD='0001' AND SEARCH_NO=1")
         Assert.True(res.Rows.Count = 1 AndAlso res.Rows(0)(0).ToString = "9000000002", String.Join(" | ", msgs))
     End Sub
+
+    ''' <summary>特殊 患者番号ファイル指定: a line with a decimal part is skipped, and the ten-digit number on the next line is searched.</summary>
+    <Fact>
+    Public Sub PatientNumberFileSkipsADecimalLine()
+        StartUp()
+        PutPatients()
+        Exec("DELETE FROM MTT_SEARCH_RESULT WHERE USER_CD='0001' AND SEARCH_NO=1")
+        Dim file = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(file, {"1.5", "9000000002"})
+        Try
+            Dim msgs = RunSta(
+                Sub()
+                    Using frm As frmBase = OpenFromMenu("MSR010F010")
+                        Ctl(Of Button)(frm, "btn011MSR010F010").PerformClick()          '特殊
+                        Dim tab = Ctl(Of TabControl)(frm, "tab001MSR000C020")
+                        tab.SelectedTab = Ctl(Of TabPage)(frm, "tpg174MSR010C110")
+                        Ctl(Of RadioButton)(frm, "rdo228MSR010C110").Checked = True
+                        Ctl(Of Control)(frm, "txt229MSR010C110").Text = file
+                        Ctl(Of Button)(frm, "btn070MSR010F010").PerformClick()
+                        frm.Close()
+                    End Using
+                End Sub)
+            Dim res = Query("SELECT DISTINCT PATIENT_NO FROM MTT_SEARCH_RESULT WHERE USER_CD='0001' AND SEARCH_NO=1")
+            Assert.True(res.Rows.Count = 1 AndAlso res.Rows(0)(0).ToString = "9000000002", String.Join(" | ", msgs))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
 End Class
