@@ -1043,13 +1043,12 @@ Public Class MSR000F020
 
         Try
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
-                Using dt As New DataTable
+                Dim dt As New DataTable
 
-                    db.setSQLDa(sql, False)
-                    db.execQueryDa(dt)
-                    Return dt
+                db.setSQLDa(sql, False)
+                db.execQueryDa(dt)
+                Return dt
 
-                End Using
             End Using
         Catch ex As Exception
             Throw
