@@ -308,19 +308,16 @@ Partial Public Class MSR000F040
         Call log(clsSysMst.logLevel.NRM, "getData", "データ取得 START")
         Try
             'データ取得
-            Using _dt As New DataTable
-                Using db As New clsDB(clsSysMst.ctlConfigData)
-                    With db
-                        .setSQLDa(pSql)
-                        .setParamDa(pParam, pType)
-                        .setValDa(pParam, pSetData)
-                        .execQueryDa(_dt)
-                    End With
-                End Using
-                ' The table is returned from inside its Using block, so it is disposed before the
-                ' caller reads it. Dispose on a DataTable does not clear its rows.
-                Return _dt
+            Dim _dt As New DataTable
+            Using db As New clsDB(clsSysMst.ctlConfigData)
+                With db
+                    .setSQLDa(pSql)
+                    .setParamDa(pParam, pType)
+                    .setValDa(pParam, pSetData)
+                    .execQueryDa(_dt)
+                End With
             End Using
+            Return _dt
 
         Catch ex As Exception
             Throw
