@@ -691,7 +691,7 @@ Partial Class MSR010C070
         Me.cmb174MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb174MSR010C070.FormattingEnabled = True
         Me.cmb174MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb174MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb174MSR010C070.LinkControl = ""
         Me.cmb174MSR010C070.Location = New System.Drawing.Point(848, 116)
         Me.cmb174MSR010C070.MaxLength = 2
         Me.cmb174MSR010C070.Name = "cmb174MSR010C070"
