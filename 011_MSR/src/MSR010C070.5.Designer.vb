@@ -12,7 +12,7 @@ Partial Class MSR010C070
         Me.cmb171MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb171MSR010C070.FormattingEnabled = True
         Me.cmb171MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb171MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb171MSR010C070.LinkControl = ""
         Me.cmb171MSR010C070.Location = New System.Drawing.Point(848, 89)
         Me.cmb171MSR010C070.MaxLength = 2
         Me.cmb171MSR010C070.Name = "cmb171MSR010C070"
@@ -60,7 +60,7 @@ Partial Class MSR010C070
         Me.cmb168MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb168MSR010C070.FormattingEnabled = True
         Me.cmb168MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb168MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb168MSR010C070.LinkControl = ""
         Me.cmb168MSR010C070.Location = New System.Drawing.Point(848, 62)
         Me.cmb168MSR010C070.MaxLength = 2
         Me.cmb168MSR010C070.Name = "cmb168MSR010C070"
@@ -108,7 +108,7 @@ Partial Class MSR010C070
         Me.cmb165MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb165MSR010C070.FormattingEnabled = True
         Me.cmb165MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb165MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb165MSR010C070.LinkControl = ""
         Me.cmb165MSR010C070.Location = New System.Drawing.Point(848, 35)
         Me.cmb165MSR010C070.MaxLength = 2
         Me.cmb165MSR010C070.Name = "cmb165MSR010C070"
@@ -156,7 +156,7 @@ Partial Class MSR010C070
         Me.cmb162MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb162MSR010C070.FormattingEnabled = True
         Me.cmb162MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb162MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb162MSR010C070.LinkControl = ""
         Me.cmb162MSR010C070.Location = New System.Drawing.Point(848, 8)
         Me.cmb162MSR010C070.MaxLength = 2
         Me.cmb162MSR010C070.Name = "cmb162MSR010C070"
@@ -204,7 +204,7 @@ Partial Class MSR010C070
         Me.cmb159MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb159MSR010C070.FormattingEnabled = True
         Me.cmb159MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb159MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb159MSR010C070.LinkControl = ""
         Me.cmb159MSR010C070.Location = New System.Drawing.Point(302, 116)
         Me.cmb159MSR010C070.MaxLength = 2
         Me.cmb159MSR010C070.Name = "cmb159MSR010C070"
@@ -252,7 +252,7 @@ Partial Class MSR010C070
         Me.cmb156MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb156MSR010C070.FormattingEnabled = True
         Me.cmb156MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb156MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb156MSR010C070.LinkControl = ""
         Me.cmb156MSR010C070.Location = New System.Drawing.Point(302, 89)
         Me.cmb156MSR010C070.MaxLength = 2
         Me.cmb156MSR010C070.Name = "cmb156MSR010C070"
@@ -300,7 +300,7 @@ Partial Class MSR010C070
         Me.cmb153MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb153MSR010C070.FormattingEnabled = True
         Me.cmb153MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb153MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb153MSR010C070.LinkControl = ""
         Me.cmb153MSR010C070.Location = New System.Drawing.Point(302, 62)
         Me.cmb153MSR010C070.MaxLength = 2
         Me.cmb153MSR010C070.Name = "cmb153MSR010C070"
@@ -348,7 +348,7 @@ Partial Class MSR010C070
         Me.cmb150MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb150MSR010C070.FormattingEnabled = True
         Me.cmb150MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb150MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb150MSR010C070.LinkControl = ""
         Me.cmb150MSR010C070.Location = New System.Drawing.Point(302, 35)
         Me.cmb150MSR010C070.MaxLength = 2
         Me.cmb150MSR010C070.Name = "cmb150MSR010C070"
@@ -396,7 +396,7 @@ Partial Class MSR010C070
         Me.cmb147MSR010C070.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb147MSR010C070.FormattingEnabled = True
         Me.cmb147MSR010C070.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.cmb147MSR010C070.LinkControl = "lbl020MSR010C060"
+        Me.cmb147MSR010C070.LinkControl = ""
         Me.cmb147MSR010C070.Location = New System.Drawing.Point(302, 8)
         Me.cmb147MSR010C070.MaxLength = 2
         Me.cmb147MSR010C070.Name = "cmb147MSR010C070"
