@@ -636,7 +636,7 @@ Partial Class MSR010C110
         'chk022MSR010C110
         '
         Me.chk022MSR010C110.Enabled = False
-        Me.chk022MSR010C110.LinkControls = New String() {"txt010MSR010C020", "lik011MSR010C020"}
+        Me.chk022MSR010C110.LinkControls = New String(-1) {}
         Me.chk022MSR010C110.Location = New System.Drawing.Point(61, 274)
         Me.chk022MSR010C110.Name = "chk022MSR010C110"
         Me.chk022MSR010C110.Size = New System.Drawing.Size(186, 19)
