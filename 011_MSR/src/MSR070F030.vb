@@ -481,7 +481,7 @@ Public Class MSR070F030
                       & ",( ISNULL((SELECT MAX(OPE_DOCTOR_SERIAL_NO) AS MAX_NO " _
                       & " FROM LORRIRIA_OPE_DOCTOR WHERE PATIENT_NO = MTW_SEARCH_WORK.PATIENT_NO  " _
                       & " AND HSP_HISTORY_NO = MTW_SEARCH_WORK.HSP_HISTORY_NO  " _
-                      & " AND CH_NO = MTW_SEARCH_WORK.CH_NO  ),0) + 1 ) AS MAXNO" _
+                      & " AND CH_NO = MTW_SEARCH_WORK.CH_NO  ),0) + ROW_NUMBER() OVER (PARTITION BY MTW_SEARCH_WORK.PATIENT_NO, MTW_SEARCH_WORK.HSP_HISTORY_NO, MTW_SEARCH_WORK.CH_NO ORDER BY MTW_SEARCH_WORK.SERIAL_NO) ) AS MAXNO" _
                       & ",@OPE_DOCTOR_DIV" _
                       & ",@DOCTOR_CD," _
                       & "@LASTUPD_DT," _
