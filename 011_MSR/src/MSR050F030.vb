@@ -716,13 +716,13 @@ Public Class MSR050F030
 
         ' Runs after the flag update. Here @FLG_ON holds the chosen readmission value, not the on
         ' constant. A value of '0' clears LAST_OUT_HSP_DT. Otherwise an existing date is kept and
-        ' an empty one is filled from h.HSP_DT.
+        ' an empty one is filled from h.OUT_HSP_DT.
         .setSQL(" UPDATE c   " _
              & "  SET c.LASTUPD_DT                     =@LASTUPD_DT   " _
              & "    ,c.LASTUPDUSER_CD                 =@LASTUPDUSER_CD" _
              & ",c.LAST_OUT_HSP_DT                = " _
              & "(CASE WHEN @FLG_ON = '0'   THEN NULL" _
-             & " WHEN c.LAST_OUT_HSP_DT IS NULL THEN h.HSP_DT" _
+             & " WHEN c.LAST_OUT_HSP_DT IS NULL THEN h.OUT_HSP_DT" _
              & " ELSE c.LAST_OUT_HSP_DT END)  " _
              & " FROM MTW_SEARCH_WORK  " _
              & "      INNER JOIN LORRIRIA_CH AS c  " _
