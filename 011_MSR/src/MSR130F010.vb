@@ -95,6 +95,7 @@ Public Class MSR130F010
         Finally
             ' Drops this form's reference after nextForm.
             MSR130L020 = Nothing
+            Me.Cursor = Cursors.Default
         End Try
 
     End Sub
