@@ -94,6 +94,7 @@ Public Class MSR140F010
         Finally
 
             frm = Nothing
+            Me.Cursor = Cursors.Default
 
         End Try
 
