@@ -377,11 +377,10 @@ Public Class MSR070F010
         Try
 
             nonPar = MyBase.NonExecClm
-            ' ReDim takes an upper bound, so this allocates Length + 2 slots. With 3 base names,
-            ' indices 0 to 2 hold them, 3 holds the kana column name and 4 stays Nothing. Callers
-            ' therefore see one trailing Nothing. If the base returns Nothing, this fails on
-            ' .Length.
-            ReDim non(nonPar.Length + 1)
+            ' ReDim takes an upper bound, so this allocates Length + 1 slots. With 3 base names,
+            ' indices 0 to 2 hold them and 3 holds the kana column name. If the base returns
+            ' Nothing, this fails on .Length.
+            ReDim non(nonPar.Length)
             idx = 0
             For Each par As String In MyBase.NonExecClm
                 non(idx) = par
