@@ -132,7 +132,7 @@ Partial Public Class MSR090F010
     Public Overrides Function NonExecClm() As String()
         Try
             Dim addSList = MyBase.NonExecClm()
-            Dim sList() As String = New String(addSList.Length + 1 + 1 - 1) {}
+            Dim sList() As String = New String(addSList.Length + 1 - 1) {}
             Dim IDX As Integer
 
             IDX = 0
