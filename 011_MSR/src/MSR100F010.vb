@@ -288,9 +288,8 @@ Partial Public Class MSR100F010
         Try
             strNonExecClm = MyBase.NonExecClm
             ' ReDim takes an upper bound, not a length. With 3 base names the array has indices 0
-            ' to 4: the base names fill 0 to 2, the added name goes to 3, and index 4 stays
-            ' Nothing.
-            ReDim strRtn(strNonExecClm.Length + 1)
+            ' to 3: the base names fill 0 to 2 and the added name goes to 3.
+            ReDim strRtn(strNonExecClm.Length)
             Dim s As Integer = 0
 
             ' The base list is read a second time here. The copy only fits if this call returns no
