@@ -182,12 +182,11 @@ Public Class MSR160F010
         Dim baseList As String()
         Try
             baseList = MyBase.NonExecClm
-            ' ReDim takes the upper bound, not the length, so this gives Length + 2 slots. With 3
-            ' base names, indices 0 to 2 hold those names, index 3 holds the kana column and index
-            ' 4 stays Nothing. Callers therefore always receive one trailing Nothing entry. If the
+            ' ReDim takes the upper bound, not the length, so this gives Length + 1 slots. With 3
+            ' base names, indices 0 to 2 hold those names and index 3 holds the kana column. If the
             ' base returns Nothing, Length throws NullReferenceException, which the Catch
             ' rethrows.
-            ReDim nonlist(baseList.Length + 1)
+            ReDim nonlist(baseList.Length)
             c = 0
             ' MyBase.NonExecClm is called a second time here. The slots sized above assume that
             ' both calls return the same number of names.
