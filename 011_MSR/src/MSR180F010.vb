@@ -156,9 +156,9 @@ Public Class MSR180F010
         Try
             Dim clm As String() = MyBase.NonExecClm
 
-            ' In VB the bound is the upper index, so this array holds clm.Length + 2 slots. With 3
-            ' base names, indices 0 to 2 take them, 3 takes the kana column, and 4 stays Nothing.
-            Dim retclm(clm.Length + 1) As String  '//非出力項目加算
+            ' In VB the bound is the upper index, so this array holds clm.Length + 1 slots. With 3
+            ' base names, indices 0 to 2 take them and 3 takes the kana column.
+            Dim retclm(clm.Length) As String  '//非出力項目加算
 
             Dim nonExecCount As Integer = 0
             ' This calls MyBase.NonExecClm a second time. It must return no more names than clm
