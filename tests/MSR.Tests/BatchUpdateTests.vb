@@ -88,6 +88,18 @@ Public Class BatchUpdateTests
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2021, 3, 4)), String.Join(" | ", msgs))
     End Sub
 
+    ''' <summary>再入院 on: an empty 前回退院日 takes the admission's discharge date, not its admission date.</summary>
+    <Fact>
+    Public Sub ReadmissionSetsThePreviousDischargeDate()
+        Dim msgs = RunUpdate("btn015MSR020F010",
+            Sub(dlg)
+                Ctl(Of CheckBox)(dlg, "chk024MSR050F030").Checked = True
+                Ctl(Of ComboBox)(dlg, "cmb025MSR050F030").SelectedValue = CStr(clsConst.Enum_CheckBox_Flg.CheckOn)
+            End Sub)
+        Dim dt = Query("SELECT LAST_OUT_HSP_DT FROM LORRIRIA_CH WHERE PATIENT_NO LIKE '90000000%'")
+        Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2020, 4, 10)), String.Join(" | ", msgs))
+    End Sub
+
     <Fact>
     Public Sub DiagnosesCancerRegistryDateIsSet()
         Dim msgs = RunUpdate("btn019MSR020F010",
