@@ -111,6 +111,27 @@ Public Class BatchUpdateTests
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) Not IsDBNull(r(0)) AndAlso CDate(r(0)) = New Date(2021, 5, 6)), String.Join(" | ", msgs))
     End Sub
 
+    ''' <summary>がん登録状況 of a chart's two diagnoses, both ticked: the chart's expected count is 2.</summary>
+    <Fact>
+    Public Sub CancerRegistryStatusCountsEveryDiagnosisOfTheChart()
+        StartUp()
+        PutPatients()
+        Exec("DELETE FROM MTM_CNR_REG_STATUS WHERE REG_STATUS_CD='91'",
+             "INSERT INTO MTM_CNR_REG_STATUS (REG_STATUS_CD,REG_STATUS_NM,REG_STATUS_RNM,FIXED_CD,DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('91',N'登録予定',N'予定','1',91,'0001',GETDATE())",
+             "INSERT INTO LORRIRIA_DISEASE (PATIENT_NO,HSP_HISTORY_NO,CH_NO,DISEASE_SERIAL_NO,DISEASE,ICD10_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('9000000001',1,1,2,N'病名二','A01','0001',GETDATE())")
+        Dim msgs = ListTests.WithList("btn019MSR020F010",
+            Sub(list)
+                Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                Ctl(Of Button)(list, "btn007MSR000F020").PerformClick()      '更新
+                Dim dlg As Form = list.OwnedForms.Single()
+                Ctl(Of CheckBox)(dlg, "chk041MSR060F030").Checked = True
+                Ctl(Of Control)(dlg, "cmb042MSR060F030").Text = "91"
+                Ctl(Of Button)(dlg, "btn005MSR000F010").PerformClick()       '実行
+            End Sub)
+        Dim dt = Query("SELECT CNR_REG_EXPECTED_COUNT FROM LORRIRIA_CH WHERE PATIENT_NO LIKE '90000000%' ORDER BY PATIENT_NO")
+        Assert.True(dt.Rows.Count = 2 AndAlso CInt(dt.Rows(0)(0)) = 2 AndAlso CInt(dt.Rows(1)(0)) = 1, String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)) & " | " & String.Join(" | ", msgs))
+    End Sub
+
     <Fact>
     Public Sub SupplementaryItemIsMoved()
         StartUp()
