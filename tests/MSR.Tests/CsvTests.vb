@@ -71,4 +71,35 @@ Public Class CsvTests
         End Try
         Assert.Equal({"患者番号,病名1,病名2", "9000000001,病名,病名二", "9000000002,病名,"}, lines)
     End Sub
+
+    ''' <summary>CSV項目設定 (MSR200F010): a new pattern keeps the repeat count of the table whose count is REPEAT_COUNT31.</summary>
+    <Fact>
+    Public Sub NewPatternKeepsTheRepeatCountOfTable31()
+        StartUp()
+        PutPatients()
+        Exec("DELETE FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD='31'", "DELETE FROM MTM_SEARCH_CSV_TBL WHERE TABLE_CD='31'",
+             "INSERT INTO MTM_SEARCH_CSV_TBL (TABLE_NM,TABLE_CD,DSPORDER,TABLE_DSP_NM,LASTUPDUSER_CD) VALUES ('LORRIRIA_CBCOMMENT','31',31,N'分娩コメント','0001')",
+             "INSERT INTO MTM_SEARCH_CSV_FIELD (DSP_FIELD_NM,FIELD_NM,NONDSP_FLG,TABLE_CD,FIELD_CD,HSP_SPT,LASTUPDUSER_CD) VALUES (N'コメント','COMMENT',0,'31','1',0,'0001')",
+             "UPDATE MTM_SEARCH_CSV_PATTERN SET REPEAT_COUNT31='1' WHERE SCREEN_CD='MSR030F020' AND PTN_NO=0",
+             "DELETE FROM MTM_SEARCH_CSV_PTN_FIELD WHERE SCREEN_CD='MSR030F020' AND PTN_NO>0", "DELETE FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020' AND PTN_NO>0")
+        Dim ptn As Integer
+        Try
+            Dim msgs = ListTests.WithList("btn007MSR020F010",
+                Sub(list)
+                    Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                    Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                    Dim dlg As Form = list.OwnedForms.Single()
+                    Ctl(Of Button)(dlg, "btn050MSR000F030").PerformClick()       'ＣＳＶ登録
+                    Dim setting = dlg.OwnedForms.OfType(Of MSR.MSR200F010)().Single()
+                    Ctl(Of BT_Number)(setting, "num009MSR200F010").Text = "3"      'the fourth table's box: 分娩コメント
+                    setting.UpdProc(MSR.MSR200F010.ENUM_UPD_MODE.INS, ptn, "コメント3")     'as MSR200F020's 登録 calls it
+                    setting.Close()
+                End Sub)
+        Finally
+            Exec("DELETE FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD='31'", "DELETE FROM MTM_SEARCH_CSV_TBL WHERE TABLE_CD='31'",
+                 "UPDATE MTM_SEARCH_CSV_PATTERN SET REPEAT_COUNT31=NULL WHERE SCREEN_CD='MSR030F020' AND PTN_NO=0")
+        End Try
+        Dim dt = Query("SELECT REPEAT_COUNT31 FROM MTM_SEARCH_CSV_PATTERN WHERE SCREEN_CD='MSR030F020' AND PTN_NO=" & ptn)
+        Assert.True(dt.Rows.Count = 1 AndAlso dt.Rows(0)(0).ToString = "3", ptn & ": " & String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+    End Sub
 End Class
