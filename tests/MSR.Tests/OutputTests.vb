@@ -86,4 +86,30 @@ Public Class OutputTests
         IO.File.Delete(xls(0))
         Assert.Contains(name, Enumerable.Range(1, 30).Select(Function(c) CStr(data.Cells(2, c).Value)))
     End Sub
+
+    ''' <summary>補足項目２ 出力 (MSR110F020) with thirteen date items, more than its three report pages hold: the dialog opens
+    ''' with its print buttons, without an error.</summary>
+    <Fact>
+    Public Sub Asst2OutputOpensWithThirteenDateItems()
+        StartUp()
+        PutPatients()
+        Exec("DELETE FROM MTM_ASST2_ITM WHERE ITEM_CD LIKE '9%'")
+        For i = 1 To 13
+            Exec(String.Format("INSERT INTO MTM_ASST2_ITM (ITEM_CD,ITEM_NM,ITEM_RNM,ITEM_TYPE,SPT_FIELD_NM,DSPORDER,OUT_DSPORDER,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('9{0:00}',N'日付{0}',N'日付{0}','4','DATE{0}',{1},{1},'0001',GETDATE())", i, 100 + i))
+        Next
+        Dim opened As Boolean, msgs As List(Of String)
+        Try
+            msgs = ListTests.WithList("btn039MSR020F010",
+                Sub(list)
+                    Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                    Ctl(Of Button)(list, "btn006MSR000F020").PerformClick()      '出力
+                    Dim dlg = list.OwnedForms.OfType(Of MSR.MSR110F020)().SingleOrDefault(Function(f) Not f.IsDisposed)
+                    opened = dlg IsNot Nothing AndAlso Ctl(Of Button)(dlg, "btn026MSR000F030").Enabled
+                End Sub)
+        Finally
+            Exec("DELETE FROM MTM_ASST2_ITM WHERE ITEM_CD LIKE '9%'")
+        End Try
+        Assert.DoesNotContain(msgs, Function(m) m.Contains("(S"))
+        Assert.True(opened, String.Join(" | ", msgs))
+    End Sub
 End Class
