@@ -139,8 +139,8 @@ Public NotInheritable Class sqlMSR060F030
     ''' Compared with MTM_CNR_REG_STATUS.FIXED_CD in sqlUpdCNR_REG_EXP_CNT_Set,
     ''' sqlUpdCNR_REG_CNT_Set and sqlSelCNR_Cnt. Their count subqueries are identical, so the value
     ''' bound here alone decides which statuses are counted, and only the target column separates
-    ''' the expected count from the count. Each count is tied to the work row's SERIAL_NO, so it
-    ''' covers disease rows with that serial, not every disease under the chart.
+    ''' the expected count from the count. Each count covers every disease row of the chart
+    ''' (PATIENT_NO, HSP_HISTORY_NO, CH_NO).
     ''' </summary>
     Public Const prmFIX_CD                  As String = "@FIX_CD"
 #End Region
@@ -305,8 +305,7 @@ Public NotInheritable Class sqlMSR060F030
        " WHERE MTM_CNR_REG_STATUS.FIXED_CD      = @FIX_CD " & _
        "  AND i.PATIENT_NO                     = MTW_SEARCH_WORK.PATIENT_NO " & _
        "  AND i.HSP_HISTORY_NO                 = MTW_SEARCH_WORK.HSP_HISTORY_NO " & _
-       "  AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO  " & _
-       "  AND i.DISEASE_SERIAL_NO              = MTW_SEARCH_WORK.SERIAL_NO)      " & _
+       "  AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO  )      " & _
        "  , c.LASTUPD_DT                   =@LASTUPD_DT     " & _
        "  , c.LASTUPDUSER_CD               =@LASTUPDUSER_CD  " & _
        " FROM MTW_SEARCH_WORK " & _
@@ -329,8 +328,7 @@ Public NotInheritable Class sqlMSR060F030
        " WHERE MTM_CNR_REG_STATUS.FIXED_CD      = @FIX_CD " & _
        "  AND i.PATIENT_NO                     = MTW_SEARCH_WORK.PATIENT_NO " & _
        "  AND i.HSP_HISTORY_NO                 = MTW_SEARCH_WORK.HSP_HISTORY_NO " & _
-       "  AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO  " & _
-       "  AND i.DISEASE_SERIAL_NO              = MTW_SEARCH_WORK.SERIAL_NO)     " & _
+       "  AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO  )     " & _
        "  , c.LASTUPD_DT                    =@LASTUPD_DT    " & _
        "  , c.LASTUPDUSER_CD                =@LASTUPDUSER_CD  " & _
        " FROM MTW_SEARCH_WORK " & _
@@ -351,8 +349,7 @@ Public NotInheritable Class sqlMSR060F030
        " WHERE MTM_CNR_REG_STATUS.FIXED_CD      = @FIX_CD " & _
        "  AND i.PATIENT_NO                     = MTW_SEARCH_WORK.PATIENT_NO " & _
        "  AND i.HSP_HISTORY_NO                 = MTW_SEARCH_WORK.HSP_HISTORY_NO " & _
-       "  AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO  " & _
-       "  AND i.DISEASE_SERIAL_NO              = MTW_SEARCH_WORK.SERIAL_NO"
+       "  AND i.CH_NO                          = MTW_SEARCH_WORK.CH_NO  "
 
     '------------------------------------------------------------------------------------
     '　フォーム２のがん登録抽出日　　
