@@ -36,6 +36,32 @@ Public Class BatchUpdateTests
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Select(nameColumn & "='一括名称'").Length = 2, String.Join(" | ", msgs))
     End Sub
 
+    ''' <summary>手術医師の追加 on a chart's two operations: the doctors added in one run are numbered 1 and 2 across the chart.</summary>
+    <Fact>
+    Public Sub SurgeonsAddedToAChartsOperationsAreNumberedInTurn()
+        StartUp()
+        PutPatients()
+        Exec("INSERT INTO LORRIRIA_OPE (PATIENT_NO,HSP_HISTORY_NO,CH_NO,OPE_SERIAL_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('9000000001',1,1,2,'0001',GETDATE())",
+             "DELETE FROM LORRIRIA_OPE_DOCTOR WHERE PATIENT_NO LIKE '90000000%'")
+        Dim dt As DataTable, msgs As List(Of String)
+        Try
+            msgs = ListTests.WithList("btn024MSR020F010",
+                Sub(list)
+                    Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                    Ctl(Of Button)(list, "btn007MSR000F020").PerformClick()      '更新
+                    Dim dlg As Form = list.OwnedForms.Single()
+                    Ctl(Of CheckBox)(dlg, "chk012MSR070F030").Checked = True
+                    Ctl(Of Control)(dlg, "cmb016MSR070F030").Text = "01"
+                    Ctl(Of Control)(dlg, "cmb019MSR070F030").Text = "0001"
+                    Ctl(Of Button)(dlg, "btn005MSR000F010").PerformClick()       '実行
+                End Sub)
+            dt = Query("SELECT OPE_DOCTOR_SERIAL_NO FROM LORRIRIA_OPE_DOCTOR WHERE PATIENT_NO='9000000001' ORDER BY OPE_SERIAL_NO")
+        Finally
+            Exec("DELETE FROM LORRIRIA_OPE_DOCTOR WHERE PATIENT_NO LIKE '90000000%'")
+        End Try
+        Assert.True(String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)) = "1,2", String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)) & " | " & String.Join(" | ", msgs))
+    End Sub
+
     <Theory>
     <InlineData("btn028MSR020F010")>
     <InlineData("btn032MSR020F010")>
