@@ -475,6 +475,7 @@ Partial Public Class ZALVANO010F010
 
                                         Return Nothing
                                     End If
+                                    Exit For
 
                                 Next
 
