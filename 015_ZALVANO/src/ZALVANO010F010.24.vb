@@ -414,7 +414,7 @@ Partial Public Class ZALVANO010F010
 
                                     If dtLend Is Nothing OrElse dtLend.Rows.Count = 0 Then
                                         If Not eSearchMode = clsZALVANO020F020.Enum_SelType.DetailSelect Then
-                                            If rdo146ZALVANO010F010.Checked = True Then
+                                            If rdo146ZALVANO010F010.Checked = True AndAlso eSearchMode = clsZALVANO020F020.Enum_SelType.NormalSelect Then
                                                 If i = 0 Then
                                                     strSql = strSql_BarCodeNo
                                                     ' aryPrms is cleared here, so every parameter the
