@@ -371,7 +371,7 @@ Partial Public Class ZALVANO010F010
 
                                             'バーコードの場合
 
-                                            If rdo226ZALVANO010F010.Checked = True Then
+                                            If rdo226ZALVANO010F010.Checked = True AndAlso eSearchMode = clsZALVANO020F020.Enum_SelType.NormalSelect Then
                                                 If intRetryCnt = 0 Then
                                                     '再検索時に前回のバーコードが残ってしまう不具合を解消する
                                                     strSQL = strNextSQL
