@@ -672,6 +672,7 @@ Partial Public Class ZALVANO010F010
                                     End If
                                     Return Nothing
                                 End If
+                                Exit For
                             Next
 
                             '監査検索後、バーコードの値クリア
