@@ -347,10 +347,11 @@ Partial Public Class ZALVANO010F010
                                     End If
                                     Return Nothing
                                 End If
+                                Exit For
 
                             Next
 
-                            ' Reached only when every pass returned rows, so the entry is kept for
+                            ' Reached only when a pass returned rows, so the entry is kept for
                             ' correction after a failed search.
                             msk386ZALVANO010F010.Text = Nothing
                         End With
