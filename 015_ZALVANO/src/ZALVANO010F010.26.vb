@@ -217,6 +217,7 @@ Partial Public Class ZALVANO010F010
                                 If db.statTran = True Then
                                     db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 End If
+                                dtbl.RejectChanges()
                                 Return False
                             End If
 
@@ -238,6 +239,7 @@ Partial Public Class ZALVANO010F010
                                 If db.statTran = True Then
                                     db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 End If
+                                dtbl.RejectChanges()
                                 Return False
                             End If
 
@@ -430,12 +432,13 @@ Partial Public Class ZALVANO010F010
                         iCnt = cliLorriria_Lend.addLendPrepare(db, dtLORRIRIA_LEND)
 
                         ' A zero count rolls back the preparations already written for earlier
-                        ' rows, and the method returns without touching the grid's change state.
+                        ' rows, and the grid's changes are put back to match.
                         If iCnt = 0 Then
                             ''ロールバック
                             If db.statTran = True Then
                                 db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
+                            dtbl.RejectChanges()
                             Return False
                         Else
                             row("UPDATED") = Enum_UpdateFlag.Updated
