@@ -613,6 +613,7 @@ Partial Public Class ZALVANO010F010
                                     If .statTran = True Then
                                         Call .ctlTran(clsDB.Enum_TranMode.RollBack)
                                     End If
+                                    dt.RejectChanges()
                                     Return False
                                 End If
 
