@@ -40,6 +40,8 @@ Partial Public Class ZALVANO010F010
 
         Catch ex As Exception
             ErrorProc(ex, True)
+        Finally
+            pbStaff_Borrower_LendUpdate_Bind = False
         End Try
 
     End Sub
@@ -131,6 +133,8 @@ Partial Public Class ZALVANO010F010
 
         Catch ex As Exception
             ErrorProc(ex, True)
+        Finally
+            pbStaff_Taker_LendUpdate_Bind = False
         End Try
 
     End Sub
