@@ -530,14 +530,16 @@ Partial Public Class ZALVANO010F010
                 pdtStaff_Taker_LendUpdate = cliCom.getTableFromRows(pdtStaff_Taker_LendUpdate, wDRs)
             End If
 
-            '2015/09/18 #26271対応 start
-            '帯出者コードの値が存在する時
-            If String.IsNullOrEmpty(cmb415ZALVANO010F010.Text) = False Then
-                Call cliCom.setComboValue(cmb415ZALVANO010F010, cmb415ZALVANO010F010.Text)
-            End If
-            '2015/09/18 #26271対応 end
+            Dim strTakerCd As String = cmb415ZALVANO010F010.Text
 
             cmb415ZALVANO010F010.DataSource = pdtStaff_Taker_LendUpdate
+
+            '2015/09/18 #26271対応 start
+            '帯出者コードの値が存在する時
+            If String.IsNullOrEmpty(strTakerCd) = False Then
+                Call cliCom.setComboValue(cmb415ZALVANO010F010, strTakerCd)
+            End If
+            '2015/09/18 #26271対応 end
 
         Catch ex As Exception
             Throw
