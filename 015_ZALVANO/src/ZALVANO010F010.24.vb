@@ -570,11 +570,12 @@ Partial Public Class ZALVANO010F010
             End If
 
             '職員マスタデータ
-            If Not String.IsNullOrEmpty(cmb169ZALVANO010F010.Text) Then
-                ' The typed value is re-applied before the data source is replaced.
-                cliCom.setComboValue(cmb169ZALVANO010F010, cmb169ZALVANO010F010.Text)
-            End If
+            Dim strBorrowerCd As String = cmb169ZALVANO010F010.Text
             cmb169ZALVANO010F010.DataSource = pdtStaff_Borrower_Lend
+            If Not String.IsNullOrEmpty(strBorrowerCd) Then
+                ' The typed value is re-applied after the data source is replaced.
+                cliCom.setComboValue(cmb169ZALVANO010F010, strBorrowerCd)
+            End If
         Catch ex As Exception
             Throw
         End Try
@@ -598,10 +599,11 @@ Partial Public Class ZALVANO010F010
             End If
 
             '職員マスタデータ
-            If Not String.IsNullOrEmpty(cmb181ZALVANO010F010.Text) Then
-                cliCom.setComboValue(cmb181ZALVANO010F010, cmb181ZALVANO010F010.Text)
-            End If
+            Dim strTakerCd As String = cmb181ZALVANO010F010.Text
             cmb181ZALVANO010F010.DataSource = pdtStaff_Taker_Lend
+            If Not String.IsNullOrEmpty(strTakerCd) Then
+                cliCom.setComboValue(cmb181ZALVANO010F010, strTakerCd)
+            End If
         Catch ex As Exception
             Throw
         End Try
