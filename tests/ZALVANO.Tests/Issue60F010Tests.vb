@@ -1,5 +1,5 @@
-' Issue 60, 受領貸出 (ZALVANO010F010): the receipt list's header prints the summary maker chosen in its combo. A part of
-' ZalvanoTests, whose helpers it uses.
+' Issue 60, 受領貸出 (ZALVANO010F010): the receipt list's header prints the summary maker chosen in its combo; 返却's
+' 条件検索 opens with only the fourth lend item ticked. A part of ZalvanoTests, whose helpers it uses.
 Imports Xunit
 Imports TELREMEX
 
@@ -45,5 +45,22 @@ Partial Public Class ZalvanoTests
             'B12 the summary's storage place, B13 its maker
             Assert.Equal({"001", "0001"}, {sh.GetRow(11).GetCell(1).ToString(), sh.GetRow(12).GetCell(1).ToString()})
         End Using
+    End Sub
+
+    ''' <summary>返却: with only the fourth lend item ticked, 条件検索 opens its search screen.</summary>
+    <Fact>
+    Public Sub ReturnSearchOpensWithOnlyTheFourthItem()
+        SeedData()
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                For Each c In {"215", "216", "217", "218", "219"}
+                    Ctl(Of CheckBox)(frm, "chk" & c & "ZALVANO010F010").Checked = (c = "218")
+                Next
+                Click(frm, "btn230ZALVANO010F010")
+                Dim srch = Child(Of ZALVANO.ZALVANO020F020)(frm)
+                Assert.Empty(msgs)
+                srch.Close()
+                frm.Close()
+            End Sub)
     End Sub
 End Class
