@@ -143,9 +143,9 @@ Public NotInheritable Class ZALVANO020E090
             'EXCEL出力機能（共通）
             If cliZALVANO020F010.exePutExcel(pFrm, pPrintFlg, objExcelSetting, tmpImageSaveFolder, dt, sDataShtInfo, sParmShtInfo, "Run_PageSet", clsZALVANO020F010.Enum_RunMacroMode.PrintMacro, 1, 2) Then  'ﾌﾟﾚﾋﾞｭｰ・印刷
                 excelFunc.putCompleateMsg(pPrintFlg)  '印刷・プレビュー完了メッセージ
+            Else
+                Return False
             End If
-            ' Returns True even when exePutExcel reports failure; only the completion message
-            ' is skipped in that case.
             Return True
 
         Catch ex As Exception
