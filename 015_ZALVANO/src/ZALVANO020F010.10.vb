@@ -422,7 +422,7 @@ Partial Public Class ZALVANO020F010
             End With
 
             '日付範囲チェック
-            ChkFromToDate(chk016ZALVANO020F010.Text, dte017ZALVANO020F010, dte019ZALVANO020F010)
+            If chk016ZALVANO020F010.Checked Then ChkFromToDate(chk016ZALVANO020F010.Text, dte017ZALVANO020F010, dte019ZALVANO020F010)
 
 
             ' nextErrForm runs only when at least one error was recorded, and in that case the
