@@ -1869,7 +1869,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                     'オリジナル並び順を取得
                     If Not String.IsNullOrEmpty(dt.DefaultView.Sort) Then
                         ' An on-screen sort takes precedence over the order set for
-                        ' pBackOrder, and SetColInfoBack splits whichever string ends up here.
+                        ' pBackOrder; SetColInfoBack takes its group columns from the order setting.
                         pOrderStatement = dt.DefaultView.Sort
                     Else
                         pOrderStatement = pFrm.GetSqlOrderBack(pBackOrder).Trim
@@ -2044,7 +2044,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
             ' _02Hsp reads parts 0 to 4 of the order string, while _01Hsp and _03Hsp read
             ' parts 0 and 1. A shorter string throws IndexOutOfRangeException.
-            StrOrder = pOrderStatement.Split(CST_CHR_COMMA)
+            StrOrder = pFrm.GetSqlOrderBack(pBackOrder).Trim.Split(CST_CHR_COMMA)
 
             Select Case pBackOrder
                 Case ZALVANO020F010.Enum_BackOrder.BorrowerDiv
