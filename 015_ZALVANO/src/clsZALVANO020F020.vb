@@ -284,18 +284,18 @@ Public NotInheritable Class clsZALVANO020F020
                 If pOrdConditionInfo.Contains(.chk016ZALVANO020F020.Name) Then
 
                     ' Both bounds empty means a search for a missing date. Only From gives a
-                    ' strictly-later test, only To gives a strictly-earlier test, and both give
-                    ' BETWEEN, which includes both ends. So a row dated exactly on From is not
-                    ' returned when From stands alone, but is returned when To is filled as well.
+                    ' same-or-later test, only To gives a same-or-earlier test, and both give
+                    ' BETWEEN, which includes both ends. So a row dated exactly on a bound is
+                    ' returned whether that bound stands alone or not.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk016ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk016ZALVANO020F020.Name), CtlValues).CtlValue2) Then
                         stbSql.Append(" AND BI.FIRSTHSPVST_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk016ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbSql.Append(" AND BI.FIRSTHSPVST_DT > @B_FIRSTHSPVST_DTFROM")
+                            stbSql.Append(" AND BI.FIRSTHSPVST_DT >= @B_FIRSTHSPVST_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk016ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbSql.Append(" AND BI.FIRSTHSPVST_DT < @B_FIRSTHSPVST_DTTO")
+                                stbSql.Append(" AND BI.FIRSTHSPVST_DT <= @B_FIRSTHSPVST_DTTO")
                             Else
                                 stbSql.Append(" AND BI.FIRSTHSPVST_DT BETWEEN @B_FIRSTHSPVST_DTFROM AND @B_FIRSTHSPVST_DTTO")
                             End If
@@ -306,17 +306,17 @@ Public NotInheritable Class clsZALVANO020F020
                 '最終退院日
                 If pOrdConditionInfo.Contains(.chk020ZALVANO020F020.Name) Then
 
-                    ' Same date rule as for the first admission date: both empty gives IS NULL, a
-                    ' single bound is exclusive, and two bounds are inclusive.
+                    ' Same date rule as for the first admission date: both empty gives IS NULL, and
+                    ' a single bound, like two, is inclusive.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk020ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk020ZALVANO020F020.Name), CtlValues).CtlValue2) Then
                         stbSql.Append(" AND BI.LASTLEFTHSP_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk020ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbSql.Append(" AND BI.LASTLEFTHSP_DT > @B_LASTLEFTHSP_DTFROM")
+                            stbSql.Append(" AND BI.LASTLEFTHSP_DT >= @B_LASTLEFTHSP_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk020ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbSql.Append(" AND BI.LASTLEFTHSP_DT < @B_LASTLEFTHSP_DTTO")
+                                stbSql.Append(" AND BI.LASTLEFTHSP_DT <= @B_LASTLEFTHSP_DTTO")
                             Else
                                 stbSql.Append(" AND BI.LASTLEFTHSP_DT BETWEEN @B_LASTLEFTHSP_DTFROM AND @B_LASTLEFTHSP_DTTO")
                             End If
@@ -333,10 +333,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbSql.Append(" AND BI.LASTHSPVST_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk024ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbSql.Append(" AND BI.LASTHSPVST_DT > @B_LASTHSPVST_DTFROM")
+                            stbSql.Append(" AND BI.LASTHSPVST_DT >= @B_LASTHSPVST_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk024ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbSql.Append(" AND BI.LASTHSPVST_DT < @B_LASTHSPVST_DTTO")
+                                stbSql.Append(" AND BI.LASTHSPVST_DT <= @B_LASTHSPVST_DTTO")
                             Else
                                 stbSql.Append(" AND BI.LASTHSPVST_DT BETWEEN @B_LASTHSPVST_DTFROM AND @B_LASTHSPVST_DTTO")
                             End If
@@ -388,10 +388,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbHspSql.Append(" AND SRH_HSP.OUT_HSP_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk041ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbHspSql.Append(" AND SRH_HSP.OUT_HSP_DT > @HSP_OUT_HSP_DTFROM")
+                            stbHspSql.Append(" AND SRH_HSP.OUT_HSP_DT >= @HSP_OUT_HSP_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk041ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbHspSql.Append(" AND SRH_HSP.OUT_HSP_DT < @HSP_OUT_HSP_DTTO")
+                                stbHspSql.Append(" AND SRH_HSP.OUT_HSP_DT <= @HSP_OUT_HSP_DTTO")
                             Else
                                 stbHspSql.Append(" AND SRH_HSP.OUT_HSP_DT BETWEEN @HSP_OUT_HSP_DTFROM AND @HSP_OUT_HSP_DTTO")
                             End If
@@ -446,10 +446,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbChSql.Append(" AND SRH_CH.END_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk058ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbChSql.Append(" AND SRH_CH.END_DT > @CH_END_DTFROM")
+                            stbChSql.Append(" AND SRH_CH.END_DT >= @CH_END_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk058ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbChSql.Append(" AND SRH_CH.END_DT < @CH_END_DTTO")
+                                stbChSql.Append(" AND SRH_CH.END_DT <= @CH_END_DTTO")
                             Else
                                 stbChSql.Append(" AND SRH_CH.END_DT BETWEEN @CH_END_DTFROM AND @CH_END_DTTO")
                             End If
@@ -500,10 +500,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbLendSql.Append(" AND SRH_LI.ISSUE_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk072ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbLendSql.Append(" AND SRH_LI.ISSUE_DT > @L_ISSUE_DTFROM")
+                            stbLendSql.Append(" AND SRH_LI.ISSUE_DT >= @L_ISSUE_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk072ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbLendSql.Append(" AND SRH_LI.ISSUE_DT < @L_ISSUE_DTTO")
+                                stbLendSql.Append(" AND SRH_LI.ISSUE_DT <= @L_ISSUE_DTTO")
                             Else
                                 stbLendSql.Append(" AND SRH_LI.ISSUE_DT BETWEEN @L_ISSUE_DTFROM AND @L_ISSUE_DTTO")
                             End If
@@ -594,10 +594,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT IS NULL ")
                     Else
                         If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk088ZALVANO020F020.Name), CtlValues).CtlValue2) Then
-                            stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT > @L_EXPECTBACK_DTFROM")
+                            stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT >= @L_EXPECTBACK_DTFROM")
                         Else
                             If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk088ZALVANO020F020.Name), CtlValues).CtlValue1) Then
-                                stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT < @L_EXPECTBACK_DTTO")
+                                stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT <= @L_EXPECTBACK_DTTO")
                             Else
                                 stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT BETWEEN @L_EXPECTBACK_DTFROM AND @L_EXPECTBACK_DTTO")
                             End If
