@@ -357,6 +357,23 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
+    Public Sub ReminderWithTheDischargeDateTickedAndNoDatesListsTheRecord()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_MNGSTATUS_CD='02' WHERE PATIENT_NO='" & PNO & "'")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返納督促 検索 with 退院日 ticked and both its boxes empty: the record discharged on 2026/10/20 is still listed
+                Ctl(Of CheckBox)(frm, "chk016ZALVANO020F010").Checked = True
+                Ctl(Of BT_Date)(frm, "dte017ZALVANO020F010").DateValue = Nothing
+                Ctl(Of BT_Date)(frm, "dte019ZALVANO020F010").DateValue = Nothing
+                Click(frm, "btn028ZALVANO020F010")
+                Dim g = Ctl(Of DataGridView)(frm, "dgv053ZALVANO020F010")
+                Assert.True(g.Rows.Count = 1, "no reminder rows: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReminderListAndCountSheetsPrint()
         PutOutputs()
         SeedData()
