@@ -374,6 +374,25 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
+    Public Sub ReminderListPrintsTheSummaryStatusName()
+        PutOutputs()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_RECEIPT_DT=NULL, RECORD_MNGSTATUS_CD='02', SUMMARY_MNGSTATUS_CD='03' WHERE PATIENT_NO='" & PNO & "'")
+        'the summary's own short name of its status 03, unlike the record's
+        Exec("UPDATE MTM_LENDITEM_MNGSTATUS SET MNGSTATUS1_RNM='サ所内' WHERE LENDITEM_CD='2' AND MNGSTATUS_CD='03'")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返納督促一覧 (Excel ZALVANO020E010): the summary status column shows the summary's status name
+                Click(frm, "btn028ZALVANO020F010")
+                Output(True)
+                Ctl(Of RadioButton)(frm, "rdo067ZALVANO020F010").Checked = True
+                Click(frm, "btn070ZALVANO020F010")
+                Assert.True(PrintedCells().Any(Function(c) c.Contains(PNO) AndAlso c.Contains("サ所内")), "status name not printed: " & String.Join(" ; ", PrintedCells()) & " " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReminderListAndCountSheetsPrint()
         PutOutputs()
         SeedData()
