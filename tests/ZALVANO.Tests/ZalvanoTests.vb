@@ -627,6 +627,23 @@ Public Class ZalvanoTests
     End Sub
 
     <Fact>
+    Public Sub PreparationLeavesOutAPatientStillInHospital()
+        SeedData()
+        ReadmissionLoan()
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返却督促準備: the loan is found while the patient is out of hospital
+                Click(frm, "btn147ZALVANO020F010")
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv156ZALVANO020F010").Rows.Count = 1, "no loan to prepare: " & Dbg(msgs))
+                'admitted again (a stay with no discharge date): the patient is left out
+                Exec("INSERT INTO LORRIRIA_HSP (PATIENT_NO,HSP_HISTORY_NO,BYOREKI_NO,DEPT_CD,HSP_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" & PNO & "',3,'B903','01','2026-11-20','ZZZZ',GETDATE())")
+                Click(frm, "btn147ZALVANO020F010")
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv156ZALVANO020F010").Rows.Count = 0, "patient in hospital listed: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PreparesALoan()
         SeedData("1")
         Run(Sub(msgs)
