@@ -447,6 +447,27 @@ Public Class ZalvanoTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OverdueLoanIsFoundByTheDetailSearchFromItsIssueDay()
+        SeedData()
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_MNGSTATUS_CD='04' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,EXPECTBACK_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',1,0,'1',1,'D2611-0901','01','001','2026/11/01','2026/11/15','1','0001','0001','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = OpenMenu("ZALVANO020F010")
+                '返却督促 条件検索 (ZALVANO020F020) by 受出月日 from 2026/11/01 alone: the loan issued that day is listed
+                Ctl(Of CheckBox)(frm, "chk084ZALVANO020F010").Checked = True
+                Click(frm, "btn104ZALVANO020F010")
+                Dim dlg = Child(Of ZALVANO.ZALVANO020F020)(frm)
+                Ctl(Of CheckBox)(dlg, "chk072ZALVANO020F020").Checked = True
+                Ctl(Of BT_Date)(dlg, "dte073ZALVANO020F020").DateValue = New Date(2026, 11, 1)
+                Ctl(Of BT_Date)(dlg, "dte075ZALVANO020F020").DateValue = Nothing
+                Click(dlg, "btn004ZALVANO000F010")
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv120ZALVANO020F010").Rows.Count = 1, "loan not found: " & Dbg(msgs))
+                frm.Close()
+            End Sub)
+    End Sub
+
     ''' <summary>受領: the discharged record found by patient number, selected on display, receiver and dates, received.</summary>
     Private Shared Sub Receive(frm As ZALVANO.ZALVANO010F010, msgs As List(Of String))
         Ctl(Of CheckBox)(frm, "chk003ZALVANO010F010").Checked = True
