@@ -142,7 +142,7 @@ Public NotInheritable Class sqlMRP030E010
                                          ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN L1_APG.ARG_STATUS_NM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN L1_APG.ARG_STATUS_RNM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN l.SUMMARY_COUNT ELSE NULL END" & _
-                                         ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN " & _
+                                         ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN " & _
                                           " RTRIM(CONVERT(char, l.SUMMARY_RECEIPT_DT , 111)) " & _
                                           " ELSE NULL END" & _
                                          ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN L2_MNG.MNGSTATUS_NM ELSE NULL END" & _
@@ -150,11 +150,11 @@ Public NotInheritable Class sqlMRP030E010
                                          ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN L2_LCT.KEEPLCT_NM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN L2_LCT.KEEPLCT_RNM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN L2_STAFF.STAFF_NM ELSE NULL END" & _
-                                         ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN " & _
+                                         ",CASE @LENDUNIT_S WHEN @LENDUNIT_VALB THEN " & _
                                           " RTRIM(CONVERT(char, l.SUMMARY_APPROVAL_DT , 111)) " & _
                                           " ELSE NULL END" & _
                                          ",CASE @LENDUNIT_1 WHEN @LENDUNIT_VALB THEN l.OTHER1_COUNT ELSE NULL END" & _
-                                         ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN " & _
+                                         ",CASE @LENDUNIT_1 WHEN @LENDUNIT_VALB THEN " & _
                                           " RTRIM(CONVERT(char, l.OTHER1_RECEIPT_DT , 111)) " & _
                                           " ELSE NULL END" & _
                                          ",CASE @LENDUNIT_1 WHEN @LENDUNIT_VALB THEN L3_MNG.MNGSTATUS_NM ELSE NULL END" & _
@@ -162,7 +162,7 @@ Public NotInheritable Class sqlMRP030E010
                                          ",CASE @LENDUNIT_1 WHEN @LENDUNIT_VALB THEN L3_LCT.KEEPLCT_NM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_1 WHEN @LENDUNIT_VALB THEN L3_LCT.KEEPLCT_RNM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_2 WHEN @LENDUNIT_VALB THEN l.OTHER2_COUNT ELSE NULL END" & _
-                                         ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN " & _
+                                         ",CASE @LENDUNIT_2 WHEN @LENDUNIT_VALB THEN " & _
                                           " RTRIM(CONVERT(char, l.OTHER2_RECEIPT_DT , 111)) " & _
                                           " ELSE NULL END" & _
                                          ",CASE @LENDUNIT_2 WHEN @LENDUNIT_VALB THEN L4_MNG.MNGSTATUS_NM ELSE NULL END" & _
@@ -170,7 +170,7 @@ Public NotInheritable Class sqlMRP030E010
                                          ",CASE @LENDUNIT_2 WHEN @LENDUNIT_VALB THEN L4_LCT.KEEPLCT_NM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_2 WHEN @LENDUNIT_VALB THEN L4_LCT.KEEPLCT_RNM ELSE NULL END" & _
                                          ",CASE @LENDUNIT_3 WHEN @LENDUNIT_VALB THEN l.OTHER3_COUNT ELSE NULL END" & _
-                                         ",CASE @LENDUNIT_M WHEN @LENDUNIT_VALB THEN " & _
+                                         ",CASE @LENDUNIT_3 WHEN @LENDUNIT_VALB THEN " & _
                                           " RTRIM(CONVERT(char, l.OTHER3_RECEIPT_DT , 111)) " & _
                                           " ELSE NULL END" & _
                                          ",CASE @LENDUNIT_3 WHEN @LENDUNIT_VALB THEN L5_MNG.MNGSTATUS_NM ELSE NULL END" & _
