@@ -458,6 +458,7 @@ Public Class MRP040R110
                                                         )
                                 Case Else
                                     sql = Nothing
+                                    Continue For
                             End Select
                         Else
                             ' In the combo texts, MTM_ASST2_ITM is an INNER JOIN on the field
@@ -588,6 +589,7 @@ Public Class MRP040R110
                                                         )
                                 Case Else
                                     sql = Nothing
+                                    Continue For
                             End Select
 
                         End If
