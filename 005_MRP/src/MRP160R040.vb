@@ -83,10 +83,8 @@ Public Class MRP160R040
                         ' Copies the open loans of each item listed in MTW_SEARCH_LENDITM for
                         ' this host. DSPORDER is renumbered from 1 in w.DSPORDER order; for
                         ' example, work orders 4, 9, 15 become 1, 2, 3. Two loans on one item
-                        ' take two consecutive numbers. A work row with no loan at all still
-                        ' passes the BACK_DT IS NULL test, because every l column is NULL, and
-                        ' is inserted with empty loan fields. An item whose loans are all
-                        ' returned gets no row.
+                        ' take two consecutive numbers. An item with no loan at all, or whose
+                        ' loans are all returned, gets no row.
                         Dim strSQL As String = _
                                 "INSERT INTO MTW_SEARCH_LEND " & _
                                       "(" & _
@@ -137,7 +135,7 @@ Public Class MRP160R040
                                 ",@LASTUPDUSER_CD" & _
                                 ",@LASTUPD_DT" & _
                                 "  FROM MTW_SEARCH_LENDITM AS w" & _
-                                "  LEFT JOIN LORRIRIA_LEND		 AS l" & _
+                                "  INNER JOIN LORRIRIA_LEND		 AS l" & _
                                 "	 ON w.PATIENT_NO		= l.PATIENT_NO" & _
                                 "									AND w.HSP_HISTORY_NO	= l.HSP_HISTORY_NO" & _
                                 "									AND w.CH_NO				= l.CH_NO" & _
