@@ -98,7 +98,7 @@ Public Class MRP030R000
 		' Order: clear the header and work rows, insert the header, fill the work table, close
 		' the connection, then print. Clearing first keeps rows from an earlier run under the
 		' same host out of this report. Returns False when no print setting exists for this
-		' form and class name, or when printing fails.
+		' form and class name, when no work row is written, or when printing fails.
 		clsSysMst.logEx(TELREMEX.clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理 START")
 
 		'諸変数定義
@@ -138,7 +138,7 @@ Public Class MRP030R000
 					clsReportFunc.exeHeaderIns(db, getHeaderData(), True)
 
 					'ワークレコード設定
-					setWorkData(db)
+					If Not setWorkData(db) Then Return False
 				End Using
 
 				'印刷部数分、印刷を行う
