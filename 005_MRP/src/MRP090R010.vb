@@ -125,9 +125,7 @@ Public Class MRP090R010
                     ' getDelSql returns the delete statement only when pMakeWork is True.
                     clsRF.exeWorkDel(cl, Me.getDelSql, "@HOST_NM", True)
                     clsRF.exeHeaderIns(cl, Me.getHeaderData, True)
-                    ' The Boolean result is discarded, so a False from setWorkData does not
-                    ' stop the preview or print.
-                    Call Me.setWorkData(cl)
+                    If Not Me.setWorkData(cl) Then Return False
                 End Using
 
                 'プレビュー処理
