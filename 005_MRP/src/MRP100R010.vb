@@ -150,7 +150,7 @@ Public Class MRP100R010
                         .execQueryDa(dtITM)
                     End With
                     rpt.exeHeaderIns(db, getHeaderData, True)   '帳票ヘッダー出力
-                    Call setWorkData(db)                    '帳票用ワーク取得
+                    If Not setWorkData(db) Then Return False '帳票用ワーク取得
                 End Using
                 ' Printing starts after the connection block has ended. A False from AcPrint is
                 ' passed back as is.
