@@ -109,7 +109,8 @@ Public Class MRP110R010
 #Region "印刷処理実行"
     ''' <summary>
     ''' This clears and refills the work data and header, then prints or previews. It returns False
-    ''' when no print setting exists or printing fails. Exceptions are rethrown to the caller.
+    ''' when no print setting exists, no work row is written or printing fails. Exceptions are
+    ''' rethrown to the caller.
     ''' </summary>
     Public Function exeReport() As Boolean
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
@@ -158,7 +159,7 @@ Public Class MRP110R010
                     'ヘッダ情報登録
                     report.exeHeaderIns(db, getHeaderData(), True)
                     'ワークデータ
-                    setWorkData(db)
+                    If Not setWorkData(db) Then Return False
 
                 End Using
                 ' The database connection is closed before printing. The work data must be fully
