@@ -109,8 +109,8 @@ Public Class MRP130R000
     ''' </summary>
     Public Overridable Function exeReport() As Boolean
 
-        ' Returns False when no print settings row exists or AcPrint fails. Any exception is
-        ' rethrown to the caller.
+        ' Returns False when no print settings row exists, no work row is written or AcPrint
+        ' fails. Any exception is rethrown to the caller.
         Const FUNCTION_NAME As String = "exeReport"
 
         logEx(clsSysMst.logLevel.DBG, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, FUNCTION_NAME, _
@@ -152,7 +152,7 @@ Public Class MRP130R000
                     rf.exeHeaderIns(db, getHeaderData(), True)
 
                     'ワークデータ登録処理実行
-                    setWorkData(db)
+                    If Not setWorkData(db) Then Return False
 
                 End Using
 
