@@ -67,7 +67,8 @@ Public Class MRP150R000
 
 #Region "印刷・プレビュー処理"
     ''' <summary>
-    ''' Returns False when no print setting exists, or when AcPrint returns False.
+    ''' Returns False when no print setting exists, when no work row is written, or when AcPrint
+    ''' returns False.
     ''' </summary>
     Public Overridable Function exeReport() As Boolean
         clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
@@ -108,7 +109,7 @@ Public Class MRP150R000
                     objReport.exeHeaderIns(db, getHeaderData(), True)
 
                     'ワーク作成
-                    setWorkData(db)
+                    If setWorkData(db) = False Then Return False
                 End Using
 
                 ' NUMBERPRINTED from the print setting is passed as the print count.
