@@ -137,7 +137,7 @@ Public Class MRP170R000
                     Call report.exeHeaderIns(db, getHeaderData, True)
                     '
                     ' ワーク情報作成
-                    Call setWorkData(db)
+                    If Not setWorkData(db) Then Return False
                 End Using
 
 
@@ -269,8 +269,7 @@ Public Class MRP170R000
 
                 ' The update inner-joins LORRIRIA_LEND on all five keys, so it counts only this run's
                 ' work rows that match a loan. It also returns 0 when no grid row was selected,
-                ' since nothing was inserted. exeReport runs this with Call and never reads the
-                ' result, so False here does not stop printing.
+                ' since nothing was inserted. exeReport then prints nothing and returns False.
                 If db.execNonQuery = 0 Then
                     Return False
                 End If
