@@ -126,9 +126,7 @@ Public Class MRP180R000
                     WorkReportFunc.exeHeaderDel(db, Me.GetType.Name, True)                                                      ' ヘッダー情報削除
                     WorkReportFunc.exeWorkDel(db, Me.getDelSql, "@HOST_NM", True)                                               ' ワーク削除
                     WorkReportFunc.exeHeaderIns(db, Me.getHeaderData, True)                                                     ' ヘッダー情報作成
-                    ' The Boolean returned here does not decide the print. Only AcPrint's result
-                    ' below sets the return value.
-                    Me.setWorkData(db)
+                    If Not Me.setWorkData(db) Then Return False
                 End Using
 
                 ' When AcPrint returns False, the work and header rows written above remain in
