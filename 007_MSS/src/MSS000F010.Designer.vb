@@ -58,7 +58,7 @@ Partial Class MSS000F010
         Me.lbl002MSS000F010.Name = "lbl002MSS000F010"
         Me.lbl002MSS000F010.Size = New System.Drawing.Size(193, 35)
         Me.lbl002MSS000F010.TabIndex = 0
-        Me.lbl002MSS000F010.Text = "処 理 名 称"
+        Me.lbl002MSS000F010.Text = "処理名称"
         Me.lbl002MSS000F010.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'pct003MSS000F010
