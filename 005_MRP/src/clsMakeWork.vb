@@ -521,9 +521,8 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                         "   AND c.MAIN_DPM_FLG           = @FLG_ON" & _
                                         "   AND a.{1}                    = @FLG_ON"
 
-                                ' CH_NO is not part of the join, so an LORRIRIA_ASST1 row of any
-                                ' chapter of the admission counts. The admission still needs a
-                                ' chapter with MAIN_DPM_FLG on.
+                                ' The flag is read as in case 1, from the chapter that has
+                                ' MAIN_DPM_FLG on.
                                 Case 2
                                     SQL_Update = _
                                         "UPDATE MTW_SEARCH_DPC " & _
@@ -538,16 +537,16 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                         " INNER JOIN LORRIRIA_ASST1       AS a" & _
                                         "    ON c.PATIENT_NO      = a.PATIENT_NO" & _
                                         "   AND c.HSP_HISTORY_NO  = a.HSP_HISTORY_NO" & _
+                                        "   AND c.CH_NO           = a.CH_NO" & _
                                         " WHERE w.HOST_NM                = @HOST_NM" & _
                                         "   AND c.MAIN_DPM_FLG           = @FLG_ON" & _
                                         "   AND a.{1}                    = @FLG_ON"
 
-                                ' For TABLE_CD 14, EXTRACT_OBJECT must be 1 or 2. Otherwise the
-                                ' String.Format below receives Nothing as its format and throws
-                                ' ArgumentNullException, which ends the build at this item;
-                                ' updates for earlier items have already run.
+                                ' For TABLE_CD 14, EXTRACT_OBJECT other than 1 or 2 runs no SQL
+                                ' and gets no header slot or hash entry.
                                 Case Else
                                     SQL_Update = Nothing
+                                    Continue For
                             End Select
 
                             'Field項目をSQL文にセットする
@@ -676,6 +675,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                                 nCntS, row.FIELD_NM, String.Format("a.{1}", Nothing, row.FIELD_NM))
                                     Case Else
                                         SQL_Update = Nothing
+                                        Continue For
                                 End Select
                             Else
                                 DpcCodeList.Add(String.Format("ASST_CD{0}", nCntS))
@@ -821,6 +821,7 @@ Public Class clsMakeWork : Inherits System.Runtime.ConstrainedExecution.Critical
                                                 nCntS, row.FIELD_NM, String.Format("a.{1}", Nothing, row.FIELD_NM))
                                     Case Else
                                         SQL_Update = Nothing
+                                        Continue For
                                 End Select
                             End If
 
