@@ -63,6 +63,23 @@ Public Class ExcelTests
         Assert.Equal("保管中", cell("カルテ管理状況"))
     End Sub
 
+    ''' <summary>MRP030E010 (patients): the summary's receipt and approval dates follow the summary's lending unit, not the
+    ''' カルテ's (here the summary is kept per patient, the カルテ per admission).</summary>
+    <Fact>
+    Public Sub PatientSummaryDatesFollowSummaryUnit()
+        MrpTest.StartUp()
+        MrpTest.Exec("UPDATE MTM_LENDITEM SET UNIT_CD='2' WHERE LENDITEM_CD='2'")     'サマリ per patient, カルテ stays '1'
+        Try
+            WritesWorkbook("MSR030F020", "MRP030E010")
+        Finally
+            MrpTest.Exec("UPDATE MTM_LENDITEM SET UNIT_CD='1' WHERE LENDITEM_CD='2'")
+        End Try
+        Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP030E010.xls")).Worksheets("データ"), Worksheet)
+        Dim cell = Function(title As String) CStr(data.Cells(2, Enumerable.Range(1, 300).First(Function(c) CStr(data.Cells(1, c).Value) = title)).Value)
+        Assert.Equal("2020/04/01", cell("サマリ受領日"))
+        Assert.Equal("2020/04/01", cell("サマリ承認日"))
+    End Sub
+
     ''' <summary>MRP050E020 (department stays): every title stands over its column, also where MTM_INFECTION lacks an
     ''' infection name (code 3 taken out for the run): 登録完了日 holds the stay's completion date; 病歴番号 has its title.</summary>
     <Fact>
