@@ -58,4 +58,18 @@ Public Class ReportTests
         Assert.Contains(Access.Application.Calls, Function(c) c.StartsWith("OpenReport " & cls & " "))
         Assert.Contains("PrintOut 1", Access.Application.Calls)
     End Sub
+
+    ''' <summary>MRP040R110 (admissions, all): a supplementary extraction item whose type the report does not know (table 14
+    ''' type 3, table 15 type 2) leaves its cell blank, and the work and the print go on.</summary>
+    <Fact>
+    Public Sub AdmissionsSkipItemsOfOtherExtractTypes()
+        MrpTest.StartUp()
+        MrpTest.Exec("INSERT INTO MTM_EXTRACT_ITM (L_GRP_CD,M_GRP_CD,CONTENT,TABLE_CD,FIELD_NM,EXTRACT_OBJECT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (1,1,N'補足１','14','ASST_ITM001',3,'0001',GETDATE())",
+                     "INSERT INTO MTM_EXTRACT_ITM (L_GRP_CD,M_GRP_CD,CONTENT,TABLE_CD,FIELD_NM,EXTRACT_OBJECT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (1,2,N'補足２','15','ASST_ITM001',2,'0001',GETDATE())")
+        Try
+            FillsWorkAndPrints("MSR040F020", "MRP040R110")
+        Finally
+            MrpTest.Exec("DELETE FROM MTM_EXTRACT_ITM WHERE L_GRP_CD=1 AND M_GRP_CD IN (1,2)")
+        End Try
+    End Sub
 End Class
