@@ -80,6 +80,28 @@ Public Class ExcelTests
         Assert.Equal("2020/04/01", cell("サマリ承認日"))
     End Sub
 
+    ''' <summary>MRP070E010 (operations): while another terminal's search work holds the same operation, each doctor slot
+    ''' holds its own doctor: slot 2 the second doctor (staff 0001), not the first one again.</summary>
+    <Fact>
+    Public Sub OperationDoctorSlotsWithOtherTerminal()
+        MrpTest.StartUp()
+        Dim key = "'" & MrpTest.PNO & "',1,1,1"
+        MrpTest.Exec("INSERT INTO MTW_SEARCH_WORK (HOST_NM,PATIENT_NO,HSP_HISTORY_NO,CH_NO,SERIAL_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MRP-TESTS-OTHER'," & key & ",'0001',GETDATE())",
+                     "INSERT INTO LORRIRIA_OPE_DOCTOR (PATIENT_NO,HSP_HISTORY_NO,CH_NO,OPE_SERIAL_NO,OPE_DOCTOR_SERIAL_NO,OPE_DOCTOR_DIV,DOCTOR_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES (" & key & ",2,'1','0001','0001',GETDATE())")
+        Try
+            WritesWorkbook("MSR070F020", "MRP070E010")
+        Finally
+            MrpTest.Exec("DELETE FROM MTW_SEARCH_WORK WHERE HOST_NM='MRP-TESTS-OTHER'",
+                         "DELETE FROM LORRIRIA_OPE_DOCTOR WHERE PATIENT_NO='" & MrpTest.PNO & "' AND OPE_DOCTOR_SERIAL_NO=2")
+        End Try
+        Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP070E010.xls")).Worksheets("データ"), Worksheet)
+        Dim slots = Enumerable.Range(1, 300).Where(Function(c) CStr(data.Cells(1, c).Value) = "手術医師区分").ToList()
+        Assert.Equal(5, slots.Count)
+        Assert.True(String.IsNullOrEmpty(CStr(data.Cells(2, slots(0) + 2).Value)))      'doctor 1 (code 1, no staff row)
+        Assert.Equal("管理者", CStr(data.Cells(2, slots(1) + 2).Value))          'doctor 2
+        Assert.True(String.IsNullOrEmpty(CStr(data.Cells(2, slots(2) + 2).Value)))      'no doctor 3
+    End Sub
+
     ''' <summary>MRP050E020 (department stays): every title stands over its column, also where MTM_INFECTION lacks an
     ''' infection name (code 3 taken out for the run): 登録完了日 holds the stay's completion date; 病歴番号 has its title.</summary>
     <Fact>
