@@ -72,4 +72,17 @@ Public Class ReportTests
             MrpTest.Exec("DELETE FROM MTM_EXTRACT_ITM WHERE L_GRP_CD=1 AND M_GRP_CD IN (1,2)")
         End Try
     End Sub
+
+    ''' <summary>MRP160R040 (managed items with loans): an item that has never been lent gets no loan row.</summary>
+    <Fact>
+    Public Sub ManagedItemWithoutLoanGetsNoLoanRow()
+        MrpTest.StartUp()
+        MrpTest.Exec("UPDATE LORRIRIA_LEND SET LENDITEM_CD='5' WHERE PATIENT_NO='" & MrpTest.PNO & "'")     'the listed item 1 has no loan
+        Try
+            FillsWorkAndPrints("MSR160F020", "MRP160R040")
+        Finally
+            MrpTest.Exec("UPDATE LORRIRIA_LEND SET LENDITEM_CD='1' WHERE PATIENT_NO='" & MrpTest.PNO & "'")
+        End Try
+        Assert.Equal(0, MrpTest.Query("SELECT * FROM MTW_SEARCH_LEND WHERE HOST_NM='" & clsConst.CST_HOST_NM & "'").Rows.Count)
+    End Sub
 End Class
