@@ -9,7 +9,7 @@ Public Class sqlVer4_15_0_0
                 "IF EXISTS (SELECT ID FROM XTM_VERSION ) DELETE FROM XTM_VERSION" _
                 & vbNewLine _
                 & vbNewLine _
-                & "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES('1',4,15,0,0,NULL,'" & CST_ADMIN_USER & "','" & Now().ToString & "')"
+                & "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES('1',4,15,0,0,NULL,'" & CST_ADMIN_USER & "','" & Now().ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
 
     ''' <summary>
     ''' SELECT INTO creates the temp table and fails if it already exists, so a copy left by an
