@@ -9,6 +9,6 @@ Partial Public Class sqlVer4_17_0_0
     Shared Sub New()
         sqlInsVersion = "IF EXISTS (SELECT ID FROM XTM_VERSION ) DELETE FROM XTM_VERSION" & vbCrLf & vbCrLf & _
         "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES(" & _
-        "'1',4,17,0,0,NULL,'" & clsConst.CST_ADMIN_USER & "','" & Now.ToString & "')"
+        "'1',4,17,0,0,NULL,'" & clsConst.CST_ADMIN_USER & "','" & Now.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
     End Sub
 End Class
