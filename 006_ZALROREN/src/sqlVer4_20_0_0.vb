@@ -57,7 +57,7 @@ Public Class sqlVer4_20_0_0
         sqlInsVersion = "IF EXISTS (SELECT ID FROM XTM_VERSION ) DELETE FROM XTM_VERSION" & vbCrLf & _
         vbCrLf & _
         "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES(" & _
-        "'1',4,20,0,0,NULL,'" & CST_ADMIN_USER & "','" & Now.ToString & "')"
+        "'1',4,20,0,0,NULL,'" & CST_ADMIN_USER & "','" & Now.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
 
         ' SELECT INTO creates the copy and fails if LTM_MNGITEM_TEMP already exists. A rerun after
         ' a failure that happened before sql007 stops here. The copy carries columns and data but
