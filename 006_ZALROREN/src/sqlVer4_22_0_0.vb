@@ -4,7 +4,7 @@ Imports TELREMEX
 Public Class sqlVer4_22_0_0
 
     Public Shared ReadOnly sqlInsVersion As String = "IF EXISTS (SELECT ID FROM XTM_VERSION ) DELETE FROM XTM_VERSION" & vbCrLf & vbCrLf _
-         & "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES('1',4,22,0,0,NULL,'" & clsConst.CST_ADMIN_USER & "','" & Now.ToString & "')"
+         & "INSERT INTO XTM_VERSION(ID,MEG_VER,MIN_VER,BLD_VER,REV_VER,REMARKS,LASTUPDUSER_CD,LASTUPD_DT) VALUES('1',4,22,0,0,NULL,'" & clsConst.CST_ADMIN_USER & "','" & Now.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
 
     ''' <summary>
     ''' Each of these two updates touches exactly one row, keyed by TABLE_CD and FIELD_CD, and
