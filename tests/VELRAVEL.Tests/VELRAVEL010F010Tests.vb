@@ -327,4 +327,28 @@ Public Class VELRAVEL010F010Tests
         Assert.Contains(lines, Function(l) l.Contains("0000000003") AndAlso l.Contains("治療処置名"))
         Directory.Delete(dir, True)
     End Sub
+
+    ' A fresh database has no MTM_ASST_SPT rows: the DPC assist masters are copied all the same, with no field name.
+    <Fact>
+    Public Sub Migrate_CopiesDpcAssistMastersWithoutAssistSupportRows()
+        CreateDb()
+        Dim dir = NewV3()
+        Dim years = {"2006", "2008", "2010"}
+        For Each y In years
+            Jet(dir, "BT3DMAST.mdb", "CREATE TABLE TM_DPC" & y & "補足対応マスタ (大項目コード INT, 小項目コード INT, テーブルフィールド名 TEXT, 更新対象 TEXT, 入力フラグ TEXT)")
+            Jet(dir, "BT3DMAST.mdb", "INSERT INTO TM_DPC" & y & "補足対応マスタ VALUES (1, 2, @p0, @p1, @p2)", "病名", "1", "0")
+        Next
+        Scalar("DELETE FROM MTM_ASST_SPT")
+        Dim msgs = RunForm(Sub(frm)
+                               Ctl(Of TextBox)(frm, "txt008VELRAVEL010F010").Text = dir
+                               Ctl(Of CheckBox)(frm, "chk024VELRAVEL010F010").Checked = False ' データ
+                               Ctl(Of CheckBox)(frm, "chk025VELRAVEL010F010").Checked = True ' マスタ
+                               Click(frm, "btn004VELRAVEL010F010") ' 実行
+                           End Sub, Function(m) m.Any(Function(s) s.StartsWith("移行")))
+        Assert.Equal("移行が終了しました。", msgs.Last())
+        Assert.Equal("2006:1 2008:1 2010:1", String.Join(" ", years.Select(Function(y) y & ":" & Scalar("SELECT COUNT(*) FROM MTM_DPC" & y & "_ASST " &
+                                                                                                       "WHERE L_ITM_CD = 1 AND S_ITM_CD = 2 AND TABLE_FIELD_NM IS NULL").ToString())))
+        Directory.Delete(dir, True)
+    End Sub
+
 End Class
