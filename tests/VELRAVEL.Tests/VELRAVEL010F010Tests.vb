@@ -351,4 +351,23 @@ Public Class VELRAVEL010F010Tests
         Directory.Delete(dir, True)
     End Sub
 
+    ' A warned value that merely parses as a date (1.5 hours) is written as it stands, not as a date of this year.
+    <Fact>
+    Public Sub DataCheck_WritesANumberLikeValueAsItStands()
+        Dim dir = NewV3()
+        Jet(dir, "BT3DINF3.mdb", "CREATE TABLE TI_救命救急情報 (患者番号 TEXT, 入退院歴番号 INT, 科歴番号 INT, 救命救急連番 INT, 入法コード TEXT, 出法コード TEXT, " &
+                                 "入室日 DATETIME, 退室日 DATETIME, 入室時年齢 INT, 入室時月齢 INT, 入室時日齢 INT, 退室時年齢 INT, 退室時月齢 INT, 退室時日齢 INT, " &
+                                 "在室日数 INT, 重症コード TEXT, 最終更新日 DATETIME, 入室時刻 TEXT, 退室時刻 TEXT, 救命所要時間 TEXT)")
+        Jet(dir, "BT3DINF3.mdb", "INSERT INTO TI_救命救急情報 (患者番号, 入退院歴番号, 科歴番号, 救命救急連番, 救命所要時間) VALUES (@p0, 1, 1, 1, @p1)",
+            "0000000004", "1.5")
+        Dim csv = Path.Combine(NewDir("csv"), "ConvertWarningList.CSV")
+        Dim msgs = RunForm(Sub(frm)
+                               Ctl(Of TextBox)(frm, "txt008VELRAVEL010F010").Text = dir
+                               Click(frm, "btn026VELRAVEL010F010") ' データチェック
+                           End Sub, Function(m) m.Any(Function(s) s.Contains("保存しました") OrElse s.Contains("終了")), csv)
+        Assert.Contains("保存しました", msgs.Last())
+        Dim line = File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift-JIS")).Single(Function(l) l.Contains("救命所要時間"))
+        Assert.Contains(""",""1.5"",""", line)
+        Directory.Delete(dir, True)
+    End Sub
 End Class
