@@ -183,4 +183,29 @@ Public Class ZALROREN010F010Tests
         Assert.Equal("4.22.0.0", DbVersion())
     End Sub
 
+    ' A client whose culture writes dates otherwise (Thai: Buddhist era, day first) levels up all the same, and the version
+    ' row takes today's date. A script's text is made when its class is first used: here it is made again in that culture.
+    <Fact>
+    Public Sub LevelUpInAnotherCulture_WritesTodaysDate()
+        NewDb(21)     ' the last script alone
+        Dim culture = Thread.CurrentThread.CurrentCulture
+        Dim script = GetType(ZALROREN.sqlVer4_22_0_0).TypeInitializer
+        Try
+            Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("th-TH")
+            script.Invoke(Nothing, Nothing)
+            Thread.CurrentThread.CurrentCulture = culture
+            RunForm(
+                Sub(frm, msgs)
+                    Execute(frm, msgs)
+                    Assert.Equal("レベルアップが完了しました。", msgs.Last())
+                End Sub)
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+            script.Invoke(Nothing, Nothing)
+            Exec("DELETE FROM MTM_SEARCH_CSV_FIELD WHERE TABLE_CD = '2' AND FIELD_CD BETWEEN '100' AND '107'")     ' as after ClosesOnF12AfterTheRun
+        End Try
+        Assert.Equal("4.22.0.0", DbVersion())
+        Assert.Equal(Today, CDate(Exec("SELECT LASTUPD_DT FROM XTM_VERSION WHERE ID = '1'")).Date)
+    End Sub
+
 End Class
