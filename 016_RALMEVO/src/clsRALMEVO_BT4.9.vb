@@ -169,7 +169,8 @@ Partial Public Class clsRALMEVO_BT4
                                    "FINALHSPVST_DT       = CASE WHEN @LASTHSPVST_DT         IS NULL THEN FINALHSPVST_DT         ELSE @LASTHSPVST_DT        END ," &
                                    "LASTUPDUSER_CD       = @LASTUPDUSER_CD," &
                                    "LASTUPD_DT           = @LASTUPD_DT" &
-                                   " WHERE      PATIENT_NO      = @PATIENT_NO", False)
+                                   " WHERE      PATIENT_NO      = @PATIENT_NO" &
+                                   " AND DEPT_CD = @DEPT_CD", False)
 
                     End If
                     pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
