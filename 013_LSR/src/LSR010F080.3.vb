@@ -210,7 +210,7 @@ Partial Public Class LSR010F080
         'チェックボックスのみ個別処理
         '1回クリックでチェックが反映されるようにする
         Try
-            If dgv001LSR010F080.Columns.Item(e.ColumnIndex).Name = CST_CLM_SELECTED Then
+            If e.ColumnIndex > -1 AndAlso dgv001LSR010F080.Columns.Item(e.ColumnIndex).Name = CST_CLM_SELECTED Then
                 ' CellContentClick fires for every column, but only the checkbox column commits
                 ' here. Without the commit the check stays in edit mode until the cell loses
                 ' focus, so a check-all, sort or output run straight after the click would not see
