@@ -503,11 +503,32 @@ Partial Public Class LSR010F080
         Try
 
             'カーソルを戻す
+            ' Moves to the row matching the saved values; when none matches, moves to the first row
+            ' and scrolls to the top. Nothing is done when the grid is empty.
             If dgv001LSR010F080.Rows.Count > 0 Then
-                'カーソル行復活
-                dgv001LSR010F080.CurrentCell = dgv001LSR010F080.Rows(0).Cells(0)
-                '表示行復活(スクロールのみ)
-                dgv001LSR010F080.FirstDisplayedScrollingRowIndex = 0
+                Dim found As Boolean = False
+                For Each row As DataGridViewRow In dgv001LSR010F080.Rows
+                    Dim drv As DataRowView = TryCast(row.DataBoundItem, DataRowView)
+                    If drv Is Nothing Then
+                        Continue For
+                    End If
+                    dataRw = drv.Row
+                    If dataRw.Item("PATIENT_NO").ToString() = pSelValuePatientNo _
+                        AndAlso dataRw.Item("MNGITEM_CD").ToString() = pSelValueMngCd _
+                        AndAlso dataRw.Item("SERIAL_NO").ToString() = pSelValueSerialNo.ToString() _
+                        AndAlso dataRw.Item("LENDSERIAL_NO").ToString() = pSelValueLendSerialNo.ToString() Then
+                        'カーソル行復活
+                        dgv001LSR010F080.CurrentCell = row.Cells(0)
+                        '表示行復活(スクロールのみ)
+                        dgv001LSR010F080.FirstDisplayedScrollingRowIndex = row.Index
+                        found = True
+                        Exit For
+                    End If
+                Next
+                If Not found Then
+                    dgv001LSR010F080.CurrentCell = dgv001LSR010F080.Rows(0).Cells(0)
+                    dgv001LSR010F080.FirstDisplayedScrollingRowIndex = 0
+                End If
             End If
         Catch ex As Exception
             Throw
