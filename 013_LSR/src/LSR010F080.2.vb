@@ -213,11 +213,16 @@ Partial Public Class LSR010F080
             Finally
                 ' This Finally runs even when saving the layout throws, so the calling screen is
                 ' always given the return value and brought back.
-                mFrm.setCloseFlg()
-                '戻すパラメーター設定
-                entb = New DictionaryEntry(Me.Name, pReturnValue)
-                mFrm.Select()
-                mFrm.backForm(False, pReturnValue, entb)
+                If mFrm Is Nothing Then
+                    mFrm = TryCast(Me.Owner, TELREMEX.frmBase)
+                End If
+                If Not mFrm Is Nothing Then
+                    mFrm.setCloseFlg()
+                    '戻すパラメーター設定
+                    entb = New DictionaryEntry(Me.Name, pReturnValue)
+                    mFrm.Select()
+                    mFrm.backForm(False, pReturnValue, entb)
+                End If
             End Try
         Catch ex As Exception
             Me.ErrorProc(ex, True)
