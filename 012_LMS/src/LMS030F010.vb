@@ -674,6 +674,8 @@ Public Class LMS030F010
                     Call setDgvRowVisible(cmb002LMS030F010.Text)
                     Call delInputAll()
 
+                    DelProc = True
+
                 End If
             Else
                 ' A complete key with no matching row gets the no-data message. A missing key part
