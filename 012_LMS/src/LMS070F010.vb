@@ -755,6 +755,8 @@ Public Class LMS070F010
                     delInput()
                     setDgvRowVisible(cmb003LMS070F010.Text, cmb007LMS070F010.Text)
 
+                    DelProc = True
+
                 End If
 
             Else
