@@ -847,6 +847,8 @@ Public Class LMS080F010
                     Call setDgvRowVisible(cmb002LMS080F010.Text, cmb019LMS080F010.Text)
 
                     Call delInput()
+
+                    DelProc = True
                 End If
             Else
                 ' With no exact match, an empty item, code or division gives I0001. Otherwise the
