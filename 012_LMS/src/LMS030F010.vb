@@ -995,7 +995,8 @@ Public Class LMS030F010
 
                 ' Fields are filled only when exactly one grid row matches and focus is not moving
                 ' to the save button. Every other case blanks the text, number and fixed-code
-                ' fields and resets the text colour. The background colour is left as it was.
+                ' fields and resets the text colour, unless focus is moving to the save button, in
+                ' which case the typed input is kept. The background colour is left as it was.
                 If dataRow.Length = 1 And Not ActiveControl.Name = btn006LMS000F010.Name Then
                     'データが1件だけの場合は値をセットする
                     txt007LMS030F010.Text = dataRow(0)("MNGSTATUS_NM").ToString()
@@ -1007,7 +1008,7 @@ Public Class LMS030F010
                     cmb026LMS030F010.Text = dataRow(0)("FIXED_CD3").ToString()
                     lbl011LMS030F010.Text = dataRow(0)("MNGSTATUS_RNM").ToString()
                     lbl011LMS030F010.BackColor = System.Drawing.Color.FromArgb(chkcolorCD_NULL(dataRow(0)("BACKCOLOR_CD_R")), chkcolorCD_NULL(dataRow(0)("BACKCOLOR_CD_G")), chkcolorCD_NULL(dataRow(0)("BACKCOLOR_CD_B")))
-                Else
+                ElseIf Not ActiveControl.Name = btn006LMS000F010.Name Then
                     'データが無い場合、項目をクリア
                     txt007LMS030F010.Text = ""
                     txt009LMS030F010.Text = ""
