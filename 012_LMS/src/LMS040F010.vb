@@ -895,7 +895,7 @@ Public Class LMS040F010
                     num011LMS040F010.Text = drt(0).Item("DSPORDER").ToString
                     cmb014LMS040F010.Text = drt(0).Item("FIXED_CD1").ToString
                     cmb020LMS040F010.Text = drt(0).Item("FIXED_CD2").ToString
-                Else
+                ElseIf Not Me.ActiveControl.Name = btn006LMS000F010.Name Then
                     '表示部クリア
                     txt007LMS040F010.Text = ""
                     txt009LMS040F010.Text = ""
