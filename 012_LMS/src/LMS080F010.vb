@@ -1212,7 +1212,7 @@ Public Class LMS080F010
                     txt009LMS080F010.Text = dr(0)("DIV1_RNM").ToString
                     num011LMS080F010.Text = dr(0)("DSPORDER").ToString
                     cmb014LMS080F010.Text = (dr(0)("FIXED_CD1").ToString)
-                Else
+                ElseIf Not Me.ActiveControl.Name = btn006LMS000F010.Name Then
                     txt007LMS080F010.Text = ""
                     txt009LMS080F010.Text = ""
                     num011LMS080F010.Text = ""
