@@ -498,8 +498,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 cliLORRIRIA_DEAD.DEATH_DAY_AGE = cliLORRIRIA_CH_After.END_DAY_AGE
                                                 '死亡場所区分
                                                 cliLORRIRIA_DEAD.DEATH_LCT_CD = cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.DeceaseLctHsp)
-                                                '退院フラグ (NOT転科)
-                                                If cliLORRIRIA_CH_After.OUT_HSP_FLG = CStr(-1) Then
+                                                ' For a new stay, the death division counts from this course's
+                                                ' start, which is the stay's admission. Otherwise it counts from
+                                                ' the stored stay's admission date and time.
+                                                If cliLORRIRIA_CH_After.HSP_FLG = CStr(-1) Then
                                                     '死亡区分	死亡年月日＞主科の入院開始年月日の場合 07
                                                     cliLORRIRIA_DEAD.DEATH_DIV = getDeathDiv(cliLORRIRIA_CH_After.START_DT, cliLORRIRIA_CH_After.START_TIME, cliLORRIRIA_DEAD.DEATH_DT, cliLORRIRIA_DEAD.DEATH_TIME)
                                                 Else
