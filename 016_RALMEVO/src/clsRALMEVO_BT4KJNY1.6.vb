@@ -622,9 +622,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         '貸出管理の処理(区分＝1 かつ 自動セットが1)のみ処理する。(3/18以降 処理追加)
                                         If cliRALMEVO010F010.lendItmUnit(1) = 0 Then
                                             ' With lendItmUnit(1) at 0, lending is always keyed as
-                                            ' a discharge from the previous admission date,
+                                            ' a discharge from this stay's admission date,
                                             ' whatever the flags say.
-                                            setLendMngPattern1(pDb, clsRALMEVO_BT4KJNY1.enum_HspIndex.outHsp, cliLORRIRIA_CH_After.PATIENT_NO, cliLORRIRIA_CH_After.HSP_HISTORY_NO, cliLORRIRIA_CH_After.CH_NO, cliLORRIRIA_HSP_Before.HSP_DT, cliLORRIRIA_HSP_After.OUT_HSP_DT, cliLORRIRIA_CH_After.END_DT, cliLORRIRIA_CH_After.OUT_HSP_FLG)
+                                            setLendMngPattern1(pDb, clsRALMEVO_BT4KJNY1.enum_HspIndex.outHsp, cliLORRIRIA_CH_After.PATIENT_NO, cliLORRIRIA_CH_After.HSP_HISTORY_NO, cliLORRIRIA_CH_After.CH_NO, If(cliOneCsvData.HSP_FLG = "1", cliLORRIRIA_HSP_After.HSP_DT, cliLORRIRIA_HSP_Before.HSP_DT), cliLORRIRIA_HSP_After.OUT_HSP_DT, cliLORRIRIA_CH_After.END_DT, cliLORRIRIA_CH_After.OUT_HSP_FLG)
                                         Else
                                             ' With automatic lending set, the key is picked from
                                             ' the transfer and discharge flags. A transfer out
