@@ -24,4 +24,25 @@ Partial Public Class RalmevoTests
         Assert.True(shown.Contains("E0015") AndAlso Not msgs.Any(Function(m) m.Contains("S0007")), shown & " | " & String.Join(" | ", msgs))
     End Sub
 
+    ' 患者基本情報 (BT4KJ.CSV): a ten-character patient number with a decimal point is not digits only; it is logged as
+    ' E0030 and no patient lands under it.
+    <Fact>
+    Public Sub PatientNumberWithADecimalPointIsRefused()
+        Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012.45'")
+        Try
+            Dim csv = WriteCsv("BT4KJ.CSV", Row(25, "A", "0000012.45", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23"))
+            Dim msgs = RunScreen("RALMEVO010F010",
+                Sub(frm)
+                    Pick(frm, "chk092RALMEVO010F010", "txt093RALMEVO010F010", csv)
+                    frm.F7KeyProc()
+                End Sub)
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD FROM MTT_IMP_LOG_BASIC ORDER BY SERIAL_NO")
+            Assert.True(1 = lg.Rows.Count, String.Join(" | ", msgs))
+            Assert.Equal("E0030", lg.Rows(0)("ERR_CD").ToString)
+            Assert.Equal(0, Query("SELECT PATIENT_NO FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012.45'").Rows.Count)
+        Finally
+            Exec("DELETE FROM QUAVOTEC_BASICINFO WHERE PATIENT_NO = '0000012.45'")
+        End Try
+    End Sub
+
 End Class
