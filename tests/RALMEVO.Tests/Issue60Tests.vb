@@ -45,4 +45,42 @@ Partial Public Class RalmevoTests
         End Try
     End Sub
 
+    ' 入退院歴 (BT4KJNY1.CSV): a stay admitted on 2024/04/01 and discharged dead (outcome of FIXED_CD 3) on 2024/04/02,
+    ' both without a time: the death row gets the within-48-hours division (MTM_DEATH_DIV FIXED_CD 3).
+    <Fact>
+    Public Sub DeathTheDayAfterAdmissionIsWithin48Hours()
+        Stay(False)
+        ChartItems(True)
+        Exec("DELETE FROM LORRIRIA_DEATH WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM MTM_DEATH_DIV WHERE DEATH_DIV_CD IN ('98','99')")
+        Exec("DELETE FROM MTM_OUT_HSP_OUTCOME WHERE OUT_HSP_OUTCOME_CD = '99'")
+        Exec("INSERT INTO MTM_DEATH_DIV (DEATH_DIV_CD, DEATH_DIV_NM, DEATH_DIV_RNM, FIXED_CD, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('98', '24時間以内', '24h', '2', 'ZZZZ', GETDATE()), ('99', '48時間以内', '48h', '3', 'ZZZZ', GETDATE())")
+        Exec("INSERT INTO MTM_OUT_HSP_OUTCOME (OUT_HSP_OUTCOME_CD, OUT_HSP_OUTCOME_NM, OUT_HSP_OUTCOME_RNM, FIXED_CD, DSPORDER, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('99', '死亡', '死亡', '3', 99, 'ZZZZ', GETDATE())")
+        Try
+            Dim msgs As New List(Of String)
+            For Each outDt In {"", "2024/04/02"}
+                Dim f() As String = Row(50, If(outDt = "", "A", "B"), "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "1", "1980/01/23", "", "", "", "01", "1", "", "2024/04/01", "1").Split(","c)
+                f(15) = outDt : f(16) = If(outDt = "", "", "1") : f(19) = If(outDt = "", "", "99")
+                Dim csv = WriteCsv("BT4KJNY1.CSV", String.Join(",", f))
+                msgs.AddRange(RunScreen("RALMEVO010F010",
+                    Sub(frm)
+                        Pick(frm, "chk032RALMEVO010F010", "txt033RALMEVO010F010", csv)
+                        frm.F7KeyProc()
+                    End Sub))
+                Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM MTT_IMP_LOG_BASIC_HSP ORDER BY SERIAL_NO")
+                Assert.True(1 = lg.Rows.Count AndAlso "0" = lg.Rows(0)(0).ToString, lg.Rows(0)(1).ToString & lg.Rows(0)(2).ToString & " | " & String.Join(" | ", msgs))
+            Next
+            Dim dd = Query("SELECT DEATH_DIV FROM LORRIRIA_DEATH WHERE PATIENT_NO = '0000012345'")
+            Assert.Equal(1, dd.Rows.Count)
+            Assert.Equal("99", dd.Rows(0)(0).ToString)
+        Finally
+            Exec("DELETE FROM LORRIRIA_DEATH WHERE PATIENT_NO = '0000012345'")
+            Exec("DELETE FROM MTM_DEATH_DIV WHERE DEATH_DIV_CD IN ('98','99')")
+            Exec("DELETE FROM MTM_OUT_HSP_OUTCOME WHERE OUT_HSP_OUTCOME_CD = '99'")
+            Stay()
+            Stay(False)
+            ChartItems(False)
+        End Try
+    End Sub
+
 End Class
