@@ -83,4 +83,33 @@ Partial Public Class RalmevoTests
         End Try
     End Sub
 
+    ' 患者基本情報 for chart lending (BT4KJL.CSV on RALMEVO030F010, item 81) of a patient seen in two departments: the
+    ' visit dates of the file's last department (01) are updated, the other department's row (02) stays as it was.
+    <Fact>
+    Public Sub LendingPatientImportUpdatesOnlyItsDepartmentsVisits()
+        LendingItems()
+        Stay(False)
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO = '0000012345'")
+        Exec("INSERT INTO XTM_SUBJECT_CONSULTATION (PATIENT_NO, DEPT_CD, FIRSTHSPVST_DT, FINALHSPVST_DT, LASTUPDUSER_CD, LASTUPD_DT) VALUES ('0000012345', '01', '2020-01-01', '2020-01-01', 'ZZZZ', GETDATE()), ('0000012345', '02', '2021-01-01', '2021-01-01', 'ZZZZ', GETDATE())")
+        Try
+            Dim csv = WriteCsv("BT4KJL.CSV", Row(23, "A", "0000012345", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", "2", "1980/01/23", "2024/04/01", "2024/05/01", "01"))
+            Dim msgs = RunScreen("RALMEVO030F010",
+                Sub(frm)
+                    Pick(frm, "chk080RALMEVO030F010", "txt081RALMEVO030F010", csv)
+                    CType(Ctl(Of DataGridView)(frm, "dgv086RALMEVO030F010").DataSource, DataTable).Select("MNGITEM_CD = '81'")(0)("SELECTED") = -1
+                    Click(frm, "btn005RALMEVO000F010")
+                End Sub)
+            Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM LTT_IMP_LOG_BASIC ORDER BY SERIAL_NO")
+            Assert.True(1 = lg.Rows.Count AndAlso "0" = lg.Rows(0)(0).ToString, String.Join(" | ", msgs))
+            Dim sc = Query("SELECT DEPT_CD, FINALHSPVST_DT FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO = '0000012345' ORDER BY DEPT_CD")
+            Assert.Equal("01 2024/05/01, 02 2021/01/01",
+                         String.Join(", ", sc.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & " " & CDate(r(1)).ToString("yyyy/MM/dd"))))
+        Finally
+            Exec("DELETE FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO = '0000012345'")
+            Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+            Stay(False)
+        End Try
+    End Sub
+
 End Class
