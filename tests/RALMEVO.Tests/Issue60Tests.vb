@@ -112,4 +112,42 @@ Partial Public Class RalmevoTests
         End Try
     End Sub
 
+    ' 入退院歴 for chart lending (BT4KJNY1L.CSV, item 82) with the first receiving date taken from the file
+    ' (FIRSTRECEIVING_FLG 1): taken from the admission date (FIRSTRECEIVING_DT 0), the item lands; taken from the discharge
+    ' date (1), which an admission row without the discharge flag may not give, the row is refused with E0016.
+    <Fact>
+    Public Sub LendingAdmissionChecksTheFlaggedItemsColumn()
+        LendingItems()
+        Stay(False)
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Try
+            Dim f() As String = Row(50, "A", "0000012345", "山田　花子", "ﾔﾏﾀﾞ ﾊﾅｺ", "2", "1980/01/23", "", "", "", "01", "1", "", "2024/04/01", "1").Split(","c)
+            f(16) = "0"
+            For Each fromCol In {"0", "1"}
+                Exec("UPDATE LTM_MNGITEM_DEFINITION SET FIRSTRECEIVING_FLG = '1', FIRSTRECEIVING_DT = '" & fromCol & "' WHERE MNGITEM_CD = '82'")
+                Dim csv = WriteCsv("BT4KJNY1L.CSV", String.Join(",", f))
+                Dim msgs = RunScreen("RALMEVO030F010",
+                    Sub(frm)
+                        Pick(frm, "chk039RALMEVO030F010", "txt040RALMEVO030F010", csv)
+                        CType(Ctl(Of DataGridView)(frm, "dgv044RALMEVO030F010").DataSource, DataTable).Select("MNGITEM_CD = '82'")(0)("SELECTED") = -1
+                        Click(frm, "btn005RALMEVO000F010")
+                    End Sub)
+                Dim lg = Query("SELECT ERR_FLG, ERR_CD, MESSAGE FROM LTT_IMP_LOG_BASIC_HSP ORDER BY SERIAL_NO")
+                Assert.True(1 = lg.Rows.Count, String.Join(" | ", msgs))
+                Dim items = Query("SELECT MNGITEM_CD FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'").Rows.Count
+                If fromCol = "0" Then
+                    Assert.True("0" = lg.Rows(0)(0).ToString, lg.Rows(0)(1).ToString & lg.Rows(0)(2).ToString)
+                    Assert.Equal(1, items)
+                Else
+                    Assert.Equal("E0016", lg.Rows(0)(1).ToString)
+                    Assert.Equal(0, items)
+                End If
+                Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+            Next
+        Finally
+            LendingItems()
+            Stay(False)
+        End Try
+    End Sub
+
 End Class
