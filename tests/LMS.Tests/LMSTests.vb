@@ -111,6 +111,33 @@ Public Class LMSTests
             End Sub)
     End Sub
 
+    ' 貸出コンボ (LMS070F010): a code changed last and left straight for the save button (its Validated runs while the save
+    ' button is active) keeps the content and short name typed before, and the row is saved with them.
+    <Fact>
+    Public Sub LendingComboCodeLeftForTheSaveButtonKeepsTheTypedContent()
+        Exec("DELETE FROM LTM_LENDCMB WHERE MNGITEM_CD='T3'")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD='T3'")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DIV1TITLE, DIV1TITLE_RNM, DIV1TEXT_FLG, MNGITEMCMB1TITLE, MNGITEMCMB1TITLE_RNM, LASTUPDUSER_CD) VALUES ('T3', N'試験物3', N'試3', N'区分一', N'区一', '0', N'コンボ一', N'コ一', '0001')")
+        Run(Sub(msgs)
+                Dim lms = OpenMenu("LMS", "LMS010F010")
+                Click(lms, "btn014LMS010F010")                          '貸出コンボ (管理物のコンボ1)
+                Dim c = Child(Of LMS.LMS070F010)(lms)
+                SetText(c, "cmb003LMS070F010", "T3")
+                SetText(c, "cmb007LMS070F010", "1")
+                SetText(c, "txt010LMS070F010", "8", "txt012LMS070F010", "試験コンボ", "txt014LMS070F010", "試")
+                Dim code = Ctl(Of Control)(c, "txt010LMS070F010")
+                c.ActiveControl = Ctl(Of Control)(c, "btn006LMS000F010")
+                code.Text = "9"
+                code.GetType().GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(code, {EventArgs.Empty})
+                Click(c, "btn006LMS000F010")
+                Assert.Equal("試験コンボ", Val("SELECT CMBCNT_NM FROM LTM_LENDCMB WHERE MNGITEM_CD='T3' AND CMB_CD='9'", msgs))
+                c.Close() : Pump()
+                lms.Close()
+            End Sub)
+        Exec("DELETE FROM LTM_LENDCMB WHERE MNGITEM_CD='T3'")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD='T3'")
+    End Sub
+
     <Fact>
     Public Sub DivisionGroupScreensSavePerItem()
         Exec("DELETE FROM LTM_DIV1_GRP WHERE MNGITEM_CD='T2'")
