@@ -550,7 +550,7 @@ Public Class BT_TextBox
                 Case Else
             End Select
 
-            Dim text_byte As Integer = clsMisc.getByteCnt(Me.Text)
+            Dim text_byte As Integer = clsMisc.getByteCnt(MyBase.Text)
             Dim data_byte As Integer = clsMisc.getByteCnt(sz)
             Dim selectedtext_byte = clsMisc.getByteCnt(SelectedText) '@@@20140114
             ' Bytes left for the paste, counting the selection as freed because the paste replaces
@@ -566,12 +566,12 @@ Public Class BT_TextBox
                         ' For ScoreCode the room is counted in characters against MaxLength
                         ' instead. E.g. MaxLength 6, text of 5 with 1 selected allows 2
                         ' characters. Returning True then skips the default paste.
-                        If Me.MaxLength - ((Me.Text.Length) - (SelectedText.Length)) <= 0 Then
+                        If Me.MaxLength - ((MyBase.Text.Length) - (SelectedText.Length)) <= 0 Then
                             '入力可能な文字数がない場合は，貼り付けしない
-                        ElseIf Me.MaxLength - ((Me.Text.Length) - (SelectedText.Length)) >= sz.Length Then
+                        ElseIf Me.MaxLength - ((MyBase.Text.Length) - (SelectedText.Length)) >= sz.Length Then
                             SelectedText = sz
                         Else
-                            SelectedText = sz.Substring(0, Me.MaxLength - ((Me.Text.Length) - (SelectedText.Length)))
+                            SelectedText = sz.Substring(0, Me.MaxLength - ((MyBase.Text.Length) - (SelectedText.Length)))
                         End If
 
                         Return True
