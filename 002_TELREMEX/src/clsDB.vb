@@ -763,6 +763,9 @@ Public Class clsDB
                 forUpdTran = False
             End If
             putLog()
+            If (wCount > 0) Then
+                ar.RemoveRange(ar.Count - wCount, wCount)
+            End If
             Throw
         Finally
             If (wCount < 0) Then
@@ -856,6 +859,9 @@ Public Class clsDB
                             forUpdTran = False
                         End If
                         putLog()
+                        If (wCount > 0) Then
+                            ar.RemoveRange(ar.Count - wCount, wCount)
+                        End If
                         Throw
                     End If
 
@@ -865,6 +871,9 @@ Public Class clsDB
                         forUpdTran = False
                     End If
                     putLog()
+                    If (wCount > 0) Then
+                        ar.RemoveRange(ar.Count - wCount, wCount)
+                    End If
                     Throw
                 End If
             Catch ex As Exception
@@ -873,6 +882,9 @@ Public Class clsDB
                     forUpdTran = False
                 End If
                 putLog()
+                If (wCount > 0) Then
+                    ar.RemoveRange(ar.Count - wCount, wCount)
+                End If
                 Throw
             Finally
                 If (wCount < 0) Then
