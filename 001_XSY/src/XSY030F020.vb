@@ -174,7 +174,7 @@ Public Class XSY030F020
             '-----------------------------------------------------------------
             cmb004XSY030F020.setDropDownWidth()
 
-            cmb004XSY030F020.Focus()
+            cmb004XSY030F020.Select()
 
         Catch ex As Exception
             ErrorProc(ex, True)
