@@ -10,6 +10,10 @@ Public Class DbTests
         Public MSG As String
     End Class
 
+    Public Class NumRow
+        Public N As Integer
+    End Class
+
     Private Sub Insert(db As clsDB, no As String, msg As String)
         db.setSQL("INSERT INTO XTM_SYSMSG (MSGKND, MSGNO, MSG, LASTUPDUSER_CD) VALUES ('T', @NO, @MSG, 'ZZZZ')")
         db.setParam("@NO", clsDB.Enum_dbType.dbNVarChar)
@@ -89,6 +93,18 @@ Public Class DbTests
             Dim env As datEnv = New clsEnv().getEnv(db)
             Assert.Equal("0", env.getEnv(datEnv.Enum_ENV.ENV_00030))
             Assert.Null(env.getEnv(datEnv.Enum_ENV.ENV_00002))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FailedReadTakesBackTheRowsItAppended()
+        ' The first row (N NULL) is appended; the second (N 'x') fails on the Integer field. The caller's list keeps
+        ' what it held before the call and nothing of the failed read.
+        Using db As New clsDB(TestDb.Config())
+            Dim ar As New ArrayList From {"kept"}
+            db.setSQL("SELECT N FROM (SELECT 1 AS K, NULL AS N UNION ALL SELECT 2, N'x') T ORDER BY K")
+            Assert.ThrowsAny(Of Exception)(Function() db.execQuery(GetType(NumRow), ar))
+            Assert.Equal(New Object() {"kept"}, ar.ToArray())
         End Using
     End Sub
 End Class
