@@ -162,6 +162,28 @@ Public Class XSYTests
     End Sub
 
     <Fact>
+    Public Sub XSY040F010_DeletedUserGetsTheErrorList()
+        ' The login user's record is gone (another session deleted it): the current password is told wrong in the
+        ' error list, where the check read the missing record's password and failed with a null reference.
+        RunForm("XSY040F010",
+            Sub(frm, msgs)
+                Exec("UPDATE XTM_USER SET USER_CD='9001' WHERE USER_CD='0001'")
+                Try
+                    Ctl(Of TextBox)(frm, "txt003XSY040F010").Text = "admin"
+                    Ctl(Of TextBox)(frm, "txt005XSY040F010").Text = "newpass1"
+                    Ctl(Of TextBox)(frm, "txt007XSY040F010").Text = "newpass1"
+                    Ctl(Of Button)(frm, "btn001XSY040F010").PerformClick()
+                    WaitFor(Function() msgs.Count >= 1)
+                    Pump(300)
+                Finally
+                    Exec("UPDATE XTM_USER SET USER_CD='0001' WHERE USER_CD='9001'")
+                End Try
+                Assert.Equal({"ERRLIST"}, msgs)
+            End Sub)
+        Assert.Equal(clsMisc.getSha1Hash(clsConst.CST_PASSWORD_CHAR & "admin"), CStr(Exec("SELECT PASSWORD FROM XTM_USER WHERE USER_CD='0001'")))
+    End Sub
+
+    <Fact>
     Public Sub XSY010F010_DeletesStaleStartStatus()
         StartUp()
         Exec("INSERT INTO QUAVOTEC_STARTSTATUS(HOST_NM,START_DT,FNC_CD,FNC_NM,PRD_NO,PRD_NM,USER_CD) VALUES('OTHERPC','2026/01/02 03:04:05','XSY040F010','パスワード変更',5,'システム','0001')")
