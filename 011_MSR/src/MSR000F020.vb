@@ -1283,7 +1283,7 @@ Public Class MSR000F020
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overridable Function NonExecClm() As String()
-        Dim clmlist(2) As String
+        Dim clmlist(1) As String
         Try
             ' The grid must have at least two columns.
             clmlist(0) = dgvList.Columns(0).Name
