@@ -846,12 +846,12 @@ Public Class clsDB
             Catch sex As SqlClient.SqlException
                 ' 1222 is the lock timeout raised by NOWAIT. Only this error is retried; any other
                 ' SQL error rolls back the pending FOR UPDATE transaction, is logged and is
-                ' rethrown at once.
+                ' rethrown at once. Either way the rows this try appended are taken back first.
+                ar.RemoveRange(ar.Count - wCount, wCount)
+                wCount = 0
                 If (sex.Number() = 1222) Then
                     'アクセスエラー時リトライ
                     If (iCnt <> rtyCnt AndAlso pRetry = Enum_Retry.Retry) Then
-                        ar.RemoveRange(ar.Count - wCount, wCount)
-                        wCount = 0
                         System.Threading.Thread.Sleep(rtyTime)
                     Else
                         If (forUpdTran = True) Then
@@ -859,9 +859,6 @@ Public Class clsDB
                             forUpdTran = False
                         End If
                         putLog()
-                        If (wCount > 0) Then
-                            ar.RemoveRange(ar.Count - wCount, wCount)
-                        End If
                         Throw
                     End If
 
@@ -871,9 +868,6 @@ Public Class clsDB
                         forUpdTran = False
                     End If
                     putLog()
-                    If (wCount > 0) Then
-                        ar.RemoveRange(ar.Count - wCount, wCount)
-                    End If
                     Throw
                 End If
             Catch ex As Exception
