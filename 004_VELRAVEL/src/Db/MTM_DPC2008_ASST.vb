@@ -38,10 +38,10 @@ Public Class MTM_DPC2008_ASST
     Dim primaryKeys() As String = {"大項目コード", "小項目コード"}
 
     ''' <summary>
-    ''' This maps FIELD_JPNM to TABLE_FIELD_NM from MTM_ASST_SPT. It stays Nothing until
-    ''' doPreProcess reads a row with a non-empty FIELD_JPNM.
+    ''' This maps FIELD_JPNM to TABLE_FIELD_NM from MTM_ASST_SPT. It starts empty, and
+    ''' doPreProcess adds each row with a non-empty FIELD_JPNM.
     ''' </summary>
-    Private haAsstSpt As System.Collections.Hashtable = Nothing
+    Private haAsstSpt As System.Collections.Hashtable = New System.Collections.Hashtable()
 
 #End Region
 
@@ -180,13 +180,8 @@ Public Class MTM_DPC2008_ASST
         Else
 
             ' The lookup uses the exact source text. Hashtable.Item returns Nothing for a name not
-            ' in the map, and that Nothing is what reaches setColumnData. A map that was never
-            ' filled is treated the same way.
-            If haAsstSpt Is Nothing Then
-                setColumnData(Nothing, row, dtTo.TABLE_FIELD_NMColumn)
-            Else
-                setColumnData(haAsstSpt.Item(reader("テーブルフィールド名").ToString), row, dtTo.TABLE_FIELD_NMColumn)
-            End If
+            ' in the map, and that Nothing is what reaches setColumnData.
+            setColumnData(haAsstSpt.Item(reader("テーブルフィールド名").ToString), row, dtTo.TABLE_FIELD_NMColumn)
 
         End If
 
