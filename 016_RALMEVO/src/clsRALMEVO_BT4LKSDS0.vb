@@ -430,12 +430,9 @@ Public Class clsRALMEVO_BT4LKSDS0
                 ' and marks its text flag as DateText. Otherwise any value within the length
                 ' limit passes.
                 If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV1TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) Then
-                    ' The text is converted to a date before comparing, so "1868/10/22" itself
-                    ' passes and "1868/10/21" is rejected. An empty DIV1_CD is accepted.
-                    If Not String.IsNullOrEmpty(cliOneCsvData.DIV1_CD) AndAlso (Not IsDate(cliOneCsvData.DIV1_CD) OrElse CDate(cliOneCsvData.DIV1_CD) < New Date(1868, 10, 22)) Then
-                        cliOneCsvData.ERR_FLG = "1"
-                        cliOneCsvData.ERR_CD = "E0030"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"日付項目", "日付以外のデータ", Nothing}) & "[" & cliOneCsvData.DIV1_CD & "]"
+                    ' chkCsvDate compares it as a date, so "1868/10/22" itself passes and
+                    ' "1868/10/21" is rejected. An empty DIV1_CD is accepted.
+                    If chkCsvDate(cliOneCsvData.DIV1_CD, cliOneCsvData.ERR_FLG, cliOneCsvData.ERR_CD, cliOneCsvData.MESSAGE) = False Then
                         Return False
                     End If
                 End If
@@ -444,10 +441,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             ' Same rule for DIV2_CD, driven by the DIV2 title and text flag.
             If Not String.IsNullOrEmpty(dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV2TITLE").ToString) Then
                 If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DIV2TEXT_FLG").ToString = CStr(TELREMEX.clsConst.Enum_DivType_Flg.Date_Type) Then
-                    If Not String.IsNullOrEmpty(cliOneCsvData.DIV2_CD) AndAlso (Not IsDate(cliOneCsvData.DIV2_CD) OrElse CDate(cliOneCsvData.DIV2_CD) < New Date(1868, 10, 22)) Then
-                        cliOneCsvData.ERR_FLG = "1"
-                        cliOneCsvData.ERR_CD = "E0030"
-                        cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"日付項目", "日付以外のデータ", Nothing}) & "[" & cliOneCsvData.DIV2_CD & "]"
+                    If chkCsvDate(cliOneCsvData.DIV2_CD, cliOneCsvData.ERR_FLG, cliOneCsvData.ERR_CD, cliOneCsvData.MESSAGE) = False Then
                         Return False
                     End If
                 End If
