@@ -790,7 +790,7 @@ Public Class MSR200F010
                                         .setParam(Param, clsDB.Enum_dbType.dbInt)
                                         .setVal(Param, String.Empty)
                                     Next
-                                    Param = String.Format("@REPEAT_COUNT{0}", 31)
+                                    Param = "@REPEAT_COUNT31"
                                     .setParam(Param, clsDB.Enum_dbType.dbInt)
                                     .setVal(Param, String.Empty)
 
