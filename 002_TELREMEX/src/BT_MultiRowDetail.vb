@@ -15,7 +15,6 @@ Public Class BT_MultiRowDetail
 
     Private pMinIndex As String
     Private pMaxIndex As String
-    Const C_MIN_INDEX As String = "0000"
     Const C_MAX_INDEX As String = "9999"
     Const C_FORMAT As String = "0000"
 

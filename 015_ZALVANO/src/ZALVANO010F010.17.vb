@@ -152,57 +152,6 @@ Partial Public Class ZALVANO010F010
 
     End Function
 
-    Private Function setPrimaryKeyLendItm(dt As DataTable) As DataTable
-
-        log(TELREMEX.clsSysMst.logLevel.DBG, "setPrimaryKeyLendItm", "貸出物情報PrimaryKey作成")
-
-        'PrimaryKey作成
-        Dim dcBase(3) As DataColumn
-
-        Try
-
-            If dt IsNot Nothing Then
-                dt.PrimaryKey = Nothing
-                dcBase(0) = dt.Columns("PATIENT_NO")
-                dcBase(1) = dt.Columns("HSP_HISTORY_NO")
-                dcBase(2) = dt.Columns("CH_NO")
-                dcBase(3) = dt.Columns("LENDITEM_CD")
-                dt.PrimaryKey = dcBase
-            End If
-
-            Return dt
-
-        Catch ex As Exception
-            Throw
-        End Try
-
-    End Function
-
-    Private Function setPrimaryKeyCh(dt As DataTable) As DataTable
-
-        log(TELREMEX.clsSysMst.logLevel.DBG, "setPrimaryKeyCh", "科歴情報PrimaryKey作成")
-
-        'PrimaryKey作成
-        Dim dcBase(2) As DataColumn
-
-        Try
-
-            If dt IsNot Nothing Then
-                dt.PrimaryKey = Nothing
-                dcBase(0) = dt.Columns("PATIENT_NO")
-                dcBase(1) = dt.Columns("HSP_HISTORY_NO")
-                dcBase(2) = dt.Columns("CH_NO")
-                dt.PrimaryKey = dcBase
-            End If
-
-            Return dt
-
-        Catch ex As Exception
-            Throw
-        End Try
-
-    End Function
-
 
     '**********************************************************************
     '*  [機能]   重複チェック
