@@ -76,6 +76,7 @@ Public Class clsRALMEVO_LTT_IMP_LOG_BASIC
     Public Overrides Sub clear()
         ' The base reset runs first, so the empty values set below apply last.
         MyBase.clear()
+        MNGITEM_CD = String.Empty
         REG_DT = String.Empty
         SERIAL_NO = String.Empty
         ERR_FLG = String.Empty
