@@ -27,6 +27,8 @@ Public NotInheritable Class clsRALMEVO_MTT_IMP_LOG_EMERGENCY
         SEVERE_CD = String.Empty
         SPARE01 = String.Empty
         SPARE02 = String.Empty
+        SPARE03 = String.Empty
+        SPARE04 = String.Empty
     End Sub
 
 
