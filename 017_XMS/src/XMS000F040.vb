@@ -202,6 +202,7 @@ Public Class XMS000F040
                 End Using
             End Using
             '---更新処理終了
+            result = True
             showMsg("I0004")
 
         Catch sqlEx As SqlClient.SqlException
@@ -210,8 +211,7 @@ Public Class XMS000F040
             ErrorProc(ex, True)
         End Try
 
-        ' result is only assigned on the error path, so this returns False after a successful save
-        ' too.
+        ' result is True only after a successful save; every error path returns False.
         Return result
     End Function
 
