@@ -268,12 +268,14 @@ Partial Public Class XMS030F010
                 rdo306XMS030F010.Checked = True
             End If
 
-            If rdo286XMS030F010.Checked = False Then rdo286XMS030F010.Checked = True
-            If rdo290XMS030F010.Checked = False Then rdo290XMS030F010.Checked = True
-            If rdo294XMS030F010.Checked = False Then rdo294XMS030F010.Checked = True
-            If rdo298XMS030F010.Checked = False Then rdo298XMS030F010.Checked = True
-            If rdo302XMS030F010.Checked = False Then rdo302XMS030F010.Checked = True
-            If rdo306XMS030F010.Checked = False Then rdo306XMS030F010.Checked = True
+            If Not CType(sender, RadioButton).Checked Then
+                If rdo286XMS030F010.Checked = False Then rdo286XMS030F010.Checked = True
+                If rdo290XMS030F010.Checked = False Then rdo290XMS030F010.Checked = True
+                If rdo294XMS030F010.Checked = False Then rdo294XMS030F010.Checked = True
+                If rdo298XMS030F010.Checked = False Then rdo298XMS030F010.Checked = True
+                If rdo302XMS030F010.Checked = False Then rdo302XMS030F010.Checked = True
+                If rdo306XMS030F010.Checked = False Then rdo306XMS030F010.Checked = True
+            End If
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -679,6 +681,7 @@ Partial Public Class XMS030F010
                             grp304XMS030F010.Enabled = False
                         End If
                     Case Else
+                        clsDPC.Dispose()
                         Return False
                 End Select
 
