@@ -579,12 +579,12 @@ Partial Public Class XMS030F010
                     RetStr = Flag
                 End If
                 For Each Item As ctlItem In ctlItems
-                    If Item.rdoOn IsNot Nothing AndAlso Item.rdoOn.Checked Then
+                    If Item.FlagPos > 0 AndAlso Item.rdoOn IsNot Nothing AndAlso Item.rdoOn.Checked Then
                         Mid(RetStr, Item.FlagPos, 1) = CST_FLG_ON
                     Else
                         ' Clearing positions explicitly is needed only for product 21, because its
                         ' base may already hold "1" from the stored flag.
-                        If _ProductNo = 21 Then
+                        If _ProductNo = 21 AndAlso Item.FlagPos > 0 Then
                             Mid(RetStr, Item.FlagPos, 1) = CST_FLG_OFF
                         End If
                     End If
@@ -634,7 +634,7 @@ Partial Public Class XMS030F010
 
                         ' The check fails only when the parent function is ON and every detail
                         ' permission is off. A parent that is OFF may have all details off.
-                        If MeisaiFlag = "0".PadRight(20, "0"c) And Item.rdoOn.Checked = True Then
+                        If MeisaiFlag = _getInitFlag() And Item.rdoOn.Checked = True Then
                             OwnerForm.showMsg("E0003", New String(2) {"明細登録～貸出更新のいずれか一つは必須登録の", "登録", Nothing})
                             Return False
                         End If
