@@ -272,6 +272,10 @@ Public Class XMS040F010
 
                 psDB.ctlTran(1, False)
 
+                If psRtn = 0 Then
+                    Throw New ApplicationException("病院名データの更新に失敗しました。")
+                End If
+
                 If psRtn <> 1 Then
                     Exit Sub
                 End If
