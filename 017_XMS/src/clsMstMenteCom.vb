@@ -139,7 +139,7 @@ Public Class clsMstMenteCom
                             If Not String.IsNullOrEmpty(strOrderString) Then strOrder = String.Format("ORDER BY {0}", strOrderString)
                             strSql = String.Format("SELECT {0} FROM {1} {2}", strItem, _Frm.TableName, strOrder)
                         Else
-                            strSql = String.Format("SELECT * FROM ({0}) TBL {1}", _Frm.SelectText, String.Format("ORDER BY {0}", strOrderString))
+                            strSql = String.Format("SELECT * FROM ({0}) TBL {1}", _Frm.SelectText, If(String.IsNullOrEmpty(strOrderString), String.Empty, String.Format("ORDER BY {0}", strOrderString)))
                         End If
                         .setSQLDa(strSql, False)
                         .execQueryDa(dtData)
@@ -606,7 +606,7 @@ Public Class clsMstMenteCom
                     cnt += 1
                     Dim strParam As String = String.Format("@{0}", column.ColumnName)
                     .setParamDa(strParam, CInt(column.DbType))
-                    .setValDa(strParam, GetValue(column.Control))
+                    .setValDa(strParam, If(column.SearchItem AndAlso column.SearchLike, "%" & GetValue(column.Control) & "%", GetValue(column.Control)))
                 Next
             End With
         Catch
@@ -732,7 +732,7 @@ Public Class clsMstMenteCom
             If _Frm.Columns Is Nothing OrElse _Frm.Columns.Count <= 0 Then Return
             For Each column As clsColumn In _Frm.Columns
                 ' Focus goes to the first enabled control in column order.
-                If column.Control.Enabled Then
+                If column.Control IsNot Nothing AndAlso column.Control.Enabled Then
                     column.Control.Select()
                     Exit For
                 End If
