@@ -228,13 +228,13 @@ Partial Public Class BRIVIVEL020F010
       If Me.ValidateChildren() = True Then
         '同じソート項目を選択する場合
         For cmbCnt As Integer = 0 To ctlCombo.GetUpperBound(0)
-          ' Every pair is compared once, earlier against later. Positions are compared rather than
-          ' values, since all lists start as copies of one table.
+          ' Every pair is compared once, earlier against later. Values are compared rather than
+          ' positions, since a key appended to one combo's list may share its position with another.
           For cmbNextCnt As Integer = cmbCnt + 1 To ctlCombo.GetUpperBound(0)
             Dim findCtl As Control() = Me.Controls.Find(ctlCombo(cmbCnt), True)
             Dim findNextCtl As Control() = Me.Controls.Find(ctlCombo(cmbNextCnt), True)
             If 0 < findCtl.Length AndAlso 0 < findNextCtl.Length AndAlso 0 <= DirectCast(findCtl(0), BT_MultiComboBox).SelectedIndex AndAlso _
-               0 <= DirectCast(findNextCtl(0), BT_MultiComboBox).SelectedIndex AndAlso DirectCast(findCtl(0), BT_MultiComboBox).SelectedIndex = DirectCast(findNextCtl(0), BT_MultiComboBox).SelectedIndex Then
+               0 <= DirectCast(findNextCtl(0), BT_MultiComboBox).SelectedIndex AndAlso Object.Equals(DirectCast(findCtl(0), BT_MultiComboBox).SelectedValue, DirectCast(findNextCtl(0), BT_MultiComboBox).SelectedValue) Then
               ' The message names the text of the higher-priority combo of the pair.
               showMsg("E0037", New String() {"選択", findCtl(0).Text})
               Return False
@@ -310,12 +310,6 @@ Partial Public Class BRIVIVEL020F010
               _retVal &= _ecolumns.Key & ","
             ElseIf _element = clsGridSort.Enum_SortType.SortDesc Then
               _retVal &= _ecolumns.Key & " DESC,"
-            End If
-
-            If desc = True Then
-              _retVal &= _ecolumns.Key & " DESC,"
-            Else
-              _retVal &= _ecolumns.Key & ","
             End If
 
           Next
