@@ -683,7 +683,9 @@ Public Class BRIVIVEL040F010
 
         Try
             '初期処理後そのまま選択行に戻るよう、選択行のキーを保持
-            ChkKey = (CType(dgv006BRIVIVEL040F010.CurrentRow.DataBoundItem, DataRowView)).Row.Item(dgv006BRIVIVEL040F010.Columns(CST_CLM_CLMCD).DataPropertyName).ToString
+            If Not dgv006BRIVIVEL040F010.CurrentRow Is Nothing Then
+                ChkKey = (CType(dgv006BRIVIVEL040F010.CurrentRow.DataBoundItem, DataRowView)).Row.Item(dgv006BRIVIVEL040F010.Columns(CST_CLM_CLMCD).DataPropertyName).ToString
+            End If
 
             ' Only items whose key is still in the list are restored. Items removed in the Shown
             ' event are skipped.
