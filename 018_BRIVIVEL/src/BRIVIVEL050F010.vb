@@ -438,7 +438,7 @@ Public Class BRIVIVEL050F010
                     '頭書マスタのデータをデータテーブルに挿入、対象がない場合番号とタイトルを自動作成、
                     'ただし、選択フラグは１とする
                     .setSQLDa(" SELECT TITLE_NO, TITLE_NM, COMMENT_TOP, COMMENT_LEFT, COMMENT_RIGHT, COMMENT1, COMMENT2, SELECT_FLG FROM XTM_PREMISES WITH(UPDLOCK,ROWLOCK,NOWAIT) " & _
-                              " WHERE SCREEN_CD=@SCREEN_CD AND SCREEN_DISCRIMI_NO=@SCREEN_DISCRIMI_NO AND USER_CD=@USER_CD", False)
+                              " WHERE SCREEN_CD=@SCREEN_CD AND SCREEN_DISCRIMI_NO=@SCREEN_DISCRIMI_NO AND USER_CD=@USER_CD ORDER BY TITLE_NO", False)
                     .setParamDa("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setParamDa("@SCREEN_DISCRIMI_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
