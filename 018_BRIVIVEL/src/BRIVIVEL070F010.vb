@@ -179,7 +179,7 @@ Public Class BRIVIVEL070F010
         Try
 
             ' 排他制御情報削除
-            If pbExclusive = False Then
+            If _setstatus AndAlso pbExclusive = False Then
                 delStartStatus()
             End If
 
