@@ -875,7 +875,7 @@ Public Class BRIVIVEL080F030
                     If iHsp_History_No > 0 Then
                         Dim datEndDT As datSTARTEND_DT = cliLorriria_LendItm.getStartEnd_Dt(cliDB, _
                                                                                        pstrPatient_No, _
-                                                                                       piHsp_History_No, _
+                                                                                       iHsp_History_No, _
                                                                                        iCh_No)
                         If datEndDT Is Nothing Then
                             If cliDB.statTran Then cliDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
