@@ -565,6 +565,7 @@ Public Partial Class BRIVIVEL080F070
                     ' intRetry is raised only after the limit check. With a limit of 3, the fourth
                     ' deadlock is the one rethrown.
                     intRetry += 1
+                    dt.Clear()
                     blnIsRetry = True
                 End Try
             Loop While (blnIsRetry)
