@@ -245,6 +245,7 @@ Public Class BRIVIVEL080R070
                     If rpt.AcPrint(datXTM_OneRec.NUMBERPRINTED) = False Then
                         Return False
                     End If
+                    Return True
 
                 End Using
             End Using
