@@ -108,7 +108,7 @@ Partial Public Class BRIVIVEL110F010
             ErrorProc(ex, True)
 
             '通常検索時のみ
-            If SearchMode <> Enum_Mode.EXTRACTION Then
+            If SearchMode <> Enum_Mode.EXTRACTION AndAlso OwnerForm IsNot Nothing Then
                 ' In non-extraction modes, a failed load marks the caller as cancelled before the
                 ' form ends.
                 OwnerForm.setCancelFlg(True)
@@ -462,12 +462,10 @@ Partial Public Class BRIVIVEL110F010
                     setCloseFlg()
 
                     '排他制御
-                    If exs Is Nothing Then
-                        ' The lock is released only when saving succeeded and pbExclusive is
-                        ' False. Load sets pbExclusive False right after the lock is acquired.
-                        If pbExclusive = False Then
-                            Call delStartStatus()
-                        End If
+                    ' The lock is released whenever pbExclusive is False, even if saving
+                    ' failed. Load sets pbExclusive False right after the lock is acquired.
+                    If pbExclusive = False Then
+                        Call delStartStatus()
                     End If
 
                 End If
