@@ -519,7 +519,7 @@ Partial Public Class BRIVIVEL110F010
                                         ' Man is kept. When it is 2, only the one equal to Woman
                                         ' is kept. Any other value keeps every entry.
                                         Case 1
-                                            If Mid(founds(i), 1, lngPos - 1) = Man Then
+                                            If lngPos > 0 AndAlso Mid(founds(i), 1, lngPos - 1) = Man Then
                                                 row(ICD_NM) = Mid(founds(i), 1, lngPos - 1)
                                                 ' Mid stops at the end of the string, so a length
                                                 ' one past the remaining characters still returns
@@ -530,7 +530,7 @@ Partial Public Class BRIVIVEL110F010
                                                 DtRes.Rows.Add(row)
                                             End If
                                         Case 2
-                                            If Mid(founds(i), 1, lngPos - 1) = Woman Then
+                                            If lngPos > 0 AndAlso Mid(founds(i), 1, lngPos - 1) = Woman Then
                                                 row(ICD_NM) = Mid(founds(i), 1, lngPos - 1)
                                                 row(ICD_CD) = Mid(founds(i), lngPos + 1, Len(founds(i)) - lngPos + 1)
                                                 DtRes.Rows.Add(row)
@@ -615,7 +615,7 @@ Partial Public Class BRIVIVEL110F010
             Dim target As DataGridView = CType(sender, DataGridView)
             ' Only clicks on the C_MNG_NO column of a data row open the detail screen. RowIndex -1
             ' is the header row.
-            If target.Columns(e.ColumnIndex).Name = C_MNG_NO AndAlso e.RowIndex > -1 Then
+            If e.ColumnIndex > -1 AndAlso e.RowIndex > -1 AndAlso target.Columns(e.ColumnIndex).Name = C_MNG_NO Then
                 Dim _DISEASED As String = dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(3).Value.ToString
                 Dim _Diagnd_Subj As String = CType(dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(4).Value, String)
                 ' A Nothing value in column 4 becomes 0 through CInt. Non-numeric text throws and
