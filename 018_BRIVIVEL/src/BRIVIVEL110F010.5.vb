@@ -517,10 +517,11 @@ Partial Public Class BRIVIVEL110F010
                 '複数の場合に分割するキー文字
                 strWord = Replace(strWord, "　", " ")
                 ' Full-width spaces were turned into ASCII spaces on the line above, so both
-                ' act as separators. Consecutive spaces produce empty words. An empty word
-                ' becomes '%%', which matches any non-null value: under かつ it adds no
-                ' restriction, and under または it lets every such row through.
-                arrTextSplit = strWord.Split(CType(Chr(32), Char))
+                ' act as separators. Empty words from consecutive or trailing spaces are
+                ' dropped. When no word remains, one empty word is kept, which becomes '%%'
+                ' and matches any non-null value.
+                arrTextSplit = strWord.Split(New Char() {CType(Chr(32), Char)}, StringSplitOptions.RemoveEmptyEntries)
+                If arrTextSplit.Length = 0 Then arrTextSplit = New String() {""}
 
                 Dim intCnt As Integer = arrTextSplit.Length
 
