@@ -156,8 +156,8 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
                                                                    "@S_GRP_CD," &
                                                                    "@ICD10_ACCURACY," &
                                                                    "@DISEASE_EXCHANGE_CD," &
-                                                                   "@ABBREVIATION," &
                                                                    "@HSP_DISEASE_CD," &
+                                                                   "@ABBREVIATION," &
                                                                    "@DSP_GRP1_FLG," &
                                                                    "@DSP_GRP2_FLG," &
                                                                    "@DSP_GRP3_FLG," &
@@ -185,6 +185,7 @@ Public Class BRIVIVEL110R010 : Inherits System.Runtime.ConstrainedExecution.Crit
                 End Using
             End Using
 
+            Return True
         Catch ex As Exception
             ' Errors reach the caller unchanged. The Finally only drops local references.
             Throw
