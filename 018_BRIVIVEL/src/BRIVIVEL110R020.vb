@@ -97,6 +97,7 @@ Public Class BRIVIVEL110R020 : Inherits System.Runtime.ConstrainedExecution.Crit
                 End Using
             End Using
 
+            Return True
         Catch ex As Exception
             Throw
         Finally
