@@ -695,6 +695,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
                 End If
             End If
         Catch ex As Exception
+            fret = TELREMEX.frmBase.Enum_FormReturn.CANSEL
             Throw
         End Try
     End Sub
