@@ -263,7 +263,7 @@ Partial Public Class BRIVIVEL140F010
             Dim dgv As DataGridView = CType(sender, DataGridView)
             ' RowIndex -1 is the header row. Only clicks on data cells in the management-code
             ' column open the detail form.
-            If dgv.Columns(e.ColumnIndex).Name = C_MNG_NO AndAlso e.RowIndex > -1 Then
+            If e.ColumnIndex > -1 AndAlso e.RowIndex > -1 AndAlso dgv.Columns(e.ColumnIndex).Name = C_MNG_NO Then
                 ' Cells 2 and 3 hold the management code and the version that are passed to the
                 ' detail form.
                 Dim strMngNo As String = dgv051BRIVIVEL140F010.Rows(dgv051BRIVIVEL140F010.CurrentRow.Index).Cells(2).Value.ToString()
