@@ -353,7 +353,7 @@ Inherits BRIVIVEL000F010
                 strInput = Replace(strInput, "　", " ")
 
                 '複数検索文字列を，スペースで分割する
-                strArrInput = strInput.Split(" "c)
+                strArrInput = strInput.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
                 iStrCnt = strArrInput.Length
 
