@@ -654,6 +654,7 @@ Partial Public Class BRIVIVEL160F010
         Try
 
             setInspectData()
+            Return True
 
         Catch ex As Exception
             Throw
