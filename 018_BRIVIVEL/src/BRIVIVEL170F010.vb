@@ -581,6 +581,9 @@ Public Class BRIVIVEL170F010
                             arlLendItm = clsLendItm.getLendItemBarcode(dbPara, Me.msk002BRIVIVEL170F010.Text)
                             If Not arlLendItm Is Nothing AndAlso arlLendItm.Count > 0 Then
                                 datLendItmRec = DirectCast(arlLendItm(0), datLORRIRIA_LENDITM_OneRec)
+                                If Me.datBarcodeRec Is Nothing Then
+                                    Me.datBarcodeRec = New datBARCODE
+                                End If
                                 Me.datBarcodeRec.Patient_No = datLendItmRec.PATIENT_NO
                                 Me.retHspHistoryNo = datLendItmRec.HSP_HISTORY_NO
                                 Me.retChNo = datLendItmRec.CH_NO
@@ -594,8 +597,10 @@ Public Class BRIVIVEL170F010
                             With Me.datBarcodeRec
                                 ' A barcode with no Byoreki_No, Dept_Cd or Hsp_Dt names only a
                                 ' patient. It is accepted without a history or CH lookup, and
-                                ' retHspHistoryNo and retChNo keep the values they already had.
+                                ' retHspHistoryNo and retChNo are reset to 0.
                                 If .Byoreki_No Is Nothing AndAlso .Dept_Cd Is Nothing AndAlso .Hsp_Dt Is Nothing Then
+                                    Me.retHspHistoryNo = 0
+                                    Me.retChNo = 0
                                     Return True
                                 End If
                             End With
