@@ -424,7 +424,8 @@ Partial Public Class BRIVIVEL180F010
                                 addErrList("E0021", Me.dte084BRIVIVEL180F010.Name, Me.lbl083BRIVIVEL180F010.Text, New String() {"死亡日に開始日または終了日より以前の日付", Nothing})
                             End If
                             '   生年月日との整合性チェックを行う
-                            If dte026BRIVIVEL000F030.DateValue > dte084BRIVIVEL180F010.DateValue Then
+                            If Not dte084BRIVIVEL180F010.DateValue.Equals(DateTime.MinValue) AndAlso _
+                                dte026BRIVIVEL000F030.DateValue > dte084BRIVIVEL180F010.DateValue Then
                                 addErrList("E0021", Me.dte084BRIVIVEL180F010.Name, Me.lbl083BRIVIVEL180F010.Text, New String() {"死亡日に生年月日より以前の日付", Nothing})
                             End If
                         End If
