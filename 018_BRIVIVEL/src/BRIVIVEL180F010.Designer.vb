@@ -1576,7 +1576,7 @@ Partial Class BRIVIVEL180F010
         Me.cmb080BRIVIVEL180F010.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.cmb080BRIVIVEL180F010.LinkControl = "lbl081BRIVIVEL180F010"
         Me.cmb080BRIVIVEL180F010.Location = New System.Drawing.Point(96, 35)
-        Me.cmb080BRIVIVEL180F010.MaxLength = 1
+        Me.cmb080BRIVIVEL180F010.MaxLength = 2
         Me.cmb080BRIVIVEL180F010.Name = "cmb080BRIVIVEL180F010"
         Me.cmb080BRIVIVEL180F010.Size = New System.Drawing.Size(39, 23)
         Me.cmb080BRIVIVEL180F010.TabIndex = 1
