@@ -103,8 +103,8 @@ Partial Public Class BRIVIVEL190F010
                 newRow.Item("MDFR_NM") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(1).Value.ToString
                 newRow.Item("MNG_DIV") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(3).Value.ToString
                 newRow.Item("MNG_NO") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(4).Value.ToString
-                newRow.Item("EXCLUSIVE_GRP_CD") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(7).Value.ToString
-                newRow.Item("CONNECT_POSITION_DIV") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(5).Value.ToString
+                newRow.Item("EXCLUSIVE_GRP_CD") = Convert.ToString(dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(7).Value)
+                newRow.Item("CONNECT_POSITION_DIV") = strSeqNo
                 ' SEQ_NO is the row count before the add, plus one. For example, 2 rows give 3. It
                 ' is set before sorting, so it need not match the sorted order.
                 newRow.Item("SEQ_NO") = rowNoTmp + 1
@@ -125,7 +125,7 @@ Partial Public Class BRIVIVEL190F010
                 newRow.Item("MDFR_NM") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(1).Value.ToString
                 newRow.Item("MNG_DIV") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(3).Value.ToString
                 newRow.Item("MNG_NO") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(4).Value.ToString
-                newRow.Item("EXCLUSIVE_GRP_CD") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(7).Value.ToString
+                newRow.Item("EXCLUSIVE_GRP_CD") = Convert.ToString(dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(7).Value)
                 newRow.Item("CONNECT_POSITION_DIV") = dgv027BRIVIVEL190F010.Rows(dgv027BRIVIVEL190F010.CurrentRow.Index).Cells(5).Value.ToString
                 newRow.Item("SEQ_NO") = rowNoHead + 1
                 DataMTM_DISEASE_MDFR_HEAD.Rows.Add(newRow)
