@@ -777,6 +777,7 @@ Public Class BRIVIVEL220F010
                                 If dgv003BRIVIVEL220F010.RowCount = 0 Then
                                     Return False
                                 End If
+                                fLGrpFlg = False
                                 dgv003BRIVIVEL220F010.CurrentCell = dgv003BRIVIVEL220F010(0, 0)
                                 SeldgvLGrp()
                                 Return True
@@ -790,6 +791,7 @@ Public Class BRIVIVEL220F010
                                 If dgv004BRIVIVEL220F010.RowCount = 0 Then
                                     Return False
                                 End If
+                                fMGrpFlg = False
                                 dgv004BRIVIVEL220F010.CurrentCell = dgv004BRIVIVEL220F010(0, 0)
                                 SeldgvMGrp()
                                 Return True
