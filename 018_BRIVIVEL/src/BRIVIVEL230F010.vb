@@ -835,11 +835,11 @@ Public Class BRIVIVEL230F010
                 Find_Phrase = Replace(Find_Phrase, "　", " ")
 
                 ' 単語と単語の間のスペースを区切り文字としてデータを抽出する
-                SearchWord = Find_Phrase.Split(" "c)   '半角スペースで単語を抽出
-                ' Splitting on one half-width space means two spaces in a row produce an empty
-                ' word. Its pattern "%%" matches any non-null value, so under OR every row with a
-                ' non-null search column matches. For example, "a b" gives two words and "a  b"
-                ' gives three.
+                SearchWord = Find_Phrase.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)   '半角スペースで単語を抽出
+                If SearchWord.Length = 0 Then SearchWord = New String() {String.Empty}
+                ' Empty words from leading, trailing or repeated half-width spaces are dropped.
+                ' Input of spaces only keeps one empty word, whose pattern "%%" matches any
+                ' non-null value. For example, "a b" and "a  b" both give two words.
                 Word_Count = SearchWord.Length
 
                 '--検索時の文字列成分の設定
