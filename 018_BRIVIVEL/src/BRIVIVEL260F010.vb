@@ -509,12 +509,14 @@ Partial Public Class BRIVIVEL260F010
                     ' their values.
                     Me.nextErrForm()
                 Else
-                    ' The grid row index found here is used as a row index into the shared table.
-                    ' The grid and the table must therefore list rows in the same order.
+                    ' The grid row found here is mapped to its row in the table the grid shows,
+                    ' and the shared list refers to that table, as in the delete process.
                     iRow = getGridCount()
+                    BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng = dgv020BRIVIVEL260F010.DataSource
 
                     '更新
                     If iRow >= 0 Then
+                        iRow = CType(dgv020BRIVIVEL260F010.DataSource, DataTable).Rows.IndexOf(CType(dgv020BRIVIVEL260F010.Rows.Item(iRow).DataBoundItem, DataRowView).Row)
                         ' Positions 0 to 5 must follow the table's column order: PATIENT_NO,
                         ' DEPT_CD, DEPT_NM, FIRSTHSPVST_DT, SECOND_LASTHSPVST_DT, FINALHSPVST_DT.
                         ' The Rows.Add array below relies on the same order.
