@@ -373,6 +373,7 @@ Public Class clsAccessForm
             ' exception.
             If System.IO.File.Exists(DBpath) = False Then
                 TELREMEX.clsSysMst.showMsgEx("E0003", {"MDEファイルが存在しない", "表示", Nothing})
+                access.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveNone)
                 Exit Sub
             End If
 
@@ -411,7 +412,7 @@ Public Class clsAccessForm
                 ' created the window. The process ID goes to the ByRef argument and is dropped, so
                 ' this variable holds a thread ID. getHandle yields IntPtr.Zero on failure, and
                 ' the call then returns 0.
-                BTMainProcessID = GetWindowThreadProcessId(pFormName.Invoke(New getHandleDelegate(AddressOf getHandle)), 0) 'デバッグ時、Invokeを起さないと、警告でる
+                BTMainProcessID = GetWindowThreadProcessId(CType(pFormName.Invoke(New Func(Of IntPtr)(AddressOf getHandle)), IntPtr), 0) 'デバッグ時、Invokeを起さないと、警告でる
             Else
                 BTMainProcessID = GetWindowThreadProcessId(pFormName.Handle, 0)
             End If
@@ -423,7 +424,7 @@ Public Class clsAccessForm
                 ' move to Access.
                 AttachThreadInput(BTMainProcessID, windowThreadProcessID, True)
                 oldWindowHandle = CType(oleWindow, IntPtr)
-                SetForegroundWindow(CType(windowThreadProcessID, IntPtr))
+                SetForegroundWindow(CType(access.hWndAccessApp(), IntPtr))
 
             End If
             ''最大化が消えるバグの対応 END
@@ -439,6 +440,12 @@ Public Class clsAccessForm
 
         Catch
             ' The exception is rethrown unchanged, and Finally still runs.
+            If access IsNot Nothing Then
+                Try
+                    access.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveNone)
+                Catch
+                End Try
+            End If
             Throw
         Finally
             MDEfile = Nothing
@@ -446,7 +453,6 @@ Public Class clsAccessForm
             DBpath = Nothing
             Form = Nothing
             access = Nothing
-            AccessFormName = Nothing
             strArgs = Nothing '2011.06.16
             pFormName = Nothing '2011.06.16
 
@@ -517,7 +523,7 @@ Public Class clsAccessForm
                 windowThreadProcessID = CInt(GetWindowThreadProcessId(CType(access.hWndAccessApp(), IntPtr), 0))
                 AttachThreadInput(MainWinProcessId, windowThreadProcessID, True)
                 oldWindowHandle = CType(FormHandle, IntPtr)
-                SetForegroundWindow(CType(windowThreadProcessID, IntPtr))
+                SetForegroundWindow(CType(access.hWndAccessApp(), IntPtr))
             End If
             ''最大化が消えるバグの対応 END
             access.Visible = True
@@ -538,7 +544,6 @@ Public Class clsAccessForm
             DBpath = Nothing
             Form = Nothing
             access = Nothing
-            AccessFormName = Nothing
             strArgs = Nothing '2011.06.16
         End Try
 
@@ -565,7 +570,9 @@ Public Class clsAccessForm
         Try
             If System.IO.Directory.Exists(pFilePath) = False Then
                 TELREMEX.clsSysMst.showMsgEx("E0003", {"MDEファイルが存在しない", "表示"})
+                Return False
             End If
+            Return True
 
         Catch
             Throw
