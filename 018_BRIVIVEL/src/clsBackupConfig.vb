@@ -68,7 +68,7 @@ Public Class clsBackupConfig
 
                 Try
                     xms = New XmlSerializer(GetType(datBackupConfig))
-                    fs = New FileStream(strFullPath, FileMode.Open)
+                    fs = New FileStream(strFullPath, FileMode.Open, FileAccess.Read)
                     cliConfig = DirectCast(xms.Deserialize(fs), datBackupConfig)
 
                 Catch ex As Exception
