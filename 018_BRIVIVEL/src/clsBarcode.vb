@@ -213,6 +213,7 @@ Public NotInheritable Class clsBarcode
             Else
                 intExtendPatientNo = (intSearchPatientNoPlace - intPatientNoLength + 1)
             End If
+            If intSearchPatientNoPlace > C_PATIENT_NO_LENGTH Then intSearchPatientNoPlace = C_PATIENT_NO_LENGTH
 
             ' A patient length larger than the place leaves nothing to read.
             If intExtendPatientNo <= 0 Then
