@@ -210,6 +210,7 @@ Public Class clsCSV
                     '' データがNothingの場合、データなしにする
                     wStr = String.Empty
                 End If
+                wStr = wStr.Replace(CST_DBLQURT, CST_DBLQURT_REPLACE)
                 ' The first field has no comma before it. Every later field starts with one.
                 If i = 0 Then
                     wSetStr = wSetStr _
@@ -252,6 +253,7 @@ Public Class clsCSV
                     '' データがNothingの場合、データなしにする
                     wStr = String.Empty
                 End If
+                wStr = wStr.Replace(CST_DBLQURT, CST_DBLQURT_REPLACE)
                 If i = 0 Then
                     wSetStr = wSetStr _
                             & CST_DBLQURT & wStr & CST_DBLQURT
@@ -302,6 +304,7 @@ Public Class clsCSV
                         '' データがNothingの場合、データなしにする
                         str = String.Empty
                     End If
+                    str = str.Replace(CST_DBLQURT, CST_DBLQURT_REPLACE)
                     If i = 0 Then
                         wOut = wOut & CST_DBLQURT _
                              & str _
@@ -365,6 +368,7 @@ Public Class clsCSV
                         '' データがNothingの場合、データなしにする
                         wStr = String.Empty
                     End If
+                    wStr = wStr.Replace(CST_DBLQURT, CST_DBLQURT_REPLACE)
                     If i = 0 Then
                         wOut = wOut & CST_DBLQURT _
                              & wStr _
