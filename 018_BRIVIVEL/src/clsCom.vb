@@ -907,8 +907,8 @@ Public Class clsCom
             '   ファイル存在チェック
             If File.Exists(My.Computer.FileSystem.CombinePath(Application.StartupPath, CST_ZIP_DLL)) Then
                 ' The archive is written beside the source file and named after ToFileName's file
-                ' part. From C:\d\a.csv with ToFileName "out" it becomes C:\d\out.zip, and
-                ' ToFileName is overwritten with that full path.
+                ' part. From C:\d\a.csv with ToFileName "out" it becomes C:\d\out.zip; once
+                ' zip has made it, ToFileName is overwritten with that full path.
                 Dim ZipFileName = My.Computer.FileSystem.CombinePath(IO.Path.GetDirectoryName(FromFileName), IO.Path.GetFileName(ToFileName) & ".zip")
                 Dim OriginalName = FromFileName
                 Dim ptr As Long = CLng(IntPtr.Zero)
@@ -925,6 +925,10 @@ Public Class clsCom
                     Length = Len("512")
 
                     Ret = Zip(0, Switch, "0", CInt(Length))
+                    If Ret <> 0 Then
+                        logEx(logLevel.ERR, "BRIVIVEL", Me.GetType.Name, "exeMakeZip", "共通", "共通メソッド", "ZIP処理エラー（戻り値：" & Ret.ToString & "）")
+                        Return False
+                    End If
                     ToFileName = ZipFileName
                 Catch ex As Exception
                     Throw
