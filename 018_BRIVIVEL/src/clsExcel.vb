@@ -170,8 +170,8 @@ Public Class clsExcel
     End Sub
 
     Private Sub Dispose(ByVal disposing As Boolean)
-        ' True means restoring DisplayAlerts failed. Each failure is logged and retried, so the
-        ' loop only ends once the restore succeeds.
+        ' True means restoring DisplayAlerts failed. The failure is logged once and not retried,
+        ' so an application that has exited cannot keep the loop running.
         Dim QuitFlg As Boolean
 
         If hWndApp.IsAllocated() Then
@@ -195,7 +195,7 @@ Public Class clsExcel
                             QuitFlg = True
                         End Try
 
-                    Loop While QuitFlg
+                    Loop While False
 
                     ' With disposing False the application is released but left running, so its
                     ' workbooks stay open for the user.
@@ -404,19 +404,26 @@ Public Class clsExcel
             Next
 
             ' With no arguments, the default "10000" is used.
-            If String.IsNullOrEmpty(strArgs) Then
+            Dim bDefaultArgs As Boolean = String.IsNullOrEmpty(strArgs)
+            If bDefaultArgs Then
                 strArgs = getDefaultMacroArgs()
 
             End If
 
             Dim strSplitArgs() As String = Split(strArgs, ",")
-            ' The first argument must parse as a number or CLng throws. With the default "10000"
-            ' the test is False, so the macro runs with no arguments.
-            If CLng(strSplitArgs(0)) > 10000 Then
+            ' A numeric first argument above 10000 is replaced by the default. With the default
+            ' "10000" the macro runs with no arguments; otherwise the arguments are passed.
+            Dim lngFirst As Long
+            If Long.TryParse(strSplitArgs(0), lngFirst) AndAlso lngFirst > 10000 Then
                 strArgs = getDefaultMacroArgs()
                 CType(xlApp.Application, Microsoft.Office.Interop.Excel.Application).Run(strMacro, strArgs)
-            Else
+            ElseIf bDefaultArgs Then
                 CType(xlApp.Application, Microsoft.Office.Interop.Excel.Application).Run(strMacro)
+            Else
+                Dim objRunArgs(strSplitArgs.Length) As Object
+                objRunArgs(0) = strMacro
+                Array.Copy(strSplitArgs, 0, objRunArgs, 1, strSplitArgs.Length)
+                CallByName(xlApp.Application, "Run", CallType.Method, objRunArgs)
             End If
 
         Catch ex As Exception
@@ -451,7 +458,9 @@ Public Class clsExcel
                     oldWindowHandle = hNewWindowHandle
 
                     '最前面に変更(呼び出しもとへ変更)
-                    SetForegroundWindow(h2)
+                    SetForegroundWindow(New IntPtr(CType(Application, Microsoft.Office.Interop.Excel.Application).Hwnd))
+
+                    AttachThreadInput(h, h2, False)
 
                 End If
             End If
