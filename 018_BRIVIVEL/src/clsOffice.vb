@@ -101,8 +101,10 @@ Public Class clsExcelBook
                 Try
                     If disposing Then
 
+                        Const CLOSE_RETRY_MAX As Integer = 3
                         Dim bException As Boolean = False
-                        'クローズできるまでリトライする
+                        Dim retryCount As Integer = 0
+                        'クローズできるまで上限回数までリトライする
                         Do
                             bException = False
                             Try
@@ -111,8 +113,10 @@ Public Class clsExcelBook
                                 logEx(logLevel.ERR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, _
                                        System.Reflection.MethodBase.GetCurrentMethod.Name, "共通", "EXCEL出力", ex.ToString)
                                 bException = True
+                                retryCount += 1
+                                If retryCount < CLOSE_RETRY_MAX Then System.Threading.Thread.Sleep(500)
                             End Try
-                        Loop While bException
+                        Loop While bException AndAlso retryCount < CLOSE_RETRY_MAX
                     End If
 
                 Finally
