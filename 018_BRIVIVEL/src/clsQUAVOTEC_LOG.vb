@@ -22,7 +22,7 @@ Public Class clsQUAVOTEC_LOG
 
                 ' Only the date parts are compared, so the time of day in pDate does not matter
                 ' here.
-                If minDate.Date >= pDate.Date Then
+                If minDate = Nothing OrElse minDate.Date >= pDate.Date Then
                     logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "処理終了　ログ最小日>=削除対象日")
                     Exit Do
                 End If
@@ -35,6 +35,9 @@ Public Class clsQUAVOTEC_LOG
                     toDate = pDate.AddHours(pDate.Hour * -1)
                     toDate = toDate.AddMinutes(toDate.Minute * -1)
                     toDate = toDate.AddSeconds(toDate.Second * -1 - 1)
+                End If
+                If toDate < minDate Then
+                    toDate = minDate
                 End If
 
                 ' A new connection is opened for each month and disposed before the next pass.
@@ -110,8 +113,12 @@ Public Class clsQUAVOTEC_LOG
                         Throw
                     Finally
                         al.Clear()
-                        csvDt.Dispose()
-                        al2.Clear()
+                        If csvDt IsNot Nothing Then
+                            csvDt.Dispose()
+                        End If
+                        If al2 IsNot Nothing Then
+                            al2.Clear()
+                        End If
                         al2 = Nothing
                         csvDt = Nothing
                         al = Nothing
