@@ -614,14 +614,13 @@ Public Class clsReportFunc
     ''' <param name="erMsg">エラー名</param>
     ''' <param name="msg">エラーメッセージ</param>
     Private Sub putErrMsgInvoker(ByVal errcd As String, ByVal erMsg As String, ByVal msg As String)
-        ' A message containing OpenForm is only logged unless it begins with the cancellation
-        ' text. IndexOf returns -1 when that text is absent, and -1 also counts as not beginning
-        ' with it. So any OpenForm message without the cancellation text is logged and not shown,
-        ' and one starting with it is shown.
+        ' A message containing OpenForm is only logged when it also contains the cancellation
+        ' text. IndexOf returns -1 when that text is absent. So an OpenForm message with the
+        ' cancellation text is logged and not shown, and any other message is shown.
         Try
             '2011/05/17 CoreDumpに起因する改修 Start
             If msg.IndexOf("OpenForm") > -1 AndAlso
-               msg.IndexOf("アクションの実行はキャンセル") <> 0 Then          'MACRO 印刷中キャンセル
+               msg.IndexOf("アクションの実行はキャンセル") > -1 Then          'MACRO 印刷中キャンセル
                 'レポートの印刷中は、印刷中を表すフォームの０秒の表示中のため
                 'マクロの実行が中断された時はメッセージを出す必要ない
                 'A-0493225 START ログファイルにスタックトレースを出す
@@ -749,7 +748,7 @@ Public Class clsReportFunc
                                     ' there. Without a debugger the Handle property is read
                                     ' directly. handle is Static, so it keeps its value between
                                     ' calls on this instance, but it is reassigned on every run.
-                                    handle = GetWindowThreadProcessId(pValueFrm.Invoke(New getHandleDelegate(AddressOf getHandle)), Nothing)
+                                    handle = GetWindowThreadProcessId(CType(pValueFrm.Invoke(New Func(Of IntPtr)(AddressOf getHandle)), IntPtr), Nothing)
                                 Else
                                     handle = GetWindowThreadProcessId(pValueFrm.Handle, Nothing)
                                 End If
@@ -773,8 +772,10 @@ Public Class clsReportFunc
 
                                     '2.2.0 Upd S
                                     'プレビューを最前面に表示（プレビュー画面起動時点で子ウィンドウがある）
-                                    SetForegroundWindow(lngProcID1)
+                                    SetForegroundWindow(cliReport.Application.hWndAccessApp)
                                     '2.2.0 Upd E
+
+                                    AttachThreadInput(handle, lngProcID1, False)
 
 
                                 End If
