@@ -173,7 +173,7 @@ Public Class clsReportMastFunc
   ''' <remarks></remarks>
   Public Sub setHeaderStr(ByVal pHeaderKey As Integer, ByVal pHeaderVal As String)
     Try
-      If (pHeaderKey > 1) And (pHeaderKey < Me.pValueStr.GetUpperBound(0)) Then Me.pValueStr(pHeaderKey - 1) = pHeaderVal
+      If (pHeaderKey >= 1) And (pHeaderKey < Me.pValueStr.GetUpperBound(0)) Then Me.pValueStr(pHeaderKey - 1) = pHeaderVal
     Catch ex As Exception
       Throw
     End Try
