@@ -402,12 +402,12 @@ Public Class clsSearch
 
                 Dim strNot As String = getValue(ctlNot)
                 ' In VB, "= Nothing" on a String is also true for "". A missing or empty negation
-                ' control, or "0", means equality; "1" means NOT.
+                ' control, or "0", means equality; "1" or "-1" means NOT.
                 If strNot = Nothing Then
                     WhereString = CST_WHERE_EQUAL
                 ElseIf strNot = CStr(0) Then
                     WhereString = CST_WHERE_EQUAL
-                ElseIf strNot = CStr(1) Then
+                ElseIf strNot = CStr(1) OrElse strNot = CStr(-1) Then
                     WhereString = CST_WHERE_NOT_EQUAL
                 End If
 
@@ -425,7 +425,7 @@ Public Class clsSearch
                     WhereString = CST_WHERE_NULL
                 ElseIf strNot = CStr(0) Then
                     WhereString = CST_WHERE_NULL
-                ElseIf strNot = CStr(1) Then
+                ElseIf strNot = CStr(1) OrElse strNot = CStr(-1) Then
                     WhereString = CST_WHERE_NOT_NULL
                 End If
 
