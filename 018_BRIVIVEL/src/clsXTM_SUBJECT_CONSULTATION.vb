@@ -42,6 +42,8 @@ Public Class clsXTM_SUBJECT_CONSULTATION
                                         "FROM XTM_SUBJECT_CONSULTATION " &
                                         "WHERE PATIENT_NO = @PATIENT_NO " &
                                         "ORDER BY FINALHSPVST_DT DESC, DEPT_CD ASC", False)
+                    .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setValDa("@PATIENT_NO", Me.PATIENT_NO)
                     .execQueryDa(wDt)
                 End With
             End Using
