@@ -32,7 +32,7 @@ Public Class sqlBRIVIVEL050F010
 #End Region
 #Region "行列定義"
     Public Const itmSCREEN_CD As String = "SCREEN_CD" 'スクリーンコード DB型：C(12)s
-    Public Const itmSCREEN_DISCRIMI_NO As String = "@SCREEN_DISCRIMI_NO" 'スクリーン識別番号 DB型：i
+    Public Const itmSCREEN_DISCRIMI_NO As String = "SCREEN_DISCRIMI_NO" 'スクリーン識別番号 DB型：i
     Public Const itmUSER_CD As String = "USER_CD" 'ユーザコード DB型：C(7)
     Public Const itmTITLE_NO As String = "TITLE_NO" 'タイトル番号 DB型：i
     Public Const itmTITLE_NM As String = "TITLE_NM" 'タイトル名 DB型：C(84)
