@@ -541,7 +541,7 @@ Public NotInheritable Class sqlBRIVIVEL080E010
 		& "    '' AS END_OUTCOME_CD," _
 		& "    0 AS HSP_DAYS," _
 		& "    '' AS COMMENT," _
-		& "    HSP_HISTORY_NO," _
+		& "    0 AS HSP_HISTORY_NO," _
 		& "    0 AS CH_NO" _
 		& "  FROM LORRIRIA_HSP" _
 		& " ) TR" _
