@@ -286,7 +286,7 @@ Public NotInheritable Class sqlBRIVIVEL080F070
 	''' </summary>
 	Public Const sqlSel_PATIENT As String = _
 	  " LEFT JOIN ( " _
-	  & " SELECT " _
+	  & " SELECT DISTINCT " _
 	  & "   PATIENT_NO, " _
 	  & "   '' AS BYOREKI_NO, " _
 	  & "   '' AS DEPT_CD, " _
@@ -294,15 +294,15 @@ Public NotInheritable Class sqlBRIVIVEL080F070
 	  & "   '' AS START_DT, " _
 	  & "   '' AS END_DT, " _
 	  & "   '' AS DOCTOR_CD, " _
-	  & "   HSP_HISTORY_NO, " _
+	  & "   0 AS HSP_HISTORY_NO, " _
 	  & "   0 AS CH_NO " _
-	  & " FROM LORRIRIA_HSP " _
+	  & " FROM LORRIRIA_LENDITM " _
 	  & ") TR " _
 	    & " ON " _
 	    & " LIS.PATIENT_NO = TR.PATIENT_NO" _
 	  & " WHERE LIS.HSP_HISTORY_NO = 0 " _
 	    & "  AND LIS.CH_NO = 0 " _
-	    & "  AND TR.HSP_HISTORY_NO > 0 " _
+	    & "  AND TR.HSP_HISTORY_NO = 0 " _
 	    & "  AND TR.CH_NO = 0"
 
 
