@@ -296,7 +296,7 @@ Public NotInheritable Class sqlLORRIRIA_DPC
     Public Const itmDEPT_NM As String = "DEPT_NM"
     Public Const itmDEPT_RNM As String = "DEPT_RNM"
     Public Const itmDEPT_RESPONSIBLE_PERSON As String = "DEPT_RESPONSIBLE_PERSON"
-    Public Const itmDEPT_GRP_CD As String = "DEPT_GRP"
+    Public Const itmDEPT_GRP_CD As String = "DEPT_GRP_CD"
     Public Const itmNONDSP_FLG As String = "NONDSP_FLG"
 
     '**************************************
