@@ -75,14 +75,15 @@ Public Class XMS000F030
             End Using
 
             btn007XMS000F010.Enabled = False
+            result = True
         Catch ex As Exception
             ErrorProc(ex, True)
         Finally
             Me.Cursor = Cursors.Default
         End Try
 
-        ' result is never set, so this always returns False. Errors are reported through
-        ' ErrorProc, not through the return value.
+        ' result is True only after a successful search; an error is reported through ErrorProc
+        ' and returns False.
         Return result
     End Function
 End Class
