@@ -646,7 +646,7 @@ Public Partial Class BRIVIVEL080F070
 
                 ' The patient unit keeps loans with stay 0 and CH_NO 0. It joins every stay of
                 ' that patient, so one loan gives one row per stay, with blank detail columns.
-                ' updPatientTani reduces this to one row.
+                ' updPatientTani reduces this to one row. A patient with no stay keeps one row.
                 Case clsConst.Enum_LendUnit.Each_Patient
                     '患者の場合
                     getSQLHspCh = " LEFT JOIN (" &
@@ -664,9 +664,7 @@ Public Partial Class BRIVIVEL080F070
                                   " ) TR " &
                                   " ON  LIS.PATIENT_NO = TR.PATIENT_NO " &
                                   "WHERE LIS.HSP_HISTORY_NO = 0  " &
-                                    " AND LIS.CH_NO = 0  " &
-                                    " AND TR.HSP_HISTORY_NO > 0  " &
-                                    " AND TR.CH_NO = 0"
+                                    " AND LIS.CH_NO = 0"
 
                 ' Any other unit adds no join and no WHERE to this subquery.
                 Case Else
