@@ -22,4 +22,26 @@ Public Class Issue62ScreenTests
                 Assert.Equal("X,Y", CStr(o.Got.Last().Value.Value))
             End Sub)
     End Sub
+
+    ' 頭書入力 (050): titles 2 and 1 stored in that order are shown in their own boxes, title 1 in the first.
+    <Fact>
+    Public Sub LetterheadTitlesShowInTitleOrder()
+        StartUp()
+        Dim del = "DELETE FROM XTM_PREMISES WHERE SCREEN_CD='BRVTEST'"
+        Exec(del)
+        Try
+            For Each t In {2, 1}
+                Exec("INSERT INTO XTM_PREMISES (SCREEN_CD,SCREEN_DISCRIMI_NO,USER_CD,TITLE_NO,TITLE_NM,COMMENT_TOP,COMMENT_LEFT,COMMENT_RIGHT,COMMENT1,COMMENT2,SELECT_FLG,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('BRVTEST',4,'0001',@T,@N,@C,'','','',''," & If(t = 1, 1, 0) & ",'ZZZZ',GETDATE())",
+                     "@T", t, "@N", "題" & t, "@C", "上" & t)
+            Next
+            Run(Sub(msgs)
+                    Dim p = New Owner().Open(New BRIVIVEL050F010(BRIVIVEL050F010.Enum_ExeMode.eRegister_Rent, 4))
+                    Assert.Equal("題1", Ctl(Of Control)(p, "txt003BRIVIVEL050F010").Text)
+                    Assert.Equal("題2", Ctl(Of Control)(p, "txt005BRIVIVEL050F010").Text)
+                    Assert.Equal("上1", Ctl(Of Control)(p, "txt013BRIVIVEL050F010").Text)
+                End Sub)
+        Finally
+            Exec(del)
+        End Try
+    End Sub
 End Class
