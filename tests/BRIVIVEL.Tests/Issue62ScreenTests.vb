@@ -44,4 +44,30 @@ Public Class Issue62ScreenTests
             Exec(del)
         End Try
     End Sub
+
+    ' 貸出中一覧 (080F070) for a borrower: a patient-unit item lent for a patient with no stay is listed.
+    <Fact>
+    Public Sub PatientUnitLoanWithoutStayIsListed()
+        Dim u = LendTests.Seed()
+        Dim unit = CStr(Rows("SELECT UNIT_CD FROM MTM_LENDITEM WHERE LENDITEM_CD='1'").Rows(0)(0))
+        Try
+            Exec("UPDATE MTM_LENDITEM SET UNIT_CD='2' WHERE LENDITEM_CD='1'")
+            Exec("DELETE FROM LORRIRIA_HSP WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+            Exec("DELETE FROM LORRIRIA_CH WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+            Exec("UPDATE LORRIRIA_LENDITM SET HSP_HISTORY_NO=0 WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+            Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,LENDAIM_CD,LCT_CD,ISSUE_DT,BORROWER_DIV,BORROWER_CD,BORROWER_NM,LASTUPDUSER_CD,LASTUPD_DT) " &
+                 "VALUES (@P,0,0,'1',1,'01','001','2026-11-02','901','T9018',@N,'ZZZZ',GETDATE())", "@P", LendTests.PNO, "@N", "試験　医師")
+            Run(Sub(msgs)
+                    Dim li = New Owner().Open(New BRIVIVEL080F070("T9018", "試験　医師", "901"))
+                    Dim g = Ctl(Of DataGridView)(li, "dgv001BRIVIVEL080F070")
+                    Assert.Equal(1, g.Rows.Count)
+                    Assert.Equal(LendTests.PNO, CType(g.Rows(0).DataBoundItem, DataRowView)("PATIENT_NO").ToString())
+                    Assert.Empty(msgs)
+                End Sub)
+        Finally
+            Exec("UPDATE MTM_LENDITEM SET UNIT_CD=@U WHERE LENDITEM_CD='1'", "@U", unit)
+            LendTests.Clean()
+            Undo(u)
+        End Try
+    End Sub
 End Class
