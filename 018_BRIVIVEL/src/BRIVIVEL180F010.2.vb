@@ -359,7 +359,7 @@ Partial Public Class BRIVIVEL180F010
         ' to the calling screen if the release fails.
         Try
             '2014/01/28 同一排他対応 START
-            If Not pbExclusive Then
+            If _setstatus AndAlso Not pbExclusive Then
                 '起動ステータス設定
                 Call delStartStatus()
             End If
