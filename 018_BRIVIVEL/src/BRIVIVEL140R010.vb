@@ -175,6 +175,7 @@ Public Class BRIVIVEL140R010
                 End Using
             End Using
 
+            Return True
         Catch ex As Exception
             ' Rethrows with the original stack. Finally only drops local references.
             Throw
