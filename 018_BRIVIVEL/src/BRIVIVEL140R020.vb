@@ -88,6 +88,7 @@ Public Class BRIVIVEL140R020
                 End Using
             End Using
 
+            Return True
         Catch ex As Exception
             Throw
         Finally
