@@ -418,7 +418,8 @@ Partial Public Class BRIVIVEL180F010
                             '   死亡日
                             If dte084BRIVIVEL180F010.DateValue.Equals(DateTime.MinValue) Then addErrList("E0001", Me.dte084BRIVIVEL180F010.Name, Me.lbl083BRIVIVEL180F010.Text, Nothing)
                             '   入院期間との整合性チェックを行う
-                            If cliLORRIRIA_CH.chkChStrEndToDeathDt(clsDB, Me.txt047BRIVIVEL000F030.Text, Me.dte084BRIVIVEL180F010.DateValue) = False Then
+                            If Not dte084BRIVIVEL180F010.DateValue.Equals(DateTime.MinValue) AndAlso _
+                                cliLORRIRIA_CH.chkChStrEndToDeathDt(clsDB, Me.txt047BRIVIVEL000F030.Text, Me.dte084BRIVIVEL180F010.DateValue) = False Then
                                 ' The message parameter says the death date falls before a stay's
                                 ' start or end date.
                                 addErrList("E0021", Me.dte084BRIVIVEL180F010.Name, Me.lbl083BRIVIVEL180F010.Text, New String() {"死亡日に開始日または終了日より以前の日付", Nothing})
