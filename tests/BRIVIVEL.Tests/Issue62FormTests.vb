@@ -49,4 +49,50 @@ Public Class Issue62FormTests
         End Try
     End Sub
 
+    ''' <summary>科別情報 (260F010) sorted by the last visit, one department's visit changed, the face sheet registered: the
+    ''' other department's row stays and the changed one is saved.</summary>
+    <Fact>
+    Public Sub VisitChangedInASortedListKeepsTheOtherDepartment()
+        StartUp()
+        Clean()
+        Dim u As New List(Of String) From {
+            Ensure("MTM_DEPT", "DEPT_CD='91'", "DEPT_CD,DEPT_NM,DEPT_RNM,NONDSP_FLG,DSPORDER", "'91','試験科','試験',0,91"),
+            Ensure("MTM_DEPT", "DEPT_CD='92'", "DEPT_CD,DEPT_NM,DEPT_RNM,NONDSP_FLG,DSPORDER", "'92','試験二科','試験二',0,92")}
+        Patient()
+        For Each r In {New Object() {"91", New Date(2022, 3, 1)}, New Object() {"92", New Date(2021, 1, 4)}}
+            Exec("INSERT INTO XTM_SUBJECT_CONSULTATION (PATIENT_NO,DEPT_CD,FIRSTHSPVST_DT,FINALHSPVST_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (@P,@D,@F,@F,'ZZZZ',GETDATE())",
+                 "@P", PNO, "@D", r(0), "@F", r(1))
+        Next
+        SetEnv("00110", "1")   '科別情報 entered through 260F010
+        Try
+            Run(Sub(msgs)
+                    Dim o As New Owner
+                    Dim f = o.Open(New BRIVIVEL070F010(BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Upd, PNO))
+                    Click(f, "btn044BRIVIVEL000F030")
+                    Dim v = Child(Of BRIVIVEL260F010)(msgs)
+                    Dim g = Ctl(Of DataGridView)(v, "dgv020BRIVIVEL260F010")
+                    Dim c = g.Columns("c05020BRIVIVEL260F010")                            '最終来院日: 92 (2021) before 91 (2022)
+                    GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g,
+                        {New DataGridViewCellMouseEventArgs(c.Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+                    Pump()
+                    Assert.Equal("92", CStr(g.Rows(0).Cells(1).Value))
+                    CObj(Ctl(Of Control)(v, "cmb006BRIVIVEL260F010")).SelectedValue = "91"
+                    CObj(Ctl(Of Control)(v, "dte017BRIVIVEL260F010")).DateValue = New Date(2022, 3, 1)
+                    CObj(Ctl(Of Control)(v, "dte019BRIVIVEL260F010")).DateValue = New Date(2023, 5, 1)
+                    Click(v, "btn004BRIVIVEL000F010")
+                    Click(v, "btn005BRIVIVEL000F010")
+                    Click(f, "btn004BRIVIVEL000F030")
+                    Dim sc = Rows("SELECT DEPT_CD, FINALHSPVST_DT FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO=@P ORDER BY DEPT_CD", "@P", PNO)
+                    Assert.True(sc.Rows.Count = 2, sc.Rows.Count & " rows; " & String.Join(" / ", msgs))
+                    Assert.Equal("91", CStr(sc.Rows(0)(0)))
+                    Assert.Equal(New Date(2023, 5, 1), CDate(sc.Rows(0)(1)))
+                    Assert.Equal("92", CStr(sc.Rows(1)(0)))
+                    Assert.Equal(New Date(2021, 1, 4), CDate(sc.Rows(1)(1)))
+                End Sub)
+        Finally
+            SetEnv()
+            Clean()
+            B.Undo(u)
+        End Try
+    End Sub
 End Class
