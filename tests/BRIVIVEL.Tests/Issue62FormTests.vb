@@ -19,6 +19,32 @@ Public Class Issue62FormTests
              "@P", PNO, "@N", "試験　花子", "@B", New Date(1970, 4, 1))
     End Sub
 
+    ''' <summary>The printed disease list: the hospital's disease code and the abbreviation land in their own columns of the work table.</summary>
+    <Fact>
+    Public Sub DiseaseListKeepsCodeAndAbbreviationApart()
+        StartUp()
+        Dim u As New List(Of String) From {
+            Ensure("MTM_DISEASE", "MNG_DIV='T' AND MNG_NO=9062", "MNG_DIV,MNG_NO,DISEASE_NM,DISEASE_KNM,ICD10_CD,HSP_DISEASE_CD,ABBREVIATION,NONDSP_FLG,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG",
+                   "'T',9062,'試験病名','ｼｹﾝﾋﾞｮｳﾒｲ','T962','H9062','試略',0,0,0,0,0,0")}
+        ShippedReports()
+        Try
+            Run(Sub(msgs)
+                    Dim d = New Owner().Open(New BRIVIVEL110F010())
+                    Ctl(Of Control)(d, "txt029BRIVIVEL110F010").Text = "T962"
+                    Click(d, "btn033BRIVIVEL110F010")
+                    Dim g = Ctl(Of DataGridView)(d, "dgv059BRIVIVEL110F010")
+                    g.CurrentCell = g.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                    Click(d, "btn004BRIVIVEL110F010")
+                    Dim w = Rows("SELECT HSP_DISEASE_CD, ABBREVIATION FROM MTW_DISEASE_SEARCH WHERE HOST_NM=@H", "@H", clsConst.CST_HOST_NM)
+                    Assert.True(w.Rows.Count = 1, String.Join(" / ", msgs))
+                    Assert.Equal("H9062", CStr(w.Rows(0)(0)))
+                    Assert.Equal("試略", CStr(w.Rows(0)(1)))
+                End Sub)
+        Finally
+            B.Undo(u)
+        End Try
+    End Sub
+
     ''' <summary>バーコード入力 of a lend item's barcode (not a patient/department/date barcode): the patient comes back with the item's
     ''' history and CH numbers.</summary>
     <Fact>
