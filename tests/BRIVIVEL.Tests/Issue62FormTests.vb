@@ -45,6 +45,34 @@ Public Class Issue62FormTests
         End Try
     End Sub
 
+    ''' <summary>複数文字列検索, OR: two words with two spaces between them list the operations holding either word, no more.</summary>
+    <Fact>
+    Public Sub OperationOrSearchWithTwoSpacesListsOnlyTheMatches()
+        StartUp()
+        Dim u As New List(Of String)
+        For Each r In {"9621,'試験甲術','ｼｹﾝｺｳｼﾞｭﾂ','T9621'", "9622,'試験乙術','ｼｹﾝｵﾂｼﾞｭﾂ','T9622'"}
+            u.Add(Ensure("MTM_OPE_NM", "MNG_DIV='T' AND MNG_NO=" & r.Split(","c)(0), "MNG_DIV,MNG_NO,OPE_KANJI,OPE_KNM,ICD9CM1_CD,NONDSP_FLG,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG",
+                         "'T'," & r & ",0,0,0,0,0,0"))
+        Next
+        Try
+            Run(Sub(msgs)
+                    Dim d = New Owner().Open(New BRIVIVEL140F010())
+                    Ctl(Of TabControl)(d, "tab020BRIVIVEL140F010").SelectedIndex = 2     '複数文字列検索
+                    Pump()
+                    Ctl(Of RadioButton)(d, "rdo042BRIVIVEL140F010").Checked = True    '漢字検索
+                    Ctl(Of RadioButton)(d, "rdo048BRIVIVEL140F010").Checked = True    'ＯＲ
+                    Ctl(Of Control)(d, "txt045BRIVIVEL140F010").Text = "甲術  乙術"
+                    Click(d, "btn049BRIVIVEL140F010")
+                    Dim names = Ctl(Of DataGridView)(d, "dgv051BRIVIVEL140F010").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("OPE_KANJI"))).OrderBy(Function(x) x).ToList()
+                    Assert.Equal({"試験乙術", "試験甲術"}.OrderBy(Function(x) x), names)
+                End Sub)
+        Finally
+            'the screen keeps its last tab and choices (QUAVOTEC_LASTVALUE): the next opens on its defaults again
+            Exec("DELETE FROM QUAVOTEC_LASTVALUE WHERE USER_CD='0001' AND FNC_CD='BRIVIVEL140F010' AND PREFNC_CD='BRIVIVEL140F010'")
+            B.Undo(u)
+        End Try
+    End Sub
+
     ''' <summary>バーコード入力 of a lend item's barcode (not a patient/department/date barcode): the patient comes back with the item's
     ''' history and CH numbers.</summary>
     <Fact>
