@@ -1,5 +1,6 @@
 ' Issue 62: the disease list's work table (110R010), the operation search's OR search (140F010), a lend item's barcode on
-' the patient-number entry (170F010) and a visit row changed in a sorted list (260F010).
+' the patient-number entry (170F010), a visit row changed in a sorted list (260F010) and ↓ in the variance reasons' group list
+' (220F010).
 Imports System.Reflection
 Imports BRIVIVEL
 Imports TELREMEX
@@ -146,6 +147,34 @@ Public Class Issue62FormTests
         Finally
             SetEnv()
             Clean()
+            B.Undo(u)
+        End Try
+    End Sub
+
+    ''' <summary>分類検索 (220F010): ↓ in the 大分類 list with no row chosen yet chooses the first row and lists its reasons.</summary>
+    <Fact>
+    Public Sub VarianceDownKeyChoosesTheFirstGroup()
+        StartUp()
+        Dim u As New List(Of String) From {
+            Ensure("MTM_VARIANCE_REASON_LGRP", "L_GRP_CD='Q'", "L_GRP_CD,L_GRP_NM,DSPORDER", "'Q','試験大分類',1"),
+            Ensure("MTM_VARIANCE_REASON_MGRP", "M_GRP_CD='Q01'", "M_GRP_CD,M_GRP_NM,DSPORDER", "'Q01','試験中分類１',1"),
+            Ensure("MTM_VARIANCE_REASON", "REASON_CD='Q0101'", "REASON_CD,REASON_NM,DSPORDER", "'Q0101','試験理由１',1")}
+        Try
+            Run(Sub(msgs)
+                    Dim d = New Owner().Open(New BRIVIVEL220F010("a"))
+                    Ctl(Of TabControl)(d, "tab001BRIVIVEL220F010").SelectedIndex = 0
+                    Pump()
+                    Dim lg = Ctl(Of DataGridView)(d, "dgv003BRIVIVEL220F010")
+                    lg.Focus()
+                    Pump()
+                    Assert.True(lg.Focused AndAlso lg.CurrentCell Is Nothing)
+                    GetType(Form).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Message.Create(lg.Handle, &H100, New IntPtr(Keys.Down), IntPtr.Zero), Keys.Down})
+                    Pump()
+                    Assert.True(msgs.Count = 0, String.Join(" / ", msgs))
+                    Assert.Equal(0, lg.CurrentRow.Index)
+                    Assert.True(Ctl(Of DataGridView)(d, "dgv011BRIVIVEL220F010").Rows.Count > 0)
+                End Sub)
+        Finally
             B.Undo(u)
         End Try
     End Sub
