@@ -502,6 +502,7 @@ Public Class clsAccessForm
             ' As in OpenAccessForm, a missing file shows E0003 and returns without an exception.
             If System.IO.File.Exists(DBpath) = False Then
                 TELREMEX.clsSysMst.showMsgEx("E0003", {"MDEファイルが存在しない", "表示", Nothing})
+                access.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveNone)
                 Exit Sub
             End If
 
@@ -537,6 +538,12 @@ Public Class clsAccessForm
             access.DoCmd.OpenForm("F_がん起動選択", Microsoft.Office.Interop.Access.AcFormView.acNormal, , , Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings, Microsoft.Office.Interop.Access.AcWindowMode.acWindowNormal, MDEfile)
 
         Catch
+            If access IsNot Nothing Then
+                Try
+                    access.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveNone)
+                Catch
+                End Try
+            End If
             Throw
         Finally
             MDEfile = Nothing
