@@ -425,6 +425,7 @@ Public Class clsAccessForm
                 AttachThreadInput(BTMainProcessID, windowThreadProcessID, True)
                 oldWindowHandle = CType(oleWindow, IntPtr)
                 SetForegroundWindow(CType(access.hWndAccessApp(), IntPtr))
+                AttachThreadInput(BTMainProcessID, windowThreadProcessID, False)
 
             End If
             ''最大化が消えるバグの対応 END
@@ -525,6 +526,7 @@ Public Class clsAccessForm
                 AttachThreadInput(MainWinProcessId, windowThreadProcessID, True)
                 oldWindowHandle = CType(FormHandle, IntPtr)
                 SetForegroundWindow(CType(access.hWndAccessApp(), IntPtr))
+                AttachThreadInput(MainWinProcessId, windowThreadProcessID, False)
             End If
             ''最大化が消えるバグの対応 END
             access.Visible = True
