@@ -1,0 +1,22 @@
+' Issue 62, 018_BRIVIVEL's common services: a CSV field that holds a double quote, a zip that zip could not make.
+Imports System.IO
+Imports BRIVIVEL
+Imports Xunit
+
+Partial Public Class ServiceTests
+
+    ' A row whose name holds double quotes is read back as written (the quotes are doubled inside the field).
+    <Fact>
+    Public Sub CsvFieldWithAQuoteIsReadBack()
+        Directory.CreateDirectory(Dir)
+        Dim f = Path.Combine(Dir, "q.csv")
+        File.Delete(f)
+        Using csv As New clsCSV("q.csv", Dir)
+            csv.putCSV(New String() {"0001", "山田 ""タロウ"" 太郎"})
+        End Using
+        Using csv As New clsCSV(f), p = csv.getCSV()
+            Assert.Equal({"0001", "山田 ""タロウ"" 太郎"}, p.ReadFields())
+        End Using
+    End Sub
+
+End Class
