@@ -19,4 +19,23 @@ Partial Public Class ServiceTests
         End Using
     End Sub
 
+    ' The file to zip is gone: zip makes no archive, so exeMakeZip says False and leaves ToFileName as given.
+    <Fact>
+    Public Sub ZipOfAMissingFileIsNotReportedMade()
+        B.StartUp()
+        Directory.CreateDirectory(Dir)
+        Dim f = Path.Combine(Dir, "gone.csv")
+        File.Delete(f)
+        Dim zipNm = "gone"
+        Dim dll = Path.Combine(Application.StartupPath, "ZIP32J.DLL"), put = Not File.Exists(dll)
+        If put Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ZIP32J.DLL"), dll)
+        Try
+            Assert.False(New clsCom().exeMakeZip(f, zipNm))
+        Finally
+            If put Then File.Delete(dll)
+        End Try
+        Assert.Equal("gone", zipNm)
+        Assert.False(File.Exists(Path.Combine(Dir, "gone.zip")))
+    End Sub
+
 End Class
