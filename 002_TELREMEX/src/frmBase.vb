@@ -1403,7 +1403,7 @@ Public Class frmBase
 
                 Else
                     If pEx.ToString.IndexOf("OpenForm") > -1 AndAlso
-                       pEx.ToString.IndexOf("アクションの実行はキャンセル") <> 0 Then
+                       pEx.ToString.IndexOf("アクションの実行はキャンセル") > -1 Then
                         pPutMsg = False
                     End If
                     errCD = "Access処理"
