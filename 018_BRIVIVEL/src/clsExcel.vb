@@ -170,32 +170,21 @@ Public Class clsExcel
     End Sub
 
     Private Sub Dispose(ByVal disposing As Boolean)
-        ' True means restoring DisplayAlerts failed. The failure is logged once and not retried,
-        ' so an application that has exited cannot keep the loop running.
-        Dim QuitFlg As Boolean
-
         If hWndApp.IsAllocated() Then
 
             If hWndApp.Target IsNot Nothing Then
 
                 Try
-                    QuitFlg = False
+                    ' Restoring DisplayAlerts is tried once: a failure is logged and not retried, so an
+                    ' application that has exited cannot keep the dispose running.
+                    Try
+                        'ダイアログ非表示状態に戻す
+                        xlApp.DisplayAlerts = bDisplayAlerts
 
-                    Do
-
-                        QuitFlg = False
-
-                        Try
-                            'ダイアログ非表示状態に戻す
-                            xlApp.DisplayAlerts = bDisplayAlerts
-
-                        Catch ex As System.Exception
-                            logEx(logLevel.ERR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name,
-                              "共通", "EXCEL出力", ex.ToString)
-                            QuitFlg = True
-                        End Try
-
-                    Loop While False
+                    Catch ex As System.Exception
+                        logEx(logLevel.ERR, Me.GetType.Assembly.GetName.Name, Me.GetType.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name,
+                          "共通", "EXCEL出力", ex.ToString)
+                    End Try
 
                     ' With disposing False the application is released but left running, so its
                     ' workbooks stay open for the user.
