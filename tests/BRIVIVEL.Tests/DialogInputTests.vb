@@ -6,7 +6,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue62FormTests
+Public Class DialogInputTests
     Public Const PNO As String = "0009062001"
 
     Private Shared Sub Clean()

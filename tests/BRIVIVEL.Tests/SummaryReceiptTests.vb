@@ -4,7 +4,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue36Tests
+Public Class SummaryReceiptTests
     <Fact>
     Public Sub SummaryReceiptTakesTheMainDoctorAsAuthor()
         Dim undo = LendTests.Seed()

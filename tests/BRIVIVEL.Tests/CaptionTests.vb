@@ -4,7 +4,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue47Tests
+Public Class CaptionTests
     ''' <summary>Every 14.25 pt caption (label or button) on c and within it is as high as its line.</summary>
     Private Shared Sub LinesFit(c As Control)
         For Each l In c.Controls.Cast(Of Control)().Where(Function(x) (TypeOf x Is Label OrElse TypeOf x Is Button) AndAlso x.Font.Size = 14.25! AndAlso x.Text <> "")

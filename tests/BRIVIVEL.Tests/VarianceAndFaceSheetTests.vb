@@ -5,7 +5,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue37Tests
+Public Class VarianceAndFaceSheetTests
 
     ''' <summary>A left click on a grid cell as the window gets it (button down, button up).</summary>
     Private Shared Sub ClickCell(g As DataGridView, row As Integer, col As Integer)

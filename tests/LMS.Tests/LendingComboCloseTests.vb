@@ -2,7 +2,7 @@
 ' in its lending mode (the item combo disabled, holding "XX", which its list lacks) closes on 閉じる(F12) at once.
 Imports Xunit
 
-Public Class Issue40Tests
+Public Class LendingComboCloseTests
     <Fact>
     Public Sub LendingComboModeClosesOnF12()
         Run(Sub(msgs)

@@ -3,7 +3,7 @@
 Imports Xunit
 Imports TELREMEX
 
-Public Class Issue42Tests
+Public Class DateInputTests
     <Fact>
     Public Sub BadDateIsToldInTheStatusBar()
         Run(Sub(msgs)

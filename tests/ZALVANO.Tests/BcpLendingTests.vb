@@ -1,7 +1,7 @@
 ' Issue 46 item 4: 印刷（貸出管理） BCP020F010 finds a patient by a number typed short, padded as it leaves the field.
 Imports Xunit
 
-Public Class Issue46BcpTests
+Public Class BcpLendingTests
     <Fact>
     Public Sub BcpLendingFindsAShortNumber()
         Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO='0000001001'")

@@ -3,7 +3,7 @@
 Imports Xunit
 Imports TELREMEX
 
-Public Class Issue36Tests
+Public Class LendingComboTests
     <Fact>
     Public Sub LendingComboModeListsTheSeededTitles()
         Run(Sub(msgs)

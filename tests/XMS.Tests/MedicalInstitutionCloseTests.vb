@@ -2,7 +2,7 @@
 ' with a group code its list lacks closes on 閉じる(F12) at once.
 Imports Xunit
 
-Public Class Issue40Tests
+Public Class MedicalInstitutionCloseTests
     <Fact>
     Public Sub MedicalInstitutionWithAnUnlistedGroupClosesOnF12()
         Run(Sub(msgs)

@@ -4,7 +4,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue62ScreenTests
+Public Class ScreenInputTests
 
     ' 並べ替え (020) given two fixed keys that are not columns of the caller's grid: confirm hands back both, no E0037.
     <Fact>

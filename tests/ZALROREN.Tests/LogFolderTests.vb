@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Threading
 Imports Xunit
 
-Public Class Issue46Tests
+Public Class LogFolderTests
     <Fact>
     Public Sub StartedFromItsFolder_LogsIntoTheBuildsLogFolder()
         Dim exeDir = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "006_ZALROREN", "src", "bin", "Debug")

@@ -3,7 +3,7 @@
 Imports Xunit
 Imports TELREMEX
 
-Public Class Issue62Tests
+Public Class HospitalNameTests
     <Fact>
     Public Sub HospitalNameWithoutItsRowIsNotReportedSaved()
         Dim keep = Rows("SELECT * FROM XTM_HSPNAME")

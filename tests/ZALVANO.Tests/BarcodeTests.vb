@@ -3,7 +3,7 @@
 Imports Xunit
 Imports TELREMEX
 
-Public Class Issue37Tests
+Public Class BarcodeTests
     Const PNO As String = ZalvanoTests.PNO
 
     ''' <summary>印刷（診療情報） from its menu row: each patient picked by number is listed (a number typed short is padded

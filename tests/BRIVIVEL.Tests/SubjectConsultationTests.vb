@@ -3,7 +3,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue62ReportTests
+Public Class SubjectConsultationTests
     Private Const PNO As String = "0009062001"
 
     ' Two departments' visits: the list holds both, the latest last visit first.

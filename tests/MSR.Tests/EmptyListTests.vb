@@ -2,7 +2,7 @@ Imports TELREMEX
 Imports Xunit
 
 ''' <summary>A list opened from the list menu that closes in its Load (no rows).</summary>
-Public Class Issue37Tests
+Public Class EmptyListTests
     ''' <summary>分娩 すべて with no childbirth rows: E0010 alone; the list's Shown (its grid released on closing) does not run.</summary>
     <Fact>
     Public Sub ListWithNoRowsGivesE0010Alone()

@@ -1,7 +1,7 @@
 ' 管理状況 (BRIVIVEL080F010) from 登録（診療情報） (MEN010F010, its menu row) on a just registered patient's stay (issues 45, 50).
 Imports Xunit
 
-Public Class Issue45StatusTests
+Public Class ManagementStatusTests
     Const PNO As String = ZalvanoTests.PNO
 
     ''' <summary>登録 from the menu, a new patient registered (170F010, 180F010): MEN010F010 on the new stay.</summary>

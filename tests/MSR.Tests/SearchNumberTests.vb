@@ -1,7 +1,7 @@
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue46Tests
+Public Class SearchNumberTests
     ' 検索条件 (MSR010F020) with 検索１ chosen twice: プレビュー lists E0002 with the call's 「同じ検索番号は」 in a text that reads right.
     <Fact>
     Public Sub SameSearchNumberTwiceIsToldInPlainWords()

@@ -3,7 +3,7 @@ Imports TELREMEX
 Imports Xunit
 
 ''' <summary>Issue 47: screens that Mono drew cut or covered.</summary>
-Public Class Issue47Tests
+Public Class ScreenLayoutTests
     ''' <summary>一覧メニュー MSR020F010 from search slot 1: its status strip is the control seen at the strip, not the lines' container.</summary>
     <Fact>
     Public Sub ListMenuShowsItsStatusStrip()

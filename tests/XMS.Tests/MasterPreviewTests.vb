@@ -4,7 +4,7 @@
 ' report, its line in the Access stand-in's Access.txt.
 Imports Xunit
 
-Public Class Issue36PrintTests
+Public Class MasterPreviewTests
     <Theory>
     <InlineData("btn124MMS010F010", "", "XMS040R010")>
     <InlineData("btn043MMS010F010", "", "XMS130R010")>

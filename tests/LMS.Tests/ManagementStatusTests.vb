@@ -1,7 +1,7 @@
 ' Issue 35: T-SQL select items of the form alias = expression, through 管理状況 (LMS030F010).
 Imports Xunit
 
-Public Class Issue35Tests
+Public Class ManagementStatusTests
     ' 複写 from the lending item 診療録 (MTM_LENDITEM_MNGSTATUS, fixed codes 1 to 5) to a managed item, Q0005 Yes, I0006:
     ' the INSERT ... SELECT's items FIXED_CD1 = CASE ... END and FIXED_CD3 = CASE ... END give 4 → 2, 5 → 3 and 3 → code 3 of 1
     <Fact>

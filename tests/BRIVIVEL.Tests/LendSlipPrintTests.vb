@@ -5,7 +5,7 @@ Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
 
-Public Class Issue36PrintTests
+Public Class LendSlipPrintTests
     <Fact>
     Public Sub LendSlipPreviewShowsTheLoan()
         Dim undo = LendTests.Seed()

@@ -2,7 +2,7 @@
 ' the label's box).
 Imports Xunit
 
-Public Class Issue47Tests
+Public Class ReminderHeaderTests
     <Fact>
     Public Sub ReminderCountHeaderShowsBothLines()
         Run(Sub(msgs)
