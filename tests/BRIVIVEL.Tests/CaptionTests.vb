@@ -1,4 +1,4 @@
-' Issue 47 item 3, issue 51: captions at 14.25 pt (a 20 px line under Mono, which draws no text taller than its box) on
+' Captions at 14.25 pt (a 20 px line under Mono, which draws no text taller than its box) on
 ' 管理状況 (080F010 with 000F020's patient name), its 受領 080F020 and the calendar XCM010F010 080F020's date opens.
 Imports BRIVIVEL
 Imports TELREMEX

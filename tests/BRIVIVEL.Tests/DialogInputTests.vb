@@ -1,4 +1,4 @@
-' Issue 62: the disease list's work table (110R010), the operation search's OR search (140F010), a lend item's barcode on
+' The disease list's work table (110R010), the operation search's OR search (140F010), a lend item's barcode on
 ' the patient-number entry (170F010), a visit row changed in a sorted list (260F010) and ↓ in the variance reasons' group list
 ' (220F010).
 Imports System.Reflection

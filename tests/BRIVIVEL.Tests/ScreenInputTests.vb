@@ -1,4 +1,4 @@
-' Issue 62: 018_BRIVIVEL screens on plain input that the mended lines handle (020 sort with fixed keys, 050 letterhead
+' 018_BRIVIVEL screens on plain input (020 sort with fixed keys, 050 letterhead
 ' titles read in title order, 080F070 items on loan of a patient-unit item for a patient with no stay).
 Imports BRIVIVEL
 Imports TELREMEX

@@ -1,4 +1,4 @@
-' Issue 62, 018_BRIVIVEL's common services: a CSV field that holds a double quote, a zip that zip could not make.
+' 018_BRIVIVEL's common services: a CSV field that holds a double quote, a zip that zip could not make.
 Imports System.IO
 Imports BRIVIVEL
 Imports Xunit

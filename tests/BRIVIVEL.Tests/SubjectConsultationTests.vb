@@ -1,4 +1,4 @@
-' Issue 62, 018_BRIVIVEL: a patient's visits by department (clsXTM_SUBJECT_CONSULTATION) are read by patient number.
+' 018_BRIVIVEL: a patient's visits by department (clsXTM_SUBJECT_CONSULTATION) are read by patient number.
 Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit

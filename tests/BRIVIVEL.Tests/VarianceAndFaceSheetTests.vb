@@ -1,4 +1,4 @@
-' Issue 37 items 9 and 10: the variance-reason dialog's 分類検索 tab (220F010) and leaving the patient face sheet
+' The variance-reason dialog's 分類検索 tab (220F010) and leaving the patient face sheet
 ' (180F010 through 170F010, 070F010) after a save or without one.
 Imports System.Reflection
 Imports BRIVIVEL

@@ -1,4 +1,4 @@
-' Issue 50 item 5: 管理物 (LMS020F010) takes F12 after its 色コード colour picker is cancelled.
+' 管理物 (LMS020F010) takes F12 after its 色コード colour picker is cancelled.
 Imports Xunit
 
 Partial Public Class LMSTests

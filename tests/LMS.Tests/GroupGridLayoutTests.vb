@@ -1,4 +1,4 @@
-' Issue 47 item 6: the group screens' grid (LMS000F020; here 管理物グループ LMS020F020) ends above frmBase's status strip.
+' The group screens' grid (LMS000F020; here 管理物グループ LMS020F020) ends above frmBase's status strip.
 Imports Xunit
 
 Public Class GroupGridLayoutTests

@@ -1,4 +1,4 @@
-' Issue 40: a close the screen switched AutoValidate off for goes through under Mono, as on Windows: 貸出コンボ (LMS070F010)
+' A close the screen switched AutoValidate off for goes through under Mono, as on Windows: 貸出コンボ (LMS070F010)
 ' in its lending mode (the item combo disabled, holding "XX", which its list lacks) closes on 閉じる(F12) at once.
 Imports Xunit
 

@@ -1,4 +1,4 @@
-' Issue 35: T-SQL select items of the form alias = expression, through 管理状況 (LMS030F010).
+' T-SQL select items of the form alias = expression, through 管理状況 (LMS030F010).
 Imports Xunit
 
 Public Class ManagementStatusTests

@@ -1,4 +1,4 @@
-' Issue 60, 013_LSR: 管理物一覧 (LSR010F060) keeps the row the user chose when a column header sorts the list.
+' 013_LSR: 管理物一覧 (LSR010F060) keeps the row the user chose when a column header sorts the list.
 Imports System.Reflection
 Imports TELREMEX
 Imports Xunit

@@ -74,7 +74,7 @@ Public Class LSRTests
             End Sub)
     End Sub
 
-    ' Issue 50 item 2: the patient number typed short is padded as it leaves the box.
+    ' The patient number typed short is padded as it leaves the box.
     <Fact>
     Public Sub SearchFindsAShortPatientNumber()
         Run(Sub(msgs)

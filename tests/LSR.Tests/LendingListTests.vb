@@ -1,4 +1,4 @@
-' Issue 37, 013_LSR: 貸出一覧's 並べ替え reorders its rows; 出力 with 出力先 empty gives E0001.
+' 013_LSR: 貸出一覧's 並べ替え reorders its rows; 出力 with 出力先 empty gives E0001.
 Imports TELREMEX
 Imports Xunit
 

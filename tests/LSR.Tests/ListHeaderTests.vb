@@ -1,4 +1,4 @@
-' Issue 47 item 5: the list screens' header (LSR000F020): its buttons are drawn on the close buttons' colour, not on the
+' The list screens' header (LSR000F020): its buttons are drawn on the close buttons' colour, not on the
 ' panel's dark red; 詳細画面後's radios stand below the group's caption and show their captions whole.
 Imports Xunit
 

@@ -1,4 +1,4 @@
-' Issue 54 item 2: MELTANIA010F010 takes F12 after 出力先's folder dialog is cancelled.
+' MELTANIA010F010 takes F12 after 出力先's folder dialog is cancelled.
 Imports Xunit
 
 Partial Public Class MELTANIA010F010Tests

@@ -100,7 +100,7 @@ Partial Public Class MELTANIA010F010Tests
                 box.Focus()
                 box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero)) ' F7 作成
                 Assert.Equal({"顧客名を入力してください", "顧客名を入力してください"}, msgs.ToArray())
-                ' F12 after the message, handed as Mono's message loop hands a key: to the control with the keyboard (issue 50)
+                ' F12 after the message, handed as Mono's message loop hands a key: to the control with the keyboard
                 Dim c = Focused(frm)
                 Assert.True(c IsNot Nothing, "no control has the keyboard")
                 c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))

@@ -1,4 +1,4 @@
-' Issue 45 item 3: a 台数 typed in its box (not set through Value) is the count the licence file holds.
+' A 台数 typed in its box (not set through Value) is the count the licence file holds.
 Imports System.IO
 Imports Xunit
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports TELREMEX
 Imports Xunit
 
-''' <summary>Issue 47: screens that Mono drew cut or covered.</summary>
+''' <summary>Screens that Mono drew cut or covered.</summary>
 Public Class ScreenLayoutTests
     ''' <summary>一覧メニュー MSR020F010 from search slot 1: its status strip is the control seen at the strip, not the lines' container.</summary>
     <Fact>

@@ -28,7 +28,7 @@ Public Class StatisticsTests
                     Assert.IsType(Of MST.MST020F010)(st)
                     rows = Grid(st)
                     title = Shown(st)
-                    bottom = Ctl(Of DataGridView)(st, "dgvList").Bottom       'its grid ends above frmBase's status strip (issue 47)
+                    bottom = Ctl(Of DataGridView)(st, "dgvList").Bottom       'its grid ends above frmBase's status strip
                     top = CType(st, frmBase).sst001frmBase.Top
                     st.Close()
                     frm.Close()

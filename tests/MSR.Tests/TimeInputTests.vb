@@ -1,7 +1,7 @@
 Imports TELREMEX
 Imports Xunit
 
-''' <summary>Issue 45 item 4: MSR010F010's 詳細１ 入院時刻 (a TIME BT_Mask) told of a bad time: 25:99 typed, Tab shows S0016 in the
+''' <summary>MSR010F010's 詳細１ 入院時刻 (a TIME BT_Mask) told of a bad time: 25:99 typed, Tab shows S0016 in the
 ''' status bar and the focus stays in the box.</summary>
 Public Class TimeInputTests
     <Fact>

@@ -91,7 +91,7 @@ Public Class MSS010F010Tests
                        "btn029MSS010F010", 18, "9100000002", "btn042MSS010F010", 23, "9100000003")))
     End Sub
 
-    ' 上位３疾病 and 上位３手術 take the main division by the seed's FIXED_CD 1 (issue 54 item 3).
+    ' 上位３疾病 and 上位３手術 take the main division by the seed's FIXED_CD 1.
     <Fact>
     Public Sub TopThreeOfLastMonth()
         Dim seen As New List(Of String)

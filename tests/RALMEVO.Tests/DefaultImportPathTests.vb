@@ -1,4 +1,4 @@
-' Issue 42, RALMEVO010F010 (システム連携 診療情報管理) on its default import path (clsCom.setRenkeiPath: Renkei beside the
+' RALMEVO010F010 (システム連携 診療情報管理) on its default import path (clsCom.setRenkeiPath: Renkei beside the
 ' program's folder, XTM_ENV's "..\Renkei\..."), run from the program's folder (009_BT4MENU/src/bin/Debug) as start.sh runs it.
 Imports System.IO
 Imports TELREMEX

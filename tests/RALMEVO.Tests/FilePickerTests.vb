@@ -1,4 +1,4 @@
-' Issue 50 item 5: システム連携 (RALMEVO010F010) takes F12 after its file picker (clsCom.setFileDialog) is cancelled.
+' システム連携 (RALMEVO010F010) takes F12 after its file picker (clsCom.setFileDialog) is cancelled.
 Imports Xunit
 
 Partial Public Class RalmevoTests

@@ -1,4 +1,4 @@
-' Issue 60: the imports of 016_RALMEVO on plain rows that the mended lines handle (RALMEVO010F010's input check, the
+' The imports of 016_RALMEVO on plain rows (RALMEVO010F010's input check, the
 ' patient-number check, the admission import's death division, the chart-lending imports).
 Imports System.IO
 Imports TELREMEX

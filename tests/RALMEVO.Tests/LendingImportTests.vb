@@ -1,4 +1,4 @@
-' Issue 40, RALMEVO030F010 (システム連携 貸出管理): its F7 key runs the import as its 実行(F7) button does; 明細一括(基本情報)'s
+' RALMEVO030F010 (システム連携 貸出管理): its F7 key runs the import as its 実行(F7) button does; 明細一括(基本情報)'s
 ' 氏名変更患者 (lbl060) counts a patient imported under another name.
 Imports Xunit
 

@@ -1,4 +1,4 @@
-' Issue 35: CASE over an nvarchar parameter and a float column, through システム連携 (RALMEVO010F010) 手術.
+' CASE over an nvarchar parameter and a float column, through システム連携 (RALMEVO010F010) 手術.
 Imports Xunit
 Imports TELREMEX
 Imports BT4MENU

@@ -1,4 +1,4 @@
-' Issue 37, RALMEVO030F010: the item of 患者基本情報から (BT4KJL) is ticked with a click on its grid's select cell.
+' RALMEVO030F010: the item of 患者基本情報から (BT4KJL) is ticked with a click on its grid's select cell.
 Imports System.Reflection
 Imports Xunit
 

@@ -1,4 +1,4 @@
-' Issue 36, RALMEVO030F010: each import's result list printed through its print button (or 明細一括(非標準オーダー)'s grid print
+' RALMEVO030F010: each import's result list printed through its print button (or 明細一括(非標準オーダー)'s grid print
 ' cell, and its 氏名変更 print); RALMEVO010F010's 氏名変更 print; on the shipped print settings (db/seed/60_PRINTSETTING.sql) and report file
 ' (stubs/Office/mdb/BT4mdb.mde).
 Imports System.IO

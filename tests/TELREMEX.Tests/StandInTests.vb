@@ -1,7 +1,7 @@
 Imports Xunit
 Imports TELREMEX
 
-''' <summary>clsDB on the SQL Server stand-in, in the forms the parts send that SQL Server accepts (issue 23).</summary>
+''' <summary>clsDB on the SQL Server stand-in, in the forms the parts send that SQL Server accepts.</summary>
 Public Class StandInTests
     Private Shared Function Scalar(db As clsDB, sql As String) As Object
         Dim dt As New DataTable

@@ -200,7 +200,7 @@ Public Class VELRAVEL010F010Tests
                                Ctl(Of CheckBox)(frm, "chk024VELRAVEL010F010").Checked = True
                                box.Focus()
                                box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.F7), IntPtr.Zero)) ' 実行
-                               ' then F12, to the control with the keyboard (issue 50)
+                               ' then F12, to the control with the keyboard
                                Dim c = Focused(frm)
                                If c IsNot Nothing Then c.PreProcessMessage(Message.Create(c.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
                                closedByF12 = frm.IsDisposed
@@ -215,7 +215,7 @@ Public Class VELRAVEL010F010Tests
     Public Sub FolderButton_TakesF12AfterTheFolderDialogIsCancelled()
         Dim closedByF12 As Boolean
         RunForm(Sub(frm)
-                    Dim tm As New System.Windows.Forms.Timer With {.Interval = 100} ' the folder dialog, cancelled (issue 54)
+                    Dim tm As New System.Windows.Forms.Timer With {.Interval = 100} ' the folder dialog, cancelled
                     AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm").ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
                     tm.Start()
                     Ctl(Of Button)(frm, "btn009VELRAVEL010F010").Focus()

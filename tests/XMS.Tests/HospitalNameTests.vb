@@ -1,4 +1,4 @@
-' Issue 62: 病院名 (XMS040F010) saved where XTM_HSPNAME holds no row: nothing can be written, and the screen says so
+' 病院名 (XMS040F010) saved where XTM_HSPNAME holds no row: nothing can be written, and the screen says so
 ' instead of showing the completion message (I0004).
 Imports Xunit
 Imports TELREMEX

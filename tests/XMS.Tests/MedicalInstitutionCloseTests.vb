@@ -1,4 +1,4 @@
-' Issue 40: a close the screen switched AutoValidate off for goes through under Mono, as on Windows: 医療機関 (XMS130F010)
+' A close the screen switched AutoValidate off for goes through under Mono, as on Windows: 医療機関 (XMS130F010)
 ' with a group code its list lacks closes on 閉じる(F12) at once.
 Imports Xunit
 

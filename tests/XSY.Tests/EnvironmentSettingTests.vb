@@ -1,4 +1,4 @@
-' Issue 40: 動作環境設定 (XSY050F010) 更新 from the grid.
+' 動作環境設定 (XSY050F010) 更新 from the grid.
 Imports System.Windows.Forms
 Imports Xunit
 

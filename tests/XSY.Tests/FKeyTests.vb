@@ -1,5 +1,5 @@
-' Issue 40: the screen's F-keys after a child screen closes (and after an end-of-run message: バックアップ's F12 after its I0006,
-' in XSY020F010_BacksUpDatabaseTemplatesAndConfig); issue 50 item 4: after an error list closes.
+' The screen's F-keys after a child screen closes (and after an end-of-run message: バックアップ's F12 after its I0006,
+' in XSY020F010_BacksUpDatabaseTemplatesAndConfig); and after an error list closes.
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -33,7 +33,7 @@ Partial Public Class XSYTests
             End Sub)
     End Sub
 
-    ''' <summary>Issue 50 item 4: 端末登録 takes F12 after its error list, whose E0014 row names the product box that
+    ''' <summary>端末登録 takes F12 after its error list, whose E0014 row names the product box that
     ''' is disabled on an unlicensed database, has closed.</summary>
     <Fact>
     Public Sub XSY030F020_TakesFKeysAfterErrorListOnDisabledBoxCloses()

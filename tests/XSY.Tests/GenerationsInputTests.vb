@@ -1,4 +1,4 @@
-' Issue 50 item 6: バックアップ設定 XSY020F020's 世代数 (a left-aligned BT_NumericUpDown) edited after a click just right of its text.
+' バックアップ設定 XSY020F020's 世代数 (a left-aligned BT_NumericUpDown) edited after a click just right of its text.
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit

@@ -1,4 +1,4 @@
-' Issue 41: the header buttons of ライセンス (XSY030F010) and 動作環境設定 (XSY050F010).
+' The header buttons of ライセンス (XSY030F010) and 動作環境設定 (XSY050F010).
 Imports System.Windows.Forms
 Imports Xunit
 

@@ -1,4 +1,4 @@
-' Issue 35: datetime on SQL Server's 1/300-second grid, through 端末状況 (XSY010F010).
+' Datetime on SQL Server's 1/300-second grid, through 端末状況 (XSY010F010).
 Imports Xunit
 Imports TELREMEX
 

@@ -1,4 +1,4 @@
-' Issue 47 item 6: the grid of ライセンス (XSY030F010) and the tabs of 動作環境設定 (XSY050F010) end above frmBase's status strip.
+' The grid of ライセンス (XSY030F010) and the tabs of 動作環境設定 (XSY050F010) end above frmBase's status strip.
 Imports Xunit
 
 Partial Public Class XSYTests

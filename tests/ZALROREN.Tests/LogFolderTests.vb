@@ -1,4 +1,4 @@
-' Issue 46 item 5: started from its built exe's folder, the tool writes its log into log beside that folder, which the build makes.
+' Started from its built exe's folder, the tool writes its log into log beside that folder, which the build makes.
 Imports System.IO
 Imports System.Threading
 Imports Xunit

@@ -1,4 +1,4 @@
-' Issue 37 items 4 and 7: BCP010F010 (印刷（診療情報）) lists the patients it picks; ZALVANO010F010's barcode receipt writes and
+' BCP010F010 (印刷（診療情報）) lists the patients it picks; ZALVANO010F010's barcode receipt writes and
 ' lists every ticked row.
 Imports Xunit
 Imports TELREMEX

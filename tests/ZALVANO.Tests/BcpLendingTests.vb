@@ -1,4 +1,4 @@
-' Issue 46 item 4: 印刷（貸出管理） BCP020F010 finds a patient by a number typed short, padded as it leaves the field.
+' 印刷（貸出管理） BCP020F010 finds a patient by a number typed short, padded as it leaves the field.
 Imports Xunit
 
 Public Class BcpLendingTests

@@ -1,4 +1,4 @@
-' Issue 42 item 5: a date that is no date, typed in a date field (BT_Date) of 督促 (ZALVANO020F010), is told in the status
+' A date that is no date, typed in a date field (BT_Date) of 督促 (ZALVANO020F010), is told in the status
 ' bar with its text from the seed (db/seed/05_XTM_SYSMSG.sql), not "メッセージはありません".
 Imports Xunit
 Imports TELREMEX

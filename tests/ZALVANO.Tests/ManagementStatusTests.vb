@@ -1,4 +1,4 @@
-' 管理状況 (BRIVIVEL080F010) from 登録（診療情報） (MEN010F010, its menu row) on a just registered patient's stay (issues 45, 50).
+' 管理状況 (BRIVIVEL080F010) from 登録（診療情報） (MEN010F010, its menu row) on a just registered patient's stay.
 Imports Xunit
 
 Public Class ManagementStatusTests
@@ -39,7 +39,7 @@ Public Class ManagementStatusTests
             End Sub)
     End Sub
 
-    ''' <summary>New patient: the new stay gets its 科歴 row with it, and 管理状況 opens on that stay (issue 50 item 1).</summary>
+    ''' <summary>New patient: the new stay gets its 科歴 row with it, and 管理状況 opens on that stay.</summary>
     <Fact>
     Public Sub StatusOpensOnANewStay()
         Run(Sub(msgs)

@@ -39,7 +39,7 @@ Public Class MenTests
             End Sub)
     End Sub
 
-    ''' <summary>Enter in a cell of 登録's grid leaves the keys with a control, and F7 there registers what was typed (issue 45).</summary>
+    ''' <summary>Enter in a cell of 登録's grid leaves the keys with a control, and F7 there registers what was typed.</summary>
     <Fact>
     Public Sub EnterInAGridCellKeepsTheKeys()
         ZalvanoTests.SeedData()
@@ -59,7 +59,7 @@ Public Class MenTests
             End Sub)
     End Sub
 
-    ''' <summary>Issue 54 item 1: 管理状況 from 登録 on a stay whose 診療録 is not yet received, its 受領 clicked (the button
+    ''' <summary>管理状況 from 登録 on a stay whose 診療録 is not yet received, its 受領 clicked (the button
     ''' has the keys), 保管場所 001 and F7 on 080F020: back on 080F010, which has hidden that button, F12 closes it.</summary>
     <Fact>
     Public Sub StatusTakesF12AfterAReceipt()

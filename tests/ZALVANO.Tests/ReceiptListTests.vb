@@ -1,4 +1,4 @@
-' Issue 60, 受領貸出 (ZALVANO010F010): the receipt list's header prints the summary maker chosen in its combo; 返却's
+' 受領貸出 (ZALVANO010F010): the receipt list's header prints the summary maker chosen in its combo; 返却's
 ' 条件検索 opens with only the fourth lend item ticked. A part of ZalvanoTests, whose helpers it uses.
 Imports Xunit
 Imports TELREMEX

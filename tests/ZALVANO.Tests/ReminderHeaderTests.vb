@@ -1,4 +1,4 @@
-' Issue 47 item 4: 督促 (ZALVANO020F010)'s 返納督促 / 件数集計票 header shows both its lines (Mono draws no line taller than
+' 督促 (ZALVANO020F010)'s 返納督促 / 件数集計票 header shows both its lines (Mono draws no line taller than
 ' the label's box).
 Imports Xunit
 
