@@ -649,10 +649,10 @@ Partial Public Class XCM010F010
                                )
         log(clsSysMst.logLevel.DBG, System.Reflection.MethodBase.GetCurrentMethod.Name, "日付で矢印キーをクリックしたときの処理 START")
 
-        Dim iHys As Integer = -1
+        Dim targetIndex As Integer = -1
         Dim iInc As Integer = 0
         Dim Ctls() As Control = Nothing '条件に該当するコントロール検索の為の変数
-        Dim iRen As Boolean
+        Dim inRange As Boolean
         Dim iSta As Integer = 1
         Dim iEnd As Integer = 0
         Dim iInc0 As Integer = 1 '抑止用増分
@@ -660,9 +660,9 @@ Partial Public Class XCM010F010
         Const A_Next As Integer = 7
 
         Try
-            ' iHys is -1 when the focused control is not in the active list. Left and Right step
+            ' targetIndex is -1 when the focused control is not in the active list. Left and Right step
             ' one day, and Up and Down step one week row of 7. Other keys leave iInc at 0.
-            iHys = Array.IndexOf(rdoNmStrActive, Me.ActiveControl.Name)
+            targetIndex = Array.IndexOf(rdoNmStrActive, Me.ActiveControl.Name)
 
             Select Case e.KeyCode
                 Case Keys.Left
@@ -674,19 +674,19 @@ Partial Public Class XCM010F010
                 Case Keys.Down
                     iInc = (+A_Next)
             End Select
-            iHys = iHys + iInc
+            targetIndex = targetIndex + iInc
 
             ' An index outside the array, or a target that is hidden or disabled, leaves Ctls
             ' Nothing and hands the search to the other month.
-            If (0 <= iHys AndAlso iHys <= rdoNmStrActive.GetUpperBound(0)) Then
-                iRen = True
+            If (0 <= targetIndex AndAlso targetIndex <= rdoNmStrActive.GetUpperBound(0)) Then
+                inRange = True
             Else
-                iRen = False
+                inRange = False
             End If
 
-            If iRen Then
+            If inRange Then
 
-                Ctls = Me.Controls.Find(rdoNmStrActive(iHys), True)
+                Ctls = Me.Controls.Find(rdoNmStrActive(targetIndex), True)
             Else
                 'prevFlg==true 条件に一致してなければ、カレンダー切替
                 'prevFlg==false 条件に一致してなければ、その他のラジオボタン  
@@ -705,7 +705,7 @@ Partial Public Class XCM010F010
 
             If Ctls Is Nothing Then
                 rslt = True
-                Dim iHysx As Integer
+                Dim subIndex As Integer
                 ' Left off the start of the current month scans the previous month from its last
                 ' button downward. The first usable one found is that month's last day. Right off
                 ' the end of the previous month scans the current month from button 0 upward,
@@ -727,8 +727,8 @@ Partial Public Class XCM010F010
                 ' In every other overflow case the defaults 1 to 0 with Step 1 run no iteration,
                 ' and nothing is selected. This covers Up, Down, Left within the previous month
                 ' and Right within the current month.
-                For iHysx = iSta To iEnd Step iInc0
-                    Ctls = Me.Controls.Find(rdoNmStrSub(iHysx), True)
+                For subIndex = iSta To iEnd Step iInc0
+                    Ctls = Me.Controls.Find(rdoNmStrSub(subIndex), True)
 
                     If Ctls Is Nothing OrElse Ctls.Length <= 0 Then
                         'コントロールが見つからない場合はコントロールに値を設定
