@@ -88,15 +88,15 @@ Public Class XSY020F020
             setCloseFlg()
 
             'Callバック処理
-            Dim dEntJyutyu As DictionaryEntry
+            Dim dEntReturn As DictionaryEntry
             ' Only a successful save reports OK. The caller then receives the saved config data
             ' keyed by this form's Name; otherwise the value is an empty string.
             If return_FLG = Enum_FormReturn.OK Then
-                dEntJyutyu = New DictionaryEntry(Me.Name, cliBackupConfigData)
+                dEntReturn = New DictionaryEntry(Me.Name, cliBackupConfigData)
             Else
-                dEntJyutyu = New DictionaryEntry(Me.Name, "")
+                dEntReturn = New DictionaryEntry(Me.Name, "")
             End If
-            pFrm.backForm(False, return_FLG, dEntJyutyu)
+            pFrm.backForm(False, return_FLG, dEntReturn)
 
         Catch ex As Exception
             ErrorProc(ex, True)
