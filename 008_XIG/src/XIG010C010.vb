@@ -64,7 +64,7 @@ Public Class XIG010C010
                         , "患者基本情報取得メソッド" _
                         , "患者基本情報取得 Start")
 
-        Dim werkBirth As DateTime = Nothing
+        Dim workBirth As DateTime = Nothing
         Try
 
             ' パラメータnullチェック
@@ -112,9 +112,9 @@ Public Class XIG010C010
                                                  "yyyyMMdd", _
                                                  System.Globalization.DateTimeFormatInfo.InvariantInfo, _
                                                  Globalization.DateTimeStyles.None, _
-                                                 werkBirth) Then
+                                                 workBirth) Then
 
-                            .BIRTH_DT = werkBirth
+                            .BIRTH_DT = workBirth
 
                         End If
 
