@@ -2668,22 +2668,22 @@ Public Partial Class BT_MultiRow
 
     Private Function getClone(ByVal target As Object)
 
-        Dim fommater As BinaryFormatter
+        Dim formatter As BinaryFormatter
         Dim Clone As Object
         Try
             ' A deep copy through binary serialization, so each combo gets its own list. The
             ' source must be serializable, and the copy is made on every bind that needs one.
-            fommater = New BinaryFormatter()
+            formatter = New BinaryFormatter()
             Using Strm As MemoryStream = New MemoryStream()
-                fommater.Serialize(Strm, target)
+                formatter.Serialize(Strm, target)
                 Strm.Position = 0
-                Clone = fommater.Deserialize(Strm)
+                Clone = formatter.Deserialize(Strm)
             End Using
 
         Catch ex As Exception
             Throw
         Finally
-            fommater = Nothing
+            formatter = Nothing
         End Try
         Return Clone
     End Function
