@@ -664,19 +664,19 @@ Public Class BT_MultiComboBox
         Try
             e.DrawBackground()
             Dim rect As Rectangle
-            ' hao(j) is the running right edge of column j. Example: widths 44 and 84 give
-            ' hao(0)=44 and hao(1)=128, so column 1 starts at x=44. Zero-width columns add nothing
+            ' colRight(j) is the running right edge of column j. Example: widths 44 and 84 give
+            ' colRight(0)=44 and colRight(1)=128, so column 1 starts at x=44. Zero-width columns add nothing
             ' and are skipped.
-            Dim hao(6) As Single
+            Dim colRight(6) As Single
             Dim j As Integer
             For j = 0 To 6
                 If j = 0 Then
-                    hao(j) = 0.0!
+                    colRight(j) = 0.0!
                 Else
-                    hao(j) = hao(j - 1)
+                    colRight(j) = colRight(j - 1)
                 End If
                 If haba(j).Width <> 0 Then
-                    hao(j) += haba(j).Width
+                    colRight(j) += haba(j).Width
                 End If
             Next
             ' The background spans DropDownWidth, not the item bounds, so it covers every column.
@@ -706,7 +706,7 @@ Public Class BT_MultiComboBox
                             If j = 0 Then
                                 rect = New Rectangle(0, e.Bounds.Y, haba(j).Width, e.Bounds.Height)
                             Else
-                                rect = New Rectangle(hao(j - 1), e.Bounds.Y, haba(j).Width, e.Bounds.Height)
+                                rect = New Rectangle(colRight(j - 1), e.Bounds.Y, haba(j).Width, e.Bounds.Height)
                             End If
                             ' The list item index is used directly as the DataTable row index, so
                             ' item order must match the table's row order.
@@ -719,7 +719,7 @@ Public Class BT_MultiComboBox
                             If j > 0 Then
                                 ' A separator is drawn at the left edge of every drawn column
                                 ' after the first.
-                                e.Graphics.DrawLine(SystemPens.ControlDark, hao(j - 1), e.Bounds.Top, hao(j - 1), e.Bounds.Bottom)
+                                e.Graphics.DrawLine(SystemPens.ControlDark, colRight(j - 1), e.Bounds.Top, colRight(j - 1), e.Bounds.Bottom)
                             End If
                         End If
                     Next
