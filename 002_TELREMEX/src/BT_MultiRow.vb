@@ -507,7 +507,7 @@ Public Partial Class BT_MultiRow
                                 ' not a date throws.
                                 CType(ctl, BT_Date).DateValue = CType(Value, Date)
                             Case TypeOf ctl Is BT_Button
-                                CType(ctl, BT_Button).ButtonText = CType(Value, String)
+                                CType(ctl, BT_Button).ButtonText = Value
                             Case Else
                                 ctl.Text = Value
                         End Select

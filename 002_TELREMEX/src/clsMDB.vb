@@ -192,7 +192,7 @@ Public Class clsMDB
             'パラメーターが存在すれば連結して出力
             For i As Integer = 0 To oleCmd.Parameters.Count - 1
 
-                strb.Append(CStr(oleCmd.Parameters(i).ParameterName & "="))
+                strb.Append(oleCmd.Parameters(i).ParameterName & "=")
                 ' A DBNull value prints as empty, giving for example "@a=1,@b=" once the trailing
                 ' comma is removed.
                 strb.Append(Convert.ToString(oleCmd.Parameters(i).Value) & ",")
