@@ -241,7 +241,7 @@ Public Class clsLog
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 Try
                     db.setSQL("SELECT HOST_NM,LOG_DT,SERIAL_NO,LOGIN_DT,PUTGRP_NO,USER_CD,LOG_MODE,DLL_CD,FNC_CD,FNC_POS,PRD_NM,FNC_NM,ACTION_NM,LASTUPD_DT FROM QUAVOTEC_LOG WHERE LOG_DT <= @LOG_DT", False)
-                    db.setParam("@LOG_DT", 5)
+                    db.setParam("@LOG_DT", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@LOG_DT", dt.ToShortDateString)
                     ret = db.execQuery(GetType(datLog), set0, True)
                     idx += 1
@@ -254,7 +254,7 @@ Public Class clsLog
 
                         idx += 1
                         db.setSQL("DELETE QUAVOTEC_LOG WHERE LOG_DT <= @LOG_DT", False)
-                        db.setParam("@LOG_DT", 5)
+                        db.setParam("@LOG_DT", clsDB.Enum_dbType.dbNVarChar)
                         db.setVal("@LOG_DT", dt.ToShortDateString)
                         ret = db.execQuery(GetType(datLog), set0, True)
                         idx += 1
@@ -294,7 +294,7 @@ Public Class clsLog
             ' All inserts of one flush run in a single transaction.
             Using db As New clsDB(clsSysMst.ctlConfigData, True)
                 With db
-                    .ctlTran(0, False)
+                    .ctlTran(clsDB.Enum_TranMode.Begin, False)
                     Try
                         .setSQL("INSERT INTO QUAVOTEC_LOG (" & _
                             "HOST_NM,LOG_DT,SERIAL_NO," & _
@@ -305,20 +305,20 @@ Public Class clsLog
                             "@LOGIN_DT,@PUTGRP_NO,@USER_CD,@LOG_MODE," & _
                             "@DLL_CD,@FNC_CD,@FNC_POS,@PRD_NM,@FNC_NM,@ACTION_NM)", False)
 
-                        .setParam("@HOST_NM", 5)
-                        .setParam("@LOG_DT", 5)
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LOG_DT", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
-                        .setParam("@LOGIN_DT", 5)
-                        .setParam("@PUTGRP_NO", 0)
-                        .setParam("@USER_CD", 5)
-                        .setParam("@LOG_MODE", 5)
-                        .setParam("@DLL_CD", 5)
-                        .setParam("@FNC_CD", 5)
-                        .setParam("@FNC_POS", 5)
-                        .setParam("@PRD_NM", 5)
-                        .setParam("@FNC_NM", 5)
-                        .setParam("@ACTION_NM", 5)
+                        .setParam("@LOGIN_DT", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@PUTGRP_NO", clsDB.Enum_dbType.dbInt)
+                        .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LOG_MODE", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@DLL_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@FNC_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@FNC_POS", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@PRD_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@FNC_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@ACTION_NM", clsDB.Enum_dbType.dbNVarChar)
 
                         idx1 = logPutList.Count - 1
                         ' One PUTGRP_NO per flush. Every row written in this batch shares it.
@@ -353,11 +353,11 @@ Public Class clsLog
                         result = True
 
                         If .statTran() Then
-                            .ctlTran(1, False)
+                            .ctlTran(clsDB.Enum_TranMode.Commit, False)
                         End If
                     Catch ex As Exception
                         If .statTran() Then
-                            .ctlTran(2, False)
+                            .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
 
                         logState = False

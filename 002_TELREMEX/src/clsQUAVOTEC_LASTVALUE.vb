@@ -849,7 +849,7 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
         Dim strOBJ As String
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
             ''トランザクション開始
-            db.ctlTran(0, False)
+            db.ctlTran(clsDB.Enum_TranMode.Begin, False)
             ' Any failure after this point rolls back, so the delete is undone and the previously
             ' stored values remain.
             Try
@@ -898,11 +898,11 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                     End Try
                 Next
                 ''コミット
-                db.ctlTran(1, False)
+                db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
             Catch ex As System.Exception
                 ''ロールバック
-                db.ctlTran(2, False)
+                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 Throw ex
             End Try
         End Using
