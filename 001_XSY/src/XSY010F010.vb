@@ -418,7 +418,7 @@ Public Class XSY010F010
 
                 Catch ex As Exception
                     'ロールバック処理
-                    If cliDB.statTran() Then cliDB.ctlTran(2)
+                    If cliDB.statTran() Then cliDB.ctlTran(clsDB.Enum_TranMode.RollBack)
                     Throw
 
                 End Try

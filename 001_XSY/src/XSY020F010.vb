@@ -1657,7 +1657,7 @@ Public Class XSY020F010
                         .setSQLDa("SELECT NAME FROM SYS.DATABASES WHERE NAME=@DBNAME", False)
                         ' A size of 5 is the length of both "BTGDB" and "BG2DB". A longer database
                         ' name here would need a larger size.
-                        .setParamDa("@DBNAME", 5)
+                        .setParamDa("@DBNAME", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@DBNAME", "BTGDB")
                         Call .execQueryDa(dt)
 
@@ -1684,7 +1684,7 @@ Public Class XSY020F010
                 Using dt As New System.Data.DataTable
                     With d
                         .setSQLDa("SELECT NAME FROM SYS.DATABASES WHERE NAME=@DBNAME", False)
-                        .setParamDa("@DBNAME", 5)
+                        .setParamDa("@DBNAME", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@DBNAME", "BG2DB")
                         Call .execQueryDa(dt)
 

@@ -146,7 +146,7 @@ Public Class XSY040F010
             '使用者パスワードの更新
             Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                 With db
-                    .ctlTran(0, False)   'トランザクション開始
+                    .ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)   'トランザクション開始
                     Try
 
                         '更新対象レコードの特定
@@ -159,10 +159,10 @@ Public Class XSY040F010
                                 ",LASTUPD_DT=@LASTUPD_DT " & _
                                 "WHERE USER_CD=@USER_CD", False)
 
-                        .setParam("@USER_CD", 5)     'ログインID
-                        .setParam("@PASSWORD", 5)  'パスワード
-                        .setParam("@LASTUPDUSER_CD", 5)
-                        .setParam("@LASTUPD_DT", 2)
+                        .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)     'ログインID
+                        .setParam("@PASSWORD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)  'パスワード
+                        .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                         .setVal("@USER_CD", _userID)
                         .setVal("@PASSWORD", TELREMEX.clsMisc.getSha1Hash(TELREMEX.clsConst.CST_PASSWORD_CHAR & txt005XSY040F010.Text))
                         .setVal("@LASTUPDUSER_CD", _userID)                  '最終更新者
@@ -170,9 +170,9 @@ Public Class XSY040F010
 
                         .execNonQuery(False)
 
-                        If .statTran() Then .ctlTran(1, False)
+                        If .statTran() Then .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
                     Catch ex As Exception
-                        .ctlTran(2, False)
+                        .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Throw
                     End Try
                 End With

@@ -56,18 +56,18 @@ Public Class XSY050F010
             For grp As Integer = 1 To grpMax
                 Dim dt As New DataTable
                 db.setSQLDa(sqlXSY050F010.sqlSelList.Replace(sqlXSY050F010.strJouken, pSQL).Replace(sqlXSY050F010.strJouken2, pJoken), False)
-                db.setParamDa(sqlXSY050F010.prmPRD_NM, 5)
+                db.setParamDa(sqlXSY050F010.prmPRD_NM, clsDB.Enum_dbType.dbNVarChar)
                 db.setValDa(sqlXSY050F010.prmPRD_NM, "共通")
-                db.setParamDa(sqlXSY050F010.prmGRP_CD, 0)
+                db.setParamDa(sqlXSY050F010.prmGRP_CD, clsDB.Enum_dbType.dbInt)
                 db.setValDa(sqlXSY050F010.prmGRP_CD, grp)
-                db.setParamDa("@PRD_NO0", 0)
+                db.setParamDa("@PRD_NO0", clsDB.Enum_dbType.dbInt)
                 db.setValDa("@PRD_NO0", 0, False)
                 For Each pItem As Integer In alLicense
-                    db.setParamDa("@PRD_NO" & pItem, 0)
+                    db.setParamDa("@PRD_NO" & pItem, clsDB.Enum_dbType.dbInt)
                     db.setValDa("@PRD_NO" & pItem, pItem, False)
                 Next
                 For i As Integer = 0 To arNonDspCd.Count - 1
-                    db.setParamDa("@OPERATING_SET_CD" & i, 5)
+                    db.setParamDa("@OPERATING_SET_CD" & i, clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@OPERATING_SET_CD" & i, arNonDspCd(i))
                 Next
                 db.execQueryDa(dt)
@@ -98,13 +98,13 @@ Public Class XSY050F010
         If confMsg("Q0001", {"動作環境設定を更新します。", Nothing}) <> MsgBoxResult.Yes Then Exit Sub
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
             With db
-                .ctlTran(0, False)
+                .ctlTran(clsDB.Enum_TranMode.Begin, False)
                 Try
                     .setSQL(sqlXSY050F010.sqlUpdEnv, False)
-                    .setParam(sqlXSY050F010.prmSET_VAL, 5)
-                    .setParam(sqlXSY050F010.prmLASTUPDUSER_CD, 5)
-                    .setParam(sqlXSY050F010.prmLASTUPD_DT, 2)
-                    .setParam(sqlXSY050F010.prmOPERATING_SET_CD, 5)
+                    .setParam(sqlXSY050F010.prmSET_VAL, clsDB.Enum_dbType.dbNVarChar)
+                    .setParam(sqlXSY050F010.prmLASTUPDUSER_CD, clsDB.Enum_dbType.dbNVarChar)
+                    .setParam(sqlXSY050F010.prmLASTUPD_DT, clsDB.Enum_dbType.dbDateTime)
+                    .setParam(sqlXSY050F010.prmOPERATING_SET_CD, clsDB.Enum_dbType.dbNVarChar)
                     For Each dgv In dgvList
                         For Each dr As DataRow In CType(dgv.DataSource, DataTable).Rows
                             If dr.RowState <> DataRowState.Modified Then Continue For
@@ -115,9 +115,9 @@ Public Class XSY050F010
                             .execNonQuery(False)
                         Next
                     Next
-                    If .statTran() Then .ctlTran(1, False)
+                    If .statTran() Then .ctlTran(clsDB.Enum_TranMode.Commit, False)
                 Catch ex As Exception
-                    If .statTran() Then .ctlTran(2, False)
+                    If .statTran() Then .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 End Try
             End With

@@ -139,20 +139,20 @@ Public NotInheritable Class XSY050R010
                                 "@LASTUPDUSER_CD,@LASTUPD_DT)", False)
                         ' Parameters are declared once, and only their values change for each row
                         ' in the loop.
-                        .setParam("@HOST_NM", 5)
-                        .setParam("@PRT_ID", 5)
-                        .setParam("@SORTKEY1", 5)
-                        .setParam("@GRP_CD", 5)
-                        .setParam("@GRP_NM", 5)
-                        .setParam("@PRD_NO", 5)
-                        .setParam("@PRD_NM", 5)
-                        .setParam("@GRP2_NM", 5)
-                        .setParam("@OPERATING_SET_CD", 5)
-                        .setParam("@SET_NM", 5)
-                        .setParam("@EXPLANATION", 5)
-                        .setParam("@SET_VAL", 5)
-                        .setParam("@LASTUPDUSER_CD", 5)
-                        .setParam("@LASTUPD_DT", 5)
+                        .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@PRT_ID", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SORTKEY1", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@GRP_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@PRD_NO", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@PRD_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@GRP2_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@OPERATING_SET_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SET_NM", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@EXPLANATION", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SET_VAL", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbNVarChar)
                         For Each dr As DataRow In dtGrid.Rows
                             ' HOST_NM and PRT_ID are the same keys the delete uses, so they tie
                             ' these rows to this terminal and this report.
@@ -253,20 +253,20 @@ Public NotInheritable Class XSY050R010
                     ' gives them the shared-area name. DSPORDER fixes the row order that SORTKEY1
                     ' records later.
                     .setSQLDa("SELECT A.OPERATING_SET_CD,A.DSP_CD, A.GRP_CD, ISNULL(B.PRD_NM, @PRD_NM) AS PRD_NM, A.GRP2_NM,A.SET_NM,A.EXPLANATION,A.SET_VAL,A.INPUT_DIV, B.HASH_CD,B.LIC_NUM,B.PRD_END_DT,B.PRD_NO,B.PRD_START_DT,B.REQ_ACTIVATION FROM XTM_ENV AS A LEFT JOIN XTM_PRODUCT AS B ON A.PRD_CD=B.PRD_NO WHERE A.PRD_CD IN (#JOUKEN#) AND A.OPERATING_SET_CD NOT IN(#JOUKEN2#) ORDER BY A.DSPORDER".Replace("#JOUKEN#", pSQL).Replace("#JOUKEN2#", pJoken), False)
-                    .setParamDa("@PRD_NM", 5)
+                    .setParamDa("@PRD_NM", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PRD_NM", "共通")
-                    .setParamDa("@PRD_NO0", 5)
+                    .setParamDa("@PRD_NO0", clsDB.Enum_dbType.dbNVarChar)
                     ' Binds the value 0 to match the shared-area placeholder that is always
                     ' present in the IN list.
                     .setValDa("@PRD_NO0", 0, False)
                     For Each pItem As Integer In alLicense
-                        .setParamDa("@PRD_NO" + CStr(pItem), 5)
+                        .setParamDa("@PRD_NO" + CStr(pItem), clsDB.Enum_dbType.dbNVarChar)
                         ' Placeholder names must match the ones built into pSQL, so both loops
                         ' walk alLicense in the same way.
                         .setValDa("@PRD_NO" + CStr(pItem), pItem, False)
                     Next
                     For i As Integer = 0 To Me.pValueArNonDspCd.Count - 1
-                        .setParamDa("@OPERATING_SET_CD" & i, 5)
+                        .setParamDa("@OPERATING_SET_CD" & i, clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@OPERATING_SET_CD" & i, Me.pValueArNonDspCd.Item(i))
                     Next
                     dtGrid = New DataTable
