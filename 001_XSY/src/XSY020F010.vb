@@ -1655,8 +1655,8 @@ Public Class XSY020F010
                 Using dt As New System.Data.DataTable
                     With d
                         .setSQLDa("SELECT NAME FROM SYS.DATABASES WHERE NAME=@DBNAME", False)
-                        ' A size of 5 is the length of both "BTGDB" and "BG2DB". A longer database
-                        ' name here would need a larger size.
+                        ' The name is passed as an nvarchar parameter, so any database name fits;
+                        ' the argument is the parameter's type, not a size.
                         .setParamDa("@DBNAME", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@DBNAME", "BTGDB")
                         Call .execQueryDa(dt)
