@@ -90,7 +90,7 @@ Public NotInheritable Class clsSysMst
     End Structure
     Private Shared logPtr As [Delegate] = Nothing
     Private Shared id As String = Nothing          'ログイン中ユーザID
-    Private Shared nname As String = Nothing       'ログイン中ユーザ名
+    Private Shared userName As String = Nothing       'ログイン中ユーザ名
     Private Shared useFlg As String = Nothing      '使用フラグ
     Private Shared oldDate As DateTime             '前回ログイン日時
     Private Shared nowDate As DateTime             '今回ログイン日時
@@ -191,7 +191,7 @@ Public NotInheritable Class clsSysMst
     End Function
 
     Public Shared Function getLoginName() As String
-        Return nname
+        Return userName
     End Function
 
     '
@@ -234,7 +234,7 @@ Public NotInheritable Class clsSysMst
         ' initLoginUser clears id. A Nothing loginId leaves the slot open for the next call.
         If id Is Nothing Then
             id = loginId
-            nname = loginName
+            userName = loginName
             useFlg = loginUseFlg
             oldDate = loginOldDate
             nowDate = loginNowDate
@@ -246,7 +246,7 @@ Public NotInheritable Class clsSysMst
     ''' </summary>
     Public Shared Sub initLoginUser()
         id = Nothing
-        nname = Nothing
+        userName = Nothing
         useFlg = Nothing
     End Sub
 
