@@ -298,12 +298,10 @@ Public NotInheritable Class clsSysMst
     End Function
 
     Public Shared Function getCustomizeTemplatePath() As String
-        Dim customizeTemplatePath As String = Nothing
         Dim templatePath As String = Nothing
         Try
             templatePath = getTemplatePath()
-            customizeTemplatePath = My.Computer.FileSystem.CombinePath(templatePath, clsConst.CST_CUSTOMIZE_TEMPLATE_FDR_NM)
-            Return customizeTemplatePath
+            Return My.Computer.FileSystem.CombinePath(templatePath, clsConst.CST_CUSTOMIZE_TEMPLATE_FDR_NM)
         Catch ex As Exception
             Throw
         End Try
@@ -311,19 +309,16 @@ Public NotInheritable Class clsSysMst
 
 
     Public Shared Function getCustomizeKjTemplatePath() As String
-        Dim customizeKjTemplatePath As String = Nothing
         Dim templatePath As String = Nothing
         Try
             templatePath = getTemplatePath()
-            customizeKjTemplatePath = My.Computer.FileSystem.CombinePath(templatePath, clsConst.CST_CUSTOMIZEKJ_TEMPLATE_FDR_NM)
-            Return customizeKjTemplatePath
+            Return My.Computer.FileSystem.CombinePath(templatePath, clsConst.CST_CUSTOMIZEKJ_TEMPLATE_FDR_NM)
         Catch ex As Exception
             Throw
         End Try
     End Function
 
     Public Shared Function getIndividualTemplatePath(ByVal pNo As Enum_TemplatePath) As String
-        Dim individualTemplatePath As String = Nothing
         Dim customizeTemplatePath As String = Nothing
         Dim TemplatePath As String = Nothing
         Try
@@ -332,8 +327,7 @@ Public NotInheritable Class clsSysMst
             ' aligned with that array's positions. Values outside 0 to 4 throw
             ' IndexOutOfRangeException.
             TemplatePath = TemplatePathNm(pNo)
-            individualTemplatePath = My.Computer.FileSystem.CombinePath(customizeTemplatePath, TemplatePath)
-            Return individualTemplatePath
+            Return My.Computer.FileSystem.CombinePath(customizeTemplatePath, TemplatePath)
         Catch ex As Exception
             Throw
         End Try
