@@ -843,7 +843,6 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
                                   ByVal strPREOBJ_NM As String) As Boolean
         ' Replaces all rows for this user and screen pair in one transaction: a delete, then one
         ' insert per entry.
-        Dim result As Boolean = False
         Dim rowNo As Integer
         Dim result1 As Integer
         Dim strOBJ As String
@@ -908,8 +907,7 @@ Public NotInheritable Class clsQUAVOTEC_LASTVALUE
         End Using
         ' This is reached only when nothing was thrown, so the method returns True or throws and
         ' never returns False.
-        result = True
-        Return result
+        Return True
     End Function
 
 End Class
