@@ -9,7 +9,7 @@ Partial Public Class MELTANIA010F010
     Private Shared ReadOnly CST_ACTIVE_BACK_COLOR As System.Drawing.Color = System.Drawing.Color.Fuchsia
 
     '************************************************************************************************
-    '* Business Name : 消耗備品マスタ設定
+    '* Business Name : ライセンス発行
     '* Sub   Name    : MELTANIA010F010_Load()
     '* Function Name : MELTANIA010F010_Load()
     '*               : フォームロード
