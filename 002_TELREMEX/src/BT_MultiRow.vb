@@ -1667,32 +1667,32 @@ Public Partial Class BT_MultiRow
 
             ' Only whole rows count: 130 px of 20 px rows gives 6.
             _RowValidCount = CInt(Int(_DetailHeight / _RowHeight))
-            Dim x10 As Integer = 0
+            Dim vBarLeft As Integer = 0
             If pnlDetail.ClientRectangle.Width > 0 Then
-                x10 = pnlDetail.ClientRectangle.Width - (scrVScroll.Width)
+                vBarLeft = pnlDetail.ClientRectangle.Width - (scrVScroll.Width)
             End If
-            Dim x11 As Integer = 0
-            Dim x12 As Integer = scrVScroll.Width
-            Dim x13 As Integer = _DetailHeight
-            Dim x00 As Integer = 0
-            Dim x01 As Integer = 0
+            Dim vBarTop As Integer = 0
+            Dim vBarWidth As Integer = scrVScroll.Width
+            Dim vBarHeight As Integer = _DetailHeight
+            Dim hBarLeft As Integer = 0
+            Dim hBarTop As Integer = 0
             If pnlDetail.ClientRectangle.Height > 0 Then
-                x01 = pnlDetail.ClientRectangle.Height - scrHScroll.Height
+                hBarTop = pnlDetail.ClientRectangle.Height - scrHScroll.Height
             End If
-            Dim x02 As Integer = _DetailWidth
-            Dim x03 As Integer = scrHScroll.Height
+            Dim hBarWidth As Integer = _DetailWidth
+            Dim hBarHeight As Integer = scrHScroll.Height
 
-            Dim x30 As Integer = _DetailWidth
-            Dim x31 As Integer = _DetailHeight
+            Dim cornerLeft As Integer = _DetailWidth
+            Dim cornerTop As Integer = _DetailHeight
             ' Bars are first placed along the right and bottom edges, then hidden or brought to
             ' the front by the result. pnlScroll fills the corner where both bars meet.
-            pnlScroll.Location = New Point(x30, x31)
+            pnlScroll.Location = New Point(cornerLeft, cornerTop)
             pnlScroll.Visible = True
-            scrVScroll.Location = New Point(x10, x11)
-            scrVScroll.Size = New Size(x12, x13)
+            scrVScroll.Location = New Point(vBarLeft, vBarTop)
+            scrVScroll.Size = New Size(vBarWidth, vBarHeight)
             scrVScroll.Visible = True
-            scrHScroll.Location = New Point(x00, x01)
-            scrHScroll.Size = New Size(x02, x03)
+            scrHScroll.Location = New Point(hBarLeft, hBarTop)
+            scrHScroll.Size = New Size(hBarWidth, hBarHeight)
             scrHScroll.Visible = True
             Select Case Result
                 Case ScrollBars.None
@@ -1710,7 +1710,7 @@ Public Partial Class BT_MultiRow
                     scrHScroll.BringToFront()
                     pnlScroll.Visible = False
                 Case ScrollBars.Both
-                    pnlScroll.Location = New Point(x30, x31)
+                    pnlScroll.Location = New Point(cornerLeft, cornerTop)
                     pnlScroll.Visible = True
                     pnlScroll.BringToFront()
                     scrVScroll.Visible = True
