@@ -529,7 +529,7 @@ Public Class XSY020F010
 
         Dim strTempPath As String = Nothing                 'テンポラリー
         Dim strZipPath As String = Nothing                  'ZIPファイルの保存場所
-        Dim cliBackupConfigData As TELREMEX.datConfig
+        Dim cliConfigData As TELREMEX.datConfig
         Dim isBackupEnable As Boolean = False
 
         Try
@@ -600,7 +600,7 @@ Public Class XSY020F010
             backupConfig(strTempPath)
 
             'バックアップコンフィグから情報を取得する
-            cliBackupConfigData = clsSysMst.ctlConfigData.Copy
+            cliConfigData = clsSysMst.ctlConfigData.Copy
 
             isBackupEnable = True
 
@@ -608,7 +608,7 @@ Public Class XSY020F010
             ' BG2 branch runs when BG2DB exists and BtgDir is present, and otherwise BTGDB is
             ' taken if it exists. At most one registry database is backed up per run, and BG2DB
             ' wins when both exist.
-            If isBackupEnable = (pFindBg2Flg AndAlso My.Computer.FileSystem.DirectoryExists(cliBackupConfigData.BtgDir)) Then
+            If isBackupEnable = (pFindBg2Flg AndAlso My.Computer.FileSystem.DirectoryExists(cliConfigData.BtgDir)) Then
 
                 '------------------------------------------------------------------------------------------------
                 '（がん登録Ｖ２）ＤＢ処理
