@@ -555,9 +555,9 @@ Public Class BT_TextBox
             Dim selectedtext_byte = clsMisc.getByteCnt(SelectedText) '@@@20140114
             ' Bytes left for the paste, counting the selection as freed because the paste replaces
             ' it. E.g. limit 10, text 8 bytes, 2 bytes selected leaves 4.
-            Dim afsz_byte As Integer = _maxbytelength - (text_byte - selectedtext_byte)
+            Dim free_byte As Integer = _maxbytelength - (text_byte - selectedtext_byte)
 
-            If afsz_byte <= 0 Then
+            If free_byte <= 0 Then
                 Select Case _texttype
                     Case Enum_TextType.Nomarl
                         '最大バイト超える場合は，貼り付けしない
@@ -580,12 +580,12 @@ Public Class BT_TextBox
                 End Select
 
             Else
-                If afsz_byte >= data_byte Then
+                If free_byte >= data_byte Then
                     SelectedText = sz
                 Else
-                    ' Only the part of the pasted text that clsMisc.fMidB keeps within afsz_byte
+                    ' Only the part of the pasted text that clsMisc.fMidB keeps within free_byte
                     ' bytes is inserted.
-                    SelectedText = clsMisc.fMidB(sz, 0, afsz_byte)
+                    SelectedText = clsMisc.fMidB(sz, 0, free_byte)
                 End If
 
             End If
