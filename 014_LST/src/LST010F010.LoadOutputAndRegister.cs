@@ -223,7 +223,7 @@ namespace LST
             {
                 using (clsDB db = new clsDB(clsSysMst.ctlConfigData, false))
                 {
-                    // clsDB.execQueryDa does not join ctlTran's transaction yet (telremex-requests/LSR.md): read first
+                    // clsDB.execQueryDa does not join ctlTran's transaction yet: read first
                     DataTable dt = new DataTable();
                     db.setSQLDa(sqlLST010F010.sqlSel_Definition_Lock, false);
                     db.setParamDa(sqlLST010F010.prmDEFINITION_CD, (int)clsDB.Enum_dbType.dbNVarChar);
