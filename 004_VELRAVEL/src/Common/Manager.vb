@@ -238,20 +238,20 @@ Public Class Manager
             Logger.getInstance.Write(DateTime.Now.ToString & Space(1) & "病歴大将Ｖ３→Ｖ４のデータ移行開始")
 
             ' スレッドの数はmin(同時数, 件数)
-            Dim thraedCnt As Integer = CST_THREAD_CNT
+            Dim threadCnt As Integer = CST_THREAD_CNT
             ' Worker count is min(10, table count), so no worker starts without a first table.
             ' Example: 4 tables give 4 workers.
-            If thraedCnt > tableList.count Then
-                thraedCnt = tableList.count
+            If threadCnt > tableList.count Then
+                threadCnt = tableList.count
             End If
-            If thraedCnt = 0 Then
+            If threadCnt = 0 Then
                 convertCompleted()
                 Return True
             End If
 
             ' スレッド生成
             workerList.Clear()
-            For ii As Integer = 0 To thraedCnt - 1
+            For ii As Integer = 0 To threadCnt - 1
                 Dim worker As New ConvertWorker( _
                 "スレッド" & (ii + 1), _
                      Me _
@@ -409,13 +409,13 @@ Public Class Manager
             Logger.getInstance.Write(DateTime.Now.ToString & Space(1) & "病歴大将Ｖ３のデータチェック開始")
 
             ' Data checks always use one worker, or none if no table is listed.
-            Dim thraedCnt As Integer = CST_CHECKDATA_THREAD_CNT
-            If thraedCnt > tableList.count Then
-                thraedCnt = tableList.count
+            Dim threadCnt As Integer = CST_CHECKDATA_THREAD_CNT
+            If threadCnt > tableList.count Then
+                threadCnt = tableList.count
             End If
 
             workerList.Clear()
-            For ii As Integer = 0 To thraedCnt - 1
+            For ii As Integer = 0 To threadCnt - 1
                 Dim worker As New CheckDataWorker( _
                 "スレッド" & (ii + 1), _
                      Me _
