@@ -437,7 +437,7 @@ Public Class VELRAVEL010F010
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function ChkDataBeforeConvert() As Boolean
+    Private Function ChkBeforeCheckData() As Boolean
 
         Try
             'データ格納先
@@ -482,11 +482,11 @@ Public Class VELRAVEL010F010
     End Function
 
     ''' <summary>
-    ''' データチェック実行前チェック処理
+    ''' データ移行実行前チェック処理
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function ChkData() As Boolean
+    Private Function ChkBeforeConvert() As Boolean
 
         Try
             'データ格納先
@@ -722,7 +722,7 @@ Public Class VELRAVEL010F010
         Try
             'データチェック処理実行可能かチェック
             eBackgroundWorker = enumBackgroundWorker.CheckData
-            If ChkDataBeforeConvert() = False Then
+            If ChkBeforeCheckData() = False Then
                 ' Reset so that a later Cancel or close does not act on a check that never
                 ' started.
                 eBackgroundWorker = enumBackgroundWorker.None
@@ -759,7 +759,7 @@ Public Class VELRAVEL010F010
 
             '処理可能かチェック
             eBackgroundWorker = enumBackgroundWorker.Convert
-            If ChkData() = False Then
+            If ChkBeforeConvert() = False Then
                 eBackgroundWorker = enumBackgroundWorker.None
                 Me.ActiveControl?.Focus() ' as in checkProc
                 Exit Sub
