@@ -806,7 +806,7 @@ Public Class VELRAVEL010F010
     Private Sub WriteCsvFile(ByVal pDefaultFile As String, ByVal pDefaultPath As String)
 
         Dim strSaveFileName As String = Nothing
-        Dim isExist As Boolean = False
+        Dim isInUse As Boolean = False
 
         Try
 
@@ -840,13 +840,13 @@ Public Class VELRAVEL010F010
                 End Using
 
                 '現在使用中か？
-                isExist = CheckFileUsing(strSaveFileName)
+                isInUse = CheckFileUsing(strSaveFileName)
 
-                If (isExist = True) Then
+                If (isInUse = True) Then
                     MessageBox.Show("指定のファイルは現在使用中です。開いているファイルを閉じるか、別のファイル名を指定して下さい。", _
                          "CSV出力")
                 End If
-            Loop While (isExist = True)
+            Loop While (isInUse = True)
 
             ' The file is written in Shift-JIS, not UTF-8, so whatever reads it must use that
             ' encoding.
@@ -931,7 +931,7 @@ Public Class VELRAVEL010F010
     Private Function CheckFileUsing(ByVal vstrFilePath As String) As Boolean
 
         Dim fInfo As FileInfo = New FileInfo(vstrFilePath)
-        Dim strTmpFileName As String = fInfo.Name
+        Dim strOrgFileName As String = fInfo.Name
 
         ' ファイルが存在しないときはメソッドを抜ける.
         If fInfo.Exists = False Then
@@ -947,7 +947,7 @@ Public Class VELRAVEL010F010
             fInfo.MoveTo(Path.Combine(fInfo.DirectoryName, fInfo.Name & ".BK"))
             ' After the first MoveTo, fInfo points at the ".BK" path. The name saved before the
             ' move is what moves the file back. fInfo.DirectoryName does not change.
-            fInfo.MoveTo(Path.Combine(fInfo.DirectoryName, strTmpFileName))
+            fInfo.MoveTo(Path.Combine(fInfo.DirectoryName, strOrgFileName))
             Return False
 
         Catch ex As Exception
