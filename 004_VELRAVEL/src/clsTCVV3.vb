@@ -52,8 +52,7 @@ Public Class clsTCVV3
     End Sub
 
     Public Function tableCheck(ByVal tableList As TableList) As String
-        Dim tableName As String = ""
-        Return tableName
+        Return ""
     End Function
 
 End Class
