@@ -30,14 +30,14 @@ Public Class ConvertWorker
     Private Sub ConvertWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Me.DoWork
 
         ' e.Argument must be a DbAccess, and doConvert receives this worker.
-        Dim data As DbAccess = e.Argument
-        data.doConvert(Me)
+        Dim targetDb As DbAccess = e.Argument
+        targetDb.doConvert(Me)
         If CancellationPending Then
             e.Cancel = True
         End If
     End Sub
     Private Sub ConvertWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Me.RunWorkerCompleted
-        Dim fr As DbAccess
+        Dim nextDb As DbAccess
         If Not e.Error Is Nothing Then
             'ログに取る
             Logger.getInstance().Write(threadName + "でエラーが発生しました：" + e.Error.Message)
@@ -48,9 +48,9 @@ Public Class ConvertWorker
         If Not e.Cancelled Then
             _manager.updateProgress()
 
-            fr = _manager.tableList.nextTable()
+            nextDb = _manager.tableList.nextTable()
 
-            If fr Is Nothing Then
+            If nextDb Is Nothing Then
 
                 ' Completion is reported only when no other worker is still busy.
                 If Not _manager.isWorkerBusy() Then
@@ -60,7 +60,7 @@ Public Class ConvertWorker
             Else
                 ' Reusing this worker is allowed because it is no longer busy when
                 ' RunWorkerCompleted is raised.
-                Me.RunWorkerAsync(fr)
+                Me.RunWorkerAsync(nextDb)
 
             End If
 
