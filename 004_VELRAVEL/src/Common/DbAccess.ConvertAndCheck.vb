@@ -1065,14 +1065,14 @@ Public MustInherit Class DbAccess
         Dim tx As SqlTransaction = Nothing
         Dim isCommit As Boolean = False
         Dim rc As Integer = 0
-        Dim s As String = ""
+        Dim checkLabel As String = ""
         ' The derived class must set Check_ProcessName; Nothing fails here, outside the Try. {"A",
         ' "B"} gives "A・Bチェック", and an empty array gives an empty label.
         For i As Integer = 0 To Check_ProcessName.Length - 1
             If (i = Check_ProcessName.Length - 1) Then
-                s &= Check_ProcessName(i) & "チェック"
+                checkLabel &= Check_ProcessName(i) & "チェック"
             Else
-                s &= Check_ProcessName(i) & "・"
+                checkLabel &= Check_ProcessName(i) & "・"
             End If
         Next
 
@@ -1080,7 +1080,7 @@ Public MustInherit Class DbAccess
         Try
             My.Application.Log.WriteEntry(Me.fromTableName & "テーブル開始")
 
-            Me.cwriteLog(System.DateTime.Now.ToString() & Space(1) & String.Format("{0}　{1}  処理開始", Me.fromTableName, s))
+            Me.cwriteLog(System.DateTime.Now.ToString() & Space(1) & String.Format("{0}　{1}  処理開始", Me.fromTableName, checkLabel))
 
             ' Unlike the select in dbaseToMssql, this one gets CmdTimeout.
             selectCommand.CommandTimeout = CmdTimeout
@@ -1111,7 +1111,7 @@ Public MustInherit Class DbAccess
                 Exit Sub
             End If
 
-            Me.cwriteLog(System.DateTime.Now.ToString() & Space(1) & String.Format("{0}　{1}  処理完了 ({2})", Me.fromTableName, s, allCount))
+            Me.cwriteLog(System.DateTime.Now.ToString() & Space(1) & String.Format("{0}　{1}  処理完了 ({2})", Me.fromTableName, checkLabel, allCount))
 
             My.Application.Log.WriteEntry(Me.fromTableName & "テーブル終了")
         Catch ex As Exception
