@@ -56,7 +56,6 @@ Public Class Logger
         ' Holding the lock across both writes keeps each line whole and in the same order on
         ' screen and in the file while several workers log at once.
         SyncLock lockObj
-            Dim now As String = DateTime.Now.ToString("G")
             Dim allMsg As String = msg & vbCrLf
 
             ' 画面に書き込み
