@@ -30,7 +30,7 @@ Public Class CheckFunction
     ''' <summary>
     ''' Columns listed here still get the date format check but skip the future-date check.
     ''' </summary>
-    Private ReadOnly CST_UNCHECK_FEATURE_DATE() As String = {"返却予定日"}
+    Private ReadOnly CST_UNCHECK_FUTURE_DATE() As String = {"返却予定日"}
 
     ''' <summary>
     ''' DBConnection
@@ -349,7 +349,7 @@ Public Class CheckFunction
                            ByVal strTableName As String)
         Dim bCheckData As Boolean
         Dim strItem As String
-        Dim strNonCheckFeatureDate As String
+        Dim strNonCheckFutureDate As String
 
         Try
             ' Each column in Check_DateTime gets the format check and then, unless excluded, the
@@ -362,14 +362,14 @@ Public Class CheckFunction
                 ' 未来日チェック
                 bCheckData = False
                 ' Exact, case-sensitive match of the column name against the exclusion list.
-                For Each strNonCheckFeatureDate In CST_UNCHECK_FEATURE_DATE
-                    If strNonCheckFeatureDate = strItem Then
+                For Each strNonCheckFutureDate In CST_UNCHECK_FUTURE_DATE
+                    If strNonCheckFutureDate = strItem Then
                         bCheckData = True
                         Exit For
                     End If
                 Next
                 If Not bCheckData Then
-                    If Not isDateFeature(reader(strItem).ToString) Then
+                    If Not isNotFutureDate(reader(strItem).ToString) Then
                         setErrorTable(reader, enumErrorType.DateFeatureError, strTableName, strItem, reader(strItem).ToString, "")
                     End If
                 End If
@@ -464,7 +464,7 @@ Public Class CheckFunction
     ''' <param name="strDate"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function isDateFeature(ByVal strDate As String) As Boolean
+    Public Function isNotFutureDate(ByVal strDate As String) As Boolean
         Dim strBasicDate As DateTime = New DateTime(1869, 1, 1)
         Try
             If Not String.IsNullOrEmpty(strDate) Then
