@@ -347,7 +347,7 @@ Public Class CheckFunction
 
     Public Sub Check_V4DateTime(ByVal reader As OleDb.OleDbDataReader, _
                            ByVal strTableName As String)
-        Dim bCheckData As Boolean
+        Dim bSkipFutureCheck As Boolean
         Dim strItem As String
         Dim strNonCheckFutureDate As String
 
@@ -360,15 +360,15 @@ Public Class CheckFunction
                     setErrorTable(reader, enumErrorType.V4DateError, strTableName, strItem, reader(strItem).ToString, "")
                 End If
                 ' 未来日チェック
-                bCheckData = False
+                bSkipFutureCheck = False
                 ' Exact, case-sensitive match of the column name against the exclusion list.
                 For Each strNonCheckFutureDate In CST_UNCHECK_FUTURE_DATE
                     If strNonCheckFutureDate = strItem Then
-                        bCheckData = True
+                        bSkipFutureCheck = True
                         Exit For
                     End If
                 Next
-                If Not bCheckData Then
+                If Not bSkipFutureCheck Then
                     If Not isNotFutureDate(reader(strItem).ToString) Then
                         setErrorTable(reader, enumErrorType.DateFeatureError, strTableName, strItem, reader(strItem).ToString, "")
                     End If
