@@ -444,11 +444,11 @@ Public Class CheckFunction
     Public Function isV4Date(ByVal strDate As String) As Boolean
         ' An empty value passes. Otherwise the value must parse under the current culture and fall
         ' on or after 1869-01-01, so "1868/12/31" fails.
-        Dim strBasicDate As DateTime = New DateTime(1869, 1, 1)
+        Dim dtBasicDate As DateTime = New DateTime(1869, 1, 1)
         Try
             If Not String.IsNullOrEmpty(strDate) Then
                 Dim dateData As DateTime = Nothing
-                If Not DateTime.TryParse(strDate, dateData) OrElse DateTime.Compare(dateData, strBasicDate) < 0 Then
+                If Not DateTime.TryParse(strDate, dateData) OrElse DateTime.Compare(dateData, dtBasicDate) < 0 Then
                     Return False
                 End If
             End If
@@ -465,7 +465,6 @@ Public Class CheckFunction
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function isNotFutureDate(ByVal strDate As String) As Boolean
-        Dim strBasicDate As DateTime = New DateTime(1869, 1, 1)
         Try
             If Not String.IsNullOrEmpty(strDate) Then
                 Dim dateData As DateTime = Nothing
