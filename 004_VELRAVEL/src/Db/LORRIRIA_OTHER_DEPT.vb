@@ -53,8 +53,8 @@ Public Class LORRIRIA_OTHER_DEPT
         ' The adapter comes from the typed LORRIRIA_OTHER_DEPT table adapter, and the dataset comes
         ' from createDataSet. Both must refer to the same table, or the rows filled in
         ' convertDataRow will not line up with the adapter's commands.
-        Dim lorririaMessageAdapter As New VELRAVEL.LORRIRIA_OTHER_DEPTDataSetTableAdapters.LORRIRIA_OTHER_DEPTTableAdapter()
-        Return lorririaMessageAdapter.GetAdapter
+        Dim adapter As New VELRAVEL.LORRIRIA_OTHER_DEPTDataSetTableAdapters.LORRIRIA_OTHER_DEPTTableAdapter()
+        Return adapter.GetAdapter
     End Function
 
     ' ***************************************************************************************************************-
@@ -62,9 +62,9 @@ Public Class LORRIRIA_OTHER_DEPT
     ' ***************************************************************************************************************-
     Protected Overrides Function createDataSet() As DataSet
         'データセット作成
-        Dim lorririaMessageDataSet As New LORRIRIA_OTHER_DEPTDataSet
+        Dim toDataSet As New LORRIRIA_OTHER_DEPTDataSet
         ' A new dataset is built on every call, so no rows carry over from an earlier call.
-        Return lorririaMessageDataSet
+        Return toDataSet
     End Function
 
 

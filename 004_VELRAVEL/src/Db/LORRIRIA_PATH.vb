@@ -43,8 +43,8 @@ Public Class LORRIRIA_PATH
     Protected Overrides Function createDataAdapter(ByVal mssqlConn As System.Data.SqlClient.SqlConnection) As System.Data.SqlClient.SqlDataAdapter
         ' The adapter comes from the typed LORRIRIA_PATH table adapter. It must refer to the same table
         ' as the dataset from createDataSet.
-        Dim lorririaMessageAdapter As New VELRAVEL.LORRIRIA_PATHDataSetTableAdapters.LORRIRIA_PATHTableAdapter()
-        Return lorririaMessageAdapter.GetAdapter
+        Dim adapter As New VELRAVEL.LORRIRIA_PATHDataSetTableAdapters.LORRIRIA_PATHTableAdapter()
+        Return adapter.GetAdapter
     End Function
 
     ' ***************************************************************************************************************-
@@ -52,8 +52,8 @@ Public Class LORRIRIA_PATH
     ' ***************************************************************************************************************-
     Protected Overrides Function createDataSet() As DataSet
         'データセット作成
-        Dim lorririaMessageDataSet As New LORRIRIA_PATHDataSet
-        Return lorririaMessageDataSet
+        Dim toDataSet As New LORRIRIA_PATHDataSet
+        Return toDataSet
     End Function
 
 

@@ -47,8 +47,8 @@ Public Class LORRIRIA_TEST
     Protected Overrides Function createDataAdapter(ByVal mssqlConn As System.Data.SqlClient.SqlConnection) As System.Data.SqlClient.SqlDataAdapter
         ' The adapter comes from the typed LORRIRIA_TEST table adapter. It must refer to the same table
         ' as the dataset from createDataSet.
-        Dim lorririaMessageAdapter As New VELRAVEL.LORRIRIA_TESTDataSetTableAdapters.LORRIRIA_TESTTableAdapter()
-        Return lorririaMessageAdapter.GetAdapter
+        Dim adapter As New VELRAVEL.LORRIRIA_TESTDataSetTableAdapters.LORRIRIA_TESTTableAdapter()
+        Return adapter.GetAdapter
     End Function
 
     ' ***************************************************************************************************************-
@@ -56,8 +56,8 @@ Public Class LORRIRIA_TEST
     ' ***************************************************************************************************************-
     Protected Overrides Function createDataSet() As DataSet
         'データセット作成
-        Dim lorririaMessageDataSet As New LORRIRIA_TESTDataSet
-        Return lorririaMessageDataSet
+        Dim toDataSet As New LORRIRIA_TESTDataSet
+        Return toDataSet
     End Function
 
 
