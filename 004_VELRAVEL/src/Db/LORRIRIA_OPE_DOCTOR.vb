@@ -20,9 +20,9 @@ Namespace Db
 
         Protected Overrides Function createDataAdapter(ByVal mssqlConn As System.Data.SqlClient.SqlConnection) As System.Data.SqlClient.SqlDataAdapter
 
-            Dim mapta As New LORRIRIA_OPE_DOCTORDataSetTableAdapters.LORRIRIA_OPE_DOCTORTableAdapter
+            Dim adapter As New LORRIRIA_OPE_DOCTORDataSetTableAdapters.LORRIRIA_OPE_DOCTORTableAdapter
             ' Assigning to the function name returns the adapter, just as Return would.
-            createDataAdapter = mapta.GetAdapter
+            createDataAdapter = adapter.GetAdapter
 
         End Function
 
