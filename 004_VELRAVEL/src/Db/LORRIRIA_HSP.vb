@@ -389,8 +389,8 @@ Public Class LORRIRIA_HSP
         Dim PARAM_PATIENT_NO As String = "@患者番号"
         Dim PARAM_HSP_HISTORY_NO As String = "@入退院歴番号"
         Dim PARAM_HSP_CHK As String = "@入院フラグ"
-        Dim strStatCtr As String
-        strStatCtr = " SELECT 身長,体重,休診フラグ FROM TI_科歴情報 WHERE 患者番号=" _
+        Dim strSelectSql As String
+        strSelectSql = " SELECT 身長,体重,休診フラグ FROM TI_科歴情報 WHERE 患者番号=" _
                         & PARAM_PATIENT_NO _
                         & " AND 入退院歴番号=" _
                         & PARAM_HSP_HISTORY_NO _
@@ -401,7 +401,7 @@ Public Class LORRIRIA_HSP
         ' keep their values and the rest stay Nothing, so the row is still written.
         Try
             ' 診療情報テーブルからのデータ取得
-            Using sda As New OleDb.OleDbDataAdapter(strStatCtr, conn)
+            Using sda As New OleDb.OleDbDataAdapter(strSelectSql, conn)
 
                 With sda.SelectCommand
                     'パラメータの設定
