@@ -62,9 +62,8 @@ Public Class LORRIRIA_OTHER_DEPT
     ' ***************************************************************************************************************-
     Protected Overrides Function createDataSet() As DataSet
         'データセット作成
-        Dim toDataSet As New LORRIRIA_OTHER_DEPTDataSet
         ' A new dataset is built on every call, so no rows carry over from an earlier call.
-        Return toDataSet
+        Return New LORRIRIA_OTHER_DEPTDataSet
     End Function
 
 

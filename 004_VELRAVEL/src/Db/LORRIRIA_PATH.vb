@@ -52,8 +52,7 @@ Public Class LORRIRIA_PATH
     ' ***************************************************************************************************************-
     Protected Overrides Function createDataSet() As DataSet
         'データセット作成
-        Dim toDataSet As New LORRIRIA_PATHDataSet
-        Return toDataSet
+        Return New LORRIRIA_PATHDataSet
     End Function
 
 

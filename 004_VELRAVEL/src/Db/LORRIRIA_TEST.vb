@@ -56,8 +56,7 @@ Public Class LORRIRIA_TEST
     ' ***************************************************************************************************************-
     Protected Overrides Function createDataSet() As DataSet
         'データセット作成
-        Dim toDataSet As New LORRIRIA_TESTDataSet
-        Return toDataSet
+        Return New LORRIRIA_TESTDataSet
     End Function
 
 
