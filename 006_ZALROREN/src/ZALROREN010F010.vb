@@ -845,7 +845,7 @@ Partial Public Class ZALROREN010F010
                     conDic = New SortedList
 
                     ' ロールバックポイントの生成
-                    cliDb.ctlTran(0, False)
+                    cliDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
                     Try
                         vObjct = System.Activator.CreateInstance(tpData)
                         For Each mb As System.Reflection.MemberInfo In tpData.GetMembers(System.Reflection.BindingFlags.DeclaredOnly Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic)
@@ -885,7 +885,7 @@ Partial Public Class ZALROREN010F010
 
                         ' Commit only while a transaction is open.
                         If (cliDb.statTran = True) Then
-                            cliDb.ctlTran(1, False)  'コミット
+                            cliDb.ctlTran(clsDB.Enum_TranMode.Commit, False)  'コミット
                         End If
 
                         Call putLogFile(tpData.Name.Substring(6).Replace("_", ".") & "レベルアップ完了")
@@ -893,7 +893,7 @@ Partial Public Class ZALROREN010F010
                     Catch ex As Exception
                         'SQL処理が失敗したらロールバック
                         If (cliDb.statTran = True) Then
-                            cliDb.ctlTran(2, False)  'ロールバック
+                            cliDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)  'ロールバック
                         End If
                         ' Rethrowing stops the loop, so later version entries and the file copy do
                         ' not run.
