@@ -275,7 +275,7 @@ Partial Public Class ZALROREN010F010
                 MsgProc(CST_NEW_CHK_MSG)
                 EndProc()
             Else
-                setStyleVarsion(Enum_StyleVersion.preExe)
+                setStyleVersion(Enum_StyleVersion.preExe)
                 ' カーソル位置を入力項目に移動
                 txt007ZALROREN010F010.Focus()
             End If
@@ -424,7 +424,7 @@ Partial Public Class ZALROREN010F010
     ''' <summary>
     ''' The box for the current state is bold and enabled, and the other is dimmed.
     ''' </summary>
-    Private Sub setStyleVarsion(ByVal status As Enum_StyleVersion)
+    Private Sub setStyleVersion(ByVal status As Enum_StyleVersion)
         Try
             Select Case status
                 Case Enum_StyleVersion.preExe
@@ -978,7 +978,7 @@ Partial Public Class ZALROREN010F010
             ' Under Mono without a window manager the closed message box leaves the keys with no window: F12 would not reach the form
             Me.btn005ZALROREN010F010.Focus()
             ' After success the package version is highlighted as the current one.
-            setStyleVarsion(Enum_StyleVersion.aftExe)
+            setStyleVersion(Enum_StyleVersion.aftExe)
             dspPgVersion()
         Catch ex As Exception
             Throw
