@@ -744,11 +744,11 @@ Partial Public Class ZALROREN010F010
     ''' <returns>同一Version：True, それ以外：False</returns>
     ''' <remarks></remarks>
     Private Function chkVersion(ByVal fromVer As String, ByVal toVer As String) As Boolean
-        Dim formarr() As String = fromVer.Split(CChar("."))
-        Dim tovarr() As String = toVer.Split(CChar("."))
+        Dim fromArr() As String = fromVer.Split(CChar("."))
+        Dim toArr() As String = toVer.Split(CChar("."))
         Try
-            If (formarr(0) = tovarr(0) AndAlso _
-               formarr(1) = tovarr(1)) Then
+            If (fromArr(0) = toArr(0) AndAlso _
+               fromArr(1) = toArr(1)) Then
                 Return True
             End If
             Return False
@@ -773,17 +773,17 @@ Partial Public Class ZALROREN010F010
         ' Equality is tested on the raw strings and ordering on parsed integers. So "4.13" against
         ' "4.12" gives 1, and "4.9" against "4.12" gives -1. "04" against "4" is not string-equal
         ' and not greater, so it gives -1. Fewer than two parts throws.
-        Dim formarr() As String = fromVer.Split(CChar("."))
-        Dim tovarr() As String = toVer.Split(CChar("."))
+        Dim fromArr() As String = fromVer.Split(CChar("."))
+        Dim toArr() As String = toVer.Split(CChar("."))
         Try
-            If (formarr(0) = tovarr(0) AndAlso _
-               formarr(1) = tovarr(1)) Then
+            If (fromArr(0) = toArr(0) AndAlso _
+               fromArr(1) = toArr(1)) Then
                 Return 0
             End If
 
-            If (Int32.Parse(formarr(0)) > Int32.Parse(tovarr(0))) OrElse _
-               (Int32.Parse(formarr(0)) = Int32.Parse(tovarr(0)) AndAlso _
-               Int32.Parse(formarr(1)) > Int32.Parse(tovarr(1))) Then
+            If (Int32.Parse(fromArr(0)) > Int32.Parse(toArr(0))) OrElse _
+               (Int32.Parse(fromArr(0)) = Int32.Parse(toArr(0)) AndAlso _
+               Int32.Parse(fromArr(1)) > Int32.Parse(toArr(1))) Then
                 Return 1
             Else
                 Return -1
