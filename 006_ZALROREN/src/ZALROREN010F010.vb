@@ -82,7 +82,7 @@ Partial Public Class ZALROREN010F010
 #Region "構造体"
     ''' <summary>バージョン情報定数</summary>
     ''' <remarks></remarks>
-    Private strVersionTbl() As Type = {GetType(sqlVer4_12_0_0),
+    Private versionTypeTbl() As Type = {GetType(sqlVer4_12_0_0),
                                        GetType(sqlVer4_13_0_0),
                                        GetType(sqlVer4_14_0_0),
                                        GetType(sqlVer4_15_0_0),
@@ -696,7 +696,7 @@ Partial Public Class ZALROREN010F010
         Dim vObjct As Object = Nothing ' SQL生成
         Dim logBol As Boolean = False
         Try
-            For Each tpData As Type In strVersionTbl
+            For Each tpData As Type In versionTypeTbl
                 Try
                     ' SQL生成フラグ
                     If (logBol = True) Then
@@ -810,13 +810,13 @@ Partial Public Class ZALROREN010F010
         exeFlg = True
         Dim pgbVal As Integer = 0 ' プログレス数値
         Dim pgbLng As Integer ' プログレス整数
-        Dim strAllLng As Long ' SQL全件数
+        Dim lngAllCnt As Long ' SQL全件数
         Dim vObjct As Object = Nothing  'Object
         Dim conDic As SortedList = Nothing
         Dim logBol As Boolean = False
         Dim erBol As Boolean = False
         Try
-            strAllLng = getSqlAllCnt()
+            lngAllCnt = getSqlAllCnt()
 
             ' Invoke is synchronous, so the buttons are disabled before the first script runs.
             Me.Invoke(New strUpdDelegate(AddressOf strUpdInvoker))
@@ -825,7 +825,7 @@ Partial Public Class ZALROREN010F010
             ' DB接続
             Using cliDb As New clsDB(datConfig, False)
 
-                For Each tpData As Type In strVersionTbl
+                For Each tpData As Type In versionTypeTbl
 
                     If (logBol = True) Then
                         Exit For
@@ -878,7 +878,7 @@ Partial Public Class ZALROREN010F010
                                 ' Scripts fill 90% of the bar and the last 10% is left for the
                                 ' file copy. For example, 7 of 20 gives 7 / 20 * 100 * 0.9 = 31.5,
                                 ' which CInt rounds to 32.
-                                pgbLng = CInt((((pgbVal) / strAllLng) * 100) * CST_PAR_DBLV)
+                                pgbLng = CInt((((pgbVal) / lngAllCnt) * 100) * CST_PAR_DBLV)
                                 Me.Invoke(New pgbUpdDelegate(AddressOf pgbUpdInvoker), pgbLng)
                             End If
                         Next
