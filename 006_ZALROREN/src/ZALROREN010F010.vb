@@ -694,12 +694,12 @@ Partial Public Class ZALROREN010F010
         ' never executed, so the bar can stop short of 90 before the file copy.
         Dim rtnCnt As Long = 0 ' SQL全件数
         Dim vObjct As Object = Nothing ' SQL生成
-        Dim logBol As Boolean = False
+        Dim isLastVersion As Boolean = False
         Try
             For Each tpData As Type In versionTypeTbl
                 Try
                     ' SQL生成フラグ
-                    If (logBol = True) Then
+                    If (isLastVersion = True) Then
                         Exit For
                     End If
 
@@ -710,7 +710,7 @@ Partial Public Class ZALROREN010F010
 
                     ' 現在バージョンチェック
                     If chkVersion(tpData.Name.Substring(6).Replace("_", "."), getPgVersion.ToString) = True Then
-                        logBol = True ' 終了
+                        isLastVersion = True ' 終了
                     End If
 
                     vObjct = System.Activator.CreateInstance(tpData)
@@ -813,7 +813,7 @@ Partial Public Class ZALROREN010F010
         Dim lngAllCnt As Long ' SQL全件数
         Dim vObjct As Object = Nothing  'Object
         Dim conDic As SortedList = Nothing
-        Dim logBol As Boolean = False
+        Dim isLastVersion As Boolean = False
         Dim erBol As Boolean = False
         Try
             lngAllCnt = getSqlAllCnt()
@@ -827,7 +827,7 @@ Partial Public Class ZALROREN010F010
 
                 For Each tpData As Type In versionTypeTbl
 
-                    If (logBol = True) Then
+                    If (isLastVersion = True) Then
                         Exit For
                     End If
 
@@ -838,7 +838,7 @@ Partial Public Class ZALROREN010F010
 
                     ' 現在バージョンチェック
                     If chkVersion(tpData.Name.Substring(6).Replace("_", "."), getPgVersion.ToString) = True Then
-                        logBol = True ' 終了
+                        isLastVersion = True ' 終了
                     End If
 
                     ' SortedList初期化
