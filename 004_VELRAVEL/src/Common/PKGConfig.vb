@@ -152,16 +152,16 @@ Public Class PKGConfig
         End If
 
         ' 最大スレッド・系／レコード数はなかったら初期値
-        Dim signConf1 = If(container.ContainsKey(KEY_UPG_THS) AndAlso IsNumeric(container(KEY_UPG_THS)), 1, 0)
-        Dim signConf2 = If(container.ContainsKey(KEY_UPG_RWS) AndAlso IsNumeric(container(KEY_UPG_RWS)), 1, 0)
+        Dim hasThreadSetting = If(container.ContainsKey(KEY_UPG_THS) AndAlso IsNumeric(container(KEY_UPG_THS)), 1, 0)
+        Dim hasRecordSetting = If(container.ContainsKey(KEY_UPG_RWS) AndAlso IsNumeric(container(KEY_UPG_RWS)), 1, 0)
 
         ' 1 and 0 convert to True and False here.
-        If signConf1 Then
+        If hasThreadSetting Then
             ' CInt rounds half to even, so "2.5" gives 2.
             MaxThread = CInt(container(KEY_UPG_THS))
         End If
 
-        If signConf2 Then
+        If hasRecordSetting Then
             MaxRecord = CInt(container(KEY_UPG_RWS))
         End If
 
