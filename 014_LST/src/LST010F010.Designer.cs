@@ -38,7 +38,7 @@ namespace LST
             string[] titles = { "管理物", "期間", "集計", "", "タイトル", "雛型ファイル", "シート" };
             for (int i = 0; i < titles.Length; i++)
             {
-                this.Controls.Add(new Label { Location = new Point(12, 55 + i * 28 + (i >= 4 ? 0 : 0)), AutoSize = true, Text = titles[i] });
+                this.Controls.Add(new Label { Location = new Point(12, 55 + i * 28), AutoSize = true, Text = titles[i] });
             }
             this.Controls.AddRange(new Control[] { this.cmb003LST010F010, this.btn004LST010F010, this.dte005LST010F010, this.dte006LST010F010,
                 this.cmb007LST010F010, this.chk008LST010F010, this.txt009LST010F010, this.txt010LST010F010, this.txt011LST010F010,
