@@ -129,8 +129,7 @@ namespace LST
                 // the total to reach 2.
                 intCount = 0;
                 int intCount1 = 0;
-                var loopTo1 = cSheets.Count - 1;
-                for (intCount1 = 0; intCount1 <= loopTo1; intCount1++) {
+                for (intCount1 = 0; intCount1 <= cSheets.Count - 1; intCount1++) {
                     // A non-short-circuit OR is harmless here since both sides only compare
                     // strings.
                     if (Operators.CompareString(cSheets[intCount1].ToString(), "パラメータ", false) == 0 |
