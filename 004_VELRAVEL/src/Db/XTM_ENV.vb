@@ -14,7 +14,7 @@ Public Class XTM_ENV
 
     Private primaryKeys() As String = New String() {"動作環境設定コード"}
 
-    Private hashOldPkXXNewPk As System.Collections.Hashtable = Nothing
+    Private hashOldPkToNewPk As System.Collections.Hashtable = Nothing
 
     Public Sub New()
         ' This class converts through convertDataRows, which can add several rows per source row.
@@ -49,11 +49,11 @@ Public Class XTM_ENV
                     If Not String.IsNullOrEmpty(reader.Item("PREOPERATING_SET_CD").ToString) Then
                         ' The map stays Nothing when no row qualifies, and convertDataRows then
                         ' creates no rows at all.
-                        If hashOldPkXXNewPk Is Nothing Then
-                            hashOldPkXXNewPk = New System.Collections.Hashtable
+                        If hashOldPkToNewPk Is Nothing Then
+                            hashOldPkToNewPk = New System.Collections.Hashtable
                         End If
                         ' keyは動作環境設定コード
-                        If Not hashOldPkXXNewPk.ContainsKey(reader.Item("PREOPERATING_SET_CD").ToString) Then
+                        If Not hashOldPkToNewPk.ContainsKey(reader.Item("PREOPERATING_SET_CD").ToString) Then
                             ' PK 初期登録
                             Dim lst As System.Collections.ArrayList = Nothing
                             Try
@@ -63,7 +63,7 @@ Public Class XTM_ENV
                                 ' The list is cloned before it is stored because the Finally block
                                 ' clears lst. Storing lst itself would leave an empty list in the
                                 ' map, and that old code would produce no rows.
-                                hashOldPkXXNewPk.Add(reader.Item("PREOPERATING_SET_CD").ToString, lst.Clone)
+                                hashOldPkToNewPk.Add(reader.Item("PREOPERATING_SET_CD").ToString, lst.Clone)
                             Catch ex As Exception
 
                             Finally
@@ -76,7 +76,7 @@ Public Class XTM_ENV
                             ' A later row with an old code already seen appends its new code to
                             ' the existing list. Calling Hashtable.Add again with the same key
                             ' would throw.
-                            CType(hashOldPkXXNewPk.Item(reader.Item("PREOPERATING_SET_CD").ToString), System.Collections.ArrayList).Add(reader.Item("OPERATING_SET_CD").ToString)
+                            CType(hashOldPkToNewPk.Item(reader.Item("PREOPERATING_SET_CD").ToString), System.Collections.ArrayList).Add(reader.Item("OPERATING_SET_CD").ToString)
                         End If
                     End If
                 End While
@@ -99,7 +99,7 @@ Public Class XTM_ENV
             ' Counts are reported against the number of distinct old codes in the map, not against
             ' allcount. Example: 3 mapped codes with 1 error log "(2/3)". This branch runs only
             ' when both counts are positive.
-            writeLog(String.Format(Now.ToString & Space(1) & toTableNameJpn & "テーブル" & "  変換完了  " & "({0}/{1}) ", hashOldPkXXNewPk.Count - errcount, hashOldPkXXNewPk.Count))
+            writeLog(String.Format(Now.ToString & Space(1) & toTableNameJpn & "テーブル" & "  変換完了  " & "({0}/{1}) ", hashOldPkToNewPk.Count - errcount, hashOldPkToNewPk.Count))
         Else
             ' Function key の Insertが　行われない場合
             MyBase.setPutEndLog(execount, allcount, errcount)
@@ -194,10 +194,10 @@ Public Class XTM_ENV
         Dim createCount As Integer = 0
 
         ' A source row whose code is not a key in the map produces no rows and returns 0.
-        If Not hashOldPkXXNewPk Is Nothing AndAlso hashOldPkXXNewPk.ContainsKey(reader.Item("動作環境設定コード").ToString) Then
+        If Not hashOldPkToNewPk Is Nothing AndAlso hashOldPkToNewPk.ContainsKey(reader.Item("動作環境設定コード").ToString) Then
             ' One target row is added per mapped new code, so the return value is the list length,
             ' e.g. 2 for [A, B].
-            For Each newCd As String In CType(hashOldPkXXNewPk.Item(reader.Item("動作環境設定コード").ToString), System.Collections.ArrayList)
+            For Each newCd As String In CType(hashOldPkToNewPk.Item(reader.Item("動作環境設定コード").ToString), System.Collections.ArrayList)
                 ' 行設定
                 Dim rowData As VELRAVEL.XTM_ENVDataSet.XTM_ENVRow = toDataSet.Tables(0).NewRow
                 ' PK関連付け
