@@ -95,52 +95,52 @@ Public Class LORRIRIA_DEATH
 	End Property
 
 	Protected Overrides Function convertDataRow(reader As OleDb.OleDbDataReader, toRow As DataRow, ByRef errMsg As String, conn As OleDb.OleDbConnection) As Boolean
-		Dim toRowStr As LORRIRIA_DEATHDataSet.LORRIRIA_DEATHRow = toRow
-		Dim toTableStr As LORRIRIA_DEATHDataSet.LORRIRIA_DEATHDataTable = toRowStr.Table
+		Dim toTypedRow As LORRIRIA_DEATHDataSet.LORRIRIA_DEATHRow = toRow
+		Dim toTypedTable As LORRIRIA_DEATHDataSet.LORRIRIA_DEATHDataTable = toTypedRow.Table
 		With reader
-			setColumnData(.Item("患者番号"), toRowStr, toTableStr.PATIENT_NOColumn)
-			setColumnData(.Item("死亡日"), toRowStr, toTableStr.DEATH_DTColumn)
-			setColumnData(clsVELRAVELCom.convDateToTime(.Item("死亡時刻")), toRowStr, toTableStr.DEATH_TIMEColumn)
+			setColumnData(.Item("患者番号"), toTypedRow, toTypedTable.PATIENT_NOColumn)
+			setColumnData(.Item("死亡日"), toTypedRow, toTypedTable.DEATH_DTColumn)
+			setColumnData(clsVELRAVELCom.convDateToTime(.Item("死亡時刻")), toTypedRow, toTypedTable.DEATH_TIMEColumn)
 
-			setColumnData(.Item("死亡時年齢"), toRowStr, toTableStr.DEATH_AGEColumn)
-			setColumnData(.Item("死亡時月齢"), toRowStr, toTableStr.DEATH_MONTH_AGEColumn)
-			setColumnData(.Item("死亡時日齢"), toRowStr, toTableStr.DEATH_DAY_AGEColumn)
+			setColumnData(.Item("死亡時年齢"), toTypedRow, toTypedTable.DEATH_AGEColumn)
+			setColumnData(.Item("死亡時月齢"), toTypedRow, toTypedTable.DEATH_MONTH_AGEColumn)
+			setColumnData(.Item("死亡時日齢"), toTypedRow, toTypedTable.DEATH_DAY_AGEColumn)
 
-			setColumnData(.Item("剖検有無区分コード"), toRowStr, toTableStr.AUTOPSY_CHKColumn)
-			setColumnData(.Item("剖検番号"), toRowStr, toTableStr.AUTOPSY_NOColumn)
+			setColumnData(.Item("剖検有無区分コード"), toTypedRow, toTypedTable.AUTOPSY_CHKColumn)
+			setColumnData(.Item("剖検番号"), toTypedRow, toTypedTable.AUTOPSY_NOColumn)
 
-			setColumnData(.Item("死亡区分コード"), toRowStr, toTableStr.DEATH_DIVColumn)
+			setColumnData(.Item("死亡区分コード"), toTypedRow, toTypedTable.DEATH_DIVColumn)
 
-			setColumnData(.Item("術後死亡区分コード"), toRowStr, toTableStr.AFTER_OPE_DEATH_DIVColumn)
+			setColumnData(.Item("術後死亡区分コード"), toTypedRow, toTypedTable.AFTER_OPE_DEATH_DIVColumn)
 
-			setColumnData(.Item("死亡場所コード"), toRowStr, toTableStr.DEATH_LCT_CDColumn)
+			setColumnData(.Item("死亡場所コード"), toTypedRow, toTypedTable.DEATH_LCT_CDColumn)
 
 			' DBNull gives an empty string here, so a missing last update date becomes the import
 			' time and LASTUPD_DT is never left empty.
 			If String.IsNullOrEmpty(.Item("最終更新日").ToString()) Then
-				setColumnData(Now(), toRowStr, toTableStr.LASTUPD_DTColumn)
+				setColumnData(Now(), toTypedRow, toTypedTable.LASTUPD_DTColumn)
 			Else
-				setColumnData(.Item("最終更新日"), toRowStr, toTableStr.LASTUPD_DTColumn)
+				setColumnData(.Item("最終更新日"), toTypedRow, toTypedTable.LASTUPD_DTColumn)
 			End If
 
-			setColumnData(.Item("死亡場所"), toRowStr, toTableStr.DEATH_LCTColumn)
+			setColumnData(.Item("死亡場所"), toTypedRow, toTypedTable.DEATH_LCTColumn)
 
-			setColumnData(.Item("死亡病名コード１"), toRowStr, toTableStr.DEATH_DISEASE1_CDColumn)
-			setColumnData(.Item("死亡病名１"), toRowStr, toTableStr.DEATH_DISEASE1Column)
+			setColumnData(.Item("死亡病名コード１"), toTypedRow, toTypedTable.DEATH_DISEASE1_CDColumn)
+			setColumnData(.Item("死亡病名１"), toTypedRow, toTypedTable.DEATH_DISEASE1Column)
 
-			setColumnData(.Item("死亡病名コード２"), toRowStr, toTableStr.DEATH_DISEASE2_CDColumn)
-			setColumnData(.Item("死亡病名２"), toRowStr, toTableStr.DEATH_DISEASE2Column)
+			setColumnData(.Item("死亡病名コード２"), toTypedRow, toTypedTable.DEATH_DISEASE2_CDColumn)
+			setColumnData(.Item("死亡病名２"), toTypedRow, toTypedTable.DEATH_DISEASE2Column)
 
 			' The remark stays null only when both parts are empty. Otherwise the parts are joined
 			' with CRLF even if one is empty: "A" and null give "A" followed by CRLF.
 			If String.IsNullOrEmpty(.Item("死亡コメント１").ToString()) AndAlso String.IsNullOrEmpty(.Item("死亡コメント２").ToString()) Then
-				toRowStr.DEATH_REMARKS = Nothing
+				toTypedRow.DEATH_REMARKS = Nothing
 			Else
-				setColumnData(.Item("死亡コメント１").ToString() + ControlChars.CrLf + .Item("死亡コメント２").ToString(), toRowStr, toTableStr.DEATH_REMARKSColumn)
+				setColumnData(.Item("死亡コメント１").ToString() + ControlChars.CrLf + .Item("死亡コメント２").ToString(), toTypedRow, toTypedTable.DEATH_REMARKSColumn)
 			End If
 		End With
 		' Every imported row is stamped with UPDATE_ID, whatever the source row held.
-		toRowStr.LASTUPDUSER_CD = UPDATE_ID
+		toTypedRow.LASTUPDUSER_CD = UPDATE_ID
 		Return True
 	End Function
 

@@ -81,102 +81,102 @@ Public Class LORRIRIA_DISEASE
 	''' errMsg, so bad data has to be caught by the check step.
 	''' </summary>
 	Protected Overrides Function convertDataRow(reader As System.Data.OleDb.OleDbDataReader, toRow As System.Data.DataRow, ByRef errMsg As String, conn As OleDb.OleDbConnection) As Boolean
-		Dim toRowStr As LORRIRIA_DISEASEDataSet.LORRIRIA_DISEASERow = toRow
-		Dim toTableStr As LORRIRIA_DISEASEDataSet.LORRIRIA_DISEASEDataTable = toRowStr.Table
+		Dim toTypedRow As LORRIRIA_DISEASEDataSet.LORRIRIA_DISEASERow = toRow
+		Dim toTypedTable As LORRIRIA_DISEASEDataSet.LORRIRIA_DISEASEDataTable = toTypedRow.Table
 		With reader
-			setColumnData(.Item("患者番号"), toRowStr, toTableStr.PATIENT_NOColumn)
-			setColumnData(.Item("入退院歴番号"), toRowStr, toTableStr.HSP_HISTORY_NOColumn)
-			setColumnData(.Item("科歴番号"), toRowStr, toTableStr.CH_NOColumn)
-			setColumnData(.Item("病名連番"), toRowStr, toTableStr.DISEASE_SERIAL_NOColumn)
-			setColumnData(.Item("入院契機病名フラグ"), toRowStr, toTableStr.HSP_CHANCE_DISEASE_FLGColumn)
-			setColumnData(.Item("医療資源投入病名フラグ１"), toRowStr, toTableStr.DISEASE_MED_RES_FLG1Column)
-			setColumnData(.Item("医療資源投入病名フラグ２"), toRowStr, toTableStr.DISEASE_MED_RES_FLG2Column)
-			setColumnData(.Item("死因病名フラグ"), toRowStr, toTableStr.DEATH_DISEASE_FLGColumn)
-			setColumnData(.Item("病名区分コード"), toRowStr, toTableStr.DISEASE_DIVColumn)
+			setColumnData(.Item("患者番号"), toTypedRow, toTypedTable.PATIENT_NOColumn)
+			setColumnData(.Item("入退院歴番号"), toTypedRow, toTypedTable.HSP_HISTORY_NOColumn)
+			setColumnData(.Item("科歴番号"), toTypedRow, toTypedTable.CH_NOColumn)
+			setColumnData(.Item("病名連番"), toTypedRow, toTypedTable.DISEASE_SERIAL_NOColumn)
+			setColumnData(.Item("入院契機病名フラグ"), toTypedRow, toTypedTable.HSP_CHANCE_DISEASE_FLGColumn)
+			setColumnData(.Item("医療資源投入病名フラグ１"), toTypedRow, toTypedTable.DISEASE_MED_RES_FLG1Column)
+			setColumnData(.Item("医療資源投入病名フラグ２"), toTypedRow, toTypedTable.DISEASE_MED_RES_FLG2Column)
+			setColumnData(.Item("死因病名フラグ"), toTypedRow, toTypedTable.DEATH_DISEASE_FLGColumn)
+			setColumnData(.Item("病名区分コード"), toTypedRow, toTypedTable.DISEASE_DIVColumn)
 
 			' A null, empty or whitespace-only name is replaced by the placeholder, so DISEASE is
 			' never blank. This test is stricter than the IsNullOrEmpty used for 最終更新日, so "  "
 			' also counts as missing here.
 			If String.IsNullOrWhiteSpace(.Item("病名").ToString()) Then
-				setColumnData("（病名未登録）", toRowStr, toTableStr.DISEASEColumn)
+				setColumnData("（病名未登録）", toTypedRow, toTypedTable.DISEASEColumn)
 			Else
-				setColumnData(.Item("病名"), toRowStr, toTableStr.DISEASEColumn)
+				setColumnData(.Item("病名"), toTypedRow, toTypedTable.DISEASEColumn)
 			End If
 
-			setColumnData(.Item("診断日"), toRowStr, toTableStr.DIAGNOSIS_DTColumn)
-			setColumnData(.Item("発症日"), toRowStr, toTableStr.ONSET_DTColumn)
-			setColumnData(.Item("終了日"), toRowStr, toTableStr.END_DTColumn)
+			setColumnData(.Item("診断日"), toTypedRow, toTypedTable.DIAGNOSIS_DTColumn)
+			setColumnData(.Item("発症日"), toTypedRow, toTypedTable.ONSET_DTColumn)
+			setColumnData(.Item("終了日"), toTypedRow, toTypedTable.END_DTColumn)
 
-			setColumnData(.Item("病名転帰コード"), toRowStr, toTableStr.DISEASE_OUTCOME_CDColumn)
+			setColumnData(.Item("病名転帰コード"), toTypedRow, toTypedTable.DISEASE_OUTCOME_CDColumn)
 
-			setColumnData(.Item("ＩＣＤ１０コード"), toRowStr, toTableStr.ICD10_CDColumn)
-			setColumnData(.Item("複数分類コード"), toRowStr, toTableStr.PLURAL_GRP_CDColumn)
+			setColumnData(.Item("ＩＣＤ１０コード"), toTypedRow, toTypedTable.ICD10_CDColumn)
+			setColumnData(.Item("複数分類コード"), toTypedRow, toTypedTable.PLURAL_GRP_CDColumn)
 
-			setColumnData(.Item("備考１"), toRowStr, toTableStr.REMARKS1Column)
+			setColumnData(.Item("備考１"), toTypedRow, toTypedTable.REMARKS1Column)
 
-			setColumnData(.Item("備考２"), toRowStr, toTableStr.REMARKS2Column)
+			setColumnData(.Item("備考２"), toTypedRow, toTypedTable.REMARKS2Column)
 
-			setColumnData(.Item("院内病名コード"), toRowStr, toTableStr.HSP_DISEASE_CDColumn)
+			setColumnData(.Item("院内病名コード"), toTypedRow, toTypedTable.HSP_DISEASE_CDColumn)
 
-			setColumnData(.Item("ＩＣＤ９コード"), toRowStr, toTableStr.ICD9_CDColumn)
+			setColumnData(.Item("ＩＣＤ９コード"), toTypedRow, toTypedTable.ICD9_CDColumn)
 
-			setColumnData(.Item("外因分類コード"), toRowStr, toTableStr.CAUSE_GRP_CDColumn)
+			setColumnData(.Item("外因分類コード"), toTypedRow, toTypedTable.CAUSE_GRP_CDColumn)
 
-			setColumnData(.Item("死因外因フラグ"), toRowStr, toTableStr.DEATH_CAUSE_FLGColumn)
+			setColumnData(.Item("死因外因フラグ"), toTypedRow, toTypedTable.DEATH_CAUSE_FLGColumn)
 
-			setColumnData(.Item("標本番号"), toRowStr, toTableStr.SPECIMEN_NOColumn)
-			setColumnData(.Item("ＩＣＤＯ１"), toRowStr, toTableStr.ICDO_FORM_CDColumn)
-			setColumnData(.Item("ＩＣＤＯ１２"), toRowStr, toTableStr.ICDO_FORM_6DIGS_CDColumn)
-			setColumnData(.Item("大分類コード"), toRowStr, toTableStr.L_GRP_CDColumn)
-			setColumnData(.Item("中分類コード"), toRowStr, toTableStr.M_GRP_CDColumn)
-			setColumnData(.Item("小分類コード"), toRowStr, toTableStr.S_GRP_CDColumn)
+			setColumnData(.Item("標本番号"), toTypedRow, toTypedTable.SPECIMEN_NOColumn)
+			setColumnData(.Item("ＩＣＤＯ１"), toTypedRow, toTypedTable.ICDO_FORM_CDColumn)
+			setColumnData(.Item("ＩＣＤＯ１２"), toTypedRow, toTypedTable.ICDO_FORM_6DIGS_CDColumn)
+			setColumnData(.Item("大分類コード"), toTypedRow, toTypedTable.L_GRP_CDColumn)
+			setColumnData(.Item("中分類コード"), toTypedRow, toTypedTable.M_GRP_CDColumn)
+			setColumnData(.Item("小分類コード"), toTypedRow, toTypedTable.S_GRP_CDColumn)
 			' The reader column name carries no brackets, unlike SELECT_SQL.
-			setColumnData(.Item("３００分類コード"), toRowStr, toTableStr.GRP300_CDColumn)
-			setColumnData(.Item("ａ分類コード"), toRowStr, toTableStr.A_GRP_CDColumn)
-			setColumnData(.Item("ｂ分類コード"), toRowStr, toTableStr.B_GRP_CDColumn)
-			setColumnData(.Item("ｃ分類コード"), toRowStr, toTableStr.C_GRP_CDColumn)
-			setColumnData(.Item("死因分類コード"), toRowStr, toTableStr.DEATH_GRP_CDColumn)
-			setColumnData(.Item("外因大分類コード"), toRowStr, toTableStr.CAUSE_L_GRP_CDColumn)
-			setColumnData(.Item("外因死因分類コード"), toRowStr, toTableStr.CAUSE_DEATH_GRP_CDColumn)
-			setColumnData(.Item("外因４桁細分類パターン"), toRowStr, toTableStr.CAUSE_4GRP_PTNColumn)
-			setColumnData(.Item("外因４桁目コード"), toRowStr, toTableStr.CAUSE_4DIGS_CDColumn)
-			setColumnData(.Item("ＩＣＤ９大分類コード"), toRowStr, toTableStr.ICD9_L_GRP_CDColumn)
-			setColumnData(.Item("ＩＣＤ９中分類コード"), toRowStr, toTableStr.ICD9_M_GRP_CDColumn)
-			setColumnData(.Item("ＩＣＤ９補助分類コード１"), toRowStr, toTableStr.ICD9_ASST_GRP1_CDColumn)
-			setColumnData(.Item("ＩＣＤ９補助分類コード２"), toRowStr, toTableStr.ICD9_ASST_GRP2_CDColumn)
-			setColumnData(.Item("ＩＣＤ９補助分類コード３"), toRowStr, toTableStr.ICD9_ASST_GRP3_CDColumn)
+			setColumnData(.Item("３００分類コード"), toTypedRow, toTypedTable.GRP300_CDColumn)
+			setColumnData(.Item("ａ分類コード"), toTypedRow, toTypedTable.A_GRP_CDColumn)
+			setColumnData(.Item("ｂ分類コード"), toTypedRow, toTypedTable.B_GRP_CDColumn)
+			setColumnData(.Item("ｃ分類コード"), toTypedRow, toTypedTable.C_GRP_CDColumn)
+			setColumnData(.Item("死因分類コード"), toTypedRow, toTypedTable.DEATH_GRP_CDColumn)
+			setColumnData(.Item("外因大分類コード"), toTypedRow, toTypedTable.CAUSE_L_GRP_CDColumn)
+			setColumnData(.Item("外因死因分類コード"), toTypedRow, toTypedTable.CAUSE_DEATH_GRP_CDColumn)
+			setColumnData(.Item("外因４桁細分類パターン"), toTypedRow, toTypedTable.CAUSE_4GRP_PTNColumn)
+			setColumnData(.Item("外因４桁目コード"), toTypedRow, toTypedTable.CAUSE_4DIGS_CDColumn)
+			setColumnData(.Item("ＩＣＤ９大分類コード"), toTypedRow, toTypedTable.ICD9_L_GRP_CDColumn)
+			setColumnData(.Item("ＩＣＤ９中分類コード"), toTypedRow, toTypedTable.ICD9_M_GRP_CDColumn)
+			setColumnData(.Item("ＩＣＤ９補助分類コード１"), toTypedRow, toTypedTable.ICD9_ASST_GRP1_CDColumn)
+			setColumnData(.Item("ＩＣＤ９補助分類コード２"), toTypedRow, toTypedTable.ICD9_ASST_GRP2_CDColumn)
+			setColumnData(.Item("ＩＣＤ９補助分類コード３"), toTypedRow, toTypedTable.ICD9_ASST_GRP3_CDColumn)
 
-			setColumnData(.Item("管理記号"), toRowStr, toTableStr.DISEASE_MNG_DIVColumn)
-			setColumnData(.Item("管理番号"), toRowStr, toTableStr.DISEASE_MNG_NOColumn)
-			setColumnData(.Item("データ取込日"), toRowStr, toTableStr.DATA_CAPTURE_DTColumn)
+			setColumnData(.Item("管理記号"), toTypedRow, toTypedTable.DISEASE_MNG_DIVColumn)
+			setColumnData(.Item("管理番号"), toTypedRow, toTypedTable.DISEASE_MNG_NOColumn)
+			setColumnData(.Item("データ取込日"), toTypedRow, toTypedTable.DATA_CAPTURE_DTColumn)
 
-			setColumnData(.Item("新規登録日"), toRowStr, toTableStr.NEW_REG_DTColumn)
+			setColumnData(.Item("新規登録日"), toTypedRow, toTypedTable.NEW_REG_DTColumn)
 
 			' A missing last update date falls back to the import time, so LASTUPD_DT is always
 			' filled.
 			If String.IsNullOrEmpty(.Item("最終更新日").ToString()) Then
-				setColumnData(Now(), toRowStr, toTableStr.LASTUPD_DTColumn)
+				setColumnData(Now(), toTypedRow, toTypedTable.LASTUPD_DTColumn)
 			Else
-				setColumnData(.Item("最終更新日"), toRowStr, toTableStr.LASTUPD_DTColumn)
+				setColumnData(.Item("最終更新日"), toTypedRow, toTypedTable.LASTUPD_DTColumn)
 			End If
 
-			setColumnData(.Item("入院時併存症名フラグ"), toRowStr, toTableStr.HSP_DISEASE_FLGColumn)
-			setColumnData(.Item("入院後発症疾患名フラグ"), toRowStr, toTableStr.AFTER_HSP_DISEASE_FLGColumn)
-			setColumnData(.Item("がん登録状況コード"), toRowStr, toTableStr.CNR_REG_STATUS_CDColumn)
-			setColumnData(.Item("がん登録抽出日"), toRowStr, toTableStr.CNR_REG_EXTRACT_DTColumn)
-			setColumnData(.Item("ＩＣＤＯ１管理記号"), toRowStr, toTableStr.ICDO_MNG_DIVColumn)
-			setColumnData(.Item("ＩＣＤＯ１管理番号"), toRowStr, toTableStr.ICDO_MNG_NOColumn)
-			setColumnData(.Item("ＩＣＤＯ１形態名"), toRowStr, toTableStr.ICDO_FORM_NMColumn)
+			setColumnData(.Item("入院時併存症名フラグ"), toTypedRow, toTypedTable.HSP_DISEASE_FLGColumn)
+			setColumnData(.Item("入院後発症疾患名フラグ"), toTypedRow, toTypedTable.AFTER_HSP_DISEASE_FLGColumn)
+			setColumnData(.Item("がん登録状況コード"), toTypedRow, toTypedTable.CNR_REG_STATUS_CDColumn)
+			setColumnData(.Item("がん登録抽出日"), toTypedRow, toTypedTable.CNR_REG_EXTRACT_DTColumn)
+			setColumnData(.Item("ＩＣＤＯ１管理記号"), toTypedRow, toTypedTable.ICDO_MNG_DIVColumn)
+			setColumnData(.Item("ＩＣＤＯ１管理番号"), toTypedRow, toTypedTable.ICDO_MNG_NOColumn)
+			setColumnData(.Item("ＩＣＤＯ１形態名"), toTypedRow, toTypedTable.ICDO_FORM_NMColumn)
 
-			setColumnData(.Item("直接死因病名フラグ"), toRowStr, toTableStr.DIRECT_DEATH_DISEASE_FLGColumn)
-			setColumnData(.Item("直接死因外因フラグ"), toRowStr, toTableStr.DIRECT_DEATH_CAUSE_FLG_V3Column)
+			setColumnData(.Item("直接死因病名フラグ"), toTypedRow, toTypedTable.DIRECT_DEATH_DISEASE_FLGColumn)
+			setColumnData(.Item("直接死因外因フラグ"), toTypedRow, toTypedTable.DIRECT_DEATH_CAUSE_FLG_V3Column)
 
-			setColumnData(.Item("外因分類名"), toRowStr, toTableStr.CAUSE_GRP_NMColumn)
-			setColumnData(.Item("外因４桁細分類名"), toRowStr, toTableStr.CAUSE_4GRP_NMColumn)
+			setColumnData(.Item("外因分類名"), toTypedRow, toTypedTable.CAUSE_GRP_NMColumn)
+			setColumnData(.Item("外因４桁細分類名"), toTypedRow, toTypedTable.CAUSE_4GRP_NMColumn)
 
 		End With
 		' Every imported row is stamped with UPDATE_ID, whatever the source row held.
-		toRowStr.LASTUPDUSER_CD = UPDATE_ID
+		toTypedRow.LASTUPDUSER_CD = UPDATE_ID
 		Return True
 	End Function
 
