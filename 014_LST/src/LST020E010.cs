@@ -148,12 +148,12 @@ namespace LST
 
                 // データ件数チェック
                 string strMsgCode = string.Empty;
-                string[] pFrmMsg = null;
+                string[] strMsgPrm = null;
 
                 // The row and column limits are checked before writing so an export that cannot
                 // fit is stopped with the returned message code and arguments.
-                if (!this.cliLST010F010.ChkMaxRowColForExcel(ref this.pFrm, ref cTate, strFileName, true, ref strMsgCode, ref pFrmMsg)) {
-                    clsSysMst.showMsgEx(strMsgCode, pFrmMsg);
+                if (!this.cliLST010F010.ChkMaxRowColForExcel(ref this.pFrm, ref cTate, strFileName, true, ref strMsgCode, ref strMsgPrm)) {
+                    clsSysMst.showMsgEx(strMsgCode, strMsgPrm);
                     return bolRet;
                 }
 
