@@ -1,4 +1,0 @@
-Partial Class BRIVIVEL190F010
-    Inherits BRIVIVEL.BRIVIVEL000F010
-
-End Class
