@@ -132,7 +132,7 @@ Partial Public Class BRIVIVEL160F010
             '破棄日付必須チェック
 
             If chk045BRIVIVEL160F010.Checked Then
-                '#256 2012/11/17 permitEmpty対応
+                '2012/11/17 permitEmpty対応
 
                 If dte046BRIVIVEL160F010.DateValue.Equals(DateTime.MinValue) Then
 

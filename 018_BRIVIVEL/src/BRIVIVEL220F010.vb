@@ -7,9 +7,9 @@ Public Class BRIVIVEL220F010
     ''' <summary>
     ''' These are column names used to read cell values from the current row of each grid.
     ''' </summary>
-    Const CONTROL_C01003BRIVIVEL220F010 As String = "c01003BRIVIVEL220F010"      '2013/01/15 Redmine#19601
-    Const CONTROL_C01004BRIVIVEL220F010 As String = "c01004BRIVIVEL220F010"      '2013/01/15 Redmine#19601
-    Const CONTROL_C01011BRIVIVEL220F010 As String = "c01011BRIVIVEL220F010"      '2013/01/15 Redmine#19601
+    Const CONTROL_C01003BRIVIVEL220F010 As String = "c01003BRIVIVEL220F010"
+    Const CONTROL_C01004BRIVIVEL220F010 As String = "c01004BRIVIVEL220F010"
+    Const CONTROL_C01011BRIVIVEL220F010 As String = "c01011BRIVIVEL220F010"
     ''' <summary>
     ''' Filter fragments for DataTable.Select on tables already loaded in memory, not queries sent
     ''' to the database. With a trailing WILDCARDCHAR the code "A1" gives REASON_CD Like 'A1%', a
@@ -534,7 +534,7 @@ Public Class BRIVIVEL220F010
             ' Value here changes the field itself. Key is the aPara passed to the constructor, and
             ' Value is the REASON_CD of the current row.
             _ReasonOneRec.Key = _Para
-            _ReasonOneRec.Value = dgv011BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01011BRIVIVEL220F010).Value         '2013/01/15 Redmine#19601
+            _ReasonOneRec.Value = dgv011BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01011BRIVIVEL220F010).Value
         Catch ex As Exception
             Throw
         End Try
@@ -582,7 +582,7 @@ Public Class BRIVIVEL220F010
             fMGrpFlg = True
             '中分類マスタ抽出
             dgv004BRIVIVEL220F010.DataSource = cliCom.getTableFromRows(dtReasonMgrp, dtReasonMgrp.Select(SQLSELECT_MGRP & _
-                                                                                                  cliCom.getDtItmValue(dgv003BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01003BRIVIVEL220F010).Value) & WILDCARDCHAR & SQLSELECT_END_SINGLE, "DSPORDER,M_GRP_CD"))        '2013/01/15 Redmine#19601
+                                                                                                  cliCom.getDtItmValue(dgv003BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01003BRIVIVEL220F010).Value) & WILDCARDCHAR & SQLSELECT_END_SINGLE, "DSPORDER,M_GRP_CD"))
 
             'バリアンス理由マスタ抽出
             SeldgvReason(Enum_Select_Grp_Mode.eLGrp)
@@ -625,9 +625,9 @@ Public Class BRIVIVEL220F010
             ' In eMGrp mode the code comes from the medium grid. Otherwise it comes from the large
             ' grid, and that grid must have a current row.
             If aSelect = Enum_Select_Grp_Mode.eMGrp Then
-                strCd = cliCom.getDtItmValue(dgv004BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01004BRIVIVEL220F010).Value)    '2013/01/15 Redmine#19601
+                strCd = cliCom.getDtItmValue(dgv004BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01004BRIVIVEL220F010).Value)
             Else
-                strCd = cliCom.getDtItmValue(dgv003BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01003BRIVIVEL220F010).Value)    '2013/01/15 Redmine#19601
+                strCd = cliCom.getDtItmValue(dgv003BRIVIVEL220F010.CurrentRow.Cells(CONTROL_C01003BRIVIVEL220F010).Value)
             End If
 
             ' Reasons are matched by prefix on the chosen group code. Medium code "0102" keeps
