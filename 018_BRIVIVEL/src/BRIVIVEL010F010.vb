@@ -662,16 +662,16 @@ Public Class BRIVIVEL010F010
         Try
 
             With db
-                .setParamDa("@BYOREKI_NO", 5)
-                .setParamDa("@BYOREKI_NO_CHK", 5)
-                .setParamDa("@PATIENT_NM", 5)
-                .setParamDa("@PATIENT_NM_CHK", 5)
-                .setParamDa("@PATIENT_KNM", 5)
-                .setParamDa("@PATIENT_KNM_CHK", 5)
-                .setParamDa("@GENDER_CD", 5)
-                .setParamDa("@GENDER_CD_CHK", 5)
-                .setParamDa("@BIRTH_DT", 2)
-                .setParamDa("@BIRTH_DT_CHK", 5)
+                .setParamDa("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@BYOREKI_NO_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@PATIENT_NM", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@PATIENT_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@PATIENT_KNM", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@PATIENT_KNM_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@GENDER_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@BIRTH_DT", clsDB.Enum_dbType.dbDateTime)
+                .setParamDa("@BIRTH_DT_CHK", clsDB.Enum_dbType.dbNVarChar)
 
                 ''氏名の一致条件
                 Select Case lik005BRIVIVEL010F010.MatchingCriteria

@@ -406,15 +406,15 @@ Public Class BRIVIVEL030F010
 
         Try
             ' ADO用のパラメータをセット
-            db.setParamDa("@STAFF_NM", 5)
-            db.setParamDa("@STAFF_NM_CHK", 5)
-            db.setParamDa("@STAFF_KNM", 5)
-            db.setParamDa("@STAFF_KNM_CHK", 5)
-            db.setParamDa("@STAFFDIV_CD", 5)
-            db.setParamDa("@STAFFDIV_CD_CHK", 5)
-            db.setParamDa("@STAFFOPK_CD", 5)
-            db.setParamDa("@STAFFOPK_CD_CHK", 5)
-            db.setParamDa("@NONDSP_FLG", 5)
+            db.setParamDa("@STAFF_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFF_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFF_KNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFF_KNM_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFFDIV_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFFDIV_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFFOPK_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@STAFFOPK_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@NONDSP_FLG", clsDB.Enum_dbType.dbNVarChar)
 
             ' Each filter is a value and _CHK pair. The query ignores a filter only when its _CHK
             ' parameter is NULL, and the third argument here is True exactly when the checkbox is

@@ -515,31 +515,31 @@ Public Partial Class BRIVIVEL080F070
 
                             If Not String.IsNullOrEmpty(pstrBorrower_Cd) Then
                                 '検索条件[借用者コード]
-                                .setParamDa("@BORROWER_CD", 5)
+                                .setParamDa("@BORROWER_CD", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@BORROWER_CD", pstrBorrower_Cd)
                             ElseIf Not String.IsNullOrEmpty(pstrBorrower_Nm) Then
                                 '検索条件[借用者部門][借用者氏名]
-                                .setParamDa("@BORROWER_DIV", 5)
+                                .setParamDa("@BORROWER_DIV", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@BORROWER_DIV", pstrBorrower_Div_Cd)
-                                .setParamDa("@BORROWER_NM", 5)
+                                .setParamDa("@BORROWER_NM", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@BORROWER_NM", pstrBorrower_Nm)
                             Else
                                 '検索条件[借用者部門]
-                                .setParamDa("@BORROWER_DIV", 5)
+                                .setParamDa("@BORROWER_DIV", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@BORROWER_DIV", pstrBorrower_Div_Cd)
                             End If
 
                             ' Each LENDITEM_CD parameter tags its subquery's rows with that item
                             ' code. The INNER JOIN to LORRIRIA_LEND then keeps only loans of that item.
-                            .setParamDa("@LENDITEM_CD1", 5)
+                            .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@LENDITEM_CD1", clsConst.Enum_Lenditem.MedicalRecord)
-                            .setParamDa("@LENDITEM_CD2", 5)
+                            .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@LENDITEM_CD2", clsConst.Enum_Lenditem.Summary)
-                            .setParamDa("@LENDITEM_CD3", 5)
+                            .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@LENDITEM_CD3", clsConst.Enum_Lenditem.LendItem3)
-                            .setParamDa("@LENDITEM_CD4", 5)
+                            .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@LENDITEM_CD4", clsConst.Enum_Lenditem.LendItem4)
-                            .setParamDa("@LENDITEM_CD5", 5)
+                            .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@LENDITEM_CD5", clsConst.Enum_Lenditem.LendItem5)
 
                             .execQueryDa(dt)

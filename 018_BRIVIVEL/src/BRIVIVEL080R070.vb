@@ -230,7 +230,7 @@ Public Class BRIVIVEL080R070
                                      " @LASTUPD_DT )", False)
                             ' setParm skips @HOST_NM, so it has to be bound here for every row,
                             ' with the same type code setParm uses for text columns.
-                            .setParam("@HOST_NM", 5)
+                            .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
 
                             setParm(db, DRow)
@@ -313,7 +313,7 @@ Public Class BRIVIVEL080R070
                         Case "@HSP_HISTORY_NO", _
                              "@CH_NO", _
                              "@LENDSERIAL_NO"
-                            .setParam(strParm(i), 0)
+                            .setParam(strParm(i), clsDB.Enum_dbType.dbInt)
                             ' The grid text must convert to an Integer; an empty or non-numeric
                             ' value throws here and stops the whole print.
                             .setVal(strParm(i), CType(pRow(strItem(i)).ToString, Integer), False)
@@ -324,7 +324,7 @@ Public Class BRIVIVEL080R070
                              "@URGEDBACK_DT", _
                              "@BACK_DT", _
                              "@LASTUPD_DT"
-                            .setParam(strParm(i), 2)
+                            .setParam(strParm(i), clsDB.Enum_dbType.dbDateTime)
                             ' The update time is always the current time of the insert, never the
                             ' value shown in the grid.
                             If strParm(i) = "@LASTUPD_DT" Then
@@ -338,7 +338,7 @@ Public Class BRIVIVEL080R070
                                 .setVal(strParm(i), pRow(strItem(i)).ToString)
                             End If
                         Case Else
-                            .setParam(strParm(i), 5)
+                            .setParam(strParm(i), clsDB.Enum_dbType.dbNVarChar)
                             Select Case strParm(i)
                                 Case "@LASTUPDUSER_CD"
                                     ' The updating user is always the logged-in user, not the grid

@@ -598,16 +598,16 @@ Public Class BRIVIVEL090F010
             '
             '検索パラメータ
             '
-            db.setParamDa("@PREFECTURE_CD", 5)
-            db.setParamDa("@PREFECTURE_CD_CHK", 5)
-            db.setParamDa("@MUNICIPALITY_NM", 5)
-            db.setParamDa("@MUNICIPALITY_NM_CHK", 5)
-            db.setParamDa("@DISTRICT_NM", 5)
-            db.setParamDa("@DISTRICT_NM_CHK", 5)
-            db.setParamDa("@ZIP_CD", 5)
-            db.setParamDa("@ZIP_CD_CHK", 5)
-            db.setParamDa("@AREA_CD", 5)
-            db.setParamDa("@AREA_CD_CHK", 5)
+            db.setParamDa("@PREFECTURE_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@PREFECTURE_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MUNICIPALITY_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MUNICIPALITY_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@DISTRICT_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@DISTRICT_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ZIP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@ZIP_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@AREA_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@AREA_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
 
             ' strNM1 is prefixed and strNM3 appended to the municipality text. For "abc", front
             ' gives "abc%", back gives "%abc", forward match gives "%abc%", and perfect match

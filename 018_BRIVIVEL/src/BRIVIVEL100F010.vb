@@ -173,14 +173,14 @@ Partial Public Class BRIVIVEL100F010
         Try
             ' Every parameter name is declared before any value is set. The names must match the
             ' placeholders in the SQL of getMED_AGENCY.
-            db.setParamDa("@MED_AGENCY_NM", 5)
-            db.setParamDa("@MED_AGENCY_NM_CHK", 5)
-            db.setParamDa("@TELNUMBER", 5)
-            db.setParamDa("@TELNUMBER_CHK", 5)
-            db.setParamDa("@MED_AGENCY_GRP_CD", 5)
-            db.setParamDa("@MED_AGENCY_GRP_CD_CHK", 5)
-            db.setParamDa("@MED_AGENCY_CD", 5)
-            db.setParamDa("@MED_AGENCY_CD_CHK", 5)
+            db.setParamDa("@MED_AGENCY_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@TELNUMBER", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@TELNUMBER_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_GRP_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
 
             ' The query drops a filter when its _CHK parameter is NULL, so each _CHK value's third
             ' argument is "Not Checked". Each pattern's third argument is instead whether its box

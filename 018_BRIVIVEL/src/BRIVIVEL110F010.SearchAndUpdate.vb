@@ -19,11 +19,11 @@ Partial Public Class BRIVIVEL110F010
 
         Try
             '検索コード
-            db.setParamDa("@SEARCH_CD", 5)
+            db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)
             '漢字カナ区分（カナ）
-            db.setParamDa("@KNM_KANJI_DIV_KNM_RDO", 5)
+            db.setParamDa("@KNM_KANJI_DIV_KNM_RDO", clsDB.Enum_dbType.dbNVarChar)
             '漢字カナ区分（漢字）
-            db.setParamDa("@KNM_KANJI_DIV_KANJI_RDO", 5)
+            db.setParamDa("@KNM_KANJI_DIV_KANJI_RDO", clsDB.Enum_dbType.dbNVarChar)
 
             ' The % goes after the text for EndWith, before it for StartWith, on both sides for
             ' PartialMatch and nowhere for Equals. For PartialMatch and a text of A01 the

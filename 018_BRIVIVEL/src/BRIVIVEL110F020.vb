@@ -367,8 +367,8 @@ Public Class BRIVIVEL110F020
         Try
             ' These declare the two parameters before their values are set. setSqlPara must run
             ' after setSQLDa and before execQueryDa.
-            db.setParamDa("@MNG_DIV", 5)
-            db.setParamDa("@MNG_NO", 0)
+            db.setParamDa("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MNG_NO", clsDB.Enum_dbType.dbInt)
 
             ' The third argument is the null flag for the parameter value.
             db.setValDa("@MNG_DIV", _MNG_DIV, String.IsNullOrEmpty(_MNG_DIV))

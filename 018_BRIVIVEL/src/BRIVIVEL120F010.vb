@@ -597,7 +597,7 @@ Public Class BRIVIVEL120F010 : Inherits BRIVIVEL000F010
         Dim LastStr As String = Nothing
 
         Try
-            db.setParamDa("@SEARCH_CD", 5)
+            db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)
             '前方、あいまい検索時に「%」追加
             Select Case True
                 ' For search text ABC, BEGIN gives ABC%, INCLUDE gives %ABC (ends with), and

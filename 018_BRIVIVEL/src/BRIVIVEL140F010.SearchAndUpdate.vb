@@ -517,7 +517,7 @@ Inherits BRIVIVEL000F010
 
         Try
             ' @GENDER_NM is declared with size 5.
-            db.setParamDa("@GENDER_NM", 5)
+            db.setParamDa("@GENDER_NM", clsDB.Enum_dbType.dbNVarChar)
 
             Dim GenderCd As String = Nothing
 

@@ -516,10 +516,10 @@ Public Class BRIVIVEL140F020
         Try
 
             'パラメータの設定
-            db.setParamDa("@MNG_DIV", 5)
+            db.setParamDa("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             ' The numbers passed here are handed to clsDB unchanged, and their meaning is defined
             ' there.
-            db.setParamDa("@MNG_NO", 0)
+            db.setParamDa("@MNG_NO", clsDB.Enum_dbType.dbInt)
 
             ' The third argument is True when _MNG_DIV is Nothing or empty.
             db.setValDa("@MNG_DIV", _MNG_DIV, String.IsNullOrEmpty(_MNG_DIV))

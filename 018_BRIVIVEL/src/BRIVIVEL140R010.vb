@@ -151,8 +151,8 @@ Public Class BRIVIVEL140R010
                             .setSQL("INSERT INTO MTW_OPE_NM_SEARCH(HOST_NM,SERIAL_NO,MNG_DIV,MNG_NO,OPE_KANJI,OPE_KNM,ICD9CM1_CD,L_GRP_CD,M_GRP_CD,SOCIETY_ENGLISH_NM,RECEIPT_CD,K_CD,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG,NONDSP_FLG,DIGS3_GRP_CD,LASTUPDUSER_CD,LASTUPD_DT )VALUES(@HOST_NM,@SERIAL_NO,@MNG_DIV,@MNG_NO,@OPE_KANJI,@OPE_KNM,@ICD9CM1_CD,@L_GRP_CD,@M_GRP_CD,@SOCIETY_ENGLISH_NM,@RECEIPT_CD,@K_CD,@DSP_GRP1_FLG,@DSP_GRP2_FLG,@DSP_GRP3_FLG,@DSP_GRP4_FLG,@DSP_GRP5_FLG,@NONDSP_FLG,@DIGS3_GRP_CD,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
 
                             'パラメータ設定
-                            .setParam("@HOST_NM", 5)
-                            .setParam("@SERIAL_NO", 0)
+                            .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                             '値設定
                             .setVal("@HOST_NM", clsConst.CST_HOST_NM)
@@ -246,16 +246,16 @@ Public Class BRIVIVEL140R010
                         , "@DSP_GRP5_FLG" _
                         , "@NONDSP_FLG"
 
-                        .setParam(strParm(i), 0)
+                        .setParam(strParm(i), TELREMEX.clsDB.Enum_dbType.dbInt)
                         ' CInt throws on DBNull or non-numeric text, so these grid columns must
                         ' hold integer values.
                         .setVal(strParm(i), CInt(pRow(i).ToString), False)
                     Case "@LASTUPD_DT"
-                        .setParam(strParm(i), 2)
+                        .setParam(strParm(i), TELREMEX.clsDB.Enum_dbType.dbDateTime)
                         pDate = Now
                         .setVal(strParm(i), pDate)
                     Case Else
-                        .setParam(strParm(i), 5)
+                        .setParam(strParm(i), TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         Select Case strParm(i)
                             Case "@LASTUPDUSER_CD"
                                 .setVal(strParm(i), clsSysMst.getLoginId)

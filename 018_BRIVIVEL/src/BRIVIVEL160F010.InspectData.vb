@@ -435,11 +435,11 @@ Partial Public Class BRIVIVEL160F010
                                    "  LEFT JOIN XTM_STAFF SF" & _
                                    "  ON CH.DOCTOR_CD = SF.STAFF_CD" & _
                                    "  WHERE BI.PATIENT_NO = @PATIENT_NO", False)
-                        .setParamDa("@PATIENT_NO", 5)
+                        .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@PATIENT_NO", Me.pstrPatient_No)
-                        .setParamDa("@HSP_HISTORY_NO", 0)
+                        .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                         .setValDa("@HSP_HISTORY_NO", Me.piHsp_History_No.ToString())
-                        .setParamDa("@CH_NO", 0)
+                        .setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                         .setValDa("@CH_NO", Me.piCh_No.ToString())
                         .execQueryDa(getPatientInfo)
 
@@ -516,11 +516,11 @@ Partial Public Class BRIVIVEL160F010
                              " WHERE PATIENT_NO = @PATIENT_NO" & _
                              "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              "   AND CH_NO = @CH_NO", False)
-                    .setParamDa("@PATIENT_NO", 5)
+                    .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@PATIENT_NO", Me.pstrPatient_No)
-                    .setParamDa("@HSP_HISTORY_NO", 0)
+                    .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@HSP_HISTORY_NO", Me.piHsp_History_No.ToString())
-                    .setParamDa("@CH_NO", 0)
+                    .setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@CH_NO", Me.piCh_No.ToString())
                     .execQueryDa(getInspectInfo)
 
@@ -565,24 +565,24 @@ Partial Public Class BRIVIVEL160F010
                                  "  @LASTUPDUSER_CD," & _
                                  "  @LASTUPD_DT" & _
                              " )", False)
-                    .setParam("@PATIENT_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", Me.pstrPatient_No)
-                    .setParam("@HSP_HISTORY_NO", 0)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO", Me.piHsp_History_No.ToString())
-                    .setParam("@CH_NO", 0)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO", Me.piCh_No.ToString())
 
-                    .setParam("@INSPECT1_DT", 2)
+                    .setParam("@INSPECT1_DT", clsDB.Enum_dbType.dbDateTime)
                     ' A new record takes today's date as the round 1 date, so the screen shows
                     ' today there right after creation. Only the date part is written here.
                     .setVal("@INSPECT1_DT", Now.ToString("yyyy/MM/dd"))
 
-                    .setParam("@FINISHING_FLG", 0)
+                    .setParam("@FINISHING_FLG", clsDB.Enum_dbType.dbInt)
                     ' Starts the audit as not finished, which setInspectData shows as unchecked.
                     .setVal("@FINISHING_FLG", CStr(0))
-                    .setParam("@LASTUPDUSER_CD", 5)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LASTUPDUSER_CD", Me._userID)
-                    .setParam("@LASTUPD_DT", 2)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                     ' The update stamp keeps the full current time, unlike INSPECT1_DT.
                     .setVal("@LASTUPD_DT", Now)
 
@@ -614,11 +614,11 @@ Partial Public Class BRIVIVEL160F010
                              " WHERE PATIENT_NO = @PATIENT_NO" & _
                              "   AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              "   AND CH_NO = @CH_NO", False)
-                    .setParam("@PATIENT_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", Me.pstrPatient_No)
-                    .setParam("@HSP_HISTORY_NO", 0)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO", Me.piHsp_History_No.ToString())
-                    .setParam("@CH_NO", 0)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO", Me.piCh_No.ToString())
                     delInspect = .execNonQuery(False)
 

@@ -370,7 +370,7 @@ Partial Public Class BRIVIVEL190F010
         par_front = Nothing
         par_back = Nothing
         Try
-            db.setParamDa("@SEARCH_CD", 5)
+            db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)
 
             Select Case True
                 ' Back gives "text%", Front gives "%text", FrontBack gives "%text%", and Match

@@ -508,14 +508,14 @@ Public Class BRIVIVEL200F010
         Try
 
             ' パラメータ指定
-            db.setParamDa("@PATH_CD_CHK", 5)
-            db.setParamDa("@PATH_NM_CHK", 5)
-            db.setParamDa("@PATH_GRP_CD_CHK", 5)
-            db.setParamDa("@DEPT_CD_CHK", 5)
-            db.setParamDa("@PATH_CD", 5)
-            db.setParamDa("@PATH_NM", 5)
-            db.setParamDa("@PATH_GRP_CD", 5)
-            db.setParamDa("@DEPT_CD", 5)
+            db.setParamDa("@PATH_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@PATH_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@PATH_GRP_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@DEPT_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@PATH_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@PATH_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@PATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@DEPT_CD", clsDB.Enum_dbType.dbNVarChar)
 
             ' 前方・後方・部分検索用前後文字設定
 

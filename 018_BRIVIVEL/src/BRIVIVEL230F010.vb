@@ -913,7 +913,7 @@ Public Class BRIVIVEL230F010
 
                 '単語ごとの検索パラメータを設定する
                 For i = 0 To Word_Count - 1
-                    db.setParamDa("@SEARCH_WORD" + CStr(i), 5)
+                    db.setParamDa("@SEARCH_WORD" + CStr(i), clsDB.Enum_dbType.dbNVarChar)
                     ' Each word is wrapped in % on both sides, so this tab always does a contains
                     ' match and ignores the first tab's match setting. The index here must equal
                     ' the one used in the condition above.
@@ -1031,7 +1031,7 @@ Public Class BRIVIVEL230F010
         Try
             ' This is reached only through getMTM_DISEASE9, which SearchProc1 calls only with a
             ' non-empty box.
-            db.setParamDa("@SEARCH_CD", 5)          '検索コード
+            db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)          '検索コード
 
             Select Case True
                 ' PartialMatching puts the wildcard only after the text, so "250" becomes "250%"
@@ -1078,8 +1078,8 @@ Public Class BRIVIVEL230F010
 
         Try
             ' 検索種類の設定
-            db.setParamDa("@DISEASE_KNM_RDO", 5)            'カナ検索
-            db.setParamDa("@DISEASE_NM_RDO", 5)             '漢字検索
+            db.setParamDa("@DISEASE_KNM_RDO", clsDB.Enum_dbType.dbNVarChar)            'カナ検索
+            db.setParamDa("@DISEASE_NM_RDO", clsDB.Enum_dbType.dbNVarChar)             '漢字検索
 
             db.setValDa("@DISEASE_NM_RDO", IIf(Me.rdo021BRIVIVEL230F010.Checked, CStr(-1), String.Empty), Not Me.rdo021BRIVIVEL230F010.Checked)
             db.setValDa("@DISEASE_KNM_RDO", IIf(Me.rdo020BRIVIVEL230F010.Checked, CStr(-1), String.Empty), Not Me.rdo020BRIVIVEL230F010.Checked)

@@ -411,7 +411,7 @@ Partial Public Class BRIVIVEL260F010
                            " WHERE PATIENT_NO = @PATIENT_NO" & _
                            " ORDER BY FINALHSPVST_DT DESC, DEPT_CD ASC", False)
 
-                db.setParamDa("@PATIENT_NO", 5)
+                db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 db.setValDa("@PATIENT_NO", Me._strPATIENT_NO)
 
@@ -432,18 +432,18 @@ Partial Public Class BRIVIVEL260F010
         log(clsSysMst.logLevel.DBG, "setSqlPara", "SQLパラメータをセットする Start")
 
         Try
-            db.setParamDa("@MED_AGENCY_NM", 5)
-            db.setParamDa("@MED_AGENCY_NM_CHK", 5)
+            db.setParamDa("@MED_AGENCY_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_NM_CHK", clsDB.Enum_dbType.dbNVarChar)
 
-            db.setParamDa("@TELNUMBER", 5)
-            db.setParamDa("@TELNUMBER_CHK", 5)
+            db.setParamDa("@TELNUMBER", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@TELNUMBER_CHK", clsDB.Enum_dbType.dbNVarChar)
 
-            db.setParamDa("@MED_AGENCY_GRP_CD", 5)
-            db.setParamDa("@MED_AGENCY_GRP_CD_CHK", 5)
+            db.setParamDa("@MED_AGENCY_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_GRP_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
 
 
-            db.setParamDa("@MED_AGENCY_CD", 5)
-            db.setParamDa("@MED_AGENCY_CD_CHK", 5)
+            db.setParamDa("@MED_AGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@MED_AGENCY_CD_CHK", clsDB.Enum_dbType.dbNVarChar)
 
         Catch expErr As Exception
             Throw

@@ -1058,7 +1058,7 @@ Public NotInheritable Class clsComboCom
                           & " ICD10_CD IS NOT NULL" _
                           & " AND NONDSP_FLG<>@NONDSP_FLG" _
                           & " ORDER BY ICD10_CD", False)
-                .setParamDa("@NONDSP_FLG", 0)
+                .setParamDa("@NONDSP_FLG", clsDB.Enum_dbType.dbInt)
                 .setValDa("@NONDSP_FLG", 1)
                 .execQueryDa(TELREMEX.clsSysMst.dtICD10)
             End With
@@ -1104,7 +1104,7 @@ Public NotInheritable Class clsComboCom
                           & " ICD9CM1_CD IS NOT NULL" _
                           & " AND NONDSP_FLG<>@NONDSP_FLG" _
                           & " ORDER BY ICD9CM1_CD", False)
-                .setParamDa("@NONDSP_FLG", 0)
+                .setParamDa("@NONDSP_FLG", clsDB.Enum_dbType.dbInt)
                 .setValDa("@NONDSP_FLG", 1)
                 .execQueryDa(TELREMEX.clsSysMst.dtICD9CM)
             End With

@@ -186,7 +186,7 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " WHERE PATIENT_NO = @PATIENT_NO" _
                     & " ORDER BY HSP_HISTORY_NO DESC, CH_NO DESC",
                       False)
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
 
             ' Fills rtn with datLORRIRIA_CB_OneRec objects; an empty result leaves the list empty
@@ -243,7 +243,7 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " WHERE PATIENT_NO = @PATIENT_NO" _
                     & " ORDER BY HSP_HISTORY_NO DESC, CH_NO DESC",
                       False)
-            db.setParamDa("@PATIENT_NO", 5)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.execQueryDa(rtn)
 
@@ -311,8 +311,8 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                     & " ORDER BY CH_NO DESC",
                       False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
@@ -367,8 +367,8 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                     & " ORDER BY CH_NO DESC",
                       False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execQueryDa(rtn)
@@ -442,9 +442,9 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                     & " AND CH_NO = @CH_NO",
                       False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -514,9 +514,9 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                     & " AND CH_NO = @CH_NO",
                       False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -549,7 +549,7 @@ Public NotInheritable Class clsLORRIRIA_CB
             db.setSQL("DELETE FROM LORRIRIA_CB" _
                     & " WHERE PATIENT_NO = @PATIENT_NO",
                       False)
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
             ' Runs on the caller's connection; this method neither opens nor disposes it.
             db.execNonQuery(False)
@@ -580,8 +580,8 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " WHERE PATIENT_NO = @PATIENT_NO" _
                     & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO",
                       False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execNonQuery(False)
@@ -613,9 +613,9 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" _
                     & " AND CH_NO = @CH_NO",
                       False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -738,19 +738,19 @@ Public NotInheritable Class clsLORRIRIA_CB
                     & "@LASTUPD_DT" _
                     & ")",
                       False)
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pCbRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pCbRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pCbRec.CH_NO, False)
-            db.setParam("@CB_DT", 2)
+            db.setParam("@CB_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@CB_DT", pCbRec.CB_DT)
-            db.setParam("@CB_AGE", 0)
+            db.setParam("@CB_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_AGE", pCbRec.CB_AGE, False)
-            db.setParam("@CB_MONTH_AGE", 0)
+            db.setParam("@CB_MONTH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_MONTH_AGE", pCbRec.CB_MONTH_AGE, False)
-            db.setParam("@GESTATIONAL_WEEK_COUNT", 0)
+            db.setParam("@GESTATIONAL_WEEK_COUNT", clsDB.Enum_dbType.dbInt)
             ' A nullable count with no value is written as 0, so a stored 0 looks the same as a
             ' missing week count.
             If pCbRec.GESTATIONAL_WEEK_COUNT.HasValue Then
@@ -758,49 +758,49 @@ Public NotInheritable Class clsLORRIRIA_CB
             Else
                 db.setVal("@GESTATIONAL_WEEK_COUNT", 0)
             End If
-            db.setParam("@GESTATIONAL_DAY_COUNT", 0)
+            db.setParam("@GESTATIONAL_DAY_COUNT", clsDB.Enum_dbType.dbInt)
             ' A missing day count is likewise stored as 0.
             If pCbRec.GESTATIONAL_DAY_COUNT.HasValue Then
                 db.setVal("@GESTATIONAL_DAY_COUNT", pCbRec.GESTATIONAL_DAY_COUNT.Value, False)
             Else
                 db.setVal("@GESTATIONAL_DAY_COUNT", 0)
             End If
-            db.setParam("@CHD_COUNT", 0)
+            db.setParam("@CHD_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@CHD_COUNT", pCbRec.CHD_COUNT, False)
-            db.setParam("@CB_DIV1", 5)
+            db.setParam("@CB_DIV1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_DIV1", pCbRec.CB_DIV1)
-            db.setParam("@CB_DIV2", 5)
+            db.setParam("@CB_DIV2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_DIV2", pCbRec.CB_DIV2)
-            db.setParam("@CB_DIV3", 5)
+            db.setParam("@CB_DIV3", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_DIV3", pCbRec.CB_DIV3)
-            db.setParam("@CB_DIV4", 5)
+            db.setParam("@CB_DIV4", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CB_DIV4", pCbRec.CB_DIV4)
-            db.setParam("@PREMATURE_BIRTH", 0)
+            db.setParam("@PREMATURE_BIRTH", clsDB.Enum_dbType.dbInt)
             db.setVal("@PREMATURE_BIRTH", pCbRec.PREMATURE_BIRTH, False)
-            db.setParam("@MISCARRIAGE", 0)
+            db.setParam("@MISCARRIAGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@MISCARRIAGE", pCbRec.MISCARRIAGE, False)
-            db.setParam("@BLEEDING_VOLUME", 0)
+            db.setParam("@BLEEDING_VOLUME", clsDB.Enum_dbType.dbInt)
             ' A missing bleeding volume is stored as 0, the same as a recorded zero.
             If pCbRec.BLEEDING_VOLUME.HasValue Then
                 db.setVal("@BLEEDING_VOLUME", pCbRec.BLEEDING_VOLUME.Value, False)
             Else
                 db.setVal("@BLEEDING_VOLUME", 0)
             End If
-            db.setParam("@CAESAREAN_OPE_CD", 5)
+            db.setParam("@CAESAREAN_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAESAREAN_OPE_CD", pCbRec.CAESAREAN_OPE_CD)
-            db.setParam("@CB_CHK1", 0)
+            db.setParam("@CB_CHK1", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_CHK1", pCbRec.CB_CHK1, False)
-            db.setParam("@CB_CHK2", 0)
+            db.setParam("@CB_CHK2", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_CHK2", pCbRec.CB_CHK2, False)
-            db.setParam("@CB_CHK3", 0)
+            db.setParam("@CB_CHK3", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_CHK3", pCbRec.CB_CHK3, False)
-            db.setParam("@REMARKS", 5)
+            db.setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS", pCbRec.REMARKS)
-            db.setParam("@DATA_CAPTURE_DT", 2)
+            db.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DATA_CAPTURE_DT", pCbRec.DATA_CAPTURE_DT)
-            db.setParam("@NEW_REG_DT", 2)
+            db.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@NEW_REG_DT", pCbRec.NEW_REG_DT)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' With bLastUpdate True, the logged-in user always overwrites LASTUPDUSER_CD. With
             ' False, the record's value is kept unless it is null or empty.
             If Not bLastUpdate AndAlso Not String.IsNullOrEmpty(pCbRec.LASTUPDUSER_CD) Then
@@ -808,7 +808,7 @@ Public NotInheritable Class clsLORRIRIA_CB
             Else
                 db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Keeps the record's own timestamp only when bLastUpdate is False and the value is not
             ' DateTime.MinValue. Otherwise the current time is written. For example, bLastUpdate
             ' False with LASTUPD_DT = DateTime.MinValue still stores Now.

@@ -162,9 +162,9 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
                 " FROM LORRIRIA_CB_SB" & _
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO" & _
                 " ORDER BY CB_SERIAL_NO", False)
-            db.setParam("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParam("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
-            db.setParam("@CH_NO", 0)              ' 科歴番号
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)              ' 科歴番号
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -201,9 +201,9 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
                 " FROM LORRIRIA_CB_SB" & _
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO" & _
                 " ORDER BY CB_SERIAL_NO", False)
-            db.setParamDa("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParamDa("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
-            db.setParamDa("@CH_NO", 0)              ' 科歴番号
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)              ' 科歴番号
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -241,10 +241,10 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             db.setSQL("SELECT PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, SB_NO, SB_DT, SB_TIME, WEEK_COUNT, SB_LCT, AUTOPSY_CHK, AUTOPSY_NO, INDUCED_ABORTION_CHK, MOTHER_CMPC_CHK, REMARKS, LASTUPDUSER_CD, LASTUPD_DT" &
                 " FROM LORRIRIA_CB_SB" &
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO AND CB_SERIAL_NO = @CB_SERIAL_NO", False)
-            db.setParam("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParam("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
-            db.setParam("@CH_NO", 0)              ' 科歴番号
-            db.setParam("@CB_SERIAL_NO", 0)       ' 分娩出生ＳＥＱ
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)              ' 科歴番号
+            db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)       ' 分娩出生ＳＥＱ
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -287,10 +287,10 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             db.setSQLDa("SELECT PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, SB_NO, SB_DT, SB_TIME, WEEK_COUNT, SB_LCT, AUTOPSY_CHK, AUTOPSY_NO, INDUCED_ABORTION_CHK, MOTHER_CMPC_CHK, REMARKS, LASTUPDUSER_CD, LASTUPD_DT" & _
                 " FROM LORRIRIA_CB_SB" & _
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO AND CB_SERIAL_NO = @CB_SERIAL_NO", False)
-            db.setParamDa("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParamDa("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
-            db.setParamDa("@CH_NO", 0)              ' 科歴番号
-            db.setParamDa("@CB_SERIAL_NO", 0)       ' 分娩出生ＳＥＱ
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)              ' 科歴番号
+            db.setParamDa("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)       ' 分娩出生ＳＥＱ
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -315,7 +315,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             If chkParam(pPatientNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
                 " WHERE PATIENT_NO = @PATIENT_NO", False)
-            db.setParam("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.execNonQuery(False)
         Catch ex As Exception
@@ -333,8 +333,8 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             If chkParam(pPatientNo, pHspHistoryNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-            db.setParam("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParam("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execNonQuery(False)
@@ -353,9 +353,9 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             If chkParam(pPatientNo, pHspHistoryNo, pChNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", False)
-            db.setParam("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParam("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
-            db.setParam("@CH_NO", 0)              ' 科歴番号
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)              ' 科歴番号
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -374,10 +374,10 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             If chkParam(pPatientNo, pHspHistoryNo, pChNo, pCbSerialNo) = False Then Exit Sub
             db.setSQL("DELETE FROM LORRIRIA_CB_SB" &
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO AND CB_SERIAL_NO = @CB_SERIAL_NO", False)
-            db.setParam("@PATIENT_NO", 5)         ' 患者コード（患者固有ID)
-            db.setParam("@HSP_HISTORY_NO", 0)     ' 入退院履歴番号
-            db.setParam("@CH_NO", 0)              ' 科歴番号
-            db.setParam("@CB_SERIAL_NO", 0)       ' 分娩出生ＳＥＱ
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)         ' 患者コード（患者固有ID)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)     ' 入退院履歴番号
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)              ' 科歴番号
+            db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)       ' 分娩出生ＳＥＱ
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -442,35 +442,35 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             ' データセットの定義　※ご自身で　SQL を変更しないで下さい！
             db.setSQL("INSERT INTO LORRIRIA_CB_SB ( PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, SB_NO, SB_DT, SB_TIME, WEEK_COUNT, SB_LCT, AUTOPSY_CHK, AUTOPSY_NO, INDUCED_ABORTION_CHK, MOTHER_CMPC_CHK, REMARKS, LASTUPDUSER_CD, LASTUPD_DT)" &
                 " VALUES (@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@CB_SERIAL_NO,@SB_NO,@SB_DT,@SB_TIME,@WEEK_COUNT,@SB_LCT,@AUTOPSY_CHK,@AUTOPSY_NO,@INDUCED_ABORTION_CHK,@MOTHER_CMPC_CHK,@REMARKS,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pCbSbRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pCbSbRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pCbSbRec.CH_NO, False)
-            db.setParam("@CB_SERIAL_NO", 0)
+            db.setParam("@CB_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CB_SERIAL_NO", pCbSbRec.CB_SERIAL_NO, False)
-            db.setParam("@SB_NO", 5)
+            db.setParam("@SB_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SB_NO", pCbSbRec.SB_NO)
-            db.setParam("@SB_DT", 2)
+            db.setParam("@SB_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@SB_DT", pCbSbRec.SB_DT)
-            db.setParam("@SB_TIME", 5)
+            db.setParam("@SB_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SB_TIME", pCbSbRec.SB_TIME)
-            db.setParam("@WEEK_COUNT", 0)
+            db.setParam("@WEEK_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@WEEK_COUNT", pCbSbRec.WEEK_COUNT, False)
-            db.setParam("@SB_LCT", 5)
+            db.setParam("@SB_LCT", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SB_LCT", pCbSbRec.SB_LCT)
-            db.setParam("@AUTOPSY_CHK", 5)
+            db.setParam("@AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AUTOPSY_CHK", pCbSbRec.AUTOPSY_CHK)
-            db.setParam("@AUTOPSY_NO", 5)
+            db.setParam("@AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AUTOPSY_NO", pCbSbRec.AUTOPSY_NO)
-            db.setParam("@INDUCED_ABORTION_CHK", 5)
+            db.setParam("@INDUCED_ABORTION_CHK", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@INDUCED_ABORTION_CHK", pCbSbRec.INDUCED_ABORTION_CHK)
-            db.setParam("@MOTHER_CMPC_CHK", 5)
+            db.setParam("@MOTHER_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MOTHER_CMPC_CHK", pCbSbRec.MOTHER_CMPC_CHK)
-            db.setParam("@REMARKS", 5)
+            db.setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS", pCbSbRec.REMARKS)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' The stored user code is kept only when bLastUpdate is False and the code is not
             ' empty. An empty code falls back to the login id even when the caller asked to keep
             ' values.
@@ -479,7 +479,7 @@ Public NotInheritable Class clsLORRIRIA_CB_SB : Implements IDisposable
             Else
                 db.setVal("@LASTUPDUSER_CD", getLoginId())
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' DateTime.MinValue marks an unset date. With bLastUpdate False, a record that never
             ' had LASTUPD_DT filled is still stamped with the current time.
             If bLastUpdate = False AndAlso pCbSbRec.LASTUPD_DT.Equals(DateTime.MinValue) = False Then

@@ -67,14 +67,14 @@ Public NotInheritable Class clsLORRIRIA_DEATH
                     '死亡情報１レコード取得
                     db.setSQL("SELECT PATIENT_NO, DEATH_DT, DEATH_TIME, DEATH_AGE, DEATH_MONTH_AGE, DEATH_DAY_AGE, AUTOPSY_CHK, AUTOPSY_NO, DEATH_DIV, AFTER_OPE_DEATH_DIV, DEATH_LCT_CD, DEATH_LCT, DEATH_DISEASE1_CD, DEATH_DISEASE1, DEATH_DISEASE2_CD, DEATH_DISEASE2, DEATH_REMARKS, LASTUPDUSER_CD, LASTUPD_DT FROM LORRIRIA_DEATH WHERE PATIENT_NO = @PATIENT_NO", False)
                     'キー項目設定
-                    db.setParam("@PATIENT_NO", 5)
+                    db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@PATIENT_NO", pPatientNo)
 
                 Case sqlLORRIRIA_DEATH.Enum_SqlNo.sqlSelDeath_OneRec_Da                              '死亡情報取得ヒットNO
                     '死亡情報１レコード取得
                     db.setSQLDa("SELECT PATIENT_NO, DEATH_DT, DEATH_TIME, DEATH_AGE, DEATH_MONTH_AGE, DEATH_DAY_AGE, AUTOPSY_CHK, AUTOPSY_NO, DEATH_DIV, AFTER_OPE_DEATH_DIV, DEATH_LCT_CD, DEATH_LCT, DEATH_DISEASE1_CD, DEATH_DISEASE1, DEATH_DISEASE2_CD, DEATH_DISEASE2, DEATH_REMARKS, LASTUPDUSER_CD, LASTUPD_DT FROM LORRIRIA_DEATH WHERE PATIENT_NO = @PATIENT_NO", False)
                     'キー項目設定
-                    db.setParamDa("@PATIENT_NO", 5)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@PATIENT_NO", pPatientNo)
 
                 ' LEFT JOIN keeps the death row when a code has no match in a lookup table; the
@@ -85,14 +85,14 @@ Public NotInheritable Class clsLORRIRIA_DEATH
                     '死亡情報１レコード取得
                     db.setSQL("SELECT A.PATIENT_NO, A.DEATH_DT, A.DEATH_TIME, A.DEATH_AGE, A.DEATH_MONTH_AGE, A.DEATH_DAY_AGE, A.AUTOPSY_CHK, A.AUTOPSY_NO, A.DEATH_DIV, A.AFTER_OPE_DEATH_DIV, A.DEATH_LCT_CD, A.DEATH_LCT, A.DEATH_DISEASE1_CD, A.DEATH_DISEASE1, A.DEATH_DISEASE2_CD, A.DEATH_DISEASE2, A.DEATH_REMARKS, A.LASTUPDUSER_CD, A.LASTUPD_DT, B.DEATH_LCT_NM, B.DEATH_LCT_RNM, B.FIXED_CD AS DEATH_LCT_FIXED_CD, C.DEATH_DIV_NM, C.DEATH_DIV_RNM, C.FIXED_CD AS DEATH_DIV_FIXED_CD, D.AFTER_OPE_DEATH_DIV_NM, D.AFTER_OPE_DEATH_DIV_RNM, D.FIXED_CD AS AFTER_OPE_DEATH_DIV_FIXED_CD, E.CHK_NM AS AUTOPSY_CHK_NM FROM LORRIRIA_DEATH AS A LEFT JOIN MTM_DEATH_LCT AS B ON A.DEATH_LCT_CD = B.DEATH_LCT_CD LEFT JOIN MTM_DEATH_DIV AS C ON A.DEATH_DIV = C.DEATH_DIV_CD LEFT JOIN MTM_AFTER_OPE_DEATH_DIV AS D ON A.AFTER_OPE_DEATH_DIV = D.AFTER_OPE_DEATH_DIV_CD LEFT JOIN XTM_CHK AS E ON A.AUTOPSY_CHK = E.CHK_CD WHERE A.PATIENT_NO = @PATIENT_NO", False)
                     'キー項目設定
-                    db.setParam("@PATIENT_NO", 5)
+                    db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@PATIENT_NO", pPatientNo)
 
                 Case sqlLORRIRIA_DEATH.Enum_SqlNo.sqlSelDeath_Plus_OneRec_Da                          '死亡情報取得ヒットNO
                     '死亡情報１レコード取得
                     db.setSQLDa("SELECT A.PATIENT_NO, A.DEATH_DT, A.DEATH_TIME, A.DEATH_AGE, A.DEATH_MONTH_AGE, A.DEATH_DAY_AGE, A.AUTOPSY_CHK, A.AUTOPSY_NO, A.DEATH_DIV, A.AFTER_OPE_DEATH_DIV, A.DEATH_LCT_CD, A.DEATH_LCT, A.DEATH_DISEASE1_CD, A.DEATH_DISEASE1, A.DEATH_DISEASE2_CD, A.DEATH_DISEASE2, A.DEATH_REMARKS, A.LASTUPDUSER_CD, A.LASTUPD_DT, B.DEATH_LCT_NM, B.DEATH_LCT_RNM, B.FIXED_CD AS DEATH_LCT_FIXED_CD, C.DEATH_DIV_NM, C.DEATH_DIV_RNM, C.FIXED_CD AS DEATH_DIV_FIXED_CD, D.AFTER_OPE_DEATH_DIV_NM, D.AFTER_OPE_DEATH_DIV_RNM, D.FIXED_CD AS AFTER_OPE_DEATH_DIV_FIXED_CD, E.CHK_NM AS AUTOPSY_CHK_NM FROM LORRIRIA_DEATH AS A LEFT JOIN MTM_DEATH_LCT AS B ON A.DEATH_LCT_CD = B.DEATH_LCT_CD LEFT JOIN MTM_DEATH_DIV AS C ON A.DEATH_DIV = C.DEATH_DIV_CD LEFT JOIN MTM_AFTER_OPE_DEATH_DIV AS D ON A.AFTER_OPE_DEATH_DIV = D.AFTER_OPE_DEATH_DIV_CD LEFT JOIN XTM_CHK AS E ON A.AUTOPSY_CHK = E.CHK_CD WHERE A.PATIENT_NO = @PATIENT_NO", False)
                     'キー項目設定
-                    db.setParamDa("@PATIENT_NO", 5)
+                    db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     db.setValDa("@PATIENT_NO", pPatientNo)
 
                 ' An unknown statement number returns False, so nothing is prepared or run.
@@ -303,7 +303,7 @@ Public NotInheritable Class clsLORRIRIA_DEATH
             '削除ＳＱＬ（死亡情報情報）
             db.setSQL("DELETE FROM LORRIRIA_DEATH WHERE PATIENT_NO = @PATIENT_NO", False)
             'キー項目設定
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
             'SQL実行
             db.execNonQuery(False)
@@ -349,41 +349,41 @@ Public NotInheritable Class clsLORRIRIA_DEATH
 
             'キー項目設定
             'カラム名, 型 ,Value,配列チェックFlg
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pDeathRec.PATIENT_NO)
-            db.setParam("@DEATH_DT", 2)
+            db.setParam("@DEATH_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DEATH_DT", pDeathRec.DEATH_DT)
-            db.setParam("@DEATH_TIME", 5)
+            db.setParam("@DEATH_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_TIME", pDeathRec.DEATH_TIME)
-            db.setParam("@DEATH_AGE", 0)
+            db.setParam("@DEATH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_AGE", pDeathRec.DEATH_AGE, False)
-            db.setParam("@DEATH_MONTH_AGE", 0)
+            db.setParam("@DEATH_MONTH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_MONTH_AGE", pDeathRec.DEATH_MONTH_AGE, False)
-            db.setParam("@DEATH_DAY_AGE", 0)
+            db.setParam("@DEATH_DAY_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_DAY_AGE", pDeathRec.DEATH_DAY_AGE, False)
-            db.setParam("@AUTOPSY_CHK", 5)
+            db.setParam("@AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AUTOPSY_CHK", pDeathRec.AUTOPSY_CHK)
-            db.setParam("@AUTOPSY_NO", 5)
+            db.setParam("@AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AUTOPSY_NO", pDeathRec.AUTOPSY_NO)
-            db.setParam("@DEATH_DIV", 5)
+            db.setParam("@DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DIV", pDeathRec.DEATH_DIV)
-            db.setParam("@AFTER_OPE_DEATH_DIV", 5)
+            db.setParam("@AFTER_OPE_DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AFTER_OPE_DEATH_DIV", pDeathRec.AFTER_OPE_DEATH_DIV)
-            db.setParam("@DEATH_LCT_CD", 5)
+            db.setParam("@DEATH_LCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_LCT_CD", pDeathRec.DEATH_LCT_CD)
-            db.setParam("@DEATH_LCT", 5)
+            db.setParam("@DEATH_LCT", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_LCT", pDeathRec.DEATH_LCT)
-            db.setParam("@DEATH_DISEASE1_CD", 5)
+            db.setParam("@DEATH_DISEASE1_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE1_CD", pDeathRec.DEATH_DISEASE1_CD)
-            db.setParam("@DEATH_DISEASE1", 5)
+            db.setParam("@DEATH_DISEASE1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE1", pDeathRec.DEATH_DISEASE1)
-            db.setParam("@DEATH_DISEASE2_CD", 5)
+            db.setParam("@DEATH_DISEASE2_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE2_CD", pDeathRec.DEATH_DISEASE2_CD)
-            db.setParam("@DEATH_DISEASE2", 5)
+            db.setParam("@DEATH_DISEASE2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE2", pDeathRec.DEATH_DISEASE2)
-            db.setParam("@DEATH_REMARKS", 5)
+            db.setParam("@DEATH_REMARKS", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_REMARKS", pDeathRec.DEATH_REMARKS)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' The record's own user is kept only when bLastUpdate is False and the value is
             ' non-empty. In every other case the current login id is written, so an empty user is
             ' never stored.
@@ -392,7 +392,7 @@ Public NotInheritable Class clsLORRIRIA_DEATH
             Else
                 db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Date.MinValue counts as unset. For example, bLastUpdate False with LASTUPD_DT equal
             ' to MinValue still writes Now(), which is the local machine time.
             If (Not bLastUpdate) AndAlso (Not pDeathRec.LASTUPD_DT.Equals(Date.MinValue)) Then
@@ -443,41 +443,41 @@ Public NotInheritable Class clsLORRIRIA_DEATH
 
             'キー項目設定
             'カラム名, 型 ,Value,配列チェックFlg
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pDeathPlusRec.PATIENT_NO)
-            db.setParam("@DEATH_DT", 2)
+            db.setParam("@DEATH_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DEATH_DT", pDeathPlusRec.DEATH_DT)
-            db.setParam("@DEATH_TIME", 5)
+            db.setParam("@DEATH_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_TIME", pDeathPlusRec.DEATH_TIME)
-            db.setParam("@DEATH_AGE", 0)
+            db.setParam("@DEATH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_AGE", pDeathPlusRec.DEATH_AGE, False)
-            db.setParam("@DEATH_MONTH_AGE", 0)
+            db.setParam("@DEATH_MONTH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_MONTH_AGE", pDeathPlusRec.DEATH_MONTH_AGE, False)
-            db.setParam("@DEATH_DAY_AGE", 0)
+            db.setParam("@DEATH_DAY_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_DAY_AGE", pDeathPlusRec.DEATH_DAY_AGE, False)
-            db.setParam("@AUTOPSY_CHK", 5)
+            db.setParam("@AUTOPSY_CHK", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AUTOPSY_CHK", pDeathPlusRec.AUTOPSY_CHK)
-            db.setParam("@AUTOPSY_NO", 5)
+            db.setParam("@AUTOPSY_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AUTOPSY_NO", pDeathPlusRec.AUTOPSY_NO)
-            db.setParam("@DEATH_DIV", 5)
+            db.setParam("@DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DIV", pDeathPlusRec.DEATH_DIV)
-            db.setParam("@AFTER_OPE_DEATH_DIV", 5)
+            db.setParam("@AFTER_OPE_DEATH_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AFTER_OPE_DEATH_DIV", pDeathPlusRec.AFTER_OPE_DEATH_DIV)
-            db.setParam("@DEATH_LCT_CD", 5)
+            db.setParam("@DEATH_LCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_LCT_CD", pDeathPlusRec.DEATH_LCT_CD)
-            db.setParam("@DEATH_LCT", 5)
+            db.setParam("@DEATH_LCT", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_LCT", pDeathPlusRec.DEATH_LCT)
-            db.setParam("@DEATH_DISEASE1_CD", 5)
+            db.setParam("@DEATH_DISEASE1_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE1_CD", pDeathPlusRec.DEATH_DISEASE1_CD)
-            db.setParam("@DEATH_DISEASE1", 5)
+            db.setParam("@DEATH_DISEASE1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE1", pDeathPlusRec.DEATH_DISEASE1)
-            db.setParam("@DEATH_DISEASE2_CD", 5)
+            db.setParam("@DEATH_DISEASE2_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE2_CD", pDeathPlusRec.DEATH_DISEASE2_CD)
-            db.setParam("@DEATH_DISEASE2", 5)
+            db.setParam("@DEATH_DISEASE2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_DISEASE2", pDeathPlusRec.DEATH_DISEASE2)
-            db.setParam("@DEATH_REMARKS", 5)
+            db.setParam("@DEATH_REMARKS", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_REMARKS", pDeathPlusRec.DEATH_REMARKS)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' Same stamping rule as the plain-record insert. Keep both overloads in step when
             ' changing it.
             If (Not bLastUpdate) AndAlso (Not String.IsNullOrEmpty(pDeathPlusRec.LASTUPDUSER_CD)) Then
@@ -485,7 +485,7 @@ Public NotInheritable Class clsLORRIRIA_DEATH
             Else
                 db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Date.MinValue again means unset and falls back to Now().
             If (Not bLastUpdate) AndAlso (Not pDeathPlusRec.LASTUPD_DT.Equals(Date.MinValue)) Then
                 db.setVal("@LASTUPD_DT", pDeathPlusRec.LASTUPD_DT)

@@ -379,7 +379,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -433,7 +433,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQLDa(strSQL, False)
 
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -495,8 +495,8 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -552,8 +552,8 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
                         "FROM LORRIRIA_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS B ON A.DISEASE_DIV = B.DISEASE_DIV_CD WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO DESC, /* ORDER_BY */")
             db.setSQLDa(strSQL, False)
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -623,9 +623,9 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -687,9 +687,9 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
                         "FROM LORRIRIA_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS B ON A.DISEASE_DIV = B.DISEASE_DIV_CD WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO ORDER BY /* ORDER_BY */")
             db.setSQLDa(strSQL, False)
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -766,10 +766,10 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@DISEASE_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -846,10 +846,10 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
                         "FROM LORRIRIA_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS B ON A.DISEASE_DIV = B.DISEASE_DIV_CD WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO AND A.DISEASE_SERIAL_NO = @DISEASE_SERIAL_NO")
             db.setSQLDa(strSQL, False)
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@DISEASE_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -926,12 +926,12 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@CheckOff", 0)
-            db.setParam("@CheckOn", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParam("@CheckOffDisp", 5)
-            db.setParam("@CheckOnDisp", 5)
+            db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -1009,12 +1009,12 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             ' record list.
             db.setSQLDa(strSQL, False)
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@CheckOff", 0)
-            db.setParamDa("@CheckOn", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParamDa("@CheckOffDisp", 5)
-            db.setParamDa("@CheckOnDisp", 5)
+            db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -1098,13 +1098,13 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CheckOff", 0)
-            db.setParam("@CheckOn", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParam("@CheckOffDisp", 5)
-            db.setParam("@CheckOnDisp", 5)
+            db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -1184,13 +1184,13 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQLDa(strSQL, False)
 
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CheckOff", 0)
-            db.setParamDa("@CheckOn", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParamDa("@CheckOffDisp", 5)
-            db.setParamDa("@CheckOnDisp", 5)
+            db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -1277,14 +1277,14 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@CheckOff", 0)
-            db.setParam("@CheckOn", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParam("@CheckOffDisp", 5)
-            db.setParam("@CheckOnDisp", 5)
+            db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -1363,14 +1363,14 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             ' No key check in this variant, unlike getDiseasePlusCh.
             db.setSQLDa(strSQL, False)
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@CheckOff", 0)
-            db.setParamDa("@CheckOn", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParamDa("@CheckOffDisp", 5)
-            db.setParamDa("@CheckOnDisp", 5)
+            db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -1462,15 +1462,15 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@DISEASE_SERIAL_NO", 0)
-            db.setParam("@CheckOff", 0)
-            db.setParam("@CheckOn", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParam("@CheckOffDisp", 5)
-            db.setParam("@CheckOnDisp", 5)
+            db.setParam("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -1565,15 +1565,15 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             ' No key check in this variant. The table is returned even when it is empty.
             db.setSQLDa(strSQL, False)
             'パラメータ設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@DISEASE_SERIAL_NO", 0)
-            db.setParamDa("@CheckOff", 0)
-            db.setParamDa("@CheckOn", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOff", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CheckOn", clsDB.Enum_dbType.dbInt)
 
-            db.setParamDa("@CheckOffDisp", 5)
-            db.setParamDa("@CheckOnDisp", 5)
+            db.setParamDa("@CheckOffDisp", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@CheckOnDisp", clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -1620,7 +1620,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             strSQL = "DELETE FROM LORRIRIA_DISEASE WHERE PATIENT_NO = @PATIENT_NO"
             db.setSQL(strSQL, False)
 
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -1655,8 +1655,8 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             strSQL = "DELETE FROM LORRIRIA_DISEASE WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO"
             db.setSQL(strSQL, False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1691,9 +1691,9 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             strSQL = "DELETE FROM LORRIRIA_DISEASE WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO"
             db.setSQL(strSQL, False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1728,10 +1728,10 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             strSQL = "DELETE FROM LORRIRIA_DISEASE WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO AND DISEASE_SERIAL_NO = @DISEASE_SERIAL_NO"
             db.setSQL(strSQL, False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@DISEASE_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1844,127 +1844,127 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             db.setSQL(strSQL, False)
 
             'パラメータ・値設定
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Each value is assigned right after its own setParam, the same parameter-then-value
             ' order the other methods follow in two blocks.
             db.setVal("@PATIENT_NO", pDiseaseRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pDiseaseRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pDiseaseRec.CH_NO, False)
-            db.setParam("@DISEASE_SERIAL_NO", 0)
+            db.setParam("@DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@DISEASE_SERIAL_NO", pDiseaseRec.DISEASE_SERIAL_NO, False)
-            db.setParam("@HSP_CHANCE_DISEASE_FLG", 0)
+            db.setParam("@HSP_CHANCE_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_CHANCE_DISEASE_FLG", pDiseaseRec.HSP_CHANCE_DISEASE_FLG, False)
-            db.setParam("@DISEASE_MED_RES_FLG1", 0)
+            db.setParam("@DISEASE_MED_RES_FLG1", clsDB.Enum_dbType.dbInt)
             db.setVal("@DISEASE_MED_RES_FLG1", pDiseaseRec.DISEASE_MED_RES_FLG1, False)
-            db.setParam("@DISEASE_MED_RES_FLG2", 0)
+            db.setParam("@DISEASE_MED_RES_FLG2", clsDB.Enum_dbType.dbInt)
             db.setVal("@DISEASE_MED_RES_FLG2", pDiseaseRec.DISEASE_MED_RES_FLG2, False)
-            db.setParam("@DEATH_DISEASE_FLG", 0)
+            db.setParam("@DEATH_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_DISEASE_FLG", pDiseaseRec.DEATH_DISEASE_FLG, False)
             ' Text fields are passed without the extra False argument that every numeric and flag
             ' value uses.
-            db.setParam("@DISEASE_DIV", 5)
+            db.setParam("@DISEASE_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE_DIV", pDiseaseRec.DISEASE_DIV)
-            db.setParam("@DISEASE", 5)
+            db.setParam("@DISEASE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE", pDiseaseRec.DISEASE)
             ' Date fields are passed as they stand. An unset Date on the record holds
             ' Date.MinValue.
-            db.setParam("@DIAGNOSIS_DT", 2)
+            db.setParam("@DIAGNOSIS_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DIAGNOSIS_DT", pDiseaseRec.DIAGNOSIS_DT)
-            db.setParam("@ONSET_DT", 2)
+            db.setParam("@ONSET_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@ONSET_DT", pDiseaseRec.ONSET_DT)
-            db.setParam("@END_DT", 2)
+            db.setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@END_DT", pDiseaseRec.END_DT)
-            db.setParam("@ICD10_CD", 5)
+            db.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD10_CD", pDiseaseRec.ICD10_CD)
-            db.setParam("@DISEASE_OUTCOME_CD", 5)
+            db.setParam("@DISEASE_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE_OUTCOME_CD", pDiseaseRec.DISEASE_OUTCOME_CD)
-            db.setParam("@PLURAL_GRP_CD", 5)
+            db.setParam("@PLURAL_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PLURAL_GRP_CD", pDiseaseRec.PLURAL_GRP_CD)
-            db.setParam("@REMARKS1", 5)
+            db.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS1", pDiseaseRec.REMARKS1)
-            db.setParam("@REMARKS2", 5)
+            db.setParam("@REMARKS2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS2", pDiseaseRec.REMARKS2)
-            db.setParam("@HSP_DISEASE_CD", 5)
+            db.setParam("@HSP_DISEASE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@HSP_DISEASE_CD", pDiseaseRec.HSP_DISEASE_CD)
-            db.setParam("@ICD9_CD", 5)
+            db.setParam("@ICD9_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9_CD", pDiseaseRec.ICD9_CD)
-            db.setParam("@CAUSE_GRP_CD", 5)
+            db.setParam("@CAUSE_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_GRP_CD", pDiseaseRec.CAUSE_GRP_CD)
-            db.setParam("@DEATH_CAUSE_FLG", 0)
+            db.setParam("@DEATH_CAUSE_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DEATH_CAUSE_FLG", pDiseaseRec.DEATH_CAUSE_FLG, False)
-            db.setParam("@SPECIMEN_NO", 5)
+            db.setParam("@SPECIMEN_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SPECIMEN_NO", pDiseaseRec.SPECIMEN_NO)
-            db.setParam("@ICDO_FORM_CD", 5)
+            db.setParam("@ICDO_FORM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICDO_FORM_CD", pDiseaseRec.ICDO_FORM_CD)
-            db.setParam("@ICDO_FORM_6DIGS_CD", 5)
+            db.setParam("@ICDO_FORM_6DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICDO_FORM_6DIGS_CD", pDiseaseRec.ICDO_FORM_6DIGS_CD)
-            db.setParam("@L_GRP_CD", 5)
+            db.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@L_GRP_CD", pDiseaseRec.L_GRP_CD)
-            db.setParam("@M_GRP_CD", 5)
+            db.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@M_GRP_CD", pDiseaseRec.M_GRP_CD)
-            db.setParam("@S_GRP_CD", 5)
+            db.setParam("@S_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@S_GRP_CD", pDiseaseRec.S_GRP_CD)
-            db.setParam("@GRP300_CD", 5)
+            db.setParam("@GRP300_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@GRP300_CD", pDiseaseRec.GRP300_CD)
-            db.setParam("@A_GRP_CD", 5)
+            db.setParam("@A_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@A_GRP_CD", pDiseaseRec.A_GRP_CD)
-            db.setParam("@B_GRP_CD", 5)
+            db.setParam("@B_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@B_GRP_CD", pDiseaseRec.B_GRP_CD)
-            db.setParam("@C_GRP_CD", 5)
+            db.setParam("@C_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@C_GRP_CD", pDiseaseRec.C_GRP_CD)
-            db.setParam("@DEATH_GRP_CD", 5)
+            db.setParam("@DEATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_GRP_CD", pDiseaseRec.DEATH_GRP_CD)
-            db.setParam("@CAUSE_L_GRP_CD", 5)
+            db.setParam("@CAUSE_L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_L_GRP_CD", pDiseaseRec.CAUSE_L_GRP_CD)
-            db.setParam("@CAUSE_DEATH_GRP_CD", 5)
+            db.setParam("@CAUSE_DEATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_DEATH_GRP_CD", pDiseaseRec.CAUSE_DEATH_GRP_CD)
-            db.setParam("@CAUSE_4GRP_PTN", 5)
+            db.setParam("@CAUSE_4GRP_PTN", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_4GRP_PTN", pDiseaseRec.CAUSE_4GRP_PTN)
-            db.setParam("@CAUSE_4DIGS_CD", 5)
+            db.setParam("@CAUSE_4DIGS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_4DIGS_CD", pDiseaseRec.CAUSE_4DIGS_CD)
-            db.setParam("@ICD9_L_GRP_CD", 5)
+            db.setParam("@ICD9_L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9_L_GRP_CD", pDiseaseRec.ICD9_L_GRP_CD)
-            db.setParam("@ICD9_M_GRP_CD", 5)
+            db.setParam("@ICD9_M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9_M_GRP_CD", pDiseaseRec.ICD9_M_GRP_CD)
-            db.setParam("@ICD9_ASST_GRP1_CD", 5)
+            db.setParam("@ICD9_ASST_GRP1_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9_ASST_GRP1_CD", pDiseaseRec.ICD9_ASST_GRP1_CD)
-            db.setParam("@ICD9_ASST_GRP2_CD", 5)
+            db.setParam("@ICD9_ASST_GRP2_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9_ASST_GRP2_CD", pDiseaseRec.ICD9_ASST_GRP2_CD)
-            db.setParam("@ICD9_ASST_GRP3_CD", 5)
+            db.setParam("@ICD9_ASST_GRP3_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9_ASST_GRP3_CD", pDiseaseRec.ICD9_ASST_GRP3_CD)
-            db.setParam("@DISEASE_MNG_DIV", 5)
+            db.setParam("@DISEASE_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE_MNG_DIV", pDiseaseRec.DISEASE_MNG_DIV)
-            db.setParam("@DISEASE_MNG_NO", 0)
+            db.setParam("@DISEASE_MNG_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@DISEASE_MNG_NO", pDiseaseRec.DISEASE_MNG_NO, False)
-            db.setParam("@HSP_DISEASE_FLG", 0)
+            db.setParam("@HSP_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_DISEASE_FLG", pDiseaseRec.HSP_DISEASE_FLG, False)
-            db.setParam("@AFTER_HSP_DISEASE_FLG", 0)
+            db.setParam("@AFTER_HSP_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@AFTER_HSP_DISEASE_FLG", pDiseaseRec.AFTER_HSP_DISEASE_FLG, False)
-            db.setParam("@CNR_REG_STATUS_CD", 5)
+            db.setParam("@CNR_REG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CNR_REG_STATUS_CD", pDiseaseRec.CNR_REG_STATUS_CD)
-            db.setParam("@CNR_REG_EXTRACT_DT", 2)
+            db.setParam("@CNR_REG_EXTRACT_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@CNR_REG_EXTRACT_DT", pDiseaseRec.CNR_REG_EXTRACT_DT)
-            db.setParam("@ICDO_MNG_DIV", 5)
+            db.setParam("@ICDO_MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICDO_MNG_DIV", pDiseaseRec.ICDO_MNG_DIV)
-            db.setParam("@ICDO_MNG_NO", 0)
+            db.setParam("@ICDO_MNG_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@ICDO_MNG_NO", pDiseaseRec.ICDO_MNG_NO, False)
-            db.setParam("@ICDO_FORM_NM", 5)
+            db.setParam("@ICDO_FORM_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICDO_FORM_NM", pDiseaseRec.ICDO_FORM_NM)
-            db.setParam("@DIRECT_DEATH_DISEASE_FLG", 0)
+            db.setParam("@DIRECT_DEATH_DISEASE_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DIRECT_DEATH_DISEASE_FLG", pDiseaseRec.DIRECT_DEATH_DISEASE_FLG, False)
-            db.setParam("@DIRECT_DEATH_CAUSE_FLG_V3", 0)
+            db.setParam("@DIRECT_DEATH_CAUSE_FLG_V3", clsDB.Enum_dbType.dbInt)
             db.setVal("@DIRECT_DEATH_CAUSE_FLG_V3", pDiseaseRec.DIRECT_DEATH_CAUSE_FLG_V3, False)
-            db.setParam("@CAUSE_GRP_NM", 5)
+            db.setParam("@CAUSE_GRP_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_GRP_NM", pDiseaseRec.CAUSE_GRP_NM)
-            db.setParam("@CAUSE_4GRP_NM", 5)
+            db.setParam("@CAUSE_4GRP_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CAUSE_4GRP_NM", pDiseaseRec.CAUSE_4GRP_NM)
-            db.setParam("@DATA_CAPTURE_DT", 2)
+            db.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DATA_CAPTURE_DT", pDiseaseRec.DATA_CAPTURE_DT)
-            db.setParam("@NEW_REG_DT", 2)
+            db.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@NEW_REG_DT", pDiseaseRec.NEW_REG_DT)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' Every overload without bLastUpdate passes True, so the login id replaces whatever
             ' updater the record holds. Only with False and a code that is not Nothing or empty is
             ' the record's own updater written as is.
@@ -1973,7 +1973,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             Else
                 db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' An unset Date field holds Date.MinValue, so that value counts as "no timestamp" and
             ' Now, the local time of this machine, is written instead. For example, a record
             ' filled from a row whose LASTUPD_DT was NULL still has MinValue and gets Now even

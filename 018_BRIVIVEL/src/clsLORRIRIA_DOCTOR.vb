@@ -252,12 +252,12 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                            " AND CH_NO = @CH_NO" & _
                            " ORDER BY DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             ' Each parameter is declared with setParam before setVal assigns its value. Every
             ' statement in this class uses the same type code for a given column, so keep them
             ' aligned when adding a column.
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -329,9 +329,9 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                              " AND CH_NO = @CH_NO" & _
                              " ORDER BY DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -407,10 +407,10 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                            " AND CH_NO = @CH_NO" & _
                            " AND DOCTOR_SERIAL_NO = @DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@DOCTOR_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -495,10 +495,10 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                              " AND CH_NO = @CH_NO" & _
                              " AND DOCTOR_SERIAL_NO = @DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@DOCTOR_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -585,9 +585,9 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                            " AND A.CH_NO = @CH_NO" & _
                            " ORDER BY A.DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -663,9 +663,9 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                              " AND A.CH_NO = @CH_NO" & _
                              " ORDER BY A.DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -748,10 +748,10 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                            " AND A.CH_NO = @CH_NO" & _
                            " AND A.DOCTOR_SERIAL_NO = @DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@DOCTOR_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -841,10 +841,10 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                              " AND A.CH_NO = @CH_NO" & _
                              " AND A.DOCTOR_SERIAL_NO = @DOCTOR_SERIAL_NO", False)
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@DOCTOR_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             'パラメータの値設定
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -888,7 +888,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                     Call .setSQL("DELETE FROM LORRIRIA_DOCTOR" & _
                                  " WHERE PATIENT_NO = @PATIENT_NO", False)
                     'パラメータの設定
-                    .setParam("@PATIENT_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     'パラメータの値設定
                     .setVal("@PATIENT_NO", pPatientNo)
                     'SQL 実行
@@ -927,8 +927,8 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                                  " WHERE PATIENT_NO = @PATIENT_NO" & _
                                  " AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
                     'パラメータの設定
-                    .setParam("@PATIENT_NO", 5)
-                    .setParam("@HSP_HISTORY_NO", 0)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     'パラメータの値設定
                     .setVal("@PATIENT_NO", pPatientNo)
                     .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -970,9 +970,9 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                                  " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                                  " AND CH_NO = @CH_NO", False)
                     'パラメータの設定
-                    .setParam("@PATIENT_NO", 5)
-                    .setParam("@HSP_HISTORY_NO", 0)
-                    .setParam("@CH_NO", 0)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     'パラメータの値設定
                     .setVal("@PATIENT_NO", pPatientNo)
                     .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1018,10 +1018,10 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                                  " AND CH_NO = @CH_NO" & _
                                  " AND DOCTOR_SERIAL_NO = @DOCTOR_SERIAL_NO", False)
                     'パラメータの設定
-                    .setParam("@PATIENT_NO", 5)
-                    .setParam("@HSP_HISTORY_NO", 0)
-                    .setParam("@CH_NO", 0)
-                    .setParam("@DOCTOR_SERIAL_NO", 0)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                    .setParam("@DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
                     'パラメータの値設定
                     .setVal("@PATIENT_NO", pPatientNo)
                     .setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1151,32 +1151,32 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                              ",@LASTUPDUSER_CD" & _
                              ",@LASTUPD_DT)", False)
                 'パラメータの設定
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 ' Each setParam is followed directly by its setVal, so a parameter is never given
                 ' a value before it is declared.
                 .setVal("@PATIENT_NO", pDoctorRec.PATIENT_NO)         '患者ID
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pDoctorRec.HSP_HISTORY_NO, False) '入退院歴番号
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pDoctorRec.CH_NO, False)            '科歴連番
-                .setParam("@DOCTOR_SERIAL_NO", 0)
+                .setParam("@DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 ' The serial number is taken from the record as is, because this class never
                 ' assigns one. The single-row reads and deletes treat patient, history, department
                 ' entry and serial together as naming one assignment.
                 .setVal("@DOCTOR_SERIAL_NO", pDoctorRec.DOCTOR_SERIAL_NO, False)
-                .setParam("@MAIN_DOCTOR_FLG", 0)
+                .setParam("@MAIN_DOCTOR_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@MAIN_DOCTOR_FLG", pDoctorRec.MAIN_DOCTOR_FLG, False)
-                .setParam("@DOCTOR_DIV", 5)
+                .setParam("@DOCTOR_DIV", clsDB.Enum_dbType.dbNVarChar)
                 ' DOCTOR_DIV and DOCTOR_CD are stored as given. The detailed reads join them to
                 ' MTM_DOCTOR_DIV and XTM_STAFF and show null names where no match exists.
                 .setVal("@DOCTOR_DIV", pDoctorRec.DOCTOR_DIV)
-                .setParam("@DOCTOR_CD", 5)
+                .setParam("@DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@DOCTOR_CD", pDoctorRec.DOCTOR_CD)
-                .setParam("@ATTEND_START_DT", 2)
+                .setParam("@ATTEND_START_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@ATTEND_START_DT", pDoctorRec.ATTEND_START_DT)
-                .setParam("@ATTEND_END_DT", 2)
+                .setParam("@ATTEND_END_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@ATTEND_END_DT", pDoctorRec.ATTEND_END_DT)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' With bLastUpdate True, the login ID of the current session is always written.
                 ' With False, the record's own user code is kept, but an empty or null one still
                 ' falls back to the login ID. So a row with no stored user is always stamped.
@@ -1186,7 +1186,7 @@ Public NotInheritable Class clsLORRIRIA_DOCTOR
                 Else
                     .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
                 End If
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' The same rule applies to the update time. For example, with bLastUpdate False
                 ' and LASTUPD_DT equal to Date.MinValue, which is the value an unset Date holds,
                 ' the current time is written. With bLastUpdate False and a real stored time, that

@@ -247,9 +247,9 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
             ' Every method here uses the same parameter codes: 5 with the String values, 0 with
             ' the Integer values and 2 with the Date values. Each name is declared with setParam
             ' before its value is set. Keep both patterns when adding a column.
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -321,9 +321,9 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                         " ORDER BY" & _
                         "    EMERGENCY_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -407,10 +407,10 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                       "    AND CH_NO = @CH_NO" & _
                       "    AND EMERGENCY_SERIAL_NO = @EMERGENCY_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@EMERGENCY_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -494,10 +494,10 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                         "    AND CH_NO = @CH_NO" & _
                         "    AND EMERGENCY_SERIAL_NO = @EMERGENCY_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@EMERGENCY_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -591,9 +591,9 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                       " ORDER BY" & _
                       "    A.EMERGENCY_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -675,9 +675,9 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                       " ORDER BY" & _
                       "    A.EMERGENCY_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -769,10 +769,10 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                       "    AND A.CH_NO = @CH_NO" & _
                       "    AND A.EMERGENCY_SERIAL_NO = @EMERGENCY_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@EMERGENCY_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -863,10 +863,10 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                         "    AND A.CH_NO = @CH_NO" & _
                         "    AND A.EMERGENCY_SERIAL_NO = @EMERGENCY_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@EMERGENCY_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -937,9 +937,9 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                       "    , HSP_HISTORY_NO" & _
                       "    , CH_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1024,12 +1024,12 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                       " ORDER BY" & _
                       "    EMERGENCY_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@ENTERING_DT", 2)
-            db.setParam("@LEAVING_DT", 2)
-            db.setParam("@SEVERE_CD", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@ENTERING_DT", clsDB.Enum_dbType.dbDateTime)
+            db.setParam("@LEAVING_DT", clsDB.Enum_dbType.dbDateTime)
+            db.setParam("@SEVERE_CD", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1070,7 +1070,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                 db.setSQL(" DELETE FROM LORRIRIA_EMERGENCY" & _
                           " WHERE" & _
                           "      PATIENT_NO = @PATIENT_NO", False)
-                db.setParam("@PATIENT_NO", 5)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", pPatientNo)
 
                 db.execNonQuery(False)
@@ -1096,8 +1096,8 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                           " WHERE" & _
                           "        PATIENT_NO = @PATIENT_NO" & _
                           "    AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
@@ -1125,9 +1125,9 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                           "        PATIENT_NO = @PATIENT_NO" & _
                           "    AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                           "    AND CH_NO = @CH_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
-                db.setParam("@CH_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
                 db.setVal("@CH_NO", pChNo, False)
@@ -1156,10 +1156,10 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                           "    AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                           "    AND CH_NO = @CH_NO" & _
                           "    AND EMERGENCY_SERIAL_NO = @EMERGENCY_SERIAL_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
-                db.setParam("@CH_NO", 0)
-                db.setParam("@EMERGENCY_SERIAL_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
                 db.setVal("@CH_NO", pChNo, False)
@@ -1286,46 +1286,46 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
 
             ' Integer values get the extra False argument on setVal, while String and Date values
             ' do not. This matches every other method in this class.
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pEmergencyRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pEmergencyRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pEmergencyRec.CH_NO, False)
-            db.setParam("@EMERGENCY_SERIAL_NO", 0)
+            db.setParam("@EMERGENCY_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@EMERGENCY_SERIAL_NO", pEmergencyRec.EMERGENCY_SERIAL_NO, False)
-            db.setParam("@IN_METHOD_CD", 5)
+            db.setParam("@IN_METHOD_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@IN_METHOD_CD", pEmergencyRec.IN_METHOD_CD)
-            db.setParam("@OUT_METHOD_CD", 5)
+            db.setParam("@OUT_METHOD_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OUT_METHOD_CD", pEmergencyRec.OUT_METHOD_CD)
-            db.setParam("@ENTERING_DT", 2)
+            db.setParam("@ENTERING_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@ENTERING_DT", pEmergencyRec.ENTERING_DT)
-            db.setParam("@ENTERING_TIME", 5)
+            db.setParam("@ENTERING_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ENTERING_TIME", pEmergencyRec.ENTERING_TIME)
-            db.setParam("@LEAVING_DT", 2)
+            db.setParam("@LEAVING_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@LEAVING_DT", pEmergencyRec.LEAVING_DT)
-            db.setParam("@LEAVING_TIME", 5)
+            db.setParam("@LEAVING_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@LEAVING_TIME", pEmergencyRec.LEAVING_TIME)
-            db.setParam("@ENTERING_AGE", 0)
+            db.setParam("@ENTERING_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@ENTERING_AGE", pEmergencyRec.ENTERING_AGE, False)
-            db.setParam("@ENTERING_MONTH_AGE", 0)
+            db.setParam("@ENTERING_MONTH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@ENTERING_MONTH_AGE", pEmergencyRec.ENTERING_MONTH_AGE, False)
-            db.setParam("@ENTERING_DAY_AGE", 0)
+            db.setParam("@ENTERING_DAY_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@ENTERING_DAY_AGE", pEmergencyRec.ENTERING_DAY_AGE, False)
-            db.setParam("@LEAVING_AGE", 0)
+            db.setParam("@LEAVING_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@LEAVING_AGE", pEmergencyRec.LEAVING_AGE, False)
-            db.setParam("@LEAVING_MONTH_AGE", 0)
+            db.setParam("@LEAVING_MONTH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@LEAVING_MONTH_AGE", pEmergencyRec.LEAVING_MONTH_AGE, False)
-            db.setParam("@LEAVING_DAY_AGE", 0)
+            db.setParam("@LEAVING_DAY_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@LEAVING_DAY_AGE", pEmergencyRec.LEAVING_DAY_AGE, False)
-            db.setParam("@IN_ROOM_DAYS", 0)
+            db.setParam("@IN_ROOM_DAYS", clsDB.Enum_dbType.dbInt)
             db.setVal("@IN_ROOM_DAYS", pEmergencyRec.IN_ROOM_DAYS, False)
-            db.setParam("@SEVERE_CD", 5)
+            db.setParam("@SEVERE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SEVERE_CD", pEmergencyRec.SEVERE_CD)
-            db.setParam("@MED_REQUIRED_TIME", 5)
+            db.setParam("@MED_REQUIRED_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MED_REQUIRED_TIME", pEmergencyRec.MED_REQUIRED_TIME)
 
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' With bLastUpdate True, the record's LASTUPDUSER_CD is ignored and the login ID is
             ' stored. With False, the record's value is kept unless it is null or empty, in which
             ' case the login ID is used anyway.
@@ -1335,7 +1335,7 @@ Public NotInheritable Class clsLORRIRIA_EMERGENCY
                 db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
             End If
 
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' The timestamp follows the same rule. Date.MinValue counts as unset and is replaced
             ' by Now, the local clock of this process.
             If Not bLastUpdate AndAlso Not pEmergencyRec.LASTUPD_DT.Equals(Date.MinValue) Then

@@ -232,46 +232,46 @@ Public Class clsLORRIRIA_LENDITM
                     ' Patient number is the one filter applied outside the union, after all the
                     ' joins; each branch is filtered only by its own history and chapter
                     ' parameters.
-                    .setParam("@PATIENT_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", strPatient_No)
                     ' Kind codes 1 to 5 are bound as values, not read from the table. Code 1 goes
                     ' with CARETWO and the RECORD columns, 2 with MEDICIN and SUMMARY, 3 with
                     ' ANEST and OTHER1, 4 with TRANSFUS and OTHER2, and 5 with OTHER and OTHER3.
                     ' updLendItmMngStatus and getLendItmByLendItmCd use the same pairing, so a
                     ' change here has to be made there too.
-                    .setParam("@LENDITEM_CD1", 5)
+                    .setParam("@LENDITEM_CD1", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LENDITEM_CD1", 1)
-                    .setParam("@HSP_HISTORY_NO1", 0)
+                    .setParam("@HSP_HISTORY_NO1", clsDB.Enum_dbType.dbInt)
                     ' Each kind gets its own history and chapter values from clsMTM_LENDITEM's
                     ' lookup over arLendItem, with the passed numbers as input. The values can
                     ' differ between kinds, which is why every branch has separately named
                     ' parameters instead of one shared pair.
                     .setVal("@HSP_HISTORY_NO1", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.MedicalRecord, iHsp_History_No).ToString)
-                    .setParam("@CH_NO1", 0)
+                    .setParam("@CH_NO1", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO1", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.MedicalRecord, iCh_No).ToString)
-                    .setParam("@LENDITEM_CD2", 5)
+                    .setParam("@LENDITEM_CD2", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LENDITEM_CD2", 2)
-                    .setParam("@HSP_HISTORY_NO2", 0)
+                    .setParam("@HSP_HISTORY_NO2", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO2", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.Summary, iHsp_History_No).ToString)
-                    .setParam("@CH_NO2", 0)
+                    .setParam("@CH_NO2", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO2", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.Summary, iCh_No).ToString)
-                    .setParam("@LENDITEM_CD3", 5)
+                    .setParam("@LENDITEM_CD3", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LENDITEM_CD3", 3)
-                    .setParam("@HSP_HISTORY_NO3", 0)
+                    .setParam("@HSP_HISTORY_NO3", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO3", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.LendItem3, iHsp_History_No).ToString)
-                    .setParam("@CH_NO3", 0)
+                    .setParam("@CH_NO3", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO3", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.LendItem3, iCh_No).ToString)
-                    .setParam("@LENDITEM_CD4", 5)
+                    .setParam("@LENDITEM_CD4", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LENDITEM_CD4", 4)
-                    .setParam("@HSP_HISTORY_NO4", 0)
+                    .setParam("@HSP_HISTORY_NO4", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO4", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.LendItem4, iHsp_History_No).ToString)
-                    .setParam("@CH_NO4", 0)
+                    .setParam("@CH_NO4", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO4", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.LendItem4, iCh_No).ToString)
-                    .setParam("@LENDITEM_CD5", 5)
+                    .setParam("@LENDITEM_CD5", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@LENDITEM_CD5", 5)
-                    .setParam("@HSP_HISTORY_NO5", 0)
+                    .setParam("@HSP_HISTORY_NO5", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO5", lenditem.getHsp_History_No(arLendItem, clsConst.Enum_Lenditem.LendItem5, iHsp_History_No).ToString)
-                    .setParam("@CH_NO5", 0)
+                    .setParam("@CH_NO5", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO5", lenditem.getCh_No(arLendItem, clsConst.Enum_Lenditem.LendItem5, iCh_No).ToString)
 
                     ' The INNER JOIN to MTM_LENDITEM and the LENDITEM_NM IS NOT NULL test drop any
@@ -350,11 +350,11 @@ Public Class clsLORRIRIA_LENDITM
                         "WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                         " AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", iCh_No.ToString)
 
                 iCount = .execQuery(GetType(datLORRIRIA_LENDITM_MNGSTATUS), arRtnLendItm, False)
@@ -427,15 +427,15 @@ Public Class clsLORRIRIA_LENDITM
                 End If
 
 
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", strPatient_No)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
                 ' @CH_NO is bound only for a positive chapter, which matches the LORRIRIA_CH query
                 ' chosen above. Pass 0 or a positive number so that the chosen query and the bound
                 ' parameters agree.
                 If iCh_No > 0 Then
-                    .setParam("@CH_NO", 0)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO", iCh_No.ToString)
                 End If
 
@@ -519,17 +519,17 @@ Public Class clsLORRIRIA_LENDITM
                                 " AND CH_NO = @CH_NO", False)
                 End Select
 
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
-                .setParam("@MNGSTATUS_CD", 5)
+                .setParam("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@MNGSTATUS_CD", dat.MNGSTATUS_CD)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' Now is the clock of the machine running this code, not the database server's.
                 .setVal("@LASTUPD_DT", Now)
 
@@ -573,34 +573,34 @@ Public Class clsLORRIRIA_LENDITM
                         " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                         " AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
-                .setParam("@RECORD_COUNT", 0)
+                .setParam("@RECORD_COUNT", clsDB.Enum_dbType.dbInt)
                 ' COUNT, RECEIPT_DT, KEEPLCT_CD and MNGSTATUS_CD are shared properties of
                 ' datLORRIRIA_LENDITM. The method number alone decides which kind's columns receive
                 ' them, so the caller must pick the method that matches the kind being edited.
                 .setVal("@RECORD_COUNT", dat.COUNT)
-                .setParam("@RECORD_RECEIPT_DT", 2)
+                .setParam("@RECORD_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@RECORD_RECEIPT_DT", dat.RECEIPT_DT)
-                .setParam("@RECORD_RECIPIENT_CD", 5)
+                .setParam("@RECORD_RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@RECORD_RECIPIENT_CD", dat.RECORD_RECIPIENT_CD)
-                .setParam("@RECORD_KEEPLCT_CD", 5)
+                .setParam("@RECORD_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@RECORD_KEEPLCT_CD", dat.KEEPLCT_CD)
-                .setParam("@RECORD_ARG_STATUS_CD", 5)
+                .setParam("@RECORD_ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@RECORD_ARG_STATUS_CD", dat.RECORD_ARG_STATUS_CD)
-                .setParam("@RECORD_MNGSTATUS_CD", 5)
+                .setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@RECORD_MNGSTATUS_CD", dat.MNGSTATUS_CD)
-                .setParam("@RECORD_BARCODE", 5)
+                .setParam("@RECORD_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                 ' The barcode column is filled from dat.OLD_BARCODE, the same property every
                 ' updLendItm and updVarLendItm method writes to its kind's barcode.
                 .setVal("@RECORD_BARCODE", dat.OLD_BARCODE)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -642,31 +642,31 @@ Public Class clsLORRIRIA_LENDITM
                         " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                         " AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
-                .setParam("@SUMMARY_COUNT", 0)
+                .setParam("@SUMMARY_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@SUMMARY_COUNT", dat.COUNT)
-                .setParam("@SUMMARY_RECEIPT_DT", 2)
+                .setParam("@SUMMARY_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@SUMMARY_RECEIPT_DT", dat.RECEIPT_DT)
-                .setParam("@SUMMARY_KEEPLCT_CD", 5)
+                .setParam("@SUMMARY_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@SUMMARY_KEEPLCT_CD", dat.KEEPLCT_CD)
-                .setParam("@SUMMARY_MNGSTATUS_CD", 5)
+                .setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@SUMMARY_MNGSTATUS_CD", dat.MNGSTATUS_CD)
-                .setParam("@SUMMARY_MAKER_CD", 5)
+                .setParam("@SUMMARY_MAKER_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' The maker and approval date are written even when empty, like every other field
                 ' in this method.
                 .setVal("@SUMMARY_MAKER_CD", dat.SUMMARY_MAKER_CD)
-                .setParam("@SUMMARY_APPROVAL_DT", 2)
+                .setParam("@SUMMARY_APPROVAL_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@SUMMARY_APPROVAL_DT", dat.SUMMARY_APPROVAL_DT)
-                .setParam("@SUMMARY_BARCODE", 5)
+                .setParam("@SUMMARY_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@SUMMARY_BARCODE", dat.OLD_BARCODE)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -704,25 +704,25 @@ Public Class clsLORRIRIA_LENDITM
                         " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                         " AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
-                .setParam("@OTHER1_COUNT", 0)
+                .setParam("@OTHER1_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@OTHER1_COUNT", dat.COUNT)
-                .setParam("@OTHER1_RECEIPT_DT", 2)
+                .setParam("@OTHER1_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@OTHER1_RECEIPT_DT", dat.RECEIPT_DT)
-                .setParam("@OTHER1_KEEPLCT_CD", 5)
+                .setParam("@OTHER1_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER1_KEEPLCT_CD", dat.KEEPLCT_CD)
-                .setParam("@OTHER1_MNGSTATUS_CD", 5)
+                .setParam("@OTHER1_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER1_MNGSTATUS_CD", dat.MNGSTATUS_CD)
-                .setParam("@OTHER1_BARCODE", 5)
+                .setParam("@OTHER1_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER1_BARCODE", dat.OLD_BARCODE)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -759,25 +759,25 @@ Public Class clsLORRIRIA_LENDITM
                         " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                         " AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
-                .setParam("@OTHER2_COUNT", 0)
+                .setParam("@OTHER2_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@OTHER2_COUNT", dat.COUNT)
-                .setParam("@OTHER2_RECEIPT_DT", 2)
+                .setParam("@OTHER2_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@OTHER2_RECEIPT_DT", dat.RECEIPT_DT)
-                .setParam("@OTHER2_KEEPLCT_CD", 5)
+                .setParam("@OTHER2_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER2_KEEPLCT_CD", dat.KEEPLCT_CD)
-                .setParam("@OTHER2_MNGSTATUS_CD", 5)
+                .setParam("@OTHER2_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER2_MNGSTATUS_CD", dat.MNGSTATUS_CD)
-                .setParam("@OTHER2_BARCODE", 5)
+                .setParam("@OTHER2_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER2_BARCODE", dat.OLD_BARCODE)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -814,25 +814,25 @@ Public Class clsLORRIRIA_LENDITM
                         " WHERE PATIENT_NO = @PATIENT_NO  " & vbCrLf & _
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO  " & vbCrLf & _
                         " AND CH_NO = @CH_NO", False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
-                .setParam("@OTHER3_COUNT", 0)
+                .setParam("@OTHER3_COUNT", clsDB.Enum_dbType.dbInt)
                 .setVal("@OTHER3_COUNT", dat.COUNT)
-                .setParam("@OTHER3_RECEIPT_DT", 2)
+                .setParam("@OTHER3_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@OTHER3_RECEIPT_DT", dat.RECEIPT_DT)
-                .setParam("@OTHER3_KEEPLCT_CD", 5)
+                .setParam("@OTHER3_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER3_KEEPLCT_CD", dat.KEEPLCT_CD)
-                .setParam("@OTHER3_MNGSTATUS_CD", 5)
+                .setParam("@OTHER3_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER3_MNGSTATUS_CD", dat.MNGSTATUS_CD)
-                .setParam("@OTHER3_BARCODE", 5)
+                .setParam("@OTHER3_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@OTHER3_BARCODE", dat.OLD_BARCODE)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -894,47 +894,47 @@ Public Class clsLORRIRIA_LENDITM
                           " " & vbCrLf & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                           " " & vbCrLf & "AND CH_NO = @CH_NO"
                 .setSQL(strSQL, False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
                 ' Each test here must stay paired with the matching test that built the SET list.
                 ' A SET clause that refers to a parameter never bound makes SQL Server reject the
                 ' statement. Binding order differs from the SET order, which does not matter
                 ' because parameters are matched by name.
                 If Not (String.IsNullOrEmpty(dat.COUNT)) Then
-                    .setParam("@RECORD_COUNT", 0)
+                    .setParam("@RECORD_COUNT", clsDB.Enum_dbType.dbInt)
                     .setVal("@RECORD_COUNT", dat.COUNT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECEIPT_DT)) Then
-                    .setParam("@RECORD_RECEIPT_DT", 2)
+                    .setParam("@RECORD_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@RECORD_RECEIPT_DT", dat.RECEIPT_DT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECORD_RECIPIENT_CD)) Then
-                    .setParam("@RECORD_RECIPIENT_CD", 5)
+                    .setParam("@RECORD_RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@RECORD_RECIPIENT_CD", dat.RECORD_RECIPIENT_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.KEEPLCT_CD)) Then
-                    .setParam("@RECORD_KEEPLCT_CD", 5)
+                    .setParam("@RECORD_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@RECORD_KEEPLCT_CD", dat.KEEPLCT_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECORD_ARG_STATUS_CD)) Then
-                    .setParam("@RECORD_ARG_STATUS_CD", 5)
+                    .setParam("@RECORD_ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@RECORD_ARG_STATUS_CD", dat.RECORD_ARG_STATUS_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.MNGSTATUS_CD)) Then
-                    .setParam("@RECORD_MNGSTATUS_CD", 5)
+                    .setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@RECORD_MNGSTATUS_CD", dat.MNGSTATUS_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.OLD_BARCODE)) Then
-                    .setParam("@RECORD_BARCODE", 5)
+                    .setParam("@RECORD_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@RECORD_BARCODE", dat.OLD_BARCODE)
                 End If
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -993,43 +993,43 @@ Public Class clsLORRIRIA_LENDITM
                           " " & vbCrLf & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                           " " & vbCrLf & "AND CH_NO = @CH_NO"
                 .setSQL(strSQL, False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
                 If Not (String.IsNullOrEmpty(dat.COUNT)) Then
-                    .setParam("@SUMMARY_COUNT", 0)
+                    .setParam("@SUMMARY_COUNT", clsDB.Enum_dbType.dbInt)
                     .setVal("@SUMMARY_COUNT", dat.COUNT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECEIPT_DT)) Then
-                    .setParam("@SUMMARY_RECEIPT_DT", 2)
+                    .setParam("@SUMMARY_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@SUMMARY_RECEIPT_DT", dat.RECEIPT_DT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.KEEPLCT_CD)) Then
-                    .setParam("@SUMMARY_KEEPLCT_CD", 5)
+                    .setParam("@SUMMARY_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@SUMMARY_KEEPLCT_CD", dat.KEEPLCT_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.MNGSTATUS_CD)) Then
-                    .setParam("@SUMMARY_MNGSTATUS_CD", 5)
+                    .setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@SUMMARY_MNGSTATUS_CD", dat.MNGSTATUS_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.SUMMARY_MAKER_CD)) Then
-                    .setParam("@SUMMARY_MAKER_CD", 5)
+                    .setParam("@SUMMARY_MAKER_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@SUMMARY_MAKER_CD", dat.SUMMARY_MAKER_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.SUMMARY_APPROVAL_DT)) Then
-                    .setParam("@SUMMARY_APPROVAL_DT", 2)
+                    .setParam("@SUMMARY_APPROVAL_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@SUMMARY_APPROVAL_DT", dat.SUMMARY_APPROVAL_DT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.OLD_BARCODE)) Then
-                    .setParam("@SUMMARY_BARCODE", 5)
+                    .setParam("@SUMMARY_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@SUMMARY_BARCODE", dat.OLD_BARCODE)
                 End If
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -1080,35 +1080,35 @@ Public Class clsLORRIRIA_LENDITM
                           " " & vbCrLf & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                           " " & vbCrLf & "AND CH_NO = @CH_NO"
                 .setSQL(strSQL, False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
                 If Not (String.IsNullOrEmpty(dat.COUNT)) Then
-                    .setParam("@OTHER1_COUNT", 0)
+                    .setParam("@OTHER1_COUNT", clsDB.Enum_dbType.dbInt)
                     .setVal("@OTHER1_COUNT", dat.COUNT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECEIPT_DT)) Then
-                    .setParam("@OTHER1_RECEIPT_DT", 2)
+                    .setParam("@OTHER1_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@OTHER1_RECEIPT_DT", dat.RECEIPT_DT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.KEEPLCT_CD)) Then
-                    .setParam("@OTHER1_KEEPLCT_CD", 5)
+                    .setParam("@OTHER1_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER1_KEEPLCT_CD", dat.KEEPLCT_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.MNGSTATUS_CD)) Then
-                    .setParam("@OTHER1_MNGSTATUS_CD", 5)
+                    .setParam("@OTHER1_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER1_MNGSTATUS_CD", dat.MNGSTATUS_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.OLD_BARCODE)) Then
-                    .setParam("@OTHER1_BARCODE", 5)
+                    .setParam("@OTHER1_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER1_BARCODE", dat.OLD_BARCODE)
                 End If
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -1158,35 +1158,35 @@ Public Class clsLORRIRIA_LENDITM
                           " " & vbCrLf & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                           " " & vbCrLf & "AND CH_NO = @CH_NO"
                 .setSQL(strSQL, False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
                 If Not (String.IsNullOrEmpty(dat.COUNT)) Then
-                    .setParam("@OTHER2_COUNT", 0)
+                    .setParam("@OTHER2_COUNT", clsDB.Enum_dbType.dbInt)
                     .setVal("@OTHER2_COUNT", dat.COUNT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECEIPT_DT)) Then
-                    .setParam("@OTHER2_RECEIPT_DT", 2)
+                    .setParam("@OTHER2_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@OTHER2_RECEIPT_DT", dat.RECEIPT_DT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.KEEPLCT_CD)) Then
-                    .setParam("@OTHER2_KEEPLCT_CD", 5)
+                    .setParam("@OTHER2_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER2_KEEPLCT_CD", dat.KEEPLCT_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.MNGSTATUS_CD)) Then
-                    .setParam("@OTHER2_MNGSTATUS_CD", 5)
+                    .setParam("@OTHER2_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER2_MNGSTATUS_CD", dat.MNGSTATUS_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.OLD_BARCODE)) Then
-                    .setParam("@OTHER2_BARCODE", 5)
+                    .setParam("@OTHER2_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER2_BARCODE", dat.OLD_BARCODE)
                 End If
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -1236,35 +1236,35 @@ Public Class clsLORRIRIA_LENDITM
                           " " & vbCrLf & "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                           " " & vbCrLf & "AND CH_NO = @CH_NO"
                 .setSQL(strSQL, False)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", dat.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", dat.HSP_HISTORY_NO.ToString)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", dat.CH_NO.ToString)
                 If Not (String.IsNullOrEmpty(dat.COUNT)) Then
-                    .setParam("@OTHER3_COUNT", 0)
+                    .setParam("@OTHER3_COUNT", clsDB.Enum_dbType.dbInt)
                     .setVal("@OTHER3_COUNT", dat.COUNT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.RECEIPT_DT)) Then
-                    .setParam("@OTHER3_RECEIPT_DT", 2)
+                    .setParam("@OTHER3_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
                     .setVal("@OTHER3_RECEIPT_DT", dat.RECEIPT_DT)
                 End If
                 If Not (String.IsNullOrEmpty(dat.KEEPLCT_CD)) Then
-                    .setParam("@OTHER3_KEEPLCT_CD", 5)
+                    .setParam("@OTHER3_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER3_KEEPLCT_CD", dat.KEEPLCT_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.MNGSTATUS_CD)) Then
-                    .setParam("@OTHER3_MNGSTATUS_CD", 5)
+                    .setParam("@OTHER3_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER3_MNGSTATUS_CD", dat.MNGSTATUS_CD)
                 End If
                 If Not (String.IsNullOrEmpty(dat.OLD_BARCODE)) Then
-                    .setParam("@OTHER3_BARCODE", 5)
+                    .setParam("@OTHER3_BARCODE", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@OTHER3_BARCODE", dat.OLD_BARCODE)
                 End If
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", dat.LASTUPDUSER_CD)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
                 Return .execNonQuery(False)
             End With
@@ -1394,11 +1394,11 @@ Public Class clsLORRIRIA_LENDITM
 
                     ' All five branches share these three parameters, since every branch reads the
                     ' same row.
-                    .setParam("@PATIENT_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@PATIENT_NO", strPatient_No)
-                    .setParam("@HSP_HISTORY_NO", 0)
+                    .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@HSP_HISTORY_NO", iHsp_History_No.ToString)
-                    .setParam("@CH_NO", 0)
+                    .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@CH_NO", iCh_No.ToString)
 
                     iCount = .execQuery(GetType(datLORRIRIA_LENDITM_ByLendItmCd), arLendItems, False)
@@ -1513,7 +1513,7 @@ Public Class clsLORRIRIA_LENDITM
                         "FROM LORRIRIA_LENDITM " &
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "ORDER BY HSP_HISTORY_NO, CH_NO", False)
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPatientNo)
 
             ' Dates and counts come back as stored, not converted to text as in getLendItem.
@@ -1600,7 +1600,7 @@ Public Class clsLORRIRIA_LENDITM
                         "FROM LORRIRIA_LENDITM " &
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "ORDER BY HSP_HISTORY_NO, CH_NO", False)
-            db.setParamDa("@PATIENT_NO", 5)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.execQueryDa(dt)
 
@@ -1696,8 +1696,8 @@ Public Class clsLORRIRIA_LENDITM
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "ORDER BY CH_NO", False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
@@ -1788,8 +1788,8 @@ Public Class clsLORRIRIA_LENDITM
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "ORDER BY CH_NO", False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.execQueryDa(dt)
@@ -1890,9 +1890,9 @@ Public Class clsLORRIRIA_LENDITM
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setVal("@CH_NO", pChNo, False)
@@ -1998,9 +1998,9 @@ Public Class clsLORRIRIA_LENDITM
                         "WHERE PATIENT_NO = @PATIENT_NO " &
                         "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                         "AND CH_NO = @CH_NO", False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
             db.setValDa("@CH_NO", pChNo, False)
@@ -2095,11 +2095,11 @@ Public Class clsLORRIRIA_LENDITM
             ' if any kind's barcode equals it, and it comes back once even when several columns
             ' match. Which kind matched can only be found by comparing the returned barcode
             ' columns.
-            db.setParam("@RECORD_BARCODE", 5)
-            db.setParam("@SUMMARY_BARCODE", 5)
-            db.setParam("@OTHER1_BARCODE", 5)
-            db.setParam("@OTHER2_BARCODE", 5)
-            db.setParam("@OTHER3_BARCODE", 5)
+            db.setParam("@RECORD_BARCODE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@SUMMARY_BARCODE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@OTHER1_BARCODE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@OTHER2_BARCODE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@OTHER3_BARCODE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECORD_BARCODE", barcode)
             db.setVal("@SUMMARY_BARCODE", barcode)
             db.setVal("@OTHER1_BARCODE", barcode)
@@ -2139,7 +2139,7 @@ Public Class clsLORRIRIA_LENDITM
                 ' delete without an error, and the number of rows removed is not returned.
                 db.setSQL("DELETE FROM LORRIRIA_LENDITM " &
                             "WHERE PATIENT_NO = @PATIENT_NO", False)
-                db.setParam("@PATIENT_NO", 5)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@PATIENT_NO", pPatientNo)
 
                 db.execNonQuery(False)
@@ -2176,8 +2176,8 @@ Public Class clsLORRIRIA_LENDITM
                 db.setSQL("DELETE FROM LORRIRIA_LENDITM " &
                             "WHERE PATIENT_NO = @PATIENT_NO " &
                             "AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
 
@@ -2218,9 +2218,9 @@ Public Class clsLORRIRIA_LENDITM
                             "WHERE PATIENT_NO = @PATIENT_NO " &
                             "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " &
                             "AND CH_NO = @CH_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
-                db.setParam("@CH_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
                 db.setVal("@CH_NO", pChNo, False)
@@ -2350,71 +2350,71 @@ Public Class clsLORRIRIA_LENDITM
                             "@LASTUPD_DT)", False)
             ' Every column is written as given, including empty and default values. Nothing is
             ' skipped here, unlike in updVarLendItm.
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pLendItemRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pLendItemRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pLendItemRec.CH_NO, False)
-            db.setParam("@RECORD_COUNT", 0)
+            db.setParam("@RECORD_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@RECORD_COUNT", pLendItemRec.RECORD_COUNT, False)
-            db.setParam("@RECORD_RECEIPT_DT", 2)
+            db.setParam("@RECORD_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@RECORD_RECEIPT_DT", pLendItemRec.RECORD_RECEIPT_DT)
-            db.setParam("@RECORD_RECIPIENT_CD", 5)
+            db.setParam("@RECORD_RECIPIENT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECORD_RECIPIENT_CD", pLendItemRec.RECORD_RECIPIENT_CD)
-            db.setParam("@RECORD_KEEPLCT_CD", 5)
+            db.setParam("@RECORD_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECORD_KEEPLCT_CD", pLendItemRec.RECORD_KEEPLCT_CD)
-            db.setParam("@RECORD_ARG_STATUS_CD", 5)
+            db.setParam("@RECORD_ARG_STATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECORD_ARG_STATUS_CD", pLendItemRec.RECORD_ARG_STATUS_CD)
-            db.setParam("@RECORD_MNGSTATUS_CD", 5)
+            db.setParam("@RECORD_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECORD_MNGSTATUS_CD", pLendItemRec.RECORD_MNGSTATUS_CD)
-            db.setParam("@RECORD_BARCODE", 5)
+            db.setParam("@RECORD_BARCODE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECORD_BARCODE", pLendItemRec.RECORD_BARCODE)
-            db.setParam("@SUMMARY_COUNT", 0)
+            db.setParam("@SUMMARY_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@SUMMARY_COUNT", pLendItemRec.SUMMARY_COUNT, False)
-            db.setParam("@SUMMARY_RECEIPT_DT", 2)
+            db.setParam("@SUMMARY_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@SUMMARY_RECEIPT_DT", pLendItemRec.SUMMARY_RECEIPT_DT)
-            db.setParam("@SUMMARY_KEEPLCT_CD", 5)
+            db.setParam("@SUMMARY_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SUMMARY_KEEPLCT_CD", pLendItemRec.SUMMARY_KEEPLCT_CD)
-            db.setParam("@SUMMARY_MAKER_CD", 5)
+            db.setParam("@SUMMARY_MAKER_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SUMMARY_MAKER_CD", pLendItemRec.SUMMARY_MAKER_CD)
-            db.setParam("@SUMMARY_MNGSTATUS_CD", 5)
+            db.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SUMMARY_MNGSTATUS_CD", pLendItemRec.SUMMARY_MNGSTATUS_CD)
-            db.setParam("@SUMMARY_BARCODE", 5)
+            db.setParam("@SUMMARY_BARCODE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SUMMARY_BARCODE", pLendItemRec.SUMMARY_BARCODE)
-            db.setParam("@OTHER1_COUNT", 0)
+            db.setParam("@OTHER1_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER1_COUNT", pLendItemRec.OTHER1_COUNT, False)
-            db.setParam("@OTHER1_RECEIPT_DT", 2)
+            db.setParam("@OTHER1_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@OTHER1_RECEIPT_DT", pLendItemRec.OTHER1_RECEIPT_DT)
-            db.setParam("@OTHER1_KEEPLCT_CD", 5)
+            db.setParam("@OTHER1_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER1_KEEPLCT_CD", pLendItemRec.OTHER1_KEEPLCT_CD)
-            db.setParam("@OTHER1_MNGSTATUS_CD", 5)
+            db.setParam("@OTHER1_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER1_MNGSTATUS_CD", pLendItemRec.OTHER1_MNGSTATUS_CD)
-            db.setParam("@OTHER1_BARCODE", 5)
+            db.setParam("@OTHER1_BARCODE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER1_BARCODE", pLendItemRec.OTHER1_BARCODE)
-            db.setParam("@OTHER2_COUNT", 0)
+            db.setParam("@OTHER2_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER2_COUNT", pLendItemRec.OTHER2_COUNT, False)
-            db.setParam("@OTHER2_RECEIPT_DT", 2)
+            db.setParam("@OTHER2_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@OTHER2_RECEIPT_DT", pLendItemRec.OTHER2_RECEIPT_DT)
-            db.setParam("@OTHER2_KEEPLCT_CD", 5)
+            db.setParam("@OTHER2_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER2_KEEPLCT_CD", pLendItemRec.OTHER2_KEEPLCT_CD)
-            db.setParam("@OTHER2_MNGSTATUS_CD", 5)
+            db.setParam("@OTHER2_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER2_MNGSTATUS_CD", pLendItemRec.OTHER2_MNGSTATUS_CD)
-            db.setParam("@OTHER2_BARCODE", 5)
+            db.setParam("@OTHER2_BARCODE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER2_BARCODE", pLendItemRec.OTHER2_BARCODE)
-            db.setParam("@OTHER3_COUNT", 0)
+            db.setParam("@OTHER3_COUNT", clsDB.Enum_dbType.dbInt)
             db.setVal("@OTHER3_COUNT", pLendItemRec.OTHER3_COUNT, False)
-            db.setParam("@OTHER3_RECEIPT_DT", 2)
+            db.setParam("@OTHER3_RECEIPT_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@OTHER3_RECEIPT_DT", pLendItemRec.OTHER3_RECEIPT_DT)
-            db.setParam("@OTHER3_KEEPLCT_CD", 5)
+            db.setParam("@OTHER3_KEEPLCT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER3_KEEPLCT_CD", pLendItemRec.OTHER3_KEEPLCT_CD)
-            db.setParam("@OTHER3_MNGSTATUS_CD", 5)
+            db.setParam("@OTHER3_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER3_MNGSTATUS_CD", pLendItemRec.OTHER3_MNGSTATUS_CD)
-            db.setParam("@OTHER3_BARCODE", 5)
+            db.setParam("@OTHER3_BARCODE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OTHER3_BARCODE", pLendItemRec.OTHER3_BARCODE)
-            db.setParam("@SUMMARY_APPROVAL_DT", 2)
+            db.setParam("@SUMMARY_APPROVAL_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@SUMMARY_APPROVAL_DT", pLendItemRec.SUMMARY_APPROVAL_DT)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
 
             ' The record's own user code is kept only when bLastUpdate is False and LASTUPDUSER_CD
             ' is not empty; every other case writes the login ID. For example, bLastUpdate True
@@ -2431,7 +2431,7 @@ Public Class clsLORRIRIA_LENDITM
                 db.setVal("@LASTUPDUSER_CD", pLendItemRec.LASTUPDUSER_CD)
             End If
 
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' The timestamp follows the same rule, with DateTime.MinValue treated as not set. The
             ' user test and the time test are separate. A record with a user but a MinValue time
             ' therefore keeps its user and gets Now.

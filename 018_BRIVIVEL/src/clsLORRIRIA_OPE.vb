@@ -341,7 +341,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
             ' setParam declares each parameter before setVal sets its value, and the name must
             ' match the marker in the SQL text. Keep each column's setParam code and setVal
             ' arguments the same as in the other queries of this class.
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -398,7 +398,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " LEFT JOIN MTM_OPE_DIV AS B ON A.OPE_DIV = B.OPE_DIV_CD" & _
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", 5)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
 
@@ -460,8 +460,8 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -520,8 +520,8 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -586,9 +586,9 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " ORDER BY /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -650,9 +650,9 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " ORDER BY /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -722,10 +722,10 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " AND A.OPE_SERIAL_NO = @OPE_SERIAL_NO"), False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@OPE_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -799,10 +799,10 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " AND A.OPE_SERIAL_NO = @OPE_SERIAL_NO"), False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@OPE_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -881,7 +881,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " LEFT JOIN MTM_OPE_PART_CNT AS F ON A.OPE_PART_CD = F.OPE_PART_CD" & _
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -946,7 +946,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " LEFT JOIN MTM_OPE_PART_CNT AS F ON A.OPE_PART_CD = F.OPE_PART_CD" & _
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " ORDER BY A.HSP_HISTORY_NO DESC, A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", 5)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
 
@@ -1016,8 +1016,8 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1085,8 +1085,8 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " WHERE A.PATIENT_NO = @PATIENT_NO" & _
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " ORDER BY A.CH_NO DESC, /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1160,9 +1160,9 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " ORDER BY /* ORDER_BY */"), False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1234,9 +1234,9 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " ORDER BY /* ORDER_BY */"), False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1314,10 +1314,10 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " AND A.OPE_SERIAL_NO = @OPE_SERIAL_NO"), False)
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@OPE_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1399,10 +1399,10 @@ Public NotInheritable Class clsLORRIRIA_OPE
                              " AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                              " AND A.CH_NO = @CH_NO" & _
                              " AND A.OPE_SERIAL_NO = @OPE_SERIAL_NO"), False)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@OPE_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1434,7 +1434,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
             ' nothing was removed.
             If chkParam(pPatientNo) Then
                 db.setSQL("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = @PATIENT_NO", False)
-                db.setParam("@PATIENT_NO", 5)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -1458,8 +1458,8 @@ Public NotInheritable Class clsLORRIRIA_OPE
         Try
             If chkParam(pPatientNo, pHspHistoryNo) Then
                 db.setSQL("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1485,9 +1485,9 @@ Public NotInheritable Class clsLORRIRIA_OPE
         Try
             If chkParam(pPatientNo, pHspHistoryNo, pChNo) Then
                 db.setSQL("DELETE FROM LORRIRIA_OPE WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
-                db.setParam("@CH_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1519,10 +1519,10 @@ Public NotInheritable Class clsLORRIRIA_OPE
                           " AND HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
                           " AND CH_NO = @CH_NO" & _
                           " AND OPE_SERIAL_NO = @OPE_SERIAL_NO", False)
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@HSP_HISTORY_NO", 0)
-                db.setParam("@CH_NO", 0)
-                db.setParam("@OPE_SERIAL_NO", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1671,108 +1671,108 @@ Public NotInheritable Class clsLORRIRIA_OPE
             ' Each setParam is followed at once by its setVal, and the names must match the
             ' markers in the VALUES list exactly. The keys are not checked here, unlike in the
             ' reads and deletes, so a blank patient number or a key of 0 is written as given.
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pOpeRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pOpeRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pOpeRec.CH_NO, False)
-            db.setParam("@OPE_SERIAL_NO", 0)
+            db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@OPE_SERIAL_NO", pOpeRec.OPE_SERIAL_NO, False)
 
-            db.setParam("@OPE_DIV", 5)
+            db.setParam("@OPE_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OPE_DIV", pOpeRec.OPE_DIV)
-            db.setParam("@OPE_NM", 5)
+            db.setParam("@OPE_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OPE_NM", pOpeRec.OPE_NM)
-            db.setParam("@OPE_DT", 2)
+            db.setParam("@OPE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@OPE_DT", pOpeRec.OPE_DT)
-            db.setParam("@OPE_TIME", 5)
+            db.setParam("@OPE_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OPE_TIME", pOpeRec.OPE_TIME)
-            db.setParam("@OPE_REQUIRED_TIME", 5)
+            db.setParam("@OPE_REQUIRED_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OPE_REQUIRED_TIME", pOpeRec.OPE_REQUIRED_TIME)
 
-            db.setParam("@OPE_AGE", 0)
+            db.setParam("@OPE_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@OPE_AGE", pOpeRec.OPE_AGE, False)
-            db.setParam("@OPE_MONTH_AGE", 0)
+            db.setParam("@OPE_MONTH_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@OPE_MONTH_AGE", pOpeRec.OPE_MONTH_AGE, False)
-            db.setParam("@OPE_DAY_AGE", 0)
+            db.setParam("@OPE_DAY_AGE", clsDB.Enum_dbType.dbInt)
             db.setVal("@OPE_DAY_AGE", pOpeRec.OPE_DAY_AGE, False)
 
-            db.setParam("@ANESTHESIA_DIV1", 5)
+            db.setParam("@ANESTHESIA_DIV1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ANESTHESIA_DIV1", pOpeRec.ANESTHESIA_DIV1)
-            db.setParam("@ANESTHESIA_TIME", 5)
+            db.setParam("@ANESTHESIA_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ANESTHESIA_TIME", pOpeRec.ANESTHESIA_TIME)
-            db.setParam("@ANESTHESIA_DIV2", 5)
+            db.setParam("@ANESTHESIA_DIV2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ANESTHESIA_DIV2", pOpeRec.ANESTHESIA_DIV2)
-            db.setParam("@ASST_DIV1", 5)
+            db.setParam("@ASST_DIV1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ASST_DIV1", pOpeRec.ASST_DIV1)
-            db.setParam("@ASST_DIV2", 5)
+            db.setParam("@ASST_DIV2", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ASST_DIV2", pOpeRec.ASST_DIV2)
-            db.setParam("@REMARKS1", 5)
+            db.setParam("@REMARKS1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS1", pOpeRec.REMARKS1)
             ' REMARKS2 is nullable in the record, but an empty value is stored as 0 rather than
             ' NULL, so reading it back gives 0.
-            db.setParam("@REMARKS2", 3)
+            db.setParam("@REMARKS2", clsDB.Enum_dbType.dbNumeric)
             If pOpeRec.REMARKS2.HasValue Then
                 db.setVal("@REMARKS2", pOpeRec.REMARKS2.Value, False)
             Else
                 db.setVal("@REMARKS2", 0)
             End If
 
-            db.setParam("@SPT_DISEASE_SERIAL_NO", 0)
+            db.setParam("@SPT_DISEASE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@SPT_DISEASE_SERIAL_NO", pOpeRec.SPT_DISEASE_SERIAL_NO, False)
 
-            db.setParam("@ICD9CM_CD", 5)
+            db.setParam("@ICD9CM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD9CM_CD", pOpeRec.ICD9CM_CD)
-            db.setParam("@L_GRP_CD", 5)
+            db.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@L_GRP_CD", pOpeRec.L_GRP_CD)
-            db.setParam("@M_GRP_CD", 5)
+            db.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@M_GRP_CD", pOpeRec.M_GRP_CD)
-            db.setParam("@DIGS3_GRP_CD", 5)
+            db.setParam("@DIGS3_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DIGS3_GRP_CD", pOpeRec.DIGS3_GRP_CD)
-            db.setParam("@MNG_DIV", 5)
+            db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNG_DIV", pOpeRec.MNG_DIV)
-            db.setParam("@MNG_NO", 0)
+            db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@MNG_NO", pOpeRec.MNG_NO, False)
-            db.setParam("@OPE_COUNT_CD", 5)
+            db.setParam("@OPE_COUNT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OPE_COUNT_CD", pOpeRec.OPE_COUNT_CD)
-            db.setParam("@OPE_PART_CD", 5)
+            db.setParam("@OPE_PART_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@OPE_PART_CD", pOpeRec.OPE_PART_CD)
-            db.setParam("@END_DT", 2)
+            db.setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@END_DT", pOpeRec.END_DT)
-            db.setParam("@END_TIME", 5)
+            db.setParam("@END_TIME", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@END_TIME", pOpeRec.END_TIME)
 
-            db.setParam("@SPT_DISEASE_NM", 5)
+            db.setParam("@SPT_DISEASE_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SPT_DISEASE_NM", pOpeRec.SPT_DISEASE_NM)
-            db.setParam("@SPT_DISEASE_ICD10_CD", 5)
+            db.setParam("@SPT_DISEASE_ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SPT_DISEASE_ICD10_CD", pOpeRec.SPT_DISEASE_ICD10_CD)
-            db.setParam("@SPT_DISEASE_OUTCOME_CD", 5)
+            db.setParam("@SPT_DISEASE_OUTCOME_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SPT_DISEASE_OUTCOME_CD", pOpeRec.SPT_DISEASE_OUTCOME_CD)
-            db.setParam("@SPT_DISEASE_MNG_DIV1", 5)
+            db.setParam("@SPT_DISEASE_MNG_DIV1", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SPT_DISEASE_MNG_DIV1", pOpeRec.SPT_DISEASE_MNG_DIV1)
-            db.setParam("@SPT_DISEASE_MNG_NO", 0)
+            db.setParam("@SPT_DISEASE_MNG_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@SPT_DISEASE_MNG_NO", pOpeRec.SPT_DISEASE_MNG_NO, False)
 
-            db.setParam("@SCORE_CD", 5)
+            db.setParam("@SCORE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SCORE_CD", pOpeRec.SCORE_CD)
-            db.setParam("@AFTER_OPE_DAYS", 0)
+            db.setParam("@AFTER_OPE_DAYS", clsDB.Enum_dbType.dbInt)
             db.setVal("@AFTER_OPE_DAYS", pOpeRec.AFTER_OPE_DAYS, False)
-            db.setParam("@AFTER_OPE_CMPC_CHK", 5)
+            db.setParam("@AFTER_OPE_CMPC_CHK", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@AFTER_OPE_CMPC_CHK", pOpeRec.AFTER_OPE_CMPC_CHK)
-            db.setParam("@HSP_OPE_CD", 5)
+            db.setParam("@HSP_OPE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@HSP_OPE_CD", pOpeRec.HSP_OPE_CD)
 
-            db.setParam("@PRE_OPE_DAYS", 0)
+            db.setParam("@PRE_OPE_DAYS", clsDB.Enum_dbType.dbInt)
             db.setVal("@PRE_OPE_DAYS", pOpeRec.PRE_OPE_DAYS, False)
-            db.setParam("@PLAN_EMERGENCY_CD", 5)
+            db.setParam("@PLAN_EMERGENCY_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PLAN_EMERGENCY_CD", pOpeRec.PLAN_EMERGENCY_CD)
-            db.setParam("@ASA_PS_GRP_CD", 5)
+            db.setParam("@ASA_PS_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ASA_PS_GRP_CD", pOpeRec.ASA_PS_GRP_CD)
-            db.setParam("@TIME_OUT_FLG", 0)
+            db.setParam("@TIME_OUT_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@TIME_OUT_FLG", pOpeRec.TIME_OUT_FLG, False)
 
-            db.setParam("@BLEEDING_VOLUME", 0)
+            db.setParam("@BLEEDING_VOLUME", clsDB.Enum_dbType.dbInt)
             ' A missing volume is written as 0, not NULL. After a round trip, a record that had no
             ' value reads back as 0, and it can no longer be told apart from a real 0.
             ' BLOOD_TRAN_VOLUME below and REMARKS2 above behave the same way.
@@ -1781,7 +1781,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
             Else
                 db.setVal("@BLEEDING_VOLUME", 0)
             End If
-            db.setParam("@BLOOD_TRAN_VOLUME", 0)
+            db.setParam("@BLOOD_TRAN_VOLUME", clsDB.Enum_dbType.dbInt)
             If pOpeRec.BLOOD_TRAN_VOLUME.HasValue Then
                 db.setVal("@BLOOD_TRAN_VOLUME", pOpeRec.BLOOD_TRAN_VOLUME.Value, False)
             Else
@@ -1789,11 +1789,11 @@ Public NotInheritable Class clsLORRIRIA_OPE
             End If
             ' DATA_CAPTURE_DT and NEW_REG_DT are written exactly as they are in the record. Unlike
             ' the two audit columns below, bLastUpdate never fills them.
-            db.setParam("@DATA_CAPTURE_DT", 2)
+            db.setParam("@DATA_CAPTURE_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@DATA_CAPTURE_DT", pOpeRec.DATA_CAPTURE_DT)
-            db.setParam("@NEW_REG_DT", 2)
+            db.setParam("@NEW_REG_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@NEW_REG_DT", pOpeRec.NEW_REG_DT)
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' When bLastUpdate is True, the record's LASTUPDUSER_CD is ignored and the login user
             ' is written. When it is False, the record's user is kept only if it is not empty; an
             ' empty one also falls back to the login user.
@@ -1802,7 +1802,7 @@ Public NotInheritable Class clsLORRIRIA_OPE
             Else
                 db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' DateTime.MinValue means "no date" here. For example, bLastUpdate False with
             ' LASTUPD_DT = DateTime.MinValue still writes Now. A real date survives only when
             ' bLastUpdate is False.

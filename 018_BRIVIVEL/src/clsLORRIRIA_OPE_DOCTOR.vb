@@ -314,9 +314,9 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
       ' Every parameter is declared with setParam before its value is set. @PATIENT_NO uses code
       ' 5 and the integer keys code 0 throughout this class, so new parameters for these columns
       ' should match.
-      db.setParam("@PATIENT_NO", 5)
-      db.setParam("@HSP_HISTORY_NO", 0)
-      db.setParam("@CH_NO", 0)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
       db.setVal("@PATIENT_NO", pPatientNo)
       db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -390,9 +390,9 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
 
       ' The Da variants use their own setSQLDa/setParamDa/setValDa set, separate from the calls
       ' used by the list variants.
-      db.setParamDa("@PATIENT_NO", 5)
-      db.setParamDa("@HSP_HISTORY_NO", 0)
-      db.setParamDa("@CH_NO", 0)
+      db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
       db.setValDa("@PATIENT_NO", pPatientNo)
       db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -473,10 +473,10 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                 "ORDER BY OPE_DOCTOR_SERIAL_NO", _
                 False)
 
-      db.setParam("@PATIENT_NO", 5)
-      db.setParam("@HSP_HISTORY_NO", 0)
-      db.setParam("@CH_NO", 0)
-      db.setParam("@OPE_SERIAL_NO", 0)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setVal("@PATIENT_NO", pPatientNo)
       db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -549,10 +549,10 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                     "ORDER BY OPE_DOCTOR_SERIAL_NO", _
                     False)
 
-      db.setParamDa("@PATIENT_NO", 5)
-      db.setParamDa("@HSP_HISTORY_NO", 0)
-      db.setParamDa("@CH_NO", 0)
-      db.setParamDa("@OPE_SERIAL_NO", 0)
+      db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setValDa("@PATIENT_NO", pPatientNo)
       db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -642,11 +642,11 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                 "AND OPE_DOCTOR_SERIAL_NO = @OPE_DOCTOR_SERIAL_NO", _
                 False)
 
-      db.setParam("@PATIENT_NO", 5)
-      db.setParam("@HSP_HISTORY_NO", 0)
-      db.setParam("@CH_NO", 0)
-      db.setParam("@OPE_SERIAL_NO", 0)
-      db.setParam("@OPE_DOCTOR_SERIAL_NO", 0)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setVal("@PATIENT_NO", pPatientNo)
       db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -742,11 +742,11 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "AND OPE_DOCTOR_SERIAL_NO = @OPE_DOCTOR_SERIAL_NO", _
                   False)
 
-      db.setParamDa("@PATIENT_NO", 5)
-      db.setParamDa("@HSP_HISTORY_NO", 0)
-      db.setParamDa("@CH_NO", 0)
-      db.setParamDa("@OPE_SERIAL_NO", 0)
-      db.setParamDa("@OPE_DOCTOR_SERIAL_NO", 0)
+      db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setValDa("@PATIENT_NO", pPatientNo)
       db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -830,9 +830,9 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                 "ORDER BY A.OPE_SERIAL_NO, A.OPE_DOCTOR_SERIAL_NO", _
                 False)
 
-      db.setParam("@PATIENT_NO", 5)
-      db.setParam("@HSP_HISTORY_NO", 0)
-      db.setParam("@CH_NO", 0)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
       db.setVal("@PATIENT_NO", pPatientNo)
       db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -907,9 +907,9 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "ORDER BY A.OPE_SERIAL_NO, A.OPE_DOCTOR_SERIAL_NO", _
                   False)
 
-      db.setParamDa("@PATIENT_NO", 5)
-      db.setParamDa("@HSP_HISTORY_NO", 0)
-      db.setParamDa("@CH_NO", 0)
+      db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
       db.setValDa("@PATIENT_NO", pPatientNo)
       db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -989,10 +989,10 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                 "ORDER BY A.OPE_DOCTOR_SERIAL_NO", _
                 False)
 
-      db.setParam("@PATIENT_NO", 5)
-      db.setParam("@HSP_HISTORY_NO", 0)
-      db.setParam("@CH_NO", 0)
-      db.setParam("@OPE_SERIAL_NO", 0)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setVal("@PATIENT_NO", pPatientNo)
       db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1068,10 +1068,10 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "ORDER BY A.OPE_DOCTOR_SERIAL_NO", _
                   False)
 
-      db.setParamDa("@PATIENT_NO", 5)
-      db.setParamDa("@HSP_HISTORY_NO", 0)
-      db.setParamDa("@CH_NO", 0)
-      db.setParamDa("@OPE_SERIAL_NO", 0)
+      db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setValDa("@PATIENT_NO", pPatientNo)
       db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1163,11 +1163,11 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                 "AND A.OPE_DOCTOR_SERIAL_NO = @OPE_DOCTOR_SERIAL_NO", _
                 False)
 
-      db.setParam("@PATIENT_NO", 5)
-      db.setParam("@HSP_HISTORY_NO", 0)
-      db.setParam("@CH_NO", 0)
-      db.setParam("@OPE_SERIAL_NO", 0)
-      db.setParam("@OPE_DOCTOR_SERIAL_NO", 0)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+      db.setParam("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setVal("@PATIENT_NO", pPatientNo)
       db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1264,11 +1264,11 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "AND A.OPE_DOCTOR_SERIAL_NO = @OPE_DOCTOR_SERIAL_NO", _
                   False)
 
-      db.setParamDa("@PATIENT_NO", 5)
-      db.setParamDa("@HSP_HISTORY_NO", 0)
-      db.setParamDa("@CH_NO", 0)
-      db.setParamDa("@OPE_SERIAL_NO", 0)
-      db.setParamDa("@OPE_DOCTOR_SERIAL_NO", 0)
+      db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+      db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+      db.setParamDa("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
       db.setValDa("@PATIENT_NO", pPatientNo)
       db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1312,7 +1312,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "WHERE PATIENT_NO = @PATIENT_NO", _
                   False)
 
-        db.setParam("@PATIENT_NO", 5)
+        db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
         db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -1349,8 +1349,8 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "AND HSP_HISTORY_NO = @HSP_HISTORY_NO", _
                   False)
 
-        db.setParam("@PATIENT_NO", 5)
-        db.setParam("@HSP_HISTORY_NO", 0)
+        db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+        db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
         db.setVal("@PATIENT_NO", pPatientNo)
         db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1388,9 +1388,9 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "AND CH_NO = @CH_NO", _
                   False)
 
-        db.setParam("@PATIENT_NO", 5)
-        db.setParam("@HSP_HISTORY_NO", 0)
-        db.setParam("@CH_NO", 0)
+        db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+        db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+        db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
         db.setVal("@PATIENT_NO", pPatientNo)
         db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1432,10 +1432,10 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "AND OPE_SERIAL_NO = @OPE_SERIAL_NO", _
                   False)
 
-        db.setParam("@PATIENT_NO", 5)
-        db.setParam("@HSP_HISTORY_NO", 0)
-        db.setParam("@CH_NO", 0)
-        db.setParam("@OPE_SERIAL_NO", 0)
+        db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+        db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+        db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+        db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
         db.setVal("@PATIENT_NO", pPatientNo)
         db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1482,11 +1482,11 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
                   "AND OPE_DOCTOR_SERIAL_NO = @OPE_DOCTOR_SERIAL_NO", _
                   False)
 
-        db.setParam("@PATIENT_NO", 5)
-        db.setParam("@HSP_HISTORY_NO", 0)
-        db.setParam("@CH_NO", 0)
-        db.setParam("@OPE_SERIAL_NO", 0)
-        db.setParam("@OPE_DOCTOR_SERIAL_NO", 0)
+        db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+        db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+        db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+        db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
+        db.setParam("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
         db.setVal("@PATIENT_NO", pPatientNo)
         db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1684,21 +1684,21 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
 
       ' Each parameter is declared with setParam before setVal assigns it. The string columns
       ' use code 5 and the integer keys code 0, the same as in the selects and deletes.
-      db.setParam("@PATIENT_NO", 5)
+      db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
       db.setVal("@PATIENT_NO", pOpeDoctorRec.PATIENT_NO)
-      db.setParam("@HSP_HISTORY_NO", 0)
+      db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
       db.setVal("@HSP_HISTORY_NO", pOpeDoctorRec.HSP_HISTORY_NO, False)
-      db.setParam("@CH_NO", 0)
+      db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
       db.setVal("@CH_NO", pOpeDoctorRec.CH_NO, False)
-      db.setParam("@OPE_SERIAL_NO", 0)
+      db.setParam("@OPE_SERIAL_NO", clsDB.Enum_dbType.dbInt)
       db.setVal("@OPE_SERIAL_NO", pOpeDoctorRec.OPE_SERIAL_NO, False)
-      db.setParam("@OPE_DOCTOR_SERIAL_NO", 0)
+      db.setParam("@OPE_DOCTOR_SERIAL_NO", clsDB.Enum_dbType.dbInt)
       db.setVal("@OPE_DOCTOR_SERIAL_NO", pOpeDoctorRec.OPE_DOCTOR_SERIAL_NO, False)
-      db.setParam("@OPE_DOCTOR_DIV", 5)
+      db.setParam("@OPE_DOCTOR_DIV", clsDB.Enum_dbType.dbNVarChar)
       db.setVal("@OPE_DOCTOR_DIV", pOpeDoctorRec.OPE_DOCTOR_DIV)
-      db.setParam("@DOCTOR_CD", 5)
+      db.setParam("@DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar)
       db.setVal("@DOCTOR_CD", pOpeDoctorRec.DOCTOR_CD)
-      db.setParam("@LASTUPDUSER_CD", 5)
+      db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
 
       ' With bLastUpdate True the record's LASTUPDUSER_CD is ignored and the login id is
       ' stamped. With False the record's own code is kept, unless it is Nothing or empty. For
@@ -1711,7 +1711,7 @@ Public NotInheritable Class clsLORRIRIA_OPE_DOCTOR
       End If
 
       ' LASTUPD_DT is the only parameter declared with code 2.
-      db.setParam("@LASTUPD_DT", 2)
+      db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
       ' The timestamp follows the same rule. DateTime.MinValue is what an unset Date holds, so a
       ' record that never had LASTUPD_DT assigned gets Now() even when bLastUpdate is False.
       ' Now() is the local clock of the machine running this code, not the database server's.

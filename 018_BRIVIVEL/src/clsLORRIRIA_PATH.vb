@@ -285,9 +285,9 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                        "AND CH_NO = @CH_NO " & _
                        "ORDER BY PATH_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -362,9 +362,9 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                        "AND CH_NO = @CH_NO " & _
                        "ORDER BY PATH_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -442,10 +442,10 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                        "AND CH_NO = @CH_NO " & _
                        "AND PATH_SERIAL_NO = @PATH_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@PATH_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@PATH_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -530,10 +530,10 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                        "AND CH_NO = @CH_NO " & _
                        "AND PATH_SERIAL_NO = @PATH_SERIAL_NO", False)
 
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@PATH_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@PATH_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -625,9 +625,9 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
             ' entry; the matching name columns then come back null. MTM_VARIANCE_REASON is
             ' joined four times, once per reason slot, and the aliases REASON1_NM to
             ' REASON4_NM keep the four names apart.
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -708,9 +708,9 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
 
             ' Same joins as getPathPlusCh: rows without a master match are kept, with null
             ' names.
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -797,10 +797,10 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                        "AND A.PATH_SERIAL_NO = @PATH_SERIAL_NO", False)
 
             ' Same joins as getPathPlusCh, narrowed to one serial number by the fourth key.
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@PATH_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@PATH_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -895,10 +895,10 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                        "AND A.PATH_SERIAL_NO = @PATH_SERIAL_NO", False)
 
             ' Same joins as getPathPlusOneRec. The keys are not validated first.
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@PATH_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@PATH_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setValDa("@PATIENT_NO", pPatientNo)
             db.setValDa("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -945,7 +945,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
             db.setSQL("DELETE FROM LORRIRIA_PATH " & _
                       "WHERE PATIENT_NO = @PATIENT_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
             db.setVal("@PATIENT_NO", pPatientNo)
 
@@ -983,8 +983,8 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                       "WHERE PATIENT_NO = @PATIENT_NO " & _
                       "AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1026,9 +1026,9 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                       "AND HSP_HISTORY_NO = @HSP_HISTORY_NO " & _
                       "AND CH_NO = @CH_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1073,10 +1073,10 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
                       "AND CH_NO = @CH_NO " & _
                       "AND PATH_SERIAL_NO = @PATH_SERIAL_NO", False)
 
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@PATH_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@PATH_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             db.setVal("@PATIENT_NO", pPatientNo)
             db.setVal("@HSP_HISTORY_NO", pHspHistoryNo, False)
@@ -1250,41 +1250,41 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
             ' Every column in the INSERT needs an entry in the column list, one in the VALUES
             ' list, and a setParam and setVal pair here. Adding a column means touching all
             ' four places.
-            db.setParam("@PATIENT_NO", 5)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATIENT_NO", pPathRec.PATIENT_NO)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@HSP_HISTORY_NO", pPathRec.HSP_HISTORY_NO, False)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@CH_NO", pPathRec.CH_NO, False)
-            db.setParam("@PATH_SERIAL_NO", 0)
+            db.setParam("@PATH_SERIAL_NO", clsDB.Enum_dbType.dbInt)
             db.setVal("@PATH_SERIAL_NO", pPathRec.PATH_SERIAL_NO, False)
-            db.setParam("@PATH_CD", 5)
+            db.setParam("@PATH_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PATH_CD", pPathRec.PATH_CD)
-            db.setParam("@START_DT", 2)
+            db.setParam("@START_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@START_DT", pPathRec.START_DT)
-            db.setParam("@END_DT", 2)
+            db.setParam("@END_DT", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@END_DT", pPathRec.END_DT)
-            db.setParam("@DOCTOR_CD", 5)
+            db.setParam("@DOCTOR_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DOCTOR_CD", pPathRec.DOCTOR_CD)
-            db.setParam("@VARIANCE_DAY", 2)
+            db.setParam("@VARIANCE_DAY", clsDB.Enum_dbType.dbDateTime)
             db.setVal("@VARIANCE_DAY", pPathRec.VARIANCE_DAY)
-            db.setParam("@CHK_CD", 5)
+            db.setParam("@CHK_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHK_CD", pPathRec.CHK_CD)
-            db.setParam("@TYPE_CD", 5)
+            db.setParam("@TYPE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@TYPE_CD", pPathRec.TYPE_CD)
-            db.setParam("@REASON1_CD", 5)
+            db.setParam("@REASON1_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REASON1_CD", pPathRec.REASON1_CD)
-            db.setParam("@REASON2_CD", 5)
+            db.setParam("@REASON2_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REASON2_CD", pPathRec.REASON2_CD)
-            db.setParam("@REASON3_CD", 5)
+            db.setParam("@REASON3_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REASON3_CD", pPathRec.REASON3_CD)
-            db.setParam("@REASON4_CD", 5)
+            db.setParam("@REASON4_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REASON4_CD", pPathRec.REASON4_CD)
-            db.setParam("@REMARKS", 5)
+            db.setParam("@REMARKS", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@REMARKS", pPathRec.REMARKS)
             ' Only the declaration is made here; which value LASTUPDUSER_CD receives depends
             ' on bLastUpdate below.
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
 
             ' With bLastUpdate True, the stored updater is always the current login ID,
             ' whatever the record holds. With False, the record's own LASTUPDUSER_CD is kept,
@@ -1296,7 +1296,7 @@ Public NotInheritable Class clsLORRIRIA_PATH : Implements IDisposable
             Else
                 db.setVal("@LASTUPDUSER_CD", pPathRec.LASTUPDUSER_CD)
             End If
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' The timestamp follows the same rule. True always stamps Now. False keeps the
             ' record's LASTUPD_DT unless it equals DateTime.MinValue, in which case Now is
             ' used instead, so a record whose time was never set still gets a real time.

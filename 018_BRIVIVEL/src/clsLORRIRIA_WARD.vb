@@ -210,8 +210,8 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " ORDER BY CH_NO, WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータリーダーの取得
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -273,8 +273,8 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " ORDER BY CH_NO, WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータテーブルの取得
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -345,9 +345,9 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " ORDER BY WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータリーダーの取得
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -408,9 +408,9 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " ORDER BY WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータテーブルの取得
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -489,10 +489,10 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " AND WARD_SERIAL_NO = @WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@WARD_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータリーダーの取得
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -570,10 +570,10 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " AND WARD_SERIAL_NO = @WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@WARD_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータテーブルの取得
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -651,8 +651,8 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " ORDER BY A.CH_NO, A.WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータリーダーの取得
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -721,8 +721,8 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " ORDER BY A.CH_NO, A.WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータテーブルの取得
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -803,9 +803,9 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " ORDER BY A.WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータリーダーの取得
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -876,9 +876,9 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " ORDER BY A.WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータテーブルの取得
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -966,10 +966,10 @@ Public NotInheritable Class clsLORRIRIA_WARD
                       " AND A.WARD_SERIAL_NO = @WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@WARD_SERIAL_NO", 0)
+            db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParam("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータリーダーの取得
             db.setVal("@PATIENT_NO", pPatientNo)
@@ -1055,10 +1055,10 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " AND A.WARD_SERIAL_NO = @WARD_SERIAL_NO", False)
 
             'パラメータの設定
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setParamDa("@WARD_SERIAL_NO", 0)
+            db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+            db.setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@CH_NO", clsDB.Enum_dbType.dbInt)
+            db.setParamDa("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
             '値のセットとデータテーブルの取得
             db.setValDa("@PATIENT_NO", pPatientNo)
@@ -1101,7 +1101,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
                 .setSQL("DELETE FROM LORRIRIA_WARD WHERE PATIENT_NO = @PATIENT_NO", False)
 
                 'パラメータの設定
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 '値のセットとSQLの実行
                 .setVal("@PATIENT_NO", pPatientNo)
@@ -1139,8 +1139,8 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " AND HSP_HISTORY_NO = @HSP_HISTORY_NO", False)
 
                 'パラメータの設定
-                .setParam("@PATIENT_NO", 5)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
 
                 '値のセットとSQLの実行
                 .setVal("@PATIENT_NO", pPatientNo)
@@ -1177,9 +1177,9 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " AND CH_NO = @CH_NO", False)
 
                 'パラメータの設定
-                .setParam("@PATIENT_NO", 5)
-                .setParam("@HSP_HISTORY_NO", 0)
-                .setParam("@CH_NO", 0)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
 
                 '値のセットとSQLの実行
                 .setVal("@PATIENT_NO", pPatientNo)
@@ -1221,10 +1221,10 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         " AND WARD_SERIAL_NO = @WARD_SERIAL_NO", False)
 
                 'パラメータの設定
-                .setParam("@PATIENT_NO", 5)
-                .setParam("@HSP_HISTORY_NO", 0)
-                .setParam("@CH_NO", 0)
-                .setParam("@WARD_SERIAL_NO", 0)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
+                .setParam("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
 
                 '値のセットとSQLの実行
                 .setVal("@PATIENT_NO", pPatientNo)
@@ -1328,30 +1328,30 @@ Public NotInheritable Class clsLORRIRIA_WARD
                         ",@LASTUPD_DT)", False)
 
                 'パラメータと値の設定
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                 ' Each parameter is declared just before its value is set. The names must match
                 ' the VALUES placeholders, and any column added to the INSERT needs both steps.
                 .setVal("@PATIENT_NO", pWardRec.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", pWardRec.HSP_HISTORY_NO, False)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", pWardRec.CH_NO, False)
-                .setParam("@WARD_SERIAL_NO", 0)
+                .setParam("@WARD_SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 .setVal("@WARD_SERIAL_NO", pWardRec.WARD_SERIAL_NO, False)
-                .setParam("@MAIN_WARD_FLG", 0)
+                .setParam("@MAIN_WARD_FLG", clsDB.Enum_dbType.dbInt)
                 .setVal("@MAIN_WARD_FLG", pWardRec.MAIN_WARD_FLG, False)
-                .setParam("@WARD_CD", 5)
+                .setParam("@WARD_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@WARD_CD", pWardRec.WARD_CD)
-                .setParam("@WARD_START_DT", 2)
+                .setParam("@WARD_START_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@WARD_START_DT", pWardRec.WARD_START_DT)
-                .setParam("@WARD_END_DT", 2)
+                .setParam("@WARD_END_DT", clsDB.Enum_dbType.dbDateTime)
                 .setVal("@WARD_END_DT", pWardRec.WARD_END_DT)
-                .setParam("@WARD_DAYS", 0)
+                .setParam("@WARD_DAYS", clsDB.Enum_dbType.dbInt)
                 ' WARD_DAYS is stored exactly as supplied. It is not derived from WARD_START_DT
                 ' and WARD_END_DT, so keeping it consistent with the dates is the caller's
                 ' responsibility.
                 .setVal("@WARD_DAYS", pWardRec.WARD_DAYS, False)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' The record's own updater code is kept only when bLastUpdate is False and the
                 ' code is not empty. In every other case the current login ID is written. For
                 ' example, with bLastUpdate False and LASTUPDUSER_CD "", the login ID is stored.
@@ -1361,7 +1361,7 @@ Public NotInheritable Class clsLORRIRIA_WARD
                 Else
                     .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
                 End If
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 ' Date.MinValue marks an unset update time. With bLastUpdate True, or with an
                 ' unset time, the local clock time Now is stored instead of the record's value.
                 If (Not bLastUpdate AndAlso

@@ -56,7 +56,7 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                         "  FROM LTI_MNGITEMINFO" & _
                         " WHERE  PATIENT_NO = " & " @PATIENT_NO", False)
 
-                db.setParam("@PATIENT_NO", 5)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 'パラメータへの設定
                 db.setVal("@PATIENT_NO", pNo)
@@ -102,8 +102,8 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                         " WHERE  PATIENT_NO = " & " @PATIENT_NO#JOUKEN#").Replace("#JOUKEN#", " AND MNGITEM_CD=@MNGITEM_CD "), False)
 
 
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@MNGITEM_CD", 5)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
 
                 'パラメータへの設定
                 db.setVal("@PATIENT_NO", pNo)
@@ -177,11 +177,11 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                           " AND A.SERIAL_NO = @SERIAL_NO", False)
 
 
-                db.setParam("@PATIENT_NO", 5)
-                db.setParam("@MNGITEM_CD", 5)
-                db.setParam("@SERIAL_NO", 5)
-                db.setParam("@TEXTTYPE", 5)
-                db.setParam("@DATETYPE", 0)
+                db.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@SERIAL_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@TEXTTYPE", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@DATETYPE", clsDB.Enum_dbType.dbInt)
 
                 db.setVal("@PATIENT_NO", pPatientNo)
                 db.setVal("@MNGITEM_CD", pMngItem)
@@ -228,7 +228,7 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                         " WHERE  PATIENT_NO = " & " @PATIENT_NO", False)
 
                 'パラメータ
-                db.setParamDa("@PATIENT_NO", 5)
+                db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                 'パラメータへの設定
                 db.setValDa("@PATIENT_NO", pNo)
@@ -314,13 +314,13 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                           " LEFT JOIN QUAVOTEC_BASICINFO O ON A.PATIENT_NO=O.PATIENT_NO" & _
                           " LEFT JOIN XTM_GENDER P ON O.GENDER_CD=P.GENDER_CD", False)
 
-                db.setParamDa("@TEXTTYPE", 0)
-                db.setParamDa("@DATETYPE", 0)
-                db.setParamDa("@LENDCMB1", 5)
-                db.setParamDa("@LENDCMB2", 5)
-                db.setParamDa("@PATIENT_NO", 5)
-                db.setParamDa("@MNGITEM_CD", 5)
-                db.setParamDa("@SERIAL_NO", 0)
+                db.setParamDa("@TEXTTYPE", clsDB.Enum_dbType.dbInt)
+                db.setParamDa("@DATETYPE", clsDB.Enum_dbType.dbInt)
+                db.setParamDa("@LENDCMB1", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@LENDCMB2", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@SERIAL_NO", clsDB.Enum_dbType.dbInt)
                 db.setValDa("@TEXTTYPE", 1, False)
                 db.setValDa("@DATETYPE", 2, False)
                 db.setValDa("@LENDCMB1", "1")
@@ -406,10 +406,10 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                           " LEFT JOIN XTM_GENDER P ON O.GENDER_CD=P.GENDER_CD" & _
                             " #JOUKEN# ").Replace("#JOUKEN#", strWhere), False)
 
-                db.setParamDa("@TEXTTYPE", 0)
-                db.setParamDa("@DATETYPE", 0)
-                db.setParamDa("@LENDCMB1", 5)
-                db.setParamDa("@LENDCMB2", 5)
+                db.setParamDa("@TEXTTYPE", clsDB.Enum_dbType.dbInt)
+                db.setParamDa("@DATETYPE", clsDB.Enum_dbType.dbInt)
+                db.setParamDa("@LENDCMB1", clsDB.Enum_dbType.dbNVarChar)
+                db.setParamDa("@LENDCMB2", clsDB.Enum_dbType.dbNVarChar)
                 db.setValDa("@TEXTTYPE", 1, False)
                 db.setValDa("@DATETYPE", 2, False)
                 db.setValDa("@LENDCMB1", "1")
@@ -437,9 +437,9 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                             " AND VOLUMEKEY=@SERIAL_NO", False)
 
 
-                    .setParam("@PATIENT_NO", 5)
-                    .setParam("@MNGITEM_CD", 5)
-                    .setParam("@SERIAL_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbNVarChar)
 
                     .setVal("@PATIENT_NO", pPatientNo)
                     .setVal("@MNGITEM_CD", pMngItem)
@@ -475,9 +475,9 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                             " AND SERIAL_NO=@SERIAL_NO", False)
 
 
-                    .setParam("@PATIENT_NO", 5)
-                    .setParam("@MNGITEM_CD", 5)
-                    .setParam("@SERIAL_NO", 5)
+                    .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@SERIAL_NO", clsDB.Enum_dbType.dbNVarChar)
 
                     .setVal("@PATIENT_NO", pPatientNo)
                     .setVal("@MNGITEM_CD", pMngItem)
@@ -583,9 +583,9 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                                         "AND BYOREKI_NO = @BYOREKI_NO " & _
                                         "AND PATIENT_NO != @PATIENT_NO", False)
 
-                            .setParam("@MNGITEM_CD", 5)
-                            .setParam("@BYOREKI_NO", 5)
-                            .setParam("@PATIENT_NO", 5)
+                            .setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
 
                             .setVal("@MNGITEM_CD", dtLTM_MngItem.MNGITEM_CD)
                             .setVal("@BYOREKI_NO", strByoreki_No)
@@ -608,10 +608,10 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                                         "     OR DIV1_CD != @DIV1_CD) " & _
                                         "AND BYOREKI_NO = @BYOREKI_NO", False)
 
-                            .setParam("@MNGITEM_CD", 5)
-                            .setParam("@BYOREKI_NO", 5)
-                            .setParam("@PATIENT_NO", 5)
-                            .setParam("@DIV1_CD", 5)
+                            .setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
 
                             .setVal("@MNGITEM_CD", dtLTM_MngItem.MNGITEM_CD)
                             .setVal("@BYOREKI_NO", strByoreki_No)
@@ -636,11 +636,11 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                                         "     OR DIV2_CD != @DIV2_CD) " & _
                                         "AND BYOREKI_NO = @BYOREKI_NO", False)
 
-                            .setParam("@MNGITEM_CD", 5)
-                            .setParam("@BYOREKI_NO", 5)
-                            .setParam("@PATIENT_NO", 5)
-                            .setParam("@DIV1_CD", 5)
-                            .setParam("@DIV2_CD", 5)
+                            .setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@BYOREKI_NO", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@DIV1_CD", clsDB.Enum_dbType.dbNVarChar)
+                            .setParam("@DIV2_CD", clsDB.Enum_dbType.dbNVarChar)
 
                             .setVal("@MNGITEM_CD", dtLTM_MngItem.MNGITEM_CD)
                             .setVal("@BYOREKI_NO", strByoreki_No)
@@ -697,10 +697,10 @@ Public NotInheritable Class clsLTI_MNGITEMINFO
                                       "  AND MNGITEM_CD = " & "@MNGITEM_CD", False)
 
                             'パラメータへの設定
-                            .setParamDa("@PATIENT_NO", 5)
+                            .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@PATIENT_NO", strPATIENT_NO)
 
-                            .setParamDa("@MNGITEM_CD", 5)
+                            .setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@MNGITEM_CD", strMNGITEM_CD)
 
                             .execQueryDa(dt)

@@ -39,7 +39,7 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                 db.setSQLDa("SELECT MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS_RNM, " _
                           & " FIXED_CD1, FIXED_CD2, FIXED_CD3 FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD = @MNGITEM_CD " _
                           & " ORDER BY DSPORDER, MNGSTATUS_CD", False)
-                db.setParamDa("@MNGITEM_CD", 5)
+                db.setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setValDa("@MNGITEM_CD", strMNGITEM_CD)
                 db.execQueryDa(dt)
             End Using
@@ -117,8 +117,8 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                               & "FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD" _
                               & " AND FIXED_CD1=@FIXED_CD1" _
                               & " ORDER BY MNGSTATUS_CD", False)
-                db.setParam("@MNGITEM_CD", 5)
-                db.setParam("@FIXED_CD1", 5)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", pMngItem)
                 db.setVal("@FIXED_CD1", kbn)
                 db.execQuery(GetType(datLTM_MNGITEMMNGSTATUS_Kbn), list, True)
@@ -157,8 +157,8 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                               & "FIXED_CD1, FIXED_CD2, FIXED_CD3, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B" _
                               & " FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD" _
                               & " AND FIXED_CD2=@FIXED_CD2 ORDER BY MNGSTATUS_CD", False)
-                db.setParam("@MNGITEM_CD", 5)
-                db.setParam("@FIXED_CD2", 5)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@FIXED_CD2", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", pMngItem)
                 db.setVal("@FIXED_CD2", kbn)
                 db.execQuery(GetType(datLTM_MNGITEMMNGSTATUS_Kbn), list, True)
@@ -197,8 +197,8 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                               & "FIXED_CD1, FIXED_CD2, FIXED_CD3, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B" _
                               & " FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD" _
                               & " AND MNGSTATUS_CD=@MNGSTATUS_CD", False)
-                db.setParam("@MNGITEM_CD", 5)
-                db.setParam("@MNGSTATUS_CD", 5)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", pMngItem)
                 db.setVal("@MNGSTATUS_CD", pMngStatus)
                 db.execQuery(GetType(datLTM_MNGITEMMNGSTATUS_Kbn), list, True)
@@ -352,8 +352,8 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                               & "FIXED_CD1, FIXED_CD2, FIXED_CD3, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B" _
                               & " FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD" _
                               & " AND FIXED_CD3=@FIXED_CD3 ORDER BY MNGSTATUS_CD", False)
-                db.setParam("@MNGITEM_CD", 5)
-                db.setParam("@FIXED_CD3", 5)
+                db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@FIXED_CD3", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@MNGITEM_CD", pMngItem)
                 db.setVal("@FIXED_CD3", kbn)
                 db.execQuery(GetType(datLTM_MNGITEMMNGSTATUS_Kbn), list, True)
@@ -392,9 +392,9 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                         '項目コードをもとに項目をdoubleクリック、新しい値がFIXED_CD1=2ならば、他の値が2なら変更不可
                         .setSQLDa(" SELECT MNGITEM_CD FROM LTM_MNGITEMMNGSTATUS" _
                                 & " WHERE MNGITEM_CD=@MNGITEM_CD AND MNGSTATUS_CD<>@MNGSTATUS_CD AND FIXED_CD1=@FIXED_CD1", False)
-                        .setParamDa("@MNGITEM_CD", 5)
-                        .setParamDa("@MNGSTATUS_CD", 5)
-                        .setParamDa("@FIXED_CD1", 5)
+                        .setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@MNGITEM_CD", mngitem)
                         .setValDa("@MNGSTATUS_CD", mngstat)
                         .setValDa("@FIXED_CD1", [fixed])
@@ -403,9 +403,9 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                         '項目コードをもとに項目をdoubleクリック、新しい値がFIXED_CD3= 3or 4if ならば、他の値が3or 4なら変更不可
                         .setSQLDa(" SELECT MNGITEM_CD FROM LTM_MNGITEMMNGSTATUS" _
                                 & " WHERE MNGITEM_CD=@MNGITEM_CD AND MNGSTATUS_CD<>@MNGSTATUS_CD AND FIXED_CD3=@FIXED_CD3", False)
-                        .setParamDa("@MNGITEM_CD", 5)
-                        .setParamDa("@MNGSTATUS_CD", 5)
-                        .setParamDa("@FIXED_CD3", 5)
+                        .setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@FIXED_CD3", clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@MNGITEM_CD", mngitem)
                         .setValDa("@MNGSTATUS_CD", mngstat)
                         .setValDa("@FIXED_CD3", [fixed])
@@ -438,9 +438,9 @@ Public Class clsLTM_MNGITEMMNGSTATUS
                 With db
                     .setSQLDa(" SELECT MNGITEM_CD FROM LTM_MNGITEMMNGSTATUS" _
                             & " WHERE MNGITEM_CD=@MNGITEM_CD AND MNGSTATUS_CD=@MNGSTATUS_CD AND FIXED_CD1=@FIXED_CD1", False)
-                    .setParamDa("@MNGITEM_CD", 5)
-                    .setParamDa("@MNGSTATUS_CD", 5)
-                    .setParamDa("@FIXED_CD1", 5)
+                    .setParamDa("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParamDa("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@MNGITEM_CD", mngitem)
                     .setValDa("@MNGSTATUS_CD", mngstat)
                     .setValDa("@FIXED_CD1", fixed_cd1)

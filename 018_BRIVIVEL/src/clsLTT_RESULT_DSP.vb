@@ -24,9 +24,9 @@ Public Class clsLTT_RESULT_DSP
                                  " WHERE USER_CD = @USER_CD " & _
                                  "  AND SEARCH_NO = @SEARCH_NO", False)
 
-                db.setParam("@USER_CD", 5)
+                db.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                 db.setVal("@USER_CD", strUserID)
-                db.setParam("@SEARCH_NO", 0)
+                db.setParam("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                 ' The search number is sent as text, so for example 3 becomes "3".
                 db.setVal("@SEARCH_NO", CStr(iSearch_No))
 

@@ -60,8 +60,8 @@ Public NotInheritable Class clsMTM_DISEASE
                            " WHERE MNG_DIV = @MNG_DIV AND MNG_NO = @MNG_NO", False)
                 ' Each parameter is declared with setParam before its value is given with
                 ' setVal, and the names must match the placeholders in the SQL text.
-                db.setParam("@MNG_DIV", 5)
-                db.setParam("@MNG_NO", 0)
+                db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@MNG_DIV", MNG_DIV)
                 db.setVal("@MNG_NO", MNG_NO, False)
@@ -119,7 +119,7 @@ Public NotInheritable Class clsMTM_DISEASE
                            " LASTUPDUSER_CD, LASTUPD_DT FROM MTM_DISEASE" & _
                            " WHERE ICD10_CD = @ICD10_CD" & _
                            " ORDER BY MNG_DIV, MNG_NO", False)
-                db.setParam("@ICD10_CD", 5)
+                db.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@ICD10_CD", ICD10_CD)
 
@@ -176,8 +176,8 @@ Public NotInheritable Class clsMTM_DISEASE
                            "LEFT JOIN MTM_DISEASE_C_GRP AS C ON D.C_GRP_CD = C.C_GRP_CD " & _
                            "LEFT JOIN MTM_DEATH_GRP AS DE ON D.DEATH_GRP_CD = DE.DEATH_GRP_CD " & _
                            "WHERE D.MNG_DIV = @MNG_DIV AND D.MNG_NO = @MNG_NO", False)
-                db.setParam("@MNG_DIV", 5)
-                db.setParam("@MNG_NO", 0)
+                db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@MNG_DIV", MNG_DIV)
                 db.setVal("@MNG_NO", MNG_NO, False)
@@ -240,7 +240,7 @@ Public NotInheritable Class clsMTM_DISEASE
                            "LEFT JOIN MTM_DEATH_GRP AS DE ON D.DEATH_GRP_CD = DE.DEATH_GRP_CD " & _
                            "WHERE D.ICD10_CD = @ICD10_CD " & _
                            "ORDER BY D.MNG_DIV, D.MNG_NO", False)
-                db.setParam("@ICD10_CD", 5)
+                db.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@ICD10_CD", ICD10_CD)
 
@@ -279,7 +279,7 @@ Public NotInheritable Class clsMTM_DISEASE
                            " FROM MTM_DISEASE " & _
                            " WHERE MNG_DIV = @MNG_DIV", False)
 
-                db.setParamDa("@MNG_DIV", 5)
+                db.setParamDa("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
 
                 '=== パラメータ値の設定 ==========
                 db.setValDa("@MNG_DIV", MNG_DIV)
@@ -345,113 +345,113 @@ Public NotInheritable Class clsMTM_DISEASE
             '==================================
             'パラメータ・パラメータ値の設定
             '==================================
-            db.setParam("@MNG_DIV", 5)
+            db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
             ' Each VALUES placeholder has its own setParam and setVal pair below. Adding a
             ' column needs a new pair as well as a new column name and placeholder in the SQL.
             db.setVal("@MNG_DIV", DISEASERec.MNG_DIV)
 
-            db.setParam("@MNG_NO", 0)
+            db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
             ' MNG_NO is taken from the record as given. getMTM_DISEASE_MAX_MNG_NO is the
             ' method here that yields the next number for a division.
             db.setVal("@MNG_NO", DISEASERec.MNG_NO, False)
 
-            db.setParam("@DISEASE_NM", 5)
+            db.setParam("@DISEASE_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE_NM", DISEASERec.DISEASE_NM)
 
-            db.setParam("@DISEASE_KNM", 5)
+            db.setParam("@DISEASE_KNM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE_KNM", DISEASERec.DISEASE_KNM)
 
-            db.setParam("@ICD10_CD", 5)
+            db.setParam("@ICD10_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD10_CD", DISEASERec.ICD10_CD)
 
-            db.setParam("@L_GRP_CD", 5)
+            db.setParam("@L_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@L_GRP_CD", DISEASERec.L_GRP_CD)
 
-            db.setParam("@M_GRP_CD", 5)
+            db.setParam("@M_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@M_GRP_CD", DISEASERec.M_GRP_CD)
 
-            db.setParam("@S_GRP_CD", 5)
+            db.setParam("@S_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@S_GRP_CD", DISEASERec.S_GRP_CD)
 
-            db.setParam("@GRP300_CD", 5)
+            db.setParam("@GRP300_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@GRP300_CD", DISEASERec.GRP300_CD)
 
-            db.setParam("@A_GRP_CD", 5)
+            db.setParam("@A_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@A_GRP_CD", DISEASERec.A_GRP_CD)
 
-            db.setParam("@B_GRP_CD", 5)
+            db.setParam("@B_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@B_GRP_CD", DISEASERec.B_GRP_CD)
 
-            db.setParam("@C_GRP_CD", 5)
+            db.setParam("@C_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@C_GRP_CD", DISEASERec.C_GRP_CD)
 
-            db.setParam("@DEATH_GRP_CD", 5)
+            db.setParam("@DEATH_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DEATH_GRP_CD", DISEASERec.DEATH_GRP_CD)
 
-            db.setParam("@ICD10_PLURAL_GRP_CD", 5)
+            db.setParam("@ICD10_PLURAL_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD10_PLURAL_GRP_CD", DISEASERec.ICD10_PLURAL_GRP_CD)
 
-            db.setParam("@ADOPTION_DIV", 5)
+            db.setParam("@ADOPTION_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ADOPTION_DIV", DISEASERec.ADOPTION_DIV)
 
-            db.setParam("@DISEASE_EXCHANGE_CD", 5)
+            db.setParam("@DISEASE_EXCHANGE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DISEASE_EXCHANGE_CD", DISEASERec.DISEASE_EXCHANGE_CD)
 
-            db.setParam("@ICD10_ACCURACY", 5)
+            db.setParam("@ICD10_ACCURACY", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ICD10_ACCURACY", DISEASERec.ICD10_ACCURACY)
 
-            db.setParam("@PLURAL_ICD_CANDIDATE", 5)
+            db.setParam("@PLURAL_ICD_CANDIDATE", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@PLURAL_ICD_CANDIDATE", DISEASERec.PLURAL_ICD_CANDIDATE)
 
-            db.setParam("@RECEIPT_CD", 5)
+            db.setParam("@RECEIPT_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECEIPT_CD", DISEASERec.RECEIPT_CD)
 
-            db.setParam("@RECEIPT_SPT_NM", 5)
+            db.setParam("@RECEIPT_SPT_NM", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECEIPT_SPT_NM", DISEASERec.RECEIPT_SPT_NM)
 
-            db.setParam("@RECEIPT_SPT_ACCURACY", 5)
+            db.setParam("@RECEIPT_SPT_ACCURACY", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@RECEIPT_SPT_ACCURACY", DISEASERec.RECEIPT_SPT_ACCURACY)
 
-            db.setParam("@SINGLE_UNUSE_DIV", 5)
+            db.setParam("@SINGLE_UNUSE_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@SINGLE_UNUSE_DIV", DISEASERec.SINGLE_UNUSE_DIV)
 
-            db.setParam("@EXCLUDE_INSURANCE_DIV", 5)
+            db.setParam("@EXCLUDE_INSURANCE_DIV", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@EXCLUDE_INSURANCE_DIV", DISEASERec.EXCLUDE_INSURANCE_DIV)
 
-            db.setParam("@NONDSP_FLG", 0)
+            db.setParam("@NONDSP_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@NONDSP_FLG", DISEASERec.NONDSP_FLG, False)
-            db.setParam("@DSP_GRP1_FLG", 0)
+            db.setParam("@DSP_GRP1_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DSP_GRP1_FLG", DISEASERec.DSP_GRP1_FLG, False)
-            db.setParam("@DSP_GRP2_FLG", 0)
+            db.setParam("@DSP_GRP2_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DSP_GRP2_FLG", DISEASERec.DSP_GRP2_FLG, False)
-            db.setParam("@DSP_GRP3_FLG", 0)
+            db.setParam("@DSP_GRP3_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DSP_GRP3_FLG", DISEASERec.DSP_GRP3_FLG, False)
-            db.setParam("@DSP_GRP4_FLG", 0)
+            db.setParam("@DSP_GRP4_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DSP_GRP4_FLG", DISEASERec.DSP_GRP4_FLG, False)
-            db.setParam("@DSP_GRP5_FLG", 0)
+            db.setParam("@DSP_GRP5_FLG", clsDB.Enum_dbType.dbInt)
             db.setVal("@DSP_GRP5_FLG", DISEASERec.DSP_GRP5_FLG, False)
 
-            db.setParam("@ABBREVIATION", 5)
+            db.setParam("@ABBREVIATION", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@ABBREVIATION", DISEASERec.ABBREVIATION)
 
-            db.setParam("@HSP_DISEASE_CD", 5)
+            db.setParam("@HSP_DISEASE_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@HSP_DISEASE_CD", DISEASERec.HSP_DISEASE_CD)
 
-            db.setParam("@UPDATE_DT", 5)
+            db.setParam("@UPDATE_DT", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@UPDATE_DT", DISEASERec.UPDATE_DT)
 
-            db.setParam("@CHANGE_HISTORY_NO", 5)
+            db.setParam("@CHANGE_HISTORY_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@CHANGE_HISTORY_NO", DISEASERec.CHANGE_HISTORY_NO)
 
-            db.setParam("@DESTINATION_DISEASE_MNG_NO", 5)
+            db.setParam("@DESTINATION_DISEASE_MNG_NO", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@DESTINATION_DISEASE_MNG_NO", DISEASERec.DESTINATION_DISEASE_MNG_NO)
 
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
             ' The last-update user and time always come from the current login and the clock,
             ' so whatever DISEASERec holds for these two columns is ignored.
             db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
 
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' Now is local time, not UTC.
             db.setVal("@LASTUPD_DT", Now)
 

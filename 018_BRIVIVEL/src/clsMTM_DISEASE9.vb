@@ -48,7 +48,7 @@ Public NotInheritable Class clsMTM_DISEASE9
                 db.setSQL("SELECT DISEASE_CD, DISEASE_KNM, DISEASE_NM, DISEASE_RNM, GRP_CD1, GRP_CD2, GRP_CD3 " & _
                          " FROM MTM_DISEASE9 " & _
                          " WHERE DISEASE_CD =@DISEASE_CD", False)
-                db.setParam("@DISEASE_CD", 5)
+                db.setParam("@DISEASE_CD", clsDB.Enum_dbType.dbNVarChar)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@DISEASE_CD", DISEASE_CD)
 

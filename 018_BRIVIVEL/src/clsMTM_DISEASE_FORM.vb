@@ -48,8 +48,8 @@ Public NotInheritable Class clsMTM_DISEASE_FORM
                 db.setSQL("SELECT FORM_CD, FORM_NM, FORM_ENGLISHNM, FORM_GRP_CD, MNG_DIV, MNG_NO  " & _
                          " FROM MTM_DISEASE_FORM " & _
                          " WHERE MNG_DIV =@MNG_DIV AND MNG_NO =@MNG_NO", False)
-                db.setParam("@MNG_DIV", 5)
-                db.setParam("@MNG_NO", 0)
+                db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@MNG_DIV", MNG_DIV)
                 db.setVal("@MNG_NO", MNG_NO)

@@ -51,8 +51,8 @@ Public NotInheritable Class clsMTM_DISEASE_MDFR
                     "DSP_GRP1_FLG, DSP_GRP2_FLG, DSP_GRP3_FLG, LASTUPDUSER_CD, LASTUPD_DT " & _
                     " FROM MTM_DISEASE_MDFR " & _
                     " WHERE MNG_DIV =@MNG_DIV AND MNG_NO =@MNG_NO", False)
-                db.setParam("@MNG_DIV", 5)
-                db.setParam("@MNG_NO", 0)
+                db.setParam("@MNG_DIV", clsDB.Enum_dbType.dbNVarChar)
+                db.setParam("@MNG_NO", clsDB.Enum_dbType.dbInt)
                 '=== パラメータ値の設定 ==========
                 db.setVal("@MNG_DIV", MNG_DIV)
                 db.setVal("@MNG_NO", MNG_NO)

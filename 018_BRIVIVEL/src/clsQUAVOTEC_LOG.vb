@@ -56,8 +56,8 @@ Public Class clsQUAVOTEC_LOG
                         ' BETWEEN includes both ends. The DELETE below binds the same two values,
                         ' so it removes the same range that was written.
                         db.setSQL("SELECT HOST_NM,LOG_DT,SERIAL_NO,LOGIN_DT,PUTGRP_NO,USER_CD,LOG_MODE,DLL_CD,FNC_CD,FNC_POS,PRD_NM,FNC_NM,ACTION_NM,LASTUPD_DT FROM QUAVOTEC_LOG WHERE LASTUPD_DT BETWEEN @FROM_LOG_DT AND @TO_LOG_DT", False)
-                        db.setParam("@FROM_LOG_DT", 2)
-                        db.setParam("@TO_LOG_DT", 2)
+                        db.setParam("@FROM_LOG_DT", clsDB.Enum_dbType.dbDateTime)
+                        db.setParam("@TO_LOG_DT", clsDB.Enum_dbType.dbDateTime)
                         db.setVal("@FROM_LOG_DT", minDate)
                         db.setVal("@TO_LOG_DT", toDate)
                         logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "検索期間(" & minDate & "～" & toDate & ")")
@@ -99,8 +99,8 @@ Public Class clsQUAVOTEC_LOG
                             logEx(clsSysMst.logLevel.NRM, Nothing, Nothing, "clsQUAVOTEC_LOG", Nothing, "putLogFile", "CSV出力終了→ログ削除開始")
 
                             db.setSQL("DELETE QUAVOTEC_LOG WHERE LASTUPD_DT BETWEEN @FROM_LOG_DT AND @TO_LOG_DT", False)
-                            db.setParam("@FROM_LOG_DT", 2)
-                            db.setParam("@TO_LOG_DT", 2)
+                            db.setParam("@FROM_LOG_DT", clsDB.Enum_dbType.dbDateTime)
+                            db.setParam("@TO_LOG_DT", clsDB.Enum_dbType.dbDateTime)
 
                             db.setVal("@FROM_LOG_DT", minDate)
                             db.setVal("@TO_LOG_DT", toDate)
@@ -206,7 +206,7 @@ Public Class clsQUAVOTEC_LOG
             Using Db As New clsDB(clsSysMst.ctlConfigData, False)
 
                 Db.setSQL("DELETE QUAVOTEC_LOG WHERE LASTUPD_DT <= @FROM_LOG_DT", False)
-                Db.setParam("@FROM_LOG_DT", 2)
+                Db.setParam("@FROM_LOG_DT", clsDB.Enum_dbType.dbDateTime)
 
                 Db.setVal("@FROM_LOG_DT", pDate)
                 Db.execNonQuery()

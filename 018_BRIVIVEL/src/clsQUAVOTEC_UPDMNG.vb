@@ -30,7 +30,7 @@ Public Class clsQUAVOTEC_UPDMNG
             al = New ArrayList()
             With db
                 .setSQL("SELECT MNG_CD,LASTUPDUSER_CD,LASTUPD_DT FROM QUAVOTEC_UPDMNG  WITH(UPDLOCK,ROWLOCK,NOWAIT)  WHERE MNG_CD=@MNG_CD", False)
-                .setParam("@MNG_CD", 5)
+                .setParam("@MNG_CD", clsDB.Enum_dbType.dbNVarChar)
                 ' The code is the enum's numeric value as two digits, so SLIP_CD sends "00".
                 ' Adding members before it changes the code.
                 .setVal("@MNG_CD", Format(CInt(eVal), "00"))

@@ -36,7 +36,7 @@ Public NotInheritable Class clsXTM_GENDER
                             " FROM XTM_GENDER " &
                             " WHERE GENDER_CD =@GENDER_CD", False)
 
-                Db.setParam("@GENDER_CD", 5)
+                Db.setParam("@GENDER_CD", clsDB.Enum_dbType.dbNVarChar)
                 Db.setVal("@GENDER_CD", pGender)
 
                 Cnt = Db.execQuery(GetType(datXTM_GENDER_OneRec), al, True)

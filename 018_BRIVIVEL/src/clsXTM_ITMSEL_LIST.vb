@@ -458,25 +458,25 @@ Public Class clsXTM_ITMSEL_LIST
         ' declarations are made here; the caller sets the column values afterwards.
         Try
             With db
-                .setParam("@SCREE_CD", 5)
+                .setParam("@SCREE_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@SCREE_CD", pScreenCd)
 
-                .setParam("@GRID_CD", 5)
+                .setParam("@GRID_CD", clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@GRID_CD", pGridCd)
 
                 If pParamIndex = Enum_SqlParam.sqlDel_SELECTLIST _
                     OrElse pParamIndex = Enum_SqlParam.sqlIns_SELECTLIST _
                     OrElse pParamIndex = Enum_SqlParam.sqlSel_SELECTLIST Then
-                    .setParam("@USER_CD", 5)
+                    .setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@USER_CD", pUsercd)
                 End If
 
                 If pParamIndex = Enum_SqlParam.sqlIns_SELECTLIST Then
-                    .setParam("@KEY_NO", 5)
-                    .setParam("@CHKSTATE", 0)
-                    .setParam("@DSPORDER", 0)
-                    .setParam("@LASTUPDUSER_CD", 5)
-                    .setParam("@LASTUPD_DT", 2)
+                    .setParam("@KEY_NO", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@CHKSTATE", clsDB.Enum_dbType.dbInt)
+                    .setParam("@DSPORDER", clsDB.Enum_dbType.dbInt)
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
                 End If
 
             End With

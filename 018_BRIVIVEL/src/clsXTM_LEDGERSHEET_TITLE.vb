@@ -77,22 +77,22 @@ Public Class clsXTM_LEDGERSHEET_TITLE
             With db
                 If pPrmIdx = Enum_SqlParam.eSqlSel OrElse _
                    pPrmIdx = Enum_SqlParam.eSqlMaxSel Then
-                    .setParamDa("@SCREEN_CD", 5)                                   'SCREEN_CD
+                    .setParamDa("@SCREEN_CD", clsDB.Enum_dbType.dbNVarChar)                                   'SCREEN_CD
                     .setValDa("@SCREEN_CD", pScreenCd)
                 End If
 
                 If pPrmIdx = Enum_SqlParam.eSqlLockSel OrElse pPrmIdx = Enum_SqlParam.eSqlIns OrElse _
                    pPrmIdx = Enum_SqlParam.eSqlUpd OrElse pPrmIdx = Enum_SqlParam.eSqlDel Then
-                    .setParam("@SCREEN_CD", 5)
-                    .setParam("@TITLESERIAL_NO", 0)
+                    .setParam("@SCREEN_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@TITLESERIAL_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@SCREEN_CD", pScreenCd)
                     .setVal("@TITLESERIAL_NO", pTitleNo, False)
                 End If
 
                 If pPrmIdx = Enum_SqlParam.eSqlIns OrElse pPrmIdx = Enum_SqlParam.eSqlUpd Then
-                    .setParam("@TITLE", 5)                 'タイトル文字
-                    .setParam("@LASTUPDUSER_CD", 5)        '最終更新者ｺｰﾄﾞ
-                    .setParam("@LASTUPD_DT", 2)            '最終更新時刻
+                    .setParam("@TITLE", clsDB.Enum_dbType.dbNVarChar)                 'タイトル文字
+                    .setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)        '最終更新者ｺｰﾄﾞ
+                    .setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)            '最終更新時刻
 
                     .setVal("@TITLE", pTitle)
                     ' The last updater comes from the login id, not from an argument.

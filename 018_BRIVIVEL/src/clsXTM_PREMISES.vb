@@ -49,10 +49,10 @@ Public Class clsXTM_PREMISES
                                     " AND SCREEN_DISCRIMI_NO=@SCREEN_DISCRIMI_NO" & _
                                     " AND USER_CD=@USER_CD" & _
                                     " AND SELECT_FLG=@SELECT_FLG", False)
-                Call cliDB.setParam("@SCREEN_CD", 5)
-                Call cliDB.setParam("@SCREEN_DISCRIMI_NO", 0)
-                Call cliDB.setParam("@USER_CD", 5)
-                Call cliDB.setParam("@SELECT_FLG", 0)
+                Call cliDB.setParam("@SCREEN_CD", clsDB.Enum_dbType.dbNVarChar)
+                Call cliDB.setParam("@SCREEN_DISCRIMI_NO", clsDB.Enum_dbType.dbInt)
+                Call cliDB.setParam("@USER_CD", clsDB.Enum_dbType.dbNVarChar)
+                Call cliDB.setParam("@SELECT_FLG", clsDB.Enum_dbType.dbInt)
 
                 Call cliDB.setVal("@SCREEN_CD", pName)
                 Call cliDB.setVal("@SCREEN_DISCRIMI_NO", pSikibetuNo, False)

@@ -47,8 +47,8 @@ Public Class clsXTM_PRINTSETTING_ACCESS
                                   " FROM XTM_PRINTSETTING_ACCESS" & _
                                   " WHERE SCREEN_CD=@SCREEN_CD" & _
                                     " AND LEDGERSHEET_CD=@LEDGERSHEET_CD", False)
-                    .setParam("@SCREEN_CD", 5)
-                    .setParam("@LEDGERSHEET_CD", 5)
+                    .setParam("@SCREEN_CD", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@LEDGERSHEET_CD", clsDB.Enum_dbType.dbNVarChar)
                     .setVal("@SCREEN_CD", pScreenCd)
                     .setVal("@LEDGERSHEET_CD", pLedgersheetCd)
 

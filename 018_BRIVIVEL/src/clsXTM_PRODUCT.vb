@@ -117,8 +117,8 @@ Public NotInheritable Class clsXTM_PRODUCT
                                     " FROM XTM_PRODUCT P" & _
                                     " LEFT JOIN XTM_ACTIVATION A ON P.PRD_NO=A.PRD_NO AND P.REQ_ACTIVATION=1 AND A.HOST_NM=@HOST_NM" & _
                                     " WHERE NOT(P.REQ_ACTIVATION=1 AND A.HOST_NM IS NULL)", False)
-                    .setParam("@HOST_NM", 5)
-                    .setParam("@PRD_NO", 0)
+                    .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
+                    .setParam("@PRD_NO", clsDB.Enum_dbType.dbInt)
                     .setVal("@HOST_NM", clsConst.CST_HOST_NM)
                     .setVal("@PRD_NO", 0)
 
@@ -173,7 +173,7 @@ Public NotInheritable Class clsXTM_PRODUCT
                 With cliDB
                     .setSQLDa(" SELECT PRD_NO, PRD_NM FROM XTM_PRODUCT" & _
                                    " WHERE PRD_NO=@PRD_NO", False)
-                    .setParamDa("@PRD_NO", 0)
+                    .setParamDa("@PRD_NO", clsDB.Enum_dbType.dbInt)
                     .setValDa("@PRD_NO", prdno, False)
                     .execQueryDa(dt)
                     If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then

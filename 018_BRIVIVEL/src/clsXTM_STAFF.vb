@@ -59,7 +59,7 @@ Public Class clsXTM_STAFF
                                     " WHERE XTM_STAFFOPK.FIXED_CD1 = @FIXED_CD1" & _
                                     " AND NONDSP_FLG = '0' " & _
                                     " ORDER BY XTM_STAFF.DSPORDER, XTM_STAFF.STAFF_CD", False)
-                Call cliDB.setParamDa("@FIXED_CD1", 5)
+                Call cliDB.setParamDa("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
                 Call cliDB.setValDa("@FIXED_CD1", CStr(1))
                 Call cliDB.execQueryDa(dt)
             End Using
@@ -81,7 +81,7 @@ Public Class clsXTM_STAFF
                                     " ON XTM_STAFF.STAFFOPK_CD = XTM_STAFFOPK.STAFFOPK_CD" & _
                                     " WHERE XTM_STAFFOPK.FIXED_CD1 = @FIXED_CD1" & _
                                     " ORDER BY XTM_STAFF.DSPORDER, XTM_STAFF.STAFF_CD", False)
-                Call cliDB.setParamDa("@FIXED_CD1", 5)
+                Call cliDB.setParamDa("@FIXED_CD1", clsDB.Enum_dbType.dbNVarChar)
                 Call cliDB.setValDa("@FIXED_CD1", CStr(1))
                 Call cliDB.execQueryDa(dt)
             End Using
