@@ -23,7 +23,7 @@ Partial Public Class BRIVIVEL020F010
   ''' Stays 0 until a confirm passes validation, so every other way of closing reports Cancel to the
   ''' owner.
   ''' </summary>
-  Private _fret As frmBase.Enum_FormReturn = 0
+  Private _fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.NONE
   Private _OwnerForm As frmBase
   Private _pFixedValue As System.Collections.Specialized.OrderedDictionary
   Private _cliGridSort As clsGridSort = Nothing
@@ -135,7 +135,7 @@ Partial Public Class BRIVIVEL020F010
     Try
       setCloseFlg()
 
-      If _fret = 0 Then
+      If _fret = frmBase.Enum_FormReturn.NONE Then
         _OwnerForm.backForm(False, frmBase.Enum_FormReturn.CANSEL, _deReturn)
       Else
         _OwnerForm.backForm(False, _fret, _deReturn)
