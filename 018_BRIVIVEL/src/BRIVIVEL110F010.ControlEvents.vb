@@ -616,11 +616,11 @@ Partial Public Class BRIVIVEL110F010
             ' Only clicks on the C_MNG_NO column of a data row open the detail screen. RowIndex -1
             ' is the header row.
             If e.ColumnIndex > -1 AndAlso e.RowIndex > -1 AndAlso target.Columns(e.ColumnIndex).Name = C_MNG_NO Then
-                Dim _DISEASED As String = dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(3).Value.ToString
-                Dim _Diagnd_Subj As String = CType(dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(4).Value, String)
+                Dim strMngDiv As String = dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(3).Value.ToString
+                Dim strMngNo As String = CType(dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(4).Value, String)
                 ' A Nothing value in column 4 becomes 0 through CInt. Non-numeric text throws and
                 ' is handled by ErrorProc.
-                nextForm(New BRIVIVEL110F020(_DISEASED, CInt(_Diagnd_Subj), 0))
+                nextForm(New BRIVIVEL110F020(strMngDiv, CInt(strMngNo), 0))
             End If
         Catch ex As Exception
             ErrorProc(ex, True)
