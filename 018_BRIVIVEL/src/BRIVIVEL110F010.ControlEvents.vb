@@ -620,7 +620,7 @@ Partial Public Class BRIVIVEL110F010
                 Dim strMngNo As String = CType(dgv059BRIVIVEL110F010.Rows(dgv059BRIVIVEL110F010.CurrentRow.Index).Cells(4).Value, String)
                 ' A Nothing value in column 4 becomes 0 through CInt. Non-numeric text throws and
                 ' is handled by ErrorProc.
-                nextForm(New BRIVIVEL110F020(strMngDiv, CInt(strMngNo), 0))
+                nextForm(New BRIVIVEL110F020(strMngDiv, CInt(strMngNo), clsConst.Enum_NonPrt_Flg.Prt))
             End If
         Catch ex As Exception
             ErrorProc(ex, True)
