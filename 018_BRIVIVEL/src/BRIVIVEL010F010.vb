@@ -655,10 +655,10 @@ Public Class BRIVIVEL010F010
     Private Sub setSqlPara(ByVal db As clsDB)
         log(logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "SQLパラメータをセットする Start")
 
-        Dim Bgrcrt As String = Nothing
-        Dim Egrcrt As String = Nothing
-        Dim Gmichi As String = Nothing
-        Dim Gright As String = Nothing
+        Dim nameHeadWildcard As String = Nothing
+        Dim nameTailWildcard As String = Nothing
+        Dim kanaHeadWildcard As String = Nothing
+        Dim kanaTailWildcard As String = Nothing
         Try
 
             With db
@@ -676,24 +676,24 @@ Public Class BRIVIVEL010F010
                 ''氏名の一致条件
                 Select Case lik005BRIVIVEL010F010.MatchingCriteria
                     Case BT_Like.Enum_MatchingCriteria.BroadMatch  ''部分一致
-                        Bgrcrt = WILDCARDCHAR
-                        Egrcrt = WILDCARDCHAR
+                        nameHeadWildcard = WILDCARDCHAR
+                        nameTailWildcard = WILDCARDCHAR
                     Case BT_Like.Enum_MatchingCriteria.PrefixMatch  ''前方一致
-                        Egrcrt = WILDCARDCHAR
+                        nameTailWildcard = WILDCARDCHAR
                     Case BT_Like.Enum_MatchingCriteria.BackwardMatch  ''後方一致
-                        Bgrcrt = WILDCARDCHAR
+                        nameHeadWildcard = WILDCARDCHAR
                     Case BT_Like.Enum_MatchingCriteria.ExactMatch  ''完全一致
                         ''何もしない
                 End Select
                 ''カナの一致条件
                 Select Case lik008BRIVIVEL010F010.MatchingCriteria
                     Case BT_Like.Enum_MatchingCriteria.BroadMatch  ''部分一致
-                        Gmichi = WILDCARDCHAR
-                        Gright = WILDCARDCHAR
+                        kanaHeadWildcard = WILDCARDCHAR
+                        kanaTailWildcard = WILDCARDCHAR
                     Case BT_Like.Enum_MatchingCriteria.PrefixMatch  ''前方一致
-                        Gright = WILDCARDCHAR
+                        kanaTailWildcard = WILDCARDCHAR
                     Case BT_Like.Enum_MatchingCriteria.BackwardMatch  ''後方一致
-                        Gmichi = WILDCARDCHAR
+                        kanaHeadWildcard = WILDCARDCHAR
                     Case BT_Like.Enum_MatchingCriteria.ExactMatch  ''完全一致
                         ''何もしない
                 End Select
@@ -707,13 +707,13 @@ Public Class BRIVIVEL010F010
                                                chk001BRIVIVEL010F010.Checked = False)
 
                 ''氏名
-                .setValDa("@PATIENT_NM", Bgrcrt + txt004BRIVIVEL010F010.Text + Egrcrt, _
+                .setValDa("@PATIENT_NM", nameHeadWildcard + txt004BRIVIVEL010F010.Text + nameTailWildcard, _
                                    String.IsNullOrEmpty(txt004BRIVIVEL010F010.Text))
                 .setValDa("@PATIENT_NM_CHK", IIf(chk003BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk003BRIVIVEL010F010.Checked = False)
 
                 ''カナ
-                .setValDa("@PATIENT_KNM", Gmichi + txt007BRIVIVEL010F010.Text + Gright, _
+                .setValDa("@PATIENT_KNM", kanaHeadWildcard + txt007BRIVIVEL010F010.Text + kanaTailWildcard, _
                                    String.IsNullOrEmpty(txt007BRIVIVEL010F010.Text))
                 .setValDa("@PATIENT_KNM_CHK", IIf(chk006BRIVIVEL010F010.Checked = True, Enum_CheckBox_Flg.CheckOn, ""), _
                                                chk006BRIVIVEL010F010.Checked = False)
