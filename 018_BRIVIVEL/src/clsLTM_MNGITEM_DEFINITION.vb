@@ -574,7 +574,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             dtLTI_MNGITEMINFO_IMP = New datLTI_MNGITEMINFO_IMP()
 
-            dtLTI_MNGITEMINFO_IMP.Settings("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Item("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
 
             For Each cliItems As clsItems In Me.LTI_MngItem
                 Me.CurrentItems = cliItems
@@ -586,9 +586,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     Continue For
                 End If
                 If cliItems.DefNextFunc Is Nothing Then
-                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
+                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
                 Else
-                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
+                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
                 End If
             Next
 
@@ -646,8 +646,8 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             dtLTI_MNGITEMINFO_IMP = New datLTI_MNGITEMINFO_IMP()
 
-            dtLTI_MNGITEMINFO_IMP.Settings("PATIENT_NO") = strPatient_No
-            dtLTI_MNGITEMINFO_IMP.Settings("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Item("PATIENT_NO") = strPatient_No
+            dtLTI_MNGITEMINFO_IMP.Item("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
             ' Errors are reported through cliError, which starts cleared. A Nothing return
             ' with ERR_FLG 9 means the definition row cannot be resolved. A returned object
             ' with ERR_FLG 1 means the values failed a check. Each check returns at once, so
@@ -663,9 +663,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     OrElse rowMngItem_Definition.Item(cliItems.DefFlagName).ToString = CStr(0) _
                     OrElse String.IsNullOrEmpty(rowMngItem_Definition.Item(cliItems.DefFlagName).ToString) Then
                     If cliItems.DefNextFunc Is Nothing Then
-                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
+                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
                     Else
-                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
+                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
                     End If
                 Else
                     Dim blnCsvSetting As Boolean = False
@@ -688,7 +688,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 ' CSV cell does not count as set and the item falls back to
                                 ' the row below.
                                 If Not String.IsNullOrEmpty(CStr(htCsvFileRec.Item(strCsvItemName))) Then
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
                                     blnCsvSetting = True
                                 End If
                             End If
@@ -712,15 +712,15 @@ Public Class clsLTM_MNGITEM_DEFINITION
                             ' no error here. The required-field checks further down decide
                             ' whether that is accepted.
                             If rowHSP_CH Is Nothing Then
-                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = Nothing
+                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = Nothing
                             Else
                                 ' Date text is normalised through CDate to yyyy/MM/dd so the
                                 ' later text comparison of dates sees one shape. Non-date
                                 ' values such as codes are copied as they are.
                                 If IsDate(rowHSP_CH.Item(strCsvItemName).ToString) Then
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = CDate(rowHSP_CH.Item(strCsvItemName).ToString).ToString("yyyy/MM/dd")
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = CDate(rowHSP_CH.Item(strCsvItemName).ToString).ToString("yyyy/MM/dd")
                                 Else
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowHSP_CH.Item(strCsvItemName).ToString
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowHSP_CH.Item(strCsvItemName).ToString
                                 End If
                             End If
 
@@ -762,12 +762,12 @@ Public Class clsLTM_MNGITEM_DEFINITION
                             End If
 
                             If rowHSP_CH Is Nothing Then
-                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = Nothing
+                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = Nothing
                             Else
                                 ' String.Empty is the terminal for a division without a title,
                                 ' so the item is left Nothing rather than read from the row.
                                 If String.IsNullOrEmpty(cliNextFunc.ItemName) Then
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = Nothing
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = Nothing
                                 Else
                                     ' The row must contain the chosen column. HSP_DT and
                                     ' OUT_HSP_DT exist only in rows from the getHsp methods,
@@ -776,9 +776,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                     ' missing column, so UNIT_CD 1 or 2 needs an admission row
                                     ' and UNIT_CD 0 a department-stay row.
                                     If IsDate(rowHSP_CH.Item(cliNextFunc.ItemName).ToString) Then
-                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = CDate(rowHSP_CH.Item(cliNextFunc.ItemName).ToString).ToString("yyyy/MM/dd")
+                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = CDate(rowHSP_CH.Item(cliNextFunc.ItemName).ToString).ToString("yyyy/MM/dd")
                                     Else
-                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowHSP_CH.Item(cliNextFunc.ItemName).ToString
+                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowHSP_CH.Item(cliNextFunc.ItemName).ToString
                                     End If
                                 End If
 
@@ -1095,8 +1095,8 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
             dtLTI_MNGITEMINFO_IMP = New datLTI_MNGITEMINFO_IMP()
 
-            dtLTI_MNGITEMINFO_IMP.Settings("PATIENT_NO") = strPatient_No
-            dtLTI_MNGITEMINFO_IMP.Settings("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Item("PATIENT_NO") = strPatient_No
+            dtLTI_MNGITEMINFO_IMP.Item("MNGITEM_CD") = rowMngItem_Definition.Item("MNGITEM_CD").ToString
             cliError.clear()
 
             'Nextの指定がある場合、テキストまたは実行文の値が編集されている場合は
@@ -1107,9 +1107,9 @@ Public Class clsLTM_MNGITEM_DEFINITION
                     OrElse rowMngItem_Definition.Item(cliItems.DefFlagName).ToString = CStr(0) _
                     OrElse String.IsNullOrEmpty(rowMngItem_Definition.Item(cliItems.DefFlagName).ToString) Then
                     If cliItems.DefNextFunc Is Nothing Then
-                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
+                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowMngItem_Definition.Item(cliItems.DefItemName).ToString
                     Else
-                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
+                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = execFuncValue(cliItems.DefNextFunc.FuncName)
                     End If
                 Else
                     Dim blnCsvSetting As Boolean = False
@@ -1118,7 +1118,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                         If Not (strCsvItemName Is Nothing) Then
                             If strCsvItemName <> String.Empty Then
                                 If Not String.IsNullOrEmpty(CStr(htCsvFileRec.Item(strCsvItemName))) Then
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = htCsvFileRec.Item(strCsvItemName).ToString
                                     blnCsvSetting = True
                                 End If
 
@@ -1132,7 +1132,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 ' When DIVxTEXT_FLG matches one of the cases below, the Select
                                 ' overwrites the empty value set here.
                                 If String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TITLE").ToString) Then
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                 End If
                                 Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG")
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
@@ -1142,52 +1142,52 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                         If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
 
                                             If Not (rowdtBasicinfo Is Nothing) Then
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                         End If
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type
-                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type
                                         If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) Then
                                             If Not (rowdtBasicinfo Is Nothing) Then
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                         End If
                                 End Select
                             Case "DIV2_CD"
                                 If String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TITLE").ToString) Then
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                 End If
                                 Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2TEXT_FLG")
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
                                         If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
                                             If Not rowdtBasicinfo Is Nothing Then
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTDEPT_CD").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                         End If
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Txt_Type
-                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Date_Type
                                         If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV2_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) Then
                                             If Not rowdtBasicinfo Is Nothing Then
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
                                             Else
-                                                dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                                dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                             End If
                                         Else
-                                            dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                            dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                         End If
                                 End Select
 
@@ -1197,12 +1197,12 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 If Me.rowLTM_MNGITEM_DEFINITION.Item("FIRSTRECEIVING_DT").ToString = CStr(TELREMEX.clsConst.Enum_MngDefDate.LastHspVst) _
                                     Then
                                     If Not rowdtBasicinfo Is Nothing Then
-                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
+                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = rowdtBasicinfo.Item("LASTHSPVST_DT").ToString
                                     Else
-                                        dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                        dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
                                     End If
                                 Else
-                                    dtLTI_MNGITEMINFO_IMP.Settings(cliItems.ItemName) = String.Empty
+                                    dtLTI_MNGITEMINFO_IMP.Item(cliItems.ItemName) = String.Empty
 
                                 End If
                             ' Any other item whose flag is set and that the CSV record left
@@ -1220,7 +1220,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
             ' Replaces the status the loop derived, so the default lookup in
             ' FuncGetMngStatusCd does not carry over here. An empty definition value fails the
             ' status check below.
-            dtLTI_MNGITEMINFO_IMP.Settings("MNGSTATUS_CD") = rowMngItem_Definition.Item("MNGSTATUS_CD").ToString
+            dtLTI_MNGITEMINFO_IMP.Item("MNGSTATUS_CD") = rowMngItem_Definition.Item("MNGSTATUS_CD").ToString
 
             ''区分１
             If Not String.IsNullOrEmpty(Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TITLE").ToString) Then

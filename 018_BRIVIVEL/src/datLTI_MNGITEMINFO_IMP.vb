@@ -36,7 +36,7 @@ Public NotInheritable Class datLTI_MNGITEMINFO_IMP
     ''' An unknown name makes GetField return Nothing, and the next line then throws
     ''' NullReferenceException.
     ''' </summary>
-    Default Public Property Settings(ByVal name As String) As String
+    Default Public Property Item(ByVal name As String) As String
         Get
             Dim t As Type = GetType(datLTI_MNGITEMINFO_IMP)
             Dim fld As System.Reflection.FieldInfo = t.GetField(name)
