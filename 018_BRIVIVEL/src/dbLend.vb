@@ -1,5 +1,5 @@
 '*************************************************************
-''' <summary>貸出管理ファイル：通貨番号パラメータクラス</summary>
+''' <summary>貸出管理ファイル：通し番号パラメータクラス</summary>
 ''' <remarks></remarks>
 ''' <history>
 ''' </history>
@@ -9,7 +9,7 @@ Public NotInheritable Class datLendSerialNo
     ''' Highest serial number for one patient, admission, chart and item. It is filled from
     ''' strSqlMaxLendSerialNo.
     ''' </summary>
-    Public LENDSERIAL_NO As Integer = 0         '通貨番号
+    Public LENDSERIAL_NO As Integer = 0         '通し番号
     ''' <summary>
     ''' Return date of that highest loan, as yyyy/mm/dd. It is an empty string while the loan is
     ''' still out.
@@ -18,7 +18,7 @@ Public NotInheritable Class datLendSerialNo
 End Class
 
 '*************************************************************
-''' <summary>予約貸出管理ファイル：通貨番号パラメータクラス</summary>
+''' <summary>予約貸出管理ファイル：通し番号パラメータクラス</summary>
 ''' <remarks></remarks>
 ''' <history>
 ''' </history>
@@ -27,7 +27,7 @@ Public NotInheritable Class datLendPrepareSerialNo
     ''' <summary>
     ''' Same shape as datLendSerialNo, but filled from the reserved-loan table.
     ''' </summary>
-    Public LENDSERIAL_NO As Integer = 0         '通貨番号
+    Public LENDSERIAL_NO As Integer = 0         '通し番号
     Public BACK_DT As String = Nothing          '返却日
 End Class
 
@@ -46,7 +46,7 @@ Public NotInheritable Class datLORRIRIA_LEND
     Public HSP_HISTORY_NO As Integer = 0                '入院履歴番号
     Public CH_NO As Integer = 0                         'CH番号
     Public LENDITEM_CD As String = Nothing              '貸出品目コード
-    Public LENDSERIAL_NO As Integer = 0                 '通貨番号
+    Public LENDSERIAL_NO As Integer = 0                 '通し番号
     Public SLIP_CD As String = Nothing                  '伝票番号
     Public LENDAIM_CD As String = Nothing               '貸出目的コード
     Public LCT_CD As String = Nothing                   '保管場所コード
@@ -87,7 +87,7 @@ Public NotInheritable Class datLORRIRIA_LENDPREPARE
     Public HSP_HISTORY_NO As Integer = 0                '入院履歴番号
     Public CH_NO As Integer = 0                         'CH番号
     Public LENDITEM_CD As String = Nothing              '貸出品目コード
-    Public LENDSERIAL_NO As Integer = 0                 '通貨番号
+    Public LENDSERIAL_NO As Integer = 0                 '通し番号
     Public SLIP_CD As String = Nothing                  '伝票番号
     Public LENDAIM_CD As String = Nothing               '貸出目的コード
     Public LCT_CD As String = Nothing                   '保管場所コード
@@ -143,14 +143,14 @@ Public Class sqlLORRIRIA_LEND
     ''' </summary>
     Public Const itmLENDDAYS As String = "LENDDAYS"                         '標準貸出日数
     Public Const itmSLIP_CD As String = "SLIP_CD"                           '伝票番号
-    Public Const itmLENDSERIAL_NO As String = "LENDSERIAL_NO"               '通貨番号
+    Public Const itmLENDSERIAL_NO As String = "LENDSERIAL_NO"               '通し番号
 
     'パラメータ名
     Public Const prmPATIENT_NO As String = "@PATIENT_NO"                 '患者番号
     Public Const prmHSP_HISTORY_NO As String = "@HSP_HISTORY_NO"         '入院履歴番号
     Public Const prmCH_NO As String = "@CH_NO"                           'CH番号
     Public Const prmLENDITEM_CD As String = "@LENDITEM_CD"               '貸出品目コード
-    Public Const prmLENDSERIAL_NO As String = "@LENDSERIAL_NO"           '通貨番号
+    Public Const prmLENDSERIAL_NO As String = "@LENDSERIAL_NO"           '通し番号
     Public Const prmSLIP_CD As String = "@SLIP_CD"                       '伝票番号
     Public Const prmLENDAIM_CD As String = "@LENDAIM_CD"                 '貸出目的コード
     Public Const prmLCT_CD As String = "@LCT_CD"                         '保管場所コード
