@@ -182,8 +182,7 @@ Public NotInheritable Class clsLORRIRIA_DISEASE
             ' A.DISEASE_DIV, A.DISEASE_SERIAL_NO". With Seq the department-stay query ends in
             ' "ORDER BY A.DISEASE_SERIAL_NO". Queries without the placeholder, such as the
             ' single-record ones, come back unchanged.
-            Dim strRet As String = strSQL.Replace("/* ORDER_BY */", strOrderBy)
-            Return strRet
+            Return strSQL.Replace("/* ORDER_BY */", strOrderBy)
         Catch ex As Exception
             Throw
         End Try

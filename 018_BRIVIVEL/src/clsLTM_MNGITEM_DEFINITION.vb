@@ -256,8 +256,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
         Try
             Dim tp As Type = GetType(clsLTM_MNGITEM_DEFINITION)
             Dim mi As System.Reflection.MethodInfo = tp.GetMethod(strFuncName, New Type() {})
-            Dim strRet As String = mi.Invoke(Me, New Object() {})
-            Return strRet
+            Return mi.Invoke(Me, New Object() {})
         Catch ex As Exception
             Throw
         End Try
@@ -271,8 +270,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
         Try
             Dim tp As Type = GetType(clsLTM_MNGITEM_DEFINITION)
             Dim mi As System.Reflection.MethodInfo = tp.GetMethod(strFuncName, New Type() {})
-            Dim RetNextFunc As clsNextFunc = mi.Invoke(Me, New Object() {})
-            Return RetNextFunc
+            Return mi.Invoke(Me, New Object() {})
         Catch ex As Exception
             Throw
         End Try
