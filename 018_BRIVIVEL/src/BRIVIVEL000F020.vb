@@ -284,13 +284,13 @@ Public Class BRIVIVEL000F020
                 strRyakugou = TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00130)
                 ' The mode is chosen by comparing text with "0". This works because numeric
                 ' columns turn into "0" through ToString.
-                If CType(_DataSource.Rows(0).Item("HSP_HISTORY_NO").ToString, String) = C_NONE Then
+                If _DataSource.Rows(0).Item("HSP_HISTORY_NO").ToString = C_NONE Then
                     ' With no admission, the record-number and date captions are hidden. This
                     ' matches the empty values the first query returns.
                     lbl012BRIVIVEL000F020.Text = Nothing
                     lbl015BRIVIVEL000F020.Text = Nothing
                     lbl024BRIVIVEL000F020.Text = Nothing
-                ElseIf CType(_DataSource.Rows(0).Item("CH_NO").ToString, String) = C_NONE Then
+                ElseIf _DataSource.Rows(0).Item("CH_NO").ToString = C_NONE Then
                     lbl012BRIVIVEL000F020.Text = strRyakugou
                     lbl015BRIVIVEL000F020.Text = C_HSP_DT
                     lbl024BRIVIVEL000F020.Text = C_OUT_HSP_DT
