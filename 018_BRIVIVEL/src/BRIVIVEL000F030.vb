@@ -967,7 +967,7 @@ Public Class BRIVIVEL000F030
                             ' ---------------
                             ' トランザクション開始
                             ' ---------------
-                            .ctlTran(0, False)
+                            .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             'Delete文実行 
                             cliQUAVOTEC_BASICINFO.ExecDellPatientNo(objDB, txt047BRIVIVEL000F030.Text)
@@ -1155,7 +1155,7 @@ Public Class BRIVIVEL000F030
                             ' Commits only when a transaction is actually open.
                             If .statTran = True Then
                                 ' Commit
-                                .ctlTran(1, False)
+                                .ctlTran(clsDB.Enum_TranMode.Commit, False)
                             End If
 
                             '戻り値の設定
@@ -1180,7 +1180,7 @@ Public Class BRIVIVEL000F030
                             ' far before the error goes up.
                             If .statTran = True Then
                                 ' RollBack
-                                .ctlTran(2, False)
+                                .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
 
                             Throw
@@ -1247,7 +1247,7 @@ RTN_END:
                             ' ---------------
                             ' トランザクション開始
                             ' ---------------
-                            .ctlTran(0, False)
+                            .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             'Delete文実行 
                             cliQUAVOTEC_BASICINFO.ExecDellPatientNo(objDB2, txt047BRIVIVEL000F030.Text)
@@ -1258,7 +1258,7 @@ RTN_END:
                             If .statTran = True Then
                                 ' Commits only when a transaction is actually open. Any failure
                                 ' before this rolls back, and the patient stays intact.
-                                .ctlTran(1, False)
+                                .ctlTran(clsDB.Enum_TranMode.Commit, False)
                             End If
 
                             '戻り値の設定
@@ -1270,7 +1270,7 @@ RTN_END:
                         Catch ex As Exception
                             If .statTran = True Then
                                 ' RollBack
-                                .ctlTran(2, False)
+                                .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Throw
                         End Try
@@ -1347,7 +1347,7 @@ RTN_END:
                             ' ---------------
                             ' トランザクション開始
                             ' ---------------
-                            .ctlTran(0, False)
+                            .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                             'SELECT文実行 排他
                             .setSQL("SELECT" _
@@ -1667,7 +1667,7 @@ RTN_END:
                             ' Commits only when a transaction is actually open.
                             If .statTran = True Then
                                 ' Commit
-                                .ctlTran(1, False)
+                                .ctlTran(clsDB.Enum_TranMode.Commit, False)
                             End If
 
                             '戻り値の設定
@@ -1692,7 +1692,7 @@ RTN_END:
                             ' far, including the row lock, before the error goes up.
                             If .statTran = True Then
                                 ' RollBack
-                                .ctlTran(2, False)
+                                .ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Throw
                         End Try

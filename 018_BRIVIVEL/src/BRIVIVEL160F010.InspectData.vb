@@ -161,16 +161,16 @@ Partial Public Class BRIVIVEL160F010
                         ' committed on this connection before reading again. Code 0 opens the
                         ' transaction, code 1 ends it after a successful insert, and code 2 is the
                         ' rollback path, used only while statTran reports one open.
-                        db.ctlTran(0, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Begin, False)
                         ' addInspect returns the affected row count, so 0 means nothing was
                         ' inserted. The screen then stops loading and returns False.
                         If (Me.addInspect(db) = 0) Then
                             If db.statTran() = True Then
-                                db.ctlTran(2, False)
+                                db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Return False
                         End If
-                        db.ctlTran(1, False)
+                        db.ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                         ' The row is read again through the same db after the commit, so the table
                         ' holds the stored row with every column the SELECT lists. The values
@@ -183,14 +183,14 @@ Partial Public Class BRIVIVEL160F010
                     ' ErrorProc with True, then return False instead of rethrowing. Only errors
                     ' outside this Using block reach the outer Throw.
                     If db.statTran() = True Then
-                        db.ctlTran(2, False)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Me.ErrorProc(excas, True)
                     Return False
 
                 Catch ex As Exception
                     If db.statTran() = True Then
-                        db.ctlTran(2, False)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Me.ErrorProc(ex, True)
                     Return False
