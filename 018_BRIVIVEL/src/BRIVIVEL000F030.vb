@@ -875,7 +875,7 @@ Public Class BRIVIVEL000F030
             strExeMode = CType(iMode, String)
 
             exeFlg = True
-            ' Defaults to success. Only eNotRun below turns it into IRET_NG.
+            ' Defaults to success. Only eNotRun below turns it into CANSEL.
             _retFlg = CType(Enum_FormReturn.OK, String)
 
             Select Case iMode

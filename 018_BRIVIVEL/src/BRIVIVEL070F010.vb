@@ -47,8 +47,8 @@ Public Class BRIVIVEL070F010
         Else
             Me._openmode = Enum_BRIVIVEL000F030_OpenMode.PatientNo
         End If
-        ' The execution mode is stored as given, but setUpdScreen may later change it to eNew or
-        ' eUpd.
+        ' The execution mode is stored as given, but setUpdScreen may later change it to Ins or
+        ' Upd.
         Me._exemode = pMode
         Me._general = pGeneral
         Me._setstatus = pSetStatus

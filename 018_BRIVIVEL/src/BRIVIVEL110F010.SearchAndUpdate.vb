@@ -25,8 +25,8 @@ Partial Public Class BRIVIVEL110F010
             '漢字カナ区分（漢字）
             db.setParamDa("@KNM_KANJI_DIV_KANJI_RDO", clsDB.Enum_dbType.dbNVarChar)
 
-            ' The % goes after the text for EndWith, before it for StartWith, on both sides for
-            ' PartialMatch and nowhere for Equals. For PartialMatch and a text of A01 the
+            ' The % goes after the text for PrefixMatch, before it for BackwardMatch, on both sides for
+            ' BroadMatch and nowhere for ExactMatch. For BroadMatch and a text of A01 the
             ' parameter is % + getDtItmLike("A01") + %.
             Select Case True
                 Case lik044BRIVIVEL110F010.MatchingCriteria = Enum_MatchingCriteria.PrefixMatch

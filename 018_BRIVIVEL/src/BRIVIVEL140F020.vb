@@ -62,7 +62,7 @@ Public Class BRIVIVEL140F020
         _MNG_DIV = MNG_DIV              '管理区分
         _MNG_NO = MNG_NO                '管理番号
 
-        ' Only NonPrint and Print change the preview and print buttons in Load.
+        ' Only NonPrt and Prt change the preview and print buttons in Load.
         _pPrint = pPrint
 
     End Sub

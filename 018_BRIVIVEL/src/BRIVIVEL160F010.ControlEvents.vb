@@ -707,7 +707,7 @@ Partial Public Class BRIVIVEL160F010
                     If String.IsNullOrEmpty(pdtMTM_Inspect.Rows(iIdx)("DOCTOR_NM").ToString) Then Return False
 
                     Return True
-                ' Person_Nm follows the same rule as Doctor_Nm.
+                ' Doctor_Cd follows the same rule as Doctor_Nm.
                 Case Enum_ControlType.Doctor_Cd
                     If String.IsNullOrEmpty(pdtMTM_Inspect.Rows(iIdx)("ITEM_NM").ToString) Then Return False
                     If String.IsNullOrEmpty(pdtMTM_Inspect.Rows(iIdx)("DOCTOR_NM").ToString) Then Return False

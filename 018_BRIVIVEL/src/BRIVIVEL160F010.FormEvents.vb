@@ -463,9 +463,9 @@ Partial Public Class BRIVIVEL160F010
                 ' This runs even when disposal throws, so the owner always gets focus back and is
                 ' always told how this form ended.
                 CType(Me.Owner, frmBase).Select()
-                ' The owner reloads only when pRetData holds results, passed as Enum_FormLoad and
+                ' The owner reloads only when pRetData holds results, passed as OK and
                 ' keyed by this form's Name. Load clears the list, so an opening that adds nothing
-                ' returns Enum_FormNotLoad with Nothing.
+                ' returns CANSEL with Nothing.
                 If Not pRetData Is Nothing AndAlso 0 < pRetData.Count Then
                     CType(Me.Owner, frmBase).backForm(False, frmBase.Enum_FormReturn.OK, _
                                                       New DictionaryEntry(Me.Name, pRetData))

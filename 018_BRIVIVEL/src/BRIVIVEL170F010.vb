@@ -256,7 +256,7 @@ Public Class BRIVIVEL170F010
         log(clsSysMst.logLevel.NRM, "btn005BRIVIVEL000F010_Click", "閉じるボタンクリックイベント START")
 
         Try
-            ' Closing returns no patient. eClose tells the owner that nothing was chosen.
+            ' Closing returns no patient. CANSEL tells the owner that nothing was chosen.
             retDatBasicInfo = Nothing
             retStrExeFlg = Enum_FormReturn.CANSEL
             EndProc()
@@ -977,7 +977,7 @@ Public Class BRIVIVEL170F010
                     End If
                     frmBRIVIVEL010F010 = Nothing
 
-                    ' Only eNext carries a value. Any other result just disposes the child form.
+                    ' Only OK carries a value. Any other result just disposes the child form.
                     If ret = Enum_FormReturn.OK Then
                         '受け取れるデータがある場合
                         pinputdata = DirectCast(de.Value, datQUAVOTEC_BASICINFO_OneRec)

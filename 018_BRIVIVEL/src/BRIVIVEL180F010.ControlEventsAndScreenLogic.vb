@@ -339,8 +339,8 @@ Partial Public Class BRIVIVEL180F010
             '入力可/不可の場合の画面のステータスを設定
             '入力不可
             Select Case emode
-                ' Only CanNotInput and CanInput change anything here. Any other value, such as
-                ' WhenFixing or ScreenMode, leaves every CanInput flag as it was.
+                ' ScreenMode turns every CanInput flag below off and WhenFixing turns them on.
+                ' The enum has no other value, so each call sets all of them.
                 Case Enum_DeathStatus.ScreenMode
                     Me.cmb080BRIVIVEL180F010.CanInput = False                     '死亡場所
                     Me.txt082BRIVIVEL180F010.CanInput = False

@@ -100,7 +100,7 @@ Partial Public Class BRIVIVEL180F010
         Me._patientno = pPatientNo
         Me._prdmode = 0
 
-        ' C_OPEN_MODE_0 is used when there is no patient number, C_OPEN_MODE_1 when there is one.
+        ' NoPatientNo is used when there is no patient number, PatientNo when there is one.
         If String.IsNullOrEmpty(pPatientNo) Then
             Me._openmode = Enum_BRIVIVEL000F030_OpenMode.NoPatientNo
         Else
@@ -386,7 +386,7 @@ Partial Public Class BRIVIVEL180F010
 
                 ' The calling screen is selected before backForm so that focus returns to it.
                 Call CType(_frm, Control).Select()
-                ' Only a return flag equal to C_RET_1 reports success (True) to the calling
+                ' Only a return flag equal to OK reports success (True) to the calling
                 ' screen. Any other value, including one never set, reports False with the same
                 ' return data.
                 If _retFlg = CStr(Enum_FormReturn.OK) Then
@@ -455,7 +455,7 @@ Partial Public Class BRIVIVEL180F010
             ' Load.
             If _exemode <> Enum_BRIVIVEL000F030_ExeMode.Ref Then
 
-                ' Only C_RET_1 or C_RET_2 opens the count, years and box fields. Any other text,
+                ' Only Smoking or Smoked opens the count, years and box fields. Any other text,
                 ' including empty, locks them again.
                 Select Case cmb015BRIVIVEL180F010.Text
                     Case CStr(clsConst.Enum_SmokingChk.Smoking), CStr(clsConst.Enum_SmokingChk.Smoked)

@@ -124,7 +124,7 @@ Partial Public Class BRIVIVEL180F010
                     '呼元判定
                     '状況経緯入力画面
                     If ret = Enum_FormReturn.OK Then
-                        ' On RTN_OK the value must be a datQUAVOTEC_BASICINFO_OneRec; any other type
+                        ' On OK the value must be a datQUAVOTEC_BASICINFO_OneRec; any other type
                         ' makes CType throw.
                         Dim rc2 As TELREMEX.datQUAVOTEC_BASICINFO_OneRec = CType(de.Value, TELREMEX.datQUAVOTEC_BASICINFO_OneRec)
                         '患者番号

@@ -44,7 +44,7 @@ Partial Public Class BRIVIVEL180F010
             '   死亡情報
             datDeathOneRec = cliLORRIRIA_DEATH.getDeathOneRec(txt047BRIVIVEL000F030.Text)
             ' With no basic-info row, the screen switches to Add and the button settings below are
-            ' left untouched. With a row, EN_EXEMODE.Ref is kept as is and every other mode
+            ' left untouched. With a row, Ref is kept as is and every other mode
             ' becomes Upd.
             If dtbBasicInfoDa Is Nothing OrElse dtbBasicInfoDa.Rows.Count = 0 Then
                 '   患者情報の取得結果が０件の場合

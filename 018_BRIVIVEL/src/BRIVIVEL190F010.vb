@@ -373,8 +373,8 @@ Partial Public Class BRIVIVEL190F010
             db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)
 
             Select Case True
-                ' Back gives "text%", Front gives "%text", FrontBack gives "%text%", and Match
-                ' uses the text as typed. For example, "ABC" with FrontBack becomes "%ABC%".
+                ' PrefixMatch gives "text%", BackwardMatch "%text", BroadMatch "%text%", and ExactMatch
+                ' uses the text as typed. For example, "ABC" with BroadMatch becomes "%ABC%".
                 Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.PrefixMatch
                     par_back = "%"
                 Case Me.lik025BRIVIVEL190F010.MatchingCriteria = BT_Like.Enum_MatchingCriteria.BackwardMatch

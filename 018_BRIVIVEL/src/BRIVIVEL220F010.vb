@@ -31,12 +31,12 @@ Public Class BRIVIVEL220F010
     Private _Para As String
     Private _VarianceCode As String
     ''' <summary>
-    ''' This is handed to the owner on close when fret is not RET_CAN.
+    ''' This is handed to the owner on close when fret is not CANSEL.
     ''' </summary>
     Private _ReasonOneRec As DictionaryEntry
 
     ''' <summary>
-    ''' Set to RET_OK by UpdProc and to RET_CAN by EndProc. FormClosing reads it.
+    ''' Set to OK by UpdProc and to CANSEL by EndProc. FormClosing reads it.
     ''' </summary>
     Private fret As frmBase.Enum_FormReturn
     Private OwnerForm As TELREMEX.frmBase
@@ -440,7 +440,7 @@ Public Class BRIVIVEL220F010
                 showMsg("E0020", New String() {"理由を選択", Nothing})
                 Exit Sub
             End If
-            ' fret must be RET_OK before Close. FormClosing uses it to decide whether the owner
+            ' fret must be OK before Close. FormClosing uses it to decide whether the owner
             ' gets the chosen reason.
             fret = frmBase.Enum_FormReturn.OK
             getReturnReason()
@@ -659,7 +659,7 @@ Public Class BRIVIVEL220F010
 
 #Region "終了処理"
     ''' <summary>
-    ''' fret is set to RET_CAN before the base ends the form, so FormClosing returns no record.
+    ''' fret is set to CANSEL before the base ends the form, so FormClosing returns no record.
     ''' </summary>
     Public Overrides Sub EndProc()
         log(clsSysMst.logLevel.DBG, Reflection.MethodBase.GetCurrentMethod.Name, "終了処理 Start")

@@ -1034,18 +1034,18 @@ Public Class BRIVIVEL230F010
             db.setParamDa("@SEARCH_CD", clsDB.Enum_dbType.dbNVarChar)          '検索コード
 
             Select Case True
-                ' PartialMatching puts the wildcard only after the text, so "250" becomes "250%"
+                ' PrefixMatch puts the wildcard only after the text, so "250" becomes "250%"
                 ' and matches values that start with it. Load and INPUT_SEARCH mode both set this
                 ' as the default.
                 Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.PrefixMatch)
                     ' 前方一致
                     WILDCHAR_R = WILDCARDCHAR
-                ' BackwardMatching puts the wildcard in front, so "250" becomes "%250" and matches
+                ' BackwardMatch puts the wildcard in front, so "250" becomes "%250" and matches
                 ' values that end with it.
                 Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BackwardMatch)
                     ' 後方一致
                     WILDCHAR_L = WILDCARDCHAR
-                ' ForwardMatching puts the wildcard on both sides, so "250" becomes "%250%" and
+                ' BroadMatch puts the wildcard on both sides, so "250" becomes "%250%" and
                 ' matches values that contain it anywhere.
                 Case CBool(Me.lik013BRIVIVEL230F010.MatchingCriteria = TELREMEX.BT_Like.Enum_MatchingCriteria.BroadMatch)
                     '前後方一致

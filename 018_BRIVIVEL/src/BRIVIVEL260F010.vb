@@ -469,7 +469,7 @@ Partial Public Class BRIVIVEL260F010
             ' did not run.
             b_through = True
 
-            ' Once validation passes, the return value becomes RET_OK even if the checks below add
+            ' Once validation passes, the return value becomes OK even if the checks below add
             ' errors. Closing then hands the combo text back to the owner.
             If Me.ValidateChildren = True Then
                 'クリックされたのは確定

@@ -202,7 +202,7 @@ Public NotInheritable Class clsLORRIRIA_TEST : Implements IDisposable
     ''' <remarks></remarks>
     Public Function getTestRecFromDataRow(ByVal pRow As DataRow) As datLORRIRIA_TEST_OneRec
 
-        ' Logs at DEBUG_INFO on every call, so mapping a table row by row writes one log entry per
+        ' Logs at DBG on every call, so mapping a table row by row writes one log entry per
         ' row.
         logEx(logLevel.DBG _
             , Me.GetType.Assembly.GetName.Name _

@@ -223,9 +223,9 @@ Public Class clsLTM_MNGITEMMNGSTATUS
     '---------------------------------------------------------------------------
     Public Function getDefaultMngStatus_Cd(strMngItem_Cd As String, MngItemStat_Fix3 As clsConst.Enum_MngItemStat_Fix3) As String
 
-        ' The requested FIXED_CD3 value decides which row is chosen. eDefaultSetting looks only
-        ' for an eDefaultSetting row. eDefaultClear looks for an eDefaultClear row and falls back
-        ' to an eDefault row. eDefault looks only for an eDefault row. Any other value yields an
+        ' The requested FIXED_CD3 value decides which row is chosen. Receiving looks only
+        ' for a Receiving row. NotReciving looks for a NotReciving row and falls back
+        ' to an Imp row. Imp looks only for an Imp row. Any other value yields an
         ' empty string.
         Try
             '項目、ステータスマスタ全件取得
@@ -266,8 +266,8 @@ Public Class clsLTM_MNGITEMMNGSTATUS
 
                 End If
 
-                ' eDefaultClear only gets here when no eDefaultClear row was found above, so it
-                ' falls back to the item's eDefault status.
+                ' NotReciving only gets here when no NotReciving row was found above, so it
+                ' falls back to the item's Imp status.
                 Select Case MngItemStat_Fix3
                     Case clsConst.Enum_MngItemStat_Fix3.NotReciving, clsConst.Enum_MngItemStat_Fix3.Imp
 

@@ -1134,7 +1134,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                                 End If
                                 Select Case Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1TEXT_FLG")
                                     Case TELREMEX.clsConst.Enum_DivType_Flg.Cmb_Type
-                                        ' Only a stored code equal to Enum_En_ENV_KBN_4.ke
+                                        ' Only a stored code equal to LastDept
                                         ' takes the value from basic info; other codes give an
                                         ' empty value.
                                         If Me.rowLTM_MNGITEM_DEFINITION.Item("DIV1_CD").ToString = CStr(TELREMEX.clsConst.Enum_MngDefMstGetFrom.LastDept) Then
@@ -1647,7 +1647,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
 
     ''' <summary>
     ''' Same structure as getHspMain. The two flags only narrow the result to rows where the
-    ''' column equals True_Flg; passing False does not select rows where it is false.
+    ''' column equals CheckOn; passing False does not select rows where it is false.
     ''' </summary>
     Private Function getChMain(ByVal pDb As TELREMEX.clsDB _
                                 , ByVal strPatient_No As String _

@@ -399,7 +399,7 @@ Public Class clsXTM_ITMSEL_LIST
                                     setSqlParam(db, Enum_SqlParam.sqlIns_SELECTLIST, pScreenCd, pGridcd, pUserId)
 
                                     db.setVal("@KEY_NO", oColumn.Name)
-                                    ' Visible is stored as eOn_Flg and hidden as 0, which
+                                    ' Visible is stored as CheckOn and hidden as 0, which
                                     ' setDispClm reads back as visible and hidden.
                                     db.setVal("@CHKSTATE", IIf(oColumn.Visible, TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn, 0), False)
                                     ' Stores the grid's zero-based DisplayIndex; reading back
