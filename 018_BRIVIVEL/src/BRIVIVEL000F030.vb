@@ -25,7 +25,7 @@ Public Class BRIVIVEL000F030
     ''' <summary>呼び出し時の患者番号</summary>
     Protected _patientno As String = Nothing
     ''' <summary>操作種別</summary>
-    Protected _prdmode As Integer = 0
+    Protected _prdmode As Integer = Enum_BRIVIVEL000F030_PrdMode.prdM
     ''' <summary>遷移元種別</summary>
     Protected _openmode As Integer = 0
     ''' <summary>画面操作種別</summary>

@@ -98,7 +98,7 @@ Partial Public Class BRIVIVEL180F010
 
         ' The patient number is kept as given. Nothing or empty means a new record.
         Me._patientno = pPatientNo
-        Me._prdmode = 0
+        Me._prdmode = Enum_BRIVIVEL000F030_PrdMode.prdM
 
         ' NoPatientNo is used when there is no patient number, PatientNo when there is one.
         If String.IsNullOrEmpty(pPatientNo) Then
