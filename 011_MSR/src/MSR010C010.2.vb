@@ -1,4 +1,0 @@
-Partial Public Class MSR010C010
-    Inherits MSR000C020
-
-End Class
