@@ -7,9 +7,9 @@ Partial Public Class MSR050F020
 
 #Region "フィールド"
 
-    '2013/10/28 タスク #1633 ---------------------------------------- START
+    '2013/10/28 ---------------------------------------- START
     Private makeWork As Boolean = True
-    '2013/10/28 タスク #1633 ---------------------------------------- E N D
+    '2013/10/28 ---------------------------------------- E N D
 
     Private makeWorkExcel As Boolean = True
     ''' <summary>

@@ -71,7 +71,7 @@ Public NotInheritable Class clsMSRSearchOut
     ''' 検索条件クラス
     ''' </summary>
     Public Class clsCondition
-        Public TableCd As Enum_Tbl_CD '20130926 \From Bg/#10941
+        Public TableCd As Enum_Tbl_CD
         Public SqlSnt As String      '09DEC2013ADD
         Public TabName As String  '表示項目
         Public ItemName As String '検索項目
@@ -120,7 +120,7 @@ Public NotInheritable Class clsMSRSearchOut
     Public Sql As String                 'SQL文
     Public DbParam As New List(Of clsDbParam)   'パラメータ情報
     Public Control As New List(Of clsControl)  'コントロール情報
-    Public Condition As New List(Of clsCondition)  '20130926 \追加 Bg #10941　検索条件情報クラス
+    Public Condition As New List(Of clsCondition)  '20130926 \追加　検索条件情報クラス
     ''' <summary>
     ''' New does not create Info, so it stays Nothing until a caller assigns it.
     ''' </summary>
@@ -143,7 +143,7 @@ Public NotInheritable Class clsMSRSearchOut
 
         Me.WorkSql = Nothing
 
-        ' 20150203 ADD START #10992 WARD管理 病棟リストが重複して表示される
+        ' 20150203 ADD START WARD管理 病棟リストが重複して表示される
         ' Clearした後に、Nothingにしないとインスタンスは残るため、Nothing代入を先に行ってはならない
         If Me.WorkParam IsNot Nothing Then
             ' Clear empties the list object itself, so any other reference to it also sees it
@@ -151,7 +151,7 @@ Public NotInheritable Class clsMSRSearchOut
             Me.WorkParam.Clear()
             Me.WorkParam = Nothing
         End If
-        ' 20150203 ADD END #10992 WARD管理 病棟リストが重複して表示される
+        ' 20150203 ADD END WARD管理 病棟リストが重複して表示される
 
         If not Me.DbParam Is nothing Then
             Me.DbParam.clear
@@ -163,7 +163,7 @@ Public NotInheritable Class clsMSRSearchOut
             Me.Control = Nothing
         End If
 
-        '20130926 \追加 Bg #10941
+        '20130926 \追加
         If not Me.Condition Is nothing Then
             Me.Condition.clear
             Me.Condition = Nothing
@@ -196,7 +196,7 @@ Public NotInheritable Class clsMSRSearchOut
         Me.DbParam.Clear()
         Me.WorkParam.Clear()
         Me.Control.Clear()
-        Me.Condition.Clear() '20130926 \追加 Bg #10941
+        Me.Condition.Clear() '20130926 \追加
         Me.TableList.Clear()  
     End Sub
 
