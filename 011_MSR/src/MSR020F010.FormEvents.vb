@@ -42,18 +42,18 @@ Partial Public Class MSR020F010
                             .DataSource = dtLENDITEM.Copy
                             ' ドロップダウン幅設定
                             .setDropDownWidth()
-                            '▼0000044 移転時の表示不具合修正
+                            '▼移転時の表示不具合修正
                             .SelectedIndex = 0
-                            '▲0000044 移転時の表示不具合修正
+                            '▲移転時の表示不具合修正
                         End With
                         ' This combo feeds btn062, btn063 and btn064.
                         With cmb061MSR020F010
                             .DataSource = dtLENDITEM.Copy
                             ' ドロップダウン幅設定
                             .setDropDownWidth()
-                            '▼0000044 移転時の表示不具合修正
+                            '▼移転時の表示不具合修正
                             .SelectedIndex = 0
-                            '▲0000044 移転時の表示不具合修正
+                            '▲移転時の表示不具合修正
                         End With
                     Else
                         cmb057MSR020F010.Enabled = False
@@ -246,7 +246,7 @@ Partial Public Class MSR020F010
                 ' 検索条件を復元
                 LoadLastValue(LastValueCtl, Nothing)
 
-                '▼0000269 画面項目の編集許可範囲について(20180329)_2
+                '▼画面項目の編集許可範囲について(20180329)_2
                 If chk078MSR020F010.Visible = False Then
                     ' The restore above can check a hidden item. Clearing it must come after
                     ' LoadLastValue, or the restored value would overwrite it.
@@ -272,7 +272,7 @@ Partial Public Class MSR020F010
                         chk082MSR020F010.Checked) Then
                     chk078MSR020F010.Checked = True
                 End If
-                '▲0000269 画面項目の編集許可範囲について(20180329)_2
+                '▲画面項目の編集許可範囲について(20180329)_2
 
             End If
 

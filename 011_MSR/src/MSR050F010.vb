@@ -241,12 +241,12 @@ Public Class MSR050F010
     Protected Overrides Function getGridData() As DataTable
         log(clsSysMst.logLevel.DBG, "getGridData", "一覧データ取得 START") 'INSERT 2012/07/21
 
-        '課題No26対応 2012/08/10 メソッド設計書№2 ADD Start
+        '2012/08/10 ADD Start
         Dim da As BRIVIVEL.clsMTM_LENDITEM = Nothing
         ' This holds the lending-item master row read inside the inner block. It is declared here
         ' so the outer Finally can dispose it whichever branch ran.
         Dim dt As DataTable = Nothing
-        '課題No26対応 2012/08/10 メソッド設計書№2 ADD End
+        '2012/08/10 ADD End
 
         Dim dtGrid As DataTable
         Dim db As TELREMEX.clsDB = Nothing
@@ -256,9 +256,9 @@ Public Class MSR050F010
 
 
         Try
-            '課題No26対応 2012/08/10 メソッド設計書№2 ADD Start
+            '2012/08/10 ADD Start
             da = New BRIVIVEL.clsMTM_LENDITEM
-            '課題No26対応 2012/08/10 メソッド設計書№2 ADD End
+            '2012/08/10 ADD End
 
 
             dtGrid = New DataTable()
@@ -268,7 +268,7 @@ Public Class MSR050F010
             Try
                 db = New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
 
-                '課題No26対応 2012/08/10 メソッド設計書№2 UPR Start
+                '2012/08/10 UPR Start
                 '科カルテ対応 2012/08/09 追加ココから ------------------------------------------------------------------------------------------------
                 'マスタのキャッシュでOK
 
@@ -682,7 +682,7 @@ Public Class MSR050F010
                                   " AND 0                     = l.HSP_HISTORY_NO" & _
                                   " AND 0                     = l.CH_NO"), False)
                 End If
-                '課題No26対応 2012/08/10 メソッド設計書№2 UPR End
+                '2012/08/10 UPR End
 
 
                 setSearchDbParam(db, True)
@@ -731,14 +731,14 @@ Public Class MSR050F010
             ' disposes the lending-item table.
             Throw
         Finally
-            '課題No26対応 2012/08/10 メソッド設計書№2 ADD Start
+            '2012/08/10 ADD Start
             da = Nothing
 
             If Not dt Is Nothing Then
                 dt.Dispose()
             End If
             dt = Nothing
-            '課題No26対応 2012/08/10 メソッド設計書№2 ADD End
+            '2012/08/10 ADD End
         End Try
     End Function
 

@@ -34,7 +34,6 @@ Partial Public Class MSR050F020
         ' Excel実行ファイル名の設定
         ExcelID(0) = "MRP050E020"
         ExcelID(1) = "MRP050E030"
-        '20130524　障害No.292対応
         CsvFile = "BT4KA0.CSV"
         DelWorkKey = clsMRPCOMMON.ENUM_SQL_DEL_WORK.MRP050
 
