@@ -70,7 +70,7 @@ Public Class MSR040F020
             Cursor = Cursors.WaitCursor
 
             ' Preview versus print is decided by the sender's control name, so renaming
-            ' btn027MSR000F030 turns preview into print.
+            ' btn027MSR000F030 turns print into preview.
             Dim bPreview As Boolean = (sender.name = "btn027MSR000F030")
 
             ' Cases are tested in order and the first checked radio wins; if none matches, nothing

@@ -97,7 +97,7 @@ Public Class MSR100F020
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Both buttons share this handler; only btn027MSR000F030 runs it as a preview.
+            ' Both buttons share this handler; only btn027MSR000F030 runs it as a print.
             IsPrv = (sender.name = "btn027MSR000F030")
 
             Select Case True

@@ -38,7 +38,7 @@ Public Class MSR130F020
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Only the btn027MSR000F030 button prints directly; any other button shows a preview.
+            ' Only the btn027MSR000F030 button shows a preview; any other button prints directly.
             Dim blnPrev As Boolean = CBool(IIf(sender.name = "btn027MSR000F030", False, True))
 
             Select Case True

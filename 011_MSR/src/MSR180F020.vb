@@ -70,7 +70,7 @@ Public Class MSR180F020
 
             Dim flgPrev As Boolean = False
 
-            ' Button 027 is preview and button 026 prints; Name is read late-bound from sender.
+            ' Button 027 prints and button 026 is preview; Name is read late-bound from sender.
             If sender.name = "btn027MSR000F030" Then
                 flgPrev = True
             End If
