@@ -68,13 +68,13 @@ Public Class MSR030F020
 
             ' Preview and Excel buttons share this handler, and the sender's name picks the
             ' output, so renaming the button changes behaviour.
-            Dim isUseExcel As Boolean = sender.name = "btn027MSR000F030"
+            Dim printFlg As Boolean = sender.name = "btn027MSR000F030"
 
             '   別画面でPreViewを呼び出し
             Select Case True
                 Case rdo014MSR000F030.Checked
                     '患者基本情報一覧表印刷
-                    Using report = New MRP030R010(Me, isUseExcel, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
+                    Using report = New MRP030R010(Me, printFlg, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If report.exeReport() Then
                             ' Cleared only when exeReport returns True, so a failed run rebuilds
                             ' the work data next time.
@@ -83,14 +83,14 @@ Public Class MSR030F020
                     End Using
                 Case rdo015MSR000F030.Checked
                     '患者基本情報一覧表印刷
-                    Using report = New MRP030R020(Me, isUseExcel, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
+                    Using report = New MRP030R020(Me, printFlg, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If report.exeReport() Then
                             makeWork(0) = False
                         End If
                     End Using
                 Case rdo016MSR000F030.Checked
                     ' Only this variant takes the second flag and the search number.
-                    Using report = New MRP030R030(Me, isUseExcel, pDgvList, getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0), makeWork(1), pSearchNo)
+                    Using report = New MRP030R030(Me, printFlg, pDgvList, getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0), makeWork(1), pSearchNo)
                         If report.exeReport() Then
                             makeWork(0) = False
                             makeWork(1) = False

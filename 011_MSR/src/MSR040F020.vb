@@ -71,13 +71,13 @@ Public Class MSR040F020
 
             ' Preview versus print is decided by the sender's control name, so renaming
             ' btn027MSR000F030 turns print into preview.
-            Dim bPreview As Boolean = (sender.name = "btn027MSR000F030")
+            Dim printFlg As Boolean = (sender.name = "btn027MSR000F030")
 
             ' Cases are tested in order and the first checked radio wins; if none matches, nothing
             ' is printed.
             Select Case True
                 Case rdo014MSR000F030.Checked '入退院一覧表
-                    Using rpt As New MRP.MRP040R010(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R010(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -117,7 +117,7 @@ Public Class MSR040F020
                             wBreak = MRP.MRP040R020.ENUM_REPORT_BREAK.DOCTOR_CD
                     End Select
 
-                    Using rpt As New MRP.MRP040R020(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R020(Me, printFlg, pDgvList _
                                                     , getPrnTitle(wTitle), rdo006MSR000F030.Checked, makeWork(0), wBreak)
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -125,7 +125,7 @@ Public Class MSR040F020
                     End Using
 
                 Case rdo016MSR000F030.Checked '入退院一覧表	
-                    Using rpt As New MRP.MRP040R030(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R030(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -133,7 +133,7 @@ Public Class MSR040F020
                     End Using
 
                 Case rdo020MSR000F030.Checked '入退院一覧表（詳細・病名・手術）
-                    Using rpt As New MRP.MRP040R070(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R070(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo020MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -141,7 +141,7 @@ Public Class MSR040F020
                     End Using
 
                 Case rdo021MSR000F030.Checked '入退院一覧表（詳細・死亡）
-                    Using rpt As New MRP.MRP040R080(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R080(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo021MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -149,7 +149,7 @@ Public Class MSR040F020
                     End Using
 
                 Case rdo022MSR000F030.Checked '入退院一覧表（詳細・病名・死亡）
-                    Using rpt As New MRP.MRP040R090(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R090(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo022MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -157,7 +157,7 @@ Public Class MSR040F020
                     End Using
 
                 Case rdo023MSR000F030.Checked '入退院情報（前回と今回）	
-                    Using rpt As New MRP.MRP040R100(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R100(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo023MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(0))
                         If rpt.exeReport Then
                             makeWork(0) = False
@@ -165,7 +165,7 @@ Public Class MSR040F020
                     End Using
 
                 Case rdo024MSR000F030.Checked '入退院情報（すべて）	
-                    Using rpt As New MRP.MRP040R110(Me, bPreview, pDgvList _
+                    Using rpt As New MRP.MRP040R110(Me, printFlg, pDgvList _
                                                     , getPrnTitle(rdo024MSR000F030.Text), rdo006MSR000F030.Checked, makeWork(1))
                         If rpt.exeReport Then
                             makeWork(1) = False

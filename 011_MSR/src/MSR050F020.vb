@@ -67,14 +67,14 @@ Partial Public Class MSR050F020
 
             'プレビューか否か
             ' 表中央のボタン
-            Dim previewFlg As Boolean = (sender.name = "btn027MSR000F030")
+            Dim printFlg As Boolean = (sender.name = "btn027MSR000F030")
 
             ' The first checked option wins. If none is checked, nothing is produced.
             Select Case True
                 Case rdo014MSR000F030.Checked
                     ' makeWork is shared by every print report. After any report succeeds, later
                     ' print runs get False, whichever report is chosen.
-                    Using poMRP050R010 As New MRP050R010(Me, previewFlg, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using poMRP050R010 As New MRP050R010(Me, printFlg, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If poMRP050R010.exeReport Then
                             makeWork = False
                         End If
@@ -83,7 +83,7 @@ Partial Public Class MSR050F020
                     If chk001MSR050F020.Checked Then
                         breakEnum = MRP050R020.ENUM_REPORT_BREAK.PATIENT_NO
                     End If
-                    Using oMRP050R020 As New MRP050R020(Me, previewFlg, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, breakEnum)
+                    Using oMRP050R020 As New MRP050R020(Me, printFlg, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, breakEnum)
                         If oMRP050R020.exeReport Then
                             makeWork = False
                         End If
@@ -91,25 +91,25 @@ Partial Public Class MSR050F020
 
                     '2014/03/18　追加実装　START
                 Case rdo016MSR000F030.Checked
-                    Using oMRP050R030 As New MRP050R030(Me, previewFlg, pDgvList, getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using oMRP050R030 As New MRP050R030(Me, printFlg, pDgvList, getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If oMRP050R030.exeReport Then
                             makeWork = False
                         End If
                     End Using
                 Case rdo017MSR000F030.Checked
-                    Using oMRP050R020 As New MRP050R020(Me, previewFlg, pDgvList, getPrnTitle(rdo017MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, C_ENUM_REPORT_BREAK)
+                    Using oMRP050R020 As New MRP050R020(Me, printFlg, pDgvList, getPrnTitle(rdo017MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, C_ENUM_REPORT_BREAK)
                         If oMRP050R020.exeReport Then
                             makeWork = False
                         End If
                     End Using
                 Case rdo018MSR000F030.Checked
-                    Using oMRP050R020 As New MRP050R020(Me, previewFlg, pDgvList, getPrnTitle(rdo018MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, H_ENUM_REPORT_BREAK)
+                    Using oMRP050R020 As New MRP050R020(Me, printFlg, pDgvList, getPrnTitle(rdo018MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, H_ENUM_REPORT_BREAK)
                         If oMRP050R020.exeReport Then
                             makeWork = False
                         End If
                     End Using
                 Case rdo019MSR000F030.Checked
-                    Using oMRP050R020 As New MRP050R020(Me, previewFlg, pDgvList, getPrnTitle(rdo019MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, K_ENUM_REPORT_BREAK)
+                    Using oMRP050R020 As New MRP050R020(Me, printFlg, pDgvList, getPrnTitle(rdo019MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, K_ENUM_REPORT_BREAK)
                         If oMRP050R020.exeReport Then
                             makeWork = False
                         End If
@@ -117,25 +117,25 @@ Partial Public Class MSR050F020
                     '2014/03/18　追加実装　END
 
                 Case rdo020MSR000F030.Checked
-                    Using oMRP050R070 As New MRP050R070(Me, previewFlg, pDgvList, getPrnTitle(rdo020MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using oMRP050R070 As New MRP050R070(Me, printFlg, pDgvList, getPrnTitle(rdo020MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If oMRP050R070.exeReport Then
                             makeWork = False
                         End If
                     End Using
                 Case rdo021MSR000F030.Checked
-                    Using oMRP050R080 As New MRP050R080(Me, previewFlg, pDgvList, getPrnTitle(rdo021MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using oMRP050R080 As New MRP050R080(Me, printFlg, pDgvList, getPrnTitle(rdo021MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If oMRP050R080.exeReport Then
                             makeWork = False
                         End If
                     End Using
                 Case rdo022MSR000F030.Checked
-                    Using oMRP050R090 As New MRP050R090(Me, previewFlg, pDgvList, getPrnTitle(rdo022MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using oMRP050R090 As New MRP050R090(Me, printFlg, pDgvList, getPrnTitle(rdo022MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If oMRP050R090.exeReport Then
                             makeWork = False
                         End If
                     End Using
                 Case rdo023MSR000F030.Checked
-                    Using oMRP050R100 As New MRP050R100(Me, previewFlg, pDgvList, getPrnTitle(rdo023MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using oMRP050R100 As New MRP050R100(Me, printFlg, pDgvList, getPrnTitle(rdo023MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If oMRP050R100.exeReport Then
                             makeWork = False
                         End If
@@ -147,7 +147,7 @@ Partial Public Class MSR050F020
                         makeWork = True
                     End If
 
-                    Using oMRP050R110 As New MRP050R110(Me, previewFlg, pDgvList, getPrnTitle(rdo024MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using oMRP050R110 As New MRP050R110(Me, printFlg, pDgvList, getPrnTitle(rdo024MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If oMRP050R110.exeReport Then
                             makeWork = False
                             ' The privacy setting is recorded only on success, so a failed run
@@ -157,7 +157,7 @@ Partial Public Class MSR050F020
                     End Using
                 Case rdo025MSR000F030.Checked
                     ' Excel uses its own flag, so print runs never clear or set it.
-                    Using oMRP050E010 As New MRP050E010(Me, previewFlg, pDgvList, getPrnTitle(rdo025MSR000F030.Text), rdo006MSR000F030.Checked, makeWorkExcel)
+                    Using oMRP050E010 As New MRP050E010(Me, printFlg, pDgvList, getPrnTitle(rdo025MSR000F030.Text), rdo006MSR000F030.Checked, makeWorkExcel)
                         If oMRP050E010.exeExcel Then
                             makeWorkExcel = False
                         End If

@@ -47,12 +47,12 @@ Public Class MSR060F020
             Me.Cursor = Cursors.WaitCursor
             ' Both buttons share this handler. Only btn027MSR000F030 gives True, and any other
             ' sender gives False.
-            Dim bln006 As Boolean = CBool(sender.name = "btn027MSR000F030")
+            Dim printFlg As Boolean = CBool(sender.name = "btn027MSR000F030")
             ' The first checked radio button wins. If neither is checked, the click does nothing.
             Select Case True
                 '1
                 Case rdo014MSR000F030.Checked
-                    Using o As New MRP.MRP060R010(Me, bln006, Me.pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using o As New MRP.MRP060R010(Me, printFlg, Me.pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If o.exeReport = True Then '一覧の表示処理の呼び出し
                             ' One flag serves both report types, so a success with one list also
                             ' sends False to the other.
@@ -61,7 +61,7 @@ Public Class MSR060F020
                     End Using
                     '2
                 Case rdo015MSR000F030.Checked
-                    Using o As New MRP.MRP060R020(Me, bln006, Me.pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork) '詳細
+                    Using o As New MRP.MRP060R020(Me, printFlg, Me.pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork) '詳細
                         If o.exeReport = True Then '一覧の表示処理の呼び出し
                             makeWork = False
                         End If

@@ -42,13 +42,13 @@ Partial Public Class MSR070F020
             Me.Cursor = Cursors.WaitCursor
 
             '処理モード設定：印刷(F11)の場合はTrueを設定
-            Dim pMode As Boolean = sender.name = "btn027MSR000F030"
+            Dim printFlg As Boolean = sender.name = "btn027MSR000F030"
 
             ' The first checked radio button picks the report; if neither is checked, nothing is
             ' printed.
             Select Case True
                 Case rdo014MSR000F030.Checked
-                    Using rpt014 As New MRP.MRP070R010(Me, pMode, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using rpt014 As New MRP.MRP070R010(Me, printFlg, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If rpt014.exeReport Then
                             ' Cleared only when exeReport returns True, so a failed run rebuilds
                             ' the work data next time.
@@ -57,7 +57,7 @@ Partial Public Class MSR070F020
                     End Using
 
                 Case rdo015MSR000F030.Checked
-                    Using rpt015 As New MRP.MRP070R020(Me, pMode, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using rpt015 As New MRP.MRP070R020(Me, printFlg, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If rpt015.exeReport Then
                             makeWork = False
                         End If

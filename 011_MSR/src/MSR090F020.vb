@@ -34,12 +34,12 @@ Partial Public Class MSR090F020
         log(clsSysMst.logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Both buttons share this handler, and only the btn027 click sets isNext.
-            Dim isNext = (sender.name = "btn027MSR000F030")
+            ' Both buttons share this handler, and only the btn027 click sets printFlg.
+            Dim printFlg = (sender.name = "btn027MSR000F030")
             Select Case True
                 Case rdo014MSR000F030.Checked
                     '検査情報一覧表出力*******************************************************************
-                    Using MRP090R010 As New MRP.MRP090R010(Me, isNext, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
+                    Using MRP090R010 As New MRP.MRP090R010(Me, printFlg, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         If MRP090R010.exeReport Then
                             ' The work data stays valid after a successful report, so only a
                             ' failed report rebuilds it on the next print.

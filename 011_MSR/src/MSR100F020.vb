@@ -91,14 +91,14 @@ Public Class MSR100F020
     ''' 印刷ボタンクリックイベント
     ''' </summary>
     Private Sub btnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn026MSR000F030.Click, btn027MSR000F030.Click
-        Dim IsPrv As Boolean
+        Dim printFlg As Boolean
 
         log(logLevel.NRM, "btnPrt_Click", "印刷プレビューボタンクリックイベント START")
 
         Try
             Me.Cursor = Cursors.WaitCursor
             ' Both buttons share this handler; only btn027MSR000F030 runs it as a print.
-            IsPrv = (sender.name = "btn027MSR000F030")
+            printFlg = (sender.name = "btn027MSR000F030")
 
             Select Case True
                 Case rdo014MSR000F030.Checked
@@ -110,7 +110,7 @@ Public Class MSR100F020
                     End If
 
 
-                    Using MRP100R010 = New MRP.MRP100R010(Me, IsPrv, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, 1)
+                    Using MRP100R010 = New MRP.MRP100R010(Me, printFlg, pDgvList, getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, 1)
                         If MRP100R010.exeReport Then
                             ' After a successful run, printing the same page again reuses the
                             ' existing work data.
@@ -123,7 +123,7 @@ Public Class MSR100F020
                         wrkPage = 2     '選択したテンプレート
                     End If
 
-                    Using MRP100R010 = New MRP.MRP100R010(Me, IsPrv, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, 2)
+                    Using MRP100R010 = New MRP.MRP100R010(Me, printFlg, pDgvList, getPrnTitle(rdo015MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, 2)
                         If MRP100R010.exeReport Then
                             makeWork = False    '作表フラグ
                         End If
@@ -133,7 +133,7 @@ Public Class MSR100F020
                         makeWork = True '作表フラグ
                         wrkPage = 3     '選択したテンプレート
                     End If
-                    Using MRP100R010 = New MRP.MRP100R010(Me, IsPrv, pDgvList, getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, 3)
+                    Using MRP100R010 = New MRP.MRP100R010(Me, printFlg, pDgvList, getPrnTitle(rdo016MSR000F030.Text), rdo006MSR000F030.Checked, makeWork, 3)
                         If MRP100R010.exeReport Then
                             makeWork = False    '作表フラグ
                         End If

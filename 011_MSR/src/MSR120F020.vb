@@ -70,14 +70,14 @@ Public Class MSR120F020
             'カーソル
             Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-            Dim bProcess As Boolean
+            Dim printFlg As Boolean
 
             ' The name is read late-bound from sender. Only btn027 sets True; btn026, the other
             ' handled button, sets False.
             If sender.name = "btn027MSR000F030" Then
-                bProcess = True
+                printFlg = True
             Else
-                bProcess = False
+                printFlg = False
             End If
 
             'MRP120 帳票生成クラスのオブジェクト生成
@@ -85,7 +85,7 @@ Public Class MSR120F020
                 ' The current flag is passed in so the report knows whether to rebuild the work
                 ' data. Using disposes the report object even when exeReport throws.
                 Using oMRP120R010 = New MRP.MRP120R010(Me, _
-                                                       bProcess, _
+                                                       printFlg, _
                                                        Me.pDgvList, _
                                                        getPrnTitle(rdo014MSR000F030.Text), _
                                                        rdo006MSR000F030.Checked, _

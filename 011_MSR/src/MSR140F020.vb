@@ -56,14 +56,14 @@ Public Class MSR140F020
             Cursor = Cursors.WaitCursor
 
             'ボタンにより動作を分岐
-            Dim isAssist As Boolean = (sender.name = "btn027MSR000F030")   'プレビューか直接印刷かの判定に使用する
+            Dim printFlg As Boolean = (sender.name = "btn027MSR000F030")   'プレビューか直接印刷かの判定に使用する
 
             '帳票の選択
             Select Case True
                 Case rdo014MSR000F030.Checked   '救命救急情報一覧
-                    ' isAssist is True only for btn027MSR000F030, matched by control name, so
+                    ' printFlg is True only for btn027MSR000F030, matched by control name, so
                     ' renaming that button changes the mode silently.
-                    Using prt As New MRP.MRP140R010(Me, isAssist, pDgvList, _
+                    Using prt As New MRP.MRP140R010(Me, printFlg, pDgvList, _
                                                     getPrnTitle(rdo014MSR000F030.Text), rdo006MSR000F030.Checked, makeWork)
                         '印刷を実行
                         If prt.exeReport Then

@@ -42,13 +42,13 @@ Partial Public Class MSR150F020
             Cursor = Cursors.WaitCursor
 
             ' Only btn027 previews; btn026 prints.
-            Dim pPrev As Boolean = (sender.name = "btn027MSR000F030")
+            Dim printFlg As Boolean = (sender.name = "btn027MSR000F030")
 
             ' The first checked option wins; with neither checked nothing runs and the flag is
             ' unchanged.
             Select Case True
                 Case Me.rdo014MSR000F030.Checked
-                    Using report As New MRP150R010(Me, pPrev, Me.pDgvList, Me.getPrnTitle(Me.rdo014MSR000F030.Text), Me.rdo006MSR000F030.Checked, Me.makeWork)
+                    Using report As New MRP150R010(Me, printFlg, Me.pDgvList, Me.getPrnTitle(Me.rdo014MSR000F030.Text), Me.rdo006MSR000F030.Checked, Me.makeWork)
                         '印刷処理実行(Then：正常終了　Else：エラー内容表示)
                         If report.exeReport() Then
                             ' The flag stays True until a report succeeds; from then on every
@@ -59,7 +59,7 @@ Partial Public Class MSR150F020
                     End Using
 
                 Case Me.rdo015MSR000F030.Checked
-                    Using report As New MRP150R020(Me, pPrev, Me.pDgvList, Me.getPrnTitle(Me.rdo015MSR000F030.Text), Me.rdo006MSR000F030.Checked, Me.makeWork)
+                    Using report As New MRP150R020(Me, printFlg, Me.pDgvList, Me.getPrnTitle(Me.rdo015MSR000F030.Text), Me.rdo006MSR000F030.Checked, Me.makeWork)
                         '印刷処理実行(Then：正常終了　Else：エラー内容表示)
                         If report.exeReport() Then
                             ' Shares the flag with the plain list, so a success here also makes

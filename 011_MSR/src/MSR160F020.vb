@@ -59,12 +59,12 @@ Public Class MSR160F020
             Cursor = Cursors.WaitCursor
 
             'イベント発生ボタンを判断
-            Dim blnMake As Boolean = CBool(sender.name = "btn027MSR000F030")
+            Dim printFlg As Boolean = CBool(sender.name = "btn027MSR000F030")
             ' Only the first checked report option runs; if none is checked, nothing is produced.
             Select Case True
                 Case rdo014MSR000F030.Checked       '管理物情報一覧表
                     Using refMRP160R010 As New MRP160R010(Me,
-                                           blnMake, pDgvList,
+                                           printFlg, pDgvList,
                                            getPrnTitle(rdo014MSR000F030.Text),
                                            rdo006MSR000F030.Checked,
                                            makeWork(0),
@@ -77,7 +77,7 @@ Public Class MSR160F020
                     End Using
                 Case rdo015MSR000F030.Checked       '管理物情報一覧表（すべて）
                     Using refMRP160R020 As New MRP160R020(Me,
-                                           blnMake, pDgvList,
+                                           printFlg, pDgvList,
                                            getPrnTitle(rdo015MSR000F030.Text),
                                            rdo006MSR000F030.Checked,
                                            makeWork(0),
@@ -88,7 +88,7 @@ Public Class MSR160F020
                     End Using
                 Case rdo016MSR000F030.Checked       '管理物情報一覧表(すべて詳細版）
                     Using refMRP160R030 As New MRP160R030(Me,
-                                           blnMake, pDgvList,
+                                           printFlg, pDgvList,
                                            getPrnTitle(rdo016MSR000F030.Text),
                                            rdo006MSR000F030.Checked,
                                            makeWork(0),
@@ -100,7 +100,7 @@ Public Class MSR160F020
                 ' This report also takes the loan-detail flag, and a success clears both flags.
                 Case rdo020MSR000F030.Checked       '管理物情報一覧表（貸出情報付）「MRP160R040」
                     Using refMRP160R040 As New MRP160R040(Me,
-                                                         blnMake, pDgvList,
+                                                         printFlg, pDgvList,
                                                          getPrnTitle(rdo020MSR000F030.Text),
                                                          rdo006MSR000F030.Checked,
                                                          makeWork(0),

@@ -91,7 +91,7 @@ Public Class MSR170F020
             Me.Cursor = Cursors.WaitCursor
 
             'クリックされたボタンがプレビューの場合Trueを設定
-            Dim prevFlg As Boolean = (sender.name = "btn027MSR000F030")
+            Dim printFlg As Boolean = (sender.name = "btn027MSR000F030")
 
             '-----------------------------------------------------------
             '個別設定部
@@ -102,7 +102,7 @@ Public Class MSR170F020
                 Case rdo014MSR000F030.Checked
                     '印刷処理
                     Dim oReport As New MRP170R010(Me,
-                                                  prevFlg,
+                                                  printFlg,
                                                   Me.pDgvList,
                                                   Me.getPrnTitle(rdo014MSR000F030.Text),
                                                   rdo006MSR000F030.Checked,
@@ -122,7 +122,7 @@ Public Class MSR170F020
                 Case rdo015MSR000F030.Checked
                     '印刷処理
                     Dim oReport As New MRP170R020(Me,
-                                                  prevFlg,
+                                                  printFlg,
                                                   Me.pDgvList,
                                                   Me.getPrnTitle(rdo015MSR000F030.Text),
                                                   rdo006MSR000F030.Checked,
@@ -138,7 +138,7 @@ Public Class MSR170F020
                 Case rdo016MSR000F030.Checked
                     '印刷処理
                     Dim oReport As New MRP170R030(Me,
-                                                  prevFlg,
+                                                  printFlg,
                                                   Me.pDgvList,
                                                   Me.getPrnTitle(rdo016MSR000F030.Text),
                                                   rdo006MSR000F030.Checked,
@@ -154,7 +154,7 @@ Public Class MSR170F020
                 Case rdo020MSR000F030.Checked
                     '印刷処理
                     Dim oReport As New MRP170R040(Me,
-                                                  prevFlg,
+                                                  printFlg,
                                                   Me.pDgvList,
                                                   Me.getPrnTitle(rdo020MSR000F030.Text),
                                                   rdo006MSR000F030.Checked,
@@ -170,7 +170,7 @@ Public Class MSR170F020
                 Case rdo021MSR000F030.Checked
                     '印刷処理
                     Dim oReport As New MRP170R050(Me,
-                                                  prevFlg,
+                                                  printFlg,
                                                   Me.pDgvList,
                                                   Me.getPrnTitle(rdo021MSR000F030.Text),
                                                   rdo006MSR000F030.Checked,

@@ -68,11 +68,11 @@ Public Class MSR180F020
             ''*   処理開始
             ''******************************************************************************
 
-            Dim flgPrev As Boolean = False
+            Dim printFlg As Boolean = False
 
             ' Button 027 prints and button 026 is preview; Name is read late-bound from sender.
             If sender.name = "btn027MSR000F030" Then
-                flgPrev = True
+                printFlg = True
             End If
 
             ' The first checked option wins; with neither option checked, nothing is printed.
@@ -83,7 +83,7 @@ Public Class MSR180F020
                 '************************************************************
                 Case rdo014MSR000F030.Checked
                     Using crpMRP180R010 As New MRP.MRP180R010(Me,
-                                                              flgPrev,
+                                                              printFlg,
                                                               pDgvList,
                                                               getPrnTitle(rdo014MSR000F030.Text),
                                                               rdo006MSR000F030.Checked,
@@ -101,7 +101,7 @@ Public Class MSR180F020
                     '************************************************************
                 Case rdo015MSR000F030.Checked
                     Using crpMRP180R020 As New MRP.MRP180R020(Me,
-                                                              flgPrev,
+                                                              printFlg,
                                                               pDgvList,
                                                               getPrnTitle(rdo015MSR000F030.Text),
                                                               rdo006MSR000F030.Checked,
