@@ -386,7 +386,7 @@ Partial Public Class MSR010F010
 									For I = 1 To rnd.Next(CType(ctlSub, TELREMEX.BT_NumericUpDown).Maximum.ToString.Length)
 										s += rnd.Next(0, 9).ToString()
 									Next
-									.Value = CType(CType(s, String), Decimal)
+									.Value = CType(s, Decimal)
 								Case clsConst.Enum_setTestData.Min
 									.Value = CType(ctlSub, TELREMEX.BT_NumericUpDown).Minimum
 								Case clsConst.Enum_setTestData.Max

@@ -144,7 +144,7 @@ Public Class MSR170F010
 
             ' The upper bound is the base length, so the size is one more than the base list. For example,
             ' 4 base names give 5 slots: indices 0 to 3 are copied and 4 takes the kana column.
-            Dim as2 As String() = New String(CInt(as1.Length) + 1 - 1) {}
+            Dim as2 As String() = New String(as1.Length + 1 - 1) {}
 
             'onExecClmをループ
             Dim i_arr As Integer = 0
