@@ -662,9 +662,7 @@ Public Class MSR000C010
 
             ' clsMSRSearch must have a method named by Func that accepts (control, input, output).
             ' Otherwise InvokeMember throws. Its result replaces the caller's output object.
-            Dim val As Object = cliType.InvokeMember(cliInp.Func, Reflection.BindingFlags.InvokeMethod, Nothing, cliVal, New Object() {Me, cliInp, cliRet})
-
-            Return val
+            Return cliType.InvokeMember(cliInp.Func, Reflection.BindingFlags.InvokeMethod, Nothing, cliVal, New Object() {Me, cliInp, cliRet})
 
         Catch ex As Exception
             Throw
