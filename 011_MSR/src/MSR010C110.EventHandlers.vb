@@ -142,7 +142,7 @@ Partial Public Class MSR010C110
             setControl(Me, ENUM_SET_CONTROL.ENUM_LOAD)
 
             '項目名変更
-            Dim weightKbn As String = clsMSRCOMMON.getLendItemUnitCd(1)
+            Dim weightKbn As String = clsMSRCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.MedicalRecord)
             ' The code is compared as text with "2". When it matches, rdo248 is hidden and rdo249
             ' is checked so a hidden option is not left as the choice. Any other value leaves both
             ' options as designed.
@@ -218,16 +218,16 @@ Partial Public Class MSR010C110
                 chk065MSR010C110.Text = "退院時年齢"
                 chk075MSR010C110.Text = "入院経路"
                 '重複項目の取得
-                itemUsed(0) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(1) = 1)
-                itemUsed(1) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(2) = 1)
+                itemUsed(0) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.MedicalRecord) = clsConst.Enum_LendUnit.Each_Hosp)
+                itemUsed(1) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.Summary) = clsConst.Enum_LendUnit.Each_Hosp)
             ElseIf ENUM_TRUE = rdo054MSR010C110.Checked Then
                 '項目名変更
                 chk055MSR010C110.Text = "開始時年齢"
                 chk065MSR010C110.Text = "終了時年齢"
                 chk075MSR010C110.Text = "開始経路"
                 '重複項目の取得
-                itemUsed(0) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(1) = 0)
-                itemUsed(1) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(2) = 0)
+                itemUsed(0) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.MedicalRecord) = clsConst.Enum_LendUnit.Each_Dept)
+                itemUsed(1) = Boolean.Parse(clsMSRCOMMON.getLendItemUnitCd(clsConst.Enum_Lenditem.Summary) = clsConst.Enum_LendUnit.Each_Dept)
             End If
 
             With chk138MSR010C110

@@ -1442,7 +1442,7 @@ LoopEnd:
                     If ProcUnit = ENUM_PROC_UNIT.HSP Then
                         ' This environment setting decides how MED_COST is read at admission unit.
                         ' Other values keep the plain table, and the unit is HSP either way.
-                        Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(CType(12, datEnv.Enum_ENV))
+                        Select Case TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00012)
                             ' The source becomes a derived table holding per-admission sums of
                             ' MED_COST01 to MED_COST45 over cases with CH_NO > 0, with MAX for the
                             ' date and user columns. It is given CH_NO 0 and aliased LORRIRIA_MED_COST,
