@@ -1316,9 +1316,9 @@ Public Class MSR000C010
                                   "WHERE USER_CD = @USER_CD" & _
                                   "   AND SEARCH_NO = @SEARCH_NO" & _
                                   " ORDER BY SERIAL_NO", False)
-                        .setParamDa("@USER_CD", 5)
+                        .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@USER_CD", DirectCast(Me.TopLevelControl, TELREMEX.frmBase)._userID)
-                        .setParamDa("@SEARCH_NO", 0)
+                        .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setValDa("@SEARCH_NO", SearhNo, False)
 
                         .execQueryDa(dt)

@@ -620,9 +620,9 @@ Public Class MSR000F030
                         '実行するSQL文を設定
                         .setSQLDa("SELECT PTN_NO,PTN_NM  FROM MTM_SEARCH_CSV_PATTERN" & " WHERE SCREEN_CD = @SCREEN_CD" & "   AND UNIT_CD   = @UNIT_CD" & "   AND PTN_NO    > 0" & " ORDER BY PTN_NO", False)
                         'パラメータの設定
-                        .setParamDa("@SCREEN_CD", 5)
+                        .setParamDa("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@SCREEN_CD", Me.Name)
-                        .setParamDa("@UNIT_CD", 5)
+                        .setParamDa("@UNIT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' The unit code is 0 when pLendUnit was never set, so those screens share
                         ' one set of patterns.
                         .setValDa("@UNIT_CD", pLendUnit.ToString)
@@ -772,7 +772,7 @@ Public Class MSR000F030
                             ' Each extra statement must use the @HOST_NM parameter, which limits
                             ' the delete to this host's rows.
                             .setSQL(sqlStr, False)
-                            .setParam("@HOST_NM", 5)
+                            .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
 
                             .execNonQuery()

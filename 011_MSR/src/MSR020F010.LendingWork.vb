@@ -170,9 +170,9 @@ Partial Public Class MSR020F010
                         End Select
                         ' Each parameter is declared before its value is set, for both @USER_CD
                         ' and @SEARCH_NO.
-                        .setParamDa("@USER_CD", 5)
+                        .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@USER_CD", _userID)
-                        .setParamDa("@SEARCH_NO", 0)
+                        .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setValDa("@SEARCH_NO", SearchNo)
                 End Select
             End With

@@ -705,9 +705,9 @@ Public Class MSR040F010
                     ' supplied before execQueryDa.
                     Call setSearchDbParam(tObjDBA, True)
                     ' These three are declared before their values are set below.
-                    Call tObjDBA.setParamDa("@SYSDATE", 2)
-                    Call tObjDBA.setParamDa("@NISUU_INIT", 0)
-                    Call tObjDBA.setParamDa("@NISUU_PLUS", 0)
+                    Call tObjDBA.setParamDa("@SYSDATE", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    Call tObjDBA.setParamDa("@NISUU_INIT", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    Call tObjDBA.setParamDa("@NISUU_PLUS", TELREMEX.clsDB.Enum_dbType.dbInt)
                     ' Compared with HSP_DT and used by DATEDIFF, so "admitted today" and the day
                     ' counts follow the client clock, not the server's.
                     Call tObjDBA.setValDa("@SYSDATE", Now.ToString("yyyy/MM/dd"))

@@ -254,7 +254,7 @@ Public Class MSR040F030
                                    " WHERE MTW_SEARCH_WORK.HOST_NM = @HOST_NM")
                     ' The combo's ValueMember is CHK_CD, so the chosen code is written unchanged
                     ' into EXCLUDE_STATISTICS_FLG.
-                    db.setParam("@EXCLUDE_STATISTICS_FLG", 0)
+                    db.setParam("@EXCLUDE_STATISTICS_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                     db.setVal("@EXCLUDE_STATISTICS_FLG", Me.cmb002MSR040F030.SelectedValue)
                     '在院日数の再計算
                 Case key Like Me.chk003MSR040F030.Name & "*"
@@ -346,7 +346,7 @@ Public Class MSR040F030
                                                    "  AND r.HSP_HISTORY_NO = LORRIRIA_HSP.HSP_HISTORY_NO" & _
                                                    " WHERE LORRIRIA_HSP.OUT_HSP_DT IS NOT NULL")
                                     ' FIXED_CD2 is compared with the literal 9.
-                                    db.setParam("@FIXED_CD", 5)
+                                    db.setParam("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                     db.setVal("@FIXED_CD", 9)
 
                                 Case Else
@@ -357,12 +357,12 @@ Public Class MSR040F030
 
                     '2012.02.17 計算方法の設定追加
                     '在院日数=初期値
-                    db.setParam("@NISUU_INIT", 0)
+                    db.setParam("@NISUU_INIT", TELREMEX.clsDB.Enum_dbType.dbInt)
                     ' Both day-count parameters are added for every length-of-stay statement. The
                     ' values come from the environment settings at the time this method runs.
                     db.setVal("@NISUU_INIT", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00006))
                     '在院日数日上限=加算値
-                    db.setParam("@NISUU_PLUS", 0)
+                    db.setParam("@NISUU_PLUS", TELREMEX.clsDB.Enum_dbType.dbInt)
                     ' The value 2 does not add 2. It switches both formulas to their conditional
                     ' "add 1" branch.
                     db.setVal("@NISUU_PLUS", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00004))
@@ -458,24 +458,24 @@ Public Class MSR040F030
             End Select
 
             'フラグ
-            db.setParam("@FLG_ON", 0)
+            db.setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
             ' Every flag column in these statements is compared with -1 as its "on" value.
             db.setVal("@FLG_ON", -1)
 
             '端末名
-            db.setParam("@HOST_NM", 5)
+            db.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             ' Every statement filters MTW_SEARCH_WORK by this host name, so only the rows staged
             ' from this terminal are updated.
             db.setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
 
             'ログインIDを設定
-            db.setParam("@LASTUPDUSER_CD", 5)
+            db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             ' All four updates stamp the login user and the client clock time on each row they
             ' change.
             db.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
 
             '更新日時を設定
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
             db.setVal("@LASTUPD_DT", DateTime.Now)
 
         Catch ex As Exception

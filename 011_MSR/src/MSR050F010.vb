@@ -688,14 +688,14 @@ Public Class MSR050F010
                 setSearchDbParam(db, True)
 
                 '20111015 ADDココから
-                db.setParamDa("@SYSDATE", 2)
+                db.setParamDa("@SYSDATE", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' HSP_DAYS is set by three rules. A stored nonzero HSP_DAYS, or any END_DT, keeps
                 ' the stored value. A stay that starts today shows @NISUU_INIT. Otherwise the
                 ' value is DATEDIFF(day, START_DT, today) + @NISUU_PLUS. For example, a stay
                 ' started ten days ago with no END_DT and HSP_DAYS 0 shows 11 when ENV_4 is 1, and
                 ' 10 when ENV_4 is 2 or 0.
-                db.setParamDa("@NISUU_INIT", 0)
-                db.setParamDa("@NISUU_PLUS", 0)
+                db.setParamDa("@NISUU_INIT", TELREMEX.clsDB.Enum_dbType.dbInt)
+                db.setParamDa("@NISUU_PLUS", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 ' "Today" comes from the client's clock, not the database server's. It is passed
                 ' as a yyyy/MM/dd string, compared with START_DT and used in DATEDIFF.

@@ -237,7 +237,7 @@ Public Class MSR050F030
         Call setParamater(db)
 
         '登録状況
-        .setParam("@REG_STATUS_CD", 5)
+        .setParam("@REG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         ' Text is the code itself, since REG_STATUS_CD is the display member.
         .setVal("@REG_STATUS_CD", cmb002MSR050F030.Text)
 
@@ -320,7 +320,7 @@ Public Class MSR050F030
         ' Only 指定 binds @REG_FINISHED_DT; the other two statements take the date from columns.
         If rdo005MSR050F030.Checked Then
           '登録完了日
-          .setParam("@REG_FINISHED_DT", 5)
+          .setParam("@REG_FINISHED_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
           .setVal("@REG_FINISHED_DT", dte008MSR050F030.Text)
         End If
 
@@ -363,7 +363,7 @@ Public Class MSR050F030
         Call setParamater(db)
 
         '統計対象外
-        .setParam("@EXCLUDE_STATISTICS_FLG", 5)
+        .setParam("@EXCLUDE_STATISTICS_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         ' SelectedValue is the CHK_CD of the chosen Yes/No row. ChkData rejects an empty
         ' selection.
         .setVal("@EXCLUDE_STATISTICS_FLG", cmb011MSR050F030.SelectedValue)
@@ -408,8 +408,8 @@ Public Class MSR050F030
 
         Call setParamater(db)
 
-        .setParam("@BYOREKI_START", 0)
-        .setParam("@BYOREKI_LENGTH", 0)
+        .setParam("@BYOREKI_START", TELREMEX.clsDB.Enum_dbType.dbInt)
+        .setParam("@BYOREKI_LENGTH", TELREMEX.clsDB.Enum_dbType.dbInt)
         .setVal("@BYOREKI_START", BPoint)
         .setVal("@BYOREKI_LENGTH", Bcount)
 
@@ -434,7 +434,7 @@ Public Class MSR050F030
             , False)
 
         Call setParamater(db)
-        .setParam("@FLG_ON", 0)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
         .execNonQuery(False)
@@ -510,8 +510,8 @@ Public Class MSR050F030
 
         Call setParamater(db)
 
-        .setParam("@DOCTOR_DIV", 5)
-        .setParam("@DOCTOR_CD", 5)
+        .setParam("@DOCTOR_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        .setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@DOCTOR_DIV", cmb014MSR050F030.Text)
         .setVal("@DOCTOR_CD", cmb016MSR050F030.Text)
 
@@ -537,7 +537,7 @@ Public Class MSR050F030
             , False)
 
         Call setParamater(db)
-        .setParam("@FLG_ON", 0)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
         .execNonQuery(False)
@@ -561,7 +561,7 @@ Public Class MSR050F030
             , False)
 
         Call setParamater(db)
-        .setParam("@FLG_ON", 0)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
         .execNonQuery(False)
@@ -697,8 +697,8 @@ Public Class MSR050F030
             , False)
         Call setParamater(db)
 
-        .setParam("@READMISSION_FLG", 0)
-        .setParam("@LAST_SELF_OTHER_HSP_DIV", 5)
+        .setParam("@READMISSION_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+        .setParam("@LAST_SELF_OTHER_HSP_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
         ' The flag is bound from the combo value. The division written below depends on the same
         ' value.
@@ -735,7 +735,7 @@ Public Class MSR050F030
             , False)
         Call setParamater(db)
 
-        .setParam("@FLG_ON", 5)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@FLG_ON", cmb025MSR050F030.SelectedValue, False)
         .execNonQuery(False)
 
@@ -783,7 +783,7 @@ Public Class MSR050F030
         ' Binds @FLG_ON to the on constant for the row filter, unlike the previous statement,
         ' which bound the combo value under the same name.
         Call setParamater(db)
-        .setParam("@FLG_ON", 5)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
         .execNonQuery(False)
 
@@ -823,7 +823,7 @@ Public Class MSR050F030
             , False)
         Call setParamater(db)
 
-        .setParam("@READMISSION_FLG", 0)
+        .setParam("@READMISSION_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
         ' DISEASE_READMISSION_FLG takes the combo value. The statements below derive the date from
         ' this value and then copy both to LORRIRIA_HSP.
         .setVal("@READMISSION_FLG", cmb027MSR050F030.SelectedValue)
@@ -848,7 +848,7 @@ Public Class MSR050F030
             , False)
         Call setParamater(db)
 
-        .setParam("@FLG_ON", 0)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
         .setVal("@FLG_ON", cmb027MSR050F030.SelectedValue, False)
         .execNonQuery(False)
 
@@ -891,7 +891,7 @@ Public Class MSR050F030
         End Select
 
         Call setParamater(db)
-        .setParam("@FLG_ON", 0)
+        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
         .execNonQuery(False)
 
@@ -917,13 +917,13 @@ Public Class MSR050F030
     Try
       With db
         '共通パラメータセット
-        .setParam("@HOST_NM", 5)
+        .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-        .setParam("@LASTUPDUSER_CD", 5)
+        .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
         ' Date.Now is read on each call. Statements of one item can therefore carry slightly
         ' different LASTUPD_DT values.
-        .setParam("@LASTUPD_DT", 2)
+        .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
         .setVal("@LASTUPD_DT", Date.Now)
 
       End With

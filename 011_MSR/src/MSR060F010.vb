@@ -293,7 +293,7 @@ Partial Public Class MSR060F010
 
                         ' The value 1 is set only for MAIN and must stay in step with the FIXED_CD
                         ' clause built in getDataCnt.
-                        .setParamDa("@FIXED_CD", 5)
+                        .setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@FIXED_CD", 1)
 
                 End Select

@@ -182,8 +182,8 @@ Public Class MSR060F040
                             sinfo.setDbParamDa(db)
                             ' Both parameters are declared before their values are set with
                             ' setValDa.
-                            .setParamDa("@USER_CD", 5)
-                            .setParamDa("@SEARCH_NO", 0)
+                            .setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                            .setParamDa("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                             .setValDa("@USER_CD", clsSysMst.getLoginId())
                             .setValDa("@SEARCH_NO", SchNo)

@@ -253,7 +253,7 @@ Public Class MSR070F010
                 Select Case type
                     Case ENUM_SEARCHTYPE.MAIN
                         'パラメータセット(一覧データ取得時に利用される)
-                        .setParamDa("@FIXED_CD", 5)
+                        .setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         'パラメータ値セット
                         .setValDa("@FIXED_CD", 1)
                     Case Else

@@ -217,14 +217,14 @@ Public Class MSR070F030
                 ' All parameters are added even when their columns were left out of the SET list.
                 ' The statement simply does not reference the unused ones.
                 setParamater(db)
-                .setParam("@ICD9CM_CD", 5)
-                .setParam("@L_GRP_CD", 5)
-                .setParam("@M_GRP_CD", 5)
-                .setParam("@DIGS3_GRP_CD", 5)
-                .setParam("@OPE_NM", 5)
-                .setParam("@SCORE_CD", 5)
-                .setParam("@DISEASE_MNG_DIV", 5)
-                .setParam("@DISEASE_MNG_NO", 5)
+                .setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@L_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DIGS3_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@OPE_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@SCORE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DISEASE_MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DISEASE_MNG_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 ''値設定
                 .setVal("@ICD9CM_CD", txt009MSR000F040.Text)
@@ -335,8 +335,8 @@ Public Class MSR070F030
                 setParamater(db)
 
 
-                .setParam("@PRE_OPE_DAYS", 0)
-                .setParam("@PRE_OPE_DAYS_UPD", 0)
+                .setParam("@PRE_OPE_DAYS", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@PRE_OPE_DAYS_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 .setVal("@PRE_OPE_DAYS", 0, False)
                 ' The environment setting's integer value is added to the day difference.
@@ -434,9 +434,9 @@ Public Class MSR070F030
                 ''パラメータ設定
                 setParamater(db)
 
-                .setParam("@AFT_OPE_DAYS", 0)
+                .setParam("@AFT_OPE_DAYS", TELREMEX.clsDB.Enum_dbType.dbInt)
 
-                .setParam("@AFT_OPE_DAYS_UPD", 0)
+                .setParam("@AFT_OPE_DAYS_UPD", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 .setVal("@AFT_OPE_DAYS", 0, False)
                 .setVal("@AFT_OPE_DAYS_UPD", CInt(updPreDTTYPE), False)
@@ -498,8 +498,8 @@ Public Class MSR070F030
                 ''パラメータ設定
                 setParamater(db)
 
-                .setParam("@OPE_DOCTOR_DIV", 5)
-                .setParam("@DOCTOR_CD", 5)
+                .setParam("@OPE_DOCTOR_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 ''値設定
                 .setVal("@OPE_DOCTOR_DIV", cmb016MSR070F030.Text)

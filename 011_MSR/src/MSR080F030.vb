@@ -78,14 +78,14 @@ Public Class MSR080F030
 
                 ' All eight parameters are declared and given values whether or not their columns
                 ' appear in the statement.
-                .setParam("@ICD9CM_CD", 5)                          'CD_枠
-                .setParam("@L_GRP_CD", 5)                           'グループコード
-                .setParam("@M_GRP_CD", 5)                           'グループコード
-                .setParam("@DIGS3_GRP_CD", 5)                       'グループコード
-                .setParam("@CARE_NM", 5)                            'ケア名称
-                .setParam("@SCORE_CD", 5)                           '診療報酬_コード
-                .setParam("@MNG_DIV", 5)                            '職員管理表区分
-                .setParam("@MNG_NO", 0)                             '職員管理表番号
+                .setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                          'CD_枠
+                .setParam("@L_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                           'グループコード
+                .setParam("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                           'グループコード
+                .setParam("@DIGS3_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                       'グループコード
+                .setParam("@CARE_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                            'ケア名称
+                .setParam("@SCORE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                           '診療報酬_コード
+                .setParam("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)                            '職員管理表区分
+                .setParam("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)                             '職員管理表番号
 
                 .setVal("@ICD9CM_CD", Me.txt009MSR000F040.Text)
                 .setVal("@L_GRP_CD", Me.lbl017MSR000F040.Text)

@@ -63,18 +63,18 @@ Partial Public Class MSR090F030
                 '------------------------------------------------------------------------------------------------------
                 setParamater(db)
                 'パラメータセット
-                .setParam("@ICD9CM_CD", 5) '文字列
+                .setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
                 ' Every parameter is declared and given a value whatever options are checked, so
                 ' the text built above always finds the names it uses.
-                .setParam("@L_GRP_CD", 5) '文字列
-                .setParam("@M_GRP_CD", 5) '文字列
-                .setParam("@DIGS3_GRP_CD", 5) '文字列
-                .setParam("@TEST_NM", 5) '文字列
-                .setParam("@SCORE_CD", 5) '文字列
-                .setParam("@MNG_DIV", 5) '文字列
+                .setParam("@L_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
+                .setParam("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
+                .setParam("@DIGS3_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
+                .setParam("@TEST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
+                .setParam("@SCORE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
+                .setParam("@MNG_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '文字列
                 ' MNG_NO is numeric, so the masked text must convert to a number when the
                 ' statement runs.
-                .setParam("@MNG_NO", 0) 'numeric
+                .setParam("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt) 'numeric
 
                 .setVal("@ICD9CM_CD", txt009MSR000F040.Text)
                 .setVal("@L_GRP_CD", lbl017MSR000F040.Text)

@@ -540,31 +540,31 @@ Partial Public Class MSR100F030
             With db
 
                 'ホスト名
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Every statement filters MTW_SEARCH_WORK by HOST_NM, so only the work rows
                 ' registered under CST_HOST_NM are updated.
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
 
                 '最終更新者コード
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
 
                 '最終更新日時
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Now is read again every time parameters are set, so the statements of one clear
                 ' run can carry slightly different LASTUPD_DT values.
                 .setVal("@LASTUPD_DT", System.DateTime.Now())
 
                 'チェック
-                .setParam("@CHK_ON", 0)
+                .setParam("@CHK_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' A checked item is stored as -1 and an unchecked one as 0. The three update modes
                 ' compare against these exact values.
                 .setVal("@CHK_ON", -1)
-                .setParam("@CHK_OFF", 0)
+                .setParam("@CHK_OFF", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CHK_OFF", 0, False)
 
                 'アンケート件数
-                .setParam("@ITEM_CNT", 0)
+                .setParam("@ITEM_CNT", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' Charts left with no LORRIRIA_ASST1 row after the delete have their ASST1 count set to
                 ' this 0.
                 .setVal("@ITEM_CNT", 0, False)

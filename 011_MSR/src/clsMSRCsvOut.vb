@@ -1013,11 +1013,11 @@ LoopEnd:
 
                 ' Sel_Ptn and Sel_Ptn_Field both filter on screen id, lending unit and pattern
                 ' number. Callers of those two must pass the pattern number as val(0).
-                .setParamDa("@PTN_NO", 0)
+                .setParamDa("@PTN_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setValDa("@PTN_NO", val(0))
-                .setParamDa("@SCREEN_CD", 5)
+                .setParamDa("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@SCREEN_CD", pFormId)
-                .setParamDa("@UNIT_CD", 5)
+                .setParamDa("@UNIT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@UNIT_CD", pLendUnit, False)
             End With
         Catch ex As Exception
@@ -1726,17 +1726,17 @@ LoopEnd:
         Try
             With db
                 'HOST_NM
-                .setParamDa("@HOST_NM", 5)
+                .setParamDa("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' @HOST_NM limits each statement to this host's rows in MTW_SEARCH_WORK.
                 .setValDa("@HOST_NM", clsConst.CST_HOST_NM)
 
                 'チェックボックス（フラグ）変換文字
-                .setParamDa("@CHK_CD_ON", 0)
-                .setParamDa("@CHK_CD_OFF", 0)
+                .setParamDa("@CHK_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParamDa("@CHK_CD_OFF", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setValDa("@CHK_CD_ON", clsConst.Enum_Chk.ChkOn, False)
                 .setValDa("@CHK_CD_OFF", clsConst.Enum_Chk.ChkOff, False)
-                .setParamDa("@CHK_NM_ON", 5)
-                .setParamDa("@CHK_NM_OFF", 5)
+                .setParamDa("@CHK_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@CHK_NM_OFF", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' The check-box names come from getExist, and that table is disposed right after
                 ' use.
                 chkmst = clsConst.getExist
@@ -1749,29 +1749,29 @@ LoopEnd:
                 End Try
 
                 'チェックボックス（フラグ）変換文字
-                .setParamDa("@FLG_CD_ON", 0)
+                .setParamDa("@FLG_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setValDa("@FLG_CD_ON", clsConst.Enum_CheckBox_Flg.CheckOn, False)
-                .setParamDa("@FLG_NM_ON", 5)
+                .setParamDa("@FLG_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@FLG_NM_ON", getDtItem(clsConst.getCheckBox, clsConst.Enum_CheckBox_Flg.CheckOn))
 
                 'マスク対応項目設定
-                .setParamDa("@FIXED_DEPT_CHANGE_HSP", 5)
+                .setParamDa("@FIXED_DEPT_CHANGE_HSP", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@FIXED_DEPT_CHANGE_HSP", clsConst.Enum_HspChannel_Fix1.ChangeDept, False)
-                .setParamDa("@FIXED_DEPT_CHANGE_OUT", 5)
+                .setParamDa("@FIXED_DEPT_CHANGE_OUT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@FIXED_DEPT_CHANGE_OUT", clsConst.Enum_DiscchargeCannel_Fix1.ChangeDept, False)
 
-                .setParamDa("@FIXED_MAINDISEASE", 5)
+                .setParamDa("@FIXED_MAINDISEASE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@FIXED_MAINDISEASE", clsConst.Enum_Disease_Div_Fix1.MainDisease)
 
                 '貸出項目関連パラメータ
-                .setParamDa("@LENDITEM_CD", 5)
+                .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@LENDITEM_CD", pLendItem)
 
-                .setParamDa("@LENDITEM_M", 5)
-                .setParamDa("@LENDITEM_S", 5)
-                .setParamDa("@LENDITEM_1", 5)
-                .setParamDa("@LENDITEM_2", 5)
-                .setParamDa("@LENDITEM_3", 5)
+                .setParamDa("@LENDITEM_M", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDITEM_S", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDITEM_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDITEM_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDITEM_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 .setValDa("@LENDITEM_M", clsConst.Enum_Lenditem.MedicalRecord, False)
                 .setValDa("@LENDITEM_S", clsConst.Enum_Lenditem.Summary, False)
@@ -1780,20 +1780,20 @@ LoopEnd:
                 .setValDa("@LENDITEM_3", clsConst.Enum_Lenditem.LendItem5, False)
 
 
-                .setParamDa("@LENDUNIT_VALB", 5)
-                .setParamDa("@LENDUNIT_VALH", 5)
-                .setParamDa("@LENDUNIT_VALC", 5)
+                .setParamDa("@LENDUNIT_VALB", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDUNIT_VALH", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDUNIT_VALC", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 .setValDa("@LENDUNIT_VALB", clsConst.Enum_LendUnit.Each_Patient, False)
                 .setValDa("@LENDUNIT_VALH", clsConst.Enum_LendUnit.Each_Hosp, False)
                 .setValDa("@LENDUNIT_VALC", clsConst.Enum_LendUnit.Each_Dept, False)
 
 
-                .setParamDa("@LENDUNIT_M", 5)
-                .setParamDa("@LENDUNIT_S", 5)
-                .setParamDa("@LENDUNIT_1", 5)
-                .setParamDa("@LENDUNIT_2", 5)
-                .setParamDa("@LENDUNIT_3", 5)
+                .setParamDa("@LENDUNIT_M", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDUNIT_S", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDUNIT_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDUNIT_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParamDa("@LENDUNIT_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 ' Each @LENDUNIT_x starts empty and is overwritten below only when getLendItemAll
                 ' has a row for that item. The CASE expressions in getTableUnit compare these
