@@ -659,7 +659,7 @@ Partial Public Class MSS010F010
             ' COUNT always returns exactly one row, so Rows(0) below exists even when no patient
             ' matches. COUNT(PATIENT_NO) skips rows whose PATIENT_NO is null.
             pDb.setSQLDa(" SELECT COUNT(PATIENT_NO) AS CNT FROM LORRIRIA_HSP WHERE HSP_DT    = @BASIC_DT1", False)
-            pDb.setParamDa("@BASIC_DT1", 2)
+            pDb.setParamDa("@BASIC_DT1", TELREMEX.clsDB.Enum_dbType.dbDateTime)
             pDb.setValDa("@BASIC_DT1", basicDt)
 
             Dim reVal1 As Integer

@@ -79,12 +79,12 @@ Partial Public Class MSS010F010
                        "WHERE     SUMMARY_RECEIPT_DT   = @BASIC_DT4", False)
 
             'パラメータ設定
-            pDb.setParam("@BASIC_DT4", 2) '更新日時
+            pDb.setParam("@BASIC_DT4", TELREMEX.clsDB.Enum_dbType.dbDateTime) '更新日時
             ' One parameter fills both USER_CD and LASTUPDUSER_CD, so every inserted row records
             ' the current user as its last updater.
-            pDb.setParam("@USER_CD", 5) 'ユーザーID
-            pDb.setParam("@SEARCH_NO", 0) '処理番号
-            pDb.setParam("@LASTUPD_DT", 2) '更新日時
+            pDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'ユーザーID
+            pDb.setParam("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt) '処理番号
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '更新日時
 
             'パラメータ値設定
             pDb.setVal("@BASIC_DT4", basicDt)
@@ -136,11 +136,11 @@ Partial Public Class MSS010F010
                          "AND ISSUE_DT        = @BASIC_DT4", False)
 
             'パラメータ設定
-            pDb.setParam("@LENDITEM_CD", 5) '項目コード
-            pDb.setParam("@BASIC_DT4", 2) '発生日
-            pDb.setParam("@USER_CD", 5) 'ユーザーID
-            pDb.setParam("@SEARCH_NO", 0) '処理番号
-            pDb.setParam("@LASTUPD_DT", 2) '更新日時
+            pDb.setParam("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '項目コード
+            pDb.setParam("@BASIC_DT4", TELREMEX.clsDB.Enum_dbType.dbDateTime) '発生日
+            pDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'ユーザーID
+            pDb.setParam("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt) '処理番号
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '更新日時
 
             'パラメータ値設定
             pDb.setVal("@LENDITEM_CD", "1")
@@ -188,11 +188,11 @@ Partial Public Class MSS010F010
                          "AND BACK_DT         = @BASIC_DT4", False)
 
             'パラメータ設定
-            pDb.setParam("@LENDITEM_CD", 5) '項目コード
-            pDb.setParam("@BASIC_DT4", 2) '返却日
-            pDb.setParam("@USER_CD", 5) 'ユーザーID
-            pDb.setParam("@SEARCH_NO", 0) '処理番号
-            pDb.setParam("@LASTUPD_DT", 2) '更新日時
+            pDb.setParam("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '項目コード
+            pDb.setParam("@BASIC_DT4", TELREMEX.clsDB.Enum_dbType.dbDateTime) '返却日
+            pDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'ユーザーID
+            pDb.setParam("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt) '処理番号
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '更新日時
 
             'パラメータ値設定
             pDb.setVal("@LENDITEM_CD", "1")
@@ -219,8 +219,8 @@ Partial Public Class MSS010F010
                          "AND SEARCH_NO   = @SEARCH_NO", False)
 
             'パラメータ設定
-            pDb.setParam("@USER_CD", 5) 'ユーザーID
-            pDb.setParam("@SEARCH_NO", 0) '処理番号
+            pDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'ユーザーID
+            pDb.setParam("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt) '処理番号
 
             'パラメータ値設定
             pDb.setVal("@USER_CD", _userID)

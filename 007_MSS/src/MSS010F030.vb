@@ -258,10 +258,10 @@ Public Class MSS010F030
                             ",LORRIRIA_DISEASE.ICD10_CD", _
                             False)
 
-                db.setParamDa("@OUT_HSP_DT_FROM", 2)
-                db.setParamDa("@OUT_HSP_DT_TO", 2)
-                db.setParamDa("@MAIN_DPM_FLG", 0)
-                db.setParamDa("@FIXED_CD", 5)
+                db.setParamDa("@OUT_HSP_DT_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                db.setParamDa("@OUT_HSP_DT_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                db.setParamDa("@MAIN_DPM_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+                db.setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 '前月の1日から前月の末日まで
                 db.setValDa("@OUT_HSP_DT_FROM", DateSerial(Date.Now.AddMonths(-1).Year, Date.Now.AddMonths(-1).Month, 1))
                 ' Day 0 of the current month rolls back to the last day of the previous month, so
@@ -332,9 +332,9 @@ Public Class MSS010F030
                             ",LORRIRIA_OPE.ICD9CM_CD", _
                             False)
 
-                db.setParamDa("@OUT_HSP_DT_FROM", 2)
-                db.setParamDa("@OUT_HSP_DT_TO", 2)
-                db.setParamDa("@FIXED_CD", 5)
+                db.setParamDa("@OUT_HSP_DT_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                db.setParamDa("@OUT_HSP_DT_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                db.setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 '前月の1日から前月の末日まで
                 db.setValDa("@OUT_HSP_DT_FROM", DateSerial(Date.Now.AddMonths(-1).Year, Date.Now.AddMonths(-1).Month, 1))
                 ' Day 0 of the current month is the last day of the previous month, as in the
