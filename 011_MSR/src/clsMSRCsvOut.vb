@@ -1192,7 +1192,7 @@ LoopEnd:
 
             ' Table code 21 ignores the export unit: it is individual on the lending form and case
             ' on every other form. getTableUnit applies the same rule.
-            If TblCd = 21 Then
+            If TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND Then
                 If pFormId = CST_FORM_LEND Then
                     ProcUnit = ENUM_PROC_UNIT.SERIAL
                 Else
@@ -1218,7 +1218,7 @@ LoopEnd:
                             ' At patient unit, table code 2 joins only the admission in
                             ' w.NEW_HSP_NO, giving one row per patient. Other admission tables
                             ' join every admission of the patient.
-                            If TblCd = 2 Then
+                            If TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP Then
                                 oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO		= {1}.PATIENT_NO AND w.NEW_HSP_NO		= {1}.HSP_HISTORY_NO", tbl, TblNm)
                             Else
                                 oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO = {1}.PATIENT_NO", tbl, TblNm)
@@ -1250,7 +1250,7 @@ LoopEnd:
                             ' and w.NEW_CH. Other case tables give each case a ROWNUM per patient
                             ' in admission and case order, which MergeDt spreads into R1, R2 and
                             ' so on.
-                            If TblCd = 3 Then
+                            If TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH Then
                                 oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO		= {1}.PATIENT_NO AND w.NEW_HSP_NO		= {1}.HSP_HISTORY_NO AND w.NEW_CH		= {1}.CH_NO", tbl, TblNm)
                             Else
                                 oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO = {1}.PATIENT_NO", tbl, TblNm)
@@ -1281,7 +1281,7 @@ LoopEnd:
                             ' table code 21 drops the trailing "_".
                             Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB_CHILD, clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB
                                 KbnNm = "CB_"
-                            Case 21
+                            Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND
                                 KbnNm = TblNm.Substring(TblNm.IndexOf("_") + 1)
                             Case Else
                                 KbnNm = TblNm.Substring(TblNm.IndexOf("_") + 1) & "_"
@@ -1339,7 +1339,7 @@ LoopEnd:
                                         , pFormId = CST_FORM_CB_CHI AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CB _
                                         , pFormId = CST_FORM_EMERGENCY AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_EMERGENCY _
                                         , pFormId = CST_FORM_PATH AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_PATH _
-                                        , pFormId = CST_FORM_LEND AndAlso TblCd = 21
+                                        , pFormId = CST_FORM_LEND AndAlso TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND
                                         oJoin = String.Format(" LEFT JOIN {0} ON w.PATIENT_NO = {1}.PATIENT_NO AND w.HSP_HISTORY_NO = {1}.HSP_HISTORY_NO AND w.CH_NO = {1}.CH_NO AND w.SERIAL_NO = {1}.{2}SERIAL_NO", tbl, TblNm, KbnNm)
                                     Case Else
                                         ' Any other table starts from the work rows grouped to one
@@ -1400,7 +1400,7 @@ LoopEnd:
             ' Table code 21 rows are limited to the chosen lending item, and outside the lending
             ' form also to rows whose BACK_DT is null. The condition is appended to whatever join
             ' was built above.
-            If TblCd = 21 Then
+            If TblCd = clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND Then
                 If pFormId = CST_FORM_LEND Then
                     oJoin = oJoin & String.Format(" AND @LENDITEM_CD = {0}.LENDITEM_CD", TblNm)
                 Else
@@ -1604,7 +1604,7 @@ LoopEnd:
                     unit = ProcUnit
 
                     '貸出
-                Case 21
+                Case clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_LEND
                     If pFormId = CST_FORM_LEND Then
                         unit = ENUM_PROC_UNIT.SERIAL    '個別
                     Else
