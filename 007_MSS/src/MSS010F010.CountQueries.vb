@@ -1053,7 +1053,7 @@ Partial Public Class MSS010F010
             ' Search number 11 marks the admission rows and 12 marks the discharge rows. Readers
             ' of MTT_SEARCH_RESULT tell the two sets apart by this value for the same user.
             pDb.setVal("@SEARCH_NO" _
-                        , 11)
+                        , Enum_SearchNo.HspPatient)
             ' LASTUPD_DT is stamped with the local clock at insert time, not with the base date.
             pDb.setVal("@LASTUPD_DT" _
                         , Date.Now)
@@ -1124,7 +1124,7 @@ Partial Public Class MSS010F010
             pDb.setVal("@USER_CD" _
                        , _userID)
             pDb.setVal("@SEARCH_NO" _
-                          , 12)
+                          , Enum_SearchNo.OutHspPatient)
             pDb.setVal("@LASTUPD_DT" _
                        , Date.Now)
 

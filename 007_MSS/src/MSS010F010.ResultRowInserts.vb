@@ -60,7 +60,7 @@ Partial Public Class MSS010F010
             ' user's rows for different lists stay apart. Reusing a number would merge two lists.
             ' Nothing here removes earlier rows for this user and number, so a second call inserts
             ' them again.
-            pDb.setVal("@SEARCH_NO", 13)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.DeathPatient)
             ' The timestamp comes from the client machine's clock, not the database server.
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
@@ -106,7 +106,7 @@ Partial Public Class MSS010F010
             pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 14)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.HspOutHspPatient)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -163,7 +163,7 @@ Partial Public Class MSS010F010
 
             pDb.setVal("@BASIC_DT2", dtBasicDt2)
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 15)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.BirthPatient)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -216,7 +216,7 @@ Partial Public Class MSS010F010
             ' parameter is compared against.
             pDb.setVal("@LENDITEM_CD", CStr(clsConst.Enum_Lenditem.MedicalRecord))
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 16)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.NotBackRecord)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -406,7 +406,7 @@ Partial Public Class MSS010F010
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 17)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.MinouRecord)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
 
@@ -541,7 +541,7 @@ Partial Public Class MSS010F010
             pDb.setVal("@BASIC_DT3_FROM", basicDtFrom)
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 18)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.NotMakeSummary)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -601,7 +601,7 @@ Partial Public Class MSS010F010
             pDb.setVal("@FIXED_CD1", CStr(clsConst.Enum_RegStatus_Fix1.Hsp))
             pDb.setVal("@FIXED_CD1_2", CStr(clsConst.Enum_RegStatus_Fix1.RegFinish))
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 19)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.NotRegCh)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -659,7 +659,7 @@ Partial Public Class MSS010F010
             pDb.setVal("@BASIC_DT3_TO", basicDtTo)
             pDb.setVal("@FIXED_CD1", CStr(clsConst.Enum_RegStatus_Fix1.Hsp))
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 20)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.NotDiseaseCh)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -713,7 +713,7 @@ Partial Public Class MSS010F010
             pDb.setVal("@BASIC_DT4", basicDt)
             pDb.setVal("@FIXED_CD1", CStr(clsConst.Enum_RegStatus_Fix1.RegFinish))
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 21)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.RegFinishedCh)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
@@ -841,7 +841,7 @@ Partial Public Class MSS010F010
 
             pDb.setVal("@BASIC_DT4", basicDt)
             pDb.setVal("@USER_CD", _userID)
-            pDb.setVal("@SEARCH_NO", 22)
+            pDb.setVal("@SEARCH_NO", Enum_SearchNo.RecordReceipt)
             pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
             callCnt = pDb.execNonQuery()
