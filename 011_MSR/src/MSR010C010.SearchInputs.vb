@@ -43,7 +43,7 @@ Partial Public Class MSR010C010
 		' columns. Its four inputs are cFROM and cFROM2 for the lower bound and cTO and cTO2 for
 		' the upper. For example, 2 years 6 months to 4 years 0 months is entered as 2, 6, 4, 0.
 		' The column order in the /SEPARATOR/ list and the FROM/FROM2 and TO/TO2 roles must stay
-		' matched. HSP_DAYS is typed cInteger and TOTAL_MED_COST is typed cDecimal.
+		' matched. HSP_DAYS is typed dbInt and TOTAL_MED_COST is typed dbNumeric.
 		CONTROLS_002 = New clsMSRSearchInp() {
 			New clsMSRSearchInp("chk024MSR010C010", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_HSP, Nothing, "LORRIRIA_HSP.BYOREKI_NO", "Search_Range",
 				New clsMSRSearchInp.clsLinkControls("msk025MSR010C010", clsMSRSearch.ENUM_SQL_CTYPE.cFROM, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
@@ -97,7 +97,7 @@ Partial Public Class MSR010C010
 		' changing only one splits the condition. The tab mixes the cCH, cWARD and cDOCTOR table
 		' codes, so the table code on each entry, not the tab, decides where it belongs.
 		' Neighbouring flag rows differ in value type: HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG and
-		' MAIN_DOCTOR_FLG are cInteger, while MAIN_WARD_FLG is cString. Keep each type as declared
+		' MAIN_DOCTOR_FLG are dbInt, while MAIN_WARD_FLG is dbNVarChar. Keep each type as declared
 		' when copying a row.
 		CONTROLS_003 = New clsMSRSearchInp() {
 			New clsMSRSearchInp("chk086MSR010C010", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_CH, Nothing, "LORRIRIA_CH.HSP_FLG", "Search_Normal",
@@ -200,12 +200,12 @@ Partial Public Class MSR010C010
 		}
 
 		' This is the disease tab. The code ranges (ICD10_CD, ICD9_CD, L_GRP_CD, PLURAL_GRP_CD,
-		' CAUSE_GRP_CD and ICDO_FORM_CD) are typed cString, so their bounds compare character by
+		' CAUSE_GRP_CD and ICDO_FORM_CD) are typed dbNVarChar, so their bounds compare character by
 		' character. For example, "C9" sorts after "C18", and "C20.1" sorts after "C20". Range
 		' inputs therefore need the same length and format as the stored codes. DISEASE uses
 		' Search_Like: the txt control holds the text and the lik control, of kind cLIKE, supplies
-		' the match kind. The Y/N-style flag rows are cInteger, while DISEASE_OUTCOME_CD and
-		' CNR_REG_STATUS_CD are cString. DISEASE_DIV is the only row here with an exclude combo.
+		' the match kind. The Y/N-style flag rows are dbInt, while DISEASE_OUTCOME_CD and
+		' CNR_REG_STATUS_CD are dbNVarChar. DISEASE_DIV is the only row here with an exclude combo.
 		CONTROLS_005 = New clsMSRSearchInp() {
 			New clsMSRSearchInp("chk199MSR010C010", clsMSRCOMMON.Enum_Tbl_CD.LORRIRIA_DISEASE, Nothing, "LORRIRIA_DISEASE.DISEASE_DIV", "Search_Normal",
 				New clsMSRSearchInp.clsLinkControls("cmb200MSR010C010", clsMSRSearch.ENUM_SQL_CTYPE.cNORMAL, TELREMEX.clsDB.Enum_dbType.dbNVarChar),
@@ -255,8 +255,8 @@ Partial Public Class MSR010C010
 		' This is the surgery tab. Most rows use cOPE, but the OPE_DOCTOR_DIV and DOCTOR_CD rows
 		' use cOPE_DOCTOR, a separate table code. The anesthesia row matches one combo value
 		' against both ANESTHESIA_DIV1 and ANESTHESIA_DIV2 through /SEPARATOR/. PRE_OPE_DAYS and
-		' AFTER_OPE_DAYS are typed cDecimal, while the day counts on the admission, course and
-		' emergency tabs are cInteger. ICD9CM_CD, SCORE_CD and L_GRP_CD are text ranges, with the
+		' AFTER_OPE_DAYS are typed dbNumeric, while the day counts on the admission, course and
+		' emergency tabs are dbInt. ICD9CM_CD, SCORE_CD and L_GRP_CD are text ranges, with the
 		' same character-by-character ordering as the disease codes. The supporting-disease code
 		' and name repeat the disease-tab pattern on LORRIRIA_OPE columns.
 		CONTROLS_006 = New clsMSRSearchInp() {

@@ -135,7 +135,7 @@ Partial Public Class MSR010C110
         }
 
         ' Last discharge date is the only date-typed range on the panel. Its from and to controls
-        ' are BT_Date, typed cDate, and the range runs on LORRIRIA_HSP.OUT_HSP_DT.
+        ' are BT_Date, typed dbDateTime, and the range runs on LORRIRIA_HSP.OUT_HSP_DT.
         TAB_7_2 = New clsMSRSearchInp() {
             New clsMSRSearchInp(Nothing, clsMSRCOMMON.Enum_Tbl_CD.NONE, "最終退院日", "LORRIRIA_HSP.OUT_HSP_DT", "Search_Range",
                                 New clsMSRSearchInp.clsLinkControls() {
