@@ -73,7 +73,7 @@ Partial Public Class MSR010C090
     ''' so any new control on this tab needs a number that no other tab uses. The linked-control
     ''' layout follows the same rules as tab one. Range conditions give a cFROM control and then a
     ''' cTO control. Code combos give cNORMAL and, where present, a cNOT combo. Like conditions pair
-    ''' a text box with a cLIKE control. The slip number range is typed NVARCHAR2, not NUMBER like
+    ''' a text box with a cLIKE control. The slip number range is typed dbNVarChar, not dbInt like
     ''' the count range.
     ''' </summary>
     ReadOnly CONTROLS_002 As clsMSRSearchInp() = {

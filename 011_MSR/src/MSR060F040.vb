@@ -194,9 +194,9 @@ Public Class MSR060F040
                             '複合検索のテーブルに反映させる
                             CType(Me.Owner, MSR060F010).Schdt = dt
 
-                            ' fret is set to RET_OK only after the query has run and the table is
+                            ' fret is set to OK only after the query has run and the table is
                             ' handed to the owner, so closing the dialog before a successful
-                            ' search reports RET_CANCEL.
+                            ' search reports CANSEL.
                             fret = frmBase.Enum_FormReturn.OK
                         End With
                     End Using
