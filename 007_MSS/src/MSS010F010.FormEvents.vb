@@ -219,28 +219,28 @@ Partial Public Class MSS010F010
                     Case objBtn.Equals(btn007MSS010F010), objBtn.Equals(btn009MSS010F010) _
                         , objBtn.Equals(btn011MSS010F010), objBtn.Equals(btn016MSS010F010) _
                         , objBtn.Equals(btn018MSS010F010)   '人数系・科歴系
-                        Dim clsF1 As New MSR.MSR040F010(dicCntItems(objBtn.Name).searchNo, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
-                        Call nextForm(clsF1)                                                'MSR040F010：科歴一覧
+                        Dim frmList As New MSR.MSR040F010(dicCntItems(objBtn.Name).searchNo, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
+                        Call nextForm(frmList)                                                'MSR040F010：科歴一覧
 
                     Case objBtn.Equals(btn031MSS010F010), objBtn.Equals(btn033MSS010F010) _
                      , objBtn.Equals(btn038MSS010F010)      'サマリ系
-                        Dim clsF1 As New MSR.MSR050F010(dicCntItems(objBtn.Name).searchNo, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
-                        Call nextForm(clsF1)
+                        Dim frmList As New MSR.MSR050F010(dicCntItems(objBtn.Name).searchNo, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
+                        Call nextForm(frmList)
 
                     Case objBtn.Equals(btn020MSS010F010), objBtn.Equals(btn044MSS010F010) _
                         , objBtn.Equals(btn046MSS010F010)   '診療録（１件目のみ）系
-                        Dim clsF1 As New MSR.MSR170F010(dicCntItems(objBtn.Name).searchNo, "1", MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
-                        Call nextForm(clsF1)
+                        Dim frmList As New MSR.MSR170F010(dicCntItems(objBtn.Name).searchNo, "1", MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
+                        Call nextForm(frmList)
 
                     Case objBtn.Equals(btn027MSS010F010), objBtn.Equals(btn040MSS010F010)   '診療録（退院数×２）
                         ' This group and the next share MSR160F010 and differ only in the second
                         ' argument, 1 or 2.
-                        Dim clsF1 As New MSR.MSR160F010(dicCntItems(objBtn.Name).searchNo, 1, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
-                        Call nextForm(clsF1)
+                        Dim frmList As New MSR.MSR160F010(dicCntItems(objBtn.Name).searchNo, 1, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
+                        Call nextForm(frmList)
 
                     Case objBtn.Equals(btn029MSS010F010), objBtn.Equals(btn042MSS010F010)   '診療録（入院数×２＋1）
-                        Dim clsF1 As New MSR.MSR160F010(dicCntItems(objBtn.Name).searchNo, 2, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
-                        Call nextForm(clsF1)
+                        Dim frmList As New MSR.MSR160F010(dicCntItems(objBtn.Name).searchNo, 2, MSR.MSR000F020.ENUM_OWNERTYPE.MSS)
+                        Call nextForm(frmList)
 
                     Case Else       'ありえない
                         Exit Select
