@@ -510,8 +510,8 @@ Partial Public Class MSR010C010
 		'___________________________________________________
 		'' その他の設定
 		'___________________________________________________
-		Me.setTabName(CType(Me.tpg423MSR010C010, Windows.Forms.TabPage), TELREMEX.clsConst.Enum_Lenditem.MedicalRecord,
-		              CType(Me.tpg478MSR010C010, Windows.Forms.TabPage), TELREMEX.clsConst.Enum_Lenditem.Summary)
+		Me.setTabName(Me.tpg423MSR010C010, TELREMEX.clsConst.Enum_Lenditem.MedicalRecord,
+		              Me.tpg478MSR010C010, TELREMEX.clsConst.Enum_Lenditem.Summary)
 
 	End Sub ' New
 
