@@ -23,12 +23,12 @@ Partial Public Class MSR010C040
             '検索テキストのセット
             setSearchList(CONTROLS_001)
             setSearchList(CONTROLS_002)
-            '☆Phase2☆ ADD START ▽
+            'ADD START ▽
             setSearchList(CONTROLS_003)
             setSearchList(CONTROLS_004)
             setSearchList(CONTROLS_005)
             setSearchList(CONTROLS_006)
-            '☆Phase2☆ ADD END △
+            'ADD END △
             Dim cmb As New clsComboCom
             Dim dt As DataTable
 
@@ -39,24 +39,24 @@ Partial Public Class MSR010C040
                 ' stay usable after the source table is disposed.
                 cmb005MSR010C040.DataSource = dt.Copy
                 cmb046MSR010C040.DataSource = dt.Copy
-                '☆Phase2(2012/11/05)☆ 社会保険不適用以降は、ダミーコンボに変更
+                '2012/11/05 社会保険不適用以降は、ダミーコンボに変更
                 cmb067MSR010C040.DataSource = dt.Copy
                 cmb108MSR010C040.DataSource = dt.Copy
-                '☆Phase2☆ ADD START ▽
+                'ADD START ▽
                 cmb258MSR010C040.DataSource = dt.Copy
-                '☆Phase2☆ ADD END △
+                'ADD END △
                 dt.Dispose()
                 dt = Nothing
 
                 dt = clsConst.getOnYseNo(True)
-                '☆Phase2☆ ADD START ▽
+                'ADD START ▽
                 cmb172MSR010C040.DataSource = dt.Copy
-                '☆Phase2☆ ADD END △
+                'ADD END △
                 cmb174MSR010C040.DataSource = dt.Copy
                 cmb176MSR010C040.DataSource = dt.Copy
                 cmb178MSR010C040.DataSource = dt.Copy
                 cmb180MSR010C040.DataSource = dt.Copy
-                '☆Phase2☆ ADD START ▽
+                'ADD START ▽
                 cmb228MSR010C040.DataSource = dt.Copy
                 cmb230MSR010C040.DataSource = dt.Copy
                 cmb232MSR010C040.DataSource = dt.Copy
@@ -65,7 +65,7 @@ Partial Public Class MSR010C040
                 cmb238MSR010C040.DataSource = dt.Copy
                 cmb240MSR010C040.DataSource = dt.Copy
                 cmb242MSR010C040.DataSource = dt.Copy
-                '☆Phase2☆ ADD END △
+                'ADD END △
                 dt.Dispose()
                 dt = Nothing
 
@@ -99,7 +99,7 @@ Partial Public Class MSR010C040
                     dt = Nothing
 
 
-                    '☆Phase2☆ ADD START ▽
+                    'ADD START ▽
                     '2群設定
                     dt = cmb.getCombo(dc, Enum_ComboType.Enum_M_CaesareanOperation)
                     cmb169MSR010C040.DataSource = dt.Copy
@@ -253,7 +253,7 @@ Partial Public Class MSR010C040
                     cmb344MSR010C040.DataSource = dt.Copy
                     dt.Dispose()
                     dt = Nothing
-                    '☆Phase2☆ ADD END △
+                    'ADD END △
                 End Using
             Finally
                 ' Only the references are cleared here. Disposal has already happened after each
