@@ -163,7 +163,6 @@ Partial Public Class MSR010F010
 				db.setParam("@OUT_HSP_DT", dbDateTime)
 				db.setParam("@OUT_HSP_WARD_FLG", dbInt)
 
-				'▼要件No.005
 				'============================================================================
 				' [ 現状 ]
 				' 1、検索条件：「設定項目名＝転医」選択後、情報が発生しない。
