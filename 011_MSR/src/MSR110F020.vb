@@ -185,13 +185,13 @@ Public Class MSR110F020
         Dim itemNumCnt As Integer = 0   '数字項目数
         Dim itemDatCnt As Integer = 0   '日付項目数
         Dim itemCmbCnt As Integer = 0   'コンボ項目数
-        Dim dt2013Da As DataTable       '補足項目２情報のDA
+        Dim dtAsst2Da As DataTable       '補足項目２情報のDA
         Dim datOutput As MRP.datMRP110R010() '出力用DataSet
 
         Try
 
             '補足項目２情報DataTable
-            dt2013Da = New DataTable
+            dtAsst2Da = New DataTable
 
             '補足項目２情報
             Using DB As New clsDB(clsSysMst.ctlConfigData, False)
@@ -209,7 +209,7 @@ Public Class MSR110F020
                             " ,ITEM_CD", False)
 
                 'SQL実行
-                DB.execQueryDa(dt2013Da)
+                DB.execQueryDa(dtAsst2Da)
             End Using
 
             ' New output data is built every time the page count is read.
@@ -220,7 +220,7 @@ Public Class MSR110F020
             datOutput = {datOutput1, datOutput2, datOutput3}
 
             'DataTableの項目数
-            For Each dr As DataRow In dt2013Da.Rows
+            For Each dr As DataRow In dtAsst2Da.Rows
                 'テキスト・日付・数字慮書ものの場合
                 itemType = dr("ITEM_TYPE").ToString
                 'テキストの場合
