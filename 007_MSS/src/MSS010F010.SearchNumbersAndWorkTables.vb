@@ -143,7 +143,7 @@ Partial Public Class MSS010F010
             pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '更新日時
 
             'パラメータ値設定
-            pDb.setVal("@LENDITEM_CD", "1")
+            pDb.setVal("@LENDITEM_CD", CStr(clsConst.Enum_Lenditem.MedicalRecord))
             ' This is an equality match, so only lend rows whose ISSUE_DT equals basicDt are
             ' copied.
             pDb.setVal("@BASIC_DT4", basicDt)
@@ -195,7 +195,7 @@ Partial Public Class MSS010F010
             pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '更新日時
 
             'パラメータ値設定
-            pDb.setVal("@LENDITEM_CD", "1")
+            pDb.setVal("@LENDITEM_CD", CStr(clsConst.Enum_Lenditem.MedicalRecord))
             ' This is an equality match on BACK_DT, so only rows returned on basicDt are copied.
             pDb.setVal("@BASIC_DT4", basicDt)
             pDb.setVal("@USER_CD", _userID)
