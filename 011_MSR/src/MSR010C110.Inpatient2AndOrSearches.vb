@@ -25,7 +25,7 @@ Partial Public Class MSR010C110
     ''' <remarks></remarks>
     Private Sub getSearchInfo_2(ByRef cliRet As clsMSRSearchOut)
         ' DirectCast throws if this control is not hosted in an TELREMEX.frmBase.
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(2, "getSearchInfo_2", "タブ２検索処理 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo_2", "タブ２検索処理 START")
 
         Dim ArrayDayForm As String()
         Dim cliMSR As clsMSRSearch = Nothing
@@ -108,7 +108,7 @@ Partial Public Class MSR010C110
     ''' <param name="cliRet"></param>    ''' 
     ''' <remarks></remarks>
     Private Sub getSearchInfo_3(ByRef cliRet As clsMSRSearchOut)
-        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(2, "getSearchInfo_3", "タブ３検索処理 START")
+        DirectCast(Me.TopLevelControl, TELREMEX.frmBase).log(TELREMEX.clsSysMst.logLevel.DBG, "getSearchInfo_3", "タブ３検索処理 START")
 
 
         Dim strCndSqlCH(,) As String = Nothing

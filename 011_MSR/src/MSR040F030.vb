@@ -171,7 +171,7 @@ Public Class MSR040F030
                     showMsgBar("I0022", TELREMEX.frmBase.Enum_MsgIcon.None, aChk.Text, Nothing)
 
                     'トランザクション開始
-                    db.ctlTran(0)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
                     '処理統合
                     If aChk.Name = Me.chk003MSR040F030.Name Then
@@ -189,7 +189,7 @@ Public Class MSR040F030
                     End If
 
                     'トランザクション終了
-                    db.ctlTran(1)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
                 End If
             Next
             '処理 OK
@@ -198,7 +198,7 @@ Public Class MSR040F030
             'DBエラーコードの判定
             If db.statTran() = True Then
                 'ロールバック
-                db.ctlTran(2)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
             End If
             'エラーログ出力(UALOGは出力しない)
             ErrorProc(ex, False)
@@ -219,7 +219,7 @@ Public Class MSR040F030
             '実行中の場合、ロールバック
             If db.statTran() = True Then
                 'ロールバック
-                db.ctlTran(2)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
             End If
 
             '次処理で使用しない場合、ワークの使用済み

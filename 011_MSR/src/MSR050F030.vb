@@ -974,7 +974,7 @@ Public Class MSR050F030
         If typeList(i) = True Then
           ' Each checked item gets its own transaction. An item that fails is rolled back, items
           ' already committed stay, and the items after it are not run.
-          db.ctlTran(0, False)
+          db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
           Select Case i
             Case 0
               '登録状況
@@ -1027,16 +1027,16 @@ Public Class MSR050F030
           End Select
 
           If flg Then
-            db.ctlTran(1, False) 'コミット
+            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False) 'コミット
           Else
-            db.ctlTran(2, False) 'ロールバック
+            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False) 'ロールバック
           End If
         End If
       Next
       Return True
 
     Catch ex As SqlClient.SqlException
-      If db.statTran() Then db.ctlTran(2, False)
+      If db.statTran() Then db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
       ErrorProc(ex, False)
       Call showMsg("E0013",
                     New String() {strFaild, ex.Message})
@@ -1046,7 +1046,7 @@ Public Class MSR050F030
     Finally
       '例外発生時、ロールバックを行う
       If db.statTran() Then
-        db.ctlTran(2, False) 'ロールバック
+        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False) 'ロールバック
       End If
       typeList = Nothing
     End Try

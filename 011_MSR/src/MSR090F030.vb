@@ -111,18 +111,18 @@ Partial Public Class MSR090F030
             '----- メッセージ
             showMsgBar("I0022", frmBase.Enum_MsgIcon.None, lbl001MSR000F040.Text, Nothing)
             '------------------------------------------------------------------------------------------------------
-            db.ctlTran(0, False)
+            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
             If updData(db) Then
-                db.ctlTran(1, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
             Else
-                db.ctlTran(2, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
             Return True
         Catch sqlEx As SqlClient.SqlException
             ' The SQL error is reported and turned into a False return, but the transaction is
             ' rolled back first while it is still open.
             If db.statTran Then
-                db.ctlTran(2, False)                                                'ロールバック
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)                                                'ロールバック
             End If
             ErrorProc(sqlEx, False)
             showMsg("E0013", sProrcessName, sqlEx.Message)                                      'データベースエラー
@@ -136,7 +136,7 @@ Partial Public Class MSR090F030
             ' This catches a transaction still open after a rethrown exception, so it is never
             ' left open when the method exits.
             If db.statTran Then
-                db.ctlTran(2, False)                                                'ロールバック
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)                                                'ロールバック
             End If
         End Try
     End Function

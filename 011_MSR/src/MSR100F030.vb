@@ -602,17 +602,17 @@ Partial Public Class MSR100F030
             showMsgBar("I0022", frmBase.Enum_MsgIcon.None, "更新処理", Nothing)
 
             '開始（トランザクション）
-            db.ctlTran(0, False)
+            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
             'データを更新
             If Me.updData(db) Then
                 'コミット処理
-                db.ctlTran(1, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Else
 
                 'ロールバック処理
-                db.ctlTran(2, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
 
                 Return False
 
@@ -625,7 +625,7 @@ Partial Public Class MSR100F030
             If db.statTran() Then
                 ' This rolls back whatever part of the move, clear or check was already executed.
                 ' The error is then shown with the step text taken from wStep.
-                db.ctlTran(2, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             '例外情報のログ出力
@@ -645,7 +645,7 @@ Partial Public Class MSR100F030
             If db.statTran() Then
                 ' This runs on every exit path, including exceptions that are rethrown, so no
                 ' transaction is left open once UpdProc finishes.
-                db.ctlTran(2, False)
+                db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
         End Try
