@@ -39,7 +39,7 @@ Public Class clsLendInfo
     '個別指定の名称変更フォルダに格納されたファイル件数
     Public lblChangeNameCount As System.Windows.Forms.Label
 
-    'BT4 商品マスタ名称変更専用のプレビュー及び印刷ボタン
+    'BT4 患者氏名変更専用のプレビュー及び印刷ボタン
     Public btnChangeNamePrint As Windows.Forms.Button
     Public btnChangeNamePrintPreview As Windows.Forms.Button
     Public ChangeNameDerimi As RALMEVO010F010.Enum_BASICINFO_CHANGE_DERIMI
@@ -276,56 +276,56 @@ Public Class clsThread
             Select Case enumExecType
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eBASIC_HSP
 
-                    '基準価額一覧（帯タイプ１）連携
+                    '患者入退院歴（BT4KJNY1）連携
                     Using cliRALMEVO_BT4KJNY1 As New clsRALMEVO_BT4KJNY1(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileNames)
                         cliThreadRALMEVO = cliRALMEVO_BT4KJNY1.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eDISEASE
 
-                    'ベンチマーク＝二重帯等(ベンチマーク)
+                    '病名連携(BT4BM)
                     Using cliRALMEVO_BT4BM As New clsRALMEVO_BT4BM(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4BM.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eOPE
 
-                    '資産配分状況 連携
+                    '手術・検査・治療処置 連携
                     Using cliRALMEVO_BT4SJKT As New clsRALMEVO_BT4SJKT(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4SJKT.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eASST
 
-                    '過去３年累積分配額実績 連携
+                    '補足項目 連携
                     Using cliRALMEVO_BT4HSK As New clsRALMEVO_BT4HSK(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4HSK.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eEMERGENCY
 
-                    '内訳情報（カーブアウト）連携
+                    '救命救急 連携
                     Using cliRALMEVO_BT4ICU As New clsRALMEVO_BT4ICU(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4ICU.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eCB
 
-                    '帯タイプ２連携
+                    '分娩連携
                     Using cliRALMEVO_BT4BB As New clsRALMEVO_BT4BB(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4BB.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eHSP_ASST
 
-                    '基準価額連携（帯タイプ2連携に含まれないグラフ)連携
+                    '入退院歴補足 連携
                     Using cliRALMEVO_BT4KJNY2 As New clsRALMEVO_BT4KJNY2(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4KJNY2.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eBASICINFO
 
-                    '基準価額データ連携
+                    '患者基本情報連携
                     If srcForm.Name = "RALMEVO010F010" Then
 
                         Using cliRALMEVO_BT4KJ As New clsRALMEVO_BT4KJ(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
@@ -347,14 +347,14 @@ Public Class clsThread
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eLENDITEM
 
-                    '基準価額データ（時系列）PATTERN0
+                    '管理物連携（BT4KSDS0）
                     Using cliRALMEVO_BT4KSDS0 As New clsRALMEVO_BT4KSDS0(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4KSDS0.runProc()
                     End Using
 
                 Case RALMEVO010F010.Enum_RENKEI_SYORI.eLEND
 
-                    '基準価額データ（時系列）PATTERN1
+                    '貸出連携（BT4KSDS1）
                     Using cliRALMEVO_BT4KSDS1 As New clsRALMEVO_BT4KSDS1(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
                         cliThreadRALMEVO = cliRALMEVO_BT4KSDS1.runProc()
                     End Using
@@ -418,8 +418,8 @@ Public Class clsThread
 
                 Case RALMEVO030F010.Enum_RENKEI_SYORI.eMNGITEM
 
-                    ' 基準価額データ（時系列）連携
-                    '    PATTERN0(更新日時を判断して基準価額データ連携を行う)
+                    ' 管理物明細情報 連携
+                    '    (指定されたファイル一覧をまとめて取り込む)
                     Using cliRALMEVO_BT4LKSDS0 As New clsRALMEVO_BT4LKSDS0(CType(srcForm, RALMEVO.RALMEVO030F010), Me.fileNames, Me.Index, Me.dtLTM_MNGITEM_ALL)
                         cliThreadRALMEVO = cliRALMEVO_BT4LKSDS0.runProc()
                     End Using
@@ -433,7 +433,7 @@ Public Class clsThread
                     Me.ProcessCount = cliThreadRALMEVO.ProcessCount
 
                 Case RALMEVO030F010.Enum_RENKEI_SYORI.eBASIC_HSP
-                    ' 基準価額一覧（帯タイプ１）連携
+                    ' 患者入退院歴から管理物を一括作成
 
                     Using cliRALMEVO_BT4LKJNY1 As New clsRALMEVO_BT4LKJNY1(CType(srcForm, RALMEVO.RALMEVO030F010), Me.fileNames, Me.cliLendInfo, Me.Index, Me.dtLTM_MNGITEM_ALL)
                         cliThreadRALMEVO = cliRALMEVO_BT4LKJNY1.runProc()
@@ -450,7 +450,7 @@ Public Class clsThread
 
                 Case RALMEVO030F010.Enum_RENKEI_SYORI.eBASIC_PATIENT
 
-                    '基準価額データ連携
+                    '患者基本情報連携
                     If srcForm.Name = "RALMEVO010F010" Then
 
                         Using cliRALMEVO_BT4KJ As New clsRALMEVO_BT4KJ(CType(srcForm, RALMEVO.RALMEVO010F010), Me.fileName)
@@ -471,8 +471,8 @@ Public Class clsThread
 
                 Case RALMEVO030F010.Enum_RENKEI_SYORI.eLENDINFO
 
-                    ' 基準価額データ（時系列）連携
-                    '    PATTERN1(更新日時を判断しない)
+                    ' 貸出予約情報 連携
+                    '    (指定されたファイル一覧をまとめて取り込む)
                     Using cliRALMEVO_BT4LKSDS1 As New clsRALMEVO_BT4LKSDS1(CType(srcForm, RALMEVO.RALMEVO030F010), Me.fileNames, Me.Index, Me.dtLTM_MNGITEM_ALL)
                         cliThreadRALMEVO = cliRALMEVO_BT4LKSDS1.runProc()
                     End Using
@@ -485,7 +485,7 @@ Public Class clsThread
 
                 Case RALMEVO030F010.Enum_RENKEI_SYORI.eBASIC_FROM
 
-                    ' 基準価額一覧連携
+                    ' 患者基本情報から管理物を一括作成
                     Using cliRALMEVO_BT4LKJ As New clsRALMEVO_BT4LKJ(CType(srcForm, RALMEVO.RALMEVO030F010), Me.fileNames, Me.cliLendInfo, Me.Index, Me.dtLTM_MNGITEM_ALL)
                         cliThreadRALMEVO = cliRALMEVO_BT4LKJ.runProc()
                     End Using
