@@ -125,10 +125,10 @@ Partial Public Class clsRALMEVO_BT4
     ''' <summary>
     ''' 件数通知デリゲートの受け手(r.CntSet へ渡す)
     ''' </summary>
-    Protected Class d
-        Public r As RALMEVO010F010
-        Public Sub s(ByVal pSMode As RALMEVO010F010.Enum_RENKEI_SYORI, ByVal runRefresh As Boolean, ByVal pAllCnt As Long, ByVal pOkCnt As Long, ByVal pErrCnt As Long, ByVal rCnt As Long)
-            r.CntSet(pSMode, runRefresh, pAllCnt, pOkCnt, pErrCnt, rCnt)
+    Protected Class CntSetReceiver
+        Public targetForm As RALMEVO010F010
+        Public Sub Forward(ByVal pSMode As RALMEVO010F010.Enum_RENKEI_SYORI, ByVal runRefresh As Boolean, ByVal pAllCnt As Long, ByVal pOkCnt As Long, ByVal pErrCnt As Long, ByVal rCnt As Long)
+            targetForm.CntSet(pSMode, runRefresh, pAllCnt, pOkCnt, pErrCnt, rCnt)
         End Sub
     End Class
 

@@ -45,9 +45,9 @@ Partial Public Class clsRALMEVO_BT4HSK
       ' Sets the interval in rows between progress reports to the screen.
       CST_MOD_CNT = getModCount(ExportCnt)
 
-      Dim delItem As New d
-      delItem.r = cliRALMEVO010F010
-      CntSet = New RALMEVO010F010.CntSet_Delegate(AddressOf delItem.s)
+      Dim cntReceiver As New CntSetReceiver
+      cntReceiver.targetForm = cliRALMEVO010F010
+      CntSet = New RALMEVO010F010.CntSet_Delegate(AddressOf cntReceiver.Forward)
 
       'スレッドクラスの生成
       Dim oThread As New clsThread
