@@ -1,5 +1,5 @@
 ''' <summary>
-''' Declarations the importers name but the first commit left out (values from the setting
+''' Declarations the importers name (values from the setting
 ''' summaries in TELREMEX.datEnv and from the flag columns they are written to: 0 = off, 1 = on).
 ''' </summary>
 Partial Public Class clsRALMEVO_BT4
