@@ -62,7 +62,7 @@ Public Class MRP130R000
     ''' <summary>
     ''' Written to header STR1 as "1" or "0" by getHeaderData.
     ''' </summary>
-    Private pPrivacy As Boolean = Nothing    '顧客情報非表示フラグ
+    Private pPrivacy As Boolean = Nothing    '個人情報非表示フラグ
     ''' <summary>
     ''' When False, getDelSql supplies no delete statement and setWorkData adds no rows. The report
     ''' then reads whatever MTW_SEARCH_CB_CHD already holds for this host.

@@ -369,7 +369,7 @@ Partial Public Class XMS030F010
                 For Each g As clsXMS030F010 In cliFlag
                     Select Case g.ProductNo
                         Case 1
-                            '他の売上、仕入、見積、生産、発注でも売上、仕入、見積、生産、発注の処理を行う為、状態は変わる可能性がある
+                            '製品1: 機能7がONで、詳細タブの選択がrdo269かrdo270なら、機能7のフラグをOFFに書き換えて登録する
 
                             strFlg = g.getFlag()
 
