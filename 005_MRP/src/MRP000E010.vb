@@ -291,26 +291,26 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
 
                 With db
                     .setSQLDa(getSelectSql)
-                    .setParamDa("@HOST_NM", 5)
+                    .setParamDa("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@HOST_NM", CST_HOST_NM)
 
                     '有効／無効
-                    .setParamDa("@FLG_ON", 0)
+                    .setParamDa("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@FLG_ON", Enum_CheckBox_Flg.CheckOn)
 
                     '検査コード-On
-                    .setParamDa("@CHK_CD_ON", 0)
+                    .setParamDa("@CHK_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     '検査コード-Off
-                    .setParamDa("@CHK_CD_OFF", 0)
+                    .setParamDa("@CHK_CD_OFF", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@CHK_CD_ON", Enum_Chk.ChkOn)
                     .setValDa("@CHK_CD_OFF", Enum_Chk.ChkOff)
 
                     '検査名称-On
-                    .setParamDa("@CHK_NM_ON", 5)
+                    .setParamDa("@CHK_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     '検査名称-Off
-                    .setParamDa("@CHK_NM_OFF", 5)
+                    .setParamDa("@CHK_NM_OFF", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     '名称設定
                     dt = getExist()
@@ -322,40 +322,40 @@ Public Class MRP000E010 : Inherits System.Runtime.ConstrainedExecution.CriticalF
                     dt = New DataTable
 
                     '検査フラグコード
-                    .setParamDa("@FLG_CD_ON", 0)
+                    .setParamDa("@FLG_CD_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                     .setValDa("@FLG_CD_ON", Enum_CheckBox_Flg.CheckOn)
 
                     '検査フラグ名称
-                    .setParamDa("@FLG_NM_ON", 5)
+                    .setParamDa("@FLG_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@FLG_NM_ON", clsMRPCOMMON.getDtItem(getCheckBox, Enum_CheckBox_Flg.CheckOn))
 
 
                     If LendParam Then
 
                         ''''貸出科目用
-                        .setParamDa("@LENDITEM_M", 5)
-                        .setParamDa("@LENDITEM_S", 5)
-                        .setParamDa("@LENDITEM_1", 5)
-                        .setParamDa("@LENDITEM_2", 5)
-                        .setParamDa("@LENDITEM_3", 5)
+                        .setParamDa("@LENDITEM_M", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDITEM_S", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDITEM_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDITEM_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDITEM_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@LENDITEM_M", Enum_LendItem.MedicalRecord)
                         .setValDa("@LENDITEM_S", Enum_LendItem.Summary)
                         .setValDa("@LENDITEM_1", Enum_LendItem.LendItem3)
                         .setValDa("@LENDITEM_2", Enum_LendItem.LendItem4)
                         .setValDa("@LENDITEM_3", Enum_LendItem.LendItem5)
 
-                        .setParamDa("@LENDUNIT_VALB", 5)
-                        .setParamDa("@LENDUNIT_VALH", 5)
-                        .setParamDa("@LENDUNIT_VALC", 5)
+                        .setParamDa("@LENDUNIT_VALB", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDUNIT_VALH", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDUNIT_VALC", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setValDa("@LENDUNIT_VALB", Enum_LendUnit.Each_Patient, False)
                         .setValDa("@LENDUNIT_VALH", Enum_LendUnit.Each_Hosp, False)
                         .setValDa("@LENDUNIT_VALC", Enum_LendUnit.Each_Dept, False)
 
-                        .setParamDa("@LENDUNIT_M", 5)
-                        .setParamDa("@LENDUNIT_S", 5)
-                        .setParamDa("@LENDUNIT_1", 5)
-                        .setParamDa("@LENDUNIT_2", 5)
-                        .setParamDa("@LENDUNIT_3", 5)
+                        .setParamDa("@LENDUNIT_M", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDUNIT_S", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDUNIT_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDUNIT_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParamDa("@LENDUNIT_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' Defaults to empty so any lend item not found in getLendItemAll still has
                         ' a bound value.
                         .setValDa("@LENDUNIT_M", String.Empty)

@@ -150,12 +150,12 @@ Public Class MRP030R030
                                             "                               AND w.CH_NO           = d.CH_NO" _
                                     , False)
                         'パラメータ
-                        .setParam("@USER_CD", 5)
+                        .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' USER_CD and SEARCH_NO together narrow MTT_SEARCH_RESULT to the current
                         ' login's saved search. The same pair is used in both the inner and the
                         ' outer query.
                         .setVal("@USER_CD", clsSysMst.getLoginId())
-                        .setParam("@SEARCH_NO", 0)
+                        .setParam("@SEARCH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@SEARCH_NO", pSearchNo)
 
                         '2012/3/6 前回資料ルール変更
@@ -196,11 +196,11 @@ Public Class MRP030R030
                                 "   AND d.DEATH_LCT_CD <> @DEATH_LCT_CD" & _
                                 "   AND d.DEATH_DISEASE1_CD Is NOT Null" _
                       , False)
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         ' The flag is written as -1. DIRECT_DEATH_DISEASE_FLG here and
                         ' DEATH_DISEASE_FLG in INS_3 are the only flags these rows set.
                         .setVal("@FLG_ON", -1, False)
-                        .setParam("@SEQ", 0)
+                        .setParam("@SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' Same as INS_2, but for the second cause: DISEASE_SERIAL_NO is 2 and
                     ' DEATH_DISEASE_FLG is set instead.
@@ -237,9 +237,9 @@ Public Class MRP030R030
                                 "   AND d.DEATH_LCT_CD <> @DEATH_LCT_CD" & _
                                 "   AND d.DEATH_DISEASE2_CD IS NOT Null" _
                       , False)
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", -1, False)
-                        .setParam("@SEQ", 0)
+                        .setParam("@SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
                     ' Removes only the rows for this workstation's HOST_NM, leaving other
                     ' workstations' rows in place.
                     Case ENUM_SQLTYPE2.DEL
@@ -252,15 +252,15 @@ Public Class MRP030R030
                         Exit Sub
                 End Select
                 'パラメータ
-                .setParam("@DEATH_LCT_CD", 5)
+                .setParam("@DEATH_LCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Set for every type. INS_1 and INS_2/INS_3 compare against the same value, which
                 ' keeps their patient sets apart.
                 .setVal("@DEATH_LCT_CD", DeathLctCd)
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", DateTime.Now)
             End With
         Catch ex As Exception
@@ -279,7 +279,7 @@ Public Class MRP030R030
                 With db
                     .setSQLDa("SELECT TOP 1 DEATH_LCT_CD FROM MTM_DEATH_LCT WHERE FIXED_CD = @FIXED_CD", False)
 
-                    .setParamDa("@FIXED_CD", 5)
+                    .setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     .setValDa("@FIXED_CD", 1)
 
                     'SQLの実行

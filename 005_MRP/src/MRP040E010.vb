@@ -405,12 +405,12 @@ Public Class MRP040E010
             With db
                 ' Both fixed codes are 1. In c1 to c5 this means a change row qualifies when
                 ' either its start path master or its end path master has fixed code 1.
-                .setParamDa("@FIXED_CD", 5)
+                .setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@FIXED_CD", 1, False)
 
                 ' This value is matched against MTM_OUT_HSP_CNL, which is left-joined. A
                 ' change with no end path therefore qualifies only through its start path.
-                .setParamDa("@OUT_HSP_CNL_FIXED_CD", 5)
+                .setParamDa("@OUT_HSP_CNL_FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@OUT_HSP_CNL_FIXED_CD", 1, False)
 
             End With

@@ -669,9 +669,9 @@ Public Class MRP040R110
 
                         ' Only the types are registered here. setWorkData sets the values once for
                         ' each selected row before each execute.
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' All three sources are LEFT JOINs, so a heading row is kept even when basic
                     ' info, death or admission data is missing. The missing columns become NULL.
@@ -844,9 +844,9 @@ Public Class MRP040R110
 
                         ' @FIXED_CD is used only by slot 1. @FLG_ON is shared by all four
                         ' subqueries.
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
-                        .setParam("@FIXED_CD", 5)
+                        .setParam("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@FIXED_CD", 1)
 
                     ' s1 is an INNER JOIN, so admissions with no disease flagged HSP_DISEASE_FLG
@@ -920,7 +920,7 @@ Public Class MRP040R110
                                       "												AND 4					= s4.ROW_NO" &
                                       " WHERE p.HOST_NM = @HOST_NM"
                                       )
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                     ' This is the same scheme as UPD_DISEASE5, using AFTER_HSP_DISEASE_FLG for
@@ -992,7 +992,7 @@ Public Class MRP040R110
                                       "												AND 4					= s4.ROW_NO" &
                                       " WHERE p.HOST_NM = @HOST_NM"
                                       )
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                     Case ENUM_SQLTYPE2.INS_OPE
@@ -1088,7 +1088,7 @@ Public Class MRP040R110
 
                                         .setSQL(strSQL)
 
-                                        .setParam("@OPE_DIV", 5)
+                                        .setParam("@OPE_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setVal("@OPE_DIV", settei)
 
                                         strSQL = Nothing
@@ -1139,7 +1139,7 @@ Public Class MRP040R110
                                       )
                         ' @SERIAL_NO is registered without a value. setWorkData sets it from 1 to
                         ' 5 before each execute.
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' Only the LORRIRIA_MED_COST row with CH_NO 0 is used. The test is in the ON
                     ' clause, not the WHERE clause, so admissions without that row still get a row
@@ -1285,7 +1285,7 @@ Public Class MRP040R110
                                       )
 
                         ' @SERIAL_NO is registered here and set for each execution in setAsstData.
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' At most 100 items are read, ordered by M_GRP_CD. That order decides each
                     ' item's cell, so reordering the master moves items on the printed form. 100
@@ -1308,14 +1308,14 @@ Public Class MRP040R110
                         ' @LASTUPDUSER_CD or @LASTUPD_DT is registered for this query.
                         Return
                     Case ENUM_SQLTYPE2.UPD_ASST1
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
                         ' The table from clsConst.getCheckBox is used only to look up the text for
                         ' the checked flag. The Finally disposes it even if the lookup throws.
                         Dim dt As DataTable = clsConst.getCheckBox()
                         Try
-                            .setParam("@FLG_NM_ON", 5)
+                            .setParam("@FLG_NM_ON", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@FLG_NM_ON", clsMRPCOMMON.getDtItem(dt, clsConst.Enum_CheckBox_Flg.CheckOn))
                         Finally
                             dt.Dispose()
@@ -1324,15 +1324,15 @@ Public Class MRP040R110
 
                         ' @CONTENT and @SERIAL_NO are registered without values, and setAsstData
                         ' sets them for each item.
-                        .setParam("@CONTENT", 5)
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@CONTENT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     Case ENUM_SQLTYPE2.UPD_ASST2
-                        .setParam("@FLG_ON", 0)
+                        .setParam("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setVal("@FLG_ON", clsConst.Enum_CheckBox_Flg.CheckOn)
 
-                        .setParam("@CONTENT", 5)
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@CONTENT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' Any other value, including base enum values not handled here, returns
                     ' without setting SQL or the common parameters.
@@ -1342,16 +1342,16 @@ Public Class MRP040R110
                 End Select
 
                 '共通項目設定
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Every work table is keyed by HOST_NM, and each statement here stamps or filters
                 ' it. That keeps workstations that share the database from reading or overwriting
                 ' each other's rows.
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId)
 
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' The timestamp is taken at each setSql call, so rows written by different steps
                 ' carry slightly different LASTUPD_DT values.
                 .setVal("@LASTUPD_DT", Date.Now)

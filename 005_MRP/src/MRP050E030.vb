@@ -1062,7 +1062,7 @@ Public Class MRP050E030
 
                 ' Only @FIXED_CD is set here. It picks the disease division of the main disease in
                 ' the da subquery.
-                .setParamDa("@FIXED_CD", 5)
+                .setParamDa("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@FIXED_CD", 1, False)
 
             End With

@@ -544,10 +544,10 @@ Partial Public Class MRP050R110
                         ' The values for these four parameters are set by setWorkData for each
                         ' row.
                         .setSQL("INSERT INTO MTW_DPC_CH_PRINT_HEADING ( HOST_NM,DSPORDER,PATIENT_NO,HSP_HISTORY_NO,CH_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ( @HOST_NM,@DSPORDER,@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
-                        .setParam("@CH_NO", 0)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     Case ENUM_DPC_HEAD_SQL.UPD
                         ' The LEFT JOINs keep a heading row even when no matching patient or
                         ' stay row exists; its columns just become NULL. START_* columns of
@@ -581,11 +581,11 @@ Partial Public Class MRP050R110
                 ' These are bound after the Select so that both statements get the same host,
                 ' user and time parameters. Date.Now is read once per call, so the UPDATE
                 ' carries a later stamp than the INSERT rows.
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Date.Now)
             End With
         Catch ex As Exception
@@ -614,27 +614,27 @@ Partial Public Class MRP050R110
 
             With db
                 .setSQL("INSERT INTO MTW_DPC_CH_PRINT_DETAILS ( HOST_NM,PATIENT_NO,HSP_HISTORY_NO,CH_NO,INFO_ITEM_NO,DETAILS_SERIAL_NO,DETAILS,MAIN_DPM_FLG,LASTUPDUSER_CD,LASTUPD_DT) VALUES ( @HOST_NM,@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@INFO_ITEM_NO,@DETAILS_SERIAL_NO,@DETAILS,@MAIN_DPM_FLG,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId)
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' One timestamp is taken per call and shared by every line written in it.
                 .setVal("@LASTUPD_DT", Date.Now)
-                .setParam("@PATIENT_NO", 5)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@PATIENT_NO", datDetail.PATIENT_NO)
-                .setParam("@HSP_HISTORY_NO", 0)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@HSP_HISTORY_NO", datDetail.HSP_HISTORY_NO)
-                .setParam("@CH_NO", 0)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@CH_NO", datDetail.CH_NO)
-                .setParam("@INFO_ITEM_NO", 0)
+                .setParam("@INFO_ITEM_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@INFO_ITEM_NO", datDetail.INFO_ITEM_NO)
-                .setParam("@MAIN_DPM_FLG", 0)
+                .setParam("@MAIN_DPM_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                 .setVal("@MAIN_DPM_FLG", datDetail.MAIN_DPM_FLG)
                 ' Only the serial number and the text change inside the loop. All other values
                 ' stay bound for every line.
-                .setParam("@DETAILS_SERIAL_NO", 0)
-                .setParam("@DETAILS", 5)
+                .setParam("@DETAILS_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@DETAILS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 For i As Integer = 0 To datDetail.DETAILS.Count - 1
                     ' Numbering is 1-based in list order and restarts at 1 on every call. A
                     ' list of three lines gets serials 1, 2 and 3.

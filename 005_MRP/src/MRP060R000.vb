@@ -198,11 +198,11 @@ Public Class MRP060R000
                             & "( HOST_NM,DSPORDER,PATIENT_NO,HSP_HISTORY_NO,CH_NO,DISEASE_SERIAL_NO,LASTUPDUSER_CD,LASTUPD_DT) " _
                             & "VALUES " _
                             & "( @HOST_NM,@DSPORDER,@PATIENT_NO,@HSP_HISTORY_NO,@CH_NO,@SERIAL_NO,@LASTUPDUSER_CD,@LASTUPD_DT)", False)
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
-                        .setParam("@CH_NO", 5)
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     Case ENUM_SQLTYPE.UPD
                         ' The LEFT JOINs keep work rows that have no matching patient, admission
                         ' or diagnosis. Those columns become NULL rather than the row being
@@ -267,7 +267,7 @@ Public Class MRP060R000
                             & "               AND w.DISEASE_SERIAL_NO  = i.DISEASE_SERIAL_NO " _
                             & "WHERE w.HOST_NM=@HOST_NM", False)
 
-                        .setParam("@ENV_AGE", 5)
+                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
                     ' DEL sets nothing, so it also skips the shared parameters below.
                     Case Else  'ENUM_SQLTYPE.DEL
@@ -276,11 +276,11 @@ Public Class MRP060R000
 
                 ' These are shared by INS and UPD. HOST_NM keeps each workstation's work rows
                 ' apart.
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' The timestamp is taken once per setSql call, so all rows inserted in one run
                 ' share it.
                 .setVal("@LASTUPD_DT", Date.Now)

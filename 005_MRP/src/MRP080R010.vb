@@ -291,11 +291,11 @@ Public Class MRP080R010
                                 "@LASTUPDUSER_CD," & _
                                 "@LASTUPD_DT" & _
                                 ")", False)
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
-                        .setParam("@CH_NO", 5)
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     Case ENUM_SQLTYPE.UPD
                         ' The LEFT JOINs keep every work row. When a patient, department
                         ' history or care row is missing, those columns are set to NULL
@@ -343,7 +343,7 @@ Public Class MRP080R010
                                 "AND w.CH_NO          = i.CH_NO                " & _
                                 "AND w.CARE_SERIAL_NO = i.CARE_SERIAL_NO " & _
                                 "WHERE w.HOST_NM=@HOST_NM", False)
-                        .setParam("@ENV_AGE", 5)
+                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' The age columns use the start ages only when this setting is '1'.
                         ' Any other value takes the end ages.
                         .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050))
@@ -353,11 +353,11 @@ Public Class MRP080R010
 
                 ' These values are shared by INS and UPD. Because they are set once before the
                 ' insert loop, every row in one run gets the same LASTUPD_DT.
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Date.Now())
             End With
         Catch ex As Exception

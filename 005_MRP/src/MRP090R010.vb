@@ -282,11 +282,11 @@ Public Class MRP090R010
                                 & "@LASTUPDUSER_CD," _
                                 & "@LASTUPD_DT)", False)
                         'パラメータ設定
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
-                        .setParam("@CH_NO", 5)
-                        .setParam("@SERIAL_NO", 0)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     ' LEFT JOINs keep each work row even when the patient, chart or test
                     ' record is missing; the matching columns are then set to NULL.
@@ -335,7 +335,7 @@ Public Class MRP090R010
                             & "                AND w.TEST_SERIAL_NO = i.TEST_SERIAL_NO " _
                             & "WHERE w.HOST_NM=@HOST_NM", False)
                         'パラメータ設定
-                        .setParam("@ENV_AGE", 5)
+                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         '値設定
                         '環境設定取得
                         .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))       '年齢表示
@@ -345,13 +345,13 @@ Public Class MRP090R010
                         Exit Sub
                 End Select
                 '必ず設定する項目
-                .setParam("@HOST_NM", 5)        'ホスト名
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)        'ホスト名
                 ' The host name scopes the work rows to this machine, so the delete and update
                 ' here never touch other terminals' rows.
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)                    'ホスト名
-                .setParam("@LASTUPDUSER_CD", 5)      'ラストアップデートユーザーコード
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)      'ラストアップデートユーザーコード
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())         'ログインアカウントからラストアップデートユーザーコード取得
-                .setParam("@LASTUPD_DT", 2)    'ラストアップデート日時
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)    'ラストアップデート日時
                 ' Date.Now is taken once per setSql call, so all rows inserted in one run
                 ' share the same timestamp, and the update writes a later one.
                 .setVal("@LASTUPD_DT", Date.Now)                               'ラストアップデート日時

@@ -143,8 +143,8 @@ Public Class MRP100R010
                         ' ITEM_CD order. Only the numbers inside this page's range come back, so
                         ' there are at most 44 rows.
                         .setSQLDa(" SELECT    Itm.ITEM_CD  ,Itm.ITEM_RNM  ,Itm.CNT FROM   (SELECT     ITEM_CD    ,DSPORDER    ,ITEM_RNM    ,ROW_NUMBER() OVER(ORDER BY DSPORDER,ITEM_CD) AS CNT    FROM MTM_ASST1_ITM   WHERE ITEM_NM<>'') AS Itm WHERE Itm.CNT BETWEEN @STARTROW AND @ENDROW ORDER BY DSPORDER,ITEM_CD ", False)
-                        .setParamDa("@STARTROW", 0)
-                        .setParamDa("@ENDROW", 0)
+                        .setParamDa("@STARTROW", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParamDa("@ENDROW", TELREMEX.clsDB.Enum_dbType.dbInt)
                         .setValDa("@STARTROW", pPageLineS(pPageNo - 1))
                         .setValDa("@ENDROW", pPageLineE(pPageNo - 1))
                         .execQueryDa(dtITM)
@@ -357,10 +357,10 @@ Public Class MRP100R010
                                      "@LASTUPDUSER_CD," & _
                                      "@LASTUPD_DT" & _
                                      ")", False)
-                        Call .setParam("@DSPORDER", 0)
-                        Call .setParam("@PATIENT_NO", 5)
-                        Call .setParam("@HSP_HISTORY_NO", 0)
-                        Call .setParam("@CH_NO", 5)
+                        Call .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        Call .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        Call .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        Call .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     Case ENUM_SQLTYPE.UPD
                         Using dta As New DataTable
                             Dim row As DataRow
@@ -427,7 +427,7 @@ Public Class MRP100R010
                                      "               AND w.CH_NO          = c.CH_NO " & _
                                      "WHERE " & _
                                      "w.HOST_NM=@HOST_NM", strSelectItemAs), False)
-                        Call .setParam("@ENV_AGE", 5)
+                        Call .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' When @ENV_AGE is '1', PATIENT_AGE, PATIENT_MONTH_AGE and PATIENT_DAY_AGE
                         ' take the start ages; any other value takes the end ages.
                         .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050))
@@ -438,13 +438,13 @@ Public Class MRP100R010
                 End Select
 
                 'パラメータ設定
-                Call .setParam("@HOST_NM", 5)
+                Call .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' Insert, update and delete all scope work rows by HOST_NM, so each workstation
                 ' only touches its own rows in MTW_SEARCH_ASST1.
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)        'PCNAME
-                Call .setParam("@LASTUPDUSER_CD", 5)
+                Call .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
-                Call .setParam("@LASTUPD_DT", 2)
+                Call .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' The timestamp is taken once per setSql call, not once per executed statement.
                 .setVal("@LASTUPD_DT", Date.Now)
             End With

@@ -325,7 +325,7 @@ Public Class MRP160E010        '診療情報管理_管理物情報一覧(患者�
 
         Try
             With db
-                .setParamDa("@LENDITEM_CD", 5)
+                .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' pLendItem comes unchanged from the constructor and feeds only the loan join.
                 ' If it reaches SQL as NULL, the equality never holds: every loan column is
                 ' empty, while the patient rows remain.

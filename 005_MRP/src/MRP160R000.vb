@@ -333,10 +333,10 @@ Public Class MRP160R000
                                          "@LASTUPDUSER_CD," & _
                                          "@LASTUPD_DT" & _
                                         ")", False)
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
-                        .setParam("@CH_NO", 0)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     Case ENUM_SQLTYPE.UPD
                         Dim appendSQL As String = Nothing
 
@@ -527,19 +527,19 @@ Public Class MRP160R000
                         End Select
 
                         .setSQL(appendSQL, False)
-                        .setParam("@ENV_AGE", 5)
+                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@ENV_AGE", TELREMEX.clsSysMst.ctlEnvData.getEnv(TELREMEX.datEnv.Enum_ENV.ENV_00050), False)
 
-                        .setParam("@LENDITEM_CD", 5)
+                        .setParam("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LENDITEM_CD", pLendItem, False)
 
                         ' The five item codes are bound as 1 to 5, the same codes getHeaderData
                         ' maps to STR5 through STR9. Change both together.
-                        .setParam("@LENDITEM_M", 5)
-                        .setParam("@LENDITEM_S", 5)
-                        .setParam("@LENDITEM_1", 5)
-                        .setParam("@LENDITEM_2", 5)
-                        .setParam("@LENDITEM_3", 5)
+                        .setParam("@LENDITEM_M", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_S", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@LENDITEM_M", 1, False)
 
                         .setVal("@LENDITEM_S", 2, False)
@@ -551,11 +551,11 @@ Public Class MRP160R000
                 End Select
                 ' These are shared by the INSERT and every UPDATE. HOST_NM limits both statements
                 ' to this host's work rows, so another host's rows are never touched.
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", TELREMEX.clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Date.Now is read on each setSql call, so the INSERT and UPDATE stamps can differ
                 ' slightly.
                 .setVal("@LASTUPD_DT", Date.Now)

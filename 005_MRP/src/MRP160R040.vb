@@ -150,11 +150,11 @@ Public Class MRP160R040
                 End Select
                 ' Both statements receive all three parameters, but the DELETE uses only
                 ' @HOST_NM.
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Taken on each call, so the stored time is when the INS statement is
                 ' prepared.
                 .setVal("@LASTUPD_DT", System.DateTime.Now)

@@ -309,7 +309,7 @@ Public Class MRP170E010
             With db
                 ' Only the item code is added here. It must equal l.LENDITEM_CD for a row to
                 ' appear, so a code with no matching loans yields an empty export.
-                .setParamDa("@LENDITEM_CD", 5)
+                .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setValDa("@LENDITEM_CD", Me.pLendItem, False)
             End With
 

@@ -411,7 +411,7 @@ Public Class MRP170E020
             With db
 
                 '貸出アイテム
-                .setParamDa("@LENDITEM_CD", 5)
+                .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' pLendItem is whatever the constructor received. The INNER JOIN on @LENDITEM_CD
                 ' keeps only loans of that item, so a value matching no LENDITEM_CD gives an empty
                 ' sheet.

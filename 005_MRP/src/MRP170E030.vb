@@ -471,7 +471,7 @@ Public Class MRP170E030
 
                 ' Declares @LENDITEM_CD, the value the INNER JOIN to LORRIRIA_LEND filters on. It
                 ' is the only parameter this class adds.
-                Call .setParamDa("@LENDITEM_CD", 5)           '貸出物
+                Call .setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)           '貸出物
                 ' Binds the lending item passed to the constructor. A value matching no
                 ' LORRIRIA_LEND.LENDITEM_CD gives an export with no data rows.
                 Call .setValDa("@LENDITEM_CD", pLendItem, False)

@@ -319,12 +319,12 @@ Public Class MRP170R000
                                 ",@LASTUPDUSER_CD" & _
                                 ",@LASTUPD_DT" & _
                                 ")", False)
-                        .setParam("@DSPORDER", 0)
-                        .setParam("@PATIENT_NO", 5)
-                        .setParam("@HSP_HISTORY_NO", 0)
-                        .setParam("@CH_NO", 0)
-                        .setParam("@SERIAL_NO", 0)
-                        .setParam("@LENDITEM_CD", 5)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        .setParam("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' @LENDITEM_CD gets its value once here and not per row, so every inserted
                         ' row carries pLendItem whatever the grid row holds. The CASE blocks of
                         ' the update compare against this code.
@@ -595,13 +595,13 @@ Public Class MRP170R000
                         ' "1" takes the start-side age columns (HSP_ or START_), and any other
                         ' value takes the end-side ones (OUT_HSP_ or END_). The summary statement
                         ' has no age columns, but the value is bound for every unit.
-                        .setParam("@ENV_AGE", 5)
+                        .setParam("@ENV_AGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@ENV_AGE", clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050), False)
-                        .setParam("@LENDITEM_M", 5)
-                        .setParam("@LENDITEM_S", 5)
-                        .setParam("@LENDITEM_1", 5)
-                        .setParam("@LENDITEM_2", 5)
-                        .setParam("@LENDITEM_3", 5)
+                        .setParam("@LENDITEM_M", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_S", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LENDITEM_3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         ' The CASE blocks pick LORRIRIA_LENDITM columns by the work row's LENDITEM_CD.
                         ' 1 takes the RECORD_ columns, 2 the SUMMARY_ ones and 3 to 5 OTHER1_ to
                         ' OTHER3_. Any other code gives NULL. ARG_STATUS_CD and RECIPIENT_CD are
@@ -619,11 +619,11 @@ Public Class MRP170R000
                 ' This tail is shared by INS_LIST and UPD. The Exit Sub above skips it for any
                 ' other type, DEL included. The insert writes this @HOST_NM value and the update
                 ' filters on it, so the update touches only rows carrying it.
-                .setParam("@HOST_NM", 5)
+                .setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@HOST_NM", clsConst.CST_HOST_NM)
-                .setParam("@LASTUPDUSER_CD", 5)
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId())
-                .setParam("@LASTUPD_DT", 2)
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 ' Date.Now is read on each setSql call, so all inserted rows share one timestamp
                 ' and the update writes its own.
                 .setVal("@LASTUPD_DT", Date.Now)
