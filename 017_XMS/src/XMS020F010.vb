@@ -613,7 +613,7 @@ Partial Public Class XMS020F010
                             & " WHERE STAFF_CD=@STAFF_CD", False)
                     ' UPDLOCK with NOWAIT makes the lookup fail at once on a row another session
                     ' holds, rather than wait for it.
-                    db.setParam("@STAFF_CD", 5) : db.setVal("@STAFF_CD", txt002XMS020F010.Text)
+                    db.setParam("@STAFF_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) : db.setVal("@STAFF_CD", txt002XMS020F010.Text)
                     Select Case db.execQuery(GetType(datXMS020F010_Rec), lst, True)
                         Case 0
                             ' データがない場合は SQL生成：INSERT
@@ -644,16 +644,16 @@ Partial Public Class XMS020F010
                     ' Every parameter, @STAFF_CD included, is declared again for the new
                     ' statement. The INSERT uses all ten; the UPDATE uses @STAFF_CD only in its
                     ' WHERE.
-                    db.setParam("@STAFF_CD", 5)
-                    db.setParam("@STAFF_NM", 5)
-                    db.setParam("@STAFF_KNM", 5)
-                    db.setParam("@STAFFDIV_CD", 5)
-                    db.setParam("@STAFFOPK_CD", 5)
-                    db.setParam("@NONDSP_FLG", 3)
-                    db.setParam("@DSPORDER", 3)
-                    db.setParam("@NONPRINT_FLG", 3)
-                    db.setParam("@LASTUPDUSER_CD", 5)
-                    db.setParam("@LASTUPD_DT", 2)
+                    db.setParam("@STAFF_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@STAFF_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@STAFF_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@STAFFDIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@STAFFOPK_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@NONDSP_FLG", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                    db.setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                    db.setParam("@NONPRINT_FLG", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                    db.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     ' SQLパラメータの設定
                     db.setVal("@STAFF_CD", txt002XMS020F010.Text)
@@ -807,7 +807,7 @@ Partial Public Class XMS020F010
                         db.setSQL(sql_d, False)
                         ' The parameter is declared and set again for each statement, after that
                         ' statement's setSQL.
-                        db.setParam("@STAFF_CD", 5) : db.setVal("@STAFF_CD", cd)
+                        db.setParam("@STAFF_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) : db.setVal("@STAFF_CD", cd)
                         db.execNonQuery(False)
                     Next
 
@@ -878,8 +878,8 @@ Partial Public Class XMS020F010
                                 " ORDER BY S.STAFF_CD ASC", False)
                 ' @FLG_ON is 1, the value saved for a checked flag. The *_FLG_NM columns show
                 ' "しない" only for 1 and are NULL otherwise, so the grid cell is blank.
-                db.setParamDa("@FLG_ON", 0) : db.setValDa("@FLG_ON", 1)
-                db.setParamDa("@FLG_ON_DISP", 5) : db.setValDa("@FLG_ON_DISP", "しない")
+                db.setParamDa("@FLG_ON", TELREMEX.clsDB.Enum_dbType.dbInt) : db.setValDa("@FLG_ON", 1)
+                db.setParamDa("@FLG_ON_DISP", TELREMEX.clsDB.Enum_dbType.dbNVarChar) : db.setValDa("@FLG_ON_DISP", "しない")
                 db.execQueryDa(dT)
             End Using
 

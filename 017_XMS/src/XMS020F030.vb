@@ -293,7 +293,7 @@ Public Class XMS020F030
                                 " WITH(UPDLOCK,ROWLOCK,NOWAIT) " & _
                                 " WHERE STAFFOPK_CD=@STAFFOPK_CD", False)
 
-                        .setParam("@STAFFOPK_CD", 5)
+                        .setParam("@STAFFOPK_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                         .setVal("@STAFFOPK_CD", txt002XMS020F030.Text)
                         Select Case .execQuery(GetType(datXMS020F030_Rec), lst, True)
@@ -332,13 +332,13 @@ Public Class XMS020F030
                         End Select
 
                         'INSERTの場合でも列名の指定が必要
-                        .setParam("@STAFFOPK_CD", 5)
-                        .setParam("@STAFFOPK_NM", 5)
-                        .setParam("@STAFFOPK_RNM", 5)
-                        .setParam("@DSPORDER", 3)
-                        .setParam("@FIXED_CD1", 3)
-                        .setParam("@LASTUPDUSER_CD", 5)
-                        .setParam("@LASTUPD_DT", 2)
+                        .setParam("@STAFFOPK_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@STAFFOPK_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@STAFFOPK_RNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@DSPORDER", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                        .setParam("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                        .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                         .setVal("@STAFFOPK_CD", txt002XMS020F030.Text)
                         .setVal("@STAFFOPK_NM", txt004XMS020F030.Text)
@@ -436,7 +436,7 @@ Public Class XMS020F030
                 With db
                     .setSQL("DELETE FROM XTM_STAFFOPK WHERE STAFFOPK_CD=@STAFFOPK_CD", False)
 
-                    .setParam("@STAFFOPK_CD", 5)
+                    .setParam("@STAFFOPK_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     .setVal("@STAFFOPK_CD", txt002XMS020F030.Text)
 

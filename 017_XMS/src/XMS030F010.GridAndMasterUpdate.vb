@@ -92,7 +92,7 @@ Partial Public Class XMS030F010
                 " WHERE " & _
                 " USER_CD = @USER_CD", _
                 False)
-                cDb.setParamDa("@USER_CD", 5)
+                cDb.setParamDa("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setValDa("@USER_CD", usercd)
                 cDb.execQueryDa(dt)
             End Using
@@ -206,7 +206,7 @@ Partial Public Class XMS030F010
                     " WHERE USER_CD=@USER_CD", _
                     False)
                 '使用者コード
-                cDb.setParam("@USER_CD", 5)
+                cDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setVal("@USER_CD", cmb002XMS030F010.Text)
                 arlTmp = New ArrayList()
 
@@ -336,11 +336,11 @@ Partial Public Class XMS030F010
 
                 '追加
                 '使用者コード
-                cDb.setParam("@USER_CD", 5)
+                cDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setVal("@USER_CD", cmb002XMS030F010.Text)
 
                 'パスワード
-                cDb.setParam("@PASSWORD", 5)
+                cDb.setParam("@PASSWORD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                 If chk006XMS030F010.Checked Then
                     cDb.setVal("@PASSWORD", clsMisc.getSha1Hash("@" + txt005XMS030F010.Text))
@@ -359,7 +359,7 @@ Partial Public Class XMS030F010
                     cDb.setVal(String.Format("@ENABLED_FLG{0}", i), strFlg)
                 Next
 
-                cDb.setParam("@DETAIL_FLG", 5)
+                cDb.setParam("@DETAIL_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 If lngRecCnt = 0 Then
                     strFlg = clsXMS030F010.getInitFlag(21)
                 End If
@@ -408,16 +408,16 @@ Partial Public Class XMS030F010
 
                     End Select
                 Next
-                cDb.setParam("@LASTUPDUSER_CD", 5)
+                cDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
-                cDb.setParam("@LASTUPD_DT", 2)
+                cDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 cDb.setVal("@LASTUPD_DT", Date.Now)
                 cDb.execNonQuery(False)
 
                 '権限明細
                 '明細を一旦すべて削除
                 cDb.setSQL("DELETE FROM XTM_USER_DETAIL WHERE USER_CD=@USER_CD", False)
-                cDb.setParam("@USER_CD", 5)
+                cDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setVal("@USER_CD", cmb002XMS030F010.Text)
                 cDb.execNonQuery(False)
 
@@ -438,12 +438,12 @@ Partial Public Class XMS030F010
 
                 '追加
                 '使用者コード
-                cDb.setParam("@USER_CD", 5)
+                cDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setVal("@USER_CD", cmb002XMS030F010.Text)
 
-                cDb.setParam("@LASTUPDUSER_CD", 5)
+                cDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 cDb.setVal("@LASTUPDUSER_CD", TELREMEX.clsSysMst.getLoginId())
-                cDb.setParam("@LASTUPD_DT", 2)
+                cDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 cDb.setVal("@LASTUPD_DT", Date.Now)
 
                 For Each j As clsXMS030F010 In cliFlag
@@ -570,7 +570,7 @@ Partial Public Class XMS030F010
                         'SQL設定
                         cDb.setSQL(strSql, False)
                         'パラメータ設定
-                        cDb.setParam("@USER_CD", 5)
+                        cDb.setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         'パラメータ設定
                         cDb.setVal("@USER_CD", strKey)
 

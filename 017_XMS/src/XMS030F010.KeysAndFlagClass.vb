@@ -608,8 +608,8 @@ Partial Public Class XMS030F010
                         MeisaiFlag = getFlagMeisai(Item.FncNo)
                         ' Each parent that has detail rows runs one execution with its own FNC_NO
                         ' and detail flag string.
-                        db.setParam("@FNC_NO", 0)
-                        db.setParam("@ENABLED_FLG", 5)
+                        db.setParam("@FNC_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        db.setParam("@ENABLED_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                         db.setVal("@FNC_NO", Item.FncNo)
                         db.setVal("@ENABLED_FLG", MeisaiFlag)
                         db.execNonQuery(False)

@@ -240,18 +240,18 @@ Public Class XMS040F010
                             ",LASTUPD_DT=@LASTUPD_DT", False)
 
                 'パラメータに型を設定する
-                psDB.setParam("@HSP_CD", 5)
-                psDB.setParam("@HSP_NM", 5)
-                psDB.setParam("@ZIP_CD", 5)
-                psDB.setParam("@ADDRESS", 5)
-                psDB.setParam("@DPM_NM", 5)
-                psDB.setParam("@TELNUMBER", 5)
-                psDB.setParam("@FAXNUMBER", 5)
-                psDB.setParam("@BEDCOUNT", 3)
-                psDB.setParam("@LASTUPDUSER_CD", 5)
+                psDB.setParam("@HSP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@HSP_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@ZIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@ADDRESS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@DPM_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@TELNUMBER", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@FAXNUMBER", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                psDB.setParam("@BEDCOUNT", TELREMEX.clsDB.Enum_dbType.dbNumeric)
+                psDB.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' The UPDATE has no WHERE clause, so it rewrites every row of XTM_HSPNAME. The
                 ' screen relies on the table holding exactly one record.
-                psDB.setParam("@LASTUPD_DT", 2)
+                psDB.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                 'パラメータにデータを設定する
                 psDB.setVal("@HSP_CD", txt002XMS040F010.Text)
