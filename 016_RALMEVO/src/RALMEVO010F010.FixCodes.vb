@@ -27,7 +27,7 @@ Partial Public Class RALMEVO010F010
                 ' regStatusDisccharge below filter the same table on FIXED_CD1, so the same number
                 ' can select different rows.
                 clsDB.setSQLDa(" SELECT REG_STATUS_CD FROM MTM_REG_STATUS WHERE FIXED_CD2 = @FIXED_CD2", False)
-                clsDB.setParamDa("@FIXED_CD2", 5)
+                clsDB.setParamDa("@FIXED_CD2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD2", 9)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -42,7 +42,7 @@ Partial Public Class RALMEVO010F010
                 ' This filters on FIXED_CD2. opeDivMainOpe and opeDivNextInitDisplay below filter
                 ' on FIXED_CD, so value 1 here and value 1 there are separate conditions.
                 clsDB.setSQLDa(" SELECT OPE_DIV_CD FROM MTM_OPE_DIV WHERE FIXED_CD2 = @FIXED_CD2", False)
-                clsDB.setParamDa("@FIXED_CD2", 5)
+                clsDB.setParamDa("@FIXED_CD2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD2", 1)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -54,7 +54,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim hspChannelChangeDept_ALL As String = String.Empty
                 clsDB.setSQLDa(" SELECT HSP_CNL_CD FROM MTM_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -66,7 +66,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DiscchargeCannelChangeDept_ALL As String = String.Empty
                 clsDB.setSQLDa(" SELECT OUT_HSP_CNL_CD FROM MTM_OUT_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -78,7 +78,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DiscchargeOutcomeDecease_ALL As String = String.Empty
                 clsDB.setSQLDa(" SELECT OUT_HSP_OUTCOME_CD FROM MTM_OUT_HSP_OUTCOME WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 3)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -90,7 +90,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DiscchargeCannelDecease_ALL As String = String.Empty
                 clsDB.setSQLDa(" SELECT OUT_HSP_CNL_CD FROM MTM_OUT_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 3)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -105,7 +105,7 @@ Partial Public Class RALMEVO010F010
                 ' instead.
                 Dim diseaseDivMainDisease As String = String.Empty
                 clsDB.setSQLDa(" SELECT DISEASE_DIV_CD FROM MTM_DISEASE_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -121,7 +121,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim diseaseDivNextInitDisplay As String = String.Empty
                 clsDB.setSQLDa(" SELECT DISEASE_DIV_CD FROM MTM_DISEASE_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 9)
 
                 Using dt As New DataTable
@@ -134,7 +134,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim clrRegStatusPlan As String = String.Empty
                 clsDB.setSQLDa(" SELECT REG_STATUS_CD FROM MTM_CNR_REG_STATUS WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -147,7 +147,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim clrRegStatusNotExtract As String = String.Empty
                 clsDB.setSQLDa(" SELECT REG_STATUS_CD FROM MTM_CNR_REG_STATUS WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 9)
 
                 Using dt As New DataTable
@@ -160,7 +160,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim opeDivMainOpe As String = String.Empty
                 clsDB.setSQLDa(" SELECT OPE_DIV_CD FROM MTM_OPE_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)
@@ -172,7 +172,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim opeDivNextInitDisplay As String = String.Empty
                 clsDB.setSQLDa(" SELECT OPE_DIV_CD FROM MTM_OPE_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 9)
 
                 Using dt As New DataTable
@@ -185,7 +185,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim testDivInitDisplay As String = String.Empty
                 clsDB.setSQLDa(" SELECT TEST_DIV_CD FROM MTM_TEST_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -198,7 +198,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim careDivInitDisplay As String = String.Empty
                 clsDB.setSQLDa(" SELECT CARE_DIV_CD FROM MTM_CARE_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -211,7 +211,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DeceaseLctHsp As String = String.Empty
                 clsDB.setSQLDa(" SELECT DEATH_LCT_CD FROM MTM_DEATH_LCT WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -224,7 +224,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DeceaseDivArrival As String = String.Empty
                 clsDB.setSQLDa(" SELECT DEATH_DIV_CD FROM MTM_DEATH_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -237,7 +237,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DeceaseDivWithIn24 As String = String.Empty
                 clsDB.setSQLDa(" SELECT DEATH_DIV_CD FROM MTM_DEATH_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 2)
 
                 Using dt As New DataTable
@@ -250,7 +250,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DeceaseDivWithIn48 As String = String.Empty
                 clsDB.setSQLDa(" SELECT DEATH_DIV_CD FROM MTM_DEATH_DIV WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 3)
 
                 Using dt As New DataTable
@@ -269,8 +269,8 @@ Partial Public Class RALMEVO010F010
                                "         LENDITEM_CD = @LENDITEM_CD" & _
                                "     AND FIXED_CD1    = @FIXED_CD1", False _
                 )
-                clsDB.setParamDa("@LENDITEM_CD", 5)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@LENDITEM_CD", 1)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
@@ -288,8 +288,8 @@ Partial Public Class RALMEVO010F010
                                "         LENDITEM_CD = @LENDITEM_CD" & _
                                "     AND FIXED_CD1    = @FIXED_CD1", False _
                 )
-                clsDB.setParamDa("@LENDITEM_CD", 5)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@LENDITEM_CD", 1)
                 clsDB.setValDa("@FIXED_CD1", 2)
 
@@ -307,8 +307,8 @@ Partial Public Class RALMEVO010F010
                                "         LENDITEM_CD = @LENDITEM_CD" & _
                                "     AND FIXED_CD1    = @FIXED_CD1", False _
                 )
-                clsDB.setParamDa("@LENDITEM_CD", 5)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@LENDITEM_CD", 2)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
@@ -326,8 +326,8 @@ Partial Public Class RALMEVO010F010
                                "         LENDITEM_CD = @LENDITEM_CD" & _
                                "     AND FIXED_CD1    = @FIXED_CD1", False _
                 )
-                clsDB.setParamDa("@LENDITEM_CD", 5)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@LENDITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@LENDITEM_CD", 2)
                 clsDB.setValDa("@FIXED_CD1", 2)
 
@@ -343,7 +343,7 @@ Partial Public Class RALMEVO010F010
                 ' code rather than the whole "@"-joined list.
                 Dim hspChannelChangeDept As String = String.Empty
                 clsDB.setSQLDa(" SELECT HSP_CNL_CD FROM MTM_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -356,7 +356,7 @@ Partial Public Class RALMEVO010F010
                 fixCode.Add(Enum_CODE.hspChannelChangeDept, hspChannelChangeDept)
                 Dim regStatusHsp As String = String.Empty
                 clsDB.setSQLDa(" SELECT REG_STATUS_CD FROM MTM_REG_STATUS WHERE FIXED_CD1 = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
 
                 Using dt As New DataTable
@@ -372,7 +372,7 @@ Partial Public Class RALMEVO010F010
                 ' forms.
                 Dim DiscchargeOutcomeDecease As String = String.Empty
                 clsDB.setSQLDa(" SELECT OUT_HSP_OUTCOME_CD FROM MTM_OUT_HSP_OUTCOME WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 3)
 
                 Using dt As New DataTable
@@ -387,7 +387,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DiscchargeCannelDecease As String = String.Empty
                 clsDB.setSQLDa(" SELECT OUT_HSP_CNL_CD FROM MTM_OUT_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 3)
 
                 Using dt As New DataTable
@@ -400,7 +400,7 @@ Partial Public Class RALMEVO010F010
                 fixCode.Add(Enum_CODE.DiscchargeCannelDecease, DiscchargeCannelDecease)
                 Dim regStatusDisccharge As String = String.Empty
                 clsDB.setSQLDa(" SELECT REG_STATUS_CD FROM MTM_REG_STATUS WHERE FIXED_CD1 = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 2)
 
                 Using dt As New DataTable
@@ -414,7 +414,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim hspChannelHoldDept As String = String.Empty
                 clsDB.setSQLDa(" SELECT HSP_CNL_CD FROM MTM_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 9)
 
                 Using dt As New DataTable
@@ -427,7 +427,7 @@ Partial Public Class RALMEVO010F010
 
                 Dim DiscchargeCannelChangeDept As String = String.Empty
                 clsDB.setSQLDa(" SELECT OUT_HSP_CNL_CD FROM MTM_OUT_HSP_CNL WHERE FIXED_CD = @FIXED_CD1", False)
-                clsDB.setParamDa("@FIXED_CD1", 5)
+                clsDB.setParamDa("@FIXED_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 clsDB.setValDa("@FIXED_CD1", 1)
                 Using dt As New DataTable
                     clsDB.execQueryDa(dt)

@@ -185,7 +185,7 @@ Public Class RALMEVO010R010
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_BASIC_HSP WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -249,7 +249,7 @@ Public NotInheritable Class RALMEVO010R020
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_DISEASE WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -299,7 +299,7 @@ Public Class RALMEVO010R030
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_OPE WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -349,7 +349,7 @@ Public Class RALMEVO010R040
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_ASST WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -399,7 +399,7 @@ Public Class RALMEVO010R050
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_EMERGENCY WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -449,7 +449,7 @@ Public Class RALMEVO010R060
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_CB WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -498,7 +498,7 @@ Public Class RALMEVO010R070
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_HSP_ASST WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -550,7 +550,7 @@ Public Class RALMEVO010R080
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_BASIC WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable
@@ -641,7 +641,7 @@ Public NotInheritable Class RALMEVO010R090
         Try
             '患者氏名マスタログからの検索
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_PATIENT_NM WHERE DERIMI_CD   = @DERIMI_CD", False)
-            pDb.setParamDa("@DERIMI_CD", 5)
+            pDb.setParamDa("@DERIMI_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@DERIMI_CD", pDerimi)
 
             Using dt As New DataTable
@@ -680,7 +680,7 @@ Public Class RALMEVO010R100
         Try
             '正常取込データの存在確認
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_MED_COST WHERE ERR_FLG     = @ERR_FLG", False)
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             If ret = False AndAlso pOkPrint = True Then
                 pDb.setValDa("@ERR_FLG", 0, False)
                 Using dt As New DataTable

@@ -44,7 +44,7 @@ Public Class RALMEVO010R110
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_LENDITM WHERE ERR_FLG     = @ERR_FLG", False)
             ' The statement is prepared once here. Each branch below only sets the @ERR_FLG
             ' value before running it.
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
 
 
             '正常データ
@@ -125,7 +125,7 @@ Public Class RALMEVO010R120
             pDb.setSQLDa(" SELECT SERIAL_NO FROM MTT_IMP_LOG_LEND WHERE ERR_FLG     = @ERR_FLG", False)
             ' Prepared once for MTT_IMP_LOG_LEND. Each branch below only sets the @ERR_FLG
             ' value before running it.
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
 
 
             '正常データ

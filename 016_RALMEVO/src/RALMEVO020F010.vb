@@ -495,8 +495,8 @@ Partial Public Class RALMEVO020F010
                                  "WHERE      DATA_CAPTURE_DT >= @DATA_CAPTURE_DT_FROM " &
                                  "AND DATA_CAPTURE_DT <@DATA_CAPTURE_DT_TO " &
                                  "GROUP BY PATIENT_NO", False)
-                    pDb.setParamDa("@DATA_CAPTURE_DT_FROM", 2)
-                    pDb.setParamDa("@DATA_CAPTURE_DT_TO", 2)
+                    pDb.setParamDa("@DATA_CAPTURE_DT_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParamDa("@DATA_CAPTURE_DT_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     Dim dteText As String() = cliCom.getFromToValue(dte004RALMEVO020F010.Text, dte006RALMEVO020F010.Text)
 
@@ -521,7 +521,7 @@ Partial Public Class RALMEVO020F010
                     pDb.setSQLDa(" SELECT PATIENT_NO FROM  LORRIRIA_HSP " &
                                  "WHERE     PATIENT_NO  = @PATIENT_NO " &
                                  "GROUP BY PATIENT_NO", False)
-                    pDb.setParamDa("@PATIENT_NO", 5)
+                    pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     pDb.setValDa("@PATIENT_NO", msk008RALMEVO020F010.Text)
 
@@ -539,8 +539,8 @@ Partial Public Class RALMEVO020F010
                     pDb.setSQLDa(" SELECT  PATIENT_NO FROM LORRIRIA_HSP " &
                                  "WHERE      OUT_HSP_DT BETWEEN  @OUT_HSP_DT_FROM AND @OUT_HSP_DT_TO " &
                                  "GROUP BY PATIENT_NO", False)
-                    pDb.setParamDa("@OUT_HSP_DT_FROM", 2)
-                    pDb.setParamDa("@OUT_HSP_DT_TO", 2)
+                    pDb.setParamDa("@OUT_HSP_DT_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParamDa("@OUT_HSP_DT_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     Dim dteText As String() = cliCom.getFromToValue(dte010RALMEVO020F010.Text, dte012RALMEVO020F010.Text)
                     pDb.setValDa("@OUT_HSP_DT_FROM", dteText(0))
@@ -600,11 +600,11 @@ Partial Public Class RALMEVO020F010
                                "AND A.DATA_CAPTURE_DT	>=  @DATA_CAPTURE_DT_FROM AND A.DATA_CAPTURE_DT	<	@DATA_CAPTURE_DT_TO" &
                                ")", False)
 
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
-                    pDb.setParam("@DATA_CAPTURE_DT_FROM", 2)
-                    pDb.setParam("@DATA_CAPTURE_DT_TO", 2)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@DATA_CAPTURE_DT_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@DATA_CAPTURE_DT_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     Dim dteText() As String
 
@@ -638,10 +638,10 @@ Partial Public Class RALMEVO020F010
                                "MED_COST41,MED_COST42,MED_COST43,MED_COST44,MED_COST45,OTHER_DEPT_INFO,DATA_CAPTURE_DT,NEW_REG_DT,0,0,'0',@LASTUPDUSER_CD,@LASTUPD_DT " &
                                "FROM LORRIRIA_MED_COST_DETAILS " &
                                "WHERE PATIENT_NO   = @PATIENT_NO", False)
-                    pDb.setParam("@PATIENT_NO", 5)
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@PATIENT_NO", msk008RALMEVO020F010.Text)
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
@@ -670,11 +670,11 @@ Partial Public Class RALMEVO020F010
                                "SELECT  PATIENT_NO FROM  LORRIRIA_HSP WHERE     LORRIRIA_HSP.PATIENT_NO = LORRIRIA_MED_COST_DETAILS.PATIENT_NO " &
                                "AND OUT_HSP_DT BETWEEN  @OUT_HSP_DT_FROM AND @OUT_HSP_DT_TO" &
                                ")", False)
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
-                    pDb.setParam("@OUT_HSP_DT_FROM", 2)
-                    pDb.setParam("@OUT_HSP_DT_TO", 2)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@OUT_HSP_DT_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@OUT_HSP_DT_TO", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
                     pDb.setVal("@LASTUPDUSER_CD", CType(Me.Owner, frmBase)._userID)
@@ -754,7 +754,7 @@ Partial Public Class RALMEVO020F010
 
                     pDb.setSQL(sql, False)
 
-                    pDb.setParam("@PATIENT_NO", 5)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     pDb.setVal("@PATIENT_NO", patientNo)
 
                     cRecord = pDb.execQuery(GetType(datRALMEVO020F010_HSP), alRecord1, True)
@@ -770,7 +770,7 @@ Partial Public Class RALMEVO020F010
 
                     pDb.setSQL(sql, False)
 
-                    pDb.setParam("@PATIENT_NO", 5)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     pDb.setVal("@PATIENT_NO", patientNo)
 
                     cRecord = pDb.execQuery(GetType(datRALMEVO020F010_CH), alRecord1, True)
@@ -786,8 +786,8 @@ Partial Public Class RALMEVO020F010
             pDb.setSQL(" SELECT  PATIENT_NO,MED_COST_DATE,SERIAL_NO FROM MTW_MED_COST_INFO WHERE      HOST_NM       = @HOST_NM " &
                        "AND PATIENT_NO    = @PATIENT_NO " &
                        "ORDER BY  MED_COST_DATE,SERIAL_NO ", False)
-            pDb.setParam("@HOST_NM", 5)
-            pDb.setParam("@PATIENT_NO", 5)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
             pDb.setVal("@PATIENT_NO", patientNo)
@@ -843,13 +843,13 @@ Partial Public Class RALMEVO020F010
 
                         pDb.setSQL(sql, False)
 
-                        pDb.setParam("@HOST_NM", 5)
-                        pDb.setParam("@PATIENT_NO", 5)
-                        pDb.setParam("@MED_COST_DATE", 2)
-                        pDb.setParam("@SERIAL_NO", 0)
-                        pDb.setParam("@OBJECT_FLG", 5)
-                        pDb.setParam("@HSP_HISTORY_NO", 0)
-                        pDb.setParam("@CH_NO", 0)
+                        pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@MED_COST_DATE", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                        pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        pDb.setParam("@OBJECT_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
                         pDb.setVal("@PATIENT_NO", medItem.PATIENT_NO)
@@ -910,8 +910,8 @@ Partial Public Class RALMEVO020F010
 
             pDb.setSQL(sql, False)
 
-            pDb.setParam("@HOST_NM", 5)
-            pDb.setParam("@OBJECT_FLG", 5)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@OBJECT_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
             pDb.setVal("@OBJECT_FLG", "0")
@@ -954,7 +954,7 @@ Partial Public Class RALMEVO020F010
 
             pDb.setSQL(sql, False)
 
-            pDb.setParam("@HOST_NM", 5)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
@@ -978,7 +978,7 @@ Partial Public Class RALMEVO020F010
 
                     pDb.setSQL(sql, False)
 
-                    pDb.setParam("@HOST_NM", 5)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
@@ -1031,11 +1031,11 @@ Partial Public Class RALMEVO020F010
 
             pDb.setSQL(sql, False)
 
-            pDb.setParam("@HOST_NM", 5)
-            pDb.setParam("@DATA_CAPTURE_DT", 2)
-            pDb.setParam("@NEW_REG_DT", 2)
-            pDb.setParam("@LASTUPDUSER_CD", 5)
-            pDb.setParam("@LASTUPD_DT", 2)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DATA_CAPTURE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@NEW_REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
             pDb.setVal("@DATA_CAPTURE_DT", System.DateTime.Now)
@@ -1075,11 +1075,11 @@ Partial Public Class RALMEVO020F010
 
                     pDb.setSQL(sql, False)
 
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@DATA_CAPTURE_DT", 2)
-                    pDb.setParam("@NEW_REG_DT", 2)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DATA_CAPTURE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@NEW_REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
                     pDb.setVal("@DATA_CAPTURE_DT", System.DateTime.Now)
@@ -1131,7 +1131,7 @@ Partial Public Class RALMEVO020F010
 
             pDb.setSQL(sql, False)
 
-            pDb.setParam("@HOST_NM", 5)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
@@ -1158,7 +1158,7 @@ Partial Public Class RALMEVO020F010
 
             pDb.setSQL(sql, False)
 
-            pDb.setParam("@HOST_NM", 5)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
 
@@ -1241,10 +1241,10 @@ Partial Public Class RALMEVO020F010
 
                     End If
 
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@DATA_CAPTURE_DT", 2)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DATA_CAPTURE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
                     pDb.setVal("@DATA_CAPTURE_DT", System.DateTime.Now)
@@ -1311,10 +1311,10 @@ Partial Public Class RALMEVO020F010
 
                     End If
 
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@DATA_CAPTURE_DT", 2)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DATA_CAPTURE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
                     pDb.setVal("@DATA_CAPTURE_DT", System.DateTime.Now)
@@ -1344,10 +1344,10 @@ Partial Public Class RALMEVO020F010
            " ON      LORRIRIA_HSP.PATIENT_NO       = A.PATIENT_NO " &
            " AND LORRIRIA_HSP.HSP_HISTORY_NO   = A.HSP_HISTORY_NO", False)
 
-                    pDb.setParam("@HOST_NM", 5)
-                    pDb.setParam("@DATA_CAPTURE_DT", 2)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DATA_CAPTURE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
                     pDb.setVal("@DATA_CAPTURE_DT", System.DateTime.Now)
@@ -1383,7 +1383,7 @@ Partial Public Class RALMEVO020F010
 
             pDb.setSQL(" DELETE FROM MTW_MED_COST_INFO WHERE HOST_NM   =@HOST_NM", False)
 
-            pDb.setParam("@HOST_NM", 5)
+            pDb.setParam("@HOST_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setVal("@HOST_NM", clsConst.CST_HOST_NM)
             cRecord = pDb.execNonQuery(False)
 

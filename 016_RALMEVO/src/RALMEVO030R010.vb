@@ -89,12 +89,12 @@ Public Class RALMEVO030R010
             & " WHERE MNGITEM_CD   = @MNGITEM_CD" _
             & " AND ERR_FLG     = @ERR_FLG" _
             , False)
-            pDb.setParamDa("@MNGITEM_CD", 5)
+            pDb.setParamDa("@MNGITEM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@MNGITEM_CD", Me.pMngItem_Cd)
 
             ' The parameter is declared once and only its value is reset before each query, so one
             ' command text serves all three checks.
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             ' The checks run in a fixed order: success (ERR_FLG 0), error (1), then minor error
             ' (2). Once one check finds a row, the later ones are skipped, so at most three
             ' queries run.

@@ -89,7 +89,7 @@ Public Class RALMEVO030R020
 
             ' The parameter is declared once and only its value is reset before each query, so one
             ' command text serves all three checks.
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             ' The checks run in a fixed order: success (ERR_FLG 0), error (1), then minor error
             ' (2). Once one check finds a row, the later ones are skipped, so at most three
             ' queries run.

@@ -42,7 +42,7 @@ Public Class RALMEVO030R030
             , False)
 
             ' Declared once; only the value changes per query.
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             ' Order is success (0), error (1), minor error (2). The first check to find a row ends
             ' further querying.
             If Not pFlg AndAlso Me.pOkPrint = True Then

@@ -42,7 +42,7 @@ Public Class RALMEVO030R040
             , False)
 
             ' Declared once; only the value changes per query.
-            pDb.setParamDa("@ERR_FLG", 0)
+            pDb.setParamDa("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
             ' Success is checked first; a row found here skips the error query.
             If Not pFlg AndAlso Me.pOkPrint = True Then
                 '****************************************

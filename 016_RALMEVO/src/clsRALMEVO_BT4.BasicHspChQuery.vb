@@ -254,9 +254,9 @@ Partial Public Class clsRALMEVO_BT4
 
                 ' These names must match the @ placeholders in the query text exactly. Each
                 ' parameter is declared before its value is set below.
-                Call pDb.setParamDa("@PATIENT_NO", 5)
-                Call pDb.setParamDa("@DEPT_CD", 5)
-                Call pDb.setParamDa("@START_DT", 2)
+                Call pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                Call pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                Call pDb.setParamDa("@START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                 ' The three inputs are passed as parameter values and are not spliced into the SQL
                 ' text. startDate is passed as a string. Its format must be one the START_DT

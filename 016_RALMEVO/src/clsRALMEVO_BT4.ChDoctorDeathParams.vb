@@ -27,111 +27,111 @@ Partial Public Class clsRALMEVO_BT4
         Try
 
             '■パラメータ設定
-            pDb.setParam("@PATIENT_NO", 5) '*患者番号 
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*患者番号 
             ' The type codes here are kept the same as in the doctor and death methods for the
             ' same names: @PATIENT_NO is 5, @HSP_HISTORY_NO and @CH_NO are 0, and @LASTUPD_DT is 2
             ' throughout the file.
-            pDb.setParam("@HSP_HISTORY_NO", 0) '*入院履歴番号 
-            pDb.setParam("@CH_NO", 0) '*入退院番号 
-            pDb.setParam("@BYOREKI_NO", 5) '*病歴番号 
-            pDb.setParam("@DEPT_CD", 5) '*診療科コード 
-            pDb.setParam("@WARD_CD", 5) '*病棟コード 
-            pDb.setParam("@DOCTOR_CD", 5) '*医師コード 
-            pDb.setParam("@HSP_FLG", 0) '*入院フラグ 
-            pDb.setParam("@OUT_HSP_FLG", 0) '*退院フラグ 
-            pDb.setParam("@MAIN_DPM_FLG", 0) '*主診療科フラグ 
-            pDb.setParam("@ZIP_CD", 5) '郵便番号 
-            pDb.setParam("@AREA_CD", 5) '地域コード 
-            pDb.setParam("@ADDRESS_NM", 5) '住所名 
-            pDb.setParam("@TELNUMBER", 5) '自宅TEL 
-            pDb.setParam("@READMISSION_FLG", 0) '*再入院有り 
-            pDb.setParam("@HSP_AIM_CD", 5) '入院目的 
-            pDb.setParam("@HSP_FORM_CD", 5) '入院経路 
-            pDb.setParam("@INTRODUCED_CD", 5) '紹介者コード 
-            pDb.setParam("@INTRODUCED_NM", 5) '紹介元医療機関 
-            pDb.setParam("@INTRODUCED_DOCTOR_NM", 5) '紹介者医師 
-            pDb.setParam("@INTRODUCED_REMARKS", 5) '紹介備考 
-            pDb.setParam("@REFERENCE_CD", 5) '紹介先コード 
-            pDb.setParam("@REFERENCE_NM", 5) '紹介先医療機関 
-            pDb.setParam("@REFERENCE_DOCTOR_NM", 5) '紹介先医師 
-            pDb.setParam("@REFERENCE_REMARKS", 5) '紹介先備考 
-            pDb.setParam("@START_CNL_CD", 5) '*開始区分コード 
-            pDb.setParam("@START_DT", 2) '開始年月日 
-            pDb.setParam("@START_TIME", 5) '開始時間 
-            pDb.setParam("@START_AGE", 0) '開始年齢（年） 
-            pDb.setParam("@START_MONTH_AGE", 0) '開始月齢 
-            pDb.setParam("@START_DAY_AGE", 0) '開始日齢 
-            pDb.setParam("@END_DT", 2) '終了年月日 
-            pDb.setParam("@END_TIME", 5) '終了時間 
-            pDb.setParam("@END_AGE", 0) '終了年齢（年） 
-            pDb.setParam("@END_MONTH_AGE", 0) '終了月齢 
-            pDb.setParam("@END_DAY_AGE", 0) '終了日齢 
-            pDb.setParam("@HSP_DAYS", 0) '入院日数 
-            pDb.setParam("@END_CNL_CD", 5) '終了区分ｺｰﾄﾞ 
-            pDb.setParam("@END_OUTCOME_CD", 5) '退院時転帰 
-            pDb.setParam("@STATURE", 3) '身長 
-            pDb.setParam("@WEIGHT", 3) '体重 
-            pDb.setParam("@INSURANCE_CD1", 5) '保険コード1 
-            pDb.setParam("@INSURANCE_CD2", 5) '保険コード2 
-            pDb.setParam("@INSURANCE_CD3", 5) '保険コード3 
-            pDb.setParam("@CURRENT_JOB_CD", 5) '現職コード 
-            pDb.setParam("@FIRST_DIAGNOSIS_DT", 2) '初診日 
-            pDb.setParam("@OTHER_DEPT_CHK", 5) '他科受診有 
-            pDb.setParam("@BLOOD_TRAN_CHK", 5) '輸血有 
-            pDb.setParam("@OPE_CHK", 5) '手術有 
-            pDb.setParam("@DPC_CD", 5) 'DPCコード 
-            pDb.setParam("@TOTAL_MED_COST", 0) '総医療費 
-            pDb.setParam("@INFECTION1", 5) '感染症種別1 
-            pDb.setParam("@INFECTION2", 5) '感染症種別2 
-            pDb.setParam("@INFECTION3", 5) '感染症種別3 
-            pDb.setParam("@INFECTION4", 5) '感染症種別4 
-            pDb.setParam("@INFECTION5", 5) '感染症種別5 
-            pDb.setParam("@INFECTION6", 5) '感染症種別6 
-            pDb.setParam("@OTHER_INFECTION", 5) 'その他の感染症 
-            pDb.setParam("@ALLERGY1", 5) 'アレルギー1 
-            pDb.setParam("@ALLERGY2", 5) 'アレルギー2 
-            pDb.setParam("@ALLERGY3", 5) 'アレルギー3 
-            pDb.setParam("@ALLERGY4", 5) 'アレルギー4 
-            pDb.setParam("@ALLERGY5", 5) 'アレルギー5 
-            pDb.setParam("@ALLERGY6", 5) 'アレルギー6 
-            pDb.setParam("@OTHER_ALLERGY", 5) '他のアレルギー 
-            pDb.setParam("@LAST_OUT_HSP_DT", 2) '前回退院日 
-            pDb.setParam("@LAST_SELF_OTHER_HSP_DIV", 5) '前回入院時独歩又他科入院区分コード 
-            pDb.setParam("@COMMENT", 5) 'コメント 
-            pDb.setParam("@EXCLUDE_STATISTICS_FLG", 0) '集計除外 
-            pDb.setParam("@REG_STATUS_CD", 5) '登録状況 
-            pDb.setParam("@REG_FINISHED_DT", 2) '登録完了日 
-            pDb.setParam("@REG_PERSON_CD", 5) '登録者コード 
-            pDb.setParam("@DISEASE_COUNT", 0) '傷病数 
-            pDb.setParam("@OPE_COUNT", 0) '手術数 
-            pDb.setParam("@CARE_COUNT", 0) 'ケア数 
-            pDb.setParam("@TEST_COUNT", 0) 'テスト数 
-            pDb.setParam("@ASST_ITM1_COUNT", 0) 'アセスメント項目1数 
-            pDb.setParam("@ASST_ITM2_COUNT", 0) 'アセスメント項目2数 
-            pDb.setParam("@CB_COUNT", 0) 'ＣＢ数 
-            pDb.setParam("@EMERGENCY_COUNT", 0) '緊急診療数 
-            pDb.setParam("@OTHER_DEPT_COUNT", 0) '他科診療数 
-            pDb.setParam("@MED_COST_COUNT", 0) '医療費区分数 
-            pDb.setParam("@HOUSEHOLDER_NM", 5) '世帯主名 
-            pDb.setParam("@RELATION_CD", 5) '関係コード 
-            pDb.setParam("@TAKE_AMBULANCE_CHK", 5) '救急車 
-            pDb.setParam("@PLAN_EMERGENCY_CD", 5) '予定・救急 
-            pDb.setParam("@CLINICAL_TRIAL_CHK", 5) '治験 
-            pDb.setParam("@CNR_REG_COUNT", 0) 'がん登録項目数 
-            pDb.setParam("@CNR_REG_EXPECTED_COUNT", 0) 'がん登録想定項目数 
-            pDb.setParam("@SAME_DISEASE_LAST_HSP_DT", 2) '最終入院日（同一傷病） 
-            pDb.setParam("@REMARKS", 5) '備考 
-            pDb.setParam("@HSP_INFECTION_CHK", 5) '院内感染 
-            pDb.setParam("@DISEASE_READMISSION_FLG", 0) '傷病に対する再入院 
-            pDb.setParam("@PATH_COUNT", 0) 'パス数 
-            pDb.setParam("@PAST_JOB_CD", 5) '過去の職歴コード 
-            pDb.setParam("@LIVE_TOGETHER_STATE_CD", 5) '同居状況区分コード 
-            pDb.setParam("@INTRODUCTION_CHK", 5) '紹介有無 
-            pDb.setParam("@TIME_OUT_FLG", 0) 'タイムアウトフラグ 
-            pDb.setParam("@NEW_REG_DT", 2) '新規登録日 
-            pDb.setParam("@DATA_CAPTURE_DT", 2) 'データ取り込み日 
-            pDb.setParam("@LASTUPDUSER_CD", 5) '*最終更新ﾕｰｻﾞｰｺｰﾄﾞ 
-            pDb.setParam("@LASTUPD_DT", 2) '*最終更新日時 
+            pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt) '*入院履歴番号 
+            pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt) '*入退院番号 
+            pDb.setParam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*病歴番号 
+            pDb.setParam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*診療科コード 
+            pDb.setParam("@WARD_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*病棟コード 
+            pDb.setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*医師コード 
+            pDb.setParam("@HSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) '*入院フラグ 
+            pDb.setParam("@OUT_HSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) '*退院フラグ 
+            pDb.setParam("@MAIN_DPM_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) '*主診療科フラグ 
+            pDb.setParam("@ZIP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '郵便番号 
+            pDb.setParam("@AREA_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '地域コード 
+            pDb.setParam("@ADDRESS_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '住所名 
+            pDb.setParam("@TELNUMBER", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '自宅TEL 
+            pDb.setParam("@READMISSION_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) '*再入院有り 
+            pDb.setParam("@HSP_AIM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '入院目的 
+            pDb.setParam("@HSP_FORM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '入院経路 
+            pDb.setParam("@INTRODUCED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介者コード 
+            pDb.setParam("@INTRODUCED_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介元医療機関 
+            pDb.setParam("@INTRODUCED_DOCTOR_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介者医師 
+            pDb.setParam("@INTRODUCED_REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介備考 
+            pDb.setParam("@REFERENCE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介先コード 
+            pDb.setParam("@REFERENCE_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介先医療機関 
+            pDb.setParam("@REFERENCE_DOCTOR_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介先医師 
+            pDb.setParam("@REFERENCE_REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介先備考 
+            pDb.setParam("@START_CNL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*開始区分コード 
+            pDb.setParam("@START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '開始年月日 
+            pDb.setParam("@START_TIME", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '開始時間 
+            pDb.setParam("@START_AGE", TELREMEX.clsDB.Enum_dbType.dbInt) '開始年齢（年） 
+            pDb.setParam("@START_MONTH_AGE", TELREMEX.clsDB.Enum_dbType.dbInt) '開始月齢 
+            pDb.setParam("@START_DAY_AGE", TELREMEX.clsDB.Enum_dbType.dbInt) '開始日齢 
+            pDb.setParam("@END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '終了年月日 
+            pDb.setParam("@END_TIME", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '終了時間 
+            pDb.setParam("@END_AGE", TELREMEX.clsDB.Enum_dbType.dbInt) '終了年齢（年） 
+            pDb.setParam("@END_MONTH_AGE", TELREMEX.clsDB.Enum_dbType.dbInt) '終了月齢 
+            pDb.setParam("@END_DAY_AGE", TELREMEX.clsDB.Enum_dbType.dbInt) '終了日齢 
+            pDb.setParam("@HSP_DAYS", TELREMEX.clsDB.Enum_dbType.dbInt) '入院日数 
+            pDb.setParam("@END_CNL_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '終了区分ｺｰﾄﾞ 
+            pDb.setParam("@END_OUTCOME_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '退院時転帰 
+            pDb.setParam("@STATURE", TELREMEX.clsDB.Enum_dbType.dbNumeric) '身長 
+            pDb.setParam("@WEIGHT", TELREMEX.clsDB.Enum_dbType.dbNumeric) '体重 
+            pDb.setParam("@INSURANCE_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '保険コード1 
+            pDb.setParam("@INSURANCE_CD2", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '保険コード2 
+            pDb.setParam("@INSURANCE_CD3", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '保険コード3 
+            pDb.setParam("@CURRENT_JOB_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '現職コード 
+            pDb.setParam("@FIRST_DIAGNOSIS_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '初診日 
+            pDb.setParam("@OTHER_DEPT_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '他科受診有 
+            pDb.setParam("@BLOOD_TRAN_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '輸血有 
+            pDb.setParam("@OPE_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '手術有 
+            pDb.setParam("@DPC_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'DPCコード 
+            pDb.setParam("@TOTAL_MED_COST", TELREMEX.clsDB.Enum_dbType.dbInt) '総医療費 
+            pDb.setParam("@INFECTION1", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '感染症種別1 
+            pDb.setParam("@INFECTION2", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '感染症種別2 
+            pDb.setParam("@INFECTION3", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '感染症種別3 
+            pDb.setParam("@INFECTION4", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '感染症種別4 
+            pDb.setParam("@INFECTION5", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '感染症種別5 
+            pDb.setParam("@INFECTION6", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '感染症種別6 
+            pDb.setParam("@OTHER_INFECTION", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'その他の感染症 
+            pDb.setParam("@ALLERGY1", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'アレルギー1 
+            pDb.setParam("@ALLERGY2", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'アレルギー2 
+            pDb.setParam("@ALLERGY3", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'アレルギー3 
+            pDb.setParam("@ALLERGY4", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'アレルギー4 
+            pDb.setParam("@ALLERGY5", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'アレルギー5 
+            pDb.setParam("@ALLERGY6", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'アレルギー6 
+            pDb.setParam("@OTHER_ALLERGY", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '他のアレルギー 
+            pDb.setParam("@LAST_OUT_HSP_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '前回退院日 
+            pDb.setParam("@LAST_SELF_OTHER_HSP_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '前回入院時独歩又他科入院区分コード 
+            pDb.setParam("@COMMENT", TELREMEX.clsDB.Enum_dbType.dbNVarChar) 'コメント 
+            pDb.setParam("@EXCLUDE_STATISTICS_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) '集計除外 
+            pDb.setParam("@REG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '登録状況 
+            pDb.setParam("@REG_FINISHED_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '登録完了日 
+            pDb.setParam("@REG_PERSON_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '登録者コード 
+            pDb.setParam("@DISEASE_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) '傷病数 
+            pDb.setParam("@OPE_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) '手術数 
+            pDb.setParam("@CARE_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'ケア数 
+            pDb.setParam("@TEST_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'テスト数 
+            pDb.setParam("@ASST_ITM1_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'アセスメント項目1数 
+            pDb.setParam("@ASST_ITM2_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'アセスメント項目2数 
+            pDb.setParam("@CB_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'ＣＢ数 
+            pDb.setParam("@EMERGENCY_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) '緊急診療数 
+            pDb.setParam("@OTHER_DEPT_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) '他科診療数 
+            pDb.setParam("@MED_COST_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) '医療費区分数 
+            pDb.setParam("@HOUSEHOLDER_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '世帯主名 
+            pDb.setParam("@RELATION_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '関係コード 
+            pDb.setParam("@TAKE_AMBULANCE_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '救急車 
+            pDb.setParam("@PLAN_EMERGENCY_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '予定・救急 
+            pDb.setParam("@CLINICAL_TRIAL_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '治験 
+            pDb.setParam("@CNR_REG_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'がん登録項目数 
+            pDb.setParam("@CNR_REG_EXPECTED_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'がん登録想定項目数 
+            pDb.setParam("@SAME_DISEASE_LAST_HSP_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '最終入院日（同一傷病） 
+            pDb.setParam("@REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '備考 
+            pDb.setParam("@HSP_INFECTION_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '院内感染 
+            pDb.setParam("@DISEASE_READMISSION_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) '傷病に対する再入院 
+            pDb.setParam("@PATH_COUNT", TELREMEX.clsDB.Enum_dbType.dbInt) 'パス数 
+            pDb.setParam("@PAST_JOB_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '過去の職歴コード 
+            pDb.setParam("@LIVE_TOGETHER_STATE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '同居状況区分コード 
+            pDb.setParam("@INTRODUCTION_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '紹介有無 
+            pDb.setParam("@TIME_OUT_FLG", TELREMEX.clsDB.Enum_dbType.dbInt) 'タイムアウトフラグ 
+            pDb.setParam("@NEW_REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '新規登録日 
+            pDb.setParam("@DATA_CAPTURE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) 'データ取り込み日 
+            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar) '*最終更新ﾕｰｻﾞｰｺｰﾄﾞ 
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime) '*最終更新日時 
 
             '■値設定
             pDb.setVal("@PATIENT_NO", cliCh.PATIENT_NO) '*患者番号 
@@ -295,17 +295,17 @@ Partial Public Class clsRALMEVO_BT4
                              "@ATTEND_END_DT," & _
                              "@LASTUPDUSER_CD," & _
                              "@LASTUPD_DT)", False)
-                    pDb.setParam("@PATIENT_NO", 5)
-                    pDb.setParam("@HSP_HISTORY_NO", 0)
-                    pDb.setParam("@CH_NO", 0)
-                    pDb.setParam("@DOCTOR_SERIAL_NO", 0)
-                    pDb.setParam("@MAIN_DOCTOR_FLG", 0)
-                    pDb.setParam("@DOCTOR_DIV", 5)
-                    pDb.setParam("@DOCTOR_CD", 5)
-                    pDb.setParam("@ATTEND_START_DT", 2)
-                    pDb.setParam("@ATTEND_END_DT", 2)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@DOCTOR_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@MAIN_DOCTOR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@DOCTOR_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DOCTOR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@ATTEND_START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@ATTEND_END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                     ' Values come from cliLORRIRIA_DOCTOR, except the last-update user and time, which
                     ' come from the login and the clock.
                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_DOCTOR.PATIENT_NO)
@@ -328,9 +328,9 @@ Partial Public Class clsRALMEVO_BT4
                                      "     PATIENT_NO      = @PATIENT_NO AND" & _
                                      " HSP_HISTORY_NO  = @HSP_HISTORY_NO AND" & _
                                      " CH_NO           = @CH_NO", False)
-                    pDb.setParam("@PATIENT_NO", 5)
-                    pDb.setParam("@HSP_HISTORY_NO", 0)
-                    pDb.setParam("@CH_NO", 0)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_DOCTOR.PATIENT_NO)
                     pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_DOCTOR.HSP_HISTORY_NO)
                     pDb.setVal("@CH_NO", cliLORRIRIA_DOCTOR.CH_NO)
@@ -431,25 +431,25 @@ Partial Public Class clsRALMEVO_BT4
                                          "     PATIENT_NO      = @PATIENT_NO", False)
                     End If
 
-                    pDb.setParam("@PATIENT_NO", 5)
-                    pDb.setParam("@DEATH_DT", 2)
-                    pDb.setParam("@DEATH_TIME", 5)
-                    pDb.setParam("@DEATH_AGE", 0)
-                    pDb.setParam("@DEATH_MONTH_AGE", 0)
-                    pDb.setParam("@DEATH_DAY_AGE", 0)
-                    pDb.setParam("@AUTOPSY_CHK", 5)
-                    pDb.setParam("@AUTOPSY_NO", 5)
-                    pDb.setParam("@DEATH_DIV", 5)
-                    pDb.setParam("@AFTER_OPE_DEATH_DIV", 5)
-                    pDb.setParam("@DEATH_LCT_CD", 5)
-                    pDb.setParam("@DEATH_LCT", 5)
-                    pDb.setParam("@DEATH_DISEASE1_CD", 5)
-                    pDb.setParam("@DEATH_DISEASE1", 5)
-                    pDb.setParam("@DEATH_DISEASE2_CD", 5)
-                    pDb.setParam("@DEATH_DISEASE2", 5)
-                    pDb.setParam("@DEATH_REMARKS", 5)
-                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                    pDb.setParam("@LASTUPD_DT", 2)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+                    pDb.setParam("@DEATH_TIME", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_AGE", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@DEATH_MONTH_AGE", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@DEATH_DAY_AGE", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParam("@AUTOPSY_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@AUTOPSY_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@AFTER_OPE_DEATH_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_LCT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_LCT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_DISEASE1_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_DISEASE1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_DISEASE2_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_DISEASE2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@DEATH_REMARKS", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_DEATH.PATIENT_NO)
                     pDb.setVal("@DEATH_DT", cliLORRIRIA_DEATH.DEATH_DT)
                     pDb.setVal("@DEATH_TIME", cliLORRIRIA_DEATH.DEATH_TIME)
@@ -475,7 +475,7 @@ Partial Public Class clsRALMEVO_BT4
                 Case Enum_SqlIdx.eDel
                     ' Removes every death row for the patient in one statement.
                     pDb.setSQL("DELETE LORRIRIA_DEATH WHERE PATIENT_NO = @PATIENT_NO", False)
-                    pDb.setParam("@PATIENT_NO", 5)
+                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_DEATH.PATIENT_NO)
 
             End Select

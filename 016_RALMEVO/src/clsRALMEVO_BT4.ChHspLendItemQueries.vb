@@ -173,26 +173,26 @@ Partial Public Class clsRALMEVO_BT4
                 pDb.setSQLDa(sSql, False)
                 ' The patient number is always bound, even when empty. Only the department and
                 ' date filters are optional.
-                pDb.setParamDa("@PATIENT_NO", 5)
+                pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@PATIENT_NO", patientNo)
 
                 'パラメータ：診療科
                 If Not String.IsNullOrEmpty(deptCd) Then
                     ' This must stay in step with the DEPT_CD condition above. Nothing and "" both
                     ' skip the department filter.
-                    pDb.setParamDa("@DEPT_CD", 5)
+                    pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                     pDb.setValDa("@DEPT_CD", deptCd)
                 End If
 
                 'パラメータ：診療科開始日
                 If Not String.IsNullOrEmpty(startDate) Then
-                    pDb.setParamDa("@START_DT", 2)
+                    pDb.setParamDa("@START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                     pDb.setValDa("@START_DT", startDate)
                 End If
 
                 'パラメータ：診療科終了日
                 If Not String.IsNullOrEmpty(EndDate) Then
-                    pDb.setParamDa("@END_DT", 2)
+                    pDb.setParamDa("@END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                     pDb.setValDa("@END_DT", EndDate)
                 End If
 
@@ -311,20 +311,20 @@ Partial Public Class clsRALMEVO_BT4
             pDb.setSQLDa(sSql, False)
 
             'パラメータ：患者番号
-            pDb.setParamDa("@PATIENT_NO", 5)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             pDb.setValDa("@PATIENT_NO", pPatientNo)
 
             'パラメータ：診療科
             If Not String.IsNullOrEmpty(pDeptCd) Then
                 ' Nothing and "" both leave the department unfiltered.
-                pDb.setParamDa("@DEPT_CD", 5)
+                pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 pDb.setValDa("@DEPT_CD", pDeptCd)
             End If
 
             'パラメータ：入院年月日
             If Not String.IsNullOrEmpty(pStartDate) Then
                 ' This parameter is bound only when the HSP_DT condition was added above.
-                pDb.setParamDa("@HSP_DT", 2)
+                pDb.setParamDa("@HSP_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 pDb.setValDa("@HSP_DT", pStartDate)
             End If
 
@@ -407,11 +407,11 @@ Partial Public Class clsRALMEVO_BT4
 
 			'SELECT体の設定
 			'パラメータのタイプ・長さをセット
-			db.setParam("@PATIENT_NO", 5)
+			db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 			' All three key columns are required. There are no optional filters, so at most the
 			' rows for one patient, admission history and department history come back.
-			db.setParam("@HSP_HISTORY_NO", 0)
-			db.setParam("@CH_NO", 0)
+			db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+			db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
 			'パラメータに変数をセット
 			db.setVal("@PATIENT_NO", patientNo)
@@ -491,20 +491,20 @@ Partial Public Class clsRALMEVO_BT4
 
             ' Every parameter is declared before any value is set, one for each placeholder in the
             ' VALUES list.
-            pDb.setParam("@REG_DT", 2)
-            pDb.setParam("@DERIMI_CD", 5)
-            pDb.setParam("@SERIAL_NO", 0)
-            pDb.setParam("@PATIENT_NO", 5)
-            pDb.setParam("@PATIENT_NM", 5)
-            pDb.setParam("@PATIENT_KNM", 5)
-            pDb.setParam("@PREVIOUS1_NM", 5)
-            pDb.setParam("@PREVIOUS1_KNM", 5)
-            pDb.setParam("@PREVIOUS2_NM", 5)
-            pDb.setParam("@PREVIOUS2_KNM", 5)
-            pDb.setParam("@DEL_PATIENT_NM", 5)
-            pDb.setParam("@DEL_PATIENT_KNM", 5)
-            pDb.setParam("@LASTUPDUSER_CD", 5)
-            pDb.setParam("@LASTUPD_DT", 2)
+            pDb.setParam("@REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            pDb.setParam("@DERIMI_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREVIOUS1_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREVIOUS1_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREVIOUS2_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@PREVIOUS2_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEL_PATIENT_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@DEL_PATIENT_KNM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
             ' Now is the local clock of this machine. REG_DT and LASTUPD_DT each read it
             ' separately, so the two values can differ slightly.
             pDb.setVal("@REG_DT", Now)

@@ -47,9 +47,9 @@ Partial Public Class clsRALMEVO_BT4HSK
                     & " AND CH_NO           = @CH_NO",
                     False)
 
-                .setParam("@PATIENT_NO", 5)
-                .setParam("@HSP_HISTORY_NO", 0)
-                .setParam("@CH_NO", 0)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 ' All three keys must match for a row to count. The same patient on another visit
                 ' or channel is not reported.
@@ -118,9 +118,9 @@ Partial Public Class clsRALMEVO_BT4HSK
                     & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                     & " AND CH_NO           = @CH_NO",
                     False)
-                .setParam("@PATIENT_NO", 5)
-                .setParam("@HSP_HISTORY_NO", 0)
-                .setParam("@CH_NO", 0)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 .setVal("@PATIENT_NO", patientNo)
                 .setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -318,13 +318,13 @@ Partial Public Class clsRALMEVO_BT4HSK
                     & " AND ISNULL(ASST_ITM131,@OFF) <> @ON" _
                     & " AND ISNULL(ASST_ITM132,@OFF) <> @ON",
                     False)
-                .setParam("@PATIENT_NO", 5)
-                .setParam("@HSP_HISTORY_NO", 0)
-                .setParam("@CH_NO", 0)
+                .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                .setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
                 ' @ON and @OFF are passed as parameters, so the 132 conditions share one pair of
                 ' values instead of literals repeated in the SQL text.
-                .setParam("@ON", 0)
-                .setParam("@OFF", 0)
+                .setParam("@ON", TELREMEX.clsDB.Enum_dbType.dbInt)
+                .setParam("@OFF", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 .setVal("@PATIENT_NO", patientNo)
                 .setVal("@HSP_HISTORY_NO", hspHistoryNo)

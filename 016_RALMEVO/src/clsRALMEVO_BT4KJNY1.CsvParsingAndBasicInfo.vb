@@ -509,7 +509,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             " ,LORRIRIA_CH.CH_NO DESC " _
                             , False)
 
-                .setParamDa("@PATIENT_NO", 5)
+                .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' The patient number is bound as a parameter rather than concatenated into the SQL
                 ' text.
                 .setValDa("@PATIENT_NO", patientNo)

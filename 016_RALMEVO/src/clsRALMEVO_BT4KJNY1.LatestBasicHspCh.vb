@@ -234,11 +234,11 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 , False)
             ' These names must match the placeholders in the SQL text above exactly. The number
             ' passed here is kept the same for both parameters in both overloads.
-            pDb.setParamDa("@PATIENT_NO", 5)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             ' The department filter applies to LORRIRIA_CH.DEPT_CD, the stay's department, not
             ' LORRIRIA_HSP.DEPT_CD. An admission that began in another department still matches if it
             ' has an open stay in deptCd.
-            pDb.setParamDa("@DEPT_CD", 5)
+            pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             'SQL設定
             pDb.setValDa("@PATIENT_NO", patientNo)
@@ -482,10 +482,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 , False)
             ' Declarations must follow the placeholders in the SQL text one for one, including the
             ' extra @START_DT.
-            pDb.setParamDa("@PATIENT_NO", 5)
-            pDb.setParamDa("@DEPT_CD", 5)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
             ' @START_DT is declared with a different number from the other two parameters.
-            pDb.setParamDa("@START_DT", 2)
+            pDb.setParamDa("@START_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
             'SQL設定
             pDb.setValDa("@PATIENT_NO", patientNo)

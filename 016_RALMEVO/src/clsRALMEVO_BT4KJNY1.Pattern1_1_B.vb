@@ -487,13 +487,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         , False)
 
                 '患者番号
-                pDb.setParamDa("@PATIENT_NO", 5)
+                pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 '診療科コード
-                pDb.setParamDa("@DEPT_CD", 5)
+                pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 '退院先コード
-                pDb.setParamDa("@OUT_HSP_FLG", 0)
+                pDb.setParamDa("@OUT_HSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
                 '医科的な終了日
-                pDb.setParamDa("@END_DT", 2)
+                pDb.setParamDa("@END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                 '患者番号
                 pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)

@@ -68,8 +68,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                & " AND HSP_HISTORY_NO      = @HSP_HISTORY_NO" _
                                & " AND END_DT              IS NULL", False)
 
-                    pDb.setParamDa("@PATIENT_NO", 5)
-                    pDb.setParamDa("@HSP_HISTORY_NO", 0)
+                    pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                     pDb.setValDa("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)
@@ -97,10 +97,10 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                              & " AND OUT_HSP_FLG         = @OUT_HSP_FLG" _
                              & " AND END_DT              = @END_DT", False)
 
-                    pDb.setParamDa("@PATIENT_NO", 5)
-                    pDb.setParamDa("@DEPT_CD", 5)
-                    pDb.setParamDa("@OUT_HSP_FLG", 0)
-                    pDb.setParamDa("@END_DT", 2)
+                    pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParamDa("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParamDa("@OUT_HSP_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParamDa("@END_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                     pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                     pDb.setValDa("@DEPT_CD", cliOneCsvData.DEPT_CD)
@@ -249,8 +249,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                  & " FROM LORRIRIA_CH" _
                                                  & " WHERE     PATIENT_NO      = @PATIENT_NO" _
                                                  & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-                                        pDb.setParam("@PATIENT_NO", 5)
-                                        pDb.setParam("@HSP_HISTORY_NO", 0)
+                                        pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                        pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                                         pDb.setVal("@PATIENT_NO", cliHsp_DB.PATIENT_NO)
                                         pDb.setVal("@HSP_HISTORY_NO", cliHsp_DB.HSP_HISTORY_NO)
@@ -313,8 +313,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                          & " ON     LORRIRIA_DEATH.DEATH_LCT_CD  = MTM_DEATH_LCT.DEATH_LCT_CD" _
                                          & " WHERE     PATIENT_NO  = @PATIENT_NO" _
                                          & " AND FIXED_CD    = @FIXED_CD", False)
-                                pDb.setParam("@PATIENT_NO", 5)
-                                pDb.setParam("@FIXED_CD", 5)
+                                pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                pDb.setParam("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                                 pDb.setVal("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                                 'FIXED_CD 1：死亡場所コード
@@ -339,8 +339,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                      & " ON     LORRIRIA_CH.END_CNL_CD       = MTM_OUT_HSP_CNL.OUT_HSP_CNL_CD" _
                                                      & " WHERE     MTM_OUT_HSP_CNL.FIXED_CD    = @FIXED_CD" _
                                                      & vbTab & "AND" & vbTab & "LORRIRIA_CH.PATIENT_NO" & vbTab & vbTab & vbTab & "= @PATIENT_NO", False)
-                                        pDb.setParam("@PATIENT_NO", 5)
-                                        pDb.setParam("@FIXED_CD", 5)
+                                        pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                        pDb.setParam("@FIXED_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
                                         pDb.setVal("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                                         '3：死亡
@@ -468,9 +468,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                            & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                            & " AND CH_NO           <> @CH_NO", False)
 
-                pDb.setParamDa("@PATIENT_NO", 5)
-                pDb.setParamDa("@HSP_HISTORY_NO", 0)
-                pDb.setParamDa("@CH_NO", 0)
+                pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                pDb.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
                 pDb.setValDa("@HSP_HISTORY_NO", cliCh_DB.HSP_HISTORY_NO)
@@ -543,9 +543,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                        & " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" _
                        & " AND CH_NO           = @CH_NO", False)
 
-            pDb.setParamDa("@PATIENT_NO", 5)
-            pDb.setParamDa("@HSP_HISTORY_NO", 0)
-            pDb.setParamDa("@CH_NO", 0)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDb.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
             pDb.setValDa("@PATIENT_NO", cliCh_DB.PATIENT_NO)
             '貸出単位

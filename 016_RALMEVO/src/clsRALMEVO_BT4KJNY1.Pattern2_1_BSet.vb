@@ -353,13 +353,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                                "AND HSP_HISTORY_NO  = @HSP_HISTORY_NO " & _
                                                                "AND CH_NO          <> @CH_NO " & _
                                                                "AND REG_STATUS_CD   = @prmWhereREG_STATUS_CD", False)
-                                                    pDb.setParam("@PATIENT_NO", 5)
-                                                    pDb.setParam("@HSP_HISTORY_NO", 0)
-                                                    pDb.setParam("@CH_NO", 0)
-                                                    pDb.setParam("@REG_STATUS_CD", 5)
-                                                    pDb.setParam("@prmWhereREG_STATUS_CD", 5)
-                                                    pDb.setParam("@LASTUPDUSER_CD", 5)
-                                                    pDb.setParam("@LASTUPD_DT", 2)
+                                                    pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                                    pDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                                    pDb.setParam("@REG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@prmWhereREG_STATUS_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                                                    pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
 
                                                     pDb.setVal("@PATIENT_NO", cliLORRIRIA_CH_After.PATIENT_NO)
                                                     pDb.setVal("@HSP_HISTORY_NO", cliLORRIRIA_CH_After.HSP_HISTORY_NO)

@@ -41,12 +41,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
             ' row exists.
             cliDb.setSQL(" SELECT  CARE_SERIAL_NO  FROM LORRIRIA_CARE  WHERE      PATIENT_NO      = @PATIENT_NO AND HSP_HISTORY_NO  = @HSP_HISTORY_NO AND CH_NO           = @CH_NO AND ICD9CM_CD       = @ICD9CM_CD AND CARE_DT         = @CARE_DT AND CARE_DIV        = @CARE_DIV ORDER BY  CARE_SERIAL_NO DESC ", False)
 
-            cliDb.setParam("@PATIENT_NO", 5)
-            cliDb.setParam("@HSP_HISTORY_NO", 0)
-            cliDb.setParam("@CH_NO", 0)
-            cliDb.setParam("@ICD9CM_CD", 5)
-            cliDb.setParam("@CARE_DT", 2)
-            cliDb.setParam("@CARE_DIV", 5)
+            cliDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDb.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDb.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            cliDb.setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            cliDb.setParam("@CARE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            cliDb.setParam("@CARE_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             cliDb.setVal("@PATIENT_NO", patientNo)
             cliDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)

@@ -41,9 +41,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                        " WHERE      PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDB.setParam("@PATIENT_NO", 5)
-            pDB.setParam("@HSP_HISTORY_NO", 0)
-            pDB.setParam("@CH_NO", 0)
+            pDB.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDB.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDB.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDB.setVal("@PATIENT_NO", patientNo)
             pDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDB.setVal("@CH_NO", chNo)
@@ -82,9 +82,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' The same three keys are bound again for the SELECT, so it covers exactly the rows
             ' that the shift touched.
-            pDB.setParam("@PATIENT_NO", 5)
-            pDB.setParam("@HSP_HISTORY_NO", 0)
-            pDB.setParam("@CH_NO", 0)
+            pDB.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDB.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDB.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDB.setVal("@PATIENT_NO", patientNo)
             pDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDB.setVal("@CH_NO", chNo)
@@ -107,11 +107,11 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                                " AND CH_NO           = @CH_NO" & _
                                " AND TEST_SERIAL_NO  = @TEST_SERIAL_NO_WHERE", False)
-                    pDB.setParam("@PATIENT_NO", 5)
-                    pDB.setParam("@HSP_HISTORY_NO", 0)
-                    pDB.setParam("@CH_NO", 0)
-                    pDB.setParam("@TEST_SERIAL_NO_WHERE", 0)
-                    pDB.setParam("@TEST_SERIAL_NO", 0)
+                    pDB.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDB.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDB.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDB.setParam("@TEST_SERIAL_NO_WHERE", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDB.setParam("@TEST_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     pDB.setVal("@PATIENT_NO", patientNo)
                     pDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -157,9 +157,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                        " WHERE      PATIENT_NO      = @PATIENT_NO" & _
                        " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                        " AND CH_NO           = @CH_NO", False)
-            pDB.setParam("@PATIENT_NO", 5)
-            pDB.setParam("@HSP_HISTORY_NO", 0)
-            pDB.setParam("@CH_NO", 0)
+            pDB.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDB.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDB.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDB.setVal("@PATIENT_NO", patientNo)
             pDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDB.setVal("@CH_NO", chNo)
@@ -196,9 +196,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
             End If
 
             ' The parameters are bound again for the SELECT with the same keys as the shift.
-            pDB.setParam("@PATIENT_NO", 5)
-            pDB.setParam("@HSP_HISTORY_NO", 0)
-            pDB.setParam("@CH_NO", 0)
+            pDB.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            pDB.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            pDB.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
             pDB.setVal("@PATIENT_NO", patientNo)
             pDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
             pDB.setVal("@CH_NO", chNo)
@@ -220,11 +220,11 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                " AND HSP_HISTORY_NO  = @HSP_HISTORY_NO" & _
                                " AND CH_NO           = @CH_NO" & _
                                " AND CARE_SERIAL_NO  = @CARE_SERIAL_NO_WHERE", False)
-                    pDB.setParam("@PATIENT_NO", 5)
-                    pDB.setParam("@HSP_HISTORY_NO", 0)
-                    pDB.setParam("@CH_NO", 0)
-                    pDB.setParam("@CARE_SERIAL_NO_WHERE", 0)
-                    pDB.setParam("@CARE_SERIAL_NO", 0)
+                    pDB.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDB.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDB.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDB.setParam("@CARE_SERIAL_NO_WHERE", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDB.setParam("@CARE_SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     pDB.setVal("@PATIENT_NO", patientNo)
                     pDB.setVal("@HSP_HISTORY_NO", hspHistoryNo)
@@ -401,74 +401,74 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                 ",@BLOOD_TRAN_VOLUME" & _
                                 ")", False)
 
-            pDb.setParam("@REG_DT", 2)                  '登録日時
-            pDb.setParam("@SERIAL_NO", 0)            'シリアルNO
-            pDb.setParam("@ERR_FLG", 0)             'エラー区分
-            pDb.setParam("@DATA_TYPE", 5)             'データ区分
-            pDb.setParam("@PATIENT_NO", 5)             '患者番号
-            pDb.setParam("@DEPT_CD", 5)             '診療科区分
-            pDb.setParam("@HSP_DT", 5)             '診療日付
-            pDb.setParam("@INFO_DIV", 5)             '情報区分
-            pDb.setParam("@ICD9CM_CD", 5)             'ICD9CMコード
-            pDb.setParam("@MAIN_DIV_CD", 5)             '術者区分
-            pDb.setParam("@OPE_NM", 5)             '手術名称
-            pDb.setParam("@OPE_DT", 5)             '手術日時　日付
-            pDb.setParam("@OPE_TIME", 5)             '手術日時　時間
-            pDb.setParam("@END_DT", 5)             '手術終日時　日付
-            pDb.setParam("@END_TIME", 5)             '手術終日時　時間
-            pDb.setParam("@OPE_COUNT_CD", 5)             '手術回数区分
-            pDb.setParam("@OPE_PART_CD", 5)             '手術部位
-            pDb.setParam("@ASST_DIV1", 5)             '助手区分１
-            pDb.setParam("@ASST_DIV2", 5)             '助手区分２
-            pDb.setParam("@REMARKS1", 5)             '患者情報送信用所見の送信情報１
-            pDb.setParam("@REMARKS2", 5)             '患者情報送信用所見の送信情報２
-            pDb.setParam("@K_CD", 5)             '保険医療機関
-            pDb.setParam("@MNG_NO", 5)             '管理番号
-            pDb.setParam("@ANESTHESIA_DIV1", 5)             '麻酔区分１
-            pDb.setParam("@ANESTHESIA_TIME", 5)             '麻酔時間
-            pDb.setParam("@ANESTHESIA_DIV2", 5)             '麻酔区分２
-            pDb.setParam("@OPE_DOCTOR_DIV1", 5)             '担当医区分（実施科）１
-            pDb.setParam("@DOCTOR_CD1", 5)             '職員コード（実施科）１
-            pDb.setParam("@OPE_DOCTOR_DIV2", 5)             '担当医区分（実施科）２
-            pDb.setParam("@DOCTOR_CD2", 5)             '職員コード（実施科）２
-            pDb.setParam("@OPE_DOCTOR_DIV3", 5)             '担当医区分（実施科）３
-            pDb.setParam("@DOCTOR_CD3", 5)             '職員コード（実施科）３
-            pDb.setParam("@OPE_DOCTOR_DIV4", 5)             '担当医区分（実施科）４
-            pDb.setParam("@DOCTOR_CD4", 5)             '職員コード（実施科）４
-            pDb.setParam("@OPE_DOCTOR_DIV5", 5)             '担当医区分（実施科）５
-            pDb.setParam("@DOCTOR_CD5", 5)             '職員コード（実施科）５
-            pDb.setParam("@OPE_DOCTOR_DIV6", 5)             '担当医区分（実施科）６
-            pDb.setParam("@DOCTOR_CD6", 5)             '職員コード（実施科）６
-            pDb.setParam("@OPE_DOCTOR_DIV7", 5)             '担当医区分（実施科）７
-            pDb.setParam("@DOCTOR_CD7", 5)             '職員コード（実施科）７
-            pDb.setParam("@OPE_DOCTOR_DIV8", 5)             '担当医区分（実施科）８
-            pDb.setParam("@DOCTOR_CD8", 5)             '職員コード（実施科）８
-            pDb.setParam("@OPE_DOCTOR_DIV9", 5)             '担当医区分（実施科）９
-            pDb.setParam("@DOCTOR_CD9", 5)             '職員コード（実施科）９
-            pDb.setParam("@OPE_DOCTOR_DIV10", 5)             '担当医区分（実施科）１０
-            pDb.setParam("@DOCTOR_CD10", 5)             '職員コード（実施科）１０
-            pDb.setParam("@AFTER_OPE_CMPC_CHK", 5)             '手術後合併症フラグ
-            pDb.setParam("@HSP_OPE_CD", 5)             '病院手術コード
-            pDb.setParam("@MODULE_CD", 5)             'モジュールコード
-            pDb.setParam("@ERR_CD", 5)             'エラーコード
-            pDb.setParam("@MESSAGE", 5)             'メッセージ
-            pDb.setParam("@SPT_DISEASE_ICD10_CD", 5)             '合併症ICD10コード
-            pDb.setParam("@SPT_DISEASE_NM", 5)             '合併症名
-            pDb.setParam("@SPARE01", 5)             'スペア項目１
-            pDb.setParam("@SPARE02", 5)             'スペア項目２
-            pDb.setParam("@SPARE03", 5)             'スペア項目３
-            pDb.setParam("@SPARE04", 5)             'スペア項目４
-            pDb.setParam("@SPARE05", 5)             'スペア項目５
-            pDb.setParam("@SPARE06", 5)             'スペア項目６
-            pDb.setParam("@SPARE07", 5)             'スペア項目７
-            pDb.setParam("@SPARE08", 5)             'スペア項目８
-            pDb.setParam("@LASTUPDUSER_CD", 5)             '最終更新者CD
-            pDb.setParam("@LASTUPD_DT", 2)             '最終更新日時
-            pDb.setParam("@PLAN_EMERGENCY_CD", 5)             '待機緊急区分ｺｰﾄﾞ
-            pDb.setParam("@TIME_OUT_FLG", 5)             'タイムアウトフラグ
-            pDb.setParam("@ASA_PS_GRP_CD", 5)             'ASA-PSｸﾞﾙｰﾌﾟｺｰﾄﾞ
-            pDb.setParam("@BLEEDING_VOLUME", 5)             '出血量
-            pDb.setParam("@BLOOD_TRAN_VOLUME", 5)             '輸血量
+            pDb.setParam("@REG_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)                  '登録日時
+            pDb.setParam("@SERIAL_NO", TELREMEX.clsDB.Enum_dbType.dbInt)            'シリアルNO
+            pDb.setParam("@ERR_FLG", TELREMEX.clsDB.Enum_dbType.dbInt)             'エラー区分
+            pDb.setParam("@DATA_TYPE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'データ区分
+            pDb.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '患者番号
+            pDb.setParam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '診療科区分
+            pDb.setParam("@HSP_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '診療日付
+            pDb.setParam("@INFO_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '情報区分
+            pDb.setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'ICD9CMコード
+            pDb.setParam("@MAIN_DIV_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '術者区分
+            pDb.setParam("@OPE_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術名称
+            pDb.setParam("@OPE_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術日時　日付
+            pDb.setParam("@OPE_TIME", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術日時　時間
+            pDb.setParam("@END_DT", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術終日時　日付
+            pDb.setParam("@END_TIME", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術終日時　時間
+            pDb.setParam("@OPE_COUNT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術回数区分
+            pDb.setParam("@OPE_PART_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術部位
+            pDb.setParam("@ASST_DIV1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '助手区分１
+            pDb.setParam("@ASST_DIV2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '助手区分２
+            pDb.setParam("@REMARKS1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '患者情報送信用所見の送信情報１
+            pDb.setParam("@REMARKS2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '患者情報送信用所見の送信情報２
+            pDb.setParam("@K_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '保険医療機関
+            pDb.setParam("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '管理番号
+            pDb.setParam("@ANESTHESIA_DIV1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '麻酔区分１
+            pDb.setParam("@ANESTHESIA_TIME", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '麻酔時間
+            pDb.setParam("@ANESTHESIA_DIV2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '麻酔区分２
+            pDb.setParam("@OPE_DOCTOR_DIV1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）１
+            pDb.setParam("@DOCTOR_CD1", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）１
+            pDb.setParam("@OPE_DOCTOR_DIV2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）２
+            pDb.setParam("@DOCTOR_CD2", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）２
+            pDb.setParam("@OPE_DOCTOR_DIV3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）３
+            pDb.setParam("@DOCTOR_CD3", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）３
+            pDb.setParam("@OPE_DOCTOR_DIV4", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）４
+            pDb.setParam("@DOCTOR_CD4", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）４
+            pDb.setParam("@OPE_DOCTOR_DIV5", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）５
+            pDb.setParam("@DOCTOR_CD5", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）５
+            pDb.setParam("@OPE_DOCTOR_DIV6", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）６
+            pDb.setParam("@DOCTOR_CD6", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）６
+            pDb.setParam("@OPE_DOCTOR_DIV7", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）７
+            pDb.setParam("@DOCTOR_CD7", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）７
+            pDb.setParam("@OPE_DOCTOR_DIV8", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）８
+            pDb.setParam("@DOCTOR_CD8", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）８
+            pDb.setParam("@OPE_DOCTOR_DIV9", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）９
+            pDb.setParam("@DOCTOR_CD9", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）９
+            pDb.setParam("@OPE_DOCTOR_DIV10", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '担当医区分（実施科）１０
+            pDb.setParam("@DOCTOR_CD10", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '職員コード（実施科）１０
+            pDb.setParam("@AFTER_OPE_CMPC_CHK", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '手術後合併症フラグ
+            pDb.setParam("@HSP_OPE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '病院手術コード
+            pDb.setParam("@MODULE_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'モジュールコード
+            pDb.setParam("@ERR_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'エラーコード
+            pDb.setParam("@MESSAGE", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'メッセージ
+            pDb.setParam("@SPT_DISEASE_ICD10_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '合併症ICD10コード
+            pDb.setParam("@SPT_DISEASE_NM", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '合併症名
+            pDb.setParam("@SPARE01", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目１
+            pDb.setParam("@SPARE02", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目２
+            pDb.setParam("@SPARE03", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目３
+            pDb.setParam("@SPARE04", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目４
+            pDb.setParam("@SPARE05", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目５
+            pDb.setParam("@SPARE06", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目６
+            pDb.setParam("@SPARE07", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目７
+            pDb.setParam("@SPARE08", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'スペア項目８
+            pDb.setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '最終更新者CD
+            pDb.setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)             '最終更新日時
+            pDb.setParam("@PLAN_EMERGENCY_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '待機緊急区分ｺｰﾄﾞ
+            pDb.setParam("@TIME_OUT_FLG", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'タイムアウトフラグ
+            pDb.setParam("@ASA_PS_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             'ASA-PSｸﾞﾙｰﾌﾟｺｰﾄﾞ
+            pDb.setParam("@BLEEDING_VOLUME", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '出血量
+            pDb.setParam("@BLOOD_TRAN_VOLUME", TELREMEX.clsDB.Enum_dbType.dbNVarChar)             '輸血量
 
             ' REG_DT and LASTUPD_DT each read DateTime.Now separately, so the two values can
             ' differ slightly.

@@ -92,7 +92,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         , False _
         )
 
-            pDb.setParamDa("@PATIENT_NO", 5)
+            pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
 
@@ -203,9 +203,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                               & " AND CH_NO           = @CH_NO" _
                               , False _
                                )
-                    pDb.setParamDa("@PATIENT_NO", 5)
-                    pDb.setParamDa("@HSP_HISTORY_NO", 0)
-                    pDb.setParamDa("@CH_NO", 0)
+                    pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                    pDb.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                     pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                     pDb.setValDa("@HSP_HISTORY_NO", cliLORRIRIA_OPE.HSP_HISTORY_NO)
@@ -280,7 +280,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         & "ORDER BY MNG_DIV" _
                         , False _
                         )
-                pDb.setParamDa("@MNG_NO", 0)
+                pDb.setParamDa("@MNG_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 pDb.setValDa("@MNG_NO", cliOneCsvData.MNG_NO)
 
@@ -333,7 +333,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     & " M_GRP_CD    = @M_GRP_CD" _
                     , False _
                     )
-                pDb.setParamDa("@M_GRP_CD", 5)
+                pDb.setParamDa("@M_GRP_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 ' PadRight(2) lets a one-character code pass Substring(0, 2): "5" becomes "5 " and
                 ' then "5" after Trim, while "8151" gives "81". No matching group leaves L_GRP_CD
                 ' and M_GRP_CD unchanged without rejecting. When neither MNG_NO nor ICD9CM_CD is
@@ -401,8 +401,8 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                 , False _
          )
 
-                pDb.setParamDa("@PATIENT_NO", 5)
-                pDb.setParamDa("@HSP_HISTORY_NO", 0)
+                pDb.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                pDb.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                 pDb.setValDa("@PATIENT_NO", cliOneCsvData.PATIENT_NO)
                 pDb.setValDa("@HSP_HISTORY_NO", cliLORRIRIA_OPE.HSP_HISTORY_NO)

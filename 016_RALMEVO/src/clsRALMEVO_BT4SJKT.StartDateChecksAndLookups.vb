@@ -71,9 +71,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                              & "     PATIENT_NO              = @PATIENT_NO" _
                              & " AND LORRIRIA_CH.HSP_HISTORY_NO   = @HSP_HISTORY_NO" _
                              & " AND LORRIRIA_CH.CH_NO            = @CH_NO", False)
-                        db.setParamDa("@PATIENT_NO", 5)
-                        db.setParamDa("@HSP_HISTORY_NO", 0)
-                        db.setParamDa("@CH_NO", 0)
+                        db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        db.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         '値設定
                         db.setValDa("@PATIENT_NO", patientNo)
@@ -117,8 +117,8 @@ Partial Public Class clsRALMEVO_BT4SJKT
                              & " WHERE " _
                              & "     PATIENT_NO              = @PATIENT_NO" _
                              & " AND LORRIRIA_HSP.HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-                        db.setParamDa("@PATIENT_NO", 5)
-                        db.setParamDa("@HSP_HISTORY_NO", 0)
+                        db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         '値設定
                         db.setValDa("@PATIENT_NO", patientNo)
@@ -232,9 +232,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                              & "     PATIENT_NO              = @PATIENT_NO" _
                              & " AND LORRIRIA_CH.HSP_HISTORY_NO   = @HSP_HISTORY_NO" _
                              & " AND LORRIRIA_CH.CH_NO            = @CH_NO", False)
-                        db.setParamDa("@PATIENT_NO", 5)
-                        db.setParamDa("@HSP_HISTORY_NO", 0)
-                        db.setParamDa("@CH_NO", 0)
+                        db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        db.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         '値設定
                         db.setValDa("@PATIENT_NO", patientNo)
@@ -271,8 +271,8 @@ Partial Public Class clsRALMEVO_BT4SJKT
                              & " WHERE " _
                              & "     PATIENT_NO              = @PATIENT_NO" _
                              & " AND LORRIRIA_HSP.HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-                        db.setParamDa("@PATIENT_NO", 5)
-                        db.setParamDa("@HSP_HISTORY_NO", 0)
+                        db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         '値設定
                         db.setValDa("@PATIENT_NO", patientNo)
@@ -385,9 +385,9 @@ Partial Public Class clsRALMEVO_BT4SJKT
                              & "     PATIENT_NO              = @PATIENT_NO" _
                              & " AND LORRIRIA_CH.HSP_HISTORY_NO   = @HSP_HISTORY_NO" _
                              & " AND LORRIRIA_CH.CH_NO            = @CH_NO", False)
-                        db.setParamDa("@PATIENT_NO", 5)
-                        db.setParamDa("@HSP_HISTORY_NO", 0)
-                        db.setParamDa("@CH_NO", 0)
+                        db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                        db.setParamDa("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         '値設定
                         db.setValDa("@PATIENT_NO", patientNo)
@@ -424,8 +424,8 @@ Partial Public Class clsRALMEVO_BT4SJKT
                              & " WHERE " _
                              & "     PATIENT_NO              = @PATIENT_NO" _
                              & " AND LORRIRIA_HSP.HSP_HISTORY_NO  = @HSP_HISTORY_NO", False)
-                        db.setParamDa("@PATIENT_NO", 5)
-                        db.setParamDa("@HSP_HISTORY_NO", 0)
+                        db.setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                        db.setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
 
                         '値設定
                         db.setValDa("@PATIENT_NO", patientNo)
@@ -528,12 +528,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
                  & " ORDER BY OPE_SERIAL_NO DESC ", False)
             ' Each parameter declared here must have a matching setVal below under the same name.
             ' A name present in the SQL but missing here would leave that placeholder unbound.
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@ICD9CM_CD", 5)
-            db.setParam("@OPE_DT", 2)
-            db.setParam("@OPE_DIV", 5)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@OPE_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            db.setParam("@OPE_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", patientNo)
@@ -614,12 +614,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
                      & " ORDER BY " _
                      & " TEST_SERIAL_NO DESC ", False)
             ' Each parameter declared here must have a matching setVal below under the same name.
-            db.setParam("@PATIENT_NO", 5)
-            db.setParam("@HSP_HISTORY_NO", 0)
-            db.setParam("@CH_NO", 0)
-            db.setParam("@ICD9CM_CD", 5)
-            db.setParam("@TEST_DT", 2)
-            db.setParam("@TEST_DIV", 5)
+            db.setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@CH_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+            db.setParam("@ICD9CM_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@TEST_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
+            db.setParam("@TEST_DIV", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
 
             '値設定
             db.setVal("@PATIENT_NO", patientNo)
