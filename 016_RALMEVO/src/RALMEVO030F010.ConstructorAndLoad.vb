@@ -54,7 +54,7 @@ Partial Public Class RALMEVO030F010
     ''' フォームを開く時のイベント
     ''' </summary>
     Private Sub RALMEVO030F010_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        log(1, System.Reflection.MethodInfo.GetCurrentMethod.Name, "フォームを開くイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod.Name, "フォームを開くイベント Start")
 
         Dim clsbitmap2 As TELREMEX.clsBmp
         Dim c As clsLendInfo
@@ -281,7 +281,7 @@ Partial Public Class RALMEVO030F010
     End Sub
 
     Private Sub RALMEVO030F010_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Shown
-        log(1, System.Reflection.MethodInfo.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
+        log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod.Name, "フォームが開いた時のイベント Start")
         Try
 
             ' Saved values are restored before the grid checks below, so a batch checkbox restored
