@@ -310,7 +310,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
             End If
 
             '登録状況が完成ならば更新を行わないからエラー
-            If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, CStr(cliCh_DB.REG_STATUS_CD)) Then
+            If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
                 ' A stay whose stored registration status is in the regStatusImpNonUpd_ALL code
                 ' set is never changed by this import, and the row is logged as E0003. The stored
                 ' status is tested, not the file's, so a row cannot move a stay out of that set.
@@ -325,7 +325,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
                 '1.登録済データに(転科を除く入院経路(連携データ対象))
                 '2.連携データに(転科を除く入院経路(連携データ対象)以外)
-                If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept_ALL, CStr(cliCh_DB.START_CNL_CD)) = True AndAlso
+                If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept_ALL, cliCh_DB.START_CNL_CD) = True AndAlso
                     cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept_ALL, cliOneCsvData.HSP_CNL_CD) = False Then
                     'エラーフラグのセット
                     cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
@@ -338,7 +338,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     ' the branch below. The check runs only when the file carries a channel. An
                     ' empty channel leaves the stored one untouched in exeSqlCh and exeSqlHsp.
                     Return False
-                ElseIf cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept_ALL, CStr(cliCh_DB.START_CNL_CD)) = False AndAlso
+                ElseIf cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept_ALL, cliCh_DB.START_CNL_CD) = False AndAlso
                     cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept_ALL, cliOneCsvData.HSP_CNL_CD) = True Then
                     'エラーフラグのセット
                     cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
@@ -369,7 +369,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
                 '1.登録済データに(転科の退院経路)
                 '2.連携データに(転科以外の退院経路)
-                If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeCannelChangeDept_ALL, CStr(cliCh_DB.END_CNL_CD)) = True AndAlso
+                If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeCannelChangeDept_ALL, cliCh_DB.END_CNL_CD) = True AndAlso
                     cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeCannelChangeDept_ALL, cliOneCsvData.OUT_HSP_CNL_CD) = False Then
                     'エラーフラグのセット
                     cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
@@ -1493,7 +1493,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
 
                     'mainDoctorがセットされていない、かつ主担当フラグがON
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG1) = CStr(CST_FLG_ON) Then
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG1) = CST_FLG_ON Then
                         cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON           'text型
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
@@ -1521,7 +1521,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "2"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG2) = CStr(CST_FLG_ON) Then
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG2) = CST_FLG_ON Then
                         cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
@@ -1546,7 +1546,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "3"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG3) = CStr(CST_FLG_ON) Then
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG3) = CST_FLG_ON Then
                         cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
@@ -1572,7 +1572,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "4"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG4) = CStr(CST_FLG_ON) Then
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG4) = CST_FLG_ON Then
                         cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
@@ -1597,7 +1597,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "5"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG5) = CStr(CST_FLG_ON) Then
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG5) = CST_FLG_ON Then
                         cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
@@ -1622,7 +1622,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                     cliDoctor.DOCTOR_SERIAL_NO = "6"       'text型
 
                     If String.IsNullOrEmpty(mainDoctor) AndAlso
-                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG6) = CStr(CST_FLG_ON) Then
+                        changeFlg(cliOneCsvData.MAIN_DOCTOR_FLG6) = CST_FLG_ON Then
                         cliDoctor.MAIN_DOCTOR_FLG = CST_FLG_ON
                         mainDoctor = cliDoctor.DOCTOR_CD
                     Else
@@ -1681,7 +1681,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 ' assigned above only when this row changes it. So the last-admission date and
                 ' previous-hospital division are updated only in a row that turns the readmission
                 ' flag on.
-                If clsCh.READMISSION_FLG = CStr(CST_FLG_ON) Then
+                If clsCh.READMISSION_FLG = CST_FLG_ON Then
                     If String.IsNullOrEmpty(cliOneCsvData.LAST_OUT_HSP_DT) Then
                     Else
                         '読込データと異なる場合更新
@@ -1713,7 +1713,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 End If
 
                 '同一疾患、合併症再入院チェックフラグがONの場合更新
-                If clsCh.DISEASE_READMISSION_FLG = CStr(CST_FLG_ON) Then
+                If clsCh.DISEASE_READMISSION_FLG = CST_FLG_ON Then
 
                     ' As with the readmission flag, clsCh.DISEASE_READMISSION_FLG is filled only
                     ' when this row changes it. The same-disease previous admission date is
@@ -2177,7 +2177,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
         Try
             Using clsHsp As New clsRALMEVO_LORRIRIA_HSP
                 '入科フラグがONならば
-                If cliCh_DB.HSP_FLG = CStr(CST_FLG_ON) Then
+                If cliCh_DB.HSP_FLG = CST_FLG_ON Then
 
                     '環境設定による初期項目
                     If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173) = "2" Then
@@ -2199,7 +2199,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                         ' The dependent items are copied, empty included, only when this row has
                         ' just changed the flag to on. They get saved because that change already
                         ' set isSaveHsp.
-                        If clsHsp.READMISSION_FLG = CStr(CST_FLG_ON) Then
+                        If clsHsp.READMISSION_FLG = CST_FLG_ON Then
                             clsHsp.LAST_OUT_HSP_DT = cliOneCsvData.LAST_OUT_HSP_DT
                             clsHsp.LAST_SELF_OTHER_HSP_DIV = cliOneCsvData.SELF_OTHER_HSP_DIV
                         End If
@@ -2211,7 +2211,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                                 isSaveHsp = True
                             End If
                         End If
-                        If clsHsp.DISEASE_READMISSION_FLG = CStr(CST_FLG_ON) Then
+                        If clsHsp.DISEASE_READMISSION_FLG = CST_FLG_ON Then
                             clsHsp.SAME_DISEASE_LAST_HSP_DT = cliOneCsvData.SAME_DISEASE_LAST_HSP_DT
                         End If
                     End If
@@ -2290,7 +2290,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 End If
 
                 '退科フラグがONならば
-                If cliCh_DB.OUT_HSP_FLG = CStr(CST_FLG_ON) Then
+                If cliCh_DB.OUT_HSP_FLG = CST_FLG_ON Then
                     ' After setData, a stored death keeps its discharge channel and outcome,
                     ' because both items are empty by now.
                     If String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_CNL_CD) Then
@@ -2314,7 +2314,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                 End If
 
                 '主科がONならば
-                If cliCh_DB.MAIN_DPM_FLG = CStr(CST_FLG_ON) Then
+                If cliCh_DB.MAIN_DPM_FLG = CST_FLG_ON Then
 
                     '環境設定による
                     If TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00173) = "1" Then
@@ -2330,7 +2330,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                         ' Same rule as in the HSP_FLG branch. Only one of the two branches can run
                         ' for a given HSP_READMISS_SYNCRO value, so the items are never written
                         ' twice from one row.
-                        If clsHsp.READMISSION_FLG = CStr(CST_FLG_ON) Then
+                        If clsHsp.READMISSION_FLG = CST_FLG_ON Then
                             clsHsp.LAST_OUT_HSP_DT = cliOneCsvData.LAST_OUT_HSP_DT
                             clsHsp.LAST_SELF_OTHER_HSP_DIV = cliOneCsvData.SELF_OTHER_HSP_DIV
                         End If
@@ -2342,7 +2342,7 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
                                 isSaveHsp = True
                             End If
                         End If
-                        If clsHsp.DISEASE_READMISSION_FLG = CStr(CST_FLG_ON) Then
+                        If clsHsp.DISEASE_READMISSION_FLG = CST_FLG_ON Then
                             clsHsp.SAME_DISEASE_LAST_HSP_DT = cliOneCsvData.SAME_DISEASE_LAST_HSP_DT
                         End If
 
