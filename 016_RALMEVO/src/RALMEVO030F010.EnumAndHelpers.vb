@@ -70,8 +70,8 @@ Partial Public Class RALMEVO030F010
         If lstLendInfo Is Nothing OrElse rowIndex < 0 OrElse colIndex < 0 OrElse Not dgv.Enabled Then Return
         For Each lendInfo As clsLendInfo In lstLendInfo
             If lendInfo.dgvMngItem IsNot Nothing AndAlso lendInfo.dgvMngItem.Name = dgv.Name Then
-                With DirectCast(dgv, DataGridView).Rows(rowIndex)
-                    If DirectCast(dgv, DataGridView).Columns(colIndex).Name <> lendInfo.strSelected Then Exit For
+                With dgv.Rows(rowIndex)
+                    If dgv.Columns(colIndex).Name <> lendInfo.strSelected Then Exit For
                     Dim bSel As Boolean = (.Cells(lendInfo.strSelected).Value.ToString <> CStr(-1))
                     .Cells(lendInfo.strSelected).Value = If(bSel, -1, 0)
                     For Each strCol As String In New String() {lendInfo.strPrint, lendInfo.strPrintPreview}
@@ -79,7 +79,7 @@ Partial Public Class RALMEVO030F010
                         .Cells(strCol).Style.ForeColor = If(bSel, CST_COL_ENABLEDFORECOLOR, CST_COL_DISABLEDFORECOLOR)
                     Next
                 End With
-                DirectCast(dgv, DataGridView).EndEdit()
+                dgv.EndEdit()
                 Exit For
             End If
         Next

@@ -363,16 +363,16 @@ Partial Public Class RALMEVO030F010
                     ' control Name, so grid names must be unique across entries.
                     If lendInfo.dgvMngItem.Name = sender.name Then
                         Dim strColName As String
-                        strColName = DirectCast(lendInfo.dgvMngItem, DataGridView).Columns(e.ColumnIndex).Name
+                        strColName = lendInfo.dgvMngItem.Columns(e.ColumnIndex).Name
                         If strColName = lendInfo.strPrint Then
                             '印刷対象セルの場合
-                            If DirectCast(DirectCast(lendInfo.dgvMngItem, DataGridView).Rows(e.RowIndex).Cells(lendInfo.strPrint), TELREMEX.BT_DataGridView.DataGridViewImageButtonCell).Enabled Then
+                            If DirectCast(lendInfo.dgvMngItem.Rows(e.RowIndex).Cells(lendInfo.strPrint), TELREMEX.BT_DataGridView.DataGridViewImageButtonCell).Enabled Then
                                 ' Using disposes the report after exeReport, even if it throws.
                                 Using rptRALMEVO030R010 As New RALMEVO030R010(Me)
                                     rptRALMEVO030R010.pPrint = True
                                     ' The item name fills {0}: an item named "A" gives the title
                                     ' "患者入退院歴から（A）".
-                                    rptRALMEVO030R010.pTitleNm = String.Format(CST_TITLE_KJNY, DirectCast(lendInfo.dgvMngItem, DataGridView).Rows(e.RowIndex).Cells(lendInfo.strMngItem_Nm).Value.ToString())
+                                    rptRALMEVO030R010.pTitleNm = String.Format(CST_TITLE_KJNY, lendInfo.dgvMngItem.Rows(e.RowIndex).Cells(lendInfo.strMngItem_Nm).Value.ToString())
                                     rptRALMEVO030R010.pPrivacy = rdo012RALMEVO030F010.Checked
                                     rptRALMEVO030R010.pOkPrint = chk007RALMEVO030F010.Checked
                                     rptRALMEVO030R010.pErrprint = chk008RALMEVO030F010.Checked
@@ -380,23 +380,23 @@ Partial Public Class RALMEVO030F010
                                     ' The item code always comes from the fixed column
                                     ' CST_COL_HSP_MNGITEM_CD, while the other columns are named by
                                     ' the lending entry.
-                                    rptRALMEVO030R010.pMngItem_Cd = DirectCast(lendInfo.dgvMngItem, DataGridView).Rows(e.RowIndex).Cells(CST_COL_HSP_MNGITEM_CD).Value.ToString()
+                                    rptRALMEVO030R010.pMngItem_Cd = lendInfo.dgvMngItem.Rows(e.RowIndex).Cells(CST_COL_HSP_MNGITEM_CD).Value.ToString()
 
                                     rptRALMEVO030R010.exeReport()
                                 End Using
                             End If
                         ElseIf strColName = lendInfo.strPrintPreview Then
                             '印刷プレビュー対象セルの場合
-                            If DirectCast(DirectCast(dgv044RALMEVO030F010, DataGridView).Rows(e.RowIndex).Cells(lendInfo.strPrintPreview), TELREMEX.BT_DataGridView.DataGridViewImageButtonCell).Enabled Then
+                            If DirectCast(dgv044RALMEVO030F010.Rows(e.RowIndex).Cells(lendInfo.strPrintPreview), TELREMEX.BT_DataGridView.DataGridViewImageButtonCell).Enabled Then
                                 Using rptRALMEVO030R010 As New RALMEVO030R010(Me)
                                     rptRALMEVO030R010.pPrint = False
-                                    rptRALMEVO030R010.pTitleNm = String.Format(CST_TITLE_KJNY, DirectCast(lendInfo.dgvMngItem, DataGridView).Rows(e.RowIndex).Cells(lendInfo.strMngItem_Nm).Value.ToString())
+                                    rptRALMEVO030R010.pTitleNm = String.Format(CST_TITLE_KJNY, lendInfo.dgvMngItem.Rows(e.RowIndex).Cells(lendInfo.strMngItem_Nm).Value.ToString())
 
                                     rptRALMEVO030R010.pPrivacy = rdo012RALMEVO030F010.Checked
                                     rptRALMEVO030R010.pOkPrint = chk007RALMEVO030F010.Checked
                                     rptRALMEVO030R010.pErrprint = chk008RALMEVO030F010.Checked
                                     rptRALMEVO030R010.pSlightErrPrint = chk009RALMEVO030F010.Checked
-                                    rptRALMEVO030R010.pMngItem_Cd = DirectCast(lendInfo.dgvMngItem, DataGridView).Rows(e.RowIndex).Cells(CST_COL_HSP_MNGITEM_CD).Value.ToString()
+                                    rptRALMEVO030R010.pMngItem_Cd = lendInfo.dgvMngItem.Rows(e.RowIndex).Cells(CST_COL_HSP_MNGITEM_CD).Value.ToString()
 
                                     rptRALMEVO030R010.exeReport()
                                 End Using
@@ -461,7 +461,7 @@ Partial Public Class RALMEVO030F010
             For Each lendInfo As clsLendInfo In lstLendInfo
                 If lendInfo.dgvMngItem IsNot Nothing AndAlso _
                    lendInfo.dgvMngItem.Name = sender.name Then
-                    For Each row As DataGridViewRow In DirectCast(lendInfo.dgvMngItem, DataGridView).Rows
+                    For Each row As DataGridViewRow In lendInfo.dgvMngItem.Rows
                         With row
                             If lendInfo.dgvMngItem.Enabled = True Then
 
