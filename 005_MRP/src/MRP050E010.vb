@@ -1755,18 +1755,18 @@ Public Class MRP050E010
 
         Dim cls As clsCom
         Dim effx As clsExcelFunc
-        Dim s_ml As clsXTM_PRINTSETTING_EXCEL
+        Dim excelSetting As clsXTM_PRINTSETTING_EXCEL
         Dim datKey As datMRP050E010_Key
         Dim dr As datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
 
         Try
 
             cls = New clsCom
-            s_ml = New clsXTM_PRINTSETTING_EXCEL
+            excelSetting = New clsXTM_PRINTSETTING_EXCEL
             effx = New clsExcelFunc
             ' The print setting is looked up by form name, this class name and the template file.
             ' It supplies the sheet to select and the number of copies.
-            dr = s_ml.getChkExcelSettingOneRec(pForm.Name, Me.GetType.Name, pTempFile, Nothing)
+            dr = excelSetting.getChkExcelSettingOneRec(pForm.Name, Me.GetType.Name, pTempFile, Nothing)
             ' If no setting is found, the export stops with False. No message is shown here.
             If dr Is Nothing Then
                 Return False
@@ -1913,7 +1913,7 @@ Public Class MRP050E010
             cls = Nothing
             effx = Nothing
             dr = Nothing
-            s_ml = Nothing
+            excelSetting = Nothing
         End Try
 
     End Function

@@ -238,8 +238,8 @@ Partial Public Class MMS010F010
         Try
             ' The value stored under the button Name must be a Type with a parameterless
             ' constructor that derives from Form. Otherwise CreateInstance or DirectCast throws.
-            Dim wsbm As Form = DirectCast(System.Activator.CreateInstance(HashNetForm(DirectCast(sender, Control).Name)), Form)
-            nextForm(wsbm)
+            Dim netForm As Form = DirectCast(System.Activator.CreateInstance(HashNetForm(DirectCast(sender, Control).Name)), Form)
+            nextForm(netForm)
 
         Catch ex As Exception
             ' Unlike the Access path, errors here are not passed to ErrorProc but rethrown to the

@@ -367,16 +367,16 @@ Public Class XMS000F020
 
             st = New BRIVIVEL.clsGridStyle
             Call st.setGridHeight(dgv001XMS000F020)
-            Dim sgw As Integer = 0
+            Dim sumWidth As Integer = 0
             For Each gridCol As DataGridViewColumn In dgv001XMS000F020.Columns
 
                 If gridCol.Visible = True Then
-                    sgw = sgw + gridCol.Width
+                    sumWidth = sumWidth + gridCol.Width
                 End If
             Next
             ' Grid width is the sum of the visible column widths plus 20 px. With visible columns
             ' of 100 and 150 px and a hidden one of 90 px, the width is 270.
-            dgv001XMS000F020.Width = sgw + 20
+            dgv001XMS000F020.Width = sumWidth + 20
             ' Same height rule as DetailRowCount: 22 px per row plus 25 for the header. For 10
             ' rows this gives 245.
             dgv001XMS000F020.Height = DetailRowCount * 22 + 25
