@@ -274,7 +274,6 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             cliHsp_WKDB.HSP_DT = cliOneCsvData.HSP_DT
                                             cliHsp_WKDB.HSP_TIME = cliOneCsvData.HSP_TIME
 
-                                            Dim tmpSV3 As Object = Nothing
                                             Dim hspAge As Integer = 0
                                             Dim hspMonthAge As Integer = 0
                                             Dim hspDayAge As Integer = 0
@@ -284,7 +283,6 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             cliHsp_WKDB.HSP_AGE = hspAge.ToString
                                             cliHsp_WKDB.HSP_MONTH_AGE = hspMonthAge.ToString
                                             cliHsp_WKDB.HSP_DAY_AGE = hspDayAge.ToString
-                                            tmpSV3 = Nothing
 
                                             ' Flags and values that describe the end of a stay
                                             ' start as invalid or zero for a new stay.
