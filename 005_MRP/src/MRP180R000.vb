@@ -205,13 +205,11 @@ Public Class MRP180R000
             ' it 1. False gives "0".
             With strHeaderData
                 .PRT_ID = Me.GetType.Name    ' レポートクラスに応じた値に変えてください
-                ' ===== #1624 =====
                 .TITLE_NM = pTitle    '任意設定のタイトル
-                ' ===== #1624 =====
-                .STR1 = Math.Abs(CInt(pPrivacy)).ToString      ' 個人情報を印刷するか ====== #1624 ======
-                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050)        ' 年齢表記 ===== #1624 =====
-                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030)   ' 和暦 ===== #1624 =====
-                .STR4 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00175)  ' 薬品名表記(後発品採用薬) ===== #1624 =====
+                .STR1 = Math.Abs(CInt(pPrivacy)).ToString      ' 個人情報を印刷するか
+                .STR2 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050)        ' 年齢表記
+                .STR3 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00030)   ' 和暦
+                .STR4 = TELREMEX.clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00175)  ' 薬品名表記(後発品採用薬)
             End With
 
             Return strHeaderData

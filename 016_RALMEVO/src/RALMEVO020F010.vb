@@ -8,8 +8,8 @@ Imports TELREMEX
 ''' </summary>
 ''' <remarks></remarks>
 ''' <history>
-'''     2016/07/07 PG-16-006 #7335
-'''     2016/08/24 PG-16-014 #7716
+'''     2016/07/07
+'''     2016/08/24
 ''' </history>
 Partial Public Class RALMEVO020F010
     Inherits RALMEVO.RALMEVO000F010
@@ -77,10 +77,10 @@ Partial Public Class RALMEVO020F010
             wDate = Nothing
 
 
-            '▽2016/08/24 PG-16-014 #7716
+            '▽2016/08/24
             '既定のラジオボタン設定
             rdo009RALMEVO020F010.Checked = True
-            '△2016/08/24 PG-16-014 #7716
+            '△2016/08/24
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -321,9 +321,9 @@ Partial Public Class RALMEVO020F010
     ''' </summary>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 〇2016/06/29 PG-16-006 #7335
+    ''' 〇2016/06/29
     '''         退院日と医療費開始日をチェックから除外 ※指定条件範囲内の入退院歴について、入院日～退院日の範囲内の医療費明細情報をM42に登録する。
-    ''' 〇2016/08/24 PG-16-014 #7716
+    ''' 〇2016/08/24
     '''         ワーク格納情報を更新した後、ワーク削除してしまう為、処理件数のカウントを逆にした。
     ''' </history>
     Private Sub runProc()
@@ -369,7 +369,7 @@ Partial Public Class RALMEVO020F010
                         db.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                         Dim pCount As Integer = 0
-                        '2016/08/24PG-16-014 #7716
+                        '2016/08/24
                         '処理件数の向きが反対
                         For Each pNo As String In lstPatientNo
                             ' Counting starts at 1, so the bar shows "1 of N" for the first
@@ -613,7 +613,7 @@ Partial Public Class RALMEVO020F010
                     pDb.setVal("@LASTUPD_DT", System.DateTime.Now)
 
 
-                    '2016/08/11 PG-16-007 #7674
+                    '2016/08/11
                     dteText = cliCom.getFromToValue(dte004RALMEVO020F010.Text, dte006RALMEVO020F010.Text)
                     pDb.setVal("@DATA_CAPTURE_DT_FROM", dteText(0))
                     ' The upper bound is the end date plus one day, compared with <, so lines
@@ -703,7 +703,7 @@ Partial Public Class RALMEVO020F010
     ''' </summary>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 〇2016/06/29 PG-16-006 #7335
+    ''' 〇2016/06/29
     '''         M40医療費内訳の取り込む範囲を入院日、退院日に関係なく、入院日、もしくは入院日～退院日
     '''         WHERE MTW_MED_COST_INFO.MED_COST_DATE >= LORRIRIA_HSP.HSP_DT をわずかにもかすっていればM42に取り込む
     '''         WHERE MTW_MED_COST_INFO.MED_COST_DATE < LORRIRIA_HSP.HSP_DT　AND 退院日 を除外
@@ -1004,7 +1004,7 @@ Partial Public Class RALMEVO020F010
     ''' <returns></returns>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 〇2016/08/24 PG-16-014 #7716
+    ''' 〇2016/08/24
     '''         更新の前計算処理のタイミングをワーク格納前に修正
     ''' </history>
     Private Function calcMedCost(ByVal pDb As clsDB) As Boolean

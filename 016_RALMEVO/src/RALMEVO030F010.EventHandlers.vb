@@ -17,7 +17,7 @@ Partial Public Class RALMEVO030F010
 
 #Region "キー退避"
 #End Region
-#Region "SSP.R.154.1.004"
+#Region "未使用"
 #End Region
 #Region "キー退避"
 #End Region
@@ -238,7 +238,7 @@ Partial Public Class RALMEVO030F010
     End Sub
 #End Region
 
-#Region "DSD.OZ.ST170-22⑩ 20121229 START"
+#Region "氏名変更患者の印刷"
 #Region "印刷ボタンクリック"
     Private Sub printChangeNameBtn_Click(sender As Object, e As EventArgs)
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "氏名変更患者印刷ボタンクリック Start")
@@ -335,7 +335,7 @@ Partial Public Class RALMEVO030F010
 #End Region
 #End Region
 
-#Region "SSP.R.154.1.008 20130607 Start"
+#Region "グリッドのセルクリック"
     Private Sub dgv044RALMEVO030F010_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv044RALMEVO030F010.CellClick
 
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodBase.GetCurrentMethod.Name, "セルクリックイベント Start")

@@ -380,7 +380,7 @@ Public Class clsRALMEVO_BT4BB
                     If dt.Rows.Count > 0 Then
 
                         ' 生年月日を取得（ｸﾘｱ成功なら以後の処理に続く）
-                        ' BUG#5873 生年月日CHK(2015/02/13)
+                        ' 生年月日CHK(2015/02/13)
                         If Not dt.Rows(0)("GENDER_CD").ToString() = CStr(clsConst.Enum_Gender.Woman) Then
 
                             ' 性別が女性でない場合はエラー
@@ -548,7 +548,7 @@ Public Class clsRALMEVO_BT4BB
                     cntChildSex = cntChildSex + 1
                 End If
 
-                ' BUG#4729 CSVファイルに分娩子情報が1件もない場合、分娩子数をセット(2015/01/20)
+                ' CSVファイルに分娩子情報が1件もない場合、分娩子数をセット(2015/01/20)
                 ' 分娩子データがない場合、CHD_COUNTをセットする
                 If cntChildSex = 0 Then
                     ' When no slot has a gender code, the CSV's own CHD_COUNT is stored as

@@ -215,7 +215,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             Case "1"
                                                 '退院区分(X=1)
                                                 '新科の診療科が主治医か主診療科でない ⇒主診フラグ更新
-                                                '急変対応#833
+                                                '急変対応
                                                 '主治医と主診療科を取得する（SPの引数で主治医を主診にするか決定する）
                                                 Dim listDoctor As System.Collections.ArrayList = Nothing
                                                 Try
@@ -284,7 +284,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                 recDoctor.HSP_HISTORY_NO = cliCh_New.HSP_HISTORY_NO
                                                 recDoctor.CH_NO = cliCh_New.CH_NO
                                                 recDoctor.DOCTOR_SERIAL_NO = "1"
-                                                '急変対応#775 2015/1/12
+                                                '急変対応 2015/1/12
                                                 recDoctor.MAIN_DOCTOR_FLG = -1
                                                 recDoctor.DOCTOR_DIV = cliOneCsvData.DOCTOR_DIV
                                                 recDoctor.DOCTOR_CD = cliOneCsvData.DOCTOR_CD
