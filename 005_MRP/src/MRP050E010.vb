@@ -1754,7 +1754,7 @@ Public Class MRP050E010
                         "exeExcel", "診療情報管理", CST_LOG_CLASS, "出力・プレビュー処理 START")
 
         Dim cls As clsCom
-        Dim effx As clsExcelFunc
+        Dim excelFunc As clsExcelFunc
         Dim excelSetting As clsXTM_PRINTSETTING_EXCEL
         Dim datKey As datMRP050E010_Key
         Dim dr As datXTM_PRINTSETTING_EXCEL_OneRec = Nothing
@@ -1763,7 +1763,7 @@ Public Class MRP050E010
 
             cls = New clsCom
             excelSetting = New clsXTM_PRINTSETTING_EXCEL
-            effx = New clsExcelFunc
+            excelFunc = New clsExcelFunc
             ' The print setting is looked up by form name, this class name and the template file.
             ' It supplies the sheet to select and the number of copies.
             dr = excelSetting.getChkExcelSettingOneRec(pForm.Name, Me.GetType.Name, pTempFile, Nothing)
@@ -1774,7 +1774,7 @@ Public Class MRP050E010
 
             'シートの存在チェックを行う
             If SheetName IsNot Nothing AndAlso SheetName.Length > 0 AndAlso _
-                Not chkSheetName(effx.getSheetNames(pTempFile), SheetName) Then
+                Not chkSheetName(excelFunc.getSheetNames(pTempFile), SheetName) Then
                 Return False
             End If
 
@@ -1911,7 +1911,7 @@ Public Class MRP050E010
             Throw
         Finally
             cls = Nothing
-            effx = Nothing
+            excelFunc = Nothing
             dr = Nothing
             excelSetting = Nothing
         End Try

@@ -560,15 +560,15 @@ Partial Public Class MRP050R110
                     End If
 
                     'フラグ「併」「続」
-                    Dim flgCanach As TELREMEX.clsConst.Enum_CheckBox_Flg = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
+                    Dim flagOn As TELREMEX.clsConst.Enum_CheckBox_Flg = TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn
 
 
                     ' Same precedence as above: [併] is printed when both flags are enabled, and
                     ' [続] only when HSP_DISEASE_FLG is not.
-                    If flgCanach = drTarget("HSP_DISEASE_FLG") Then
+                    If flagOn = drTarget("HSP_DISEASE_FLG") Then
 
                         strMsg &= CST_HSP_DISEASE
-                    ElseIf flgCanach = drTarget("AFTER_HSP_DISEASE_FLG") Then
+                    ElseIf flagOn = drTarget("AFTER_HSP_DISEASE_FLG") Then
 
                         strMsg &= CST_AFTER_HSP_DISEASE
                     Else

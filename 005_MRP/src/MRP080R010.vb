@@ -86,18 +86,18 @@ Public Class MRP080R010
         clsSysMst.logEx(clsSysMst.logLevel.DBG, Me.GetType().Assembly.GetName().Name, Me.GetType().Name, "exeReport", "診療情報管理", CST_LOG_CLASS, "印刷・プレビュー処理")
 
         'パラメータ設定（印刷区分）
-        Dim xaps As clsXTM_PRINTSETTING_ACCESS = Nothing
+        Dim printSettingAccess As clsXTM_PRINTSETTING_ACCESS = Nothing
         Dim rec As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
         Dim CommonCls As clsCom = Nothing
         Dim reppath As String = Nothing
 
         Try
-            xaps = New clsXTM_PRINTSETTING_ACCESS
+            printSettingAccess = New clsXTM_PRINTSETTING_ACCESS
 
             ' The print setting is looked up by the calling form's name and this class name.
             ' If no setting is found, the method returns False before any header or work rows
             ' are deleted or written.
-            rec = xaps.getAccessSettingOneRec(pForm.Name, Me.GetType().Name())
+            rec = printSettingAccess.getAccessSettingOneRec(pForm.Name, Me.GetType().Name())
             If rec Is Nothing Then
                 '印刷対象のデータがありません
                 Return False
@@ -136,7 +136,7 @@ Public Class MRP080R010
         Catch ex As Exception
             Throw
         Finally
-            xaps = Nothing
+            printSettingAccess = Nothing
             rec = Nothing
             CommonCls = Nothing
         End Try

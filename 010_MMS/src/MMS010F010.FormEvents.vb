@@ -51,8 +51,8 @@ Partial Public Class MMS010F010
     Private Sub MMS010F010_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         log(logLevel.DBG, "MMS010F010_Load", "画面ロード START")
 
-        Dim cwcATER As clsCom = Nothing
-        Dim cwcEnv As TELREMEX.clsEnv = Nothing
+        Dim com As clsCom = Nothing
+        Dim envSetting As TELREMEX.clsEnv = Nothing
         Dim strEraseGrpTag As String = Nothing
 
         Try
@@ -60,9 +60,9 @@ Partial Public Class MMS010F010
             '初期化処理
             '********************************************************
             '画面クリア処理
-            cwcATER = New clsCom
+            com = New clsCom
             '環境マスタクラス
-            cwcEnv = New TELREMEX.clsEnv
+            envSetting = New TELREMEX.clsEnv
             '初期表示処理
             If setStartStatus(False) = False Then
                 ' flgStatus is still False here, so the FormClosing handler raised by Close skips
@@ -120,9 +120,9 @@ Partial Public Class MMS010F010
             Call EndProc()
 
         Finally
-            cwcEnv = Nothing
+            envSetting = Nothing
             strEraseGrpTag = Nothing
-            cwcATER = Nothing
+            com = Nothing
 
         End Try
 

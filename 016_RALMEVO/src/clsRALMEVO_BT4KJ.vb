@@ -542,7 +542,7 @@ Public Class clsRALMEVO_BT4KJ
                             System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                             "【基本情報】CSVチェック処理 Start")
 
-        Dim lsi As List(Of Integer) = Nothing
+        Dim inputDisit As List(Of Integer) = Nothing
         Dim lst As List(Of String) = Nothing
         Dim req As Boolean = False
         Dim idx As Integer = 0
@@ -576,10 +576,10 @@ Public Class clsRALMEVO_BT4KJ
             lst.Add(cliOneCsvData.CONTACT_RELATION)
 
             '桁数指定
-            lsi = setInputDisit()
+            inputDisit = setInputDisit()
 
             '桁数チェック
-            If Not chkCsvDisit(lst, lsi, cliOneCsvData.ERR_FLG, cliOneCsvData.ERR_CD, cliOneCsvData.MESSAGE, Nothing) Then
+            If Not chkCsvDisit(lst, inputDisit, cliOneCsvData.ERR_FLG, cliOneCsvData.ERR_CD, cliOneCsvData.MESSAGE, Nothing) Then
                 Return False
             End If
 
@@ -690,10 +690,10 @@ Public Class clsRALMEVO_BT4KJ
             '再throw
             Throw
         Finally
-            If Not lsi Is Nothing Then
-                lsi.Clear()
+            If Not inputDisit Is Nothing Then
+                inputDisit.Clear()
             End If
-            lsi = Nothing
+            inputDisit = Nothing
 
             If Not lst Is Nothing Then
                 lst.Clear()
@@ -716,41 +716,41 @@ Public Class clsRALMEVO_BT4KJ
                                System.Reflection.MethodInfo.GetCurrentMethod.Name, "システム連携", "基本情報連携", _
                                "【基本情報】桁数定義 Start")
 
-        Dim lsi As List(Of Integer) = Nothing
+        Dim inputDisit As List(Of Integer) = Nothing
 
         Try
-            lsi = New List(Of Integer)
+            inputDisit = New List(Of Integer)
 
             ' One limit per position, in the order of the list built by chkCSV. For example, index
             ' 1 (PATIENT_NO) is 10, index 10 (REMARKS) is 100 and index 18 (CONTACT_ZIP_CD) is 7.
             ' Reordering either list moves every limit onto the wrong item.
-            lsi.Add(1)
-            lsi.Add(10)
-            lsi.Add(20)
-            lsi.Add(30)
-            lsi.Add(1)
-            lsi.Add(10)
-            lsi.Add(10)
-            lsi.Add(10)
-            lsi.Add(2)
-            lsi.Add(10)
-            lsi.Add(100)
-            lsi.Add(10)
-            lsi.Add(2)
-            lsi.Add(10)
-            lsi.Add(2)
-            lsi.Add(2)
-            lsi.Add(80)
-            lsi.Add(20)
-            lsi.Add(7)
-            lsi.Add(80)
-            lsi.Add(15)
-            lsi.Add(2)
-            lsi.Add(1)
-            lsi.Add(1)
-            lsi.Add(1)
+            inputDisit.Add(1)
+            inputDisit.Add(10)
+            inputDisit.Add(20)
+            inputDisit.Add(30)
+            inputDisit.Add(1)
+            inputDisit.Add(10)
+            inputDisit.Add(10)
+            inputDisit.Add(10)
+            inputDisit.Add(2)
+            inputDisit.Add(10)
+            inputDisit.Add(100)
+            inputDisit.Add(10)
+            inputDisit.Add(2)
+            inputDisit.Add(10)
+            inputDisit.Add(2)
+            inputDisit.Add(2)
+            inputDisit.Add(80)
+            inputDisit.Add(20)
+            inputDisit.Add(7)
+            inputDisit.Add(80)
+            inputDisit.Add(15)
+            inputDisit.Add(2)
+            inputDisit.Add(1)
+            inputDisit.Add(1)
+            inputDisit.Add(1)
 
-            Return lsi
+            Return inputDisit
 
         Catch exp As Exception
             '再throw

@@ -85,23 +85,23 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits RALMEVO.clsRALMEVO_BT4
                     ' empty status and a blank datLendItm is stored. The empty PATIENT_NO on that
                     ' blank entry is what later sends the unit down the insert path.
                     If data.Count > 0 Then
-                        Dim wollApps As Dictionary(Of Enum_Lenditem, String) = New Dictionary(Of Enum_Lenditem, String)
-                        wollApps.Add(Enum_Lenditem.MedicalRecord, CType(data(0), datLendItm).RECORD_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.Summary, CType(data(0), datLendItm).SUMMARY_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.LendItem3, CType(data(0), datLendItm).OTHER1_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.LendItem4, CType(data(0), datLendItm).OTHER2_MNGSTATUS_CD)
-                        wollApps.Add(Enum_Lenditem.LendItem5, CType(data(0), datLendItm).OTHER3_MNGSTATUS_CD)
-                        lnItem.Add(un, wollApps)
+                        Dim mngStatusByItem As Dictionary(Of Enum_Lenditem, String) = New Dictionary(Of Enum_Lenditem, String)
+                        mngStatusByItem.Add(Enum_Lenditem.MedicalRecord, CType(data(0), datLendItm).RECORD_MNGSTATUS_CD)
+                        mngStatusByItem.Add(Enum_Lenditem.Summary, CType(data(0), datLendItm).SUMMARY_MNGSTATUS_CD)
+                        mngStatusByItem.Add(Enum_Lenditem.LendItem3, CType(data(0), datLendItm).OTHER1_MNGSTATUS_CD)
+                        mngStatusByItem.Add(Enum_Lenditem.LendItem4, CType(data(0), datLendItm).OTHER2_MNGSTATUS_CD)
+                        mngStatusByItem.Add(Enum_Lenditem.LendItem5, CType(data(0), datLendItm).OTHER3_MNGSTATUS_CD)
+                        lnItem.Add(un, mngStatusByItem)
                         hspData.Add(un, data(0))
                     Else
-                        Dim wollApps As Dictionary(Of Enum_Lenditem, String) = New Dictionary(Of Enum_Lenditem, String)
+                        Dim mngStatusByItem As Dictionary(Of Enum_Lenditem, String) = New Dictionary(Of Enum_Lenditem, String)
                         '未登録の場合は空文字を設定
-                        wollApps.Add(Enum_Lenditem.MedicalRecord, String.Empty)
-                        wollApps.Add(Enum_Lenditem.Summary, String.Empty)
-                        wollApps.Add(Enum_Lenditem.LendItem3, String.Empty)
-                        wollApps.Add(Enum_Lenditem.LendItem4, String.Empty)
-                        wollApps.Add(Enum_Lenditem.LendItem5, String.Empty)
-                        lnItem.Add(un, wollApps)
+                        mngStatusByItem.Add(Enum_Lenditem.MedicalRecord, String.Empty)
+                        mngStatusByItem.Add(Enum_Lenditem.Summary, String.Empty)
+                        mngStatusByItem.Add(Enum_Lenditem.LendItem3, String.Empty)
+                        mngStatusByItem.Add(Enum_Lenditem.LendItem4, String.Empty)
+                        mngStatusByItem.Add(Enum_Lenditem.LendItem5, String.Empty)
+                        lnItem.Add(un, mngStatusByItem)
                         hspData.Add(un, New datLendItm)
                     End If
                 Finally

@@ -588,15 +588,15 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 Return String.Empty
             End If
 
-            Dim manets As Long
+            Dim minutes As Long
             ' The duration is counted in whole minutes between the two parsed values, and the
             ' same-day and overnight cases are handled by the full dates.
-            manets = DateDiff(DateInterval.Minute, DatStart, DatEnd)
+            minutes = DateDiff(DateInterval.Minute, DatStart, DatEnd)
             ' The / operator always gives a Double in VB, so Floor is needed to get whole hours.
             ' For 09:15 to 12:05 on the same day, the 170 minutes give "02:50". For 22:30 to 01:10
             ' the next day, 160 minutes give "02:40".
-            If Math.Floor(manets / 60) < 100 Then
-                Res1 = Math.Floor(manets / 60).ToString("00") & ":" & CLng(manets Mod 60).ToString("00")
+            If Math.Floor(minutes / 60) < 100 Then
+                Res1 = Math.Floor(minutes / 60).ToString("00") & ":" & CLng(minutes Mod 60).ToString("00")
             Else
                 ' From 6000 minutes up, the hours would need three digits, so a fixed value keeps
                 ' the result in the hh:mm width. 5999 minutes still gives "99:59".

@@ -1222,9 +1222,9 @@ Partial Public Class XMS020F010
 
                     ' Rows come from the grid's bound table in grid order, not from a fresh query,
                     ' so the file matches the list last loaded.
-                    For Each liTar As DataGridViewRow In dgv019XMS020F010.Rows
+                    For Each targetRow As DataGridViewRow In dgv019XMS020F010.Rows
 
-                        drCur = CType(liTar.DataBoundItem, DataRowView).Row
+                        drCur = CType(targetRow.DataBoundItem, DataRowView).Row
 
                         larData = New ArrayList()
 

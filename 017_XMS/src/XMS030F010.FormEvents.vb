@@ -295,11 +295,11 @@ Partial Public Class XMS030F010
                 .DisplayMember = "STAFF_CD"
                 .DisplayMemberEx = "STAFF_NM"
                 .ValueMember = "STAFF_CD"
-                Dim stap As New clsXTM_STAFF
+                Dim staffMaster As New clsXTM_STAFF
                 Try
-                    .DataSource = stap.getStaffList
+                    .DataSource = staffMaster.getStaffList
                 Finally
-                    stap = Nothing
+                    staffMaster = Nothing
                 End Try
                 .setDropDownWidth()
             End With
