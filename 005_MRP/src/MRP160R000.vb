@@ -105,7 +105,7 @@ Public Class MRP160R000
 
                 Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                     'トランザクション開始
-                    db.ctlTran(0, False)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                     Try
                         'ヘッダー情報を削除
@@ -120,17 +120,17 @@ Public Class MRP160R000
 
                         '明細部を作成
                         If Not setWorkData(db) Then
-                            db.ctlTran(2, False)
+                            db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             Return False
                         End If
 
                         ' Closed with 1 only after header and detail rows are all written.
-                        db.ctlTran(1, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     Catch ex As Exception
                         ' statTran is checked first so the ending call is made only while a
                         ' transaction is still open. The original exception then propagates.
-                        If db.statTran() Then db.ctlTran(2, False)
+                        If db.statTran() Then db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         Throw
                     End Try
                 End Using

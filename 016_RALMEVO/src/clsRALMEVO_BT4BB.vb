@@ -3104,7 +3104,7 @@ Public Class clsRALMEVO_BT4BB
         Try
 
             ' トランザクション開始
-            pDb.ctlTran(0, False)
+            pDb.ctlTran(clsDB.Enum_TranMode.Begin, False)
 
 
             ' 分娩情報 delete  ※バイネーム導入対応

@@ -1379,7 +1379,7 @@ Public Class clsRALMEVO_BT4HIYO
         Try
 
             'トランザクション開始宣言
-            pDb.ctlTran(0, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
             Select Case dataType
                 Case "A", "B"
@@ -1488,7 +1488,7 @@ Public Class clsRALMEVO_BT4HIYO
             End Select
 
             'トランザクションコミット
-            pDb.ctlTran(1, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             '戻り値正常
             exeSQL = Enum_ExeReturnFlg.eExecute
@@ -1498,7 +1498,7 @@ Public Class clsRALMEVO_BT4HIYO
             ' 2012/9/26 no007-S
             If pDb.statTran = True Then
                 ' Rolls back only while a transaction is open.
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
             ' 2012/9/26 no007-E
 
@@ -1516,7 +1516,7 @@ Public Class clsRALMEVO_BT4HIYO
             ' 2012/9/26 no007-S
             If pDb.statTran = True Then
                 ' After this rollback, a non-SQL error ends the whole run through runProc.
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
             ' 2012/9/26 no007-E
 

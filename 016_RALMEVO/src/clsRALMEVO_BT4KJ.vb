@@ -401,7 +401,7 @@ Public Class clsRALMEVO_BT4KJ
                                 ' False). The basic-info and death changes either commit together
                                 ' or, through the catches below, roll back together. Everything
                                 ' above this point only reads the database.
-                                pDb.ctlTran(0, False)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                                 'QUAVOTEC_BASICINFO
                                 If Not cliRALMEVO010F010 Is Nothing Then
@@ -488,7 +488,7 @@ Public Class clsRALMEVO_BT4KJ
                                     End If
                                 End If
 
-                                pDb.ctlTran(1, False)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                             Catch sqlexp As SqlClient.SqlException
                                 ' A SqlException is rolled back, reported through the form's
@@ -496,7 +496,7 @@ Public Class clsRALMEVO_BT4KJ
                                 ' ERR_FLG 1, while ERR_CD and MESSAGE are not set here. The
                                 ' rollback runs only while statTran reports an open transaction.
                                 If pDb.statTran Then
-                                    pDb.ctlTran(2, False)
+                                    pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                                 End If
                                 If Not cliRALMEVO010F010 Is Nothing Then
                                     cliRALMEVO010F010.ErrorProc(sqlexp, True)
@@ -509,7 +509,7 @@ Public Class clsRALMEVO_BT4KJ
                                 ' Any other exception is rolled back the same way and rethrown to
                                 ' the caller.
                                 If pDb.statTran Then
-                                    pDb.ctlTran(2, False)
+                                    pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                                 End If
 
                                 '再throw

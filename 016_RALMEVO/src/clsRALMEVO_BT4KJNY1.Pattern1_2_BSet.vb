@@ -44,7 +44,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     Using _LORRIRIA_HSP_OUT As New clsRALMEVO_LORRIRIA_HSP
 
                                         'トランザクション開始
-                                        pDb.ctlTran(0)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
                                         '基本情報
                                         setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM, o_BasicInfo, _LORRIRIA_QUAVOTEC_BASIC)
@@ -490,7 +490,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             End If
 
                                             'ｺﾐｯﾄ
-                                            pDb.ctlTran(1)
+                                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
                                         End With
                                     End Using
                                 End Using
@@ -500,7 +500,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' Rolls back only while a transaction is open, so an error raised
                             ' before ctlTran(0) does not attempt a rollback.
                             If pDb.statTran Then
-                                pDb.ctlTran(2)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             End If
 
                             ' SQL errors are rolled back and reported, and the record is marked
@@ -511,7 +511,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             cliOneCsvData.ERR_FLG = "1"
                         Catch ex As Exception
                             If pDb.statTran Then
-                                pDb.ctlTran(2)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             End If
                             ' Rethrow keeps the original stack trace after the rollback.
                             Throw

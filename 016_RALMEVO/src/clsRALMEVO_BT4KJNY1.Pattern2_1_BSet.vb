@@ -47,7 +47,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         ' has passed, so a rejected record writes nothing and
                                         ' needs no rollback. Every write below shares this
                                         ' transaction until the commit at the end.
-                                        pDb.ctlTran(0, False)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                                         '(１）基本情報更新
 
@@ -670,7 +670,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         End If
                                         ' The commit is the last step. An exception anywhere above
                                         ' leaves nothing committed for this record.
-                                        pDb.ctlTran(1, False)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                                     End Using
                                 End Using
@@ -681,14 +681,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' record with ERR_FLG "1" and is not rethrown, so the caller carries
                             ' on with the next record. None of the updates for this record are
                             ' kept.
-                            If pDb.statTran Then pDb.ctlTran(2, False)
+                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             cliRALMEVO010F010.ErrorProc(exSql, True)
                             cliOneCsvData.ERR_FLG = "1"
 
                         Catch ex As Exception
                             ' Any other error also rolls back, but is rethrown and the record is
                             ' not flagged.
-                            If pDb.statTran Then pDb.ctlTran(2, False)
+                            If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             Throw
                         Finally
                         End Try

@@ -56,7 +56,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                           cliTmpLORRIRIA_HSP As New clsRALMEVO_LORRIRIA_HSP
                         ' Every write below runs in this transaction. The call at the end commits,
                         ' and the handlers below roll back.
-                        pDb.ctlTran(0, False)
+                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                         '基本情報では「来院区分」以外のデータは上書く
                         setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM, cliQUAVOTEC_Orig, cliTmpQUAVOTEC)
@@ -515,18 +515,18 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             End Select
                         End If
 
-                        pDb.ctlTran(1, False)
+                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
                     End Using 'Using cliTmpQUAVOTEC As New clsRALMEVO_QUAVOTEC_BASICINFO, _
 
                 Catch exSql As SqlException
                     ' Rollback is attempted only while a transaction is open. A SqlException is
                     ' not rethrown: the record is flagged as failed and the caller carries on.
-                    If pDb.statTran() Then pDb.ctlTran(2, False)
+                    If pDb.statTran() Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     cliRALMEVO010F010.ErrorProc(exSql, True)
                     cliOneCsvData.ERR_FLG = "1"
                 Catch ex As Exception
                     ' Any other exception rolls back the same way but is rethrown.
-                    If pDb.statTran() Then pDb.ctlTran(2, False)
+                    If pDb.statTran() Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 End Try
 

@@ -48,7 +48,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         ' admission writes either all land or all roll back.
                                         ' The consistency check runs before it opens, so a
                                         ' rejected record never leaves a transaction open.
-                                        pDb.ctlTran(0, False)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                                         ' 基本情報更新
                                         Call setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM, _BasicInfo, _BasicInfo_NEW)
@@ -374,7 +374,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                                )
 
                                         'コミット
-                                        pDb.ctlTran(1, False)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                                     End Using
                                 End Using
@@ -385,7 +385,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             If pDb.statTran Then
                                 ' The rollback runs only when a transaction is open, so
                                 ' failures before or after it cannot cause a second rollback.
-                                pDb.ctlTran(2, False)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Call cliRALMEVO010F010.ErrorProc(sqlex, True)
                             ' A SqlException is recorded on the import record and not
@@ -396,7 +396,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Catch ex As Exception
                             '更新処理失敗時ロールバック
                             If pDb.statTran Then
-                                pDb.ctlTran(2, False)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Throw
 
@@ -540,7 +540,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Try
                             ' Whichever replacement runs is committed or rolled back as a
                             ' single unit.
-                            pDb.ctlTran(0, False)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                             '科が異なる場合科の置き換え処理（移動処理が行われた場合）
                             If String.IsNullOrEmpty(cliOneCsvData.DEPT_CD) = False AndAlso _Ch.DEPT_CD <> cliOneCsvData.DEPT_CD Then
@@ -552,12 +552,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                             End If
                             'コミット
-                            pDb.ctlTran(1, False)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                         Catch sqlex As SqlClient.SqlException
                             '更新処理失敗時ロールバック
                             If pDb.statTran Then
-                                pDb.ctlTran(2, False)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Call cliRALMEVO010F010.ErrorProc(sqlex, True)
                             ' The SQL error is recorded on the import record and swallowed, so
@@ -567,7 +567,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Catch ex As Exception
                             '更新処理失敗時ロールバック
                             If pDb.statTran Then
-                                pDb.ctlTran(2, False)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             End If
                             Throw
 

@@ -26,7 +26,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' Every write from here to ctlTran(1) belongs to one transaction.
                             ' Either catch undoes it with ctlTran(2), so a partial cancel is never
                             ' left behind.
-                            pDb.ctlTran(0)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
                             ' This test must stay the same as the branch test in
                             ' chkDataPattern3_I. Each branch here relies only on the conditions
@@ -257,14 +257,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                             End If
 
-                            pDb.ctlTran(1)
+                            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
 
                         Catch ex As SqlClient.SqlException
                             ' Rollback is attempted only while statTran reports an open
                             ' transaction, so a failure before or after the transaction does not
                             ' roll back twice.
                             If pDb.statTran Then                'インフルエンザ警報等対応追加
-                                pDb.ctlTran(2)       'インフルエンザ警報等対応追加
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)       'インフルエンザ警報等対応追加
                             End If
 
                             cliRALMEVO010F010.ErrorProc(ex, True)
@@ -274,7 +274,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             cliOneCsvData.ERR_FLG = "1"
                         Catch ex As Exception
                             If pDb.statTran Then                'インフルエンザ警報等対応追加
-                                pDb.ctlTran(2)       'インフルエンザ警報等対応追加
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)       'インフルエンザ警報等対応追加
                             End If
                             Throw
                         Finally

@@ -188,7 +188,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 Using cliCh_New As New clsRALMEVO_LORRIRIA_CH
                                     Using cliHsp_New As New clsRALMEVO_LORRIRIA_HSP
                                         'トランザクション開始
-                                        pDb.ctlTran(0)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 
                                         '基本情報
                                         setBasicInfo(pDb, cliOneCsvData, cliLOG_PATIENT_NM _
@@ -484,7 +484,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                                    , cliCh_New.END_DT, cliCh_New.OUT_HSP_FLG)
                                         End Select
                                         '整合性チェックOK ⇒明示的コミット
-                                        pDb.ctlTran(1)
+                                        pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit)
                                     End Using
                                 End Using
                             End Using
@@ -493,7 +493,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             If pDb.statTran Then
                                 ' Rollback runs only while a transaction is still open, since the
                                 ' failure may occur before ctlTran(0) or after the commit.
-                                pDb.ctlTran(2)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             End If
                             '排他エラー
                             cliRALMEVO010F010.ErrorProc(sqlex, True)
@@ -504,7 +504,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Catch ex As Exception
                             'RollBack 明示的コミット
                             If pDb.statTran Then
-                                pDb.ctlTran(2)
+                                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             End If
                             ' Any other exception is rethrown after the rollback and ends the run.
                             Throw

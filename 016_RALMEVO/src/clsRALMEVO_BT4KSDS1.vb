@@ -629,7 +629,7 @@ CheckError:
                     '-----------------------------
                     ''トランザクション開始
                     '-----------------------------
-                    db.ctlTran(0, False)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                     '-------------------------
                     ''登録
@@ -639,7 +639,7 @@ CheckError:
                     '-----------------------------
                     ''トランザクション終了
                     '-----------------------------
-                    db.ctlTran(1, False)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                     ''正常終了
                     Return Enum_ExeReturnFlg.eExecute
@@ -649,7 +649,7 @@ CheckError:
                     ' ctlTran(2) on an open transaction and is rethrown, which ends the whole
                     ' import through runProc.
                     If db.statTran = True Then
-                        db.ctlTran(2, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
 
                     ''SQLエラー
@@ -666,7 +666,7 @@ CheckError:
 
                 Catch ex As Exception
                     If db.statTran = True Then
-                        db.ctlTran(2, False)
+                        db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
                     Throw
                 End Try

@@ -195,7 +195,7 @@ Public Class clsRALMEVO_BT4LKJ
 
                 ' Every check that can reject the row runs before ctlTran(0). A rejected row
                 ' returns without reaching the insert.
-                pDb.ctlTran(0, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                 'DB明細管理項目レコード追加
                 pDb.setSQL(" INSERT INTO LTI_MNGITEMINFO (" _
@@ -320,7 +320,7 @@ Public Class clsRALMEVO_BT4LKJ
 
                 pDb.execNonQuery(False)
 
-                pDb.ctlTran(1, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             End Using
 
@@ -695,7 +695,7 @@ Public Class clsRALMEVO_BT4LKJ
                                                 , CST_PRD_NM, CST_FNC_NM, "【患者入退院歴から】ログ登録 Start")
 
         Try
-            pDb.ctlTran(0, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
             pDb.setSQL(" INSERT INTO LTT_IMP_LOG_BASIC (" _
                          & " REG_DT" _
                          & ", SERIAL_NO" _
@@ -848,7 +848,7 @@ Public Class clsRALMEVO_BT4LKJ
             pDb.setVal("@LASTUPD_DT", Date.Now)
 
             pDb.execNonQuery(False)
-            pDb.ctlTran(1, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
         Catch ex As Exception
             Throw

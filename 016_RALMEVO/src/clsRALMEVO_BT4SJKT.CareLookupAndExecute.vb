@@ -115,7 +115,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
         Try
             ' ctlTran takes 0 to begin, 1 to commit and 2 to roll back. Every write below,
             ' including the sort and the chart count update, belongs to this one transaction.
-            pDb.ctlTran(0, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
             If cliOneCsvData.DATA_TYPE = "B" Then
                 ' The "B" deletion runs before the duplicate check inside the same transaction.
@@ -219,7 +219,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             End Using
 
             'TRANの終了（コミット）
-            pDb.ctlTran(1, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Return Enum_ExeReturnFlg.eExecute
 
@@ -227,7 +227,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' トランザクション中の場合ロールバックする
             If pDb.statTran Then
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             cliRALMEVO010F010.ErrorProc(CType(slEx, Exception), True)
@@ -245,7 +245,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' トランザクション中の場合ロールバックする
             If pDb.statTran Then
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             ' Non-SQL exceptions are rethrown after rollback, so the caller sees them instead of a
@@ -265,7 +265,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
         'TRANの開始
         Try
-            pDb.ctlTran(0, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
             ' As with surgery, a "B" row first deletes the existing examination row so the write
             ' below replaces it.
@@ -337,7 +337,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 setUpdSql_LORRIRIA_CH(pDb, False, Enum_Upd.eChange, cliLORRIRIA_CH, False)
             End Using
             'TRANの終了（コミット）
-            pDb.ctlTran(1, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Return Enum_ExeReturnFlg.eExecute
 
@@ -345,7 +345,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' トランザクション中の場合ロールバックする
             If pDb.statTran Then
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             cliRALMEVO010F010.ErrorProc(CType(slEx, Exception), True)
@@ -360,7 +360,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' トランザクション中の場合ロールバックする
             If pDb.statTran Then
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             Throw
@@ -379,7 +379,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
         'TRANの開始
         Try
-            pDb.ctlTran(0, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
             If cliOneCsvData.DATA_TYPE = "B" Then
 
@@ -451,7 +451,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             End Using
 
             'TRANの終了（コミット）
-            pDb.ctlTran(1, False)
+            pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Return Enum_ExeReturnFlg.eExecute
 
@@ -460,7 +460,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' トランザクション中の場合ロールバックする
             If pDb.statTran Then
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             cliRALMEVO010F010.ErrorProc(CType(slEx, Exception), True)
@@ -475,7 +475,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ' トランザクション中の場合ロールバックする
             If pDb.statTran Then
-                pDb.ctlTran(2, False)
+                pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
             Throw

@@ -683,7 +683,7 @@ Partial Public Class XMS020F010
                     End If
 
                 Catch ex As Exception
-                    If db.statTran Then db.ctlTran(2, False)
+                    If db.statTran Then db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 End Try
             End Using
@@ -782,7 +782,7 @@ Partial Public Class XMS020F010
                 Try
 
                     ' トランザクション制御
-                    db.ctlTran(0, False)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                     ' 削除SQL
                     sSql = New String() {"DELETE FROM XTM_STAFF WHERE STAFF_CD=@STAFF_CD" _
@@ -812,13 +812,13 @@ Partial Public Class XMS020F010
                     Next
 
                     ' コミット
-                    db.ctlTran(1, False)
+                    db.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                 Catch ex As Exception
 
                     ' Rolls back only when a transaction is open, then rethrows so the caller
                     ' reports the error.
-                    If db.statTran Then db.ctlTran(2, False)
+                    If db.statTran Then db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     Throw
                 Finally
                     cd = Nothing

@@ -363,7 +363,7 @@ Public Class XMS020F030
                     Catch ex As Exception
                         'トランザクション処理中の場合
                         If .statTran Then
-                            .ctlTran(2, False)
+                            .ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try

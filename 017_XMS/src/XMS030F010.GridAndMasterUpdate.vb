@@ -452,12 +452,12 @@ Partial Public Class XMS030F010
 
 
                 ' コミット
-                cDb.ctlTran(1, False)
+                cDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
             Catch ex As Exception
                 If cDb.statTran Then
                     ' ロールバック
-                    cDb.ctlTran(2, False)
+                    cDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                 End If
                 Throw
 
@@ -546,7 +546,7 @@ Partial Public Class XMS030F010
                     '削除キー(テーブル１頭）
                     strKey = cmb002XMS030F010.Text
 
-                    cDb.ctlTran(0, False)
+                    cDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                     'テーブルの数だけ実行
                     For Each strSql In New String() _
@@ -579,12 +579,12 @@ Partial Public Class XMS030F010
                     Next
 
                     ' コミット
-                    cDb.ctlTran(1, False)
+                    cDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                 Finally
                     If cDb.statTran Then
                         ' ロールバック
-                        cDb.ctlTran(2, False)
+                        cDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     End If
                 End Try
 

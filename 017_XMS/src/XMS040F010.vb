@@ -224,7 +224,7 @@ Public Class XMS040F010
 
             Try
 
-                psDB.ctlTran(0, False)
+                psDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                 'ＳＱＬを設定する
                 psDB.setSQL("UPDATE XTM_HSPNAME SET" & _
@@ -270,7 +270,7 @@ Public Class XMS040F010
 
                 psRtn = psDB.execNonQuery(False)
 
-                psDB.ctlTran(1, False)
+                psDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                 If psRtn = 0 Then
                     Throw New ApplicationException("病院名データの更新に失敗しました。")
@@ -284,7 +284,7 @@ Public Class XMS040F010
 
                 If psDB.statTran() = True Then
                     'トランザクション中にエラーが発生した時にはロールバック
-                    Call psDB.ctlTran(2, False)
+                    Call psDB.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                 End If
 
                 Throw
