@@ -670,156 +670,156 @@ Public Class clsRALMEVO_BT4KJNY2 : Inherits clsRALMEVO_BT4
             MTT_IMP_LOG_HSP_ASST = New List(Of Integer)
 
             '■■■■■　項目桁数をリストに設定　■■■■■
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '科歴連番0
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '患者番号1
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '診療科コード2
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '科歴連番0
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '患者番号1
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '診療科コード2
             ' Date items get 10, which is the length of 9999/99/99 and of a date written with
             ' four-digit year and slashes.
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '入院日3
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '入院経路コード4
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '計予区分5
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          'ＴＯフラグ6
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '救急車搬送7
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '入院目的コード8
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '入院形態コード9
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '退院経路コード10
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '退院転帰コード11
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))          '身長12
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))          '体重13
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '輸血の有無14
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '手術の有無15
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '治験の有無16
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '院内感染チェックフラグ17
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '他科受診18
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '初診日19
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '再入院チェックフラグ20
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '自院他院区分21
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '前回の入院年月日22
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '同一疾患、合併症再入院23
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '同一疾患の前回入院年月日24
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))          '医師コード125
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '主担当フラグ126
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '担当医区分127
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(自)128
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(至)129
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))          '医師コード230
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '主担当フラグ231
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '担当医区分232
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(自)233
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(至)234
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))          '医師コード335
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '主担当フラグ336
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '担当医区分337
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(自)338
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(至)339
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))          '医師コード440
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '主担当フラグ441
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '担当医区分442
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(自)443
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(至)444
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))          '医師コード545
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '主担当フラグ546
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '担当医区分547
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(自)548
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(至)549
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))          '医師コード650
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '主担当フラグ651
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '担当医区分652
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(自)653
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         '担当期間(至)654
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '入院日3
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '入院経路コード4
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '計予区分5
+            MTT_IMP_LOG_HSP_ASST.Add(1)          'ＴＯフラグ6
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '救急車搬送7
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '入院目的コード8
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '入院形態コード9
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '退院経路コード10
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '退院転帰コード11
+            MTT_IMP_LOG_HSP_ASST.Add(5)          '身長12
+            MTT_IMP_LOG_HSP_ASST.Add(5)          '体重13
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '輸血の有無14
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '手術の有無15
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '治験の有無16
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '院内感染チェックフラグ17
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '他科受診18
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '初診日19
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '再入院チェックフラグ20
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '自院他院区分21
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '前回の入院年月日22
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '同一疾患、合併症再入院23
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '同一疾患の前回入院年月日24
+            MTT_IMP_LOG_HSP_ASST.Add(8)          '医師コード125
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '主担当フラグ126
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '担当医区分127
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(自)128
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(至)129
+            MTT_IMP_LOG_HSP_ASST.Add(8)          '医師コード230
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '主担当フラグ231
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '担当医区分232
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(自)233
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(至)234
+            MTT_IMP_LOG_HSP_ASST.Add(8)          '医師コード335
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '主担当フラグ336
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '担当医区分337
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(自)338
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(至)339
+            MTT_IMP_LOG_HSP_ASST.Add(8)          '医師コード440
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '主担当フラグ441
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '担当医区分442
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(自)443
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(至)444
+            MTT_IMP_LOG_HSP_ASST.Add(8)          '医師コード545
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '主担当フラグ546
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '担当医区分547
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(自)548
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(至)549
+            MTT_IMP_LOG_HSP_ASST.Add(8)          '医師コード650
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '主担当フラグ651
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '担当医区分652
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(自)653
+            MTT_IMP_LOG_HSP_ASST.Add(10)         '担当期間(至)654
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '紹介の有無55
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(9))          '紹介元施設コード56
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(40))         '紹介元施設名57
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         '紹介医師名58
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(9))          '照会先病院コード59
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(40))         '照会先病院名60
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         '照会医師名61
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '血清肝炎62
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '麻しん63
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '風しん64
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '水痘65
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '帯状疱疹66
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))          '流行性耳下腺炎67
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         'その他の感染症68
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          'アレルギー169
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          'アレルギー270
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          'アレルギー371
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          'アレルギー472
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          'アレルギー573
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          'アレルギー674
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         'その他のアレルギー75
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '紹介の有無55
+            MTT_IMP_LOG_HSP_ASST.Add(9)          '紹介元施設コード56
+            MTT_IMP_LOG_HSP_ASST.Add(40)         '紹介元施設名57
+            MTT_IMP_LOG_HSP_ASST.Add(20)         '紹介医師名58
+            MTT_IMP_LOG_HSP_ASST.Add(9)          '照会先病院コード59
+            MTT_IMP_LOG_HSP_ASST.Add(40)         '照会先病院名60
+            MTT_IMP_LOG_HSP_ASST.Add(20)         '照会医師名61
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '血清肝炎62
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '麻しん63
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '風しん64
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '水痘65
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '帯状疱疹66
+            MTT_IMP_LOG_HSP_ASST.Add(1)          '流行性耳下腺炎67
+            MTT_IMP_LOG_HSP_ASST.Add(20)         'その他の感染症68
+            MTT_IMP_LOG_HSP_ASST.Add(2)          'アレルギー169
+            MTT_IMP_LOG_HSP_ASST.Add(2)          'アレルギー270
+            MTT_IMP_LOG_HSP_ASST.Add(2)          'アレルギー371
+            MTT_IMP_LOG_HSP_ASST.Add(2)          'アレルギー472
+            MTT_IMP_LOG_HSP_ASST.Add(2)          'アレルギー573
+            MTT_IMP_LOG_HSP_ASST.Add(2)          'アレルギー674
+            MTT_IMP_LOG_HSP_ASST.Add(20)         'その他のアレルギー75
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(4))          '現職76
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(4))          '過去職77
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         'ＤＰＣコード78
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         '備考79
+            MTT_IMP_LOG_HSP_ASST.Add(4)          '現職76
+            MTT_IMP_LOG_HSP_ASST.Add(4)          '過去職77
+            MTT_IMP_LOG_HSP_ASST.Add(20)         'ＤＰＣコード78
+            MTT_IMP_LOG_HSP_ASST.Add(20)         '備考79
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))         '世帯主名80
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '続柄81
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))          '同居者状態82
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(200))        '備考83
+            MTT_IMP_LOG_HSP_ASST.Add(20)         '世帯主名80
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '続柄81
+            MTT_IMP_LOG_HSP_ASST.Add(2)          '同居者状態82
+            MTT_IMP_LOG_HSP_ASST.Add(200)        '備考83
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))         'レコード受領日84
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           'レコード管理状態85
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(3))           'レコード保管場所86
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           'レコード生成状態87
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))           'レコード受渡し先88
+            MTT_IMP_LOG_HSP_ASST.Add(10)         'レコード受領日84
+            MTT_IMP_LOG_HSP_ASST.Add(2)           'レコード管理状態85
+            MTT_IMP_LOG_HSP_ASST.Add(3)           'レコード保管場所86
+            MTT_IMP_LOG_HSP_ASST.Add(2)           'レコード生成状態87
+            MTT_IMP_LOG_HSP_ASST.Add(8)           'レコード受渡し先88
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          'サマリ受領日89
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           'サマリ管理状態90
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(3))           'サマリ保管場所91
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))           'サマリ記載者92
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          'サマリ承認日93
+            MTT_IMP_LOG_HSP_ASST.Add(10)          'サマリ受領日89
+            MTT_IMP_LOG_HSP_ASST.Add(2)           'サマリ管理状態90
+            MTT_IMP_LOG_HSP_ASST.Add(3)           'サマリ保管場所91
+            MTT_IMP_LOG_HSP_ASST.Add(8)           'サマリ記載者92
+            MTT_IMP_LOG_HSP_ASST.Add(10)          'サマリ承認日93
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           '登録状況94
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '登録状況の完成にした日95
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(8))           '登録者96
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           'ABO式97
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           'RhＤ式98
+            MTT_IMP_LOG_HSP_ASST.Add(2)           '登録状況94
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '登録状況の完成にした日95
+            MTT_IMP_LOG_HSP_ASST.Add(8)           '登録者96
+            MTT_IMP_LOG_HSP_ASST.Add(1)           'ABO式97
+            MTT_IMP_LOG_HSP_ASST.Add(1)           'RhＤ式98
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))          '連絡先 氏名99
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(7))           '連絡先 郵便番号100
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(80))          '連絡先 住所101
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(15))          '連絡先 電話番号102
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           '連絡先 続柄103
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           '輸血104
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           '酒105
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           '煙草106
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '本数107
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '年齢(自)108
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '年齢(至)109
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '年齢110
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           '妊娠111
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '回数112
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           '出産113
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '回数114
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '初潮115
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '閉経116
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           '死亡場所コード117
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '死亡年月日118
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           '死亡時刻119
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           '死亡部位区分120
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(2))           '術後死亡区分121
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))           '司法解剖122
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(10))          '解剖番号123
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(100))         '備考124
+            MTT_IMP_LOG_HSP_ASST.Add(20)          '連絡先 氏名99
+            MTT_IMP_LOG_HSP_ASST.Add(7)           '連絡先 郵便番号100
+            MTT_IMP_LOG_HSP_ASST.Add(80)          '連絡先 住所101
+            MTT_IMP_LOG_HSP_ASST.Add(15)          '連絡先 電話番号102
+            MTT_IMP_LOG_HSP_ASST.Add(2)           '連絡先 続柄103
+            MTT_IMP_LOG_HSP_ASST.Add(1)           '輸血104
+            MTT_IMP_LOG_HSP_ASST.Add(1)           '酒105
+            MTT_IMP_LOG_HSP_ASST.Add(1)           '煙草106
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '本数107
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '年齢(自)108
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '年齢(至)109
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '年齢110
+            MTT_IMP_LOG_HSP_ASST.Add(1)           '妊娠111
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '回数112
+            MTT_IMP_LOG_HSP_ASST.Add(1)           '出産113
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '回数114
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '初潮115
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '閉経116
+            MTT_IMP_LOG_HSP_ASST.Add(2)           '死亡場所コード117
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '死亡年月日118
+            MTT_IMP_LOG_HSP_ASST.Add(5)           '死亡時刻119
+            MTT_IMP_LOG_HSP_ASST.Add(2)           '死亡部位区分120
+            MTT_IMP_LOG_HSP_ASST.Add(2)           '術後死亡区分121
+            MTT_IMP_LOG_HSP_ASST.Add(1)           '司法解剖122
+            MTT_IMP_LOG_HSP_ASST.Add(10)          '解剖番号123
+            MTT_IMP_LOG_HSP_ASST.Add(100)         '備考124
 
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))          'DPC125
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(20))          '備考126
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           'フリー項目１
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           'フリー項目２
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           'フリー項目３
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           'フリー項目４
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           'フリー項目５
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(5))           'フリー項目６
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
-            MTT_IMP_LOG_HSP_ASST.Add(CInt(1))
+            MTT_IMP_LOG_HSP_ASST.Add(20)          'DPC125
+            MTT_IMP_LOG_HSP_ASST.Add(20)          '備考126
+            MTT_IMP_LOG_HSP_ASST.Add(5)           'フリー項目１
+            MTT_IMP_LOG_HSP_ASST.Add(5)           'フリー項目２
+            MTT_IMP_LOG_HSP_ASST.Add(5)           'フリー項目３
+            MTT_IMP_LOG_HSP_ASST.Add(5)           'フリー項目４
+            MTT_IMP_LOG_HSP_ASST.Add(5)           'フリー項目５
+            MTT_IMP_LOG_HSP_ASST.Add(5)           'フリー項目６
+            MTT_IMP_LOG_HSP_ASST.Add(1)
+            MTT_IMP_LOG_HSP_ASST.Add(1)
+            MTT_IMP_LOG_HSP_ASST.Add(1)
+            MTT_IMP_LOG_HSP_ASST.Add(1)
+            MTT_IMP_LOG_HSP_ASST.Add(1)
+            MTT_IMP_LOG_HSP_ASST.Add(1)
+            MTT_IMP_LOG_HSP_ASST.Add(1)
 
             'OKリターン
             Return MTT_IMP_LOG_HSP_ASST
