@@ -669,9 +669,9 @@ Public Class clsMstMenteCom
                 Next
                 ' The two audit parameters are bound after the column loop and are appended to
                 ' every UPDATE and INSERT built by this class.
-                .setParam("@LASTUPDUSER_CD", CType(5, Integer))
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", _Frm._userID)
-                .setParam("@LASTUPD_DT", CType(2, Integer))
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
             End With
         Catch
@@ -1234,9 +1234,9 @@ Public Class clsMstMenteCom
                         End If
                     End If
                 Next
-                .setParam("@LASTUPDUSER_CD", CType(5, Integer))
+                .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                 .setVal("@LASTUPDUSER_CD", _Frm._userID)
-                .setParam("@LASTUPD_DT", CType(2, Integer))
+                .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
             End With
         Catch
