@@ -241,9 +241,9 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         End If
 
                                         cliHsp_WKDB.PATIENT_NO = cliOneCsvData.PATIENT_NO
-                                        Dim tmp5 As String
-                                        tmp5 = cliOneCsvData.HSP_FLG
-                                        If tmp5 = "0" Then
+                                        Dim hspFlg As String
+                                        hspFlg = cliOneCsvData.HSP_FLG
+                                        If hspFlg = "0" Then
                                             ' The course row took its history number from
                                             ' cliCh_DB, while this row takes it from cliHsp_DB. A
                                             ' transfer relies on both holding the same stay;
@@ -257,7 +257,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                             Else
                                                 cliHsp_WKDB.CHANGE_DEPT_CHK = "1"
                                             End If
-                                        ElseIf tmp5 = "1" Then
+                                        ElseIf hspFlg = "1" Then
                                             ' This must give the same number as the course row
                                             ' above (stored history plus one), so the new course
                                             ' and the new stay link to each other. Example: stored

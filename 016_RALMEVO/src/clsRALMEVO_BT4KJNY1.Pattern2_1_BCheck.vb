@@ -98,7 +98,6 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     '---------------
                     ' 2-2-2-a on BT
                     '---------------
-                    Dim sval As Object = Nothing
                     ' The RALMEVO_DATE_DEF setting decides the expected HSP_DT. With START2END_one, a
                     ' history ending on day D expects day D+1. If the setting matches neither
                     ' case, or END_DT does not parse, tmpdt_CHEND stays Date.MinValue.
@@ -123,7 +122,6 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"転科入院期間", Nothing})
                         Return False
                     End If
-                    sval = Nothing
                 ' HSP_FLG "1" is checked only when a department history exists. The current
                 ' admission must already carry a discharge date.
                 Case "1"
