@@ -123,7 +123,7 @@ Partial Public Class clsRALMEVO_BT4
 #End Region
 
     ''' <summary>
-    ''' 件数通知デリゲートの受け手(r.CntSet へ渡す)
+    ''' 件数通知デリゲートの受け手(targetForm.CntSet へ渡す)
     ''' </summary>
     Protected Class CntSetReceiver
         Public targetForm As RALMEVO010F010
