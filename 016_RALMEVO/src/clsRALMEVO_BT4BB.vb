@@ -144,7 +144,7 @@ Public Class clsRALMEVO_BT4BB
                                                 ' データの項目数が不正
 
                                                 ' ログオブジェクトにエラー情報
-                                                clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = "1"
+                                                clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = cstERR_FLG_ERR
                                                 clsRALMEVO_MTT_IMP_LOG_CB.ERR_CD = "E0026"
                                                 clsRALMEVO_MTT_IMP_LOG_CB.MESSAGE = cliClsMsg.getMessage(clsRALMEVO_MTT_IMP_LOG_CB.ERR_CD)
 
@@ -155,7 +155,7 @@ Public Class clsRALMEVO_BT4BB
                                         ' データの形式が不正
 
                                         ' ログオブジェクトにエラー情報
-                                        clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = "1"
+                                        clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = cstERR_FLG_ERR
                                         clsRALMEVO_MTT_IMP_LOG_CB.ERR_CD = "E0035"
                                         clsRALMEVO_MTT_IMP_LOG_CB.MESSAGE = cliClsMsg.getMessage(clsRALMEVO_MTT_IMP_LOG_CB.ERR_CD, {"データの形式"})
 
@@ -166,7 +166,7 @@ Public Class clsRALMEVO_BT4BB
                                     clsRALMEVO_MTT_IMP_LOG_CB.SERIAL_NO = allProcCount.ToString()
 
                                     ' チェックでエラーが起きていない場合、次のチェック処理を実行
-                                    If clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = "1" Then
+                                    If clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = cstERR_FLG_ERR Then
 
                                         ' 分娩連携ログテーブル(MTT_IMP_LOG_CB)へ格納で処理を終了
 
@@ -185,7 +185,7 @@ Public Class clsRALMEVO_BT4BB
                                                     ' strictly in order: field-count mapping, chkCSV,
                                                     ' setData, exeSQL. Each one runs only when the one
                                                     ' before it succeeded.
-                                                    clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = "1"
+                                                    clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = cstERR_FLG_ERR
                                                 End If
 
                                             End If
@@ -195,7 +195,7 @@ Public Class clsRALMEVO_BT4BB
                                     End If
 
                                     ' 処理結果のカウント
-                                    If clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = "0" Then
+                                    If clsRALMEVO_MTT_IMP_LOG_CB.ERR_FLG = cstERR_FLG_CORRECT Then
                                         ' Results are counted by ERR_FLG alone, not by the
                                         ' stage return values. Only the literal "0" counts as
                                         ' normal, and any other value counts as an error. A
@@ -384,7 +384,7 @@ Public Class clsRALMEVO_BT4BB
                         If Not dt.Rows(0)("GENDER_CD").ToString() = CStr(clsConst.Enum_Gender.Woman) Then
 
                             ' 性別が女性でない場合はエラー
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             ' Any GENDER_CD other than the female code fails, including an
                             ' empty or unknown one. CStr of an enum member gives its numeric
                             ' text, so the column has to hold that number as text to match.
@@ -415,7 +415,7 @@ Public Class clsRALMEVO_BT4BB
                     If Not String.IsNullOrEmpty(cliOneCsvData.CB_DT) AndAlso Date.Parse(dateBirt) > Date.Parse(cliOneCsvData.CB_DT) Then
 
                         ' 生年月日より過去の日付のため異常とする
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         ' The comparison is strict. A delivery dated the day before the birth
                         ' date is rejected, and one dated on the birth date itself is
                         ' accepted. The empty-CB_DT guard keeps Date.Parse from being called
@@ -441,7 +441,7 @@ Public Class clsRALMEVO_BT4BB
                         ' 対象の科歴情報が無いため、連携処理ｴﾗｰ
 
                         ' ログオブジェクトにエラー情報
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0015"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象の科歴情報", Nothing})
 
@@ -453,7 +453,7 @@ Public Class clsRALMEVO_BT4BB
                     If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, dt.Rows(0)("REG_STATUS_CD").ToString()) Then
 
                         ' ログオブジェクトにエラー情報
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         ' A history whose REG_STATUS_CD is in the regStatusImpNonUpd_ALL code
                         ' set is left untouched, and the record fails. No table has been
                         ' changed when this returns.
@@ -480,7 +480,7 @@ Public Class clsRALMEVO_BT4BB
                                     cliOneCsvData.CB_DT) Then
 
                     ' ログオブジェクトにエラー情報
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     ' chkStartDate passes whenever it has no dates to compare. Only a delivery
                     ' date known to fall outside the stay fails here.
                     cliOneCsvData.ERR_CD = "E0022"

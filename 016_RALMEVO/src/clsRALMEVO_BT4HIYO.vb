@@ -238,7 +238,7 @@ Public Class clsRALMEVO_BT4HIYO
 
                                             Case Else
                                                 'E0026=CSVの必須チェックエラー
-                                                cliMTT_IMP_LOG_MED_COST.ERR_FLG = "1"
+                                                cliMTT_IMP_LOG_MED_COST.ERR_FLG = cstERR_FLG_ERR
                                                 ' The field-count error is only marked here. The
                                                 ' ERR_FLG test below skips every remaining step, so
                                                 ' the line goes straight to the log.
@@ -248,7 +248,7 @@ Public Class clsRALMEVO_BT4HIYO
                                         End Select
 
                                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                                        cliMTT_IMP_LOG_MED_COST.ERR_FLG = "1"
+                                        cliMTT_IMP_LOG_MED_COST.ERR_FLG = cstERR_FLG_ERR
                                         cliMTT_IMP_LOG_MED_COST.ERR_CD = "E0035"
                                         cliMTT_IMP_LOG_MED_COST.MESSAGE = cliClsMsg.getMessage(cliMTT_IMP_LOG_MED_COST.ERR_CD, New String() {"データの形式"})
 
@@ -262,7 +262,7 @@ Public Class clsRALMEVO_BT4HIYO
                                     ' fills the keys and values that exeSQL writes. chkCSV and
                                     ' setData store their own error code and message in the holder
                                     ' before returning False.
-                                    If cliMTT_IMP_LOG_MED_COST.ERR_FLG = "1" Then
+                                    If cliMTT_IMP_LOG_MED_COST.ERR_FLG = cstERR_FLG_ERR Then
                                         'CSVの必須チェックエラー
                                     ElseIf chkCSV(cliMTT_IMP_LOG_MED_COST, medCostUpd, otherDeptUpd) = False Then
                                         'CSVデータチェックエラー
@@ -274,14 +274,14 @@ Public Class clsRALMEVO_BT4HIYO
                                         ' rolled back. Only ERR_FLG is set here; the exception
                                         ' itself goes to ErrorProc. Any other exception leaves
                                         ' exeSQL and ends the whole run.
-                                        cliMTT_IMP_LOG_MED_COST.ERR_FLG = "1"
+                                        cliMTT_IMP_LOG_MED_COST.ERR_FLG = cstERR_FLG_ERR
                                     End If
 
                                     ' A line counts as normal only when ERR_FLG is exactly "0".
                                     ' The log row is written after exeSQL has committed or rolled
                                     ' back, so a line whose changes were undone is still logged.
                                     ' An exception from the log insert ends the whole run.
-                                    If cliMTT_IMP_LOG_MED_COST.ERR_FLG = "0" Then
+                                    If cliMTT_IMP_LOG_MED_COST.ERR_FLG = cstERR_FLG_CORRECT Then
                                         normalCount += 1
                                     Else
                                         ''異常データ登録
@@ -428,7 +428,7 @@ Public Class clsRALMEVO_BT4HIYO
                             Using dtHsp As DataTable = getsqlParam_LORRIRIA_HSP(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.DEPT_CD, cliOneCsvData.MED_COST_DATE)
                                 If dtHsp.Rows.Count = 0 Then
                                     'E0015=対象の{0}が存在しません。
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0015"
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の入退院情報", Nothing})
                                     Return (False)
@@ -447,7 +447,7 @@ Public Class clsRALMEVO_BT4HIYO
                             Using dtCh As DataTable = getSqlParam_LORRIRIA_CH(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.DEPT_CD, cliOneCsvData.MED_COST_DATE, Nothing)
                                 If dtCh.Rows.Count = 0 Then
                                     'E0015=対象の{0}が存在しません。
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0015"
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                                     Return (False)
@@ -656,7 +656,7 @@ Public Class clsRALMEVO_BT4HIYO
                     Using dtCh As DataTable = getSqlParam_LORRIRIA_CH(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.DEPT_CD, cliOneCsvData.MED_COST_DATE, Nothing)
                         If dtCh.Rows.Count = 0 Then
                             'E0015=対象の{0}が存在しません。
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0015"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                             Return (False)
@@ -962,7 +962,7 @@ Public Class clsRALMEVO_BT4HIYO
                                 If chkString(idx).Length <> 52 Then
                                     ' For example, a string of 51 characters is rejected here with
                                     ' E0035.
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0035"  'データの形式
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対診科情報の桁数", Nothing})
                                     Return (False) '不正なデータ

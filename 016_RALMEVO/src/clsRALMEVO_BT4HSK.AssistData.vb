@@ -47,7 +47,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                     ' only the first one is used below, and any further rows are ignored.
                     If dt.Rows.Count = 0 Then
                         'エラー
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         ' The code and the substitution values passed to getMessage must stay
                         ' paired. The message text is built from this code, so changing one
                         ' without the other gives a mismatched message.
@@ -61,7 +61,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                         '更新可能かどうか確認
                         If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, dt.Rows(0).Item("REG_STATUS_CD").ToString) Then
                             'エラー
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             ' The record exists, but its REG_STATUS_CD from the first row is in
                             ' the regStatusImpNonUpd_ALL code set. The import must not overwrite
                             ' it, so it is rejected with E0003.

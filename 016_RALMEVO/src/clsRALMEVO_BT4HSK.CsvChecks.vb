@@ -228,7 +228,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                         ElseIf (strDataFormat(intIdx).Length <> 64) Then
                             ' Error code E0035 with the field name is used for both supplementary
                             ' blocks, so the message tells them apart.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0035"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"補足項目１情報の桁数", Nothing})
                             Return False
@@ -253,7 +253,7 @@ Partial Public Class clsRALMEVO_BT4HSK
                         If strDataFormat(intIdx).Length = 0 Then
                             '桁数０の場合、TBL修正無
                         ElseIf (strDataFormat(intIdx).Length <> 68) Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0035"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"補足項目１情報２の桁数", Nothing})
                             Return False

@@ -82,12 +82,12 @@ Partial Public Class clsRALMEVO_BT4HSK
                       setV4Cls(column, sqlParam)
 
                     Case Else
-                      sqlParam.ERR_FLG = "1"
+                      sqlParam.ERR_FLG = cstERR_FLG_ERR
                       sqlParam.ERR_CD = "E0026"
                       sqlParam.MESSAGE = cliClsMsg.getMessage(sqlParam.ERR_CD)
                   End Select
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                  sqlParam.ERR_FLG = "1"
+                  sqlParam.ERR_FLG = cstERR_FLG_ERR
                   sqlParam.ERR_CD = "E0035"
                   sqlParam.MESSAGE = cliClsMsg.getMessage(sqlParam.ERR_CD, New String() {"データの形式"})
                 End Try
@@ -96,19 +96,19 @@ Partial Public Class clsRALMEVO_BT4HSK
                 sqlParam.SERIAL_NO = ProcessCnt.ToString
 
                 ' Each step runs only if the one before it succeeded.
-                If sqlParam.ERR_FLG <> "1" Then
+                If sqlParam.ERR_FLG <> cstERR_FLG_ERR Then
                   '' ②－２　項目チェック失敗時の処理
                   If chkCSV(sqlParam, errFlg, insLorririaFlg) Then
                     If setData(clsDB, sqlParam, sqlParam1, sqlParam2, errFlg, insLorririaFlg) Then
                       If exeSQL(clsDB, sqlParam1, sqlParam2, errFlg, insLorririaFlg) <> Enum_ExeReturnFlg.eExecute Then
-                        sqlParam.ERR_FLG = "1"
+                        sqlParam.ERR_FLG = cstERR_FLG_ERR
                       End If
                     End If
                   End If
                 End If
 
                 ' Only "0" counts as success. Any other value counts as an error.
-                If sqlParam.ERR_FLG = "0" Then
+                If sqlParam.ERR_FLG = cstERR_FLG_CORRECT Then
                   CorrectCnt += 1
                 Else
                   ErrorCnt += 1

@@ -88,14 +88,14 @@ Public Class clsRALMEVO_BT4ICU
                                                 setV4Cls(Onedata, MTT_IMP_LOG_EMERGENCY)
                                             Case Else
                                                 '上記以外　エラー
-                                                MTT_IMP_LOG_EMERGENCY.ERR_FLG = "1"
+                                                MTT_IMP_LOG_EMERGENCY.ERR_FLG = cstERR_FLG_ERR
                                                 MTT_IMP_LOG_EMERGENCY.ERR_CD = "E0026"
                                                 MTT_IMP_LOG_EMERGENCY.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG_EMERGENCY.ERR_CD)
                                         End Select
 
                                     Catch ex As FileIO.MalformedLineException
                                         ' 1行を配列にすることが出来ない場合
-                                        MTT_IMP_LOG_EMERGENCY.ERR_FLG = "1"
+                                        MTT_IMP_LOG_EMERGENCY.ERR_FLG = cstERR_FLG_ERR
                                         MTT_IMP_LOG_EMERGENCY.ERR_CD = "E0035"
                                         MTT_IMP_LOG_EMERGENCY.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG_EMERGENCY.ERR_CD, New String() {"データの形式"})
                                     End Try
@@ -104,7 +104,7 @@ Public Class clsRALMEVO_BT4ICU
                                     MTT_IMP_LOG_EMERGENCY.SERIAL_NO = iProcCnt.ToString
 
                                     '　桁数等のチェック
-                                    If MTT_IMP_LOG_EMERGENCY.ERR_FLG = "1" Then
+                                    If MTT_IMP_LOG_EMERGENCY.ERR_FLG = cstERR_FLG_ERR Then
                                     Else
                                         'CSV内容チェック処理
                                         If chkCSV(MTT_IMP_LOG_EMERGENCY) = False Then
@@ -117,7 +117,7 @@ Public Class clsRALMEVO_BT4ICU
                                                     ' exeSQL sets no ERR_CD or MESSAGE on this record. A
                                                     ' SqlException has already been reported through
                                                     ' ErrorProc.
-                                                    MTT_IMP_LOG_EMERGENCY.ERR_FLG = "1"
+                                                    MTT_IMP_LOG_EMERGENCY.ERR_FLG = cstERR_FLG_ERR
                                                 End If
                                             End If
                                         End If
@@ -126,7 +126,7 @@ Public Class clsRALMEVO_BT4ICU
                                     ' ERR_FLG is only ever set to "1" in the shown code. A row
                                     ' counts as normal only if it stays at the value clear()
                                     ' leaves, compared here against "0".
-                                    If MTT_IMP_LOG_EMERGENCY.ERR_FLG = "0" Then
+                                    If MTT_IMP_LOG_EMERGENCY.ERR_FLG = cstERR_FLG_CORRECT Then
                                         iNrCnt += 1
                                     Else
                                         iErCnt += 1
@@ -259,14 +259,14 @@ Public Class clsRALMEVO_BT4ICU
             If String.IsNullOrEmpty(strPreMonthAge) = False AndAlso IsDate(strPreMonthAge) Then
                 '生年月日よりも前の日時であれば、エラー
                 If dateCompare(strPreMonthAge, cliOneCsvData.ENTERING_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入室日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
 
                 If dateCompare(strPreMonthAge, cliOneCsvData.LEAVING_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退室日", "生年月日より過去の日付", Nothing})
                     Return False
@@ -279,7 +279,7 @@ Public Class clsRALMEVO_BT4ICU
                 ' several rows match, only the first is used below.
                 If oDaHis.Rows.Count = 0 Then
                     '対象のレコードが存在しない場合
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
@@ -289,7 +289,7 @@ Public Class clsRALMEVO_BT4ICU
                 ' the row is rejected with E0003.
                 If cliRALMEVO010F010.fixCodeContainsCode(Enum_CODE.regStatusImpNonUpd_ALL, oDaHis.Rows(0)("REG_STATUS_CD").ToString) Then
                     '完成済みの場合、更新不可
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
@@ -305,7 +305,7 @@ Public Class clsRALMEVO_BT4ICU
 
             '入力された入室日は登録可能範囲かチェック
             If chkEnteringDate(cliOneCsvData.PATIENT_NO, cliLORRIRIA_EMERGENCY.HSP_HISTORY_NO, cliLORRIRIA_EMERGENCY.CH_NO, cliOneCsvData.ENTERING_DT) = False Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0022"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入室日が登録可能", Nothing})
                 Return False

@@ -156,7 +156,7 @@ Public Class clsRALMEVO_BT4KJ
                                 ' is changed, and the row keeps E0021. This check only happens
                                 ' when the CSV has a death date.
                                 If dtLORRIRIA_DEATH.Rows(0)("FIXED_CD").ToString() = CStr(1) Then
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0021"
                                     args = New String(1) {}
                                     args(0) = "院内の死亡情報"
@@ -503,7 +503,7 @@ Public Class clsRALMEVO_BT4KJ
                                 Else
                                     cliRALMEVO030F010.ErrorProc(sqlexp, True)
                                 End If
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
                             Catch exp As Exception
                                 ' Any other exception is rolled back the same way and rethrown to
@@ -641,7 +641,7 @@ Public Class clsRALMEVO_BT4KJ
                     ' other dates, and an empty one is skipped. E0031 is raised when dateCompare
                     ' returns a positive value, which the message reports as a date before the
                     ' birth date. The same code is used for all four dates.
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"初回来院日", "生年月日より過去の日付", Nothing})
                     Return False
@@ -653,7 +653,7 @@ Public Class clsRALMEVO_BT4KJ
             Else
                 '最終来院日
                 If dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.LASTHSPVST_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最終来院日", "生年月日より過去の日付", Nothing})
                     Return False
@@ -665,7 +665,7 @@ Public Class clsRALMEVO_BT4KJ
             Else
                 '最終退院日
                 If dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.LASTLEFTHSP_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最終退院日", "生年月日より過去の日付", Nothing})
                     Return False
@@ -677,7 +677,7 @@ Public Class clsRALMEVO_BT4KJ
             Else
                 '院外死亡日
                 If dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.OUT_HSP_DEATH_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"院外死亡日", "生年月日より過去の日付", Nothing})
                     Return False
@@ -1089,18 +1089,18 @@ Public Class clsRALMEVO_BT4KJ
                                         Case ENUM_CSV_CNT.V4
                                             setV4Cls(oneCsv, cliImpLogData)
                                         Case Else
-                                            cliImpLogData.ERR_FLG = "1"
+                                            cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                             cliImpLogData.ERR_CD = "E0026"
                                             cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
                                     End Select
                                 Catch txtEx As MalformedLineException
-                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                     cliImpLogData.ERR_CD = "E0035"
                                     cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
                                 End Try
                                 cliImpLogData.SERIAL_NO = procCnt.ToString
 
-                                If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCSV(cliImpLogData) Then
+                                If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT AndAlso Me.chkCSV(cliImpLogData) Then
                                     Me.setData(cliXCM_DB, cliImpLogData, cliLOG_PATIENT_NM)
                                 End If
 

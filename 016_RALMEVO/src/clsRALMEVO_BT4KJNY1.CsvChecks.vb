@@ -422,7 +422,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ElseIf dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.HSP_DT) > 0 Then
                 ' 入院日 日付比較
 
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 ' ERR_FLG "1" marks the record as failed. All three date-order errors share code
                 ' E0031 and differ only in the message arguments. Only a positive dateCompare
                 ' result is rejected, and an empty admission date skips this comparison.
@@ -439,7 +439,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ElseIf dateCompare(cliOneCsvData.BIRTH_DT, cliOneCsvData.OUT_HSP_DT) > 0 Then
                 ' 退院日 日付比較
 
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 ' Same rule as for the admission date, applied to the discharge date. An empty
                 ' discharge date skips it.
                 cliOneCsvData.ERR_CD = "E0031"
@@ -456,7 +456,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 If dateCompare(cliOneCsvData.HSP_DT, cliOneCsvData.OUT_HSP_DT) > 0 Then
                     ' Both dates must be present. When either one is empty, the order of admission
                     ' and discharge is not checked.
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                                                                  {"退院日", "入院日より過去の日付", Nothing})

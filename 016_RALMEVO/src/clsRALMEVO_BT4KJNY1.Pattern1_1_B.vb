@@ -408,7 +408,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' Any death-link record for the patient rejects the row, whatever its state.
                 If Not datLORRIRIA_DEATH_OneRec Is Nothing Then
                     '死亡処理情報連携エラー ※死亡処理エラーまたは死亡処理待ちの場合
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0023"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
 
@@ -421,7 +421,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ' department history to end.
             If String.IsNullOrEmpty(cliHsp_DB.HSP_DT) Then
                 '科歴が存在しない場合
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了させる科歴", Nothing})
 
@@ -431,7 +431,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '科歴の登録状況が「完成」の場合、アップロードできない。（仮登録、不完全のみ 更新可）
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"                              '一般エラー
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
 
@@ -442,7 +442,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             '既に退院(終了）している場合はエラー
             If Not String.IsNullOrEmpty(cliCh_DB.END_DT) Then
                 ' A department history with END_DT already set cannot be discharged again.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"                              '一般エラー
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に退院（終了）済みの", "退院（終了）", Nothing})
 
@@ -454,7 +454,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If cliCh_DB.DEPT_CD <> cliOneCsvData.DEPT_CD Then
                 ' VB string comparison treats Nothing and an empty string as equal, so a code
                 ' missing on both sides passes this check.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"                              '一般エラー
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"診療科が不一致の", "退院", Nothing})
 
@@ -466,7 +466,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If dateCompare(cliCh_DB.START_DT, cliOneCsvData.OUT_HSP_DT) > 0 Then
                 ' Equal admission and discharge dates pass; only a discharge before admission is
                 ' rejected.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0031"                              '一般エラー
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院日", "入院日より過去の日付", Nothing})
 
@@ -509,7 +509,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     pDb.execQueryDa(dt)
                     ' Any matching row, however many, gives E0033.
                     If dt.Rows.Count > 0 Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0033"                              '一般エラー
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一退院日、同一診療科の退院歴", Nothing})
                         '整合性チェックエラー用    戻り値設定

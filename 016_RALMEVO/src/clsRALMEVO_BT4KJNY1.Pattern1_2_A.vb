@@ -351,7 +351,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' The SQL error is absorbed here: the record is flagged and the
                             ' exception does not reach the caller. Unlike check failures, ERR_CD
                             ' and MESSAGE are not set here.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             'その他エラー
                             '上位に返すとロールバックアウトされてしまうので、ここでロールバックを行う
@@ -395,7 +395,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                 '削除・取得した患者が死亡済みの場合
                 If deathOneRecord Is Nothing = False Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0023"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
                     '相性チェック失敗で抜ける
@@ -410,7 +410,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     '入力データ：入院フラグ（OFF)
                     If String.IsNullOrEmpty(cliHsp_DB.HSP_DT) Then
                         ' A transfer needs a stored stay with an admission date to attach to.
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
@@ -419,7 +419,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     If (dateCompare(cliHsp_DB.HSP_DT, cliOneCsvData.HSP_DT) > 0) Then
                         ' This is the lower bound for a transfer: the record is rejected when the
                         ' stored admission date compares after the CSV start date.
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0031"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了日", "開始日より過去の日付", Nothing})
                         Return False
@@ -435,7 +435,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' This is the upper bound: a course may be added to a discharged stay
                             ' only up to its discharge date, which is how a transfer can land in a
                             ' past stay.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院フラグのたってない入力データの開始日が、対象科歴の終了日より未来の", "歴追加", Nothing})
                             Return False
@@ -464,7 +464,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         '診療科が存在する場合でかつ、診療科終了日が入っていない場合
                         '整合性チェック失敗
                         If cliDataTable.Rows.Count > 0 Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0025"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
                             Return False
@@ -474,7 +474,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     '入力データ：入院フラグ（ON)
                     If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeOutcomeDecease_ALL, cliCh_DB.END_OUTCOME_CD) Then
                         '退院経路が「死亡」になっている場合
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         ' This blocks a new admission when the latest course ended with any of the
                         ' death outcome codes, in addition to the death-table check above.
                         cliOneCsvData.ERR_CD = "E0003"
@@ -488,7 +488,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' both checks below.
                         If String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) Then
                             '退院していない場合
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"「退院」していない", "入院", Nothing})
                             Return False
@@ -499,7 +499,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' The record is rejected when the stored discharge date compares
                                 ' after the new admission date, so a readmission cannot fall
                                 ' inside or before the previous stay.
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 cliOneCsvData.ERR_CD = "E0037"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院期間", Nothing})
                                 Return False

@@ -36,7 +36,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If chCount = 0 Then
                 ' With no matching history there is nothing to end, so the row is rejected with
                 ' E0015.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 'E0015	更新対象のデータは存在しないため更新できない。 @1=対象の科歴情報
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了させる科歴", Nothing})
@@ -50,7 +50,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' required so that the history to end is unambiguous.
                 Case "0"
                     If chCount > 1 Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         'E0003  @1の状態に適さないデータは@2できない。 
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了させる科歴が複数存在する", "判断", Nothing})
@@ -79,7 +79,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' One open history of the admission is tolerated. Only two or more open
                         ' rows reject the discharge with E0003.
                         If tExistDb.Rows.Count > 1 Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             'E0003  @1の状態に適さないデータは@2できない。 
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了していない科歴がある", "退院", Nothing})
@@ -114,7 +114,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' The patient comes from cliCh_DB, while the department and date come from
                         ' the imported row.
                         If tExistDb.Rows.Count > 0 Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             'E0033	同一退院日、同一診療科の退院歴がある場合は取消する @1=同一退院日、同一診療科の退院歴
                             cliOneCsvData.ERR_CD = "E0033"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一退院日、同一診療科の退院歴", Nothing})
@@ -127,7 +127,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ' The status check runs after the flag-specific checks, so a row failing both reports
             ' the earlier error. A status listed in regStatusImpNonUpd_ALL blocks any update.
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) = True Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 'E0003  @1の状態に適さないデータは@2できない。 
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
@@ -393,7 +393,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             Call cliRALMEVO010F010.ErrorProc(ex, True)
                             ' Only ERR_FLG is set here; the error details are reported through
                             ' ErrorProc.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             If pDb.statTran = True Then
                                 pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
@@ -441,7 +441,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             '***********************
             '科歴が存在しない場合
             If chCount = 0 Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 'E0015	更新対象のデータは存在しないため更新できない。 @1=対象の科歴情報
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
@@ -451,7 +451,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '取消データの登録状況が「完成」の場合
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) = True Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 'E0003  @1の状態に適さないデータは@2できない。 
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
@@ -482,7 +482,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' sole history of the admission. The update step then deletes the whole
                     ' admission.
                     If tExistDb.Rows.Count > 0 Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         'E0003  @1の状態に適さないデータは@2できない。 
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"取消データに入院フラグがたっていますが、他に科歴が存在する", "取消", Nothing})
@@ -499,7 +499,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' A main-department history with neither the admission nor the discharge flag is
                 ' inconsistent, so the cancellation is rejected instead of choosing which record
                 ' to correct.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 'E0003  @1の状態に適さないデータは@2できない。 
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"取消データに主科フラグがたっていますが、入退院フラグがたっていない", "不整合が発生し取消", Nothing})
@@ -573,7 +573,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' received, the cancellation is rejected.
                 If tExistDb.Rows.Count > 0 AndAlso
                    Not String.IsNullOrEmpty(tExistDb.Rows(0).Item("RECORD_RECEIPT_DT").ToString) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     'E0003  @1の状態に適さないデータは@2できない。 
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"取消データですが、既に受領日が入っている", "取消", Nothing})

@@ -508,7 +508,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' on with the next record. Any other exception rolls back and
                             ' propagates.
                             cliRALMEVO010F010.ErrorProc(SQLex, True)
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             If pDb.statTran Then
                                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)

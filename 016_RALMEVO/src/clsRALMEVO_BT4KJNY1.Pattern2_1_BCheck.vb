@@ -29,7 +29,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' Any death record rejects the patient, whatever the rest of the record holds.
                 deathOneRec = death.getDeathOneRec(pDb, cliOneCsvData.PATIENT_NO)
                 If deathOneRec IsNot Nothing Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0023"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
                     Return False
@@ -39,7 +39,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             'チェック2-1-2 B 退院経路
             '---------------------------
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeOutcomeDecease_ALL, cliCh_DB.END_OUTCOME_CD) = True Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院経路が「死亡」になっている", "入院", Nothing})
                 Return False
@@ -52,14 +52,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' CH_NO "0" means there is no department history, so these history checks are
                 ' skipped.
                 If String.IsNullOrEmpty(cliCh_DB.END_DT) = True Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了していない科歴がある", "退院（終了）", Nothing})
                     Return False
                 End If
                 ' The history must end on or before HSP_DT. An equal date passes.
                 If dateCompare(cliCh_DB.END_DT, cliOneCsvData.HSP_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"開始日", "終了日より過去の日付", Nothing})
                     Return False
@@ -77,20 +77,20 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     'チェック2-2-1-a-B
                     '------------------
                     If String.IsNullOrEmpty(cliHsp_DB.HSP_DT) = True Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
                     End If
                     If String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) = False Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
                     End If
 
                     If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeCannelChangeDept_ALL, cliCh_DB.END_CNL_CD) = False Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最新の科歴が終了していない", "「転科」", Nothing})
                         Return False
@@ -117,7 +117,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         dateCompare(cliOneCsvData.HSP_DT, cliCh_DB.END_DT) <> 0 Then
                         ' Both comparisons must fail to reject. So HSP_DT equal to END_DT passes
                         ' under either setting.
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0037"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"転科入院期間", Nothing})
                         Return False
@@ -130,7 +130,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     '------------------
                     If cliCh_DB.CH_NO <> "0" Then
                         If String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) = True Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"まだ退院していない", "入院", Nothing})
                             Return False
@@ -167,13 +167,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     If String.IsNullOrEmpty(dt.Rows(0).Item("HSP_TIME").ToString()) = False AndAlso String.IsNullOrEmpty(cliOneCsvData.HSP_TIME) = False Then
                                         'エラー文言に開始期間を追加してほしいとの要望により下記条件式に変更
                                         If dateCompare(cliOneCsvData.HSP_DT, dt.Rows(0).Item("HSP_TIME").ToString(), cliOneCsvData.HSP_DT, cliOneCsvData.HSP_TIME) >= 0 Then
-                                            cliOneCsvData.ERR_FLG = "1"
+                                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                             cliOneCsvData.ERR_CD = "E0037"
                                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院期間", Nothing})
                                             Return False
                                         End If
                                     Else
-                                        cliOneCsvData.ERR_FLG = "1"
+                                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                         cliOneCsvData.ERR_CD = "E0033"
                                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一入院日、同一診療科の入院歴", Nothing})
                                         Return False

@@ -683,7 +683,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' kept.
                             If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             cliRALMEVO010F010.ErrorProc(exSql, True)
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
                         Catch ex As Exception
                             ' Any other error also rolls back, but is rethrown and the record is

@@ -35,7 +35,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' Any death record for the patient stops the check before the history rules are
                 ' applied.
                 If cliDeath.getDeathOneRec(pDb, cliOneCsvData.PATIENT_NO) IsNot Nothing Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0023"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
                     Return (False)
@@ -47,12 +47,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' This runs only when a department history exists (CH_NO is not "0"). The latest
                 ' history must be closed before anything else is checked.
                 If String.IsNullOrEmpty(cliCh_DB.END_DT) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"終了していない科歴がある", "退院（終了）", Nothing})
                     Return (False)
                 ElseIf String.IsNullOrEmpty(cliOneCsvData.OUT_HSP_DT) = False AndAlso 0 < dateCompare(cliHsp_DB.HSP_DT, cliOneCsvData.OUT_HSP_DT) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"退院日", "入院日より過去の日付", Nothing})
                     Return (False)
@@ -66,7 +66,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 Case "0"
                     '在院折り返しの時、退院中フラグが何かチェック
                     If (String.IsNullOrEmpty(cliHsp_DB.HSP_DT)) Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return (False)
@@ -76,13 +76,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         Case "0"
                             '終了日が未来の日付かチェック
                             If (String.IsNullOrEmpty(cliHsp_DB.HSP_DT) = False) AndAlso 0 < dateCompare(cliHsp_DB.HSP_DT, cliOneCsvData.HSP_DT) Then
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 cliOneCsvData.ERR_CD = "E0031"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"開始日", "入院日より過去の日付", Nothing})
                                 Return (False)
 
                             ElseIf (String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) = False) AndAlso 0 > dateCompare(cliHsp_DB.OUT_HSP_DT, cliOneCsvData.OUT_HSP_DT) Then
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 cliOneCsvData.ERR_CD = "E0031"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"終了日", "退院日より未来の日付", Nothing})
                                 Return (False)
@@ -92,7 +92,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             '未退院状態
                             'データとして終了している
                             If (String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) = False) Then
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 cliOneCsvData.ERR_CD = "E0003"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"入院中でない", "「転科」「兼科」を開始", Nothing})
                                 Return (False)
@@ -103,7 +103,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 Case "1"
                     '未退院（入院中）かどうか
                     If (cliCh_DB.CH_NO <> "0" AndAlso String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT)) Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"まだ退院していない", "入院", Nothing})
                         Return (False)
@@ -135,7 +135,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         pDb.execQueryDa(datAllData)
 
                         If datAllData.Rows.Count > 0 Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"終了していない科歴がある", "退院", Nothing})
                             Return (False)
@@ -377,7 +377,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' returns normally, so any caller keeps going. ERR_CD and MESSAGE are not set
                     ' on this path, only ERR_FLG.
                     cliRALMEVO010F010.ErrorProc(cli_sqlEx, True)
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 Catch ex As Exception
                     ' Any other exception rolls back the same way and then propagates. statTran
                     ' guards both rollbacks because the failure may come before the transaction
@@ -419,7 +419,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' Any death record for the patient stops the admission before the other rules are
                 ' applied.
                 If cliDeath.getDeathOneRec(pDb, cliOneCsvData.PATIENT_NO) IsNot Nothing Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0023"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
                     Return (False)
@@ -429,7 +429,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             '退院経路（死亡）のみの時は入院処理ができない。
             '入院時はEND_DT,END_OUTCOME_CDはありえないのに値を持つのが存在するので退院経路のみをチェック対象とする。
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeOutcomeDecease_ALL, cliCh_DB.END_OUTCOME_CD) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"退院経路が「死亡」になっている", "入院", Nothing})
                 Return (False)
@@ -441,12 +441,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 '入院期間重複チェック
                 If (String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT)) Then
                     '未退院（入院中）
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"「退院」していない", "入院", Nothing})
                     Return (False)
                 ElseIf (0 < dateCompare(cliHsp_DB.OUT_HSP_DT, cliOneCsvData.HSP_DT)) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0037"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"入院期間", Nothing})
                     Return (False)
@@ -483,14 +483,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 ' date because the query has already matched on that date. The 0
                                 ' <= test also rejects an identical time.
                                 If 0 <= dateCompare(cliOneCsvData.HSP_DT, Result_Db.Rows(0)("HSP_TIME").ToString(), cliOneCsvData.HSP_DT, cliOneCsvData.HSP_TIME) Then
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0037"
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"入院期間", Nothing})
                                     Return (False)
                                 End If
                             Else
                                 'どちらかの入院時刻が入力されていない
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 ' When either time is blank, two admissions on the same day in the
                                 ' same department cannot be put in order, so the record is
                                 ' rejected instead of being guessed.

@@ -523,7 +523,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' not rethrown: the record is flagged as failed and the caller carries on.
                     If pDb.statTran() Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                     cliRALMEVO010F010.ErrorProc(exSql, True)
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 Catch ex As Exception
                     ' Any other exception rolls back the same way but is rethrown.
                     If pDb.statTran() Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)

@@ -391,7 +391,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' A SqlException is recorded on the import record and not
                             ' rethrown, so the batch goes on with the next record. Any other
                             ' exception rolls back and propagates.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
                         Catch ex As Exception
                             '更新処理失敗時ロールバック
@@ -430,7 +430,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
         Try
             '登録状況が完成の場合はエラー
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                 Return False
@@ -438,7 +438,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '科歴開始日がnullの場合エラー
             If String.IsNullOrEmpty(cliCh_DB.START_DT) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"終了させる科歴", Nothing})
                 Return False
@@ -446,14 +446,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '科歴終了日が設定されていた場合はエラー
             If String.IsNullOrEmpty(cliCh_DB.END_DT) = False Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に退院（終了）済みの", "退院（終了）", Nothing})
                 Return False
             End If
             '診療科が一致しない場合はエラー
             If cliCh_DB.DEPT_CD <> cliOneCsvData.DEPT_CD Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"診療科が不一致の", "退院", Nothing})
                 Return False
@@ -461,7 +461,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '入院日より前日付ならエラー
             If dateCompare(cliCh_DB.START_DT, cliOneCsvData.OUT_HSP_DT) > 0 Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0031"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院日", "入院日より過去の日付", Nothing})
                 Return False
@@ -489,7 +489,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             Using dTable As New DataTable
                 pDb.execQueryDa(dTable)
                 If dTable.Rows.Count > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0033"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一退院日、同一診療科の退院歴", Nothing})
                     Return False
@@ -562,7 +562,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             Call cliRALMEVO010F010.ErrorProc(sqlex, True)
                             ' The SQL error is recorded on the import record and swallowed, so
                             ' the batch continues.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
                         Catch ex As Exception
                             '更新処理失敗時ロールバック

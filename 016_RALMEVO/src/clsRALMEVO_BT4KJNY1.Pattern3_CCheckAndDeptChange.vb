@@ -34,7 +34,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If (cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD)) Then
                 ' A channel whose registration status is in the non-updatable set is rejected
                 ' before any other check.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                 Return False
@@ -44,7 +44,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             If (String.IsNullOrEmpty(cliHsp_DB.HSP_DT)) Then
                 ' An admission record with no admission date means the patient is not currently
                 ' admitted, so no transfer can start.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                 Return False
@@ -57,7 +57,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 If (Not String.IsNullOrEmpty(cliCh_DB.END_DT)) Then
                     ' An old channel that already has an end date cannot be transferred out of
                     ' again.
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に終了済みの", "移動", Nothing})
                     Return False
@@ -67,7 +67,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 If (dateCompare(cliCh_DB.START_DT, cliOneCsvData.HSP_DT) > 0) Then
                     ' Only a channel start strictly later than the transfer date is rejected. A
                     ' transfer on the start day itself is allowed.
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"移動日", "開始日より前", Nothing})
                     Return False
@@ -99,12 +99,12 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' A channel with no ward rows passes only when the move date equals the
                         ' channel start date. When the dates are equal, the two checks that follow
                         ' still run against the input.
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0015"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"病棟情報", Nothing})
                         Return False
                     ElseIf (dateCompare(cliCh_DB.START_DT, cliOneCsvData.HSP_DT) > 0) Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0031"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"移動日", "開始日より前", Nothing})
                         Return False
@@ -132,7 +132,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         If (Not String.IsNullOrEmpty(dt.Rows(0)("WARD_END_DT").ToString)) Then
                             ' A ward row that already has an end date cannot be the source of a
                             ' move.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に終了済みの", "移動", Nothing})
                             Return False
@@ -140,7 +140,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                         ' The move date may equal the ward start date but not precede it.
                         If (dateCompare(dt.Rows(0)("WARD_START_DT").ToString, cliOneCsvData.HSP_DT) > 0) Then '病棟の開始が後の場合エラー
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0031"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"移動日", "開始日より前", Nothing})
                             Return False

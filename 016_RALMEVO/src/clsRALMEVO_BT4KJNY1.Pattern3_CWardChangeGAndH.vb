@@ -243,7 +243,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' only while a transaction is open.
                             If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             cliRALMEVO010F010.ErrorProc(SqlEx, True)
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             ' Any other exception is rolled back the same way and then propagated
                             ' to the caller.
@@ -292,7 +292,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             '　異動状況チェック
             '-----------
             If (cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD)) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"登録状況が「完成」の", "更新", Nothing})
                 Return False
@@ -302,7 +302,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             '入院中でない場合エラー
             '-----------
             If (String.IsNullOrEmpty(cliHsp_DB.HSP_DT)) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象患者は入院していない", "取消", Nothing})
                 Return False
@@ -312,7 +312,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             '終了済みの場合エラー
             '-----------
             If (Not String.IsNullOrEmpty(cliCh_DB.END_DT)) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象患者は終了済みの", "取消", Nothing})
                 Return False
@@ -323,7 +323,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ''-----------
 
             If (cliCh_DB.CH_NO <> "1") Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象患者は転科している", "取消", Nothing})
                 Return False
@@ -335,7 +335,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ''-----------
 
             If cliCh_DB.DEPT_CD <> cliOneCsvData.DEPT_CD Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象の入退院歴", Nothing})
                 Return False
@@ -523,7 +523,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' on the CSV row without being rethrown.
                             If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             cliRALMEVO010F010.ErrorProc(SqlEx, True)
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             ' Any other exception is rolled back and propagated.
                             If pDb.statTran Then pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
@@ -569,7 +569,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '　異動状況チェック
             If (cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD)) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"登録状況が「完成」の", "更新", Nothing})
                 Return False
@@ -577,7 +577,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             '★入院歴情報取得スプレッドHSP_DT無かったらエラー
             If (String.IsNullOrEmpty(cliHsp_DB.HSP_DT)) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象患者は入院していない", "取消", Nothing})
                 Return False
@@ -585,7 +585,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
             ''　入院中の患者 ★入院歴情報取得スプレッドEND_DT無かったらエラー
             If (String.IsNullOrEmpty(cliCh_DB.END_DT)) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象の患者が入院中の", "取消", Nothing})
                 Return False
@@ -596,7 +596,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ''-----------
 
             If cliCh_DB.DEPT_CD <> cliOneCsvData.DEPT_CD Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"対象の入退院歴", Nothing})
                 Return False

@@ -271,7 +271,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' A SqlException is not rethrown. The record is flagged and the
                             ' caller's import carries on. Any other exception rolls back and
                             ' propagates.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             If pDb.statTran Then                'インフルエンザ警報等対応追加
                                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)       'インフルエンザ警報等対応追加
@@ -309,7 +309,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             ' A CH whose registration status is in the non-updatable set blocks both kinds of
             ' cancel. That is why it is checked before the department/ward branch.
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, cliCh_DB.REG_STATUS_CD) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                 Return False
@@ -324,14 +324,14 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 ' CH END_DT is text, so empty or Nothing means the department stay is still open.
                 If Not String.IsNullOrEmpty(cliCh_DB.END_DT) Then
                     '科歴が退院など終わっていたら
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に終了済みの", "取消", Nothing})
                     Return False
                 End If
                 '科歴があっても開始を取り消されている場合があります
                 If cliCh_DB.START_CNL_CD <> cliRALMEVO010F010.fixCode(RALMEVO010F010.Enum_CODE.hspChannelChangeDept) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴", Nothing})
                     Return False
@@ -359,7 +359,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     'データがなかったとき
                     If tbl.Count = 0 Then
                         '科歴、移動履歴に条件にあったレコードがなければエラーとする
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0015"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"病棟情報", Nothing})
                         Return False
@@ -381,7 +381,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' this stay is closed and cannot be cancelled again.
                     If Not cliWardDb.WARD_END_DT = Date.MinValue Then
                         'すでに移動が取り消されています
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"既に終了済みの", "移動", Nothing})
                         Return False
@@ -391,7 +391,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     If tbl.Count = 1 Then
                         '病棟情報しかない場合　取消不可となる
                         '20090507追加
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"転科・転棟していない", "移動取消", Nothing})
                         Return False

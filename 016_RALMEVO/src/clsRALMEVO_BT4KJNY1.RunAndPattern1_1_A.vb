@@ -409,7 +409,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             'エラーログ出力
                             cliRALMEVO010F010.ErrorProc(ex, True)
                             'エラーフラグを設定
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
                         Catch ex As Exception
                             'ロールバック(トランザクション中の時のみ）
@@ -476,18 +476,18 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                         Case ENUM_CSV_CNT.V4
                                             setV4Cls(oneCsv, cliImpLogData)
                                         Case Else
-                                            cliImpLogData.ERR_FLG = "1"
+                                            cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                             cliImpLogData.ERR_CD = "E0026"
                                             cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
                                     End Select
                                 Catch txtEx As MalformedLineException
-                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                     cliImpLogData.ERR_CD = "E0035"
                                     cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
                                 End Try
                                 cliImpLogData.SERIAL_NO = procCnt.ToString
 
-                                If cliImpLogData.ERR_FLG = "0" AndAlso Me.chkCsv(cliImpLogData) Then
+                                If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT AndAlso Me.chkCsv(cliImpLogData) Then
                                     Me.setData(cliXCM_DB, cliImpLogData, cliLOG_PATIENT_NM)
                                 End If
 

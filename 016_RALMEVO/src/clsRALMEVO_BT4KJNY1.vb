@@ -31,7 +31,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 Dim recDeath = brivivelDeathMst.getDeathOneRec(pDb, cliOneCsvData.PATIENT_NO)
                 ' Any death record for the patient blocks the record, whatever its HSP_FLG.
                 If Not recDeath Is Nothing Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0023"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD)
                     Return False
@@ -39,7 +39,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
             End Using
             '現在の科歴の退院状況は"死亡”以外ならない "E0003"
             If cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeOutcomeDecease_ALL, cliCh_DB.END_OUTCOME_CD) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0003"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"退院経路が「死亡」になっている", "入院", Nothing})
                 Return False
@@ -50,13 +50,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                 Case "0"
                     '転科・兼科
                     If String.IsNullOrEmpty(cliHsp_DB.HSP_DT) Then  '入院歴がないとエラー
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
                     End If
                     If Not String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) Then  '入院歴は終了であると、エラー
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院中でない", "「転科」「兼科」を開始", Nothing})
                         Return False
@@ -65,7 +65,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' transfer channel codes before a new department can start.
                     If Not cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.DiscchargeCannelChangeDept_ALL, cliCh_DB.END_CNL_CD) Then
                         '「転科」以外の場合 エラー
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0003"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"最新の科歴が終了していない", "「転科」", Nothing})
                         Return False
@@ -73,13 +73,13 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' Only an end date strictly after the new start date fails; a transfer
                     ' starting on the day the previous department ended is accepted.
                     If dateCompare(cliCh_DB.END_DT, cliOneCsvData.HSP_DT) > 0 Then  '前科歴の終了日と新科歴の入院日とチェック
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0031"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"開始日", "終了日より過去の日付", Nothing})
                         Return False
                     End If
                     If cliCh_DB.DEPT_CD = cliOneCsvData.DEPT_CD Then  '転科前と転科後の診療科が同じならばエラー
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0031"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"転科前と転科後の診療科", "同じに", Nothing})
                         Return False
@@ -90,7 +90,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                     ' admission skips every history check.
                     If Not String.IsNullOrEmpty(cliHsp_DB.PATIENT_NO) Then
                         If String.IsNullOrEmpty(cliHsp_DB.OUT_HSP_DT) Then  '入院歴が終了していないとエラー
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0003"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"「退院」していない", "入院", Nothing})
                             Return False
@@ -98,7 +98,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         ' Equal dates compare as 0 and pass, so a readmission on the discharge day
                         ' is allowed here and only the time check below can reject it.
                         If dateCompare(cliHsp_DB.OUT_HSP_DT, cliOneCsvData.HSP_DT) > 0 Then ' 前入院歴の退院日と新入院歴の入院日とチェック
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0037"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院期間", Nothing})
                             Return False
@@ -130,7 +130,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     ' 14:30 passes.
                                     If dateCompare(cliOneCsvData.HSP_DT, dtHspTime.Rows(0)("HSP_TIME").ToString _
                                                    , cliOneCsvData.HSP_DT, cliOneCsvData.HSP_TIME) >= 0 Then
-                                        cliOneCsvData.ERR_FLG = "1"
+                                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                         cliOneCsvData.ERR_CD = "E0037"
                                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"入院期間", Nothing})
                                         Return False
@@ -139,7 +139,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                     ' If either the stored or the incoming time is blank, the two
                                     ' same-day admissions cannot be ordered, so the record is
                                     ' treated as a duplicate stay (E0033).
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0033"
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"同一入院日、同一診療科の入院歴", Nothing})
                                     Return False
@@ -500,7 +500,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             ' A SQL error is recorded as a failure of this record and not
                             ' rethrown, so the import moves on to the next record. ERR_CD and
                             ' MESSAGE are not set on this path.
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         Catch ex As Exception
                             'RollBack 明示的コミット
                             If pDb.statTran Then

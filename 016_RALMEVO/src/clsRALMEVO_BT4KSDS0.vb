@@ -156,13 +156,13 @@ Public Class clsRALMEVO_BT4KSDS0
                       Case ENUM_CSV_CNT.V4
                         setV4Cls(oneCsv, cliImpLogData)
                       Case Else
-                        cliImpLogData.ERR_FLG = "1"
+                        cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                         cliImpLogData.ERR_CD = "E0026"
                         cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
                     End Select
 
                   Catch txtEx As MalformedLineException
-                    cliImpLogData.ERR_FLG = "1"
+                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                     cliImpLogData.ERR_CD = "E0035"
                     cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, _
                                                                     "データの形式")
@@ -172,7 +172,7 @@ Public Class clsRALMEVO_BT4KSDS0
                   cliImpLogData.SERIAL_NO = procCnt.ToString
 
                   'エラーチェック
-                  If cliImpLogData.ERR_FLG = "1" Then
+                  If cliImpLogData.ERR_FLG = cstERR_FLG_ERR Then
 
                     'CSVチェック処理中にエラー
                   ElseIf Not Me.chkCSV(cliImpLogData) Then
@@ -184,11 +184,11 @@ Public Class clsRALMEVO_BT4KSDS0
                   ElseIf Me.exeSQL(cliXCM_DB, cliLORRIRIA_LENDITM) <> Enum_ExeReturnFlg.eExecute Then
                     ' Only ERR_FLG is set here. exeSQL has already rolled back and recorded the
                     ' SQL error through ErrorProc.
-                    cliImpLogData.ERR_FLG = "1"
+                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                   End If
 
                   '処理件数加算
-                  If cliImpLogData.ERR_FLG = "0" Then
+                  If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT Then
                     normalCnt += 1
 
                   Else
@@ -351,7 +351,7 @@ Public Class clsRALMEVO_BT4KSDS0
         ' With no matching history row, the row fails with E0015 and nothing is written to
         ' LORRIRIA_LENDITM.
         If result.Rows.Count = 0 Then
-          cliOneCsvData.ERR_FLG = "1"
+          cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
           cliOneCsvData.ERR_CD = "E0015"
           cliOneCsvData.MESSAGE = Me.cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
           Return False

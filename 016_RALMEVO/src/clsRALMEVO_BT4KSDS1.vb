@@ -90,12 +90,12 @@ Public Class clsRALMEVO_BT4KSDS1
                                             Case CType(ENUM_CSV_CNT.V4, Integer)
                                                 Call setV4Cls(CsvColData, MTT_IMP_LOG)
                                             Case Else
-                                                MTT_IMP_LOG.ERR_FLG = "1"
+                                                MTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR
                                                 MTT_IMP_LOG.ERR_CD = "E0026"
                                                 MTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG.ERR_CD)
                                         End Select
                                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                                        MTT_IMP_LOG.ERR_FLG = "1"
+                                        MTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR
                                         MTT_IMP_LOG.ERR_CD = "E0035"
                                         MTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(MTT_IMP_LOG.ERR_CD, New String() {"データの形式"})
                                     End Try
@@ -106,7 +106,7 @@ Public Class clsRALMEVO_BT4KSDS1
                                     ' A row that failed to parse or had the wrong field count
                                     ' skips validation and storing, but is still counted and
                                     ' logged below.
-                                    If MTT_IMP_LOG.ERR_FLG = "1" Then
+                                    If MTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR Then
                                         'DoNothing
                                     Else
 
@@ -126,7 +126,7 @@ Public Class clsRALMEVO_BT4KSDS1
                                             ' ERR_CD or MESSAGE is set here, so the log row for
                                             ' such a failure carries the flag without an error
                                             ' code from this step.
-                                            MTT_IMP_LOG.ERR_FLG = "1"
+                                            MTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR
                                         End If
 
                                     End If
@@ -136,7 +136,7 @@ Public Class clsRALMEVO_BT4KSDS1
 CheckError:
 
                                     ''CSVチェック項目なし
-                                    If MTT_IMP_LOG.ERR_FLG = "0" Then
+                                    If MTT_IMP_LOG.ERR_FLG = cstERR_FLG_CORRECT Then
                                         ''正常件数カウント
                                         CntNormal += 1
                                     Else
@@ -219,7 +219,7 @@ CheckError:
             Using dt As DataTable = getSqlParam_LORRIRIA_CH(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.DEPT_CD, WORK_HSP_HISTORY_NO, WORK_OPE_DT)
 
                 If dt.Rows.Count = 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
@@ -269,7 +269,7 @@ CheckError:
             Using dt As New DataTable
                 pDb.execQueryDa(dt)
                 If dt.Rows.Count > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0033"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"返却されていない貸出物情報", Nothing})
                     Return False

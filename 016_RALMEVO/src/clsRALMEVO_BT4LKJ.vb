@@ -173,7 +173,7 @@ Public Class clsRALMEVO_BT4LKJ
                 ' A Nothing result and a non-"0" error flag are both failures. The error flag,
                 ' code and message from clsError are copied onto the CSV row so they reach the
                 ' import log, and nothing is inserted.
-                If mngItemInfoData Is Nothing OrElse cliError.ERR_FLG <> "0" Then
+                If mngItemInfoData Is Nothing OrElse cliError.ERR_FLG <> cstERR_FLG_CORRECT Then
                     cliOneCsvData.ERR_FLG = cliError.ERR_FLG
                     cliOneCsvData.ERR_CD = cliError.ERR_CD
                     cliOneCsvData.MESSAGE = cliError.MESSAGE
@@ -1289,20 +1289,20 @@ l_Next:
                                     If oneCsv.Length = ENUM_CSV_CNT.V4 Then
                                         setV4Cls(oneCsv, cliImpLogData)
                                     Else
-                                        cliImpLogData.ERR_FLG = "1"
+                                        cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                         cliImpLogData.ERR_CD = "E0026"
                                         cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD)
                                     End If
                                 Catch txtEx As MalformedLineException
-                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                     cliImpLogData.ERR_CD = "E0035"
                                     cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
                                 End Try
                                 cliImpLogData.SERIAL_NO = procCnt.ToString
-                                If cliImpLogData.ERR_FLG = "" Then cliImpLogData.ERR_FLG = "0" ' setV4Cls clears it to empty: a row read starts without error
+                                If cliImpLogData.ERR_FLG = "" Then cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT ' setV4Cls clears it to empty: a row read starts without error
 
                                 '患者基本情報の登録
-                                If cliImpLogData.ERR_FLG = "0" AndAlso chkCsv(cliImpLogData) Then
+                                If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT AndAlso chkCsv(cliImpLogData) Then
                                     Using cliBasicInfo_DB As New clsRALMEVO_QUAVOTEC_BASICINFO
                                         Using cliBasicInfo As New clsRALMEVO_QUAVOTEC_BASICINFO
                                             getBasicInfo(cliXCM_DB, cliImpLogData, cliBasicInfo_DB)

@@ -147,7 +147,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 
 					' Nothing is tested first, because a missing result is treated as a failure
 					' even when the error object reports no error.
-					If cliLTI_MNGITEMINFO Is Nothing OrElse cliError.ERR_FLG <> "0" Then
+					If cliLTI_MNGITEMINFO Is Nothing OrElse cliError.ERR_FLG <> cstERR_FLG_CORRECT Then
 						cliOneCsvData.ERR_FLG = cliError.ERR_FLG
 						cliOneCsvData.ERR_CD = cliError.ERR_CD
 						cliOneCsvData.MESSAGE = cliError.MESSAGE
@@ -1028,19 +1028,19 @@ Public Class clsRALMEVO_BT4LKJNY1
 										Case ENUM_CSV_CNT.V4
 											setV4Cls(oneCsv, cliImpLogData)
 										Case Else
-											cliImpLogData.ERR_FLG = "1"
+											cliImpLogData.ERR_FLG = cstERR_FLG_ERR
 											cliImpLogData.ERR_CD = "E0026"
 											cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD)
 									End Select
 								Catch txtEx As MalformedLineException
-									cliImpLogData.ERR_FLG = "1"
+									cliImpLogData.ERR_FLG = cstERR_FLG_ERR
 									cliImpLogData.ERR_CD = "E0035"
 									cliImpLogData.MESSAGE = cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
 								End Try
 								cliImpLogData.SERIAL_NO = procCnt.ToString
 
 								'患者基本情報の登録
-								If cliImpLogData.ERR_FLG = "0" AndAlso chkCsv(cliImpLogData) Then
+								If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT AndAlso chkCsv(cliImpLogData) Then
 									Using cliBasicInfo_DB As New clsRALMEVO_QUAVOTEC_BASICINFO
 										Using cliBasicInfo As New clsRALMEVO_QUAVOTEC_BASICINFO
 											getBasicInfo(cliXCM_DB, cliImpLogData, cliBasicInfo_DB)

@@ -199,7 +199,7 @@ Public Class clsRALMEVO_BT4LKSDS0
 
                 cliRALMEVO030F010.ErrorProc(ex, True)
 
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
             Catch ex As Exception
                 ws_dbIsTran = pDb.statTran()
@@ -412,7 +412,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                             Case "0", "1"
                                 'OK
                             Case Else
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 cliOneCsvData.ERR_CD = "E0030"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"チェック項目", "対象外のデータ", Nothing}) & "[" & lst(i) & "]"
                                 Return False
@@ -451,7 +451,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             If Not existBasicInfo(pDb, cliOneCsvData.PATIENT_NO) Then
                 ' The patient must already exist in the basic information; otherwise the row
                 ' gets E0015.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0015"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"基本情報", Nothing})
                 Return False
@@ -460,7 +460,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             '管理項目選択チェック
             If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DATE1NEED_FLG").ToString = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(cliOneCsvData.DATE1) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0001"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD) & "[日付１]"
                     Return False
@@ -468,7 +468,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             End If
             If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("DATE2NEED_FLG").ToString = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(cliOneCsvData.DATE2) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0001"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD) & "[日付２]"
                     Return False
@@ -476,7 +476,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             End If
             If dtLTM_MNGITEM_ALL.Rows(mngItemIdx)("BYOREKINONEED_FLG").ToString = TELREMEX.clsConst.Enum_Required_Flg.Required Then
                 If String.IsNullOrEmpty(cliOneCsvData.BYOREKI_NO) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0001"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD) & "[物番号]"
                     Return False
@@ -486,7 +486,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             '管理状況コード必須チェック
             If String.IsNullOrEmpty(cliOneCsvData.MNGSTATUS_CD) Then
                 ' This also catches an empty default returned by the lookup in setV4Cls.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0001"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD) & "[管理状況コード]"
                 Return False
@@ -496,7 +496,7 @@ Public Class clsRALMEVO_BT4LKSDS0
             ' first date later than the last is rejected.
             If Not (String.IsNullOrEmpty(cliOneCsvData.FIRSTRECEIVING_DT) OrElse String.IsNullOrEmpty(cliOneCsvData.LASTRECEIVING_DT)) Then
                 If dateCompare(cliOneCsvData.FIRSTRECEIVING_DT, cliOneCsvData.LASTRECEIVING_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0035"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"初回受領日と最終受領日の大小関係", Nothing})
                     Return False
@@ -509,7 +509,7 @@ Public Class clsRALMEVO_BT4LKSDS0
                 ' patient and item whose VOLUMEKEY is NULL. An empty DIV1_CD or DIV2_CD drops
                 ' that condition, so a parent with any value there counts.
                 If Not existMngItemInfo_Vol_Null(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.MNGITEM_CD, cliOneCsvData.DIV1_CD, cliOneCsvData.DIV2_CD) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"管理物情報に親データ", Nothing}) & "[" & cliOneCsvData.VOLUMEKEY & "]"
                     Return False
@@ -987,19 +987,19 @@ Public Class clsRALMEVO_BT4LKSDS0
                                 If oneCsv.Length = ENUM_CSV_CNT.V4 Then
                                     setV4Cls(oneCsv, cliImpLogData)
                                 Else
-                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                     cliImpLogData.ERR_CD = "E0026"
                                     cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
                                 End If
                             Catch txtEx As MalformedLineException
-                                cliImpLogData.ERR_FLG = "1"
+                                cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                 cliImpLogData.ERR_CD = "E0035"
                                 cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
                             End Try
                             cliImpLogData.SERIAL_NO = procCnt.ToString
 
-                            If cliImpLogData.ERR_FLG = "0" Then Me.chkCSV(cliImpLogData, cliXCM_DB)
-                            If cliImpLogData.ERR_FLG <> "1" Then
+                            If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT Then Me.chkCSV(cliImpLogData, cliXCM_DB)
+                            If cliImpLogData.ERR_FLG <> cstERR_FLG_ERR Then
                                 Me.setData(cliXCM_DB, cliImpLogData)
                             End If
 

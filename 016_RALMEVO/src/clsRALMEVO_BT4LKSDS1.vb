@@ -104,7 +104,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 ' No matching item gives E0015 and an early exit. At this point nothing has
                 ' been written and no transaction is open.
                 If OneROW_DT_MNGITEMINFO Is Nothing OrElse OneROW_DT_MNGITEMINFO.Rows.Count <= 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"管理物情報"})
 
@@ -161,7 +161,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 If OneROW_DT_LENDIFNO IsNot Nothing AndAlso OneROW_DT_LENDIFNO.Rows.Count > 0 Then
                     '返却していない場合、エラーとする
                     If String.IsNullOrEmpty(OneROW_DT_LENDIFNO.Rows(0)("BACK_DT").ToString) Then
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0034"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"貸出中の為"})
 
@@ -278,7 +278,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 ' whatever they held before. Any other exception is rolled back and rethrown.
                 If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 cliRALMEVO030F010.ErrorProc(ex, True)
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
             Catch ex As Exception
                 ' A transaction is rolled back only if one is open, because the early exits
@@ -576,7 +576,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                 ' are not rethrown, others are rolled back and rethrown.
                 If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                 cliRALMEVO030F010.ErrorProc(ex, True)
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
 
             Catch ex As Exception
                 If pDb.statTran() Then pDb.ctlTran(clsDB.Enum_TranMode.RollBack, False)
@@ -770,7 +770,7 @@ Public Class clsRALMEVO_BT4LKSDS1
                         Dim LENDCHK As String = cliCsvCol(iCol)
                         If LENDCHK = "0" OrElse LENDCHK = "1" Then
                         Else
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0030"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"チェック項目", "対象外のデータ", Nothing}) & "[" & cliCsvCol(iCol) & "]"
                             Return False
@@ -783,7 +783,7 @@ Public Class clsRALMEVO_BT4LKSDS1
             ' The patient number must be exactly 10 characters. RTrim in setV4Cls has already
             ' removed trailing spaces, so padding does not count toward the length.
             If cliOneCsvData.PATIENT_NO.Length <> 10 Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0035"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"患者番号の桁数", Nothing})
                 Return False
@@ -797,7 +797,7 @@ Public Class clsRALMEVO_BT4LKSDS1
             If Not String.IsNullOrEmpty(cliOneCsvData.VOLUMEKEY) Then
                 If Not existMngItemInfo_Vol_Null(pDb, _
            cliOneCsvData.PATIENT_NO, cliOneCsvData.MNGITEM_CD, cliOneCsvData.DIV1_CD, cliOneCsvData.DIV2_CD) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, {"管理物情報に親データ", Nothing}) & "[" & cliOneCsvData.VOLUMEKEY & "]"
                     Return False
@@ -1309,19 +1309,19 @@ Public Class clsRALMEVO_BT4LKSDS1
                                 If oneCsv.Length = ENUM_CSV_CNT.V4 Then
                                     setV4Cls(oneCsv, cliImpLogData)
                                 Else
-                                    cliImpLogData.ERR_FLG = "1"
+                                    cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                     cliImpLogData.ERR_CD = "E0026"
                                     cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD)
                                 End If
                             Catch txtEx As MalformedLineException
-                                cliImpLogData.ERR_FLG = "1"
+                                cliImpLogData.ERR_FLG = cstERR_FLG_ERR
                                 cliImpLogData.ERR_CD = "E0035"
                                 cliImpLogData.MESSAGE = Me.cliClsMsg.getMessage(cliImpLogData.ERR_CD, New String() {"データの形式"})
                             End Try
                             cliImpLogData.SERIAL_NO = procCnt.ToString
 
-                            If cliImpLogData.ERR_FLG = "0" Then Me.chkCSV(cliImpLogData, cliXCM_DB)
-                            If cliImpLogData.ERR_FLG <> "1" Then
+                            If cliImpLogData.ERR_FLG = cstERR_FLG_CORRECT Then Me.chkCSV(cliImpLogData, cliXCM_DB)
+                            If cliImpLogData.ERR_FLG <> cstERR_FLG_ERR Then
                                 'データ種別 A:貸出 B:貸出予約
                                 If cliImpLogData.DATATYPE = "A" Then
                                     Me.setData_A(cliXCM_DB, cliImpLogData)

@@ -172,7 +172,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     Case 4
                         '情報区分チェック
                         If CSV.Item(intCnt).IndexOfAny(colCheckHSP_INFO_CLS) <> 0 Then
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0035"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"情報区分", Nothing})
                             Return False

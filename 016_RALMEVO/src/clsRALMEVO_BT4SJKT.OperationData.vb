@@ -121,14 +121,14 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 ' birth date against that date rejects the record with E0031.
                 If (String.IsNullOrEmpty(cliOneCsvData.OPE_DT) = False) AndAlso dateCompare(BIRTH_DT, cliOneCsvData.OPE_DT) > 0 Then
 
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                        New String() {"実施日", "生年月日より過去の日付", Nothing})
                     Return False
                 End If
                 If (String.IsNullOrEmpty(cliOneCsvData.END_DT) = False) AndAlso dateCompare(BIRTH_DT, cliOneCsvData.END_DT) > 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                        New String() {"終了日", "生年月日より過去の日付", Nothing})
@@ -146,7 +146,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 ' lookup has to come first.
                 If tblLORRIRIA_CH.Rows.Count = 0 Then
                     'LORRIRIA_CHテーブルデータが存在しない場合
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                                                                New String() {"対象の科歴情報", Nothing})
@@ -158,7 +158,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                             ) = True Then
                     ' The registration status is in the set that forbids bulk update, so the
                     ' existing record must not be changed by the import.
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                                                                   New String() {"登録状況が「完成」の", "更新", Nothing})
@@ -177,7 +177,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
             If (Not chkStartDate_OPE(cliOneCsvData.PATIENT_NO, cliLORRIRIA_OPE.HSP_HISTORY_NO, cliLORRIRIA_OPE.CH_NO, cliOneCsvData.OPE_DT)) Then
                 ' The period check needs HSP_HISTORY_NO and CH_NO from the department history,
                 ' which is why it runs after that lookup.
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0022"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                                                            New String() {"実施日が登録可能", Nothing})
@@ -244,7 +244,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                             ElseIf strENV = CStr(1) Then
                                 cliLORRIRIA_OPE.OPE_SERIAL_NO = CType(listOPE.Item(0), datOPE).OPE_SERIAL_NO.ToString
                             ElseIf strENV = CStr(2) Then
-                                cliOneCsvData.ERR_FLG = "1"
+                                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                 cliOneCsvData.ERR_CD = "E0037"
                                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                                                            New String() {"手術情報のＩＣＤ9ＣＭコード", Nothing})
@@ -299,7 +299,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                         cliLORRIRIA_OPE.MNG_NO = tblMTM_PLN_PTN.Rows(0)("MNG_NO").ToString
                         cliLORRIRIA_OPE.MNG_DIV = tblMTM_PLN_PTN.Rows(0)("MNG_DIV").ToString
                     Else
-                        cliOneCsvData.ERR_FLG = "1"
+                        cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                         cliOneCsvData.ERR_CD = "E0036"
                         cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, _
                                                                New String() {"対応する手術が手術マスタ", Nothing})

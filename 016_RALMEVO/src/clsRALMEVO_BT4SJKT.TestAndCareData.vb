@@ -72,7 +72,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                     ' Every rejection follows the same pattern. It sets ERR_FLG to "1", sets the
                     ' code, builds MESSAGE from that code, and returns False so the caller treats
                     ' the row as a warning rather than an exception.
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD,
                                                                  "検査実施日",
@@ -87,12 +87,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 ' The row must belong to an existing department history for the patient,
                 ' department and hospitalization date. Only the first returned row is used.
                 If dt.Rows.Count = 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
                 ElseIf cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, dt.Rows(0).Item("REG_STATUS_CD").ToString) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
@@ -106,7 +106,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ''【検査実施日 重複チェック】
             If Not chkStartDate_TEST(cliOneCsvData.PATIENT_NO, cliLORRIRIA_TEST.HSP_HISTORY_NO, cliLORRIRIA_TEST.CH_NO, cliOneCsvData.OPE_DT) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0022"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"検査実施日が登録可能", Nothing})
                 Return False
@@ -162,7 +162,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                 ' Setting 2 rejects the row when a record with the same ICD9CM
                                 ' code, date and division already exists.
                                 Case 2 '' "エラー扱い(登録不可)"
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0037"
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"検査情報のＩＣＤ9ＣＭコード", Nothing})
                                     Return False
@@ -210,7 +210,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                             cliLORRIRIA_TEST.MNG_NO = da.Rows(0).Item("MNG_NO").ToString()
                             cliLORRIRIA_TEST.MNG_DIV = da.Rows(0).Item("MNG_DIV").ToString()
                         Else
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0036"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対応する手術が手術マスタ", Nothing})
                             Return False
@@ -354,7 +354,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 ''【生年月日と治療処置実施日の比較】
                 If Not String.IsNullOrEmpty(cliOneCsvData.OPE_DT) _
                 AndAlso (DateTime.Parse(strBirthDT) > DateTime.Parse(cliOneCsvData.OPE_DT)) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0031"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD,
                                                                  "治療処置実施日",
@@ -367,12 +367,12 @@ Partial Public Class clsRALMEVO_BT4SJKT
             ''【科歴登録有無】
             Using dt As DataTable = getSqlParam_LORRIRIA_CH(pDb, cliOneCsvData.PATIENT_NO, cliOneCsvData.DEPT_CD, cliOneCsvData.HSP_DT, Nothing)
                 If dt.Rows.Count = 0 Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0015"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対象の科歴情報", Nothing})
                     Return False
                 ElseIf cliRALMEVO010F010.fixCodeContainsCode(RALMEVO010F010.Enum_CODE.regStatusImpNonUpd_ALL, dt.Rows(0).Item("REG_STATUS_CD").ToString) Then
-                    cliOneCsvData.ERR_FLG = "1"
+                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                     cliOneCsvData.ERR_CD = "E0003"
                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"登録状況が「完成」の", "更新", Nothing})
                     Return False
@@ -384,7 +384,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
 
             ''【治療処置実施日 重複チェック】
             If Not chkStartDate_CARE(cliOneCsvData.PATIENT_NO, cliLORRIRIA_CARE.HSP_HISTORY_NO, cliLORRIRIA_CARE.CH_NO, cliOneCsvData.OPE_DT) Then
-                cliOneCsvData.ERR_FLG = "1"
+                cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                 cliOneCsvData.ERR_CD = "E0022"
                 cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"治療処置実施日が登録可能", Nothing})
                 Return False
@@ -434,7 +434,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                                     cliLORRIRIA_CARE.CARE_SERIAL_NO = DirectCast(sqlParams_CARE(0), datCARE).CARE_SERIAL_NO.ToString()
 
                                 Case 2 '' "エラー扱い(登録不可)"
-                                    cliOneCsvData.ERR_FLG = "1"
+                                    cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                                     cliOneCsvData.ERR_CD = "E0037"
                                     cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"治療処置のＩＣＤ9ＣＭコード", Nothing})
                                     Return False
@@ -477,7 +477,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                             cliLORRIRIA_CARE.MNG_NO = da.Rows(0).Item("MNG_NO").ToString()
                             cliLORRIRIA_CARE.MNG_DIV = da.Rows(0).Item("MNG_DIV").ToString()
                         Else
-                            cliOneCsvData.ERR_FLG = "1"
+                            cliOneCsvData.ERR_FLG = cstERR_FLG_ERR
                             cliOneCsvData.ERR_CD = "E0036"
                             cliOneCsvData.MESSAGE = cliClsMsg.getMessage(cliOneCsvData.ERR_CD, New String() {"対応する手術が手術マスタ", Nothing})
                             Return False

@@ -85,7 +85,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
                                             setV4Cls(oneRowData, cliClsMTT_IMP_LOG)
                                         Case Else
 
-                                            cliClsMTT_IMP_LOG.ERR_FLG = "1"
+                                            cliClsMTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR
                                             cliClsMTT_IMP_LOG.ERR_CD = "E0026"
                                             cliClsMTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(cliClsMTT_IMP_LOG.ERR_CD)
 
@@ -95,7 +95,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
 
                                     ' A line the parser cannot split is logged as E0035 and
                                     ' reading continues with the next line.
-                                    cliClsMTT_IMP_LOG.ERR_FLG = "1"
+                                    cliClsMTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR
                                     cliClsMTT_IMP_LOG.ERR_CD = "E0035"
                                     cliClsMTT_IMP_LOG.MESSAGE = cliClsMsg.getMessage(cliClsMTT_IMP_LOG.ERR_CD, New String() {"データの形式"})
 
@@ -105,7 +105,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
                                 cliClsMTT_IMP_LOG.SERIAL_NO = cntSET.ToString
 
                                 'データの形式が違っていれば、エラーログへ
-                                If cliClsMTT_IMP_LOG.ERR_FLG = "1" Then
+                                If cliClsMTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR Then
                                 Else
                                     ' chkCSV runs only on rows that passed the field-count
                                     ' check.
@@ -130,7 +130,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
                                                 Select Case exeSQL(cliDB, cliClsMTT_IMP_LOG, oneSurgeryData)
                                                     Case Enum_ExeReturnFlg.eExecute
                                                     Case Else
-                                                        cliClsMTT_IMP_LOG.ERR_FLG = "1"
+                                                        cliClsMTT_IMP_LOG.ERR_FLG = cstERR_FLG_ERR
                                                 End Select
                                             End If
 
@@ -159,7 +159,7 @@ Partial Public Class clsRALMEVO_BT4SJKT : Inherits clsRALMEVO_BT4
                                 ' Any ERR_FLG other than "0" counts as an error. Each row
                                 ' therefore adds to exactly one counter, and cntNOR + cntERR
                                 ' equals cntSET.
-                                If cliClsMTT_IMP_LOG.ERR_FLG = "0" Then
+                                If cliClsMTT_IMP_LOG.ERR_FLG = cstERR_FLG_CORRECT Then
                                     cntNOR += 1
 
                                 Else
