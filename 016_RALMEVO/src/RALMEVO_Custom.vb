@@ -214,9 +214,9 @@ Public Class clsThread
             ' Each per-item counter array gets one slot per row of dgvMngItem, so a grid of 5 rows
             ' gives indices 0 to 4 and an empty grid gives zero-length arrays. cliLI and its
             ' dgvMngItem must both be set, since they are read here without a check.
-            ReDim Me.aryNormalCount(CType(cliLI.dgvMngItem, DataGridView).Rows.Count - 1)
-            ReDim Me.aryErrorCount(CType(cliLI.dgvMngItem, DataGridView).Rows.Count - 1)
-            ReDim Me.arySlightCount(CType(cliLI.dgvMngItem, DataGridView).Rows.Count - 1)
+            ReDim Me.aryNormalCount(cliLI.dgvMngItem.Rows.Count - 1)
+            ReDim Me.aryErrorCount(cliLI.dgvMngItem.Rows.Count - 1)
+            ReDim Me.arySlightCount(cliLI.dgvMngItem.Rows.Count - 1)
             'ファイルが存在しない場合の件数をカウント
             Me.NameChangeCount = 0
         Catch ex As Exception

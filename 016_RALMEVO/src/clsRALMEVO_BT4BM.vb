@@ -1714,7 +1714,7 @@ Public Class clsRALMEVO_BT4BM
             ' created here is disposed in Finally. Inside exeSQL the query therefore runs in
             ' the open transaction and sees a type B delete.
             If pDb IsNot Nothing Then
-                wdb = CType(pDb, TELREMEX.clsDB)
+                wdb = pDb
             Else
                 wdb = New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
             End If
@@ -1781,7 +1781,7 @@ Public Class clsRALMEVO_BT4BM
         Try
 
             If pDb IsNot Nothing Then
-                wdb = CType(pDb, TELREMEX.clsDB)
+                wdb = pDb
             Else
                 wdb = New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
             End If
@@ -1839,7 +1839,7 @@ Public Class clsRALMEVO_BT4BM
         Try
 
             If pDb IsNot Nothing Then
-                wdb = CType(pDb, TELREMEX.clsDB)
+                wdb = pDb
             Else
                 wdb = New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
             End If

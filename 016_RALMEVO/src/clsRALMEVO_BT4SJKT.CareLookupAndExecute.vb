@@ -230,7 +230,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
-            cliRALMEVO010F010.ErrorProc(CType(slEx, Exception), True)
+            cliRALMEVO010F010.ErrorProc(slEx, True)
             ' 2627 is SQL Server's primary key or unique constraint violation and is reported as
             ' eSqlError. Every other SqlException gives eError. Both are returned after rollback
             ' and error handling, not rethrown.
@@ -348,7 +348,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
-            cliRALMEVO010F010.ErrorProc(CType(slEx, Exception), True)
+            cliRALMEVO010F010.ErrorProc(slEx, True)
             If slEx.Number = 2627 Then
                 'キー重複
                 Return Enum_ExeReturnFlg.eSqlError
@@ -463,7 +463,7 @@ Partial Public Class clsRALMEVO_BT4SJKT
                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
             End If
 
-            cliRALMEVO010F010.ErrorProc(CType(slEx, Exception), True)
+            cliRALMEVO010F010.ErrorProc(slEx, True)
             If slEx.Number = 2627 Then
                 'キー重複
                 Return Enum_ExeReturnFlg.eSqlError

@@ -1581,7 +1581,7 @@ Partial Public Class XMS020F010
 
             ' The combo's ValueMember picks which code and name column pair is refreshed; any
             ' other key leaves the grid untouched.
-            cKey = CType(cmbMst, BT_MultiComboBox).ValueMember
+            cKey = cmbMst.ValueMember
 
             Select Case cKey
                 Case "STAFFDIV_CD"
@@ -1597,7 +1597,7 @@ Partial Public Class XMS020F010
                 ' With no rows there is nothing to rename and no first displayed cell to restore.
                 If .Rows.Count = 0 Then Exit Sub
 
-                For Each cmbRow As DataRow In CType(CType(cmbMst, BT_MultiComboBox).DataSource, DataTable).Rows
+                For Each cmbRow As DataRow In CType(cmbMst.DataSource, DataTable).Rows
                     ' wCode collects every master code: codes A and B give ",'A','B'". The leading
                     ' comma is dropped when the NOT IN filter is built.
                     wCode += String.Format(",'{0}'", cmbRow(cKey).ToString)

@@ -23,7 +23,7 @@ Partial Public Class XMS030F010
 
         Try
             'パスワード
-            CType(txt005XMS030F010, TextBox).PasswordChar = "*"c  '20120208 added
+            txt005XMS030F010.PasswordChar = "*"c  '20120208 added
             '使用者コンボセット
             setStaffCombo()
             '一覧をセット
