@@ -309,7 +309,7 @@ Public Class clsRALMEVO_BT4BB
         Dim dateBirt As String = String.Empty
 
         Try
-            ' BUG4718 CSV連携の項目チェックは、CSV項目名を表示するように修正(2014/12/09) Start ------------------------------------------------------------
+            ' CSV連携の項目チェックは、CSV項目名を表示するように修正(2014/12/09) Start ------------------------------------------------------------
             Dim wkChild As clsRALMEVO_LORRIRIA_CB_CHILD                              ' 分娩子情報
             Dim wkSb As clsRALMEVO_LORRIRIA_CB_SB                                    ' 分娩子流死産情報
 
@@ -987,7 +987,7 @@ Public Class clsRALMEVO_BT4BB
 
             End With
 
-            ' BUG4718 CSV連携の項目チェックは、CSV項目名を表示するように修正(2014/12/09) End --------------------------------------------------------------
+            ' CSV連携の項目チェックは、CSV項目名を表示するように修正(2014/12/09) End --------------------------------------------------------------
 
         Catch ex As Exception
 
