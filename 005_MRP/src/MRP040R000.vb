@@ -248,10 +248,10 @@ Public Class MRP040R000
                 ' "1" suppresses personal details.
                 .STR1 = Math.Abs(CInt(pPrivacy)).ToString               ''個人情報出力有無(1：出力なし)
                 .STR2 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00129)
-                '   (2013/12/25) @ADD.s(チケット発番)
+                '   (2013/12/25) @ADD.s
                 '   帳票上に表示する名称を、環境設定値から取得に変更
                 .STR3 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00062)
-                '   (2013/12/25) @ADD.s(チケット発番)
+                '   (2013/12/25) @ADD.s
                 .STR4 = clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00050)
             End With
             Return hDat

@@ -181,7 +181,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                     ' main chart this code sets.
                                                     cliLORRIRIA_CH_After.MAIN_DPM_FLG = -1
                                                 Else
-                                                    '↓2014/05/02 障害ID:418に伴う修正
+                                                    '↓2014/05/02 障害対応の修正
                                                     Dim lngSum As Object = Nothing
                                                     Dim getMainList As ArrayList = Nothing
                                                     Try
@@ -196,7 +196,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                                         getMainList = Nothing
                                                     End Try
                                                     lngSum = Nothing
-                                                    '↑2014/05/02 障害ID:418に伴う修正
+                                                    '↑2014/05/02 障害対応の修正
                                                 End If
 
                                                 ' 退院フラグ
