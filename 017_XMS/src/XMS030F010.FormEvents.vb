@@ -343,7 +343,7 @@ Partial Public Class XMS030F010
                             If aryLicence.IndexOf(r("PRD_NO")) > -1 Then
                                 cDb.setSQLDa("SELECT FNC_NO,FNC_NM,PRD_NO " _
                                              & " FROM XTM_FUNCTION WHERE PRD_NO = @PRD_NO ORDER BY DSPORDER, FNC_NO", False)
-                                cDb.setParamDa("@PRD_NO", TELREMEX.clsDB.Enum_dbType.dbInt)
+                                cDb.setParamDa("@PRD_NO", 0)
                                 cDb.setValDa("@PRD_NO", r("PRD_NO"), False)
                                 ' Emptying the table first means it holds only this product's
                                 ' functions when it is filled again on the next pass.
