@@ -84,7 +84,7 @@ Partial Public Class MMS010F010
             End Using
 
             '------------------------------------------------
-            'AirMap.config の「btgDir」に存在するフォルダから
+            'BT4.config の「btgDir」に存在するフォルダから
             '該当するタブを削除
             '------------------------------------------------
             With ctlConfigData
