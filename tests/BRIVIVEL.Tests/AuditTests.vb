@@ -29,7 +29,7 @@ Public Class AuditTests
         Finally
             Exec("DELETE FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
             LendTests.Clean()
-            B.Undo(undo)
+            BrivivelTest.Undo(undo)
         End Try
     End Sub
 End Class

@@ -42,7 +42,7 @@ Public Class DialogInputTests
                     Assert.Equal("試略", CStr(w.Rows(0)(1)))
                 End Sub)
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -70,7 +70,7 @@ Public Class DialogInputTests
         Finally
             'the screen keeps its last tab and choices (QUAVOTEC_LASTVALUE): the next opens on its defaults again
             Exec("DELETE FROM QUAVOTEC_LASTVALUE WHERE USER_CD='0001' AND FNC_CD='BRIVIVEL140F010' AND PREFNC_CD='BRIVIVEL140F010'")
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -147,7 +147,7 @@ Public Class DialogInputTests
         Finally
             SetEnv()
             Clean()
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -175,7 +175,7 @@ Public Class DialogInputTests
                     Assert.True(Ctl(Of DataGridView)(d, "dgv011BRIVIVEL220F010").Rows.Count > 0)
                 End Sub)
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 End Class

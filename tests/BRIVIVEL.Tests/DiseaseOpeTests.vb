@@ -61,7 +61,7 @@ Public Class DiseaseOpeTests
             Drive(Function() New BRIVIVEL110F010(), Function() New BRIVIVEL110F010("a", clsConst.Enum_OverWrite.OverWrite, "", ""), "T901", "txt029BRIVIVEL110F010", "btn033BRIVIVEL110F010",
                   "dgv059BRIVIVEL110F010", "btn004BRIVIVEL110F010", "BRIVIVEL110R010", "MTW_DISEASE_SEARCH", "c05059BRIVIVEL110F010", GetType(BRIVIVEL110F020), "btn002BRIVIVEL110F020", "BRIVIVEL110R020")
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -75,7 +75,7 @@ Public Class DiseaseOpeTests
             Drive(Function() New BRIVIVEL140F010(), Function() New BRIVIVEL140F010("a", clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.OverWrite, ""), "T9014", "txt031BRIVIVEL140F010", "btn035BRIVIVEL140F010",
                   "dgv051BRIVIVEL140F010", "btn006BRIVIVEL140F010", "BRIVIVEL140R010", "MTW_OPE_NM_SEARCH", "c04051BRIVIVEL140F010", GetType(BRIVIVEL140F020), "btn002BRIVIVEL140F020", "BRIVIVEL140R020")
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 End Class
@@ -90,7 +90,7 @@ Public Class DiseaseCsvTests
         Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "brivivel-tests", "disease.csv")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(csv))
         IO.File.Delete(csv)
-        B.SaveAs = csv
+        BrivivelTest.SaveAs = csv
         Try
             Run(Sub(msgs)
                     Dim o As New Owner
@@ -102,8 +102,8 @@ Public Class DiseaseCsvTests
                     Assert.Contains("試験病名", IO.File.ReadAllText(csv, Text.Encoding.GetEncoding(932)))
                 End Sub)
         Finally
-            B.SaveAs = Nothing
-            B.Undo(u)
+            BrivivelTest.SaveAs = Nothing
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 End Class

@@ -37,7 +37,7 @@ Public Class LendSlipPrintTests
                          {3, 4, 5, 6, 8, 9, 11, 13, 16, 19, 20, 22}.Select(shown).ToArray())
         Finally
             LendTests.Clean()
-            B.Undo(undo)
+            BrivivelTest.Undo(undo)
         End Try
     End Sub
 End Class

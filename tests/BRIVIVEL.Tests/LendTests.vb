@@ -126,7 +126,7 @@ Public Class LendTests
                 End Sub)
         Finally
             Clean()
-            B.Undo(undo)
+            BrivivelTest.Undo(undo)
         End Try
     End Sub
 End Class

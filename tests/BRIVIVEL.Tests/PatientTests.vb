@@ -79,7 +79,7 @@ Public Class PatientTests
         Finally
             SetEnv()
             Clean()
-            B.Undo(undo)
+            BrivivelTest.Undo(undo)
         End Try
     End Sub
 

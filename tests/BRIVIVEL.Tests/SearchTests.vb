@@ -73,7 +73,7 @@ Public Class SearchTests
                      Sub(f) SetText(f, "chk002BRIVIVEL200F010", "txt003BRIVIVEL200F010", "T90200"), "btn012BRIVIVEL200F010", "dgv013BRIVIVEL200F010")
             r = Pick(Function() New BRIVIVEL220F010("a", "T9022"), Nothing, "btn010BRIVIVEL220F010", "dgv011BRIVIVEL220F010")
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -105,7 +105,7 @@ Public Class SearchTests
                      Sub(f) Click(f, "btn033BRIVIVEL190F010"))
             Assert.Equal("試験性", CObj(CType(r.Value.Value, ArrayList)(0)).MDFR_NM)
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 End Class

@@ -22,7 +22,7 @@ Partial Public Class ServiceTests
     ' The file to zip is gone: zip makes no archive, so exeMakeZip says False and leaves ToFileName as given.
     <Fact>
     Public Sub ZipOfAMissingFileIsNotReportedMade()
-        B.StartUp()
+        BrivivelTest.StartUp()
         Directory.CreateDirectory(Dir)
         Dim f = Path.Combine(Dir, "gone.csv")
         File.Delete(f)

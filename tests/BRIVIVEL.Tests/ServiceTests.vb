@@ -39,7 +39,7 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub ZipListsTheFileGiven()
-        B.StartUp()
+        BrivivelTest.StartUp()
         Directory.CreateDirectory(Dir)
         Dim f = Path.Combine(Dir, "z.csv")
         File.WriteAllText(f, "1,2" & vbCrLf)
@@ -62,8 +62,8 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub ProductWithoutValidHashIsRefused()
-        B.Exec("DELETE FROM XTM_PRODUCT WHERE PRD_NO=4")
-        B.Exec("INSERT INTO XTM_PRODUCT (PRD_NO,PRD_NM,REQ_ACTIVATION,LIC_NUM,HASH_CD,DSPORDER,LASTUPDUSER_CD) VALUES (4,@NM,0,1,@HASH,8,'ZZZZ')",
+        BrivivelTest.Exec("DELETE FROM XTM_PRODUCT WHERE PRD_NO=4")
+        BrivivelTest.Exec("INSERT INTO XTM_PRODUCT (PRD_NO,PRD_NM,REQ_ACTIVATION,LIC_NUM,HASH_CD,DSPORDER,LASTUPDUSER_CD) VALUES (4,@NM,0,1,@HASH,8,'ZZZZ')",
                "@NM", "試験", "@HASH", New String("A"c, 128))
         Try
             Dim p As New clsXTM_PRODUCT
@@ -72,7 +72,7 @@ Public Class ServiceTests
             Assert.False(p.chkLicense(clsXTM_PRODUCT.Enum_Product_No.LEND))
             Assert.Empty(p.getLicense())
         Finally
-            B.Exec("DELETE FROM XTM_PRODUCT WHERE PRD_NO=4")
+            BrivivelTest.Exec("DELETE FROM XTM_PRODUCT WHERE PRD_NO=4")
         End Try
     End Sub
 End Class

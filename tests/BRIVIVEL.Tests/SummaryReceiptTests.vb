@@ -25,7 +25,7 @@ Public Class SummaryReceiptTests
                 End Sub)
         Finally
             LendTests.Clean()
-            B.Undo(undo)
+            BrivivelTest.Undo(undo)
         End Try
     End Sub
 End Class

@@ -46,7 +46,7 @@ Public Class VarianceAndFaceSheetTests
                     Assert.Empty(msgs)
                 End Sub)
         Finally
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -95,7 +95,7 @@ Public Class VarianceAndFaceSheetTests
                 End Sub, DialogResult.No)
         Finally
             PatientTests.Clean()
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 
@@ -124,7 +124,7 @@ Public Class VarianceAndFaceSheetTests
                 End Sub)
         Finally
             PatientTests.Clean()
-            B.Undo(u)
+            BrivivelTest.Undo(u)
         End Try
     End Sub
 End Class

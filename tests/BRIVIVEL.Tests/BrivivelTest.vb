@@ -8,7 +8,7 @@ Imports Xunit
 ' The screens share one message loop's forms (Application.OpenForms) and the test rows: one test at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-Public Module B
+Public Module BrivivelTest
     Private started As Boolean
 
     Public Sub StartUp()
