@@ -463,7 +463,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As SqlClient.SqlException
                     ' 1205 is the SQL Server deadlock-victim error. The query is retried up to
                     ' C_DEADLOCK_RETRY more times on a new connection, then the error is rethrown.
-                    If ex.Number = 1205 Then
+                    If ex.Number = clsSysMst.sqlErrCode.DeadLock Then
                         If intRetry >= C_DEADLOCK_RETRY Then
                             Throw
                         Else

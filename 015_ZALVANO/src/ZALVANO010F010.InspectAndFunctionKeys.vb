@@ -365,7 +365,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As SqlClient.SqlException
                     ' SQL Server error 1205 means this session was chosen as a deadlock victim.
                     ' Any other SQL error leaves the loop at once and is rethrown unchanged.
-                    If ex.Number <> 1205 Then
+                    If ex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         redo = False
                         Throw
                     ElseIf retryCount >= C_DEADLOCK_RETRY Then

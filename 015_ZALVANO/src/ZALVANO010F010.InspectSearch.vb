@@ -692,7 +692,7 @@ Partial Public Class ZALVANO010F010
 
                     ' Error 1205 is the SQL Server deadlock-victim error. Only that error is
                     ' retried; any other SqlException goes straight to the caller.
-                    If ex.Number <> 1205 Then
+                    If ex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         errFlg = False
                         Throw
                     End If

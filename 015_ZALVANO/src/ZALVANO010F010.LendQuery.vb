@@ -505,7 +505,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As SqlClient.SqlException
 
                     '1205(Deadlock)でない場合
-                    If Not ex.Number = 1205 Then
+                    If Not ex.Number = clsSysMst.sqlErrCode.DeadLock Then
                         'リトライ無しで Throw する
                         bRetry = False
                         Throw

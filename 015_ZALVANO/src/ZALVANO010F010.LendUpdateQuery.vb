@@ -363,7 +363,7 @@ Partial Public Class ZALVANO010F010
                     ' 1205 is the SQL Server error for a deadlock victim. Only that error is
                     ' retried, at most C_DEADLOCK_RETRY times, each time on a new connection; any
                     ' other SQL error is rethrown at once.
-                    If ex.Number <> 1205 Then
+                    If ex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         blnRetry = False
                         Throw
                     End If

@@ -509,7 +509,7 @@ Partial Public Class ZALVANO010F010
 
                     ' 1205 is the SQL Server error for a transaction chosen as the deadlock
                     ' victim. Any other SQL error is rethrown at once.
-                    If ex.Number <> 1205 Then
+                    If ex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         blnRetry = False
                         Throw
                     End If

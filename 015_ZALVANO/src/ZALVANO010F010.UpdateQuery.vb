@@ -419,7 +419,7 @@ Partial Public Class ZALVANO010F010
                     ' it is incremented, so the query runs at most C_DEADLOCK_RETRY + 1 times
                     ' before the exception is rethrown. Each retry opens a new connection and
                     ' DataTable.
-                    If ex.Number = 1205 Then
+                    If ex.Number = clsSysMst.sqlErrCode.DeadLock Then
                         If intDeadlockCnt >= C_DEADLOCK_RETRY Then Throw
                         intDeadlockCnt += 1
                         blnPassFlg = True

@@ -342,7 +342,7 @@ Partial Public Class ZALVANO010F010
                 Catch ex As SqlClient.SqlException
 
                     '例外がデッドロックかどうか判定
-                    If ex.Number <> 1205 Then
+                    If ex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         '[例外]  デッドロック以外の例外
                         shisaku = False
                         ' Error 1205 is SQL Server's deadlock-victim error. Any other SQL error is

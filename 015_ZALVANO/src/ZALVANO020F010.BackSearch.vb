@@ -146,7 +146,7 @@ Partial Public Class ZALVANO020F010
                 Catch exSql As SqlException
                     ' Error 1205 is the SQL Server deadlock-victim error. Only that error is
                     ' retried; any other SqlException leaves the loop and is rethrown.
-                    If exSql.Number = 1205 Then
+                    If exSql.Number = clsSysMst.sqlErrCode.DeadLock Then
                         'デッドロック発生時
 
                         '最大再実行回数に達している場合
@@ -247,7 +247,7 @@ Partial Public Class ZALVANO020F010
                     'トランザクション解除
                     blnTran = False
                 Catch exSql As SqlException
-                    If exSql.Number = 1205 Then
+                    If exSql.Number = clsSysMst.sqlErrCode.DeadLock Then
                         'デッドロック発生時
 
                         '最大再実行回数に達している場合
@@ -397,7 +397,7 @@ Partial Public Class ZALVANO020F010
                     'トランザクション解除
                     blnTran = False
                 Catch exSql As SqlException
-                    If exSql.Number = 1205 Then
+                    If exSql.Number = clsSysMst.sqlErrCode.DeadLock Then
                         'デッドロック発生時
 
                         '最大再実行回数に達している場合
@@ -465,7 +465,7 @@ Partial Public Class ZALVANO020F010
                     'トランザクション解除
                     blnTran = False
                 Catch exSql As SqlException
-                    If exSql.Number = 1205 Then
+                    If exSql.Number = clsSysMst.sqlErrCode.DeadLock Then
                         'デッドロック発生時
 
                         '最大再実行回数に達している場合

@@ -448,7 +448,7 @@ Partial Public Class ZALVANO020F010
 
                 Catch sex As System.Data.SqlClient.SqlException
                     '例外がデッドロックかを判定
-                    If sex.Number <> 1205 Then
+                    If sex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         'デッドロックではない場合そのまま例外をスロー
                         isRetry = False
                         Throw

@@ -687,7 +687,7 @@ Partial Public Class ZALVANO020F010
                 Catch SqlEx As SqlClient.SqlException
                     ' 1205 is the SQL Server error number for a transaction chosen as deadlock
                     ' victim. Any other SQL error is rethrown at once and ends the loop.
-                    If SqlEx.Number <> 1205 Then
+                    If SqlEx.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         deadlockLoopFg = False
                         Throw
                     End If
@@ -781,7 +781,7 @@ Partial Public Class ZALVANO020F010
 
                     deadlockLoopFg = False
                 Catch SqlEx As SqlClient.SqlException
-                    If SqlEx.Number <> 1205 Then
+                    If SqlEx.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         deadlockLoopFg = False
                         Throw
                     End If
