@@ -202,7 +202,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub dgv090LMS020F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv101LMS020F010.CellDoubleClick
+    Private Sub dgv101LMS020F010_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv101LMS020F010.CellDoubleClick
 
         log(clsSysMst.logLevel.DBG, "dgv090LMS020F010_CellDoubleClick", "管理物一覧データグリッドダブルクリック Start")
 
@@ -231,7 +231,7 @@ Partial Public Class LMS020F010
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btn083LMS020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn093LMS020F010.Click
+    Private Sub btn093LMS020F010_Click(sender As System.Object, e As System.EventArgs) Handles btn093LMS020F010.Click
 
         log(clsSysMst.logLevel.DBG, "btn083LMS020F010_Click", "色コードボタンクリック Start")
 

@@ -157,7 +157,7 @@ Public Class LMS030F010
     ''' <summary>
     ''' 管理物管理状況一覧データグリッドダブルクリック
     ''' </summary>
-    Private Sub dgv018LMS030F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv022LMS030F010.CellDoubleClick
+    Private Sub dgv022LMS030F010_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv022LMS030F010.CellDoubleClick
         log(TELREMEX.clsSysMst.logLevel.NRM, "dgv018LMS030F010_CellDoubleClick", "管理物管理状況一覧データグリッドダブルクリック Start")
         Try
             ' Header cells report an index of -1 and do not load a row.

@@ -193,7 +193,7 @@ Public Class LMS040F010
     ''' <param name="sender">DataGridView</param>
     ''' <param name="e">DataGridViewCellEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub dgv015LMS040F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016LMS040F010.CellDoubleClick
+    Private Sub dgv016LMS040F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016LMS040F010.CellDoubleClick
         log(clsSysMst.logLevel.DBG, "dgv015LMS040F010_CellContentClick", "管理物保管場所一覧データグリッドダブルクリック Start")
 
         Try

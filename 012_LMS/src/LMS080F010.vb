@@ -307,7 +307,7 @@ Public Class LMS080F010
     ''' 区分コンボデータグリッドダブルクリック
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub dgv023LMS080F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016LMS080F010.CellDoubleClick
+    Private Sub dgv016LMS080F010_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv016LMS080F010.CellDoubleClick
         log(clsSysMst.logLevel.NRM, "dgv023LMS080F010_CellDoubleClick", "区分データグリッドダブルクリック Start")
         Try
             ' Clicks on column headers give a row index of -1 and are ignored.
