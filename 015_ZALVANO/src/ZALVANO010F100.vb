@@ -46,7 +46,7 @@ Public Class ZALVANO010F100
     ''' <summary>
     ''' 終了ボタンクリック時処理
     ''' </summary>
-    Private Sub btn007ZALVANO000F010_Click(sender As Object, e As EventArgs) Handles btn005ZALVANO000F010.Click
+    Private Sub btn005ZALVANO000F010_Click(sender As Object, e As EventArgs) Handles btn005ZALVANO000F010.Click
 
         log(TELREMEX.clsSysMst.logLevel.NRM, "btn007ZALVANO000F010_Click", "終了ボタン START")
 
