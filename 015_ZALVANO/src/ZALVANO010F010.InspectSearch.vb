@@ -620,25 +620,25 @@ Partial Public Class ZALVANO010F010
                                                 ' The barcode text is decoded into patient,
                                                 ' department, date and record-number parts for the
                                                 ' second pass.
-                                                Dim sysIDObj As BRIVIVEL.datBARCODE = cliBarcode.getBarcode(Me.msk461ZALVANO010F010.Text)
+                                                Dim objBarcode As BRIVIVEL.datBARCODE = cliBarcode.getBarcode(Me.msk461ZALVANO010F010.Text)
 
-                                                If sysIDObj Is Nothing Then
+                                                If objBarcode Is Nothing Then
                                                     showMsg("E0003", "動作環境設定マスタの値、またはバーコードデータが不正の", "検索", Nothing)
                                                     Return Nothing
                                                 End If
 
                                                 '上述の検索した結果を元に条件に当てはめて検索する
 
-                                                If sysIDObj.Patient_No IsNot Nothing Then
+                                                If objBarcode.Patient_No IsNot Nothing Then
                                                     strSQL &= " AND LI.PATIENT_NO = @PATIENT_NO"
-                                                    listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, sysIDObj.Patient_No))
+                                                    listParam.Add(New clsDBparam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, objBarcode.Patient_No))
                                                 End If
-                                                If sysIDObj.Dept_Cd IsNot Nothing Then
+                                                If objBarcode.Dept_Cd IsNot Nothing Then
                                                     strSQL &= " AND SRH_CH.DEPT_CD = @DEPT_CD"
-                                                    listParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, sysIDObj.Dept_Cd))
+                                                    listParam.Add(New clsDBparam("@DEPT_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar, objBarcode.Dept_Cd))
                                                 End If
 
-                                                If sysIDObj.Hsp_Dt IsNot Nothing Then
+                                                If objBarcode.Hsp_Dt IsNot Nothing Then
                                                     ' pstrBarcode_DateType decides which date the
                                                     ' barcode date matches. With the Fromdate type it is
                                                     ' compared to END_DT, otherwise to START_DT.
@@ -647,12 +647,12 @@ Partial Public Class ZALVANO010F010
                                                     Else
                                                         strSQL &= " AND START_DT = @DATE_FROM"
                                                     End If
-                                                    listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, sysIDObj.Hsp_Dt))
+                                                    listParam.Add(New clsDBparam("@DATE_FROM", TELREMEX.clsDB.Enum_dbType.dbDateTime, objBarcode.Hsp_Dt))
 
                                                 End If
-                                                If sysIDObj.Byoreki_No IsNot Nothing Then
+                                                If objBarcode.Byoreki_No IsNot Nothing Then
                                                     strSQL &= " AND SRH_CH.BYOREKI_NO = @BYOREKI_NO"
-                                                    listParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, sysIDObj.Byoreki_No))
+                                                    listParam.Add(New clsDBparam("@BYOREKI_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar, objBarcode.Byoreki_No))
                                                 End If
 
                                                 'order条件設定

@@ -38,8 +38,8 @@ Partial Public Class ZALVANO010F010
         log(TELREMEX.clsSysMst.logLevel.NRM, "GetReceiptSummaryOnly", "（受領）サマリのみの検索処理")
 
         Dim ret As DataTable = Nothing
-        Dim cnp As DataTable = Nothing
-        Dim shisaku As Boolean
+        Dim dtItem As DataTable = Nothing
+        Dim bRetry As Boolean
         Dim ds_li As BRIVIVEL.datMTM_LENDITEM
 
         Dim sLiRecSQL As String
@@ -233,7 +233,7 @@ Partial Public Class ZALVANO010F010
 
 
             'SQL文の設定
-            shisaku = False
+            bRetry = False
             ' Counts deadlock retries for this call only.
             deadlockCnt = 0
 
@@ -257,7 +257,7 @@ Partial Public Class ZALVANO010F010
                             For Each oSummaryOnly As clsSummaryOnly In dat
 
                                 '全てのテーブルを検索する
-                                cnp = New DataTable
+                                dtItem = New DataTable
 
                                 'サマリのみのデータあり
                                 .setSQLDa(sLiRecSQL, False)
@@ -307,27 +307,27 @@ Partial Public Class ZALVANO010F010
                                 End Select
 
                                 'データの取得
-                                .execQueryDa(cnp)
+                                .execQueryDa(dtItem)
 
                                 ' Only in Receipt mode may updMainDpm replace the fetched table,
                                 ' so the check below also covers a Nothing it might return.
                                 If peSummaryTani = TELREMEX.clsConst.Enum_SummaryMakeRetDt.MainDpmEnd Then
 
                                     ' 主傷病に値が入っている場合は当属する診療科に主科の情報を更新
-                                    cnp = updMainDpm(cnp)
+                                    dtItem = updMainDpm(dtItem)
 
                                 End If
 
                                 ' Empty results are skipped, so ret stays Nothing until some item
                                 ' returns rows.
-                                If Not cnp Is Nothing AndAlso cnp.Rows.Count > 0 Then
+                                If Not dtItem Is Nothing AndAlso dtItem.Rows.Count > 0 Then
                                     If ret Is Nothing Then
                                         ' Clone copies the schema without rows, so the first
                                         ' non-empty result fixes the structure that later results
                                         ' merge into.
-                                        ret = cnp.Clone
+                                        ret = dtItem.Clone
                                     End If
-                                    ret.Merge(cnp)
+                                    ret.Merge(dtItem)
                                 End If
 
                             Next
@@ -337,14 +337,14 @@ Partial Public Class ZALVANO010F010
                     End Using
 
                     ' Reached only after every item has been queried, which ends the retry loop.
-                    shisaku = False
+                    bRetry = False
 
                 Catch ex As SqlClient.SqlException
 
                     '例外がデッドロックかどうか判定
                     If ex.Number <> clsSysMst.sqlErrCode.DeadLock Then
                         '[例外]  デッドロック以外の例外
-                        shisaku = False
+                        bRetry = False
                         ' Error 1205 is SQL Server's deadlock-victim error. Any other SQL error is
                         ' rethrown at once without a retry.
                         Throw
@@ -358,13 +358,13 @@ Partial Public Class ZALVANO010F010
                             ' were 3, the query would run at most 4 times before the deadlock is
                             ' rethrown.
                             deadlockCnt += 1
-                            shisaku = True
+                            bRetry = True
                         End If
                     End If
 
                 End Try
 
-            Loop Until shisaku = False
+            Loop Until bRetry = False
 
             ' Nothing when dat is empty or no item matched, so callers must allow for it.
             Return ret
@@ -378,9 +378,9 @@ Partial Public Class ZALVANO010F010
 
             ' Only the last per-item table is still referenced here. ret holds merged copies of
             ' the rows, so disposing this table leaves the result intact.
-            If cnp IsNot Nothing Then
-                cnp.Dispose()
-                cnp = Nothing
+            If dtItem IsNot Nothing Then
+                dtItem.Dispose()
+                dtItem = Nothing
             End If
 
         End Try

@@ -163,7 +163,7 @@ Public Class ZALVANO020R080
         Dim pra As datXTM_PRINTSETTING_ACCESS_OneRec = Nothing
         Dim hed As datHeader = Nothing
         Dim cs As clsCom = Nothing
-        Dim bim As clsZALVANO020F010 = Nothing
+        Dim cliZALVANO020F010 As clsZALVANO020F010 = Nothing
         Dim al As ArrayList = Nothing
         Dim dtPrt As DataTable = Nothing
 
@@ -174,10 +174,10 @@ Public Class ZALVANO020R080
             '下位クラスのオブジェクト生成
             acs = New clsXTM_PRINTSETTING_ACCESS
             cs = New clsCom
-            bim = New clsZALVANO020F010
+            cliZALVANO020F010 = New clsZALVANO020F010
 
             '印刷データの取得
-            al = bim.GetPrintDataBack(pFrm)
+            al = cliZALVANO020F010.GetPrintDataBack(pFrm)
 
             '戻り値を型変換してそれぞれ格納する
             dtPrt = DirectCast(al(0), DataTable)
@@ -212,7 +212,7 @@ Public Class ZALVANO020R080
                     With db
 
                         'tmp画面情報を削除する
-                        bim.DelWorkTbl(pFrm)
+                        cliZALVANO020F010.DelWorkTbl(pFrm)
                         ' The header row is written after the work table is cleared but before the
                         ' transaction starts. If a detail insert fails, only the detail rows are
                         ' rolled back and this header stays in the work table.
@@ -408,7 +408,7 @@ Public Class ZALVANO020R080
             pra = Nothing
             hed = Nothing
             cs = Nothing
-            bim = Nothing
+            cliZALVANO020F010 = Nothing
 
             ' The DataTable returned by GetPrintDataBack is disposed here. It must not be reused
             ' after exeReport returns.
