@@ -371,10 +371,10 @@ Partial Public Class LSR010F060
     ''' </summary>
     Private Sub setDateObject(ByRef pFrom As Object, ByVal pSetValue As Object, ByVal pFormat As String)
         log(logLevel.DBG, "setDateObject", "日付を設定 START")
-        Dim ocls001Cly As BRIVIVEL.clsCalender = Nothing
+        Dim oCalender As BRIVIVEL.clsCalender = Nothing
         Dim oclsjpcalendar As Globalization.JapaneseCalendar = Nothing
         Try
-            ocls001Cly = New BRIVIVEL.clsCalender
+            oCalender = New BRIVIVEL.clsCalender
             oclsjpcalendar = New Globalization.JapaneseCalendar
 
             ' A value that is not a date, such as DBNull, or that equals Date.MinValue, leaves
@@ -387,7 +387,7 @@ Partial Public Class LSR010F060
                     ' With no format given, the result is the era prefix, the two-digit Japanese
                     ' year and month/day. For example, 2010/04/01 is year 22 of its era, so it
                     ' gives the prefix followed by "22/04/01".
-                    pFrom = ocls001Cly.getGengoHalf(CDate(pSetValue)) & oclsjpcalendar.GetYear(CDate(pSetValue)).ToString("00") & _
+                    pFrom = oCalender.getGengoHalf(CDate(pSetValue)) & oclsjpcalendar.GetYear(CDate(pSetValue)).ToString("00") & _
                         "/" & Format(CDate(pSetValue), "MM/dd")
                 Else
                     pFrom = (CDate(pSetValue)).ToString(pFormat)
@@ -400,10 +400,10 @@ Partial Public Class LSR010F060
         Catch ex As Exception
             Throw
         Finally
-            If ocls001Cly IsNot Nothing Then
-                ocls001Cly.Dispose()
+            If oCalender IsNot Nothing Then
+                oCalender.Dispose()
             End If
-            ocls001Cly = Nothing
+            oCalender = Nothing
             oclsjpcalendar = Nothing
 
         End Try
