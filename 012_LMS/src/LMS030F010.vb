@@ -269,8 +269,8 @@ Public Class LMS030F010
         log(TELREMEX.clsSysMst.logLevel.NRM, "txt009LMS030F010_TextChanged", "管理物管理状況略称名入力 Start")
         Try
             ' Mirrors the abbreviation into the preview label as it is typed.
-            If (CType(txt009LMS030F010.Text, String) IsNot Nothing) Then
-                lbl011LMS030F010.Text = CType(txt009LMS030F010.Text, String)
+            If (txt009LMS030F010.Text IsNot Nothing) Then
+                lbl011LMS030F010.Text = txt009LMS030F010.Text
             Else
                 lbl011LMS030F010.Text = Nothing
             End If
