@@ -266,7 +266,7 @@ Public Class ZALVANO010E030
                                                             , sMacro _
                                                             , clsZALVANO010F010.Enum_RunMacroMode.PrintMacro _
                                                             , 1 _
-                                                            , CInt(Col_B))
+                                                            , Col_B)
 
             '完了メッセージ
             If bRtn = True Then
