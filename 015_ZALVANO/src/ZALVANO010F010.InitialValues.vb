@@ -150,7 +150,7 @@ Partial Public Class ZALVANO010F010
             Using db As New TELREMEX.clsDB(clsSysMst.ctlConfigData, False)
                 Dim drowLendItem As datMTM_LENDITEM
 
-                '使用部署
+                '診療科
                 pdtDept_Receipt = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_Dept)
                 cmb013ZALVANO010F010.DataSource = pdtDept_Receipt
                 cmb013ZALVANO010F010.setDropDownWidth()
@@ -281,9 +281,9 @@ Partial Public Class ZALVANO010F010
                 cmb307ZALVANO010F010.DataSource = pdtArg_Status_Update
                 cmb307ZALVANO010F010.setDropDownWidth()
 
-                '貸出先
+                '貸出目的
                 pdtLendAim_Lend = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendAimXDays)
-                ' The lending target and department lists follow the same rule: one query, then a
+                ' The lending purpose and location lists follow the same rule: one query, then a
                 ' separate copy for the update combo.
                 cmb164ZALVANO010F010.DataSource = pdtLendAim_Lend
                 cmb164ZALVANO010F010.setDropDownWidth()
@@ -291,7 +291,7 @@ Partial Public Class ZALVANO010F010
                 cmb399ZALVANO010F010.DataSource = pdtLendAim_LendUpdate
                 cmb399ZALVANO010F010.setDropDownWidth()
 
-                '部署(入力者を移動させようとする部署) 
+                '貸出場所
                 pdtLct_Lend = cliComboCom.getCombo(db, Enum_ComboType.Enum_M_LendItemLct)
                 cmb176ZALVANO010F010.DataSource = pdtLct_Lend
                 cmb176ZALVANO010F010.setDropDownWidth()

@@ -55,11 +55,11 @@ Partial Public Class ZALVANO020F010
             '******************************
             Using cliDB As New clsDB(clsSysMst.ctlConfigData, False)
                 '******************
-                '発行者
+                '診療科
                 cmb021ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_M_Dept)
-                '検診種類
+                '病棟
                 cmb025ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_M_Ward)
-                '最新診療行為
+                '監査画面の医師
                 cmb042ZALVANO020F010.DataSource = cliCombo.getCombo(cliDB, clsComboCom.Enum_ComboType.Enum_M_Inspect)
             End Using
 

@@ -147,10 +147,10 @@ Partial Public Class ZALVANO020F020
             ' widths are set.
             Using DB As TELREMEX.clsDB = New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
 
-                ' "依頼部門の設定
+                ' "性別の設定
                 cmb014ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_Gender)
 
-                ' "対応者部門・氏名の設定
+                ' "病棟の設定
                 Using tblDept As DataTable = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_Ward)
                     ' Each combo gets its own copy. Two combos bound to the same table would share
                     ' one binding position, so a choice in one would change the other. The copies
@@ -171,10 +171,10 @@ Partial Public Class ZALVANO020F020
                     cmb056ZALVANO020F020.DataSource = tblDrName.Copy
                 End Using
 
-                ' "学生区分の設定
+                ' "対象物の設定
                 cmb068ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendItem)
 
-                ' "作業
+                ' "借用者部門の設定
                 cmb077ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_X_StaffDiv)
 
                 ' "（貸出条件）一致条件の設定
@@ -186,7 +186,7 @@ Partial Public Class ZALVANO020F020
                     cmb087ZALVANO020F020.DataSource = tbl.Copy
                 End Using
 
-                ' "ラベルタイトル
+                ' "貸出目的
                 cmb081ZALVANO020F020.DataSource = cliCombo.getCombo(DB, BRIVIVEL.clsComboCom.Enum_ComboType.Enum_M_LendAim)
 
                 ' "貸出場所
