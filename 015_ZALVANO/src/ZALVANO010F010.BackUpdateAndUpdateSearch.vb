@@ -6,11 +6,11 @@ Partial Public Class ZALVANO010F010
 
 #Region "貸出更新イベント"
     ''' <summary>
-    ''' 貸出更新処理
+    ''' （返却）更新処理
     ''' </summary>
     Private Function updBack() As Boolean
         ' Records returns for every grid row whose SELECTED column holds CStr(CInt(True)), which
-        ' is "-1" in VB. Each row is checked and written inside a single transaction opened at 27.
+        ' is "-1" in VB. Each row is checked and written inside a single transaction opened first.
         ' A row that fails a check is flagged and skipped, and the rest still run. The function
         ' returns False when a write affects no row or an exception occurs, and True otherwise.
         log(clsSysMst.logLevel.NRM, "updBack", "（返却）更新処理")
@@ -77,7 +77,7 @@ Partial Public Class ZALVANO010F010
                                 Dim dr2 As DataRow = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(dr("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.Returning, pdtMTM_LendItem_MngStatus)
                                 ' The RA default is preferred. ST is tried only when the item has
                                 ' no RA default. When both are missing, the row fails with E0003
-                                ' at 80.
+                                ' below.
                                 If dr2 Is Nothing Then
                                     '返却がなかったら所内にする
                                     dr2 = cliMTM_LendItem_MngStatus.getDefaultDataRowFromFix1(CInt(dr("LENDITEM_CD").ToString), clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus)
@@ -94,7 +94,7 @@ Partial Public Class ZALVANO010F010
                                 End If
 
                                 ' The status name is taken before the writes so the grid row can
-                                ' show it at 140 without a new search.
+                                ' show it after the writes without a new search.
                                 Dim mstr_mngstatus1_rnm As String = dr2("MNGSTATUS1_RNM").ToString
 
                                 '貸出データセット
@@ -119,7 +119,7 @@ Partial Public Class ZALVANO010F010
                                 '返却データを更新
                                 iRet = cliLorriria_Lend.updBack(db, datLEND)
                                 ' Zero from updBack means no row was written. Returning here skips
-                                ' the commit at 144, so nothing from this run is saved, including
+                                ' the commit after the loop, so nothing from this run is saved, including
                                 ' returns already written for earlier rows.
                                 If iRet = 0 Then
                                     If db.statTran() Then
@@ -170,7 +170,7 @@ Partial Public Class ZALVANO010F010
                             nextZALVANO_ErrForm(True)
                         End If
                         ' AcceptChanges fixes the UPDATED and status columns set in the loop as
-                        ' the grid's baseline. On an exception, RejectChanges at 155 and 164
+                        ' the grid's baseline. On an exception, RejectChanges in the Catch blocks
                         ' reverts them instead, so the grid does not show rolled-back rows as
                         ' updated.
                         dt.AcceptChanges()
@@ -207,7 +207,7 @@ Partial Public Class ZALVANO010F010
 
     ''' <summary>
     ''' Each mode clears both inputs so text typed under one mask is not read under another. rdo276
-    ''' is the only mode that shows num279. chkSearchUpdate relies on that Visible flag at 485 to
+    ''' is the only mode that shows num279. chkSearchUpdate relies on that Visible flag to
     ''' require num279.
     ''' </summary>
     Private Sub setMaskMode_Update()
@@ -506,7 +506,7 @@ Partial Public Class ZALVANO010F010
     ''' 検索入力チェック処理
     ''' </summary>
     Private Function chkSearchUpdate() As Boolean
-        ' Collects every input error first and shows them together at 493. Returns True only when
+        ' Collects every input error first and shows them together at the end. Returns True only when
         ' none were found.
         log(clsSysMst.logLevel.NRM, "chkSearchUpdate", "（更新）検索入力チェック処理")
 
