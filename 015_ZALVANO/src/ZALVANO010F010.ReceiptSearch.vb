@@ -167,7 +167,7 @@ Partial Public Class ZALVANO010F010
     End Sub
 
     ''' <summary>
-    ''' （貸出）貸出物検索処理
+    ''' （受領）貸出物検索処理
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub srcReceipt()

@@ -43,7 +43,7 @@ Public NotInheritable Class ZALVANO020E010
     ''' </summary>
     Private Const CST_Macro_Preview As String = "Run_Preview"
 
-    ' ポータル データ COL情報
+    ' CH データ COL情報
     Private ReadOnly ColInfo_CH() As clsZALVANO020F010.ExcelDataColInfo = _
                       {New clsZALVANO020F010.ExcelDataColInfo("PATIENT_NO", "@"),
                        New clsZALVANO020F010.ExcelDataColInfo("HSP_HISTORY_NO", "General"),
@@ -180,7 +180,7 @@ Public NotInheritable Class ZALVANO020E010
                      New clsZALVANO020F010.ExcelDataColInfo("HSP_DOCTOR_DSPORDER", "General"),
                      New clsZALVANO020F010.ExcelDataColInfo("HSP_STAFFDIV_NM", "@"),
                      New clsZALVANO020F010.ExcelDataColInfo("PASSEDDAYS", "General"),
-                     New clsZALVANO020F010.ExcelDataColInfo("CH_NO", "General"),                                     'ポータル識別番号
+                     New clsZALVANO020F010.ExcelDataColInfo("CH_NO", "General"),                                     '科歴番号
                      New clsZALVANO020F010.ExcelDataColInfo("SUMMARY_MAKER_CD", "@"),
                      New clsZALVANO020F010.ExcelDataColInfo("SUMMARY_MAKER_DSPORDER", "General"),
                      New clsZALVANO020F010.ExcelDataColInfo("HSP_MAIN_DOCTOR_NM", "@"),                              '主治医名
@@ -254,7 +254,7 @@ Public NotInheritable Class ZALVANO020E010
 
     ''' -------------------------------------------------------------------------------------
     ''' <summary>
-    '''     印刷・プレビュー処理（ポータルレコード） </summary>
+    '''     印刷・プレビュー処理（返納督促） </summary>
     ''' 　　<param name="pPrintFlg"> True:印刷 False:プレビュー</param>
     ''' <remarks>
     ''' </remarks>
@@ -286,7 +286,7 @@ Public NotInheritable Class ZALVANO020E010
             ' another new instance, and exePutExcel is called through that replacement.
             cliZALVANO020F010 = New clsZALVANO020F010
 
-            '印刷対象データ（ポータル）の取得
+            '印刷対象データ（返納督促）の取得
             DsRtrn = cliZALVANO020F010.GetPrintDataReturn(pFrm)
             ' The returned list must hold the DataTable at index 0 and the
             ' ConditionInfo_Return at index 1. A shorter list or a different type at either
@@ -309,8 +309,8 @@ Public NotInheritable Class ZALVANO020E010
 
             ' Only the print ID "ZALVANO020E010" selects the 73-column layout. Any other ID,
             ' including an empty one, gets the HSP layout.
-            If Me.strCndInfo.PrtId_Excel = "ZALVANO020E010" Then        ' ポータル 時
-                sDataShtInfo = ColInfo_CH                           ' ポータル
+            If Me.strCndInfo.PrtId_Excel = "ZALVANO020E010" Then        ' CH 時
+                sDataShtInfo = ColInfo_CH                           ' CH
             Else                                                    ' HSP 時
                 sDataShtInfo = ColInfo_HSP                          ' HSP
             End If
