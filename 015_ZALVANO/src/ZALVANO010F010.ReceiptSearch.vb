@@ -29,136 +29,136 @@ Partial Public Class ZALVANO010F010
             ' form has to be set in all three branches, or it keeps whatever state the previous
             ' call left.
             If Not dgv038ZALVANO010F010.Rows Is Nothing AndAlso dgv038ZALVANO010F010.Rows.Count > 0 Then  'Gridが空でない場合
-                ' When this check is True, every entry field is locked and only the update group,
-                ' the add and update buttons, the 3-row move button and the clear button stay
-                ' usable. Copy and insert are turned off, so no new values can be entered into
-                ' rows in this state.
+                ' When this check is True, every entry field is locked. Only the to-print group,
+                ' the to-audit and to-lend buttons, sort, clear-all, the print panel and the
+                ' blank-update group stay usable. Select, deselect, clear-unselected and the
+                ' receipt button are turned off in this state.
                 If chkUpdatedOrAlreadyUpdateOrUpdatedError(dgv038ZALVANO010F010, C_COL_RECEIPT_SELECTED) Then    '選択行に超非同期中、更新中、更新完了更新エラーがある
-                    grp476ZALVANO010F010.Enabled = True           '（更新）GroupBox
-                    btn009ZALVANO010F010.Enabled = True           '追加ボタン
-                    btn010ZALVANO010F010.Enabled = True           '更新ボタン
-                    btn029ZALVANO010F010.Enabled = False          '前行コピーボタン
-                    btn030ZALVANO010F010.Enabled = False          '次行コピーボタン
-                    btn031ZALVANO010F010.Enabled = True           '３行移動ボタン 
-                    btn032ZALVANO010F010.Enabled = False          '一行挿入ボタン
-                    btn033ZALVANO010F010.Enabled = True           '仮登録クリアボタン
+                    grp476ZALVANO010F010.Enabled = True           '（印刷へ）GroupBox
+                    btn009ZALVANO010F010.Enabled = True           '監査へボタン
+                    btn010ZALVANO010F010.Enabled = True           '貸出へボタン
+                    btn029ZALVANO010F010.Enabled = False          '全選択ボタン
+                    btn030ZALVANO010F010.Enabled = False          '全解除ボタン
+                    btn031ZALVANO010F010.Enabled = True           '並べ替えボタン 
+                    btn032ZALVANO010F010.Enabled = False          '選択外クリアボタン
+                    btn033ZALVANO010F010.Enabled = True           '全クリアボタン
 
-                    dte043ZALVANO010F010.Enabled = False          'BT_Date  '（貸出）貸出日
-                    nud045ZALVANO010F010.Enabled = False          'BT_number'（貸出）貸出時刻
-                    cmb047ZALVANO010F010.Enabled = False          ' （貸出）貸出担当
-                    cmb050ZALVANO010F010.Enabled = False          '（貸出）貸出元1
-                    cmb053ZALVANO010F010.Enabled = False          '（貸出）貸出元2
-                    btn055ZALVANO010F010.Enabled = False          '（貸出）貸出元を追加
-                    cmb056ZALVANO010F010.Enabled = False          '（貸出）貸出部室
-                    dte061ZALVANO010F010.Enabled = False          'BT_Date  '（貸出）部室貸出日
-                    nud063ZALVANO010F010.Enabled = False          'BT_number'（貸出）部室貸出時刻
-                    cmb064ZALVANO010F010.Enabled = False          '（貸出）部室貸出担当
-                    cmb066ZALVANO010F010.Enabled = False          '（貸出）一次保管場所
-                    rdo069ZALVANO010F010.Enabled = False          '（返却）返却有 
-                    rdo070ZALVANO010F010.Enabled = False          '（返却）返却無
-                    btn071ZALVANO010F010.Enabled = False          '（返却）返却期限を設定
-                    cmb072ZALVANO010F010.Enabled = False          '（返却）返却担当
-                    dte075ZALVANO010F010.Enabled = False          'BT_Date  '（返却）返却期限
-                    dte080ZALVANO010F010.Enabled = False          'BT_Date  '（受領）受領日
-                    nud082ZALVANO010F010.Enabled = False          'BT_number'（受領）受領時刻
-                    cmb083ZALVANO010F010.Enabled = False          '（受領）受領担当
-                    cmb085ZALVANO010F010.Enabled = False          '（受領）二次保管場所
-                    dte091ZALVANO010F010.Enabled = False          'BT_Date  '（返却）返却日
-                    nud093ZALVANO010F010.Enabled = False          'BT_number'（返却）返却時刻
-                    cmb094ZALVANO010F010.Enabled = False          '（返却）返却担当
-                    cmb096ZALVANO010F010.Enabled = False          '（返却）三次保管場所
-                    dte102ZALVANO010F010.Enabled = False          'BT_Date  '（処分）処分日
-                    nud104ZALVANO010F010.Enabled = False          'BT_number'（処分）処分時刻
-                    cmb105ZALVANO010F010.Enabled = False          '（処分）処分担当
-                    cmb107ZALVANO010F010.Enabled = False          '（処分）処分先
-                    btn114ZALVANO010F010.Enabled = False          '入力保証クリアボタン
-                    pnl117ZALVANO010F010.Enabled = True           '（登録）Panel
-                    grp124ZALVANO010F010.Enabled = True           ' フッターGroupBox
+                    dte043ZALVANO010F010.Enabled = False          'BT_Date  '（診療録）受領日
+                    nud045ZALVANO010F010.Enabled = False          'BT_number'（診療録）数
+                    cmb047ZALVANO010F010.Enabled = False          ' （診療録）管理状況
+                    cmb050ZALVANO010F010.Enabled = False          '（診療録）保管場所
+                    cmb053ZALVANO010F010.Enabled = False          '（診療録）整理状況
+                    btn055ZALVANO010F010.Enabled = False          '受領者ボタン
+                    cmb056ZALVANO010F010.Enabled = False          '受領者
+                    dte061ZALVANO010F010.Enabled = False          'BT_Date  '（サマリ）受領日
+                    nud063ZALVANO010F010.Enabled = False          'BT_number'（サマリ）数
+                    cmb064ZALVANO010F010.Enabled = False          '（サマリ）管理状況
+                    cmb066ZALVANO010F010.Enabled = False          '（サマリ）保管場所
+                    rdo069ZALVANO010F010.Enabled = False          '（サマリ作成者）代表医師 
+                    rdo070ZALVANO010F010.Enabled = False          '（サマリ作成者）作成者指定
+                    btn071ZALVANO010F010.Enabled = False          '（サマリ作成者）作成者ボタン
+                    cmb072ZALVANO010F010.Enabled = False          '（サマリ作成者）作成者
+                    dte075ZALVANO010F010.Enabled = False          'BT_Date  '（サマリ）サマリ承認日
+                    dte080ZALVANO010F010.Enabled = False          'BT_Date  '（貸出物３）受領日
+                    nud082ZALVANO010F010.Enabled = False          'BT_number'（貸出物３）数
+                    cmb083ZALVANO010F010.Enabled = False          '（貸出物３）管理状況
+                    cmb085ZALVANO010F010.Enabled = False          '（貸出物３）保管場所
+                    dte091ZALVANO010F010.Enabled = False          'BT_Date  '（貸出物４）受領日
+                    nud093ZALVANO010F010.Enabled = False          'BT_number'（貸出物４）数
+                    cmb094ZALVANO010F010.Enabled = False          '（貸出物４）管理状況
+                    cmb096ZALVANO010F010.Enabled = False          '（貸出物４）保管場所
+                    dte102ZALVANO010F010.Enabled = False          'BT_Date  '（貸出物５）受領日
+                    nud104ZALVANO010F010.Enabled = False          'BT_number'（貸出物５）数
+                    cmb105ZALVANO010F010.Enabled = False          '（貸出物５）管理状況
+                    cmb107ZALVANO010F010.Enabled = False          '（貸出物５）保管場所
+                    btn114ZALVANO010F010.Enabled = False          '受領ボタン
+                    pnl117ZALVANO010F010.Enabled = True           '（受領一覧印刷）Panel
+                    grp124ZALVANO010F010.Enabled = True           ' （空白更新）GroupBox
                 Else                                                                    '選択行に超非同期中、更新中、更新完了更新エラーがない
-                    grp476ZALVANO010F010.Enabled = False          '（更新）GroupBox
-                    btn009ZALVANO010F010.Enabled = False          '追加ボタン
-                    btn010ZALVANO010F010.Enabled = False          '更新ボタン
-                    btn029ZALVANO010F010.Enabled = True           '前行コピーボタン
-                    btn030ZALVANO010F010.Enabled = True           '次行コピーボタン
-                    btn031ZALVANO010F010.Enabled = True           '３行移動ボタン 
-                    btn032ZALVANO010F010.Enabled = True           '一行挿入ボタン
-                    btn033ZALVANO010F010.Enabled = True           '仮登録クリアボタン
-                    dte043ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）貸出日
-                    nud045ZALVANO010F010.Enabled = True           'BT_number'（貸出）貸出時刻
-                    cmb047ZALVANO010F010.Enabled = True           ' （貸出）貸出担当
-                    cmb050ZALVANO010F010.Enabled = True           '（貸出）貸出元1
-                    cmb053ZALVANO010F010.Enabled = True           '（貸出）貸出元2
-                    btn055ZALVANO010F010.Enabled = True           '（貸出）貸出元を追加
-                    cmb056ZALVANO010F010.Enabled = True           '（貸出）貸出部室
-                    dte061ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）部室貸出日
-                    nud063ZALVANO010F010.Enabled = True           'BT_number'（貸出）部室貸出時刻
-                    cmb064ZALVANO010F010.Enabled = True           '（貸出）部室貸出担当
-                    cmb066ZALVANO010F010.Enabled = True           '（貸出）一次保管場所
-                    rdo069ZALVANO010F010.Enabled = True           '（返却）返却有 
-                    rdo070ZALVANO010F010.Enabled = True           '（返却）返却無
-                    btn071ZALVANO010F010.Enabled = True           '（返却）返却期限を設定
-                    cmb072ZALVANO010F010.Enabled = True           '（返却）返却担当
-                    dte075ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却期限
-                    dte080ZALVANO010F010.Enabled = True           'BT_Date  '（受領）受領日
-                    nud082ZALVANO010F010.Enabled = True           'BT_number'（受領）受領時刻
-                    cmb083ZALVANO010F010.Enabled = True           '（受領）受領担当
-                    cmb085ZALVANO010F010.Enabled = True           '（受領）二次保管場所
-                    dte091ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却日
-                    nud093ZALVANO010F010.Enabled = True           'BT_number'（返却）返却時刻
-                    cmb094ZALVANO010F010.Enabled = True           '（返却）返却担当
-                    cmb096ZALVANO010F010.Enabled = True           '（返却）三次保管場所
-                    dte102ZALVANO010F010.Enabled = True           'BT_Date  '（処分）処分日
-                    nud104ZALVANO010F010.Enabled = True           'BT_number'（処分）処分時刻
-                    cmb105ZALVANO010F010.Enabled = True           '（処分）処分担当
-                    cmb107ZALVANO010F010.Enabled = True           '（処分）処分先
-                    btn114ZALVANO010F010.Enabled = True           '入力保証クリアボタン
-                    pnl117ZALVANO010F010.Enabled = True           '（登録）Panel
-                    grp124ZALVANO010F010.Enabled = True           ' フッターGroupBox
+                    grp476ZALVANO010F010.Enabled = False          '（印刷へ）GroupBox
+                    btn009ZALVANO010F010.Enabled = False          '監査へボタン
+                    btn010ZALVANO010F010.Enabled = False          '貸出へボタン
+                    btn029ZALVANO010F010.Enabled = True           '全選択ボタン
+                    btn030ZALVANO010F010.Enabled = True           '全解除ボタン
+                    btn031ZALVANO010F010.Enabled = True           '並べ替えボタン 
+                    btn032ZALVANO010F010.Enabled = True           '選択外クリアボタン
+                    btn033ZALVANO010F010.Enabled = True           '全クリアボタン
+                    dte043ZALVANO010F010.Enabled = True           'BT_Date  '（診療録）受領日
+                    nud045ZALVANO010F010.Enabled = True           'BT_number'（診療録）数
+                    cmb047ZALVANO010F010.Enabled = True           ' （診療録）管理状況
+                    cmb050ZALVANO010F010.Enabled = True           '（診療録）保管場所
+                    cmb053ZALVANO010F010.Enabled = True           '（診療録）整理状況
+                    btn055ZALVANO010F010.Enabled = True           '受領者ボタン
+                    cmb056ZALVANO010F010.Enabled = True           '受領者
+                    dte061ZALVANO010F010.Enabled = True           'BT_Date  '（サマリ）受領日
+                    nud063ZALVANO010F010.Enabled = True           'BT_number'（サマリ）数
+                    cmb064ZALVANO010F010.Enabled = True           '（サマリ）管理状況
+                    cmb066ZALVANO010F010.Enabled = True           '（サマリ）保管場所
+                    rdo069ZALVANO010F010.Enabled = True           '（サマリ作成者）代表医師 
+                    rdo070ZALVANO010F010.Enabled = True           '（サマリ作成者）作成者指定
+                    btn071ZALVANO010F010.Enabled = True           '（サマリ作成者）作成者ボタン
+                    cmb072ZALVANO010F010.Enabled = True           '（サマリ作成者）作成者
+                    dte075ZALVANO010F010.Enabled = True           'BT_Date  '（サマリ）サマリ承認日
+                    dte080ZALVANO010F010.Enabled = True           'BT_Date  '（貸出物３）受領日
+                    nud082ZALVANO010F010.Enabled = True           'BT_number'（貸出物３）数
+                    cmb083ZALVANO010F010.Enabled = True           '（貸出物３）管理状況
+                    cmb085ZALVANO010F010.Enabled = True           '（貸出物３）保管場所
+                    dte091ZALVANO010F010.Enabled = True           'BT_Date  '（貸出物４）受領日
+                    nud093ZALVANO010F010.Enabled = True           'BT_number'（貸出物４）数
+                    cmb094ZALVANO010F010.Enabled = True           '（貸出物４）管理状況
+                    cmb096ZALVANO010F010.Enabled = True           '（貸出物４）保管場所
+                    dte102ZALVANO010F010.Enabled = True           'BT_Date  '（貸出物５）受領日
+                    nud104ZALVANO010F010.Enabled = True           'BT_number'（貸出物５）数
+                    cmb105ZALVANO010F010.Enabled = True           '（貸出物５）管理状況
+                    cmb107ZALVANO010F010.Enabled = True           '（貸出物５）保管場所
+                    btn114ZALVANO010F010.Enabled = True           '受領ボタン
+                    pnl117ZALVANO010F010.Enabled = True           '（受領一覧印刷）Panel
+                    grp124ZALVANO010F010.Enabled = True           ' （空白更新）GroupBox
                 End If
 
             Else                                                                                'Gridが空の場合
-                ' With no rows there is nothing to copy, move, update or register, so every row
-                ' operation, the registration panel and the footer are turned off. The entry
+                ' With no rows there is nothing to select, sort, receive or print, so every row
+                ' operation, the print panel and the blank-update group are turned off. The entry
                 ' fields stay enabled so input can be prepared before the first search.
-                grp476ZALVANO010F010.Enabled = False          '（更新）GroupBox
-                btn009ZALVANO010F010.Enabled = False          '追加ボタン
-                btn010ZALVANO010F010.Enabled = False          '更新ボタン
-                btn029ZALVANO010F010.Enabled = False          '前行コピーボタン
-                btn030ZALVANO010F010.Enabled = False          '次行コピーボタン
-                btn031ZALVANO010F010.Enabled = False          '３行移動ボタン 
-                btn032ZALVANO010F010.Enabled = False          '一行挿入ボタン
-                btn033ZALVANO010F010.Enabled = False          '仮登録クリアボタン
-                dte043ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）貸出日
-                nud045ZALVANO010F010.Enabled = True           'BT_number'（貸出）貸出時刻
-                cmb047ZALVANO010F010.Enabled = True           ' （貸出）貸出担当
-                cmb050ZALVANO010F010.Enabled = True           '（貸出）貸出元1
-                cmb053ZALVANO010F010.Enabled = True           '（貸出）貸出元2
-                btn055ZALVANO010F010.Enabled = True           '（貸出）貸出元を追加
-                cmb056ZALVANO010F010.Enabled = True           '（貸出）貸出部室
-                dte061ZALVANO010F010.Enabled = True           'BT_Date  '（貸出）部室貸出日
-                nud063ZALVANO010F010.Enabled = True           'BT_number'（貸出）部室貸出時刻
-                cmb064ZALVANO010F010.Enabled = True           '（貸出）部室貸出担当
-                cmb066ZALVANO010F010.Enabled = True           '（貸出）一次保管場所
-                rdo069ZALVANO010F010.Enabled = True           '（返却）返却有 
-                rdo070ZALVANO010F010.Enabled = True           '（返却）返却無
-                btn071ZALVANO010F010.Enabled = True           '（返却）返却期限を設定
-                cmb072ZALVANO010F010.Enabled = True           '（返却）返却担当
-                dte075ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却期限
-                dte080ZALVANO010F010.Enabled = True           'BT_Date  '（受領）受領日
-                nud082ZALVANO010F010.Enabled = True           'BT_number'（受領）受領時刻
-                cmb083ZALVANO010F010.Enabled = True           '（受領）受領担当
-                cmb085ZALVANO010F010.Enabled = True           '（受領）二次保管場所
-                dte091ZALVANO010F010.Enabled = True           'BT_Date  '（返却）返却日
-                nud093ZALVANO010F010.Enabled = True           'BT_number'（返却）返却時刻
-                cmb094ZALVANO010F010.Enabled = True           '（返却）返却担当
-                cmb096ZALVANO010F010.Enabled = True           '（返却）三次保管場所
-                dte102ZALVANO010F010.Enabled = True           'BT_Date  '（処分）処分日
-                nud104ZALVANO010F010.Enabled = True           'BT_number'（処分）処分時刻
-                cmb105ZALVANO010F010.Enabled = True           '（処分）処分担当
-                cmb107ZALVANO010F010.Enabled = True           '（処分）処分先
-                btn114ZALVANO010F010.Enabled = False          '入力保証クリアボタン
-                pnl117ZALVANO010F010.Enabled = False          '（登録）Panel
-                grp124ZALVANO010F010.Enabled = False          'フッターGroupBox
+                grp476ZALVANO010F010.Enabled = False          '（印刷へ）GroupBox
+                btn009ZALVANO010F010.Enabled = False          '監査へボタン
+                btn010ZALVANO010F010.Enabled = False          '貸出へボタン
+                btn029ZALVANO010F010.Enabled = False          '全選択ボタン
+                btn030ZALVANO010F010.Enabled = False          '全解除ボタン
+                btn031ZALVANO010F010.Enabled = False          '並べ替えボタン 
+                btn032ZALVANO010F010.Enabled = False          '選択外クリアボタン
+                btn033ZALVANO010F010.Enabled = False          '全クリアボタン
+                dte043ZALVANO010F010.Enabled = True           'BT_Date  '（診療録）受領日
+                nud045ZALVANO010F010.Enabled = True           'BT_number'（診療録）数
+                cmb047ZALVANO010F010.Enabled = True           ' （診療録）管理状況
+                cmb050ZALVANO010F010.Enabled = True           '（診療録）保管場所
+                cmb053ZALVANO010F010.Enabled = True           '（診療録）整理状況
+                btn055ZALVANO010F010.Enabled = True           '受領者ボタン
+                cmb056ZALVANO010F010.Enabled = True           '受領者
+                dte061ZALVANO010F010.Enabled = True           'BT_Date  '（サマリ）受領日
+                nud063ZALVANO010F010.Enabled = True           'BT_number'（サマリ）数
+                cmb064ZALVANO010F010.Enabled = True           '（サマリ）管理状況
+                cmb066ZALVANO010F010.Enabled = True           '（サマリ）保管場所
+                rdo069ZALVANO010F010.Enabled = True           '（サマリ作成者）代表医師 
+                rdo070ZALVANO010F010.Enabled = True           '（サマリ作成者）作成者指定
+                btn071ZALVANO010F010.Enabled = True           '（サマリ作成者）作成者ボタン
+                cmb072ZALVANO010F010.Enabled = True           '（サマリ作成者）作成者
+                dte075ZALVANO010F010.Enabled = True           'BT_Date  '（サマリ）サマリ承認日
+                dte080ZALVANO010F010.Enabled = True           'BT_Date  '（貸出物３）受領日
+                nud082ZALVANO010F010.Enabled = True           'BT_number'（貸出物３）数
+                cmb083ZALVANO010F010.Enabled = True           '（貸出物３）管理状況
+                cmb085ZALVANO010F010.Enabled = True           '（貸出物３）保管場所
+                dte091ZALVANO010F010.Enabled = True           'BT_Date  '（貸出物４）受領日
+                nud093ZALVANO010F010.Enabled = True           'BT_number'（貸出物４）数
+                cmb094ZALVANO010F010.Enabled = True           '（貸出物４）管理状況
+                cmb096ZALVANO010F010.Enabled = True           '（貸出物４）保管場所
+                dte102ZALVANO010F010.Enabled = True           'BT_Date  '（貸出物５）受領日
+                nud104ZALVANO010F010.Enabled = True           'BT_number'（貸出物５）数
+                cmb105ZALVANO010F010.Enabled = True           '（貸出物５）管理状況
+                cmb107ZALVANO010F010.Enabled = True           '（貸出物５）保管場所
+                btn114ZALVANO010F010.Enabled = False          '受領ボタン
+                pnl117ZALVANO010F010.Enabled = False          '（受領一覧印刷）Panel
+                grp124ZALVANO010F010.Enabled = False          '（空白更新）GroupBox
             End If
 
         Catch ex As Exception
