@@ -27,7 +27,7 @@ Partial Public Class ZALVANO010F010
             pdtMTM_LendItem_Arg_Status = cliMTM_LendItem_Arg_Status.getAll
             pdtMTM_LendItem_KeepLct = cliMTM_LendItem_KeepLct.getAll
 
-            ' 貸借情報
+            ' 診療録情報
             If lbl039ZALVANO010F010.Visible Then
                 ' Today's date is set as text with no time part. In a .NET custom format the "/"
                 ' becomes the current culture's date separator, so the text is not always
@@ -47,17 +47,17 @@ Partial Public Class ZALVANO010F010
                 cliCom.setComboValue(cmb056ZALVANO010F010, _userID)
                 nud299ZALVANO010F010.ResetText()
             End If
-            ' 体温計情報
+            ' サマリ情報
             If lbl058ZALVANO010F010.Visible Then
                 dte061ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud063ZALVANO010F010.Value = 1
-                ' Same receipt defaults as above, for the thermometer's own status and place
+                ' Same receipt defaults as above, for the summary's own status and place
                 ' combos.
                 cliCom.setComboValue(cmb064ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.Summary, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
                 cliCom.setComboValue(cmb066ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.Summary, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud317ZALVANO010F010.ResetText()
             End If
-            ' 血圧計情報
+            ' 貸出物３情報
             If pnl076ZALVANO010F010.Visible Then
                 dte080ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud082ZALVANO010F010.Value = 1
@@ -65,7 +65,7 @@ Partial Public Class ZALVANO010F010
                 cliCom.setComboValue(cmb085ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.LendItem3, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud336ZALVANO010F010.ResetText()
             End If
-            ' 聴診器情報
+            ' 貸出物４情報
             If pnl087ZALVANO010F010.Visible Then
                 dte091ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud093ZALVANO010F010.Value = 1
@@ -73,7 +73,7 @@ Partial Public Class ZALVANO010F010
                 cliCom.setComboValue(cmb096ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.LendItem4, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))
                 nud347ZALVANO010F010.ResetText()
             End If
-            ' 消毒用ガーゼ情報
+            ' 貸出物５情報
             If pnl098ZALVANO010F010.Visible Then
                 dte102ZALVANO010F010.DateValue = Now.ToString("yyyy/MM/dd")
                 nud104ZALVANO010F010.Value = 1
@@ -167,7 +167,7 @@ Partial Public Class ZALVANO010F010
                 cmb451ZALVANO010F010.DataSource = pdtDept_Inspect
                 cmb451ZALVANO010F010.setDropDownWidth()
 
-                ' 麻酔
+                ' 診療録
                 drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.MedicalRecord)
                 ' The status and place lists of an item kind are filled only when parLendItem has
                 ' a record for that kind with a non-empty name. Otherwise both combos keep
@@ -191,7 +191,7 @@ Partial Public Class ZALVANO010F010
                 End If
 
 
-                ' 体温計
+                ' サマリ
                 drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.Summary)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
@@ -211,7 +211,7 @@ Partial Public Class ZALVANO010F010
                     cmb320ZALVANO010F010.setDropDownWidth()
                 End If
 
-                '血圧計
+                '貸出物３
                 drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem3)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
@@ -231,7 +231,7 @@ Partial Public Class ZALVANO010F010
                     cmb339ZALVANO010F010.setDropDownWidth()
                 End If
 
-                '聴診器
+                '貸出物４
                 drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem4)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
@@ -251,7 +251,7 @@ Partial Public Class ZALVANO010F010
                     cmb350ZALVANO010F010.setDropDownWidth()
                 End If
 
-                '消毒用ガーゼ
+                '貸出物５
                 drowLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, clsConst.Enum_Lenditem.LendItem5)
                 If Not drowLendItem Is Nothing AndAlso _
                     Not String.IsNullOrEmpty(drowLendItem.LENDITEM_NM) Then
