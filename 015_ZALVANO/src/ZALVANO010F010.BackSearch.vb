@@ -113,63 +113,63 @@ Partial Public Class ZALVANO010F010
 
                     '検索ボタン押下後
                     '更新後
-                    btn220ZALVANO010F010.Enabled = True '選択
-                    btn221ZALVANO010F010.Enabled = True '取消
+                    btn220ZALVANO010F010.Enabled = True '貸出へ
+                    btn221ZALVANO010F010.Enabled = True 'サマリ受領へ
                     btn232ZALVANO010F010.Enabled = False '全選択
-                    btn233ZALVANO010F010.Enabled = False '全取消
-                    btn234ZALVANO010F010.Enabled = True '前頁
-                    btn235ZALVANO010F010.Enabled = False '先頭
-                    btn236ZALVANO010F010.Enabled = True '次頁
-                    dte243ZALVANO010F010.Enabled = False '問合日付
-                    btn244ZALVANO010F010.Enabled = False '問合者
-                    cmb245ZALVANO010F010.Enabled = False '問合先
-                    btn247ZALVANO010F010.Enabled = False 'メール送信
-                    pnl250ZALVANO010F010.Enabled = True  '機器画像
-                    grp257ZALVANO010F010.Enabled = True  '機器一覧
+                    btn233ZALVANO010F010.Enabled = False '全解除
+                    btn234ZALVANO010F010.Enabled = True '並べ替え
+                    btn235ZALVANO010F010.Enabled = False '選択外クリア
+                    btn236ZALVANO010F010.Enabled = True '全クリア
+                    dte243ZALVANO010F010.Enabled = False '返却日
+                    btn244ZALVANO010F010.Enabled = False '返却取扱者ボタン
+                    cmb245ZALVANO010F010.Enabled = False '返却取扱者
+                    btn247ZALVANO010F010.Enabled = False '返却
+                    pnl250ZALVANO010F010.Enabled = True  '返却一覧印刷
+                    grp257ZALVANO010F010.Enabled = True  '氏名有無
 
                 Else
 
-                    ' Rows exist but the flag check failed, so all-select, all-clear, inquiry
-                    ' entry and mail are enabled, while the image panel and the device list stay
-                    ' locked.
-                    btn220ZALVANO010F010.Enabled = False '選択
-                    btn221ZALVANO010F010.Enabled = False '取消
+                    ' Rows exist but the flag check failed, so select, sort, clearing, the return
+                    ' date, handler and return button are enabled, while the print panel and the
+                    ' name option stay locked.
+                    btn220ZALVANO010F010.Enabled = False '貸出へ
+                    btn221ZALVANO010F010.Enabled = False 'サマリ受領へ
                     btn232ZALVANO010F010.Enabled = True '全選択
-                    btn233ZALVANO010F010.Enabled = True '全取消
-                    btn234ZALVANO010F010.Enabled = True '前頁
-                    btn235ZALVANO010F010.Enabled = True '先頭
-                    btn236ZALVANO010F010.Enabled = True '次頁
+                    btn233ZALVANO010F010.Enabled = True '全解除
+                    btn234ZALVANO010F010.Enabled = True '並べ替え
+                    btn235ZALVANO010F010.Enabled = True '選択外クリア
+                    btn236ZALVANO010F010.Enabled = True '全クリア
 
-                    dte243ZALVANO010F010.Enabled = True  '問合日付
-                    btn244ZALVANO010F010.Enabled = True  '問合者
-                    cmb245ZALVANO010F010.Enabled = True  '問合先
+                    dte243ZALVANO010F010.Enabled = True  '返却日
+                    btn244ZALVANO010F010.Enabled = True  '返却取扱者ボタン
+                    cmb245ZALVANO010F010.Enabled = True  '返却取扱者
 
-                    btn247ZALVANO010F010.Enabled = True  'メール送信
-                    pnl250ZALVANO010F010.Enabled = False '機器画像
-                    grp257ZALVANO010F010.Enabled = False  '機器一覧
+                    btn247ZALVANO010F010.Enabled = True  '返却
+                    pnl250ZALVANO010F010.Enabled = False '返却一覧印刷
+                    grp257ZALVANO010F010.Enabled = False  '氏名有無
 
                 End If
 
             Else
 
                 '初期表示後
-                btn220ZALVANO010F010.Enabled = False '選択
-                btn221ZALVANO010F010.Enabled = False '取消
+                btn220ZALVANO010F010.Enabled = False '貸出へ
+                btn221ZALVANO010F010.Enabled = False 'サマリ受領へ
                 btn232ZALVANO010F010.Enabled = False '全選択
-                btn233ZALVANO010F010.Enabled = False '全取消
-                ' With no rows, paging and selection are off, but the inquiry date, person and
-                ' destination stay editable.
-                btn234ZALVANO010F010.Enabled = False '前頁
-                btn235ZALVANO010F010.Enabled = False '先頭
-                btn236ZALVANO010F010.Enabled = False '次頁
+                btn233ZALVANO010F010.Enabled = False '全解除
+                ' With no rows, sorting and selection are off, but the return date and the
+                ' return handler stay editable.
+                btn234ZALVANO010F010.Enabled = False '並べ替え
+                btn235ZALVANO010F010.Enabled = False '選択外クリア
+                btn236ZALVANO010F010.Enabled = False '全クリア
 
-                dte243ZALVANO010F010.Enabled = True  '問合日付
-                btn244ZALVANO010F010.Enabled = True  '問合者
-                cmb245ZALVANO010F010.Enabled = True  '問合先
+                dte243ZALVANO010F010.Enabled = True  '返却日
+                btn244ZALVANO010F010.Enabled = True  '返却取扱者ボタン
+                cmb245ZALVANO010F010.Enabled = True  '返却取扱者
 
-                btn247ZALVANO010F010.Enabled = False  'メール送信
-                pnl250ZALVANO010F010.Enabled = False '機器画像
-                grp257ZALVANO010F010.Enabled = False   '機器一覧
+                btn247ZALVANO010F010.Enabled = False  '返却
+                pnl250ZALVANO010F010.Enabled = False '返却一覧印刷
+                grp257ZALVANO010F010.Enabled = False   '氏名有無
 
             End If
 
