@@ -31,7 +31,7 @@ Partial Public Class ZALVANO010F010
             If Not dgv038ZALVANO010F010.Rows Is Nothing AndAlso dgv038ZALVANO010F010.Rows.Count > 0 Then  'Gridが空でない場合
                 ' When this check is True, every entry field is locked. Only the to-print group,
                 ' the to-audit and to-lend buttons, sort, clear-all, the print panel and the
-                ' blank-update group stay usable. Select, deselect, clear-unselected and the
+                ' name option stay usable. Select, deselect, clear-unselected and the
                 ' receipt button are turned off in this state.
                 If chkUpdatedOrAlreadyUpdateOrUpdatedError(dgv038ZALVANO010F010, C_COL_RECEIPT_SELECTED) Then    '選択行に超非同期中、更新中、更新完了更新エラーがある
                     grp476ZALVANO010F010.Enabled = True           '（印刷へ）GroupBox
@@ -73,7 +73,7 @@ Partial Public Class ZALVANO010F010
                     cmb107ZALVANO010F010.Enabled = False          '（貸出物５）保管場所
                     btn114ZALVANO010F010.Enabled = False          '受領ボタン
                     pnl117ZALVANO010F010.Enabled = True           '（受領一覧印刷）Panel
-                    grp124ZALVANO010F010.Enabled = True           ' （空白更新）GroupBox
+                    grp124ZALVANO010F010.Enabled = True           ' （氏名有無）GroupBox
                 Else                                                                    '選択行に超非同期中、更新中、更新完了更新エラーがない
                     grp476ZALVANO010F010.Enabled = False          '（印刷へ）GroupBox
                     btn009ZALVANO010F010.Enabled = False          '監査へボタン
@@ -113,12 +113,12 @@ Partial Public Class ZALVANO010F010
                     cmb107ZALVANO010F010.Enabled = True           '（貸出物５）保管場所
                     btn114ZALVANO010F010.Enabled = True           '受領ボタン
                     pnl117ZALVANO010F010.Enabled = True           '（受領一覧印刷）Panel
-                    grp124ZALVANO010F010.Enabled = True           ' （空白更新）GroupBox
+                    grp124ZALVANO010F010.Enabled = True           ' （氏名有無）GroupBox
                 End If
 
             Else                                                                                'Gridが空の場合
                 ' With no rows there is nothing to select, sort, receive or print, so every row
-                ' operation, the print panel and the blank-update group are turned off. The entry
+                ' operation, the print panel and the name option are turned off. The entry
                 ' fields stay enabled so input can be prepared before the first search.
                 grp476ZALVANO010F010.Enabled = False          '（印刷へ）GroupBox
                 btn009ZALVANO010F010.Enabled = False          '監査へボタン
@@ -158,7 +158,7 @@ Partial Public Class ZALVANO010F010
                 cmb107ZALVANO010F010.Enabled = True           '（貸出物５）保管場所
                 btn114ZALVANO010F010.Enabled = False          '受領ボタン
                 pnl117ZALVANO010F010.Enabled = False          '（受領一覧印刷）Panel
-                grp124ZALVANO010F010.Enabled = False          '（空白更新）GroupBox
+                grp124ZALVANO010F010.Enabled = False          '（氏名有無）GroupBox
             End If
 
         Catch ex As Exception
