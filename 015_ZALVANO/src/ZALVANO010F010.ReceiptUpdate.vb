@@ -570,50 +570,50 @@ Partial Public Class ZALVANO010F010
                         ' Once rows are processed, the per-item entry fields are locked so they
                         ' cannot be changed under those results. Right after a prepare run, btn133
                         ' and btn134 are locked too.
-                        btn133ZALVANO010F010.Enabled = False '準備
-                        btn134ZALVANO010F010.Enabled = False '準備解除
+                        btn133ZALVANO010F010.Enabled = False '返却へ
+                        btn134ZALVANO010F010.Enabled = False '貸出更新へ
                     Else
-                        btn133ZALVANO010F010.Enabled = True '準備
-                        btn134ZALVANO010F010.Enabled = True '準備解除
+                        btn133ZALVANO010F010.Enabled = True '返却へ
+                        btn134ZALVANO010F010.Enabled = True '貸出更新へ
                     End If
 
-                    btn153ZALVANO010F010.Enabled = False '日付全クリア
-                    btn154ZALVANO010F010.Enabled = False '職員全クリア
-                    btn155ZALVANO010F010.Enabled = True  '処理全クリア
-                    btn156ZALVANO010F010.Enabled = False '管理Stに入力済日付をセットする
-                    btn157ZALVANO010F010.Enabled = True '予約解除
-                    cmb164ZALVANO010F010.Enabled = False 'ステータス
-                    cmb176ZALVANO010F010.Enabled = False '取り込み確認
-                    dte167ZALVANO010F010.Enabled = False '受領日
-                    dte179ZALVANO010F010.Enabled = False '貸出日
-                    btn168ZALVANO010F010.Enabled = False '貸出先部署クリア
-                    cmb169ZALVANO010F010.Enabled = False '貸出先部署
-                    txt170ZALVANO010F010.Enabled = False '貸出先部署備考
-                    cmb172ZALVANO010F010.Enabled = False '貸出先職員
-                    btn180ZALVANO010F010.Enabled = False '置き場所クリア
-                    cmb181ZALVANO010F010.Enabled = False '置き場所
-                    txt182ZALVANO010F010.Enabled = False '置き場所備考
-                    cmb184ZALVANO010F010.Enabled = False '貸出担当者
-                    txt187ZALVANO010F010.Enabled = False '貸主
-                    btn188ZALVANO010F010.Enabled = False '貸主職員クリア
-                    cmb189ZALVANO010F010.Enabled = False '貸主職員
-                    btn191ZALVANO010F010.Enabled = False '一覧表示行クリア
+                    btn153ZALVANO010F010.Enabled = False '全選択
+                    btn154ZALVANO010F010.Enabled = False '全解除
+                    btn155ZALVANO010F010.Enabled = True  '並べ替え
+                    btn156ZALVANO010F010.Enabled = False '選択外クリア
+                    btn157ZALVANO010F010.Enabled = True '全クリア
+                    cmb164ZALVANO010F010.Enabled = False '貸出目的
+                    cmb176ZALVANO010F010.Enabled = False '貸出場所
+                    dte167ZALVANO010F010.Enabled = False '貸出日
+                    dte179ZALVANO010F010.Enabled = False '返却予定日
+                    btn168ZALVANO010F010.Enabled = False '借用者ボタン
+                    cmb169ZALVANO010F010.Enabled = False '借用者
+                    txt170ZALVANO010F010.Enabled = False '借用者氏名
+                    cmb172ZALVANO010F010.Enabled = False '借用者部門
+                    btn180ZALVANO010F010.Enabled = False '帯出者ボタン
+                    cmb181ZALVANO010F010.Enabled = False '帯出者
+                    txt182ZALVANO010F010.Enabled = False '帯出者氏名
+                    cmb184ZALVANO010F010.Enabled = False '帯出者部門
+                    txt187ZALVANO010F010.Enabled = False 'コメント
+                    btn188ZALVANO010F010.Enabled = False '貸出取扱者ボタン
+                    cmb189ZALVANO010F010.Enabled = False '貸出取扱者
+                    btn191ZALVANO010F010.Enabled = False '貸出情報クリア
                     If pStatus = Enum_ExecStatusLend.eLendPrepare Then
-                        btn192ZALVANO010F010.Enabled = False  '貸出準備
-                        btn492ZALVANO010F010.Enabled = False  '準備解除
+                        btn192ZALVANO010F010.Enabled = False  '貸出
+                        btn492ZALVANO010F010.Enabled = False  '貸出準備
                         pnl195ZALVANO010F010.Enabled = False
                         pnl208ZALVANO010F010.Enabled = False
-                        chk491ZALVANO010F010.Enabled = False '予約時所定数指定チェックボックス
+                        chk491ZALVANO010F010.Enabled = False '未処理分も含むチェックボックス
                     Else
-                        btn192ZALVANO010F010.Enabled = True  '貸出準備
+                        btn192ZALVANO010F010.Enabled = True  '貸出
                         ' btn492 stays disabled in this state whatever pStatus is.
-                        btn492ZALVANO010F010.Enabled = False  '準備解除
+                        btn492ZALVANO010F010.Enabled = False  '貸出準備
                         pnl195ZALVANO010F010.Enabled = True
                         pnl208ZALVANO010F010.Enabled = True
-                        chk491ZALVANO010F010.Enabled = True '予約時所定数指定チェックボックス
+                        chk491ZALVANO010F010.Enabled = True '未処理分も含むチェックボックス
                     End If
-                    pnl200ZALVANO010F010.Enabled = True 'テキスト備考パネル
-                    grp211ZALVANO010F010.Enabled = True 'チェックボックスパネル
+                    pnl200ZALVANO010F010.Enabled = True '貸出一覧印刷パネル
+                    grp211ZALVANO010F010.Enabled = True '氏名有無パネル
 
                     ' After processing, barcode mode is not kept. The label goes back to the slip
                     ' mode and the mask is reapplied to match. setMaskMode_Lend also moves focus
@@ -628,50 +628,50 @@ Partial Public Class ZALVANO010F010
                     If pStatus = Enum_ExecStatusLend.eLendPrepare Then
                         ' This is the reverse of the processed-rows case: btn133 and btn134 are
                         ' enabled only when the last run was a prepare.
-                        btn133ZALVANO010F010.Enabled = True '準備
-                        btn134ZALVANO010F010.Enabled = True '準備解除
+                        btn133ZALVANO010F010.Enabled = True '返却へ
+                        btn134ZALVANO010F010.Enabled = True '貸出更新へ
                     Else
-                        btn133ZALVANO010F010.Enabled = False '準備
-                        btn134ZALVANO010F010.Enabled = False '準備解除
+                        btn133ZALVANO010F010.Enabled = False '返却へ
+                        btn134ZALVANO010F010.Enabled = False '貸出更新へ
                     End If
 
-                    btn153ZALVANO010F010.Enabled = True  '日付全クリア
-                    btn154ZALVANO010F010.Enabled = True  '職員全クリア
-                    btn155ZALVANO010F010.Enabled = True  '処理全クリア
-                    btn156ZALVANO010F010.Enabled = True  '管理Stに入力済日付をセットする
-                    btn157ZALVANO010F010.Enabled = True  '予約解除
-                    cmb164ZALVANO010F010.Enabled = True 'ステータス
-                    cmb176ZALVANO010F010.Enabled = True '取り込み確認
-                    dte167ZALVANO010F010.Enabled = True '受領日
-                    dte179ZALVANO010F010.Enabled = True '貸出日
-                    btn168ZALVANO010F010.Enabled = True '貸出先部署クリア
-                    cmb169ZALVANO010F010.Enabled = True '貸出先部署
-                    txt170ZALVANO010F010.Enabled = True '貸出先部署備考
-                    cmb172ZALVANO010F010.Enabled = True '貸出先職員
-                    btn180ZALVANO010F010.Enabled = True  '置き場所クリア
-                    cmb181ZALVANO010F010.Enabled = True  '置き場所
-                    txt182ZALVANO010F010.Enabled = True  '置き場所備考
-                    cmb184ZALVANO010F010.Enabled = True '貸出担当者
-                    txt187ZALVANO010F010.Enabled = True '貸主
-                    btn188ZALVANO010F010.Enabled = True  '貸主職員クリア
-                    cmb189ZALVANO010F010.Enabled = True '貸主職員
-                    btn191ZALVANO010F010.Enabled = True '一覧表示行クリア
+                    btn153ZALVANO010F010.Enabled = True  '全選択
+                    btn154ZALVANO010F010.Enabled = True  '全解除
+                    btn155ZALVANO010F010.Enabled = True  '並べ替え
+                    btn156ZALVANO010F010.Enabled = True  '選択外クリア
+                    btn157ZALVANO010F010.Enabled = True  '全クリア
+                    cmb164ZALVANO010F010.Enabled = True '貸出目的
+                    cmb176ZALVANO010F010.Enabled = True '貸出場所
+                    dte167ZALVANO010F010.Enabled = True '貸出日
+                    dte179ZALVANO010F010.Enabled = True '返却予定日
+                    btn168ZALVANO010F010.Enabled = True '借用者ボタン
+                    cmb169ZALVANO010F010.Enabled = True '借用者
+                    txt170ZALVANO010F010.Enabled = True '借用者氏名
+                    cmb172ZALVANO010F010.Enabled = True '借用者部門
+                    btn180ZALVANO010F010.Enabled = True  '帯出者ボタン
+                    cmb181ZALVANO010F010.Enabled = True  '帯出者
+                    txt182ZALVANO010F010.Enabled = True  '帯出者氏名
+                    cmb184ZALVANO010F010.Enabled = True '帯出者部門
+                    txt187ZALVANO010F010.Enabled = True 'コメント
+                    btn188ZALVANO010F010.Enabled = True  '貸出取扱者ボタン
+                    cmb189ZALVANO010F010.Enabled = True '貸出取扱者
+                    btn191ZALVANO010F010.Enabled = True '貸出情報クリア
                     ' Right after a prepare run, btn192 and btn492 stay locked until the list
                     ' changes state again.
                     If pStatus = Enum_ExecStatusLend.eLendPrepare Then
-                        btn192ZALVANO010F010.Enabled = False  '貸出準備
-                        btn492ZALVANO010F010.Enabled = False  '準備解除
+                        btn192ZALVANO010F010.Enabled = False  '貸出
+                        btn492ZALVANO010F010.Enabled = False  '貸出準備
                     Else
-                        btn192ZALVANO010F010.Enabled = True   '貸出準備
-                        btn492ZALVANO010F010.Enabled = True   '準備解除
+                        btn192ZALVANO010F010.Enabled = True   '貸出
+                        btn492ZALVANO010F010.Enabled = True   '貸出準備
                     End If
 
                     pnl195ZALVANO010F010.Enabled = False
-                    pnl200ZALVANO010F010.Enabled = False 'テキスト備考パネル
+                    pnl200ZALVANO010F010.Enabled = False '貸出一覧印刷パネル
                     pnl208ZALVANO010F010.Enabled = False
-                    chk491ZALVANO010F010.Enabled = False '予約時所定数指定チェックボックス
+                    chk491ZALVANO010F010.Enabled = False '未処理分も含むチェックボックス
 
-                    grp211ZALVANO010F010.Enabled = False 'チェックボックスパネル
+                    grp211ZALVANO010F010.Enabled = False '氏名有無パネル
 
                 End If
             Else
@@ -682,39 +682,39 @@ Partial Public Class ZALVANO010F010
                 '貸出時のマスクモード変更処理を行います
                 setMaskMode_Lend()
 
-                btn133ZALVANO010F010.Enabled = False '準備
-                btn134ZALVANO010F010.Enabled = False '準備解除
-                btn153ZALVANO010F010.Enabled = False '日付全クリア
-                btn154ZALVANO010F010.Enabled = False '職員全クリア
-                btn155ZALVANO010F010.Enabled = False '処理全クリア
-                btn156ZALVANO010F010.Enabled = False '管理Stに入力済日付をセットする
-                btn157ZALVANO010F010.Enabled = False '予約解除
+                btn133ZALVANO010F010.Enabled = False '返却へ
+                btn134ZALVANO010F010.Enabled = False '貸出更新へ
+                btn153ZALVANO010F010.Enabled = False '全選択
+                btn154ZALVANO010F010.Enabled = False '全解除
+                btn155ZALVANO010F010.Enabled = False '並べ替え
+                btn156ZALVANO010F010.Enabled = False '選択外クリア
+                btn157ZALVANO010F010.Enabled = False '全クリア
                 ' With an empty list the entry fields stay enabled so conditions can be set, but
                 ' every action button is locked because there are no rows to act on.
-                cmb164ZALVANO010F010.Enabled = True 'ステータス
-                cmb176ZALVANO010F010.Enabled = True '取り込み確認
-                dte167ZALVANO010F010.Enabled = True '受領日
-                dte179ZALVANO010F010.Enabled = True '貸出日
-                btn168ZALVANO010F010.Enabled = True '貸出先部署クリア
-                cmb169ZALVANO010F010.Enabled = True '貸出先部署
-                txt170ZALVANO010F010.Enabled = True '貸出先部署備考
-                cmb172ZALVANO010F010.Enabled = True '貸出先職員
-                btn180ZALVANO010F010.Enabled = True '置き場所クリア
-                cmb181ZALVANO010F010.Enabled = True '置き場所
-                txt182ZALVANO010F010.Enabled = True '置き場所備考
-                cmb184ZALVANO010F010.Enabled = True '貸出担当者
-                txt187ZALVANO010F010.Enabled = True '貸主
-                btn188ZALVANO010F010.Enabled = True '貸主職員クリア
-                cmb189ZALVANO010F010.Enabled = True '貸主職員
-                btn191ZALVANO010F010.Enabled = True '一覧表示行クリア
-                btn192ZALVANO010F010.Enabled = False '貸出準備
-                btn492ZALVANO010F010.Enabled = False '準備解除
+                cmb164ZALVANO010F010.Enabled = True '貸出目的
+                cmb176ZALVANO010F010.Enabled = True '貸出場所
+                dte167ZALVANO010F010.Enabled = True '貸出日
+                dte179ZALVANO010F010.Enabled = True '返却予定日
+                btn168ZALVANO010F010.Enabled = True '借用者ボタン
+                cmb169ZALVANO010F010.Enabled = True '借用者
+                txt170ZALVANO010F010.Enabled = True '借用者氏名
+                cmb172ZALVANO010F010.Enabled = True '借用者部門
+                btn180ZALVANO010F010.Enabled = True '帯出者ボタン
+                cmb181ZALVANO010F010.Enabled = True '帯出者
+                txt182ZALVANO010F010.Enabled = True '帯出者氏名
+                cmb184ZALVANO010F010.Enabled = True '帯出者部門
+                txt187ZALVANO010F010.Enabled = True 'コメント
+                btn188ZALVANO010F010.Enabled = True '貸出取扱者ボタン
+                cmb189ZALVANO010F010.Enabled = True '貸出取扱者
+                btn191ZALVANO010F010.Enabled = True '貸出情報クリア
+                btn192ZALVANO010F010.Enabled = False '貸出
+                btn492ZALVANO010F010.Enabled = False '貸出準備
                 pnl195ZALVANO010F010.Enabled = False
-                pnl200ZALVANO010F010.Enabled = False 'テキスト備考パネル
+                pnl200ZALVANO010F010.Enabled = False '貸出一覧印刷パネル
                 pnl208ZALVANO010F010.Enabled = False
-                chk491ZALVANO010F010.Enabled = False '予約時所定数指定チェックボックス
+                chk491ZALVANO010F010.Enabled = False '未処理分も含むチェックボックス
 
-                grp211ZALVANO010F010.Enabled = False 'チェックボックスパネル
+                grp211ZALVANO010F010.Enabled = False '氏名有無パネル
 
             End If
         Catch ex As Exception
