@@ -111,11 +111,11 @@ Partial Public Class ZALVANO010F010
             ' CBool(1) is True and CBool(0) is False.
             If CBool(iGridViewMode) Then
                 btn465ZALVANO010F010.Enabled = True    '全選択
-                btn466ZALVANO010F010.Enabled = True    '全選択解除
-                btn467ZALVANO010F010.Enabled = True    '条件1に全てコピー
-                btn468ZALVANO010F010.Enabled = True    '条件2に全てコピー
-                btn469ZALVANO010F010.Enabled = True    '条件3に全てコピー
-                btn475ZALVANO010F010.Enabled = True    '未監査全選択
+                btn466ZALVANO010F010.Enabled = True    '全解除
+                btn467ZALVANO010F010.Enabled = True    '並べ替え
+                btn468ZALVANO010F010.Enabled = True    '選択外クリア
+                btn469ZALVANO010F010.Enabled = True    '全クリア
+                btn475ZALVANO010F010.Enabled = True    '監査
             Else
                 btn465ZALVANO010F010.Enabled = False
                 btn466ZALVANO010F010.Enabled = False

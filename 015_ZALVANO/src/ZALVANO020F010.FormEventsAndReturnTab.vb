@@ -37,18 +37,18 @@ Partial Public Class ZALVANO020F010
             '******************************
             ' ボタン画像設定
             '******************************
-            btn057ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
-            btn061ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
-            btn062ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
-            btn068ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '再督促
-            btn069ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
-            btn070ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
-            btn129ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '再督促
-            btn130ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
-            btn131ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
-            btn174ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '再督促
-            btn175ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       '検索
-            btn176ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '削除
+            btn057ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       'プレビュー
+            btn061ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       'プレビュー
+            btn062ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '印刷
+            btn068ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '頭書き
+            btn069ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       'プレビュー
+            btn070ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '印刷
+            btn129ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '頭書き
+            btn130ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       'プレビュー
+            btn131ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '印刷
+            btn174ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.EditTable)      '頭書き
+            btn175ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.PrintPreview)       'プレビュー
+            btn176ZALVANO020F010.Image = cliBmp.getBmp(clsBmp.Enum_BmpType.Print)            '印刷
 
             '******************************
             ' コンボボックス設定
