@@ -254,28 +254,28 @@ Partial Public Class ZALVANO010F010
         log(clsSysMst.logLevel.NRM, "getKonzaiUpdate", "（更新）管理単位混在チェック処理")
 
         Try
-            ' The size 5 gives indexes 0 to 5, so every Enum_LendUnit value used here must lie in
+            ' The size 5 gives indexes 0 to 5, so every Enum_Lenditem value used here must lie in
             ' that range. The flags must match the ones built in getUnitUpdate.
             Dim arrchkCnt(5) As Integer
 
             If chk261ZALVANO010F010.Checked Then
-                '検体をチェックした場合
+                '診療録をチェックした場合
                 arrchkCnt(clsConst.Enum_Lenditem.MedicalRecord) = 1
             End If
             If chk262ZALVANO010F010.Checked Then
-                '輸血をチェックした場合
+                'サマリをチェックした場合
                 arrchkCnt(clsConst.Enum_Lenditem.Summary) = 1
             End If
             If chk263ZALVANO010F010.Checked Then
-                '看護をチェックした場合
+                '貸出物３をチェックした場合
                 arrchkCnt(clsConst.Enum_Lenditem.LendItem3) = 1
             End If
             If chk264ZALVANO010F010.Checked Then
-                '放射線をチェックした場合
+                '貸出物４をチェックした場合
                 arrchkCnt(clsConst.Enum_Lenditem.LendItem4) = 1
             End If
             If chk265ZALVANO010F010.Checked Then
-                '業務をチェックした場合
+                '貸出物５をチェックした場合
                 arrchkCnt(clsConst.Enum_Lenditem.LendItem5) = 1
             End If
 
@@ -300,23 +300,23 @@ Partial Public Class ZALVANO010F010
             Dim arrChkCnt(5) As Integer
 
             If chk261ZALVANO010F010.Checked Then
-                '検体をチェックした場合
+                '診療録をチェックした場合
                 arrChkCnt(clsConst.Enum_Lenditem.MedicalRecord) = 1
             End If
             If chk262ZALVANO010F010.Checked Then
-                '輸血をチェックした場合
+                'サマリをチェックした場合
                 arrChkCnt(clsConst.Enum_Lenditem.Summary) = 1
             End If
             If chk263ZALVANO010F010.Checked Then
-                '看護をチェックした場合
+                '貸出物３をチェックした場合
                 arrChkCnt(clsConst.Enum_Lenditem.LendItem3) = 1
             End If
             If chk264ZALVANO010F010.Checked Then
-                '放射線をチェックした場合
+                '貸出物４をチェックした場合
                 arrChkCnt(clsConst.Enum_Lenditem.LendItem4) = 1
             End If
             If chk265ZALVANO010F010.Checked Then
-                '業務をチェックした場合
+                '貸出物５をチェックした場合
                 arrChkCnt(clsConst.Enum_Lenditem.LendItem5) = 1
             End If
 

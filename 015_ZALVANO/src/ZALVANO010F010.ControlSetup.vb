@@ -90,12 +90,12 @@ Partial Public Class ZALVANO010F010
             Next
 
             'グリッドスタイル
-            setGridStyle(C_COL_RECEIPT_SELECTED, dgv038ZALVANO010F010)                              '受渡指示
-            setGridStyle(C_COL_LEND_SELECTED, dgv162ZALVANO010F010)                                 '貸出指示
-            setGridStyle(C_COL_BACK_SELECTED, dgv241ZALVANO010F010)                                 '戻入指示
-            setGridStyle(C_COL_UPDATE_SELECTED, dgv292ZALVANO010F010)                               '検体データ更新
-            setGridStyle(C_COL_LENDUPDATE_SELECTED, dgv397ZALVANO010F010)                           '貸出データ更新
-            setGridStyle(C_COL_INSPECT_SELECTED, dgv474ZALVANO010F010)                              '測定結果
+            setGridStyle(C_COL_RECEIPT_SELECTED, dgv038ZALVANO010F010)                              '受領一覧
+            setGridStyle(C_COL_LEND_SELECTED, dgv162ZALVANO010F010)                                 '貸出一覧
+            setGridStyle(C_COL_BACK_SELECTED, dgv241ZALVANO010F010)                                 '返却一覧
+            setGridStyle(C_COL_UPDATE_SELECTED, dgv292ZALVANO010F010)                               '更新一覧
+            setGridStyle(C_COL_LENDUPDATE_SELECTED, dgv397ZALVANO010F010)                           '貸出更新一覧
+            setGridStyle(C_COL_INSPECT_SELECTED, dgv474ZALVANO010F010)                              '監査一覧
             '病歴№
             rdo020ZALVANO010F010.Text = pstrByoreki_No_Title
             rdo144ZALVANO010F010.Text = pstrByoreki_No_Title

@@ -244,15 +244,15 @@ Partial Public Class ZALVANO010F010
                     chk007ZALVANO010F010.Checked) Then
                 addErrList("E0014", chk003ZALVANO010F010.Name, chk003ZALVANO010F010.Text, "貸出物", Nothing)     'Messageid "貸出物" 
             End If
-            '2)-(返却番号指定がある)-返却番号
+            '2)-(番号の種類ごと)-番号の必須チェック
             If String.IsNullOrEmpty(msk023ZALVANO010F010.Text) Then
-                If Me.rdo019ZALVANO010F010.Checked Then       '①返却
-                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '返却番号
-                ElseIf Me.rdo020ZALVANO010F010.Checked Then   '②処分返却
-                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo020ZALVANO010F010.Text, rdo020ZALVANO010F010.Text, Nothing)   '処分返却番号
-                ElseIf Me.rdo021ZALVANO010F010.Checked Then   '③処分
-                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '返却番号
-                ElseIf Me.rdo022ZALVANO010F010.Checked Then   '(返却番号指定がない)
+                If Me.rdo019ZALVANO010F010.Checked Then       '①患者番号
+                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '患者番号
+                ElseIf Me.rdo020ZALVANO010F010.Checked Then   '②病歴番号
+                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo020ZALVANO010F010.Text, rdo020ZALVANO010F010.Text, Nothing)   '病歴番号
+                ElseIf Me.rdo021ZALVANO010F010.Checked Then   '③患者番号＋入番
+                    addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '患者番号
+                ElseIf Me.rdo022ZALVANO010F010.Checked Then   '④バーコード
                     Return False
                 End If
             End If

@@ -71,7 +71,7 @@ Partial Public Class ZALVANO010F010
                                     datLendItm.LASTUPDUSER_CD = _userID
 
                                     Select Case drw.Item("LENDITEM_CD").ToString
-                                        Case clsConst.Enum_Lenditem.MedicalRecord '患者カルテ（病院）
+                                        Case clsConst.Enum_Lenditem.MedicalRecord '診療録
                                             ' With the count box empty, "0" is sent only when
                                             ' rdo366 is off. With rdo366 on, COUNT stays as the
                                             ' new object leaves it. The other item types below
@@ -96,7 +96,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm1(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.Summary '患者カルテ（患者）
+                                        Case clsConst.Enum_Lenditem.Summary 'サマリ
                                             If (String.IsNullOrEmpty(nud317ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -130,7 +130,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm2(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.LendItem3 '放射線診断レポート
+                                        Case clsConst.Enum_Lenditem.LendItem3 '貸出物３
                                             If (String.IsNullOrEmpty(nud336ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -148,7 +148,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm3(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.LendItem4 '内視鏡レポート
+                                        Case clsConst.Enum_Lenditem.LendItem4 '貸出物４
                                             If (String.IsNullOrEmpty(nud347ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"
@@ -166,7 +166,7 @@ Partial Public Class ZALVANO010F010
                                                 ret = cliLORRIRIA_LendItm.updLendItm4(cdb, datLendItm)
                                             End If
 
-                                        Case clsConst.Enum_Lenditem.LendItem5 '内視鏡写真
+                                        Case clsConst.Enum_Lenditem.LendItem5 '貸出物５
                                             If (String.IsNullOrEmpty(nud358ZALVANO010F010.Text) = True) Then
                                                 If rdo366ZALVANO010F010.Checked = False Then
                                                     datLendItm.COUNT = "0"

@@ -217,12 +217,12 @@ Partial Public Class ZALVANO010F010
                 ' The key conditions added here must match the parameters set in the loop below
                 ' for the same UNIT_CD. A UNIT_CD matching none of these cases adds no key
                 ' condition, so every unreceived summary with this lend item code is returned.
-                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)     '処方単位
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)     '患者単位
                     sLiRecSQL += " AND LI.PATIENT_NO = @PATIENT_NO"
-                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)    '出庫単位
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)    '入院単位
                     sLiRecSQL += " AND LI.PATIENT_NO = @PATIENT_NO"
                     sLiRecSQL += " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
-                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)     '品単位
+                Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)     '科歴単位
                     sLiRecSQL += " AND LI.PATIENT_NO = @PATIENT_NO"
                     sLiRecSQL += " AND LI.HSP_HISTORY_NO = @HSP_HISTORY_NO"
                     sLiRecSQL += " AND LI.CH_NO = @CH_NO"
@@ -283,10 +283,10 @@ Partial Public Class ZALVANO010F010
                                     ' Must declare exactly the parameters that the unit condition
                                     ' above put in the SQL. A missing one leaves the query
                                     ' referring to an undeclared parameter.
-                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)     '処方単位
+                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Patient)     '患者単位
                                         .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@PATIENT_NO", oSummaryOnly.strPatient_No)
-                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)    '出庫単位
+                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Hosp)    '入院単位
 
                                         .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@PATIENT_NO", oSummaryOnly.strPatient_No)
@@ -294,7 +294,7 @@ Partial Public Class ZALVANO010F010
                                         .setParamDa("@HSP_HISTORY_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@HSP_HISTORY_NO", oSummaryOnly.iHsp_History_No.ToString)
 
-                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)     '品単位
+                                    Case CStr(TELREMEX.clsConst.Enum_LendUnit.Each_Dept)     '科歴単位
                                         .setParamDa("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
                                         .setValDa("@PATIENT_NO", oSummaryOnly.strPatient_No)
 
