@@ -46,7 +46,7 @@ Partial Public Class ZALVANO010F010
                     ' Write permission takes precedence over read permission. If the user has
                     ' neither, clicking the patient number opens nothing.
                     If pbWrite = True Then
-                        ' A-3:MEN010F010：カルーセル画面起動
+                        ' MEN010F010：診療情報画面起動
                         nextForm(New MEN.MEN010F010( _
                                       dgv241ZALVANO010F010.CurrentRow.Cells(C_COL_BACK_PATIENT_NO).Value.ToString, _
                                       CInt(getRowData(dgv241ZALVANO010F010.CurrentRow, "HSP_HISTORY_NO").ToString), _

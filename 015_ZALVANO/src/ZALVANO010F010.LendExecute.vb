@@ -354,7 +354,7 @@ Partial Public Class ZALVANO010F010
                 Me.addErrList("E0005", Me.dgv162ZALVANO010F010.Name, "一覧")
             End If
 
-            ' 処方区分必須項目チェック 1:必須項目 0:任意項目
+            ' 貸出場所必須項目チェック 1:必須項目 0:任意項目
             If Me.pstrLct_Cd_Require = CStr(1) Then
                 If String.IsNullOrEmpty(cmb176ZALVANO010F010.Text) Then
                     addErrList("E0016", Me.cmb176ZALVANO010F010.Name, Me.lbl175ZALVANO010F010.Text, Me.lbl175ZALVANO010F010.Text)

@@ -183,7 +183,7 @@ Partial Public Class ZALVANO010F010
             ' either one.
             If rdo118ZALVANO010F010.Checked Then
                 '***********************************************
-                '帳票編集　（薬品受領一覧表）
+                '帳票編集　（受領一覧表）
                 '***********************************************
                 Using objZALVANO010R010 As New ZALVANO010R010(Me)
                     ' Using disposes the report object even when exeReport throws. The exception
@@ -223,7 +223,7 @@ Partial Public Class ZALVANO010F010
 
             If rdo118ZALVANO010F010.Checked Then
                 '***********************************************
-                '帳票編集　（薬品受領一覧表）
+                '帳票編集　（受領一覧表）
                 '***********************************************
                 Using objZALVANO010R010 As New ZALVANO010R010(Me)
                     ' Same choice as the preview button, but with True as the first argument so

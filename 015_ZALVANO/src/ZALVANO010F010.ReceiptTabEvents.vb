@@ -437,7 +437,7 @@ Partial Public Class ZALVANO010F010
 
                 setControlStyleReceipt()
 
-                'コースへ
+                '番号入力へ
                 msk023ZALVANO010F010.Focus()
                 ' Focus returns to the receipt input, ready for the next entry.
                 msk023ZALVANO010F010.Select(0, 0)

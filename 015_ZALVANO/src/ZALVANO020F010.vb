@@ -70,27 +70,27 @@ Partial Public Class ZALVANO020F010
     ''' All six flags start as False, so any state they track reads as off on a newly created form
     ''' until it is set.
     ''' </summary>
-    Private pMngItemMode1 As Boolean     '[QN_ADD] 区切り線の属性・状態管理
-    Private pMngItemMode2 As Boolean     '[QN_ADD] 区切り線の属性・状態管理
-    Private pMngItemMode3 As Boolean     '[QN_ADD] 区切り線の属性・状態管理
-    Private pMngItemMode4 As Boolean     '[QN_ADD] 区切り線の属性・状態管理
-    Private pMngItemMode5 As Boolean     '[QN_ADD] 区切り線の属性・状態管理
-    Private pSettingReceiptDt As Boolean '[QN_ADD] 区切り線の属性・状態管理(受領日)
+    Private pMngItemMode1 As Boolean     '[QN_ADD] 貸出物１の指定
+    Private pMngItemMode2 As Boolean     '[QN_ADD] 貸出物２の指定
+    Private pMngItemMode3 As Boolean     '[QN_ADD] 貸出物３の指定
+    Private pMngItemMode4 As Boolean     '[QN_ADD] 貸出物４の指定
+    Private pMngItemMode5 As Boolean     '[QN_ADD] 貸出物５の指定
+    Private pSettingReceiptDt As Boolean '[QN_ADD] 受領済も含む(受領日あり)
 
     '2009/08/25【1461】受領,承認の各操作における仮登録時の日付設定
     ''' <summary>
-    ''' フォームへフォーカスを設定します。
+    ''' 呼び出し元のフォームを保持します。
     ''' </summary>
     ''' <remarks></remarks>
     Private pFrm As TELREMEX.frmBase
 
     ''' <summary>
-    ''' 貸出基準日(検索)
+    ''' サマリの返却基準日
     ''' </summary>
     ''' <remarks></remarks>
     Private pReturnBaseDay_Summary As String
     ''' <summary>
-    ''' 貸出基準日(診療注射)
+    ''' 診療録の返却基準日
     ''' </summary>
     ''' <remarks></remarks>
     Private pReturnBaseDay_Medical As String
