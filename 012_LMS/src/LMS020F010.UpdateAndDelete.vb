@@ -467,7 +467,7 @@ Partial Public Class LMS020F010
                     Dim i As Integer
 
                     '' トランザクションの開始
-                    db.ctlTran(0)
+                    db.ctlTran(clsDB.Enum_TranMode.Begin)
 
                     ''管理物マスタ
                     db.setSQL("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD=@MNGITEM_CD")
@@ -552,7 +552,7 @@ Partial Public Class LMS020F010
                     i = db.execNonQuery()
 
                     '' コミット
-                    db.ctlTran(1)
+                    db.ctlTran(clsDB.Enum_TranMode.Commit)
 
                     If i <> 1 Then
 
@@ -568,7 +568,7 @@ Partial Public Class LMS020F010
                     If db.statTran Then
 
                         '' ロールバック
-                        db.ctlTran(2)
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack)
 
                     End If
                     ' The rollback comes first, and then Throw rethrows the same exception with

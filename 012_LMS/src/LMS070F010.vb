@@ -702,7 +702,7 @@ Public Class LMS070F010
                 Catch ex As Exception
                     ' Roll back only when a transaction is open.
                     If db.statTran() Then
-                        db.ctlTran(2, False)                                    'ロールバック
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)         'ロールバック
                     End If
 
                     Throw    'システムエラーです、管理者へご連絡下さい。
@@ -796,7 +796,7 @@ Public Class LMS070F010
 
                 Try
                     ' Begin, commit and rollback are ctlTran codes 0, 1 and 2.
-                    db.ctlTran(0, False)                                        'トランザクション開始
+                    db.ctlTran(clsDB.Enum_TranMode.Begin, False)                'トランザクション開始
                     db.setSQL("DELETE FROM LTM_LENDCMB " & _
                                             "WHERE MNGITEM_CD=@MNGITEM_CD AND DIV_CD=@DIV_CD AND CMB_CD=@CMB_CD", False)
 
@@ -812,7 +812,7 @@ Public Class LMS070F010
 
                     rtn = db.execNonQuery(False)                                'マスタ削除の実行
 
-                    db.ctlTran(1, False)                                        'トランザクション情報のコミット
+                    db.ctlTran(clsDB.Enum_TranMode.Commit, False)               'トランザクション情報のコミット
 
                     If rtn <> 1 Then
                         Exit Sub
@@ -820,7 +820,7 @@ Public Class LMS070F010
 
                 Catch ex As Exception
                     If db.statTran() Then
-                        db.ctlTran(2, False)                                    'ロールバック
+                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)         'ロールバック
                     End If
 
                     Throw    'システムエラーです、管理者へご連絡下さい。
@@ -1561,13 +1561,13 @@ Public Class LMS070F010
             If ChkDataByLTMCopy() Then
 
                 Using db As New clsDB(clsSysMst.ctlConfigData, False)
-                    db.ctlTran(0, False)                                        'トランザクション開始
+                    db.ctlTran(clsDB.Enum_TranMode.Begin, False)                'トランザクション開始
 
                     Try
                         If fncLTMCopy(db) Then
                             ' The transaction is committed only when fncLTMCopy returns True. On
                             ' False the function has already rolled back.
-                            db.ctlTran(1, False)                                'コミット
+                            db.ctlTran(clsDB.Enum_TranMode.Commit, False)       'コミット
                             '表示用データの作成
                             dgv017LMS070F010.DataSource = getAllLendCmb()
                             setDgvRowVisible(cmb003LMS070F010.Text, cmb007LMS070F010.Text)
@@ -1579,7 +1579,7 @@ Public Class LMS070F010
 
                     Catch ex As Exception
                         If db.statTran() Then
-                            db.ctlTran(2, False)                                'ロールバック
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ロールバック
                         End If
                         Throw
                     End Try
@@ -1682,12 +1682,12 @@ Public Class LMS070F010
             If cntUp > 0 Then
                 If confMsg("Q0005", MsgBoxStyle.DefaultButton2, New String() {"既にデータが存在します。複写", Nothing}) = MsgBoxResult.No Then
                     ' Answering No undoes the delete above. The caller then does nothing more.
-                    db.ctlTran(2, False)                                        'ロールバック
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)             'ロールバック
                     Return False
                 End If
             Else
                 If confMsg("Q0005", MsgBoxStyle.DefaultButton2, New String() {"複写", Nothing}) = MsgBoxResult.No Then
-                    db.ctlTran(2, False)                                        'ロールバック
+                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)             'ロールバック
                     Return False
                 End If
 

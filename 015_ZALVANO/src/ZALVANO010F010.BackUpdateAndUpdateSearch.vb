@@ -123,7 +123,7 @@ Partial Public Class ZALVANO010F010
                                 ' returns already written for earlier rows.
                                 If iRet = 0 Then
                                     If db.statTran() Then
-                                        db.ctlTran(2, False)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                     End If
                                     dt.RejectChanges()
 
@@ -146,7 +146,7 @@ Partial Public Class ZALVANO010F010
                                 ' updated just before.
                                 If iRet = 0 Then
                                     If db.statTran() Then
-                                        db.ctlTran(2, False)
+                                        db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                     End If
                                     dt.RejectChanges()
 
@@ -176,7 +176,7 @@ Partial Public Class ZALVANO010F010
                         dt.AcceptChanges()
                     Catch ex As SqlClient.SqlException
                         If db.statTran() Then
-                            db.ctlTran(2, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         dt.RejectChanges()
                         ErrorProc(ex, True)
@@ -185,7 +185,7 @@ Partial Public Class ZALVANO010F010
                         Return False
                     Catch ex As Exception
                         If db.statTran() Then
-                            db.ctlTran(2, False)
+                            db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         dt.RejectChanges()
                         ErrorProc(ex, True)

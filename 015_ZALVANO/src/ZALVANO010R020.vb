@@ -215,7 +215,7 @@ Public Class ZALVANO010R020
                             Dim iSeq As Integer = 0
                             ' All row inserts share one transaction. If any insert fails, none of
                             ' the rows stay.
-                            .ctlTran(0, False)
+                            .ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
                             For Each row As DataRow In dt.Rows
                                 ' A 1-based counter in dt row order. setParm writes it to
@@ -226,12 +226,12 @@ Public Class ZALVANO010R020
                                 setParm(clsDb, row, iSeq, strParm)
                                 .execNonQuery(False)
                             Next
-                            .ctlTran(1, False)
+                            .ctlTran(TELREMEX.clsDB.Enum_TranMode.Commit, False)
 
                         Catch ex As Exception
                             ' The transaction is ended only while it is still open. The exception
                             ' is then rethrown, so AcPrint is never reached.
-                            If clsDb.statTran = True Then clsDb.ctlTran(2, False)
+                            If clsDb.statTran = True Then clsDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)
                             Throw
                         End Try
 

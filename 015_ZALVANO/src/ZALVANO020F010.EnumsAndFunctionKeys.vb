@@ -192,7 +192,7 @@ Partial Public Class ZALVANO020F010
 
                         ' All updates in the loop share this one transaction. statTran tells the
                         ' Catch blocks whether a rollback is needed.
-                        .ctlTran(0, False)
+                        .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                         'データ更新
                         For Each drTarget In pdtPrepare.Rows

@@ -157,7 +157,7 @@ Public Class ZALVANO020R090
                                 ' All rows go in under one transaction. With an empty table
                                 ' nothing is inserted, and the report still runs with only its
                                 ' header.
-                                .ctlTran(0, False)
+                                .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
 
                                 '## 一覧データをセット
@@ -172,7 +172,7 @@ Public Class ZALVANO020R090
 
                                 ' The commit comes before AcPrint, so the report reads rows
                                 ' that are already committed.
-                                .ctlTran(1, False)
+                                .ctlTran(clsDB.Enum_TranMode.Commit, False)
                                 '******************************
                                 '# ワークテーブルへのデータ登録処理
                                 '******************************
@@ -181,7 +181,7 @@ Public Class ZALVANO020R090
                                 ' Rolls back only while a transaction is open, so a failure in
                                 ' ctlTran(0) itself does not attempt a rollback.
                                 If db.statTran() Then
-                                    db.ctlTran(2, False)
+                                    db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 End If
                                 ' A bare Throw keeps the original stack trace for the outer
                                 ' handler and the caller.

@@ -2658,7 +2658,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
 
                 With cliDB
                     Try
-                        .ctlTran(0, False)
+                        .ctlTran(clsDB.Enum_TranMode.Begin, False)
 
                         '-XTW_HEADER_WORK のデータを削除する
                         .setSQL("DELETE FROM XTW_HEADER_WORK " &
@@ -2707,13 +2707,13 @@ Partial Public NotInheritable Class clsZALVANO020F010
                             .execNonQuery(False)
                         Next
 
-                        .ctlTran(1, False)
+                        .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     Catch ex As Exception
                         ' ctlTran(2) is called only while statTran reports an open
                         ' transaction, and the original error is then rethrown.
                         If cliDB.statTran() Then
-                            cliDB.ctlTran(2, False)
+                            cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                         End If
                         Throw
                     End Try
