@@ -87,7 +87,7 @@ Partial Public Class LMS020F010
             ' transaction open. Otherwise SQL Server releases it when the statement ends. NOWAIT
             ' makes a row already locked by another session raise an error at once instead of
             ' waiting, and that error reaches the caller through the Throw below.
-            db.setParam("@MNGITEM_CD", 5)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
 
             ' The returned count picks the statement: 0 rows gives an INSERT, 1 row gives an
@@ -211,59 +211,59 @@ Partial Public Class LMS020F010
             ' INSERT and UPDATE use the same parameter names, so this one block binds both. A
             ' column added to either statement must get its setParam and setVal here, and the
             ' other statement must not refer to a name left unbound.
-            db.setParam("@MNGITEM_CD", 5)
-            db.setParam("@MNGITEM_NM", 5)
-            db.setParam("@MNGITEM_RNM", 5)
-            db.setParam("@MNGITEM_GRP_CD", 5)
-            db.setParam("@DIV1TITLE", 5)
-            db.setParam("@DIV1TITLE_RNM", 5)
-            db.setParam("@DIV1TEXT_FLG", 3)
-            db.setParam("@DIV2TITLE", 5)
-            db.setParam("@DIV2TITLE_RNM", 5)
-            db.setParam("@DIV2TEXT_FLG", 3)
-            db.setParam("@DATE1TITLE", 5)
-            db.setParam("@DATE1TITLE_RNM", 5)
-            db.setParam("@DATE1NEED_FLG", 3)
-            db.setParam("@DATE2TITLE", 5)
-            db.setParam("@DATE2TITLE_RNM", 5)
-            db.setParam("@DATE2NEED_FLG", 3)
-            db.setParam("@BYOREKINONEED_FLG", 3)
-            db.setParam("@MNGITEMCMB1TITLE", 5)
-            db.setParam("@MNGITEMCMB1TITLE_RNM", 5)
-            db.setParam("@MNGITEMCMB2TITLE", 5)
-            db.setParam("@MNGITEMCMB2TITLE_RNM", 5)
-            db.setParam("@MNGITEMTEXT1TITLE", 5)
-            db.setParam("@MNGITEMTEXT1TITLE_RNM", 5)
-            db.setParam("@MNGITEMTEXT2TITLE", 5)
-            db.setParam("@MNGITEMTEXT2TITLE_RNM", 5)
-            db.setParam("@MNGITEMCHK1TITLE", 5)
-            db.setParam("@MNGITEMCHK1TITLE_RNM", 5)
-            db.setParam("@MNGITEMCHK1TITLE1", 5)
-            db.setParam("@MNGITEMCHK2TITLE", 5)
-            db.setParam("@MNGITEMCHK2TITLE_RNM", 5)
-            db.setParam("@MNGITEMCHK2TITLE1", 5)
-            db.setParam("@MNGITEMCHK3TITLE", 5)
-            db.setParam("@MNGITEMCHK3TITLE_RNM", 5)
-            db.setParam("@MNGITEMCHK3TITLE1", 5)
-            db.setParam("@MNGITEMCHK4TITLE", 5)
-            db.setParam("@MNGITEMCHK4TITLE_RNM", 5)
-            db.setParam("@MNGITEMCHK4TITLE1", 5)
-            db.setParam("@COLOR_CD_R", 3)
-            db.setParam("@COLOR_CD_G", 3)
-            db.setParam("@COLOR_CD_B", 3)
-            db.setParam("@DSPORDER", 3)
-            db.setParam("@FIXED_CD1", 3)
-            db.setParam("@BYOREKITITLE", 5)
-            db.setParam("@BYOREKITITLE_RNM", 5)
-            db.setParam("@DOCTORDSP_FLG", 5)
-            db.setParam("@MNGITEMTEXT3TITLE", 5)
-            db.setParam("@MNGITEMTEXT3TITLE_RNM", 5)
-            db.setParam("@PATIENT_NO_SET_FLG", 5)
-            db.setParam("@PATIENT_NO_STA_POS", 3)
-            db.setParam("@PATIENT_NO_DIGITS", 3)
-            db.setParam("@DUPLICATION_CHK_FLG", 5)
-            db.setParam("@LASTUPDUSER_CD", 5)
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEM_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEM_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEM_GRP_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV1TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV1TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV1TEXT_FLG", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@DIV2TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV2TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV2TEXT_FLG", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@DATE1TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DATE1TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DATE1NEED_FLG", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@DATE2TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DATE2TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DATE2NEED_FLG", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@BYOREKINONEED_FLG", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@MNGITEMCMB1TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCMB1TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCMB2TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCMB2TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMTEXT1TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMTEXT1TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMTEXT2TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMTEXT2TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK1TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK1TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK1TITLE1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK2TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK2TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK2TITLE1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK3TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK3TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK3TITLE1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK4TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK4TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMCHK4TITLE1", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@COLOR_CD_R", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@COLOR_CD_G", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@COLOR_CD_B", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@FIXED_CD1", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@BYOREKITITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@BYOREKITITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DOCTORDSP_FLG", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMTEXT3TITLE", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@MNGITEMTEXT3TITLE_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@PATIENT_NO_SET_FLG", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@PATIENT_NO_STA_POS", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@PATIENT_NO_DIGITS", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@DUPLICATION_CHK_FLG", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
             ' The same code from txt004 is bound for both the existence check and the write, so
             ' the row that was checked is the row that gets written.
             db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -471,7 +471,7 @@ Partial Public Class LMS020F010
 
                     ''管理物マスタ
                     db.setSQL("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     ' Every delete reads the code again from txt004. Nothing in this procedure
                     ' changes the box, so all thirteen tables are keyed by the same value.
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
@@ -481,73 +481,73 @@ Partial Public Class LMS020F010
 
                     ''貸出情報
                     db.setSQL("DELETE FROM LTI_LENDINFO WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''管理物情報
                     db.setSQL("DELETE FROM LTI_MNGITEMINFO WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''管理物ステータスマスタ
                     db.setSQL("DELETE FROM LTM_MNGITEMMNGSTATUS WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''管理物保管場情報　
                     db.setSQL("DELETE FROM LTM_MNGITEMKEEPLCT WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''貸出用プルダウン情報
                     db.setSQL("DELETE FROM LTM_LENDCMB WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''区分１
                     db.setSQL("DELETE FROM LTM_DIV1 WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''区分２
                     db.setSQL("DELETE FROM LTM_DIV2 WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''管理物返却項目選択情報
                     db.setSQL("DELETE FROM LTI_MNGITEM_RETVALUE WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''管理物定義情報
                     db.setSQL("DELETE FROM LTM_MNGITEM_DEFINITION WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''区分１グループコンボボックス定義マスタ
                     db.setSQL("DELETE FROM LTM_DIV1_GRP WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''区分２グループコンボボックス定義マスタ
                     db.setSQL("DELETE FROM LTM_DIV2_GRP WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 
                     ''定時保管場所マスタ
                     db.setSQL("DELETE FROM LTM_LENDAIM_KEEPLCT WHERE MNGITEM_CD=@MNGITEM_CD")
-                    db.setParam("@MNGITEM_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
                     db.setVal("@MNGITEM_CD", txt004LMS020F010.Text)
                     i = db.execNonQuery()
 

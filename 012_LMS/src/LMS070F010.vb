@@ -613,9 +613,9 @@ Public Class LMS070F010
                     ' UPDLOCK holds the row between this check and the write below. NOWAIT makes
                     ' the read fail at once, instead of waiting, when another session holds the
                     ' row. That error reaches the Catch below.
-                    db.setParam("@MNGITEM_CD", 5)
-                    db.setParam("@DIV_CD", 5)
-                    db.setParam("@CMB_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@CMB_CD", clsDB.Enum_dbType.dbNVarChar)
                     If rdo002LMS070F010.Checked = True Then
                         db.setVal("@MNGITEM_CD", cmb003LMS070F010.Text)               'ラジオボタン選択により管理物コードの値を確定
                     Else
@@ -664,14 +664,14 @@ Public Class LMS070F010
                             Exit Sub
                     End Select
 
-                    db.setParam("@MNGITEM_CD", 5)
-                    db.setParam("@DIV_CD", 5)
-                    db.setParam("@CMB_CD", 5)
-                    db.setParam("@CMBCNT_NM", 5)
-                    db.setParam("@CMBCNT_RNM", 5)
-                    db.setParam("@DSPORDER", 3)
-                    db.setParam("@LASTUPDUSER_CD", 5)
-                    db.setParam("@LASTUPD_DT", 2)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@CMB_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@CMBCNT_NM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@CMBCNT_RNM", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DSPORDER", clsDB.Enum_dbType.dbNumeric)
+                    db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
                     ' The stored item code follows the same rule as the check above: "XX" in
                     ' lending mode.
@@ -800,9 +800,9 @@ Public Class LMS070F010
                     db.setSQL("DELETE FROM LTM_LENDCMB " & _
                                             "WHERE MNGITEM_CD=@MNGITEM_CD AND DIV_CD=@DIV_CD AND CMB_CD=@CMB_CD", False)
 
-                    db.setParam("@MNGITEM_CD", 5)
-                    db.setParam("@DIV_CD", 5)
-                    db.setParam("@CMB_CD", 5)
+                    db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@DIV_CD", clsDB.Enum_dbType.dbNVarChar)
+                    db.setParam("@CMB_CD", clsDB.Enum_dbType.dbNVarChar)
 
                     ' In lending mode cmb003 holds "XX", so lending entries are deleted under that
                     ' code.
@@ -1669,8 +1669,8 @@ Public Class LMS070F010
             '既存レコードの削除
             db.setSQL("DELETE FROM LTM_LENDCMB " & _
                                                 "WHERE MNGITEM_CD=@MNGITEM_CD AND DIV_CD=@DIV_CD", False)
-            db.setParam("@MNGITEM_CD", 5)
-            db.setParam("@DIV_CD", 5)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV_CD", clsDB.Enum_dbType.dbNVarChar)
             db.setVal("@MNGITEM_CD", cmb003LMS070F010.Text)
             db.setVal("@DIV_CD", cmb007LMS070F010.Text)
 
@@ -1714,14 +1714,14 @@ Public Class LMS070F010
                         "@LASTUPDUSER_CD," & _
                         "@LASTUPD_DT" & _
                         ")", False)
-            db.setParam("@MNGITEM_CD", 5)
-            db.setParam("@DIV_CD", 5)
-            db.setParam("@CMB_CD", 5)
-            db.setParam("@CMBCNT_NM", 5)
-            db.setParam("@CMBCNT_RNM", 5)
-            db.setParam("@DSPORDER", 3)
-            db.setParam("@LASTUPDUSER_CD", 5)
-            db.setParam("@LASTUPD_DT", 2)
+            db.setParam("@MNGITEM_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DIV_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CMB_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CMBCNT_NM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@CMBCNT_RNM", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@DSPORDER", clsDB.Enum_dbType.dbNumeric)
+            db.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+            db.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
 
             ' In lending mode the rows are written under "XX". This matches the delete above,
             ' which used cmb003's text, because that text is "XX" in lending mode.

@@ -288,7 +288,7 @@ Partial Public Class ZALVANO010F010
                                     .setSQLDa(strSQL, False)
 
                                     'パラメータ設定
-                                    .setParamDa("@SELECTED", 0)
+                                    .setParamDa("@SELECTED", clsDB.Enum_dbType.dbInt)
                                     ' The SELECTED column is preset from this box, so every listed
                                     ' row starts either ticked (-1) or unticked (0).
                                     .setValDa("@SELECTED", IIf(chk231ZALVANO010F010.Checked, CStr(-1), CStr(0)))
@@ -297,37 +297,37 @@ Partial Public Class ZALVANO010F010
                                     ' barcode pass and deadlock retries, so each result set
                                     ' carries a new SEARCH_NO value.
                                     piSearch_Seq_Back = piSearch_Seq_Back + 1
-                                    .setParamDa("@SEARCH_SEQ", 0)
+                                    .setParamDa("@SEARCH_SEQ", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@SEARCH_SEQ", piSearch_Seq_Back.ToString)
 
-                                    .setParamDa("@CHK_LENDITEM_CD1", 0)
+                                    .setParamDa("@CHK_LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD1", IIf(chk215ZALVANO010F010.Checked, CStr(-1), CStr(0)))
 
-                                    .setParamDa("@LENDITEM_CD1", 0)
+                                    .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", CStr(1))
 
-                                    .setParamDa("@CHK_LENDITEM_CD2", 0)
+                                    .setParamDa("@CHK_LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD2", IIf(chk216ZALVANO010F010.Checked, CStr(-1), CStr(0)))
 
-                                    .setParamDa("@LENDITEM_CD2", 0)
+                                    .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", CStr(2))
 
-                                    .setParamDa("@CHK_LENDITEM_CD3", 0)
+                                    .setParamDa("@CHK_LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD3", IIf(chk217ZALVANO010F010.Checked, CStr(-1), CStr(0)))
 
-                                    .setParamDa("@LENDITEM_CD3", 0)
+                                    .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", CStr(3))
 
-                                    .setParamDa("@CHK_LENDITEM_CD4", 0)
+                                    .setParamDa("@CHK_LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD4", IIf(chk218ZALVANO010F010.Checked, CStr(-1), CStr(0)))
 
-                                    .setParamDa("@LENDITEM_CD4", 0)
+                                    .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", CStr(4))
 
-                                    .setParamDa("@CHK_LENDITEM_CD5", 0)
+                                    .setParamDa("@CHK_LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD5", IIf(chk219ZALVANO010F010.Checked, CStr(-1), CStr(0)))
 
-                                    .setParamDa("@LENDITEM_CD5", 0)
+                                    .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", CStr(5))
 
                                     ' Normal mode binds nothing extra here; its conditions are
@@ -344,7 +344,7 @@ Partial Public Class ZALVANO010F010
                                         .setParamDa("@USER_CD", Enum_dbType.dbNVarChar)
                                         .setValDa("@USER_CD", _userID)
 
-                                        .setParamDa("@SEARCH_NO", 0)
+                                        .setParamDa("@SEARCH_NO", clsDB.Enum_dbType.dbInt)
                                         .setValDa("@SEARCH_NO", CStr(piSearch_No))
 
                                     End If

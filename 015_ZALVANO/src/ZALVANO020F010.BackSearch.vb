@@ -500,21 +500,21 @@ Partial Public Class ZALVANO020F010
 
         Try
             '現在日付
-            db.setParamDa("@NOW_DT", 2)
+            db.setParamDa("@NOW_DT", clsDB.Enum_dbType.dbDateTime)
             ' The current date is read from the local machine clock at each search, not from the
             ' database.
             db.setValDa("@NOW_DT", Now.ToString("yyyy/MM/dd"))
 
             ' All five item flags are bound on every search, whatever the search mode.
-            db.setParamDa("@LENDITEM_CD_CHK1", 5)
+            db.setParamDa("@LENDITEM_CD_CHK1", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@LENDITEM_CD_CHK1", GetLendItemChkValue(chk084ZALVANO020F010))
-            db.setParamDa("@LENDITEM_CD_CHK2", 5)
+            db.setParamDa("@LENDITEM_CD_CHK2", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@LENDITEM_CD_CHK2", GetLendItemChkValue(chk085ZALVANO020F010))
-            db.setParamDa("@LENDITEM_CD_CHK3", 5)
+            db.setParamDa("@LENDITEM_CD_CHK3", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@LENDITEM_CD_CHK3", GetLendItemChkValue(chk086ZALVANO020F010))
-            db.setParamDa("@LENDITEM_CD_CHK4", 5)
+            db.setParamDa("@LENDITEM_CD_CHK4", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@LENDITEM_CD_CHK4", GetLendItemChkValue(chk087ZALVANO020F010))
-            db.setParamDa("@LENDITEM_CD_CHK5", 5)
+            db.setParamDa("@LENDITEM_CD_CHK5", clsDB.Enum_dbType.dbNVarChar)
             db.setValDa("@LENDITEM_CD_CHK5", GetLendItemChkValue(chk088ZALVANO020F010))
 
         Catch ex As Exception

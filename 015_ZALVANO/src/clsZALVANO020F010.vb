@@ -1020,9 +1020,9 @@ Partial Public NotInheritable Class clsZALVANO020F010
                                           " AND CH_A.HSP_HISTORY_NO = @HSP_HISTORY_NO" &
                                           " ORDER BY CH_A.CH_NO" _
                                           , False)
-                                .setParamDa("@PATIENT_NO", 5)
+                                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", iChkPatientNo)
-                                .setParamDa("@HSP_HISTORY_NO", 0)
+                                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", iChkHspHistoryNo)
                                 .execQueryDa(dtDep)
                             End With
@@ -1295,13 +1295,13 @@ Partial Public NotInheritable Class clsZALVANO020F010
                                           " OR MTM_OUT_HSP_CNL.FIXED_CD = @CH_OUT_HSP_CNL_FIXED_CD )" &
                                           " ORDER BY CH_A.START_DT DESC,CH_A.CH_NO DESC " _
                                           , False)
-                                .setParamDa("@PATIENT_NO", 5)
+                                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", iChkPatientNo)
-                                .setParamDa("@HSP_HISTORY_NO", 0)
+                                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", iUnitNo)
-                                .setParamDa("@CH_HSP_CNL_FIXED_CD", 5)
+                                .setParamDa("@CH_HSP_CNL_FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@CH_HSP_CNL_FIXED_CD", CST_INT_ONE.ToString)
-                                .setParamDa("@CH_OUT_HSP_CNL_FIXED_CD", 5)
+                                .setParamDa("@CH_OUT_HSP_CNL_FIXED_CD", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@CH_OUT_HSP_CNL_FIXED_CD", CST_INT_ONE.ToString)
                                 .execQueryDa(dtDep)
                             End With
@@ -1360,9 +1360,9 @@ Partial Public NotInheritable Class clsZALVANO020F010
                                       " AND (CH_A.HSP_FLG < 0 OR CH_A.HSP_FLG > 0)" &
                                       " ORDER BY CH_A.CH_NO DESC " _
                                       , False)
-                            .setParamDa("@PATIENT_NO", 5)
+                            .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                             .setValDa("@PATIENT_NO", iChkPatientNo)
-                            .setParamDa("@HSP_HISTORY_NO", 0)
+                            .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                             .setValDa("@HSP_HISTORY_NO", iUnitNo)
                             .execQueryDa(dtDep)
                         End With
@@ -1396,9 +1396,9 @@ Partial Public NotInheritable Class clsZALVANO020F010
                                           " AND (CH_A.OUT_HSP_FLG < 0 OR CH_A.OUT_HSP_FLG > 0)" &
                                           " ORDER BY CH_A.CH_NO DESC " _
                                           , False)
-                                .setParamDa("@PATIENT_NO", 5)
+                                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", iChkPatientNo)
-                                .setParamDa("@HSP_HISTORY_NO", 0)
+                                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", iUnitNo)
                                 .execQueryDa(dtDep)
                             End With
@@ -1973,9 +1973,9 @@ Partial Public NotInheritable Class clsZALVANO020F010
                                           " ORDER BY CH_NO" _
                                           , False)
 
-                                .setParamDa("@PATIENT_NO", 5)
+                                .setParamDa("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                                 .setValDa("@PATIENT_NO", chRow("PATIENT_NO").ToString)
-                                .setParamDa("@HSP_HISTORY_NO", 0)
+                                .setParamDa("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbInt)
                                 .setValDa("@HSP_HISTORY_NO", chRow("HSP_HISTORY_NO").ToString)
                                 .execQueryDa(dep)
 
@@ -2676,23 +2676,23 @@ Partial Public NotInheritable Class clsZALVANO020F010
                         ' Only the eight report ids R010–R013, R080, R081, R090 and R091 are
                         ' removed from XTW_HEADER_WORK. The E-series Excel ids are not in this
                         ' list.
-                        .setParam("@HOST_NM", 5)
+                        .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@HOST_NM", CST_HOST_NM)
-                        .setParam("@PRT_ID_1", 5)
+                        .setParam("@PRT_ID_1", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_1", PRT_ID_ZALVANO020R010)
-                        .setParam("@PRT_ID_2", 5)
+                        .setParam("@PRT_ID_2", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_2", PRT_ID_ZALVANO020R011)
-                        .setParam("@PRT_ID_3", 5)
+                        .setParam("@PRT_ID_3", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_3", PRT_ID_ZALVANO020R012)
-                        .setParam("@PRT_ID_4", 5)
+                        .setParam("@PRT_ID_4", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_4", PRT_ID_ZALVANO020R013)
-                        .setParam("@PRT_ID_5", 5)
+                        .setParam("@PRT_ID_5", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_5", PRT_ID_ZALVANO020R080)
-                        .setParam("@PRT_ID_6", 5)
+                        .setParam("@PRT_ID_6", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_6", PRT_ID_ZALVANO020R081)
-                        .setParam("@PRT_ID_7", 5)
+                        .setParam("@PRT_ID_7", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_7", PRT_ID_ZALVANO020R090)
-                        .setParam("@PRT_ID_8", 5)
+                        .setParam("@PRT_ID_8", clsDB.Enum_dbType.dbNVarChar)
                         .setVal("@PRT_ID_8", PRT_ID_ZALVANO020R091)
                         .execNonQuery(False)
 
@@ -2702,7 +2702,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                         ' more to remove, so the repetition does not change the result.
                         For i As Integer = CST_INT_ZERO To DEL_PRT_WORK_SQL.Length - CST_INT_ONE
                             .setSQL(DEL_PRT_WORK_SQL(i).ToString, False)
-                            .setParam("@HOST_NM", 5)
+                            .setParam("@HOST_NM", clsDB.Enum_dbType.dbNVarChar)
                             .setVal("@HOST_NM", CST_HOST_NM)
                             .execNonQuery(False)
                         Next
