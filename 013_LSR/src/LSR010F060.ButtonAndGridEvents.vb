@@ -123,7 +123,7 @@ Partial Public Class LSR010F060
 
             If dgv001LSR010F060.Columns(e.ColumnIndex).Name = CST_CLM_PATIENT_NO Then
                 'グリッドの下段に表示する情報の取得
-                exeShownLNM010F060()
+                exeShownLMN010F060()
             End If
 
         Catch ex As Exception
@@ -177,7 +177,7 @@ Partial Public Class LSR010F060
 
         Try
             '選択行の情報を出力
-            exeShownLNM010F060()
+            exeShownLMN010F060()
 
         Catch ex As Exception
             ErrorProc(ex, True)
@@ -273,7 +273,7 @@ Partial Public Class LSR010F060
     ''' <summary>
     ''' 患者情報画面を開きます
     ''' </summary>
-    Private Sub exeShownLNM010F060()
+    Private Sub exeShownLMN010F060()
         log(TELREMEX.clsSysMst.logLevel.DBG, "exeShownLNM010F060", "明細情報画面起動 START")
 
         Try

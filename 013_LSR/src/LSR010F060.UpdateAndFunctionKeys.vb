@@ -215,7 +215,7 @@ Partial Public Class LSR010F060
 
                         ' With the grid focused and a cell selected, the lending and returning
                         ' screen opens first, and the base Enter handling still runs afterwards.
-                        exeShownLNM010F060()
+                        exeShownLMN010F060()
 
                     End If
                 End If

@@ -184,7 +184,7 @@ Partial Public Class LSR010F080
             ' A single click opens the detail screen only from the patient ID column. A double
             ' click opens it from any column except the checkbox.
             If dgv001LSR010F080.Columns.Item(e.ColumnIndex).Name = CST_CLM_PATIENT_NO Then
-                exeShownLNM010F060()
+                exeShownLMN010F060()
             End If
 
         Catch ex As Exception
@@ -251,7 +251,7 @@ Partial Public Class LSR010F080
 
         Try
 
-            exeShownLNM010F060()
+            exeShownLMN010F060()
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try
@@ -385,7 +385,7 @@ Partial Public Class LSR010F080
     ''' 明細画面起動
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub exeShownLNM010F060()
+    Private Sub exeShownLMN010F060()
 
         Call log(TELREMEX.clsSysMst.logLevel.DBG, "opnLNM010F060", "明細情報画面起動 START")
 
