@@ -99,10 +99,10 @@ Partial Public Class ZALVANO020F010
                         '管理物ごとにタイトル・日数項目を設定する
                         Dim strReturnLimitDays As String = C_LBL_T_LIMITDAY_END
                         Dim strGrdReturnLimitDays As String
-                        ' The display mode chooses between end-date and discharge-date wording. US
-                        ' follows pReturnBaseDay_Medical, MR follows pReturnBaseDay_Summary, and
-                        ' other items follow their unit code. The settings are compared as numeric
-                        ' strings.
+                        ' The display mode chooses between end-date and discharge-date wording. The
+                        ' medical record follows pReturnBaseDay_Medical, the summary follows
+                        ' pReturnBaseDay_Summary, and other items follow their unit code. The settings are
+                        ' compared as numeric strings.
                         Select Case eLendItem
                             Case Enum_Lenditem.MedicalRecord
                                 Select Case pReturnBaseDay_Medical
@@ -115,7 +115,7 @@ Partial Public Class ZALVANO020F010
                                 End Select
 
                             Case Enum_Lenditem.Summary
-                                ' Only MR adds a suffix to the limit-day label. The in/out date
+                                ' Only the summary adds a suffix to the limit-day label. The in/out date
                                 ' and lending-start settings add the ALL text, and any other
                                 ' setting adds the MAIN text.
                                 Select Case pReturnBaseDay_Summary
@@ -225,7 +225,7 @@ Partial Public Class ZALVANO020F010
 
             'コントロール表示設定（監査医師）
             Select Case eLendItem
-                ' The audit doctor controls are shown only for MR, and rdo041 is checked whenever
+                ' The audit doctor controls are shown only for the summary, and rdo041 is checked whenever
                 ' they are shown. ChkInspectDoctor uses rdo041's caption as the field name in its
                 ' error message.
                 Case Enum_Lenditem.Summary
@@ -501,7 +501,7 @@ Partial Public Class ZALVANO020F010
                     Case rdo007ZALVANO020F010.Checked
                         sDemandItemCd = "2"
                     Case rdo008ZALVANO020F010.Checked
-                        ' rdo008 gives 6. GetLendItemCd maps both 2 and 6 to MR, so rdo007 and
+                        ' rdo008 gives 6. GetLendItemCd maps both 2 and 6 to Summary, so rdo007 and
                         ' rdo008 load the same lend item but send different @DEMAND_ITM_CD values.
                         sDemandItemCd = "6"
                     Case rdo009ZALVANO020F010.Checked
@@ -532,7 +532,7 @@ Partial Public Class ZALVANO020F010
 
         Try
             ' The flags are tested from 5 down to 2, so if more than one is set the highest number
-            ' wins. When no flag is set the result falls back to US.
+            ' wins. When no flag is set the result falls back to MedicalRecord.
             Select Case True
                 Case pMngItemMode5
                     '5:その他
