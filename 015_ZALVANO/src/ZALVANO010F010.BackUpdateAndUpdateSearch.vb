@@ -529,7 +529,7 @@ Partial Public Class ZALVANO010F010
                     '[条件指定]患者番号が選択されていた場合
                     addErrList("E0016", msk278ZALVANO010F010.Name, rdo274ZALVANO010F010.Text, {rdo274ZALVANO010F010.Text, Nothing})
                 ElseIf rdo275ZALVANO010F010.Checked Then
-                    '[条件指定]一括検診が選択されていた場合
+                    '[条件指定]病歴番号が選択されていた場合
                     addErrList("E0016", msk278ZALVANO010F010.Name, rdo275ZALVANO010F010.Text, {rdo275ZALVANO010F010.Text, Nothing})
                 ElseIf rdo276ZALVANO010F010.Checked Then
                     '[条件指定]患者番号が選択されていた場合
@@ -543,7 +543,7 @@ Partial Public Class ZALVANO010F010
             ' num279 is visible only in rdo276 mode, so this check runs only there.
             If num279ZALVANO010F010.Visible Then
                 If String.IsNullOrEmpty(num279ZALVANO010F010.Text) Then
-                    '[一括検診コード]入力なしチェック
+                    '[入番]入力なしチェック
                     addErrList("E0016", num279ZALVANO010F010.Name, "入番", {"入番", Nothing})
                 End If
             End If

@@ -138,14 +138,14 @@ Partial Public Class ZALVANO020F010
         " SUMMARY_MAKER_DSPORDER,DOCTOR039_CD,PATIENT_NO,HSP_HISTORY_NO DESC,CH_NO DESC",
         " SUMMARY_MAKER_DSPORDER,DOCTOR040_CD,PATIENT_NO,HSP_HISTORY_NO DESC,CH_NO DESC"}
 
-    ''' <summary>GridView上で検診の医師の列を表現するDoctor番号の配列</summary>
+    ''' <summary>GridView上で監査の医師の列を表現するDoctor番号の配列</summary>
     Private C_INSPECT_DOCTOR_NO() As Integer = {
         0, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20,
         21, 22, 23, 24, 25, 26, 27, 28, 29, 30,
         31, 32, 33, 34, 35, 36, 37, 38, 39, 40,
         41, 42, 43, 44, 45, 46, 47, 48, 49, 50}
 
-    ''' <summary>GridView上で検診の医師の列を表現する割当項目名の配列</summary>
+    ''' <summary>GridView上で監査の医師の列を表現する割当項目名の配列</summary>
     Private C_INSPECT_DOCTOR_ITEMNM() As String = {
         String.Empty,
         "DOCTOR001_CD", "DOCTOR002_CD", "DOCTOR003_CD", "DOCTOR004_CD", "DOCTOR005_CD",
