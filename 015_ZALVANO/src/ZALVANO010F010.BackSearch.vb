@@ -282,10 +282,10 @@ Partial Public Class ZALVANO010F010
                 addErrList("E0014", chk215ZALVANO010F010.Name, chk215ZALVANO010F010.Text, "貸出物", Nothing)
             End If
 
-            'スリップNoに入力があるか
+            '番号に入力があるか
             If String.IsNullOrEmpty(msk228ZALVANO010F010.Text) = True Then
 
-                '返却日時
+                '患者番号
                 If rdo223ZALVANO010F010.Checked Then
 
                     ' These errors carry the slip field's name, so nextErrForm moves focus to
@@ -297,12 +297,12 @@ Partial Public Class ZALVANO010F010
                     addErrList("E0016", msk228ZALVANO010F010.Name, rdo224ZALVANO010F010.Text, rdo224ZALVANO010F010.Text, Nothing)
 
                 ElseIf rdo226ZALVANO010F010.Checked Then
-                    'すべて
+                    'バーコード
                     '属性：任意
                     Return False
 
                 ElseIf rdo227ZALVANO010F010.Checked Then
-                    'スリップ
+                    '患者番号＋入番
 
                     addErrList("E0016", msk228ZALVANO010F010.Name, rdo227ZALVANO010F010.Text, rdo227ZALVANO010F010.Text, Nothing)
 
