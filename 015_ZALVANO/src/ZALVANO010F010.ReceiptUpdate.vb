@@ -512,7 +512,7 @@ Partial Public Class ZALVANO010F010
 
             ElseIf rdo490ZALVANO010F010.Checked AndAlso rdo490ZALVANO010F010.Text = C_SLIP_LABEL Then
 
-                ' 管理単位の場合
+                ' 伝票番号の場合
                 msk147ZALVANO010F010.Text = Nothing
                 num148ZALVANO010F010.Text = Nothing
                 msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.ESLIP
@@ -522,7 +522,7 @@ Partial Public Class ZALVANO010F010
 
             ElseIf rdo490ZALVANO010F010.Checked AndAlso rdo490ZALVANO010F010.Text = C_BARCODECHK_LABEL Then
 
-                ' バーコード置き場の場合
+                ' バーコード(チェック)の場合
                 msk147ZALVANO010F010.Text = Nothing
                 num148ZALVANO010F010.Text = Nothing
                 msk147ZALVANO010F010.MaskMode = BT_Mask.Enm_MaskMode.Barcode

@@ -332,7 +332,7 @@ Partial Public Class ZALVANO010F010
                 '2015/03/31 要望管理対応 #18266 end
             ElseIf rdo384ZALVANO010F010.Checked = True Then
                 msk386ZALVANO010F010.Text = Nothing
-                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ESLIP '日付
+                msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ESLIP '伝票番号
                 msk386ZALVANO010F010.Width = 86
                 msk386ZALVANO010F010.Focus()
                 ' Only the date mode puts the caret at index 1; the other modes start at 0.
