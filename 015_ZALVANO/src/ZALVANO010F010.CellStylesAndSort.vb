@@ -523,7 +523,7 @@ Partial Public Class ZALVANO010F010
             ' no join.
             Select Case datLendItem.UNIT_CD
                 Case CStr(clsConst.Enum_LendUnit.Each_Dept)
-                    ' The fragment must follow a FROM that aliases the lend list as LIS. Chart
+                    ' The fragment must follow a FROM that aliases the lend list as LIS. Each_Dept
                     ' units match one department history row on patient, admission and history
                     ' number. The TR conditions in WHERE drop LIS rows with no match, so the LEFT
                     ' JOIN behaves like an inner join.

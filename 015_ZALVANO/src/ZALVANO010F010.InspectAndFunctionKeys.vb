@@ -177,9 +177,9 @@ Partial Public Class ZALVANO010F010
                                 "  ON @LENDITEM_CD2 = LIMS.LENDITEM_CD " & _
                                 "  AND LI.SUMMARY_MNGSTATUS_CD = LIMS.MNGSTATUS_CD"
                             ' The unit of the lend item decides which LORRIRIA_LENDITM row LIR points
-                            ' at. For Chart it is the patient-wide row with HSP_HISTORY_NO and
-                            ' CH_NO both 0. For Hospitalize it is the row with CH_NO 0 for the
-                            ' same hospitalization. For Course it is the row with the same
+                            ' at. For Each_Patient it is the patient-wide row with HSP_HISTORY_NO and
+                            ' CH_NO both 0. For Each_Hosp it is the row with CH_NO 0 for the
+                            ' same hospitalization. For Each_Dept it is the row with the same
                             ' patient, hospitalization and course.
                             Select Case datLendItem.UNIT_CD
                                 Case CStr(Enum_LendUnit.Each_Patient)
@@ -249,9 +249,9 @@ Partial Public Class ZALVANO010F010
                             'パラメータ
                             Dim lstDBparam As New List(Of clsDBparam)
 
-                            ' These filters decide the scope of the search. Chart gives every
-                            ' course of the patient, Hospitalize gives every course of one
-                            ' hospitalization, and Course gives one course. Each placeholder added
+                            ' These filters decide the scope of the search. Each_Patient gives every
+                            ' course of the patient, Each_Hosp gives every course of one
+                            ' hospitalization, and Each_Dept gives one course. Each placeholder added
                             ' here needs a matching setParamDa and setValDa in the Select Case at
                             ' the parameter step below.
                             Select Case datLendItem.UNIT_CD
