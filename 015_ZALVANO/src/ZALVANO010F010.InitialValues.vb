@@ -14,7 +14,7 @@ Partial Public Class ZALVANO010F010
     ''' <remarks></remarks>
     ''************************************************************************************************
     Private Sub setInitValue()
-        ' Runs at Flow log level. Each item section gets defaults only when its label or panel is
+        ' Runs at DBG log level. Each item section gets defaults only when its label or panel is
         ' visible, so hidden sections keep their current values. The combos filled here get their
         ' DataSource in setComboItems.
         log(clsSysMst.logLevel.DBG, "setInitValue", "初期値設定処理")
@@ -36,7 +36,7 @@ Partial Public Class ZALVANO010F010
                 ' The default quantity is 1. The ResetText further down clears the displayed text
                 ' of that section's other numeric box, not its value.
                 nud045ZALVANO010F010.Value = 1
-                ' All three defaults are the codes tied to the Ukeire fixed value for this item
+                ' All three defaults are the codes tied to the Receiving fixed value for this item
                 ' kind, so the form opens in the receipt state.
                 cliCom.setComboValue(cmb047ZALVANO010F010, cliMTM_LendItem_MngStatus.getDefaultCdFromFix1(clsConst.Enum_Lenditem.MedicalRecord, clsConst.Enum_LendStat_Fix1.Receiving, pdtMTM_LendItem_MngStatus))
                 cliCom.setComboValue(cmb050ZALVANO010F010, cliMTM_LendItem_KeepLct.getDefaultCdFromFix(clsConst.Enum_Lenditem.MedicalRecord, clsConst.Enum_LendItemKeepLct_Fix1.Receiving, pdtMTM_LendItem_KeepLct))

@@ -640,7 +640,7 @@ Partial Public Class ZALVANO010F010
 
                                                 If objBarcode.Hsp_Dt IsNot Nothing Then
                                                     ' pstrBarcode_DateType decides which date the
-                                                    ' barcode date matches. With the Fromdate type it is
+                                                    ' barcode date matches. With the OutDt type it is
                                                     ' compared to END_DT, otherwise to START_DT.
                                                     If Me.pstrBarcode_DateType = TELREMEX.clsConst.getBarCodeInDt(TELREMEX.clsConst.Enum_BarCodeInDt.OutDt) Then
                                                         strSQL &= " AND END_DT = @DATE_FROM"

@@ -242,7 +242,7 @@ Partial Public Class ZALVANO010F010
                     If dr("SELECTED").ToString = CStr(clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso _
                        (dr("UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) OrElse dr("UPDATED").ToString = CStr(Enum_UpdateFlag.AlreadyUpdated) OrElse _
                         dr("UPDATED").ToString = CStr(Enum_UpdateFlag.Delete)) Then
-                        ' Only selected rows whose flag is Updated, Registred or Delete are
+                        ' Only selected rows whose flag is Updated, AlreadyUpdated or Delete are
                         ' dropped here. Selected rows with any other flag stay in the list.
                         dr.Delete()
 

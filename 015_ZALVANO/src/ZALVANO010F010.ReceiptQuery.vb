@@ -436,7 +436,7 @@ Partial Public Class ZALVANO010F010
                                                     End If
                                                     If datBarcode.Hsp_Dt Is Nothing = False Then
                                                         ' The barcode date is matched exactly to END_DT when
-                                                        ' the configured date type is TaiinDt, and to
+                                                        ' the configured date type is OutDt, and to
                                                         ' START_DT otherwise.
                                                         If pstrBarcode_DateType = clsConst.getBarCodeInDt(clsConst.Enum_BarCodeInDt.OutDt) Then
                                                             strQuery &= " AND END_DT = @DATE_FROM"

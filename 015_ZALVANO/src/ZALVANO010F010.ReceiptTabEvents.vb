@@ -122,7 +122,7 @@ Partial Public Class ZALVANO010F010
 
             Dim dt As DataTable = dgv038ZALVANO010F010.DataSource
             For Each dr As DataRow In dt.Rows
-                ' Only rows that are checked and carry MngStatusUpdate or MngStatusMaxUpdate go to
+                ' Only rows that are checked and carry Updated or AlreadyUpdated go to
                 ' auditing. Other checked rows are dropped without a message.
                 If dr("SELECTED").ToString() = CStr(Enum_CheckBox_Flg.CheckOn) _
                     AndAlso (dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.Updated) OrElse dr("UPDATED").ToString() = CStr(Enum_UpdateFlag.AlreadyUpdated)) Then

@@ -205,7 +205,7 @@ Public Class ZALVANO010R010
                             .ctlTran(clsDB.Enum_TranMode.Commit, False)
                         Catch ex As Exception
                             ' Rolls back only when a transaction is open, such as when the failure
-                            ' happened after TranStart.
+                            ' happened after ctlTran Begin.
                             If db.statTran Then
                                 db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                             End If

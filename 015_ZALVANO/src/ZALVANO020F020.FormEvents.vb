@@ -60,7 +60,7 @@ Partial Public Class ZALVANO020F020
                     ElseIf pLendUnitTab = 1 Then
                         tab006ZALVANO020F020.TabPages.Remove(tpg045ZALVANO020F020)
                     End If
-                    ' In Reception mode tpg062 and tpg066 are removed, and lbl001 shows C_RECIPT
+                    ' In eReceipt mode tpg062 and tpg066 are removed, and lbl001 shows C_RECIPT
                     ' in place of pnl002.
                     tab006ZALVANO020F020.TabPages.Remove(tpg062ZALVANO020F020)
                     tab006ZALVANO020F020.TabPages.Remove(tpg066ZALVANO020F020)
@@ -413,7 +413,7 @@ Partial Public Class ZALVANO020F020
             Me.Cursor = Cursors.WaitCursor
 
             ' The last argument is True here and False for the borrower button, although both use
-            ' the Drname mode.
+            ' the eIns mode.
             cliStaff.dspStaffForm(Me, cmb039ZALVANO020F020.Name, lbl040ZALVANO020F020.Name, BRIVIVEL.clsStaff.Enum_DspMode.eIns, True)
         Catch ex As Exception
             ErrorProc(ex, True)
