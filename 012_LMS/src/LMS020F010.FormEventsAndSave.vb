@@ -288,8 +288,8 @@ Partial Public Class LMS020F010
     ''' </remarks>
     Private Sub cmb119LMS020F010_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmb119LMS020F010.SelectedIndexChanged
 
-        ' When the combo cannot take focus, the change is logged at the lower Trace level instead
-        ' of Debug.
+        ' Both branches log at DBG level, whether or not the combo can take focus, so user
+        ' changes and changes made from code log alike.
         If cmb119LMS020F010.CanFocus Then
 
             log(clsSysMst.logLevel.DBG, "cmb119LMS020F010_SelectedIndexChanged", "複写元コンボボックス変更")

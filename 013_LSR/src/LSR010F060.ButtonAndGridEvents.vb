@@ -242,7 +242,7 @@ Partial Public Class LSR010F060
     ''' <summary>グリッドのカーソルが変化した時の処理を定義します</summary>
     Private Sub dgv001LSR010F060_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgv001LSR010F060.CurrentCellChanged
 
-        ' The log uses INF when the grid can take focus and DBG otherwise, so changes made while
+        ' The log uses NRM when the grid can take focus and DBG otherwise, so changes made while
         ' the grid cannot take focus log at debug level.
         If sender IsNot Nothing AndAlso TypeOf sender Is Control AndAlso CType(sender, Control).CanFocus Then
             log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F060_CurrentCellChanged", "カレントセルが変更されるタイミング START")

@@ -321,8 +321,8 @@ Partial Public Class LSR010F080
     ''' <remarks>カーソル行のヘッダー表示に使います。</remarks>
     Private Sub dgv001LSR010F080_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgv001LSR010F080.CurrentCellChanged
 
-        ' Changes made while the grid can take focus are logged at Info level. Changes made while
-        ' it cannot, for example during setup, are logged only at Trace level.
+        ' Changes made while the grid can take focus are logged at NRM level. Changes made while
+        ' it cannot, for example during setup, are logged only at DBG level.
         If Not sender Is Nothing AndAlso TypeOf (sender) Is Control AndAlso (CType(sender, Control)).CanFocus Then
             'ClickプロパティよりCurrentCelChange優先
             Call log(TELREMEX.clsSysMst.logLevel.NRM, "dgv001LSR010F080_CurrentCellChanged", "カレントセルが変更されるタイミング START")

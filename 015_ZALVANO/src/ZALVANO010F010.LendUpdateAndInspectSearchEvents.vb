@@ -49,8 +49,8 @@ Partial Public Class ZALVANO010F010
     Private Sub cmb415ZALVANO010F010_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb415ZALVANO010F010.SelectedIndexChanged
         Dim intRtn As Integer
 
-        ' Changes while the combo cannot take focus are logged at debug level only; user changes
-        ' are logged at trace level.
+        ' Both branches log at DBG level, whether or not the combo can take focus, so user
+        ' changes and changes made from code log alike.
         If cmb415ZALVANO010F010.CanFocus Then
             log(clsSysMst.logLevel.DBG, "cmb415ZALVANO010F010_SelectedIndexChanged", "（貸出更新）帯出者コード変更イベント")
         Else
