@@ -153,7 +153,7 @@ Partial Public Class ZALVANO020F010
                             'チェックラベル（督促条件）
                             chk016ZALVANO020F010.Text = "終了日"
 
-                            '備考(督促条件)
+                            '診療科・病棟(督促条件)
                             chk020ZALVANO020F010.Text = C_LBL_T_DEPT_1
                             chk024ZALVANO020F010.Text = C_LBL_T_WARD_1
 
@@ -164,7 +164,7 @@ Partial Public Class ZALVANO020F010
                             'チェックラベル（督促条件）
                             chk016ZALVANO020F010.Text = "退院日"
 
-                            '備考(督促条件)
+                            '診療科・病棟(督促条件)
                             chk020ZALVANO020F010.Text = C_LBL_T_DEPT_2
                             chk024ZALVANO020F010.Text = C_LBL_T_WARD_2
 
@@ -380,7 +380,7 @@ Partial Public Class ZALVANO020F010
 
             ' rdo035 turns off both panels, while rdo033, 034, 038 or 039 turns off only pnl060.
             If rdo035ZALVANO020F010.Checked Then
-                '全選択
+                '督促先なし
                 pnl056ZALVANO020F010.Enabled = False
                 pnl060ZALVANO020F010.Enabled = False
 
