@@ -1,6 +1,6 @@
 ''' <summary>
 ''' One row of LTM_MNGITEM as LMS020F010 reads it before saving (the key and names; the caller only counts the rows).
-''' Field names match the column names of the SELECT in LMS020F010.3.vb.
+''' Field names match the column names of the SELECT in LMS020F010.UpdateAndDelete.vb (UpdLTM_MNGITEM).
 ''' </summary>
 Public NotInheritable Class datLMS020F010_Rec
     Public MNGITEM_CD As String                     '管理物コード
