@@ -291,7 +291,7 @@ Partial Public Class ZALVANO010F010
                                     .setParamDa("@SELECTED", clsDB.Enum_dbType.dbInt)
                                     ' The SELECTED column is preset from this box, so every listed
                                     ' row starts either ticked (-1) or unticked (0).
-                                    .setValDa("@SELECTED", IIf(chk231ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@SELECTED", IIf(chk231ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     ' The counter rises on every execution, including the second
                                     ' barcode pass and deadlock retries, so each result set
@@ -301,31 +301,31 @@ Partial Public Class ZALVANO010F010
                                     .setValDa("@SEARCH_SEQ", piSearch_Seq_Back.ToString)
 
                                     .setParamDa("@CHK_LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk215ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk215ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", CStr(1))
 
                                     .setParamDa("@CHK_LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk216ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk216ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", CStr(2))
 
                                     .setParamDa("@CHK_LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk217ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk217ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", CStr(3))
 
                                     .setParamDa("@CHK_LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk218ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk218ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", CStr(4))
 
                                     .setParamDa("@CHK_LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk219ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk219ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", CStr(5))

@@ -191,7 +191,7 @@ Partial Public Class ZALVANO010F010
                     End If
 
                     ''選択済み行を取得する
-                    Dim drSelect_Rows As DataRow() = dt.Select("SELECTED = " & CStr(-1))
+                    Dim drSelect_Rows As DataRow() = dt.Select("SELECTED = " & CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn))
                     ' Clone copies only the schema. Only rows whose SELECTED is -1 are imported,
                     ' so a row with any other non-zero value is dropped on this path but kept by
                     ' the delete path.

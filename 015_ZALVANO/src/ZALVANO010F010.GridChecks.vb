@@ -29,7 +29,7 @@ Partial Public Class ZALVANO010F010
                     ' A checked cell holds the VB True value -1, so only rows whose value reads
                     ' "-1" count as selected. A cell whose Value is Nothing throws here rather
                     ' than counting as unchecked.
-                    If r.Cells(strColumnName).Value.ToString = CStr(-1) Then
+                    If r.Cells(strColumnName).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) Then
                         lngChkCount += 1
 
 
@@ -135,8 +135,8 @@ Partial Public Class ZALVANO010F010
             For Each r As DataGridViewRow In dgv.Rows
                 ' Only a checked row with UPDATED exactly "1" returns True. Unchecked processed
                 ' rows are ignored.
-                If r.Cells(strChkColumnName).Value.ToString = CStr(-1) _
-                  AndAlso getRowData(r, "UPDATED").ToString = CStr(1) Then
+                If r.Cells(strChkColumnName).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) _
+                  AndAlso getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
                     Return True
                 End If
             Next
@@ -166,9 +166,9 @@ Partial Public Class ZALVANO010F010
             For Each r As DataGridViewRow In dgv.Rows
                 ' This is the same test as chkUpdated, with UPDATED 8 also accepted. Value 9 is
                 ' not accepted.
-                If r.Cells(strChkColumnName).Value.ToString = CStr(-1) _
-                  AndAlso (getRowData(r, "UPDATED").ToString = CStr(1) _
-                  OrElse getRowData(r, "UPDATED").ToString = CStr(8)) Then
+                If r.Cells(strChkColumnName).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) _
+                  AndAlso (getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) _
+                  OrElse getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.AlreadyUpdated)) Then
                     Return True
                 End If
             Next
@@ -197,12 +197,12 @@ Partial Public Class ZALVANO010F010
             End If
 
             For Each r As DataGridViewRow In dgv.Rows
-                If r.Cells(strChkColumnName).Value.ToString = CStr(-1) Then
+                If r.Cells(strChkColumnName).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) Then
                     ' Only UPDATED values 1, 8 and 9 count here. Any other non-zero value on a
                     ' selected row returns False.
-                    If getRowData(r, "UPDATED").ToString = CStr(1) _
-                      OrElse getRowData(r, "UPDATED").ToString = CStr(8) _
-                      OrElse getRowData(r, "UPDATED").ToString = CStr(9) Then
+                    If getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) _
+                      OrElse getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.AlreadyUpdated) _
+                      OrElse getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.UpdatedError) Then
                         Return True
                     End If
 
@@ -234,7 +234,7 @@ Partial Public Class ZALVANO010F010
             For Each r As DataGridViewRow In dgv.Rows
                 ' The sense is inverted: True means no row has been processed. An empty grid also
                 ' returns True, so its checkboxes stay editable.
-                If getRowData(r, "UPDATED").ToString <> CStr(0) Then
+                If getRowData(r, "UPDATED").ToString <> CStr(Enum_UpdateFlag.UnUpdate) Then
                     Return False
                 End If
             Next
@@ -278,10 +278,10 @@ Partial Public Class ZALVANO010F010
                 ' UPDATED 1 takes csSelected(0), any other non-zero value takes csSelected(1), and
                 ' everything else takes csSelected(2). csSelected therefore needs at least three
                 ' entries.
-                If r.Cells(strSelectedCName).Value.ToString = CStr(-1) _
-                  AndAlso getRowData(r, "UPDATED").ToString <> CStr(0) Then
+                If r.Cells(strSelectedCName).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) _
+                  AndAlso getRowData(r, "UPDATED").ToString <> CStr(Enum_UpdateFlag.UnUpdate) Then
                     '選択状態の書式設定(背景色)
-                    If getRowData(r, "UPDATED").ToString = CStr(1) Then
+                    If getRowData(r, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
                         r.Cells(strSelectedCName).Style = csSelected(0)
                     Else
                         r.Cells(strSelectedCName).Style = csSelected(1)
@@ -297,7 +297,7 @@ Partial Public Class ZALVANO010F010
                 ' style. The same index selects from both csRowEnabled and csRowDisabled, so the
                 ' two lists must be in the same category order.
                 If iRowIdxCre > -1 Then
-                    If getRowData(r, "UPDATED").ToString <> CStr(0) Then
+                    If getRowData(r, "UPDATED").ToString <> CStr(Enum_UpdateFlag.UnUpdate) Then
                         '入力無効
                         r.DefaultCellStyle = csRowDisabled.Item(iRowIdxCre)
                     Else

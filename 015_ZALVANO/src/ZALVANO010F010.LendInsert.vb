@@ -76,7 +76,7 @@ Partial Public Class ZALVANO010F010
                     row.Item("NOTLENDBARIANCE") = Nothing
 
                     ' A ticked selection cell holds -1. Every other value counts as not selected.
-                    If row("SELECTED").ToString = CStr(-1) Then
+                    If row("SELECTED").ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) Then
                         'エラーのデフォルトはエラーなしとする
                         Dim strUpdMngStatus As String = String.Empty
 
@@ -388,7 +388,7 @@ Partial Public Class ZALVANO010F010
                     'NOTLENDBARIANCE初期化
                     row.Item("NOTLENDBARIANCE") = row.Item("MNGSTATUS1_RNM")
 
-                    If row("SELECTED").ToString = CStr(-1) Then
+                    If row("SELECTED").ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) Then
                         'シリアルNo採番
                         datLEND_PREPARE_SERIALNO = cliLorriria_Lend.getLendPrepareSerialNo(db, row("PATIENT_NO").ToString, CInt(row("HSP_HISTORY_NO").ToString), CInt(row("CH_NO").ToString), row("LENDITEM_CD").ToString)
 

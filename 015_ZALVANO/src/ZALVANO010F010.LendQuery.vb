@@ -350,7 +350,7 @@ Partial Public Class ZALVANO010F010
                                     ' chk128 and chk130 keeps LENDITEM_CD 1 and 3 only. With no
                                     ' box ticked outside detail mode, nothing matches and the
                                     ' empty-result path is taken.
-                                    .setValDa("@SELECTED", IIf(chk152ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@SELECTED", IIf(chk152ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     ' Incremented on every execution, including deadlock retries
                                     ' and the second barcode pass, so each run stamps its rows
                                     ' with a new SEARCH_NO value.
@@ -359,23 +359,23 @@ Partial Public Class ZALVANO010F010
                                     .setValDa("@SEARCH_SEQ", piSearch_Seq_Lend.ToString)        '検索に合致した時、登録する
 
                                     .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk128ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk128ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", 1)
                                     .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk129ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk129ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", 2)
                                     .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk130ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk130ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", 3)
                                     .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk131ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk131ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", 4)
                                     .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk132ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk132ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", 5)
 

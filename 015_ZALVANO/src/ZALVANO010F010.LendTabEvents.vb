@@ -661,7 +661,7 @@ Partial Public Class ZALVANO010F010
                 Dim printList As New List(Of BRIVIVEL.datBRIVIVEL080E010)
                 For Each row As DataGridViewRow In dgv162ZALVANO010F010.Rows
                     '印刷チェック及び、表示されている行かチェック()
-                    If row.Cells(C_COL_LEND_SELECTED).Value.ToString = CStr(-1) AndAlso getRowData(row, "UPDATED").ToString = CStr(1) Then
+                    If row.Cells(C_COL_LEND_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso getRowData(row, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
                         ' Requires the grid to be bound through a DataView, so that each row's
                         ' DataBoundItem is a DataRowView. The slip keys come from the underlying
                         ' row, including columns not shown in the grid.
@@ -709,7 +709,7 @@ Partial Public Class ZALVANO010F010
                 Dim printList As New List(Of BRIVIVEL.datBRIVIVEL080E010)
                 For Each row As DataGridViewRow In dgv162ZALVANO010F010.Rows
                     '印刷チェック及び、表示されている行かチェック()
-                    If row.Cells(C_COL_LEND_SELECTED).Value.ToString = CStr(-1) AndAlso getRowData(row, "UPDATED").ToString = CStr(1) Then
+                    If row.Cells(C_COL_LEND_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso getRowData(row, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
                         Dim rowView As DataRow = DirectCast(row.DataBoundItem, DataRowView).Row
                         printList.Add(New BRIVIVEL.datBRIVIVEL080E010(rowView("PATIENT_NO").ToString _
                                                 , CInt(rowView("HSP_HISTORY_NO").ToString) _

@@ -210,8 +210,8 @@ Partial Public Class ZALVANO010F010
                 For Each dgvr As DataGridViewRow In dgv397ZALVANO010F010.Rows
                     ' Only rows that are ticked (-1) and already updated (UPDATED = 1) get a slip;
                     ' other rows are skipped.
-                    If dgvr.Cells(C_COL_LENDUPDATE_SELECTED).Value.ToString = CStr(-1) AndAlso
-                       getRowData(dgvr, "UPDATED").ToString = CStr(1) Then
+                    If dgvr.Cells(C_COL_LENDUPDATE_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso
+                       getRowData(dgvr, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
 
                         ' Each grid row must be bound to a DataRowView. A key value that is not
                         ' numeric makes CInt throw, and the whole preview stops in the Catch.
@@ -255,8 +255,8 @@ Partial Public Class ZALVANO010F010
             Using frmBRIVIVEL080E010 As New BRIVIVEL080E010(Me, rdo446ZALVANO010F010.Checked)
                 Dim lstdatBRIVIVEL080E010 As New List(Of datBRIVIVEL080E010)
                 For Each dgvr As DataGridViewRow In dgv397ZALVANO010F010.Rows
-                    If dgvr.Cells(C_COL_LENDUPDATE_SELECTED).Value.ToString = CStr(-1) AndAlso
-                       getRowData(dgvr, "UPDATED").ToString = CStr(1) Then
+                    If dgvr.Cells(C_COL_LENDUPDATE_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso
+                       getRowData(dgvr, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
 
                         Dim dr As DataRow = CType(dgvr.DataBoundItem, DataRowView).Row
 
@@ -395,8 +395,8 @@ Partial Public Class ZALVANO010F010
             Using frmBRIVIVEL080E010 As New BRIVIVEL080E010(Me, rdo446ZALVANO010F010.Checked)
                 Dim lstdatBRIVIVEL080E010 As New List(Of datBRIVIVEL080E010)
                 For Each dgvr As DataGridViewRow In dgv397ZALVANO010F010.Rows
-                    If dgvr.Cells(C_COL_LENDUPDATE_SELECTED).Value.ToString = CStr(-1) AndAlso
-                       getRowData(dgvr, "UPDATED").ToString = CStr(1) Then
+                    If dgvr.Cells(C_COL_LENDUPDATE_SELECTED).Value.ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) AndAlso
+                       getRowData(dgvr, "UPDATED").ToString = CStr(Enum_UpdateFlag.Updated) Then
 
                         Dim dr As DataRow = CType(dgvr.DataBoundItem, DataRowView).Row
 

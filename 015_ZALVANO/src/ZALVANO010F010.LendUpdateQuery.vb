@@ -246,7 +246,7 @@ Partial Public Class ZALVANO010F010
                                 ' -1 is the Boolean True value in VB. updLendUpdate picks rows
                                 ' whose SELECTED text is "-1", so when chk387 is checked, every
                                 ' row found is preselected.
-                                .setValDa("@SELECTED", IIf(chk387ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                .setValDa("@SELECTED", IIf(chk387ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                 ' Counts every query run, including retries and the fallback pass.
                                 ' Each row carries the count as SEARCH_NO, so rows can be matched
@@ -505,7 +505,7 @@ Partial Public Class ZALVANO010F010
 
                         For Each DataRow In dt.Rows
                             ' "-1" is how a checked SELECTED value reads as text (VB True).
-                            If DataRow.Item("SELECTED").ToString = CStr(-1) Then
+                            If DataRow.Item("SELECTED").ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) Then
 
 
                                 'LENDITMマスタ貸出物管理状況マスタ

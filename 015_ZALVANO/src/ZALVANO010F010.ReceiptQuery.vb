@@ -317,7 +317,7 @@ Partial Public Class ZALVANO010F010
                                     .setParamDa("@SELECTED", clsDB.Enum_dbType.dbInt)
                                     ' Sets the starting SELECTED state of every returned row: -1
                                     ' if chk028 is ticked, otherwise 0.
-                                    .setValDa("@SELECTED", IIf(chk028ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@SELECTED", IIf(chk028ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     ' Incremented on every executed query, including the barcode
                                     ' re-search and deadlock retries, so one search can use
@@ -330,36 +330,36 @@ Partial Public Class ZALVANO010F010
 
                                     ''//使用品目1(チェックがONなら-1、それ以外は0)
                                     .setParamDa("@CHK_LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk003ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk003ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", 1)
 
                                     ''//使用品目2
                                     .setParamDa("@CHK_LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk004ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk004ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", 2)
 
                                     ''//使用品目3
                                     .setParamDa("@CHK_LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk005ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk005ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", 3)
 
                                     ''//使用品目4
                                     .setParamDa("@CHK_LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk006ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk006ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", 4)
 
                                     ''//使用品目5
                                     .setParamDa("@CHK_LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk007ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk007ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", 5)
 
                                     .setParamDa("@CHECKBOX_ON", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHECKBOX_ON", CStr(-1))
+                                    .setValDa("@CHECKBOX_ON", CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn))
 
                                     ' Normal mode binds nothing here because its values come from
                                     ' varReceipt_Paramlist below.

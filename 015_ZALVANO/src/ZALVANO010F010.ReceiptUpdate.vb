@@ -48,7 +48,7 @@ Partial Public Class ZALVANO010F010
                         ' ３）変更行のデータを貸出物テーブルデータに移送
                         For Each Row As DataRow In wTbl.Rows()
                             '選択チェックＯＮ？
-                            If Row("SELECTED").ToString = CStr(-1) Then
+                            If Row("SELECTED").ToString = CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn) Then
 
                                 ' 貸出物操作ステータスを取得
                                 Dim wLENDITM_MNGSTATUS As datLORRIRIA_LENDITM_MNGSTATUS =

@@ -262,7 +262,7 @@ Partial Public Class ZALVANO010F010
                                     .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     ' The chk282 setting decides whether every returned row starts
                                     ' out selected (-1) or unselected (0).
-                                    .setValDa("@SELECTED", IIf(chk282ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@SELECTED", IIf(chk282ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     ' Incremented on every execution, including the barcode
                                     ' fallback pass and deadlock retries, and kept across calls.
@@ -275,23 +275,23 @@ Partial Public Class ZALVANO010F010
                                     ' unchecked item gets 0, so its OR branch never matches. If
                                     ' all five are unchecked, no rows come back.
                                     .setParamDa("@CHK_LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk261ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD1", IIf(chk261ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD1", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD1", CStr(clsConst.Enum_LendItem.MedicalRecord))
                                     .setParamDa("@CHK_LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk262ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD2", IIf(chk262ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD2", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD2", CStr(clsConst.Enum_LendItem.Summary))
                                     .setParamDa("@CHK_LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk263ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD3", IIf(chk263ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD3", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD3", CStr(clsConst.Enum_LendItem.LendItem3))
                                     .setParamDa("@CHK_LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk264ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD4", IIf(chk264ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD4", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD4", CStr(clsConst.Enum_LendItem.LendItem4))
                                     .setParamDa("@CHK_LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk265ZALVANO010F010.Checked = True, CStr(-1), CStr(0)))
+                                    .setValDa("@CHK_LENDITEM_CD5", IIf(chk265ZALVANO010F010.Checked = True, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
                                     .setParamDa("@LENDITEM_CD5", TELREMEX.clsDB.Enum_dbType.dbInt)
                                     .setValDa("@LENDITEM_CD5", CStr(clsConst.Enum_LendItem.LendItem5))
 

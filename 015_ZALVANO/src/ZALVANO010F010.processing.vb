@@ -266,7 +266,7 @@ Partial Public Class ZALVANO010F010
                                 .setParamDa("@SELECTED", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 ' -1 is the value of True in VB, so every row's SELECTED starts
                                 ' out matching the checkbox.
-                                .setValDa("@SELECTED", IIf(chk028ZALVANO010F010.Checked, CStr(-1), CStr(0)))
+                                .setValDa("@SELECTED", IIf(chk028ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                 .setParamDa("@SEARCH_SEQ", TELREMEX.clsDB.Enum_dbType.dbInt)
                                 .setValDa("@SEARCH_SEQ", piSearch_Seq_Receipt.ToString)
