@@ -304,31 +304,31 @@ Partial Public Class ZALVANO010F010
                                     .setValDa("@CHK_LENDITEM_CD1", IIf(chk215ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD1", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD1", CStr(1))
+                                    .setValDa("@LENDITEM_CD1", CStr(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord))
 
                                     .setParamDa("@CHK_LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD2", IIf(chk216ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD2", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD2", CStr(2))
+                                    .setValDa("@LENDITEM_CD2", CStr(TELREMEX.clsConst.Enum_Lenditem.Summary))
 
                                     .setParamDa("@CHK_LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD3", IIf(chk217ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD3", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD3", CStr(3))
+                                    .setValDa("@LENDITEM_CD3", CStr(TELREMEX.clsConst.Enum_Lenditem.LendItem3))
 
                                     .setParamDa("@CHK_LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD4", IIf(chk218ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD4", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD4", CStr(4))
+                                    .setValDa("@LENDITEM_CD4", CStr(TELREMEX.clsConst.Enum_Lenditem.LendItem4))
 
                                     .setParamDa("@CHK_LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
                                     .setValDa("@CHK_LENDITEM_CD5", IIf(chk219ZALVANO010F010.Checked, CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn), CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff)))
 
                                     .setParamDa("@LENDITEM_CD5", clsDB.Enum_dbType.dbInt)
-                                    .setValDa("@LENDITEM_CD5", CStr(5))
+                                    .setValDa("@LENDITEM_CD5", CStr(TELREMEX.clsConst.Enum_Lenditem.LendItem5))
 
                                     ' Normal mode binds nothing extra here; its conditions are
                                     ' bound from lstParam below.

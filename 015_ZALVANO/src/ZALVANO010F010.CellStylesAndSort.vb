@@ -178,7 +178,7 @@ Partial Public Class ZALVANO010F010
                 dt.AcceptChanges()
 
                 ''未選択行を取得する
-                Dim drUnSelect_Rows As DataRow() = dt.Select("SELECTED = " & CStr(0))
+                Dim drUnSelect_Rows As DataRow() = dt.Select("SELECTED = " & CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOff))
 
                 ''未選択行数が全体行数 / 2より大きい場合
                 If CInt(dt.Rows.Count / 2) < drUnSelect_Rows.Length Then

@@ -257,19 +257,19 @@ Partial Public Class ZALVANO010F010
 
                                 '定数管理TBLで定義するLENDITEM_CD件数×取得値を追加にする。（現在｛1,2,3,4,5｝）
                                 .setParamDa("@LENDITEM_CD1", Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD1", CStr(1))
+                                .setValDa("@LENDITEM_CD1", CStr(TELREMEX.clsConst.Enum_Lenditem.MedicalRecord))
 
                                 .setParamDa("@LENDITEM_CD2", Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD2", CStr(2))
+                                .setValDa("@LENDITEM_CD2", CStr(TELREMEX.clsConst.Enum_Lenditem.Summary))
 
                                 .setParamDa("@LENDITEM_CD3", Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD3", CStr(3))
+                                .setValDa("@LENDITEM_CD3", CStr(TELREMEX.clsConst.Enum_Lenditem.LendItem3))
 
                                 .setParamDa("@LENDITEM_CD4", Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD4", CStr(4))
+                                .setValDa("@LENDITEM_CD4", CStr(TELREMEX.clsConst.Enum_Lenditem.LendItem4))
 
                                 .setParamDa("@LENDITEM_CD5", Enum_dbType.dbInt)
-                                .setValDa("@LENDITEM_CD5", CStr(5))
+                                .setValDa("@LENDITEM_CD5", CStr(TELREMEX.clsConst.Enum_Lenditem.LendItem5))
 
                                 '追加パラメータの設定（バーコード）
                                 For Each DBparam As clsDBparam In SelecParam

@@ -276,7 +276,7 @@ Partial Public Class ZALVANO010F010
                                 ' inner query and filters on it in the outer WHERE, so that filter
                                 ' always holds. The value also drives the joins to the lend item
                                 ' master tables.
-                                .setValDa("@LENDITEM_CD2", CStr(2))
+                                .setValDa("@LENDITEM_CD2", CStr(TELREMEX.clsConst.Enum_Lenditem.Summary))
 
                                 '画面見出し単位により変わる
                                 Select Case ds_li.UNIT_CD
