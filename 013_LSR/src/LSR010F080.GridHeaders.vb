@@ -390,7 +390,7 @@ Partial Public Class LSR010F080
 
 
             'パターン
-            pDrSelect = CType(dgv001LSR010F080.DataSource, DataTable).Select("SELECTED=" & CStr(-1))
+            pDrSelect = CType(dgv001LSR010F080.DataSource, DataTable).Select("SELECTED=" & CStr(TELREMEX.clsConst.Enum_CheckBox_Flg.CheckOn))
 
             ' Any single ticked row is enough.
             If pDrSelect.Length > 0 Then
