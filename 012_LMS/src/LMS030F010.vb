@@ -70,7 +70,7 @@ Public Class LMS030F010
             ' Automatic column generation is turned off so that only the designer columns appear.
             ' The colour columns stay hidden but remain readable through DataPropertyName.
             dgv022LMS030F010.AutoGenerateColumns = False
-            dgv022LMS030F010.DataSource = CType(getAllMngItemMngStatus(), DataTable)
+            dgv022LMS030F010.DataSource = getAllMngItemMngStatus()
 
 
             cmb016LMS030F010.DisplayMember = "FIXED_CD"
@@ -330,7 +330,7 @@ Public Class LMS030F010
 
                 If confMsg("Q0005", Windows.Forms.MessageBoxDefaultButton.Button2, New String() {"既にデータ存在します。複写", Nothing}) = MsgBoxResult.Yes Then
                     Call copyLTM_LENDITEMMNGSTATUS()
-                    dgv022LMS030F010.DataSource = CType(getAllMngItemMngStatus(), DataTable)
+                    dgv022LMS030F010.DataSource = getAllMngItemMngStatus()
 
                     Call setColor()
                     Call setDgvRowVisible(cmb002LMS030F010.Text)
@@ -417,7 +417,7 @@ Public Class LMS030F010
             End If
 
             '再表示処理
-            dgv022LMS030F010.DataSource = CType(getAllMngItemMngStatus(), DataTable)
+            dgv022LMS030F010.DataSource = getAllMngItemMngStatus()
 
             Call setDgvRowVisible(cmb002LMS030F010.Text)
             Call selGridRecord(0, 0)
@@ -665,7 +665,7 @@ Public Class LMS030F010
                     '管理物管理状況マスタの削除処理
                     Call DelLTM_MNGITEMMNGSTATUS()
 
-                    dgv022LMS030F010.DataSource = CType(getAllMngItemMngStatus(), DataTable)
+                    dgv022LMS030F010.DataSource = getAllMngItemMngStatus()
 
                     Call selGridRecord(iGridCnt, 1)
                     ' The filter still uses the item code here because delInputAll runs only
