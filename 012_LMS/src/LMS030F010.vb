@@ -58,7 +58,7 @@ Public Class LMS030F010
             cmb002LMS030F010.DisplayMember = "MNGITEM_CD"
             cmb002LMS030F010.DisplayMemberEx = "MNGITEM_NM"
             cmb002LMS030F010.ValueMember = "MNGITEM_CD"
-            cmb002LMS030F010.DataSource = CType(cliLTM_MNGITEM.getAllMngItem(), DataTable)
+            cmb002LMS030F010.DataSource = cliLTM_MNGITEM.getAllMngItem()
             cmb002LMS030F010.setDropDownWidth()
 
             cmb030LMS030F010.DisplayMember = "LENDITEM_CD"
