@@ -64,7 +64,7 @@ Public Class LMS030F010
             cmb030LMS030F010.DisplayMember = "LENDITEM_CD"
             cmb030LMS030F010.DisplayMemberEx = "LENDITEM_NM"
             cmb030LMS030F010.ValueMember = "LENDITEM_CD"
-            cmb030LMS030F010.DataSource = CType(cliMTM_LENDITEM.getAllLendItem(), DataTable)
+            cmb030LMS030F010.DataSource = cliMTM_LENDITEM.getAllLendItem()
             cmb030LMS030F010.setDropDownWidth()
 
             ' Automatic column generation is turned off so that only the designer columns appear.
@@ -472,7 +472,7 @@ Public Class LMS030F010
             End If
 
             '存在チェック
-            data = CType(cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb016LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.eFixedCd1), DataTable)
+            data = cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb016LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.eFixedCd1)
             If (data IsNot Nothing) AndAlso (data.Rows.Count > 0) Then
                 '変更が必要
                 If cmb016LMS030F010.Text = "1" OrElse cmb016LMS030F010.Text = "2" OrElse cmb016LMS030F010.Text = "3" Then
@@ -480,7 +480,7 @@ Public Class LMS030F010
                 End If
             End If
             '存在チェック
-            data = CType(cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb026LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.eFixedCd3), DataTable)
+            data = cliMNGITEMMNGSTATUS.getLTM_MNGITEMSTAT_FIXED_CD(cmb002LMS030F010.Text, txt005LMS030F010.Text, cmb026LMS030F010.Text, sqlLTM_MNGITEMMNGSTATUS.Enum_FixedType.eFixedCd3)
             If (data IsNot Nothing) AndAlso (data.Rows.Count > 0) Then
                 '変更が必要
                 If cmb026LMS030F010.Text = "1" OrElse cmb026LMS030F010.Text = "2" OrElse cmb026LMS030F010.Text = "3" Then
