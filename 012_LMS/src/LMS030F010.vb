@@ -75,17 +75,17 @@ Public Class LMS030F010
 
             cmb016LMS030F010.DisplayMember = "FIXED_CD"
             cmb016LMS030F010.ValueMember = "FIXED_CD"
-            cmb016LMS030F010.DataSource = CType(TELREMEX.clsConst.getMngItemStatFix1(), DataTable)
+            cmb016LMS030F010.DataSource = TELREMEX.clsConst.getMngItemStatFix1()
             cmb016LMS030F010.setDropDownWidth()
 
             cmb020LMS030F010.DisplayMember = "FIXED_CD"
             cmb020LMS030F010.ValueMember = "FIXED_CD"
-            cmb020LMS030F010.DataSource = CType(TELREMEX.clsConst.getMngItemStatFix2(), DataTable)
+            cmb020LMS030F010.DataSource = TELREMEX.clsConst.getMngItemStatFix2()
             cmb020LMS030F010.setDropDownWidth()
 
             cmb026LMS030F010.DisplayMember = "FIXED_CD"
             cmb026LMS030F010.ValueMember = "FIXED_CD"
-            cmb026LMS030F010.DataSource = CType(TELREMEX.clsConst.getMngItemStatFix3(), DataTable)
+            cmb026LMS030F010.DataSource = TELREMEX.clsConst.getMngItemStatFix3()
             cmb026LMS030F010.setDropDownWidth()
 
             lbl011LMS030F010.BackColor = System.Drawing.SystemColors.Control
