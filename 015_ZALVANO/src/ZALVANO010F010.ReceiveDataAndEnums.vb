@@ -600,10 +600,10 @@ Partial Public Class ZALVANO010F010
                         ' of any other type raises an exception that lands in the Catch below.
                         ' Only the first form whose Name matches the child ID is disposed.
                         For Each clsItr In Me.OwnedForms
-                            If CType(clsItr, System.Windows.Forms.Form).Name = C_FRM_ZALVANO010F100 Then
+                            If clsItr.Name = C_FRM_ZALVANO010F100 Then
                                 ' Dispose closes that form and releases it, and the loop stops at
                                 ' the first match, so a second form with the same Name stays open.
-                                CType(clsItr, frmBase).Dispose()
+                                clsItr.Dispose()
                                 Exit For
                             End If
                         Next clsItr
