@@ -147,27 +147,27 @@ Public Class ZALVANO010R030
         Dim dat As datBackHeader = Nothing '検索データ取得DTO
         Dim dh As BRIVIVEL.datHeader = Nothing '共通ヘッダー項目
         Dim com As BRIVIVEL.clsCom = Nothing
-        Dim frmSKN010 As clsZALVANO010F010 = Nothing
+        Dim cliZALVANO010F010 As clsZALVANO010F010 = Nothing
         Dim al As ArrayList = Nothing
         Dim dtGet As DataTable = Nothing ''キー項目取得
         Try
             'アクセスクラス
             xtm = New BRIVIVEL.clsXTM_PRINTSETTING_ACCESS
             com = New BRIVIVEL.clsCom
-            frmSKN010 = New clsZALVANO010F010
+            cliZALVANO010F010 = New clsZALVANO010F010
 
             ''マスタデータを取得
-            If frmSKN010.GetPrintMasterData(pFrm) = False Then
+            If cliZALVANO010F010.GetPrintMasterData(pFrm) = False Then
                 ' Returning here happens before any work table is touched, so a failed master load
                 ' leaves the previous work data as it was.
                 Return False
             End If
 
             'レポート出力対象データを取得
-            dat = frmSKN010.GetPrintBackHeaderDataReturn(pFrm)
+            dat = cliZALVANO010F010.GetPrintBackHeaderDataReturn(pFrm)
             ' bDisplayName is passed through unchanged, and the rows come back in the order the
             ' report will print them.
-            dtGet = frmSKN010.GetPrintDataReturn(pFrm, bDisplayName, False)
+            dtGet = cliZALVANO010F010.GetPrintDataReturn(pFrm, bDisplayName, False)
             ' The count is set before setHeader runs. With zero rows the loop inserts nothing, the
             ' empty transaction is committed, and printing still goes ahead.
             dat.DATA_COUNT = dtGet.Rows.Count
@@ -202,7 +202,7 @@ Public Class ZALVANO010R030
                     With db
                         ' The delete runs before the transaction begins, so a later rollback
                         ' cannot restore earlier work table rows and leaves this run's rows out.
-                        frmSKN010.DelWorkTbl(pFrm) '一覧表ワーク削除
+                        cliZALVANO010F010.DelWorkTbl(pFrm) '一覧表ワーク削除
                         'ヘッダーワーク登録
                         pRpt.exeHeaderIns(db, dh, True)
 
@@ -406,7 +406,7 @@ Public Class ZALVANO010R030
             prtDef = Nothing
             dh = Nothing
             com = Nothing
-            frmSKN010 = Nothing
+            cliZALVANO010F010 = Nothing
             ' dtGet is still Nothing when a call before GetPrintDataReturn failed, so it is
             ' disposed only if it was set.
             If dtGet Is Nothing = False Then
