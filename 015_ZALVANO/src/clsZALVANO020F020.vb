@@ -232,7 +232,7 @@ Public NotInheritable Class clsZALVANO020F020
             'Hshp関連のSQL文を格納する
 
             With frmCondition
-                '滞納者を除く
+                '予定日をN日以上過ぎているもの
                 If pOrdConditionInfo.Contains(.chk003ZALVANO020F020.Name) Then
                     ' Keeps lending rows whose expected return date is before the cut-off built
                     ' from nud004, which is today minus N days.
@@ -280,7 +280,7 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '初回入院日
+                '初回来院日
                 If pOrdConditionInfo.Contains(.chk016ZALVANO020F020.Name) Then
 
                     ' Both bounds empty means a search for a missing date. Only From gives a
@@ -306,7 +306,7 @@ Public NotInheritable Class clsZALVANO020F020
                 '最終退院日
                 If pOrdConditionInfo.Contains(.chk020ZALVANO020F020.Name) Then
 
-                    ' Same date rule as for the first admission date: both empty gives IS NULL, and
+                    ' Same date rule as for the first visit date: both empty gives IS NULL, and
                     ' a single bound, like two, is inclusive.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk020ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk020ZALVANO020F020.Name), CtlValues).CtlValue2) Then
@@ -324,10 +324,10 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '最終診察日
+                '最終来院日
                 If pOrdConditionInfo.Contains(.chk024ZALVANO020F020.Name) Then
 
-                    ' Same date rule as for the first admission date.
+                    ' Same date rule as for the first visit date.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk024ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk024ZALVANO020F020.Name), CtlValues).CtlValue2) Then
                         stbSql.Append(" AND BI.LASTHSPVST_DT IS NULL ")
@@ -378,10 +378,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbHspSql.Append(" AND SRH_HSP.DOCTOR_CD = @HSP_DOCTOR_CD")
                     End If
                 End If
-                '入院日：入院情報
+                '退院日：入院情報
                 If pOrdConditionInfo.Contains(.chk041ZALVANO020F020.Name) Then
 
-                    ' Same date rule as for the first admission date; admission conditions go into
+                    ' Same date rule as for the first visit date; admission conditions go into
                     ' the Hsp fragment.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk041ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk041ZALVANO020F020.Name), CtlValues).CtlValue2) Then
@@ -399,10 +399,10 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '病歴番号：年次統計
+                '病歴番号：科歴情報
                 If pOrdConditionInfo.Contains(.chk046ZALVANO020F020.Name) Then
 
-                    ' Same empty-means-NULL rule; yearly statistics conditions use the SRH_CH
+                    ' Same empty-means-NULL rule; department-history (CH) conditions use the SRH_CH
                     ' alias and go into the Ch fragment.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk046ZALVANO020F020.Name), CtlValues).CtlValue1) Then
                         stbChSql.Append(" AND SRH_CH.BYOREKI_NO IS NULL ")
@@ -410,7 +410,7 @@ Public NotInheritable Class clsZALVANO020F020
                         stbChSql.Append(" AND SRH_CH.BYOREKI_NO = @CH_BYOREKI_NO")
                     End If
                 End If
-                '病棟：年次統計
+                '病棟：科歴情報
                 If pOrdConditionInfo.Contains(.chk048ZALVANO020F020.Name) Then
 
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk048ZALVANO020F020.Name), CtlValues).CtlValue1) Then
@@ -419,7 +419,7 @@ Public NotInheritable Class clsZALVANO020F020
                         stbChSql.Append(" AND SRH_CH.WARD_CD = @CH_WARD_CD")
                     End If
                 End If
-                '診療科：年次統計
+                '診療科：科歴情報
                 If pOrdConditionInfo.Contains(.chk051ZALVANO020F020.Name) Then
 
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk051ZALVANO020F020.Name), CtlValues).CtlValue1) Then
@@ -428,7 +428,7 @@ Public NotInheritable Class clsZALVANO020F020
                         stbChSql.Append(" AND SRH_CH.DEPT_CD = @CH_DEPT_CD")
                     End If
                 End If
-                '医師：年次統計
+                '医師：科歴情報
                 If pOrdConditionInfo.Contains(.chk054ZALVANO020F020.Name) Then
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk054ZALVANO020F020.Name), CtlValues).CtlValue1) Then
                         stbChSql.Append(" AND SRH_CH.DOCTOR_CD IS NULL ")
@@ -436,10 +436,10 @@ Public NotInheritable Class clsZALVANO020F020
                         stbChSql.Append(" AND SRH_CH.DOCTOR_CD = @CH_DOCTOR_CD")
                     End If
                 End If
-                '退院日：年次統計
+                '終了日：科歴情報
                 If pOrdConditionInfo.Contains(.chk058ZALVANO020F020.Name) Then
 
-                    ' Same date rule as for the first admission date; yearly statistics conditions
+                    ' Same date rule as for the first visit date; department-history (CH) conditions
                     ' go into the Ch fragment.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk058ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk058ZALVANO020F020.Name), CtlValues).CtlValue2) Then
@@ -457,7 +457,7 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '最大退院日の件数
+                '過去N年間入院がない患者
                 If pOrdConditionInfo.Contains(.nud064ZALVANO020F020.Name) Then
                     ' Keeps lending rows whose patient has an admission with OUT_HSP_DT on or
                     ' before the cut-off. A row with HSP_HISTORY_NO 0 matches any such admission
@@ -472,7 +472,7 @@ Public NotInheritable Class clsZALVANO020F020
                                          " AND  LI.CH_NO <= 1")
                 End If
 
-                '貸出項目
+                '対象物
                 If pOrdConditionInfo.Contains(.chk067ZALVANO020F020.Name) Then
                     ' Same empty-means-NULL rule; lending conditions use the SRH_LI alias and go
                     ' into the Lend fragment.
@@ -491,9 +491,9 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '受出月日
+                '貸出日
                 If pOrdConditionInfo.Contains(.chk072ZALVANO020F020.Name) Then
-                    ' Same date rule as for the first admission date; lending conditions go into
+                    ' Same date rule as for the first visit date; lending conditions go into
                     ' the Lend fragment.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk072ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk072ZALVANO020F020.Name), CtlValues).CtlValue2) Then
@@ -511,7 +511,7 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '借受者区分
+                '借用者部門
                 If pOrdConditionInfo.Contains(.chk076ZALVANO020F020.Name) Then
                     ' CtlValue2 is always "0" or "1" here, as set in SetConditionInfo. An empty
                     ' code with "1" means any value, an empty code with "0" means no value, a code
@@ -538,7 +538,7 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '借用目的
+                '貸出目的
                 If pOrdConditionInfo.Contains(.chk080ZALVANO020F020.Name) Then
                     ' Same four-way rule as for the borrower type.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk080ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
@@ -562,7 +562,7 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                'ロケーション記号
+                '貸出場所
                 If pOrdConditionInfo.Contains(.chk084ZALVANO020F020.Name) Then
                     ' Same four-way rule as for the borrower type.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk084ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
@@ -586,9 +586,9 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '貸出期間
+                '返却予定日
                 If pOrdConditionInfo.Contains(.chk088ZALVANO020F020.Name) Then
-                    ' Same date rule as for the first admission date.
+                    ' Same date rule as for the first visit date.
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk088ZALVANO020F020.Name), CtlValues).CtlValue1) AndAlso
                         String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk088ZALVANO020F020.Name), CtlValues).CtlValue2) Then
                         stbLendSql.Append(" AND SRH_LI.EXPECTBACK_DT IS NULL ")
@@ -605,7 +605,7 @@ Public NotInheritable Class clsZALVANO020F020
                     End If
                 End If
 
-                '借受者コード
+                '借用者
                 If pOrdConditionInfo.Contains(.chk092ZALVANO020F020.Name) Then
                     If String.IsNullOrEmpty(CType(pOrdConditionInfo.Item(.chk092ZALVANO020F020.Name), CtlValues).CtlValue1) Then
                         stbLendSql.Append(" AND SRH_LI.BORROWER_CD IS NULL ")
@@ -785,7 +785,7 @@ Public NotInheritable Class clsZALVANO020F020
                 '「① 基本情報」の条件取得
                 If CheckPageList.Contains(.pnl002ZALVANO020F020.Name) Then
 
-                    '滞納者を除く
+                    '予定日をN日以上過ぎているもの
                     If .pnl002ZALVANO020F020.Visible = True AndAlso
                        .chk003ZALVANO020F020.Checked = True Then
                         ' An empty day count is written back to the control as 1, so the screen
@@ -823,7 +823,7 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk013ZALVANO020F020.Name, New CtlValues("@B_GENDER_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, .cmb014ZALVANO020F020.Text))
                     End If
 
-                    '初回入院日、を抽出条件情報に追加
+                    '初回来院日、を抽出条件情報に追加
                     If .chk016ZALVANO020F020.Checked Then
                         ' The result is indexed at 0 and 1, so it must have at least two elements.
                         ' Index 0 fills the From parameter and index 1 the To parameter, and an
@@ -839,7 +839,7 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk020ZALVANO020F020.Name, New CtlValues("@B_LASTLEFTHSP_DTFROM", "@B_LASTLEFTHSP_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
-                    '最終診察日、を抽出条件情報に追加
+                    '最終来院日、を抽出条件情報に追加
                     If .chk024ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte025ZALVANO020F020.Text, .dte027ZALVANO020F020.Text)
                         pOrdConditionInfo.Add(.chk024ZALVANO020F020.Name, New CtlValues("@B_LASTHSPVST_DTFROM", "@B_LASTHSPVST_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
@@ -878,7 +878,7 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk037ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, hspSelValue))
 
                     End If
-                    '入院日
+                    '退院日
                     If .chk041ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte042ZALVANO020F020.Text, .dte044ZALVANO020F020.Text)
                         pOrdConditionInfo.Add(.chk041ZALVANO020F020.Name, New CtlValues("@HSP_OUT_HSP_DTFROM", "@HSP_OUT_HSP_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
@@ -888,7 +888,7 @@ Public NotInheritable Class clsZALVANO020F020
                 End If
 
 
-                '⑤退院日の場合
+                '⑤科歴情報の場合
 
                 If CheckPageList.Contains(.tpg045ZALVANO020F020.Name) Then
                     If .chk046ZALVANO020F020.Checked Then
@@ -919,7 +919,7 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk054ZALVANO020F020.Name, New CtlValues(strDBparam, String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, strSelValue))
 
                     End If
-                    '退院日、
+                    '終了日、
                     If .chk058ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte059ZALVANO020F020.Text, .dte061ZALVANO020F020.Text)
                         pOrdConditionInfo.Add(.chk058ZALVANO020F020.Name, New CtlValues("@CH_END_DTFROM", "@CH_END_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
@@ -953,13 +953,13 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk070ZALVANO020F020.Name, New CtlValues("@L_SLIP_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.SingleValue, .msk071ZALVANO020F020.Text))
                     End If
 
-                    '受出月日
+                    '貸出日
                     If .chk072ZALVANO020F020.Checked Then
                         StringDateArray = cliCom.getFromToValue(.dte073ZALVANO020F020.Text, .dte075ZALVANO020F020.Text)
                         pOrdConditionInfo.Add(.chk072ZALVANO020F020.Name, New CtlValues("@L_ISSUE_DTFROM", "@L_ISSUE_DTTO", clsDB.Enum_dbType.dbDateTime, Enum_CtlValueType.PluralValue_FromTo, StringDateArray(0), StringDateArray(1)))
                     End If
 
-                    '借受者区分
+                    '借用者部門
                     If .chk076ZALVANO020F020.Checked Then
                         '否定指定
                         If .cmb079ZALVANO020F020.SelectedValue Is Nothing OrElse .cmb079ZALVANO020F020.SelectedValue = "0" Then
@@ -973,7 +973,7 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk076ZALVANO020F020.Name, New CtlValues("@L_BORROWER_DIV", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.PluralValue_NotMatch, .cmb077ZALVANO020F020.Text, strSelValue))
                     End If
 
-                    '借用目的
+                    '貸出目的
                     If .chk080ZALVANO020F020.Checked Then
                         '否定指定
                         If .cmb083ZALVANO020F020.SelectedValue Is Nothing OrElse .cmb083ZALVANO020F020.SelectedValue = "0" Then
@@ -984,7 +984,7 @@ Public NotInheritable Class clsZALVANO020F020
                         pOrdConditionInfo.Add(.chk080ZALVANO020F020.Name, New CtlValues("@L_LENDAIM_CD", String.Empty, clsDB.Enum_dbType.dbNVarChar, Enum_CtlValueType.PluralValue_NotMatch, .cmb081ZALVANO020F020.Text, strSelValue))
                     End If
 
-                    'ロケーション記号
+                    '貸出場所
                     If .chk084ZALVANO020F020.Checked Then
                         '否定指定
                         If .cmb087ZALVANO020F020.SelectedValue Is Nothing OrElse .cmb087ZALVANO020F020.SelectedValue = "0" Then
