@@ -522,7 +522,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             cliLORRIRIA_LENDITM = New BRIVIVEL.clsLORRIRIA_LENDITM
             cliMTM_LENDITEM_MNGSTATUS = New BRIVIVEL.clsMTM_LENDITEM_MNGSTATUS
 
-            '貸出予定リストDataGridViewの準備
+            '返納督促一覧DataGridViewの準備
             Using dt As DataTable = CType(pFrm.dgv053ZALVANO020F010.DataSource, DataTable)
 
                 ' Work is done only when the grid has a table with at least one SELECTED = '1'
@@ -1476,7 +1476,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             cliLORRIRIA_LENDITM = New BRIVIVEL.clsLORRIRIA_LENDITM
             cliMTM_LENDITEM_MNGSTATUS = New BRIVIVEL.clsMTM_LENDITEM_MNGSTATUS
 
-            '貸出予定リストDataGridViewの準備
+            '返納督促一覧DataGridViewの準備
             Using dt As DataTable = CType(pFrm.dgv053ZALVANO020F010.DataSource, DataTable)
 
                 ' Same precondition as GetPrintDataReturn: nothing is counted unless at least
@@ -1856,7 +1856,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             cliLORRIRIA_LENDITM = New BRIVIVEL.clsLORRIRIA_LENDITM
             cliMTM_LENDITEM_MNGSTATUS = New BRIVIVEL.clsMTM_LENDITEM_MNGSTATUS
 
-            '貸出予定リストDataGridViewの準備
+            '返却督促一覧DataGridViewの準備
             Using dt As DataTable = CType(pFrm.dgv120ZALVANO020F010.DataSource, DataTable)
 
                 ' A row is output only when both SELECTED and UPDFLG are '1'. The copy below
@@ -2409,7 +2409,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
             cliLORRIRIA_LENDITM = New BRIVIVEL.clsLORRIRIA_LENDITM
             cliMTM_LENDITEM_MNGSTATUS = New BRIVIVEL.clsMTM_LENDITEM_MNGSTATUS
 
-            '貸出予定リストDataGridViewの準備
+            '返却督促準備一覧DataGridViewの準備
             Using dt As DataTable = CType(pFrm.dgv156ZALVANO020F010.DataSource, DataTable)
 
                 ' Same two-flag filter as the return-back flow; without a matching row nothing
