@@ -323,13 +323,13 @@ Partial Public Class ZALVANO010F010
         Try
 
             If rdo383ZALVANO010F010.Checked = True Then
-                '2015/03/31 要望管理対応 #18266 start
+                '2015/03/31 要望管理対応 start
                 msk386ZALVANO010F010.Text = Nothing
                 msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.PID    '英数字マスク
                 msk386ZALVANO010F010.Width = 86
                 msk386ZALVANO010F010.Focus()
                 msk386ZALVANO010F010.Select(0, 0)
-                '2015/03/31 要望管理対応 #18266 end
+                '2015/03/31 要望管理対応 end
             ElseIf rdo384ZALVANO010F010.Checked = True Then
                 msk386ZALVANO010F010.Text = Nothing
                 msk386ZALVANO010F010.MaskMode = TELREMEX.BT_Mask.Enm_MaskMode.ESLIP '伝票番号
@@ -490,12 +490,12 @@ Partial Public Class ZALVANO010F010
 
             cmb404ZALVANO010F010.DataSource = pdtStaff_Borrower_LendUpdate
 
-            '2015/09/18 #26271対応 start
+            '2015/09/18 start
             '借用者コードの値が存在する時
             If String.IsNullOrEmpty(strBorrowerCd) = False Then
                 Call cliCom.setComboValue(cmb404ZALVANO010F010, strBorrowerCd)
             End If
-            '2015/09/18 #26271対応 end
+            '2015/09/18 end
 
         Catch ex As Exception
             Throw
@@ -534,12 +534,12 @@ Partial Public Class ZALVANO010F010
 
             cmb415ZALVANO010F010.DataSource = pdtStaff_Taker_LendUpdate
 
-            '2015/09/18 #26271対応 start
+            '2015/09/18 start
             '帯出者コードの値が存在する時
             If String.IsNullOrEmpty(strTakerCd) = False Then
                 Call cliCom.setComboValue(cmb415ZALVANO010F010, strTakerCd)
             End If
-            '2015/09/18 #26271対応 end
+            '2015/09/18 end
 
         Catch ex As Exception
             Throw
@@ -621,7 +621,7 @@ Partial Public Class ZALVANO010F010
                 End If
 
                 '借用者区分
-                cmb407ZALVANO010F010.Text = pdtLendUpdate.Rows(0).Item("BORROWER_DIV").ToString '2015/02/12 No.27 追加
+                cmb407ZALVANO010F010.Text = pdtLendUpdate.Rows(0).Item("BORROWER_DIV").ToString '2015/02/12 追加
                 ' The category text must be set before this call, because the narrowing reads
                 ' cmb407.Text. The borrower code is then chosen from the narrowed list.
                 Call setBorrower_Cd_LendUpdate()                            '借用者コード絞り込み処理
@@ -635,7 +635,7 @@ Partial Public Class ZALVANO010F010
 
 
                 '帯出者区分
-                cmb418ZALVANO010F010.Text = pdtLendUpdate.Rows(0).Item("TAKER_DIV").ToString '2015/02/12 No.32 追加
+                cmb418ZALVANO010F010.Text = pdtLendUpdate.Rows(0).Item("TAKER_DIV").ToString '2015/02/12 追加
                 ' The taker follows the same order: category text first, then narrowing by cmb418,
                 ' then the taker code.
                 Call setTaker_Cd_LendUpdate()                               '帯出者コード絞り込み処理

@@ -90,10 +90,10 @@ Public Class ZALVANO010R010
      New clsZALVANO010F010.RptPrmInfo("@LASTUPD_DT", Nothing, clsDB.Enum_dbType.dbDateTime)
     }
 
-    '#### 2012/04/26 ADD BEGIN Redmine2321
+    '#### 2012/04/26 ADD BEGIN
     Private Const C_RECEIPT_TITLE As String = "受領一覧"    '受領一覧のタイトル
     Private Const C_UPDATE_TITLE As String = "受領更新一覧"  '受領更新一覧のタイトル
-    '#### 2012/04/26 ADD END Redmine2321
+    '#### 2012/04/26 ADD END
 
 #Region " IDisposable Support "
     ''' <summary>
@@ -361,7 +361,7 @@ Public Class ZALVANO010R010
                 .HOST_NM = TELREMEX.clsConst.CST_HOST_NM
                 .PRT_ID = "ZALVANO010R010"
 
-                '#### 2012/04/26 MOD BEGIN Redmine2321
+                '#### 2012/04/26 MOD BEGIN
                 .TITLE_NM = dat.TITLE
                 ' COMMENT_TOP falls back to the title when the premises record is missing or its
                 ' top comment is empty. Without a premises record, the left, right, 1 and 2
@@ -382,7 +382,7 @@ Public Class ZALVANO010R010
                     '施設情報が取得できない場合、タイトルを設定
                     .COMMENT_TOP = dat.TITLE
                 End If
-                '#### 2012/04/26 MOD END Redmine2321
+                '#### 2012/04/26 MOD END
 
                 .DPM_NM = dat.DPM_NM
                 ' STR1 holds the BYOREKI_NO title. The captions then fill five groups, each

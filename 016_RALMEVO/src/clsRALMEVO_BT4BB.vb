@@ -2337,7 +2337,7 @@ Public Class clsRALMEVO_BT4BB
             ' 2.119　分娩CHD3_流産_死産_備考
             cliOneCsvData.CHD3_COMMENT = oneCsv(119 - 1)
 
-            ' BUG4833 分娩連携処理の分娩子情報の値が全角"０"になっている(2015/01/06)
+            ' 分娩連携処理の分娩子情報の値が全角"０"になっている(2015/01/06)
             ' 2.120　CHD1　新生児身長
             cliOneCsvData.CHD1_NEWBORN_STATURE = String.Empty
 
@@ -3134,7 +3134,7 @@ Public Class clsRALMEVO_BT4BB
             End Using
 
 
-            ' BUG4717    分娩連携　登録処理追加　2014/12/09 Start -----------------------------------------------
+            ' 分娩連携　登録処理追加　2014/12/09 Start -----------------------------------------------
 
             ' 親子は一つの情報として扱う
             ' 分娩情報　insert   ※バイネーム導入対応
@@ -3171,7 +3171,7 @@ Public Class clsRALMEVO_BT4BB
 
             Next
 
-            ' BUG4717    分娩連携　登録処理追加　2014/12/09 End -----------------------------------------------
+            ' 分娩連携　登録処理追加　2014/12/09 End -----------------------------------------------
 
             ' 科歴情報の分娩件数更新
             Using cliLORRIRIA_CH As New clsRALMEVO_LORRIRIA_CH()
