@@ -1,4 +1,4 @@
--- LTI_MNGITEMINFO: from the SQL text of 002_TELREMEX 012_LMS 013_LSR 014_LST 016_RALMEVO 018_BRIVIVEL (clsQUAVOTEC_BASICINFO.vb, sqlQUAVOTEC_BASICINFO.vb, LMS020F010.3.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key PATIENT_NO, MNGITEM_CD, SERIAL_NO (018_BRIVIVEL sqlLTI_MNGITEMINFO one-record reads).
+-- LTI_MNGITEMINFO: from the SQL text of 002_TELREMEX 012_LMS 013_LSR 014_LST 016_RALMEVO 018_BRIVIVEL (clsQUAVOTEC_BASICINFO.vb, sqlQUAVOTEC_BASICINFO.vb, LMS020F010.UpdateAndDelete.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key PATIENT_NO, MNGITEM_CD, SERIAL_NO (018_BRIVIVEL sqlLTI_MNGITEMINFO one-record reads).
 CREATE TABLE [dbo].[LTI_MNGITEMINFO](
 	[PATIENT_NO] [nvarchar](10) NOT NULL,
 	[MNGITEM_CD] [nvarchar](3) NOT NULL,

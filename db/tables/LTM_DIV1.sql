@@ -1,4 +1,4 @@
--- LTM_DIV1: from the SQL text of 012_LMS 013_LSR 014_LST 018_BRIVIVEL (LMS020F010.3.vb, LMS020F010.6.vb, LMS080F010.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key MNGITEM_CD, DIV1_CD (the master code).
+-- LTM_DIV1: from the SQL text of 012_LMS 013_LSR 014_LST 018_BRIVIVEL (LMS020F010.UpdateAndDelete.vb, LMS020F010.CopyAndFunctionKeys.vb, LMS080F010.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key MNGITEM_CD, DIV1_CD (the master code).
 CREATE TABLE [dbo].[LTM_DIV1](
 	[MNGITEM_CD] [nvarchar](3) NOT NULL,
 	[DIV1_CD] [nvarchar](10) NOT NULL,

@@ -1,4 +1,4 @@
--- LTM_DIV1_GRP: from the SQL text of 012_LMS 018_BRIVIVEL (LMS020F010.3.vb, LMS020F010.6.vb, LMS080F010.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key MNGITEM_CD, DIV1_GRP_CD (the master code).
+-- LTM_DIV1_GRP: from the SQL text of 012_LMS 018_BRIVIVEL (LMS020F010.UpdateAndDelete.vb, LMS020F010.CopyAndFunctionKeys.vb, LMS080F010.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; key MNGITEM_CD, DIV1_GRP_CD (the master code).
 CREATE TABLE [dbo].[LTM_DIV1_GRP](
 	[MNGITEM_CD] [nvarchar](3) NOT NULL,
 	[DIV1_GRP_CD] [nvarchar](20) NOT NULL,

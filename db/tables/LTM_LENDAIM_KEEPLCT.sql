@@ -1,4 +1,4 @@
--- LTM_LENDAIM_KEEPLCT: from the SQL text of 012_LMS (LMS020F010.3.vb, LMS020F010.6.vb, LMS040F010.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- LTM_LENDAIM_KEEPLCT: from the SQL text of 012_LMS (LMS020F010.UpdateAndDelete.vb, LMS020F010.CopyAndFunctionKeys.vb, LMS040F010.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[LTM_LENDAIM_KEEPLCT](
 	[MNGITEM_CD] [nvarchar](3) NULL,
 	[KEEPLCT_CD] [nvarchar](3) NULL,

@@ -1,4 +1,4 @@
--- LTT_IMP_LOG_LENDINFO: from the SQL text of 016_RALMEVO (RALMEVO.Base.RALMEVO030F010.sqlRALMEVO030F010.vb, RALMEVO030R040.vb, clsRALMEVO_BT4LKSDS1.vb ...): INSERT column lists, SELECT/WHERE columns, imported fields nvarchar(255) as in the LTT_IMP_LOG_* tables 006_ZALROREN creates; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- LTT_IMP_LOG_LENDINFO: from the SQL text of 016_RALMEVO (sqlRALMEVO030F010.vb, RALMEVO030R040.vb, clsRALMEVO_BT4LKSDS1.vb ...): INSERT column lists, SELECT/WHERE columns, imported fields nvarchar(255) as in the LTT_IMP_LOG_* tables 006_ZALROREN creates; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[LTT_IMP_LOG_LENDINFO](
 	[REG_DT] [datetime] NULL,
 	[SERIAL_NO] [int] NULL,

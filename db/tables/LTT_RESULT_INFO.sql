@@ -1,4 +1,4 @@
--- LTT_RESULT_INFO: from the SQL text of 013_LSR 017_XMS (LSR010F060_________.vb, LSR010F080.6.vb, sqlLSR010F080.vb ...): SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- LTT_RESULT_INFO: from the SQL text of 013_LSR 017_XMS (LSR010F060.GridLoad.vb, LSR010F080.GridLoad.vb, sqlLSR010F080.vb ...): SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[LTT_RESULT_INFO](
 	[PATIENT_NO] [nvarchar](10) NULL,
 	[MNGITEM_CD] [nvarchar](3) NULL,

@@ -1,4 +1,4 @@
--- MTM_SEARCH_DISPOSAL_CND: from the SQL text of 011_MSR (MSR010C100.2.vb, sqlMSR010C100.vb): SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTM_SEARCH_DISPOSAL_CND: from the SQL text of 011_MSR (MSR010C100.EventHandlers.vb, sqlMSR010C100.vb): SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTM_SEARCH_DISPOSAL_CND](
 	[TABLE_CD] [nvarchar](2) NULL,
 	[JUDGMENT] [nvarchar](255) NULL,

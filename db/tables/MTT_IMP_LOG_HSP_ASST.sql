@@ -1,4 +1,4 @@
--- MTT_IMP_LOG_HSP_ASST: from the SQL text of 016_RALMEVO (RALMEVO010F010.4.vb, RALMEVO010F010.vb, RALMEVO010RXXX.aspx.vb ...): INSERT column lists, SELECT/WHERE columns, imported fields nvarchar(255) as in the LTT_IMP_LOG_* tables 006_ZALROREN creates; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTT_IMP_LOG_HSP_ASST: from the SQL text of 016_RALMEVO (RALMEVO010F010.PrintButtonsAndRun.vb, RALMEVO010F010.vb, RALMEVO010R000.vb ...): INSERT column lists, SELECT/WHERE columns, imported fields nvarchar(255) as in the LTT_IMP_LOG_* tables 006_ZALROREN creates; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTT_IMP_LOG_HSP_ASST](
 	[REG_DT] [datetime] NULL,
 	[SERIAL_NO] [int] NULL,

@@ -1,4 +1,4 @@
--- MTT_SEARCH_INFO: from the SQL text of 011_MSR 017_XMS (MSR000F020.vb, MSR010F010.3.vb, MSR010F010.4.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTT_SEARCH_INFO: from the SQL text of 011_MSR 017_XMS (MSR000F020.vb, MSR010F010.AndOrSearch.vb, MSR010F010.SearchProcess.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTT_SEARCH_INFO](
 	[START_DT] [datetime] NULL,
 	[PATIENT_NUM] [int] NULL,

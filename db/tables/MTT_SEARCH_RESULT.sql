@@ -1,4 +1,4 @@
--- MTT_SEARCH_RESULT: from the SQL text of 005_MRP 007_MSS 011_MSR 015_ZALVANO 017_XMS (MRP030R030.vb, sqlMRP030R030.vb, F010.aspx.vb ...): INSERT column lists, SELECT/WHERE columns, types of the source columns copied in; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added). SERIAL_NO defaults to 0: the search screens insert without it and 015_ZALVANO reads their rows with SERIAL_NO = 0.
+-- MTT_SEARCH_RESULT: from the SQL text of 005_MRP 007_MSS 011_MSR 015_ZALVANO 017_XMS (MRP030R030.vb, sqlMRP030R030.vb, MSS010F010.ResultRowInserts.vb ...): INSERT column lists, SELECT/WHERE columns, types of the source columns copied in; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added). SERIAL_NO defaults to 0: the search screens insert without it and 015_ZALVANO reads their rows with SERIAL_NO = 0.
 CREATE TABLE [dbo].[MTT_SEARCH_RESULT](
 	[PATIENT_NO] [nvarchar](10) NULL,
 	[HSP_HISTORY_NO] [int] NULL,

@@ -1,4 +1,4 @@
--- MTW_DPC_CH_PRINT_HEADING: from the SQL text of 005_MRP (MRP050R110.2.vb, MRP050R110.vb, clsMRPCOMMON.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns, types of the source columns copied in; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTW_DPC_CH_PRINT_HEADING: from the SQL text of 005_MRP (MRP050R110.DetailQuery.vb, MRP050R110.vb, clsMRPCOMMON.vb ...): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns, types of the source columns copied in; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTW_DPC_CH_PRINT_HEADING](
 	[HOST_NM] [nvarchar](64) NULL,
 	[DSPORDER] [int] NULL,

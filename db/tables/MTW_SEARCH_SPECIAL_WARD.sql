@@ -1,4 +1,4 @@
--- MTW_SEARCH_SPECIAL_WARD: from the SQL text of 011_MSR (MSR010C110.4.vb, MSR010F010.5.vb, sqlMSR010C110.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTW_SEARCH_SPECIAL_WARD: from the SQL text of 011_MSR (MSR010C110.Inpatient1Search.vb, MSR010F010.SpecialWardWork.vb, sqlMSR010C110.vb ...): INSERT column lists, SELECT/WHERE columns; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTW_SEARCH_SPECIAL_WARD](
 	[HOST_NM] [nvarchar](64) NULL,
 	[PATIENT_NO] [nvarchar](10) NULL,

@@ -1,4 +1,4 @@
--- MTW_SEARCH_TEST: from the SQL text of 005_MRP (MRP090E01.vb, MRP090R010.vb, clsMRPCOMMON.vb): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns, types of the source columns copied in; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
+-- MTW_SEARCH_TEST: from the SQL text of 005_MRP (sqlMRP090E010.vb, MRP090R010.vb, clsMRPCOMMON.vb): INSERT column lists, UPDATE SET lists, SELECT/WHERE columns, types of the source columns copied in; other types and lengths as the same column names in the known tables, dat* fields and setParam types; no key in the code (none added).
 CREATE TABLE [dbo].[MTW_SEARCH_TEST](
 	[HOST_NM] [nvarchar](64) NULL,
 	[DSPORDER] [int] NULL,
