@@ -604,8 +604,8 @@ Public Class MSR050F030
         Call setParamater(db)
 
         '紹介元医療機関
-        .setParam("@INTRODUCED_CD ", 5)
-        .setParam("@INTRODUCED_NM ", 5)
+        .setParam("@INTRODUCED_CD ", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        .setParam("@INTRODUCED_NM ", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@INTRODUCED_CD ", cmb019MSR050F030.Text)
         ' The name stored is the text of the label linked to the combo, that is, whatever name was
         ' shown when the update ran.
@@ -652,8 +652,8 @@ Public Class MSR050F030
         Call setParamater(db)
 
         '紹介先医療機関
-        .setParam("@REFERENCE_CD ", 5)
-        .setParam("@REFERENCE_NM ", 5)
+        .setParam("@REFERENCE_CD ", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+        .setParam("@REFERENCE_NM ", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
         .setVal("@REFERENCE_CD ", cmb022MSR050F030.Text)
         ' As with the referring institution, the name comes from the linked label's text.
         .setVal("@REFERENCE_NM ", lbl023MSR050F030.Text)
