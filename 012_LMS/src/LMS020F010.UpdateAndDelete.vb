@@ -563,7 +563,7 @@ Partial Public Class LMS020F010
                 Catch ex As Exception
 
                     ' statTran is checked so that rollback is attempted only while a transaction
-                    ' is still open. A failure raised after the commit, or before ctlTran(0) took
+                    ' is still open. A failure raised after the commit, or before ctlTran(Begin) took
                     ' effect, skips the rollback and is rethrown as it is.
                     If db.statTran Then
 

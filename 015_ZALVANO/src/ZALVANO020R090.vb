@@ -141,7 +141,7 @@ Public Class ZALVANO020R090
                 Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
                     Using rpt As New BRIVIVEL.clsReportFunc(Me.pFrm, strFileNm, dBaxSett.REPORT_NM, pValuePrint)
 
-                        ' The work table delete and the header insert run before ctlTran(0),
+                        ' The work table delete and the header insert run before ctlTran(Begin),
                         ' so they are not part of the transaction opened below.
                         With db
                             '# ワークテーブルデータ削除
@@ -179,7 +179,7 @@ Public Class ZALVANO020R090
 
                             Catch ex As Exception
                                 ' Rolls back only while a transaction is open, so a failure in
-                                ' ctlTran(0) itself does not attempt a rollback.
+                                ' ctlTran(Begin) itself does not attempt a rollback.
                                 If db.statTran() Then
                                     db.ctlTran(clsDB.Enum_TranMode.RollBack, False)
                                 End If

@@ -2640,7 +2640,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
     ''' <summary>
     ''' Removes this workstation's rows (HOST_NM = CST_HOST_NM) from the report work tables;
     ''' rows of other hosts are untouched. The header delete and every DEL_PRT_WORK_SQL
-    ''' statement run between ctlTran(0) and ctlTran(1).
+    ''' statement run between ctlTran(Begin) and ctlTran(Commit).
     ''' </summary>
     Public Sub DelWorkTbl(pFrm As ZALVANO020F010)
         Dim cliDB As clsDB                       'DBクライアント
@@ -2710,7 +2710,7 @@ Partial Public NotInheritable Class clsZALVANO020F010
                         .ctlTran(clsDB.Enum_TranMode.Commit, False)
 
                     Catch ex As Exception
-                        ' ctlTran(2) is called only while statTran reports an open
+                        ' ctlTran(RollBack) is called only while statTran reports an open
                         ' transaction, and the original error is then rethrown.
                         If cliDB.statTran() Then
                             cliDB.ctlTran(clsDB.Enum_TranMode.RollBack, False)

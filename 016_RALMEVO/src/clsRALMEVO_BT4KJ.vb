@@ -397,7 +397,7 @@ Public Class clsRALMEVO_BT4KJ
                             End If
 
                             Try
-                                ' Both tables are written between ctlTran(0, False) and ctlTran(1,
+                                ' Both tables are written between ctlTran(Begin, False) and ctlTran(Commit,
                                 ' False). The basic-info and death changes either commit together
                                 ' or, through the catches below, roll back together. Everything
                                 ' above this point only reads the database.

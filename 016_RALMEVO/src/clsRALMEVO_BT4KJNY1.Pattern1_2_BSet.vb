@@ -498,7 +498,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
 
                         Catch SQLex As SqlClient.SqlException
                             ' Rolls back only while a transaction is open, so an error raised
-                            ' before ctlTran(0) does not attempt a rollback.
+                            ' before ctlTran(Begin) does not attempt a rollback.
                             If pDb.statTran Then
                                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             End If

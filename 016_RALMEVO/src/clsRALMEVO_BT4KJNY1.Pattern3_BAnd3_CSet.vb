@@ -43,7 +43,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                                 Using _Ch_NEW As New clsRALMEVO_LORRIRIA_CH
                                     Using _Hsp_NEW As New clsRALMEVO_LORRIRIA_HSP
 
-                                        ' Everything from here to the commit at ctlTran(1) is
+                                        ' Everything from here to the commit at ctlTran(Commit) is
                                         ' one transaction. The stay, ward, doctor, death and
                                         ' admission writes either all land or all roll back.
                                         ' The consistency check runs before it opens, so a

@@ -23,8 +23,8 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                         If chkDataPattern3_I(pDb, cliOneCsvData, cliBasicInfo_DB, cliHsp_DB, cliCh_DB) = False Then Exit Sub
 
                         Try
-                            ' Every write from here to ctlTran(1) belongs to one transaction.
-                            ' Either catch undoes it with ctlTran(2), so a partial cancel is never
+                            ' Every write from here to ctlTran(Commit) belongs to one transaction.
+                            ' Either catch undoes it with ctlTran(RollBack), so a partial cancel is never
                             ' left behind.
                             pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin)
 

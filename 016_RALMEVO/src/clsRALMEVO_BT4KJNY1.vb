@@ -492,7 +492,7 @@ Partial Public Class clsRALMEVO_BT4KJNY1
                             'RollBack 明示的コミット
                             If pDb.statTran Then
                                 ' Rollback runs only while a transaction is still open, since the
-                                ' failure may occur before ctlTran(0) or after the commit.
+                                ' failure may occur before ctlTran(Begin) or after the commit.
                                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack)
                             End If
                             '排他エラー

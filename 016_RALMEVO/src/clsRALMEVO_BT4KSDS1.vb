@@ -646,7 +646,7 @@ CheckError:
 
                 Catch ex As Data.SqlClient.SqlException
                     ' Only SqlException is turned into a return value. Any other exception calls
-                    ' ctlTran(2) on an open transaction and is rethrown, which ends the whole
+                    ' ctlTran(RollBack) on an open transaction and is rethrown, which ends the whole
                     ' import through runProc.
                     If db.statTran = True Then
                         db.ctlTran(TELREMEX.clsDB.Enum_TranMode.RollBack, False)

@@ -193,7 +193,7 @@ Public Class clsRALMEVO_BT4LKJ
                     Return False
                 End If
 
-                ' Every check that can reject the row runs before ctlTran(0). A rejected row
+                ' Every check that can reject the row runs before ctlTran(Begin). A rejected row
                 ' returns without reaching the insert.
                 pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
@@ -324,7 +324,7 @@ Public Class clsRALMEVO_BT4LKJ
 
             End Using
 
-            ' True is returned only after the insert and ctlTran(1). Every False path has first
+            ' True is returned only after the insert and ctlTran(Commit). Every False path has first
             ' filled ERR_FLG, ERR_CD and MESSAGE on cliOneCsvData.
             Return True
 

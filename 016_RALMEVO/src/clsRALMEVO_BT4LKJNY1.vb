@@ -166,7 +166,7 @@ Public Class clsRALMEVO_BT4LKJNY1
 					Return False
 				End If
 
-				' The insert runs between ctlTran(0) and ctlTran(1). The duplicate check above is
+				' The insert runs between ctlTran(Begin) and ctlTran(Commit). The duplicate check above is
 				' executed before them.
 				pDb.ctlTran(TELREMEX.clsDB.Enum_TranMode.Begin, False)
 
