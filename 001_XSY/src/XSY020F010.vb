@@ -970,7 +970,7 @@ Public Class XSY020F010
                 'ログインユーザを設定（UI）
                 .Login = clsSysMst.ctlConfigData.UI
                 'パスワードを設定（PW）
-                .Password = clsSysMst.ctlConfigData.UI & "p"
+                .Password = clsSysMst.ctlConfigData.PW
                 'サーバに接続する
                 .Connect()
 

@@ -51,7 +51,7 @@ Public Class clsDB
         DS = pCfg.DS
         IC = pCfg.IC
         UI = pCfg.UI
-        PW = UI & "p"
+        PW = pCfg.PW
         Try
             ' If any part is Nothing the result is Nothing, and opening the connection fails later
             ' rather than here.

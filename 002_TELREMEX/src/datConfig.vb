@@ -22,6 +22,11 @@ Public Class datConfig
     Private _UI As String
 
     ''' <summary>
+    ''' パスワード
+    ''' </summary>
+    Private _PW As String
+
+    ''' <summary>
     ''' デバッグログフラグ
     ''' </summary>
     Private _DBGLOG As String
@@ -99,6 +104,15 @@ Public Class datConfig
         End Get
         Set(ByVal value As String)
             _UI = value
+        End Set
+    End Property
+
+    Public Property PW() As String
+        Get
+            Return _PW
+        End Get
+        Set(ByVal value As String)
+            _PW = value
         End Set
     End Property
 
@@ -210,6 +224,8 @@ Public Class datConfig
 
         _UI = Nothing
 
+        _PW = Nothing
+
 
         _DBGLOG = "NRM"
 
@@ -246,6 +262,7 @@ Public Class datConfig
             .DS = DS
             .IC = IC
             .UI = UI
+            .PW = PW
 
             .DBGLOG = DBGLOG
             .LTimeOut = LTimeOut

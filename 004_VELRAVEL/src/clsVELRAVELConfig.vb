@@ -19,6 +19,7 @@ Public Class datConfig
     Public Property DS As String
     Public Property IC As String
     Public Property UI As String
+    Public Property PW As String
     Public Property DBGLOG As String
     Public Property LTimeOut As Int32
     Public Property RTimeOut As Int32
@@ -39,6 +40,7 @@ Public Class datConfig
         DS = Nothing
         IC = Nothing
         UI = Nothing
+        PW = Nothing
         DBGLOG = "NRM"
         LTimeOut = 15
         RTimeOut = 60

@@ -395,7 +395,7 @@ Public Class Session
             pw(i) = CByte(((x And &HF) << 4) Or (x >> 4))
         Next
         Dim pass = Encoding.Unicode.GetString(pw)
-        ' the program's password is the user ID plus "p" (clsDB)
+        ' the stand-in's logins take the user ID plus "p" as their password (the shipped BT4.config's UI and PW)
         If user = "" OrElse pass <> user & "p" Then Throw New SqlError(18456, 14, $"Login failed for user '{user}'.")
         If dbName = "" Then dbName = DefaultDb
         ex = New Executor(dbName.ToLowerInvariant())

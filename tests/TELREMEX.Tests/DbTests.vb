@@ -50,6 +50,18 @@ Public Class DbTests
     End Sub
 
     <Fact>
+    Public Sub ConnectsWithTheConfiguredPasswordOnly()
+        Dim cfg As datConfig = TestDb.Config()
+        Using db As New clsDB(cfg)
+            Assert.True(db.chkConnection())
+        End Using
+        cfg.PW = "bt4"
+        Using db As New clsDB(cfg)
+            Assert.False(db.chkConnection())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TransactionCommitKeepsAndRollbackDropsRows()
         Using db As New clsDB(TestDb.Config())
             db.setSQL("DELETE XTM_SYSMSG WHERE MSGKND = 'T'")

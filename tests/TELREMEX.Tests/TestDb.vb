@@ -7,6 +7,7 @@ Public Module TestDb
         cfg.DS = "127.0.0.1," & If(Environment.GetEnvironmentVariable("SQLSS_PORT"), "14330")
         cfg.IC = "BT4DB"
         cfg.UI = "bt4"
+        cfg.PW = "bt4p"
         cfg.LTimeOut = 15
         cfg.RTimeOut = 60
         cfg.STimeOut = 300

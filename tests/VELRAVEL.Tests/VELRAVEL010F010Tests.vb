@@ -41,6 +41,7 @@ Public Class VELRAVEL010F010Tests
         c.DS = "127.0.0.1," & Port
         c.IC = DB
         c.UI = "bt4"
+        c.PW = "bt4p"
         c.LogDir = NewDir("log")
         Dim mgr = GetType(VELRAVEL.VELRAVEL010F010).GetField("manager", NF).GetValue(frm)
         mgr.GetType().GetField("_bt4config", NF).SetValue(mgr, c)

@@ -88,7 +88,7 @@ Public Class XIG010C010Tests
     Public Sub UnknownNumberReturnsFalseAndAnErrorShowsE0013()
         ' Messages as the start loads them: XTM_SYSMSG through the SQL Server stand-in.
         clsSysMst.ctlConfigData = New datConfig With {.DS = "127.0.0.1," & If(Environment.GetEnvironmentVariable("SQLSS_PORT"), "14330"),
-                                                      .IC = "BT4DB", .UI = "bt4", .LTimeOut = 15, .RTimeOut = 60, .STimeOut = 300}
+                                                      .IC = "BT4DB", .UI = "bt4", .PW = "bt4p", .LTimeOut = 15, .RTimeOut = 60, .STimeOut = 300}
         Call New clsMsg().setData()
         Dim rec As datQUAVOTEC_BASICINFO_InsRec = Nothing, msgs As New List(Of String)
         ' A number the table lacks: False and an empty record, no message (the code shows none for it).

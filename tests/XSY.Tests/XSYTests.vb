@@ -47,7 +47,7 @@ Public Class XSYTests
             Directory.CreateDirectory(Path.Combine(Work0, d))
         Next
         File.WriteAllText(Path.Combine(Work0, "Template/CustomizeTemplate/t.xls"), "t")
-        Dim cfg As New datConfig With {.DS = "127.0.0.1," & Port, .IC = DB, .UI = "bt4", .DBGLOG = "NRM", .LTimeOut = 15, .RTimeOut = 60,
+        Dim cfg As New datConfig With {.DS = "127.0.0.1," & Port, .IC = DB, .UI = "bt4", .PW = "bt4p", .DBGLOG = "NRM", .LTimeOut = 15, .RTimeOut = 60,
                                        .STimeOut = 300, .LogDate = 3, .LogDir = Path.Combine(Work0, "log"),
                                        .TempDir = Path.Combine(Work0, "temp"), .TemplateDir = Path.Combine(Work0, "Template")}
         Assert.Equal(0, clsBT4Menu.startUp(cfg))

@@ -52,7 +52,7 @@ Public Class ZALROREN010F010Tests
         Directory.CreateDirectory(SvDir)
         Directory.CreateDirectory(Path.Combine(SrcDir, "share", "Template"))
         File.WriteAllText(Path.Combine(SrcDir, "share", "Template", "t.txt"), "4.22")
-        Dim cfg As New TELREMEX.datConfig With {.DS = "127.0.0.1," & Port, .IC = DB, .UI = "bt4", .SvDir = SvDir,
+        Dim cfg As New TELREMEX.datConfig With {.DS = "127.0.0.1," & Port, .IC = DB, .UI = "bt4", .PW = "bt4p", .SvDir = SvDir,
                                                 .LTimeOut = 15, .RTimeOut = 60, .STimeOut = 300}
         ' BT4.config where the program reads it (Application.StartupPath: here the test host's folder, so it is removed after the test)
         lk = TakeStartupPathLock()

@@ -154,7 +154,7 @@ Public Class Manager
                                     _bt4config.DS, _
                                     _bt4config.IC, _
                                     _bt4config.UI, _
-                                    _bt4config.UI + "p", _
+                                    _bt4config.PW, _
                                     _bt4config.RTimeOut)
             End If
             Return mssqlConnectionString

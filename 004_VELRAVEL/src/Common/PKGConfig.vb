@@ -11,6 +11,7 @@ Public Class PKGConfig
     Private Const KEY_DS As String = "DS"
     Private Const KEY_IC As String = "IC"
     Private Const KEY_UI As String = "UI"
+    Private Const KEY_PW As String = "PW"
     Private Const KEY_LOGDIR As String = "LogDir"
     Private Const KEY_UPG_THS As String = "UPG_THS"
     Private Const KEY_UPG_RWS As String = "UPG_RWS"
@@ -133,7 +134,9 @@ Public Class PKGConfig
         End If
         If container.ContainsKey(KEY_UI) Then
             DbUser = CStr(container(KEY_UI))
-            DbPass = DbUser & "p"
+        End If
+        If container.ContainsKey(KEY_PW) Then
+            DbPass = CStr(container(KEY_PW))
         End If
 
         If container.ContainsKey(KEY_STIMEOUT) Then
