@@ -374,6 +374,7 @@ Public Class MRP040E020
          & " LEFT JOIN MTW_SEARCH_DPC		 AS p		" _
             & "ON w.PATIENT_NO         = p.PATIENT_NO" _
             & "                                    AND w.HSP_HISTORY_NO     = p.HSP_HISTORY_NO " _
+            & "                                    AND w.HOST_NM            = p.HOST_NM " _
         & " LEFT JOIN (" _
             & "SELECT " _
             & "r.PATIENT_NO," _

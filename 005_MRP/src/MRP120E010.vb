@@ -176,6 +176,7 @@ Public Class MRP120E010
                      & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
                      & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                      & "   AND w.CH_NO             =  i.CH_NO  " _
+                     & "   AND w.HOST_NM           =  @HOST_NM  " _
                      & " LEFT JOIN MTM_CB_GENDER " _
                      & "    ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD  " _
                      & " LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1 " _
@@ -209,6 +210,7 @@ Public Class MRP120E010
                      & "    ON w.PATIENT_NO        =  i.PATIENT_NO " _
                      & "   AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO " _
                      & "   AND w.CH_NO             =  i.CH_NO  " _
+                     & "   AND w.HOST_NM           =  @HOST_NM  " _
                      & " LEFT JOIN MTM_CB_GENDER " _
                      & "    ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD  " _
                      & " LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1 " _

@@ -369,6 +369,7 @@ Public NotInheritable Class sqlMRP120E010
                             "     ON w.PATIENT_NO        =  i.PATIENT_NO" & _
                             "    AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO" & _
                             "    AND w.CH_NO             =  i.CH_NO" & _
+                            "    AND w.HOST_NM           =  @HOST_NM" & _
                             "   LEFT JOIN MTM_CB_GENDER" & _
                             "     ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD" & _
                             "   LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1" & _
@@ -402,6 +403,7 @@ Public NotInheritable Class sqlMRP120E010
                             "     ON w.PATIENT_NO        =  i.PATIENT_NO" & _
                             "    AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO" & _
                             "    AND w.CH_NO             =  i.CH_NO" & _
+                            "    AND w.HOST_NM           =  @HOST_NM" & _
                             "   LEFT JOIN MTM_CB_GENDER" & _
                             "     ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD" & _
                             "   LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1" & _
@@ -635,6 +637,7 @@ Public NotInheritable Class sqlMRP120E010
                             "     ON w.PATIENT_NO        =  i.PATIENT_NO" & _
                             "    AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO" & _
                             "    AND w.CH_NO             =  i.CH_NO" & _
+                            "    AND w.HOST_NM           =  @HOST_NM" & _
                             "   LEFT JOIN MTM_CB_GENDER" & _
                             "     ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD" & _
                             "   LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1" & _
@@ -668,6 +671,7 @@ Public NotInheritable Class sqlMRP120E010
                             "     ON w.PATIENT_NO        =  i.PATIENT_NO" & _
                             "    AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO" & _
                             "    AND w.CH_NO             =  i.CH_NO" & _
+                            "    AND w.HOST_NM           =  @HOST_NM" & _
                             "   LEFT JOIN MTM_CB_GENDER" & _
                             "     ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD" & _
                             "   LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1" & _
@@ -708,6 +712,7 @@ Public NotInheritable Class sqlMRP120E010
                              "     ON w.PATIENT_NO        =  i.PATIENT_NO" & _
                              "    AND w.HSP_HISTORY_NO    =  i.HSP_HISTORY_NO" & _
                              "    AND w.CH_NO             =  i.CH_NO" & _
+                             "    AND w.HOST_NM           =  @HOST_NM" & _
                              "   LEFT JOIN MTM_CB_GENDER" & _
                              "     ON i.GENDER_CD		   =  MTM_CB_GENDER.GENDER_CD" & _
                              "   LEFT JOIN MTM_CB_APGARSCORE AS MTM_CB_APGARSCORE1" & _

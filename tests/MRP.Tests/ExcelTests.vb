@@ -102,6 +102,29 @@ Public Class ExcelTests
         Assert.True(String.IsNullOrEmpty(CStr(data.Cells(2, slots(2) + 2).Value)))      'no doctor 3
     End Sub
 
+    ''' <summary>MRP120E010 (deliveries) and MRP040E020 (admissions, all) while another terminal's work holds the same
+    ''' stay: the second newborn's slot holds the second child, not the first one again, and the admission is listed once.</summary>
+    <Fact>
+    Public Sub OtherTerminalWorkLeavesRowsAlone()
+        MrpTest.StartUp()
+        Dim key = "'" & MrpTest.PNO & "',1,1"
+        MrpTest.Exec("INSERT INTO MTW_SEARCH_WORK (HOST_NM,PATIENT_NO,HSP_HISTORY_NO,CH_NO,SERIAL_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MRP-TESTS-OTHER'," & key & ",1,'0001',GETDATE())",
+                     "INSERT INTO MTW_SEARCH_DPC (HOST_NM,PATIENT_NO,HSP_HISTORY_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('MRP-TESTS-OTHER','" & MrpTest.PNO & "',1,'0001',GETDATE())",
+                     "INSERT INTO LORRIRIA_CB_CHILD (PATIENT_NO,HSP_HISTORY_NO,CH_NO,CB_SERIAL_NO,NEWBORN_NO,LASTUPDUSER_CD) VALUES (" & key & ",2,'2','0001')")
+        Try
+            WritesWorkbook("MSR120F020", "MRP120E010")
+            WritesWorkbook("MSR040F020", "MRP040E020")
+        Finally
+            MrpTest.Exec("DELETE FROM MTW_SEARCH_WORK WHERE HOST_NM='MRP-TESTS-OTHER'", "DELETE FROM MTW_SEARCH_DPC WHERE HOST_NM='MRP-TESTS-OTHER'",
+                         "DELETE FROM LORRIRIA_CB_CHILD WHERE PATIENT_NO='" & MrpTest.PNO & "' AND CB_SERIAL_NO=2")
+        End Try
+        Dim data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP120E010.xls")).Worksheets("データ"), Worksheet)
+        Dim slots = Enumerable.Range(1, 300).Where(Function(c) CStr(data.Cells(1, c).Value) = "新生児番号").ToList()
+        Assert.Equal({"1", "2"}, slots.Select(Function(c) CStr(data.Cells(2, c).Value)))
+        data = CType(New Application().Workbooks.Open(Path.Combine(Path.GetTempPath(), "mrp-tests", "MRP040E020.xls")).Worksheets("データ"), Worksheet)
+        Assert.True(String.IsNullOrEmpty(CStr(data.Cells(3, 1).Value)))          'no second row
+    End Sub
+
     ''' <summary>MRP050E020 (department stays): every title stands over its column, also where MTM_INFECTION lacks an
     ''' infection name (code 3 taken out for the run): 登録完了日 holds the stay's completion date; 病歴番号 has its title.</summary>
     <Fact>
