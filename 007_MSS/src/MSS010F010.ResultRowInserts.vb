@@ -555,7 +555,7 @@ Partial Public Class MSS010F010
 
     ''' <summary>
     ''' Adds a row under search number 19 for each department history ended within the range whose
-    ''' registration status is neither REG_CMP nor SKIP.
+    ''' registration status is neither Hsp nor RegFinish.
     ''' </summary>
     Private Function sqlIns_NotRegChCnt(pDb As clsDB, basicDtFrom As DateTime, basicDtTo As DateTime) As Integer
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "登録未完成科歴ワークテーブル登録 Start")
@@ -615,8 +615,8 @@ Partial Public Class MSS010F010
 
     ''' <summary>
     ''' Adds a row under search number 20 for each department history ended within the range with a
-    ''' disease count of 0 or null, unless its status is REG_CMP. Unlike sqlIns_NotRegChCnt, rows
-    ''' with SKIP status are kept here.
+    ''' disease count of 0 or null, unless its status is Hsp. Unlike sqlIns_NotRegChCnt, rows
+    ''' with RegFinish status are kept here.
     ''' </summary>
     Private Function sqlIns_NotDiseaseChCnt(pDb As clsDB, basicDtFrom As DateTime, basicDtTo As DateTime) As Integer
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "病名未登録科歴ワークテーブル登録 Start")
@@ -673,7 +673,7 @@ Partial Public Class MSS010F010
 
     ''' <summary>
     ''' Adds a row under search number 21 for each department history whose REG_FINISHED_DT equals
-    ''' basicDt exactly and whose status FIXED_CD1 is SKIP.
+    ''' basicDt exactly and whose status FIXED_CD1 is RegFinish (9, registration completed).
     ''' </summary>
     Private Function sqlIns_RegFinishedChCnt(pDb As clsDB, basicDt As DateTime) As Integer
         log(clsSysMst.logLevel.NRM, System.Reflection.MethodInfo.GetCurrentMethod().Name, "登録完了科歴ワークテーブル登録 Start")
