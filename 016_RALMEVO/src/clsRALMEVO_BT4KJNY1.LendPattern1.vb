@@ -323,57 +323,28 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
                 End If
             End If
 
-            ' Same correction for summaries, with two differences from the record block. The scan
-            ' test is "not USE" instead of "equals NOT_USE", and there is no check that the two
-            ' codes are configured.
+            ' Same correction for summaries, with one difference from the record block: the scan
+            ' test is "not USE" instead of "equals NOT_USE". It too runs only when both codes are
+            ' configured.
             If cliRALMEVO010F010.lendItmUnit(CInt(Enum_Lenditem.Summary)) = Enum_LendUnit.Each_Dept AndAlso _
                 clsSysMst.ctlEnvData.getEnv(datEnv.Enum_ENV.ENV_00196) <> CStr(clsConst.Enum_SCAN.USE) Then
-                If String.IsNullOrEmpty(outHspDt) Then
-                    '退院が確定していない時の更新処理
-                    pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _
-                               "SET SUMMARY_MNGSTATUS_CD     = @SUMMARY_MNGSTATUS_CD," & _
-                               "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _
-                               "LASTUPD_DT               = @LASTUPD_DT " & _
-                               "FROM  LORRIRIA_LENDITM " & _
-                               "INNER JOIN LORRIRIA_CH " & _
-                               "ON     LORRIRIA_LENDITM.PATIENT_NO      = LORRIRIA_CH.PATIENT_NO " & _
-                               "AND LORRIRIA_LENDITM.HSP_HISTORY_NO  = LORRIRIA_CH.HSP_HISTORY_NO " & _
-                               "AND LORRIRIA_LENDITM.CH_NO           = LORRIRIA_CH.CH_NO " & _
-                               "WHERE      LORRIRIA_LENDITM.PATIENT_NO          = @PATIENT_NO " & _
-                               "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
-                               "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
-                               "AND END_DT                          IS NOT NULL ", False)
-                    pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
-                    pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
-                    pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
-                    pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
-                    pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
-                    pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
-
-                    pDb.setVal("@PATIENT_NO", patientNo)
-                    pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
-                    pDb.setVal("@SUMMARY_MNGSTATUS_CD", dicInPatientMngStatus(Enum_Lenditem.Summary))
-                    pDb.setVal("@prmMNGSTATUS_CD_Where", dicOutPatientMngStatus(Enum_Lenditem.Summary))
-                    pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)
-                    pDb.setVal("@LASTUPD_DT", DateTime.Now)
-
-                    pDb.execNonQuery(False)
-                Else
-                    '退院が確定している場合の更新処理
-                    If outHspFlg = CStr(clsConst.Enum_CheckBox_Flg.CheckOn) Then
+                If Not String.IsNullOrEmpty(dicInPatientMngStatus(Enum_Lenditem.Summary)) _
+                    AndAlso Not String.IsNullOrEmpty(dicOutPatientMngStatus(Enum_Lenditem.Summary)) Then
+                    If String.IsNullOrEmpty(outHspDt) Then
+                        '退院が確定していない時の更新処理
                         pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _
-                               "SET SUMMARY_MNGSTATUS_CD     = @SUMMARY_MNGSTATUS_CD," & _
-                               "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _
-                               "LASTUPD_DT               = @LASTUPD_DT " & _
-                               "FROM  LORRIRIA_LENDITM " & _
-                               "INNER JOIN LORRIRIA_CH " & _
-                               "ON     LORRIRIA_LENDITM.PATIENT_NO      = LORRIRIA_CH.PATIENT_NO " & _
-                               "AND LORRIRIA_LENDITM.HSP_HISTORY_NO  = LORRIRIA_CH.HSP_HISTORY_NO " & _
-                               "AND LORRIRIA_LENDITM.CH_NO           = LORRIRIA_CH.CH_NO " & _
-                               "WHERE      LORRIRIA_LENDITM.PATIENT_NO          = @PATIENT_NO " & _
-                               "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
-                               "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
-                               "AND END_DT                          IS NOT NULL ", False)
+                                   "SET SUMMARY_MNGSTATUS_CD     = @SUMMARY_MNGSTATUS_CD," & _
+                                   "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _
+                                   "LASTUPD_DT               = @LASTUPD_DT " & _
+                                   "FROM  LORRIRIA_LENDITM " & _
+                                   "INNER JOIN LORRIRIA_CH " & _
+                                   "ON     LORRIRIA_LENDITM.PATIENT_NO      = LORRIRIA_CH.PATIENT_NO " & _
+                                   "AND LORRIRIA_LENDITM.HSP_HISTORY_NO  = LORRIRIA_CH.HSP_HISTORY_NO " & _
+                                   "AND LORRIRIA_LENDITM.CH_NO           = LORRIRIA_CH.CH_NO " & _
+                                   "WHERE      LORRIRIA_LENDITM.PATIENT_NO          = @PATIENT_NO " & _
+                                   "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
+                                   "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
+                                   "AND END_DT                          IS NOT NULL ", False)
                         pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
                         pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
                         pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
@@ -383,18 +354,51 @@ Partial Public Class clsRALMEVO_BT4KJNY1 : Inherits clsRALMEVO_BT4
 
                         pDb.setVal("@PATIENT_NO", patientNo)
                         pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
-                        pDb.setVal("@SUMMARY_MNGSTATUS_CD", dicOutPatientMngStatus(Enum_Lenditem.Summary))
-                        pDb.setVal("@prmMNGSTATUS_CD_Where", dicInPatientMngStatus(Enum_Lenditem.Summary))
+                        pDb.setVal("@SUMMARY_MNGSTATUS_CD", dicInPatientMngStatus(Enum_Lenditem.Summary))
+                        pDb.setVal("@prmMNGSTATUS_CD_Where", dicOutPatientMngStatus(Enum_Lenditem.Summary))
                         pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)
                         pDb.setVal("@LASTUPD_DT", DateTime.Now)
 
                         pDb.execNonQuery(False)
+                    Else
+                        '退院が確定している場合の更新処理
+                        If outHspFlg = CStr(clsConst.Enum_CheckBox_Flg.CheckOn) Then
+                            pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _
+                                   "SET SUMMARY_MNGSTATUS_CD     = @SUMMARY_MNGSTATUS_CD," & _
+                                   "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _
+                                   "LASTUPD_DT               = @LASTUPD_DT " & _
+                                   "FROM  LORRIRIA_LENDITM " & _
+                                   "INNER JOIN LORRIRIA_CH " & _
+                                   "ON     LORRIRIA_LENDITM.PATIENT_NO      = LORRIRIA_CH.PATIENT_NO " & _
+                                   "AND LORRIRIA_LENDITM.HSP_HISTORY_NO  = LORRIRIA_CH.HSP_HISTORY_NO " & _
+                                   "AND LORRIRIA_LENDITM.CH_NO           = LORRIRIA_CH.CH_NO " & _
+                                   "WHERE      LORRIRIA_LENDITM.PATIENT_NO          = @PATIENT_NO " & _
+                                   "AND LORRIRIA_LENDITM.HSP_HISTORY_NO      = @HSP_HISTORY_NO " & _
+                                   "AND SUMMARY_MNGSTATUS_CD            = @prmMNGSTATUS_CD_Where " & _
+                                   "AND END_DT                          IS NOT NULL ", False)
+                            pDb.setParam("@PATIENT_NO", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@HSP_HISTORY_NO", clsDB.Enum_dbType.dbNumeric)
+                            pDb.setParam("@SUMMARY_MNGSTATUS_CD", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@prmMNGSTATUS_CD_Where", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@LASTUPDUSER_CD", clsDB.Enum_dbType.dbNVarChar)
+                            pDb.setParam("@LASTUPD_DT", clsDB.Enum_dbType.dbDateTime)
+
+                            pDb.setVal("@PATIENT_NO", patientNo)
+                            pDb.setVal("@HSP_HISTORY_NO", hspHistoryNo)
+                            pDb.setVal("@SUMMARY_MNGSTATUS_CD", dicOutPatientMngStatus(Enum_Lenditem.Summary))
+                            pDb.setVal("@prmMNGSTATUS_CD_Where", dicInPatientMngStatus(Enum_Lenditem.Summary))
+                            pDb.setVal("@LASTUPDUSER_CD", cliRALMEVO010F010._userID)
+                            pDb.setVal("@LASTUPD_DT", DateTime.Now)
+
+                            pDb.execNonQuery(False)
+                        End If
                     End If
                 End If
-            Else
+            ElseIf Not String.IsNullOrEmpty(dicOutPatientMngStatus(Enum_Lenditem.Summary)) Then
                 ' Whenever summaries are not per department or summary scanning is in use, this
-                ' branch sets in-hospital summaries to discharged on ended department rows. It
-                ' does this whether or not outHspDt or outHspFlg is set.
+                ' branch sets in-hospital summaries to discharged on ended department rows, when
+                ' the discharged code is configured. It does this whether or not outHspDt or
+                ' outHspFlg is set.
                 pDb.setSQL("UPDATE LORRIRIA_LENDITM " & _
                            "SET SUMMARY_MNGSTATUS_CD     = @SUMMARY_MNGSTATUS_CD," & _
                            "LASTUPDUSER_CD           = @LASTUPDUSER_CD," & _
