@@ -225,7 +225,10 @@ Partial Public Class MSR000F040
         Dim _frm As BRIVIVEL.BRIVIVEL140F010
         _frm = Nothing
         Try
-            _frm = New BRIVIVEL.BRIVIVEL140F010(Name, clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.OverWrite, Nothing)
+            _frm = New BRIVIVEL.BRIVIVEL140F010(Name, _
+                                                If(rdo015MSR000F040.Checked, clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.NonOverWrite), _
+                                                If(rdo030MSR000F040.Checked, clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.NonOverWrite), _
+                                                Nothing)
             Call nextForm(_frm)
 
         Catch ex As Exception

@@ -36,6 +36,38 @@ Public Class BatchUpdateTests
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Select(nameColumn & "='一括名称'").Length = 2, String.Join(" | ", msgs))
     End Sub
 
+    ''' <summary>管理番号 picked in the operation search with the update's defaults (手術名・点数表コードを上書きしない): the name and fee-schedule code stay as they were.</summary>
+    <Fact>
+    Public Sub PickedOperationKeepsNameAndScoreCodeWhenNotOverwriting()
+        StartUp()
+        PutPatients()
+        Exec("DELETE FROM MTM_OPE_NM WHERE MNG_DIV='T' AND MNG_NO=9014",
+             "INSERT INTO MTM_OPE_NM (MNG_DIV,MNG_NO,OPE_KANJI,OPE_KNM,ICD9CM1_CD,K_CD,NONDSP_FLG,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('T',9014,N'試験術',N'ｼｹﾝｼﾞｭﾂ','T9014','K9014',0,0,0,0,0,0,'0001',GETDATE())")
+        Dim got As String = Nothing
+        Try
+            Dim msgs = ListTests.WithList("btn024MSR020F010",
+                Sub(list)
+                    Ctl(Of Button)(list, "btn009MSR000F020").PerformClick()      '全選択
+                    Ctl(Of Button)(list, "btn007MSR000F020").PerformClick()      '更新
+                    Dim dlg As Form = list.OwnedForms.Single()
+                    Ctl(Of CheckBox)(dlg, "chk001MSR070F030").Checked = True     '手術
+                    Dim btn = Ctl(Of BT_Button)(dlg, "btn006MSR000F040").Controls.OfType(Of Button)().First()
+                    dlg.ActiveControl = btn                                      'clicked with the mouse: the focus leaves the number field
+                    btn.PerformClick()                                           '管理番号
+                    Dim ope As Form = dlg.OwnedForms.OfType(Of BRIVIVEL.BRIVIVEL140F010)().Single()
+                    Ctl(Of Control)(ope, "txt031BRIVIVEL140F010").Text = "T9014"
+                    Ctl(Of Button)(ope, "btn035BRIVIVEL140F010").PerformClick()  '検索
+                    Dim g = Ctl(Of DataGridView)(ope, "dgv051BRIVIVEL140F010")
+                    g.CurrentCell = g.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                    Ctl(Of Button)(ope, "btn004BRIVIVEL000F010").PerformClick()  '確定
+                    got = String.Join(",", {"msk007MSR000F040", "txt011MSR000F040", "txt026MSR000F040"}.Select(Function(n) Ctl(Of Control)(dlg, n).Text))
+                End Sub)
+            Assert.True(got = "9014,,", got & " | " & String.Join(" | ", msgs))
+        Finally
+            Exec("DELETE FROM MTM_OPE_NM WHERE MNG_DIV='T' AND MNG_NO=9014")
+        End Try
+    End Sub
+
     ''' <summary>手術医師の追加 on a chart's two operations: the doctors added in one run are numbered 1 and 2 across the chart.</summary>
     <Fact>
     Public Sub SurgeonsAddedToAChartsOperationsAreNumberedInTurn()
