@@ -72,8 +72,8 @@ Public Class MSR070F010
         Me.pSearchNo = pSearchNo
         Me.pOwnerType = pOwnerType                                          ' オーナータイプ
 
-        ' pSearchType picks the SQL branch in getDataCnt and getGridData. Only MAIN, ADD_NON_OTHER
-        ' and AND_SQL have a branch there.
+        ' pSearchType picks the SQL branch in getDataCnt and getGridData. ALL, MAIN and WHERE each
+        ' have a branch there; only MAIN filters on @FIXED_CD, which setDbParam registers for it.
         Me.pSearchType = pSearchType                                        ' 検索処理モード(追加　置き換え)
         ' dgvList must point at the grid before any button or matchData runs. The output and
         ' update screens receive it, and matchData walks its rows.
