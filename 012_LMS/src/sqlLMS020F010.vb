@@ -118,9 +118,9 @@ Public Class sqlLMS020F010
     Public Const itmDATE2TITLE_RNM As String = "DATE2TITLE_RNM"
     Public Const itmDATE2NEED_FLG As String = "DATE2NEED_FLG"
     ''' <summary>
-    ''' The item list also derives BYOREKI_NO, which has no constant. It is '必須' when this flag is
-    ''' '1', otherwise '不可' when BYOREKITITLE is null, otherwise '使用'. The flag is tested first, so
-    ''' flag '1' with a null title still gives '必須', while flag '0' with a null title gives '不可'.
+    ''' The item list also derives BYOREKI_NO, which has no constant. It is '不可' when BYOREKITITLE is
+    ''' null, otherwise '必須' when this flag is -1 (the screen stores a ticked box as -1), otherwise
+    ''' '使用'. The title is tested first, so flag -1 with a null title gives '不可'.
     ''' </summary>
     Public Const itmBYOREKINONEED_FLG As String = "BYOREKINONEED_FLG"
     Public Const itmMNGITEMCMB1TITLE As String = "MNGITEMCMB1TITLE"
@@ -522,7 +522,7 @@ Public Class sqlLMS020F010
         ",DATE2TITLE_RNM" & _
         ",DATE2NEED_FLG" & _
         ", BYOREKINONEED_FLG" & _
-        ", CASE WHEN BYOREKINONEED_FLG = '1' THEN '必須' WHEN BYOREKITITLE IS NULL THEN '不可' ELSE '使用' END AS BYOREKI_NO" & _
+        ", CASE WHEN BYOREKITITLE IS NULL THEN '不可' WHEN BYOREKINONEED_FLG = -1 THEN '必須' ELSE '使用' END AS BYOREKI_NO" & _
         ", MNGITEMCMB1TITLE" & _
         ",MNGITEMCMB1TITLE_RNM" & _
         ", MNGITEMCMB2TITLE" & _
