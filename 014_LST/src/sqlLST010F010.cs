@@ -420,7 +420,7 @@ namespace LST
     /// </summary>
     public sealed class datLST010F010_STATISTICS_DEFINITION
     {
-        public double DEFINITION_CD;        // 履歴番号         
+        public string DEFINITION_CD;        // 履歴番号         
         public string LEDGERSHEET_TITLE;    // 帳票出力シート名     
         public string FILE_NM;              // Excelファイル名    
         public string SHEET_NM;             // Excelシート名
@@ -432,9 +432,9 @@ namespace LST
 
         public datLST010F010_STATISTICS_DEFINITION()
         {
-            // A new record starts at key 0 with every text field null and the timestamp at
+            // A new record starts with the key and every text field null and the timestamp at
             // DateTime.MinValue.
-            this.DEFINITION_CD = 0;
+            this.DEFINITION_CD = null;
             this.LEDGERSHEET_TITLE = null;
             this.FILE_NM = null;
             this.SHEET_NM = null;
