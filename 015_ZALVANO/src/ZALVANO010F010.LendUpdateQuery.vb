@@ -236,7 +236,7 @@ Partial Public Class ZALVANO010F010
                     Using objDB As New clsDB(ctlConfigData)
                         With objDB
 
-                            If rdo383ZALVANO010F010.Checked Then intLoopMax = 1
+                            If rdo385ZALVANO010F010.Checked Then intLoopMax = 1
 
                             For intLoopCnt As Integer = 0 To intLoopMax
 
@@ -290,7 +290,7 @@ Partial Public Class ZALVANO010F010
                                     ' parts the parser returned become conditions; the date is
                                     ' matched to END_DT or START_DT depending on
                                     ' pstrBarcode_DateType.
-                                    If rdo146ZALVANO010F010.Checked Then
+                                    If rdo385ZALVANO010F010.Checked Then
                                         If intLoopCnt = 0 Then
                                             strSql = strBeforeBarCodeSql
 

@@ -341,6 +341,25 @@ Public Class ZalvanoTests
             End Sub)
     End Sub
 
+    ''' <summary>貸出更新, barcode: a stay's label (patient, department, admission date), which is no item's own barcode,
+    ''' finds the stay's open loan through the label's parts.</summary>
+    <Fact>
+    Public Sub LendUpdateFindsTheLoanByTheStaysBarcodeLabel()
+        SeedData(barcodeUse:="1")
+        Exec("UPDATE LORRIRIA_LENDITM SET RECORD_MNGSTATUS_CD='04' WHERE PATIENT_NO='" & PNO & "'")
+        Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,SLIP_CD,LENDAIM_CD,LCT_CD,ISSUE_DT,EXPECTBACK_DT,BORROWER_DIV,BORROWER_CD,LENDCLERK_CD,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('" &
+             PNO & "',1,0,'1',1,'D2612-0902','01','001','" & Today.ToString("yyyy/MM/dd") & "','" & Today.AddDays(14).ToString("yyyy/MM/dd") & "','1','0001','0001','ZZZZ',GETDATE())")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                Ctl(Of RadioButton)(frm, "rdo385ZALVANO010F010").Checked = True
+                EnterIn(frm, "tpg381ZALVANO010F010", "msk386ZALVANO010F010", PNO & "01" & "20261001")
+                Assert.True(Ctl(Of DataGridView)(frm, "dgv397ZALVANO010F010").Rows.Count = 1, "lend-update rows: " & Ctl(Of DataGridView)(frm, "dgv397ZALVANO010F010").Rows.Count & " " & Dbg(msgs))
+                '患者ID again, the mode the screen keeps for the next opening
+                Ctl(Of RadioButton)(frm, "rdo383ZALVANO010F010").Checked = True
+                frm.Close()
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ReminderListsARecordNotHandedIn()
         SeedData()
