@@ -299,7 +299,7 @@ Partial Public Class ZALVANO010F010
                 ElseIf rdo226ZALVANO010F010.Checked Then
                     'バーコード
                     '属性：任意
-                    Return False
+                    If getErrCount() = 0 Then Return False
 
                 ElseIf rdo227ZALVANO010F010.Checked Then
                     '患者番号＋入番

@@ -524,7 +524,7 @@ Partial Public Class ZALVANO010F010
             '＜入力なしチェック＞'
             If String.IsNullOrEmpty(msk278ZALVANO010F010.Text) Then
                 ' Under rdo276 the error is reported with rdo274's label. Under rdo277, empty
-                ' input returns False at once, before any collected error is shown.
+                ' input returns False at once unless an error was already collected.
                 If rdo274ZALVANO010F010.Checked Then
                     '[条件指定]患者番号が選択されていた場合
                     addErrList("E0016", msk278ZALVANO010F010.Name, rdo274ZALVANO010F010.Text, {rdo274ZALVANO010F010.Text, Nothing})
@@ -536,7 +536,7 @@ Partial Public Class ZALVANO010F010
                     addErrList("E0016", msk278ZALVANO010F010.Name, rdo274ZALVANO010F010.Text, {rdo274ZALVANO010F010.Text, Nothing})
                 ElseIf rdo277ZALVANO010F010.Checked Then
                     '入力がない場合はチェックを中断する
-                    Return False
+                    If getErrCount() = 0 Then Return False
                 End If
             End If
 

@@ -233,8 +233,8 @@ Partial Public Class ZALVANO010F010
 
                 ElseIf rdo146ZALVANO010F010.Checked = True Then
                     ' With rdo146 selected and an empty mask, the check fails at once with no
-                    ' error added, and num148 and nextErrForm are skipped.
-                    Return False
+                    ' error added, unless the lend-item error above was collected.
+                    If getErrCount() = 0 Then Return False
 
                 End If
             End If

@@ -253,7 +253,7 @@ Partial Public Class ZALVANO010F010
                 ElseIf Me.rdo021ZALVANO010F010.Checked Then   '③患者番号＋入番
                     addErrList("E0016", msk023ZALVANO010F010.Name, rdo019ZALVANO010F010.Text, rdo019ZALVANO010F010.Text, Nothing)   '患者番号
                 ElseIf Me.rdo022ZALVANO010F010.Checked Then   '④バーコード
-                    Return False
+                    If getErrCount() = 0 Then Return False
                 End If
             End If
             ' The entry-number field is required only while it is visible. A hidden field is never

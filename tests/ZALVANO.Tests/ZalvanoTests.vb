@@ -360,6 +360,41 @@ Public Class ZalvanoTests
             End Sub)
     End Sub
 
+    ''' <summary>受領, 貸出, 返却 and 更新, barcode with the entry empty and no lend item ticked: the missing lend item is
+    ''' reported at once.</summary>
+    <Fact>
+    Public Sub EmptyBarcodeSearchWithNoItemTickedReportsTheItem()
+        SeedData(barcodeUse:="1")
+        Run(Sub(msgs)
+                Dim frm = CType(OpenMenu("ZALVANO010F010"), ZALVANO.ZALVANO010F010)
+                'the error list's rows, read by the message timer or, while it is still open, from the list itself (then closed)
+                Dim shown = Function() As String
+                                Dim txt = String.Join(" / ", msgs)
+                                For Each f In Application.OpenForms.OfType(Of XCM020F010)().Where(Function(x) x.Visible).ToList()
+                                    txt &= String.Join(" / ", Ctl(Of DataGridView)(f, "dgv002XCM020F010").Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)))))
+                                    f.Close()
+                                Next
+                                Return txt
+                            End Function
+                'tab, first lend item's box, barcode, entry, patient number
+                For Each t In {"002 003 022 023 019", "127 128 146 147 143", "214 215 226 228 223", "260 261 277 278 274"}
+                    Dim n = t.Split(" "c)
+                    For i = 0 To 4
+                        Ctl(Of CheckBox)(frm, "chk" & (CInt(n(1)) + i).ToString("000") & "ZALVANO010F010").Checked = False
+                    Next
+                    Ctl(Of RadioButton)(frm, "rdo" & n(2) & "ZALVANO010F010").Checked = True
+                    msgs.Clear()
+                    EnterIn(frm, "tpg" & n(0) & "ZALVANO010F010", "msk" & n(3) & "ZALVANO010F010", "")
+                    Dim txt = shown()
+                    Pump()
+                    Assert.True(txt.Contains("貸出物") AndAlso frm.Enabled, "tab " & n(0) & ": " & txt)
+                    Ctl(Of CheckBox)(frm, "chk" & n(1) & "ZALVANO010F010").Checked = True
+                    Ctl(Of RadioButton)(frm, "rdo" & n(4) & "ZALVANO010F010").Checked = True
+                Next
+                frm.Close()
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ReminderListsARecordNotHandedIn()
         SeedData()
