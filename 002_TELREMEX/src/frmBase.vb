@@ -486,7 +486,7 @@ Public Class frmBase
                                        Reflection.BindingFlags.InvokeMethod, _
                                        Nothing, _
                                        obj, _
-                                       New Object() {logPtr, _grpName, _fncName})
+                                       New Object() {logPtr, _grpName, _fncName, _prdNo, _prdName})
 
             'ウィンドウ起動
             ret = obj.GetType().InvokeMember("ShowDialog", _

@@ -38,4 +38,14 @@ Public Class FormTests
             Assert.Equal(New Date(2024, 3, 5), d.DateValue)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub NextDlgOpensAFrmBaseDialog()
+        Using owner As New XCM000F010(), child As New XCM000F010()
+            owner.setNextParam(New LogFn(AddressOf NoLog), "", "", 0, "")
+            owner.Show()
+            AddHandler child.Shown, Sub() child.Close()
+            Assert.Equal(DialogResult.Cancel, owner.nextDlg(child))
+        End Using
+    End Sub
 End Class
