@@ -2035,7 +2035,8 @@ Public Partial Class BT_MultiRow
             If TypeOf sender Is BT_MultiRowDetail Then
                 Dim row As BT_MultiRowDetail = CType(sender, BT_MultiRowDetail)
                 If Not UpdateDataSource(row) Then Exit Sub
-                RaiseEvent Row_Validated(sender, New MultiRowEventArgs(BT_MultiRowDetail.SelectMode.None, row.Index, row.ViewIndex, row.DetailIndex))
+                ' An edited row was already reported by UpdateDataSource.
+                If Not row.Updated Then RaiseEvent Row_Validated(sender, New MultiRowEventArgs(BT_MultiRowDetail.SelectMode.None, row.Index, row.ViewIndex, row.DetailIndex))
             End If
         Catch ex As Exception
             If Not Me.DesignMode AndAlso Me.TopLevelControl IsNot Nothing Then
