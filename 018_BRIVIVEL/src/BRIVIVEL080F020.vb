@@ -1258,7 +1258,6 @@ Partial Public Class BRIVIVEL080F020
             If Not updProc() Then
                 Return False
             End If
-            pRetFormValue = Enum_FormReturn.OK
             EndProc()
             Return False
         Catch ex As Exception
