@@ -48,8 +48,8 @@ Public Class BRIVIVEL110F020
             DataMTM_DISEASE_DIV_DSP_ITM = getMTM_DISEASE_DIV_DSP_ITM()
 
             cliBmp = New TELREMEX.clsBmp
-            btn001BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
-            btn002BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
+            btn001BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.PrintPreview)
+            btn002BRIVIVEL110F020.Image = cliBmp.getBmp(TELREMEX.clsBmp.Enum_BmpType.Print)
 
             ' Any other flag value leaves both buttons as the designer created them.
             Select Case _pPrint

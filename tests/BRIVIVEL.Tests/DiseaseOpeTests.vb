@@ -1,6 +1,6 @@
 ' 018_BRIVIVEL disease search 110F010 (detail 110F020, lists 110R010/R020) and operation search 140F010 (detail 140F020,
 ' lists 140R010/R020): search, print the list (work table + Access report, on the shipped print settings), open the detail and
-' print it, pick and confirm.
+' print it, pick and confirm; the detail's print-icon button prints.
 Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
@@ -74,6 +74,30 @@ Public Class DiseaseOpeTests
         Try
             Drive(Function() New BRIVIVEL140F010(), Function() New BRIVIVEL140F010("a", clsConst.Enum_OverWrite.OverWrite, clsConst.Enum_OverWrite.OverWrite, ""), "T9014", "txt031BRIVIVEL140F010", "btn035BRIVIVEL140F010",
                   "dgv051BRIVIVEL140F010", "btn006BRIVIVEL140F010", "BRIVIVEL140R010", "MTW_OPE_NM_SEARCH", "c04051BRIVIVEL140F010", GetType(BRIVIVEL140F020), "btn002BRIVIVEL140F020", "BRIVIVEL140R020")
+        Finally
+            BrivivelTest.Undo(u)
+        End Try
+    End Sub
+
+    ''' <summary>病名マスタ参照 (110F020): the button that shows the print icon prints the detail (PrintOut), as on 140F020.</summary>
+    <Fact>
+    Public Sub DiseaseDetailPrintIconPrints()
+        StartUp()
+        Dim u As New List(Of String) From {
+            Ensure("MTM_DISEASE", "MNG_DIV='T' AND MNG_NO=9011", "MNG_DIV,MNG_NO,DISEASE_NM,DISEASE_KNM,ICD10_CD,NONDSP_FLG,DSP_GRP1_FLG,DSP_GRP2_FLG,DSP_GRP3_FLG,DSP_GRP4_FLG,DSP_GRP5_FLG",
+                   "'T',9011,'試験病名','ｼｹﾝﾋﾞｮｳﾒｲ','T901',0,0,0,0,0,0")}
+        ShippedReports()
+        Try
+            Run(Sub(msgs)
+                    Dim det = New Owner().Open(New BRIVIVEL110F020("T", 9011, clsConst.Enum_NonPrt_Flg.Prt))
+                    Dim icon = New clsBmp().getBmp(clsBmp.Enum_BmpType.Print)
+                    Dim b = {"btn001BRIVIVEL110F020", "btn002BRIVIVEL110F020"}.Select(Function(n) Ctl(Of Button)(det, n)).Single(Function(x) x.Image Is icon)
+                    Dim c0 = Microsoft.Office.Interop.Access.Application.Calls.Count
+                    b.PerformClick()
+                    Pump()
+                    Assert.True(Microsoft.Office.Interop.Access.Application.Calls.Skip(c0).Any(Function(x) x.StartsWith("PrintOut")),
+                                b.Name & ": " & String.Join(" / ", msgs) & " calls: " & String.Join(" / ", Microsoft.Office.Interop.Access.Application.Calls.Skip(c0)))
+                End Sub)
         Finally
             BrivivelTest.Undo(u)
         End Try
