@@ -587,7 +587,7 @@ Partial Public Class BRIVIVEL160F010
                                                                             "' AND KEEPLCT_CD = '" & _
                                                                              cliCom.getDtItmValue(pdatOutIns.SUMMARY_KEEPLCT_CD) & "'")
                                 If rowsKeepLct.Length > 0 Then
-                                    pdatOutIns.SUMMARY_KEEPLCT_CD = rowsKeepLct(0)("KEEPLCT_RNM").ToString
+                                    pdatOutIns.SUMMARY_KEEPLCT_RNM = rowsKeepLct(0)("KEEPLCT_RNM").ToString
                                 End If
                             End If
 
