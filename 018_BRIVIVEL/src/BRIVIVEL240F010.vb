@@ -282,10 +282,10 @@ Public Class BRIVIVEL240F010
             'クローズ区分設定
             setCloseFlg()
 
-            ' Any result other than Cancel passes the code from the item grid's current row, keyed
-            ' by this form's name. Only UpdProc sets Ok, and it does so after checking that this
-            ' code is not empty.
-            If fret = Enum_FormReturn.CANSEL Then
+            ' Only Ok passes the code from the item grid's current row, keyed by this form's name.
+            ' UpdProc sets Ok after checking that this code is not empty; any other result closes
+            ' as a cancel.
+            If fret <> Enum_FormReturn.Ok Then
                 CType(Me.Owner, TELREMEX.frmBase).backForm(False)
             Else
                 CType(Me.Owner, TELREMEX.frmBase).backForm(False, fret, New DictionaryEntry(Me.Name, Me.dgv002BRIVIVEL240F010.CurrentRow.Cells(Me.c02002BRIVIVEL240F010.Name).Value.ToString))

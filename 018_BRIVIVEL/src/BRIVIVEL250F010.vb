@@ -208,7 +208,7 @@ Public Class BRIVIVEL250F010
             setCloseFlg()
 
             '親rゲムﾍ戻り値を返す
-            If fret = frmBase.Enum_FormReturn.CANSEL Then
+            If fret <> frmBase.Enum_FormReturn.OK Then
                 CType(Me.Owner, frmBase).backForm(False)
             Else
                 '戻り値設定

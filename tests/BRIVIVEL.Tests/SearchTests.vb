@@ -1,5 +1,6 @@
 ' 018_BRIVIVEL search and picker dialogs, opened from a calling screen with nextForm as the parts open them:
-' a seeded master row is searched with the dialog's own button, picked and confirmed; it comes back through rcvData.
+' a seeded master row is searched with the dialog's own button, picked and confirmed; it comes back through rcvData. Closed
+' after a confirm with nothing chosen, a picker returns nothing.
 Imports BRIVIVEL
 Imports TELREMEX
 Imports Xunit
@@ -104,6 +105,42 @@ Public Class SearchTests
                      Sub(f) SetText(f, Nothing, "txt023BRIVIVEL190F010", "試験"), "btn026BRIVIVEL190F010", "dgv027BRIVIVEL190F010",
                      Sub(f) Click(f, "btn033BRIVIVEL190F010"))
             Assert.Equal("試験性", CObj(CType(r.Value.Value, ArrayList)(0)).MDFR_NM)
+        Finally
+            BrivivelTest.Undo(u)
+        End Try
+    End Sub
+
+    ''' <summary>管理物選択 (240F010) and 区分選択 (250F010) whose first group holds nothing: 確定 with nothing chosen (E0020), then F12 (240)
+    ''' or the window's close (250) closes as a cancel: no value comes back and the caller takes input again.</summary>
+    <Fact>
+    Public Sub ConfirmWithNothingChosenThenCloseIsACancel()
+        StartUp()
+        Dim u As New List(Of String) From {
+            Ensure("LTM_MNGITEM_GRP", "MNGITEM_GRP_CD='T1'", "MNGITEM_GRP_CD,MNGITEM_GRP_NM,MNGITEM_GRP_RNM,DSPORDER", "'T1','試験空群','空群',-2"),
+            Ensure("LTM_MNGITEM_GRP", "MNGITEM_GRP_CD='T2'", "MNGITEM_GRP_CD,MNGITEM_GRP_NM,MNGITEM_GRP_RNM,DSPORDER", "'T2','試験群','試験群',-1"),
+            Ensure("LTM_MNGITEM", "MNGITEM_CD='993'", "MNGITEM_CD,MNGITEM_NM,MNGITEM_RNM,MNGITEM_GRP_CD,DSPORDER", "'993','試験物','試験','T2',1"),
+            Ensure("LTM_DIV1_GRP", "MNGITEM_CD='993' AND DIV1_GRP_CD='T1'", "MNGITEM_CD,DIV1_GRP_CD,DIV1_GRP_NM,DIV1_GRP_RNM,DSPORDER", "'993','T1','試験空群','空群',1"),
+            Ensure("LTM_DIV1_GRP", "MNGITEM_CD='993' AND DIV1_GRP_CD='T2'", "MNGITEM_CD,DIV1_GRP_CD,DIV1_GRP_NM,DIV1_GRP_RNM,DSPORDER", "'993','T2','試験群','試験群',2"),
+            Ensure("LTM_DIV1", "MNGITEM_CD='993' AND DIV1_CD='T9301'", "MNGITEM_CD,DIV1_CD,DIV1_NM,DIV1_RNM,DIV1_GRP_CD,DSPORDER", "'993','T9301','試験区分','試験','T2',1")}
+        Try
+            Run(Sub(msgs)
+                    For Each make In {Function() CType(New BRIVIVEL240F010(), frmBase), Function() CType(New BRIVIVEL250F010(BRIVIVEL250F010.ENUM_DIV_FLG.DIV1, "993"), frmBase)}
+                        msgs.Clear()
+                        Dim o As New Owner
+                        Dim d = o.Open(make())
+                        Click(d, "btn004BRIVIVEL000F010")
+                        Assert.True(d.Visible AndAlso msgs.Count = 1 AndAlso msgs(0).Contains("E0020"), d.Name & ": " & String.Join(" / ", msgs))
+                        If TypeOf d Is BRIVIVEL240F010 Then
+                            GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {Message.Create(d.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero), Keys.F12})
+                        Else
+                            d.Close()
+                        End If
+                        Pump()
+                        Assert.True(d.IsDisposed AndAlso msgs.Count = 1, d.Name & ": " & String.Join(" / ", msgs))
+                        Assert.Empty(o.Got)
+                        Assert.True(o.Enabled, d.Name & ": the caller stays locked")
+                    Next
+                End Sub)
         Finally
             BrivivelTest.Undo(u)
         End Try
