@@ -1169,9 +1169,9 @@ Public Class BRIVIVEL080F060
             If dtrows.Length > 0 Then
                 Select Case datLI.enumMode
                     Case BRIVIVEL080F010.Enum_Mode.CANCELBACK
-                        ' A cancelled return means the loan is open again. The row leaves
-                        ' pdtLendAll and is no longer shown.
-                        dtrows(0).Delete()
+                        ' A cancelled return means the loan is open again. The row keeps a null
+                        ' return date, so delLending hides it and sets pbLending.
+                        dtrows(0).Item("BACK_DT") = DBNull.Value
                     Case BRIVIVEL080F010.Enum_Mode.BACKDTUPDATE
                         dtrows(0).Item("BACK_DT") = datLI.clsLEND.BACK_DT
                     Case BRIVIVEL080F010.Enum_Mode.DELLENDHISTORY
