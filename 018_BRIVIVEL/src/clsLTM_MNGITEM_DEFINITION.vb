@@ -983,7 +983,7 @@ Public Class clsLTM_MNGITEM_DEFINITION
                             End If
 
                         Else
-                            Return False
+                            Return pblnKBN2
                         End If
                     Case CStr(TELREMEX.clsConst.Enum_ImpMethod.HspOutMove)
                         If strDATA_TYPE = CST_DATA_TYPE_A Then
