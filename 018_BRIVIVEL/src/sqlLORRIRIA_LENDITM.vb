@@ -96,10 +96,10 @@ Public NotInheritable Class sqlLORRIRIA_LENDITM
     ''' </summary>
     Public Const prmHSP_HISTORY_NO1 As String = "@HSP_HISTORY_NO1"
     ''' <summary>
-    ''' Paired with prmHSP_HISTORY_NO1 in the chart branch. No branch filters on patient. In
-    ''' sqlSelFromPatient_No the patient condition is applied only after the union, and
-    ''' sqlSelLORRIRIA_LENDITM has no patient condition, so its rows are chosen by history and CH
-    ''' number alone.
+    ''' Paired with prmHSP_HISTORY_NO1 in the chart branch. In sqlSelFromPatient_No no branch
+    ''' filters on patient: the patient condition is applied only after the union. In
+    ''' sqlSelLORRIRIA_LENDITM each branch filters on prmPATIENT_NO as well, since history and CH
+    ''' numbers repeat across patients.
     ''' </summary>
     Public Const prmCH_NO1 As String = "@CH_NO1"
 
@@ -389,7 +389,8 @@ Public NotInheritable Class sqlLORRIRIA_LENDITM
     " '' AS SUMMARY_MAKER_CD, " & _
     " '' AS SUMMARY_APPROVAL_DT " & _
     "FROM LORRIRIA_LENDITM " & _
-    "WHERE HSP_HISTORY_NO = @HSP_HISTORY_NO1 " & _
+    "WHERE PATIENT_NO = @PATIENT_NO " & _
+    " AND HSP_HISTORY_NO = @HSP_HISTORY_NO1 " & _
     " AND CH_NO = @CH_NO1 " & _
     "UNION ALL " & _
     "SELECT " & _
@@ -412,7 +413,8 @@ Public NotInheritable Class sqlLORRIRIA_LENDITM
     " ELSE CONVERT(varchar, SUMMARY_APPROVAL_DT, 111)  " & _
     " END AS SUMMARY_APPROVAL_DT " & _
     "FROM LORRIRIA_LENDITM " & _
-    "WHERE HSP_HISTORY_NO = @HSP_HISTORY_NO2 " & _
+    "WHERE PATIENT_NO = @PATIENT_NO " & _
+    " AND HSP_HISTORY_NO = @HSP_HISTORY_NO2 " & _
     " AND CH_NO = @CH_NO2 " & _
     "UNION ALL " & _
     "SELECT " & _
@@ -432,7 +434,8 @@ Public NotInheritable Class sqlLORRIRIA_LENDITM
     " '' AS SUMMARY_MAKER_CD, " & _
     " '' AS SUMMARY_APPROVAL_DT " & _
     "FROM LORRIRIA_LENDITM " & _
-    "WHERE HSP_HISTORY_NO = @HSP_HISTORY_NO3 " & _
+    "WHERE PATIENT_NO = @PATIENT_NO " & _
+    " AND HSP_HISTORY_NO = @HSP_HISTORY_NO3 " & _
     " AND CH_NO = @CH_NO3 " & _
     "UNION ALL " & _
     "SELECT " & _
@@ -452,7 +455,8 @@ Public NotInheritable Class sqlLORRIRIA_LENDITM
     " '' AS SUMMARY_MAKER_CD, " & _
     " '' AS SUMMARY_APPROVAL_DT " & _
     "FROM LORRIRIA_LENDITM " & _
-    "WHERE HSP_HISTORY_NO = @HSP_HISTORY_NO4 " & _
+    "WHERE PATIENT_NO = @PATIENT_NO " & _
+    " AND HSP_HISTORY_NO = @HSP_HISTORY_NO4 " & _
     " AND CH_NO = @CH_NO4 " & _
     "UNION ALL " & _
     "SELECT " & _
@@ -472,7 +476,8 @@ Public NotInheritable Class sqlLORRIRIA_LENDITM
     " '' AS SUMMARY_MAKER_CD, " & _
     " '' AS SUMMARY_APPROVAL_DT " & _
     "FROM LORRIRIA_LENDITM " & _
-    "WHERE HSP_HISTORY_NO = @HSP_HISTORY_NO5 " & _
+    "WHERE PATIENT_NO = @PATIENT_NO " & _
+    " AND HSP_HISTORY_NO = @HSP_HISTORY_NO5 " & _
     " AND CH_NO = @CH_NO5"
 
     'LendItem - カルテの貸出項目データをUpdate:Insert時はCOUNT

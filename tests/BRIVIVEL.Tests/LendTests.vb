@@ -55,6 +55,31 @@ Public Class LendTests
         Return Nothing
     End Function
 
+    ' sqlLORRIRIA_LENDITM.sqlSelLORRIRIA_LENDITM for one stay of the patient, when another patient's lend items have the same
+    ' history and CH numbers: only the patient's five item rows come back.
+    <Fact>
+    Public Sub LendItemsAreReadForThePatientOnly()
+        Const OTHER As String = "0009018003"
+        StartUp()
+        Clean()
+        For Each p In {PNO, OTHER}
+            Exec("DELETE FROM LORRIRIA_LENDITM WHERE PATIENT_NO=@P", "@P", p)
+            Exec("INSERT INTO LORRIRIA_LENDITM (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LASTUPDUSER_CD,LASTUPD_DT) VALUES (@P,1,0,'ZZZZ',GETDATE())", "@P", p)
+        Next
+        Try
+            Dim prm As New List(Of Object) From {sqlLORRIRIA_LENDITM.prmPATIENT_NO, PNO}
+            For i As Integer = 1 To 5
+                prm.AddRange({"@LENDITEM_CD" & i, CStr(i), "@HSP_HISTORY_NO" & i, "1", "@CH_NO" & i, "0"})
+            Next
+            Dim dt = Rows(sqlLORRIRIA_LENDITM.sqlSelLORRIRIA_LENDITM, prm.ToArray())
+            Assert.Equal(5, dt.Rows.Count)
+            Assert.All(dt.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(PNO, CStr(r("PATIENT_NO"))))
+        Finally
+            Clean()
+            Exec("DELETE FROM LORRIRIA_LENDITM WHERE PATIENT_NO=@P", "@P", OTHER)
+        End Try
+    End Sub
+
     ' 貸出履歴 (080F060) with two finished loans of the chart: cancelling the newer one's return opens that loan again, so
     ' it leaves the list and cancelling the older one's return is no longer offered.
     <Fact>
