@@ -103,13 +103,17 @@ Public Class clsXTM_SUBJECT_CONSULTATION
                     '・データ取得
                     ' SQL文の作成
                     .setSQL("SELECT " &
-                                        " PATIENT_NO, DEPT_CD, (SELECT DEPT_NM FROM MTM_DEPT WHERE DEPT_CD = XTM_SUBJECT_CONSULTATION.DEPT_CD) AS DEPT_NM, FIRSTHSPVST_DT, SECOND_LASTHSPVST_DT, FINALHSPVST_DT, LASTUPDUSER_CD, LASTUPD_DT " &
-                                        "FROM XTM_SUBJECT_CONSULTATION " &
-                                        "WHERE PATIENT_NO = @PATIENT_NO " &
-                                        "ORDER BY FINALHSPVST_DT DESC, DEPT_CD ASC", False)
-                    .setParam("@PATIENT_NO", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                    .setVal("@PATIENT_NO", pGridcd)
-                    .execQuery(GetType(datXTM_SUBJECT_CONSULTATION), wArray, True)
+                                        " USER_CD, SCREEN_CD, GRID_CD, KEY_NO, CHKSTATE, DSPORDER " &
+                                        "FROM XTM_SELECTLIST " &
+                                        "WHERE USER_CD = @USER_CD AND SCREEN_CD = @SCREEN_CD AND GRID_CD = @GRID_CD " &
+                                        "ORDER BY DSPORDER", False)
+                    .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@USER_CD", pUsercd)
+                    .setParam("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@SCREEN_CD", pScreencd)
+                    .setParam("@GRID_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
+                    .setVal("@GRID_CD", pGridcd)
+                    .execQuery(GetType(datXTM_SELECTLIST), wArray, True)
                     If wArray.Count > 0 Then
                         Return wArray
                     Else
