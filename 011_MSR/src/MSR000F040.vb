@@ -252,8 +252,8 @@ Partial Public Class MSR000F040
         Dim _dt As DataTable = Nothing
         Try
             ' PadRight keeps Substring from throwing on short input. For "4561" the middle group
-            ' is "45" and the 3-digit group is "456"; for "45" the 3-digit group is "45 ", with a
-            ' trailing space.
+            ' is "45" and the 3-digit group is "456"; for "45" the padded "45 " is no 3-digit
+            ' group, so that label is left empty.
             _tmpICDM = Me.txt009MSR000F040.Text.PadRight(2).Substring(0, 2)
             _tmpICDL = Me.txt009MSR000F040.Text.PadRight(3).Substring(0, 3)
 
@@ -267,7 +267,7 @@ Partial Public Class MSR000F040
             If _dt IsNot Nothing AndAlso _dt.Rows.Count > 0 Then
                 Me.lbl017MSR000F040.Text = _dt.Rows(0)("L_GRP_CD").ToString
                 Me.lbl020MSR000F040.Text = _tmpICDM
-                If Me.txt009MSR000F040.Text.Length >= 2 Then
+                If Me.txt009MSR000F040.Text.Length >= 3 Then
                     Me.lbl023MSR000F040.Text = _tmpICDL
                 Else
                     Me.lbl023MSR000F040.Text = Nothing

@@ -36,6 +36,27 @@ Public Class BatchUpdateTests
         Assert.True(dt.Rows.Count = 2 AndAlso dt.Select(nameColumn & "='一括名称'").Length = 2, String.Join(" | ", msgs))
     End Sub
 
+    ''' <summary>A two-character ICD-9-CM code whose middle group exists (ICD9CM button): the middle group is written, the 3-digit group is left empty, not the padded "88 ".</summary>
+    <Fact>
+    Public Sub TwoCharacterCodeWritesNoThreeDigitGroup()
+        StartUp()
+        Exec("DELETE FROM MTM_OPE_MGRP WHERE M_GRP_CD='88'",
+             "INSERT INTO MTM_OPE_MGRP (L_GRP_CD,M_GRP_CD,M_GRP_NM,LASTUPDUSER_CD,LASTUPD_DT) VALUES ('15','88',N'試験中分類','0001',GETDATE())")
+        Try
+            Dim msgs = RunUpdate("btn028MSR020F010",
+                Sub(dlg)
+                    CodeAndName(dlg)
+                    Ctl(Of Control)(dlg, "txt009MSR000F040").Text = "88"
+                    Ctl(Of BT_Button)(dlg, "btn008MSR000F040").Controls.OfType(Of Button)().First().PerformClick()   'ICD9CM
+                End Sub)
+            Dim dt = Query("SELECT L_GRP_CD, M_GRP_CD, DIGS3_GRP_CD FROM LORRIRIA_CARE WHERE PATIENT_NO LIKE '90000000%' AND ICD9CM_CD='88'")
+            Dim got = String.Join(" / ", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray.Select(Function(x) "[" & x.ToString() & "]"))))
+            Assert.True(got = "[15],[88],[] / [15],[88],[]", got & " | " & String.Join(" | ", msgs))
+        Finally
+            Exec("DELETE FROM MTM_OPE_MGRP WHERE M_GRP_CD='88'")
+        End Try
+    End Sub
+
     ''' <summary>管理番号 picked in the operation search with the update's defaults (手術名・点数表コードを上書きしない): the name and fee-schedule code stay as they were.</summary>
     <Fact>
     Public Sub PickedOperationKeepsNameAndScoreCodeWhenNotOverwriting()
