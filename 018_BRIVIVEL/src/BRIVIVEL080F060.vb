@@ -794,8 +794,7 @@ Public Class BRIVIVEL080F060
                     ' 貸出物用
                     If iRows = 0 Then
                         ' If the loan row was not updated, the entry is still returned, but in
-                        ' DELLENDHISTORY mode. Locally the row then gets a null return date and
-                        ' drops out of the list.
+                        ' DELLENDHISTORY mode. Locally the row then drops out of the list.
                         datLI.enumMode = BRIVIVEL080F010.Enum_Mode.DELLENDHISTORY
                     Else
                         datLI.enumMode = BRIVIVEL080F010.Enum_Mode.CANCELBACK
@@ -943,8 +942,7 @@ Public Class BRIVIVEL080F060
                     ' 貸出物用
                     datLI.enumMode = BRIVIVEL080F010.Enum_Mode.DELLENDHISTORY
                     ' The deleted loan is returned to the owner in DELLENDHISTORY mode. Locally
-                    ' its row keeps existing in pdtLendAll with a null return date, so delLending
-                    ' hides it and counts it as an open loan.
+                    ' its row leaves pdtLendAll.
                     datLI.PATIENT_NO = pstrPatient_No
                     datLI.HSP_HISTORY_NO = iHsp_History_No
                     datLI.CH_NO = iCh_No
@@ -1175,9 +1173,8 @@ Public Class BRIVIVEL080F060
                     Case BRIVIVEL080F010.Enum_Mode.BACKDTUPDATE
                         dtrows(0).Item("BACK_DT") = datLI.clsLEND.BACK_DT
                     Case BRIVIVEL080F010.Enum_Mode.DELLENDHISTORY
-                        ' DBNull makes delLending treat the row as an open loan, so it is hidden
-                        ' and pbLending is set.
-                        dtrows(0).Item("BACK_DT") = DBNull.Value
+                        ' A deleted loan leaves pdtLendAll and is no longer shown.
+                        dtrows(0).Delete()
                 End Select
 
                 ' This only commits the in-memory edit before filtering again. It writes nothing

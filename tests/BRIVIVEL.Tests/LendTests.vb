@@ -111,6 +111,31 @@ Public Class LendTests
     End Sub
 
     <Fact>
+    Public Sub DeletedLoanLeavesTheOlderReturnCancellable()
+        Dim undo = Seed()
+        Try
+            For Each l In {New Object() {1, "2026-10-05", "2026-10-07"}, New Object() {2, "2026-10-10", "2026-10-12"}}
+                Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,LENDAIM_CD,LCT_CD,ISSUE_DT,BACK_DT,LASTUPDUSER_CD,LASTUPD_DT) " &
+                     "VALUES (@P,1,0,'1',@N,'01','001',@I,@B,'ZZZZ',GETDATE())", "@P", PNO, "@N", l(0), "@I", CDate(l(1)), "@B", CDate(l(2)))
+            Next
+            Run(Sub(msgs)
+                    Dim o As New Owner
+                    Dim f = o.Open(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL080F010.Enum_ExecMode.MENMode, PNO, 1, 1))
+                    Click(f, "btn057BRIVIVEL080F010")
+                    Dim h = Child(Of BRIVIVEL080F060)(msgs)
+                    Dim g = Ctl(Of DataGridView)(h, "dgv008BRIVIVEL080F060")
+                    Click(h, "btn003BRIVIVEL080F060") ' 削除, the newest loan
+                    Assert.Equal(1, Rows("SELECT 1 FROM LORRIRIA_LEND WHERE PATIENT_NO=@P", "@P", PNO).Rows.Count)
+                    Assert.Equal(1, g.Rows.Count)
+                    Assert.True(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled, String.Join(" / ", msgs))
+                End Sub)
+        Finally
+            Clean()
+            BrivivelTest.Undo(undo)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReceiveLendReturnHistoryAndSlip()
         Dim undo = Seed()
         undo.Add(PutTemplate())
