@@ -534,10 +534,10 @@ Public Class clsRALMEVO_BT4LKSDS1
                         If dt_lendim.Rows.Count > 0 Then
                             If cliOneCsvData.ISSUE_DT = Nothing Then
                             Else
-                                cliOneCsvData.EXPECTBACK_DT = datLendPrepare_Det.ISSUE_DT.AddDays(dt_lendim.Rows(0)(0).ToString)
+                                cliOneCsvData.EXPECTBACK_DT = CDate(cliOneCsvData.ISSUE_DT).AddDays(dt_lendim.Rows(0)(0).ToString)
                             End If
                         Else
-                            datLendPrepare_Det.EXPECTBACK_DT = cliOneCsvData.EXPECTBACK_DT
+                            cliOneCsvData.EXPECTBACK_DT = Nothing
                         End If
                     End Using
                 End If
