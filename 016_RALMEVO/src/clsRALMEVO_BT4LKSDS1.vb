@@ -526,8 +526,8 @@ Public Class clsRALMEVO_BT4LKSDS1
                     ' ahead of the line that binds @EXPECTBACK_DT below. A value assigned to
                     ' the field after binding does not reach the statement.
                     pDb.setSQLDa("SELECT LENDDAYS FROM LTM_LENDAIM WHERE LENDAIM_CD =@LENDAIM_CD", False)
-                    pDb.setParam("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
-                    pDb.setVal("@LENDAIM_CD", cliOneCsvData.LENDAIM_CD)
+                    pDb.setParamDa("@LENDAIM_CD", clsDB.Enum_dbType.dbNVarChar)
+                    pDb.setValDa("@LENDAIM_CD", cliOneCsvData.LENDAIM_CD)
                     Using dt_lendim As New DataTable
                         pDb.execQueryDa(dt_lendim)
 

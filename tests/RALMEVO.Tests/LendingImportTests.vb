@@ -34,4 +34,39 @@ Partial Public Class RalmevoTests
         Stay(False)
     End Sub
 
+    ' 貸出予約情報 (BT4LKSDS1) rows of type B with a blank expected-return date: the purpose's lending days (T7, 14
+    ' days) give the issue date plus 14; a row without a purpose keeps no expected-return date. Both rows land.
+    <Fact>
+    Public Sub ReservationWithoutExpectedReturnTakesThePurposesLendingDays()
+        Exec("DELETE FROM LTI_LENDPREPARE_DETAIL WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+        Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD = '91'")
+        Exec("INSERT INTO LTM_MNGITEM (MNGITEM_CD, MNGITEM_NM, MNGITEM_RNM, DATE1NEED_FLG, DATE2NEED_FLG, DOCTORDSP_FLG, BYOREKINONEED_FLG, DSPORDER, LASTUPDUSER_CD) VALUES ('91','外来カルテ','外来',0,0,0,0,91,'ZZZZ')")
+        Exec("INSERT INTO LTI_MNGITEMINFO (PATIENT_NO, MNGITEM_CD, SERIAL_NO, LASTUPDUSER_CD) VALUES ('0000012345', '91', 1, 'ZZZZ')")
+        Exec("DELETE FROM LTM_LENDAIM WHERE LENDAIM_CD = 'T7'")
+        Exec("INSERT INTO LTM_LENDAIM (LENDAIM_CD, LENDAIM_NM, LENDAIM_RNM, LENDDAYS, LASTUPDUSER_CD) VALUES ('T7', '外来', '外来', 14, 'ZZZZ')")
+        Try
+            Dim reserve = Function(aim As String, appointed As String) As String
+                              Dim f() As String = Row(35, "B", "0000012345", "91").Split(","c)
+                              f(7) = aim : f(8) = "001" : f(10) = "2024/05/01" : f(25) = "0" : f(26) = "0" : f(28) = appointed
+                              Return String.Join(",", f)
+                          End Function
+            Dim csv = WriteCsv("BT4LKSDS1.CSV", reserve("T7", "2024/05/01"), reserve("", "2024/05/02"))
+            Dim msgs = RunScreen("RALMEVO030F010",
+                Sub(frm)
+                    Pick(frm, "chk072RALMEVO030F010", "txt073RALMEVO030F010", csv)
+                    Click(frm, "btn005RALMEVO000F010")
+                End Sub)
+            Dim lg = Query("SELECT ERR_FLG FROM LTT_IMP_LOG_LENDINFO ORDER BY SERIAL_NO")
+            Assert.True("0,0" = String.Join(",", lg.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)), String.Join(" | ", msgs))
+            Dim det = Query("SELECT EXPECTBACK_DT FROM LTI_LENDPREPARE_DETAIL WHERE PATIENT_NO = '0000012345' ORDER BY SLIP_CD")
+            Assert.Equal("2024/05/15,", String.Join(",", det.Rows.Cast(Of DataRow).Select(Function(r) If(IsDBNull(r(0)), "", CDate(r(0)).ToString("yyyy/MM/dd")))))
+        Finally
+            Exec("DELETE FROM LTI_LENDPREPARE_DETAIL WHERE PATIENT_NO = '0000012345'")
+            Exec("DELETE FROM LTI_MNGITEMINFO WHERE PATIENT_NO = '0000012345'")
+            Exec("DELETE FROM LTM_MNGITEM WHERE MNGITEM_CD = '91'")
+            Exec("DELETE FROM LTM_LENDAIM WHERE LENDAIM_CD = 'T7'")
+        End Try
+    End Sub
+
 End Class
