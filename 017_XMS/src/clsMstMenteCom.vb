@@ -1235,7 +1235,7 @@ Public Class clsMstMenteCom
                     End If
                 Next
                 .setParam("@LASTUPDUSER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                .setVal("@LASTUPDUSER_CD", _Frm._userID)
+                .setVal("@LASTUPDUSER_CD", _FrmAllEnt._userID)
                 .setParam("@LASTUPD_DT", TELREMEX.clsDB.Enum_dbType.dbDateTime)
                 .setVal("@LASTUPD_DT", Now)
             End With
