@@ -93,39 +93,8 @@ Public Class clsXTM_SUBJECT_CONSULTATION
     ''' <remarks></remarks>
     Public Function getDispClm_Array(ByVal pScreencd As String, ByVal pGridcd As String, ByVal pUsercd As String) As ArrayList
         ' Returns Nothing instead of an empty list when no row matches, so callers must test for
-        ' Nothing before using Count.
-        Dim wArray As ArrayList = Nothing
-
-        Try
-            wArray = New ArrayList
-            Using db As New TELREMEX.clsDB(TELREMEX.clsSysMst.ctlConfigData, False)
-                With db
-                    '・データ取得
-                    ' SQL文の作成
-                    .setSQL("SELECT " &
-                                        " USER_CD, SCREEN_CD, GRID_CD, KEY_NO, CHKSTATE, DSPORDER " &
-                                        "FROM XTM_SELECTLIST " &
-                                        "WHERE USER_CD = @USER_CD AND SCREEN_CD = @SCREEN_CD AND GRID_CD = @GRID_CD " &
-                                        "ORDER BY DSPORDER", False)
-                    .setParam("@USER_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                    .setVal("@USER_CD", pUsercd)
-                    .setParam("@SCREEN_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                    .setVal("@SCREEN_CD", pScreencd)
-                    .setParam("@GRID_CD", TELREMEX.clsDB.Enum_dbType.dbNVarChar)
-                    .setVal("@GRID_CD", pGridcd)
-                    .execQuery(GetType(datXTM_SELECTLIST), wArray, True)
-                    If wArray.Count > 0 Then
-                        Return wArray
-                    Else
-                        Return Nothing
-                    End If
-
-                End With
-            End Using
-
-        Catch ex As Exception
-            Throw
-        End Try
+        ' Nothing before using Count. The saved columns are read as clsXTM_ITMSEL_LIST reads them.
+        Return New clsXTM_ITMSEL_LIST().getDispClm(pScreencd, pGridcd, pUsercd)
     End Function
 
     ''' <summary>
