@@ -80,10 +80,8 @@ Public Class LendTests
         End Try
     End Sub
 
-    ' 貸出履歴 (080F060) with two finished loans of the chart: cancelling the newer one's return opens that loan again, so
-    ' it leaves the list and cancelling the older one's return is no longer offered.
-    <Fact>
-    Public Sub CancelledReturnLeavesNoSecondCancel()
+    ' 貸出履歴 (080F060) opened on two finished loans of the chart (serial 1, and the newer 2, first in the list).
+    Private Sub OnTwoFinishedLoans(check As Action(Of BRIVIVEL080F060, DataGridView, List(Of String)))
         Dim undo = Seed()
         Try
             For Each l In {New Object() {1, "2026-10-05", "2026-10-07"}, New Object() {2, "2026-10-10", "2026-10-12"}}
@@ -95,14 +93,7 @@ Public Class LendTests
                     Dim f = o.Open(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL080F010.Enum_ExecMode.MENMode, PNO, 1, 1))
                     Click(f, "btn057BRIVIVEL080F010")
                     Dim h = Child(Of BRIVIVEL080F060)(msgs)
-                    Dim g = Ctl(Of DataGridView)(h, "dgv008BRIVIVEL080F060")
-                    Assert.Equal(2, g.Rows.Count)
-                    Assert.True(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled)
-                    Click(h, "btn001BRIVIVEL080F060")
-                    Assert.True(IsDBNull(Rows("SELECT BACK_DT FROM LORRIRIA_LEND WHERE PATIENT_NO=@P AND LENDSERIAL_NO=2", "@P", PNO).Rows(0)(0)), String.Join(" / ", msgs))
-                    Assert.Equal(1, g.Rows.Count)
-                    Assert.False(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled)
-                    Assert.Empty(msgs.Where(Function(m) m.Contains("(E")))
+                    check(h, Ctl(Of DataGridView)(h, "dgv008BRIVIVEL080F060"), msgs)
                 End Sub)
         Finally
             Clean()
@@ -110,29 +101,30 @@ Public Class LendTests
         End Try
     End Sub
 
+    ' Cancelling the newer loan's return opens that loan again, so it leaves the list and cancelling the older one's
+    ' return is no longer offered.
+    <Fact>
+    Public Sub CancelledReturnLeavesNoSecondCancel()
+        OnTwoFinishedLoans(Sub(h, g, msgs)
+                               Assert.Equal(2, g.Rows.Count)
+                               Assert.True(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled)
+                               Click(h, "btn001BRIVIVEL080F060")
+                               Assert.True(IsDBNull(Rows("SELECT BACK_DT FROM LORRIRIA_LEND WHERE PATIENT_NO=@P AND LENDSERIAL_NO=2", "@P", PNO).Rows(0)(0)), String.Join(" / ", msgs))
+                               Assert.Equal(1, g.Rows.Count)
+                               Assert.False(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled)
+                               Assert.Empty(msgs.Where(Function(m) m.Contains("(E")))
+                           End Sub)
+    End Sub
+
+    ' Deleting the newer loan removes it, and cancelling the older one's return is still offered.
     <Fact>
     Public Sub DeletedLoanLeavesTheOlderReturnCancellable()
-        Dim undo = Seed()
-        Try
-            For Each l In {New Object() {1, "2026-10-05", "2026-10-07"}, New Object() {2, "2026-10-10", "2026-10-12"}}
-                Exec("INSERT INTO LORRIRIA_LEND (PATIENT_NO,HSP_HISTORY_NO,CH_NO,LENDITEM_CD,LENDSERIAL_NO,LENDAIM_CD,LCT_CD,ISSUE_DT,BACK_DT,LASTUPDUSER_CD,LASTUPD_DT) " &
-                     "VALUES (@P,1,0,'1',@N,'01','001',@I,@B,'ZZZZ',GETDATE())", "@P", PNO, "@N", l(0), "@I", CDate(l(1)), "@B", CDate(l(2)))
-            Next
-            Run(Sub(msgs)
-                    Dim o As New Owner
-                    Dim f = o.Open(New BRIVIVEL080F010(BRIVIVEL080F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL080F010.Enum_ExecMode.MENMode, PNO, 1, 1))
-                    Click(f, "btn057BRIVIVEL080F010")
-                    Dim h = Child(Of BRIVIVEL080F060)(msgs)
-                    Dim g = Ctl(Of DataGridView)(h, "dgv008BRIVIVEL080F060")
-                    Click(h, "btn003BRIVIVEL080F060") ' 削除, the newest loan
-                    Assert.Equal(1, Rows("SELECT 1 FROM LORRIRIA_LEND WHERE PATIENT_NO=@P", "@P", PNO).Rows.Count)
-                    Assert.Equal(1, g.Rows.Count)
-                    Assert.True(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled, String.Join(" / ", msgs))
-                End Sub)
-        Finally
-            Clean()
-            BrivivelTest.Undo(undo)
-        End Try
+        OnTwoFinishedLoans(Sub(h, g, msgs)
+                               Click(h, "btn003BRIVIVEL080F060") ' 削除, the newest loan
+                               Assert.Equal(1, Rows("SELECT 1 FROM LORRIRIA_LEND WHERE PATIENT_NO=@P", "@P", PNO).Rows.Count)
+                               Assert.Equal(1, g.Rows.Count)
+                               Assert.True(Ctl(Of Control)(h, "btn001BRIVIVEL080F060").Enabled, String.Join(" / ", msgs))
+                           End Sub)
     End Sub
 
     <Fact>
