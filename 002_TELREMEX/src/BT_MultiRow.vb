@@ -166,12 +166,12 @@ Public Partial Class BT_MultiRow
                     Dim i As Integer = -1
                     For Each dr As DataRow In Value.Rows
                         i += 1
+                        Dim Unchanged As Boolean = dr.RowState = DataRowState.Unchanged
                         dr(C_ITEM_AUTOINCREMENT) = i
+                        ' AcceptChanges keeps the numbering write from marking an unchanged row as
+                        ' Modified. Rows added or edited before the assignment keep their changes.
+                        If Unchanged Then dr.AcceptChanges()
                     Next
-                    ' AcceptChanges keeps the numbering writes from marking every row as Modified.
-                    ' It also commits any additions, edits and deletions the table had pending
-                    ' before the assignment.
-                    Value.AcceptChanges()
                 End If
                 _DataSource = Value
                 ' The view is built with default settings: no sort or filter, current rows only,
@@ -889,7 +889,7 @@ Public Partial Class BT_MultiRow
             End If
 
             '参照更新判断ロジック
-            If Not CanInput Then
+            If Not CanInput AndAlso _ctlHeader IsNot Nothing Then
                 SetCanInput(_ctlHeader, _CanInput)
             End If
 
@@ -1853,13 +1853,13 @@ Public Partial Class BT_MultiRow
                 End If
             Next ctl
             Me.Update()
-            If Me.ActiveControl Is Nothing Then
+            If Me.ActiveControl Is Nothing AndAlso _ctlHeader IsNot Nothing Then
                 _ctlHeader.Select()
             End If
 
             ' When the selected row is not on screen, or nothing is active, focus goes to the
-            ' header.
-            If Not Selected Then
+            ' header, if there is one.
+            If Not Selected AndAlso _ctlHeader IsNot Nothing Then
                 _ctlHeader.Select()
             End If
         Catch ex As Exception
@@ -1890,7 +1890,10 @@ Public Partial Class BT_MultiRow
             If _AllowUserToAddRows Then
                 If TypeOf Me.ActiveControl Is BT_MultiRowDetail Then
                     Dim dtl As BT_MultiRowDetail = CType(Me.ActiveControl, BT_MultiRowDetail)
-                    If Not UpdateDataSource(dtl) Then Exit Sub
+                    If Not UpdateDataSource(dtl) Then
+                        DrawPanel(pnlDetail.Handle, True)
+                        Exit Sub
+                    End If
                 End If
             End If
             GetScrollBar()
@@ -3062,7 +3065,7 @@ Public Partial Class BT_MultiRow
                         scrVScroll.Value = scrVScroll.Minimum
                         Return False
                     Case CType(KeyData, Keys).Equals(Keys.End + Keys.Control)
-                        scrVScroll.Value = scrVScroll.Maximum - (_RowValidCount * _RowHeight)
+                        scrVScroll.Value = Math.Max(scrVScroll.Minimum, scrVScroll.Maximum - (_RowValidCount * _RowHeight))
                         Return False
                 End Select
             End If

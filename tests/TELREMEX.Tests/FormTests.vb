@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports Xunit
 Imports TELREMEX
 
@@ -47,5 +48,48 @@ Public Class FormTests
             AddHandler child.Shown, Sub() child.Close()
             Assert.Equal(DialogResult.Cancel, owner.nextDlg(child))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadOnlyGridWithoutHeaderSelectsARowAndKeepsTheTablesChanges()
+        ' A read-only grid with no header control on a frmBase form, given a table of two rows not yet saved: it loads
+        ' and selects the second row with no error logged by the form's ErrorProc (whose message box is closed), and
+        ' the rows are still pending for the caller's save.
+        Dim errors As New List(Of String)
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each mb In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                    mb.Close()
+                                Next
+                            End Sub
+        Using f As New XCM000F010()
+            f.setNextParam(New LogFn(Sub(level, g, fn, pos, gn, fnm, s) If level = clsSysMst.logLevel.ERR Then errors.Add(s)), "", "", 0, "")
+            Dim grid As New BT_MultiRow With {.AssemblyName = "TELREMEX.Tests", .CanInput = False, .Size = New Size(220, 200)}
+            grid.Items.Add(New BT_MultiRow.clsItem With {.DataPropertyName = "CODE", .ControlName = "txtCode"})
+            grid.DetailControlName = "MultiRowTestRow"
+            f.Controls.Add(grid)
+            Dim dt As New DataTable()
+            dt.Columns.Add("CODE")
+            dt.Rows.Add("A")
+            dt.Rows.Add("B")
+            grid.DataSource = dt
+            tm.Start()
+            f.Show()
+            Application.DoEvents()
+            grid.SelectedIndex = 1
+            Application.DoEvents()
+            tm.Stop()
+            Assert.Equal(2, dt.GetChanges(DataRowState.Added).Rows.Count)
+        End Using
+        Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+    End Sub
+End Class
+
+' The row of the grid in ReadOnlyGridWithoutHeaderSelectsARowAndKeepsTheTablesChanges: BT_MultiRow builds its rows by name (AssemblyName & "." & DetailControlName).
+Public Class MultiRowTestRow
+    Inherits BT_MultiRowDetail
+    Public Sub New()
+        Size = New Size(200, 20)
+        Controls.Add(New TextBox With {.Name = "txtCode"})
     End Sub
 End Class
