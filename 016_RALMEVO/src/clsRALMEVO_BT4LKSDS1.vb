@@ -702,9 +702,9 @@ Public Class clsRALMEVO_BT4LKSDS1
             cliCsvCol.Add(cliOneCsvData.TAKER_CD)               '帯出者ｺｰﾄﾞ
             cliCsvCol.Add(cliOneCsvData.TAKER_NM)               '帯出者名称
 
-            cliCsvCol.Add(cliOneCsvData.LENDCLERK_CD)           '貸出取扱者ｺｰﾄﾞ
             cliCsvCol.Add(cliOneCsvData.PERSONOFBACK_CD)        '返却者ｺｰﾄﾞ
             cliCsvCol.Add(cliOneCsvData.PERSONOFBACK_NM)        '返却者名称
+            cliCsvCol.Add(cliOneCsvData.LENDCLERK_CD)           '貸出取扱者ｺｰﾄﾞ
             cliCsvCol.Add(cliOneCsvData.BACKCLERK_CD)           '返却取扱者ｺｰﾄﾞ
             cliCsvCol.Add(cliOneCsvData.LENDCMB1)               '貸出ｺﾝﾎﾞ１
 

@@ -35,7 +35,8 @@ Partial Public Class RalmevoTests
     End Sub
 
     ' 貸出予約情報 (BT4LKSDS1) rows of type B with a blank expected-return date: the purpose's lending days (T7, 14
-    ' days) give the issue date plus 14; a row without a purpose keeps no expected-return date. Both rows land.
+    ' days) give the issue date plus 14; a row without a purpose keeps no expected-return date. Both rows land, with a
+    ' returner name (返却者名称, up to 20) of 11 characters.
     <Fact>
     Public Sub ReservationWithoutExpectedReturnTakesThePurposesLendingDays()
         Exec("DELETE FROM LTI_LENDPREPARE_DETAIL WHERE PATIENT_NO = '0000012345'")
@@ -48,7 +49,7 @@ Partial Public Class RalmevoTests
         Try
             Dim reserve = Function(aim As String, appointed As String) As String
                               Dim f() As String = Row(35, "B", "0000012345", "91").Split(","c)
-                              f(7) = aim : f(8) = "001" : f(10) = "2024/05/01" : f(25) = "0" : f(26) = "0" : f(28) = appointed
+                              f(7) = aim : f(8) = "001" : f(10) = "2024/05/01" : f(18) = "ﾍﾝｷｬｸｼｬ ﾀﾛｳ" : f(25) = "0" : f(26) = "0" : f(28) = appointed
                               Return String.Join(",", f)
                           End Function
             Dim csv = WriteCsv("BT4LKSDS1.CSV", reserve("T7", "2024/05/01"), reserve("", "2024/05/02"))
