@@ -1172,6 +1172,8 @@ Public Class XSY020F010
                 My.Computer.FileSystem.MoveFile(inPath, outPath, True)
             Else
                 'エラー処理ファイルがない
+                Invoke(New errBackupDelegate(AddressOf errBackupInvoker), getMsg("E0020", "バックアップ設定画面でバックアップ用作業フォルダの設定を確認", "補足：バックアップ用作業フォルダの設定は同じフォルダを指定する必要があります"))
+                Return False
             End If
             log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録一時フォルダへコピー終了")
 
@@ -1257,6 +1259,10 @@ Public Class XSY020F010
             If FileIO.FileSystem.FileExists(inPath) Then
                 '移動
                 My.Computer.FileSystem.MoveFile(inPath, outPath, True)
+            Else
+                'エラー処理ファイルが見つからない
+                Invoke(New errBackupDelegate(AddressOf errBackupInvoker), getMsg("E0020", "バックアップ設定画面でバックアップ用作業フォルダの設定を確認", "補足：バックアップ用作業フォルダの設定は同じフォルダを指定する必要があります"))
+                Return False
             End If
             log(clsSysMst.logLevel.NRM, MethodBase.GetCurrentMethod.Name, "がん登録一時フォルダへコピー終了")
 

@@ -307,6 +307,33 @@ Public Class XSYTests
             Assert.Contains(names, Function(n) n.EndsWith("CustomizeTemplate/t.xls"))
             Assert.Contains(names, Function(n) n.EndsWith("BT4Backup.config"))
             Assert.Equal(0, CInt(Exec("SELECT COUNT(*) FROM QUAVOTEC_LOG WHERE HOST_NM='OLDPC'")))
+            ' A registry database (BTGDB, or BG2DB when BtgDir is there) whose file the client-side work folder does not show
+            ' (the server writes to another folder; the client's holds a main backup file): the run ends with the folder message.
+            Exec("CREATE DATABASE BTGDB") : Exec("CREATE DATABASE BG2DB")
+            Dim cl = Directory.CreateDirectory(Path.Combine(Work0, "dbcl")).FullName
+            Try
+                RunForm("XSY020F010",
+                    Sub(frm, msgs)
+                        Dim dlg = OpenBackupSettings(frm)
+                        Ctl(Of TextBox)(dlg, "txt011XSY020F020").Text = cl
+                        Ctl(Of Button)(dlg, "btn001XSY020F020").PerformClick() ' 更新
+                        WaitFor(Function() dlg.IsDisposed)
+                        For Each btgDir In {Nothing, Work0}
+                            clsSysMst.ctlConfigData.BtgDir = btgDir
+                            File.WriteAllText(Path.Combine(cl, DB & ".bak"), "")
+                            msgs.Clear()
+                            Ctl(Of TextBox)(frm, "txt028XSY020F010").Text = Path.Combine(Work0, "target")
+                            Ctl(Of TextBox)(frm, "txt028XSY020F010").Focus()
+                            PressKey(frm, Keys.F7)
+                            WaitFor(Function() Ctl(Of Button)(frm, "btn002XSY020F010").Enabled AndAlso msgs.Any(Function(m) m.Contains("(I000")))
+                            Assert.Contains("(I0008)", msgs.Last())
+                            Assert.Contains("作業フォルダの設定を確認", msgs.Last())
+                        Next
+                    End Sub)
+            Finally
+                SqlConnection.ClearAllPools() ' the run's connections to the two databases
+                Exec("DROP DATABASE BTGDB") : Exec("DROP DATABASE BG2DB")
+            End Try
         Finally
             If t IsNot Nothing Then File.Delete(t)
             Environment.CurrentDirectory = cwd
