@@ -388,13 +388,14 @@ Partial Public Class BRIVIVEL160F010
 
             Catch ex As SqlException
                 ' The transaction is rolled back here before ErrorProc, so nothing written earlier
-                ' in it is kept.
+                ' in it is kept, and 9 tells the caller that the update failed.
                 If db.statTran Then
                     db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
                 End If
 
                 '基本クラスのエラー処理を実行
                 ErrorProc(ex, True)
+                Return 9
             Catch ex As Exception
                 If db.statTran Then
                     db.ctlTran(clsDB.Enum_TranMode.RollBack, False)     'ErrFlg:RoleBack
@@ -402,6 +403,7 @@ Partial Public Class BRIVIVEL160F010
 
                 '基本クラスのエラー処理を実行
                 ErrorProc(ex, True)
+                Return 9
             End Try
 
         Catch ex As Exception

@@ -65,4 +65,34 @@ Public Class AuditTests
             BrivivelTest.Undo(undo)
         End Try
     End Sub
+
+    ''' <summary>The summary's author made the stay's main doctor while the database refuses the doctor row: the save stops at
+    ''' that error and keeps none of its writes (no audit result).</summary>
+    <Fact>
+    Public Sub MainDoctorUpdateErrorStopsTheSave()
+        Dim undo = LendTests.Seed()
+        undo.Add(Ensure("MTM_INSPECT_TAB", "TAB_CD='1'", "TAB_CD,TAB_NM", "'1','基本'"))
+        undo.Add(Ensure("MTM_INSPECT", "INSPECT_CD='001'", "INSPECT_CD,GRP_NM,ITEM_NM,ITEM_RNM,NEED_FLG,CHKCOUNT,DSPORDER", "'001','記載','主訴','主訴',0,'1',1"))
+        undo.Add(Ensure("MTM_DOCTOR_DIV", "DOCTOR_DIV_CD='1'", "DOCTOR_DIV_CD,DOCTOR_DIV_NM", "'1','主治医'"))
+        Exec("DELETE FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+        Exec("ALTER TABLE LORRIRIA_DOCTOR ADD CONSTRAINT CK_BRVTEST CHECK (DOCTOR_CD <> '0001')")
+        Try
+            Run(Sub(msgs)
+                    Dim o As New Owner
+                    Dim f = o.Open(New BRIVIVEL160F010(BRIVIVEL160F010.Enum_UpdateMode.UpdatableMode, BRIVIVEL160F010.Enum_ExecMode.ZALVANOMode,
+                                                       New List(Of clsIN_Inspect) From {New clsIN_Inspect(LendTests.PNO, 1, 1)}))
+                    Dim c = Ctl(Of ComboBox)(f, "cmb091BRIVIVEL160F010")
+                    c.SelectedIndex = 1
+                    Ctl(Of CheckBox)(f, "chk036BRIVIVEL160F010").Checked = True
+                    CObj(Ctl(Of Control)(f, "cmb034BRIVIVEL160F010")).SelectedValue = "0001"
+                    Click(f, "btn005BRIVIVEL000F010")
+                    Assert.NotEqual(CStr(c.SelectedValue), Rows("SELECT INSPECT001_1 FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO).Rows(0)(0).ToString())
+                End Sub, DialogResult.No)
+        Finally
+            Exec("ALTER TABLE LORRIRIA_DOCTOR DROP CONSTRAINT CK_BRVTEST")
+            Exec("DELETE FROM LORRIRIA_INSPECT WHERE PATIENT_NO=@P", "@P", LendTests.PNO)
+            LendTests.Clean()
+            BrivivelTest.Undo(undo)
+        End Try
+    End Sub
 End Class
