@@ -310,6 +310,7 @@ Partial Public Class BRIVIVEL180F010
             Me.lbl036BRIVIVEL000F030.Text = Nothing
             Me.lbl038BRIVIVEL000F030.Text = Nothing
             Me.lbl040BRIVIVEL000F030.Text = Nothing
+            cliCom.setComboValue(Me.cmb043BRIVIVEL000F030, Nothing)
             cliCom.setComboValue(Me.cmb002BRIVIVEL180F010, Nothing)
             cliCom.setComboValue(Me.cmb005BRIVIVEL180F010, Nothing)
             cliCom.setComboValue(Me.cmb008BRIVIVEL180F010, Nothing)

@@ -99,6 +99,22 @@ Public Class VarianceAndFaceSheetTests
         End Try
     End Sub
 
+    ''' <summary>180F010 opened without a patient number, a department chosen, then 閉じる answered いいえ: the screen is cleared for
+    ''' the next patient, its department with it.</summary>
+    <Fact>
+    Public Sub Cleared180KeepsNoDepartment()
+        StartUp()
+        Run(Sub(msgs)
+                Dim f = New Owner().Open(New BRIVIVEL180F010(BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Ins, Nothing))
+                Dim d = Ctl(Of Control)(f, "cmb043BRIVIVEL000F030")
+                CObj(d).SelectedValue = "01"
+                Assert.Equal("01", d.Text)
+                Click(f, "btn006BRIVIVEL000F030")
+                Assert.False(f.IsDisposed, String.Join(" / ", msgs))
+                Assert.Equal("", d.Text)
+            End Sub, DialogResult.No)
+    End Sub
+
     ''' <summary>070F010 from the menu: a patient registered, then 閉じる asks nothing and (opened without a number) offers
     ''' 170F010 for the next patient; closing that leaves the screen.</summary>
     <Fact>
