@@ -76,7 +76,7 @@ Public Class BRIVIVEL000F030
     ''' <summary>科別受診情報　クラス</summary>
     Private cliXTM_SUBJECT_CONSULTATION As New clsXTM_SUBJECT_CONSULTATION
     ''' <summary>科別受診情報データ引き渡し用</summary>
-    Public Shared arXTM_SUBJECT_CONSULTATION_Mng As DataTable
+    Public arXTM_SUBJECT_CONSULTATION_Mng As DataTable
 
     ''' <summary>環境設定00110:科別情報メンテナンス区分</summary>
     Dim strENV_00110 As String = String.Empty
@@ -292,8 +292,8 @@ Public Class BRIVIVEL000F030
         If Me.DesignMode = False AndAlso _errloadflg = False Then
             clsSysMst.logEx(clsSysMst.logLevel.DBG, "RALMEVO", Me.GetType().Name, System.Reflection.MethodBase.GetCurrentMethod.Name, "システム連携", "連携共通", "画面表示 Start")
 
-            ' arXTM_SUBJECT_CONSULTATION_Mng is Shared, so every open instance of this class reads
-            ' and replaces the same table. The save paths write the per-department rows from
+            ' Each open screen holds its own arXTM_SUBJECT_CONSULTATION_Mng, which its per-department
+            ' screen (BRIVIVEL260F010) edits. The save paths write the per-department rows from
             ' whatever it holds at that moment.
             Try
                 '科別受診情報で扱うのりしろ分のコントロールを取得する

@@ -249,8 +249,8 @@ Partial Public Class BRIVIVEL180F010
                     If ret = Enum_FormReturn.OK Then
                         '保存に成功していた場合
                         '引き継いだ最終診療日の内容で最終受診日、最終離脱日、診療科を更新する
-                        If BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Count > 0 Then
-                            Dim dv As New DataView(BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng)
+                        If Me.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Count > 0 Then
+                            Dim dv As New DataView(Me.arXTM_SUBJECT_CONSULTATION_Mng)
                             'セッションを最終診療日でソート
                             dv.Sort = "FINALHSPVST_DT DESC , DEPT_CD ASC"
                             '診療科

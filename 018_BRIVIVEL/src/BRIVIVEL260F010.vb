@@ -70,7 +70,7 @@ Partial Public Class BRIVIVEL260F010
     Private fret As frmBase.Enum_FormReturn = frmBase.Enum_FormReturn.CANSEL
 
     '親フォーム
-    Private OwnerForm As frmBase
+    Private OwnerForm As BRIVIVEL000F030
 
     'DataGridViewソートクラス
     Private cliGridSort As clsGridSort
@@ -118,7 +118,7 @@ Partial Public Class BRIVIVEL260F010
             'コンボボックスクラスインスタンス化
             Me.cliCombo = New clsComboCom
             ' オーナーフォームの設定
-            Me.OwnerForm = CType(Me.Owner, frmBase)
+            Me.OwnerForm = CType(Me.Owner, BRIVIVEL000F030)
 
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 Me.cmb006BRIVIVEL260F010.DataSource = Me.cliComboCom.getCombo(db, clsComboCom.Enum_ComboType.Enum_M_Dept_Dsp)
@@ -131,9 +131,9 @@ Partial Public Class BRIVIVEL260F010
             ' and LASTUPDUSER_CD and LASTUPD_DT have no column.
             Me.dgv020BRIVIVEL260F010.AutoGenerateColumns = False
 
-            ' The grid is bound directly to the shared table, so confirms and deletes here change
-            ' the same rows the calling screen reads.
-            Me.dgv020BRIVIVEL260F010.DataSource = BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng
+            ' The grid is bound directly to the calling screen's table, so confirms and deletes here
+            ' change the same rows that screen reads.
+            Me.dgv020BRIVIVEL260F010.DataSource = OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng
 
 
             ' In reference mode the department and date inputs are locked, and the confirm and
@@ -512,7 +512,7 @@ Partial Public Class BRIVIVEL260F010
                     ' The grid row found here is mapped to its row in the table the grid shows,
                     ' and the shared list refers to that table, as in the delete process.
                     iRow = getGridCount()
-                    BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng = dgv020BRIVIVEL260F010.DataSource
+                    OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng = dgv020BRIVIVEL260F010.DataSource
 
                     '更新
                     If iRow >= 0 Then
@@ -520,16 +520,16 @@ Partial Public Class BRIVIVEL260F010
                         ' Positions 0 to 5 must follow the table's column order: PATIENT_NO,
                         ' DEPT_CD, DEPT_NM, FIRSTHSPVST_DT, SECOND_LASTHSPVST_DT, FINALHSPVST_DT.
                         ' The Rows.Add array below relies on the same order.
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(0) = _strPATIENT_NO
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(1) = cmb006BRIVIVEL260F010.SelectedValue
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(2) = lbl011BRIVIVEL260F010.Text
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(3) = dte017BRIVIVEL260F010.DateValue
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(4) = dte018BRIVIVEL260F010.DateValue
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(5) = dte019BRIVIVEL260F010.DateValue
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(0) = _strPATIENT_NO
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(1) = cmb006BRIVIVEL260F010.SelectedValue
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(2) = lbl011BRIVIVEL260F010.Text
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(3) = dte017BRIVIVEL260F010.DateValue
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(4) = dte018BRIVIVEL260F010.DateValue
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Item(iRow).Item(5) = dte019BRIVIVEL260F010.DateValue
 
                     Else
                         '追加
-                        BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Add(New Object() {_strPATIENT_NO, _
+                        OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.Rows.Add(New Object() {_strPATIENT_NO, _
                                                                               cmb006BRIVIVEL260F010.SelectedValue, _
                                                                               lbl011BRIVIVEL260F010.Text, _
                                                                               dte017BRIVIVEL260F010.DateValue, _
@@ -539,7 +539,7 @@ Partial Public Class BRIVIVEL260F010
                     End If
 
                     '変更を確定する
-                    BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.AcceptChanges()
+                    OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.AcceptChanges()
 
                     ' The inputs are cleared only after the change is committed, so the next entry
                     ' starts blank.
@@ -819,9 +819,9 @@ Partial Public Class BRIVIVEL260F010
 
                     ' After an F11 search the grid is bound to a newly queried table. This line
                     ' makes the shared list refer to whatever the grid now shows.
-                    BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng = dgv020BRIVIVEL260F010.DataSource
+                    OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng = dgv020BRIVIVEL260F010.DataSource
                     'データを受信上から削除
-                    BRIVIVEL000F030.arXTM_SUBJECT_CONSULTATION_Mng.AcceptChanges()
+                    OwnerForm.arXTM_SUBJECT_CONSULTATION_Mng.AcceptChanges()
 
                     cmb006BRIVIVEL260F010.Text = Nothing
                     dte017BRIVIVEL260F010.DateValue = Nothing

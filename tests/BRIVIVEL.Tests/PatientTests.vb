@@ -83,6 +83,31 @@ Public Class PatientTests
         End Try
     End Sub
 
+    ''' <summary>A face sheet (070F010) open on one patient while another patient's (180F010) is opened: registering the first
+    ''' keeps its own visits by department.</summary>
+    <Fact>
+    Public Sub TwoFaceSheetsKeepTheirOwnDepartments()
+        Const OTHER As String = "0009018004"
+        StartUp()
+        Clean()
+        Exec("INSERT INTO QUAVOTEC_BASICINFO (PATIENT_NO,PATIENT_NM,PATIENT_KNM,GENDER_CD,BIRTH_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (@P,@N,'ｼｹﾝ','1',@B,'ZZZZ',GETDATE())",
+             "@P", PNO, "@N", "試験　花子", "@B", New Date(1980, 1, 2))
+        Exec("INSERT INTO XTM_SUBJECT_CONSULTATION (PATIENT_NO,DEPT_CD,FIRSTHSPVST_DT,FINALHSPVST_DT,LASTUPDUSER_CD,LASTUPD_DT) VALUES (@P,'01',@F,@F,'ZZZZ',GETDATE())",
+             "@P", PNO, "@F", New Date(2022, 3, 1))
+        Try
+            Run(Sub(msgs)
+                    Dim f = New Owner().Open(New BRIVIVEL070F010(BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Upd, PNO))
+                    Call New Owner().Open(New BRIVIVEL180F010(BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Ins, OTHER))
+                    Ctl(Of Control)(f, "txt011BRIVIVEL000F030").Text = "試験　次郎"
+                    Click(f, "btn004BRIVIVEL000F030")
+                    Assert.Equal("試験　次郎", Name())
+                    Assert.Equal(1, Rows("SELECT 1 FROM XTM_SUBJECT_CONSULTATION WHERE PATIENT_NO=@P AND DEPT_CD='01'", "@P", PNO).Rows.Count)
+                End Sub)
+        Finally
+            Clean()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PatientNumberByBarcodeComesBackToTheCaller()
         StartUp()
