@@ -58,7 +58,7 @@ Partial Public Class BRIVIVEL260F010
 #End Region
 
 #Region "引数宣言"
-    Private _Prd As BRIVIVEL000F030.Enum_BRIVIVEL000F030_PrdMode = BRIVIVEL000F030.Enum_BRIVIVEL000F030_PrdMode.prdM
+    Private _Prd As BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode = BRIVIVEL000F030.Enum_BRIVIVEL000F030_ExeMode.Ins
     Private _MedAgencyOneRec As DictionaryEntry
     Private _OwnerCtl As String = Nothing
     Protected _exemode As Integer = 0
