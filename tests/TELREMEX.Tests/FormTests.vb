@@ -1,4 +1,3 @@
-Imports System.Drawing
 Imports Xunit
 Imports TELREMEX
 
